@@ -1,0 +1,4 @@
+Imports DevExpress.XtraGrid.Columns
+
+Partial Module DataGrid1
+End Module

@@ -1,0 +1,7 @@
+Partial Module DataGrid1
+
+#Region "VARIABLES"
+
+#End Region
+
+End Module

@@ -1,0 +1,36 @@
+Partial Module Details
+    Friend WithEvents pcFrame3SMR_SuiviFluxDetail As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents gcFrame3SMR_SuiviFlux As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvFrame3SMR_SuiviFlux As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents colSMR_SuiviFluxFrame3GrilleDateAction As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSMR_SuiviFluxFrame3GrilleProfil As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSMR_SuiviFluxFrame3GrilleLibelleInfo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSMR_SuiviFluxFrame3GrilleTypeInfo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSMR_SuiviFluxFrame3GrilleLibelleAction As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSMR_SuiviFluxFrame3GrilleTypeAction As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Frame3SMR_SuiviFlux_ReferenceClient As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Frame3SMR_SuiviFlux_DerniereModification As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Frame3SMR_SuiviFlux_DateDeDecision As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Frame3SMR_SuiviFlux_EtatDRE As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Frame3SMR_SuiviFlux_DateDExpiration As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl17 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents Frame3SMR_SuiviFlux_RemiseSurPaiementInitial As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Frame3SMR_SuiviFlux_PaiementImmediat As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Frame3SMR_SuiviFlux_MethodePaiement As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl18 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl29 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Frame3SMR_SuiviFlux_MontantPaye As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Frame3SMR_SuiviFlux_DatePaiement As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+End Module

@@ -1,0 +1,5 @@
+Module Details
+
+    Friend WithEvents pcFrame3SDDHistorique As DevExpress.XtraEditors.PanelControl
+
+End Module

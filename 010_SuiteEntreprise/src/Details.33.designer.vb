@@ -1,0 +1,36 @@
+Partial Module Details
+    Friend WithEvents pFrame3TresoreriePlacementExcedent As System.Windows.Forms.Panel
+    Friend WithEvents pFrame3TresoreriePlacementExcedentResumePivot As System.Windows.Forms.Panel
+    Friend WithEvents pFrame3TresoreriePlacementExcedentSICAV As System.Windows.Forms.Panel
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentNouveauSoldeComptePivot_value As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentNouveauSoldeComptePivot As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentAncienSoldeComptePivot_Value As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentAncienSoldeComptePivot As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAV As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents pFrame3TresoreriePlacementExcedentDAT As System.Windows.Forms.Panel
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentDAT As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentDATDuree_Value As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentDATDuree As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentDATCapital_Value As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentDATCapital As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAVStockFinal_Value As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAVStockFinal As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAVMontant_Value As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAVMontant As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAVQuantite_Value As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAVQuantite As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAVMontantUnitaire_Value As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAVMontantUnitaire As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAVOperation_Value As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAVOperation As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAVStockInitial_Value As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAVStockInitial As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAVNom_Value As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentSICAVNom As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentDATDateOuverture_Value As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentDATDateOuverture As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentDATModeVersement_Value As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentDATModeVersement As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentDATTaux_Value As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3TresoreriePlacementExcedentDATTaux As DevExpress.XtraEditors.LabelControl
+End Module

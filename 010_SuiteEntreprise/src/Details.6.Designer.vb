@@ -1,0 +1,37 @@
+Partial Module Details
+    Friend WithEvents lciFrame3PrelEnAttenteLibelle As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblFrame3PrelEnAttenteLibelle As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lcFrame3PrelEnAttente As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lblFrame3PrelEnAttenteReference As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelEnAttenteExecutionPrevisionnelle As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelEnAttenteEquivalent As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelEnAttenteMontant As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelEnAttenteTelephone As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelEnAttenteCpVille As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelEnAttenteComplement As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelEnAttenteAdresse As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelEnAttenteRIB As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelEnAttenteCompteBancaire As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelEnAttenteNom As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelEnAttenteCodeDest As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lcgFrame3PrelEnAttente As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents esiFrame3PrelEnAttente3 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents siFrame3PrelEnAttente1 As DevExpress.XtraLayout.SplitterItem
+    Friend WithEvents lcgFrame3PrelEnAttenteDetailDuVirement As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciFrame3PrelEnAttenteMontant As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelEnAttenteEquivalent As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelEnAttenteExecutionPrevisionnelle As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelEnAttenteReference As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lcgFrame3PrelEnAttenteDetailDuBenef As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciFrame3PrelEnAttenteCodeDest As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelEnAttenteNom As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelEnAttenteCompteBancaire As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelEnAttenteRIB As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelEnAttenteAdresse As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelEnAttenteComplement As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelEnAttenteCpVille As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelEnAttenteTelephone As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents esiFrame3PrelEnAttente1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents esiFrame3PrelEnAttente2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents pcFrame3PrelEnAttente As DevExpress.XtraEditors.PanelControl
+End Module

@@ -1,0 +1,35 @@
+Partial Module Details
+    Friend WithEvents lciFrame3PrelDestinatairesGrilleComptes As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents gcFrame3PrelDestinataires As DevExpress.XtraGrid.GridControl
+    Friend WithEvents lvFrame3PrelDestinataires As DevExpress.XtraGrid.Views.Layout.LayoutView
+    Friend WithEvents RIIMEPrelDestinatairesFrame3DetailGroupesRattaches As DevExpress.XtraEditors.Repository.RepositoryItemMemoEdit
+    Friend WithEvents lcFrame3PrelDestinataires As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lblFrame3PrelDestinatairesEMail As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelDestinatairesTelephone As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelDestinatairesCpVille As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelDestinatairesComplement As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelDestinatairesAdresse As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelDestinatairesCodeDest As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFrame3PrelDestinatairesNom As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lcgFrame3PrelDestinataires As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents esiFrame3PrelDestinataires2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents siFrame3PrelDestinataires1 As DevExpress.XtraLayout.SplitterItem
+    Friend WithEvents lcgFrame3PrelDestinatairesDetailDuDest As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciFrame3PrelDestinatairesEMail As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelDestinatairesTelephone As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelDestinatairesCpVille As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelDestinatairesComplement As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelDestinatairesAdressee As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelDestinatairesNom As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciFrame3PrelDestinatairesCodeDest As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents esiFrame3PrelDestinataires1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents colPrelDestinatairesFrame3DetailLibelleCompte As DevExpress.XtraGrid.Columns.LayoutViewColumn
+    Friend WithEvents lvfFrame3PrelDestinatairesLIBELLE_COMPTE As DevExpress.XtraGrid.Views.Layout.LayoutViewField
+    Friend WithEvents colPrelDestinatairesFrame3DetailRib As DevExpress.XtraGrid.Columns.LayoutViewColumn
+    Friend WithEvents lvfFrame3PrelDestinatairesRIB As DevExpress.XtraGrid.Views.Layout.LayoutViewField
+    Friend WithEvents colPrelDestinatairesFrame3DetailGroupesRattaches As DevExpress.XtraGrid.Columns.LayoutViewColumn
+    Friend WithEvents lvfFrame3PrelDestinatairesGROUPES As DevExpress.XtraGrid.Views.Layout.LayoutViewField
+    Friend WithEvents lvcFrame3PrelDestinataires As DevExpress.XtraGrid.Views.Layout.LayoutViewCard
+    Friend WithEvents lcgFrame3PrelDestinatairesComptes As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents pcFrame3PrelDestinataires As DevExpress.XtraEditors.PanelControl
+End Module

@@ -1,0 +1,52 @@
+Partial Class FormAccueilParamParapheur
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents DataSetGrille As System.Data.DataSet
+    Friend WithEvents DataTableGrille As System.Data.DataTable
+    Friend WithEvents colDROITTRANSPORT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDROITSIGNATURE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colADRESSEMAIL As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents icEtats As DevExpress.Utils.ImageCollection
+    Friend WithEvents PROFIL_SE As System.Data.DataColumn
+    Friend WithEvents TRANSPORT As System.Data.DataColumn
+    Friend WithEvents SIGNATURE As System.Data.DataColumn
+    Friend WithEvents ADRESSEMAIL As System.Data.DataColumn
+    Friend WithEvents RICETransport As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents RICESignature As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents colMontantSimpleSignature As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colMontantDoubleSignature As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents MONTANT_SIMPLE_SIGNATURE As System.Data.DataColumn
+    Friend WithEvents MONTANT_DOUBLE_SIGNATURE As System.Data.DataColumn
+    Friend WithEvents RITEMontantSimpleSignature As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RITEMontantDoubleSignature As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RITEAdresseMail As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents XtraTabControl1 As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents XtraTabProfils As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents XtraTabServices As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents btnSupprimer As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnModifier As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnNouveau As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GridControlServices As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridViewServices As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents colSOCIETE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colCOMPTE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colOPERATION As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colMONTANT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDATE_CREATION As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDATE_MODIFICATION As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colCREATEUR_REGLE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colMODIFICATEUR_REGLE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colETAT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RIICCertEbics As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents colCOCHEPROFIL As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDOS_CODE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colNombreSignatures As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colIDSERVICE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colMODE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents chkModifProfil As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents RepositoryItemCheckedComboBoxEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+    Friend WithEvents RepositoryItemRadioGroup1 As DevExpress.XtraEditors.Repository.RepositoryItemRadioGroup
+    Friend WithEvents LogoEvreRa As System.Windows.Forms.PictureBox
+End Class

@@ -1,0 +1,66 @@
+Imports ControlUtil
+Partial Class FormBeneficiaireCT
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents BENEF_MONTANT As System.Data.DataColumn
+    Friend WithEvents BENEF_REF_ID As System.Data.DataColumn
+    Friend WithEvents BENEF_RI As System.Data.DataColumn
+    Friend WithEvents colBENEF_REPERE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colBENEF_MONTANT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colBENEF_REF_ID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colBENEF_RI As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemComboBoxRepere As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents btnMasquerUltimate As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnMontrerUltimate As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelSeparBeneficiaireUltimate As System.Windows.Forms.Panel
+    Friend WithEvents lblUltimateCreditorIdentification As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblUltimateCreditorAdresse1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblUltimateCreditorAdresse2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtUltimateCreditorAdresse1 As TextboxAlphaNum
+    Friend WithEvents txtUltimateCreditorAdresse2 As TextboxAlphaNum
+    Friend WithEvents lblUltimateCreditorPays As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cboUltimateCreditorCodePays As ComboAlphaNum
+    Friend WithEvents lblUltimateCreditorRaisonSociale As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cbosCodeUltimateCreditorBenef As ComboAlphaNum
+    Friend WithEvents btnSupprimerUltimateCreditorBenef As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnNouveauUltimateCreditorBenef As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtUltimateCreditorIdentification As TextboxAlphaNum
+    Friend WithEvents gbxUltimateCreditor As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblCode As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblRaisonSociale As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCompte As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtRaisonSociale As TextboxAlphaNum
+    Friend WithEvents cbosCompte As ComboAlphaNum
+    Friend WithEvents Button1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents gbxCompte As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents btnNouveauCompte As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnSupprimerCompte As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents gbxBenef As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents btnSupprimerBenef As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnNouveauBenef As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cbosCodeBenef As ComboAlphaNum
+    Friend WithEvents btnAssocier As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDissocier As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents gbxGroupes As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlGridGroupe As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lstNomsGroupes As DevExpress.XtraEditors.ListBoxControl
+    Friend WithEvents txtIdentification As TextboxAlphaNum
+    Friend WithEvents lblPaysBanque As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCodeBic As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cboCodePaysBanque As ComboAlphaNum
+    Friend WithEvents txtCodeBic As TextboxAlphaNum
+    Friend WithEvents lblIBAN As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Panel1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents btnMasquerDetail As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnMontrerDetail As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnEnrEtNouveau As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnEnregistrer As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnQuitter As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelSeparComptesGroupes As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelSeparUltimateCompte As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents txtMail As TextboxAlphaNum
+    Friend WithEvents lblMail As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnListeBanques As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents ErrorProvider1 As System.Windows.Forms.ErrorProvider
+    Friend WithEvents lblMotif As DevExpress.XtraEditors.LabelControl
+End Class

@@ -1,0 +1,8 @@
+Partial Class FormBeneficiaireInternational
+    Inherits DevExpress.XtraEditors.XtraForm
+
+#Region "Windows Form Designer generated code"
+
+#End Region
+
+End Class

@@ -1,0 +1,416 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FormChoixPlageDateExport
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form1 remplace la méthode Dispose pour nettoyer la liste des composants.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents SimpleButtonBrowse As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TextEditPath As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents DateEditFin As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents DateEditDebut As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
+    'Requise par le Concepteur Windows Form
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents colGROUPEOPE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colMONTANTMIN As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colMONTANTMAX As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colMONTANT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colMODE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colIDSERVICE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colECARTMONTANT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDOS_CODE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colCOCHEPROFIL As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PanelControl As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControlTitre As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents SimpleButtonValider As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents colETAT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Panel1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents Panel2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents imgLogoTurbo As System.Windows.Forms.PictureBox
+    Friend WithEvents Logo As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LogoEvreRa As System.Windows.Forms.PictureBox
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FormChoixPlageDateExport))
+        Me.Panel1 = New DevExpress.XtraEditors.PanelControl
+        Me.SimpleButton1 = New DevExpress.XtraEditors.SimpleButton
+        Me.SimpleButtonValider = New DevExpress.XtraEditors.SimpleButton
+        Me.LabelControl4 = New DevExpress.XtraEditors.LabelControl
+        Me.LogoEvreRa = New System.Windows.Forms.PictureBox
+        Me.Panel2 = New DevExpress.XtraEditors.PanelControl
+        Me.imgLogoTurbo = New System.Windows.Forms.PictureBox
+        Me.Logo = New System.Windows.Forms.PictureBox
+        Me.colGROUPEOPE = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colMONTANTMIN = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colMONTANTMAX = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colMONTANT = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colMODE = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colIDSERVICE = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colECARTMONTANT = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colDOS_CODE = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colCOCHEPROFIL = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colETAT = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.PanelControl = New DevExpress.XtraEditors.PanelControl
+        Me.SimpleButtonBrowse = New DevExpress.XtraEditors.SimpleButton
+        Me.TextEditPath = New DevExpress.XtraEditors.TextEdit
+        Me.DateEditFin = New DevExpress.XtraEditors.DateEdit
+        Me.DateEditDebut = New DevExpress.XtraEditors.DateEdit
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl
+        Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl
+        Me.LabelControlTitre = New DevExpress.XtraEditors.LabelControl
+        CType(Me.Panel1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Panel1.SuspendLayout()
+        CType(Me.LogoEvreRa, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Panel2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Panel2.SuspendLayout()
+        CType(Me.imgLogoTurbo, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Logo, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PanelControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl.SuspendLayout()
+        CType(Me.TextEditPath.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DateEditFin.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DateEditFin.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DateEditDebut.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DateEditDebut.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Panel1
+        '
+        Me.Panel1.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(239, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Panel1.Appearance.Options.UseBackColor = True
+        Me.Panel1.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.Panel1.Controls.Add(Me.SimpleButton1)
+        Me.Panel1.Controls.Add(Me.SimpleButtonValider)
+        Me.Panel1.Controls.Add(Me.LabelControl4)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Panel1.Location = New System.Drawing.Point(0, 175)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(569, 40)
+        Me.Panel1.TabIndex = 0
+        '
+        'SimpleButton1
+        '
+        Me.SimpleButton1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.SimpleButton1.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.SimpleButton1.Location = New System.Drawing.Point(470, 9)
+        Me.SimpleButton1.Name = "SimpleButton1"
+        Me.SimpleButton1.Size = New System.Drawing.Size(87, 26)
+        Me.SimpleButton1.TabIndex = 1003
+        Me.SimpleButton1.Text = "Annuler"
+        '
+        'SimpleButtonValider
+        '
+        Me.SimpleButtonValider.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.SimpleButtonValider.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.SimpleButtonValider.Location = New System.Drawing.Point(377, 9)
+        Me.SimpleButtonValider.Name = "SimpleButtonValider"
+        Me.SimpleButtonValider.Size = New System.Drawing.Size(87, 26)
+        Me.SimpleButtonValider.TabIndex = 1002
+        Me.SimpleButtonValider.Text = "Valider"
+        '
+        'LabelControl4
+        '
+        Me.LabelControl4.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.LabelControl4.Appearance.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.LabelControl4.Appearance.Options.UseBackColor = True
+        Me.LabelControl4.Appearance.Options.UseFont = True
+        Me.LabelControl4.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl4.Dock = System.Windows.Forms.DockStyle.Top
+        Me.LabelControl4.LineVisible = True
+        Me.LabelControl4.Location = New System.Drawing.Point(0, 0)
+        Me.LabelControl4.Name = "LabelControl4"
+        Me.LabelControl4.Size = New System.Drawing.Size(569, 3)
+        Me.LabelControl4.TabIndex = 999
+        '
+        'LogoEvreRa
+        '
+        Me.LogoEvreRa.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.LogoEvreRa.Location = New System.Drawing.Point(-2221, 0)
+        Me.LogoEvreRa.Name = "LogoEvreRa"
+        Me.LogoEvreRa.Size = New System.Drawing.Size(248, 52)
+        Me.LogoEvreRa.TabIndex = 999
+        Me.LogoEvreRa.TabStop = False
+        '
+        'Panel2
+        '
+        Me.Panel2.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(239, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Panel2.Appearance.BackColor2 = System.Drawing.Color.White
+        Me.Panel2.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.Panel2.Appearance.Options.UseBackColor = True
+        Me.Panel2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.Panel2.Controls.Add(Me.imgLogoTurbo)
+        Me.Panel2.Controls.Add(Me.Logo)
+        Me.Panel2.Dock = System.Windows.Forms.DockStyle.Left
+        Me.Panel2.Location = New System.Drawing.Point(0, 0)
+        Me.Panel2.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.Flat
+        Me.Panel2.LookAndFeel.UseDefaultLookAndFeel = False
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(132, 175)
+        Me.Panel2.TabIndex = 999
+        '
+        'imgLogoTurbo
+        '
+        Me.imgLogoTurbo.BackColor = System.Drawing.Color.Transparent
+        Me.imgLogoTurbo.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.imgLogoTurbo.Image = CType(resources.GetObject("imgLogoTurbo.Image"), System.Drawing.Image)
+        Me.imgLogoTurbo.Location = New System.Drawing.Point(0, 140)
+        Me.imgLogoTurbo.Name = "imgLogoTurbo"
+        Me.imgLogoTurbo.Size = New System.Drawing.Size(132, 35)
+        Me.imgLogoTurbo.TabIndex = 999
+        Me.imgLogoTurbo.TabStop = False
+        '
+        'Logo
+        '
+        Me.Logo.BackColor = System.Drawing.Color.Transparent
+        Me.Logo.Location = New System.Drawing.Point(25, 7)
+        Me.Logo.Name = "Logo"
+        Me.Logo.Size = New System.Drawing.Size(84, 84)
+        Me.Logo.TabIndex = 999
+        Me.Logo.TabStop = False
+        '
+        'colGROUPEOPE
+        '
+        Me.colGROUPEOPE.Caption = "Type d'Opération"
+        Me.colGROUPEOPE.FieldName = "GROUPEOPE"
+        Me.colGROUPEOPE.ImageAlignment = System.Drawing.StringAlignment.Center
+        Me.colGROUPEOPE.MinWidth = 40
+        Me.colGROUPEOPE.Name = "colGROUPEOPE"
+        Me.colGROUPEOPE.OptionsColumn.AllowEdit = False
+        Me.colGROUPEOPE.OptionsColumn.AllowMerge = DevExpress.Utils.DefaultBoolean.[False]
+        Me.colGROUPEOPE.OptionsColumn.AllowSize = False
+        Me.colGROUPEOPE.UnboundType = DevExpress.Data.UnboundColumnType.[String]
+        Me.colGROUPEOPE.Visible = True
+        Me.colGROUPEOPE.VisibleIndex = 0
+        Me.colGROUPEOPE.Width = 96
+        '
+        'colMONTANTMIN
+        '
+        Me.colMONTANTMIN.Caption = "Montant min."
+        Me.colMONTANTMIN.FieldName = "MONTANTMIN"
+        Me.colMONTANTMIN.MinWidth = 52
+        Me.colMONTANTMIN.Name = "colMONTANTMIN"
+        Me.colMONTANTMIN.OptionsColumn.AllowEdit = False
+        Me.colMONTANTMIN.OptionsColumn.AllowMerge = DevExpress.Utils.DefaultBoolean.[False]
+        Me.colMONTANTMIN.OptionsColumn.AllowSize = False
+        Me.colMONTANTMIN.UnboundType = DevExpress.Data.UnboundColumnType.[String]
+        Me.colMONTANTMIN.Visible = True
+        Me.colMONTANTMIN.VisibleIndex = 1
+        Me.colMONTANTMIN.Width = 81
+        '
+        'colMONTANTMAX
+        '
+        Me.colMONTANTMAX.Caption = "Montant Max."
+        Me.colMONTANTMAX.FieldName = "MONTANTMAX"
+        Me.colMONTANTMAX.MinWidth = 50
+        Me.colMONTANTMAX.Name = "colMONTANTMAX"
+        Me.colMONTANTMAX.OptionsColumn.AllowEdit = False
+        Me.colMONTANTMAX.OptionsColumn.AllowMerge = DevExpress.Utils.DefaultBoolean.[False]
+        Me.colMONTANTMAX.OptionsColumn.AllowSize = False
+        Me.colMONTANTMAX.UnboundType = DevExpress.Data.UnboundColumnType.[String]
+        Me.colMONTANTMAX.Visible = True
+        Me.colMONTANTMAX.VisibleIndex = 2
+        Me.colMONTANTMAX.Width = 78
+        '
+        'colMONTANT
+        '
+        Me.colMONTANT.Caption = "Montant"
+        Me.colMONTANT.FieldName = "MONTANT"
+        Me.colMONTANT.Name = "colMONTANT"
+        Me.colMONTANT.OptionsColumn.AllowEdit = False
+        Me.colMONTANT.OptionsColumn.AllowSize = False
+        Me.colMONTANT.Visible = True
+        Me.colMONTANT.VisibleIndex = 3
+        Me.colMONTANT.Width = 487
+        '
+        'colMODE
+        '
+        Me.colMODE.Caption = "MODE"
+        Me.colMODE.FieldName = "MODE"
+        Me.colMODE.Name = "colMODE"
+        Me.colMODE.OptionsColumn.AllowEdit = False
+        Me.colMODE.Width = 60
+        '
+        'colIDSERVICE
+        '
+        Me.colIDSERVICE.Caption = "ID_SERVICE"
+        Me.colIDSERVICE.FieldName = "ID_SERVICE"
+        Me.colIDSERVICE.Name = "colIDSERVICE"
+        Me.colIDSERVICE.OptionsColumn.AllowEdit = False
+        Me.colIDSERVICE.Width = 68
+        '
+        'colECARTMONTANT
+        '
+        Me.colECARTMONTANT.AppearanceCell.Options.UseTextOptions = True
+        Me.colECARTMONTANT.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.colECARTMONTANT.Caption = "Ecart Montant"
+        Me.colECARTMONTANT.FieldName = "ECARTMONTANT"
+        Me.colECARTMONTANT.Name = "colECARTMONTANT"
+        Me.colECARTMONTANT.OptionsColumn.AllowEdit = False
+        Me.colECARTMONTANT.OptionsColumn.AllowMerge = DevExpress.Utils.DefaultBoolean.[False]
+        Me.colECARTMONTANT.OptionsColumn.AllowMove = False
+        Me.colECARTMONTANT.OptionsColumn.AllowShowHide = False
+        Me.colECARTMONTANT.OptionsColumn.AllowSize = False
+        Me.colECARTMONTANT.Visible = True
+        Me.colECARTMONTANT.VisibleIndex = 3
+        Me.colECARTMONTANT.Width = 79
+        '
+        'colDOS_CODE
+        '
+        Me.colDOS_CODE.FieldName = "DOS_CODE"
+        Me.colDOS_CODE.Name = "colDOS_CODE"
+        '
+        'colCOCHEPROFIL
+        '
+        Me.colCOCHEPROFIL.Name = "colCOCHEPROFIL"
+        Me.colCOCHEPROFIL.OptionsColumn.AllowMerge = DevExpress.Utils.DefaultBoolean.[False]
+        Me.colCOCHEPROFIL.Width = 80
+        '
+        'colETAT
+        '
+        Me.colETAT.AppearanceCell.Options.UseTextOptions = True
+        Me.colETAT.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.colETAT.AppearanceHeader.Options.UseTextOptions = True
+        Me.colETAT.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.colETAT.Caption = "Etat"
+        Me.colETAT.FieldName = "ETAT"
+        Me.colETAT.Name = "colETAT"
+        Me.colETAT.OptionsColumn.AllowEdit = False
+        Me.colETAT.OptionsColumn.AllowSize = False
+        Me.colETAT.Width = 70
+        '
+        'PanelControl
+        '
+        Me.PanelControl.Controls.Add(Me.SimpleButtonBrowse)
+        Me.PanelControl.Controls.Add(Me.TextEditPath)
+        Me.PanelControl.Controls.Add(Me.DateEditFin)
+        Me.PanelControl.Controls.Add(Me.DateEditDebut)
+        Me.PanelControl.Controls.Add(Me.Label1)
+        Me.PanelControl.Controls.Add(Me.LabelControl2)
+        Me.PanelControl.Controls.Add(Me.LabelControl1)
+        Me.PanelControl.Controls.Add(Me.LabelControlTitre)
+        Me.PanelControl.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelControl.Location = New System.Drawing.Point(132, 0)
+        Me.PanelControl.Name = "PanelControl"
+        Me.PanelControl.Size = New System.Drawing.Size(437, 175)
+        Me.PanelControl.TabIndex = 1000
+        '
+        'SimpleButtonBrowse
+        '
+        Me.SimpleButtonBrowse.Location = New System.Drawing.Point(404, 136)
+        Me.SimpleButtonBrowse.Name = "SimpleButtonBrowse"
+        Me.SimpleButtonBrowse.Size = New System.Drawing.Size(28, 23)
+        Me.SimpleButtonBrowse.TabIndex = 17
+        Me.SimpleButtonBrowse.Text = ">>"
+        '
+        'TextEditPath
+        '
+        Me.TextEditPath.Location = New System.Drawing.Point(133, 137)
+        Me.TextEditPath.Name = "TextEditPath"
+        Me.TextEditPath.Size = New System.Drawing.Size(265, 20)
+        Me.TextEditPath.TabIndex = 16
+        '
+        'DateEditFin
+        '
+        Me.DateEditFin.EditValue = Nothing
+        Me.DateEditFin.Location = New System.Drawing.Point(133, 87)
+        Me.DateEditFin.Name = "DateEditFin"
+        Me.DateEditFin.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.DateEditFin.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.DateEditFin.Size = New System.Drawing.Size(100, 20)
+        Me.DateEditFin.TabIndex = 15
+        '
+        'DateEditDebut
+        '
+        Me.DateEditDebut.EditValue = Nothing
+        Me.DateEditDebut.Location = New System.Drawing.Point(133, 52)
+        Me.DateEditDebut.Name = "DateEditDebut"
+        Me.DateEditDebut.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.DateEditDebut.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.DateEditDebut.Size = New System.Drawing.Size(100, 20)
+        Me.DateEditDebut.TabIndex = 14
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(6, 140)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(92, 13)
+        Me.Label1.TabIndex = 11
+        Me.Label1.Text = "Chemin d'export :"
+        '
+        'LabelControl2
+        '
+        Me.LabelControl2.Location = New System.Drawing.Point(6, 90)
+        Me.LabelControl2.Name = "LabelControl2"
+        Me.LabelControl2.Size = New System.Drawing.Size(60, 13)
+        Me.LabelControl2.TabIndex = 9
+        Me.LabelControl2.Text = "Date de fin :"
+        '
+        'LabelControl1
+        '
+        Me.LabelControl1.Appearance.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.LabelControl1.Appearance.Options.UseFont = True
+        Me.LabelControl1.Location = New System.Drawing.Point(6, 9)
+        Me.LabelControl1.Name = "LabelControl1"
+        Me.LabelControl1.Size = New System.Drawing.Size(327, 13)
+        Me.LabelControl1.TabIndex = 7
+        Me.LabelControl1.Text = "Choisissez une plage de date pour l'export de l'historique :"
+        '
+        'LabelControlTitre
+        '
+        Me.LabelControlTitre.Location = New System.Drawing.Point(6, 55)
+        Me.LabelControlTitre.Name = "LabelControlTitre"
+        Me.LabelControlTitre.Size = New System.Drawing.Size(76, 13)
+        Me.LabelControlTitre.TabIndex = 0
+        Me.LabelControlTitre.Text = "Date de début :"
+        '
+        'FormChoixPlageDateExport
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.White
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(569, 215)
+        Me.Controls.Add(Me.PanelControl)
+        Me.Controls.Add(Me.Panel2)
+        Me.Controls.Add(Me.LogoEvreRa)
+        Me.Controls.Add(Me.Panel1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
+        Me.HelpButton = True
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FormChoixPlageDateExport"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Choix d'une plage de date d'export"
+        CType(Me.Panel1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Panel1.ResumeLayout(False)
+        CType(Me.LogoEvreRa, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Panel2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Panel2.ResumeLayout(False)
+        CType(Me.imgLogoTurbo, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Logo, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PanelControl, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl.ResumeLayout(False)
+        Me.PanelControl.PerformLayout()
+        CType(Me.TextEditPath.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DateEditFin.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DateEditFin.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DateEditDebut.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DateEditDebut.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

@@ -1,0 +1,57 @@
+Partial Class FormClient
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtnumCodePostal As ControlUtil.TextboxNum
+    Friend WithEvents lblCodePostal As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblAdresse2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblAdresse1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblTelephone As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents gbxClient As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblSiren As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtRaisonSociale As ControlUtil.TextboxAlphaNum
+    Friend WithEvents txtnumTelephone As ControlUtil.TextboxNum
+    Friend WithEvents txtnumSiren As ControlUtil.TextboxNum
+    Friend WithEvents btnEnrEtNouveau As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnEnregistrer As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnQuitter As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cbosCompte As ControlUtil.ComboAlphaNum
+    Friend WithEvents Button1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblRefTire As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents gbxCompte As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents btnNouveauClient As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnNouveauCompte As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnSupprimerCompte As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtRefTire As ControlUtil.TextboxAlphaNum
+    Friend WithEvents cbosCodeClient As ControlUtil.ComboAlphaNum
+    Friend WithEvents lblMail As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtMail As ControlUtil.TextboxAlphaNum
+    Friend WithEvents BoutonTooltip1 As ControlUtil.BoutonTooltip
+    Friend WithEvents pnlCoface As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents btnSupprimerClient As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCoface As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblRisqueCouleur As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnCoface2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelSepar1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlBoutons As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblEncours As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnHistorique As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblEncours2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents pnlTendance As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pctTendance As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlGraph As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlClient1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlClientEasy As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblEasy As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtEasy As ControlUtil.TextboxAlphaNum
+    Friend WithEvents pnlClient3 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlClient4 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlBoutonCoface As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlClientBAS As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlClientHAUT As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlDateInfo As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblDateInfo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDate As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblTextExplicatif As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtVille As ControlUtil.TextboxAlphaNum
+    Friend WithEvents cboVilles As ControlUtil.ComboAlphaNum
+End Class

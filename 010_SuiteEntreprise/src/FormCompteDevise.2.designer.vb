@@ -1,0 +1,61 @@
+Partial Class FormCompteDevise
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnListeBanques As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Label15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Label16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents gbxCompteDebiter As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents BoutonTooltip2 As ControlUtil.BoutonTooltip
+    Friend WithEvents txtBICDebiter As ControlUtil.TextboxAlphaNum
+    Friend WithEvents Label17 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnListeBanquesDebiter As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cbosBanqueDebiter As ControlUtil.ComboAlphaNum
+    Friend WithEvents Label18 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents pnlIbanDebiter As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents txtIbanDebiter10 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIbanDebiter9 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIbanDebiter8 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIbanDebiter7 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIbanDebiter6 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIbanDebiter5 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIbanDebiter4 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIbanDebiter3 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIbanDebiter2 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIbanDebiter1 As ControlUtil.TextboxUtil
+    Friend WithEvents pnlBbanConnuDebiter As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents txtBbanDebiter4 As ControlUtil.TextboxUtil
+    Friend WithEvents txtBbanDebiter3 As ControlUtil.TextboxUtil
+    Friend WithEvents txtBbanDebiter2 As ControlUtil.TextboxUtil
+    Friend WithEvents txtBbanDebiter1 As ControlUtil.TextboxUtil
+    Friend WithEvents pnlBbanInconnuDebiter As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents txtBbanDebiter0 As ControlUtil.TextboxUtil
+    Friend WithEvents cboCodePaysDebiter As ControlUtil.ComboAlphaNum
+    Friend WithEvents Label19 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Label20 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cboDeviseDebiter As ControlUtil.ComboAlphaNum
+    Friend WithEvents radIBANDebiter As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents radBBANDebiter As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cboTypeRemiseSwift As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents Label21 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtSwift As ControlUtil.TextboxAlphaNum
+    Friend WithEvents Label22 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkSwift As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label23 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkAncNorme As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFluxNxBP As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cboTypeRemise As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents txtVirInt As ControlUtil.TextboxAlphaNum
+    Friend WithEvents chkVirInt As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtNomFichier As ControlUtil.TextboxAlphaNum
+    Friend WithEvents pnlIntitule As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelSepCompteAppl As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelSeparBanqueCompte As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelSeparIntituleBanque As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents gbxApplications As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblDevise As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtMontantDecouvert As ControlUtil.TextboxMontant
+    Friend WithEvents Label4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkReleve As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkAncNorme2 As DevExpress.XtraEditors.CheckEdit
+
+End Class

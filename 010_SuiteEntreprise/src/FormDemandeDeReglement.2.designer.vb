@@ -1,0 +1,55 @@
+Partial Class FormDemandeDeReglement
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents pnlBoutonsModifier As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnEnregistrerModif As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAnnuler As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents gbxBenef As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlGroupe As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents cboFiltre As ControlUtil.ComboAlphaNum
+    Friend WithEvents chkFiltre As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents pnlDestinataire As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControlDestinataire1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblRaisonSociale As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents pnlUltimate As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents cbosUltimateCreditor As ControlUtil.ComboAlphaNum
+    Friend WithEvents lblUltimateCreditor As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtRaisonSociale As ControlUtil.TextboxAlphaNum
+    Friend WithEvents txtReferenceDest As ControlUtil.TextboxAlphaNum
+    Friend WithEvents lblCodePays As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblAdresse2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblEmail As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblAdresse1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtAdresse2 As ControlUtil.TextboxAlphaNum
+    Friend WithEvents lblIdentification As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtAdresse1 As ControlUtil.TextboxAlphaNum
+    Friend WithEvents txtMail As ControlUtil.TextboxAlphaNum
+    Friend WithEvents cboCodePays As ControlUtil.ComboAlphaNum
+    Friend WithEvents pnlDomiciliationBanqueIBAN As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents txtNomBanque As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblCodeBic As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents pnlIbanBban As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblIBAN As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents pnlIban As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents txtIban10 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIban9 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIban8 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIban7 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIban6 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIban5 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIban4 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIban3 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIban2 As ControlUtil.TextboxUtil
+    Friend WithEvents txtIban1 As ControlUtil.TextboxUtil
+    Friend WithEvents BoutonTooltip1 As ControlUtil.BoutonTooltip
+    Friend WithEvents txtCodeBic As ControlUtil.TextboxAlphaNum
+    Friend WithEvents btnListeBanques As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
+    Friend WithEvents lblPaysBanque As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cbosCompte As ControlUtil.ComboAlphaNum
+    Friend WithEvents cboCodePaysBanque As ControlUtil.ComboAlphaNum
+    Friend WithEvents lblCompte As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCode As DevExpress.XtraEditors.LabelControl
+End Class

@@ -1,0 +1,76 @@
+Imports TurboDll
+Imports ControlUtil
+Imports System.Windows.Forms
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraGrid.Views
+Partial Public Class FormDonneesFrame2et3
+    Inherits DevExpress.XtraEditors.XtraForm
+
+	Friend WithEvents BQE_AD3_VIREUR_BANQUE As System.Data.DataColumn
+	Friend WithEvents BQE_BIC_VIREUR_BANQUE As System.Data.DataColumn
+	Friend WithEvents DataTableVIRINT_VIREMENT_EN_ATTENTE As System.Data.DataTable
+	Friend WithEvents VIR_NUM_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents IMAGE_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents BENEF_CODE_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_RS_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_MONTANT_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_EXECUTION_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_BQE_NOM_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_REF_OPE_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_AGENCE_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_IBAN_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_BENEF_CODEPAYS_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_IDNAT_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_CODEPAYS_BDF_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_ECO_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_FRAIS_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_MODE_REG_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_MOTIF1_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_MOTIF2_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_MOTIF3_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_MOTIF4_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_BQE_AD1_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_BQE_AD2_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_BQE_AD3_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_BQE_BIC_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_BQE_CODEPAYS_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_AD1_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_AD2_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_AD3_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_DEVISE_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_RC1_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_RC2_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_RC3_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_REF_CONTRAT_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_DATE_ACHAT_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_TAUX_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_BQEINTERMEDIAIRE_NOM_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_BQEINTERMEDIAIRE_BIC_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_BQEINTERMEDIAIRE_PAYS_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_BQEINTERMEDIAIRE_AD1_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_BQEINTERMEDIAIRE_AD2_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_BQEINTERMEDIAIRE_AD3_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_FRAIS_INTITULE_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_FRAIS_DEVISE As System.Data.DataColumn
+	Friend WithEvents VIR_FRAIS_CODE_PAYS_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_FRAIS_NBDECIMALE_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_FRAIS_IBAN_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_FRAIS_TYPE_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_DATE_QUALIF_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_NBDECIMALE_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_TYPE_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_IBAN_FORMAT_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_MODE_REG_TEXT_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_FRAIS_TEXT_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_REPERE_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents VIR_QUALIFIANT_MONTANT_ORDRE_VIRINT_VIREMENT_EN_ATTENTE As System.Data.DataColumn
+	Friend WithEvents DataTableVIRINT_BENEFICIAIRES As System.Data.DataTable
+	Friend WithEvents ID_BENEF_VIRINT_BENEFICIAIRES As System.Data.DataColumn
+	Friend WithEvents IMAGE_VIRINT_BENEFICIAIRES As System.Data.DataColumn
+	Friend WithEvents BENEF_CODE_VIRINT_BENEFICIAIRES As System.Data.DataColumn
+	Friend WithEvents BENEF_RS_VIRINT_BENEFICIAIRES As System.Data.DataColumn
+	Friend WithEvents BENEF_CODEPAYS_VIRINT_BENEFICIAIRES As System.Data.DataColumn
+	Friend WithEvents BQE_NOM_VIRINT_BENEFICIAIRES As System.Data.DataColumn
+	Friend WithEvents DOB_AGENCE_VIRINT_BENEFICIAIRES As System.Data.DataColumn
+End Class

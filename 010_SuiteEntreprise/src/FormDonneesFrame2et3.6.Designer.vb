@@ -1,0 +1,1394 @@
+Imports System.ComponentModel
+Imports DevExpress.XtraCharts
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.Utils
+Imports DevExpress.XtraGrid.Views.Grid
+
+Partial Class FormDonneesFrame2et3
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'REQUIRED BY THE WINDOWS FORM DESIGNER
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart7()
+        '
+        'VIR_MONTANT_VIRINT_EN_COURS
+        '
+        Me.VIR_MONTANT_VIRINT_EN_COURS.Caption = "Montant (EUR)"
+        Me.VIR_MONTANT_VIRINT_EN_COURS.ColumnName = "VIR_MONTANT"
+        Me.VIR_MONTANT_VIRINT_EN_COURS.DataType = GetType(Double)
+        '
+        'VIR_REPERE_VIRINT_EN_COURS
+        '
+        Me.VIR_REPERE_VIRINT_EN_COURS.Caption = "Répère"
+        Me.VIR_REPERE_VIRINT_EN_COURS.ColumnName = "VIR_REPERE"
+        '
+        'BENEF_CODE_VIRINT_EN_COURS
+        '
+        Me.BENEF_CODE_VIRINT_EN_COURS.Caption = "Code Bénéficiaire"
+        Me.BENEF_CODE_VIRINT_EN_COURS.ColumnName = "BENEF_CODE"
+        '
+        'VIR_RS_VIRINT_EN_COURS
+        '
+        Me.VIR_RS_VIRINT_EN_COURS.Caption = "Nom ou Raison sociale"
+        Me.VIR_RS_VIRINT_EN_COURS.ColumnName = "VIR_RS"
+        '
+        'VIR_REF_OPE_VIRINT_EN_COURS
+        '
+        Me.VIR_REF_OPE_VIRINT_EN_COURS.Caption = "Référence"
+        Me.VIR_REF_OPE_VIRINT_EN_COURS.ColumnName = "VIR_REF_OPE"
+        '
+        'VIR_DEVISE_VIRINT_EN_COURS
+        '
+        Me.VIR_DEVISE_VIRINT_EN_COURS.Caption = "Devise"
+        Me.VIR_DEVISE_VIRINT_EN_COURS.ColumnName = "VIR_DEVISE"
+        '
+        'VIR_NBDECIMALE_VIRINT_EN_COURS
+        '
+        Me.VIR_NBDECIMALE_VIRINT_EN_COURS.ColumnName = "VIR_NBDECIMALE"
+        Me.VIR_NBDECIMALE_VIRINT_EN_COURS.DataType = GetType(Integer)
+        '
+        'DataTableVIRINT_HISTORIQUE
+        '
+        Me.DataTableVIRINT_HISTORIQUE.Columns.AddRange(New System.Data.DataColumn() {Me.REV_NUM_VIRINT_HISTORIQUE, Me.REV_CREATION_VIRINT_HISTORIQUE, Me.REV_DATE_VIRINT_HISTORIQUE, Me.VIR_MONTANT_VIRINT_HISTORIQUE, Me.NB_VIREMENTS_VIRINT_HISTORIQUE, Me.REV_BANQUE_VIRINT_HISTORIQUE, Me.DOS_INTITULE_VIRINT_HISTORIQUE, Me.VIR_IBAN_VIRINT_HISTORIQUE, Me.REV_REFERENCE_VIRINT_HISTORIQUE, Me.VIR_DEVISE_VIRINT_HISTORIQUE, Me.VIR_NBDECIMALE_VIRINT_HISTORIQUE, Me.TYPE_VIREMENT_VIRINT_HISTORIQUE})
+        Me.DataTableVIRINT_HISTORIQUE.TableName = "DataTableVIRINT_HISTORIQUE"
+        '
+        'REV_NUM_VIRINT_HISTORIQUE
+        '
+        Me.REV_NUM_VIRINT_HISTORIQUE.ColumnName = "REV_NUM"
+        Me.REV_NUM_VIRINT_HISTORIQUE.DataType = GetType(Integer)
+        '
+        'REV_CREATION_VIRINT_HISTORIQUE
+        '
+        Me.REV_CREATION_VIRINT_HISTORIQUE.Caption = "Date de création"
+        Me.REV_CREATION_VIRINT_HISTORIQUE.ColumnName = "REV_CREATION"
+        Me.REV_CREATION_VIRINT_HISTORIQUE.DataType = GetType(Date)
+        '
+        'REV_DATE_VIRINT_HISTORIQUE
+        '
+        Me.REV_DATE_VIRINT_HISTORIQUE.Caption = "Date remise"
+        Me.REV_DATE_VIRINT_HISTORIQUE.ColumnName = "REV_DATE"
+        Me.REV_DATE_VIRINT_HISTORIQUE.DataType = GetType(Date)
+        '
+        'VIR_MONTANT_VIRINT_HISTORIQUE
+        '
+        Me.VIR_MONTANT_VIRINT_HISTORIQUE.Caption = "Montant (EUR)"
+        Me.VIR_MONTANT_VIRINT_HISTORIQUE.ColumnName = "VIR_MONTANT"
+        Me.VIR_MONTANT_VIRINT_HISTORIQUE.DataType = GetType(Double)
+        '
+        'NB_VIREMENTS_VIRINT_HISTORIQUE
+        '
+        Me.NB_VIREMENTS_VIRINT_HISTORIQUE.Caption = "Nombre de virements"
+        Me.NB_VIREMENTS_VIRINT_HISTORIQUE.ColumnName = "NB_VIREMENTS"
+        Me.NB_VIREMENTS_VIRINT_HISTORIQUE.DataType = GetType(Integer)
+        '
+        'REV_BANQUE_VIRINT_HISTORIQUE
+        '
+        Me.REV_BANQUE_VIRINT_HISTORIQUE.Caption = "Banque"
+        Me.REV_BANQUE_VIRINT_HISTORIQUE.ColumnName = "REV_BANQUE"
+        '
+        'DOS_INTITULE_VIRINT_HISTORIQUE
+        '
+        Me.DOS_INTITULE_VIRINT_HISTORIQUE.Caption = "Compte bancaire"
+        Me.DOS_INTITULE_VIRINT_HISTORIQUE.ColumnName = "DOS_INTITULE"
+        '
+        'VIR_IBAN_VIRINT_HISTORIQUE
+        '
+        Me.VIR_IBAN_VIRINT_HISTORIQUE.ColumnName = "VIR_IBAN"
+        '
+        'REV_REFERENCE_VIRINT_HISTORIQUE
+        '
+        Me.REV_REFERENCE_VIRINT_HISTORIQUE.Caption = "Référence"
+        Me.REV_REFERENCE_VIRINT_HISTORIQUE.ColumnName = "REV_REFERENCE"
+        '
+        'VIR_DEVISE_VIRINT_HISTORIQUE
+        '
+        Me.VIR_DEVISE_VIRINT_HISTORIQUE.Caption = "Devise"
+        Me.VIR_DEVISE_VIRINT_HISTORIQUE.ColumnName = "VIR_DEVISE"
+        '
+        'VIR_NBDECIMALE_VIRINT_HISTORIQUE
+        '
+        Me.VIR_NBDECIMALE_VIRINT_HISTORIQUE.Caption = "VIR_NBDECIMALE"
+        Me.VIR_NBDECIMALE_VIRINT_HISTORIQUE.ColumnName = "VIR_NBDECIMALE"
+        Me.VIR_NBDECIMALE_VIRINT_HISTORIQUE.DataType = GetType(Integer)
+        '
+        'TYPE_VIREMENT_VIRINT_HISTORIQUE
+        '
+        Me.TYPE_VIREMENT_VIRINT_HISTORIQUE.Caption = "Type"
+        Me.TYPE_VIREMENT_VIRINT_HISTORIQUE.ColumnName = "TYPE_VIREMENT"
+        '
+        'DataTableVIRINT_BANQUE
+        '
+        Me.DataTableVIRINT_BANQUE.Columns.AddRange(New System.Data.DataColumn() {Me.ID_BANQUE_VIRINT_BANQUE, Me.IMAGE_VIRINT_BANQUE, Me.BQE_NOM_VIRINT_BANQUE, Me.BQE_PAYS_VIRINT_BANQUE, Me.BQE_CODEPAYS_VIRINT_BANQUE, Me.BQE_AD1_VIRINT_BANQUE, Me.BQE_AD2_VIRINT_BANQUE, Me.BQE_AD3_VIRINT_BANQUE, Me.BQE_BIC_VIRINT_BANQUE})
+        Me.DataTableVIRINT_BANQUE.TableName = "DataTableVIRINT_BANQUE"
+        '
+        'ID_BANQUE_VIRINT_BANQUE
+        '
+        Me.ID_BANQUE_VIRINT_BANQUE.ColumnName = "ID_BANQUE"
+        Me.ID_BANQUE_VIRINT_BANQUE.DataType = GetType(Integer)
+        '
+        'IMAGE_VIRINT_BANQUE
+        '
+        Me.IMAGE_VIRINT_BANQUE.ColumnName = "IMAGE"
+        Me.IMAGE_VIRINT_BANQUE.DataType = GetType(Integer)
+        '
+        'BQE_NOM_VIRINT_BANQUE
+        '
+        Me.BQE_NOM_VIRINT_BANQUE.ColumnName = "BQE_NOM"
+        '
+        'BQE_PAYS_VIRINT_BANQUE
+        '
+        Me.BQE_PAYS_VIRINT_BANQUE.Caption = "Pays de la banque"
+        Me.BQE_PAYS_VIRINT_BANQUE.ColumnName = "BQE_PAYS"
+        '
+        'BQE_CODEPAYS_VIRINT_BANQUE
+        '
+        Me.BQE_CODEPAYS_VIRINT_BANQUE.ColumnName = "BQE_CODEPAYS"
+        '
+        'BQE_AD1_VIRINT_BANQUE
+        '
+        Me.BQE_AD1_VIRINT_BANQUE.ColumnName = "BQE_AD1"
+        '
+        'BQE_AD2_VIRINT_BANQUE
+        '
+        Me.BQE_AD2_VIRINT_BANQUE.ColumnName = "BQE_AD2"
+        '
+        'BQE_AD3_VIRINT_BANQUE
+        '
+        Me.BQE_AD3_VIRINT_BANQUE.ColumnName = "BQE_AD3"
+        '
+        'BQE_BIC_VIRINT_BANQUE
+        '
+        Me.BQE_BIC_VIRINT_BANQUE.ColumnName = "BQE_BIC"
+        '
+        'DataTableVIRINT_PAYS_DEVISES
+        '
+        Me.DataTableVIRINT_PAYS_DEVISES.Columns.AddRange(New System.Data.DataColumn() {Me.ID_PAYS_DEVISES_VIRINT_PAYS_DEVISES, Me.IMAGE_VIRINT_PAYS_DEVISES, Me.DEV_INTITULE_PAYS_VIRINT_PAYS_DEVISES, Me.DEV_INTITULE_DEVISE_VIRINT_PAYS_DEVISES, Me.DEV_DECIMALE_VIRINT_PAYS_DEVISES, Me.DEV_TAUX_VIRINT_PAYS_DEVISES, Me.DEV_ISO_PAYS_VIRINT_PAYS_DEVISES, Me.DEV_ISO_DEVISE_VIRINT_PAYS_DEVISES})
+        Me.DataTableVIRINT_PAYS_DEVISES.TableName = "DataTableVIRINT_PAYS_DEVISES"
+        '
+        'ID_PAYS_DEVISES_VIRINT_PAYS_DEVISES
+        '
+        Me.ID_PAYS_DEVISES_VIRINT_PAYS_DEVISES.ColumnName = "ID_PAYS_DEVISES"
+        Me.ID_PAYS_DEVISES_VIRINT_PAYS_DEVISES.DataType = GetType(Integer)
+        '
+        'IMAGE_VIRINT_PAYS_DEVISES
+        '
+        Me.IMAGE_VIRINT_PAYS_DEVISES.Caption = ""
+        Me.IMAGE_VIRINT_PAYS_DEVISES.ColumnName = "IMAGE"
+        '
+        'DEV_INTITULE_PAYS_VIRINT_PAYS_DEVISES
+        '
+        Me.DEV_INTITULE_PAYS_VIRINT_PAYS_DEVISES.Caption = "Nom du pays"
+        Me.DEV_INTITULE_PAYS_VIRINT_PAYS_DEVISES.ColumnName = "DEV_INTITULE_PAYS"
+        '
+        'DEV_INTITULE_DEVISE_VIRINT_PAYS_DEVISES
+        '
+        Me.DEV_INTITULE_DEVISE_VIRINT_PAYS_DEVISES.Caption = "Devise du pays"
+        Me.DEV_INTITULE_DEVISE_VIRINT_PAYS_DEVISES.ColumnName = "DEV_INTITULE_DEVISE"
+        '
+        'DEV_DECIMALE_VIRINT_PAYS_DEVISES
+        '
+        Me.DEV_DECIMALE_VIRINT_PAYS_DEVISES.Caption = "Nb de décimale"
+        Me.DEV_DECIMALE_VIRINT_PAYS_DEVISES.ColumnName = "DEV_DECIMALE"
+        Me.DEV_DECIMALE_VIRINT_PAYS_DEVISES.DataType = GetType(Integer)
+        '
+        'DEV_TAUX_VIRINT_PAYS_DEVISES
+        '
+        Me.DEV_TAUX_VIRINT_PAYS_DEVISES.Caption = "Cours devise"
+        Me.DEV_TAUX_VIRINT_PAYS_DEVISES.ColumnName = "DEV_TAUX"
+        Me.DEV_TAUX_VIRINT_PAYS_DEVISES.DataType = GetType(Double)
+        '
+        'DEV_ISO_PAYS_VIRINT_PAYS_DEVISES
+        '
+        Me.DEV_ISO_PAYS_VIRINT_PAYS_DEVISES.Caption = "Code ISO du pays"
+        Me.DEV_ISO_PAYS_VIRINT_PAYS_DEVISES.ColumnName = "DEV_ISO_PAYS"
+        '
+        'DEV_ISO_DEVISE_VIRINT_PAYS_DEVISES
+        '
+        Me.DEV_ISO_DEVISE_VIRINT_PAYS_DEVISES.Caption = "Code ISO devise"
+        Me.DEV_ISO_DEVISE_VIRINT_PAYS_DEVISES.ColumnName = "DEV_ISO_DEVISE"
+        '
+        'DataTableSOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.DataTableSOC_COMPTE_BANCAIRE_DEVISE.Columns.AddRange(New System.Data.DataColumn() {Me.ID_COMPTE_SOC_COMPTE_BANCAIRE_DEVISE, Me.IMAGE_SOC_COMPTE_BANCAIRE_DEVISE, Me.DOS_INTITULE_SOC_COMPTE_BANCAIRE_DEVISE, Me.DOS_IBAN_SOC_COMPTE_BANCAIRE_DEVISE, Me.DOS_BANQUE_SOC_COMPTE_BANCAIRE_DEVISE, Me.DOS_CODEPAYS_SOC_COMPTE_BANCAIRE_DEVISE, Me.DOS_DEVISE_SOC_COMPTE_BANCAIRE_DEVISE, Me.APPL_RATTACHEE_VIRINT_SOC_COMPTE_BANCAIRE_DEVISE, Me.APPL_RATTACHEE_REL_SOC_COMPTE_BANCAIRE_DEVISE, Me.COLNULL_SOC_COMPTE_BANCAIRE_DEVISE, Me.APPL_RATTACHEE_RFT_SOC_COMPTE_BANCAIRE_DEVISE, Me.APPL_RATTACHEE_SDD_SOC_COMPTE_BANCAIRE_DEVISE, Me.APPL_RATTACHEE_SCT_SOC_COMPTE_BANCAIRE_DEVISE, Me.APPL_RATTACHEE_SMR_SOC_COMPTE_BANCAIRE_DEVISE, Me.APPL_RATTACHEE_SDD_B2B_SOC_COMPTE_BANCAIRE_DEVISE})
+        Me.DataTableSOC_COMPTE_BANCAIRE_DEVISE.TableName = "DataTableSOC_COMPTE_BANCAIRE_DEVISE"
+        '
+        'ID_COMPTE_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.ID_COMPTE_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "ID_COMPTE"
+        '
+        'IMAGE_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.IMAGE_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "IMAGE"
+        '
+        'DOS_INTITULE_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.DOS_INTITULE_SOC_COMPTE_BANCAIRE_DEVISE.Caption = "Intitulé du compte"
+        Me.DOS_INTITULE_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "DOS_INTITULE"
+        '
+        'DOS_IBAN_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.DOS_IBAN_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "DOS_IBAN"
+        '
+        'DOS_BANQUE_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.DOS_BANQUE_SOC_COMPTE_BANCAIRE_DEVISE.Caption = "Banque"
+        Me.DOS_BANQUE_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "DOS_BANQUE"
+        '
+        'DOS_CODEPAYS_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.DOS_CODEPAYS_SOC_COMPTE_BANCAIRE_DEVISE.Caption = "Code pays"
+        Me.DOS_CODEPAYS_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "DOS_CODEPAYS"
+        '
+        'DOS_DEVISE_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.DOS_DEVISE_SOC_COMPTE_BANCAIRE_DEVISE.Caption = "Devise"
+        Me.DOS_DEVISE_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "DOS_DEVISE"
+        '
+        'APPL_RATTACHEE_VIRINT_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.APPL_RATTACHEE_VIRINT_SOC_COMPTE_BANCAIRE_DEVISE.Caption = "Vir Int."
+        Me.APPL_RATTACHEE_VIRINT_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "APPL_RATTACHEE_VIRINT"
+        Me.APPL_RATTACHEE_VIRINT_SOC_COMPTE_BANCAIRE_DEVISE.DataType = GetType(Boolean)
+        '
+        'APPL_RATTACHEE_REL_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.APPL_RATTACHEE_REL_SOC_COMPTE_BANCAIRE_DEVISE.Caption = "Rel."
+        Me.APPL_RATTACHEE_REL_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "APPL_RATTACHEE_REL"
+        Me.APPL_RATTACHEE_REL_SOC_COMPTE_BANCAIRE_DEVISE.DataType = GetType(Boolean)
+        '
+        'COLNULL_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.COLNULL_SOC_COMPTE_BANCAIRE_DEVISE.Caption = ""
+        Me.COLNULL_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "COLNULL"
+        '
+        'APPL_RATTACHEE_RFT_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.APPL_RATTACHEE_RFT_SOC_COMPTE_BANCAIRE_DEVISE.Caption = "MT101"
+        Me.APPL_RATTACHEE_RFT_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "APPL_RATTACHEE_RFT"
+        Me.APPL_RATTACHEE_RFT_SOC_COMPTE_BANCAIRE_DEVISE.DataType = GetType(Boolean)
+        '
+        'APPL_RATTACHEE_SDD_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.APPL_RATTACHEE_SDD_SOC_COMPTE_BANCAIRE_DEVISE.Caption = "SDD"
+        Me.APPL_RATTACHEE_SDD_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "APPL_RATTACHEE_SDD"
+        Me.APPL_RATTACHEE_SDD_SOC_COMPTE_BANCAIRE_DEVISE.DataType = GetType(Boolean)
+        '
+        'APPL_RATTACHEE_SCT_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.APPL_RATTACHEE_SCT_SOC_COMPTE_BANCAIRE_DEVISE.Caption = "SCT"
+        Me.APPL_RATTACHEE_SCT_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "APPL_RATTACHEE_SCT"
+        Me.APPL_RATTACHEE_SCT_SOC_COMPTE_BANCAIRE_DEVISE.DataType = GetType(Boolean)
+        '
+        'APPL_RATTACHEE_SMR_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.APPL_RATTACHEE_SMR_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "APPL_RATTACHEE_SMR"
+        Me.APPL_RATTACHEE_SMR_SOC_COMPTE_BANCAIRE_DEVISE.DataType = GetType(Boolean)
+        '
+        'APPL_RATTACHEE_SDD_B2B_SOC_COMPTE_BANCAIRE_DEVISE
+        '
+        Me.APPL_RATTACHEE_SDD_B2B_SOC_COMPTE_BANCAIRE_DEVISE.ColumnName = "APPL_RATTACHEE_SDD_B2B"
+        Me.APPL_RATTACHEE_SDD_B2B_SOC_COMPTE_BANCAIRE_DEVISE.DataType = GetType(Boolean)
+        '
+        'DataTablePORT_RISQUE_CLIENT
+        '
+        Me.DataTablePORT_RISQUE_CLIENT.Columns.AddRange(New System.Data.DataColumn() {Me.ID_CLIENT_PORT_RISQUE_CLIENT, Me.CLI_CODE_PORT_RISQUE_CLIENT, Me.EFF_RS_PORT_RISQUE_CLIENT, Me.EFF_REFTIRE_PORT_RISQUE_CLIENT, Me.EFF_SIREN_PORT_RISQUE_CLIENT, Me.EFF_MONTANT_PORT_RISQUE_CLIENT, Me.CLI_RATING_PORT_RISQUE_CLIENT, Me.CLI_RATING_INT_PORT_RISQUE_CLIENT, Me.CLI_TENDANCE_PORT_RISQUE_CLIENT, Me.DATE_RATING_PORT_RISQUE_CLIENT, Me.COMMENTAIRE_PORT_RISQUE_CLIENT, Me.ENCOURS_PORT_RISQUE_CLIENT})
+        Me.DataTablePORT_RISQUE_CLIENT.TableName = "DataTablePORT_RISQUE_CLIENT"
+        '
+        'ID_CLIENT_PORT_RISQUE_CLIENT
+        '
+        Me.ID_CLIENT_PORT_RISQUE_CLIENT.ColumnName = "ID_CLIENT"
+        Me.ID_CLIENT_PORT_RISQUE_CLIENT.DataType = GetType(Integer)
+        '
+        'CLI_CODE_PORT_RISQUE_CLIENT
+        '
+        Me.CLI_CODE_PORT_RISQUE_CLIENT.ColumnName = "CLI_CODE"
+        '
+        'EFF_RS_PORT_RISQUE_CLIENT
+        '
+        Me.EFF_RS_PORT_RISQUE_CLIENT.ColumnName = "EFF_RS"
+        '
+        'EFF_REFTIRE_PORT_RISQUE_CLIENT
+        '
+        Me.EFF_REFTIRE_PORT_RISQUE_CLIENT.ColumnName = "EFF_REFTIRE"
+        '
+        'EFF_SIREN_PORT_RISQUE_CLIENT
+        '
+        Me.EFF_SIREN_PORT_RISQUE_CLIENT.ColumnName = "EFF_SIREN"
+        '
+        'EFF_MONTANT_PORT_RISQUE_CLIENT
+        '
+        Me.EFF_MONTANT_PORT_RISQUE_CLIENT.ColumnName = "EFF_MONTANT"
+        Me.EFF_MONTANT_PORT_RISQUE_CLIENT.DataType = GetType(Double)
+        '
+        'CLI_RATING_PORT_RISQUE_CLIENT
+        '
+        Me.CLI_RATING_PORT_RISQUE_CLIENT.ColumnName = "CLI_RATING"
+        '
+        'CLI_RATING_INT_PORT_RISQUE_CLIENT
+        '
+        Me.CLI_RATING_INT_PORT_RISQUE_CLIENT.ColumnName = "CLI_RATING_INT"
+        Me.CLI_RATING_INT_PORT_RISQUE_CLIENT.DataType = GetType(Integer)
+        '
+        'CLI_TENDANCE_PORT_RISQUE_CLIENT
+        '
+        Me.CLI_TENDANCE_PORT_RISQUE_CLIENT.ColumnName = "CLI_TENDANCE"
+        '
+        'DATE_RATING_PORT_RISQUE_CLIENT
+        '
+        Me.DATE_RATING_PORT_RISQUE_CLIENT.ColumnName = "DATE_RATING"
+        '
+        'COMMENTAIRE_PORT_RISQUE_CLIENT
+        '
+        Me.COMMENTAIRE_PORT_RISQUE_CLIENT.ColumnName = "COMMENTAIRE"
+        '
+        'ENCOURS_PORT_RISQUE_CLIENT
+        '
+        Me.ENCOURS_PORT_RISQUE_CLIENT.ColumnName = "ENCOURS"
+        Me.ENCOURS_PORT_RISQUE_CLIENT.DataType = GetType(Double)
+        '
+        'DataTableREL_REPONSE_AUX_LCR
+        '
+        Me.DataTableREL_REPONSE_AUX_LCR.Columns.AddRange(New System.Data.DataColumn() {Me.ID_RELEVE_LCR_REL_REPONSE_AUX_LCR, Me.DOS_CODE_REL_REPONSE_AUX_LCR, Me.REL_LCR_DATE_EXTRAIT_REL_REPONSE_AUX_LCR, Me.REL_LCR_DATE_LIMITE_REL_REPONSE_AUX_LCR, Me.REL_LCR_NB_ECRITURES_REL_REPONSE_AUX_LCR, Me.REL_LCR_DEVISE_REL_REPONSE_AUX_LCR, Me.REL_LCR_IDREMISE_REL_REPONSE_AUX_LCR, Me.REL_LCR_NUM_RELEVE_REL_REPONSE_AUX_LCR, Me.REL_LCR_CB_TIRE_REL_REPONSE_AUX_LCR, Me.REL_LCR_CG_TIRE_REL_REPONSE_AUX_LCR, Me.REL_LCR_COMPTE_TIRE_REL_REPONSE_AUX_LCR, Me.REL_LCR_CLERIB_TIRE_REL_REPONSE_AUX_LCR, Me.REL_LCR_CODE_CENTRE_REL_REPONSE_AUX_LCR, Me.REL_LCR_CODE_CHEF_FILE_REL_REPONSE_AUX_LCR, Me.REL_LCR_NOM_TIRE_REL_REPONSE_AUX_LCR, Me.REL_LCR_DATE_VALEUR_REL_REPONSE_AUX_LCR, Me.RIB_REL_REPONSE_AUX_LCR, Me.REL_LCR_MONTANT_ACC_REL_REPONSE_AUX_LCR, Me.REL_LCR_MONTANT_REFUS_REL_REPONSE_AUX_LCR, Me.REL_LCR_MONTANT_INITIAL_REL_REPONSE_AUX_LCR, Me.REL_LCR_DATE_REMISE_REL_REPONSE_AUX_LCR, Me.COL_NULL_REL_REPONSE_AUX_LCR})
+        Me.DataTableREL_REPONSE_AUX_LCR.TableName = "DataTableREL_REPONSE_AUX_LCR"
+        '
+        'ID_RELEVE_LCR_REL_REPONSE_AUX_LCR
+        '
+        Me.ID_RELEVE_LCR_REL_REPONSE_AUX_LCR.ColumnName = "ID_RELEVE_LCR"
+        Me.ID_RELEVE_LCR_REL_REPONSE_AUX_LCR.DataType = GetType(Integer)
+        '
+        'DOS_CODE_REL_REPONSE_AUX_LCR
+        '
+        Me.DOS_CODE_REL_REPONSE_AUX_LCR.ColumnName = "DOS_CODE"
+        Me.DOS_CODE_REL_REPONSE_AUX_LCR.DataType = GetType(Integer)
+        '
+        'REL_LCR_DATE_EXTRAIT_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_DATE_EXTRAIT_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_DATE_EXTRAIT"
+        Me.REL_LCR_DATE_EXTRAIT_REL_REPONSE_AUX_LCR.DataType = GetType(Date)
+        '
+        'REL_LCR_DATE_LIMITE_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_DATE_LIMITE_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_DATE_LIMITE"
+        Me.REL_LCR_DATE_LIMITE_REL_REPONSE_AUX_LCR.DataType = GetType(Date)
+        '
+        'REL_LCR_NB_ECRITURES_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_NB_ECRITURES_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_NB_ECRITURES"
+        Me.REL_LCR_NB_ECRITURES_REL_REPONSE_AUX_LCR.DataType = GetType(Integer)
+        '
+        'REL_LCR_DEVISE_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_DEVISE_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_DEVISE"
+        '
+        'REL_LCR_IDREMISE_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_IDREMISE_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_IDREMISE"
+        Me.REL_LCR_IDREMISE_REL_REPONSE_AUX_LCR.DataType = GetType(Integer)
+        '
+        'REL_LCR_NUM_RELEVE_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_NUM_RELEVE_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_NUM_RELEVE"
+        '
+        'REL_LCR_CB_TIRE_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_CB_TIRE_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_CB_TIRE"
+        '
+        'REL_LCR_CG_TIRE_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_CG_TIRE_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_CG_TIRE"
+        '
+        'REL_LCR_COMPTE_TIRE_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_COMPTE_TIRE_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_COMPTE_TIRE"
+        '
+        'REL_LCR_CLERIB_TIRE_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_CLERIB_TIRE_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_CLERIB_TIRE"
+        '
+        'REL_LCR_CODE_CENTRE_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_CODE_CENTRE_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_CODE_CENTRE"
+        '
+        'REL_LCR_CODE_CHEF_FILE_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_CODE_CHEF_FILE_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_CODE_CHEF_FILE"
+        '
+        'REL_LCR_NOM_TIRE_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_NOM_TIRE_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_NOM_TIRE"
+        '
+        'REL_LCR_DATE_VALEUR_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_DATE_VALEUR_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_DATE_VALEUR"
+        Me.REL_LCR_DATE_VALEUR_REL_REPONSE_AUX_LCR.DataType = GetType(Date)
+        '
+        'RIB_REL_REPONSE_AUX_LCR
+        '
+        Me.RIB_REL_REPONSE_AUX_LCR.ColumnName = "RIB"
+        '
+        'REL_LCR_MONTANT_ACC_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_MONTANT_ACC_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_MONTANT_ACC"
+        Me.REL_LCR_MONTANT_ACC_REL_REPONSE_AUX_LCR.DataType = GetType(Double)
+        '
+        'REL_LCR_MONTANT_REFUS_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_MONTANT_REFUS_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_MONTANT_REFUS"
+        Me.REL_LCR_MONTANT_REFUS_REL_REPONSE_AUX_LCR.DataType = GetType(Double)
+        '
+        'REL_LCR_MONTANT_INITIAL_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_MONTANT_INITIAL_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_MONTANT_INITIAL"
+        Me.REL_LCR_MONTANT_INITIAL_REL_REPONSE_AUX_LCR.DataType = GetType(Double)
+        '
+        'REL_LCR_DATE_REMISE_REL_REPONSE_AUX_LCR
+        '
+        Me.REL_LCR_DATE_REMISE_REL_REPONSE_AUX_LCR.ColumnName = "REL_LCR_DATE_REMISE"
+        Me.REL_LCR_DATE_REMISE_REL_REPONSE_AUX_LCR.DataType = GetType(Date)
+        '
+        'COL_NULL_REL_REPONSE_AUX_LCR
+        '
+        Me.COL_NULL_REL_REPONSE_AUX_LCR.ColumnName = "COL_NULL"
+        '
+        'DataTableSOC_COMPTE_BANCAIRE_RFT
+        '
+        Me.DataTableSOC_COMPTE_BANCAIRE_RFT.Columns.AddRange(New System.Data.DataColumn() {Me.idCompte_SOC_COMPTE_BANCAIRE_RFT, Me.Image_SOC_COMPTE_BANCAIRE_RFT, Me.DOS_INTITULE_SOC_COMPTE_BANCAIRE_RFT, Me.DOS_IBAN_SOC_COMPTE_BANCAIRE_RFT, Me.DOS_BANQUE_SOC_COMPTE_BANCAIRE_RFT, Me.DOS_CODEPAYS_SOC_COMPTE_BANCAIRE_RFT, Me.DOS_DEVISE_SOC_COMPTE_BANCAIRE_RFT, Me.APPL_RATTACHEE_VIRINT_SOC_COMPTE_BANCAIRE_RFT, Me.COLNULL_SOC_COMPTE_BANCAIRE_RFT})
+        Me.DataTableSOC_COMPTE_BANCAIRE_RFT.TableName = "DataTableSOC_COMPTE_BANCAIRE_RFT"
+        '
+        'idCompte_SOC_COMPTE_BANCAIRE_RFT
+        '
+        Me.idCompte_SOC_COMPTE_BANCAIRE_RFT.ColumnName = "idCompte"
+        Me.idCompte_SOC_COMPTE_BANCAIRE_RFT.DataType = GetType(Integer)
+        '
+        'Image_SOC_COMPTE_BANCAIRE_RFT
+        '
+        Me.Image_SOC_COMPTE_BANCAIRE_RFT.ColumnName = "Image"
+        '
+        'DOS_INTITULE_SOC_COMPTE_BANCAIRE_RFT
+        '
+        Me.DOS_INTITULE_SOC_COMPTE_BANCAIRE_RFT.Caption = "Intitulé du compte"
+        Me.DOS_INTITULE_SOC_COMPTE_BANCAIRE_RFT.ColumnName = "DOS_INTITULE"
+        '
+        'DOS_IBAN_SOC_COMPTE_BANCAIRE_RFT
+        '
+        Me.DOS_IBAN_SOC_COMPTE_BANCAIRE_RFT.ColumnName = "DOS_IBAN"
+        '
+        'DOS_BANQUE_SOC_COMPTE_BANCAIRE_RFT
+        '
+        Me.DOS_BANQUE_SOC_COMPTE_BANCAIRE_RFT.Caption = "Banque"
+        Me.DOS_BANQUE_SOC_COMPTE_BANCAIRE_RFT.ColumnName = "DOS_BANQUE"
+        '
+        'DOS_CODEPAYS_SOC_COMPTE_BANCAIRE_RFT
+        '
+        Me.DOS_CODEPAYS_SOC_COMPTE_BANCAIRE_RFT.Caption = "Code pays"
+        Me.DOS_CODEPAYS_SOC_COMPTE_BANCAIRE_RFT.ColumnName = "DOS_CODEPAYS"
+        '
+        'DOS_DEVISE_SOC_COMPTE_BANCAIRE_RFT
+        '
+        Me.DOS_DEVISE_SOC_COMPTE_BANCAIRE_RFT.Caption = "Devise"
+        Me.DOS_DEVISE_SOC_COMPTE_BANCAIRE_RFT.ColumnName = "DOS_DEVISE"
+        '
+        'APPL_RATTACHEE_VIRINT_SOC_COMPTE_BANCAIRE_RFT
+        '
+        Me.APPL_RATTACHEE_VIRINT_SOC_COMPTE_BANCAIRE_RFT.Caption = "RFT"
+        Me.APPL_RATTACHEE_VIRINT_SOC_COMPTE_BANCAIRE_RFT.ColumnName = "APPL_RATTACHEE_VIRINT"
+        '
+        'COLNULL_SOC_COMPTE_BANCAIRE_RFT
+        '
+        Me.COLNULL_SOC_COMPTE_BANCAIRE_RFT.Caption = ""
+        Me.COLNULL_SOC_COMPTE_BANCAIRE_RFT.ColumnName = "COLNULL"
+        '
+        'DataTableSCT_GROUPE_BENEF
+        '
+        Me.DataTableSCT_GROUPE_BENEF.Columns.AddRange(New System.Data.DataColumn() {Me.ID_LIGNE_SCT_GROUPE_BENEF, Me.BENEF_CODE_SCT_GROUPE_BENEF, Me.CT_RS_SCT_GROUPE_BENEF, Me.BENEF_CODEPAYS_SCT_GROUPE_BENEF, Me.BQE_NOM_SCT_GROUPE_BENEF, Me.CT_MONTANT_SCT_GROUPE_BENEF, Me.CT_AGENCE_SCT_GROUPE_BENEF, Me.DOB_IBAN_SCT_GROUPE_BENEF, Me.BENEF_REF_SCT_GROUPE_BENEF, Me.ID_BENEF_SCT_GROUPE_BENEF, Me.DOB_CODE_SCT_GROUPE_BENEF, Me.CT_REPERE_SCT_GROUPE_BENEF, Me.ID_BANQUE_SCT_GROUPE_BENEF})
+        Me.DataTableSCT_GROUPE_BENEF.TableName = "DataTableSCT_GROUPE_BENEF"
+        '
+        'ID_LIGNE_SCT_GROUPE_BENEF
+        '
+        Me.ID_LIGNE_SCT_GROUPE_BENEF.ColumnName = "ID_LIGNE"
+        Me.ID_LIGNE_SCT_GROUPE_BENEF.DataType = GetType(Integer)
+        '
+        'BENEF_CODE_SCT_GROUPE_BENEF
+        '
+        Me.BENEF_CODE_SCT_GROUPE_BENEF.Caption = "Code bénéficiaire"
+        Me.BENEF_CODE_SCT_GROUPE_BENEF.ColumnName = "BENEF_CODE"
+        '
+        'CT_RS_SCT_GROUPE_BENEF
+        '
+        Me.CT_RS_SCT_GROUPE_BENEF.Caption = "Nom ou raison sociale"
+        Me.CT_RS_SCT_GROUPE_BENEF.ColumnName = "CT_RS"
+        '
+        'BENEF_CODEPAYS_SCT_GROUPE_BENEF
+        '
+        Me.BENEF_CODEPAYS_SCT_GROUPE_BENEF.Caption = "Code pays"
+        Me.BENEF_CODEPAYS_SCT_GROUPE_BENEF.ColumnName = "BENEF_CODEPAYS"
+        '
+        'BQE_NOM_SCT_GROUPE_BENEF
+        '
+        Me.BQE_NOM_SCT_GROUPE_BENEF.Caption = "Banque"
+        Me.BQE_NOM_SCT_GROUPE_BENEF.ColumnName = "BQE_NOM"
+        '
+        'CT_MONTANT_SCT_GROUPE_BENEF
+        '
+        Me.CT_MONTANT_SCT_GROUPE_BENEF.Caption = "Montant (EUR)"
+        Me.CT_MONTANT_SCT_GROUPE_BENEF.ColumnName = "CT_MONTANT"
+        Me.CT_MONTANT_SCT_GROUPE_BENEF.DataType = GetType(Double)
+        '
+        'CT_AGENCE_SCT_GROUPE_BENEF
+        '
+        Me.CT_AGENCE_SCT_GROUPE_BENEF.Caption = "Libellé du compte bancaire"
+        Me.CT_AGENCE_SCT_GROUPE_BENEF.ColumnName = "CT_AGENCE"
+        '
+        'DOB_IBAN_SCT_GROUPE_BENEF
+        '
+        Me.DOB_IBAN_SCT_GROUPE_BENEF.ColumnName = "DOB_IBAN"
+        '
+        'BENEF_REF_SCT_GROUPE_BENEF
+        '
+        Me.BENEF_REF_SCT_GROUPE_BENEF.Caption = "Référence"
+        Me.BENEF_REF_SCT_GROUPE_BENEF.ColumnName = "BENEF_REF_ID"
+        '
+        'ID_BENEF_SCT_GROUPE_BENEF
+        '
+        Me.ID_BENEF_SCT_GROUPE_BENEF.ColumnName = "ID_BENEF"
+        Me.ID_BENEF_SCT_GROUPE_BENEF.DataType = GetType(Integer)
+        '
+        'DOB_CODE_SCT_GROUPE_BENEF
+        '
+        Me.DOB_CODE_SCT_GROUPE_BENEF.Caption = "DOB_CODE"
+        Me.DOB_CODE_SCT_GROUPE_BENEF.ColumnName = "DOB_CODE"
+        Me.DOB_CODE_SCT_GROUPE_BENEF.DataType = GetType(Integer)
+        '
+        'CT_REPERE_SCT_GROUPE_BENEF
+        '
+        Me.CT_REPERE_SCT_GROUPE_BENEF.ColumnName = "CT_REPERE"
+        '
+        'ID_BANQUE_SCT_GROUPE_BENEF
+        '
+        Me.ID_BANQUE_SCT_GROUPE_BENEF.ColumnName = "ID_BANQUE"
+        Me.ID_BANQUE_SCT_GROUPE_BENEF.DataType = GetType(Integer)
+        '
+        'DataTableSCT_BENEFICIAIRES
+        '
+        Me.DataTableSCT_BENEFICIAIRES.Columns.AddRange(New System.Data.DataColumn() {Me.ID_BENEF_SCT_BENEFICIAIRES, Me.IMAGE_SCT_BENEFICIAIRES, Me.BENEF_CODE_SCT_BENEFICIAIRES, Me.BENEF_RS_SCT_BENEFICIAIRES, Me.BENEF_CODEPAYS_SCT_BENEFICIAIRES, Me.BQE_NOM_SCT_BENEFICIAIRES, Me.DOB_AGENCE_SCT_BENEFICIAIRES, Me.DOB_IBAN_SCT_BENEFICIAIRES, Me.NOM_GROUPE_SCT_BENEFICIAIRES})
+        Me.DataTableSCT_BENEFICIAIRES.TableName = "DataTableSCT_BENEFICIAIRES"
+        '
+        'ID_BENEF_SCT_BENEFICIAIRES
+        '
+        Me.ID_BENEF_SCT_BENEFICIAIRES.ColumnName = "ID_BENEF"
+        Me.ID_BENEF_SCT_BENEFICIAIRES.DataType = GetType(Integer)
+        '
+        'IMAGE_SCT_BENEFICIAIRES
+        '
+        Me.IMAGE_SCT_BENEFICIAIRES.Caption = ""
+        Me.IMAGE_SCT_BENEFICIAIRES.ColumnName = "IMAGE"
+        '
+        'BENEF_CODE_SCT_BENEFICIAIRES
+        '
+        Me.BENEF_CODE_SCT_BENEFICIAIRES.Caption = "Code bénéficiaire"
+        Me.BENEF_CODE_SCT_BENEFICIAIRES.ColumnName = "BENEF_CODE"
+        '
+        'BENEF_RS_SCT_BENEFICIAIRES
+        '
+        Me.BENEF_RS_SCT_BENEFICIAIRES.Caption = "Nom"
+        Me.BENEF_RS_SCT_BENEFICIAIRES.ColumnName = "BENEF_RS"
+        '
+        'BENEF_CODEPAYS_SCT_BENEFICIAIRES
+        '
+        Me.BENEF_CODEPAYS_SCT_BENEFICIAIRES.Caption = "Code pays"
+        Me.BENEF_CODEPAYS_SCT_BENEFICIAIRES.ColumnName = "BENEF_CODEPAYS"
+        '
+        'BQE_NOM_SCT_BENEFICIAIRES
+        '
+        Me.BQE_NOM_SCT_BENEFICIAIRES.Caption = "Banque"
+        Me.BQE_NOM_SCT_BENEFICIAIRES.ColumnName = "BQE_NOM"
+        '
+        'DOB_AGENCE_SCT_BENEFICIAIRES
+        '
+        Me.DOB_AGENCE_SCT_BENEFICIAIRES.Caption = "Libellé compte bancaire"
+        Me.DOB_AGENCE_SCT_BENEFICIAIRES.ColumnName = "DOB_AGENCE"
+        '
+        'DOB_IBAN_SCT_BENEFICIAIRES
+        '
+        Me.DOB_IBAN_SCT_BENEFICIAIRES.ColumnName = "DOB_IBAN"
+        '
+        'NOM_GROUPE_SCT_BENEFICIAIRES
+        '
+        Me.NOM_GROUPE_SCT_BENEFICIAIRES.ColumnName = "NOM_GROUPE"
+        '
+        'DataTableSCT_EN_ATTENTE
+        '
+        Me.DataTableSCT_EN_ATTENTE.Columns.AddRange(New System.Data.DataColumn() {Me.CT_NUM_SCT_EN_ATTENTE, Me.IMAGE_SCT_EN_ATTENTE, Me.BENEF_CODE_SCT_EN_ATTENTE, Me.CT_RS_SCT_EN_ATTENTE, Me.CT_MONTANT_SCT_EN_ATTENTE, Me.CT_EXECUTION_SCT_EN_ATTENTE, Me.CT_BQE_NOM_SCT_EN_ATTENTE, Me.CT_REF_OPE_SCT_EN_ATTENTE, Me.CT_AGENCE_SCT_EN_ATTENTE, Me.CT_IBAN_SCT_EN_ATTENTE, Me.CT_BENEF_CODEPAYS_SCT_EN_ATTENTE, Me.CT_BQE_BIC_SCT_EN_ATTENTE, Me.CT_BQE_CODEPAYS_SCT_EN_ATTENTE, Me.CT_AD1_SCT_EN_ATTENTE, Me.CT_AD2_SCT_EN_ATTENTE, Me.CT_IBAN_FORMAT_SCT_EN_ATTENTE, Me.CT_REPERE_SCT_EN_ATTENTE, Me.CT_RI_SCT_EN_ATTENTE, Me.CT_ECO_SCT_EN_ATTENTE, Me.CT_CODEPAYS_BDF_SCT_EN_ATTENTE, Me.CT_BENEF_REF_SCT_EN_ATTENTE})
+        Me.DataTableSCT_EN_ATTENTE.TableName = "DataTableSCT_EN_ATTENTE"
+        '
+        'CT_NUM_SCT_EN_ATTENTE
+        '
+        Me.CT_NUM_SCT_EN_ATTENTE.ColumnName = "CT_NUM"
+        Me.CT_NUM_SCT_EN_ATTENTE.DataType = GetType(Integer)
+        '
+        'IMAGE_SCT_EN_ATTENTE
+        '
+        Me.IMAGE_SCT_EN_ATTENTE.Caption = ""
+        Me.IMAGE_SCT_EN_ATTENTE.ColumnName = "IMAGE"
+        '
+        'BENEF_CODE_SCT_EN_ATTENTE
+        '
+        Me.BENEF_CODE_SCT_EN_ATTENTE.Caption = "Code bénéficiaire"
+        Me.BENEF_CODE_SCT_EN_ATTENTE.ColumnName = "BENEF_CODE"
+        '
+        'CT_RS_SCT_EN_ATTENTE
+        '
+        Me.CT_RS_SCT_EN_ATTENTE.Caption = "Nom ou raison sociale"
+        Me.CT_RS_SCT_EN_ATTENTE.ColumnName = "CT_RS"
+        '
+        'CT_MONTANT_SCT_EN_ATTENTE
+        '
+        Me.CT_MONTANT_SCT_EN_ATTENTE.Caption = "Montant (EUR)"
+        Me.CT_MONTANT_SCT_EN_ATTENTE.ColumnName = "CT_MONTANT"
+        Me.CT_MONTANT_SCT_EN_ATTENTE.DataType = GetType(Double)
+        '
+        'CT_EXECUTION_SCT_EN_ATTENTE
+        '
+        Me.CT_EXECUTION_SCT_EN_ATTENTE.Caption = "Exécution"
+        Me.CT_EXECUTION_SCT_EN_ATTENTE.ColumnName = "CT_EXECUTION"
+        Me.CT_EXECUTION_SCT_EN_ATTENTE.DataType = GetType(Date)
+        '
+        'CT_BQE_NOM_SCT_EN_ATTENTE
+        '
+        Me.CT_BQE_NOM_SCT_EN_ATTENTE.Caption = "Banque"
+        Me.CT_BQE_NOM_SCT_EN_ATTENTE.ColumnName = "CT_BQE_NOM"
+        '
+        'CT_REF_OPE_SCT_EN_ATTENTE
+        '
+        Me.CT_REF_OPE_SCT_EN_ATTENTE.Caption = "Référence"
+        Me.CT_REF_OPE_SCT_EN_ATTENTE.ColumnName = "CT_REF_ID"
+        '
+        'CT_AGENCE_SCT_EN_ATTENTE
+        '
+        Me.CT_AGENCE_SCT_EN_ATTENTE.ColumnName = "CT_AGENCE"
+        '
+        'CT_IBAN_SCT_EN_ATTENTE
+        '
+        Me.CT_IBAN_SCT_EN_ATTENTE.ColumnName = "CT_IBAN"
+        '
+        'CT_BENEF_CODEPAYS_SCT_EN_ATTENTE
+        '
+        Me.CT_BENEF_CODEPAYS_SCT_EN_ATTENTE.ColumnName = "CT_BENEF_CODEPAYS"
+        '
+        'CT_BQE_BIC_SCT_EN_ATTENTE
+        '
+        Me.CT_BQE_BIC_SCT_EN_ATTENTE.ColumnName = "CT_BQE_BIC"
+        '
+        'CT_BQE_CODEPAYS_SCT_EN_ATTENTE
+        '
+        Me.CT_BQE_CODEPAYS_SCT_EN_ATTENTE.ColumnName = "CT_BQE_CODEPAYS"
+        '
+        'CT_AD1_SCT_EN_ATTENTE
+        '
+        Me.CT_AD1_SCT_EN_ATTENTE.ColumnName = "CT_AD1"
+        '
+        'CT_AD2_SCT_EN_ATTENTE
+        '
+        Me.CT_AD2_SCT_EN_ATTENTE.ColumnName = "CT_AD2"
+        '
+        'CT_IBAN_FORMAT_SCT_EN_ATTENTE
+        '
+        Me.CT_IBAN_FORMAT_SCT_EN_ATTENTE.ColumnName = "CT_IBAN_FORMAT"
+        '
+        'CT_REPERE_SCT_EN_ATTENTE
+        '
+        Me.CT_REPERE_SCT_EN_ATTENTE.Caption = "Groupe"
+        Me.CT_REPERE_SCT_EN_ATTENTE.ColumnName = "CT_REPERE"
+        '
+        'CT_RI_SCT_EN_ATTENTE
+        '
+        Me.CT_RI_SCT_EN_ATTENTE.ColumnName = "CT_RI"
+        '
+        'CT_ECO_SCT_EN_ATTENTE
+        '
+        Me.CT_ECO_SCT_EN_ATTENTE.ColumnName = "CT_ECO"
+        '
+        'CT_CODEPAYS_BDF_SCT_EN_ATTENTE
+        '
+        Me.CT_CODEPAYS_BDF_SCT_EN_ATTENTE.ColumnName = "CT_CODEPAYS_BDF"
+        '
+        'CT_BENEF_REF_SCT_EN_ATTENTE
+        '
+        Me.CT_BENEF_REF_SCT_EN_ATTENTE.ColumnName = "CT_BENEF_REF"
+        '
+        'DataTableSCT_GROUPES
+        '
+        Me.DataTableSCT_GROUPES.Columns.AddRange(New System.Data.DataColumn() {Me.CT_NUM_SCT_GROUPES, Me.IMAGE_SCT_GROUPES, Me.SOC_NOM_SCT_GROUPES, Me.BENEF_CODE_SCT_GROUPES, Me.CT_RS_SCT_GROUPES, Me.CT_MONTANT_SCT_GROUPES, Me.CT_REPERE_SCT_GROUPES, Me.CT_AGENCE_SCT_GROUPES, Me.CT_IBAN_SCT_GROUPES, Me.CT_REF_ID_SCT_GROUPES, Me.CT_TEL_SCT_GROUPES, Me.ID_BENEF_SCT_GROUPES, Me.CT_AD1_SCT_GROUPES, Me.CT_AD2_SCT_GROUPES, Me.SOC_CODE_SCT_GROUPES, Me.DOB_CODE_SCT_GROUPES, Me.CT_BQE_NOM_SCT_GROUPES, Me.CT_BQE_BIC_SCT_GROUPES, Me.CT_BQE_CODEPAYS_SCT_GROUPES, Me.CT_BENEF_CODEPAYS_SCT_GROUPES, Me.CT_EXECUTION_SCT_GROUPES, Me.CT_IBAN_FORMAT_SCT_GROUPES, Me.ID_BANQUE_SCT_GROUPES, Me.CT_RI_SCT_GROUPES, Me.CT_BENEF_REF_SCT_GROUPES, Me.CT_BENEF_MAIL_SCT_GROUPES, Me.CT_ECO_SCT_GROUPES, Me.CT_CODEPAYS_BDF_SCT_GROUPES})
+        Me.DataTableSCT_GROUPES.TableName = "DataTableSCT_GROUPES"
+        '
+        'CT_NUM_SCT_GROUPES
+        '
+        Me.CT_NUM_SCT_GROUPES.ColumnName = "CT_NUM"
+        Me.CT_NUM_SCT_GROUPES.DataType = GetType(Integer)
+        '
+        'IMAGE_SCT_GROUPES
+        '
+        Me.IMAGE_SCT_GROUPES.Caption = ""
+        Me.IMAGE_SCT_GROUPES.ColumnName = "IMAGE"
+        '
+        'SOC_NOM_SCT_GROUPES
+        '
+        Me.SOC_NOM_SCT_GROUPES.Caption = "Nom société"
+        Me.SOC_NOM_SCT_GROUPES.ColumnName = "SOC_NOM"
+        '
+        'BENEF_CODE_SCT_GROUPES
+        '
+        Me.BENEF_CODE_SCT_GROUPES.Caption = "Code bénéficiaire"
+        Me.BENEF_CODE_SCT_GROUPES.ColumnName = "BENEF_CODE"
+        '
+        'CT_RS_SCT_GROUPES
+        '
+        Me.CT_RS_SCT_GROUPES.Caption = "Nom ou raison sociale"
+        Me.CT_RS_SCT_GROUPES.ColumnName = "CT_RS"
+        '
+        'CT_MONTANT_SCT_GROUPES
+        '
+        Me.CT_MONTANT_SCT_GROUPES.Caption = "Montant (EUR)"
+        Me.CT_MONTANT_SCT_GROUPES.ColumnName = "CT_MONTANT"
+        Me.CT_MONTANT_SCT_GROUPES.DataType = GetType(Double)
+        '
+        'CT_REPERE_SCT_GROUPES
+        '
+        Me.CT_REPERE_SCT_GROUPES.Caption = "Groupe"
+        Me.CT_REPERE_SCT_GROUPES.ColumnName = "CT_REPERE"
+        '
+        'CT_AGENCE_SCT_GROUPES
+        '
+        Me.CT_AGENCE_SCT_GROUPES.Caption = "Libellé compte"
+        Me.CT_AGENCE_SCT_GROUPES.ColumnName = "CT_AGENCE"
+        '
+        'CT_IBAN_SCT_GROUPES
+        '
+        Me.CT_IBAN_SCT_GROUPES.ColumnName = "CT_IBAN"
+        '
+        'CT_REF_ID_SCT_GROUPES
+        '
+        Me.CT_REF_ID_SCT_GROUPES.Caption = "Référence opération"
+        Me.CT_REF_ID_SCT_GROUPES.ColumnName = "CT_REF_ID"
+        '
+        'CT_TEL_SCT_GROUPES
+        '
+        Me.CT_TEL_SCT_GROUPES.ColumnName = "CT_TEL"
+        '
+        'ID_BENEF_SCT_GROUPES
+        '
+        Me.ID_BENEF_SCT_GROUPES.ColumnName = "ID_BENEF"
+        Me.ID_BENEF_SCT_GROUPES.DataType = GetType(Integer)
+        '
+        'CT_AD1_SCT_GROUPES
+        '
+        Me.CT_AD1_SCT_GROUPES.ColumnName = "CT_AD1"
+        '
+        'CT_AD2_SCT_GROUPES
+        '
+        Me.CT_AD2_SCT_GROUPES.ColumnName = "CT_AD2"
+        '
+        'SOC_CODE_SCT_GROUPES
+        '
+        Me.SOC_CODE_SCT_GROUPES.ColumnName = "SOC_CODE"
+        Me.SOC_CODE_SCT_GROUPES.DataType = GetType(Integer)
+        '
+        'DOB_CODE_SCT_GROUPES
+        '
+        Me.DOB_CODE_SCT_GROUPES.ColumnName = "DOB_CODE"
+        Me.DOB_CODE_SCT_GROUPES.DataType = GetType(Integer)
+        '
+        'CT_BQE_NOM_SCT_GROUPES
+        '
+        Me.CT_BQE_NOM_SCT_GROUPES.ColumnName = "CT_BQE_NOM"
+        '
+        'CT_BQE_BIC_SCT_GROUPES
+        '
+        Me.CT_BQE_BIC_SCT_GROUPES.ColumnName = "CT_BQE_BIC"
+        '
+        'CT_BQE_CODEPAYS_SCT_GROUPES
+        '
+        Me.CT_BQE_CODEPAYS_SCT_GROUPES.ColumnName = "CT_BQE_CODEPAYS"
+        '
+        'CT_BENEF_CODEPAYS_SCT_GROUPES
+        '
+        Me.CT_BENEF_CODEPAYS_SCT_GROUPES.ColumnName = "CT_BENEF_CODEPAYS"
+        '
+        'CT_EXECUTION_SCT_GROUPES
+        '
+        Me.CT_EXECUTION_SCT_GROUPES.ColumnName = "CT_EXECUTION"
+        Me.CT_EXECUTION_SCT_GROUPES.DataType = GetType(Date)
+        '
+        'CT_IBAN_FORMAT_SCT_GROUPES
+        '
+        Me.CT_IBAN_FORMAT_SCT_GROUPES.ColumnName = "CT_IBAN_FORMAT"
+        '
+        'ID_BANQUE_SCT_GROUPES
+        '
+        Me.ID_BANQUE_SCT_GROUPES.ColumnName = "ID_BANQUE"
+        Me.ID_BANQUE_SCT_GROUPES.DataType = GetType(Integer)
+        '
+        'CT_RI_SCT_GROUPES
+        '
+        Me.CT_RI_SCT_GROUPES.ColumnName = "CT_RI"
+        '
+        'CT_BENEF_REF_SCT_GROUPES
+        '
+        Me.CT_BENEF_REF_SCT_GROUPES.ColumnName = "CT_BENEF_REF"
+        '
+        'CT_BENEF_MAIL_SCT_GROUPES
+        '
+        Me.CT_BENEF_MAIL_SCT_GROUPES.ColumnName = "CT_BENEF_MAIL"
+        '
+        'CT_ECO_SCT_GROUPES
+        '
+        Me.CT_ECO_SCT_GROUPES.ColumnName = "CT_ECO"
+        '
+        'CT_CODEPAYS_BDF_SCT_GROUPES
+        '
+        Me.CT_CODEPAYS_BDF_SCT_GROUPES.ColumnName = "CT_CODEPAYS_BDF"
+        '
+        'DataTableSCT_EN_COURS
+        '
+        Me.DataTableSCT_EN_COURS.Columns.AddRange(New System.Data.DataColumn() {Me.CT_NUM_SCT_EN_COURS, Me.CT_EXECUTION_SCT_EN_COURS, Me.CT_MONTANT_SCT_EN_COURS, Me.CT_REPERE_SCT_EN_COURS, Me.BENEF_CODE_SCT_EN_COURS, Me.CT_RS_SCT_EN_COURS, Me.CT_REF_ID_SCT_EN_COURS, Me.CT_RI_SCT_EN_COURS})
+        Me.DataTableSCT_EN_COURS.TableName = "DataTableSCT_EN_COURS"
+        '
+        'CT_NUM_SCT_EN_COURS
+        '
+        Me.CT_NUM_SCT_EN_COURS.ColumnName = "CT_NUM"
+        Me.CT_NUM_SCT_EN_COURS.DataType = GetType(Integer)
+        '
+        'CT_EXECUTION_SCT_EN_COURS
+        '
+        Me.CT_EXECUTION_SCT_EN_COURS.Caption = "Exécution"
+        Me.CT_EXECUTION_SCT_EN_COURS.ColumnName = "CT_EXECUTION"
+        Me.CT_EXECUTION_SCT_EN_COURS.DataType = GetType(Date)
+        '
+        'CT_MONTANT_SCT_EN_COURS
+        '
+        Me.CT_MONTANT_SCT_EN_COURS.Caption = "Montant (EUR)"
+        Me.CT_MONTANT_SCT_EN_COURS.ColumnName = "CT_MONTANT"
+        Me.CT_MONTANT_SCT_EN_COURS.DataType = GetType(Double)
+        '
+        'CT_REPERE_SCT_EN_COURS
+        '
+        Me.CT_REPERE_SCT_EN_COURS.Caption = "Répère"
+        Me.CT_REPERE_SCT_EN_COURS.ColumnName = "CT_REPERE"
+        '
+        'BENEF_CODE_SCT_EN_COURS
+        '
+        Me.BENEF_CODE_SCT_EN_COURS.Caption = "Code Bénéficiaire"
+        Me.BENEF_CODE_SCT_EN_COURS.ColumnName = "BENEF_CODE"
+        '
+        'CT_RS_SCT_EN_COURS
+        '
+        Me.CT_RS_SCT_EN_COURS.Caption = "Nom ou Raison sociale"
+        Me.CT_RS_SCT_EN_COURS.ColumnName = "CT_RS"
+        '
+        'CT_REF_ID_SCT_EN_COURS
+        '
+        Me.CT_REF_ID_SCT_EN_COURS.Caption = "Référence"
+        Me.CT_REF_ID_SCT_EN_COURS.ColumnName = "CT_REF_ID"
+        '
+        'CT_RI_SCT_EN_COURS
+        '
+        Me.CT_RI_SCT_EN_COURS.Caption = "Motif"
+        Me.CT_RI_SCT_EN_COURS.ColumnName = "CT_RI"
+        '
+        'DataTableSCT_HISTORIQUE
+        '
+        Me.DataTableSCT_HISTORIQUE.Columns.AddRange(New System.Data.DataColumn() {Me.RECT_NUM_SCT_HISTORIQUE, Me.RECT_CREATION_SCT_HISTORIQUE, Me.RECT_DATE_SCT_HISTORIQUE, Me.CT_MONTANT_SCT_HISTORIQUE, Me.NB_SCT_HISTORIQUE, Me.RECT_BANQUE_SCT_HISTORIQUE, Me.DOS_INTITULE_SCT_HISTORIQUE, Me.CT_IBAN_SCT_HISTORIQUE, Me.RECT_REF_ID_SCT_HISTORIQUE, Me.CODE_OPE, Me.CATEGORY_PURPOSE_SCT_HISTORIQUE, Me.HIGH_PRIORITY_SCT_HISTORIQUE})
+        Me.DataTableSCT_HISTORIQUE.TableName = "DataTableSCT_HISTORIQUE"
+        '
+        'RECT_NUM_SCT_HISTORIQUE
+        '
+        Me.RECT_NUM_SCT_HISTORIQUE.ColumnName = "RECT_NUM"
+        Me.RECT_NUM_SCT_HISTORIQUE.DataType = GetType(Integer)
+        '
+        'RECT_CREATION_SCT_HISTORIQUE
+        '
+        Me.RECT_CREATION_SCT_HISTORIQUE.Caption = "Date de création"
+        Me.RECT_CREATION_SCT_HISTORIQUE.ColumnName = "RECT_CREATION"
+        Me.RECT_CREATION_SCT_HISTORIQUE.DataType = GetType(Date)
+        '
+        'RECT_DATE_SCT_HISTORIQUE
+        '
+        Me.RECT_DATE_SCT_HISTORIQUE.Caption = "Date remise"
+        Me.RECT_DATE_SCT_HISTORIQUE.ColumnName = "RECT_DATE"
+        Me.RECT_DATE_SCT_HISTORIQUE.DataType = GetType(Date)
+        '
+        'CT_MONTANT_SCT_HISTORIQUE
+        '
+        Me.CT_MONTANT_SCT_HISTORIQUE.Caption = "Montant (EUR)"
+        Me.CT_MONTANT_SCT_HISTORIQUE.ColumnName = "CT_MONTANT"
+        Me.CT_MONTANT_SCT_HISTORIQUE.DataType = GetType(Double)
+        '
+        'NB_SCT_HISTORIQUE
+        '
+        Me.NB_SCT_HISTORIQUE.Caption = "Nb de SCT"
+        Me.NB_SCT_HISTORIQUE.ColumnName = "NB_SCT"
+        Me.NB_SCT_HISTORIQUE.DataType = GetType(Integer)
+        '
+        'RECT_BANQUE_SCT_HISTORIQUE
+        '
+        Me.RECT_BANQUE_SCT_HISTORIQUE.Caption = "Banque"
+        Me.RECT_BANQUE_SCT_HISTORIQUE.ColumnName = "RECT_BANQUE"
+        '
+        'DOS_INTITULE_SCT_HISTORIQUE
+        '
+        Me.DOS_INTITULE_SCT_HISTORIQUE.Caption = "Compte bancaire"
+        Me.DOS_INTITULE_SCT_HISTORIQUE.ColumnName = "DOS_INTITULE"
+        '
+        'CT_IBAN_SCT_HISTORIQUE
+        '
+        Me.CT_IBAN_SCT_HISTORIQUE.ColumnName = "CT_IBAN"
+        '
+        'RECT_REF_ID_SCT_HISTORIQUE
+        '
+        Me.RECT_REF_ID_SCT_HISTORIQUE.Caption = "Référence"
+        Me.RECT_REF_ID_SCT_HISTORIQUE.ColumnName = "RECT_REF_ID"
+        '
+        'CODE_OPE
+        '
+        Me.CODE_OPE.Caption = "CODE_OPE"
+        Me.CODE_OPE.ColumnName = "CODE_OPE"
+        '
+        'CATEGORY_PURPOSE_SCT_HISTORIQUE
+        '
+        Me.CATEGORY_PURPOSE_SCT_HISTORIQUE.Caption = "Type de Service"
+        Me.CATEGORY_PURPOSE_SCT_HISTORIQUE.ColumnName = "CATEGORY_PURPOSE"
+        '
+        'HIGH_PRIORITY_SCT_HISTORIQUE
+        '
+        Me.HIGH_PRIORITY_SCT_HISTORIQUE.ColumnName = "HIGH_PRIORITY"
+        '
+        'DataTableSCT_BANQUE
+        '
+        Me.DataTableSCT_BANQUE.Columns.AddRange(New System.Data.DataColumn() {Me.ID_BANQUE_SCT_BANQUE, Me.IMAGE_SCT_BANQUE, Me.BQE_NOM_SCT_BANQUE, Me.BQE_PAYS_SCT_BANQUE, Me.BQE_CODEPAYS_SCT_BANQUE, Me.BQE_AD1_SCT_BANQUE, Me.BQE_AD2_SCT_BANQUE, Me.BQE_AD3_SCT_BANQUE, Me.BQE_BIC_SCT_BANQUE})
+        Me.DataTableSCT_BANQUE.TableName = "DataTableSCT_BANQUE"
+        '
+        'ID_BANQUE_SCT_BANQUE
+        '
+        Me.ID_BANQUE_SCT_BANQUE.ColumnName = "ID_BANQUE"
+        Me.ID_BANQUE_SCT_BANQUE.DataType = GetType(Integer)
+        '
+        'IMAGE_SCT_BANQUE
+        '
+        Me.IMAGE_SCT_BANQUE.ColumnName = "IMAGE"
+        Me.IMAGE_SCT_BANQUE.DataType = GetType(Integer)
+        '
+        'BQE_NOM_SCT_BANQUE
+        '
+        Me.BQE_NOM_SCT_BANQUE.ColumnName = "BQE_NOM"
+        '
+        'BQE_PAYS_SCT_BANQUE
+        '
+        Me.BQE_PAYS_SCT_BANQUE.Caption = "Pays de la banque"
+        Me.BQE_PAYS_SCT_BANQUE.ColumnName = "BQE_PAYS"
+        '
+        'BQE_CODEPAYS_SCT_BANQUE
+        '
+        Me.BQE_CODEPAYS_SCT_BANQUE.ColumnName = "BQE_CODEPAYS"
+        '
+        'BQE_AD1_SCT_BANQUE
+        '
+        Me.BQE_AD1_SCT_BANQUE.ColumnName = "BQE_AD1"
+        '
+        'BQE_AD2_SCT_BANQUE
+        '
+        Me.BQE_AD2_SCT_BANQUE.ColumnName = "BQE_AD2"
+        '
+        'BQE_AD3_SCT_BANQUE
+        '
+        Me.BQE_AD3_SCT_BANQUE.ColumnName = "BQE_AD3"
+        '
+        'BQE_BIC_SCT_BANQUE
+        '
+        Me.BQE_BIC_SCT_BANQUE.ColumnName = "BQE_BIC"
+        '
+        'DataTableSDD_EN_ATTENTE
+        '
+        Me.DataTableSDD_EN_ATTENTE.Columns.AddRange(New System.Data.DataColumn() {Me.DD_NUM_SDD_EN_ATTENTE, Me.IMAGE_SDD_EN_ATTENTE, Me.DEST_CODE_SDD_EN_ATTENTE, Me.DD_RS_SDD_EN_ATTENTE, Me.DD_MONTANT_SDD_EN_ATTENTE, Me.DD_EXECUTION_SDD_EN_ATTENTE, Me.DD_BQE_NOM_SDD_EN_ATTENTE, Me.DD_REF_ID_SDD_EN_ATTENTE, Me.DD_AGENCE_SDD_EN_ATTENTE, Me.DD_IBAN_SDD_EN_ATTENTE, Me.DD_DEST_CODEPAYS_SDD_EN_ATTENTE, Me.DD_BQE_BIC_SDD_EN_ATTENTE, Me.DD_BQE_CODEPAYS_SDD_EN_ATTENTE, Me.DD_AD1_SDD_EN_ATTENTE, Me.DD_AD2_SDD_EN_ATTENTE, Me.DD_IBAN_FORMAT_SDD_EN_ATTENTE, Me.DD_REPERE_SDD_EN_ATTENTE, Me.DD_RI_SDD_EN_ATTENTE, Me.DD_ECO_SDD_EN_ATTENTE, Me.DD_CODEPAYS_BDF_SDD_EN_ATTENTE, Me.DD_DEST_REF_SDD_EN_ATTENTE, Me.DD_MANDAT_REF_SDD_EN_ATTENTE, Me.DD_ETAT_MANDAT_SDD_EN_ATTENTE, Me.DD_MANDAT_DATE_SIGN_SDD_EN_ATTENTE, Me.DD_DEST_TYPE_JURIDIQUE_SDD_EN_ATTENTE, Me.DD_MIGRATION_SDD_EN_ATTENTE, Me.DD_MIGRATION_EFFECTUEE_SDD_EN_ATTENTE, Me.MANDAT_ICS_SDD_EN_ATTENTE})
+        Me.DataTableSDD_EN_ATTENTE.TableName = "DataTableSDD_EN_ATTENTE"
+        '
+        'DD_NUM_SDD_EN_ATTENTE
+        '
+        Me.DD_NUM_SDD_EN_ATTENTE.ColumnName = "DD_NUM"
+        Me.DD_NUM_SDD_EN_ATTENTE.DataType = GetType(Integer)
+        '
+        'IMAGE_SDD_EN_ATTENTE
+        '
+        Me.IMAGE_SDD_EN_ATTENTE.ColumnName = "IMAGE"
+        '
+        'DEST_CODE_SDD_EN_ATTENTE
+        '
+        Me.DEST_CODE_SDD_EN_ATTENTE.Caption = "DEST_CODE"
+        Me.DEST_CODE_SDD_EN_ATTENTE.ColumnName = "DEST_CODE"
+        '
+        'DD_RS_SDD_EN_ATTENTE
+        '
+        Me.DD_RS_SDD_EN_ATTENTE.ColumnName = "DD_RS"
+        '
+        'DD_MONTANT_SDD_EN_ATTENTE
+        '
+        Me.DD_MONTANT_SDD_EN_ATTENTE.ColumnName = "DD_MONTANT"
+        Me.DD_MONTANT_SDD_EN_ATTENTE.DataType = GetType(Double)
+        '
+        'DD_EXECUTION_SDD_EN_ATTENTE
+        '
+        Me.DD_EXECUTION_SDD_EN_ATTENTE.ColumnName = "DD_EXECUTION"
+        Me.DD_EXECUTION_SDD_EN_ATTENTE.DataType = GetType(Date)
+        '
+        'DD_BQE_NOM_SDD_EN_ATTENTE
+        '
+        Me.DD_BQE_NOM_SDD_EN_ATTENTE.ColumnName = "DD_BQE_NOM"
+        '
+        'DD_REF_ID_SDD_EN_ATTENTE
+        '
+        Me.DD_REF_ID_SDD_EN_ATTENTE.ColumnName = "DD_REF_ID"
+        '
+        'DD_AGENCE_SDD_EN_ATTENTE
+        '
+        Me.DD_AGENCE_SDD_EN_ATTENTE.ColumnName = "DD_AGENCE"
+        '
+        'DD_IBAN_SDD_EN_ATTENTE
+        '
+        Me.DD_IBAN_SDD_EN_ATTENTE.ColumnName = "DD_IBAN"
+        '
+        'DD_DEST_CODEPAYS_SDD_EN_ATTENTE
+        '
+        Me.DD_DEST_CODEPAYS_SDD_EN_ATTENTE.ColumnName = "DD_DEST_CODEPAYS"
+        '
+        'DD_BQE_BIC_SDD_EN_ATTENTE
+        '
+        Me.DD_BQE_BIC_SDD_EN_ATTENTE.ColumnName = "DD_BQE_BIC"
+        '
+        'DD_BQE_CODEPAYS_SDD_EN_ATTENTE
+        '
+        Me.DD_BQE_CODEPAYS_SDD_EN_ATTENTE.ColumnName = "DD_BQE_CODEPAYS"
+        '
+        'DD_AD1_SDD_EN_ATTENTE
+        '
+        Me.DD_AD1_SDD_EN_ATTENTE.ColumnName = "DD_AD1"
+        '
+        'DD_AD2_SDD_EN_ATTENTE
+        '
+        Me.DD_AD2_SDD_EN_ATTENTE.ColumnName = "DD_AD2"
+        '
+        'DD_IBAN_FORMAT_SDD_EN_ATTENTE
+        '
+        Me.DD_IBAN_FORMAT_SDD_EN_ATTENTE.ColumnName = "DD_IBAN_FORMAT"
+        '
+        'DD_REPERE_SDD_EN_ATTENTE
+        '
+        Me.DD_REPERE_SDD_EN_ATTENTE.ColumnName = "DD_REPERE"
+        '
+        'DD_RI_SDD_EN_ATTENTE
+        '
+        Me.DD_RI_SDD_EN_ATTENTE.ColumnName = "DD_RI"
+        '
+        'DD_ECO_SDD_EN_ATTENTE
+        '
+        Me.DD_ECO_SDD_EN_ATTENTE.ColumnName = "DD_ECO"
+        '
+        'DD_CODEPAYS_BDF_SDD_EN_ATTENTE
+        '
+        Me.DD_CODEPAYS_BDF_SDD_EN_ATTENTE.ColumnName = "DD_CODEPAYS_BDF"
+        '
+        'DD_DEST_REF_SDD_EN_ATTENTE
+        '
+        Me.DD_DEST_REF_SDD_EN_ATTENTE.ColumnName = "DD_DEST_REF"
+        '
+        'DD_MANDAT_REF_SDD_EN_ATTENTE
+        '
+        Me.DD_MANDAT_REF_SDD_EN_ATTENTE.ColumnName = "DD_MANDAT_REF"
+        '
+        'DD_ETAT_MANDAT_SDD_EN_ATTENTE
+        '
+        Me.DD_ETAT_MANDAT_SDD_EN_ATTENTE.ColumnName = "DD_ETAT_MANDAT"
+        '
+        'DD_MANDAT_DATE_SIGN_SDD_EN_ATTENTE
+        '
+        Me.DD_MANDAT_DATE_SIGN_SDD_EN_ATTENTE.ColumnName = "DD_MANDAT_DATE_SIGN"
+        Me.DD_MANDAT_DATE_SIGN_SDD_EN_ATTENTE.DataType = GetType(Date)
+        '
+        'DD_DEST_TYPE_JURIDIQUE_SDD_EN_ATTENTE
+        '
+        Me.DD_DEST_TYPE_JURIDIQUE_SDD_EN_ATTENTE.ColumnName = "DD_DEST_TYPE_JURIDIQUE"
+        '
+        'DD_MIGRATION_SDD_EN_ATTENTE
+        '
+        Me.DD_MIGRATION_SDD_EN_ATTENTE.ColumnName = "DD_MIGRATION"
+        Me.DD_MIGRATION_SDD_EN_ATTENTE.DataType = GetType(Boolean)
+        '
+        'DD_MIGRATION_EFFECTUEE_SDD_EN_ATTENTE
+        '
+        Me.DD_MIGRATION_EFFECTUEE_SDD_EN_ATTENTE.ColumnName = "DD_MIGRATION_EFFECTUEE"
+        Me.DD_MIGRATION_EFFECTUEE_SDD_EN_ATTENTE.DataType = GetType(Boolean)
+        '
+        'MANDAT_ICS_SDD_EN_ATTENTE
+        '
+        Me.MANDAT_ICS_SDD_EN_ATTENTE.ColumnName = "MANDAT_ICS"
+        '
+        'DataTableSDD_DESTINATAIRES
+        '
+        Me.DataTableSDD_DESTINATAIRES.Columns.AddRange(New System.Data.DataColumn() {Me.ID_DEST_SDD_DESTINATAIRES, Me.IMAGE_SDD_DESTINATAIRES, Me.DEST_CODE_SDD_DESTINATAIRES, Me.DEST_RS_SDD_DESTINATAIRES, Me.DEST_CODEPAYS_SDD_DESTINATAIRES, Me.BQE_NOM_SDD_DESTINATAIRES, Me.DOD_AGENCE_SDD_DESTINATAIRES, Me.DOD_IBAN_SDD_DESTINATAIRES, Me.ETAT_MANDAT_SDD_DESTINATAIRES, Me.NOM_GROUPE_SDD_DESTINATAIRES})
+        Me.DataTableSDD_DESTINATAIRES.TableName = "DataTableSDD_DESTINATAIRES"
+        '
+        'ID_DEST_SDD_DESTINATAIRES
+        '
+        Me.ID_DEST_SDD_DESTINATAIRES.ColumnName = "ID_DEST"
+        Me.ID_DEST_SDD_DESTINATAIRES.DataType = GetType(Integer)
+        '
+        'IMAGE_SDD_DESTINATAIRES
+        '
+        Me.IMAGE_SDD_DESTINATAIRES.ColumnName = "IMAGE"
+        '
+        'DEST_CODE_SDD_DESTINATAIRES
+        '
+        Me.DEST_CODE_SDD_DESTINATAIRES.ColumnName = "DEST_CODE"
+        '
+        'DEST_RS_SDD_DESTINATAIRES
+        '
+        Me.DEST_RS_SDD_DESTINATAIRES.ColumnName = "DEST_RS"
+        '
+        'DEST_CODEPAYS_SDD_DESTINATAIRES
+        '
+        Me.DEST_CODEPAYS_SDD_DESTINATAIRES.ColumnName = "DEST_CODEPAYS"
+        '
+        'BQE_NOM_SDD_DESTINATAIRES
+        '
+        Me.BQE_NOM_SDD_DESTINATAIRES.ColumnName = "BQE_NOM"
+        '
+        'DOD_AGENCE_SDD_DESTINATAIRES
+        '
+        Me.DOD_AGENCE_SDD_DESTINATAIRES.ColumnName = "DOD_AGENCE"
+        '
+        'DOD_IBAN_SDD_DESTINATAIRES
+        '
+        Me.DOD_IBAN_SDD_DESTINATAIRES.ColumnName = "DOD_IBAN"
+        '
+        'ETAT_MANDAT_SDD_DESTINATAIRES
+        '
+        Me.ETAT_MANDAT_SDD_DESTINATAIRES.ColumnName = "ETAT_MANDAT"
+        '
+        'NOM_GROUPE_SDD_DESTINATAIRES
+        '
+        Me.NOM_GROUPE_SDD_DESTINATAIRES.ColumnName = "NOM_GROUPE"
+        '
+        'DataTableSDD_GROUPE_DEST
+        '
+        Me.DataTableSDD_GROUPE_DEST.Columns.AddRange(New System.Data.DataColumn() {Me.ID_LIGNE_SDD_GROUPE_DEST, Me.DEST_CODE_SDD_GROUPE_DEST, Me.DD_RS_SDD_GROUPE_DEST, Me.DEST_CODEPAYS_SDD_GROUPE_DEST, Me.BQE_NOM_SDD_GROUPE_DEST, Me.DD_MONTANT_SDD_GROUPE_DEST, Me.DD_AGENCE_SDD_GROUPE_DEST, Me.DOD_IBAN_SDD_GROUPE_DEST, Me.DEST_REF_ID_SDD_GROUPE_DEST, Me.ID_DEST_SDD_GROUPE_DEST, Me.DOD_CODE_SDD_GROUPE_DEST, Me.DD_REPERE_SDD_GROUPE_DEST, Me.ID_BANQUE_SDD_GROUPE_DEST, Me.MANDAT_REF_SDD_GROUPE_DEST, Me.MANDAT_ICS_SDD_GROUPE_DEST, Me.DD_RI_SDD_GROUPE_DEST, Me.DD_AUTO_SDD_GROUPE_DEST})
+        Me.DataTableSDD_GROUPE_DEST.TableName = "DataTableSDD_GROUPE_DEST"
+        '
+        'ID_LIGNE_SDD_GROUPE_DEST
+        '
+        Me.ID_LIGNE_SDD_GROUPE_DEST.ColumnName = "ID_LIGNE"
+        Me.ID_LIGNE_SDD_GROUPE_DEST.DataType = GetType(Integer)
+        '
+        'DEST_CODE_SDD_GROUPE_DEST
+        '
+        Me.DEST_CODE_SDD_GROUPE_DEST.ColumnName = "DEST_CODE"
+        '
+        'DD_RS_SDD_GROUPE_DEST
+        '
+        Me.DD_RS_SDD_GROUPE_DEST.ColumnName = "DD_RS"
+        '
+        'DEST_CODEPAYS_SDD_GROUPE_DEST
+        '
+        Me.DEST_CODEPAYS_SDD_GROUPE_DEST.ColumnName = "DEST_CODEPAYS"
+        '
+        'BQE_NOM_SDD_GROUPE_DEST
+        '
+        Me.BQE_NOM_SDD_GROUPE_DEST.ColumnName = "BQE_NOM"
+        '
+        'DD_MONTANT_SDD_GROUPE_DEST
+        '
+        Me.DD_MONTANT_SDD_GROUPE_DEST.ColumnName = "DD_MONTANT"
+        Me.DD_MONTANT_SDD_GROUPE_DEST.DataType = GetType(Double)
+        '
+        'DD_AGENCE_SDD_GROUPE_DEST
+        '
+        Me.DD_AGENCE_SDD_GROUPE_DEST.ColumnName = "DD_AGENCE"
+        '
+        'DOD_IBAN_SDD_GROUPE_DEST
+        '
+        Me.DOD_IBAN_SDD_GROUPE_DEST.ColumnName = "DOD_IBAN"
+        '
+        'DEST_REF_ID_SDD_GROUPE_DEST
+        '
+        Me.DEST_REF_ID_SDD_GROUPE_DEST.ColumnName = "DEST_REF_ID"
+        '
+        'ID_DEST_SDD_GROUPE_DEST
+        '
+        Me.ID_DEST_SDD_GROUPE_DEST.ColumnName = "ID_DEST"
+        Me.ID_DEST_SDD_GROUPE_DEST.DataType = GetType(Integer)
+        '
+        'DOD_CODE_SDD_GROUPE_DEST
+        '
+        Me.DOD_CODE_SDD_GROUPE_DEST.ColumnName = "DOD_CODE"
+        '
+        'DD_REPERE_SDD_GROUPE_DEST
+        '
+        Me.DD_REPERE_SDD_GROUPE_DEST.ColumnName = "DD_REPERE"
+        '
+        'ID_BANQUE_SDD_GROUPE_DEST
+        '
+        Me.ID_BANQUE_SDD_GROUPE_DEST.ColumnName = "ID_BANQUE"
+        Me.ID_BANQUE_SDD_GROUPE_DEST.DataType = GetType(Integer)
+        '
+        'MANDAT_REF_SDD_GROUPE_DEST
+        '
+        Me.MANDAT_REF_SDD_GROUPE_DEST.ColumnName = "MANDAT_REF"
+        '
+        'MANDAT_ICS_SDD_GROUPE_DEST
+        '
+        Me.MANDAT_ICS_SDD_GROUPE_DEST.ColumnName = "MANDAT_ICS"
+        '
+        'DD_RI_SDD_GROUPE_DEST
+        '
+        Me.DD_RI_SDD_GROUPE_DEST.ColumnName = "DD_RI"
+        '
+        'DD_AUTO_SDD_GROUPE_DEST
+        '
+        Me.DD_AUTO_SDD_GROUPE_DEST.ColumnName = "DD_AUTO"
+        '
+        'DataTableSDD_GROUPES
+        '
+        Me.DataTableSDD_GROUPES.Columns.AddRange(New System.Data.DataColumn() {Me.DD_NUM_SDD_GROUPES, Me.IMAGE_SDD_GROUPES, Me.SOC_NOM_SDD_GROUPES, Me.DEST_CODE_SDD_GROUPES, Me.DD_RS_SDD_GROUPES, Me.DD_MONTANT_SDD_GROUPES, Me.DD_REPERE_SDD_GROUPES, Me.DD_AGENCE_SDD_GROUPES, Me.DD_IBAN_SDD_GROUPES, Me.DD_REF_ID_SDD_GROUPES, Me.DD_TEL_SDD_GROUPES, Me.ID_DEST_SDD_GROUPES, Me.DD_AD1_SDD_GROUPES, Me.DD_AD2_SDD_GROUPES, Me.SOC_CODE_SDD_GROUPES, Me.DOD_CODE_SDD_GROUPES, Me.DD_BQE_NOM_SDD_GROUPES, Me.DD_BQE_BIC_SDD_GROUPES, Me.DD_BQE_CODEPAYS_SDD_GROUPES, Me.DD_DEST_CODEPAYS_SDD_GROUPES, Me.DD_EXECUTION_SDD_GROUPES, Me.DD_IBAN_FORMAT_SDD_GROUPES, Me.ID_BANQUE_SDD_GROUPES, Me.DD_RI_SDD_GROUPES, Me.DD_DEST_REF_SDD_GROUPES, Me.DD_DEST_MAIL_SDD_GROUPES, Me.DD_ECO_SDD_GROUPES, Me.DD_CODEPAYS_BDF_SDD_GROUPES, Me.DD_MANDAT_REF_SDD_GROUPES, Me.DD_ETAT_MANDAT_SDD_GROUPES, Me.DD_MANDAT_DATE_SIGN_SDD_GROUPES, Me.DD_DEST_TYPE_JURIDIQUE_SDD_GROUPES, Me.DD_MIGRATION_SDD_GROUPES, Me.DD_MIGRATION_EFFECTUEE_SDD_GROUPES, Me.MANDAT_ICS_SDD_GROUPES, Me.MANDAT_REF_SDD_GROUPES})
+        Me.DataTableSDD_GROUPES.TableName = "DataTableSDD_GROUPES"
+        '
+        'DD_NUM_SDD_GROUPES
+        '
+        Me.DD_NUM_SDD_GROUPES.ColumnName = "DD_NUM"
+        Me.DD_NUM_SDD_GROUPES.DataType = GetType(Integer)
+        '
+        'IMAGE_SDD_GROUPES
+        '
+        Me.IMAGE_SDD_GROUPES.ColumnName = "IMAGE"
+        '
+        'SOC_NOM_SDD_GROUPES
+        '
+        Me.SOC_NOM_SDD_GROUPES.ColumnName = "SOC_NOM"
+        '
+        'DEST_CODE_SDD_GROUPES
+        '
+        Me.DEST_CODE_SDD_GROUPES.ColumnName = "DEST_CODE"
+        '
+        'DD_RS_SDD_GROUPES
+        '
+        Me.DD_RS_SDD_GROUPES.ColumnName = "DD_RS"
+        '
+        'DD_MONTANT_SDD_GROUPES
+        '
+        Me.DD_MONTANT_SDD_GROUPES.ColumnName = "DD_MONTANT"
+        Me.DD_MONTANT_SDD_GROUPES.DataType = GetType(Double)
+        '
+        'DD_REPERE_SDD_GROUPES
+        '
+        Me.DD_REPERE_SDD_GROUPES.ColumnName = "DD_REPERE"
+        '
+        'DD_AGENCE_SDD_GROUPES
+        '
+        Me.DD_AGENCE_SDD_GROUPES.ColumnName = "DD_AGENCE"
+        '
+        'DD_IBAN_SDD_GROUPES
+        '
+        Me.DD_IBAN_SDD_GROUPES.ColumnName = "DD_IBAN"
+        '
+        'DD_REF_ID_SDD_GROUPES
+        '
+        Me.DD_REF_ID_SDD_GROUPES.ColumnName = "DD_REF_ID"
+        '
+        'DD_TEL_SDD_GROUPES
+        '
+        Me.DD_TEL_SDD_GROUPES.ColumnName = "DD_TEL"
+        '
+        'ID_DEST_SDD_GROUPES
+        '
+        Me.ID_DEST_SDD_GROUPES.ColumnName = "ID_DEST"
+        Me.ID_DEST_SDD_GROUPES.DataType = GetType(Integer)
+        '
+        'DD_AD1_SDD_GROUPES
+        '
+        Me.DD_AD1_SDD_GROUPES.ColumnName = "DD_AD1"
+        '
+        'DD_AD2_SDD_GROUPES
+        '
+        Me.DD_AD2_SDD_GROUPES.ColumnName = "DD_AD2"
+        '
+        'SOC_CODE_SDD_GROUPES
+        '
+        Me.SOC_CODE_SDD_GROUPES.ColumnName = "SOC_CODE"
+        Me.SOC_CODE_SDD_GROUPES.DataType = GetType(Integer)
+        '
+        'DOD_CODE_SDD_GROUPES
+        '
+        Me.DOD_CODE_SDD_GROUPES.ColumnName = "DOD_CODE"
+        Me.DOD_CODE_SDD_GROUPES.DataType = GetType(Integer)
+        '
+        'DD_BQE_NOM_SDD_GROUPES
+        '
+        Me.DD_BQE_NOM_SDD_GROUPES.ColumnName = "DD_BQE_NOM"
+        '
+        'DD_BQE_BIC_SDD_GROUPES
+        '
+        Me.DD_BQE_BIC_SDD_GROUPES.ColumnName = "DD_BQE_BIC"
+        '
+        'DD_BQE_CODEPAYS_SDD_GROUPES
+        '
+        Me.DD_BQE_CODEPAYS_SDD_GROUPES.ColumnName = "DD_BQE_CODEPAYS"
+        '
+        'DD_DEST_CODEPAYS_SDD_GROUPES
+        '
+        Me.DD_DEST_CODEPAYS_SDD_GROUPES.ColumnName = "DD_DEST_CODEPAYS"
+        '
+        'DD_EXECUTION_SDD_GROUPES
+        '
+        Me.DD_EXECUTION_SDD_GROUPES.ColumnName = "DD_EXECUTION"
+        Me.DD_EXECUTION_SDD_GROUPES.DataType = GetType(Date)
+        '
+        'DD_IBAN_FORMAT_SDD_GROUPES
+        '
+        Me.DD_IBAN_FORMAT_SDD_GROUPES.ColumnName = "DD_IBAN_FORMAT"
+        '
+        'ID_BANQUE_SDD_GROUPES
+        '
+        Me.ID_BANQUE_SDD_GROUPES.ColumnName = "ID_BANQUE"
+        Me.ID_BANQUE_SDD_GROUPES.DataType = GetType(Integer)
+        '
+        'DD_RI_SDD_GROUPES
+        '
+        Me.DD_RI_SDD_GROUPES.ColumnName = "DD_RI"
+        '
+        'DD_DEST_REF_SDD_GROUPES
+        '
+        Me.DD_DEST_REF_SDD_GROUPES.ColumnName = "DD_DEST_REF"
+        '
+        'DD_DEST_MAIL_SDD_GROUPES
+        '
+        Me.DD_DEST_MAIL_SDD_GROUPES.ColumnName = "DD_DEST_MAIL"
+        '
+        'DD_ECO_SDD_GROUPES
+        '
+        Me.DD_ECO_SDD_GROUPES.ColumnName = "DD_ECO"
+        '
+        'DD_CODEPAYS_BDF_SDD_GROUPES
+        '
+        Me.DD_CODEPAYS_BDF_SDD_GROUPES.ColumnName = "DD_CODEPAYS_BDF"
+        '
+        'DD_MANDAT_REF_SDD_GROUPES
+        '
+        Me.DD_MANDAT_REF_SDD_GROUPES.ColumnName = "DD_MANDAT_REF"
+        '
+        'DD_ETAT_MANDAT_SDD_GROUPES
+        '
+        Me.DD_ETAT_MANDAT_SDD_GROUPES.ColumnName = "DD_ETAT_MANDAT"
+        '
+        'DD_MANDAT_DATE_SIGN_SDD_GROUPES
+        '
+        Me.DD_MANDAT_DATE_SIGN_SDD_GROUPES.ColumnName = "DD_MANDAT_DATE_SIGN"
+        Me.DD_MANDAT_DATE_SIGN_SDD_GROUPES.DataType = GetType(Date)
+    End Sub
+End Class

@@ -1,0 +1,1231 @@
+Partial Public Class FormDonneesFrame2et3
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'REMARQUE : la procédure suivante est requise par le Concepteur Windows Form
+    'Elle peut être modifiée à l'aide du Concepteur Windows Form. Ne la modifiez pas à l'aide de l'éditeur de code.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart9()
+
+        '
+        'DataTableSMR_EN_ATTENTE
+        '
+        Me.DataTableSMR_EN_ATTENTE.Columns.AddRange(New System.Data.DataColumn() {Me.DRE_NUM_SMR_EN_ATTENTE, Me.IMAGE_SMR_EN_ATTENTE, Me.DEST_CODE_SMR_EN_ATTENTE, Me.DRE_RS_SMR_EN_ATTENTE, Me.DRE_MONTANT_SMR_EN_ATTENTE, Me.DRE_EXECUTION_SMR_EN_ATTENTE, Me.DRE_BQE_NOM_SMR_EN_ATTENTE, Me.DRE_REF_ID_SMR_EN_ATTENTE, Me.DRE_AGENCE_SMR_EN_ATTENTE, Me.DRE_IBAN_SMR_EN_ATTENTE, Me.DRE_QXBAN_SMR_EN_ATTENTE, Me.DRE_DEST_CODEPAYS_SMR_EN_ATTENTE, Me.DRE_BQE_BIC_SMR_EN_ATTENTE, Me.DRE_BQE_CODEPAYS_SMR_EN_ATTENTE, Me.DRE_AD1_SMR_EN_ATTENTE, Me.DRE_AD2_SMR_EN_ATTENTE, Me.DRE_IBAN_FORMAT_SMR_EN_ATTENTE, Me.DRE_QXBAN_FORMAT_SMR_EN_ATTENTE, Me.DRE_REPERE_SMR_EN_ATTENTE, Me.DRE_RI_SMR_EN_ATTENTE, Me.DRE_ECO_SMR_EN_ATTENTE, Me.DRE_CODEPAYS_BDF_SMR_EN_ATTENTE, Me.DRE_DEST_REF_SMR_EN_ATTENTE, Me.DRE_PIECE_JOINTE_SMR_EN_ATTENTE, Me.DRE_ID_PIECE_JOINTE_SMR_EN_ATTENTE, Me.MODIF_MONTANT_ACCEPTEE_SMR_EN_ATTENTE, Me.PAIEMENT_IMMEDIAT_SMR_EN_ATTENTE, Me.DRE_EXPIRATION_SMR_EN_ATTENTE, Me.MSGID_SMR_EN_ATTENTE, Me.MSVID_SMR_EN_ATTENTE, Me.ID_PIECE_JOINTE_SMR_EN_ATTENTE})
+        Me.DataTableSMR_EN_ATTENTE.TableName = "DataTableSMR_EN_ATTENTE"
+        '
+        'DRE_NUM_SMR_EN_ATTENTE
+        '
+        Me.DRE_NUM_SMR_EN_ATTENTE.ColumnName = "DRE_NUM"
+        Me.DRE_NUM_SMR_EN_ATTENTE.DataType = GetType(Integer)
+        '
+        'IMAGE_SMR_EN_ATTENTE
+        '
+        Me.IMAGE_SMR_EN_ATTENTE.ColumnName = "IMAGE"
+        '
+        'DEST_CODE_SMR_EN_ATTENTE
+        '
+        Me.DEST_CODE_SMR_EN_ATTENTE.ColumnName = "DEST_CODE"
+        '
+        'DRE_RS_SMR_EN_ATTENTE
+        '
+        Me.DRE_RS_SMR_EN_ATTENTE.ColumnName = "DRE_RS"
+        '
+        'DRE_MONTANT_SMR_EN_ATTENTE
+        '
+        Me.DRE_MONTANT_SMR_EN_ATTENTE.ColumnName = "DRE_MONTANT"
+        Me.DRE_MONTANT_SMR_EN_ATTENTE.DataType = GetType(Double)
+        '
+        'DRE_EXECUTION_SMR_EN_ATTENTE
+        '
+        Me.DRE_EXECUTION_SMR_EN_ATTENTE.ColumnName = "DRE_EXECUTION"
+        Me.DRE_EXECUTION_SMR_EN_ATTENTE.DataType = GetType(Date)
+        '
+        'DRE_BQE_NOM_SMR_EN_ATTENTE
+        '
+        Me.DRE_BQE_NOM_SMR_EN_ATTENTE.ColumnName = "DRE_BQE_NOM"
+        '
+        'DRE_REF_ID_SMR_EN_ATTENTE
+        '
+        Me.DRE_REF_ID_SMR_EN_ATTENTE.ColumnName = "DRE_REF_ID"
+        '
+        'DRE_AGENCE_SMR_EN_ATTENTE
+        '
+        Me.DRE_AGENCE_SMR_EN_ATTENTE.ColumnName = "DRE_AGENCE"
+        '
+        'DRE_IBAN_SMR_EN_ATTENTE
+        '
+        Me.DRE_IBAN_SMR_EN_ATTENTE.ColumnName = "DRE_IBAN"
+        '
+        'DRE_QXBAN_SMR_EN_ATTENTE
+        '
+        Me.DRE_QXBAN_SMR_EN_ATTENTE.ColumnName = "DRE_QXBAN"
+        '
+        'DRE_DEST_CODEPAYS_SMR_EN_ATTENTE
+        '
+        Me.DRE_DEST_CODEPAYS_SMR_EN_ATTENTE.ColumnName = "DRE_DEST_CODEPAYS"
+        '
+        'DRE_BQE_BIC_SMR_EN_ATTENTE
+        '
+        Me.DRE_BQE_BIC_SMR_EN_ATTENTE.ColumnName = "DRE_BQE_BIC"
+        '
+        'DRE_BQE_CODEPAYS_SMR_EN_ATTENTE
+        '
+        Me.DRE_BQE_CODEPAYS_SMR_EN_ATTENTE.ColumnName = "DRE_BQE_CODEPAYS"
+        '
+        'DRE_AD1_SMR_EN_ATTENTE
+        '
+        Me.DRE_AD1_SMR_EN_ATTENTE.ColumnName = "DRE_AD1"
+        '
+        'DRE_AD2_SMR_EN_ATTENTE
+        '
+        Me.DRE_AD2_SMR_EN_ATTENTE.ColumnName = "DRE_AD2"
+        '
+        'DRE_IBAN_FORMAT_SMR_EN_ATTENTE
+        '
+        Me.DRE_IBAN_FORMAT_SMR_EN_ATTENTE.ColumnName = "DRE_IBAN_FORMAT"
+        '
+        'DRE_QXBAN_FORMAT_SMR_EN_ATTENTE
+        '
+        Me.DRE_QXBAN_FORMAT_SMR_EN_ATTENTE.ColumnName = "DRE_QXBAN_FORMAT"
+        '
+        'DRE_REPERE_SMR_EN_ATTENTE
+        '
+        Me.DRE_REPERE_SMR_EN_ATTENTE.ColumnName = "DRE_REPERE"
+        '
+        'DRE_RI_SMR_EN_ATTENTE
+        '
+        Me.DRE_RI_SMR_EN_ATTENTE.ColumnName = "DRE_RI"
+        '
+        'DRE_ECO_SMR_EN_ATTENTE
+        '
+        Me.DRE_ECO_SMR_EN_ATTENTE.ColumnName = "DRE_ECO"
+        '
+        'DRE_CODEPAYS_BDF_SMR_EN_ATTENTE
+        '
+        Me.DRE_CODEPAYS_BDF_SMR_EN_ATTENTE.Caption = "DRE_CODEPAYS_BDF"
+        Me.DRE_CODEPAYS_BDF_SMR_EN_ATTENTE.ColumnName = "DRE_CODEPAYS_BDF"
+        '
+        'DRE_DEST_REF_SMR_EN_ATTENTE
+        '
+        Me.DRE_DEST_REF_SMR_EN_ATTENTE.ColumnName = "DRE_DEST_REF"
+        '
+        'DRE_PIECE_JOINTE_SMR_EN_ATTENTE
+        '
+        Me.DRE_PIECE_JOINTE_SMR_EN_ATTENTE.ColumnName = "DRE_PIECE_JOINTE"
+        Me.DRE_PIECE_JOINTE_SMR_EN_ATTENTE.DataType = GetType(Integer)
+        '
+        'DRE_ID_PIECE_JOINTE_SMR_EN_ATTENTE
+        '
+        Me.DRE_ID_PIECE_JOINTE_SMR_EN_ATTENTE.Caption = "DRE_ID_PIECE_JOINTE"
+        Me.DRE_ID_PIECE_JOINTE_SMR_EN_ATTENTE.ColumnName = "DRE_ID_PIECE_JOINTE"
+        '
+        'MODIF_MONTANT_ACCEPTEE_SMR_EN_ATTENTE
+        '
+        Me.MODIF_MONTANT_ACCEPTEE_SMR_EN_ATTENTE.ColumnName = "MODIF_MONTANT_ACCEPTEE"
+        Me.MODIF_MONTANT_ACCEPTEE_SMR_EN_ATTENTE.DataType = GetType(Boolean)
+        '
+        'PAIEMENT_IMMEDIAT_SMR_EN_ATTENTE
+        '
+        Me.PAIEMENT_IMMEDIAT_SMR_EN_ATTENTE.ColumnName = "PAIEMENT_IMMEDIAT"
+        Me.PAIEMENT_IMMEDIAT_SMR_EN_ATTENTE.DataType = GetType(Boolean)
+        '
+        'DRE_EXPIRATION_SMR_EN_ATTENTE
+        '
+        Me.DRE_EXPIRATION_SMR_EN_ATTENTE.ColumnName = "DRE_EXPIRATION"
+        Me.DRE_EXPIRATION_SMR_EN_ATTENTE.DataType = GetType(Date)
+        '
+        'MSGID_SMR_EN_ATTENTE
+        '
+        Me.MSGID_SMR_EN_ATTENTE.ColumnName = "MSGID"
+        '
+        'MSVID_SMR_EN_ATTENTE
+        '
+        Me.MSVID_SMR_EN_ATTENTE.ColumnName = "MSVID"
+        '
+        'ID_PIECE_JOINTE_SMR_EN_ATTENTE
+        '
+        Me.ID_PIECE_JOINTE_SMR_EN_ATTENTE.ColumnName = "ID_PIECE_JOINTE"
+        Me.ID_PIECE_JOINTE_SMR_EN_ATTENTE.DataType = GetType(Integer)
+        '
+        'DataTableSMR_DESTINATAIRES
+        '
+        Me.DataTableSMR_DESTINATAIRES.Columns.AddRange(New System.Data.DataColumn() {Me.ID_DEST_SMR_DESTINATAIRES, Me.IMAGE_SMR_DESTINATAIRES, Me.DEST_CODE_SMR_DESTINATAIRES, Me.DEST_RS_SMR_DESTINATAIRES, Me.DEST_CODEPAYS_SMR_DESTINATAIRES, Me.BQE_NOM_SMR_DESTINATAIRES, Me.DOD_AGENCE_SMR_DESTINATAIRES, Me.DOD_IBAN_SMR_DESTINATAIRES, Me.DOD_QXBAN_SMR_DESTINATAIRES, Me.NOM_GROUPE_SMR_DESTINATAIRES})
+        Me.DataTableSMR_DESTINATAIRES.TableName = "DataTableSMR_DESTINATAIRES"
+        '
+        'ID_DEST_SMR_DESTINATAIRES
+        '
+        Me.ID_DEST_SMR_DESTINATAIRES.ColumnName = "ID_DEST"
+        Me.ID_DEST_SMR_DESTINATAIRES.DataType = GetType(Integer)
+        '
+        'IMAGE_SMR_DESTINATAIRES
+        '
+        Me.IMAGE_SMR_DESTINATAIRES.ColumnName = "IMAGE"
+        '
+        'DEST_CODE_SMR_DESTINATAIRES
+        '
+        Me.DEST_CODE_SMR_DESTINATAIRES.ColumnName = "DEST_CODE"
+        '
+        'DEST_RS_SMR_DESTINATAIRES
+        '
+        Me.DEST_RS_SMR_DESTINATAIRES.ColumnName = "DEST_RS"
+        '
+        'DEST_CODEPAYS_SMR_DESTINATAIRES
+        '
+        Me.DEST_CODEPAYS_SMR_DESTINATAIRES.ColumnName = "DEST_CODEPAYS"
+        '
+        'BQE_NOM_SMR_DESTINATAIRES
+        '
+        Me.BQE_NOM_SMR_DESTINATAIRES.ColumnName = "BQE_NOM"
+        '
+        'DOD_AGENCE_SMR_DESTINATAIRES
+        '
+        Me.DOD_AGENCE_SMR_DESTINATAIRES.ColumnName = "DOD_AGENCE"
+        '
+        'DOD_IBAN_SMR_DESTINATAIRES
+        '
+        Me.DOD_IBAN_SMR_DESTINATAIRES.ColumnName = "DOD_IBAN"
+        '
+        'DOD_QXBAN_SMR_DESTINATAIRES
+        '
+        Me.DOD_QXBAN_SMR_DESTINATAIRES.ColumnName = "DOD_QXBAN"
+        '
+        'NOM_GROUPE_SMR_DESTINATAIRES
+        '
+        Me.NOM_GROUPE_SMR_DESTINATAIRES.ColumnName = "NOM_GROUPE"
+        '
+        'DataTableSMR_GROUPES_DEST
+        '
+        Me.DataTableSMR_GROUPES_DEST.Columns.AddRange(New System.Data.DataColumn() {Me.ID_LIGNE_SMR_GROUPES_DEST, Me.DEST_CODE_SMR_GROUPES_DEST, Me.DRE_RS_SMR_GROUPES_DEST, Me.DEST_CODEPAYS_SMR_GROUPES_DEST, Me.BQE_NOM_SMR_GROUPES_DEST, Me.DRE_MONTANT_SMR_GROUPES_DEST, Me.DRE_AGENCE_SMR_GROUPES_DEST, Me.DOD_IBAN_SMR_GROUPES_DEST, Me.DOD_QXBAN_SMR_GROUPES_DEST, Me.DEST_REF_ID_SMR_GROUPES_DEST, Me.ID_DEST_SMR_GROUPES_DEST, Me.DOD_CODE_SMR_GROUPES_DEST, Me.DRE_REPERE_SMR_GROUPES_DEST, Me.ID_BANQUE_SMR_GROUPES_DEST, Me.DEST_AUTO_SMR_GROUPES_DEST})
+        Me.DataTableSMR_GROUPES_DEST.TableName = "DataTableSMR_GROUPES_DEST"
+        '
+        'ID_LIGNE_SMR_GROUPES_DEST
+        '
+        Me.ID_LIGNE_SMR_GROUPES_DEST.ColumnName = "ID_LIGNE"
+        Me.ID_LIGNE_SMR_GROUPES_DEST.DataType = GetType(Integer)
+        '
+        'DEST_CODE_SMR_GROUPES_DEST
+        '
+        Me.DEST_CODE_SMR_GROUPES_DEST.Caption = "Code destinataire"
+        Me.DEST_CODE_SMR_GROUPES_DEST.ColumnName = "DEST_CODE"
+        '
+        'DRE_RS_SMR_GROUPES_DEST
+        '
+        Me.DRE_RS_SMR_GROUPES_DEST.Caption = "Raison Sociale"
+        Me.DRE_RS_SMR_GROUPES_DEST.ColumnName = "DRE_RS"
+        '
+        'DEST_CODEPAYS_SMR_GROUPES_DEST
+        '
+        Me.DEST_CODEPAYS_SMR_GROUPES_DEST.Caption = "Code Pays Destinataire"
+        Me.DEST_CODEPAYS_SMR_GROUPES_DEST.ColumnName = "DEST_CODEPAYS"
+        '
+        'BQE_NOM_SMR_GROUPES_DEST
+        '
+        Me.BQE_NOM_SMR_GROUPES_DEST.Caption = "Nom banque"
+        Me.BQE_NOM_SMR_GROUPES_DEST.ColumnName = "BQE_NOM"
+        '
+        'DRE_MONTANT_SMR_GROUPES_DEST
+        '
+        Me.DRE_MONTANT_SMR_GROUPES_DEST.Caption = "Montant de la demande de réglement"
+        Me.DRE_MONTANT_SMR_GROUPES_DEST.ColumnName = "DRE_MONTANT"
+        Me.DRE_MONTANT_SMR_GROUPES_DEST.DataType = GetType(Double)
+        '
+        'DRE_AGENCE_SMR_GROUPES_DEST
+        '
+        Me.DRE_AGENCE_SMR_GROUPES_DEST.Caption = "Intitulé du compte bancaire"
+        Me.DRE_AGENCE_SMR_GROUPES_DEST.ColumnName = "DRE_AGENCE"
+        '
+        'DOD_IBAN_SMR_GROUPES_DEST
+        '
+        Me.DOD_IBAN_SMR_GROUPES_DEST.Caption = "IBAN Destinataire"
+        Me.DOD_IBAN_SMR_GROUPES_DEST.ColumnName = "DOD_IBAN"
+        '
+        'DOD_QXBAN_SMR_GROUPES_DEST
+        '
+        Me.DOD_QXBAN_SMR_GROUPES_DEST.Caption = "QXBAN Destinataire"
+        Me.DOD_QXBAN_SMR_GROUPES_DEST.ColumnName = "DOD_QXBAN"
+        '
+        'DEST_REF_ID_SMR_GROUPES_DEST
+        '
+        Me.DEST_REF_ID_SMR_GROUPES_DEST.ColumnName = "DEST_REF_ID"
+        '
+        'ID_DEST_SMR_GROUPES_DEST
+        '
+        Me.ID_DEST_SMR_GROUPES_DEST.ColumnName = "ID_DEST"
+        Me.ID_DEST_SMR_GROUPES_DEST.DataType = GetType(Integer)
+        '
+        'DOD_CODE_SMR_GROUPES_DEST
+        '
+        Me.DOD_CODE_SMR_GROUPES_DEST.ColumnName = "DOD_CODE"
+        Me.DOD_CODE_SMR_GROUPES_DEST.DataType = GetType(Integer)
+        '
+        'DRE_REPERE_SMR_GROUPES_DEST
+        '
+        Me.DRE_REPERE_SMR_GROUPES_DEST.ColumnName = "DRE_REPERE"
+        '
+        'ID_BANQUE_SMR_GROUPES_DEST
+        '
+        Me.ID_BANQUE_SMR_GROUPES_DEST.ColumnName = "ID_BANQUE"
+        Me.ID_BANQUE_SMR_GROUPES_DEST.DataType = GetType(Integer)
+        '
+        'DEST_AUTO_SMR_GROUPES_DEST
+        '
+        Me.DEST_AUTO_SMR_GROUPES_DEST.Caption = "Auto"
+        Me.DEST_AUTO_SMR_GROUPES_DEST.ColumnName = "DEST_AUTO"
+        '
+        'DataTableSMR_GROUPES
+        '
+        Me.DataTableSMR_GROUPES.Columns.AddRange(New System.Data.DataColumn() {Me.DRE_NUM_SMR_GROUPES, Me.IMAGE_SMR_GROUPES, Me.SOC_NOM_SMR_GROUPES, Me.DEST_CODE_SMR_GROUPES, Me.DRE_RS_SMR_GROUPES, Me.DRE_MONTANT_SMR_GROUPES, Me.DRE_REPERE_SMR_GROUPES, Me.DRE_AGENCE_SMR_GROUPES, Me.DRE_IBAN_SMR_GROUPES, Me.DRE_QXBAN_SMR_GROUPES, Me.DRE_REF_ID_SMR_GROUPES, Me.DRE_TEL_SMR_GROUPES, Me.ID_DEST_SMR_GROUPES, Me.DRE_AD1_SMR_GROUPES, Me.DRE_AD2_SMR_GROUPES, Me.SOC_CODE_SMR_GROUPES, Me.DOD_CODE_SMR_GROUPES, Me.DRE_BQE_NOM_SMR_GROUPES, Me.DRE_BQE_BIC_SMR_GROUPES, Me.DRE_BQE_CODEPAYS_SMR_GROUPES, Me.DRE_DEST_CODEPAYS_SMR_GROUPES, Me.DRE_EXECUTION_SMR_GROUPES, Me.DRE_IBAN_FORMAT_SMR_GROUPES, Me.DRE_QXBAN_FORMAT_SMR_GROUPES, Me.ID_BANQUE_SMR_GROUPES, Me.DRE_RI_SMR_GROUPES, Me.DRE_DEST_REF_SMR_GROUPES, Me.DRE_DEST_MAIL_SMR_GROUPES, Me.DRE_ECO_SMR_GROUPES, Me.DRE_CODEPAYS_BDF_SMR_GROUPES, Me.MODIF_MONTANT_ACCEPTEE_SMR_GROUPES, Me.PAIEMENT_IMMEDIAT_SMR_GROUPES, Me.NB_JOURS_AVANT_EXPIRATION_SMR_GROUPES, Me.MSGID_SMR_GROUPES, Me.MSVID_SMR_GROUPES})
+        Me.DataTableSMR_GROUPES.TableName = "DataTableSMR_GROUPES"
+        '
+        'DRE_NUM_SMR_GROUPES
+        '
+        Me.DRE_NUM_SMR_GROUPES.ColumnName = "DRE_NUM"
+        Me.DRE_NUM_SMR_GROUPES.DataType = GetType(Integer)
+        '
+        'IMAGE_SMR_GROUPES
+        '
+        Me.IMAGE_SMR_GROUPES.ColumnName = "IMAGE"
+        '
+        'SOC_NOM_SMR_GROUPES
+        '
+        Me.SOC_NOM_SMR_GROUPES.ColumnName = "SOC_NOM"
+        '
+        'DEST_CODE_SMR_GROUPES
+        '
+        Me.DEST_CODE_SMR_GROUPES.ColumnName = "DEST_CODE"
+        '
+        'DRE_RS_SMR_GROUPES
+        '
+        Me.DRE_RS_SMR_GROUPES.ColumnName = "DRE_RS"
+        '
+        'DRE_MONTANT_SMR_GROUPES
+        '
+        Me.DRE_MONTANT_SMR_GROUPES.ColumnName = "DRE_MONTANT"
+        Me.DRE_MONTANT_SMR_GROUPES.DataType = GetType(Double)
+        '
+        'DRE_REPERE_SMR_GROUPES
+        '
+        Me.DRE_REPERE_SMR_GROUPES.ColumnName = "DRE_REPERE"
+        '
+        'DRE_AGENCE_SMR_GROUPES
+        '
+        Me.DRE_AGENCE_SMR_GROUPES.ColumnName = "DRE_AGENCE"
+        '
+        'DRE_IBAN_SMR_GROUPES
+        '
+        Me.DRE_IBAN_SMR_GROUPES.ColumnName = "DRE_IBAN"
+        '
+        'DRE_QXBAN_SMR_GROUPES
+        '
+        Me.DRE_QXBAN_SMR_GROUPES.ColumnName = "DRE_QXBAN"
+        '
+        'DRE_REF_ID_SMR_GROUPES
+        '
+        Me.DRE_REF_ID_SMR_GROUPES.ColumnName = "DRE_REF_ID"
+        '
+        'DRE_TEL_SMR_GROUPES
+        '
+        Me.DRE_TEL_SMR_GROUPES.ColumnName = "DRE_TEL"
+        '
+        'ID_DEST_SMR_GROUPES
+        '
+        Me.ID_DEST_SMR_GROUPES.ColumnName = "ID_DEST"
+        Me.ID_DEST_SMR_GROUPES.DataType = GetType(Integer)
+        '
+        'DRE_AD1_SMR_GROUPES
+        '
+        Me.DRE_AD1_SMR_GROUPES.ColumnName = "DRE_AD1"
+        '
+        'DRE_AD2_SMR_GROUPES
+        '
+        Me.DRE_AD2_SMR_GROUPES.ColumnName = "DRE_AD2"
+        '
+        'SOC_CODE_SMR_GROUPES
+        '
+        Me.SOC_CODE_SMR_GROUPES.ColumnName = "SOC_CODE"
+        Me.SOC_CODE_SMR_GROUPES.DataType = GetType(Integer)
+        '
+        'DOD_CODE_SMR_GROUPES
+        '
+        Me.DOD_CODE_SMR_GROUPES.ColumnName = "DOD_CODE"
+        Me.DOD_CODE_SMR_GROUPES.DataType = GetType(Integer)
+        '
+        'DRE_BQE_NOM_SMR_GROUPES
+        '
+        Me.DRE_BQE_NOM_SMR_GROUPES.ColumnName = "DRE_BQE_NOM"
+        '
+        'DRE_BQE_BIC_SMR_GROUPES
+        '
+        Me.DRE_BQE_BIC_SMR_GROUPES.ColumnName = "DRE_BQE_BIC"
+        '
+        'DRE_BQE_CODEPAYS_SMR_GROUPES
+        '
+        Me.DRE_BQE_CODEPAYS_SMR_GROUPES.ColumnName = "DRE_BQE_CODEPAYS"
+        '
+        'DRE_DEST_CODEPAYS_SMR_GROUPES
+        '
+        Me.DRE_DEST_CODEPAYS_SMR_GROUPES.ColumnName = "DRE_DEST_CODEPAYS"
+        '
+        'DRE_EXECUTION_SMR_GROUPES
+        '
+        Me.DRE_EXECUTION_SMR_GROUPES.ColumnName = "DRE_EXECUTION"
+        Me.DRE_EXECUTION_SMR_GROUPES.DataType = GetType(Date)
+        '
+        'DRE_IBAN_FORMAT_SMR_GROUPES
+        '
+        Me.DRE_IBAN_FORMAT_SMR_GROUPES.ColumnName = "DRE_IBAN_FORMAT"
+        '
+        'DRE_QXBAN_FORMAT_SMR_GROUPES
+        '
+        Me.DRE_QXBAN_FORMAT_SMR_GROUPES.ColumnName = "DRE_QXBAN_FORMAT"
+        '
+        'ID_BANQUE_SMR_GROUPES
+        '
+        Me.ID_BANQUE_SMR_GROUPES.ColumnName = "ID_BANQUE"
+        Me.ID_BANQUE_SMR_GROUPES.DataType = GetType(Integer)
+        '
+        'DRE_RI_SMR_GROUPES
+        '
+        Me.DRE_RI_SMR_GROUPES.ColumnName = "DRE_RI"
+        '
+        'DRE_DEST_REF_SMR_GROUPES
+        '
+        Me.DRE_DEST_REF_SMR_GROUPES.ColumnName = "DRE_DEST_REF"
+        '
+        'DRE_DEST_MAIL_SMR_GROUPES
+        '
+        Me.DRE_DEST_MAIL_SMR_GROUPES.ColumnName = "DRE_DEST_MAIL"
+        '
+        'DRE_ECO_SMR_GROUPES
+        '
+        Me.DRE_ECO_SMR_GROUPES.ColumnName = "DRE_ECO"
+        '
+        'DRE_CODEPAYS_BDF_SMR_GROUPES
+        '
+        Me.DRE_CODEPAYS_BDF_SMR_GROUPES.ColumnName = "DRE_CODEPAYS_BDF"
+        '
+        'MODIF_MONTANT_ACCEPTEE_SMR_GROUPES
+        '
+        Me.MODIF_MONTANT_ACCEPTEE_SMR_GROUPES.ColumnName = "MODIF_MONTANT_ACCEPTEE"
+        Me.MODIF_MONTANT_ACCEPTEE_SMR_GROUPES.DataType = GetType(Boolean)
+        '
+        'PAIEMENT_IMMEDIAT_SMR_GROUPES
+        '
+        Me.PAIEMENT_IMMEDIAT_SMR_GROUPES.ColumnName = "PAIEMENT_IMMEDIAT"
+        Me.PAIEMENT_IMMEDIAT_SMR_GROUPES.DataType = GetType(Boolean)
+        '
+        'NB_JOURS_AVANT_EXPIRATION_SMR_GROUPES
+        '
+        Me.NB_JOURS_AVANT_EXPIRATION_SMR_GROUPES.ColumnName = "NB_JOURS_AVANT_EXPIRATION"
+        Me.NB_JOURS_AVANT_EXPIRATION_SMR_GROUPES.DataType = GetType(Integer)
+        '
+        'MSGID_SMR_GROUPES
+        '
+        Me.MSGID_SMR_GROUPES.ColumnName = "MSGID"
+        '
+        'MSVID_SMR_GROUPES
+        '
+        Me.MSVID_SMR_GROUPES.ColumnName = "MSVID"
+        '
+        'DataTableSMR_EN_COURS
+        '
+        Me.DataTableSMR_EN_COURS.Columns.AddRange(New System.Data.DataColumn() {Me.DRE_NUM_SMR_EN_COURS, Me.DRE_EXECUTION_SMR_EN_COURS, Me.DRE_MONTANT_SMR_EN_COURS, Me.DRE_REPERE_SMR_EN_COURS, Me.DEST_CODE_SMR_EN_COURS, Me.DRE_RS_SMR_EN_COURS, Me.DRE_REF_ID_SMR_EN_COURS, Me.DRE_RI_SMR_EN_COURS})
+        Me.DataTableSMR_EN_COURS.TableName = "DataTableSMR_EN_COURS"
+        '
+        'DRE_NUM_SMR_EN_COURS
+        '
+        Me.DRE_NUM_SMR_EN_COURS.ColumnName = "DRE_NUM"
+        Me.DRE_NUM_SMR_EN_COURS.DataType = GetType(Integer)
+        '
+        'DRE_EXECUTION_SMR_EN_COURS
+        '
+        Me.DRE_EXECUTION_SMR_EN_COURS.ColumnName = "DRE_EXECUTION"
+        Me.DRE_EXECUTION_SMR_EN_COURS.DataType = GetType(Date)
+        '
+        'DRE_MONTANT_SMR_EN_COURS
+        '
+        Me.DRE_MONTANT_SMR_EN_COURS.ColumnName = "DRE_MONTANT"
+        Me.DRE_MONTANT_SMR_EN_COURS.DataType = GetType(Double)
+        '
+        'DRE_REPERE_SMR_EN_COURS
+        '
+        Me.DRE_REPERE_SMR_EN_COURS.ColumnName = "DRE_REPERE"
+        '
+        'DEST_CODE_SMR_EN_COURS
+        '
+        Me.DEST_CODE_SMR_EN_COURS.ColumnName = "DEST_CODE"
+        '
+        'DRE_RS_SMR_EN_COURS
+        '
+        Me.DRE_RS_SMR_EN_COURS.ColumnName = "DRE_RS"
+        '
+        'DRE_REF_ID_SMR_EN_COURS
+        '
+        Me.DRE_REF_ID_SMR_EN_COURS.ColumnName = "DRE_REF_ID"
+        '
+        'DRE_RI_SMR_EN_COURS
+        '
+        Me.DRE_RI_SMR_EN_COURS.ColumnName = "DRE_RI"
+        '
+        'DataTableSMR_HISTORIQUE
+        '
+        Me.DataTableSMR_HISTORIQUE.Columns.AddRange(New System.Data.DataColumn() {Me.REDRE_NUM_SMR_HISTORIQUE, Me.REDRE_CREATION_SMR_HISTORIQUE, Me.REDRE_DATE_SMR_HISTORIQUE, Me.DRE_MONTANT_SMR_HISTORIQUE, Me.NB_DRE_SMR_HISTORIQUE, Me.REDRE_BANQUE_SMR_HISTORIQUE, Me.DOS_INTITULE_SMR_HISTORIQUE, Me.DRE_IBAN_SMR_HISTORIQUE, Me.DRE_QXBAN_SMR_HISTORIQUE, Me.REDRE_REF_ID_SMR_HISTORIQUE, Me.CODE_OPE_SMR_HISTORIQUE, Me.CATEGORY_PURPOSE_SMR_HISTORIQUE, Me.REDRE_ICQX_SMR_HISTORIQUE})
+        Me.DataTableSMR_HISTORIQUE.TableName = "DataTableSMR_HISTORIQUE"
+        '
+        'REDRE_NUM_SMR_HISTORIQUE
+        '
+        Me.REDRE_NUM_SMR_HISTORIQUE.ColumnName = "REDRE_NUM"
+        Me.REDRE_NUM_SMR_HISTORIQUE.DataType = GetType(Integer)
+        '
+        'REDRE_CREATION_SMR_HISTORIQUE
+        '
+        Me.REDRE_CREATION_SMR_HISTORIQUE.ColumnName = "REDRE_CREATION"
+        Me.REDRE_CREATION_SMR_HISTORIQUE.DataType = GetType(Date)
+        '
+        'REDRE_DATE_SMR_HISTORIQUE
+        '
+        Me.REDRE_DATE_SMR_HISTORIQUE.ColumnName = "REDRE_DATE"
+        Me.REDRE_DATE_SMR_HISTORIQUE.DataType = GetType(Date)
+        '
+        'DRE_MONTANT_SMR_HISTORIQUE
+        '
+        Me.DRE_MONTANT_SMR_HISTORIQUE.ColumnName = "DRE_MONTANT"
+        Me.DRE_MONTANT_SMR_HISTORIQUE.DataType = GetType(Double)
+        '
+        'NB_DRE_SMR_HISTORIQUE
+        '
+        Me.NB_DRE_SMR_HISTORIQUE.ColumnName = "NB_DRE"
+        Me.NB_DRE_SMR_HISTORIQUE.DataType = GetType(Integer)
+        '
+        'REDRE_BANQUE_SMR_HISTORIQUE
+        '
+        Me.REDRE_BANQUE_SMR_HISTORIQUE.ColumnName = "REDRE_BANQUE"
+        '
+        'DOS_INTITULE_SMR_HISTORIQUE
+        '
+        Me.DOS_INTITULE_SMR_HISTORIQUE.ColumnName = "DOS_INTITULE"
+        '
+        'DRE_IBAN_SMR_HISTORIQUE
+        '
+        Me.DRE_IBAN_SMR_HISTORIQUE.ColumnName = "DRE_IBAN"
+        '
+        'DRE_QXBAN_SMR_HISTORIQUE
+        '
+        Me.DRE_QXBAN_SMR_HISTORIQUE.ColumnName = "DRE_QXBAN"
+        '
+        'REDRE_REF_ID_SMR_HISTORIQUE
+        '
+        Me.REDRE_REF_ID_SMR_HISTORIQUE.ColumnName = "REDRE_REF_ID"
+        '
+        'CODE_OPE_SMR_HISTORIQUE
+        '
+        Me.CODE_OPE_SMR_HISTORIQUE.ColumnName = "CODE_OPE"
+        '
+        'CATEGORY_PURPOSE_SMR_HISTORIQUE
+        '
+        Me.CATEGORY_PURPOSE_SMR_HISTORIQUE.ColumnName = "CATEGORY_PURPOSE"
+        '
+        'REDRE_ICQX_SMR_HISTORIQUE
+        '
+        Me.REDRE_ICQX_SMR_HISTORIQUE.ColumnName = "REDRE_ICQX"
+        '
+        'DataTableSMR_SUIVI_FLUX
+        '
+        Me.DataTableSMR_SUIVI_FLUX.Columns.AddRange(New System.Data.DataColumn() {Me.DRE_NUM_SMR_SUIVI_FLUX, Me.DRE_EXECUTION_SMR_SUIVI_FLUX, Me.DRE_MONTANT_SMR_SUIVI_FLUX, Me.DEST_CODE_SMR_SUIVI_FLUX, Me.DRE_REF_ID_SMR_SUIVI_FLUX, Me.DRE_RI_SMR_SUIVI_FLUX, Me.PAYE_SMR_SUIVI_FLUX, Me.MONTANT_ACCEPTE_SMR_SUIVI_FLUX, Me.DATE_ACCEPTE_SMR_SUIVI_FLUX, Me.ETAT_DRE_SMR_SUIVI_FLUX, Me.DOD_QXBAN_SMR_SUIVI_FLUX, Me.ETAT_DRE_TXT_SMR_SUIVI_FLUX, Me.DRE_EXPIRATION_SMR_SUIVI_FLUX, Me.PAYE_TXT_SMR_SUIVI_FLUX, Me.MOIS_EXECUTION_SMR_SUIVI_FLUX, Me.ANNEE_EXECUTION_SMR_SUIVI_FLUX, Me.MONTANT_PAYE_SMR_SUIVI_FLUX})
+        Me.DataTableSMR_SUIVI_FLUX.TableName = "DataTableSMR_SUIVI_FLUX"
+        '
+        'DRE_NUM_SMR_SUIVI_FLUX
+        '
+        Me.DRE_NUM_SMR_SUIVI_FLUX.ColumnName = "DRE_NUM"
+        Me.DRE_NUM_SMR_SUIVI_FLUX.DataType = GetType(Integer)
+        '
+        'DRE_EXECUTION_SMR_SUIVI_FLUX
+        '
+        Me.DRE_EXECUTION_SMR_SUIVI_FLUX.ColumnName = "DRE_EXECUTION"
+        Me.DRE_EXECUTION_SMR_SUIVI_FLUX.DataType = GetType(Date)
+        '
+        'DRE_MONTANT_SMR_SUIVI_FLUX
+        '
+        Me.DRE_MONTANT_SMR_SUIVI_FLUX.ColumnName = "DRE_MONTANT"
+        Me.DRE_MONTANT_SMR_SUIVI_FLUX.DataType = GetType(Double)
+        '
+        'DEST_CODE_SMR_SUIVI_FLUX
+        '
+        Me.DEST_CODE_SMR_SUIVI_FLUX.ColumnName = "DEST_CODE"
+        '
+        'DRE_REF_ID_SMR_SUIVI_FLUX
+        '
+        Me.DRE_REF_ID_SMR_SUIVI_FLUX.ColumnName = "DRE_REF_ID"
+        '
+        'DRE_RI_SMR_SUIVI_FLUX
+        '
+        Me.DRE_RI_SMR_SUIVI_FLUX.ColumnName = "DRE_RI"
+        '
+        'PAYE_SMR_SUIVI_FLUX
+        '
+        Me.PAYE_SMR_SUIVI_FLUX.ColumnName = "PAYE"
+        '
+        'MONTANT_ACCEPTE_SMR_SUIVI_FLUX
+        '
+        Me.MONTANT_ACCEPTE_SMR_SUIVI_FLUX.ColumnName = "MONTANT_ACCEPTE"
+        Me.MONTANT_ACCEPTE_SMR_SUIVI_FLUX.DataType = GetType(Double)
+        '
+        'DATE_ACCEPTE_SMR_SUIVI_FLUX
+        '
+        Me.DATE_ACCEPTE_SMR_SUIVI_FLUX.ColumnName = "DATE_ACCEPTE"
+        Me.DATE_ACCEPTE_SMR_SUIVI_FLUX.DataType = GetType(Date)
+        '
+        'ETAT_DRE_SMR_SUIVI_FLUX
+        '
+        Me.ETAT_DRE_SMR_SUIVI_FLUX.ColumnName = "ETAT_DRE"
+        '
+        'DOD_QXBAN_SMR_SUIVI_FLUX
+        '
+        Me.DOD_QXBAN_SMR_SUIVI_FLUX.ColumnName = "DOD_QXBAN"
+        '
+        'ETAT_DRE_TXT_SMR_SUIVI_FLUX
+        '
+        Me.ETAT_DRE_TXT_SMR_SUIVI_FLUX.ColumnName = "ETAT_DRE_TXT"
+        '
+        'DRE_EXPIRATION_SMR_SUIVI_FLUX
+        '
+        Me.DRE_EXPIRATION_SMR_SUIVI_FLUX.ColumnName = "DRE_EXPIRATION"
+        Me.DRE_EXPIRATION_SMR_SUIVI_FLUX.DataType = GetType(Date)
+        '
+        'PAYE_TXT_SMR_SUIVI_FLUX
+        '
+        Me.PAYE_TXT_SMR_SUIVI_FLUX.ColumnName = "PAYE_TXT"
+        '
+        'MOIS_EXECUTION_SMR_SUIVI_FLUX
+        '
+        Me.MOIS_EXECUTION_SMR_SUIVI_FLUX.ColumnName = "MOIS_EXECUTION"
+        '
+        'ANNEE_EXECUTION_SMR_SUIVI_FLUX
+        '
+        Me.ANNEE_EXECUTION_SMR_SUIVI_FLUX.ColumnName = "ANNEE_EXECUTION"
+        '
+        'MONTANT_PAYE_SMR_SUIVI_FLUX
+        '
+        Me.MONTANT_PAYE_SMR_SUIVI_FLUX.ColumnName = "MONTANT_PAYE"
+        Me.MONTANT_PAYE_SMR_SUIVI_FLUX.DataType = GetType(Double)
+        '
+        'DataTableSMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DataTableSMR_GENERATION_AUTOMATIQUE.Columns.AddRange(New System.Data.DataColumn() {Me.DRE_NUM_SMR_GENERATION_AUTOMATIQUE, Me.IMAGE_SMR_GENERATION_AUTOMATIQUE, Me.SOC_NOM_SMR_GENERATION_AUTOMATIQUE, Me.DEST_CODE_SMR_GENERATION_AUTOMATIQUE, Me.DRE_RS_SMR_GENERATION_AUTOMATIQUE, Me.DRE_MONTANT_SMR_GENERATION_AUTOMATIQUE, Me.DRE_REPERE_SMR_GENERATION_AUTOMATIQUE, Me.DRE_AGENCE_SMR_GENERATION_AUTOMATIQUE, Me.DRE_IBAN, Me.DRE_REF_ID, Me.DRE_TEL_SMR_GENERATION_AUTOMATIQUE, Me.ID_DEST_SMR_GENERATION_AUTOMATIQUE, Me.DRE_QXBAN_SMR_GENERATION_AUTOMATIQUE, Me.DRE_AD1_SMR_GENERATION_AUTOMATIQUE, Me.DRE_AD2_SMR_GENERATION_AUTOMATIQUE, Me.SOC_CODE_SMR_GENERATION_AUTOMATIQUE, Me.DOD_CODE_SMR_GENERATION_AUTOMATIQUE, Me.DRE_BQE_NOM_SMR_GENERATION_AUTOMATIQUE, Me.DRE_BQE_BIC_SMR_GENERATION_AUTOMATIQUE, Me.DRE_BQE_CODEPAYS_SMR_GENERATION_AUTOMATIQUE, Me.DRE_DEST_CODEPAYS_SMR_GENERATION_AUTOMATIQUE, Me.DRE_EXECUTION_SMR_GENERATION_AUTOMATIQUE, Me.DRE_IBAN_FORMAT_SMR_GENERATION_AUTOMATIQUE, Me.ID_BANQUE_SMR_GENERATION_AUTOMATIQUE, Me.DRE_RI_SMR_GENERATION_AUTOMATIQUE, Me.DRE_DEST_REF_SMR_GENERATION_AUTOMATIQUE, Me.DRE_DEST_MAIL_SMR_GENERATION_AUTOMATIQUE, Me.DRE_ECO_SMR_GENERATION_AUTOMATIQUE, Me.DRE_CODEPAYS_BDF_SMR_GENERATION_AUTOMATIQUE, Me.DRE_DEST_TYPE_JURIDIQUE_SMR_GENERATION_AUTOMATIQUE, Me.DRE_ICQX_SMR_GENERATION_AUTOMATIQUE, Me.MODIF_MONTANT_ACCEPTEE_SMR_GENERATION_AUTOMATIQUE, Me.PAIEMENT_IMMEDIAT_SMR_GENERATION_AUTOMATIQUE, Me.NB_JOURS_AVANT_EXPIRATION_SMR_GENERATION_AUTOMATIQUE, Me.MSGID_SMR_GENERATION_AUTOMATIQUE, Me.MSVID_SMR_GENERATION_AUTOMATIQUE})
+        Me.DataTableSMR_GENERATION_AUTOMATIQUE.TableName = "DataTableSMR_GENERATION_AUTOMATIQUE"
+        '
+        'DRE_NUM_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_NUM_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_NUM"
+        Me.DRE_NUM_SMR_GENERATION_AUTOMATIQUE.DataType = GetType(Integer)
+        '
+        'IMAGE_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.IMAGE_SMR_GENERATION_AUTOMATIQUE.ColumnName = "IMAGE"
+        '
+        'SOC_NOM_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.SOC_NOM_SMR_GENERATION_AUTOMATIQUE.ColumnName = "SOC_NOM"
+        '
+        'DEST_CODE_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DEST_CODE_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DEST_CODE"
+        '
+        'DRE_RS_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_RS_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_RS"
+        '
+        'DRE_MONTANT_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_MONTANT_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_MONTANT"
+        Me.DRE_MONTANT_SMR_GENERATION_AUTOMATIQUE.DataType = GetType(Double)
+        '
+        'DRE_REPERE_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_REPERE_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_REPERE"
+        '
+        'DRE_AGENCE_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_AGENCE_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_AGENCE"
+        '
+        'DRE_IBAN
+        '
+        Me.DRE_IBAN.ColumnName = "DRE_IBAN"
+        '
+        'DRE_REF_ID
+        '
+        Me.DRE_REF_ID.ColumnName = "DRE_REF_ID"
+        '
+        'DRE_TEL_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_TEL_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_TEL"
+        '
+        'ID_DEST_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.ID_DEST_SMR_GENERATION_AUTOMATIQUE.ColumnName = "ID_DEST"
+        Me.ID_DEST_SMR_GENERATION_AUTOMATIQUE.DataType = GetType(Integer)
+        '
+        'DRE_QXBAN_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_QXBAN_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_QXBAN"
+        '
+        'DRE_AD1_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_AD1_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_AD1"
+        '
+        'DRE_AD2_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_AD2_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_AD2"
+        '
+        'SOC_CODE_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.SOC_CODE_SMR_GENERATION_AUTOMATIQUE.ColumnName = "SOC_CODE"
+        Me.SOC_CODE_SMR_GENERATION_AUTOMATIQUE.DataType = GetType(Integer)
+        '
+        'DOD_CODE_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DOD_CODE_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DOD_CODE"
+        Me.DOD_CODE_SMR_GENERATION_AUTOMATIQUE.DataType = GetType(Integer)
+        '
+        'DRE_BQE_NOM_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_BQE_NOM_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_BQE_NOM"
+        '
+        'DRE_BQE_BIC_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_BQE_BIC_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_BQE_BIC"
+        '
+        'DRE_BQE_CODEPAYS_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_BQE_CODEPAYS_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_BQE_CODEPAYS"
+        '
+        'DRE_DEST_CODEPAYS_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_DEST_CODEPAYS_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_DEST_CODEPAYS"
+        '
+        'DRE_EXECUTION_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_EXECUTION_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_EXECUTION"
+        Me.DRE_EXECUTION_SMR_GENERATION_AUTOMATIQUE.DataType = GetType(Date)
+        '
+        'DRE_IBAN_FORMAT_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_IBAN_FORMAT_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_IBAN_FORMAT"
+        '
+        'ID_BANQUE_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.ID_BANQUE_SMR_GENERATION_AUTOMATIQUE.ColumnName = "ID_BANQUE"
+        Me.ID_BANQUE_SMR_GENERATION_AUTOMATIQUE.DataType = GetType(Integer)
+        '
+        'DRE_RI_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_RI_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_RI"
+        '
+        'DRE_DEST_REF_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_DEST_REF_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_DEST_REF"
+        '
+        'DRE_DEST_MAIL_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_DEST_MAIL_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_DEST_MAIL"
+        '
+        'DRE_ECO_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_ECO_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_ECO"
+        '
+        'DRE_CODEPAYS_BDF_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_CODEPAYS_BDF_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_CODEPAYS_BDF"
+        '
+        'DRE_DEST_TYPE_JURIDIQUE_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_DEST_TYPE_JURIDIQUE_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_DEST_TYPE_JURIDIQUE"
+        '
+        'DRE_ICQX_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.DRE_ICQX_SMR_GENERATION_AUTOMATIQUE.ColumnName = "DRE_ICQX"
+        '
+        'MODIF_MONTANT_ACCEPTEE_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.MODIF_MONTANT_ACCEPTEE_SMR_GENERATION_AUTOMATIQUE.ColumnName = "MODIF_MONTANT_ACCEPTEE"
+        Me.MODIF_MONTANT_ACCEPTEE_SMR_GENERATION_AUTOMATIQUE.DataType = GetType(Boolean)
+        '
+        'PAIEMENT_IMMEDIAT_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.PAIEMENT_IMMEDIAT_SMR_GENERATION_AUTOMATIQUE.ColumnName = "PAIEMENT_IMMEDIAT"
+        Me.PAIEMENT_IMMEDIAT_SMR_GENERATION_AUTOMATIQUE.DataType = GetType(Boolean)
+        '
+        'NB_JOURS_AVANT_EXPIRATION_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.NB_JOURS_AVANT_EXPIRATION_SMR_GENERATION_AUTOMATIQUE.ColumnName = "NB_JOURS_AVANT_EXPIRATION"
+        Me.NB_JOURS_AVANT_EXPIRATION_SMR_GENERATION_AUTOMATIQUE.DataType = GetType(Integer)
+        '
+        'MSGID_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.MSGID_SMR_GENERATION_AUTOMATIQUE.ColumnName = "MSGID"
+        '
+        'MSVID_SMR_GENERATION_AUTOMATIQUE
+        '
+        Me.MSVID_SMR_GENERATION_AUTOMATIQUE.ColumnName = "MSVID"
+        '
+        'DataSetGrilleFrame3
+        '
+        Me.DataSetGrilleFrame3.DataSetName = "DataSetGrilleFrame3"
+        Me.DataSetGrilleFrame3.Locale = New System.Globalization.CultureInfo("fr-FR")
+        Me.DataSetGrilleFrame3.Tables.AddRange(New System.Data.DataTable() {Me.DataTableFrame3PORT_EN_COURS_CB, Me.DataTableFrame3PORT_HISTORIQUE, Me.DataTableFrame3VIR_HISTORIQUE, Me.DataTableFrame3PREL_HISTORIQUE, Me.DataTableFrame3REL_FICHIERS_A_INTEGRER, Me.DataTableFrame3REL_RELEVE, Me.DataTableFrame3REL_INFORMATIONS_COMPLEMENTAIRES, Me.DataTableFrame3TRANS_BOITE_DENVOI, Me.DataTableFrame3TRANS_SCENARIO, Me.DataTableFrame3VIREUR_HISTORIQUE, Me.DataTableFrame3VIRINT_HISTORIQUE, Me.DataTableFrame3REL_TABLEAU_DE_TRESORERIE_DETAILLE, Me.DataTableFrame3PORT_RISQUE_CLIENT, Me.DataTableFrame3REL_REPONSE_AUX_LCR, Me.DataTableFrame3REL_FICHIERS_A_INTEGRER_RELEVE_LCR, Me.DataTableFrame3SCT_HISTORIQUE, Me.DataTableFrame3CompteBancairePORT_CLIENTS, Me.DataTableFrame3VIR_BENFICIAIRES, Me.DataTableFrame3PREL_DESTINATAIRES, Me.DataTableFrame3VIREUR_BENFICIAIRES, Me.DataTableFrame3SCT_BENFICIAIRES, Me.DataTableFrame3SDD_DESTINATAIRES, Me.DataTableFrame3SDD_B2B_DESTINATAIRES, Me.DataTableFrame3TRANS_SERVEURS, Me.DataTableFrame3SDD_HISTORIQUE, Me.DataTableFrame3PARAPH_FICHIERS_EN_ATTENTE, Me.DataTableFrame3REL_FICHIERS_A_INTEGRER_ECRITURES_COMPTABLES, Me.DataTable1, Me.DataTableFrame3SMR_DESTINATAIRES, Me.DataTableFrame3SMR_HISTORIQUE, Me.DataTableFrame3SMR_INFORMATIONS_COMPLEMENTAIRES})
+        '
+        'DataTableFrame3PORT_EN_COURS_CB
+        '
+        Me.DataTableFrame3PORT_EN_COURS_CB.Columns.AddRange(New System.Data.DataColumn() {Me.EFF_MONTANT_PORT_EN_COURS_CB_FRAME3, Me.EFF_ACCEPT_PORT_EN_COURS_CB_FRAME3, Me.CLI_CODE_PORT_EN_COURS_CB_FRAME3, Me.EFF_RS_PORT_EN_COURS_CB_FRAME3, Me.EFF_REFTIRE_PORT_EN_COURS_CB_FRAME3, Me.EFF_ACCEPT2_PORT_EN_COURS_CB_FRAME3, Me.CLI_RATING_PORT_EN_COURS_CB_FRAME3, Me.CLI_TENDANCE_PORT_EN_COURS_CB_FRAME3})
+        Me.DataTableFrame3PORT_EN_COURS_CB.TableName = "DataTableFrame3PORT_EN_COURS_CB"
+        '
+        'EFF_MONTANT_PORT_EN_COURS_CB_FRAME3
+        '
+        Me.EFF_MONTANT_PORT_EN_COURS_CB_FRAME3.Caption = "Montant (EUR)"
+        Me.EFF_MONTANT_PORT_EN_COURS_CB_FRAME3.ColumnName = "EFF_MONTANT"
+        Me.EFF_MONTANT_PORT_EN_COURS_CB_FRAME3.DataType = GetType(Double)
+        '
+        'EFF_ACCEPT_PORT_EN_COURS_CB_FRAME3
+        '
+        Me.EFF_ACCEPT_PORT_EN_COURS_CB_FRAME3.Caption = "Acceptation"
+        Me.EFF_ACCEPT_PORT_EN_COURS_CB_FRAME3.ColumnName = "EFF_ACCEPT"
+        '
+        'CLI_CODE_PORT_EN_COURS_CB_FRAME3
+        '
+        Me.CLI_CODE_PORT_EN_COURS_CB_FRAME3.Caption = "Code Client"
+        Me.CLI_CODE_PORT_EN_COURS_CB_FRAME3.ColumnName = "CLI_CODE"
+        '
+        'EFF_RS_PORT_EN_COURS_CB_FRAME3
+        '
+        Me.EFF_RS_PORT_EN_COURS_CB_FRAME3.Caption = "Nom ou Raison sociale"
+        Me.EFF_RS_PORT_EN_COURS_CB_FRAME3.ColumnName = "EFF_RS"
+        '
+        'EFF_REFTIRE_PORT_EN_COURS_CB_FRAME3
+        '
+        Me.EFF_REFTIRE_PORT_EN_COURS_CB_FRAME3.Caption = "Référence Tiré"
+        Me.EFF_REFTIRE_PORT_EN_COURS_CB_FRAME3.ColumnName = "EFF_REFTIRE"
+        '
+        'EFF_ACCEPT2_PORT_EN_COURS_CB_FRAME3
+        '
+        Me.EFF_ACCEPT2_PORT_EN_COURS_CB_FRAME3.ColumnName = "EFF_ACCEPT2"
+        '
+        'CLI_RATING_PORT_EN_COURS_CB_FRAME3
+        '
+        Me.CLI_RATING_PORT_EN_COURS_CB_FRAME3.Caption = "Cote"
+        Me.CLI_RATING_PORT_EN_COURS_CB_FRAME3.ColumnName = "CLI_RATING"
+        '
+        'CLI_TENDANCE_PORT_EN_COURS_CB_FRAME3
+        '
+        Me.CLI_TENDANCE_PORT_EN_COURS_CB_FRAME3.Caption = "Tendance"
+        Me.CLI_TENDANCE_PORT_EN_COURS_CB_FRAME3.ColumnName = "CLI_TENDANCE"
+        '
+        'DataTableFrame3PORT_HISTORIQUE
+        '
+        Me.DataTableFrame3PORT_HISTORIQUE.Columns.AddRange(New System.Data.DataColumn() {Me.EFF_RS_PORT_HISTORIQUE_FRAME3, Me.EFF_MONTANT_PORT_HISTORIQUE_FRAME3, Me.EFF_ECHEANCE_PORT_HISTORIQUE_FRAME3, Me.EFF_ACCEPT_PORT_HISTORIQUE_FRAME3, Me.CLI_RATING_PORT_HISTORIQUE_FRAME3, Me.EFF_CREATION_PORT_HISTORIQUE_FRAME3})
+        Me.DataTableFrame3PORT_HISTORIQUE.TableName = "DataTableFrame3PORT_HISTORIQUE"
+        '
+        'EFF_RS_PORT_HISTORIQUE_FRAME3
+        '
+        Me.EFF_RS_PORT_HISTORIQUE_FRAME3.Caption = "Nom ou Raison sociale"
+        Me.EFF_RS_PORT_HISTORIQUE_FRAME3.ColumnName = "EFF_RS"
+        '
+        'EFF_MONTANT_PORT_HISTORIQUE_FRAME3
+        '
+        Me.EFF_MONTANT_PORT_HISTORIQUE_FRAME3.Caption = "Montant (EUR)"
+        Me.EFF_MONTANT_PORT_HISTORIQUE_FRAME3.ColumnName = "EFF_MONTANT"
+        Me.EFF_MONTANT_PORT_HISTORIQUE_FRAME3.DataType = GetType(Double)
+        '
+        'EFF_ECHEANCE_PORT_HISTORIQUE_FRAME3
+        '
+        Me.EFF_ECHEANCE_PORT_HISTORIQUE_FRAME3.Caption = "Echéance"
+        Me.EFF_ECHEANCE_PORT_HISTORIQUE_FRAME3.ColumnName = "EFF_ECHEANCE"
+        Me.EFF_ECHEANCE_PORT_HISTORIQUE_FRAME3.DataType = GetType(Date)
+        '
+        'EFF_ACCEPT_PORT_HISTORIQUE_FRAME3
+        '
+        Me.EFF_ACCEPT_PORT_HISTORIQUE_FRAME3.Caption = "Acceptation"
+        Me.EFF_ACCEPT_PORT_HISTORIQUE_FRAME3.ColumnName = "EFF_ACCEPT"
+        '
+        'CLI_RATING_PORT_HISTORIQUE_FRAME3
+        '
+        Me.CLI_RATING_PORT_HISTORIQUE_FRAME3.ColumnName = "CLI_RATING"
+        '
+        'EFF_CREATION_PORT_HISTORIQUE_FRAME3
+        '
+        Me.EFF_CREATION_PORT_HISTORIQUE_FRAME3.ColumnName = "EFF_CREATION"
+        Me.EFF_CREATION_PORT_HISTORIQUE_FRAME3.DataType = GetType(Date)
+        '
+        'DataTableFrame3VIR_HISTORIQUE
+        '
+        Me.DataTableFrame3VIR_HISTORIQUE.Columns.AddRange(New System.Data.DataColumn() {Me.VIR_RS_VIR_HISTORIQUE_FRAME3, Me.VIR_MONTANT_VIR_HISTORIQUE_FRAME3, Me.VIR_LIBELLE_VIR_HISTORIQUE_FRAME3, Me.VIR_REF_VIR_HISTORIQUE_FRAME3})
+        Me.DataTableFrame3VIR_HISTORIQUE.TableName = "DataTableFrame3VIR_HISTORIQUE"
+        '
+        'VIR_RS_VIR_HISTORIQUE_FRAME3
+        '
+        Me.VIR_RS_VIR_HISTORIQUE_FRAME3.Caption = "Nom ou Raison sociale"
+        Me.VIR_RS_VIR_HISTORIQUE_FRAME3.ColumnName = "VIR_RS"
+        '
+        'VIR_MONTANT_VIR_HISTORIQUE_FRAME3
+        '
+        Me.VIR_MONTANT_VIR_HISTORIQUE_FRAME3.Caption = "Montant (EUR)"
+        Me.VIR_MONTANT_VIR_HISTORIQUE_FRAME3.ColumnName = "VIR_MONTANT"
+        Me.VIR_MONTANT_VIR_HISTORIQUE_FRAME3.DataType = GetType(Double)
+        '
+        'VIR_LIBELLE_VIR_HISTORIQUE_FRAME3
+        '
+        Me.VIR_LIBELLE_VIR_HISTORIQUE_FRAME3.Caption = "Libellé"
+        Me.VIR_LIBELLE_VIR_HISTORIQUE_FRAME3.ColumnName = "VIR_LIBELLE"
+        '
+        'VIR_REF_VIR_HISTORIQUE_FRAME3
+        '
+        Me.VIR_REF_VIR_HISTORIQUE_FRAME3.Caption = "Référence"
+        Me.VIR_REF_VIR_HISTORIQUE_FRAME3.ColumnName = "VIR_REF"
+        '
+        'DataTableFrame3PREL_HISTORIQUE
+        '
+        Me.DataTableFrame3PREL_HISTORIQUE.Columns.AddRange(New System.Data.DataColumn() {Me.PRE_RS_PREL_HISTORIQUE_FRAME3, Me.PRE_MONTANT_PREL_HISTORIQUE_FRAME3, Me.PRE_LIBELLE_PREL_HISTORIQUE_FRAME3, Me.PRE_REF_PREL_HISTORIQUE_FRAME3})
+        Me.DataTableFrame3PREL_HISTORIQUE.TableName = "DataTableFrame3PREL_HISTORIQUE"
+        '
+        'PRE_RS_PREL_HISTORIQUE_FRAME3
+        '
+        Me.PRE_RS_PREL_HISTORIQUE_FRAME3.Caption = "Nom ou Raison sociale"
+        Me.PRE_RS_PREL_HISTORIQUE_FRAME3.ColumnName = "PRE_RS"
+        '
+        'PRE_MONTANT_PREL_HISTORIQUE_FRAME3
+        '
+        Me.PRE_MONTANT_PREL_HISTORIQUE_FRAME3.Caption = "Montant (EUR)"
+        Me.PRE_MONTANT_PREL_HISTORIQUE_FRAME3.ColumnName = "PRE_MONTANT"
+        Me.PRE_MONTANT_PREL_HISTORIQUE_FRAME3.DataType = GetType(Double)
+        '
+        'PRE_LIBELLE_PREL_HISTORIQUE_FRAME3
+        '
+        Me.PRE_LIBELLE_PREL_HISTORIQUE_FRAME3.Caption = "Libellé"
+        Me.PRE_LIBELLE_PREL_HISTORIQUE_FRAME3.ColumnName = "PRE_LIBELLE"
+        '
+        'PRE_REF_PREL_HISTORIQUE_FRAME3
+        '
+        Me.PRE_REF_PREL_HISTORIQUE_FRAME3.Caption = "Référence"
+        Me.PRE_REF_PREL_HISTORIQUE_FRAME3.ColumnName = "PRE_REF"
+        '
+        'DataTableFrame3REL_FICHIERS_A_INTEGRER
+        '
+        Me.DataTableFrame3REL_FICHIERS_A_INTEGRER.Columns.AddRange(New System.Data.DataColumn() {Me.MONNAIE_REL_FICHIERS_A_INTEGRER_FRAME3, Me.DATE_DEBUT_REL_FICHIERS_A_INTEGRER_FRAME3, Me.ANCIEN_SOLDE_REL_FICHIERS_A_INTEGRER_FRAME3, Me.NB_ECRITURE_REL_FICHIERS_A_INTEGRER_FRAME3, Me.DATE_FIN_REL_FICHIERS_A_INTEGRER_FRAME3, Me.NOUVEAU_SOLDE_REL_FICHIERS_A_INTEGRER_FRAME3, Me.RIB_REL_FICHIERS_A_INTEGRER_FRAME3, Me.DOS_NBDECIMALE_REL_FICHIERS_A_INTEGRER_FRAME3})
+        Me.DataTableFrame3REL_FICHIERS_A_INTEGRER.Prefix = "EXT"
+        Me.DataTableFrame3REL_FICHIERS_A_INTEGRER.TableName = "DataTableFrame3REL_FICHIERS_A_INTEGRER"
+        '
+        'MONNAIE_REL_FICHIERS_A_INTEGRER_FRAME3
+        '
+        Me.MONNAIE_REL_FICHIERS_A_INTEGRER_FRAME3.Caption = "Monnaie"
+        Me.MONNAIE_REL_FICHIERS_A_INTEGRER_FRAME3.ColumnName = "MONNAIE"
+        '
+        'DATE_DEBUT_REL_FICHIERS_A_INTEGRER_FRAME3
+        '
+        Me.DATE_DEBUT_REL_FICHIERS_A_INTEGRER_FRAME3.Caption = "Date début"
+        Me.DATE_DEBUT_REL_FICHIERS_A_INTEGRER_FRAME3.ColumnName = "DATE_DEBUT"
+        Me.DATE_DEBUT_REL_FICHIERS_A_INTEGRER_FRAME3.DataType = GetType(Date)
+        '
+        'ANCIEN_SOLDE_REL_FICHIERS_A_INTEGRER_FRAME3
+        '
+        Me.ANCIEN_SOLDE_REL_FICHIERS_A_INTEGRER_FRAME3.Caption = "Ancien solde (EUR)"
+        Me.ANCIEN_SOLDE_REL_FICHIERS_A_INTEGRER_FRAME3.ColumnName = "ANCIEN_SOLDE"
+        Me.ANCIEN_SOLDE_REL_FICHIERS_A_INTEGRER_FRAME3.DataType = GetType(Double)
+        '
+        'NB_ECRITURE_REL_FICHIERS_A_INTEGRER_FRAME3
+        '
+        Me.NB_ECRITURE_REL_FICHIERS_A_INTEGRER_FRAME3.Caption = "Nbre écritures"
+        Me.NB_ECRITURE_REL_FICHIERS_A_INTEGRER_FRAME3.ColumnName = "NB_ECRITURE"
+        '
+        'DATE_FIN_REL_FICHIERS_A_INTEGRER_FRAME3
+        '
+        Me.DATE_FIN_REL_FICHIERS_A_INTEGRER_FRAME3.Caption = "Date fin"
+        Me.DATE_FIN_REL_FICHIERS_A_INTEGRER_FRAME3.ColumnName = "DATE_FIN"
+        Me.DATE_FIN_REL_FICHIERS_A_INTEGRER_FRAME3.DataType = GetType(Date)
+        '
+        'NOUVEAU_SOLDE_REL_FICHIERS_A_INTEGRER_FRAME3
+        '
+        Me.NOUVEAU_SOLDE_REL_FICHIERS_A_INTEGRER_FRAME3.Caption = "Nouveau solde (EUR)"
+        Me.NOUVEAU_SOLDE_REL_FICHIERS_A_INTEGRER_FRAME3.ColumnName = "NOUVEAU_SOLDE"
+        Me.NOUVEAU_SOLDE_REL_FICHIERS_A_INTEGRER_FRAME3.DataType = GetType(Double)
+        '
+        'RIB_REL_FICHIERS_A_INTEGRER_FRAME3
+        '
+        Me.RIB_REL_FICHIERS_A_INTEGRER_FRAME3.Caption = "RIB"
+        Me.RIB_REL_FICHIERS_A_INTEGRER_FRAME3.ColumnName = "RIB"
+        '
+        'DOS_NBDECIMALE_REL_FICHIERS_A_INTEGRER_FRAME3
+        '
+        Me.DOS_NBDECIMALE_REL_FICHIERS_A_INTEGRER_FRAME3.ColumnName = "DOS_NBDECIMALE"
+        Me.DOS_NBDECIMALE_REL_FICHIERS_A_INTEGRER_FRAME3.DataType = GetType(Integer)
+        '
+        'DataTableFrame3REL_RELEVE
+        '
+        Me.DataTableFrame3REL_RELEVE.Columns.AddRange(New System.Data.DataColumn() {Me.ECR_DATEOPE_REL_RELEVE_FRAME3, Me.LIBREF_REL_RELEVE_FRAME3, Me.ECR_NUMPIECE_REL_RELEVE_FRAME3, Me.ECR_DATEVAL_REL_RELEVE_FRAME3, Me.ECR_MONTANT_DEBIT_REL_RELEVE_FRAME3, Me.ECR_MONTANT_CREDIT_REL_RELEVE_FRAME3, Me.ECR_05_REL_RELEVE_FRAME3, Me.ECR_COMMENTAIRE_REL_RELEVE_FRAME3, Me.ECR_NUM_04_REL_RELEVE_FRAME3})
+        Me.DataTableFrame3REL_RELEVE.TableName = "DataTableFrame3REL_RELEVE"
+        '
+        'ECR_DATEOPE_REL_RELEVE_FRAME3
+        '
+        Me.ECR_DATEOPE_REL_RELEVE_FRAME3.Caption = "Date"
+        Me.ECR_DATEOPE_REL_RELEVE_FRAME3.ColumnName = "ECR_DATEOPE"
+        Me.ECR_DATEOPE_REL_RELEVE_FRAME3.DataType = GetType(Date)
+        '
+        'LIBREF_REL_RELEVE_FRAME3
+        '
+        Me.LIBREF_REL_RELEVE_FRAME3.Caption = "Libellé / Référence"
+        Me.LIBREF_REL_RELEVE_FRAME3.ColumnName = "LIBREF"
+        '
+        'ECR_NUMPIECE_REL_RELEVE_FRAME3
+        '
+        Me.ECR_NUMPIECE_REL_RELEVE_FRAME3.Caption = "N° Pièce"
+        Me.ECR_NUMPIECE_REL_RELEVE_FRAME3.ColumnName = "ECR_NUMPIECE"
+        '
+        'ECR_DATEVAL_REL_RELEVE_FRAME3
+        '
+        Me.ECR_DATEVAL_REL_RELEVE_FRAME3.Caption = "Date valeur"
+        Me.ECR_DATEVAL_REL_RELEVE_FRAME3.ColumnName = "ECR_DATEVAL"
+        Me.ECR_DATEVAL_REL_RELEVE_FRAME3.DataType = GetType(Date)
+        '
+        'ECR_MONTANT_DEBIT_REL_RELEVE_FRAME3
+        '
+        Me.ECR_MONTANT_DEBIT_REL_RELEVE_FRAME3.Caption = "Débit en"
+        Me.ECR_MONTANT_DEBIT_REL_RELEVE_FRAME3.ColumnName = "ECR_MONTANT_DEBIT"
+        Me.ECR_MONTANT_DEBIT_REL_RELEVE_FRAME3.DataType = GetType(Double)
+        '
+        'ECR_MONTANT_CREDIT_REL_RELEVE_FRAME3
+        '
+        Me.ECR_MONTANT_CREDIT_REL_RELEVE_FRAME3.Caption = "Crédit en"
+        Me.ECR_MONTANT_CREDIT_REL_RELEVE_FRAME3.ColumnName = "ECR_MONTANT_CREDIT"
+        Me.ECR_MONTANT_CREDIT_REL_RELEVE_FRAME3.DataType = GetType(Double)
+        '
+        'ECR_05_REL_RELEVE_FRAME3
+        '
+        Me.ECR_05_REL_RELEVE_FRAME3.ColumnName = "ECR_05"
+        Me.ECR_05_REL_RELEVE_FRAME3.DataType = GetType(Boolean)
+        '
+        'ECR_COMMENTAIRE_REL_RELEVE_FRAME3
+        '
+        Me.ECR_COMMENTAIRE_REL_RELEVE_FRAME3.ColumnName = "ECR_COMMENTAIRE"
+        '
+        'ECR_NUM_04_REL_RELEVE_FRAME3
+        '
+        Me.ECR_NUM_04_REL_RELEVE_FRAME3.ColumnName = "ECR_NUM_04"
+        Me.ECR_NUM_04_REL_RELEVE_FRAME3.DataType = GetType(Integer)
+        '
+        'DataTableFrame3REL_INFORMATIONS_COMPLEMENTAIRES
+        '
+        Me.DataTableFrame3REL_INFORMATIONS_COMPLEMENTAIRES.Columns.AddRange(New System.Data.DataColumn() {Me.DATE_RELEVE_REL_INFORMATIONS_COMPLEMENTAIRES, Me.EMETEUR_REL_INFORMATIONS_COMPLEMENTAIRES, Me.RIB_REL_INFORMATIONS_COMPLEMENTAIRES, Me.NB_ECRITURES_REL_INFORMATIONS_COMPLEMENTAIRES, Me.MONTANT_REL_INFORMATIONS_COMPLEMENTAIRES, Me.TYPE_INFO})
+        Me.DataTableFrame3REL_INFORMATIONS_COMPLEMENTAIRES.TableName = "DataTableFrame3REL_INFORMATIONS_COMPLEMENTAIRES"
+        '
+        'DATE_RELEVE_REL_INFORMATIONS_COMPLEMENTAIRES
+        '
+        Me.DATE_RELEVE_REL_INFORMATIONS_COMPLEMENTAIRES.Caption = "Date de l'extrait"
+        Me.DATE_RELEVE_REL_INFORMATIONS_COMPLEMENTAIRES.ColumnName = "DATE_RELEVE"
+        Me.DATE_RELEVE_REL_INFORMATIONS_COMPLEMENTAIRES.DataType = GetType(Date)
+        '
+        'EMETEUR_REL_INFORMATIONS_COMPLEMENTAIRES
+        '
+        Me.EMETEUR_REL_INFORMATIONS_COMPLEMENTAIRES.ColumnName = "EMETEUR"
+        '
+        'RIB_REL_INFORMATIONS_COMPLEMENTAIRES
+        '
+        Me.RIB_REL_INFORMATIONS_COMPLEMENTAIRES.Caption = "RIB de l'emeteur"
+        Me.RIB_REL_INFORMATIONS_COMPLEMENTAIRES.ColumnName = "RIB"
+        '
+        'NB_ECRITURES_REL_INFORMATIONS_COMPLEMENTAIRES
+        '
+        Me.NB_ECRITURES_REL_INFORMATIONS_COMPLEMENTAIRES.Caption = "Nombre d'écritures"
+        Me.NB_ECRITURES_REL_INFORMATIONS_COMPLEMENTAIRES.ColumnName = "NB_ECRITURES"
+        '
+        'MONTANT_REL_INFORMATIONS_COMPLEMENTAIRES
+        '
+        Me.MONTANT_REL_INFORMATIONS_COMPLEMENTAIRES.Caption = "Montant (EUR)"
+        Me.MONTANT_REL_INFORMATIONS_COMPLEMENTAIRES.ColumnName = "MONTANT"
+        Me.MONTANT_REL_INFORMATIONS_COMPLEMENTAIRES.DataType = GetType(Double)
+        '
+        'TYPE_INFO
+        '
+        Me.TYPE_INFO.Caption = "Type d'information"
+        Me.TYPE_INFO.ColumnName = "TYPE_INFO"
+        '
+        'DataTableFrame3TRANS_BOITE_DENVOI
+        '
+        Me.DataTableFrame3TRANS_BOITE_DENVOI.Columns.AddRange(New System.Data.DataColumn() {Me.NUM_REMISE_TRANS_BOITE_DENVOI, Me.NB_OPERATIONS_TRANS_BOITE_DENVOI, Me.MONTANT_TOTAL_TRANS_BOITE_DENVOI, Me.DATE_REMISE_TRANS_BOITE_DENVOI, Me.TYPE_REMISE_TRANS_BOITE_DENVOI, Me.REF_REMISE_TRANS_BOITE_DENVOI, Me.NUM_DEBUT_REMISE_TRANS_BOITE_DENVOI, Me.NUM_FIN_REMISE_TRANS_BOITE_DENVOI, Me.NOM_FICHIER_FRAME3_TRANS_BOITE_DENVOI, Me.VIR_DEVISE_FRAME3_TRANS_BOITE_DENVOI})
+        Me.DataTableFrame3TRANS_BOITE_DENVOI.TableName = "DataTableFrame3TRANS_BOITE_DENVOI"
+        '
+        'NUM_REMISE_TRANS_BOITE_DENVOI
+        '
+        Me.NUM_REMISE_TRANS_BOITE_DENVOI.Caption = "N° remise"
+        Me.NUM_REMISE_TRANS_BOITE_DENVOI.ColumnName = "NUM_REMISE"
+        Me.NUM_REMISE_TRANS_BOITE_DENVOI.DataType = GetType(Integer)
+        '
+        'NB_OPERATIONS_TRANS_BOITE_DENVOI
+        '
+        Me.NB_OPERATIONS_TRANS_BOITE_DENVOI.Caption = "Nb opérations"
+        Me.NB_OPERATIONS_TRANS_BOITE_DENVOI.ColumnName = "NB_OPERATIONS"
+        Me.NB_OPERATIONS_TRANS_BOITE_DENVOI.DataType = GetType(Integer)
+        '
+        'MONTANT_TOTAL_TRANS_BOITE_DENVOI
+        '
+        Me.MONTANT_TOTAL_TRANS_BOITE_DENVOI.Caption = "Montant total"
+        Me.MONTANT_TOTAL_TRANS_BOITE_DENVOI.ColumnName = "MONTANT_TOTAL"
+        '
+        'DATE_REMISE_TRANS_BOITE_DENVOI
+        '
+        Me.DATE_REMISE_TRANS_BOITE_DENVOI.Caption = "Date de remise"
+        Me.DATE_REMISE_TRANS_BOITE_DENVOI.ColumnName = "DATE_REMISE"
+        Me.DATE_REMISE_TRANS_BOITE_DENVOI.DataType = GetType(Date)
+        '
+        'TYPE_REMISE_TRANS_BOITE_DENVOI
+        '
+        Me.TYPE_REMISE_TRANS_BOITE_DENVOI.Caption = "Type de remise"
+        Me.TYPE_REMISE_TRANS_BOITE_DENVOI.ColumnName = "TYPE_REMISE"
+        '
+        'REF_REMISE_TRANS_BOITE_DENVOI
+        '
+        Me.REF_REMISE_TRANS_BOITE_DENVOI.Caption = "Référence remise"
+        Me.REF_REMISE_TRANS_BOITE_DENVOI.ColumnName = "REF_REMISE"
+        '
+        'NUM_DEBUT_REMISE_TRANS_BOITE_DENVOI
+        '
+        Me.NUM_DEBUT_REMISE_TRANS_BOITE_DENVOI.Caption = "NUM_DEBUT_REMISE"
+        Me.NUM_DEBUT_REMISE_TRANS_BOITE_DENVOI.ColumnName = "NUM_DEBUT_REMISE"
+        Me.NUM_DEBUT_REMISE_TRANS_BOITE_DENVOI.DataType = GetType(Integer)
+        '
+        'NUM_FIN_REMISE_TRANS_BOITE_DENVOI
+        '
+        Me.NUM_FIN_REMISE_TRANS_BOITE_DENVOI.ColumnName = "NUM_FIN_REMISE"
+        Me.NUM_FIN_REMISE_TRANS_BOITE_DENVOI.DataType = GetType(Integer)
+        '
+        'NOM_FICHIER_FRAME3_TRANS_BOITE_DENVOI
+        '
+        Me.NOM_FICHIER_FRAME3_TRANS_BOITE_DENVOI.ColumnName = "NOM_FICHIER"
+        '
+        'VIR_DEVISE_FRAME3_TRANS_BOITE_DENVOI
+        '
+        Me.VIR_DEVISE_FRAME3_TRANS_BOITE_DENVOI.ColumnName = "VIR_DEVISE"
+        '
+        'DataTableFrame3TRANS_SCENARIO
+        '
+        Me.DataTableFrame3TRANS_SCENARIO.Columns.AddRange(New System.Data.DataColumn() {Me.ID_OPERATION_TRANS_SCENARIO, Me.NOM_SERVEUR_TRANS_SCENARIO, Me.NOM_OPERATION_TRANS_SCENARIO, Me.SENS_TRANSFERT_TRANS_SCENARIO, Me.NOM_FICHIER_TRANS_SCENARIO})
+        Me.DataTableFrame3TRANS_SCENARIO.TableName = "DataTableFrame3TRANS_SCENARIO"
+        '
+        'ID_OPERATION_TRANS_SCENARIO
+        '
+        Me.ID_OPERATION_TRANS_SCENARIO.ColumnName = "ID_OPERATION"
+        Me.ID_OPERATION_TRANS_SCENARIO.DataType = GetType(Integer)
+        '
+        'NOM_SERVEUR_TRANS_SCENARIO
+        '
+        Me.NOM_SERVEUR_TRANS_SCENARIO.ColumnName = "NOM_SERVEUR"
+        '
+        'NOM_OPERATION_TRANS_SCENARIO
+        '
+        Me.NOM_OPERATION_TRANS_SCENARIO.ColumnName = "NOM_OPERATION"
+        '
+        'SENS_TRANSFERT_TRANS_SCENARIO
+        '
+        Me.SENS_TRANSFERT_TRANS_SCENARIO.ColumnName = "SENS_TRANSFERT"
+        '
+        'NOM_FICHIER_TRANS_SCENARIO
+        '
+        Me.NOM_FICHIER_TRANS_SCENARIO.ColumnName = "NOM_FICHIER"
+        '
+        'DataTableFrame3VIREUR_HISTORIQUE
+        '
+        Me.DataTableFrame3VIREUR_HISTORIQUE.Columns.AddRange(New System.Data.DataColumn() {Me.VIR_RS_VIREUR_HISTORIQUE, Me.VIR_MONTANT__VIREUR_HISTORIQUE, Me.VIR_REF_OPE_VIREUR_HISTORIQUE, Me.VIR_EXECUTION_VIREUR_HISTORIQUE})
+        Me.DataTableFrame3VIREUR_HISTORIQUE.TableName = "DataTableFrame3VIREUR_HISTORIQUE"
+        '
+        'VIR_RS_VIREUR_HISTORIQUE
+        '
+        Me.VIR_RS_VIREUR_HISTORIQUE.ColumnName = "VIR_RS"
+        '
+        'VIR_MONTANT__VIREUR_HISTORIQUE
+        '
+        Me.VIR_MONTANT__VIREUR_HISTORIQUE.ColumnName = "VIR_MONTANT"
+        Me.VIR_MONTANT__VIREUR_HISTORIQUE.DataType = GetType(Double)
+        '
+        'VIR_REF_OPE_VIREUR_HISTORIQUE
+        '
+        Me.VIR_REF_OPE_VIREUR_HISTORIQUE.ColumnName = "VIR_REF_OPE"
+        '
+        'VIR_EXECUTION_VIREUR_HISTORIQUE
+        '
+        Me.VIR_EXECUTION_VIREUR_HISTORIQUE.Caption = "Date d'execution"
+        Me.VIR_EXECUTION_VIREUR_HISTORIQUE.ColumnName = "VIR_EXECUTION"
+        Me.VIR_EXECUTION_VIREUR_HISTORIQUE.DataType = GetType(Date)
+        '
+        'DataTableFrame3VIRINT_HISTORIQUE
+        '
+        Me.DataTableFrame3VIRINT_HISTORIQUE.Columns.AddRange(New System.Data.DataColumn() {Me.VIR_RS_VIRINT_HISTORIQUE, Me.VIR_MONTANT__VIRINT_HISTORIQUE, Me.VIR_REF_OPE_VIRINT_HISTORIQUE, Me.VIR_EXECUTION_VIRINT_HISTORIQUE, Me.VIR_DEVISE_VIRINT_HISTORIQUE_FRAME3, Me.VIR_NBDECIMALE_VIRINT_HISTORIQUE_FRAME3})
+        Me.DataTableFrame3VIRINT_HISTORIQUE.TableName = "DataTableFrame3VIRINT_HISTORIQUE"
+        '
+        'VIR_RS_VIRINT_HISTORIQUE
+        '
+        Me.VIR_RS_VIRINT_HISTORIQUE.ColumnName = "VIR_RS"
+        '
+        'VIR_MONTANT__VIRINT_HISTORIQUE
+        '
+        Me.VIR_MONTANT__VIRINT_HISTORIQUE.ColumnName = "VIR_MONTANT"
+        Me.VIR_MONTANT__VIRINT_HISTORIQUE.DataType = GetType(Double)
+        '
+        'VIR_REF_OPE_VIRINT_HISTORIQUE
+        '
+        Me.VIR_REF_OPE_VIRINT_HISTORIQUE.ColumnName = "VIR_REF_OPE"
+        '
+        'VIR_EXECUTION_VIRINT_HISTORIQUE
+        '
+        Me.VIR_EXECUTION_VIRINT_HISTORIQUE.Caption = "Date d'execution"
+        Me.VIR_EXECUTION_VIRINT_HISTORIQUE.ColumnName = "VIR_EXECUTION"
+        Me.VIR_EXECUTION_VIRINT_HISTORIQUE.DataType = GetType(Date)
+        '
+        'VIR_DEVISE_VIRINT_HISTORIQUE_FRAME3
+        '
+        Me.VIR_DEVISE_VIRINT_HISTORIQUE_FRAME3.Caption = "Devise"
+        Me.VIR_DEVISE_VIRINT_HISTORIQUE_FRAME3.ColumnName = "VIR_DEVISE"
+        '
+        'VIR_NBDECIMALE_VIRINT_HISTORIQUE_FRAME3
+        '
+        Me.VIR_NBDECIMALE_VIRINT_HISTORIQUE_FRAME3.ColumnName = "VIR_NBDECIMALE"
+        Me.VIR_NBDECIMALE_VIRINT_HISTORIQUE_FRAME3.DataType = GetType(Integer)
+        '
+        'DataTableFrame3REL_TABLEAU_DE_TRESORERIE_DETAILLE
+        '
+        Me.DataTableFrame3REL_TABLEAU_DE_TRESORERIE_DETAILLE.Columns.AddRange(New System.Data.DataColumn() {Me.ECR_DATEOPE_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3, Me.LIBREF_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3, Me.ECR_NUMPIECE_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3, Me.ECR_DATEVAL_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3, Me.ECR_MONTANT_DEBIT_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3, Me.ECR_MONTANT_CREDIT_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3, Me.ECR_05_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3, Me.ECR_CODEOPE_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3, Me.ECR_NUMREL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3, Me.ECR_PREVREL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3, Me.DOS_CODEREL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3, Me.DOS_INTITULE_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3, Me.REL_TYPE_RELEVE_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3})
+        Me.DataTableFrame3REL_TABLEAU_DE_TRESORERIE_DETAILLE.TableName = "DataTableFrame3REL_TABLEAU_DE_TRESORERIE_DETAILLE"
+        '
+        'ECR_DATEOPE_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3
+        '
+        Me.ECR_DATEOPE_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.Caption = "Date"
+        Me.ECR_DATEOPE_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.ColumnName = "ECR_DATEOPE"
+        Me.ECR_DATEOPE_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.DataType = GetType(Date)
+        '
+        'LIBREF_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3
+        '
+        Me.LIBREF_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.Caption = "Libellé / Référence"
+        Me.LIBREF_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.ColumnName = "LIBREF"
+        '
+        'ECR_NUMPIECE_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3
+        '
+        Me.ECR_NUMPIECE_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.Caption = "N° Pièce"
+        Me.ECR_NUMPIECE_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.ColumnName = "ECR_NUMPIECE"
+        '
+        'ECR_DATEVAL_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3
+        '
+        Me.ECR_DATEVAL_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.Caption = "Date valeur"
+        Me.ECR_DATEVAL_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.ColumnName = "ECR_DATEVAL"
+        Me.ECR_DATEVAL_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.DataType = GetType(Date)
+        '
+        'ECR_MONTANT_DEBIT_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3
+        '
+        Me.ECR_MONTANT_DEBIT_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.Caption = "Débit en"
+        Me.ECR_MONTANT_DEBIT_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.ColumnName = "ECR_MONTANT_DEBIT"
+        Me.ECR_MONTANT_DEBIT_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.DataType = GetType(Double)
+        '
+        'ECR_MONTANT_CREDIT_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3
+        '
+        Me.ECR_MONTANT_CREDIT_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.Caption = "Crédit en"
+        Me.ECR_MONTANT_CREDIT_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.ColumnName = "ECR_MONTANT_CREDIT"
+        Me.ECR_MONTANT_CREDIT_REL_TABLEAU_DE_TRESORERIE_DETAILLE_FRAME3.DataType = GetType(Double)
+
+    End Sub
+
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class FormGraphique
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class FormServeurEbicsProfil
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

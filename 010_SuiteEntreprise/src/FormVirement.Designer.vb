@@ -1,0 +1,20 @@
+Partial Class FormVirement
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtReference As ControlUtil.TextboxAlphaNum
+    Friend WithEvents txtLibelle As ControlUtil.TextboxAlphaNum
+    Friend WithEvents lblReference As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblLibelle As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtMontant As ControlUtil.TextboxMontantEq
+    Friend WithEvents lblMontant As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCodeBenef As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkDateExecution As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents pnlDateExecution As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents txtDateExecution As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cboVilles As ControlUtil.ComboAlphaNum
+    Friend WithEvents BoutonTooltip1 As ControlUtil.BoutonTooltip
+    Friend WithEvents pnlGroupe As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlBenef As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlVirement As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents gbxBenef As DevExpress.XtraEditors.PanelControl
+End Class

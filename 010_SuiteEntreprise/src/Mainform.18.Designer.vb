@@ -1,0 +1,49 @@
+Partial Class Mainform
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents lcgFrame1ComboSoc As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents PanelFrame1ComboSoc As System.Windows.Forms.Panel
+    Friend WithEvents espFrame1ComboSoc1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents espFrame1ComboSoc2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents lcikcbFrame1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents kpFrame2_12 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents sbTestToolbar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents barBarreDOutil As DevExpress.XtraBars.Bar
+    Public WithEvents cmsGCFrame2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiGCFrame2NouvelEffet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2ModifierEffet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerEffet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2NouveauClient As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2ModifierClient As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerClient As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerUnCompte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2CreerUnEffet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2DemanderUnRapport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2CorrigerRemise As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerRemise As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2NouveauCompte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2ModifierCompte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerCeCompte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerCeFichier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2ConvertirCeFichier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2ConvertirEnVirementInst As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2NouveauServeur As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2ModifierCeServeur As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerCeServeur As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2NouvelleOperation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2ModifierOperation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerOperation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerLeFichier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2NouveauScenario As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2ModifierScenario As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerScenario As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerJournal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2IntegrerReleve As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerCeReleve As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerEcriture As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2ModifierEcriture As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2Modifier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2Supprimer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2NouvelEurovirementSEPA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2ModifierEurovirementSEPA As System.Windows.Forms.ToolStripMenuItem
+End Class

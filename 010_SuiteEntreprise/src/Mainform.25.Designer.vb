@@ -1,0 +1,74 @@
+Partial Class Mainform
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents acNouvelleTransmission As DevExpress.XtraBars.Alerter.AlertControl
+    Friend WithEvents tsmiGCFrame2VisualiserMandatDemat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2RemettreMandatsAFirst As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2ExportXLS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2CreerPrelSepaDestinataire As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2ModifierPrelSepa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerPrelSepa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2NouveauPrelSepa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGCFrame2SupprimerSignature As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents acMiseAJourDroit As DevExpress.XtraBars.Alerter.AlertControl
+    Friend WithEvents tsmiGCFrame2CreerRegleSignature As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bbiMainMenuUtilitairesDerniersRapportsConversion As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tsmiGCFrame2Delettrage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents acActionAutoEnCours As DevExpress.XtraBars.Alerter.AlertControl
+    Friend WithEvents acTransmissionEchouee As DevExpress.XtraBars.Alerter.AlertControl
+    Friend WithEvents tsmiGCFrame2Echeancier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents nbgSDD_B2B As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents nbi_SddB2bEnAttente As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SddB2bDestinataires As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SddB2bBanques As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SddB2bGroupesDest As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SddB2bGeneAuto As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SddB2bGroupes As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SddB2bEnCours As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SddB2bHistorique As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SddB2bGestionMandats As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SddGestionMandats As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents kpFrame2_B2B1 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame2_B2B2 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame2_B2B3 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame2_B2B4 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame2_B2B5 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame2_B2B6 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame2_B2B7 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame2_B2B8 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame2_B2B9 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame3_B2B1 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame3_B2B2 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame3_B2B3 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame3_B2B4 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame3_B2B7 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame3_B2B8 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame3_B2B9 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpSearch_B2B2 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpSelection_B2B1 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpSelection_B2B4 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpSelection_B2B5 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpSelection_B2B7 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpSelection_B2B9 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpSelection_B2B6 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents tsmiGCFrame2LettreNotification As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents kpSelection_B2B2 As ComponentFactory.Krypton.Navigator.KryptonPage
+#Region "Code concernant relevés"
+    Friend WithEvents nbgSMR As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents nbi_SmrEnAttente As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SmrDestinataires As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SmrGroupesDeDest As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SmrGroupes As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SmrEnCours As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SmrSuiviFlux As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nbi_SmrHistorique As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents kpFrame2_SMR1 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame2_SMR2 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame2_SMR3 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame2_SMR4 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame2_SMR5 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame2_SMR6 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame2_SMR7 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents kpFrame3_SMR1 As ComponentFactory.Krypton.Navigator.KryptonPage
+#End Region
+End Class

@@ -1,0 +1,22 @@
+Partial Module Recherche
+  Friend WithEvents lcselectionMT101Encours As DevExpress.XtraLayout.LayoutControl
+  Friend WithEvents ceselectionMT101EncoursRemisEtNonExecutes As DevExpress.XtraEditors.CheckEdit
+  Friend WithEvents ceselectionMT101EncoursEnAttente As DevExpress.XtraEditors.CheckEdit
+  Friend WithEvents cboselectionMT101EncoursPourLeGroupe As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+  Friend WithEvents cboselectionMT101EncoursCodeBenef As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+  Friend WithEvents ceselectionMT101EncoursRemisEtExecutes As DevExpress.XtraEditors.CheckEdit
+  Friend WithEvents lcgselectionMT101Encours As DevExpress.XtraLayout.LayoutControlGroup
+  Friend WithEvents esiselectionMT101EncoursSelectionnezVosCriteres As DevExpress.XtraLayout.EmptySpaceItem
+  Friend WithEvents lciselectionMT101EncoursCodeBenef As DevExpress.XtraLayout.LayoutControlItem
+  Friend WithEvents esiselectionMT101Encours4 As DevExpress.XtraLayout.EmptySpaceItem
+  Friend WithEvents lciselectionMT101EncoursEnAttente As DevExpress.XtraLayout.LayoutControlItem
+  Friend WithEvents lciselectionMT101EncoursRemisEtNonExecutes As DevExpress.XtraLayout.LayoutControlItem
+  Friend WithEvents esiselectionMT101Encours2 As DevExpress.XtraLayout.EmptySpaceItem
+  Friend WithEvents lciselectionMT101EncoursPourLeGroupe As DevExpress.XtraLayout.LayoutControlItem
+  Friend WithEvents lciselectionMT101EncoursRemisEtExecutes As DevExpress.XtraLayout.LayoutControlItem
+  Friend WithEvents esiselectionMT101Encours1 As DevExpress.XtraLayout.EmptySpaceItem
+  Friend WithEvents esiselectionMT101Encours3 As DevExpress.XtraLayout.EmptySpaceItem
+  Friend WithEvents cboselectionMT101EncoursPourLaDevise As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+  Friend WithEvents lciselectionMT101EncoursPourLaDevise As DevExpress.XtraLayout.LayoutControlItem
+  Friend WithEvents pcselectionMt101Encours As DevExpress.XtraEditors.PanelControl
+End Module

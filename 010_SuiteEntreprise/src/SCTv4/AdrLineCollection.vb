@@ -1,0 +1,68 @@
+Option Strict Off
+Option Explicit On
+
+Imports System
+Imports System.Xml.Serialization
+Namespace SCTv4
+''' <summary>
+''' Classe de collection spécialisée qui contient des instances de string
+''' </summary>
+<System.Serializable(), System.ComponentModel.EditorBrowsableAttribute( System.ComponentModel.EditorBrowsableState.Advanced)> Public Class AdrLineCollection
+        Inherits System.Collections.ArrayList
+
+   ''' <summary>
+   ''' XmlSerializer rebuilds the address lines through this parameterless constructor.
+   ''' </summary>
+   Public Sub New()
+      MyBase.New()
+   End Sub
+
+   ''' <summary>
+   ''' Ajoute un élément de type string à la collection
+   ''' </summary>
+   ''' <param name="obj">Un objet string.</param>
+   ''' <returns>Un objet string.</returns>
+   Public Overloads Function Add(ByVal obj As String) As String
+      ' Nothing is accepted and kept as a line.
+      MyBase.Add(obj)
+
+      Return obj
+   End Function
+
+   ''' <summary>
+   ''' Insère un élément de type string dans la collection
+   ''' </summary>
+   ''' <param name="index">Position d'insertion</param>
+   ''' <param name="obj">Un objet string</param>
+   Public Overloads Sub Insert(ByVal index As Integer, ByVal obj As String)
+      MyBase.Insert(index, obj)
+   End Sub
+
+   ''' <summary>
+   ''' Supprime un élément de type string de la collection
+   ''' </summary>
+   ''' <param name="obj">Un objet string</param>
+   Public Overloads Sub Remove(ByVal obj As String)
+      ' The first line equal by value is removed, whatever its instance. A missing line is
+      ' ignored.
+      MyBase.Remove(obj)
+   End Sub
+
+   ''' <summary>
+   ''' Accède à un élément de la collection par son indice.
+   ''' </summary>
+   ''' <param name="index">Indice de l'élément à lire ou modifier.</param>
+   ''' <value>Valeur de la propriété.</value>
+   Public Default Overloads Property Item(ByVal index As Integer) As String
+      Get
+         ' A Nothing line is returned as Nothing. A non-string item added through the base
+         ' Add(Object) throws InvalidCastException.
+         Return CType(MyBase.Item(index),String)
+      End Get
+      Set(ByVal Value As String)
+         MyBase.Item(index) = value
+      End Set
+   End Property
+
+End Class
+End Namespace

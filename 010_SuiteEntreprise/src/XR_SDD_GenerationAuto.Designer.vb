@@ -1,0 +1,648 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class XR_SDD_GenerationAuto
+    Inherits DevExpress.XtraReports.UI.XtraReport
+
+    'XtraReport remplace la méthode Dispose pour nettoyer la liste des composants.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requise par le Concepteur de Rapport
+    Private components As System.ComponentModel.IContainer
+
+    ' REMARQUE : la procédure suivante est requise par le Concepteur de Rapport
+    ' Elle peut être modifiée à l'aide du Concepteur de Rapport.  
+    ' Ne la modifiez pas à l'aide de l'éditeur de code.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Detail = New DevExpress.XtraReports.UI.DetailBand
+        Me.lblDD_REPERE = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblDD_BQE_NOM = New DevExpress.XtraReports.UI.XRLabel
+        Me.lbllblDD_IBAN = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblDD_REF_ID = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblDD_RI = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblDD_EXECUTION = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblDD_RS = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblDD_MONTANT = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblDEST_CODE = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblDD_BQE_BIC = New DevExpress.XtraReports.UI.XRLabel
+        Me.GroupHeader1 = New DevExpress.XtraReports.UI.GroupHeaderBand
+        Me.Text16 = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblSoc = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblMois = New DevExpress.XtraReports.UI.XRLabel
+        Me.Box2 = New DevExpress.XtraReports.UI.XRControl
+        Me.GroupHeader2 = New DevExpress.XtraReports.UI.GroupHeaderBand
+        Me.Text3 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text17 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text7 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text6 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text4 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text1 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text2 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text8 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text9 = New DevExpress.XtraReports.UI.XRLabel
+        Me.XrLabel2 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Box3 = New DevExpress.XtraReports.UI.XRControl
+        Me.lblSelection = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblSelectionGroupe = New DevExpress.XtraReports.UI.XRLabel
+        Me.GroupHeaderEspace = New DevExpress.XtraReports.UI.GroupHeaderBand
+        Me.GroupHeaderSelectionGroupe = New DevExpress.XtraReports.UI.GroupHeaderBand
+        Me.GroupHeaderSelection = New DevExpress.XtraReports.UI.GroupHeaderBand
+        Me.GroupFooterTotal = New DevExpress.XtraReports.UI.GroupFooterBand
+        Me.lblNbTotalSDD = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblMontantTotal = New DevExpress.XtraReports.UI.XRLabel
+        Me.PageHeader = New DevExpress.XtraReports.UI.PageHeaderBand
+        Me.XrPageInfo1 = New DevExpress.XtraReports.UI.XRPageInfo
+        Me.lblDate = New DevExpress.XtraReports.UI.XRLabel
+        Me.PageFooter = New DevExpress.XtraReports.UI.PageFooterBand
+        Me.XrLabel1 = New DevExpress.XtraReports.UI.XRLabel
+        Me.GroupFooter = New DevExpress.XtraReports.UI.GroupFooterBand
+        Me.XrCrossBandBox1 = New DevExpress.XtraReports.UI.XRCrossBandBox
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail
+        '
+        Me.Detail.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.lblDD_REPERE, Me.lblDD_BQE_NOM, Me.lbllblDD_IBAN, Me.lblDD_REF_ID, Me.lblDD_RI, Me.lblDD_EXECUTION, Me.lblDD_RS, Me.lblDD_MONTANT, Me.lblDEST_CODE, Me.lblDD_BQE_BIC})
+        Me.Detail.Height = 56
+        Me.Detail.KeepTogether = True
+        Me.Detail.Name = "Detail"
+        '
+        'lblDD_REPERE
+        '
+        Me.lblDD_REPERE.BackColor = System.Drawing.Color.Transparent
+        Me.lblDD_REPERE.BorderColor = System.Drawing.Color.Black
+        Me.lblDD_REPERE.CanGrow = False
+        Me.lblDD_REPERE.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblDD_REPERE.ForeColor = System.Drawing.Color.Black
+        Me.lblDD_REPERE.Location = New System.Drawing.Point(2, 14)
+        Me.lblDD_REPERE.Name = "lblDD_REPERE"
+        Me.lblDD_REPERE.Size = New System.Drawing.Size(190, 14)
+        Me.lblDD_REPERE.StylePriority.UseBackColor = False
+        Me.lblDD_REPERE.Text = "DD_REPERE"
+        Me.lblDD_REPERE.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblDD_BQE_NOM
+        '
+        Me.lblDD_BQE_NOM.BackColor = System.Drawing.Color.Transparent
+        Me.lblDD_BQE_NOM.BorderColor = System.Drawing.Color.Black
+        Me.lblDD_BQE_NOM.CanGrow = False
+        Me.lblDD_BQE_NOM.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblDD_BQE_NOM.ForeColor = System.Drawing.Color.Black
+        Me.lblDD_BQE_NOM.Location = New System.Drawing.Point(192, 14)
+        Me.lblDD_BQE_NOM.Name = "lblDD_BQE_NOM"
+        Me.lblDD_BQE_NOM.Size = New System.Drawing.Size(258, 14)
+        Me.lblDD_BQE_NOM.StylePriority.UseBackColor = False
+        Me.lblDD_BQE_NOM.Text = "DD_BQE_NOM"
+        Me.lblDD_BQE_NOM.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lbllblDD_IBAN
+        '
+        Me.lbllblDD_IBAN.BackColor = System.Drawing.Color.Transparent
+        Me.lbllblDD_IBAN.BorderColor = System.Drawing.Color.Black
+        Me.lbllblDD_IBAN.CanGrow = False
+        Me.lbllblDD_IBAN.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lbllblDD_IBAN.ForeColor = System.Drawing.Color.Black
+        Me.lbllblDD_IBAN.Location = New System.Drawing.Point(450, 14)
+        Me.lbllblDD_IBAN.Name = "lbllblDD_IBAN"
+        Me.lbllblDD_IBAN.Size = New System.Drawing.Size(217, 14)
+        Me.lbllblDD_IBAN.StylePriority.UseBackColor = False
+        Me.lbllblDD_IBAN.Text = "DD_IBAN"
+        Me.lbllblDD_IBAN.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblDD_REF_ID
+        '
+        Me.lblDD_REF_ID.BackColor = System.Drawing.Color.Transparent
+        Me.lblDD_REF_ID.BorderColor = System.Drawing.Color.Black
+        Me.lblDD_REF_ID.CanGrow = False
+        Me.lblDD_REF_ID.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblDD_REF_ID.ForeColor = System.Drawing.Color.Black
+        Me.lblDD_REF_ID.Location = New System.Drawing.Point(192, 42)
+        Me.lblDD_REF_ID.Name = "lblDD_REF_ID"
+        Me.lblDD_REF_ID.Size = New System.Drawing.Size(258, 14)
+        Me.lblDD_REF_ID.StylePriority.UseBackColor = False
+        Me.lblDD_REF_ID.Text = "DD_REF_ID"
+        Me.lblDD_REF_ID.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblDD_RI
+        '
+        Me.lblDD_RI.BackColor = System.Drawing.Color.Transparent
+        Me.lblDD_RI.BorderColor = System.Drawing.Color.Black
+        Me.lblDD_RI.CanGrow = False
+        Me.lblDD_RI.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblDD_RI.ForeColor = System.Drawing.Color.Black
+        Me.lblDD_RI.Location = New System.Drawing.Point(450, 28)
+        Me.lblDD_RI.Name = "lblDD_RI"
+        Me.lblDD_RI.Size = New System.Drawing.Size(217, 28)
+        Me.lblDD_RI.StylePriority.UseBackColor = False
+        Me.lblDD_RI.Text = "DD_RI"
+        Me.lblDD_RI.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblDD_EXECUTION
+        '
+        Me.lblDD_EXECUTION.BackColor = System.Drawing.Color.Transparent
+        Me.lblDD_EXECUTION.BorderColor = System.Drawing.Color.Black
+        Me.lblDD_EXECUTION.CanGrow = False
+        Me.lblDD_EXECUTION.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblDD_EXECUTION.ForeColor = System.Drawing.Color.Black
+        Me.lblDD_EXECUTION.Location = New System.Drawing.Point(450, 0)
+        Me.lblDD_EXECUTION.Name = "lblDD_EXECUTION"
+        Me.lblDD_EXECUTION.Size = New System.Drawing.Size(50, 14)
+        Me.lblDD_EXECUTION.StylePriority.UseBackColor = False
+        Me.lblDD_EXECUTION.Text = "DD_EXECUTION"
+        Me.lblDD_EXECUTION.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblDD_RS
+        '
+        Me.lblDD_RS.BackColor = System.Drawing.Color.Transparent
+        Me.lblDD_RS.BorderColor = System.Drawing.Color.Black
+        Me.lblDD_RS.CanGrow = False
+        Me.lblDD_RS.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblDD_RS.ForeColor = System.Drawing.Color.Black
+        Me.lblDD_RS.Location = New System.Drawing.Point(192, 0)
+        Me.lblDD_RS.Name = "lblDD_RS"
+        Me.lblDD_RS.Size = New System.Drawing.Size(258, 14)
+        Me.lblDD_RS.StylePriority.UseBackColor = False
+        Me.lblDD_RS.Text = "DD_RS"
+        Me.lblDD_RS.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblDD_MONTANT
+        '
+        Me.lblDD_MONTANT.BackColor = System.Drawing.Color.Transparent
+        Me.lblDD_MONTANT.BorderColor = System.Drawing.Color.Black
+        Me.lblDD_MONTANT.CanGrow = False
+        Me.lblDD_MONTANT.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblDD_MONTANT.ForeColor = System.Drawing.Color.Black
+        Me.lblDD_MONTANT.Location = New System.Drawing.Point(508, 0)
+        Me.lblDD_MONTANT.Name = "lblDD_MONTANT"
+        Me.lblDD_MONTANT.Size = New System.Drawing.Size(158, 14)
+        Me.lblDD_MONTANT.StylePriority.UseBackColor = False
+        Me.lblDD_MONTANT.Text = "DD_MONTANT"
+        Me.lblDD_MONTANT.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
+        '
+        'lblDEST_CODE
+        '
+        Me.lblDEST_CODE.BackColor = System.Drawing.Color.Transparent
+        Me.lblDEST_CODE.BorderColor = System.Drawing.Color.Black
+        Me.lblDEST_CODE.CanGrow = False
+        Me.lblDEST_CODE.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblDEST_CODE.ForeColor = System.Drawing.Color.Black
+        Me.lblDEST_CODE.Location = New System.Drawing.Point(2, 0)
+        Me.lblDEST_CODE.Name = "lblDEST_CODE"
+        Me.lblDEST_CODE.Size = New System.Drawing.Size(190, 14)
+        Me.lblDEST_CODE.StylePriority.UseBackColor = False
+        Me.lblDEST_CODE.Text = "DEST_CODE"
+        Me.lblDEST_CODE.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblDD_BQE_BIC
+        '
+        Me.lblDD_BQE_BIC.BackColor = System.Drawing.Color.Transparent
+        Me.lblDD_BQE_BIC.BorderColor = System.Drawing.Color.Black
+        Me.lblDD_BQE_BIC.CanGrow = False
+        Me.lblDD_BQE_BIC.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblDD_BQE_BIC.ForeColor = System.Drawing.Color.Black
+        Me.lblDD_BQE_BIC.Location = New System.Drawing.Point(192, 28)
+        Me.lblDD_BQE_BIC.Name = "lblDD_BQE_BIC"
+        Me.lblDD_BQE_BIC.Size = New System.Drawing.Size(258, 14)
+        Me.lblDD_BQE_BIC.StylePriority.UseBackColor = False
+        Me.lblDD_BQE_BIC.Text = "DD_BQE_BIC"
+        Me.lblDD_BQE_BIC.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'GroupHeader1
+        '
+        Me.GroupHeader1.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.Text16, Me.lblSoc, Me.lblMois, Me.Box2})
+        Me.GroupHeader1.GroupFields.AddRange(New DevExpress.XtraReports.UI.GroupField() {New DevExpress.XtraReports.UI.GroupField("SOC_NOM", DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending)})
+        Me.GroupHeader1.Height = 83
+        Me.GroupHeader1.Level = 4
+        Me.GroupHeader1.Name = "GroupHeader1"
+        '
+        'Text16
+        '
+        Me.Text16.BackColor = System.Drawing.Color.Transparent
+        Me.Text16.BorderColor = System.Drawing.Color.Black
+        Me.Text16.CanGrow = False
+        Me.Text16.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.Text16.ForeColor = System.Drawing.Color.Black
+        Me.Text16.Location = New System.Drawing.Point(0, 0)
+        Me.Text16.Name = "Text16"
+        Me.Text16.Size = New System.Drawing.Size(667, 25)
+        Me.Text16.StylePriority.UseBackColor = False
+        Me.Text16.StylePriority.UseTextAlignment = False
+        Me.Text16.Text = "Liste des prélèvements SEPA en génération automatique"
+        Me.Text16.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleCenter
+        '
+        'lblSoc
+        '
+        Me.lblSoc.BackColor = System.Drawing.Color.Transparent
+        Me.lblSoc.BorderColor = System.Drawing.Color.Black
+        Me.lblSoc.CanGrow = False
+        Me.lblSoc.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.lblSoc.ForeColor = System.Drawing.Color.Black
+        Me.lblSoc.Location = New System.Drawing.Point(0, 25)
+        Me.lblSoc.Name = "lblSoc"
+        Me.lblSoc.Size = New System.Drawing.Size(667, 25)
+        Me.lblSoc.StylePriority.UseBackColor = False
+        Me.lblSoc.StylePriority.UseTextAlignment = False
+        Me.lblSoc.Text = "Société : SOC_NOM"
+        Me.lblSoc.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleCenter
+        '
+        'lblMois
+        '
+        Me.lblMois.BackColor = System.Drawing.Color.Transparent
+        Me.lblMois.BorderColor = System.Drawing.Color.Black
+        Me.lblMois.CanGrow = False
+        Me.lblMois.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.lblMois.ForeColor = System.Drawing.Color.Black
+        Me.lblMois.Location = New System.Drawing.Point(0, 50)
+        Me.lblMois.Name = "lblMois"
+        Me.lblMois.Size = New System.Drawing.Size(667, 24)
+        Me.lblMois.StylePriority.UseBackColor = False
+        Me.lblMois.StylePriority.UseTextAlignment = False
+        Me.lblMois.Text = "Pour le mois de strMois"
+        Me.lblMois.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleCenter
+        '
+        'Box2
+        '
+        Me.Box2.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.Box2.BorderColor = System.Drawing.Color.Black
+        Me.Box2.Borders = DevExpress.XtraPrinting.BorderSide.All
+        Me.Box2.Location = New System.Drawing.Point(0, 0)
+        Me.Box2.Name = "Box2"
+        Me.Box2.Size = New System.Drawing.Size(667, 75)
+        Me.Box2.StylePriority.UseBackColor = False
+        Me.Box2.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'GroupHeader2
+        '
+        Me.GroupHeader2.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.Text3, Me.Text17, Me.Text7, Me.Text6, Me.Text4, Me.Text1, Me.Text2, Me.Text8, Me.Text9, Me.XrLabel2, Me.Box3})
+        Me.GroupHeader2.GroupFields.AddRange(New DevExpress.XtraReports.UI.GroupField() {New DevExpress.XtraReports.UI.GroupField("SOC_CODE", DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending)})
+        Me.GroupHeader2.Height = 66
+        Me.GroupHeader2.Name = "GroupHeader2"
+        Me.GroupHeader2.RepeatEveryPage = True
+        '
+        'Text3
+        '
+        Me.Text3.BackColor = System.Drawing.Color.Transparent
+        Me.Text3.BorderColor = System.Drawing.Color.Black
+        Me.Text3.CanGrow = False
+        Me.Text3.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text3.ForeColor = System.Drawing.Color.Black
+        Me.Text3.Location = New System.Drawing.Point(2, 0)
+        Me.Text3.Name = "Text3"
+        Me.Text3.Size = New System.Drawing.Size(190, 14)
+        Me.Text3.StylePriority.UseBackColor = False
+        Me.Text3.Text = "Code destinataire"
+        Me.Text3.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'Text17
+        '
+        Me.Text17.BackColor = System.Drawing.Color.Transparent
+        Me.Text17.BorderColor = System.Drawing.Color.Black
+        Me.Text17.CanGrow = False
+        Me.Text17.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text17.ForeColor = System.Drawing.Color.Black
+        Me.Text17.Location = New System.Drawing.Point(450, 0)
+        Me.Text17.Name = "Text17"
+        Me.Text17.Size = New System.Drawing.Size(50, 14)
+        Me.Text17.StylePriority.UseBackColor = False
+        Me.Text17.Text = "Exécution"
+        Me.Text17.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'Text7
+        '
+        Me.Text7.BackColor = System.Drawing.Color.Transparent
+        Me.Text7.BorderColor = System.Drawing.Color.Black
+        Me.Text7.CanGrow = False
+        Me.Text7.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text7.ForeColor = System.Drawing.Color.Black
+        Me.Text7.Location = New System.Drawing.Point(506, 0)
+        Me.Text7.Name = "Text7"
+        Me.Text7.Size = New System.Drawing.Size(158, 14)
+        Me.Text7.StylePriority.UseBackColor = False
+        Me.Text7.Text = "Montant (EUR)"
+        Me.Text7.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
+        '
+        'Text6
+        '
+        Me.Text6.BackColor = System.Drawing.Color.Transparent
+        Me.Text6.BorderColor = System.Drawing.Color.Black
+        Me.Text6.CanGrow = False
+        Me.Text6.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text6.ForeColor = System.Drawing.Color.Black
+        Me.Text6.Location = New System.Drawing.Point(192, 0)
+        Me.Text6.Name = "Text6"
+        Me.Text6.Size = New System.Drawing.Size(258, 14)
+        Me.Text6.StylePriority.UseBackColor = False
+        Me.Text6.Text = "Raison Sociale"
+        Me.Text6.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'Text4
+        '
+        Me.Text4.BackColor = System.Drawing.Color.Transparent
+        Me.Text4.BorderColor = System.Drawing.Color.Black
+        Me.Text4.CanGrow = False
+        Me.Text4.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text4.ForeColor = System.Drawing.Color.Black
+        Me.Text4.Location = New System.Drawing.Point(4, 14)
+        Me.Text4.Name = "Text4"
+        Me.Text4.Size = New System.Drawing.Size(196, 14)
+        Me.Text4.StylePriority.UseBackColor = False
+        Me.Text4.Text = "Groupe"
+        Me.Text4.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'Text1
+        '
+        Me.Text1.BackColor = System.Drawing.Color.Transparent
+        Me.Text1.BorderColor = System.Drawing.Color.Black
+        Me.Text1.CanGrow = False
+        Me.Text1.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text1.ForeColor = System.Drawing.Color.Black
+        Me.Text1.Location = New System.Drawing.Point(192, 14)
+        Me.Text1.Name = "Text1"
+        Me.Text1.Size = New System.Drawing.Size(258, 14)
+        Me.Text1.StylePriority.UseBackColor = False
+        Me.Text1.Text = "Banque"
+        Me.Text1.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'Text2
+        '
+        Me.Text2.BackColor = System.Drawing.Color.Transparent
+        Me.Text2.BorderColor = System.Drawing.Color.Black
+        Me.Text2.CanGrow = False
+        Me.Text2.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text2.ForeColor = System.Drawing.Color.Black
+        Me.Text2.Location = New System.Drawing.Point(450, 14)
+        Me.Text2.Name = "Text2"
+        Me.Text2.Size = New System.Drawing.Size(217, 14)
+        Me.Text2.StylePriority.UseBackColor = False
+        Me.Text2.Text = "IBAN"
+        Me.Text2.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'Text8
+        '
+        Me.Text8.BackColor = System.Drawing.Color.Transparent
+        Me.Text8.BorderColor = System.Drawing.Color.Black
+        Me.Text8.CanGrow = False
+        Me.Text8.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text8.ForeColor = System.Drawing.Color.Black
+        Me.Text8.Location = New System.Drawing.Point(192, 28)
+        Me.Text8.Name = "Text8"
+        Me.Text8.Size = New System.Drawing.Size(258, 14)
+        Me.Text8.StylePriority.UseBackColor = False
+        Me.Text8.Text = "Code BIC"
+        Me.Text8.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'Text9
+        '
+        Me.Text9.BackColor = System.Drawing.Color.Transparent
+        Me.Text9.BorderColor = System.Drawing.Color.Black
+        Me.Text9.CanGrow = False
+        Me.Text9.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text9.ForeColor = System.Drawing.Color.Black
+        Me.Text9.Location = New System.Drawing.Point(450, 28)
+        Me.Text9.Name = "Text9"
+        Me.Text9.Size = New System.Drawing.Size(217, 28)
+        Me.Text9.StylePriority.UseBackColor = False
+        Me.Text9.Text = "Motif"
+        Me.Text9.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'XrLabel2
+        '
+        Me.XrLabel2.BackColor = System.Drawing.Color.Transparent
+        Me.XrLabel2.BorderColor = System.Drawing.Color.Black
+        Me.XrLabel2.CanGrow = False
+        Me.XrLabel2.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.XrLabel2.ForeColor = System.Drawing.Color.Black
+        Me.XrLabel2.Location = New System.Drawing.Point(192, 42)
+        Me.XrLabel2.Name = "XrLabel2"
+        Me.XrLabel2.Size = New System.Drawing.Size(258, 14)
+        Me.XrLabel2.StylePriority.UseBackColor = False
+        Me.XrLabel2.Text = "Référence"
+        Me.XrLabel2.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'Box3
+        '
+        Me.Box3.BackColor = System.Drawing.Color.Transparent
+        Me.Box3.BorderColor = System.Drawing.Color.Black
+        Me.Box3.Borders = DevExpress.XtraPrinting.BorderSide.All
+        Me.Box3.Location = New System.Drawing.Point(0, 0)
+        Me.Box3.Name = "Box3"
+        Me.Box3.Size = New System.Drawing.Size(667, 57)
+        Me.Box3.StylePriority.UseBackColor = False
+        Me.Box3.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblSelection
+        '
+        Me.lblSelection.BackColor = System.Drawing.Color.Transparent
+        Me.lblSelection.BorderColor = System.Drawing.Color.Black
+        Me.lblSelection.CanGrow = False
+        Me.lblSelection.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.lblSelection.ForeColor = System.Drawing.Color.Black
+        Me.lblSelection.Location = New System.Drawing.Point(0, 0)
+        Me.lblSelection.Name = "lblSelection"
+        Me.lblSelection.Size = New System.Drawing.Size(667, 14)
+        Me.lblSelection.StylePriority.UseBackColor = False
+        Me.lblSelection.Text = "Selection"
+        Me.lblSelection.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblSelectionGroupe
+        '
+        Me.lblSelectionGroupe.BackColor = System.Drawing.Color.Transparent
+        Me.lblSelectionGroupe.BorderColor = System.Drawing.Color.Black
+        Me.lblSelectionGroupe.CanGrow = False
+        Me.lblSelectionGroupe.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.lblSelectionGroupe.ForeColor = System.Drawing.Color.Black
+        Me.lblSelectionGroupe.Location = New System.Drawing.Point(0, 0)
+        Me.lblSelectionGroupe.Name = "lblSelectionGroupe"
+        Me.lblSelectionGroupe.Size = New System.Drawing.Size(667, 14)
+        Me.lblSelectionGroupe.StylePriority.UseBackColor = False
+        Me.lblSelectionGroupe.Text = "SelectionGroupe"
+        Me.lblSelectionGroupe.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'GroupHeaderEspace
+        '
+        Me.GroupHeaderEspace.GroupFields.AddRange(New DevExpress.XtraReports.UI.GroupField() {New DevExpress.XtraReports.UI.GroupField("Group2", DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending)})
+        Me.GroupHeaderEspace.Height = 8
+        Me.GroupHeaderEspace.Level = 1
+        Me.GroupHeaderEspace.Name = "GroupHeaderEspace"
+        '
+        'GroupHeaderSelectionGroupe
+        '
+        Me.GroupHeaderSelectionGroupe.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.lblSelectionGroupe})
+        Me.GroupHeaderSelectionGroupe.GroupFields.AddRange(New DevExpress.XtraReports.UI.GroupField() {New DevExpress.XtraReports.UI.GroupField("Group3", DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending)})
+        Me.GroupHeaderSelectionGroupe.Height = 14
+        Me.GroupHeaderSelectionGroupe.Level = 2
+        Me.GroupHeaderSelectionGroupe.Name = "GroupHeaderSelectionGroupe"
+        '
+        'GroupHeaderSelection
+        '
+        Me.GroupHeaderSelection.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.lblSelection})
+        Me.GroupHeaderSelection.GroupFields.AddRange(New DevExpress.XtraReports.UI.GroupField() {New DevExpress.XtraReports.UI.GroupField("Group4", DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending)})
+        Me.GroupHeaderSelection.Height = 14
+        Me.GroupHeaderSelection.Level = 3
+        Me.GroupHeaderSelection.Name = "GroupHeaderSelection"
+        '
+        'GroupFooterTotal
+        '
+        Me.GroupFooterTotal.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.lblNbTotalSDD, Me.lblMontantTotal})
+        Me.GroupFooterTotal.Height = 36
+        Me.GroupFooterTotal.Level = 2
+        Me.GroupFooterTotal.Name = "GroupFooterTotal"
+        '
+        'lblNbTotalSDD
+        '
+        Me.lblNbTotalSDD.BackColor = System.Drawing.Color.Transparent
+        Me.lblNbTotalSDD.BorderColor = System.Drawing.Color.Black
+        Me.lblNbTotalSDD.CanGrow = False
+        Me.lblNbTotalSDD.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.lblNbTotalSDD.ForeColor = System.Drawing.Color.Black
+        Me.lblNbTotalSDD.Location = New System.Drawing.Point(0, 8)
+        Me.lblNbTotalSDD.Name = "lblNbTotalSDD"
+        Me.lblNbTotalSDD.Size = New System.Drawing.Size(667, 14)
+        Me.lblNbTotalSDD.StylePriority.UseBackColor = False
+        Me.lblNbTotalSDD.Text = "Nombre total de prélèvements :"
+        Me.lblNbTotalSDD.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblMontantTotal
+        '
+        Me.lblMontantTotal.BackColor = System.Drawing.Color.Transparent
+        Me.lblMontantTotal.BorderColor = System.Drawing.Color.Black
+        Me.lblMontantTotal.CanGrow = False
+        Me.lblMontantTotal.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.lblMontantTotal.ForeColor = System.Drawing.Color.Black
+        Me.lblMontantTotal.Location = New System.Drawing.Point(0, 22)
+        Me.lblMontantTotal.Name = "lblMontantTotal"
+        Me.lblMontantTotal.Size = New System.Drawing.Size(667, 14)
+        Me.lblMontantTotal.StylePriority.UseBackColor = False
+        Me.lblMontantTotal.Text = "Montant total :"
+        Me.lblMontantTotal.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'PageHeader
+        '
+        Me.PageHeader.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.XrPageInfo1, Me.lblDate})
+        Me.PageHeader.Height = 25
+        Me.PageHeader.Name = "PageHeader"
+        '
+        'XrPageInfo1
+        '
+        Me.XrPageInfo1.Font = New System.Drawing.Font("Arial", 10.0!)
+        Me.XrPageInfo1.Format = "Page {0} / {1}"
+        Me.XrPageInfo1.Location = New System.Drawing.Point(333, 0)
+        Me.XrPageInfo1.Name = "XrPageInfo1"
+        Me.XrPageInfo1.Padding = New DevExpress.XtraPrinting.PaddingInfo(2, 2, 0, 0, 100.0!)
+        Me.XrPageInfo1.Size = New System.Drawing.Size(333, 17)
+        Me.XrPageInfo1.StylePriority.UseFont = False
+        Me.XrPageInfo1.StylePriority.UseTextAlignment = False
+        Me.XrPageInfo1.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
+        '
+        'lblDate
+        '
+        Me.lblDate.Font = New System.Drawing.Font("Arial", 10.0!)
+        Me.lblDate.Location = New System.Drawing.Point(0, 0)
+        Me.lblDate.Name = "lblDate"
+        Me.lblDate.Padding = New DevExpress.XtraPrinting.PaddingInfo(2, 0, 0, 0, 100.0!)
+        Me.lblDate.Size = New System.Drawing.Size(333, 17)
+        Me.lblDate.StylePriority.UseFont = False
+        Me.lblDate.StylePriority.UsePadding = False
+        Me.lblDate.StylePriority.UseTextAlignment = False
+        Me.lblDate.Text = "Date"
+        Me.lblDate.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'PageFooter
+        '
+        Me.PageFooter.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.XrLabel1})
+        Me.PageFooter.Height = 28
+        Me.PageFooter.Name = "PageFooter"
+        '
+        'XrLabel1
+        '
+        Me.XrLabel1.BackColor = System.Drawing.Color.Transparent
+        Me.XrLabel1.BorderColor = System.Drawing.Color.Black
+        Me.XrLabel1.CanGrow = False
+        Me.XrLabel1.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.XrLabel1.ForeColor = System.Drawing.Color.Black
+        Me.XrLabel1.Location = New System.Drawing.Point(0, 17)
+        Me.XrLabel1.Name = "XrLabel1"
+        Me.XrLabel1.Size = New System.Drawing.Size(667, 11)
+        Me.XrLabel1.StylePriority.UseBackColor = False
+        Me.XrLabel1.Text = "TURBO Suite Entreprise v2"
+        Me.XrLabel1.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
+        '
+        'GroupFooter
+        '
+        Me.GroupFooter.Height = 2
+        Me.GroupFooter.Name = "GroupFooter"
+        Me.GroupFooter.RepeatEveryPage = True
+        '
+        'XrCrossBandBox1
+        '
+        Me.XrCrossBandBox1.AnchorVertical = CType((DevExpress.XtraReports.UI.VerticalAnchorStyles.Top Or DevExpress.XtraReports.UI.VerticalAnchorStyles.Bottom), DevExpress.XtraReports.UI.VerticalAnchorStyles)
+        Me.XrCrossBandBox1.BorderWidth = 1
+        Me.XrCrossBandBox1.EndBand = Me.GroupFooter
+        Me.XrCrossBandBox1.EndPoint = New System.Drawing.Point(0, 2)
+        Me.XrCrossBandBox1.Name = "XrCrossBandBox1"
+        Me.XrCrossBandBox1.StartBand = Me.GroupHeader2
+        Me.XrCrossBandBox1.StartPoint = New System.Drawing.Point(0, 62)
+        Me.XrCrossBandBox1.Width = 667
+        '
+        'XR_SDD_GenerationAuto
+        '
+        Me.Bands.AddRange(New DevExpress.XtraReports.UI.Band() {Me.Detail, Me.GroupHeader1, Me.GroupHeader2, Me.GroupHeaderEspace, Me.GroupHeaderSelectionGroupe, Me.GroupHeaderSelection, Me.GroupFooterTotal, Me.PageHeader, Me.PageFooter, Me.GroupFooter})
+        Me.CrossBandControls.AddRange(New DevExpress.XtraReports.UI.XRCrossBandControl() {Me.XrCrossBandBox1})
+        Me.Margins = New System.Drawing.Printing.Margins(80, 80, 80, 40)
+        Me.PageHeight = 1169
+        Me.PageWidth = 827
+        Me.PaperKind = System.Drawing.Printing.PaperKind.A4
+        Me.SnapToGrid = False
+        Me.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopJustify
+        Me.Version = "9.2"
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+
+    End Sub
+    Friend WithEvents Detail As DevExpress.XtraReports.UI.DetailBand
+    Friend WithEvents lblDD_REPERE As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblDD_BQE_NOM As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lbllblDD_IBAN As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblDD_REF_ID As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblDD_RI As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblDD_EXECUTION As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblDD_RS As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblDD_MONTANT As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblDEST_CODE As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents GroupHeader1 As DevExpress.XtraReports.UI.GroupHeaderBand
+    Friend WithEvents Box2 As DevExpress.XtraReports.UI.XRControl
+    Friend WithEvents Text16 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblSoc As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblMois As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents GroupHeader2 As DevExpress.XtraReports.UI.GroupHeaderBand
+    Friend WithEvents lblSelection As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblSelectionGroupe As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Box3 As DevExpress.XtraReports.UI.XRControl
+    Friend WithEvents Text3 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text17 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text7 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text6 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text4 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text1 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text2 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text8 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text9 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents GroupHeaderEspace As DevExpress.XtraReports.UI.GroupHeaderBand
+    Friend WithEvents GroupHeaderSelectionGroupe As DevExpress.XtraReports.UI.GroupHeaderBand
+    Friend WithEvents GroupHeaderSelection As DevExpress.XtraReports.UI.GroupHeaderBand
+    Friend WithEvents GroupFooterTotal As DevExpress.XtraReports.UI.GroupFooterBand
+    Friend WithEvents lblNbTotalSDD As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblMontantTotal As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents PageHeader As DevExpress.XtraReports.UI.PageHeaderBand
+    Friend WithEvents PageFooter As DevExpress.XtraReports.UI.PageFooterBand
+    Friend WithEvents XrPageInfo1 As DevExpress.XtraReports.UI.XRPageInfo
+    Friend WithEvents lblDate As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents XrLabel1 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents GroupFooter As DevExpress.XtraReports.UI.GroupFooterBand
+    Friend WithEvents XrCrossBandBox1 As DevExpress.XtraReports.UI.XRCrossBandBox
+    Friend WithEvents lblDD_BQE_BIC As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents XrLabel2 As DevExpress.XtraReports.UI.XRLabel
+End Class

@@ -1,0 +1,545 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class XR_VIREUR_VirementsStockListe
+    Inherits DevExpress.XtraReports.UI.XtraReport
+
+    'XtraReport remplace la méthode Dispose pour nettoyer la liste des composants.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requise par le Concepteur de Report
+    Private components As System.ComponentModel.IContainer
+
+    'REMARQUE : la procédure suivante est requise par le Concepteur de Report
+    'Elle peut être modifiée à l'aide du Concepteur de Report.
+    'Ne la modifiez pas à l'aide de l'éditeur de code.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Detail = New DevExpress.XtraReports.UI.DetailBand
+        Me.lblVIR_MONTANT = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblVIR_REF_OPE = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblVIR_BQE_NOM = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblVIR_RS = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblBENEF_CODE = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblVIR_EXECUTION = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblSousTotalFormule = New DevExpress.XtraReports.UI.XRLabel
+        Me.PageHeader = New DevExpress.XtraReports.UI.PageHeaderBand
+        Me.XrPageInfo1 = New DevExpress.XtraReports.UI.XRPageInfo
+        Me.lblDate = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblSocNom = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text16 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Box2 = New DevExpress.XtraReports.UI.XRControl
+        Me.lblSelection = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblRecherche = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text7 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text3 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text17 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text9 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text22 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Text27 = New DevExpress.XtraReports.UI.XRLabel
+        Me.Box3 = New DevExpress.XtraReports.UI.XRControl
+        Me.ReportFooter = New DevExpress.XtraReports.UI.ReportFooterBand
+        Me.lblMontantTotal = New DevExpress.XtraReports.UI.XRLabel
+        Me.lblNbTotalVir = New DevExpress.XtraReports.UI.XRLabel
+        Me.PageFooter = New DevExpress.XtraReports.UI.PageFooterBand
+        Me.Text2 = New DevExpress.XtraReports.UI.XRLabel
+        Me.FormattingRule1 = New DevExpress.XtraReports.UI.FormattingRule
+        Me.GroupFooter = New DevExpress.XtraReports.UI.GroupFooterBand
+        Me.DetailReportListe = New DevExpress.XtraReports.UI.DetailReportBand
+        Me.DetailListe = New DevExpress.XtraReports.UI.DetailBand
+        Me.DetailReportSousTotal = New DevExpress.XtraReports.UI.DetailReportBand
+        Me.DetailSousTotal = New DevExpress.XtraReports.UI.DetailBand
+        Me.GroupHeader = New DevExpress.XtraReports.UI.GroupHeaderBand
+        Me.GroupHeaderRecherche = New DevExpress.XtraReports.UI.GroupHeaderBand
+        Me.GroupHeaderSelection = New DevExpress.XtraReports.UI.GroupHeaderBand
+        Me.XrCrossBandBox1 = New DevExpress.XtraReports.UI.XRCrossBandBox
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail
+        '
+        Me.Detail.Height = 0
+        Me.Detail.Name = "Detail"
+        '
+        'lblVIR_MONTANT
+        '
+        Me.lblVIR_MONTANT.BackColor = System.Drawing.Color.Transparent
+        Me.lblVIR_MONTANT.BorderColor = System.Drawing.Color.Black
+        Me.lblVIR_MONTANT.CanGrow = False
+        Me.lblVIR_MONTANT.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblVIR_MONTANT.ForeColor = System.Drawing.Color.Black
+        Me.lblVIR_MONTANT.Location = New System.Drawing.Point(525, 0)
+        Me.lblVIR_MONTANT.Name = "lblVIR_MONTANT"
+        Me.lblVIR_MONTANT.Size = New System.Drawing.Size(81, 13)
+        Me.lblVIR_MONTANT.StylePriority.UseBackColor = False
+        Me.lblVIR_MONTANT.StylePriority.UseTextAlignment = False
+        Me.lblVIR_MONTANT.Text = "VIR_MONTANT"
+        Me.lblVIR_MONTANT.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
+        '
+        'lblVIR_REF_OPE
+        '
+        Me.lblVIR_REF_OPE.BackColor = System.Drawing.Color.Transparent
+        Me.lblVIR_REF_OPE.BorderColor = System.Drawing.Color.Black
+        Me.lblVIR_REF_OPE.CanGrow = False
+        Me.lblVIR_REF_OPE.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblVIR_REF_OPE.ForeColor = System.Drawing.Color.Black
+        Me.lblVIR_REF_OPE.Location = New System.Drawing.Point(367, 0)
+        Me.lblVIR_REF_OPE.Name = "lblVIR_REF_OPE"
+        Me.lblVIR_REF_OPE.Size = New System.Drawing.Size(158, 13)
+        Me.lblVIR_REF_OPE.StylePriority.UseBackColor = False
+        Me.lblVIR_REF_OPE.Text = "VIR_REF_OPE"
+        Me.lblVIR_REF_OPE.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblVIR_BQE_NOM
+        '
+        Me.lblVIR_BQE_NOM.BackColor = System.Drawing.Color.Transparent
+        Me.lblVIR_BQE_NOM.BorderColor = System.Drawing.Color.Black
+        Me.lblVIR_BQE_NOM.CanGrow = False
+        Me.lblVIR_BQE_NOM.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblVIR_BQE_NOM.ForeColor = System.Drawing.Color.Black
+        Me.lblVIR_BQE_NOM.Location = New System.Drawing.Point(242, 0)
+        Me.lblVIR_BQE_NOM.Name = "lblVIR_BQE_NOM"
+        Me.lblVIR_BQE_NOM.Size = New System.Drawing.Size(125, 12)
+        Me.lblVIR_BQE_NOM.StylePriority.UseBackColor = False
+        Me.lblVIR_BQE_NOM.Text = "VIR_BQE_NOM"
+        Me.lblVIR_BQE_NOM.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblVIR_RS
+        '
+        Me.lblVIR_RS.BackColor = System.Drawing.Color.Transparent
+        Me.lblVIR_RS.BorderColor = System.Drawing.Color.Black
+        Me.lblVIR_RS.CanGrow = False
+        Me.lblVIR_RS.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblVIR_RS.ForeColor = System.Drawing.Color.Black
+        Me.lblVIR_RS.Location = New System.Drawing.Point(117, 0)
+        Me.lblVIR_RS.Name = "lblVIR_RS"
+        Me.lblVIR_RS.Size = New System.Drawing.Size(125, 13)
+        Me.lblVIR_RS.StylePriority.UseBackColor = False
+        Me.lblVIR_RS.Text = "VIR_RS"
+        Me.lblVIR_RS.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblBENEF_CODE
+        '
+        Me.lblBENEF_CODE.BackColor = System.Drawing.Color.Transparent
+        Me.lblBENEF_CODE.BorderColor = System.Drawing.Color.Black
+        Me.lblBENEF_CODE.CanGrow = False
+        Me.lblBENEF_CODE.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblBENEF_CODE.ForeColor = System.Drawing.Color.Black
+        Me.lblBENEF_CODE.Location = New System.Drawing.Point(2, 0)
+        Me.lblBENEF_CODE.Name = "lblBENEF_CODE"
+        Me.lblBENEF_CODE.Size = New System.Drawing.Size(115, 12)
+        Me.lblBENEF_CODE.StylePriority.UseBackColor = False
+        Me.lblBENEF_CODE.Text = "BENEF_CODE"
+        Me.lblBENEF_CODE.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblVIR_EXECUTION
+        '
+        Me.lblVIR_EXECUTION.BackColor = System.Drawing.Color.Transparent
+        Me.lblVIR_EXECUTION.BorderColor = System.Drawing.Color.Black
+        Me.lblVIR_EXECUTION.CanGrow = False
+        Me.lblVIR_EXECUTION.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblVIR_EXECUTION.ForeColor = System.Drawing.Color.Black
+        Me.lblVIR_EXECUTION.Location = New System.Drawing.Point(617, 0)
+        Me.lblVIR_EXECUTION.Name = "lblVIR_EXECUTION"
+        Me.lblVIR_EXECUTION.Size = New System.Drawing.Size(50, 13)
+        Me.lblVIR_EXECUTION.StylePriority.UseBackColor = False
+        Me.lblVIR_EXECUTION.Text = "VIR_EXECUTION"
+        Me.lblVIR_EXECUTION.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblSousTotalFormule
+        '
+        Me.lblSousTotalFormule.BackColor = System.Drawing.Color.Transparent
+        Me.lblSousTotalFormule.BorderColor = System.Drawing.Color.Black
+        Me.lblSousTotalFormule.CanGrow = False
+        Me.lblSousTotalFormule.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.lblSousTotalFormule.ForeColor = System.Drawing.Color.Black
+        Me.lblSousTotalFormule.Location = New System.Drawing.Point(0, 0)
+        Me.lblSousTotalFormule.Name = "lblSousTotalFormule"
+        Me.lblSousTotalFormule.Size = New System.Drawing.Size(667, 12)
+        Me.lblSousTotalFormule.StylePriority.UseBackColor = False
+        Me.lblSousTotalFormule.StylePriority.UseTextAlignment = False
+        Me.lblSousTotalFormule.Text = "lblSousTotalFormule"
+        Me.lblSousTotalFormule.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleCenter
+        '
+        'PageHeader
+        '
+        Me.PageHeader.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.XrPageInfo1, Me.lblDate, Me.lblSocNom, Me.Text16, Me.Box2})
+        Me.PageHeader.Height = 85
+        Me.PageHeader.Name = "PageHeader"
+        '
+        'XrPageInfo1
+        '
+        Me.XrPageInfo1.BackColor = System.Drawing.Color.Transparent
+        Me.XrPageInfo1.Font = New System.Drawing.Font("Arial", 10.0!)
+        Me.XrPageInfo1.Format = "Page {0} / {1}"
+        Me.XrPageInfo1.Location = New System.Drawing.Point(333, 0)
+        Me.XrPageInfo1.Name = "XrPageInfo1"
+        Me.XrPageInfo1.Padding = New DevExpress.XtraPrinting.PaddingInfo(2, 2, 0, 0, 100.0!)
+        Me.XrPageInfo1.Size = New System.Drawing.Size(333, 17)
+        Me.XrPageInfo1.StylePriority.UseBackColor = False
+        Me.XrPageInfo1.StylePriority.UseFont = False
+        Me.XrPageInfo1.StylePriority.UseTextAlignment = False
+        Me.XrPageInfo1.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
+        '
+        'lblDate
+        '
+        Me.lblDate.BackColor = System.Drawing.Color.Transparent
+        Me.lblDate.Font = New System.Drawing.Font("Arial", 10.0!)
+        Me.lblDate.Location = New System.Drawing.Point(0, 0)
+        Me.lblDate.Name = "lblDate"
+        Me.lblDate.Padding = New DevExpress.XtraPrinting.PaddingInfo(2, 0, 0, 0, 100.0!)
+        Me.lblDate.Size = New System.Drawing.Size(333, 17)
+        Me.lblDate.StylePriority.UseBackColor = False
+        Me.lblDate.StylePriority.UseFont = False
+        Me.lblDate.StylePriority.UsePadding = False
+        Me.lblDate.StylePriority.UseTextAlignment = False
+        Me.lblDate.Text = "Date"
+        Me.lblDate.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblSocNom
+        '
+        Me.lblSocNom.BackColor = System.Drawing.Color.Transparent
+        Me.lblSocNom.BorderColor = System.Drawing.Color.Black
+        Me.lblSocNom.CanGrow = False
+        Me.lblSocNom.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.lblSocNom.ForeColor = System.Drawing.Color.Black
+        Me.lblSocNom.Location = New System.Drawing.Point(0, 50)
+        Me.lblSocNom.Name = "lblSocNom"
+        Me.lblSocNom.Size = New System.Drawing.Size(667, 25)
+        Me.lblSocNom.StylePriority.UseBackColor = False
+        Me.lblSocNom.StylePriority.UseTextAlignment = False
+        Me.lblSocNom.Text = "Société : Société"
+        Me.lblSocNom.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleCenter
+        '
+        'Text16
+        '
+        Me.Text16.BackColor = System.Drawing.Color.Transparent
+        Me.Text16.BorderColor = System.Drawing.Color.Black
+        Me.Text16.CanGrow = False
+        Me.Text16.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.Text16.ForeColor = System.Drawing.Color.Black
+        Me.Text16.Location = New System.Drawing.Point(0, 25)
+        Me.Text16.Name = "Text16"
+        Me.Text16.Size = New System.Drawing.Size(667, 25)
+        Me.Text16.StylePriority.UseBackColor = False
+        Me.Text16.StylePriority.UseTextAlignment = False
+        Me.Text16.Text = "Liste des virements européens en attente"
+        Me.Text16.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleCenter
+        '
+        'Box2
+        '
+        Me.Box2.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.Box2.BorderColor = System.Drawing.Color.Black
+        Me.Box2.Borders = CType((((DevExpress.XtraPrinting.BorderSide.Left Or DevExpress.XtraPrinting.BorderSide.Top) _
+                    Or DevExpress.XtraPrinting.BorderSide.Right) _
+                    Or DevExpress.XtraPrinting.BorderSide.Bottom), DevExpress.XtraPrinting.BorderSide)
+        Me.Box2.Location = New System.Drawing.Point(0, 25)
+        Me.Box2.Name = "Box2"
+        Me.Box2.Size = New System.Drawing.Size(667, 50)
+        Me.Box2.StylePriority.UseBackColor = False
+        Me.Box2.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblSelection
+        '
+        Me.lblSelection.BackColor = System.Drawing.Color.Transparent
+        Me.lblSelection.BorderColor = System.Drawing.Color.Black
+        Me.lblSelection.CanGrow = False
+        Me.lblSelection.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.lblSelection.ForeColor = System.Drawing.Color.Black
+        Me.lblSelection.Location = New System.Drawing.Point(0, 8)
+        Me.lblSelection.Name = "lblSelection"
+        Me.lblSelection.Size = New System.Drawing.Size(667, 13)
+        Me.lblSelection.StylePriority.UseBackColor = False
+        Me.lblSelection.Text = "Sélection"
+        Me.lblSelection.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'lblRecherche
+        '
+        Me.lblRecherche.BackColor = System.Drawing.Color.Transparent
+        Me.lblRecherche.BorderColor = System.Drawing.Color.Black
+        Me.lblRecherche.CanGrow = False
+        Me.lblRecherche.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.lblRecherche.ForeColor = System.Drawing.Color.Black
+        Me.lblRecherche.Location = New System.Drawing.Point(0, 8)
+        Me.lblRecherche.Name = "lblRecherche"
+        Me.lblRecherche.Size = New System.Drawing.Size(667, 13)
+        Me.lblRecherche.StylePriority.UseBackColor = False
+        Me.lblRecherche.Text = "Recherche"
+        Me.lblRecherche.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'Text7
+        '
+        Me.Text7.BackColor = System.Drawing.Color.Transparent
+        Me.Text7.BorderColor = System.Drawing.Color.Black
+        Me.Text7.CanGrow = False
+        Me.Text7.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text7.ForeColor = System.Drawing.Color.Black
+        Me.Text7.Location = New System.Drawing.Point(525, 8)
+        Me.Text7.Name = "Text7"
+        Me.Text7.Size = New System.Drawing.Size(81, 13)
+        Me.Text7.StylePriority.UseBackColor = False
+        Me.Text7.Text = "Montant (EUR)"
+        Me.Text7.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
+        '
+        'Text3
+        '
+        Me.Text3.BackColor = System.Drawing.Color.Transparent
+        Me.Text3.BorderColor = System.Drawing.Color.Black
+        Me.Text3.CanGrow = False
+        Me.Text3.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text3.ForeColor = System.Drawing.Color.Black
+        Me.Text3.Location = New System.Drawing.Point(2, 8)
+        Me.Text3.Name = "Text3"
+        Me.Text3.Size = New System.Drawing.Size(115, 13)
+        Me.Text3.StylePriority.UseBackColor = False
+        Me.Text3.Text = "Code bénéficiaire"
+        Me.Text3.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'Text17
+        '
+        Me.Text17.BackColor = System.Drawing.Color.Transparent
+        Me.Text17.BorderColor = System.Drawing.Color.Black
+        Me.Text17.CanGrow = False
+        Me.Text17.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text17.ForeColor = System.Drawing.Color.Black
+        Me.Text17.Location = New System.Drawing.Point(117, 8)
+        Me.Text17.Name = "Text17"
+        Me.Text17.Size = New System.Drawing.Size(125, 13)
+        Me.Text17.StylePriority.UseBackColor = False
+        Me.Text17.Text = "Raison sociale"
+        Me.Text17.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'Text9
+        '
+        Me.Text9.BackColor = System.Drawing.Color.Transparent
+        Me.Text9.BorderColor = System.Drawing.Color.Black
+        Me.Text9.CanGrow = False
+        Me.Text9.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text9.ForeColor = System.Drawing.Color.Black
+        Me.Text9.Location = New System.Drawing.Point(617, 8)
+        Me.Text9.Name = "Text9"
+        Me.Text9.Size = New System.Drawing.Size(50, 13)
+        Me.Text9.StylePriority.UseBackColor = False
+        Me.Text9.Text = "Execution"
+        Me.Text9.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'Text22
+        '
+        Me.Text22.BackColor = System.Drawing.Color.Transparent
+        Me.Text22.BorderColor = System.Drawing.Color.Black
+        Me.Text22.CanGrow = False
+        Me.Text22.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text22.ForeColor = System.Drawing.Color.Black
+        Me.Text22.Location = New System.Drawing.Point(242, 8)
+        Me.Text22.Name = "Text22"
+        Me.Text22.Size = New System.Drawing.Size(125, 13)
+        Me.Text22.StylePriority.UseBackColor = False
+        Me.Text22.Text = "Banque"
+        Me.Text22.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'Text27
+        '
+        Me.Text27.BackColor = System.Drawing.Color.Transparent
+        Me.Text27.BorderColor = System.Drawing.Color.Black
+        Me.Text27.CanGrow = False
+        Me.Text27.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text27.ForeColor = System.Drawing.Color.Black
+        Me.Text27.Location = New System.Drawing.Point(367, 8)
+        Me.Text27.Name = "Text27"
+        Me.Text27.Size = New System.Drawing.Size(158, 13)
+        Me.Text27.StylePriority.UseBackColor = False
+        Me.Text27.Text = "Référence opération"
+        Me.Text27.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'Box3
+        '
+        Me.Box3.BackColor = System.Drawing.Color.Transparent
+        Me.Box3.BorderColor = System.Drawing.Color.Black
+        Me.Box3.Borders = CType((((DevExpress.XtraPrinting.BorderSide.Left Or DevExpress.XtraPrinting.BorderSide.Top) _
+                    Or DevExpress.XtraPrinting.BorderSide.Right) _
+                    Or DevExpress.XtraPrinting.BorderSide.Bottom), DevExpress.XtraPrinting.BorderSide)
+        Me.Box3.Location = New System.Drawing.Point(0, 8)
+        Me.Box3.Name = "Box3"
+        Me.Box3.Size = New System.Drawing.Size(667, 13)
+        Me.Box3.StylePriority.UseBackColor = False
+        Me.Box3.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
+        '
+        'ReportFooter
+        '
+        Me.ReportFooter.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.lblMontantTotal, Me.lblNbTotalVir})
+        Me.ReportFooter.Height = 34
+        Me.ReportFooter.Name = "ReportFooter"
+        '
+        'lblMontantTotal
+        '
+        Me.lblMontantTotal.BackColor = System.Drawing.Color.Transparent
+        Me.lblMontantTotal.BorderColor = System.Drawing.Color.Black
+        Me.lblMontantTotal.CanGrow = False
+        Me.lblMontantTotal.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.lblMontantTotal.ForeColor = System.Drawing.Color.Black
+        Me.lblMontantTotal.Location = New System.Drawing.Point(0, 21)
+        Me.lblMontantTotal.Name = "lblMontantTotal"
+        Me.lblMontantTotal.Size = New System.Drawing.Size(667, 13)
+        Me.lblMontantTotal.StylePriority.UseBackColor = False
+        Me.lblMontantTotal.StylePriority.UseFont = False
+        Me.lblMontantTotal.StylePriority.UseTextAlignment = False
+        Me.lblMontantTotal.Text = "Montant total :"
+        Me.lblMontantTotal.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleCenter
+        '
+        'lblNbTotalVir
+        '
+        Me.lblNbTotalVir.BackColor = System.Drawing.Color.Transparent
+        Me.lblNbTotalVir.BorderColor = System.Drawing.Color.Black
+        Me.lblNbTotalVir.CanGrow = False
+        Me.lblNbTotalVir.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.lblNbTotalVir.ForeColor = System.Drawing.Color.Black
+        Me.lblNbTotalVir.Location = New System.Drawing.Point(0, 8)
+        Me.lblNbTotalVir.Name = "lblNbTotalVir"
+        Me.lblNbTotalVir.Size = New System.Drawing.Size(667, 13)
+        Me.lblNbTotalVir.StylePriority.UseBackColor = False
+        Me.lblNbTotalVir.StylePriority.UseFont = False
+        Me.lblNbTotalVir.StylePriority.UseTextAlignment = False
+        Me.lblNbTotalVir.Text = "Nombre total de virements : "
+        Me.lblNbTotalVir.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleCenter
+        '
+        'PageFooter
+        '
+        Me.PageFooter.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.Text2})
+        Me.PageFooter.Height = 32
+        Me.PageFooter.Name = "PageFooter"
+        '
+        'Text2
+        '
+        Me.Text2.BackColor = System.Drawing.Color.Transparent
+        Me.Text2.BorderColor = System.Drawing.Color.Black
+        Me.Text2.CanGrow = False
+        Me.Text2.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.Text2.ForeColor = System.Drawing.Color.Black
+        Me.Text2.Location = New System.Drawing.Point(0, 17)
+        Me.Text2.Name = "Text2"
+        Me.Text2.Size = New System.Drawing.Size(667, 15)
+        Me.Text2.StylePriority.UseBackColor = False
+        Me.Text2.Text = "TURBO Suite Entreprise v2"
+        Me.Text2.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
+        '
+        'FormattingRule1
+        '
+        Me.FormattingRule1.Name = "FormattingRule1"
+        '
+        'GroupFooter
+        '
+        Me.GroupFooter.Height = 4
+        Me.GroupFooter.Name = "GroupFooter"
+        Me.GroupFooter.RepeatEveryPage = True
+        '
+        'DetailReportListe
+        '
+        Me.DetailReportListe.Bands.AddRange(New DevExpress.XtraReports.UI.Band() {Me.DetailListe})
+        Me.DetailReportListe.Level = 0
+        Me.DetailReportListe.Name = "DetailReportListe"
+        '
+        'DetailListe
+        '
+        Me.DetailListe.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.lblBENEF_CODE, Me.lblVIR_EXECUTION, Me.lblVIR_RS, Me.lblVIR_BQE_NOM, Me.lblVIR_REF_OPE, Me.lblVIR_MONTANT})
+        Me.DetailListe.Height = 13
+        Me.DetailListe.Name = "DetailListe"
+        '
+        'DetailReportSousTotal
+        '
+        Me.DetailReportSousTotal.Bands.AddRange(New DevExpress.XtraReports.UI.Band() {Me.DetailSousTotal})
+        Me.DetailReportSousTotal.Level = 1
+        Me.DetailReportSousTotal.Name = "DetailReportSousTotal"
+        '
+        'DetailSousTotal
+        '
+        Me.DetailSousTotal.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.lblSousTotalFormule})
+        Me.DetailSousTotal.Height = 22
+        Me.DetailSousTotal.Name = "DetailSousTotal"
+        '
+        'GroupHeader
+        '
+        Me.GroupHeader.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.Text3, Me.Text27, Me.Text22, Me.Text9, Me.Text17, Me.Text7, Me.Box3})
+        Me.GroupHeader.Height = 37
+        Me.GroupHeader.Name = "GroupHeader"
+        Me.GroupHeader.RepeatEveryPage = True
+        '
+        'GroupHeaderRecherche
+        '
+        Me.GroupHeaderRecherche.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.lblRecherche})
+        Me.GroupHeaderRecherche.Height = 21
+        Me.GroupHeaderRecherche.Level = 1
+        Me.GroupHeaderRecherche.Name = "GroupHeaderRecherche"
+        '
+        'GroupHeaderSelection
+        '
+        Me.GroupHeaderSelection.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.lblSelection})
+        Me.GroupHeaderSelection.Height = 21
+        Me.GroupHeaderSelection.Level = 2
+        Me.GroupHeaderSelection.Name = "GroupHeaderSelection"
+        '
+        'XrCrossBandBox1
+        '
+        Me.XrCrossBandBox1.AnchorVertical = CType((DevExpress.XtraReports.UI.VerticalAnchorStyles.Top Or DevExpress.XtraReports.UI.VerticalAnchorStyles.Bottom), DevExpress.XtraReports.UI.VerticalAnchorStyles)
+        Me.XrCrossBandBox1.BorderWidth = 1
+        Me.XrCrossBandBox1.EndBand = Me.GroupFooter
+        Me.XrCrossBandBox1.EndPoint = New System.Drawing.Point(0, 4)
+        Me.XrCrossBandBox1.Name = "XrCrossBandBox1"
+        Me.XrCrossBandBox1.StartBand = Me.GroupHeader
+        Me.XrCrossBandBox1.StartPoint = New System.Drawing.Point(0, 33)
+        Me.XrCrossBandBox1.Width = 667
+        '
+        'XR_VIREUR_VirementsStockListe
+        '
+        Me.Bands.AddRange(New DevExpress.XtraReports.UI.Band() {Me.Detail, Me.PageHeader, Me.ReportFooter, Me.PageFooter, Me.GroupFooter, Me.DetailReportListe, Me.DetailReportSousTotal, Me.GroupHeader, Me.GroupHeaderRecherche, Me.GroupHeaderSelection})
+        Me.CrossBandControls.AddRange(New DevExpress.XtraReports.UI.XRCrossBandControl() {Me.XrCrossBandBox1})
+        Me.FormattingRuleSheet.AddRange(New DevExpress.XtraReports.UI.FormattingRule() {Me.FormattingRule1})
+        Me.Margins = New System.Drawing.Printing.Margins(80, 80, 80, 40)
+        Me.PageHeight = 1169
+        Me.PageWidth = 827
+        Me.PaperKind = System.Drawing.Printing.PaperKind.A4
+        Me.Version = "9.2"
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+
+    End Sub
+    Friend WithEvents Detail As DevExpress.XtraReports.UI.DetailBand
+    Friend WithEvents PageHeader As DevExpress.XtraReports.UI.PageHeaderBand
+    Friend WithEvents ReportFooter As DevExpress.XtraReports.UI.ReportFooterBand
+    Friend WithEvents PageFooter As DevExpress.XtraReports.UI.PageFooterBand
+    Friend WithEvents XrPageInfo1 As DevExpress.XtraReports.UI.XRPageInfo
+    Friend WithEvents lblDate As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblSelection As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblRecherche As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text7 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text3 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text17 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text9 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text22 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text27 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Box3 As DevExpress.XtraReports.UI.XRControl
+    Friend WithEvents Box2 As DevExpress.XtraReports.UI.XRControl
+    Friend WithEvents lblSocNom As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text16 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblVIR_MONTANT As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblVIR_REF_OPE As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblVIR_BQE_NOM As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblVIR_RS As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblBENEF_CODE As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblVIR_EXECUTION As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents Text2 As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents FormattingRule1 As DevExpress.XtraReports.UI.FormattingRule
+    Friend WithEvents lblMontantTotal As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblNbTotalVir As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents lblSousTotalFormule As DevExpress.XtraReports.UI.XRLabel
+    Friend WithEvents GroupFooter As DevExpress.XtraReports.UI.GroupFooterBand
+    Friend WithEvents DetailReportListe As DevExpress.XtraReports.UI.DetailReportBand
+    Friend WithEvents DetailListe As DevExpress.XtraReports.UI.DetailBand
+    Friend WithEvents DetailReportSousTotal As DevExpress.XtraReports.UI.DetailReportBand
+    Friend WithEvents DetailSousTotal As DevExpress.XtraReports.UI.DetailBand
+    Friend WithEvents GroupHeader As DevExpress.XtraReports.UI.GroupHeaderBand
+    Friend WithEvents GroupHeaderRecherche As DevExpress.XtraReports.UI.GroupHeaderBand
+    Friend WithEvents GroupHeaderSelection As DevExpress.XtraReports.UI.GroupHeaderBand
+    Friend WithEvents XrCrossBandBox1 As DevExpress.XtraReports.UI.XRCrossBandBox
+End Class

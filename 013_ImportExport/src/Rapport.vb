@@ -1,0 +1,7 @@
+Imports TurboDLL
+''' <summary>
+''' Declares no members.
+''' </summary>
+Public Class Rapport
+   
+End Class
