@@ -2,7 +2,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraEditors.Repository
 
-Module General
+Public Module General
 
     Friend WithEvents PanelToolTip As DevExpress.XtraEditors.PanelControl
     Friend WithEvents CheckBox1 As DevExpress.XtraEditors.CheckEdit

@@ -1,0 +1,8 @@
+' Stand-in for DevExpress.Utils.WordWrap.
+Namespace DevExpress.Utils
+    Public Enum WordWrap
+        [Default]
+        [Wrap]
+        NoWrap
+    End Enum
+End Namespace

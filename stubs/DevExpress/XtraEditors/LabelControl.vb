@@ -1,0 +1,46 @@
+' Stand-in for DevExpress.XtraEditors.LabelControl: a label whose Appearance sets its font,
+' colours and alignment.
+Imports DevExpress.Utils
+
+Namespace DevExpress.XtraEditors
+    Public Class LabelControl
+        Inherits Label
+
+        Private WithEvents mAppearance As New AppearanceObject
+        Private mAutoSizeMode As LabelAutoSizeMode = LabelAutoSizeMode.Default
+
+        Public Sub New()
+            AutoSize = True
+        End Sub
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property Appearance As AppearanceObject
+            Get
+                Return mAppearance
+            End Get
+        End Property
+
+        Public Property AutoSizeMode As LabelAutoSizeMode
+            Get
+                Return mAutoSizeMode
+            End Get
+            Set(ByVal value As LabelAutoSizeMode)
+                mAutoSizeMode = value
+                AutoSize = value <> LabelAutoSizeMode.None AndAlso value <> LabelAutoSizeMode.Vertical
+            End Set
+        End Property
+
+        Public Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
+        Public Property LineVisible As Boolean
+        Public Property AllowHtmlString As Boolean
+        Public Property ShowLineShadow As Boolean
+
+        Private Sub mAppearance_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles mAppearance.Changed
+            mAppearance.ApplyTo(Me)
+            Select Case mAppearance.TextOptions.HAlignment
+                Case HorzAlignment.Center : TextAlign = ContentAlignment.MiddleCenter
+                Case HorzAlignment.Far : TextAlign = ContentAlignment.MiddleRight
+            End Select
+        End Sub
+    End Class
+End Namespace
