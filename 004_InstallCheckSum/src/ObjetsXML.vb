@@ -1,12 +1,14 @@
 Option Explicit On
 
+Namespace Global.TurboDLL.GestionFichierXML
+
 ''' <summary>
 ''' TypeName fixes the XML type name, so renaming the class does not change what the serializer
 ''' expects.
 ''' </summary>
 <Global.System.SerializableAttribute(),  _
  Global.System.Xml.Serialization.XmlTypeAttribute(TypeName:="PROFILS")>  _
-Public Class PROFILS
+Partial Public Class PROFILS
 	
 	''' <summary>
 	''' XmlSerializer reads and writes these public fields. The matching properties carry XmlIgnore,
@@ -625,7 +627,7 @@ Public Class SOCIETE_COMPTE
 End Class
 <Global.System.SerializableAttribute(),  _
  Global.System.Xml.Serialization.XmlTypeAttribute(TypeName:="AUTORISATIONS")>  _
-Public Class AUTORISATIONS
+Partial Public Class AUTORISATIONS
 	
 	''' <summary>
 	''' Each access right is kept as raw text, and a Nothing value is left out of the XML.
@@ -860,3 +862,4 @@ Public Class NewDataSet
 		End Set
 	End Property
 End Class
+End Namespace
