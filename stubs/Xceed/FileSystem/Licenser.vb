@@ -1,0 +1,10 @@
+' Stand-in for Xceed.FileSystem.Licenser: holds the licence key that the code assigns before using
+' the library. Any value is accepted and nothing is checked.
+Namespace Xceed.FileSystem
+    Public NotInheritable Class Licenser
+        Private Sub New()
+        End Sub
+
+        Public Shared Property LicenseKey As String
+    End Class
+End Namespace
