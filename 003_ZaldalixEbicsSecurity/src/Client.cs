@@ -420,10 +420,6 @@ namespace Zaldalix.Ebics.Security
                 IntPtrToByteArray(dest[i], intptr[i], EBICSMAXCERT);
             }
 
-            for (i = 0; i < intptr.Length; i++)
-            {
-                Marshal.FreeHGlobal(intptr[i]);
-            }
             Marshal.FreeHGlobal(src);
         }
 
