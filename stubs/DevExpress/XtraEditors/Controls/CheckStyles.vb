@@ -20,5 +20,6 @@ Namespace DevExpress.XtraEditors.Controls
         Style15
         Style16
         UserDefined
+        UndefinedOrOther
     End Enum
 End Namespace

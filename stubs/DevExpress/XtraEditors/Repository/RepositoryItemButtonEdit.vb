@@ -1,5 +1,5 @@
 ' Stand-in for DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit: a text editor's
-' settings with its side buttons.
+' settings with its side buttons (one Ellipsis button until others are added).
 Imports DevExpress.XtraEditors.Controls
 
 Namespace DevExpress.XtraEditors.Repository
@@ -9,7 +9,37 @@ Namespace DevExpress.XtraEditors.Repository
         Public Event ButtonClick As ButtonPressedEventHandler
         Public Event ButtonPressed As ButtonPressedEventHandler
 
-        Public Property TextEditStyle As TextEditStyles = TextEditStyles.Standard
+        Private ReadOnly mButtons As New EditorButtonCollection
+        Private mTextEditStyle As TextEditStyles = TextEditStyles.Standard
+
+        Public Sub New()
+            mButtons.AddDefault(CreateDefaultButton())
+            AddHandler mButtons.CollectionChanged, Sub(s, e) OnPropertiesChanged()
+        End Sub
+
+        ' The button that the editor shows until the designer or the code adds its own.
+        Protected Overridable Function CreateDefaultButton() As EditorButton
+            Return New EditorButton(ButtonPredefines.Ellipsis)
+        End Function
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property Buttons As EditorButtonCollection
+            Get
+                Return mButtons
+            End Get
+        End Property
+
+        Public Property TextEditStyle As TextEditStyles
+            Get
+                Return mTextEditStyle
+            End Get
+            Set(ByVal value As TextEditStyles)
+                mTextEditStyle = value
+                OnPropertiesChanged()
+            End Set
+        End Property
+
+        Public Property ButtonsStyle As BorderStyles = BorderStyles.Default
 
         Friend Sub RaiseButtonClick(ByVal sender As Object, ByVal e As ButtonPressedEventArgs)
             RaiseEvent ButtonPressed(sender, e)

@@ -1,0 +1,8 @@
+' Stand-in for DevExpress.Utils.ToolTipType.
+Namespace DevExpress.Utils
+    Public Enum ToolTipType
+        [Default]
+        Standard
+        SuperTip
+    End Enum
+End Namespace
