@@ -1,5 +1,7 @@
 ' Stand-in for DevExpress.XtraEditors.CheckEdit: a check box editor. Its value is
-' Properties.ValueChecked or ValueUnchecked; its text is Properties.Caption.
+' Properties.ValueChecked or ValueUnchecked; its text is Properties.Caption. Check editors of one
+' container that share a Properties.RadioGroupIndex (0 or more) act as radio buttons: checking
+' one unchecks the others, and a click does not uncheck a checked one.
 Imports DevExpress.XtraEditors.Repository
 
 Namespace DevExpress.XtraEditors
@@ -75,6 +77,12 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Protected Overrides Sub OnEditValueChanged()
+            If Checked AndAlso Properties.RadioGroupIndex >= 0 AndAlso Parent IsNot Nothing Then
+                For Each c In Parent.Controls
+                    Dim other = TryCast(c, CheckEdit)
+                    If other IsNot Nothing AndAlso other IsNot Me AndAlso other.Properties.RadioGroupIndex = Properties.RadioGroupIndex Then other.Checked = False
+                Next
+            End If
             MyBase.OnEditValueChanged()
             RaiseEvent CheckedChanged(Me, EventArgs.Empty)
             RaiseEvent CheckStateChanged(Me, EventArgs.Empty)
@@ -88,7 +96,12 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Private Sub mBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles mBox.CheckedChanged
-            If Not mUpdating Then Checked = mBox.Checked
+            If mUpdating Then Return
+            If Not mBox.Checked AndAlso Checked AndAlso Properties.RadioGroupIndex >= 0 Then
+                UpdateDisplayText()
+                Return
+            End If
+            Checked = mBox.Checked
         End Sub
 
         Private Sub mBox_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mBox.Click

@@ -1,5 +1,6 @@
 ' Stand-in for DevExpress.XtraEditors.DateEdit: a date editor. Its value is a Date (or Nothing);
-' it is shown through the display format and read back through the edit format or the mask.
+' it is shown through the display format and read back through the edit format or the mask. Its
+' drop-down is a calendar.
 Imports DevExpress.XtraEditors.Repository
 
 Namespace DevExpress.XtraEditors
@@ -7,6 +8,8 @@ Namespace DevExpress.XtraEditors
         Inherits PopupBaseEdit
 
         Public Event DateTimeChanged As EventHandler
+
+        Private mCalendar As MonthCalendar
 
         Protected Overrides Function CreateRepositoryItem() As RepositoryItem
             Return New RepositoryItemDateEdit
@@ -46,6 +49,22 @@ Namespace DevExpress.XtraEditors
             If Properties.ParseDate(text, d) Then Return d
             Return EditValue
         End Function
+
+        Protected Overrides Function CreatePopupControl() As Control
+            mCalendar = New MonthCalendar With {.MaxSelectionCount = 1}
+            If TypeOf EditValue Is Date Then mCalendar.SetDate(CDate(EditValue))
+            AddHandler mCalendar.DateSelected, Sub(s, e) ClosePopup(PopupCloseMode.Normal)
+            Return mCalendar
+        End Function
+
+        ' The day picked in the calendar, at the time of the value held.
+        Protected Overrides Sub AcceptPopupValue()
+            If mCalendar Is Nothing Then Return
+            Dim d = mCalendar.SelectionStart.Date
+            If TypeOf EditValue Is Date Then d = d.Add(CDate(EditValue).TimeOfDay)
+            mCalendar = Nothing
+            EditValue = d
+        End Sub
 
         Protected Overrides Sub OnEditValueChanged()
             MyBase.OnEditValueChanged()

@@ -19,6 +19,7 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Property SmallImages As Object
         Public Property LargeImages As Object
+        Public Property GlyphAlignment As DevExpress.Utils.HorzAlignment = DevExpress.Utils.HorzAlignment.Default
 
         ' The text of the item that stands for the value.
         Public Overrides Function GetDisplayText(ByVal editValue As Object) As String

@@ -1,0 +1,38 @@
+' Stand-in for DevExpress.XtraGrid.Views.Grid.GridOptionsSelection: how the user selects rows or
+' cells.
+Imports DevExpress.XtraGrid.Views.Base
+
+Namespace DevExpress.XtraGrid.Views.Grid
+    Public Class GridOptionsSelection
+        Inherits ViewBaseOptions
+
+        Private mMultiSelect As Boolean
+        Private mMultiSelectMode As GridMultiSelectMode = GridMultiSelectMode.RowSelect
+
+        Public Property MultiSelect As Boolean
+            Get
+                Return mMultiSelect
+            End Get
+            Set(ByVal value As Boolean)
+                mMultiSelect = value
+                OnChanged()
+            End Set
+        End Property
+
+        Public Property MultiSelectMode As GridMultiSelectMode
+            Get
+                Return mMultiSelectMode
+            End Get
+            Set(ByVal value As GridMultiSelectMode)
+                mMultiSelectMode = value
+                OnChanged()
+            End Set
+        End Property
+
+        Public Property EnableAppearanceFocusedCell As Boolean = True
+        Public Property EnableAppearanceFocusedRow As Boolean = True
+        Public Property EnableAppearanceHideSelection As Boolean = True
+        Public Property InvertSelection As Boolean
+        Public Property UseIndicatorForSelection As Boolean = True
+    End Class
+End Namespace
