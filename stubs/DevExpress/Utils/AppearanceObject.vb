@@ -45,9 +45,31 @@ Namespace DevExpress.Utils
         Public Property BackColor2 As Color = Color.Empty
         Public Property BorderColor As Color = Color.Empty
         Public Property GradientMode As Drawing2D.LinearGradientMode
+        Private mImage As Image
+
         Public Property Image As Image
+            Get
+                Return mImage
+            End Get
+            Set(ByVal value As Image)
+                mImage = value
+                RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
         Public Property Options As New AppearanceOptions
-        Public Property TextOptions As New TextOptions
+
+        Private WithEvents mTextOptions As New TextOptions
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property TextOptions As TextOptions
+            Get
+                Return mTextOptions
+            End Get
+        End Property
+
+        Private Sub mTextOptions_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles mTextOptions.Changed
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
 
         ' Applies the colours and the font that are in use to a Windows Forms control.
         Friend Sub ApplyTo(ByVal c As Control)

@@ -37,10 +37,12 @@ Namespace DevExpress.XtraEditors
 
         Private Sub mAppearance_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles mAppearance.Changed
             mAppearance.ApplyTo(Me)
-            Select Case mAppearance.TextOptions.HAlignment
-                Case HorzAlignment.Center : TextAlign = ContentAlignment.MiddleCenter
-                Case HorzAlignment.Far : TextAlign = ContentAlignment.MiddleRight
-            End Select
+            ' The text's place: across by HAlignment, down by VAlignment.
+            Dim h = mAppearance.TextOptions.HAlignment
+            Dim v = mAppearance.TextOptions.VAlignment
+            Dim row = If(v = VertAlignment.Center, 1, If(v = VertAlignment.Bottom, 2, 0))
+            Dim col = If(h = HorzAlignment.Center, 1, If(h = HorzAlignment.Far, 2, 0))
+            TextAlign = CType(CInt(ContentAlignment.TopLeft) << (row * 4 + col), ContentAlignment)
         End Sub
     End Class
 End Namespace

@@ -23,6 +23,7 @@ Namespace DevExpress.XtraEditors
 
         Private Sub mAppearance_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles mAppearance.Changed
             mAppearance.ApplyTo(Me)
+            If mAppearance.Image IsNot Nothing Then Image = mAppearance.Image
         End Sub
     End Class
 

@@ -165,6 +165,33 @@ Namespace DevExpress.XtraEditors
             OnMouseUp(e)
         End Sub
 
+        ' Files dropped on the text box are dropped on the editor.
+        Public Overrides Property AllowDrop As Boolean
+            Get
+                Return MyBase.AllowDrop
+            End Get
+            Set(ByVal value As Boolean)
+                MyBase.AllowDrop = value
+                mBox.AllowDrop = value
+            End Set
+        End Property
+
+        Private Sub mBox_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles mBox.DragEnter
+            OnDragEnter(e)
+        End Sub
+
+        Private Sub mBox_DragOver(ByVal sender As Object, ByVal e As DragEventArgs) Handles mBox.DragOver
+            OnDragOver(e)
+        End Sub
+
+        Private Sub mBox_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles mBox.DragDrop
+            OnDragDrop(e)
+        End Sub
+
+        Private Sub mBox_DragLeave(ByVal sender As Object, ByVal e As EventArgs) Handles mBox.DragLeave
+            OnDragLeave(e)
+        End Sub
+
         Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
             MyBase.OnGotFocus(e)
             mBox.Focus()
