@@ -9,6 +9,7 @@ Imports DevExpress.XtraEditors.Controls
 Namespace DevExpress.XtraEditors
     Public Class CheckedListBoxControl
         Inherits CheckedListBox
+        Implements ISupportInitialize
 
         Public Event ItemChecking As ItemCheckingEventHandler
         Public Shadows Event ItemCheck As DevExpress.XtraEditors.Controls.ItemCheckEventHandler
@@ -94,6 +95,12 @@ Namespace DevExpress.XtraEditors
             Finally
                 mSyncing = False
             End Try
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
         Protected Overrides Sub OnItemCheck(ByVal ice As Windows.Forms.ItemCheckEventArgs)

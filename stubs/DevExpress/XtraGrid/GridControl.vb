@@ -131,9 +131,22 @@ Namespace DevExpress.XtraGrid
             Return TryCast(ListBindingHelper.GetList(mDataSource, mDataMember), IList)
         End Function
 
+        ' Hands the list to the main view; a data set or table still being built by the designer
+        ' is handed over once built.
         Private Sub BindView()
             If mInit > 0 OrElse mMainView Is Nothing Then Return
+            Dim pending = TryCast(mDataSource, ISupportInitializeNotification)
+            If pending IsNot Nothing AndAlso Not pending.IsInitialized Then
+                RemoveHandler pending.Initialized, AddressOf DataSource_Initialized
+                AddHandler pending.Initialized, AddressOf DataSource_Initialized
+                Return
+            End If
             mMainView.SetDataSource(ResolveList())
+        End Sub
+
+        Private Sub DataSource_Initialized(ByVal sender As Object, ByVal e As EventArgs)
+            RemoveHandler CType(sender, ISupportInitializeNotification).Initialized, AddressOf DataSource_Initialized
+            If sender Is mDataSource Then BindView()
         End Sub
 
         Public Sub RefreshDataSource()
@@ -159,6 +172,12 @@ Namespace DevExpress.XtraGrid
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             mInit = Math.Max(0, mInit - 1)
             If mInit = 0 Then BindView()
+        End Sub
+
+        ' Controls that the code puts on the grid (a message label) show over the rows.
+        Protected Overrides Sub OnControlAdded(ByVal e As ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            If e.Control IsNot mGrid Then e.Control.BringToFront()
         End Sub
 
         Private Sub mGrid_HandleCreated(ByVal sender As Object, ByVal e As EventArgs) Handles mGrid.HandleCreated

@@ -75,6 +75,13 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
+        ' The columns that the grid shows, in order.
+        Protected Overridable ReadOnly Property ShownColumns As List(Of GridColumn)
+            Get
+                Return VisibleColumns
+            End Get
+        End Property
+
         Public ReadOnly Property GroupedColumns As List(Of GridColumn)
             Get
                 Return mSortInfo.Take(GroupCount).Select(Function(s) s.Column).ToList()
@@ -281,6 +288,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             mFocusedKey = If(mFocused >= 0, RowKey(mRows(mFocused)), Nothing)
             mSelected.RemoveWhere(Function(k) Not mHandleOfKey.ContainsKey(k))
             mSelectedCells.RemoveAll(Function(c) Not mHandleOfKey.ContainsKey(c.Key))
+            ' With multiple selection, the focused row is selected when nothing else is.
+            If IsMultiSelect AndAlso mSelected.Count = 0 AndAlso mSelectedCells.Count = 0 AndAlso mFocusedKey IsNot Nothing Then mSelected.Add(mFocusedKey)
             If oldCount <> mDisplay.Count Then RaiseEvent RowCountChanged(Me, EventArgs.Empty)
             If oldFocus <> mFocused Then RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(oldFocus, mFocused))
         End Sub
@@ -780,7 +789,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Protected Function SelectedCellsOf() As List(Of GridCell)
             EnsureRows()
             Dim result As New List(Of GridCell)
-            Dim cols = VisibleColumns
+            Dim cols = ShownColumns
             For Each h In GetSelectedRows()
                 If h < 0 Then Continue For
                 Dim key = RowKey(mRows(h))

@@ -65,6 +65,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Get
         End Property
 
+        ' The visible columns but those that group the view (unless ShowGroupedColumns).
+        Protected Overrides ReadOnly Property ShownColumns As List(Of GridColumn)
+            Get
+                Return VisibleColumns.Where(Function(c) OptionsView.ShowGroupedColumns OrElse c.GroupIndex < 0).ToList()
+            End Get
+        End Property
+
         Public Sub ExpandAllGroups()
             DataChanged(False)
         End Sub
@@ -80,7 +87,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub CopyToClipboard()
             Dim cells = SelectedCellsOf()
             If cells.Count = 0 Then Return
-            Dim cols = VisibleColumns.Where(Function(c) cells.Any(Function(x) x.Column Is c)).ToList()
+            Dim cols = ShownColumns.Where(Function(c) cells.Any(Function(x) x.Column Is c)).ToList()
             Dim sb As New Text.StringBuilder
             If OptionsBehavior.CopyToClipboardWithColumnHeaders Then
                 sb.AppendLine(String.Join(vbTab, cols.Select(Function(c) c.GetCaption())))
@@ -179,10 +186,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If g Is Nothing OrElse InitCount > 0 Then Return
             Dim shown = DisplayHandles
             If g.IsCurrentCellInEditMode Then g.CancelEdit()
+            Dim firstShown = g.FirstDisplayedScrollingRowIndex
             mRefreshing = True
             g.SuspendLayout()
             Try
-                Dim cols = VisibleColumns
+                Dim cols = ShownColumns
                 g.Rows.Clear()
                 g.Columns.Clear()
                 g.ColumnHeadersVisible = OptionsView.ShowColumnHeaders
@@ -233,6 +241,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                         Catch ex As InvalidOperationException
                         End Try
                     End If
+                    If firstShown > 0 AndAlso firstShown < g.Rows.Count Then g.FirstDisplayedScrollingRowIndex = firstShown
                     g.ClearSelection()
                     Dim selected = GetSelectedRows()
                     For i = 0 To shown.Count - 1
