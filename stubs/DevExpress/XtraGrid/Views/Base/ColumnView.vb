@@ -75,6 +75,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
+        Public Function GetVisibleColumn(ByVal visibleIndex As Integer) As GridColumn
+            Dim vis = VisibleColumns
+            Return If(visibleIndex >= 0 AndAlso visibleIndex < vis.Count, vis(visibleIndex), Nothing)
+        End Function
+
         ' The columns that the grid shows, in order.
         Protected Overridable ReadOnly Property ShownColumns As List(Of GridColumn)
             Get
