@@ -1,0 +1,23 @@
+' Stand-in for DevExpress.XtraCharts.CustomDrawSeriesPointEventArgs: lets code change the label
+' text or colour of a point before it is drawn.
+Namespace DevExpress.XtraCharts
+    Public Delegate Sub CustomDrawSeriesPointEventHandler(ByVal sender As Object, ByVal e As CustomDrawSeriesPointEventArgs)
+
+    Public Class CustomDrawSeriesPointEventArgs
+        Inherits EventArgs
+
+        Public Sub New(ByVal series As Series, ByVal point As SeriesPoint, ByVal labelText As String, ByVal color As Color)
+            Me.Series = series
+            Me.SeriesPoint = point
+            Me.LabelText = labelText
+            Me.Color = color
+        End Sub
+
+        Public ReadOnly Property Series As Series
+        Public ReadOnly Property SeriesPoint As SeriesPoint
+        Public Property LabelText As String
+        Public Property LegendText As String = ""
+        Public Property Color As Color
+        Public Property SeriesDrawOptions As Object
+    End Class
+End Namespace
