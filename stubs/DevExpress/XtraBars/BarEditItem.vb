@@ -1,7 +1,9 @@
 ' Stand-in for DevExpress.XtraBars.BarEditItem: an editor on a bar. Its settings (Edit) are a
 ' repository item; each link shows an editor of that kind (RepositoryItemDateEdit: a DateEdit,
 ' ...) holding the item's EditValue. A value typed in the editor becomes EditValue and raises
-' EditValueChanged here; the editor raises the handlers of the repository item's events.
+' EditValueChanged here and on the repository item; the editor raises the handlers of the
+' repository item's other events (ButtonClick, ...). A value set in code raises only this item's
+' EditValueChanged.
 Imports System.Reflection
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors
@@ -18,6 +20,8 @@ Namespace DevExpress.XtraBars
 
         Private mEdit As RepositoryItem
         Private mEditValue As Object
+        ' While the item's value is put into an editor.
+        Private mPushing As Boolean
 
         Public Sub New()
         End Sub
@@ -61,14 +65,15 @@ Namespace DevExpress.XtraBars
             Return New BarEditItemLink(Me)
         End Function
 
-        ' An editor of the kind of the repository item: DevExpress.XtraEditors.X for
+        ' An editor of the kind of the repository item: DevExpress.XtraEditors.X (or XControl) for
         ' RepositoryItemX, with a copy of its settings; Nothing when the stand-in has none.
         Private Function CreateEditor() As BaseEdit
             If mEdit Is Nothing Then Return Nothing
             Dim t As Type = mEdit.GetType()
             While t IsNot Nothing AndAlso t IsNot GetType(RepositoryItem)
                 If t.Name.StartsWith("RepositoryItem") Then
-                    Dim editorType As Type = GetType(BaseEdit).Assembly.GetType("DevExpress.XtraEditors." & t.Name.Substring("RepositoryItem".Length))
+                    Dim editorName As String = "DevExpress.XtraEditors." & t.Name.Substring("RepositoryItem".Length)
+                    Dim editorType As Type = If(GetType(BaseEdit).Assembly.GetType(editorName), GetType(BaseEdit).Assembly.GetType(editorName & "Control"))
                     If editorType IsNot Nothing AndAlso GetType(BaseEdit).IsAssignableFrom(editorType) AndAlso editorType.GetConstructor(Type.EmptyTypes) IsNot Nothing Then
                         Dim editor As BaseEdit = DirectCast(Activator.CreateInstance(editorType), BaseEdit)
                         If editor.Properties.GetType().IsAssignableFrom(mEdit.GetType()) Then
@@ -84,13 +89,15 @@ Namespace DevExpress.XtraBars
         End Function
 
         ' The handlers joined to the events of the repository item are joined to those of the
-        ' editor's copy of it (where it has none of its own).
+        ' editor's copy of it (where it has none of its own), but for the value events, which the
+        ' item raises itself.
         Private Shared Sub CopyEventHandlers(ByVal source As RepositoryItem, ByVal target As RepositoryItem)
             Dim t As Type = target.GetType()
             While t IsNot Nothing AndAlso t IsNot GetType(Component)
                 If t.IsAssignableFrom(source.GetType()) Then
                     For Each field As FieldInfo In t.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
                         If Not GetType([Delegate]).IsAssignableFrom(field.FieldType) Then Continue For
+                        If field.Name = "EditValueChangedEvent" OrElse field.Name = "EditValueChangingEvent" Then Continue For
                         If field.GetValue(target) Is Nothing Then field.SetValue(target, field.GetValue(source))
                     Next
                 End If
@@ -102,7 +109,16 @@ Namespace DevExpress.XtraBars
             Dim editor As BaseEdit = CreateEditor()
             If editor Is Nothing Then Return MyBase.CreateView(link, If(kind = BarViewKind.StatusBar, kind, BarViewKind.Toolbar))
             editor.EditValue = mEditValue
-            AddHandler editor.EditValueChanged, Sub() EditValue = editor.EditValue
+            AddHandler editor.EditValueChanging,
+                Sub(sender As Object, e As DevExpress.XtraEditors.Controls.ChangingEventArgs)
+                    If Not mPushing Then mEdit.RaiseEditValueChanging(editor, e)
+                End Sub
+            AddHandler editor.EditValueChanged,
+                Sub(sender As Object, e As EventArgs)
+                    If mPushing Then Return
+                    EditValue = editor.EditValue
+                    mEdit.RaiseEditValueChanged(editor, e)
+                End Sub
             AddHandler editor.Enter, Sub() RaiseEvent ShownEditor(Me, New ItemClickEventArgs(Me, link))
             AddHandler editor.Leave, Sub() RaiseEvent HiddenEditor(Me, New ItemClickEventArgs(Me, link))
             Return New ToolStripControlHost(editor)
@@ -125,7 +141,13 @@ Namespace DevExpress.XtraBars
                 host.Width = link.Width
             End If
             Dim editor As BaseEdit = DirectCast(host.Control, BaseEdit)
-            If Not Object.Equals(editor.EditValue, mEditValue) Then editor.EditValue = mEditValue
+            If Object.Equals(editor.EditValue, mEditValue) Then Return
+            mPushing = True
+            Try
+                editor.EditValue = mEditValue
+            Finally
+                mPushing = False
+            End Try
         End Sub
     End Class
 End Namespace

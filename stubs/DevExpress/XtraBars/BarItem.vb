@@ -173,6 +173,7 @@ Namespace DevExpress.XtraBars
         Public Property ItemAppearance As New AppearanceObject
         Public Property ItemInMenuAppearance As New AppearanceObject
         Public Property AllowHtmlText As DefaultBoolean = DefaultBoolean.Default
+        Public Property ItemClickFireMode As BarItemEventFireMode = BarItemEventFireMode.Default
 
         ' Raises ItemClick as a click on no particular link does.
         Public Overridable Sub PerformClick()

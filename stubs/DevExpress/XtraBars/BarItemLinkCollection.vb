@@ -123,6 +123,14 @@ Namespace DevExpress.XtraBars
             mList.Remove(link)
         End Sub
 
+        ' Puts the same links in another order (used by RestoreLayoutFromXml).
+        Friend Sub Reorder(ByVal links As IEnumerable(Of BarItemLink))
+            Dim ordered As New List(Of BarItemLink)(links)
+            mList.Clear()
+            mList.AddRange(ordered)
+            If mHost IsNot Nothing Then mHost.LinksChanged()
+        End Sub
+
         Friend Function ToArray() As BarItemLink()
             Return mList.ToArray()
         End Function

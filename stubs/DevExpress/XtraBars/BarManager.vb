@@ -328,8 +328,9 @@ Namespace DevExpress.XtraBars
         End Sub
 
         ' Reads a layout written by SaveLayoutToXml: the bars named in it take its place and
-        ' visibility; their links come in its order with its visibility and groups. Links that the
-        ' file names and the bar lacks are made; links the file does not name stay, after them.
+        ' visibility; their links (the same link objects) come in its order with its visibility
+        ' and groups. Links that the file names and the bar lacks are made; links the file does not
+        ' name stay, after them.
         Public Sub RestoreLayoutFromXml(ByVal xmlFile As String)
             Using stream As New IO.FileStream(xmlFile, IO.FileMode.Open, IO.FileAccess.Read)
                 RestoreLayoutFromStream(stream)
@@ -359,34 +360,26 @@ Namespace DevExpress.XtraBars
         End Sub
 
         Private Sub ReadLinks(ByVal node As XmlElement, ByVal links As BarItemLinkCollection)
-            Dim kept As New List(Of BarItemLink)(links.ToArray())
-            Dim ordered As New List(Of Tuple(Of BarItem, XmlElement))
+            Dim remaining As New List(Of BarItemLink)(links.ToArray())
+            Dim ordered As New List(Of BarItemLink)
             For Each linkNode As XmlElement In node.SelectNodes("Link")
                 Dim item As BarItem = mItems(linkNode.GetAttribute("Item"))
-                If item IsNot Nothing Then ordered.Add(Tuple.Create(item, linkNode))
+                If item Is Nothing Then Continue For
+                Dim link As BarItemLink = remaining.Find(Function(l) l.Item Is item)
+                If link Is Nothing Then
+                    link = links.Add(item)
+                Else
+                    remaining.Remove(link)
+                End If
+                ordered.Add(link)
+                If linkNode.HasAttribute("Visible") Then link.Visible = XmlConvert.ToBoolean(linkNode.GetAttribute("Visible"))
+                If linkNode.HasAttribute("BeginGroup") Then link.BeginGroup = XmlConvert.ToBoolean(linkNode.GetAttribute("BeginGroup"))
+                If linkNode.HasAttribute("Caption") Then link.UserCaption = linkNode.GetAttribute("Caption")
             Next
             If ordered.Count = 0 Then Return
-            ' The links are made again in the file's order, then those it does not name.
-            Dim states As New List(Of Tuple(Of BarItem, Boolean, Boolean, String))
-            For Each entry As Tuple(Of BarItem, XmlElement) In ordered
-                Dim linkNode As XmlElement = entry.Item2
-                Dim existing As BarItemLink = kept.Find(Function(l) l.Item Is entry.Item1)
-                If existing IsNot Nothing Then kept.Remove(existing)
-                states.Add(Tuple.Create(entry.Item1,
-                                        If(linkNode.HasAttribute("Visible"), XmlConvert.ToBoolean(linkNode.GetAttribute("Visible")), True),
-                                        If(linkNode.HasAttribute("BeginGroup"), XmlConvert.ToBoolean(linkNode.GetAttribute("BeginGroup")), False),
-                                        linkNode.GetAttribute("Caption")))
-            Next
-            For Each link As BarItemLink In kept
-                states.Add(Tuple.Create(link.Item, link.Visible, link.BeginGroup, link.UserCaption))
-            Next
-            links.Clear()
-            For Each state As Tuple(Of BarItem, Boolean, Boolean, String) In states
-                Dim link As BarItemLink = links.Add(state.Item1)
-                link.Visible = state.Item2
-                link.BeginGroup = state.Item3
-                If state.Item4 <> "" Then link.UserCaption = state.Item4
-            Next
+            ' The links the file does not name stay, after those it names.
+            ordered.AddRange(remaining)
+            links.Reorder(ordered)
         End Sub
 
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)

@@ -7,11 +7,6 @@ Namespace DevExpress.XtraBars
 
         Friend Shared Sub Fill(ByVal strip As ToolStrip, ByVal links As BarItemLinkCollection, ByVal kind As BarViewKind)
             strip.SuspendLayout()
-            For Each view As ToolStripItem In strip.Items.Cast(Of ToolStripItem)().ToArray()
-                ' Drop-downs belong to submenus and popup menus and are kept.
-                Dim dropDownItem As ToolStripDropDownItem = TryCast(view, ToolStripDropDownItem)
-                If dropDownItem IsNot Nothing Then dropDownItem.DropDown = Nothing
-            Next
             strip.Items.Clear()
             For Each link As BarItemLink In links
                 link.Separator = Nothing

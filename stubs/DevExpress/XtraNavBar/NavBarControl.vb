@@ -38,11 +38,11 @@ Namespace DevExpress.XtraNavBar
         Private viewInfo As NavBarViewInfo
 
         Public Sub New()
-            AutoScroll = True
             mGroups = New NavGroupCollection(Me)
             mItems = New NavItemCollection(Me)
             mOptionsNavPane = New NavPaneOptions(Me)
             viewInfo = New NavBarViewInfo(Me)
+            AutoScroll = True
         End Sub
 
         ' The height of the caption band at the top of a navigation pane.
@@ -240,7 +240,7 @@ Namespace DevExpress.XtraNavBar
 
         Private Sub ReleaseLink(ByVal link As NavBarItemLink)
             If AllowSelectedLink AndAlso link.Group IsNot Nothing Then
-                If link.Group IsNot mActiveGroup AndAlso mPaintStyleKind <> NavBarViewKind.ExplorerBar Then ActiveGroup = link.Group
+                If link.Group IsNot mActiveGroup AndAlso IsPaneView Then ActiveGroup = link.Group
                 link.Group.SelectedLink = link
             End If
             Dim e As New NavBarLinkEventArgs(link)
@@ -250,7 +250,7 @@ Namespace DevExpress.XtraNavBar
         End Sub
 
         Private Sub ClickHeader(ByVal group As NavBarGroup)
-            If mPaintStyleKind = NavBarViewKind.ExplorerBar OrElse (mPaintStyleKind = NavBarViewKind.Default AndAlso Not IsPaneView) Then
+            If Not IsPaneView Then
                 group.Expanded = Not group.Expanded
                 Return
             End If
@@ -258,10 +258,11 @@ Namespace DevExpress.XtraNavBar
             If mOptionsNavPane.NavPaneState = NavPaneState.Collapsed Then ShowNavPaneForm()
         End Sub
 
-        ' Whether one group at a time shows its content (navigation pane, side bar).
+        ' Whether one group at a time shows its content (navigation pane, side bar); the default
+        ' view is an explorer bar.
         Private ReadOnly Property IsPaneView As Boolean
             Get
-                Return mPaintStyleKind = NavBarViewKind.NavigationPane OrElse mPaintStyleKind = NavBarViewKind.SideBar OrElse mPaintStyleKind = NavBarViewKind.Default
+                Return mPaintStyleKind = NavBarViewKind.NavigationPane OrElse mPaintStyleKind = NavBarViewKind.SideBar
             End Get
         End Property
 
@@ -385,6 +386,8 @@ Namespace DevExpress.XtraNavBar
         ' by its content.
         Protected Overrides Sub OnLayout(ByVal levent As LayoutEventArgs)
             MyBase.OnLayout(levent)
+            ' Layout may come from the base constructor, before the collections exist.
+            If viewInfo Is Nothing Then Return
             viewInfo.Calc(ClientRectangle)
             If mDirty AndAlso Not IsHandleCreated Then Return
             Dim width As Integer = ClientSize.Width
