@@ -313,7 +313,11 @@ Namespace DevExpress.XtraNavBar
                 If Not HideGroupCaptions Then mViewControls.Add(CreateHeader(group, collapsed))
                 If collapsed OrElse Not GroupShowsContent(group) Then Continue For
                 If group.GroupStyle = NavBarGroupStyle.ControlContainer AndAlso group.ControlContainer IsNot Nothing Then
-                    If group.ControlContainer.Parent IsNot Me Then Controls.Add(group.ControlContainer)
+                    If group.ControlContainer.Parent IsNot Me Then
+                        ' Back from the collapsed pane's window.
+                        group.ControlContainer.Dock = DockStyle.None
+                        Controls.Add(group.ControlContainer)
+                    End If
                     group.ControlContainer.Visible = True
                 Else
                     mViewControls.Add(CreateLinkList(group))
@@ -372,8 +376,8 @@ Namespace DevExpress.XtraNavBar
                     .Margin = New Padding(0),
                     .TabStop = False}
                 entry.FlatAppearance.BorderSize = 0
-                If AllowSelectedLink AndAlso link Is group.SelectedLink Then entry.BackColor = SystemColors.Highlight : entry.ForeColor = SystemColors.HighlightText
                 link.Item.Appearance.ApplyTo(entry)
+                If AllowSelectedLink AndAlso link Is group.SelectedLink Then entry.BackColor = SystemColors.Highlight : entry.ForeColor = SystemColors.HighlightText
                 AddHandler entry.MouseDown, Sub(sender As Object, e As MouseEventArgs) If e.Button = MouseButtons.Left Then PressLink(current)
                 AddHandler entry.Click, Sub() ReleaseLink(current)
                 list.Controls.Add(entry)
