@@ -6,6 +6,9 @@ Namespace DevExpress.XtraPrinting.Control
         Inherits UserControl
 
         Private WithEvents mText As TextBox
+
+        ' Raised when the control shows another document (or the same one built again).
+        Friend Event DocumentShown As EventHandler
         Private mPrintingSystem As PrintingSystem
 
         Public Sub New()
@@ -77,6 +80,7 @@ Namespace DevExpress.XtraPrinting.Control
                 Next
             End If
             mText.Text = sb.ToString()
+            RaiseEvent DocumentShown(Me, EventArgs.Empty)
         End Sub
     End Class
 End Namespace

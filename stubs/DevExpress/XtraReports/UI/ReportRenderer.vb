@@ -12,16 +12,12 @@ Namespace DevExpress.XtraReports.UI
         Public Const CharUnit As Single = 8.0F
         Public Const LineUnit As Integer = 15
 
-        Private Class RepeatedHeader
-            Public Band As GroupHeaderBand
-            Public Lines As List(Of PageLine)
-            Public Height As Integer
-        End Class
-
         Private ReadOnly mReport As XtraReport
         Private ReadOnly mContext As New PrintContext
         Private ReadOnly mPages As New List(Of Page)
-        Private ReadOnly mRepeated As New List(Of RepeatedHeader)
+        ' The open groups whose header (footer) prints again at the top (bottom) of each page.
+        Private ReadOnly mOpenHeaders As New List(Of GroupHeaderBand)
+        Private ReadOnly mOpenFooters As New List(Of GroupFooterBand)
         Private mPage As Page
         Private mUsed As Integer
         Private mBodyStarted As Boolean
@@ -42,7 +38,7 @@ Namespace DevExpress.XtraReports.UI
             Next
             PrintReportBase(mReport)
             If mPage Is Nothing AndAlso mPages.Count = 0 Then StartPage()
-            If mPage IsNot Nothing Then EndPage()
+            If mPage IsNot Nothing Then EndPage(True)
             For i As Integer = 0 To mPages.Count - 1
                 mPages(i).OriginalNumber = i + 1
                 mPages(i).OriginalCount = mPages.Count
@@ -162,7 +158,7 @@ Namespace DevExpress.XtraReports.UI
                     End If
                     If firstChanged >= 0 AndAlso headers.Count > 0 Then
                         For g As Integer = firstChanged To headers.Count - 1
-                            PrintGroupHeader(headers(g))
+                            PrintGroupHeader(headers(g), footers)
                         Next
                     End If
                     previous = keys
@@ -172,42 +168,53 @@ Namespace DevExpress.XtraReports.UI
                     PrintDetailRow(detail, details)
                 Next
                 rows.Position = rows.Count - 1
-                For Each f As GroupFooterBand In footers
-                    PrintBand(f)
-                Next
+                PrintFooters(headers, footers)
             Else
                 Dim count As Integer = 1
                 If detail IsNot Nothing Then count = If(detail.PrintOnEmptyDataSource, detail.RepeatCountOnEmptyDataSource, 0)
                 If count > 0 Then
                     For Each h As GroupHeaderBand In headers
-                        PrintGroupHeader(h)
+                        PrintGroupHeader(h, footers)
                     Next
                     Dim i As Integer = 0
                     Do
                         PrintDetailRow(detail, details)
                         i += 1
                     Loop While detail IsNot Nothing AndAlso detail.PrintOnEmptyDataSource AndAlso i < detail.RepeatCountOnEmptyDataSource
-                    For Each f As GroupFooterBand In footers
-                        PrintBand(f)
-                    Next
+                    PrintFooters(headers, footers)
                 End If
             End If
-            mRepeated.RemoveAll(Function(r) r.Band.Parent Is report)
-
             PrintBand(report.FindBand(Of ReportFooterBand)())
         End Sub
 
+        ' Ends a group: its header no longer repeats and its footer prints.
         Private Sub CloseGroup(ByVal header As GroupHeaderBand, ByVal footers As List(Of GroupFooterBand))
+            mOpenHeaders.Remove(header)
             For Each f As GroupFooterBand In footers
-                If f.Level = header.Level Then PrintBand(f)
+                If f.Level = header.Level Then
+                    mOpenFooters.Remove(f)
+                    PrintBand(f)
+                End If
             Next
-            mRepeated.RemoveAll(Function(r) r.Band Is header)
         End Sub
 
-        Private Sub PrintGroupHeader(ByVal header As GroupHeaderBand)
-            mRepeated.RemoveAll(Function(r) r.Band Is header)
-            Dim printed As RepeatedHeader = PrintBand(header)
-            If printed IsNot Nothing AndAlso header.RepeatEveryPage Then mRepeated.Add(printed)
+        ' Ends every group of a report level, innermost first (footers without a header too).
+        Private Sub PrintFooters(ByVal headers As List(Of GroupHeaderBand), ByVal footers As List(Of GroupFooterBand))
+            For Each h As GroupHeaderBand In headers
+                mOpenHeaders.Remove(h)
+            Next
+            For Each f As GroupFooterBand In footers
+                mOpenFooters.Remove(f)
+                PrintBand(f)
+            Next
+        End Sub
+
+        Private Sub PrintGroupHeader(ByVal header As GroupHeaderBand, ByVal footers As List(Of GroupFooterBand))
+            mOpenHeaders.Remove(header)
+            If PrintBand(header) AndAlso header.RepeatEveryPage Then mOpenHeaders.Add(header)
+            For Each f As GroupFooterBand In footers
+                If f.Level = header.Level AndAlso f.RepeatEveryPage AndAlso Not mOpenFooters.Contains(f) Then mOpenFooters.Add(f)
+            Next
         End Sub
 
         Private Sub PrintDetailRow(ByVal detail As DetailBand, ByVal details As List(Of DetailReportBand))
@@ -219,11 +226,10 @@ Namespace DevExpress.XtraReports.UI
             Next
         End Sub
 
-        ' Prints a band where the page is; gives back what it printed (Nothing when hidden or
-        ' cancelled).
-        Private Function PrintBand(ByVal band As Band) As RepeatedHeader
-            If band Is Nothing OrElse Not band.Visible Then Return Nothing
-            If Not band.RaiseBeforePrint() OrElse Not band.Visible Then Return Nothing
+        ' Prints a band where the page is; False when it is hidden or cancelled.
+        Private Function PrintBand(ByVal band As Band) As Boolean
+            If band Is Nothing OrElse Not band.Visible Then Return False
+            If Not band.RaiseBeforePrint() OrElse Not band.Visible Then Return False
             Dim lines As List(Of PageLine) = LayoutBand(band)
             If band.PageBreak = PageBreak.BeforeBand OrElse (band.PageBreak = PageBreak.BeforeBandExceptFirstEntry AndAlso mBodyStarted) Then
                 If mBodyStarted Then mPendingBreak = True
@@ -234,7 +240,7 @@ Namespace DevExpress.XtraReports.UI
             For Each lbl As XRLabel In SummaryLabelsOf(band)
                 If lbl.Summary.Running = SummaryRunning.Group Then lbl.Summary.Reset()
             Next
-            Return New RepeatedHeader With {.Band = TryCast(band, GroupHeaderBand), .Lines = lines, .Height = band.Height}
+            Return True
         End Function
 
 #End Region
@@ -254,7 +260,7 @@ Namespace DevExpress.XtraReports.UI
             mPage = New Page
             mUsed = 0
             mBodyStarted = False
-            PrintMarginBand(mReport.FindBand(Of TopMarginBand)())
+            PrintOnPageEdge(mReport.FindBand(Of TopMarginBand)())
             If mInReportHeader Then
                 mPageHeaderPending = True
             Else
@@ -267,38 +273,43 @@ Namespace DevExpress.XtraReports.UI
             Dim header As PageHeaderBand = mReport.FindBand(Of PageHeaderBand)()
             If header IsNot Nothing AndAlso header.Visible AndAlso
                 Not (mPages.Count = 0 AndAlso mBodyStarted AndAlso (header.PrintOn And PrintOnPages.NotWithReportHeader) <> 0) Then
-                If header.RaiseBeforePrint() AndAlso header.Visible Then
-                    Dim lines As List(Of PageLine) = LayoutBand(header)
-                    mPage.Lines.AddRange(lines.Where(Function(l) l IsNot Nothing))
-                    mUsed += BandHeight(lines, header.Height)
-                    header.RaiseAfterPrint()
-                End If
+                mUsed += PrintOnPageEdge(header)
             End If
-            For Each r As RepeatedHeader In mRepeated
-                mPage.Lines.AddRange(r.Lines.Where(Function(l) l IsNot Nothing))
-                mUsed += BandHeight(r.Lines, r.Height)
+            ' The open groups' headers print again, from the labels' current texts.
+            For Each h As GroupHeaderBand In mOpenHeaders.ToArray()
+                mUsed += PrintOnPageEdge(h)
             Next
         End Sub
 
-        Private Sub EndPage()
+        ' Prints a band at the top or bottom of the page, outside the flow of bands; gives back
+        ' its height.
+        Private Function PrintOnPageEdge(ByVal band As Band) As Integer
+            If band Is Nothing OrElse Not band.Visible OrElse Not band.RaiseBeforePrint() OrElse Not band.Visible Then Return 0
+            Dim lines As List(Of PageLine) = LayoutBand(band)
+            mPage.Lines.AddRange(lines.Where(Function(l) l IsNot Nothing))
+            band.RaiseAfterPrint()
+            Return BandHeight(lines, band.Height)
+        End Function
+
+        ' Closes the page: the footers of the groups that go on (unless the document ends), the
+        ' page footer and the bottom margin.
+        Private Sub EndPage(Optional ByVal last As Boolean = False)
             If mPageHeaderPending Then PrintPageHeader()
+            If Not last Then
+                For Each f As GroupFooterBand In mOpenFooters.ToArray()
+                    PrintOnPageEdge(f)
+                Next
+            End If
             Dim footer As PageFooterBand = mReport.FindBand(Of PageFooterBand)()
-            If footer IsNot Nothing AndAlso footer.Visible AndAlso footer.RaiseBeforePrint() AndAlso footer.Visible Then
-                mPage.Lines.AddRange(LayoutBand(footer).Where(Function(l) l IsNot Nothing))
-                footer.RaiseAfterPrint()
+            PrintOnPageEdge(footer)
+            If footer IsNot Nothing Then
                 For Each lbl As XRLabel In SummaryLabelsOf(footer)
                     If lbl.Summary.Running = SummaryRunning.Page Then lbl.Summary.Reset()
                 Next
             End If
-            PrintMarginBand(mReport.FindBand(Of BottomMarginBand)())
+            PrintOnPageEdge(mReport.FindBand(Of BottomMarginBand)())
             mPages.Add(mPage)
             mPage = Nothing
-        End Sub
-
-        Private Sub PrintMarginBand(ByVal band As Band)
-            If band Is Nothing OrElse Not band.Visible OrElse Not band.RaiseBeforePrint() OrElse Not band.Visible Then Return
-            mPage.Lines.AddRange(LayoutBand(band).Where(Function(l) l IsNot Nothing))
-            band.RaiseAfterPrint()
         End Sub
 
         Private Shared Function BandHeight(ByVal lines As List(Of PageLine), ByVal height As Integer) As Integer
