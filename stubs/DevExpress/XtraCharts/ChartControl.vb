@@ -224,9 +224,9 @@ Namespace DevExpress.XtraCharts
             For i As Integer = 0 To s.Points.Count - 1
                 Dim p As SeriesPoint = s.Points(i)
                 Dim sweep As Single = CSng(360 * Math.Abs(p.GetValue(ValueLevel.Value)) / total)
-                Dim color As Color = If(p.Color.IsEmpty, CurrentPalette.ColorAt(i), p.Color)
-                Dim text As String = LabelText(s, p, total, color)
-                Using b As New SolidBrush(color)
+                Dim drawn As CustomDrawSeriesPointEventArgs = CustomDraw(s, p, total, If(p.Color.IsEmpty, CurrentPalette.ColorAt(i), p.Color))
+                Dim text As String = drawn.LabelText
+                Using b As New SolidBrush(drawn.SeriesDrawOptions.Color)
                     g.FillPie(b, r.X, r.Y, r.Width, r.Height, start, sweep)
                 End Using
                 If s.Label Is Nothing OrElse s.Label.Visible Then
@@ -240,11 +240,24 @@ Namespace DevExpress.XtraCharts
             Next
         End Sub
 
-        Private Function LabelText(ByVal s As Series, ByVal p As SeriesPoint, ByVal total As Double, ByVal color As Color) As String
+        ' Lets the code's CustomDrawSeriesPoint handlers change the label and drawing options of a
+        ' point; gives back what they leave.
+        Private Function CustomDraw(ByVal s As Series, ByVal p As SeriesPoint, ByVal total As Double, ByVal color As Color) As CustomDrawSeriesPointEventArgs
             Dim options As PointOptions = If(s.PointOptions, New PointOptions)
-            Dim e As New CustomDrawSeriesPointEventArgs(s, p, options.GetText(s, p, total), color)
+            Dim drawOptions As DrawOptions
+            If TypeOf s.View Is BarSeriesView Then
+                Dim view As BarSeriesView = CType(s.View, BarSeriesView)
+                drawOptions = New BarDrawOptions With {.FillStyle = CType(view.FillStyle.Clone(), FillStyle2D), .Border = CType(view.Border.Clone(), RectangularBorder)}
+            ElseIf TypeOf s.View Is PieSeriesView Then
+                Dim view As PieSeriesView = CType(s.View, PieSeriesView)
+                drawOptions = New PieDrawOptions With {.FillStyle = CType(view.FillStyle.Clone(), FillStyle2D), .Border = CType(view.Border.Clone(), CustomBorder)}
+            Else
+                drawOptions = New PointDrawOptions
+            End If
+            drawOptions.Color = color
+            Dim e As New CustomDrawSeriesPointEventArgs(s, p, options.GetText(s, p, total), drawOptions)
             RaiseEvent CustomDrawSeriesPoint(Me, e)
-            Return e.LabelText
+            Return e
         End Function
 
         Private Sub DrawXY(ByVal g As Graphics, ByVal area As RectangleF, ByVal visible As List(Of Series), ByVal font As Font)
@@ -306,7 +319,8 @@ Namespace DevExpress.XtraCharts
                 For Each p As SeriesPoint In s.Points
                     Dim k As Integer = keys.IndexOf(p.Argument)
                     Dim v As Double = p.GetValue(ValueLevel.Value)
-                    Dim pointColor As Color = If(p.Color.IsEmpty, color, p.Color)
+                    Dim drawn As CustomDrawSeriesPointEventArgs = CustomDraw(s, p, 0, If(p.Color.IsEmpty, color, p.Color))
+                    Dim pointColor As Color = drawn.SeriesDrawOptions.Color
                     Dim r As RectangleF
                     If TypeOf s.View Is StackedBarSeriesView Then
                         Dim bases As Double() = Nothing
@@ -335,7 +349,7 @@ Namespace DevExpress.XtraCharts
                         r = New RectangleF(pt.X - 4, pt.Y - 4, 8, 8)
                     End If
                     If s.Label IsNot Nothing AndAlso s.Label.Visible AndAlso (v <> 0 OrElse s.Label.ShowForZeroValues) Then
-                        g.DrawString(LabelText(s, p, 0, pointColor), font, Brushes.Black, r.Left, r.Top - font.Height)
+                        g.DrawString(drawn.LabelText, font, Brushes.Black, r.Left, r.Top - font.Height)
                     End If
                     mHitAreas.Add(New KeyValuePair(Of RectangleF, Object())(r, {s, p}))
                 Next

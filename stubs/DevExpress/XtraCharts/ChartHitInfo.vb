@@ -37,7 +37,6 @@ Namespace DevExpress.XtraCharts
 
         Public ReadOnly Property HitObject As Object
             Get
-                If SeriesPoint IsNot Nothing Then Return SeriesPoint
                 If Series IsNot Nothing Then Return Series
                 If ChartTitle IsNot Nothing Then Return ChartTitle
                 If InDiagram Then Return Diagram

@@ -1,6 +1,10 @@
-' Stand-in for DevExpress.XtraCharts.PolygonFillStyle: how a polygon is filled.
+' Stand-in for DevExpress.XtraCharts.PolygonFillStyle: how a polygon (area, pie slice) is filled.
 Namespace DevExpress.XtraCharts
     Public Class PolygonFillStyle
-        Inherits FillStyleBase
+        Inherits FillStyle2D
+
+        Protected Overrides Function CreateGradientOptions() As FillOptionsBase
+            Return New PolygonGradientFillOptions
+        End Function
     End Class
 End Namespace

@@ -1,6 +1,6 @@
-' Stand-in for DevExpress.XtraCharts.RectangleFillStyle: how a rectangle is filled.
+' Stand-in for DevExpress.XtraCharts.RectangleFillStyle: how a rectangle (bar, pane) is filled.
 Namespace DevExpress.XtraCharts
     Public Class RectangleFillStyle
-        Inherits FillStyleBase
+        Inherits FillStyle2D
     End Class
 End Namespace

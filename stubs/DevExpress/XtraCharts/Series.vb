@@ -50,7 +50,7 @@ Namespace DevExpress.XtraCharts
             Dim valueProps As List(Of PropertyDescriptor) = ValueDataMembers.Select(Function(m) props.Find(m, True)).ToList()
             For Each item As Object In list
                 Dim values As Double() = valueProps.Select(Function(p) ToDouble(If(p Is Nothing, Nothing, p.GetValue(item)))).ToArray()
-                mPoints.Add(New SeriesPoint(argProp.GetValue(item), values))
+                mPoints.Add(New SeriesPoint(argProp.GetValue(item), values) With {.Tag = item})
             Next
             If SeriesPointsSorting <> SortingMode.None Then
                 mPoints.Sort(Function(a, b) If(SeriesPointsSorting = SortingMode.Descending, -1, 1) * SortKey(a).CompareTo(SortKey(b)))

@@ -43,12 +43,24 @@ Namespace DevExpress.XtraCharts
             End Set
         End Property
 
+        ' The argument as a layout file keeps it (dates and numbers in the invariant culture).
         Public Property ArgumentSerializable As String
             Get
-                Return Argument
+                If mArgument Is Nothing Then Return ""
+                Return Convert.ToString(mArgument, Globalization.CultureInfo.InvariantCulture)
             End Get
             Set(ByVal value As String)
                 Argument = value
+            End Set
+        End Property
+
+        ' The values as a layout file keeps them: separated by semicolons, invariant culture.
+        Public Property ValuesSerializable As String
+            Get
+                Return String.Join(";", Values.Select(Function(v) v.ToString(Globalization.CultureInfo.InvariantCulture)))
+            End Get
+            Set(ByVal value As String)
+                Values = value.Split(";"c).Select(Function(v) Double.Parse(v, Globalization.CultureInfo.InvariantCulture)).ToArray()
             End Set
         End Property
 

@@ -404,14 +404,24 @@ Namespace DevExpress.XtraReports.UI
             rowItems.Clear()
         End Sub
 
-        ' Visible after its formatting rules, bindings and BeforePrint handlers.
+        ' Visible after its bindings, formatting rules (a rule whose condition holds shows or hides
+        ' the control for this print), empty-value suppression and BeforePrint handlers.
         Private Function PreparePrint(ByVal control As XRControl) As Boolean
-            If Not control.Visible Then Return False
-            If control.DataBindings.Count > 0 Then control.ApplyBindings(mContext)
+            Dim visible As Boolean = control.Visible
             For Each rule As FormattingRule In control.FormattingRules
-                If rule.Formatting.Visible = Utils.DefaultBoolean.False AndAlso RuleApplies(control, rule) Then Return False
+                If rule.Formatting.Visible <> Utils.DefaultBoolean.Default AndAlso RuleApplies(control, rule) Then
+                    visible = rule.Formatting.Visible = Utils.DefaultBoolean.True
+                End If
             Next
-            Return control.RaiseBeforePrint() AndAlso control.Visible
+            If Not visible Then Return False
+            If control.DataBindings.Count > 0 Then control.ApplyBindings(mContext)
+            Dim label As XRLabel = TryCast(control, XRLabel)
+            If label IsNot Nothing AndAlso label.ProcessNullValues <> ValueSuppressType.Leave AndAlso
+                label.DataBindings("Text") IsNot Nothing AndAlso label.Text = "" Then Return False
+            Dim wasVisible As Boolean = control.Visible
+            If Not control.RaiseBeforePrint() Then Return False
+            ' A handler that hides the control keeps it from printing.
+            Return Not (wasVisible AndAlso Not control.Visible)
         End Function
 
         Private Shared Function RuleApplies(ByVal control As XRControl, ByVal rule As FormattingRule) As Boolean
