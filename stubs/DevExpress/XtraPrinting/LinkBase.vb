@@ -38,6 +38,13 @@ Namespace DevExpress.XtraPrinting
             End Set
         End Property
 
+        ' The printing system set on the link (Nothing until one is set or needed).
+        Friend ReadOnly Property AssignedPrintingSystem As PrintingSystem
+            Get
+                Return mPrintingSystem
+            End Get
+        End Property
+
         Public Property PrintingSystemBase As PrintingSystem
             Get
                 Return PrintingSystem

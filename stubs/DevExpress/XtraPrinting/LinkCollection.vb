@@ -12,7 +12,7 @@ Namespace DevExpress.XtraPrinting
 
         Public Overloads Sub Add(ByVal link As LinkBase)
             MyBase.Add(link)
-            If link.PrintingSystem Is Nothing Then link.PrintingSystem = mOwner
+            If link.AssignedPrintingSystem Is Nothing Then link.PrintingSystem = mOwner
         End Sub
 
         Public Overloads Sub AddRange(ByVal links As Object())
