@@ -1,0 +1,15 @@
+' Stands in for Access SQL's Last() aggregate: the value of the last row of each group.
+<SqliteFunction(Name:="ACCESS_LAST", Arguments:=1, FuncType:=FunctionType.Aggregate)>
+Friend Class AccessDernier
+    Inherits SqliteFunction
+
+    Public Overrides Sub [Step](ByVal args() As Object, ByVal stepNumber As Integer, ByRef contextData As Object)
+        contextData = New Object() {args(0)}
+    End Sub
+
+    Public Overrides Function Final(ByVal contextData As Object) As Object
+        If contextData Is Nothing Then Return DBNull.Value
+        Return CType(contextData, Object())(0)
+    End Function
+
+End Class
