@@ -1,6 +1,7 @@
 ' Stands in for the functions and operators of Access SQL that SQLite lacks or reads otherwise:
 ' the translated SQL calls ACCESS('NAME', args...) and this class does the work (date arithmetic,
-' Format, Val, CStr/CLng..., Left/Mid/InStr..., the + that joins text, the \ and ^ operators).
+' Format, Val, CStr/CLng..., Left/Mid/InStr..., the + that joins text, the arithmetic on dates
+' (a date counts as its number of days, as in Access), the \ and ^ operators).
 ' Dates come and go as the files keep them ('yyyy-MM-dd HH:mm:ss'), Yes/No as -1/0.
 Imports System.Text
 
@@ -21,6 +22,17 @@ Friend Class AccessFonctions
         Select Case strNom
             Case "+" : Return Additionner(a(0), a(1))
             Case "-" : Return Soustraire(a(0), a(1))
+            Case "*"
+                If EstNul(a(0)) OrElse EstNul(a(1)) Then Return DBNull.Value
+                If TypeOf a(0) Is Long AndAlso TypeOf a(1) Is Long Then
+                    Dim dblProduit As Double = CDbl(CLng(a(0))) * CLng(a(1))
+                    If Math.Abs(dblProduit) < Long.MaxValue Then Return CLng(a(0)) * CLng(a(1))
+                End If
+                Return EnDouble(a(0)) * EnDouble(a(1))
+            Case "/"
+                If EstNul(a(0)) OrElse EstNul(a(1)) Then Return DBNull.Value
+                If EnDouble(a(1)) = 0 Then Throw New DivideByZeroException("Division par zéro")
+                Return EnDouble(a(0)) / EnDouble(a(1))
             Case "\"
                 If EstNul(a(0)) OrElse EstNul(a(1)) Then Return DBNull.Value
                 Return CLng(Math.Round(EnDouble(a(0)), MidpointRounding.ToEven)) \ CLng(Math.Round(EnDouble(a(1)), MidpointRounding.ToEven))

@@ -1,7 +1,7 @@
 ' Stands in for the Access SQL parser: it reads the code's Access SQL as it is written and hands
 ' SQLite the same request. Bracketed names stay (SQLite knows them), "text" becomes 'text',
-' #date# becomes the stored date text, True/Yes/False/No become -1/0, & joins text, + and - go
-' through Access's rules, TOP n becomes LIMIT n, DELETE * FROM loses its *, @@IDENTITY gives the
+' #date# becomes the stored date text, True/Yes/False/No become -1/0, & joins text, + - * / go
+' through Access's rules (dates count as days), TOP n becomes LIMIT n, DELETE * FROM loses its *, @@IDENTITY gives the
 ' last inserted id, IIf/IsNull/First/Last and the Access functions (Now, Date, DateAdd, DateDiff,
 ' Format, Val, CStr, Left, Mid, InStr...) are mapped. CREATE TABLE and ALTER TABLE take the Access
 ' types (COUNTER, LONG, TEXT(n), MEMO, YESNO, DATETIME, CURRENCY...); text columns compare without
@@ -365,8 +365,8 @@ Friend NotInheritable Class AccessSqlTraducteur
                     Case "+" : g = "ACCESS('+', " & g & ", " & Expression(7) & ")"
                     Case "-" : g = "ACCESS('-', " & g & ", " & Expression(7) & ")"
                     Case "\" : g = "ACCESS('\', " & g & ", " & Expression(9) & ")"
-                    Case "*" : g = "(" & g & " * " & Expression(10) & ")"
-                    Case "/" : g = "(CAST(" & g & " AS REAL) / " & Expression(10) & ")"
+                    Case "*" : g = "ACCESS('*', " & g & ", " & Expression(10) & ")"
+                    Case "/" : g = "ACCESS('/', " & g & ", " & Expression(10) & ")"
                     Case "^" : g = "ACCESS('^', " & g & ", " & Expression(11) & ")"
                 End Select
             Else

@@ -153,7 +153,7 @@ Public NotInheritable Class OleDbCommand
     End Function
 
     Private Shared Function Erreur(ByVal ex As Exception, ByVal strTexte As String) As Exception
-        If TypeOf ex Is SqliteException OrElse TypeOf ex Is InvalidCastException OrElse TypeOf ex Is ArgumentException OrElse TypeOf ex Is FormatException Then
+        If TypeOf ex Is SqliteException OrElse TypeOf ex Is InvalidCastException OrElse TypeOf ex Is ArgumentException OrElse TypeOf ex Is FormatException OrElse TypeOf ex Is ArithmeticException Then
             Return New OleDbException(ex.Message, ex)
         End If
         Return ex

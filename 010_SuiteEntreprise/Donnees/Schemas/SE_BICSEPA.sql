@@ -1,0 +1,3 @@
+-- SE_BICSEPA.accdb: the BICs reachable in SEPA (programs' folder).
+-- Plain Access CREATE TABLE statements, each ended by ";"; a fresh install makes its blank base
+-- from them (BaseDeDonnees.TestPresenceBaseDeDonnees). Each part adds the tables it uses.

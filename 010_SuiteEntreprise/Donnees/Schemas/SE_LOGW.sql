@@ -1,0 +1,6 @@
+-- SE_LOGW.accdb: the journal of the actions (LOG, written by GestionLog.InsertLog) and the
+-- attachments of the files.
+-- Plain Access CREATE TABLE statements, each ended by ";"; a fresh install makes its blank base
+-- from them (BaseDeDonnees.TestPresenceBaseDeDonnees). Each part adds the tables it uses.
+CREATE TABLE LOG (ID_ACTION COUNTER PRIMARY KEY, CODE_ACTION LONG, MODULE_ACTION TEXT(50), TYPE_ELEMENT LONG, FICHIER_ACTION MEMO, LIBELLE_ACTION MEMO, SUCCES YESNO, PRIORITAIRE YESNO, HASH_FICHIER TEXT(255), PROFIL TEXT(50), NOM_MACHINE TEXT(50), ID_UTILISATEUR TEXT(20), DATE_ACTION DATETIME);
+CREATE TABLE PIECE_JOINTE (HASH_FICHIER TEXT(255), PATH_FICHIER MEMO, NOM_PIECE TEXT(255), DATA_PIECE MEMO, TEXTE_PIECE MEMO, HASH_RAPIDE_PJ TEXT(255));

@@ -1,0 +1,3 @@
+-- SE_PREW.accdb: the direct debits.
+-- Plain Access CREATE TABLE statements, each ended by ";"; a fresh install makes its blank base
+-- from them (BaseDeDonnees.TestPresenceBaseDeDonnees). Each part adds the tables it uses.

@@ -1,0 +1,3 @@
+-- SE_SEPA_DD_B2B.accdb: the SEPA business-to-business direct debits.
+-- Plain Access CREATE TABLE statements, each ended by ";"; a fresh install makes its blank base
+-- from them (BaseDeDonnees.TestPresenceBaseDeDonnees). Each part adds the tables it uses.

@@ -1,0 +1,3 @@
+-- SE_VIRINTW.accdb: the European, international and MT101 transfers.
+-- Plain Access CREATE TABLE statements, each ended by ";"; a fresh install makes its blank base
+-- from them (BaseDeDonnees.TestPresenceBaseDeDonnees). Each part adds the tables it uses.

@@ -1,0 +1,29 @@
+Namespace AccesModules.ListeModule
+
+    ''' <summary>
+    ''' The module of the MT101 transfers: its value (gstrModuleSelectionne, the Tag of its group in
+    ''' the navigation bar), its base and its screens (gstrNoeudSelectionne, the Tag of their
+    ''' links).
+    ''' </summary>
+    Public Module ModuleMT101
+
+        Public Const MT101_VIREMENT_EN_ATTENTE As String = "1301"
+        Public Const MT101_BENEFICIAIRES As String = "1302"
+        Public Const MT101_BANQUE As String = "1303"
+        Public Const MT101_PAYS_DEVISES As String = "1304"
+        Public Const MT101_GROUPE_BENEF As String = "1305"
+        Public Const MT101_VIREMENTS_GROUPES As String = "1306"
+        Public Const MT101_EN_COURS As String = "1307"
+        Public Const MT101_HISTORIQUE As String = "1308"
+
+        Public Function ValeurModule() As String
+            Return "13"
+        End Function
+
+        Public Function BDD() As BaseDeDonnees.ListeBDD
+            Return BaseDeDonnees.ListeBDD.SE_MT101
+        End Function
+
+    End Module
+
+End Namespace

@@ -1,0 +1,56 @@
+Partial Public Module BaseDeDonnees
+
+    ''' <summary>
+    ''' The tables kept in memory (read once from their base, then searched and updated in memory);
+    ''' DefinitionMemoire gives the base and the request of each.
+    ''' </summary>
+    Public Enum ListeBDDMemoire
+        SE_SOC = 101
+        SE_SOC_DOMICILIATION
+        SE_SOC_NO_EMETTEUR
+        SE_REL_RELEVE
+        SE_VIR_SOCIETE_BENEFICIAIRE
+        SE_VIR_DOMICILIATION_BENEFICIAIRE
+        SE_VIREUR_SOCIETE_BENEFICIAIRE
+        SE_VIREUR_DOMICILIATION_BENEFICIAIRE
+        PRE_DESTINATAIRE
+        PRE_DOMICILIATION_DESTINATAIRE
+        PRE_SOCIETE_DESTINATAIRE
+        PRE_REPERE_DESTINATAIRE
+        SCT_BENEFICIAIRE
+        SCT_DOMICILIATION_BENEFICIAIRE
+        SCT_SOCIETE_BENEFICIAIRE
+        SCT_REPERE_BENEFICIAIRE
+        SCT_BANQUE
+        SDD_MANDAT
+        SDD_MANDAT_REF
+        SDD_DESTINATAIRE
+        SDD_DOMICILIATION_DESTINATAIRE
+        SDD_DESTINATAIRE_LEFT_JOIN_DOMICILIATION_DESTINATAIRE
+        SDD_SOCIETE_DESTINATAIRE
+        SDD_BANQUE
+        SDD_B2B_MANDAT
+        SDD_B2B_DESTINATAIRE
+        SDD_B2B_DOMICILIATION_DESTINATAIRE
+        SDD_B2B_SOCIETE_DESTINATAIRE
+        SDD_B2B_BANQUE
+        SMR_DESTINATAIRE
+        SMR_DOMICILIATION_DESTINATAIRE
+        SMR_SOCIETE_DESTINATAIRE
+        SMR_BANQUE
+        SMR_DEMANDE_REGLEMENT
+        SMR_REMISE_DRE
+        TSS_AUTH_SEV2
+        TSS_SYNC_FILE_TSS
+        TSS_SYNC_REL_TSS
+        TSS_SMARTPHONES
+        TSS_LISTEUR_FILE_TSS
+        TSS_VALID_PROFIL
+        SWIFT_BICPlusIBAN_Banque
+        SWIFT_BICPlusIBAN_TailleCodeBanque
+        BPBICSEPA
+        BANQUE_AGENCE
+        REFBIP
+    End Enum
+
+End Module
