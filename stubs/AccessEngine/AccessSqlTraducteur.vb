@@ -245,6 +245,8 @@ Friend NotInheritable Class AccessSqlTraducteur
                 _i += 1
             End While
             Ajouter(res, sb.ToString().Trim(), Nothing, False)
+        ElseIf CourantEst("UPDATE") AndAlso EcrireMiseAJourMultiple() Then
+            Ajouter(res, Sequence(), Nothing, False)
         ElseIf CourantEst("DROP") AndAlso Suivant(1) IsNot Nothing AndAlso Suivant(1).Est("INDEX") Then
             ' DROP INDEX i ON t
             _i += 2
@@ -253,6 +255,110 @@ Friend NotInheritable Class AccessSqlTraducteur
             Ajouter(res, Sequence(), Nothing, False)
         End If
     End Sub
+
+    ''' <summary>
+    ''' An UPDATE of several tables (UPDATE t1, t2 SET ... WHERE ..., or UPDATE t1 INNER JOIN t2 ON c
+    ''' SET ...) is written as SQLite takes it: UPDATE t1 SET ... FROM t2 WHERE c AND (...), the
+    ''' columns set losing their table's name. False, with nothing changed, for a one-table UPDATE.
+    ''' </summary>
+    Private Function EcrireMiseAJourMultiple() As Boolean
+        Dim intSet As Integer = -1
+        Dim intProfondeur As Integer = 0
+        For k As Integer = 1 To _j.Count - 1
+            If _j(k).Est("(") Then intProfondeur += 1
+            If _j(k).Est(")") Then intProfondeur -= 1
+            If intProfondeur = 0 AndAlso _j(k).Est("SET") Then
+                intSet = k
+                Exit For
+            End If
+        Next
+        If intSet < 3 Then Return False
+        Dim jCible As Jeton = _j(1)
+        Dim intDebutAutres As Integer = 2
+        Dim strAlias As String = Nothing
+        If (_j(2).Genre = Genre.Mot OrElse _j(2).Genre = Genre.Crochet) AndAlso Not _motsClause.Contains(_j(2).Texte) Then
+            strAlias = _j(2).Texte
+            intDebutAutres = 3
+        ElseIf _j(2).Est("AS") Then
+            strAlias = _j(3).Texte
+            intDebutAutres = 4
+        End If
+        If intDebutAutres >= intSet OrElse Not (_j(intDebutAutres).Est(",") OrElse _j(intDebutAutres).Est("INNER") OrElse _j(intDebutAutres).Est("JOIN")) Then Return False
+
+        ' The other tables, and the conditions of the joins.
+        Dim autres As New List(Of Jeton)
+        Dim conditions As New List(Of Jeton)
+        Dim k2 As Integer = intDebutAutres
+        While k2 < intSet
+            Dim t As Jeton = _j(k2)
+            If t.Est("INNER") Then
+                k2 += 1
+                Continue While
+            End If
+            If t.Est("JOIN") OrElse t.Est(",") Then
+                If autres.Count > 0 Then autres.Add(New Jeton(Genre.Symbole, ","))
+                k2 += 1
+                Continue While
+            End If
+            If t.Est("ON") Then
+                If conditions.Count > 0 Then conditions.Add(New Jeton(Genre.Mot, "AND"))
+                conditions.Add(New Jeton(Genre.Symbole, "("))
+                k2 += 1
+                While k2 < intSet AndAlso Not _j(k2).Est("INNER") AndAlso Not _j(k2).Est("JOIN")
+                    conditions.Add(_j(k2))
+                    k2 += 1
+                End While
+                conditions.Add(New Jeton(Genre.Symbole, ")"))
+                Continue While
+            End If
+            autres.Add(t)
+            k2 += 1
+        End While
+
+        ' SET a.x = ..., b.y = ... : the columns set lose their table's name.
+        Dim intWhere As Integer = _j.Count
+        Dim miseAJour As New List(Of Jeton)
+        intProfondeur = 0
+        Dim blnDebutAffectation As Boolean = True
+        Dim k3 As Integer = intSet + 1
+        While k3 < _j.Count
+            Dim t As Jeton = _j(k3)
+            If t.Est("(") Then intProfondeur += 1
+            If t.Est(")") Then intProfondeur -= 1
+            If intProfondeur = 0 AndAlso t.Est("WHERE") Then
+                intWhere = k3
+                Exit While
+            End If
+            If blnDebutAffectation AndAlso k3 + 1 < _j.Count AndAlso _j(k3 + 1).Est(".") AndAlso
+               (String.Equals(t.Texte, jCible.Texte, StringComparison.OrdinalIgnoreCase) OrElse (strAlias IsNot Nothing AndAlso String.Equals(t.Texte, strAlias, StringComparison.OrdinalIgnoreCase))) Then
+                k3 += 2
+                blnDebutAffectation = False
+                Continue While
+            End If
+            blnDebutAffectation = intProfondeur = 0 AndAlso t.Est(",")
+            miseAJour.Add(t)
+            k3 += 1
+        End While
+
+        Dim nouveaux As New List(Of Jeton) From {_j(0), jCible}
+        If strAlias IsNot Nothing Then nouveaux.Add(New Jeton(Genre.Mot, strAlias))
+        nouveaux.Add(_j(intSet))
+        nouveaux.AddRange(miseAJour)
+        nouveaux.Add(New Jeton(Genre.Mot, "FROM"))
+        nouveaux.AddRange(autres)
+        If conditions.Count > 0 OrElse intWhere < _j.Count Then nouveaux.Add(New Jeton(Genre.Mot, "WHERE"))
+        nouveaux.AddRange(conditions)
+        If intWhere < _j.Count Then
+            If conditions.Count > 0 Then nouveaux.Add(New Jeton(Genre.Mot, "AND"))
+            nouveaux.Add(New Jeton(Genre.Symbole, "("))
+            nouveaux.AddRange(_j.GetRange(intWhere + 1, _j.Count - intWhere - 1))
+            nouveaux.Add(New Jeton(Genre.Symbole, ")"))
+        End If
+        _j.Clear()
+        _j.AddRange(nouveaux)
+        _i = 0
+        Return True
+    End Function
 
     Private Sub Ajouter(ByVal res As Resultat, ByVal strTexte As String, ByVal strTable As String, ByVal blnModification As Boolean)
         res.Instructions.Add(New Instruction With {.Texte = strTexte, .NombreParametres = _nbParametres, .Table = strTable, .Modification = blnModification})

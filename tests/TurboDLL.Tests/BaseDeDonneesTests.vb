@@ -59,8 +59,8 @@ Public Class BaseDeDonneesTests
     Public Sub RecupererDonneesDataRowMemoire_TrouveLaLigneEtCelleAjouteeEnMemoire()
         ExecuterRequete("INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE, DOS_EMETTEUR) VALUES (4, 'SDD', 'FR12ZZZ123456')", ModuleSociete.BDD)
 
-        Dim dr As DataRow = RecupererDonneesDataRowMemoire(New Object() {4, "SDD"}, New String() {"DOS_CODE", "APPL_CODE"}, ListeBDDMemoire.SE_SOC_NO_EMETTEUR)
-        Assert.Equal("FR12ZZZ123456", dr("DOS_EMETTEUR"))
+        Dim drv As DataRowView = RecupererDonneesDataRowMemoire(New Object() {4, "SDD"}, New String() {"DOS_CODE", "APPL_CODE"}, ListeBDDMemoire.SE_SOC_NO_EMETTEUR)
+        Assert.Equal("FR12ZZZ123456", drv("DOS_EMETTEUR"))
 
         ' A row added in memory is found at once; the base knows nothing of it until purged.
         Assert.True(InsertionDonneesMemoire(New String() {"DOS_CODE", "APPL_CODE", "DOS_EMETTEUR"}, New Object() {5, "SDD", "FR34ZZZ654321"}, ListeBDDMemoire.SE_SOC_NO_EMETTEUR))

@@ -3,56 +3,54 @@ Partial Public Module BaseDeDonnees
     ''' <summary>The tables read into memory, by ListeBDDMemoire, until purged.</summary>
     Private ReadOnly _tablesMemoire As New Dictionary(Of ListeBDDMemoire, DataTable)
 
-    ''' <summary>
-    ''' The base and the request of each table kept in memory.
-    ''' </summary>
-    Private Function DefinitionMemoire(ByVal table As ListeBDDMemoire, ByRef bdd As ListeBDD) As String
+    ''' <summary>The request of each table kept in memory (on the base of its value).</summary>
+    Private Function DefinitionMemoire(ByVal table As ListeBDDMemoire) As String
         Select Case table
-            Case ListeBDDMemoire.SE_SOC : bdd = ListeBDD.SE_SOCW : Return "SELECT * FROM SOCIETE"
-            Case ListeBDDMemoire.SE_SOC_DOMICILIATION : bdd = ListeBDD.SE_SOCW : Return "SELECT * FROM DOMICILIATION_SOCIETE"
-            Case ListeBDDMemoire.SE_SOC_NO_EMETTEUR : bdd = ListeBDD.SE_SOCW : Return "SELECT * FROM NO_EMETTEUR"
-            Case ListeBDDMemoire.SE_REL_RELEVE : bdd = ListeBDD.SE_RELW : Return "SELECT * FROM RELEVE"
-            Case ListeBDDMemoire.SE_VIR_SOCIETE_BENEFICIAIRE : bdd = ListeBDD.SE_VIRW : Return "SELECT * FROM SOCIETE_BENEFICIAIRE"
-            Case ListeBDDMemoire.SE_VIR_DOMICILIATION_BENEFICIAIRE : bdd = ListeBDD.SE_VIRW : Return "SELECT * FROM DOMICILIATION_BENEFICIAIRE"
-            Case ListeBDDMemoire.SE_VIREUR_SOCIETE_BENEFICIAIRE : bdd = ListeBDD.SE_VIREUR : Return "SELECT * FROM SOCIETE_BENEFICIAIRE"
-            Case ListeBDDMemoire.SE_VIREUR_DOMICILIATION_BENEFICIAIRE : bdd = ListeBDD.SE_VIREUR : Return "SELECT * FROM DOMICILIATION_BENEFICIAIRE"
-            Case ListeBDDMemoire.PRE_DESTINATAIRE : bdd = ListeBDD.SE_PREW : Return "SELECT * FROM DESTINATAIRE"
-            Case ListeBDDMemoire.PRE_DOMICILIATION_DESTINATAIRE : bdd = ListeBDD.SE_PREW : Return "SELECT * FROM DOMICILIATION_DESTINATAIRE"
-            Case ListeBDDMemoire.PRE_SOCIETE_DESTINATAIRE : bdd = ListeBDD.SE_PREW : Return "SELECT * FROM SOCIETE_DESTINATAIRE"
-            Case ListeBDDMemoire.PRE_REPERE_DESTINATAIRE : bdd = ListeBDD.SE_PREW : Return "SELECT * FROM REPERE_DESTINATAIRE"
-            Case ListeBDDMemoire.SCT_BENEFICIAIRE : bdd = ListeBDD.SE_SEPA_CT : Return "SELECT * FROM BENEFICIAIRE"
-            Case ListeBDDMemoire.SCT_DOMICILIATION_BENEFICIAIRE : bdd = ListeBDD.SE_SEPA_CT : Return "SELECT * FROM DOMICILIATION_BENEFICIAIRE"
-            Case ListeBDDMemoire.SCT_SOCIETE_BENEFICIAIRE : bdd = ListeBDD.SE_SEPA_CT : Return "SELECT * FROM SOCIETE_BENEFICIAIRE"
-            Case ListeBDDMemoire.SCT_REPERE_BENEFICIAIRE : bdd = ListeBDD.SE_SEPA_CT : Return "SELECT * FROM REPERE_BENEFICIAIRE"
-            Case ListeBDDMemoire.SCT_BANQUE : bdd = ListeBDD.SE_SEPA_CT : Return "SELECT * FROM BANQUE"
-            Case ListeBDDMemoire.SDD_MANDAT, ListeBDDMemoire.SDD_MANDAT_REF : bdd = ListeBDD.SE_SEPA_DD : Return "SELECT * FROM MANDAT"
-            Case ListeBDDMemoire.SDD_DESTINATAIRE : bdd = ListeBDD.SE_SEPA_DD : Return "SELECT * FROM DESTINATAIRE"
-            Case ListeBDDMemoire.SDD_DOMICILIATION_DESTINATAIRE : bdd = ListeBDD.SE_SEPA_DD : Return "SELECT * FROM DOMICILIATION_DESTINATAIRE"
-            Case ListeBDDMemoire.SDD_DESTINATAIRE_LEFT_JOIN_DOMICILIATION_DESTINATAIRE : bdd = ListeBDD.SE_SEPA_DD : Return "SELECT * FROM DESTINATAIRE LEFT JOIN DOMICILIATION_DESTINATAIRE ON DESTINATAIRE.ID_DEST = DOMICILIATION_DESTINATAIRE.ID_DEST"
-            Case ListeBDDMemoire.SDD_SOCIETE_DESTINATAIRE : bdd = ListeBDD.SE_SEPA_DD : Return "SELECT * FROM SOCIETE_DESTINATAIRE"
-            Case ListeBDDMemoire.SDD_BANQUE : bdd = ListeBDD.SE_SEPA_DD : Return "SELECT * FROM BANQUE"
-            Case ListeBDDMemoire.SDD_B2B_MANDAT : bdd = ListeBDD.SE_SEPA_DD_B2B : Return "SELECT * FROM MANDAT"
-            Case ListeBDDMemoire.SDD_B2B_DESTINATAIRE : bdd = ListeBDD.SE_SEPA_DD_B2B : Return "SELECT * FROM DESTINATAIRE"
-            Case ListeBDDMemoire.SDD_B2B_DOMICILIATION_DESTINATAIRE : bdd = ListeBDD.SE_SEPA_DD_B2B : Return "SELECT * FROM DOMICILIATION_DESTINATAIRE"
-            Case ListeBDDMemoire.SDD_B2B_SOCIETE_DESTINATAIRE : bdd = ListeBDD.SE_SEPA_DD_B2B : Return "SELECT * FROM SOCIETE_DESTINATAIRE"
-            Case ListeBDDMemoire.SDD_B2B_BANQUE : bdd = ListeBDD.SE_SEPA_DD_B2B : Return "SELECT * FROM BANQUE"
-            Case ListeBDDMemoire.SMR_DESTINATAIRE : bdd = ListeBDD.SE_SMR : Return "SELECT * FROM DESTINATAIRE"
-            Case ListeBDDMemoire.SMR_DOMICILIATION_DESTINATAIRE : bdd = ListeBDD.SE_SMR : Return "SELECT * FROM DOMICILIATION_DESTINATAIRE"
-            Case ListeBDDMemoire.SMR_SOCIETE_DESTINATAIRE : bdd = ListeBDD.SE_SMR : Return "SELECT * FROM SOCIETE_DESTINATAIRE"
-            Case ListeBDDMemoire.SMR_BANQUE : bdd = ListeBDD.SE_SMR : Return "SELECT * FROM BANQUE"
-            Case ListeBDDMemoire.SMR_DEMANDE_REGLEMENT : bdd = ListeBDD.SE_SMR : Return "SELECT * FROM DEMANDE_REGLEMENT"
-            Case ListeBDDMemoire.SMR_REMISE_DRE : bdd = ListeBDD.SE_SMR : Return "SELECT * FROM REMISE_DRE"
-            Case ListeBDDMemoire.TSS_AUTH_SEV2 : bdd = ListeBDD.TSS : Return "SELECT * FROM AUTH_SEV2"
-            Case ListeBDDMemoire.TSS_SYNC_FILE_TSS : bdd = ListeBDD.TSS : Return "SELECT * FROM SYNC_FILE_TSS"
-            Case ListeBDDMemoire.TSS_SYNC_REL_TSS : bdd = ListeBDD.TSS : Return "SELECT * FROM SYNC_REL_TSS"
-            Case ListeBDDMemoire.TSS_SMARTPHONES : bdd = ListeBDD.TSS : Return "SELECT * FROM SMARTPHONES"
-            Case ListeBDDMemoire.TSS_LISTEUR_FILE_TSS : bdd = ListeBDD.TSS : Return "SELECT * FROM LISTEUR_FILE_TSS"
-            Case ListeBDDMemoire.TSS_VALID_PROFIL : bdd = ListeBDD.TSS : Return "SELECT * FROM VALID_PROFIL"
-            Case ListeBDDMemoire.SWIFT_BICPlusIBAN_Banque : bdd = ListeBDD.SWIFT_BICPlusIBAN : Return "SELECT * FROM BANQUE"
-            Case ListeBDDMemoire.SWIFT_BICPlusIBAN_TailleCodeBanque : bdd = ListeBDD.SWIFT_BICPlusIBAN : Return "SELECT * FROM TAILLE_CODE_BANQUE"
-            Case ListeBDDMemoire.BPBICSEPA : bdd = ListeBDD.BPBICSEPA : Return "SELECT * FROM LISTE_BIC_SEPA"
-            Case ListeBDDMemoire.BANQUE_AGENCE : bdd = ListeBDD.BPBQUEAG : Return "SELECT * FROM BANQUE LEFT JOIN AGENCE ON BANQUE.code_banque = AGENCE.code_banque"
-            Case ListeBDDMemoire.REFBIP : bdd = ListeBDD.BPEURO : Return "SELECT * FROM REFBIP"
+            Case ListeBDDMemoire.SE_SOC : Return "SELECT * FROM SOCIETE"
+            Case ListeBDDMemoire.SE_SOC_DOMICILIATION : Return "SELECT * FROM DOMICILIATION_SOCIETE"
+            Case ListeBDDMemoire.SE_SOC_NO_EMETTEUR : Return "SELECT * FROM NO_EMETTEUR"
+            Case ListeBDDMemoire.SE_REL_RELEVE : Return "SELECT * FROM RELEVE"
+            Case ListeBDDMemoire.SE_VIR_SOCIETE_BENEFICIAIRE : Return "SELECT * FROM SOCIETE_BENEFICIAIRE"
+            Case ListeBDDMemoire.SE_VIR_DOMICILIATION_BENEFICIAIRE : Return "SELECT * FROM DOMICILIATION_BENEFICIAIRE"
+            Case ListeBDDMemoire.SE_VIREUR_SOCIETE_BENEFICIAIRE : Return "SELECT * FROM SOCIETE_BENEFICIAIRE"
+            Case ListeBDDMemoire.SE_VIREUR_DOMICILIATION_BENEFICIAIRE : Return "SELECT * FROM DOMICILIATION_BENEFICIAIRE"
+            Case ListeBDDMemoire.PRE_DESTINATAIRE : Return "SELECT * FROM DESTINATAIRE"
+            Case ListeBDDMemoire.PRE_DOMICILIATION_DESTINATAIRE : Return "SELECT * FROM DOMICILIATION_DESTINATAIRE"
+            Case ListeBDDMemoire.PRE_SOCIETE_DESTINATAIRE : Return "SELECT * FROM SOCIETE_DESTINATAIRE"
+            Case ListeBDDMemoire.PRE_REPERE_DESTINATAIRE : Return "SELECT * FROM REPERE_DESTINATAIRE"
+            Case ListeBDDMemoire.SCT_BENEFICIAIRE : Return "SELECT * FROM BENEFICIAIRE"
+            Case ListeBDDMemoire.SCT_DOMICILIATION_BENEFICIAIRE : Return "SELECT * FROM DOMICILIATION_BENEFICIAIRE"
+            Case ListeBDDMemoire.SCT_SOCIETE_BENEFICIAIRE : Return "SELECT * FROM SOCIETE_BENEFICIAIRE"
+            Case ListeBDDMemoire.SCT_REPERE_BENEFICIAIRE : Return "SELECT * FROM REPERE_BENEFICIAIRE"
+            Case ListeBDDMemoire.SCT_BANQUE : Return "SELECT * FROM BANQUE"
+            Case ListeBDDMemoire.SDD_MANDAT, ListeBDDMemoire.SDD_MANDAT_REF : Return "SELECT * FROM MANDAT"
+            Case ListeBDDMemoire.SDD_DESTINATAIRE : Return "SELECT * FROM DESTINATAIRE"
+            Case ListeBDDMemoire.SDD_DOMICILIATION_DESTINATAIRE : Return "SELECT * FROM DOMICILIATION_DESTINATAIRE"
+            Case ListeBDDMemoire.SDD_DESTINATAIRE_LEFT_JOIN_DOMICILIATION_DESTINATAIRE : Return "SELECT * FROM DESTINATAIRE LEFT JOIN DOMICILIATION_DESTINATAIRE ON DESTINATAIRE.ID_DEST = DOMICILIATION_DESTINATAIRE.ID_DEST"
+            Case ListeBDDMemoire.SDD_SOCIETE_DESTINATAIRE : Return "SELECT * FROM SOCIETE_DESTINATAIRE"
+            Case ListeBDDMemoire.SDD_BANQUE : Return "SELECT * FROM BANQUE"
+            Case ListeBDDMemoire.SDD_B2B_MANDAT : Return "SELECT * FROM MANDAT"
+            Case ListeBDDMemoire.SDD_B2B_DESTINATAIRE : Return "SELECT * FROM DESTINATAIRE"
+            Case ListeBDDMemoire.SDD_B2B_DOMICILIATION_DESTINATAIRE : Return "SELECT * FROM DOMICILIATION_DESTINATAIRE"
+            Case ListeBDDMemoire.SDD_B2B_SOCIETE_DESTINATAIRE : Return "SELECT * FROM SOCIETE_DESTINATAIRE"
+            Case ListeBDDMemoire.SDD_B2B_BANQUE : Return "SELECT * FROM BANQUE"
+            Case ListeBDDMemoire.SMR_DESTINATAIRE : Return "SELECT * FROM DESTINATAIRE"
+            Case ListeBDDMemoire.SMR_DOMICILIATION_DESTINATAIRE : Return "SELECT * FROM DOMICILIATION_DESTINATAIRE"
+            Case ListeBDDMemoire.SMR_SOCIETE_DESTINATAIRE : Return "SELECT * FROM SOCIETE_DESTINATAIRE"
+            Case ListeBDDMemoire.SMR_BANQUE : Return "SELECT * FROM BANQUE"
+            Case ListeBDDMemoire.SMR_DEMANDE_REGLEMENT : Return "SELECT * FROM DEMANDE_REGLEMENT"
+            Case ListeBDDMemoire.SMR_REMISE_DRE : Return "SELECT * FROM REMISE_DRE"
+            Case ListeBDDMemoire.TSS_AUTH_SEV2 : Return "SELECT * FROM AUTH_SEV2"
+            Case ListeBDDMemoire.TSS_SYNC_FILE_TSS : Return "SELECT * FROM SYNC_FILE_TSS"
+            Case ListeBDDMemoire.TSS_SYNC_REL_TSS : Return "SELECT * FROM SYNC_REL_TSS"
+            Case ListeBDDMemoire.TSS_SMARTPHONES : Return "SELECT * FROM SMARTPHONES"
+            Case ListeBDDMemoire.TSS_LISTEUR_FILE_TSS : Return "SELECT * FROM LISTEUR_FILE_TSS"
+            Case ListeBDDMemoire.TSS_VALID_PROFIL : Return "SELECT * FROM VALID_PROFIL"
+            Case ListeBDDMemoire.SWIFT_BICPlusIBAN_Banque : Return "SELECT * FROM BANQUE"
+            Case ListeBDDMemoire.SWIFT_BICPlusIBAN_TailleCodeBanque : Return "SELECT * FROM TAILLE_CODE_BANQUE"
+            Case ListeBDDMemoire.BPBICSEPA : Return "SELECT * FROM LISTE_BIC_SEPA"
+            Case ListeBDDMemoire.BANQUE_AGENCE : Return "SELECT * FROM BANQUE LEFT JOIN AGENCE ON BANQUE.code_banque = AGENCE.code_banque"
+            Case ListeBDDMemoire.REFBIP : Return "SELECT * FROM REFBIP"
         End Select
         Throw New ArgumentException("Table mémoire inconnue : " & CInt(table))
     End Function
@@ -61,14 +59,12 @@ Partial Public Module BaseDeDonnees
     ''' The table in memory, read from its base on first use; Nothing when it can't be read (or,
     ''' without blnCharger, when it isn't in memory yet).
     ''' </summary>
-    Private Function TableMemoire(ByVal table As ListeBDDMemoire, Optional ByVal blnCharger As Boolean = True, Optional ByVal objConnexion As Object = Nothing) As DataTable
+    Private Function TableMemoire(Optional ByVal table As ListeBDDMemoire = ListeBDDMemoire.SE_SOC, Optional ByVal blnCharger As Boolean = True, Optional ByVal objConnexion As Object = Nothing) As DataTable
         SyncLock _tablesMemoire
             Dim dt As DataTable = Nothing
             If _tablesMemoire.TryGetValue(table, dt) Then Return dt
             If Not blnCharger Then Return Nothing
-            Dim bdd As ListeBDD
-            Dim strRequete As String = DefinitionMemoire(table, bdd)
-            dt = RecupererDonneesBase(strRequete, bdd, False, objConnexion)
+            dt = RecupererDonneesBase(DefinitionMemoire(table), CType(table, ListeBDD), False, objConnexion)
             If dt IsNot Nothing Then _tablesMemoire(table) = dt
             Return dt
         End SyncLock
@@ -84,7 +80,7 @@ Partial Public Module BaseDeDonnees
     End Function
 
     ''' <summary>The rows of a table in memory whose fields hold the values.</summary>
-    Public Function RecupererDonneesBaseMemoire(ByVal valeurs As Object(), ByVal champs As String(), ByVal table As ListeBDDMemoire, Optional ByVal blnCharger As Boolean = True, Optional ByVal objConnexion As Object = Nothing) As DataRowView()
+    Public Function RecupererDonneesBaseMemoire(Optional ByVal valeurs As Object() = Nothing, Optional ByVal champs As String() = Nothing, Optional ByVal table As ListeBDDMemoire = ListeBDDMemoire.SE_SOC, Optional ByVal blnCharger As Boolean = True, Optional ByVal objConnexion As Object = Nothing) As DataRowView()
         Dim dt As DataTable = TableMemoire(table, blnCharger, objConnexion)
         If dt Is Nothing Then Return New DataRowView() {}
         SyncLock dt
@@ -93,15 +89,15 @@ Partial Public Module BaseDeDonnees
     End Function
 
     ''' <summary>The first row of a table in memory whose fields hold the values; Nothing when none.</summary>
-    Public Function RecupererDonneesDataRowMemoire(ByVal valeurs As Object(), ByVal champs As String(), ByVal table As ListeBDDMemoire) As DataRow
+    Public Function RecupererDonneesDataRowMemoire(ByVal valeurs As Object(), ByVal champs As String(), ByVal table As ListeBDDMemoire) As DataRowView
         Dim lignes() As DataRowView = RecupererDonneesBaseMemoire(valeurs, champs, table)
         If lignes.Length = 0 Then Return Nothing
-        Return lignes(0).Row
+        Return lignes(0)
     End Function
 
     ''' <summary>All the rows of a table in memory whose fields hold the values.</summary>
-    Public Function RecupererDonneesTabDataRowMemoire(ByVal valeurs As Object(), ByVal champs As String(), ByVal table As ListeBDDMemoire) As DataRow()
-        Return RecupererDonneesBaseMemoire(valeurs, champs, table).Select(Function(drv) drv.Row).ToArray()
+    Public Function RecupererDonneesTabDataRowMemoire(ByVal valeurs As Object(), ByVal champs As String(), ByVal table As ListeBDDMemoire) As DataRowView()
+        Return RecupererDonneesBaseMemoire(valeurs, champs, table)
     End Function
 
     ''' <summary>
@@ -158,27 +154,24 @@ Partial Public Module BaseDeDonnees
         End Try
     End Function
 
-    ''' <summary>Empties the memory: every table, read again from its base on next use.</summary>
-    Public Sub PurgeBddMemoire()
+    ''' <summary>
+    ''' Empties the memory: one table (a ListeBDDMemoire), the tables read from one base (a
+    ''' ListeBDD), or, with nothing given, every table; each is read again from its base on next use.
+    ''' The value may come as text, as the callers keep it in a String.
+    ''' </summary>
+    Public Sub PurgeBddMemoire(Optional ByVal objTableOuBase As Object = Nothing)
         SyncLock _tablesMemoire
-            _tablesMemoire.Clear()
-        End SyncLock
-    End Sub
-
-    ''' <summary>Empties one table of the memory.</summary>
-    Public Sub PurgeBddMemoire(ByVal table As ListeBDDMemoire)
-        SyncLock _tablesMemoire
-            _tablesMemoire.Remove(table)
-        End SyncLock
-    End Sub
-
-    ''' <summary>Empties the tables of the memory read from one base.</summary>
-    Public Sub PurgeBddMemoire(ByVal bdd As ListeBDD)
-        SyncLock _tablesMemoire
+            If objTableOuBase Is Nothing Then
+                _tablesMemoire.Clear()
+                Return
+            End If
+            Dim intValeur As Integer = CInt(objTableOuBase)
+            If intValeur >= 100 Then
+                _tablesMemoire.Remove(CType(intValeur, ListeBDDMemoire))
+                Return
+            End If
             For Each table As ListeBDDMemoire In _tablesMemoire.Keys.ToList()
-                Dim bddTable As ListeBDD
-                DefinitionMemoire(table, bddTable)
-                If NomFichierBase(bddTable) = NomFichierBase(bdd) Then _tablesMemoire.Remove(table)
+                If NomFichierBase(CType(table, ListeBDD)) = NomFichierBase(CType(intValeur, ListeBDD)) Then _tablesMemoire.Remove(table)
             Next
         End SyncLock
     End Sub

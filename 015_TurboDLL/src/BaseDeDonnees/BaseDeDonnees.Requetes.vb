@@ -67,7 +67,7 @@ Partial Public Module BaseDeDonnees
     ''' The rows of a request on a base, as a DataTable; Nothing when the request fails (the error
     ''' goes to the error log).
     ''' </summary>
-    Public Function RecupererDonneesBase(ByVal strRequeteSQL As String, ByVal bdd As ListeBDD, Optional ByVal Isolation As Boolean = False, Optional ByVal objConnexion As Object = Nothing, Optional ByVal intIndice As Integer = -1, Optional ByVal objTransaction As Object = Nothing, Optional ByVal lstParametres As Object = Nothing) As DataTable
+    Public Function RecupererDonneesBase(ByVal strRequeteSQL As String, Optional ByVal bdd As ListeBDD = Nothing, Optional ByVal Isolation As Boolean = False, Optional ByVal objConnexion As Object = Nothing, Optional ByVal intIndice As Integer = -1, Optional ByVal objTransaction As Object = Nothing, Optional ByVal lstParametres As Object = Nothing) As DataTable
         Dim cnx As DbConnection = Nothing
         Dim blnAFermer As Boolean = False
         Try
@@ -86,7 +86,7 @@ Partial Public Module BaseDeDonnees
     End Function
 
     ''' <summary>The first row of a request; Nothing when it gives none or fails.</summary>
-    Public Function RecupererDonneesDataRow(ByVal strRequeteSQL As String, ByVal bdd As ListeBDD, Optional ByVal objConnexion As Object = Nothing, Optional ByVal Isolation As Boolean = False, Optional ByVal intIndice As Integer = -1, Optional ByVal objTransaction As Object = Nothing, Optional ByVal lstParametres As Object = Nothing) As DataRow
+    Public Function RecupererDonneesDataRow(ByVal strRequeteSQL As String, Optional ByVal bdd As ListeBDD = Nothing, Optional ByVal objConnexion As Object = Nothing, Optional ByVal Isolation As Boolean = False, Optional ByVal intIndice As Integer = -1, Optional ByVal objTransaction As Object = Nothing, Optional ByVal lstParametres As Object = Nothing) As DataRow
         Dim dt As DataTable = RecupererDonneesBase(strRequeteSQL, bdd, Isolation, objConnexion, intIndice, objTransaction, lstParametres)
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then Return Nothing
         Return dt.Rows(0)
@@ -111,7 +111,7 @@ Partial Public Module BaseDeDonnees
     ''' of rows written, or -1 when the request fails: message 8108 with the request when
     ''' blnAfficherMessage, the error log when blnTracerErreur.
     ''' </summary>
-    Public Function ExecuterRequete(ByVal strRequeteSQL As String, ByVal bdd As ListeBDD, Optional ByVal blnAfficherMessage As Boolean = True, Optional ByVal objConnexion As Object = Nothing, Optional ByVal blnTracerErreur As Boolean = True, Optional ByVal intIndice As Integer = -1, Optional ByVal lstParametres As Object = Nothing) As Integer
+    Public Function ExecuterRequete(ByVal strRequeteSQL As String, Optional ByVal bdd As ListeBDD = Nothing, Optional ByVal blnAfficherMessage As Boolean = True, Optional ByVal objConnexion As Object = Nothing, Optional ByVal blnTracerErreur As Boolean = True, Optional ByVal intIndice As Integer = -1, Optional ByVal lstParametres As Object = Nothing) As Integer
         Try
             Dim blnAFermer As Boolean
             Dim cnx As DbConnection = ConnexionRequete(bdd, intIndice, objConnexion, False, blnAFermer)

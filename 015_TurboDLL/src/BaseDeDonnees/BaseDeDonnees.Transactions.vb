@@ -32,10 +32,23 @@ Partial Public Module BaseDeDonnees
     ''' written, -1 when a request fails (the error goes to the error log).
     ''' </summary>
     Public Function ExecuterTransaction(ByVal requetesSQL As IEnumerable(Of String), ByVal bdd As ListeBDD, Optional ByVal lstParametres As IList = Nothing) As Integer
+        Dim cnx As DbConnection = Nothing
+        Try
+            cnx = CType(RecupererObjConnBases(bdd, False, -1), DbConnection)
+            If cnx Is Nothing Then Throw New InvalidOperationException("La base " & NomFichierBase(bdd) & " ne peut pas être ouverte.")
+        Catch ex As Exception
+            AddErreurSev2ToLog("ExecuterTransaction > " & ex.Message)
+            Return -1
+        End Try
+        Return ExecuterTransaction(requetesSQL, cnx, lstParametres)
+    End Function
+
+    ''' <summary>As ExecuterTransaction, on the connection given (an open one, on a base of
+    ''' another folder for instance).</summary>
+    Public Function ExecuterTransaction(ByVal requetesSQL As IEnumerable(Of String), ByVal cnx As DbConnection, Optional ByVal lstParametres As IList = Nothing) As Integer
         Dim strRequeteEnCours As String = ""
         Try
-            Dim cnx As DbConnection = CType(RecupererObjConnBases(bdd, False, -1), DbConnection)
-            If cnx Is Nothing Then Throw New InvalidOperationException("La base " & NomFichierBase(bdd) & " ne peut pas être ouverte.")
+            If cnx.State <> ConnectionState.Open Then cnx.Open()
             SyncLock cnx
                 Dim trEnCours As DbTransaction = TransactionEnCours(cnx)
                 Dim tr As DbTransaction = If(trEnCours, cnx.BeginTransaction())

@@ -37,7 +37,7 @@ Partial Public Module BaseDeDonnees
     ''' the session already holds is kept. False when refused or when the base can't be read.
     ''' intPortee is accepted as the callers give it and changes nothing.
     ''' </summary>
-    Public Function ConnexionVerouiller(ByVal intIdUtilisateur As Integer, ByVal intIdElement As Integer, Optional ByVal intEtat As Integer = 0, Optional ByVal intIdSociete As Integer = 0, Optional ByVal intAccesSociete As Integer = -1, Optional ByVal intTypeElement As Integer = 0, Optional ByVal intTypeGroupe As Integer = 0, Optional ByVal intPortee As Integer = -1) As Boolean
+    Public Function ConnexionVerouiller(ByVal intIdUtilisateur As Integer, Optional ByVal intIdElement As Integer = 0, Optional ByVal intEtat As Integer = 0, Optional ByVal intIdSociete As Integer = 0, Optional ByVal intAccesSociete As Integer = -1, Optional ByVal intTypeElement As Integer = 0, Optional ByVal intTypeGroupe As Integer = 0, Optional ByVal intPortee As Integer = -1) As Boolean
         SyncLock _verrouConnexions
             Dim strUtilisateur As String = CStr(intIdUtilisateur)
             Dim intType As Integer = If(intTypeElement <> 0, intTypeElement, intTypeGroupe)

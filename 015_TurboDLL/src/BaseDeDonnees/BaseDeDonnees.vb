@@ -38,7 +38,7 @@ Partial Public Module BaseDeDonnees
     ''' </summary>
     Public Function NomFichierBase(ByVal bdd As ListeBDD, Optional ByVal intIndice As Integer = -1) As String
         Dim strNom As String
-        Select Case bdd
+        Select Case BaseDe(bdd)
             Case ListeBDD.SE_PTFW : strNom = "SE_PtfW"
             Case ListeBDD.SE_VIRW : strNom = "SE_VIRW"
             Case ListeBDD.SE_PREW : strNom = "SE_PREW"
@@ -78,11 +78,17 @@ Partial Public Module BaseDeDonnees
     ''' texts) ship with the programs: they are in the programs' folder, not in the data folder.
     ''' </summary>
     Friend Function EstBaseDeReference(ByVal bdd As ListeBDD) As Boolean
-        Select Case bdd
+        Select Case BaseDe(bdd)
             Case ListeBDD.BPEURO, ListeBDD.BPBQUEAG, ListeBDD.BPBQUEINT, ListeBDD.BPBICSEPA, ListeBDD.SWIFT_BICPlusIBAN, ListeBDD.BPCPVille, ListeBDD.CUSTOM
                 Return True
         End Select
         Return False
+    End Function
+
+    ''' <summary>The base of a value: a table in memory (ListeBDDMemoire) gives its base.</summary>
+    Friend Function BaseDe(ByVal bdd As ListeBDD) As ListeBDD
+        If CInt(bdd) >= 100 Then Return CType(CInt(bdd) \ 100, ListeBDD)
+        Return bdd
     End Function
 
     ''' <summary>The full path of the file of a base.</summary>

@@ -36,6 +36,8 @@ Partial Public Module General
     '******************************************
     ' Fonction de décryptage
     '******************************************
+    ' Also written strValeur.DeCrypter.
+    <Runtime.CompilerServices.Extension()>
     Public Function DeCrypter(ByVal strPWD As String) As String
 
         Dim intCar1 As Integer

@@ -40,8 +40,9 @@ Partial Public Module General
 
     ''' <summary>
     ''' A French text of the screens in the language in use: its translation from the dictionary,
-    ''' else the text as written.
+    ''' else the text as written. Also written "texte".Traduire.
     ''' </summary>
+    <Runtime.CompilerServices.Extension()>
     Public Function Traduire(ByVal strTexte As String) As String
         If String.IsNullOrEmpty(strTexte) Then Return strTexte
         Dim strTraduit As String = Nothing

@@ -65,6 +65,47 @@ Partial Public Module GestionLogs
             Return dt IsNot Nothing AndAlso dt.Rows.Count > 0 AndAlso CInt(dt.Rows(0)(0)) > 0
         End Function
 
+        ''' <summary>
+        ''' Gives a new action (and element) to the rows of the journal of a file (its hash) logged
+        ''' with another action in the module. False when the journal can't be written.
+        ''' </summary>
+        Public Shared Function UpdateLog(ByVal strModule As String, ByVal intCodeAction As CodeActionLog, ByVal strHashFichier As String, ByVal strElement As String, ByVal intCodeActionAncien As CodeActionLog) As Boolean
+            Dim lstParametres As New List(Of SqlParameter) From {
+                New SqlParameter("@CODE_ACTION", CInt(intCodeAction)),
+                New SqlParameter("@FICHIER_ACTION", TransformeCStr(strElement, False, False)),
+                New SqlParameter("@DATE_ACTION", Now),
+                New SqlParameter("@MODULE_ACTION", TransformeCStr(strModule, False, False)),
+                New SqlParameter("@HASH_FICHIER", TransformeCStr(strHashFichier, False, False)),
+                New SqlParameter("@CODE_ACTION_ANCIEN", CInt(intCodeActionAncien))}
+            Return BaseDeDonnees.ExecuterRequete("UPDATE LOG SET CODE_ACTION = @CODE_ACTION, FICHIER_ACTION = @FICHIER_ACTION, DATE_ACTION = @DATE_ACTION WHERE MODULE_ACTION = @MODULE_ACTION AND HASH_FICHIER = @HASH_FICHIER AND CODE_ACTION = @CODE_ACTION_ANCIEN", BaseDeDonnees.ListeBDD.LOG, False, Nothing, True, -1, lstParametres) >= 0
+        End Function
+
+        ''' <summary>
+        ''' Purges the log files beside the programs (the log folder): the ones older than intNbJours
+        ''' days, then the oldest while the folder holds more than intTailleMaxMo megabytes.
+        ''' </summary>
+        Public Shared Sub PurgerLog(ByVal intNbJours As Integer, ByVal intTailleMaxMo As Integer)
+            Try
+                Dim dossier As New DirectoryInfo(Path.Combine(RepertoireProgramme(), "log"))
+                If Not dossier.Exists Then Return
+                Dim fichiers As List(Of FileInfo) = dossier.GetFiles().OrderBy(Function(f) f.LastWriteTime).ToList()
+                For Each f As FileInfo In fichiers.ToList()
+                    If f.LastWriteTime < Now.AddDays(-intNbJours) Then
+                        f.Delete()
+                        fichiers.Remove(f)
+                    End If
+                Next
+                Dim lngTaille As Long = fichiers.Sum(Function(f) f.Length)
+                While fichiers.Count > 0 AndAlso lngTaille > CLng(intTailleMaxMo) * 1024 * 1024
+                    lngTaille -= fichiers(0).Length
+                    fichiers(0).Delete()
+                    fichiers.RemoveAt(0)
+                End While
+            Catch ex As Exception
+                AddErreurSev2ToLog("PurgerLog > " & ex.Message)
+            End Try
+        End Sub
+
     End Class
 
 End Module

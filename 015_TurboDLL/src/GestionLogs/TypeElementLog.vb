@@ -13,6 +13,7 @@ Partial Public Module GestionLogs
         XtraForm
         Param
         PARAMETRE
+        Paramètres
         Societe
         Compte
         COMPTE_BANCAIRE
