@@ -113,6 +113,11 @@ Public NotInheritable Class OleDbConnection
         End If
 
         Dim strSource As String = Me.DataSource
+        ' |DataDirectory| stands for the application's data folder, as ADO.NET expands it.
+        If strSource.IndexOf("|DataDirectory|", StringComparison.OrdinalIgnoreCase) >= 0 Then
+            Dim strDossier As String = If(TryCast(AppDomain.CurrentDomain.GetData("DataDirectory"), String), AppDomain.CurrentDomain.BaseDirectory)
+            strSource = System.Text.RegularExpressions.Regex.Replace(strSource, "\|DataDirectory\|\\?", strDossier.TrimEnd("\"c, "/"c) & "\", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+        End If
         Dim strFichier As String = AccessMoteur.ResoudreChemin(strSource)
         If String.IsNullOrEmpty(strSource) OrElse Not File.Exists(strFichier) Then
             Throw New OleDbException("Could not find file '" & strSource & "'.", Nothing)

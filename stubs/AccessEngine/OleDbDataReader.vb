@@ -1,7 +1,8 @@
 ' Stands in for System.Data.OleDb.OleDbDataReader: the rows of an Access request, with each column
 ' in the .NET type that Access gives it (LONG and COUNTER as Integer, YESNO as Boolean, CURRENCY as
 ' Decimal, DATETIME as Date...). A column without a declared type (an expression) takes the type of
-' its first value: Count(*) and @@IDENTITY come as Integer, a stored date as Date.
+' its first value: Count(*) and @@IDENTITY come as Integer, a stored date as Date. Columns that
+' share a name take their table's (TABLE.COLUMN), as Access names them.
 Imports System.Data.Common
 
 Public NotInheritable Class OleDbDataReader
@@ -47,6 +48,19 @@ Public NotInheritable Class OleDbDataReader
             If typColonne Is Nothing Then typColonne = If(_blnLignePendante, AccessMoteur.TypeDeduit(ValeurBrute(i)), GetType(Object))
             _types(i) = typColonne
         Next
+
+        ' As in Access, a name that two columns share (SELECT * over a join) takes its table's
+        ' name: "DOMICILIATION_SOCIETE.DOS_CODE".
+        Dim doublons = _noms.GroupBy(Function(strNom) strNom, StringComparer.OrdinalIgnoreCase).Where(Function(g) g.Count() > 1).Select(Function(g) g.Key).ToList()
+        If doublons.Count > 0 Then
+            Dim schema As DataTable = _interne.GetSchemaTable()
+            For i As Integer = 0 To n - 1
+                If doublons.Contains(_noms(i), StringComparer.OrdinalIgnoreCase) AndAlso i < schema.Rows.Count Then
+                    Dim strTable As String = Convert.ToString(schema.Rows(i)("BaseTableName"))
+                    If strTable <> "" Then _noms(i) = strTable & "." & _noms(i)
+                End If
+            Next
+        End If
     End Sub
 
     Private Function ValeurBrute(ByVal i As Integer) As Object
