@@ -232,7 +232,7 @@ Namespace SCTv4
     <System.SerializableAttribute(), _
      System.Xml.Serialization.XmlTypeAttribute(TypeName:="Document", [Namespace]:="urn:iso:std:iso:20022:tech:xsd:pain.001.001.03"), _
      System.Xml.Serialization.XmlRootAttribute(ElementName:="Document", [Namespace]:="urn:iso:std:iso:20022:tech:xsd:pain.001.001.03", IsNullable:=False)> _
-    Public Class Document
+    Partial Public Class Document
 
         <System.Xml.Serialization.XmlElementAttribute(Type:=GetType(CustomerCreditTransferInitiationV03), ElementName:="CstmrCdtTrfInitn", IsNullable:=False, Form:=System.Xml.Schema.XmlSchemaForm.Qualified, [Namespace]:="urn:iso:std:iso:20022:tech:xsd:pain.001.001.03"), _
          System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)> _

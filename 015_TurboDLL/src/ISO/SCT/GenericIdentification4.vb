@@ -1,0 +1,15 @@
+Imports System.Xml.Serialization
+
+Namespace SCT
+
+''' <summary>
+''' A proprietary identifier and its type.
+''' </summary>
+<System.Xml.Serialization.XmlTypeAttribute(Namespace:="urn:iso:std:iso:20022:tech:xsd:pain.001.001.02")>  _
+Public Class GenericIdentification4
+    Public Id As String
+
+    Public IdTp As String
+End Class
+
+End Namespace
