@@ -1,0 +1,97 @@
+Partial Public Module General
+
+    ' ComblerString and Pluriel are joined from 013 (ImportEcritures.vb, General.3.vb),
+    ' ReplaceAccent from 010 (IntegrationEcrituresComptables.vb).
+
+    ''' <summary>
+    ''' Pads a string to intTailleMaximumDeLaString with strStringDeComblement, on the left or the
+    ''' right; a longer string is cut to its left part first. ByRef: a variable passed receives the
+    ''' result too. "7", left, "0", 2 gives "07"; "AB", right, " ", 4 gives "AB  ".
+    ''' </summary>
+    Public Function ComblerString(ByRef strStringACombler As String, ByVal blnComblerAGauche As Boolean, ByVal strStringDeComblement As String, ByVal intTailleMaximumDeLaString As Integer) As String
+        Dim intCompteur As Integer = 0
+        Dim strTamponResultat As String = Nothing
+
+        'Taille maximum de la chaîne à combler
+        If strStringACombler.Length > intTailleMaximumDeLaString Then
+            strStringACombler = Microsoft.VisualBasic.Left(strStringACombler, intTailleMaximumDeLaString)
+        End If
+
+        'Sens du comblement
+        If blnComblerAGauche Then
+            'Comblement à gauche
+            Dim intNombreRepetitionsStringACombler As Integer = intTailleMaximumDeLaString - strStringACombler.Length
+            For intCompteur = 1 To intNombreRepetitionsStringACombler
+                strTamponResultat += strStringDeComblement
+            Next
+            strTamponResultat += strStringACombler
+            strStringACombler = strTamponResultat
+        Else
+            'Comblement à droite
+            For intCompteur = strStringACombler.Length To intTailleMaximumDeLaString - 1
+                strStringACombler = strStringACombler & strStringDeComblement
+            Next
+        End If
+
+        Return strStringACombler
+    End Function
+
+    ''' <summary>
+    ''' The first intLongueur characters of a text (all of it when shorter); "" for Nothing or
+    ''' DBNull, so that the result can always be padded.
+    ''' </summary>
+    Public Function CutString(ByVal objTexte As Object, ByVal intLongueur As Integer) As String
+        Dim strTexte As String = TransformeCStr(objTexte, False, False)
+        If strTexte.Length > intLongueur Then Return strTexte.Substring(0, intLongueur)
+        Return strTexte
+    End Function
+
+    ''' <summary>
+    ''' A value as a Boolean: True, "True", "Vrai", "1", "-1", "Oui" or a non-zero number give True;
+    ''' Nothing, DBNull, "" and anything else give False.
+    ''' </summary>
+    Public Function TransformeCBool(ByVal objObject As Object) As Boolean
+        If IsNothing(objObject) OrElse IsDBNull(objObject) Then Return False
+        If TypeOf objObject Is Boolean Then Return CBool(objObject)
+        Dim strValeur As String = objObject.ToString.Trim
+        If strValeur = "" Then Return False
+        Dim dblValeur As Double
+        If Double.TryParse(strValeur, Globalization.NumberStyles.Any, Globalization.CultureInfo.InvariantCulture, dblValeur) Then Return dblValeur <> 0
+        Select Case strValeur.ToUpperInvariant
+            Case "TRUE", "VRAI", "OUI", "YES"
+                Return True
+        End Select
+        Return False
+    End Function
+
+    Public Function Pluriel(ByVal intNb As Integer, Optional ByVal IsX As Boolean = False) As String
+        ' 0, 1 and -1 take the singular.
+        If IsX = False Then Return If(Math.Abs(intNb) <= 1, "", "s")
+        Return If(Math.Abs(intNb) <= 1, "", "x")
+    End Function
+
+    Public Function ReplaceAccent(Chaine As String) As String
+
+        '**************************************'
+        'Calcul lorsqu'il y a un code Unicode  '
+        '**************************************'
+
+        Dim bytes() As Byte = System.Text.Encoding.GetEncoding(1251).GetBytes(Chaine)
+
+        ' Code page 1251 gives one byte per character, and the ASCII decoder turns every byte
+        ' above 127 into '?'. The result is pure ASCII and as long as the input.
+        Dim s As String = System.Text.Encoding.ASCII.GetString(bytes)
+
+        Return s
+
+    End Function
+
+    ''' <summary>The whole content of a stream, read from its current position to its end.</summary>
+    Public Function ReadAllBytesFromStream2(ByVal stream As Stream) As Byte()
+        Using ms As New MemoryStream()
+            stream.CopyTo(ms)
+            Return ms.ToArray()
+        End Using
+    End Function
+
+End Module
