@@ -39,7 +39,7 @@ Module DecoupeFichier
 					End If
 
 				Case "SCTv4"
-					Dim objDocv4 As TurboFileConverter.SCTv4.Document
+					Dim objDocv4 As SCTv4.Document
 					objDocv4 = General.DeserialiserXMLCreditTransferSCTv4(gstrFileToCut, strMessageErreur)
 
 					If gBlnDecoupageMonoOperation = True Then
@@ -49,7 +49,7 @@ Module DecoupeFichier
 					End If
 
 				Case "SDD"
-					Dim objDocSDD As TurboFileConverter.SDD.Document = General.DeserialiserXMLDebitDirect(Nothing, gstrFileToCut, strMessageErreur)
+					Dim objDocSDD As SDD.Document = General.DeserialiserXMLDebitDirect(Nothing, gstrFileToCut, strMessageErreur)
 					hGeneriqueffectue = DecoupeSDD(objDocSDD)
 
 
@@ -167,10 +167,10 @@ Module DecoupeFichier
 		End Try
 		Return True
 	End Function
-	Private Function DecoupeSCTv4MonoOperation(ByRef objDocSCTv4PP As TurboFileConverter.SCTv4.Document) As Nullable(Of Boolean)
+	Private Function DecoupeSCTv4MonoOperation(ByRef objDocSCTv4PP As SCTv4.Document) As Nullable(Of Boolean)
 
 		Try
-			For Each objPMT As TurboFileConverter.SCTv4.PaymentInstructionInformation3 In objDocSCTv4PP.CstmrCdtTrfInitn.PmtInfCollection
+			For Each objPMT As SCTv4.PaymentInstructionInformation3 In objDocSCTv4PP.CstmrCdtTrfInitn.PmtInfCollection
 				' Same rule as for v3, tested on the Cd string: one SALA batch returns Nothing
 				' before any rename.
 				If objPMT.PmtTpInf.CtgyPurp.Cd = "SALA" Then Return Nothing
@@ -186,8 +186,8 @@ Module DecoupeFichier
 			Dim intCountOpe As Integer = 0
 			If gintNBMaxOpeDecoupage > 0 Then
 
-				For Each objPMT As TurboFileConverter.SCTv4.PaymentInstructionInformation3 In objDocSCTv4PP.CstmrCdtTrfInitn.PmtInfCollection
-					For Each objCDT As TurboFileConverter.SCTv4.CreditTransferTransactionInformation10 In objPMT.CdtTrfTxInfCollection
+				For Each objPMT As SCTv4.PaymentInstructionInformation3 In objDocSCTv4PP.CstmrCdtTrfInitn.PmtInfCollection
+					For Each objCDT As SCTv4.CreditTransferTransactionInformation10 In objPMT.CdtTrfTxInfCollection
 						intCountOpe += 1
 					Next
 				Next
@@ -201,14 +201,14 @@ Module DecoupeFichier
 			Dim intNBPMT As Integer = objDocSCTv4PP.CstmrCdtTrfInitn.PmtInfCollection.Count
 
 			Dim intCompteurFichier As Integer = 0
-			Dim objResultatSCTv4 As TurboFileConverter.SCTv4.Document = Nothing
+			Dim objResultatSCTv4 As SCTv4.Document = Nothing
 
-			For Each objPMT As TurboFileConverter.SCTv4.PaymentInstructionInformation3 In objDocSCTv4PP.CstmrCdtTrfInitn.PmtInfCollection
+			For Each objPMT As SCTv4.PaymentInstructionInformation3 In objDocSCTv4PP.CstmrCdtTrfInitn.PmtInfCollection
 				' A category purpose without Cd is removed, because XmlSerializer writes no
 				' element for a Nothing member.
 				If objPMT.PmtTpInf IsNot Nothing AndAlso objPMT.PmtTpInf.CtgyPurp.Cd Is Nothing Then objPMT.PmtTpInf.CtgyPurp = Nothing
-				For Each objCDT As TurboFileConverter.SCTv4.CreditTransferTransactionInformation10 In objPMT.CdtTrfTxInfCollection
-					objResultatSCTv4 = New TurboFileConverter.SCTv4.Document
+				For Each objCDT As SCTv4.CreditTransferTransactionInformation10 In objPMT.CdtTrfTxInfCollection
+					objResultatSCTv4 = New SCTv4.Document
 
 					intCompteurFichier += 1
 
@@ -219,7 +219,7 @@ Module DecoupeFichier
 
 						.GrpHdr.MsgId = Left(.GrpHdr.MsgId, 29) & " " & intCompteurFichier.ToString().PadLeft(3, "0")
 
-						.PmtInfCollection = New TurboFileConverter.SCTv4.PaymentInstructionInformation3Collection
+						.PmtInfCollection = New SCTv4.PaymentInstructionInformation3Collection
 						.PmtInfCollection.Add(objPMT)
 						With .PmtInfCollection.Item(0)
 							.PmtInfId = Left(objCDT.PmtId.EndToEndId.PadRight(29, " "), 29) & " " & intCompteurFichier.ToString().PadLeft(3, "0")
@@ -227,7 +227,7 @@ Module DecoupeFichier
 							' batch carry the single transaction amount and a count of 1.
 							.CtrlSum = objCDT.Amt.InstdAmt.Value
 							.NbOfTxs = 1
-							.CdtTrfTxInfCollection = New TurboFileConverter.SCTv4.CreditTransferTransactionInformation10Collection
+							.CdtTrfTxInfCollection = New SCTv4.CreditTransferTransactionInformation10Collection
 							.CdtTrfTxInfCollection.Add(objCDT)
 						End With
 					End With
@@ -354,7 +354,7 @@ Module DecoupeFichier
 		Return True
 	End Function
 
-	Private Function DecoupeSCTv4(ByRef objDocSCTv4PP As TurboFileConverter.SCTv4.Document) As Nullable(Of Boolean)
+	Private Function DecoupeSCTv4(ByRef objDocSCTv4PP As SCTv4.Document) As Nullable(Of Boolean)
 		Try
 			'Déclaration d'un décompteur pour le groupHeader
 			If objDocSCTv4PP.CstmrCdtTrfInitn.PmtInfCollection.Count > gintNBRemiseDecoupeFichier Then
@@ -367,24 +367,24 @@ Module DecoupeFichier
 
 
 				'Déclaration d'une liste de transaction INFO
-				Dim lstPaymentInfoDecoupe As New List(Of TurboFileConverter.SCTv4.PaymentInstructionInformation3)
+				Dim lstPaymentInfoDecoupe As New List(Of SCTv4.PaymentInstructionInformation3)
 
-				Dim objResultatSCTv4 As TurboFileConverter.SCTv4.Document = Nothing
+				Dim objResultatSCTv4 As SCTv4.Document = Nothing
 
-				For Each objPaymentInfo As TurboFileConverter.SCTv4.PaymentInstructionInformation3 In objDocSCTv4PP.CstmrCdtTrfInitn.PmtInfCollection
+				For Each objPaymentInfo As SCTv4.PaymentInstructionInformation3 In objDocSCTv4PP.CstmrCdtTrfInitn.PmtInfCollection
 					intNBPMTInInitiationRemitance += 1
 					intNbPMT += 1
 					lstPaymentInfoDecoupe.Add(objPaymentInfo)
-					For Each objCDT As TurboFileConverter.SCTv4.CreditTransferTransactionInformation10 In objPaymentInfo.CdtTrfTxInfCollection
+					For Each objCDT As SCTv4.CreditTransferTransactionInformation10 In objPaymentInfo.CdtTrfTxInfCollection
 						decSomme += objCDT.Amt.InstdAmt.Value
 						intNbCDT = intNbCDT + 1
 					Next
 
 					If intNBPMTInInitiationRemitance = gintNBRemiseDecoupeFichier OrElse objDocSCTv4PP.CstmrCdtTrfInitn.PmtInfCollection.Count = intNbPMT Then
-						objResultatSCTv4 = New TurboFileConverter.SCTv4.Document
+						objResultatSCTv4 = New SCTv4.Document
 
-						objResultatSCTv4.CstmrCdtTrfInitn = New TurboFileConverter.SCTv4.CustomerCreditTransferInitiationV03
-						objResultatSCTv4.CstmrCdtTrfInitn.GrpHdr = New TurboFileConverter.SCTv4.GroupHeader32
+						objResultatSCTv4.CstmrCdtTrfInitn = New SCTv4.CustomerCreditTransferInitiationV03
+						objResultatSCTv4.CstmrCdtTrfInitn.GrpHdr = New SCTv4.GroupHeader32
 
 						objResultatSCTv4.CstmrCdtTrfInitn.GrpHdr = objDocSCTv4PP.CstmrCdtTrfInitn.GrpHdr
 						objResultatSCTv4.CstmrCdtTrfInitn.PmtInfCollection.AddRange(lstPaymentInfoDecoupe)
@@ -430,7 +430,7 @@ Module DecoupeFichier
 		Return True
 	End Function
 
-	Private Function DecoupeSDD(ByRef objDocSDDPP As TurboFileConverter.SDD.Document) As Nullable(Of Boolean)
+	Private Function DecoupeSDD(ByRef objDocSDDPP As SDD.Document) As Nullable(Of Boolean)
 		Try 'Déclaration d'un décompteur pour le groupHeader
 
 			' In mono-operation mode, direct debits are split per batch, not per transaction. The
@@ -449,16 +449,16 @@ Module DecoupeFichier
 
 
 				'Déclaration d'une liste de transaction INFO
-				Dim lstPaymentInfoDecoupe As New List(Of TurboFileConverter.SDD.PaymentInstructionInformation4)
+				Dim lstPaymentInfoDecoupe As New List(Of SDD.PaymentInstructionInformation4)
 
-				Dim objResultatSDD As TurboFileConverter.SDD.Document = Nothing
+				Dim objResultatSDD As SDD.Document = Nothing
 
 
-				For Each objPaymentInfo As TurboFileConverter.SDD.PaymentInstructionInformation4 In objDocSDDPP.CstmrDrctDbtInitn.PmtInfCollection
+				For Each objPaymentInfo As SDD.PaymentInstructionInformation4 In objDocSDDPP.CstmrDrctDbtInitn.PmtInfCollection
 					intNBPMTInInitiationRemitance += 1
 					intNbPMT += 1
 					lstPaymentInfoDecoupe.Add(objPaymentInfo)
-					For Each objCDT As TurboFileConverter.SDD.DirectDebitTransactionInformation9 In objPaymentInfo.DrctDbtTxInfCollection
+					For Each objCDT As SDD.DirectDebitTransactionInformation9 In objPaymentInfo.DrctDbtTxInfCollection
 						'Calcul de la somme
 
 						decSomme += objCDT.InstdAmt.Value
@@ -466,10 +466,10 @@ Module DecoupeFichier
 					Next
 
 					If intNBPMTInInitiationRemitance = gintNBRemiseDecoupeFichier OrElse objDocSDDPP.CstmrDrctDbtInitn.PmtInfCollection.Count = intNbPMT Then
-						objResultatSDD = New TurboFileConverter.SDD.Document
+						objResultatSDD = New SDD.Document
 
-						objResultatSDD.CstmrDrctDbtInitn = New TurboFileConverter.SDD.CustomerDirectDebitInitiationV02
-						objResultatSDD.CstmrDrctDbtInitn.GrpHdr = New TurboFileConverter.SDD.GroupHeader39
+						objResultatSDD.CstmrDrctDbtInitn = New SDD.CustomerDirectDebitInitiationV02
+						objResultatSDD.CstmrDrctDbtInitn.GrpHdr = New SDD.GroupHeader39
 
 						objResultatSDD.CstmrDrctDbtInitn.GrpHdr = objDocSDDPP.CstmrDrctDbtInitn.GrpHdr
 

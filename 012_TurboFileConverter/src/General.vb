@@ -25,6 +25,7 @@ Public Module General
         CFONB_240_VMO = 9
         SEPA_SCT_DE = 10
         SEPA_SCT_DE3 = 11
+        Automatique = CFONB_160_Virements_Ordinaires
     End Enum
 
     Public Enum FormatDeFichierEnSortie
@@ -1469,7 +1470,7 @@ renvoyerVidePourExceptionEtPourValeurNulleDansLaBase:
                             ' Only a value that isBic accepts replaces the BIC. Any other
                             ' non-empty result, such as an error message, removes the debtor agent
                             ' instead. An empty result leaves it unchanged.
-                            If strDebtorBIC.Trim.Length > 0 AndAlso isBic(strDebtorBIC) Then
+                            If strDebtorBIC.Trim.Length > 0 AndAlso NewPivot.isBic(strDebtorBIC) Then
                                 paymentInstruction.DbtrAgt.FinInstnId.BIC = strDebtorBIC
                             ElseIf strDebtorBIC.Trim.Length > 0 Then
                                 paymentInstruction.DbtrAgt = Nothing
@@ -1591,7 +1592,7 @@ renvoyerVidePourExceptionEtPourValeurNulleDansLaBase:
 
                                 NewPivot.AddEntreeRapportPivot("** Remise N°" & numeroDInstruction & " Opération N°" & numeroDOperation & " : Compte bénéficiaire (" & cdtTrfTxInf.CdtrAcct.Id.IBAN & ") : association IBAN-BIC incohérente. Ancien BIC : " & cdtTrfTxInf.CdtrAgt.FinInstnId.BIC & ". " & IIf(strDebtorBIC.Trim.Length > 0, "BIC corrigé : " & strDebtorBIC, "Pas de BIC correctif").ToString & vbNewLine)
 
-                                If strDebtorBIC.Trim.Length > 0 AndAlso isBic(strDebtorBIC) Then
+                                If strDebtorBIC.Trim.Length > 0 AndAlso NewPivot.isBic(strDebtorBIC) Then
                                     cdtTrfTxInf.CdtrAgt.FinInstnId.BIC = strDebtorBIC
                                     ' NmAndAdr is cleared so only the corrected BIC identifies the
                                     ' agent.
@@ -1751,7 +1752,7 @@ renvoyerVidePourExceptionEtPourValeurNulleDansLaBase:
                             End If
                             NewPivot.AddEntreeRapportPivot("** Remise N°" & numeroDInstruction & " : Compte donneur d'ordre (" & paymentInstruction.DbtrAcct.Id.IBAN & ") : association IBAN-BIC incohérente. Ancien BIC : " & paymentInstruction.DbtrAgt.FinInstnId.BIC & ". " & IIf(strDebtorBIC.Trim.Length > 0, "BIC corrigé : " & strDebtorBIC, "Pas de BIC correctif").ToString & vbNewLine)
 
-                            If strDebtorBIC.Trim.Length > 0 AndAlso isBic(strDebtorBIC) Then
+                            If strDebtorBIC.Trim.Length > 0 AndAlso NewPivot.isBic(strDebtorBIC) Then
                                 Dim fin As New SCTv4.FinancialInstitutionIdentification7()
                                 fin.BIC = strDebtorBIC
                                 paymentInstruction.DbtrAgt.FinInstnId = fin
@@ -1864,7 +1865,7 @@ renvoyerVidePourExceptionEtPourValeurNulleDansLaBase:
                                 End If
                                 NewPivot.AddEntreeRapportPivot("** Remise N°" & numeroDInstruction & " Opération N°" & numeroDOperation & " : Compte bénéficiaire (" & cdtTrfTxInf.CdtrAcct.Id.IBAN & ") : association IBAN-BIC incohérente. Ancien BIC : " & cdtTrfTxInf.CdtrAgt.FinInstnId.BIC & ". " & IIf(strDebtorBIC.Trim.Length > 0, "BIC corrigé : " & strDebtorBIC, "Pas de BIC correctif").ToString & vbNewLine)
 
-                                If strDebtorBIC.Trim.Length > 0 AndAlso isBic(strDebtorBIC) Then
+                                If strDebtorBIC.Trim.Length > 0 AndAlso NewPivot.isBic(strDebtorBIC) Then
                                     cdtTrfTxInf.CdtrAgt.FinInstnId.BIC = strDebtorBIC
 
                                 ElseIf strDebtorBIC.Trim.Length > 0 Then
@@ -2056,7 +2057,7 @@ renvoyerVidePourExceptionEtPourValeurNulleDansLaBase:
 
                                 ' The debtor agent is replaced only by a value isBic accepts;
                                 ' otherwise it stays as in the file.
-                                If stBIC.Trim.Length > 0 AndAlso isBic(stBIC) Then
+                                If stBIC.Trim.Length > 0 AndAlso NewPivot.isBic(stBIC) Then
                                     Dim fin As New SDD.FinancialInstitutionIdentification7
                                     fin.BIC = stBIC
                                     directDebitTransactionInformation.DbtrAgt.FinInstnId = fin

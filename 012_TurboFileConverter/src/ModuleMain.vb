@@ -224,8 +224,7 @@ Module ModuleMain
                 ' AndAlso binds tighter than OrElse, so this reads as: CFONB SCT types with
                 ' ConvertisseurSCT, or SEPA SCT and MT940 types with SEPACreditTransfert, or CFONB
                 ' 160 debits with ConvertisseurSDD, or SEPA SDD with SEPADebitDirect, or CAMT_54
-                ' with Restitution_SEPA. CFONB_160_Virements_Ordinaires is in none of these
-                ' groups, so it always goes to the Else branch.
+                ' with Restitution_SEPA. CFONB_160_Virements_Ordinaires is Automatique.
                 If (ftFileFromType = General.FormatDeFichierEnEntree.Automatique OrElse
                             ftFileFromType = General.FormatDeFichierEnEntree.CFONB_160_Virements_Tresorerie OrElse
                             ftFileFromType = General.FormatDeFichierEnEntree.CFONB_320_VirementEuropéens OrElse

@@ -11,12 +11,12 @@ Partial Public Class Pivot
     ''' Cette action est réalisée en début de façonnage dans le cas où un fichier XML pivot de DD est déjà existant, 
     ''' afin de concaténer au nouveau fichier les transactions existantes.
     ''' </summary>
-    Public Sub ConcatenationSDD(ByRef sddNewDoc As TurboFileConverter.SDD.Document, ByVal strExistingFilePath As String)
+    Public Sub ConcatenationSDD(ByRef sddNewDoc As SDD.Document, ByVal strExistingFilePath As String)
 
         ' A failure to read or deserialize the existing file is only logged, and the header totals
         ' below are still recomputed from the new document alone.
         Try
-            Dim sddExistingDoc As New TurboFileConverter.SDD.Document()
+            Dim sddExistingDoc As New SDD.Document()
 
             ' Création d'un flux de lecture
             Using myReader As New IO.StreamReader(strExistingFilePath)

@@ -3,7 +3,7 @@ Imports TurboDLL.General
 Imports TurboDLL.Debug
 Imports TurboDLL.AccesModules
 Imports System.Xml.Serialization
-Imports TurboFileConverter.SDD
+Imports TurboDLL.SDD
 Imports System.Data.SqlClient
 Imports TurboDLL
 

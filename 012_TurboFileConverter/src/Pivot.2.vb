@@ -387,6 +387,4 @@ Partial Public Class Pivot
 
 #End Region
 
-    Public Property FichierPivot As Fichier
-
 End Class

@@ -30,7 +30,7 @@ Partial Public Class Pivot
     Private _lstRefMandatUsed As New List(Of Object)
     Private transactionCourante As TransactionInformation = Nothing
     Private remiseCourante As Remise = Nothing
-    Private lstRemiseCouranteDecalee As New List(Of TurboFileConverter.SDD.PaymentInstructionInformation4)
+    Private lstRemiseCouranteDecalee As New List(Of SDD.PaymentInstructionInformation4)
     Private _intModeGestionCompteDest As Integer = 0
     Private intCreationMandat As Integer = 0
     Private lstMandatUtilise As New List(Of TurboDLL.DebitDirect.MandatUtilise)
