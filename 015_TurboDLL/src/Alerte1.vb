@@ -41,6 +41,8 @@ Public Module Alerte1
         ' Without a user, errors and warnings are written down rather than shown.
         If gblnNoErrorOrWarningMessageBox AndAlso (intNiveau = 1 OrElse intNiveau = 5 OrElse intNiveau = 8 OrElse intNiveau = 9) Then
             AddErreurSev2ToLog("Message " & intCodeErreur & " : " & strMessage)
+            ' The smartphone link agent also keeps them in the report of its run.
+            If gblnWriteMessageErrorOrWarningInLogTss Then AddEntreeRapport("Message " & intCodeErreur & " : " & strMessage, , True)
             Return MsgBoxResult.Ok
         End If
         Return CType(MessageBox.Show(Traduire(strMessage), "Suite Entreprise", boutons, icone), MsgBoxResult)

@@ -4,3 +4,4 @@
 -- from them (BaseDeDonnees.TestPresenceBaseDeDonnees). Each part adds the tables it uses.
 CREATE TABLE CONNEXION (IdConnexion COUNTER PRIMARY KEY, idUtilisateur TEXT(20), idModule TEXT(10), idSociete LONG, AccesSociete LONG, idElement LONG, TypeElement LONG, EtatVerrou LONG, idUtilModif TEXT(20), Heure DATETIME);
 CREATE TABLE ALIVE (ID_UTILISATEUR TEXT(20), PROFIL_SE TEXT(50), HEURE_POINTAGE DATETIME DEFAULT Now());
+CREATE TABLE TRAITEMENT_EN_COURS (TRAITEMENT TEXT(20), ETAT TEXT(20), ID_UTILISATEUR TEXT(20), HEURE DATETIME);
