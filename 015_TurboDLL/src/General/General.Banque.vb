@@ -237,16 +237,6 @@ Partial Public Module General
     End Function
 
     ''' <summary>
-    ''' The SEPA creditor identifier (ICS) of a national issuer number (NNE): "FR", the two check
-    ''' digits of "FR00" followed by the NNE (mod 97, as for an IBAN), "ZZZ", the NNE.
-    ''' </summary>
-    Public Function NumeroNationalEmetteurToICS(ByVal strNNE As String) As String
-        If IsEmpty(strNNE) Then Return Nothing
-        Dim strNumero As String = strNNE.Trim.ToUpperInvariant
-        Return "FR" & GeneralControlerIban("FR00" & strNumero) & "ZZZ" & strNumero
-    End Function
-
-    ''' <summary>
     ''' The name of the bank of a bank code (BPBQUEAG, BANQUE; the codes are stored encrypted);
     ''' strBic receives its BIC. Nothing when the bank is unknown.
     ''' </summary>

@@ -1,6 +1,6 @@
 Partial Public Module General
 
-    ' ComblerString and Pluriel are joined from 013 (ImportEcritures.vb, General.3.vb),
+    ' ComblerString is joined from 013 (ImportEcritures.vb),
     ' ReplaceAccent from 010 (IntegrationEcrituresComptables.vb).
 
     ''' <summary>
@@ -34,40 +34,6 @@ Partial Public Module General
         End If
 
         Return strStringACombler
-    End Function
-
-    ''' <summary>
-    ''' The first intLongueur characters of a text (all of it when shorter); "" for Nothing or
-    ''' DBNull, so that the result can always be padded.
-    ''' </summary>
-    Public Function CutString(ByVal objTexte As Object, ByVal intLongueur As Integer) As String
-        Dim strTexte As String = TransformeCStr(objTexte, False, False)
-        If strTexte.Length > intLongueur Then Return strTexte.Substring(0, intLongueur)
-        Return strTexte
-    End Function
-
-    ''' <summary>
-    ''' A value as a Boolean: True, "True", "Vrai", "1", "-1", "Oui" or a non-zero number give True;
-    ''' Nothing, DBNull, "" and anything else give False.
-    ''' </summary>
-    Public Function TransformeCBool(ByVal objObject As Object) As Boolean
-        If IsNothing(objObject) OrElse IsDBNull(objObject) Then Return False
-        If TypeOf objObject Is Boolean Then Return CBool(objObject)
-        Dim strValeur As String = objObject.ToString.Trim
-        If strValeur = "" Then Return False
-        Dim dblValeur As Double
-        If Double.TryParse(strValeur, Globalization.NumberStyles.Any, Globalization.CultureInfo.InvariantCulture, dblValeur) Then Return dblValeur <> 0
-        Select Case strValeur.ToUpperInvariant
-            Case "TRUE", "VRAI", "OUI", "YES"
-                Return True
-        End Select
-        Return False
-    End Function
-
-    Public Function Pluriel(ByVal intNb As Integer, Optional ByVal IsX As Boolean = False) As String
-        ' 0, 1 and -1 take the singular.
-        If IsX = False Then Return If(Math.Abs(intNb) <= 1, "", "s")
-        Return If(Math.Abs(intNb) <= 1, "", "x")
     End Function
 
     Public Function ReplaceAccent(Chaine As String) As String
