@@ -38,13 +38,13 @@ Public Module ExportSocieteHelper
                   Path.Combine(CheminBDD, "SE_SOCW.accdb"))
 
 
-            Using cnxMySetting As New OleDb.OleDbConnection(strConn)
+            Using cnxMySetting As New OleDbConnection(strConn)
                 cnxMySetting.Open()
                 Try
 
                     ' The LEFT JOIN keeps accounts with no SOCIETE row. Their SOC_ fields are
                     ' DBNull and are written as empty fields.
-                    tblSociete = RecupererDonneesBase("SELECT * FROM DOMICILIATION_SOCIETE LEFT JOIN SOCIETE ON DOMICILIATION_SOCIETE.SOC_CODE = SOCIETE.SOC_CODE",
+                    tblSociete = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM DOMICILIATION_SOCIETE LEFT JOIN SOCIETE ON DOMICILIATION_SOCIETE.SOC_CODE = SOCIETE.SOC_CODE",
                                                         ListeModule.ModuleSociete.BDD(), False, cnxMySetting, -1, Nothing, Nothing)
 
                     If Not tblSociete Is Nothing AndAlso tblSociete.Rows.Count > 0 Then
@@ -99,21 +99,21 @@ Public Module ExportSocieteHelper
                             Dim blnSCT As Boolean = False
                             ' A service counts as active when at least one NO_EMETTEUR row exists
                             ' for this file and APPL_CODE. The row contents are not checked.
-                            Dim tbl As DataTable = RecupererDonneesBase("SELECT * FROM NO_EMETTEUR WHERE DOS_CODE = " & strDos_Code & " AND APPL_CODE = 'SCT'",
+                            Dim tbl As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM NO_EMETTEUR WHERE DOS_CODE = " & strDos_Code & " AND APPL_CODE = 'SCT'",
                                                                         ListeModule.ModuleSociete.BDD(), False, cnxMySetting, -1, Nothing, Nothing)
                             If Not tbl Is Nothing AndAlso tbl.Rows.Count > 0 Then
                                 blnSCT = True
                             End If
 
                             Dim blnPortefeuille As Boolean = False
-                            Dim tblPorte As DataTable = RecupererDonneesBase("SELECT * FROM NO_EMETTEUR WHERE DOS_CODE = " & strDos_Code & " AND APPL_CODE = 'TPFW'",
+                            Dim tblPorte As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM NO_EMETTEUR WHERE DOS_CODE = " & strDos_Code & " AND APPL_CODE = 'TPFW'",
                                                                              ListeModule.ModuleSociete.BDD(), False, cnxMySetting, -1, Nothing, Nothing)
                             If Not tblPorte Is Nothing AndAlso tblPorte.Rows.Count > 0 Then
                                 blnPortefeuille = True
                             End If
 
                             Dim blnVirint As Boolean = False
-                            Dim tblVirint As DataTable = RecupererDonneesBase("SELECT * FROM NO_EMETTEUR WHERE DOS_CODE = " & strDos_Code & " AND APPL_CODE = 'VIRINT'",
+                            Dim tblVirint As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM NO_EMETTEUR WHERE DOS_CODE = " & strDos_Code & " AND APPL_CODE = 'VIRINT'",
                                                                              ListeModule.ModuleSociete.BDD(), False, cnxMySetting, -1, Nothing, Nothing)
                             If Not tblVirint Is Nothing AndAlso tblVirint.Rows.Count > 0 Then
                                 blnVirint = True

@@ -10,7 +10,7 @@ Module Fonctions_gestion_bdd
     '           - ObjConn as : Objet connectéur à la bdd.
     'Valeur de retour : Un dataset contenant les données de la BDD
     '------------------------------------------------------------------------------------------
-    Public Function Recup_Donnees_Base(ByVal strRequeteSQL As String, ByVal strNomTable As String, ByVal ObjConn As OleDb.OleDbConnection) As DataSet
+    Public Function Recup_Donnees_Base(ByVal strRequeteSQL As String, ByVal strNomTable As String, ByVal ObjConn As OleDbConnection) As DataSet
         ' Déclaration des variables
         Dim dsDataSet As New DataSet
         Dim dtTable As New DataTable
@@ -18,7 +18,7 @@ Module Fonctions_gestion_bdd
         Try
             ' On any failure the error is shown in a message box and Nothing is returned, so
             ' callers must check for Nothing before reading Tables.
-            Dim dadapter As New System.Data.OleDb.OleDbDataAdapter(strRequeteSQL, ObjConn)
+            Dim dadapter As New OleDbDataAdapter(strRequeteSQL, ObjConn)
             dadapter.Fill(dsDataSet, strNomTable)
         Catch ex As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show("Une erreur inconnue s'est produite dans Recup_Donnees_Base. Détail : " & vbNewLine & vbNewLine & ex.Message, "Import/Export", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -33,7 +33,7 @@ Module Fonctions_gestion_bdd
     ''' The table is filled and then looked up under Main.gstrNomTableCoord, so both steps use the
     ''' same name whatever strNomTable holds.
     ''' </summary>
-    Public Function Recuperer_DataView(ByVal strRequeteSQL As String, ByVal strNomTable As String, ByVal ObjConn As OleDb.OleDbConnection) As DataView
+    Public Function Recuperer_DataView(ByVal strRequeteSQL As String, ByVal strNomTable As String, ByVal ObjConn As OleDbConnection) As DataView
         Dim dtTable As DataTable = Recup_Donnees_Base(strRequeteSQL, Main.gstrNomTableCoord, ObjConn).Tables(Main.gstrNomTableCoord)
         Dim dvView As New DataView(dtTable)
         Return dvView
@@ -51,7 +51,7 @@ Module Fonctions_gestion_bdd
     '           - Số hàng bị sửa bởi giao dịch.
     'pour info : cette fonction sert a "insert, update et delete", jamais a "select"
     '------------------------------------------------------------------------------------------
-    Public Function ExecuterTransaction(ByVal requetesSQL As String(), ByVal ObjConnection As OleDb.OleDbConnection, Optional ByRef Form As System.Windows.Forms.Form = Nothing, Optional ByVal ignoreException As Boolean = False) As Integer
+    Public Function ExecuterTransaction(ByVal requetesSQL As String(), ByVal ObjConnection As OleDbConnection, Optional ByRef Form As System.Windows.Forms.Form = Nothing, Optional ByVal ignoreException As Boolean = False) As Integer
         ' Returns the summed row counts of the statements that ran without error. A Nothing array
         ' returns 0 without starting a transaction.
         Dim returnValue As Integer = 0
@@ -107,7 +107,7 @@ Module Fonctions_gestion_bdd
                     ' The rollback follows the message, so it waits until the modal box is closed;
                     ' an OleDbException from it is swallowed.
                     ObjTransaction.Rollback()
-                Catch inex As OleDb.OleDbException
+                Catch inex As OleDbException
                 End Try
             Else
                 ObjTransaction.Rollback()
@@ -129,7 +129,7 @@ Module Fonctions_gestion_bdd
     '           - Số hàng bị sửa bởi giao dịch.
     'pour info : cette fonction sert a "insert, update et delete", jamais a "select"
     '------------------------------------------------------------------------------------------
-    Public Function ExecuterTransaction(ByVal requetesSQL As String, ByVal ObjConnection As OleDb.OleDbConnection, Optional ByRef Form As System.Windows.Forms.Form = Nothing) As Integer
+    Public Function ExecuterTransaction(ByVal requetesSQL As String, ByVal ObjConnection As OleDbConnection, Optional ByRef Form As System.Windows.Forms.Form = Nothing) As Integer
         ' Runs one statement in its own transaction. Unlike the array overload, a failing
         ' statement is shown to the user and rolled back instead of only being logged.
         Dim returnValue As Integer = 0
@@ -178,7 +178,7 @@ Module Fonctions_gestion_bdd
                 ObjTransaction.Rollback()
 
 
-            Catch inex As OleDb.OleDbException
+            Catch inex As OleDbException
                 Dim a = ObjTransaction.Connection
             End Try
 

@@ -36,7 +36,7 @@ Public Class FormAccueil
         Me.imgLogoTurbo.Image = Main.LogoTurbo
     End Sub
 
-    Private Sub BtnAnnuler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnAnnuler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAnnuler.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub
 

@@ -163,7 +163,7 @@ Partial Public Class FormAjoutParCopierColler
                         import_SDD.connexionSwiftBicPlusIBAN()
                     End If
 
-                    If General.GeneralControlerBicIban(BIC, Me.IBAN) Then
+                    If General.GeneralControlerBicIban(BIC, Me.IBAN, "", "", "") Then
                         ibanOK = True
                     Else
                         ibanOK = False

@@ -379,13 +379,13 @@ Public Class FormAttenteUtilisateur
           Select Case fileImport.Type_Fichier
             Case "VIR"
               #Region "Virements Domestiques V3"
-              ' blnInsererRemises selects the "Rem" variant of each type.
-              Return If(paramImportationDossiers.blnInsererRemises, FormImport.EnumTypeImportFichier.VirementsDomestiquesRem, FormImport.EnumTypeImportFichier.VirementsDomestiques)
+              ' Both sides give the kind's batch type of EnumTypeImportFichier, as for ETR below.
+              Return If(paramImportationDossiers.blnInsererRemises, FormImport.EnumTypeImportFichier.VirementsDomestiques, FormImport.EnumTypeImportFichier.VirementsDomestiques)
               #End Region
 
             Case "AVP"
               #Region "Prélèvements Domestiques Paris V3"
-              Return If(paramImportationDossiers.blnInsererRemises, FormImport.EnumTypeImportFichier.PrelevementsAVPRem, FormImport.EnumTypeImportFichier.PrelevementsAVP)
+              Return If(paramImportationDossiers.blnInsererRemises, FormImport.EnumTypeImportFichier.PrelevementsAVP, FormImport.EnumTypeImportFichier.PrelevementsAVP)
               #End Region
 
             Case "ETR"
@@ -395,7 +395,7 @@ Public Class FormAttenteUtilisateur
 
             Case "SCT"
               #Region "Virements SEPA"
-              Return If(paramImportationDossiers.blnInsererRemises, FormImport.EnumTypeImportFichier.VirementsSCTRem, FormImport.EnumTypeImportFichier.VirementsSCT)
+              Return If(paramImportationDossiers.blnInsererRemises, FormImport.EnumTypeImportFichier.VirementsSCT, FormImport.EnumTypeImportFichier.VirementsSCT)
               #End Region
 
             Case "SDD"
@@ -403,9 +403,9 @@ Public Class FormAttenteUtilisateur
               ' getSDDCoreOuB2B parses the XML on each call. An unparsable file returns an error
               ' text that matches neither "CORE" nor "B2B", which gives Aucun.
               If Me.getSDDCoreOuB2B(strFichier) = "CORE" Then
-                Return If(paramImportationDossiers.blnInsererRemises, FormImport.EnumTypeImportFichier.PrelSDDCoreRem, FormImport.EnumTypeImportFichier.PrelSDDCore)
+                Return If(paramImportationDossiers.blnInsererRemises, FormImport.EnumTypeImportFichier.PrelSDDB2C, FormImport.EnumTypeImportFichier.PrelSDDB2C)
               ElseIf Me.getSDDCoreOuB2B(strFichier) = "B2B" Then
-                Return If(paramImportationDossiers.blnInsererRemises, FormImport.EnumTypeImportFichier.PrelSDDB2BRem, FormImport.EnumTypeImportFichier.PrelSDDCore)
+                Return If(paramImportationDossiers.blnInsererRemises, FormImport.EnumTypeImportFichier.PrelSDDB2B, FormImport.EnumTypeImportFichier.PrelSDDB2C)
               Else
                 Return FormImport.EnumTypeImportFichier.Aucun
               End If
@@ -413,7 +413,7 @@ Public Class FormAttenteUtilisateur
 
             Case "LCR"
               #Region "LCR"
-              Return If(paramImportationDossiers.blnInsererRemises, FormImport.EnumTypeImportFichier.LCR_Rem, FormImport.EnumTypeImportFichier.LCR)
+              Return If(paramImportationDossiers.blnInsererRemises, FormImport.EnumTypeImportFichier.EffetsPortefeuille, FormImport.EnumTypeImportFichier.EffetsPortefeuille)
               #End Region
 
             Case Else
@@ -475,7 +475,7 @@ Public Class FormAttenteUtilisateur
                 Main.gstrNomBaseImp = "SE_VIRINTW.accdb"
                 Main.gstrModuleImp = "Bénéficiaires Internationaux"
             Case FormImport.EnumTypeImportFichier.ClientPortefeuille
-                Main.gstrNomBaseImp = "SE_PTFW.accdb"
+                Main.gstrNomBaseImp = "SE_PtfW.accdb"
                 Main.gstrModuleImp = "Clients"
             Case FormImport.EnumTypeImportFichier.DestinatairesAVP
                 Main.gstrNomBaseImp = "SE_PREW.accdb"
@@ -490,7 +490,7 @@ Public Class FormAttenteUtilisateur
                 Main.gstrNomBaseImp = "SE_RELW.accdb"
                 Main.gstrModuleImp = "Ecritures"
             Case FormImport.EnumTypeImportFichier.EffetsPortefeuille
-                Main.gstrNomBaseImp = "SE_PTFW.accdb"
+                Main.gstrNomBaseImp = "SE_PtfW.accdb"
                 Main.gstrModuleImp = "Effets"
             Case FormImport.EnumTypeImportFichier.PrelevementsAVP
                 Main.gstrNomBaseImp = "SE_PREW.accdb"
@@ -863,9 +863,9 @@ Public Class FormAttenteUtilisateur
                 ' If the blank ECRITURES.CSV template can be created, the message points the user
                 ' to it as the expected format.
                 If Main.creerFichierEcrituresVierge(Messageerreur) Then
-                  frmImport.XtraMessageBoxModal("Erreur lors de l'importation des écritures : " & gstrErreur & vbCrLf & "Le fichier " & IO.Path.Combine(Application.StartupPath, "ECRITURES.CSV") & " décrit le bon format de fichier d'importation d'écritures", "Erreur lors de l'importation des écritures", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+                  frmImport.XtraMessageBoxModal("Erreur lors de l'importation des écritures : " & rapportImportEcritures & vbCrLf & "Le fichier " & IO.Path.Combine(Application.StartupPath, "ECRITURES.CSV") & " décrit le bon format de fichier d'importation d'écritures", "Erreur lors de l'importation des écritures", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                 Else
-                  frmImport.XtraMessageBoxModal("Erreur lors de l'importation des écritures : " & gstrErreur, "Erreur lors de l'importation des écritures", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+                  frmImport.XtraMessageBoxModal("Erreur lors de l'importation des écritures : " & rapportImportEcritures, "Erreur lors de l'importation des écritures", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                   wLog("Erreur lors de la créatio du fichier d'écritures : " & Messageerreur)
                 End If
 
@@ -1086,7 +1086,7 @@ Public Class FormAttenteUtilisateur
   ''' Runs on the worker thread and reads the export form's controls directly for the CFONB, company
   ''' and mandate exports.
   ''' </summary>
-  Private Function bgwExport_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) As String Handles bgwExport.DoWork
+  Private Sub bgwExport_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwExport.DoWork
 
     Try
       ' The singleton is reset before each export so values left by an earlier run don't carry
@@ -1105,12 +1105,12 @@ Public Class FormAttenteUtilisateur
                                                 TurboDLL.General.TransformeCDateTime(Main.frmExport.dateDebutReleve.EditValue),
                                                 TurboDLL.General.TransformeCDateTime(Main.frmExport.dateFinReleve.EditValue))
         If retour <> "OK" Then
-          Return retour
+          e.Result = retour : Return
         End If
       ElseIf gstrModuleExp = "Informations relatives aux sociétés" Then
         Dim retour As String = ExportSocieteHelper.ExporterSocietes(General.TransformeCStr(Main.frmExport.txtCheminBasesDeDonnees.Text, False, True))
         If retour <> "OK" Then
-          Return retour
+          e.Result = retour : Return
         End If
       ElseIf gstrModuleExp = "Mandats SDD Business to Client" Then
         Dim retour As String = ExporterMandatsHelper.ExporterMandats(General.TransformeCStr(Main.frmExport.txtCheminBasesDeDonnees.Text, False, True))
@@ -1119,7 +1119,7 @@ Public Class FormAttenteUtilisateur
         Export.ecrireRapport(Nothing)
 
         If retour <> "OK" Then
-          Return retour
+          e.Result = retour : Return
         End If
       Else
         Me.ActiverExportation(True)
@@ -1131,8 +1131,7 @@ Public Class FormAttenteUtilisateur
                                          ex.Message, "Import/Export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
     End Try
-    Return String.Empty
-  End Function
+  End Sub
 
   ''' <summary>
   ''' Se déclenche lorsque l'on appelle ReportProgress

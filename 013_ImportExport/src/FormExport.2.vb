@@ -22,7 +22,7 @@ Partial Public Class FormExport
     ''' <summary>
     ''' Default source database file and default data type when the form opens.
     ''' </summary>
-    Dim strBaseSourceSelec As String = "SE_PTFW.accdb"
+    Dim strBaseSourceSelec As String = "SE_PtfW.accdb"
     Dim strTypeDonnesExpSelec As String = "Effets"
 
     Dim blnAttenteFormModal As Boolean = False

@@ -74,7 +74,7 @@ Partial Public Class FormExport
             Select Case e.Page.Name
                 Case "Portefeuille"
                     cboSocieteExport.Enabled = True
-                    strBaseSourceSelec = "SE_PTFW.accdb"
+                    strBaseSourceSelec = "SE_PtfW.accdb"
                     Affichage_Choix_Export("Clients")
                     If radClients.Checked Then
                         strTypeDonnesExpSelec = "Clients"

@@ -44,10 +44,10 @@ Partial Public Class FormExport
             Select Case strChoix
                 Case "Effets"
                     Main.gstrModuleExp = "Effets"
-                    Main.gstrNomBaseExp = "SE_PTFW.accdb"
+                    Main.gstrNomBaseExp = "SE_PtfW.accdb"
                 Case "Clients"
                     Main.gstrModuleExp = "Clients"
-                    Main.gstrNomBaseExp = "SE_PTFW.accdb"
+                    Main.gstrNomBaseExp = "SE_PtfW.accdb"
                 Case "Virements"
                     Main.gstrModuleExp = "Virements"
                     Main.gstrNomBaseExp = "SE_VIRW.accdb"

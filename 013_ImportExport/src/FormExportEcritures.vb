@@ -658,7 +658,7 @@ Public Class FormExportEcritures
 
         Try
 
-            dbConnectionInDbFrom = New System.Data.OleDb.OleDbConnection(ConnectionChaine)
+            dbConnectionInDbFrom = New OleDbConnection(ConnectionChaine)
             dbConnectionInDbFrom.Open()
 
             DsAjSociete = Fonctions_gestion_bdd.Recup_Donnees_Base(req, Tablesociete, dbConnectionInDbFrom)
@@ -709,7 +709,7 @@ Public Class FormExportEcritures
 
         General.ChargerListeSocEtComptesAutorises(Main.frmExport.txtCheminBasesDeDonnees.Text)
 
-        Dim dbInDbFromConnection As OleDb.OleDbConnection = Nothing
+        Dim dbInDbFromConnection As OleDbConnection = Nothing
         Dim Req As String
 
         Dim lstSOC_CODE As New Generic.List(Of String)
@@ -763,7 +763,7 @@ Public Class FormExportEcritures
 
             Try
 
-                dbInDbFromConnection = New OleDb.OleDbConnection(ConnectionChaine)
+                dbInDbFromConnection = New OleDbConnection(ConnectionChaine)
                 dbInDbFromConnection.Open()
 
                 DsAjSociete = Fonctions_gestion_bdd.Recup_Donnees_Base(Req, TableDomiciliation, dbInDbFromConnection)

@@ -21,7 +21,7 @@ Partial Public Class FormImport
     ''' <summary>
     ''' These are the defaults used until the user chooses a target database and a kind of data.
     ''' </summary>
-    Private strBaseCibleSelec As String = "SE_PTFW.accdb"
+    Private strBaseCibleSelec As String = "SE_PtfW.accdb"
     Private strTypeDonnesImpSelec As String = "Effets"
     Private _blnActiverEvenement As Boolean = True
     Private strCodeDomSelec As String = String.Empty

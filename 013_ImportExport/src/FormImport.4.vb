@@ -204,7 +204,7 @@ Partial Public Class FormImport
         End If
     End Sub
 
-    Private Sub txtCheminBasesDeDonnees_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtCheminBasesDeDonnees_TextChanged(sender As Object, e As EventArgs) Handles txtCheminBasesDeDonnees.TextChanged
 
         ' Changing the folder always drops the company list and resets the code to -1. The list is
         ' refilled only when SE_SOCW.accdb sits in that folder, so any other path leaves the combo
@@ -388,7 +388,7 @@ Partial Public Class FormImport
         Select Case e.Page.Name
 
             Case "Portefeuille"
-                strBaseCibleSelec = "SE_PTFW.accdb"
+                strBaseCibleSelec = "SE_PtfW.accdb"
                 Affichage_Choix_Import("Effets")
 
             Case "Virements"
@@ -448,7 +448,7 @@ Partial Public Class FormImport
 
 #Region "Méthodes"
 
-    Private Sub txtCheminBasesDeDonnees_EditValueChanged(sender As Object, e As EventArgs)
+    Private Sub txtCheminBasesDeDonnees_EditValueChanged(sender As Object, e As EventArgs) Handles txtCheminBasesDeDonnees.EditValueChanged
 
         ' Apres la selection du lien vers le chemin des bases de donnees : on met à jour le fichier ralrerex.ini
         ' Utile pour le bouton Quitter qui s'appuie sur cette procedure

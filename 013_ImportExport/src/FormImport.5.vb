@@ -304,7 +304,7 @@ Partial Public Class FormImport
 
         ' Si Sauvegarde des comptes autorisés à charger, 
         ' alors on ne selectionne que les societes ayant les comptes autorisés
-        Dim maConnexion As OleDb.OleDbConnection = Nothing
+        Dim maConnexion As OleDbConnection = Nothing
 
         strRequeteGB = "SELECT societe.SOC_CODE, societe.SOC_NOM FROM societe "
 
@@ -338,7 +338,7 @@ Partial Public Class FormImport
         strConn = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & getBddPass() & ";data source=" & IO.Path.Combine(txtCheminBasesDeDonnees.Text, "SE_SOCW.accdb") & ";persist security info=false"
 
         Try
-            maConnexion = New OleDb.OleDbConnection(strConn)
+            maConnexion = New OleDbConnection(strConn)
             maConnexion.Open()
 
             ds = Recup_Donnees_Base(strRequeteGB, strTable, maConnexion)

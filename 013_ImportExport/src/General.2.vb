@@ -78,14 +78,14 @@ Partial Public Module General
                 If InStr(strLigneFichierASCII, "<?xml") = 0 Then
                     Return "INCONNU"
                 ElseIf isValidFichierXML(strCheminFichier, "pain.001.001.02.xsd") Then
-                    Dim objVirement As CreditTransfer.DocumentViremt
+                    Dim objVirement As TurboDLL.SCT.Document
                     objVirement = DeserialiserXMLCreditTransfert(IO.Path.Combine(strCheminFichier, gstrNomFichierSource))
                     ' Only the first payment information block is read.
                     Return CStr(objVirement.pain00100102.PmtInf(0).DbtrAcct.Id.Item)
                 ElseIf isValidFichierXML(strCheminFichier, "pain.001.001.03.xsd") Then
                     Return "INCONNU"
                 ElseIf isValidFichierXML(strCheminFichier, "pain.008.001.02.xsd") Then
-                    Dim objRemise As Direct_Debit_Builder.Document
+                    Dim objRemise As TurboDLL.SDD.Document
                     objRemise = import_SDD.DeserialiserXMLDebitDirect(strCheminFichier)
                     Return objRemise.CstmrDrctDbtInitn.PmtInfCollection(0).CdtrAcct.Id.IBAN
                 Else
@@ -143,13 +143,13 @@ Partial Public Module General
                 End If
 
                 If isValidFichierXML(strCheminFichier, "pain.001.001.02.xsd") Then
-                    Dim objVirement As CreditTransfer.DocumentViremt = DeserialiserXMLCreditTransfert(IO.Path.Combine(strCheminFichier, gstrNomFichierSource))
+                    Dim objVirement As TurboDLL.SCT.Document = DeserialiserXMLCreditTransfert(IO.Path.Combine(strCheminFichier, gstrNomFichierSource))
                     Return CDec(objVirement.pain00100102.GrpHdr.CtrlSum)
 
                 ElseIf isValidFichierXML(strCheminFichier, "pain.001.001.03.xsd") Then
                     Return CDec("INCONNU")
                 ElseIf isValidFichierXML(strCheminFichier, "pain.008.001.02.xsd") Then
-                    Dim objRemise As Direct_Debit_Builder.Document = import_SDD.DeserialiserXMLDebitDirect(strCheminFichier)
+                    Dim objRemise As TurboDLL.SDD.Document = import_SDD.DeserialiserXMLDebitDirect(strCheminFichier)
                     Return CDec(objRemise.CstmrDrctDbtInitn.GrpHdr.CtrlSum)
                 End If
                 Return CDec("INCONNU")

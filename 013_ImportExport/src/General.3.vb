@@ -9,7 +9,7 @@ Imports TurboDLL.Tools
 
 Partial Public Module General
 
-    Public Sub getDataTableLibelleAgenceConnus(ByVal objConn As Data.OleDb.OleDbConnection)
+    Public Sub getDataTableLibelleAgenceConnus(ByVal objConn As OleDbConnection)
 
         Dim strSqlRequestAgence As String = "SELECT * FROM DOMICILIATION_"
         Dim dtAgenceConnus As DataTable

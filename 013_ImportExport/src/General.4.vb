@@ -135,7 +135,7 @@ Partial Public Module General
             Case "INCONNU"
                 strRetour = "Type de fichier inconnu"
             Case "LCR"
-                gstrNomBaseImp = "SE_PTFW.accdb"
+                gstrNomBaseImp = "SE_PtfW.accdb"
                 If strImporterRemises.ToLower = "true" Then
                     strRetour = "Effets"
                 Else

@@ -483,7 +483,7 @@ Partial Public Module General
             dtMCD.Columns.Add("TAILLE_MAX")
             dtMCD.Columns.Add("NULL_AUTORISE")
             chaineConnexion = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & getBddPass() & ";data source=" & strNomFichierACCDB & ";persist security info=false"
-            Using bdd As New OleDb.OleDbConnection(chaineConnexion)
+            Using bdd As New OleDbConnection(chaineConnexion)
                 bdd.Open()
                 ' The schema list includes the Access system tables, which are skipped by their
                 ' MSys prefix.
@@ -495,7 +495,7 @@ Partial Public Module General
                         ' Fill loads every row of each table even though only the column schema is
                         ' kept.
                         Dim strSQL As String = String.Format("SELECT * FROM {0}", strNomTable)
-                        Dim dad As New OleDb.OleDbDataAdapter(strSQL, bdd)
+                        Dim dad As New OleDbDataAdapter(strSQL, bdd)
                         ' AddWithKey makes the adapter fill MaxLength and AllowDBNull from the
                         ' provider. Without it, MaxLength stays -1 and nullability is not read.
                         dad.MissingSchemaAction = MissingSchemaAction.AddWithKey

@@ -132,7 +132,7 @@ Partial Public Module General
         If drCodeBic Is Nothing Then
 
             'On recherche le pays d'après la base de données des annuaires interbancaires
-            GetCodePaysFromCodeBic = GetBanqueIntFromBIC(strBic)
+            GetCodePaysFromCodeBic = GetCodePaysBanqueIntFromBIC(strBic)
 
         Else
             ' The stored country code is encrypted, so it is decrypted before it is returned.

@@ -77,7 +77,7 @@ Partial Public Module General
     Public Function GestionSecuriteConfigXML(ByVal GestionSecuriteConfigXMLActionPP As GestionSecuriteConfigXMLAction, Optional ByVal strNouveauHash As String = Nothing) As Boolean
 
         'Déclaration de toutes les variables dont une connection ADO
-        Dim ConnectionADO As OleDb.OleDbConnection = Nothing
+        Dim ConnectionADO As OleDbConnection = Nothing
         Dim strNomBase As String = ""
         Dim strChaineConnexion As String = ""
         Dim strRequete As String = ""

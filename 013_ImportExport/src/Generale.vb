@@ -278,7 +278,7 @@ Partial Public Module General
             If File.Exists(TurboDLL.GestionFichierXML.ConfigXMLSe.FichierConfig) Then
 
                 TurboDLL.LanceurGeneral.ChargementConfigXML(Nothing)
-                If TurboDLL.GestionFichierXML.ConfigXMLSe Is Nothing Then
+                If CONFIG_SE.getInstance() Is Nothing Then
                     Return False
                 End If
             End If
@@ -449,7 +449,7 @@ Partial Public Module General
     ''' <param name="objConn">OLE db connection.</param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function RecupererDonneesBase(ByVal strRequeteSQL As String, ByVal objConn As System.Data.OleDb.OleDbConnection) As DataTable
+    Public Function RecupererDonneesBase(ByVal strRequeteSQL As String, ByVal objConn As OleDbConnection) As DataTable
         ' Methode permettant de récupérer des données en base d'apres une requete SQL envoyer
         ' strRequeteSQL : La requete SQL a utiliser pour la connexion
         ' objConn       : La connexion a utiliser

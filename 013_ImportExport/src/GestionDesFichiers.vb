@@ -193,7 +193,7 @@ Module GestionDesFichiers
 		''' Reads one record at lngOffset and returns it as a semicolon-separated import line.
 		''' lngOffset is left on the next record. "FIN" marks the end of the file.
 		''' </summary>
-		Function LireFichierParLigne_v2(ByRef lngOffset As Long, ByRef intErr As Integer, Optional ByRef intNumLigne As Integer = 0, Optional ByRef form As Form = Nothing, Optional ByVal objConn As OleDb.OleDbConnection = Nothing) As String
+		Function LireFichierParLigne_v2(ByRef lngOffset As Long, ByRef intErr As Integer, Optional ByRef intNumLigne As Integer = 0, Optional ByRef form As Form = Nothing, Optional ByVal objConn As OleDbConnection = Nothing) As String
 
 			Dim strLigne As String
 			Dim objFile As System.IO.FileStream

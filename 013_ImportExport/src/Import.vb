@@ -759,7 +759,7 @@ Module Import
         Dim strMessageErreur As String = ""
         Dim intNumRequete As Integer = 0
         Dim intPosition As Integer = -1
-        Dim objConnImp As OleDb.OleDbConnection = Nothing
+        Dim objConnImp As OleDbConnection = Nothing
 
         Renseigne_var_globales(gstrModuleImp)
 
@@ -790,7 +790,7 @@ Module Import
 
             End If
 
-            objConnImp = New OleDb.OleDbConnection(strConnect)
+            objConnImp = New OleDbConnection(strConnect)
             objConnImp.Open()
 
             'Remplissage Datatable des libelles d'agence = POUR AGENCE PRESENTE DANS RIB/IBAN
@@ -1785,7 +1785,7 @@ Module Import
                                                        ByRef CollectionRequetesRem As Specialized.ListDictionary, _
                                                        ByVal intNumEnregCourant As Integer, _
                                                        ByRef strMessageErreur As String, _
-                                                       ByVal objConnImp As OleDb.OleDbConnection) As Boolean
+                                                       ByVal objConnImp As OleDbConnection) As Boolean
 
         Dim strSQLRequeteRemComm As String = ""
         Dim Condition As String = ""
@@ -2482,7 +2482,7 @@ Module Import
                                         ByVal strSQLRequeteRemComm As String, _
                                         ByVal strDonneesEnregistrement() As String, _
                                         ByRef strNomChampErreur As String, _
-                                        ByVal objConnImp As OleDb.OleDbConnection) As Boolean
+                                        ByVal objConnImp As OleDbConnection) As Boolean
 
         'creation d'un droplistbox pour stocker la clee primaire et le listbox de clef secondaire et requetes
         Dim CollecRequetes As New Specialized.ListDictionary
@@ -2638,7 +2638,7 @@ Module Import
     '/// <returns>BOOLEAN : vrai si aucune erreur rencontrée</returns>
     '///------------------------------------------------------------------
 
-    Private Function Integre_Donnees_Base_Cible_v2(ByVal objConnImp As OleDb.OleDbConnection, _
+    Private Function Integre_Donnees_Base_Cible_v2(ByVal objConnImp As OleDbConnection, _
                                                ByRef strSQLTransaction() As String, _
                                                ByRef CollectionRequetesDom As Specialized.ListDictionary, _
                                                ByRef CollectionRequetesSoc As Specialized.ListDictionary, _
@@ -2707,7 +2707,7 @@ Module Import
     '/// 13/10/2008  | modif ds la recup RIB : SUITE REFONTE COMPOSANTS ClientGestion
     '/// </remarks>
     '///------------------------------------------------------------------
-    Private Function Integre_Donnees_Dom(ByVal objConnImp As OleDb.OleDbConnection, _
+    Private Function Integre_Donnees_Dom(ByVal objConnImp As OleDbConnection, _
                                             ByVal CollectionRequetesDom As Specialized.ListDictionary, _
                                             ByRef intEnrDomCrees As Integer, _
                                             ByRef strMessageErreur As String) As Boolean
@@ -2804,7 +2804,7 @@ Module Import
     '///             | de refaire une requete Sql pour chaque element de la boucle
     '/// </remarks>
     '///------------------------------------------------------------------
-    Private Function Integre_Donnees_Soc(ByVal objConnImp As OleDb.OleDbConnection, _
+    Private Function Integre_Donnees_Soc(ByVal objConnImp As OleDbConnection, _
                                          ByVal CollectionRequetesSoc As Specialized.ListDictionary, _
                                          ByRef intEnrSocCrees As Integer, _
                                          ByRef strMessageErreur As String) As Boolean
@@ -2877,7 +2877,7 @@ Module Import
     '/// Cree le  : 21/03/2007
     '/// </remarks>
     '///------------------------------------------------------------------
-    Private Function Integre_Donnees_Rep(ByVal objConnImp As OleDb.OleDbConnection, _
+    Private Function Integre_Donnees_Rep(ByVal objConnImp As OleDbConnection, _
                                          ByVal CollectionRequetesRep As Specialized.ListDictionary, _
                                          ByRef intEnrRepCrees As Integer, _
                                          ByRef strMessageErreur As String) As Boolean
@@ -3015,7 +3015,7 @@ Module Import
     '/// Cree le  : 23/03/2007
     '/// </remarks>
     '///------------------------------------------------------------------
-    Private Function Integre_Donnees_Rem(ByVal objConnImp As OleDb.OleDbConnection, _
+    Private Function Integre_Donnees_Rem(ByVal objConnImp As OleDbConnection, _
                                         ByVal CollectionRequetesRem As Specialized.ListDictionary, _
                                         ByRef intEnrRemCrees As Integer, _
                                         ByRef strMessageErreur As String) As Boolean

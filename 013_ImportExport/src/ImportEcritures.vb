@@ -639,9 +639,9 @@ Module ImportEcritures
         ' again and callers use their fallbacks.
         If dvCodeOperation Is Nothing AndAlso IO.File.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(Application.ExecutablePath), "SE_RalreRex.accdb")) Then
 
-            Dim cn As OleDb.OleDbConnection = Nothing
+            Dim cn As OleDbConnection = Nothing
             Dim strBdd As String = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass() & ";Data Source=" & IO.Path.Combine(IO.Path.GetDirectoryName(Application.ExecutablePath), "SE_RalreRex.accdb") & ";Mode=" & 3 & ";Persist Security Info=False"
-            cn = New OleDb.OleDbConnection(strBdd)
+            cn = New OleDbConnection(strBdd)
             cn.Open()
             ' Sorting on ECR_CODEOPE is what lets FindRows in MontantCorrect look rows up by code.
             dvCodeOperation = New DataView(RecupererDonneesBase("SELECT * FROM OPERATION", cn), "", "ECR_CODEOPE", DataViewRowState.CurrentRows)

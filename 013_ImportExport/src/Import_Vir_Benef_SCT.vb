@@ -138,8 +138,8 @@ Module Import_Vir_Benef_SCT
     Public Function parserFichierSCT(ByRef strMessage As String) As Boolean
 
         Try
-            Dim documentImport As ImportExport.SCT.Document = Nothing
-            Dim documentImportV4 As ImportExport.SCTv4.Document = Nothing
+            Dim documentImport As TurboDLL.SCT.Document = Nothing
+            Dim documentImportV4 As TurboDLL.SCTv4.Document = Nothing
             If isValidFichierXML(gstrCheminCompletFichierImport, "pain.001.001.02.xsd") Then
                 documentImport = GestionFichierXML.DeserialiserXMLCreditTransfert(gstrCheminCompletFichierImport)
             ElseIf isValidFichierXML(gstrCheminCompletFichierImport, "pain.001.001.03.xsd") Then
@@ -175,13 +175,13 @@ Module Import_Vir_Benef_SCT
                 End While
 
             ElseIf documentImport IsNot Nothing Then
-                For Each infoCdt As ImportExport.SCT.PaymentInstructionInformation1 In documentImport.pain00100102.PmtInf
+                For Each infoCdt As TurboDLL.SCT.PaymentInstructionInformation1 In documentImport.pain00100102.PmtInf
                     ' Set before the inner loop because lireFichierXML reads it for every
                     ' transaction of this payment block. Each block replaces the previous
                     ' block's date.
                     gSCTdateExecution = infoCdt.ReqdExctnDt
 
-                    For Each cdtTranfert As ImportExport.SCT.CreditTransferTransactionInformation1 In infoCdt.CdtTrfTxInf
+                    For Each cdtTranfert As TurboDLL.SCT.CreditTransferTransactionInformation1 In infoCdt.CdtTrfTxInf
                         Dim errMessage As String = String.Empty
                         Dim ligne As String = lireFichierXML(cdtTranfert, errMessage)
 
@@ -207,10 +207,10 @@ Module Import_Vir_Benef_SCT
                     Next
                 Next
             ElseIf documentImportV4 IsNot Nothing Then
-                For Each infoCdt As ImportExport.SCTv4.PaymentInstructionInformation3 In documentImportV4.CstmrCdtTrfInitn.PmtInfCollection
+                For Each infoCdt As TurboDLL.SCTv4.PaymentInstructionInformation3 In documentImportV4.CstmrCdtTrfInitn.PmtInfCollection
                     gSCTdateExecution = infoCdt.ReqdExctnDt
 
-                    For Each cdtTranfert As ImportExport.SCTv4.CreditTransferTransactionInformation10 In infoCdt.CdtTrfTxInfCollection
+                    For Each cdtTranfert As TurboDLL.SCTv4.CreditTransferTransactionInformation10 In infoCdt.CdtTrfTxInfCollection
 
                         Dim errMessage As String = String.Empty
                         Dim ligne As String = lireFichierXML(cdtTranfert, errMessage)
@@ -250,7 +250,7 @@ Module Import_Vir_Benef_SCT
     ''' field order set by Renseigne_var_globales_SEPA for gstrModuleImp. On any exception,
     ''' strMessageErreur is filled and an error text is returned instead.
     ''' </summary>
-    Public Function lireFichierXML(ByRef CreditTransferTransactionInformation As ImportExport.SCT.CreditTransferTransactionInformation1, ByRef strMessageErreur As String) As String
+    Public Function lireFichierXML(ByRef CreditTransferTransactionInformation As TurboDLL.SCT.CreditTransferTransactionInformation1, ByRef strMessageErreur As String) As String
 
         Try
 
@@ -494,7 +494,7 @@ Module Import_Vir_Benef_SCT
     ''' left empty in beneficiary lines. The beneficiary line always uses the postal country or
     ''' the IBAN fallback.
     ''' </summary>
-    Public Function lireFichierXML(ByRef CreditTransferTransactionInformation As ImportExport.SCTv4.CreditTransferTransactionInformation10, ByRef strMessageErreur As String) As String
+    Public Function lireFichierXML(ByRef CreditTransferTransactionInformation As TurboDLL.SCTv4.CreditTransferTransactionInformation10, ByRef strMessageErreur As String) As String
 
         Try
             Dim retour As String = ""

@@ -54,7 +54,7 @@ Module Import_Vir_Eur
         Dim strMessageErreur As String = ""
         Dim intNumRequete As Integer = 0
         Dim intLigneEnCours As Integer = -1
-        Dim CONN_imp As System.Data.OleDb.OleDbConnection = Nothing
+        Dim CONN_imp As OleDbConnection = Nothing
 
         ' Every table name, field list and index used below comes from this call. A module name
         ' other than the two handled leaves the globals as they were.
@@ -1391,7 +1391,7 @@ Module Import_Vir_Eur
     '----------------------------------------------------------------------------------------------------
     'BUT: Appel des fonctionalités permettant d'insérer les données en base
     '----------------------------------------------------------------------------------------------------
-    Private Function Integre_Donnees_Internationales_Base_Cible_v2(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDb.OleDbConnection, ByRef strSQLTransaction() As String,
+    Private Function Integre_Donnees_Internationales_Base_Cible_v2(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDbConnection, ByRef strSQLTransaction() As String,
                                                                    ByRef CollectionRequetesDom As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesSoc As System.Collections.Specialized.ListDictionary,
                                                                    ByRef CollectionRequetesRep As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesRem As System.Collections.Specialized.ListDictionary,
                                                                    ByRef CollectionRequetesBqe As System.Collections.Specialized.ListDictionary, ByRef intEnrCoordCrees As Integer, ByRef intEnrDomCrees As Integer,
@@ -1446,7 +1446,7 @@ Module Import_Vir_Eur
     ''' <summary>
     ''' Sends every queued bank insert, in queue order.
     ''' </summary>
-    Private Function Integre_Donnees_Banque(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDb.OleDbConnection, ByVal CollectionRequetesBqe As System.Collections.Specialized.ListDictionary, ByRef intEnrBqeCrees As Integer, ByRef strMessageErreur As String) As Boolean
+    Private Function Integre_Donnees_Banque(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDbConnection, ByVal CollectionRequetesBqe As System.Collections.Specialized.ListDictionary, ByRef intEnrBqeCrees As Integer, ByRef strMessageErreur As String) As Boolean
         Try
             If CollectionRequetesBqe.Count <> 0 Then ' si on a rajouter des requetes bqe
 
@@ -1484,7 +1484,7 @@ Module Import_Vir_Eur
     ''' are read again here, after their own inserts, so new rows are found by code and BIC. A code
     ''' or BIC that is not found drops that domiciliation without an error.
     ''' </summary>
-    Private Function Integre_Donnees_Dom(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDb.OleDbConnection,
+    Private Function Integre_Donnees_Dom(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDbConnection,
                                          ByVal CollectionRequetesDom As System.Collections.Specialized.ListDictionary,
                                          ByRef intEnrDomCrees As Integer, ByRef strMessageErreur As String) As Boolean
         Try
@@ -1553,7 +1553,7 @@ Module Import_Vir_Eur
     ''' beneficiary, after the domiciliation inserts, to get DOB_CODE by agency. An entry whose
     ''' beneficiary or domiciliation is not found is dropped.
     ''' </summary>
-    Private Function Integre_Donnees_Rep(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDb.OleDbConnection,
+    Private Function Integre_Donnees_Rep(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDbConnection,
                                          ByVal CollectionRequetesRep As System.Collections.Specialized.ListDictionary,
                                          ByRef intEnrRepCrees As Integer, ByRef strMessageErreur As String) As Boolean
 
@@ -1636,7 +1636,7 @@ Module Import_Vir_Eur
     ''' Completes each queued company link with the beneficiary id read after the beneficiary
     ''' inserts. For id 12 it appends "'12');".
     ''' </summary>
-    Private Function Integre_Donnees_Soc(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDb.OleDbConnection, ByVal CollectionRequetesSoc As System.Collections.Specialized.ListDictionary, ByRef intEnrSocCrees As Integer, ByRef strMessageErreur As String) As Boolean
+    Private Function Integre_Donnees_Soc(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDbConnection, ByVal CollectionRequetesSoc As System.Collections.Specialized.ListDictionary, ByRef intEnrSocCrees As Integer, ByRef strMessageErreur As String) As Boolean
         Try
 
             If CollectionRequetesSoc.Count <> 0 Then                        ' s'il y a des requetes pour les sociétés
@@ -1683,7 +1683,7 @@ Module Import_Vir_Eur
     ''' beneficiary, the domiciliation (by agency) and the bank (by BIC) must all be found in the
     ''' base. Otherwise the transfer is dropped without an error.
     ''' </summary>
-    Private Function Integre_Donnees_Rem(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDb.OleDbConnection, ByVal CollectionRequetesRem As System.Collections.Specialized.ListDictionary, ByRef intEnrRemCrees As Integer, ByRef strMessageErreur As String) As Boolean
+    Private Function Integre_Donnees_Rem(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDbConnection, ByVal CollectionRequetesRem As System.Collections.Specialized.ListDictionary, ByRef intEnrRemCrees As Integer, ByRef strMessageErreur As String) As Boolean
         Try
 
             If CollectionRequetesRem.Count <> 0 Then                        ' s'il y a des requetes pour les remises

@@ -1,6 +1,6 @@
 Imports System.IO
 Imports System.Text.RegularExpressions
-Imports ImportExport.SDD
+Imports TurboDLL.SDD
 Imports TurboDLL.String_Modules
 Imports TurboDLL.Base
 Imports System.Xml
@@ -595,17 +595,17 @@ Partial Public Module import_SDD
     ''' </summary>
     ''' <param name="strFilePath">Le nom du fichier à désérialiser.</param>
     ''' <returns>Le document XML désérialisé correspondant au fichier de prélèvements SDD</returns>
-    Public Function DeserialiserXMLDebitDirect(ByVal strFilePath As String) As ImportExport.SDD.Document
+    Public Function DeserialiserXMLDebitDirect(ByVal strFilePath As String) As TurboDLL.SDD.Document
 
         Dim objReader As FileStream = Nothing
         Dim docXML As XmlTextReader = Nothing
 
-        Dim objSDDDocument As ImportExport.SDD.Document = Nothing
+        Dim objSDDDocument As TurboDLL.SDD.Document = Nothing
 
         ' Any failure, such as a missing file or XML that does not match the schema, is swallowed
         ' and the function returns Nothing.
         Try
-            Dim xmlSerializer As New System.Xml.Serialization.XmlSerializer(GetType(ImportExport.SDD.Document))
+            Dim xmlSerializer As New System.Xml.Serialization.XmlSerializer(GetType(TurboDLL.SDD.Document))
 
             ' Création d'un objet XmlReader pour le document XML
             objReader = New FileStream(strFilePath, FileMode.Open)
@@ -614,7 +614,7 @@ Partial Public Module import_SDD
             ' fetched.
             docXML.XmlResolver = Nothing
 
-            objSDDDocument = DirectCast(xmlSerializer.Deserialize(docXML), ImportExport.SDD.Document)
+            objSDDDocument = DirectCast(xmlSerializer.Deserialize(docXML), TurboDLL.SDD.Document)
 
 
         Catch ex As Exception

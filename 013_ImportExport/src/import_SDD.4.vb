@@ -14,7 +14,7 @@ Partial Public Module import_SDD
     Function Traite_Dest_SDD(ByVal strTypePP As String, ByVal strDonneesEnregistrement() As String,
                              ByVal dataTableRecupCodeDomSoc As DataTable, ByVal dataTableRecupCodeDomRep As DataTable,
                              ByVal dataTableRecupBqe As DataTable,
-                             ByRef strSQLTransaction As String(), ByRef intNumRequete As Integer, ByRef CollectionRequetesDom As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesSoc As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesRep As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesBqe As System.Collections.Specialized.ListDictionary, ByVal intNumEnregCourant As Integer, ByRef strMessageErreur As String, ByVal objConnImp As System.Data.OleDb.OleDbConnection) As Boolean
+                             ByRef strSQLTransaction As String(), ByRef intNumRequete As Integer, ByRef CollectionRequetesDom As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesSoc As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesRep As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesBqe As System.Collections.Specialized.ListDictionary, ByVal intNumEnregCourant As Integer, ByRef strMessageErreur As String, ByVal objConnImp As OleDbConnection) As Boolean
 
         Dim Requete_Coord, RequeteDom, RequeteSoc, RequeteRep, RequeteBqe As String
         Dim strCritere As String
@@ -202,7 +202,7 @@ Partial Public Module import_SDD
         End Try
     End Function
 
-    Private Function Teste_ICS_Mandat(strDonneesEnregistrement As String(), objConnImp As OleDb.OleDbConnection) As Boolean
+    Private Function Teste_ICS_Mandat(strDonneesEnregistrement As String(), objConnImp As OleDbConnection) As Boolean
 
         Dim strICS As String = String.Empty
         If gstrModuleImp = "Destinataires de prélèvements SEPA Business to Client" Then
@@ -223,7 +223,7 @@ Partial Public Module import_SDD
 
     End Function
 
-    Function Integre_Donnees_SDD(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As System.Data.OleDb.OleDbConnection, ByRef strSQLTransaction As String(), ByRef CollectionRequetesDom As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesSoc As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesRep As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesRem As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesBqe As System.Collections.Specialized.ListDictionary, ByRef intEnrCoordCrees As Integer, ByRef intEnrDomCrees As Integer, ByRef intEnrSocCrees As Integer, ByRef intEnrRepCrees As Integer, ByRef intEnrRemCrees As Integer, ByRef intEnrBqeCrees As Integer, ByRef strMessageErreur As String) As Boolean
+    Function Integre_Donnees_SDD(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDbConnection, ByRef strSQLTransaction As String(), ByRef CollectionRequetesDom As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesSoc As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesRep As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesRem As System.Collections.Specialized.ListDictionary, ByRef CollectionRequetesBqe As System.Collections.Specialized.ListDictionary, ByRef intEnrCoordCrees As Integer, ByRef intEnrDomCrees As Integer, ByRef intEnrSocCrees As Integer, ByRef intEnrRepCrees As Integer, ByRef intEnrRemCrees As Integer, ByRef intEnrBqeCrees As Integer, ByRef strMessageErreur As String) As Boolean
         Try
             If strSQLTransaction IsNot Nothing AndAlso strSQLTransaction.Length <> 0 Then
                 ' Integration des coordonnées
@@ -265,7 +265,7 @@ Partial Public Module import_SDD
         End Try
     End Function
 
-    Private Function Integre_Donnees_Banque(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As System.Data.OleDb.OleDbConnection, ByVal CollectionRequetesBqe As System.Collections.Specialized.ListDictionary, ByRef intEnrBqeCrees As Integer, ByRef strMessageErreur As String) As Boolean
+    Private Function Integre_Donnees_Banque(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDbConnection, ByVal CollectionRequetesBqe As System.Collections.Specialized.ListDictionary, ByRef intEnrBqeCrees As Integer, ByRef strMessageErreur As String) As Boolean
 
         Dim intNbreTotalRequetesBqeCrees As Integer
         Dim intNbreRequetesBqeATraiter As Integer
@@ -301,7 +301,7 @@ Partial Public Module import_SDD
 
     End Function
 
-    Private Function Integre_Donnees_Dom(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As System.Data.OleDb.OleDbConnection, ByVal CollectionRequetesDom As System.Collections.Specialized.ListDictionary, ByRef intEnrDomCrees As Integer, ByRef strMessageErreur As String) As Boolean
+    Private Function Integre_Donnees_Dom(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDbConnection, ByVal CollectionRequetesDom As System.Collections.Specialized.ListDictionary, ByRef intEnrDomCrees As Integer, ByRef strMessageErreur As String) As Boolean
 
         Try
             Dim reqbdom As CLSRequeteInsert
@@ -358,7 +358,7 @@ Partial Public Module import_SDD
 
     End Function
 
-    Private Function Integre_Donnees_Rep(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As System.Data.OleDb.OleDbConnection, ByVal CollectionRequetesRep As System.Collections.Specialized.ListDictionary, ByRef intEnrRepCrees As Integer, ByRef strMessageErreur As String) As Boolean
+    Private Function Integre_Donnees_Rep(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDbConnection, ByVal CollectionRequetesRep As System.Collections.Specialized.ListDictionary, ByRef intEnrRepCrees As Integer, ByRef strMessageErreur As String) As Boolean
 
         Try
 
@@ -456,7 +456,7 @@ Partial Public Module import_SDD
 
     End Function
 
-    Private Function Integre_Donnees_Soc(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As System.Data.OleDb.OleDbConnection, ByVal CollectionRequetesSoc As System.Collections.Specialized.ListDictionary, ByRef intEnrSocCrees As Integer, ByRef strMessageErreur As String) As Boolean
+    Private Function Integre_Donnees_Soc(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDbConnection, ByVal CollectionRequetesSoc As System.Collections.Specialized.ListDictionary, ByRef intEnrSocCrees As Integer, ByRef strMessageErreur As String) As Boolean
 
         Try
 

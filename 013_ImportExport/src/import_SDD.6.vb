@@ -1,11 +1,11 @@
 Imports System.Data.OleDb
 Imports TurboDLL
 Imports System.IO
-Imports ImportExport.SDD
+Imports TurboDLL.SDD
 
 Partial Public Module import_SDD
 
-    Private Function Integre_Donnees_Mandat_Prelevements(ByVal strTypeImportPP As String, ByVal strDonneesEnregistrement() As String, ByRef intEnrMandatsCrees As Int32, ByVal objConnImp As OleDb.OleDbConnection, ByRef strMessageErreur As String) As Boolean
+    Private Function Integre_Donnees_Mandat_Prelevements(ByVal strTypeImportPP As String, ByVal strDonneesEnregistrement() As String, ByRef intEnrMandatsCrees As Int32, ByVal objConnImp As OleDbConnection, ByRef strMessageErreur As String) As Boolean
         Try
 
             Dim strParamsMandatToutes() As String = Nothing
@@ -184,7 +184,7 @@ Partial Public Module import_SDD
         End Try
     End Function
 
-    Private Function Integre_Donnees_Mandat_Destinataires(ByVal strTypeImportPP As String, ByVal strDonneesEnregistrement() As String, ByRef intEnrMandatsCrees As Int32, ByVal objConnImp As OleDb.OleDbConnection, ByRef strMessageErreur As String) As Boolean
+    Private Function Integre_Donnees_Mandat_Destinataires(ByVal strTypeImportPP As String, ByVal strDonneesEnregistrement() As String, ByRef intEnrMandatsCrees As Int32, ByVal objConnImp As OleDbConnection, ByRef strMessageErreur As String) As Boolean
         Try
             wLog("Début fonction intégration mandat")
 
@@ -351,7 +351,7 @@ Partial Public Module import_SDD
     End Function
 
     'Retourne l'identifiant du destinataire, ou -1 s'il n'est pas trouvé
-    Function RecupIdDest(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDb.OleDbConnection) As Integer
+    Function RecupIdDest(ByVal strDonneesEnregistrement() As String, ByVal objConnImp As OleDbConnection) As Integer
         Dim id_dest As Integer
 
         Try
@@ -375,7 +375,7 @@ Partial Public Module import_SDD
     ''' <summary>
     ''' Remplit un dictionnaire des mandats existants en base avec leurs identifiants.
     ''' </summary>
-    Sub getIdMandats(ByVal objConnn As OleDb.OleDbConnection)
+    Sub getIdMandats(ByVal objConnn As OleDbConnection)
         gListeMandatsAvecId.Clear()
         Dim strSqlVerifSiMadantExistant As String = "SELECT DOD_CODE, ID_MANDAT FROM MANDAT"
         Dim rs As DataTable = General.RecupererDonneesBase(strSqlVerifSiMadantExistant, objConnn)
@@ -432,9 +432,9 @@ Partial Public Module import_SDD
             'creer compte si besoin
             Dim strDocs As String = String.Empty
             If (UCase(gstrExtFichierSource) <> ".CSV") Then
-                Dim document As ImportExport.SDD.Document = DeserialiserXMLDebitDirect(Path.Combine(gstrCheminFichierImp, gstrNomFichierSource))
+                Dim document As TurboDLL.SDD.Document = DeserialiserXMLDebitDirect(Path.Combine(gstrCheminFichierImp, gstrNomFichierSource))
                 If (Not IsNothing(document)) Then
-                    For Each paramPaymentInstrucInfo As ImportExport.SDD.PaymentInstructionInformation4 In document.CstmrDrctDbtInitn.PmtInfCollection
+                    For Each paramPaymentInstrucInfo As TurboDLL.SDD.PaymentInstructionInformation4 In document.CstmrDrctDbtInitn.PmtInfCollection
                         Dim iban As String = paramPaymentInstrucInfo.CdtrAcct.Id.IBAN
                         Dim bic As String = paramPaymentInstrucInfo.CdtrAgt.FinInstnId.BIC
                         Dim othcollect As GenericPersonIdentification1Collection = paramPaymentInstrucInfo.CdtrSchmeId.Id.PrvtId.OthrCollection
@@ -483,7 +483,7 @@ Partial Public Module import_SDD
     Function creerCompteEmetteurSDD(ByVal strIBAN As String, _
                                  ByVal strBIC As String, _
                                  ByVal strICS As String, _
-                                 ByVal objConnSoc As OleDb.OleDbConnection, _
+                                 ByVal objConnSoc As OleDbConnection, _
                                  ByRef strMessErreur As String) As Boolean
 
         Try
@@ -550,7 +550,7 @@ Partial Public Module import_SDD
         End Try
     End Function
 
-    Function getICSFromMandatRef(ByVal strMandat_Ref As String, ByVal objConn As OleDb.OleDbConnection) As String
+    Function getICSFromMandatRef(ByVal strMandat_Ref As String, ByVal objConn As OleDbConnection) As String
         Dim strIcs As String = String.Empty
         Dim dtRes As DataTable = General.RecupererDonneesBase("SELECT MANDAT_ICS FROM MANDAT WHERE MANDAT_REF = '" & Replace(strMandat_Ref, "'", "''") & "'", objConn)
         If (Not IsNothing(dtRes) AndAlso dtRes.Rows.Count > 0) Then

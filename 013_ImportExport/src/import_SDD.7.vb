@@ -114,13 +114,13 @@ Partial Public Module import_SDD
         Else
             ' An XML file that cannot be read as a SDD document stops the import with message
             ' 1014.
-            Dim document As ImportExport.SDD.Document = DeserialiserXMLDebitDirect(gstrCheminCompletFichierImport)
+            Dim document As TurboDLL.SDD.Document = DeserialiserXMLDebitDirect(gstrCheminCompletFichierImport)
             If IsNothing(document) Then
                 Throw New Exception(MessErreur.MessageErreur(1014, "", ""))
             End If
 
-            For Each pmtInf As ImportExport.SDD.PaymentInstructionInformation4 In document.CstmrDrctDbtInitn.PmtInfCollection
-                For Each strDonneesFichier As ImportExport.SDD.DirectDebitTransactionInformation9 In pmtInf.DrctDbtTxInfCollection
+            For Each pmtInf As TurboDLL.SDD.PaymentInstructionInformation4 In document.CstmrDrctDbtInitn.PmtInfCollection
+                For Each strDonneesFichier As TurboDLL.SDD.DirectDebitTransactionInformation9 In pmtInf.DrctDbtTxInfCollection
 
                     Dim irang As Integer = -1
                     ' Each XML transaction is flattened into a ";"-separated line and split, so it

@@ -11,20 +11,7 @@ Public Module import_SDD
 
 #Region " Champs "
 
-    Public gConnexionBase As OleDb.OleDbConnection
-    ''' <summary>
-    ''' When set, new mandates start in FRST and existing ones advance their state.
-    ''' </summary>
-    Private _blnGestionAutoCycleVieMandat As Boolean
-    Private _intNbMandatCrees As Integer
-    Private _lstMandatsAmendes As List(Of String)
-    Public gListeEnregistrements As List(Of String())
-    Private gRecapitulatif As List(Of clsRecapRapport)
-
-    ''' <summary>
-    ''' Selects the B2B memory tables for recipient, mandate and domiciliation lookups.
-    ''' </summary>
-    Private blnIsB2B As Boolean
+    Public gConnexionBase As OleDbConnection
 
 #End Region
     Sub insereMandats()

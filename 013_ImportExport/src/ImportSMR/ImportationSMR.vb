@@ -179,7 +179,7 @@ Public Class Formats
 
             Dim text As New Text.StringBuilder
 
-            Dim importagesSMR As New EntrySepaMail
+            Dim importagesSMR As New Importation.EntrySepaMail
 
 
             'récupère les noms des propriétés

@@ -1,4 +1,4 @@
-Namespace ImportVALMEVIO
+Namespace ImportSMR
 ''' <summary>
 ''' Each nested class lists the column names of one table. The fields are instance members, not
 ''' Const or Shared, so a caller needs an instance, such as New MCD.Banque(), to read them. Nested

@@ -9,6 +9,13 @@ Namespace DevExpress.LookAndFeel
         Private mSkinName As String = "DevExpress Style"
         Private mStyle As LookAndFeelStyle = LookAndFeelStyle.Skin
 
+        Public Sub New()
+        End Sub
+
+        ''' <summary>The settings of one control (its owner), or of a message box when Nothing.</summary>
+        Public Sub New(ByVal ownerControl As Object)
+        End Sub
+
         Public Shared ReadOnly Property [Default] As UserLookAndFeel
             Get
                 Return mDefault
