@@ -161,7 +161,9 @@ Public Sub TestDetectionProxy() 'Source http://support.microsoft.com/kb/308820/f
     Dim Strtexte As String
     Dim proxyWeb As IWebProxy
 
-    Request = CType(HttpWebRequest.Create("http://www.test-connexion.example"), HttpWebRequest)
+    ' The test address is read from bpeuro.ini [INTERNET] AdresseTestConnexion, this site by default.
+    URL = LireFichierINI(Application.StartupPath & "\bpeuro.ini", "INTERNET", "AdresseTestConnexion", "http://www.test-connexion.example")
+    Request = CType(HttpWebRequest.Create(URL), HttpWebRequest)
     FichierIni = Application.StartupPath & "\Internet.ini"
 
     Try

@@ -6,6 +6,8 @@
  * The INI functions read and write real INI files: sections and keys are matched without
  * regard to case, values are trimmed, and Windows paths (backslashes, mixed-case names) are
  * resolved on the Linux file system the way MONO_IOMAP=all resolves them for managed code.
+ *
+ * winhttp's proxy functions (at the end) report a machine without proxy settings.
  */
 #include <ctype.h>
 #include <dirent.h>
@@ -324,4 +326,71 @@ long WritePrivateProfileStringA(const char *section, const char *key, const char
     free(newline);
     ini_free(&ini);
     return 1;
+}
+
+/* ---- winhttp: the proxy settings of the machine (WinHttpVB.vb) ----
+ * There is no Internet Explorer configuration and no proxy auto-configuration here: the
+ * current user has no proxy set, and a proxy lookup for any address answers "no proxy"
+ * (a direct connection), as WinHTTP does on a machine without proxy settings. Sessions are
+ * real handles that must be closed. The strings of the structures are UTF-16 pointers. */
+
+typedef struct {
+    int fAutoDetect;
+    void *lpszAutoConfigUrl;
+    void *lpszProxy;
+    void *lpszProxyBypass;
+} WINHTTP_CURRENT_USER_IE_PROXY_CONFIG;
+
+typedef struct {
+    int dwAccessType;
+    void *lpszProxy;
+    void *lpszProxyBypass;
+} WINHTTP_PROXY_INFO;
+
+#define WINHTTP_ACCESS_TYPE_NO_PROXY 1
+#define WINHTTP_SESSION_MAGIC 0x57485450   /* "WHTP" */
+
+typedef struct { int magic; int access_type; } winhttp_session;
+
+int WinHttpGetIEProxyConfigForCurrentUser(WINHTTP_CURRENT_USER_IE_PROXY_CONFIG *config)
+{
+    if (!config) return 0;
+    memset(config, 0, sizeof *config);
+    return 1;
+}
+
+void *WinHttpOpen(const void *agent, int access_type, const void *proxy, const void *bypass, int flags)
+{
+    (void)agent; (void)proxy; (void)bypass; (void)flags;
+    winhttp_session *s = malloc(sizeof *s);
+    if (!s) return NULL;
+    s->magic = WINHTTP_SESSION_MAGIC;
+    s->access_type = access_type;
+    return s;
+}
+
+int WinHttpGetProxyForUrl(void *session, const void *url, void *options, WINHTTP_PROXY_INFO *info)
+{
+    winhttp_session *s = session;
+    if (!s || s->magic != WINHTTP_SESSION_MAGIC || !url || !options || !info) return 0;
+    info->dwAccessType = WINHTTP_ACCESS_TYPE_NO_PROXY;
+    info->lpszProxy = NULL;
+    info->lpszProxyBypass = NULL;
+    return 1;
+}
+
+int WinHttpCloseHandle(void *handle)
+{
+    winhttp_session *s = handle;
+    if (!s || s->magic != WINHTTP_SESSION_MAGIC) return 0;
+    s->magic = 0;
+    free(s);
+    return 1;
+}
+
+/* Declared as "WinHttpDetectAutoProxyConfigUrl@0", without arguments (the dllmap maps the
+ * name): no auto-configuration script is found on the network. */
+int WinHttpDetectAutoProxyConfigUrl(void)
+{
+    return 0;
 }
