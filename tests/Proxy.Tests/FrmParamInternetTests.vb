@@ -76,7 +76,7 @@ Public Class FrmParamInternetTests
 
     ' Clicks "Tester la connexion", answers the result and closes the dialog once the test is over.
     Private Shared Function TesterLaConnexion() As Repondeur
-        Dim fini As Boolean = False
+        Dim clique As Boolean = False
         Dim r As Repondeur = Nothing
         r = New Repondeur(Function(frm)
                               If Repondeur.TexteMessage(frm) IsNot Nothing Then
@@ -84,8 +84,8 @@ Public Class FrmParamInternetTests
                                   Return True
                               End If
                               Dim bouton = Repondeur.Controle(Of SimpleButton)(frm, "BtnTestConnexion")
-                              If Not fini Then
-                                  fini = True
+                              If Not clique Then
+                                  clique = True
                                   bouton.PerformClick()
                                   Return False
                               End If
