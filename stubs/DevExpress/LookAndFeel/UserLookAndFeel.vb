@@ -9,6 +9,16 @@ Namespace DevExpress.LookAndFeel
         Private mSkinName As String = "DevExpress Style"
         Private mStyle As LookAndFeelStyle = LookAndFeelStyle.Skin
 
+        Public Sub New()
+        End Sub
+
+        ' The looks of an owner (a control); Nothing for looks of their own.
+        Public Sub New(ByVal owner As Object)
+            Me.Owner = owner
+        End Sub
+
+        Public ReadOnly Property Owner As Object
+
         Public Shared ReadOnly Property [Default] As UserLookAndFeel
             Get
                 Return mDefault

@@ -56,6 +56,9 @@ Namespace DevExpress.Utils
                 RaiseEvent Changed(Me, EventArgs.Empty)
             End Set
         End Property
+        Public Property ImageAlign As ContentAlignment = ContentAlignment.MiddleCenter
+        Public Property ImageIndex As Integer = -1
+        Public Property ImageList As Object
         Public Property Options As New AppearanceOptions
 
         Private WithEvents mTextOptions As New TextOptions

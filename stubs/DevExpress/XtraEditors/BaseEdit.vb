@@ -12,7 +12,7 @@ Namespace DevExpress.XtraEditors
         Public Event EditValueChanging As ChangingEventHandler
         Public Event Modified As EventHandler
 
-        Private ReadOnly mProperties As RepositoryItem
+        Private mProperties As RepositoryItem
         Private mEditValue As Object
         Private mOldEditValue As Object
 
@@ -20,6 +20,21 @@ Namespace DevExpress.XtraEditors
             mProperties = CreateRepositoryItem()
             mProperties.SetOwner(Me)
             SetStyle(ControlStyles.Selectable, True)
+        End Sub
+
+        ' Takes settings made elsewhere (a grid column's) as its own, as a grid cell's editor does;
+        ' they must be of this kind of editor's settings class.
+        Friend Sub AttachProperties(ByVal item As RepositoryItem)
+            If item Is Nothing OrElse item Is mProperties Then Return
+            mProperties.SetOwner(Nothing)
+            mProperties = item
+            item.SetOwner(Me)
+            PropertiesChanged()
+        End Sub
+
+        ' Gives back settings taken by AttachProperties.
+        Friend Sub DetachProperties()
+            If mProperties.OwnerEdit Is Me Then mProperties.SetOwner(Nothing)
         End Sub
 
         ' The settings class of this kind of editor.

@@ -30,6 +30,12 @@ Namespace DevExpress.XtraEditors
         Public Property HotTrackItems As Boolean
         Public Property CheckStyle As CheckStyles = CheckStyles.Standard
 
+        Public ReadOnly Property ItemCount As Integer
+            Get
+                Return mItems.Count
+            End Get
+        End Property
+
         Public Shadows Function GetItemCheckState(ByVal index As Integer) As CheckState
             Return MyBase.GetItemCheckState(index)
         End Function

@@ -26,16 +26,26 @@ Namespace DevExpress.XtraEditors
 
         Public Property SelectedIndex As Integer
             Get
-                Return Properties.Items.IndexOf(EditValue)
+                Return IndexOfValue(EditValue)
             End Get
             Set(ByVal value As Integer)
                 If value < 0 OrElse value >= Properties.Items.Count Then
                     EditValue = Nothing
                 Else
-                    EditValue = Properties.Items(value)
+                    EditValue = ValueOfItem(Properties.Items(value))
                 End If
             End Set
         End Property
+
+        ' The place among the items of the item standing for a value (the item itself here).
+        Protected Overridable Function IndexOfValue(ByVal value As Object) As Integer
+            Return Properties.Items.IndexOf(value)
+        End Function
+
+        ' The value that an item stands for (the item itself here).
+        Protected Overridable Function ValueOfItem(ByVal item As Object) As Object
+            Return item
+        End Function
 
         Public Property SelectedItem As Object
             Get

@@ -34,6 +34,41 @@ Namespace DevExpress.XtraEditors
         Public Property LineVisible As Boolean
         Public Property AllowHtmlString As Boolean
         Public Property ShowLineShadow As Boolean
+        Public Property LineColor As Color = Color.Empty
+        Public Property LineOrientation As LabelLineOrientation = LabelLineOrientation.Default
+        Public Property LineLocation As LineLocation = LineLocation.Default
+        Public Property ImageAlignToText As ImageAlignToText = ImageAlignToText.None
+
+        Private mToolTip As String = ""
+        Private mToolTipController As ToolTipController
+
+        Public Property ToolTipTitle As String = ""
+        Public Property ToolTipIconType As ToolTipIconType = ToolTipIconType.None
+        Public Property SuperTip As SuperToolTip
+        Public Property StyleController As IStyleController
+        Public Property AllowHtmlTextInToolTip As DefaultBoolean = DefaultBoolean.Default
+
+        ' The hint, shown by the control's ToolTipController or the default one.
+        Public Property ToolTip As String
+            Get
+                Return mToolTip
+            End Get
+            Set(ByVal value As String)
+                mToolTip = If(value, "")
+                Dim controller = If(mToolTipController, ToolTipController.DefaultController)
+                If mToolTip <> "" Then controller.SetToolTip(Me, mToolTip)
+            End Set
+        End Property
+
+        Public Property ToolTipController As ToolTipController
+            Get
+                Return mToolTipController
+            End Get
+            Set(ByVal value As ToolTipController)
+                mToolTipController = value
+                If value IsNot Nothing AndAlso mToolTip <> "" Then value.SetToolTip(Me, mToolTip)
+            End Set
+        End Property
 
         Private Sub mAppearance_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles mAppearance.Changed
             mAppearance.ApplyTo(Me)

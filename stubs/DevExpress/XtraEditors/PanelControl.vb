@@ -30,6 +30,8 @@ Namespace DevExpress.XtraEditors
         Public Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
         Public Property ContentImage As Image
         Public Property ContentImageAlignment As ContentAlignment = ContentAlignment.MiddleCenter
+        Public Property FireScrollEventOnMouseWheel As Boolean
+        Public Property AllowTouchScroll As Boolean
 
         Private Sub mAppearance_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles mAppearance.Changed
             mAppearance.ApplyTo(Me)

@@ -19,7 +19,37 @@ Namespace DevExpress.XtraEditors
         Public Property ButtonStyle As BorderStyles = BorderStyles.Default
         Public Property ImageLocation As ImageLocation = ImageLocation.Default
         Public Property AllowFocus As Boolean = True
-        Public Property ToolTip As String = ""
+
+        Private mToolTip As String = ""
+        Private mToolTipController As ToolTipController
+
+        Public Property ToolTipTitle As String = ""
+        Public Property ToolTipIconType As ToolTipIconType = ToolTipIconType.None
+        Public Property SuperTip As SuperToolTip
+        Public Property StyleController As IStyleController
+        Public Property AllowHtmlTextInToolTip As DefaultBoolean = DefaultBoolean.Default
+
+        ' The hint, shown by the control's ToolTipController or the default one.
+        Public Property ToolTip As String
+            Get
+                Return mToolTip
+            End Get
+            Set(ByVal value As String)
+                mToolTip = If(value, "")
+                Dim controller = If(mToolTipController, ToolTipController.DefaultController)
+                If mToolTip <> "" Then controller.SetToolTip(Me, mToolTip)
+            End Set
+        End Property
+
+        Public Property ToolTipController As ToolTipController
+            Get
+                Return mToolTipController
+            End Get
+            Set(ByVal value As ToolTipController)
+                mToolTipController = value
+                If value IsNot Nothing AndAlso mToolTip <> "" Then value.SetToolTip(Me, mToolTip)
+            End Set
+        End Property
 
         Private Sub mAppearance_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles mAppearance.Changed
             mAppearance.ApplyTo(Me)

@@ -1,7 +1,8 @@
 ' Stand-in for DevExpress.XtraGrid.GridControl: a control that shows a data list (DataSource,
 ' DataMember) through its main view (MainView, a GridView). It holds a Windows Forms DataGridView
 ' that the view fills; clicks, double clicks and keys go to the view, and Click comes with a
-' DXMouseEventArgs.
+' DXMouseEventArgs. Under the rows, the navigator (UseEmbeddedNavigator) moves the focus; Load
+' comes when the control is first made.
 Imports DevExpress.LookAndFeel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Repository
@@ -17,6 +18,7 @@ Namespace DevExpress.XtraGrid
         Public Const AutoFilterRowHandle As Integer = Integer.MinValue + 2
 
         Public Event DataSourceChanged As EventHandler
+        Public Event Load As EventHandler
 
         Private WithEvents mGrid As DataGridView
         Private ReadOnly mViews As ViewRepositoryCollection
@@ -25,6 +27,9 @@ Namespace DevExpress.XtraGrid
         Private mDataSource As Object
         Private mDataMember As String = ""
         Private mInit As Integer
+        Private ReadOnly mNavigator As GridControlNavigator
+        Private mToolTipController As ToolTipController
+        Private mLoaded As Boolean
 
         Public Sub New()
             mViews = New ViewRepositoryCollection(Me)
@@ -35,6 +40,8 @@ Namespace DevExpress.XtraGrid
                 .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False,
                 .EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2}
             Controls.Add(mGrid)
+            mNavigator = New GridControlNavigator(Me)
+            Controls.Add(mNavigator)
             Size = New Size(400, 200)
         End Sub
 
@@ -60,8 +67,52 @@ Namespace DevExpress.XtraGrid
         End Property
 
         Public Property LookAndFeel As New UserLookAndFeel
-        Public Property UseEmbeddedNavigator As Boolean
         Public Property ShowOnlyPredefinedDetails As Boolean
+        Public Property MenuManager As Object
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property LevelTree As New GridLevelTree
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property EmbeddedNavigator As GridControlNavigator
+            Get
+                Return mNavigator
+            End Get
+        End Property
+
+        Public Property UseEmbeddedNavigator As Boolean
+            Get
+                Return mNavigator.Visible
+            End Get
+            Set(ByVal value As Boolean)
+                mNavigator.Visible = value
+            End Set
+        End Property
+
+        ' The views of the grid control.
+        Public ReadOnly Property Views As ViewRepositoryCollection
+            Get
+                Return mViews
+            End Get
+        End Property
+
+        ' The hints of the grid come from this controller (GetActiveObjectInfo).
+        Public Property ToolTipController As ToolTipController
+            Get
+                Return mToolTipController
+            End Get
+            Set(ByVal value As ToolTipController)
+                If mToolTipController IsNot Nothing Then mToolTipController.DetachControl(Me)
+                mToolTipController = value
+                If value IsNot Nothing Then value.AttachControl(Me)
+            End Set
+        End Property
+
+        ' The view shown at a point of the control.
+        Public Function GetViewAt(ByVal pt As Point) As BaseView
+            If Not ClientRectangle.Contains(pt) Then Return Nothing
+            Return mMainView
+        End Function
 
         ' The view that the grid shows; setting it hands the view the data and the grid.
         Public Property MainView As BaseView
@@ -177,11 +228,28 @@ Namespace DevExpress.XtraGrid
         ' Controls that the code puts on the grid (a message label) show over the rows.
         Protected Overrides Sub OnControlAdded(ByVal e As ControlEventArgs)
             MyBase.OnControlAdded(e)
-            If e.Control IsNot mGrid Then e.Control.BringToFront()
+            If e.Control IsNot mGrid AndAlso e.Control IsNot mNavigator Then e.Control.BringToFront()
         End Sub
 
         Private Sub mGrid_HandleCreated(ByVal sender As Object, ByVal e As EventArgs) Handles mGrid.HandleCreated
             If mMainView IsNot Nothing Then mMainView.RefreshDisplay()
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If Not mLoaded Then
+                mLoaded = True
+                RaiseEvent Load(Me, EventArgs.Empty)
+            End If
+        End Sub
+
+        ' The navigator shows the place of the focused row.
+        Private Sub mGrid_CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs) Handles mGrid.CurrentCellChanged
+            If mNavigator.Visible Then mNavigator.UpdateText()
+        End Sub
+
+        Private Sub mGrid_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles mGrid.MouseMove
+            OnMouseMove(New MouseEventArgs(e.Button, e.Clicks, e.X + mGrid.Left, e.Y + mGrid.Top, e.Delta))
         End Sub
 
         Private Sub mGrid_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles mGrid.MouseClick

@@ -51,6 +51,11 @@ Namespace DevExpress.XtraTab
         Public Property MultiLine As DefaultBoolean = DefaultBoolean.Default
         Public Property HeaderAutoFill As DefaultBoolean = DefaultBoolean.Default
         Public Property Images As Object
+        Public Property ShowHeaderFocus As DefaultBoolean = DefaultBoolean.Default
+        Public Property HeaderButtons As TabButtons = TabButtons.Default
+        Public Property HeaderButtonsShowMode As TabButtonShowMode = TabButtonShowMode.Default
+        Public Property ClosePageButtonShowMode As Integer
+        Public Property ShowToolTips As DefaultBoolean = DefaultBoolean.Default
 
         Public Property HeaderLocation As TabHeaderLocation
             Get

@@ -65,6 +65,9 @@ Namespace DevExpress.XtraTab
         Public Property Image As Image
         Public Property ImageIndex As Integer = -1
         Public Property Tooltip As String = ""
+        Public Property TooltipTitle As String = ""
+        Public Property TooltipIconType As DevExpress.Utils.ToolTipIconType = DevExpress.Utils.ToolTipIconType.None
+        Public Property SuperTip As DevExpress.Utils.SuperToolTip
         Public Property ShowCloseButton As DefaultBoolean = DefaultBoolean.Default
         Public Property TabPageWidth As Integer
     End Class

@@ -20,6 +20,10 @@ Namespace DevExpress.XtraEditors.Controls
         Style15
         Style16
         UserDefined
+        Select1
+        Select2
+        UltraFlat
+        Flat
         UndefinedOrOther
     End Enum
 End Namespace

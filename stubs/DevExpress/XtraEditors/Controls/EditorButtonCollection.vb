@@ -28,6 +28,7 @@ Namespace DevExpress.XtraEditors.Controls
                 index = 0
             End If
             MyBase.InsertItem(index, item)
+            item.Collection = Me
             RaiseEvent CollectionChanged(Me, EventArgs.Empty)
         End Sub
 
@@ -45,6 +46,7 @@ Namespace DevExpress.XtraEditors.Controls
 
         Protected Overrides Sub SetItem(ByVal index As Integer, ByVal item As EditorButton)
             MyBase.SetItem(index, item)
+            item.Collection = Me
             RaiseEvent CollectionChanged(Me, EventArgs.Empty)
         End Sub
     End Class

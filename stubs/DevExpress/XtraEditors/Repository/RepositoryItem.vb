@@ -15,6 +15,10 @@ Namespace DevExpress.XtraEditors.Repository
         Public Event KeyPress As KeyPressEventHandler
         Public Event KeyDown As KeyEventHandler
         Public Event Validating As CancelEventHandler
+        Public Event Click As EventHandler
+        Public Event DoubleClick As EventHandler
+        Public Event MouseDown As MouseEventHandler
+        Public Event MouseUp As MouseEventHandler
 
         Private mReadOnly As Boolean
         Private mOwner As BaseEdit
@@ -32,6 +36,13 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property NullText As String = ""
         Public Property Name As String = ""
         Public Property Tag As Object
+        Public Property AccessibleRole As AccessibleRole = AccessibleRole.Default
+        Public Property AccessibleName As String
+        Public Property AccessibleDescription As String
+        Public Property ExportMode As Integer
+
+        Private mUpdating As Integer
+        Private mChangedWhileUpdating As Boolean
 
         Public Property [ReadOnly] As Boolean
             Get
@@ -42,6 +53,11 @@ Namespace DevExpress.XtraEditors.Repository
                 OnPropertiesChanged()
             End Set
         End Property
+
+        ' The editor that these settings make (a grid cell's editor).
+        Public Overridable Function CreateEditor() As BaseEdit
+            Return New BaseEdit
+        End Function
 
         ' The editor that these settings belong to (Nothing for a grid's repository item).
         Public ReadOnly Property OwnerEdit As BaseEdit
@@ -56,7 +72,45 @@ Namespace DevExpress.XtraEditors.Repository
 
         ' Tells the owner that a setting that changes its behaviour was set.
         Protected Sub OnPropertiesChanged()
-            If mOwner IsNot Nothing Then mOwner.PropertiesChanged()
+            If mUpdating > 0 Then
+                mChangedWhileUpdating = True
+            ElseIf mOwner IsNot Nothing Then
+                mOwner.PropertiesChanged()
+            End If
+        End Sub
+
+        ' Settings changed between BeginUpdate and EndUpdate reach the editor once, at the end.
+        Public Sub BeginUpdate()
+            mUpdating += 1
+        End Sub
+
+        Public Sub EndUpdate()
+            mUpdating = Math.Max(0, mUpdating - 1)
+            If mUpdating = 0 AndAlso mChangedWhileUpdating Then
+                mChangedWhileUpdating = False
+                OnPropertiesChanged()
+            End If
+        End Sub
+
+        Public Sub CancelUpdate()
+            mUpdating = Math.Max(0, mUpdating - 1)
+        End Sub
+
+        ' A click on an editor made from these settings (a grid cell's editor).
+        Friend Sub RaiseClick(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Click(sender, e)
+        End Sub
+
+        Friend Sub RaiseDoubleClick(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent DoubleClick(sender, e)
+        End Sub
+
+        Friend Sub RaiseEnter(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Enter(sender, e)
+        End Sub
+
+        Friend Sub RaiseLeave(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Leave(sender, e)
         End Sub
 
         ' The text shown for a value: NullText for no value, else the display format.

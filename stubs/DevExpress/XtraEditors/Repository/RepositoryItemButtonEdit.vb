@@ -6,6 +6,11 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemButtonEdit
         Inherits RepositoryItemTextEdit
 
+        ' The editor that these settings make (a grid cell's editor).
+        Public Overrides Function CreateEditor() As BaseEdit
+            Return New ButtonEdit
+        End Function
+
         Public Event ButtonClick As ButtonPressedEventHandler
         Public Event ButtonPressed As ButtonPressedEventHandler
 

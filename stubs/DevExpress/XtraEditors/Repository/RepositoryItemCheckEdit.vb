@@ -6,6 +6,11 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemCheckEdit
         Inherits RepositoryItem
 
+        ' The editor that these settings make (a grid cell's editor).
+        Public Overrides Function CreateEditor() As BaseEdit
+            Return New CheckEdit
+        End Function
+
         Public Event CheckedChanged As EventHandler
 
         Private mCaption As String = "Check"
@@ -27,6 +32,11 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property CheckStyle As CheckStyles = CheckStyles.Standard
         Public Property GlyphAlignment As DevExpress.Utils.HorzAlignment = DevExpress.Utils.HorzAlignment.Default
         Public Property RadioGroupIndex As Integer = -1
+        Public Property FullFocusRect As Boolean
+        Public Property NullStyle As StyleIndeterminate = StyleIndeterminate.Grayed
+        Public Property PictureChecked As Image
+        Public Property PictureUnchecked As Image
+        Public Property PictureGrayed As Image
 
         Public Overrides Function GetDisplayText(ByVal editValue As Object) As String
             Return If(Object.Equals(editValue, ValueChecked), "Checked", "Unchecked")

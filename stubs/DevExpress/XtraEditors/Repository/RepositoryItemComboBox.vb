@@ -4,7 +4,12 @@ Imports DevExpress.XtraEditors.Controls
 
 Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemComboBox
-        Inherits RepositoryItemPopupBase
+        Inherits RepositoryItemPopupBaseAutoSearchEdit
+
+        ' The editor that these settings make (a grid cell's editor).
+        Public Overrides Function CreateEditor() As BaseEdit
+            Return New ComboBoxEdit
+        End Function
 
         Public Event SelectedIndexChanged As EventHandler
         Public Event SelectedValueChanged As EventHandler
@@ -33,6 +38,8 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property CycleOnDblClick As Boolean = True
         Public Property AutoComplete As Boolean = True
         Public Property UseCtrlScroll As Boolean
+        Public Property AllowNullInput As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default
+        Public Property HighlightedItemStyle As Integer
 
         Friend Sub RaiseSelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
             RaiseEvent SelectedIndexChanged(sender, e)

@@ -4,6 +4,11 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemDateEdit
         Inherits RepositoryItemPopupBase
 
+        ' The editor that these settings make (a grid cell's editor).
+        Public Overrides Function CreateEditor() As BaseEdit
+            Return New DateEdit
+        End Function
+
         Public Sub New()
             DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
             DisplayFormat.FormatString = "d"
@@ -16,6 +21,8 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property MaxValue As Date = Date.MinValue
         Public Property NullDate As Object
         Public Property ShowClear As Boolean = True
+        Public Property ShowWeekNumbers As Boolean
+        Public Property CalendarTimeEditing As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default
         Public Property ShowToday As Boolean = True
         Public Property VistaDisplayMode As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default
         Public Property VistaEditTime As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default

@@ -6,6 +6,11 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemImageComboBox
         Inherits RepositoryItemComboBox
 
+        ' The editor that these settings make (a grid cell's editor).
+        Public Overrides Function CreateEditor() As BaseEdit
+            Return New ImageComboBoxEdit
+        End Function
+
         Protected Overrides Function CreateItemCollection() As ComboBoxItemCollection
             Return New ImageComboBoxItemCollection
         End Function

@@ -6,6 +6,11 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemLookUpEdit
         Inherits RepositoryItemLookUpEditBase
 
+        ' The editor that these settings make (a grid cell's editor).
+        Public Overrides Function CreateEditor() As BaseEdit
+            Return New LookUpEdit
+        End Function
+
         Private ReadOnly mColumns As New LookUpColumnInfoCollection
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
@@ -22,6 +27,22 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property SearchMode As SearchMode = SearchMode.AutoFilter
         Public Property BestFitMode As BestFitMode = BestFitMode.None
         Public Property HeaderClickMode As HeaderClickMode = HeaderClickMode.Sorting
+        Public Property BestFitRowCount As Integer
+        Public Property SortColumnIndex As Integer
+        Public Property PopupFormMinSize As Size
+        Public Property PopupResizeMode As ResizeMode = ResizeMode.Default
+        Public Property KeyMember As String = ""
+        Public Property AllowNullInput As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default
+
+        ' The place in the data source of the first row whose field holds the value.
+        Public Function GetDataSourceRowIndex(ByVal fieldName As String, ByVal value As Object) As Integer
+            Dim l = GetList()
+            If l Is Nothing Then Return -1
+            For i = 0 To l.Count - 1
+                If SameValue(GetFieldValue(l(i), fieldName), value) Then Return i
+            Next
+            Return -1
+        End Function
 
         ' The text of a row in the drop-down list: its visible columns (or its DisplayMember).
         Friend Function GetRowText(ByVal row As Object) As String

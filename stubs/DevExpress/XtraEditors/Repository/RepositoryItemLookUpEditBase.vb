@@ -7,6 +7,11 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemLookUpEditBase
         Inherits RepositoryItemPopupBase
 
+        ' The editor that these settings make (a grid cell's editor).
+        Public Overrides Function CreateEditor() As BaseEdit
+            Return New LookUpEditBase
+        End Function
+
         Private mDataSource As Object
         Private mDisplayMember As String = ""
         Private mValueMember As String = ""
@@ -40,6 +45,8 @@ Namespace DevExpress.XtraEditors.Repository
                 OnPropertiesChanged()
             End Set
         End Property
+
+        Public Event ProcessNewValue As ProcessNewValueEventHandler
 
         Public Property DropDownRows As Integer = 7
         Public Property PopupWidth As Integer
@@ -108,6 +115,13 @@ Namespace DevExpress.XtraEditors.Repository
             Dim row = GetDataSourceRowByKeyValue(editValue)
             If row Is Nothing Then Return NullText
             Return Convert.ToString(GetFieldValue(row, DisplayMember))
+        End Function
+
+        ' A text that matches no row: the handlers may add a row for it.
+        Friend Function RaiseProcessNewValue(ByVal sender As Object, ByVal displayValue As Object) As ProcessNewValueEventArgs
+            Dim e As New ProcessNewValueEventArgs(displayValue)
+            RaiseEvent ProcessNewValue(sender, e)
+            Return e
         End Function
 
         ' Values read from a database and values typed in code match across number types.

@@ -6,6 +6,11 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemMarqueeProgressBar
         Inherits RepositoryItem
 
+        ' The editor that these settings make (a grid cell's editor).
+        Public Overrides Function CreateEditor() As BaseEdit
+            Return New MarqueeProgressBarControl
+        End Function
+
         Private mSpeed As Integer = 100
         Private mStopped As Boolean
 
@@ -30,6 +35,7 @@ Namespace DevExpress.XtraEditors.Repository
         End Property
 
         Public Property ShowTitle As Boolean
+        Public Property ProgressAnimationMode As DevExpress.Utils.Drawing.ProgressAnimationMode = DevExpress.Utils.Drawing.ProgressAnimationMode.Default
         Public Property ProgressViewStyle As ProgressViewStyle = ProgressViewStyle.Broken
         Public Property ProgressKind As ProgressKind = ProgressKind.Horizontal
         Public Property StartColor As Color = Color.Empty

@@ -4,6 +4,11 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemMemoEdit
         Inherits RepositoryItemTextEdit
 
+        ' The editor that these settings make (a grid cell's editor).
+        Public Overrides Function CreateEditor() As BaseEdit
+            Return New MemoEdit
+        End Function
+
         Private mScrollBars As ScrollBars = ScrollBars.Vertical
         Private mWordWrap As Boolean = True
         Private mAcceptsTab As Boolean

@@ -6,6 +6,11 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemPopupBase
         Inherits RepositoryItemButtonEdit
 
+        ' The editor that these settings make (a grid cell's editor).
+        Public Overrides Function CreateEditor() As BaseEdit
+            Return New PopupBaseEdit
+        End Function
+
         Public Event QueryPopUp As CancelEventHandler
         Public Event Popup As EventHandler
         Public Event Closed As ClosedEventHandler

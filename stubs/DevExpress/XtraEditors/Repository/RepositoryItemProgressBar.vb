@@ -6,6 +6,11 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemProgressBar
         Inherits RepositoryItem
 
+        ' The editor that these settings make (a grid cell's editor).
+        Public Overrides Function CreateEditor() As BaseEdit
+            Return New ProgressBarControl
+        End Function
+
         Private mMinimum As Integer
         Private mMaximum As Integer = 100
 

@@ -6,6 +6,11 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemTextEdit
         Inherits RepositoryItem
 
+        ' The editor that these settings make (a grid cell's editor).
+        Public Overrides Function CreateEditor() As BaseEdit
+            Return New TextEdit
+        End Function
+
         Private mMaxLength As Integer
         Private mCharacterCasing As CharacterCasing = CharacterCasing.Normal
         Private mPasswordChar As Char = ControlChars.NullChar

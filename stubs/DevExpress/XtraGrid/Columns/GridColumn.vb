@@ -20,6 +20,7 @@ Namespace DevExpress.XtraGrid.Columns
         Private WithEvents mOptions As New OptionsColumn
         Private WithEvents mDisplayFormat As New FormatInfo
         Friend mVisibleIndex As Integer = -1
+        Private mSortMode As ColumnSortMode = ColumnSortMode.Default
 
         ' The view that holds the column.
         Public ReadOnly Property View As ColumnView
@@ -40,6 +41,40 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property MaxWidth As Integer
         Public Property AppearanceCell As New AppearanceObject
         Public Property AppearanceHeader As New AppearanceObject
+        Public Property ImageAlignment As StringAlignment = StringAlignment.Near
+        Public Property ImageIndex As Integer = -1
+        Public Property Image As Image
+        Public Property FieldNameSortGroup As String = ""
+        Public Property ShowButtonMode As ShowButtonModeEnum = ShowButtonModeEnum.Default
+        Public Property UnboundExpression As String = ""
+        Public Property Fixed As Integer
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public Property OptionsFilter As New OptionsColumnFilter
+
+        ' What the column sorts by: its values, its texts, or the code (CustomColumnSort).
+        Public Property SortMode As ColumnSortMode
+            Get
+                Return mSortMode
+            End Get
+            Set(ByVal value As ColumnSortMode)
+                mSortMode = value
+                If mView IsNot Nothing AndAlso SortOrder <> ColumnSortOrder.None Then mView.SortChanged()
+            End Set
+        End Property
+
+        ' The name of the column's editor settings (ColumnEdit).
+        Public Property ColumnEditName As String
+            Get
+                Return If(mColumnEdit Is Nothing, "", mColumnEdit.Name)
+            End Get
+            Set(ByVal value As String)
+                If mView Is Nothing OrElse mView.GridControl Is Nothing Then Return
+                For Each it In mView.GridControl.RepositoryItems
+                    If it.Name = value Then ColumnEdit = it
+                Next
+            End Set
+        End Property
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property OptionsColumn As OptionsColumn
@@ -140,6 +175,11 @@ Namespace DevExpress.XtraGrid.Columns
                 Return If(mView Is Nothing, -1, mView.Columns.IndexOf(Me))
             End Get
         End Property
+
+        ' The width the user gave the column in the grid: kept without showing the grid again.
+        Friend Sub SetWidthFromGrid(ByVal value As Integer)
+            mWidth = Math.Max(value, 0)
+        End Sub
 
         ' The type of the column's values: the field's type, or the unbound type.
         Public ReadOnly Property ColumnType As Type

@@ -4,7 +4,7 @@ Imports DevExpress.XtraGrid.Views.Base
 
 Namespace DevExpress.XtraGrid.Columns
     Public Class OptionsColumn
-        Inherits ViewBaseOptions
+        Inherits ColumnOptions
 
         Private mAllowEdit As Boolean = True
         Private mReadOnly As Boolean
@@ -40,13 +40,13 @@ Namespace DevExpress.XtraGrid.Columns
             End Set
         End Property
 
-        Public Property AllowGroup As DefaultBoolean = DefaultBoolean.Default
-        Public Property AllowMerge As DefaultBoolean = DefaultBoolean.Default
-        Public Property AllowSort As DefaultBoolean = DefaultBoolean.Default
         Public Property AllowFocus As Boolean = True
         Public Property AllowMove As Boolean = True
         Public Property AllowSize As Boolean = True
         Public Property FixedWidth As Boolean
         Public Property ShowInCustomizationForm As Boolean = True
+        Public Property AllowShowHide As Boolean = True
+        Public Property TabStop As Boolean = True
+        Public Property ShowInExpressionEditor As Boolean = True
     End Class
 End Namespace

@@ -5,5 +5,7 @@ Namespace DevExpress.XtraGauges.Core.Model
         [Default]
         Style113 = 113
         Style117 = 117
+        RoundedCircle
+        Quad
     End Enum
 End Namespace

@@ -5,5 +5,7 @@ Namespace DevExpress.XtraGauges.Core.Model
         [Default]
         Style69 = 69
         Style70 = 70
+        LongLine
+        ShortLine
     End Enum
 End Namespace

@@ -25,6 +25,24 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Property ViewCaption As String = ""
         Public Property LevelName As String = ""
         Public Property Appearance As New DevExpress.Utils.AppearanceObject
+        Public Property PaintStyleName As String = ""
+        Public Property DetailHeight As Integer = 350
+
+        ' Saves the layout of the view (its columns, their order and widths, the sorting,
+        ' grouping and filter) to an XML file, and reads it back.
+        Public Overridable Sub SaveLayoutToXml(ByVal xmlFile As String)
+        End Sub
+
+        Public Sub SaveLayoutToXml(ByVal xmlFile As String, ByVal options As DevExpress.Utils.OptionsLayoutBase)
+            SaveLayoutToXml(xmlFile)
+        End Sub
+
+        Public Overridable Sub RestoreLayoutFromXml(ByVal xmlFile As String)
+        End Sub
+
+        Public Sub RestoreLayoutFromXml(ByVal xmlFile As String, ByVal options As DevExpress.Utils.OptionsLayoutBase)
+            RestoreLayoutFromXml(xmlFile)
+        End Sub
 
         ' The grid control that holds the view.
         Public Property GridControl As GridControl

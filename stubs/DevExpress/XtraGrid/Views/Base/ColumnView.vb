@@ -3,7 +3,10 @@
 ' put in the order of SortInfo; a row handle is a row's place in that order (0, 1, ...). When
 ' the view is grouped (the first GroupCount columns of SortInfo), each group has a group row of
 ' handle -1, -2, ... shown before its rows. The view keeps the focused row and the selected rows
-' across changes of the data, which it follows through the list's ListChanged.
+' across changes of the data, which it follows through the list's ListChanged. A column sorts by
+' its values, its display texts, or the code's CustomColumnSort (SortMode); the view raises the
+' events of the original around focus, selection, sorting, grouping and edits, and saves its
+' layout (columns, sorting, grouping, filter) to an XML file.
 Imports DevExpress.Data
 Imports DevExpress.XtraGrid.Columns
 
@@ -16,9 +19,21 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Event ShownEditor As EventHandler
         Public Event HiddenEditor As EventHandler
         Public Event CellValueChanged As CellValueChangedEventHandler
-        Public Event SelectionChanged As EventHandler
+        Public Event SelectionChanged As SelectionChangedEventHandler
         Public Event ColumnFilterChanged As EventHandler
         Public Event RowCountChanged As EventHandler
+        Public Event CellValueChanging As CellValueChangedEventHandler
+        Public Event FocusedColumnChanged As FocusedColumnChangedEventHandler
+        Public Event BeforeLeaveRow As RowAllowEventHandler
+        Public Event RowUpdated As RowObjectEventHandler
+        Public Event CustomColumnDisplayText As CustomColumnDisplayTextEventHandler
+        Public Event CustomColumnSort As CustomColumnSortEventHandler
+        Public Event StartSorting As EventHandler
+        Public Event EndSorting As EventHandler
+        Public Event StartGrouping As EventHandler
+        Public Event EndGrouping As EventHandler
+        Public Event ColumnPositionChanged As EventHandler
+        Public Event ColumnWidthChanged As ColumnEventHandler
 
         ' A group row: its level, its column and value, and the data rows it holds.
         Protected Class GroupRow
@@ -46,10 +61,49 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private ReadOnly mSelected As New HashSet(Of Object)
         Private ReadOnly mSelectedCells As New List(Of KeyValuePair(Of Object, GridColumn))
         Private ReadOnly mUnbound As New Dictionary(Of Object, Dictionary(Of GridColumn, Object))
+        Private ReadOnly mOptionsBehavior As ColumnViewOptionsBehavior
+        Private ReadOnly mOptionsSelection As ColumnViewOptionsSelection
+        Private mSorting As Boolean
+        Private mGrouping As Boolean
+        Private mSelectionLock As Integer
+        Private mSelectionChangedWhileLocked As Boolean
+        Private mModifiedRowKey As Object
+        Private mInSortEvents As Boolean
 
         Public Sub New()
             mColumns = New GridColumnCollection(Me)
             mSortInfo = New GridColumnSortInfoCollection(Me)
+            mOptionsBehavior = CreateOptionsBehavior()
+            mOptionsSelection = CreateOptionsSelection()
+            AddHandler mOptionsBehavior.Changed, AddressOf Options_Changed
+            AddHandler mOptionsSelection.Changed, AddressOf Options_Changed
+        End Sub
+
+        ' The settings classes of this kind of view.
+        Protected Overridable Function CreateOptionsBehavior() As ColumnViewOptionsBehavior
+            Return New ColumnViewOptionsBehavior
+        End Function
+
+        Protected Overridable Function CreateOptionsSelection() As ColumnViewOptionsSelection
+            Return New ColumnViewOptionsSelection
+        End Function
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property OptionsBehavior As ColumnViewOptionsBehavior
+            Get
+                Return mOptionsBehavior
+            End Get
+        End Property
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property OptionsSelection As ColumnViewOptionsSelection
+            Get
+                Return mOptionsSelection
+            End Get
+        End Property
+
+        Private Sub Options_Changed(ByVal sender As Object, ByVal e As EventArgs)
+            LayoutChanged()
         End Sub
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
@@ -87,6 +141,13 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
+        ' The sorted columns in the order they sort (the grouped ones first).
+        Public ReadOnly Property SortedColumns As List(Of GridColumn)
+            Get
+                Return mSortInfo.Select(Function(s) s.Column).ToList()
+            End Get
+        End Property
+
         Public ReadOnly Property GroupedColumns As List(Of GridColumn)
             Get
                 Return mSortInfo.Take(GroupCount).Select(Function(s) s.Column).ToList()
@@ -100,7 +161,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
             Set(ByVal value As Integer)
                 mGroupCount = Math.Max(0, value)
-                SortChanged()
+                GroupingChanged()
             End Set
         End Property
 
@@ -166,7 +227,17 @@ Namespace DevExpress.XtraGrid.Views.Base
         Protected Overridable Sub RequestRefresh()
         End Sub
 
+        ' The sorting changed: StartSorting and EndSorting come around the next ordering of the rows
+        ' (not while the designer builds the view).
         Friend Sub SortChanged()
+            If InitCount = 0 AndAlso Not mInSortEvents Then mSorting = True
+            DataChanged(True)
+        End Sub
+
+        ' The grouping changed: StartGrouping and EndGrouping come around the next grouping of the
+        ' rows.
+        Friend Sub GroupingChanged()
+            If InitCount = 0 AndAlso Not mInSortEvents Then mGrouping = True
             DataChanged(True)
         End Sub
 
@@ -224,6 +295,20 @@ Namespace DevExpress.XtraGrid.Views.Base
         ' selection follow their rows.
         Protected Sub EnsureRows()
             If Not mDirty Then Return
+            ' The handlers of StartSorting and StartGrouping may sort other columns too.
+            Dim sorting = mSorting
+            Dim grouping = mGrouping
+            If (sorting OrElse grouping) AndAlso Not mInSortEvents Then
+                mInSortEvents = True
+                Try
+                    If grouping Then RaiseEvent StartGrouping(Me, EventArgs.Empty)
+                    If sorting Then RaiseEvent StartSorting(Me, EventArgs.Empty)
+                Finally
+                    mInSortEvents = False
+                    mSorting = False
+                    mGrouping = False
+                End Try
+            End If
             mDirty = False
             Dim oldCount = mDisplay.Count
             Dim oldFocus = mFocused
@@ -242,16 +327,32 @@ Namespace DevExpress.XtraGrid.Views.Base
                 items = items.Where(Function(i) keep.Contains(CType(i, DataRowView).Row)).ToList()
             End If
             Dim ordered As IOrderedEnumerable(Of Object) = Nothing
+            Dim sourceIndex As Dictionary(Of Object, Integer) = Nothing
             For i = 0 To mSortInfo.Count - 1
                 Dim s = mSortInfo(i)
                 If s.SortOrder = ColumnSortOrder.None AndAlso i >= GroupCount Then Continue For
-                Dim col = s.Column
-                Dim key As Func(Of Object, Object) = Function(it) GetListValue(it, col)
                 Dim desc = s.SortOrder = ColumnSortOrder.Descending
-                If ordered Is Nothing Then
-                    ordered = If(desc, items.OrderByDescending(key, ValueComparer.Instance), items.OrderBy(key, ValueComparer.Instance))
+                Dim cmp As IComparer(Of Object)
+                If s.Column.SortMode = XtraGrid.ColumnSortMode.Custom Then
+                    If sourceIndex Is Nothing Then
+                        sourceIndex = New Dictionary(Of Object, Integer)
+                        If mList IsNot Nothing Then
+                            For k = 0 To mList.Count - 1
+                                sourceIndex(RowKey(mList(k))) = k
+                            Next
+                        End If
+                    End If
+                    cmp = New CustomSortComparer(Me, s.Column, s.SortOrder, sourceIndex)
+                ElseIf s.Column.SortMode = XtraGrid.ColumnSortMode.DisplayText Then
+                    cmp = New DisplayTextComparer(Me, s.Column)
                 Else
-                    ordered = If(desc, ordered.ThenByDescending(key, ValueComparer.Instance), ordered.ThenBy(key, ValueComparer.Instance))
+                    cmp = New ColumnValueComparer(Me, s.Column)
+                End If
+                Dim key As Func(Of Object, Object) = Function(it) it
+                If ordered Is Nothing Then
+                    ordered = If(desc, items.OrderByDescending(key, cmp), items.OrderBy(key, cmp))
+                Else
+                    ordered = If(desc, ordered.ThenByDescending(key, cmp), ordered.ThenBy(key, cmp))
                 End If
             Next
             If ordered IsNot Nothing Then items = ordered.ToList()
@@ -297,7 +398,82 @@ Namespace DevExpress.XtraGrid.Views.Base
             If IsMultiSelect AndAlso mSelected.Count = 0 AndAlso mSelectedCells.Count = 0 AndAlso mFocusedKey IsNot Nothing Then mSelected.Add(mFocusedKey)
             If oldCount <> mDisplay.Count Then RaiseEvent RowCountChanged(Me, EventArgs.Empty)
             If oldFocus <> mFocused Then RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(oldFocus, mFocused))
+            If grouping Then RaiseEvent EndGrouping(Me, EventArgs.Empty)
+            If sorting Then RaiseEvent EndSorting(Me, EventArgs.Empty)
         End Sub
+
+        ' Orders the items of the list by the values of a column.
+        Private Class ColumnValueComparer
+            Implements IComparer(Of Object)
+
+            Private ReadOnly mView As ColumnView
+            Private ReadOnly mColumn As GridColumn
+
+            Public Sub New(ByVal view As ColumnView, ByVal column As GridColumn)
+                mView = view
+                mColumn = column
+            End Sub
+
+            Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer(Of Object).Compare
+                Return ValueComparer.Instance.Compare(mView.GetListValue(x, mColumn), mView.GetListValue(y, mColumn))
+            End Function
+        End Class
+
+        ' Orders the items of the list by the texts that a column shows.
+        Private Class DisplayTextComparer
+            Implements IComparer(Of Object)
+
+            Private ReadOnly mView As ColumnView
+            Private ReadOnly mColumn As GridColumn
+
+            Public Sub New(ByVal view As ColumnView, ByVal column As GridColumn)
+                mView = view
+                mColumn = column
+            End Sub
+
+            Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer(Of Object).Compare
+                Return String.Compare(mView.ItemDisplayText(x, mColumn), mView.ItemDisplayText(y, mColumn), StringComparison.CurrentCulture)
+            End Function
+        End Class
+
+        ' Orders the items of the list as the code's CustomColumnSort says; the values' own order
+        ' when no handler takes the pair.
+        Private Class CustomSortComparer
+            Implements IComparer(Of Object)
+
+            Private ReadOnly mView As ColumnView
+            Private ReadOnly mColumn As GridColumn
+            Private ReadOnly mOrder As ColumnSortOrder
+            Private ReadOnly mIndex As Dictionary(Of Object, Integer)
+
+            Public Sub New(ByVal view As ColumnView, ByVal column As GridColumn, ByVal order As ColumnSortOrder, ByVal index As Dictionary(Of Object, Integer))
+                mView = view
+                mColumn = column
+                mOrder = order
+                mIndex = index
+            End Sub
+
+            Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer(Of Object).Compare
+                Dim v1 = mView.GetListValue(x, mColumn)
+                Dim v2 = mView.GetListValue(y, mColumn)
+                Dim i1, i2 As Integer
+                If Not mIndex.TryGetValue(RowKey(x), i1) Then i1 = -1
+                If Not mIndex.TryGetValue(RowKey(y), i2) Then i2 = -1
+                Dim e As New CustomColumnSortEventArgs(mColumn, v1, v2, i1, i2, mOrder)
+                mView.RaiseCustomColumnSort(e)
+                If e.Handled Then Return e.Result
+                Return ValueComparer.Instance.Compare(v1, v2)
+            End Function
+        End Class
+
+        Private Sub RaiseCustomColumnSort(ByVal e As CustomColumnSortEventArgs)
+            RaiseEvent CustomColumnSort(Me, e)
+        End Sub
+
+        ' The text a column shows for an item of the list.
+        Private Function ItemDisplayText(ByVal item As Object, ByVal column As GridColumn) As String
+            Return FormatCellText(XtraGrid.GridControl.InvalidRowHandle, column, GetListValue(item, column))
+        End Function
 
         ' The value of a column in an item: its field, or what was put in the unbound column.
         Protected Function GetListValue(ByVal item As Object, ByVal column As GridColumn) As Object
@@ -425,6 +601,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                     mSortInfo.Insert(Math.Min(index, GroupCount), New GridColumnSortInfo(column, order))
                     mGroupCount = GroupCount + 1
                 End If
+                If wasGrouped OrElse index >= 0 Then GroupingChanged()
             Finally
                 mDirty = True
                 EndUpdate()
@@ -439,8 +616,11 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Return mFocusedColumn
             End Get
             Set(ByVal value As GridColumn)
+                If value Is mFocusedColumn Then Return
+                Dim prev = mFocusedColumn
                 mFocusedColumn = value
                 DataChanged(False)
+                RaiseEvent FocusedColumnChanged(Me, New FocusedColumnChangedEventArgs(prev, value))
             End Set
         End Property
 #End Region
@@ -571,18 +751,38 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         ' The text of a cell: through the column's editor settings, or its display format.
         Public Function GetRowCellDisplayText(ByVal rowHandle As Integer, ByVal column As GridColumn) As String
-            Dim v = GetRowCellValue(rowHandle, column)
-            If column.ColumnEdit IsNot Nothing Then
-                Dim t = column.ColumnEdit.GetDisplayText(v)
-                If column.DisplayFormat.FormatType = DevExpress.Utils.FormatType.None OrElse TypeOf column.ColumnEdit Is DevExpress.XtraEditors.Repository.RepositoryItemComboBox Then Return t
+            If column Is Nothing Then Return ""
+            Return FormatCellText(rowHandle, column, GetRowCellValue(rowHandle, column))
+        End Function
+
+        ' The text of a cell's value: through the cell's editor settings, or the column's display
+        ' format; then as the code's CustomColumnDisplayText leaves it.
+        Protected Function FormatCellText(ByVal rowHandle As Integer, ByVal column As GridColumn, ByVal v As Object) As String
+            Dim text As String = Nothing
+            Dim editor = GetCellEditor(rowHandle, column)
+            If editor IsNot Nothing Then
+                Dim t = editor.GetDisplayText(v)
+                If column.DisplayFormat.FormatType = DevExpress.Utils.FormatType.None OrElse TypeOf editor Is DevExpress.XtraEditors.Repository.RepositoryItemComboBox Then text = t
             End If
-            If v Is Nothing OrElse TypeOf v Is DBNull Then Return ""
-            If column.DisplayFormat.FormatType <> DevExpress.Utils.FormatType.None Then Return column.DisplayFormat.GetDisplayText(v)
-            If TypeOf v Is Date Then
+            If text IsNot Nothing Then
+            ElseIf v Is Nothing OrElse TypeOf v Is DBNull Then
+                text = ""
+            ElseIf column.DisplayFormat.FormatType <> DevExpress.Utils.FormatType.None Then
+                text = column.DisplayFormat.GetDisplayText(v)
+            ElseIf TypeOf v Is Date Then
                 Dim d = CDate(v)
-                Return If(d.TimeOfDay = TimeSpan.Zero, d.ToShortDateString(), d.ToString())
+                text = If(d.TimeOfDay = TimeSpan.Zero, d.ToShortDateString(), d.ToString())
+            Else
+                text = Convert.ToString(v)
             End If
-            Return Convert.ToString(v)
+            Dim e As New CustomColumnDisplayTextEventArgs(rowHandle, GetDataSourceRowIndex(rowHandle), column, v, text)
+            RaiseEvent CustomColumnDisplayText(Me, e)
+            Return If(e.DisplayText, "")
+        End Function
+
+        ' The editor settings of a cell: the column's (a grid view lets the code choose).
+        Protected Friend Overridable Function GetCellEditor(ByVal rowHandle As Integer, ByVal column As GridColumn) As DevExpress.XtraEditors.Repository.RepositoryItem
+            Return column.ColumnEdit
         End Function
 
         Public Function GetRowCellDisplayText(ByVal rowHandle As Integer, ByVal fieldName As String) As String
@@ -625,6 +825,24 @@ Namespace DevExpress.XtraGrid.Views.Base
             SetRowCellValue(FocusedRowHandle, fieldName, value)
         End Sub
 
+        ' Adds an item to the data list (a new row of a table) and focuses its row.
+        Public Sub AddNewRow()
+            If mList Is Nothing Then Return
+            Dim item As Object
+            Dim bl = TryCast(mList, IBindingList)
+            If bl IsNot Nothing AndAlso bl.AllowNew Then
+                item = bl.AddNew()
+                Dim drv = TryCast(item, DataRowView)
+                If drv IsNot Nothing Then drv.EndEdit()
+            Else
+                Return
+            End If
+            DataChanged(True)
+            EnsureRows()
+            Dim h As Integer
+            If mHandleOfKey.TryGetValue(RowKey(item), h) Then FocusedRowHandle = h
+        End Sub
+
         ' Deletes the item of a row from the data list (a table row is marked deleted).
         Public Sub DeleteRow(ByVal rowHandle As Integer)
             Dim item = GetRow(rowHandle)
@@ -659,14 +877,38 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return If(g Is Nothing, XtraGrid.GridControl.InvalidRowHandle, g.FirstHandle)
         End Function
 
+        ' The number of rows of a group: its data rows at the last level, else its groups of the
+        ' next level.
         Public Function GetChildRowCount(ByVal groupRowHandle As Integer) As Integer
             Dim g = GetGroup(groupRowHandle)
-            Return If(g Is Nothing, 0, g.LastHandle - g.FirstHandle + 1)
+            If g Is Nothing Then Return 0
+            If g.Level >= GroupCount - 1 Then Return g.LastHandle - g.FirstHandle + 1
+            Return mGroups.Where(Function(c) c.Level = g.Level + 1 AndAlso c.FirstHandle >= g.FirstHandle AndAlso c.LastHandle <= g.LastHandle).Count()
         End Function
 
         Public Function GetGroupRowValue(ByVal groupRowHandle As Integer) As Object
             Dim g = GetGroup(groupRowHandle)
             Return If(g Is Nothing, Nothing, g.Value)
+        End Function
+
+        ' The row at a place among the rows of a group: the data row of a last-level group, else
+        ' the group row of the next level.
+        Public Function GetChildRowHandle(ByVal groupRowHandle As Integer, ByVal childIndex As Integer) As Integer
+            Dim g = GetGroup(groupRowHandle)
+            If g Is Nothing OrElse childIndex < 0 Then Return XtraGrid.GridControl.InvalidRowHandle
+            If g.Level = GroupCount - 1 Then
+                Dim h = g.FirstHandle + childIndex
+                Return If(h <= g.LastHandle, h, XtraGrid.GridControl.InvalidRowHandle)
+            End If
+            Dim n = 0
+            For i = 0 To mGroups.Count - 1
+                Dim c = mGroups(i)
+                If c.Level = g.Level + 1 AndAlso c.FirstHandle >= g.FirstHandle AndAlso c.LastHandle <= g.LastHandle Then
+                    If n = childIndex Then Return -(i + 1)
+                    n += 1
+                End If
+            Next
+            Return XtraGrid.GridControl.InvalidRowHandle
         End Function
 
         Public Function GetRowLevel(ByVal rowHandle As Integer) As Integer
@@ -684,23 +926,103 @@ Namespace DevExpress.XtraGrid.Views.Base
             Set(ByVal value As Integer)
                 EnsureRows()
                 If Not IsValidRowHandle(value) Then Return
+                If Not SetFocusedRow(value) Then Return
                 ' Focusing a row selects it alone.
                 mSelected.Clear()
                 mSelectedCells.Clear()
                 If value >= 0 Then mSelected.Add(RowKey(mRows(value)))
-                SetFocusedRow(value)
                 DataChanged(False)
-                RaiseEvent SelectionChanged(Me, EventArgs.Empty)
+                OnSelectionChanged(CollectionChangeAction.Refresh, XtraGrid.GridControl.InvalidRowHandle)
             End Set
         End Property
 
-        ' Moves the focus (the grid's own moves come here too) and raises FocusedRowChanged.
-        Protected Sub SetFocusedRow(ByVal rowHandle As Integer)
-            If rowHandle = mFocused Then Return
+        ' Moves the focus (the grid's own moves come here too) and raises FocusedRowChanged. The
+        ' row left first gets BeforeLeaveRow, which may keep the focus (False), then RowUpdated
+        ' when its cells were edited.
+        Protected Function SetFocusedRow(ByVal rowHandle As Integer) As Boolean
+            If rowHandle = mFocused Then Return True
+            If IsValidRowHandle(mFocused) Then
+                Dim allow As New RowAllowEventArgs(mFocused, True)
+                RaiseEvent BeforeLeaveRow(Me, allow)
+                If Not allow.Allow Then Return False
+                CommitModifiedRow()
+            End If
             Dim prev = mFocused
             mFocused = rowHandle
             mFocusedKey = If(rowHandle >= 0 AndAlso rowHandle < mRows.Count, RowKey(mRows(rowHandle)), Nothing)
             RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, rowHandle))
+            Return True
+        End Function
+
+        ' A cell of a row was edited: RowUpdated comes when the row is left or updated.
+        Protected Sub MarkRowModified(ByVal rowHandle As Integer)
+            If IsDataRow(rowHandle) Then mModifiedRowKey = RowKey(mRows(rowHandle))
+        End Sub
+
+        Private Sub CommitModifiedRow()
+            If mModifiedRowKey Is Nothing Then Return
+            Dim key = mModifiedRowKey
+            mModifiedRowKey = Nothing
+            Dim h As Integer
+            If Not mHandleOfKey.TryGetValue(key, h) Then Return
+            Dim drv = TryCast(mRows(h), DataRowView)
+            If drv IsNot Nothing AndAlso drv.IsEdit Then drv.EndEdit()
+            RaiseEvent RowUpdated(Me, New RowObjectEventArgs(h, mRows(h)))
+        End Sub
+
+        ' Ends the edit of the focused row: the editor's value goes to the row, and RowUpdated
+        ' comes if the row was edited.
+        Public Overridable Sub UpdateCurrentRow()
+            CommitModifiedRow()
+        End Sub
+
+        ' The place in the data list of the focused row.
+        Public Function GetFocusedDataSourceRowIndex() As Integer
+            Return GetDataSourceRowIndex(FocusedRowHandle)
+        End Function
+
+        Public Function GetFocusedRowCellDisplayText(ByVal column As GridColumn) As String
+            Return GetRowCellDisplayText(FocusedRowHandle, column)
+        End Function
+
+        Public Function GetFocusedRowCellDisplayText(ByVal fieldName As String) As String
+            Return GetRowCellDisplayText(FocusedRowHandle, fieldName)
+        End Function
+
+        ' The value of the focused cell.
+        Public ReadOnly Property FocusedValue As Object
+            Get
+                Return GetRowCellValue(FocusedRowHandle, FocusedColumn)
+            End Get
+        End Property
+
+        ' Whether the view shows no row.
+        Public ReadOnly Property IsEmpty As Boolean
+            Get
+                Return RowCount = 0
+            End Get
+        End Property
+
+        ' Changes of the selection between BeginSelection and EndSelection raise SelectionChanged
+        ' once, at the end.
+        Public Sub BeginSelection()
+            mSelectionLock += 1
+        End Sub
+
+        Public Sub EndSelection()
+            mSelectionLock = Math.Max(0, mSelectionLock - 1)
+            If mSelectionLock = 0 AndAlso mSelectionChangedWhileLocked Then
+                mSelectionChangedWhileLocked = False
+                RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs(CollectionChangeAction.Refresh, XtraGrid.GridControl.InvalidRowHandle))
+            End If
+        End Sub
+
+        Protected Sub OnSelectionChanged(ByVal action As CollectionChangeAction, ByVal rowHandle As Integer)
+            If mSelectionLock > 0 Then
+                mSelectionChangedWhileLocked = True
+            Else
+                RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs(action, rowHandle))
+            End If
         End Sub
 
         Public Sub MoveFirst()
@@ -753,7 +1075,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Sub SelectRow(ByVal rowHandle As Integer)
             If Not IsDataRow(rowHandle) Then Return
             mSelected.Add(RowKey(mRows(rowHandle)))
-            SelectionChangedByCode()
+            SelectionChangedByCode(CollectionChangeAction.Add, rowHandle)
         End Sub
 
         Public Sub UnselectRow(ByVal rowHandle As Integer)
@@ -761,7 +1083,19 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim key = RowKey(mRows(rowHandle))
             mSelected.Remove(key)
             mSelectedCells.RemoveAll(Function(c) Object.Equals(c.Key, key))
-            SelectionChangedByCode()
+            SelectionChangedByCode(CollectionChangeAction.Remove, rowHandle)
+        End Sub
+
+        ' Selects the rows shown between two rows, both included.
+        Public Sub SelectRange(ByVal startRowHandle As Integer, ByVal endRowHandle As Integer)
+            Dim a = GetVisibleIndex(startRowHandle)
+            Dim b = GetVisibleIndex(endRowHandle)
+            If a < 0 OrElse b < 0 Then Return
+            For i = Math.Min(a, b) To Math.Max(a, b)
+                Dim h = mDisplay(i)
+                If h >= 0 Then mSelected.Add(RowKey(mRows(h)))
+            Next
+            SelectionChangedByCode(CollectionChangeAction.Refresh, XtraGrid.GridControl.InvalidRowHandle)
         End Sub
 
         Public Sub SelectAll()
@@ -784,9 +1118,9 @@ Namespace DevExpress.XtraGrid.Views.Base
             SelectionChangedByCode()
         End Sub
 
-        Private Sub SelectionChangedByCode()
+        Private Sub SelectionChangedByCode(Optional ByVal action As CollectionChangeAction = CollectionChangeAction.Refresh, Optional ByVal rowHandle As Integer = Integer.MinValue)
             DataChanged(False)
-            RaiseEvent SelectionChanged(Me, EventArgs.Empty)
+            OnSelectionChanged(action, rowHandle)
         End Sub
 
         ' The selected cells: in cell selection, those selected; else every visible cell of the
@@ -816,7 +1150,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             For Each c In cells
                 If IsDataRow(c.RowHandle) Then mSelectedCells.Add(New KeyValuePair(Of Object, GridColumn)(RowKey(mRows(c.RowHandle)), c.Column))
             Next
-            RaiseEvent SelectionChanged(Me, EventArgs.Empty)
+            OnSelectionChanged(CollectionChangeAction.Refresh, XtraGrid.GridControl.InvalidRowHandle)
         End Sub
 
         Protected Function IsSelectedInModel(ByVal rowHandle As Integer) As Boolean
@@ -831,13 +1165,93 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Function
 #End Region
 
+#Region "Layout"
+        ' The layout: one element for each column (its place, width, sorting and grouping), then
+        ' the filter.
+        Public Overrides Sub SaveLayoutToXml(ByVal xmlFile As String)
+            Dim root As New Xml.Linq.XElement("GridViewLayout", New Xml.Linq.XAttribute("version", LayoutVersion()))
+            For Each c In mColumns
+                root.Add(New Xml.Linq.XElement("Column",
+                    New Xml.Linq.XAttribute("Name", c.Name), New Xml.Linq.XAttribute("FieldName", c.FieldName),
+                    New Xml.Linq.XAttribute("VisibleIndex", c.VisibleIndex), New Xml.Linq.XAttribute("Width", c.Width),
+                    New Xml.Linq.XAttribute("SortOrder", c.SortOrder.ToString()), New Xml.Linq.XAttribute("SortIndex", mSortInfo.IndexOf(c)),
+                    New Xml.Linq.XAttribute("GroupIndex", c.GroupIndex)))
+            Next
+            root.Add(New Xml.Linq.XElement("Filter", mFilter))
+            root.Save(xmlFile)
+        End Sub
+
+        ' Reads back a layout saved by SaveLayoutToXml: the columns found by name take their place,
+        ' width, sorting and grouping; a file of another form leaves the view as it is.
+        Public Overrides Sub RestoreLayoutFromXml(ByVal xmlFile As String)
+            Dim root As Xml.Linq.XElement
+            Try
+                root = Xml.Linq.XElement.Load(xmlFile)
+            Catch ex As Xml.XmlException
+                Return
+            End Try
+            If root.Name.LocalName <> "GridViewLayout" Then Return
+            Dim saved = root.Elements("Column").Select(Function(x) New With {
+                .Column = FindLayoutColumn(CStr(x.Attribute("Name")), CStr(x.Attribute("FieldName"))),
+                .VisibleIndex = CInt(x.Attribute("VisibleIndex")), .Width = CInt(x.Attribute("Width")),
+                .SortOrder = CType([Enum].Parse(GetType(ColumnSortOrder), CStr(x.Attribute("SortOrder"))), ColumnSortOrder),
+                .SortIndex = CInt(x.Attribute("SortIndex")), .GroupIndex = CInt(x.Attribute("GroupIndex"))}).Where(Function(x) x.Column IsNot Nothing).ToList()
+            BeginUpdate()
+            Try
+                For Each x In saved
+                    x.Column.mVisibleIndex = x.VisibleIndex
+                    x.Column.SetWidthFromGrid(x.Width)
+                Next
+                NormalizeVisibleIndexes()
+                Dim sorts = saved.Where(Function(x) x.SortIndex >= 0).OrderBy(Function(x) x.SortIndex).ToList()
+                Dim groups = sorts.Where(Function(x) x.GroupIndex >= 0).Count()
+                mSortInfo.ClearAndAddRange(sorts.Select(Function(x) New GridColumnSortInfo(x.Column, If(x.SortOrder = ColumnSortOrder.None, ColumnSortOrder.Ascending, x.SortOrder))).ToArray(), groups)
+                Dim f = root.Element("Filter")
+                mFilter = If(f Is Nothing, mFilter, f.Value)
+            Finally
+                mDirty = True
+                EndUpdate()
+            End Try
+        End Sub
+
+        Private Function FindLayoutColumn(ByVal name As String, ByVal fieldName As String) As GridColumn
+            If Not String.IsNullOrEmpty(name) Then
+                Dim c = mColumns.ColumnByName(name)
+                If c IsNot Nothing Then Return c
+            End If
+            Return If(String.IsNullOrEmpty(fieldName), Nothing, mColumns.ColumnByFieldName(fieldName))
+        End Function
+
+        ' The version of the layout that the view's layout options give.
+        Protected Overridable Function LayoutVersion() As String
+            Return ""
+        End Function
+#End Region
+
 #Region "Editing"
+        ' The user's new value of a cell, before it goes to the row.
+        Protected Sub RaiseCellValueChanging(ByVal e As CellValueChangedEventArgs)
+            RaiseEvent CellValueChanging(Me, e)
+        End Sub
+
+        Protected Sub RaiseColumnWidthChanged(ByVal column As GridColumn)
+            RaiseEvent ColumnWidthChanged(Me, New ColumnEventArgs(column))
+        End Sub
+
+        Protected Sub RaiseColumnPositionChanged(ByVal column As GridColumn)
+            RaiseEvent ColumnPositionChanged(column, EventArgs.Empty)
+        End Sub
+
+        ' Asks the code whether the focused cell's editor may show.
         Protected Function RaiseShowingEditor() As Boolean
             Dim e As New CancelEventArgs()
             RaiseEvent ShowingEditor(Me, e)
-            If Not e.Cancel Then RaiseEvent ShownEditor(Me, EventArgs.Empty)
             Return Not e.Cancel
         End Function
+
+        Protected Sub RaiseShownEditor()
+            RaiseEvent ShownEditor(Me, EventArgs.Empty)
+        End Sub
 
         Protected Sub RaiseHiddenEditor()
             RaiseEvent HiddenEditor(Me, EventArgs.Empty)

@@ -5,38 +5,13 @@ Imports DevExpress.XtraGrid.Views.Base
 
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridOptionsBehavior
-        Inherits ViewBaseOptions
+        Inherits ColumnViewOptionsBehavior
 
-        Private mEditable As Boolean = True
-        Private mReadOnly As Boolean
-
-        Public Property Editable As Boolean
-            Get
-                Return mEditable
-            End Get
-            Set(ByVal value As Boolean)
-                mEditable = value
-                OnChanged()
-            End Set
-        End Property
-
-        Public Property [ReadOnly] As Boolean
-            Get
-                Return mReadOnly
-            End Get
-            Set(ByVal value As Boolean)
-                mReadOnly = value
-                OnChanged()
-            End Set
-        End Property
-
-        Public Property EditorShowMode As EditorShowMode = EditorShowMode.Default
         Public Property CopyToClipboardWithColumnHeaders As Boolean = True
-        Public Property AllowIncrementalSearch As Boolean
-        Public Property AutoPopulateColumns As Boolean = True
         Public Property AutoExpandAllGroups As Boolean
         Public Property AllowAddRows As DefaultBoolean = DefaultBoolean.Default
         Public Property AllowDeleteRows As DefaultBoolean = DefaultBoolean.Default
-        Public Property ImmediateUpdateRowPosition As Boolean = True
+        Public Property AllowFixedGroups As DefaultBoolean = DefaultBoolean.Default
+        Public Property ScrollVisibility As ScrollVisibility = ScrollVisibility.Auto
     End Class
 End Namespace

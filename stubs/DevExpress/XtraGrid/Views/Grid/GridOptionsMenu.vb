@@ -9,5 +9,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property EnableColumnMenu As Boolean = True
         Public Property EnableGroupPanelMenu As Boolean = True
         Public Property EnableFooterMenu As Boolean = True
+        Public Property ShowGroupSortSummaryItems As Boolean = True
+        Public Property ShowDateTimeGroupIntervalItems As Boolean = True
     End Class
 End Namespace

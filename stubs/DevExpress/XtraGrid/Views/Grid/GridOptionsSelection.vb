@@ -4,20 +4,9 @@ Imports DevExpress.XtraGrid.Views.Base
 
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridOptionsSelection
-        Inherits ViewBaseOptions
+        Inherits ColumnViewOptionsSelection
 
-        Private mMultiSelect As Boolean
         Private mMultiSelectMode As GridMultiSelectMode = GridMultiSelectMode.RowSelect
-
-        Public Property MultiSelect As Boolean
-            Get
-                Return mMultiSelect
-            End Get
-            Set(ByVal value As Boolean)
-                mMultiSelect = value
-                OnChanged()
-            End Set
-        End Property
 
         Public Property MultiSelectMode As GridMultiSelectMode
             Get
@@ -29,9 +18,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Set
         End Property
 
-        Public Property EnableAppearanceFocusedCell As Boolean = True
-        Public Property EnableAppearanceFocusedRow As Boolean = True
-        Public Property EnableAppearanceHideSelection As Boolean = True
         Public Property InvertSelection As Boolean
         Public Property UseIndicatorForSelection As Boolean = True
     End Class

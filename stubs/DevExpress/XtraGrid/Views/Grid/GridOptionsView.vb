@@ -80,5 +80,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property ShowFilterPanelMode As ShowFilterPanelMode = ShowFilterPanelMode.Default
         Public Property EnableAppearanceEvenRow As Boolean
         Public Property EnableAppearanceOddRow As Boolean
+        Public Property ShowHeaderPanel As Boolean = True
+        Public Property AnimationType As GridAnimationType = GridAnimationType.Default
+        Public Property ShowNewItemRow As Boolean
+        Public Property NewItemRowPosition As Integer
     End Class
 End Namespace

@@ -1,8 +1,10 @@
 ' Stand-in for DevExpress.XtraGauges.Win.Gauges.Linear.LinearGauge: a linear gauge: scales and the
 ' state indicators that follow them. It draws each indicator as a light (filled with the first
 ' colour of its shader while in its first state), fitted from the gauge's model space into
-' Bounds; a change of a scale's value asks for drawing again.
+' Bounds, and its labels' texts; a change of a scale's value or of a label's text asks for drawing
+' again.
 Imports DevExpress.XtraGauges.Base
+Imports DevExpress.XtraGauges.Core.Drawing
 
 Namespace DevExpress.XtraGauges.Win.Gauges.Linear
     Public Class LinearGauge
@@ -13,6 +15,7 @@ Namespace DevExpress.XtraGauges.Win.Gauges.Linear
 
         Private WithEvents mScales As New LinearScaleComponentCollection
         Private ReadOnly mIndicators As New LinearScaleStateIndicatorComponentCollection
+        Private WithEvents mLabels As New DevExpress.XtraGauges.Win.Base.LabelComponentCollection
 
         Public Property Name As String = "" Implements IGauge.Name
         Public Property Bounds As Rectangle Implements IGauge.Bounds
@@ -30,6 +33,21 @@ Namespace DevExpress.XtraGauges.Win.Gauges.Linear
                 Return mIndicators
             End Get
         End Property
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property Labels As DevExpress.XtraGauges.Win.Base.LabelComponentCollection
+            Get
+                Return mLabels
+            End Get
+        End Property
+
+        Private Sub mLabels_CollectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles mLabels.CollectionChanged
+            For Each l In mLabels
+                RemoveHandler l.Changed, AddressOf Scale_ValueChanged
+                AddHandler l.Changed, AddressOf Scale_ValueChanged
+            Next
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
 
         Private Sub mScales_CollectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles mScales.CollectionChanged
             For Each s In mScales
@@ -70,6 +88,17 @@ Namespace DevExpress.XtraGauges.Win.Gauges.Linear
                     g.FillEllipse(br, r)
                 End Using
                 g.DrawEllipse(Pens.Gray, r)
+            Next
+            For Each l In mLabels
+                If l.Text = "" Then Continue For
+                Dim font = If(l.AppearanceText.Font, Control.DefaultFont)
+                Dim brush = TryCast(l.AppearanceText.TextBrush, SolidBrushObject)
+                Dim textColor = If(brush Is Nothing, Drawing.Color.Black, brush.Color)
+                Dim w = l.Size.Width * scale, h = l.Size.Height * scale
+                Dim r As New Rectangle(CInt(offX + (l.Position.X - minX) * scale - w / 2), CInt(offY + (l.Position.Y - minY) * scale - h / 2), CInt(w), CInt(h))
+                Using f As New Font(font.FontFamily, Math.Max(6.0F, font.Size * scale), font.Style)
+                    TextRenderer.DrawText(g, l.Text, f, r, textColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+                End Using
             Next
             g.SmoothingMode = smooth
         End Sub

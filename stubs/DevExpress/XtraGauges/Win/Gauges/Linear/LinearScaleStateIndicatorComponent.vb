@@ -7,14 +7,11 @@ Imports DevExpress.XtraGauges.Core.Model
 
 Namespace DevExpress.XtraGauges.Win.Gauges.Linear
     Public Class LinearScaleStateIndicatorComponent
-        Inherits Component
+        Inherits DevExpress.XtraGauges.Core.Primitive.BaseLeafPrimitive
         Implements ISupportInitialize
 
-        Public Property Name As String = ""
         Public Property Center As PointF2D
         Public Property Size As SizeF = New SizeF(20, 20)
-        Public Property Shader As BaseShader
-        Public Property ZOrder As Integer
         Public Property IndicatorScale As LinearScaleComponent
         Public ReadOnly Property States As New IndicatorStateCollection
 
