@@ -775,6 +775,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Else
                 text = Convert.ToString(v)
             End If
+            If CustomColumnDisplayTextEvent Is Nothing Then Return text
             Dim e As New CustomColumnDisplayTextEventArgs(rowHandle, GetDataSourceRowIndex(rowHandle), column, v, text)
             RaiseEvent CustomColumnDisplayText(Me, e)
             Return If(e.DisplayText, "")
@@ -1141,15 +1142,21 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Function
 
         ' The grid reports what the user selected (rows, or cells by row and column).
+        ' SelectionChanged comes only when the selection is another.
         Protected Sub SetSelectionFromGrid(ByVal rows As IEnumerable(Of Integer), ByVal cells As IEnumerable(Of GridCell))
-            mSelected.Clear()
-            mSelectedCells.Clear()
+            Dim newRows As New HashSet(Of Object)
+            Dim newCells As New List(Of KeyValuePair(Of Object, GridColumn))
             For Each h In rows
-                If IsDataRow(h) Then mSelected.Add(RowKey(mRows(h)))
+                If IsDataRow(h) Then newRows.Add(RowKey(mRows(h)))
             Next
             For Each c In cells
-                If IsDataRow(c.RowHandle) Then mSelectedCells.Add(New KeyValuePair(Of Object, GridColumn)(RowKey(mRows(c.RowHandle)), c.Column))
+                If IsDataRow(c.RowHandle) Then newCells.Add(New KeyValuePair(Of Object, GridColumn)(RowKey(mRows(c.RowHandle)), c.Column))
             Next
+            If newRows.SetEquals(mSelected) AndAlso newCells.Count = mSelectedCells.Count AndAlso Not newCells.Except(mSelectedCells).Any() Then Return
+            mSelected.Clear()
+            mSelected.UnionWith(newRows)
+            mSelectedCells.Clear()
+            mSelectedCells.AddRange(newCells)
             OnSelectionChanged(CollectionChangeAction.Refresh, XtraGrid.GridControl.InvalidRowHandle)
         End Sub
 

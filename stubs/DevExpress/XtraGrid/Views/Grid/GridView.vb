@@ -133,6 +133,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ' The editor settings of a cell: the column's, or those that CustomRowCellEdit gives.
         Protected Friend Overrides Function GetCellEditor(ByVal rowHandle As Integer, ByVal column As GridColumn) As RepositoryItem
+            If CustomRowCellEditEvent Is Nothing Then Return column.ColumnEdit
             Dim e As New CustomRowCellEditEventArgs(rowHandle, column, column.ColumnEdit)
             RaiseEvent CustomRowCellEdit(Me, e)
             Return e.RepositoryItem
@@ -239,10 +240,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Next
         End Sub
 
-        ' The text of a group row: "Caption: value", then as CustomDrawGroupRow leaves it.
-        Protected Function GetGroupRowText(ByVal rowHandle As Integer) As String
+        ' A group row as drawn: its text "Caption: value" and its looks, then as CustomDrawGroupRow
+        ' leaves them.
+        Protected Function GetGroupRowInfo(ByVal rowHandle As Integer) As GridGroupRowInfo
             Dim gr = GetGroup(rowHandle)
-            If gr Is Nothing Then Return ""
+            If gr Is Nothing Then Return Nothing
             Dim valueText As String
             If gr.Value Is Nothing OrElse TypeOf gr.Value Is DBNull Then
                 valueText = ""
@@ -254,8 +256,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 valueText = Convert.ToString(gr.Value)
             End If
             Dim info As New GridGroupRowInfo(rowHandle, gr.Column, gr.Level, gr.Value, valueText, gr.Column.GetCaption() & ": " & valueText)
+            info.Appearance.Assign(mAppearance.GroupRow)
             RaiseEvent CustomDrawGroupRow(Me, New RowObjectCustomDrawEventArgs(rowHandle, info, Nothing, Rectangle.Empty))
-            Return info.GroupText
+            Return info
         End Function
 
 #Region "Rows on screen"
@@ -421,8 +424,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
                             If TypeOf r.Cells(0) Is DataGridViewCheckBoxCell Then
                                 r.Cells(0) = New DataGridViewTextBoxCell
                             End If
-                            r.Cells(0).Value = GetGroupRowText(h)
-                            r.DefaultCellStyle.BackColor = If(mAppearance.GroupRow.BackColor.IsEmpty, SystemColors.Control, mAppearance.GroupRow.BackColor)
+                            Dim info = GetGroupRowInfo(h)
+                            r.Cells(0).Value = info.GroupText
+                            r.DefaultCellStyle.BackColor = If(info.Appearance.BackColor.IsEmpty, SystemColors.Control, info.Appearance.BackColor)
+                            If Not info.Appearance.ForeColor.IsEmpty Then r.DefaultCellStyle.ForeColor = info.Appearance.ForeColor
+                            If info.Appearance.Options.UseFont Then r.DefaultCellStyle.Font = info.Appearance.Font
                             r.DefaultCellStyle.WrapMode = DataGridViewTriState.False
                         End If
                         r.Tag = h
@@ -470,32 +476,39 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim h = HandleOfGridRow(e.RowIndex)
             Dim col = TryCast(mGrid.Columns(e.ColumnIndex).Tag, GridColumn)
             If h < 0 OrElse col Is Nothing Then Return
-            Dim visible = GetVisibleIndex(h)
             Dim look As New AppearanceObject
             MergeInto(look, mAppearance.Row)
-            If OptionsView.EnableAppearanceEvenRow AndAlso visible Mod 2 = 0 Then MergeInto(look, mAppearance.EvenRow)
-            If OptionsView.EnableAppearanceOddRow AndAlso visible Mod 2 = 1 Then MergeInto(look, mAppearance.OddRow)
+            ' The grid's rows are the rows shown, in order: the grid row's place is the visible index.
+            If OptionsView.EnableAppearanceEvenRow AndAlso e.RowIndex Mod 2 = 0 Then MergeInto(look, mAppearance.EvenRow)
+            If OptionsView.EnableAppearanceOddRow AndAlso e.RowIndex Mod 2 = 1 Then MergeInto(look, mAppearance.OddRow)
             For Each fc In mFormatConditions
                 If fc.Column IsNot Nothing AndAlso (fc.ApplyToRow OrElse fc.Column Is col) AndAlso fc.CheckValue(GetRowCellValue(h, fc.Column)) Then MergeInto(look, fc.Appearance)
             Next
-            Dim state = If(h = FocusedRowHandle, GridRowCellState.Focused, GridRowCellState.Default) Or If(IsRowSelected(h), GridRowCellState.Selected, GridRowCellState.Default)
-            Dim rs As New RowStyleEventArgs(h, look, state)
-            RaiseEvent RowStyle(Me, rs)
+            Dim rs As RowStyleEventArgs = Nothing
+            If RowStyleEvent IsNot Nothing Then
+                Dim selected = If(IsMultiSelect, IsSelectedInModel(h), h = FocusedRowHandle)
+                Dim state = If(h = FocusedRowHandle, GridRowCellState.Focused, GridRowCellState.Default) Or If(selected, GridRowCellState.Selected, GridRowCellState.Default)
+                rs = New RowStyleEventArgs(h, look, state)
+                RaiseEvent RowStyle(Me, rs)
+            End If
             MergeInto(look, col.AppearanceCell)
             Dim text = If(TypeOf e.Value Is String, CStr(e.Value), Nothing)
-            Dim cd As New RowCellCustomDrawEventArgs(h, col, GetRowCellValue(h, col), text, look, Nothing, mGrid.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, False))
-            RaiseEvent CustomDrawCell(Me, cd)
-            If text IsNot Nothing AndAlso cd.DisplayText <> text Then
-                e.Value = cd.DisplayText
-                e.FormattingApplied = True
+            If CustomDrawCellEvent IsNot Nothing Then
+                Dim cd As New RowCellCustomDrawEventArgs(h, col, GetRowCellValue(h, col), text, look, Nothing, mGrid.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, False))
+                RaiseEvent CustomDrawCell(Me, cd)
+                If text IsNot Nothing AndAlso cd.DisplayText <> text Then
+                    e.Value = cd.DisplayText
+                    e.FormattingApplied = True
+                End If
             End If
+            Dim high = rs IsNot Nothing AndAlso rs.HighPriority
             If Not look.BackColor.IsEmpty AndAlso look.BackColor <> Color.Transparent Then
                 e.CellStyle.BackColor = look.BackColor
-                If rs.HighPriority Then e.CellStyle.SelectionBackColor = look.BackColor
+                If high Then e.CellStyle.SelectionBackColor = look.BackColor
             End If
             If Not look.ForeColor.IsEmpty Then
                 e.CellStyle.ForeColor = look.ForeColor
-                If rs.HighPriority OrElse (Not OptionsSelection.EnableAppearanceFocusedRow) Then e.CellStyle.SelectionForeColor = look.ForeColor
+                If high OrElse (Not OptionsSelection.EnableAppearanceFocusedRow) Then e.CellStyle.SelectionForeColor = look.ForeColor
             End If
             If look.Options.UseFont Then e.CellStyle.Font = look.Font
         End Sub

@@ -1,5 +1,6 @@
 ' Stand-in for DevExpress.XtraGrid.Views.Grid.ViewInfo.GridGroupRowInfo: a group row as drawn:
-' its column, level, value and text (GroupText, which a CustomDrawGroupRow handler may change).
+' its column, level, value, text and looks (GroupText and Appearance, which a CustomDrawGroupRow
+' handler may change).
 Imports DevExpress.XtraGrid.Columns
 
 Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
@@ -20,5 +21,6 @@ Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
         Public Property GroupValueText As String
         Public Property GroupText As String
         Public Property Bounds As Rectangle
+        Public Property Appearance As New DevExpress.Utils.AppearanceObject
     End Class
 End Namespace
