@@ -6,6 +6,7 @@ Imports DevExpress.XtraEditors.Repository
 Namespace DevExpress.XtraEditors
     Public Class TrackBarControl
         Inherits BaseEdit
+        Implements ISupportInitialize
 
         Public Event ValueChanged As EventHandler
         Public Event Scroll As EventHandler
@@ -93,6 +94,12 @@ Namespace DevExpress.XtraEditors
 
         Private Sub mBar_Scroll(ByVal sender As Object, ByVal e As EventArgs) Handles mBar.Scroll
             RaiseEvent Scroll(Me, e)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
         Protected Overrides Sub OnBackColorChanged(ByVal e As EventArgs)

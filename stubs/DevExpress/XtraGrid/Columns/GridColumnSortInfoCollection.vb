@@ -34,6 +34,12 @@ Namespace DevExpress.XtraGrid.Columns
             Return info
         End Function
 
+        Public Overloads Function Insert(ByVal index As Integer, ByVal column As GridColumn, ByVal sortOrder As ColumnSortOrder) As GridColumnSortInfo
+            Dim info As New GridColumnSortInfo(column, sortOrder)
+            Insert(Math.Max(0, Math.Min(index, Count)), info)
+            Return info
+        End Function
+
         Public Sub AddRange(ByVal infos As GridColumnSortInfo())
             For Each i In infos
                 Add(i)
