@@ -2,7 +2,8 @@
 ' list. Its rows are the list's items (DataRowView for a table), kept out by ActiveFilterString,
 ' put in the order of SortInfo; a row handle is a row's place in that order (0, 1, ...). When
 ' the view is grouped (the first GroupCount columns of SortInfo), each group has a group row of
-' handle -1, -2, ... shown before its rows. The view keeps the focused row and the selected rows
+' handle -1, -2, ... shown before its rows, which show while the group is expanded (groups start
+' collapsed unless the view expands them all itself). The view keeps the focused row and the selected rows
 ' across changes of the data, which it follows through the list's ListChanged. A column sorts by
 ' its values, its display texts, or the code's CustomColumnSort (SortMode); the view raises the
 ' events of the original around focus, selection, sorting, grouping and edits, and saves its
@@ -42,6 +43,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             Public Value As Object
             Public FirstHandle As Integer
             Public LastHandle As Integer
+            ' The values of the group and of the groups above it: the group's name across readings.
+            Public Path As String
         End Class
 
         Private ReadOnly mColumns As GridColumnCollection
@@ -68,6 +71,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private mSelectionLock As Integer
         Private mSelectionChangedWhileLocked As Boolean
         Private mModifiedRowKey As Object
+        Private mAllRows As New List(Of Integer)
+        Private ReadOnly mExpanded As New HashSet(Of String)
         Private mInSortEvents As Boolean
 
         Public Sub New()
@@ -206,6 +211,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             mUnbound.Clear()
             mFocusedKey = Nothing
             mFocused = XtraGrid.GridControl.InvalidRowHandle
+            mExpanded.Clear()
             If mColumns.Count = 0 AndAlso mList IsNot Nothing AndAlso InitCount = 0 Then PopulateColumns()
             DataChanged(True)
             MyBase.SetDataSource(list)
@@ -362,7 +368,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 mHandleOfKey(RowKey(mRows(h))) = h
             Next
             mGroups.Clear()
-            mDisplay = New List(Of Integer)
+            mAllRows = New List(Of Integer)
             Dim levels = GroupCount
             Dim current(Math.Max(levels, 1) - 1) As GroupRow
             For h = 0 To mRows.Count - 1
@@ -371,15 +377,18 @@ Namespace DevExpress.XtraGrid.Views.Base
                     Dim col = mSortInfo(level).Column
                     Dim v = GetListValue(mRows(h), col)
                     If restart OrElse current(level) Is Nothing OrElse ValueComparer.Instance.Compare(current(level).Value, v) <> 0 Then
-                        current(level) = New GroupRow With {.Level = level, .Column = col, .Value = v, .FirstHandle = h}
+                        Dim above = If(level > 0, current(level - 1).Path, "")
+                        current(level) = New GroupRow With {.Level = level, .Column = col, .Value = v, .FirstHandle = h,
+                                                            .Path = above & "/" & col.FieldName & "=" & Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)}
                         mGroups.Add(current(level))
-                        mDisplay.Add(-mGroups.Count)
+                        mAllRows.Add(-mGroups.Count)
                         restart = True
                     End If
                     current(level).LastHandle = h
                 Next
-                mDisplay.Add(h)
+                mAllRows.Add(h)
             Next
+            mDisplay = ShownOfAll()
             ' The focused row keeps the focus; failing it, the row at its place, or the first row.
             Dim found As Integer
             If mFocusedKey IsNot Nothing AndAlso mHandleOfKey.TryGetValue(mFocusedKey, found) Then
@@ -474,6 +483,80 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private Function ItemDisplayText(ByVal item As Object, ByVal column As GridColumn) As String
             Return FormatCellText(XtraGrid.GridControl.InvalidRowHandle, column, GetListValue(item, column))
         End Function
+
+        ' The rows shown: those of the expanded groups.
+        Private Function ShownOfAll() As List(Of Integer)
+            If GroupCount = 0 OrElse ExpandsAllGroups Then Return mAllRows
+            Dim shown As New List(Of Integer)
+            Dim hiddenBelow = Integer.MaxValue
+            For Each h In mAllRows
+                If h < 0 Then
+                    Dim g = mGroups(-h - 1)
+                    If g.Level <= hiddenBelow Then
+                        hiddenBelow = Integer.MaxValue
+                        shown.Add(h)
+                        If Not mExpanded.Contains(g.Path) Then hiddenBelow = g.Level
+                    End If
+                ElseIf hiddenBelow = Integer.MaxValue Then
+                    shown.Add(h)
+                End If
+            Next
+            Return shown
+        End Function
+
+        ' Whether the view shows every group expanded, whatever its state.
+        Protected Overridable ReadOnly Property ExpandsAllGroups As Boolean
+            Get
+                Return False
+            End Get
+        End Property
+
+        ' Whether a group row shows its rows.
+        Public Function GetRowExpanded(ByVal rowHandle As Integer) As Boolean
+            Dim g = GetGroup(rowHandle)
+            Return g IsNot Nothing AndAlso (ExpandsAllGroups OrElse mExpanded.Contains(g.Path))
+        End Function
+
+        ' Expands or collapses a group row (with its groups below when recursive).
+        Public Sub SetRowExpanded(ByVal rowHandle As Integer, ByVal expanded As Boolean, Optional ByVal recursive As Boolean = False)
+            Dim g = GetGroup(rowHandle)
+            If g Is Nothing Then Return
+            For Each x In mGroups
+                If x Is g OrElse (recursive AndAlso x.Level > g.Level AndAlso x.FirstHandle >= g.FirstHandle AndAlso x.LastHandle <= g.LastHandle) Then
+                    If expanded Then mExpanded.Add(x.Path) Else mExpanded.Remove(x.Path)
+                End If
+            Next
+            GroupsExpansionChanged()
+        End Sub
+
+        ' Expands the groups that hold a data row, so that it shows.
+        Protected Sub ExpandGroupsOf(ByVal rowHandle As Integer)
+            If Not IsDataRow(rowHandle) OrElse mDisplay.Contains(rowHandle) Then Return
+            For Each g In mGroups
+                If g.FirstHandle <= rowHandle AndAlso rowHandle <= g.LastHandle Then mExpanded.Add(g.Path)
+            Next
+            GroupsExpansionChanged()
+        End Sub
+
+        ' Every group expanded, or collapsed.
+        Protected Sub SetAllGroupsExpanded(ByVal expanded As Boolean)
+            EnsureRows()
+            If expanded Then
+                For Each g In mGroups
+                    mExpanded.Add(g.Path)
+                Next
+            Else
+                mExpanded.Clear()
+            End If
+            GroupsExpansionChanged()
+        End Sub
+
+        Private Sub GroupsExpansionChanged()
+            Dim oldCount = mDisplay.Count
+            mDisplay = ShownOfAll()
+            If oldCount <> mDisplay.Count Then RaiseEvent RowCountChanged(Me, EventArgs.Empty)
+            DataChanged(False)
+        End Sub
 
         ' The value of a column in an item: its field, or what was put in the unbound column.
         Protected Function GetListValue(ByVal item As Object, ByVal column As GridColumn) As Object
@@ -928,6 +1011,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 EnsureRows()
                 If Not IsValidRowHandle(value) Then Return
                 If Not SetFocusedRow(value) Then Return
+                ExpandGroupsOf(value)
                 ' Focusing a row selects it alone.
                 mSelected.Clear()
                 mSelectedCells.Clear()
@@ -1060,7 +1144,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             For Each c In mSelectedCells
                 keys.Add(c.Key)
             Next
-            Return mDisplay.Where(Function(h) h >= 0 AndAlso keys.Contains(RowKey(mRows(h)))).ToArray()
+            Return mAllRows.Where(Function(h) h >= 0 AndAlso keys.Contains(RowKey(mRows(h)))).ToArray()
         End Function
 
         Public ReadOnly Property SelectedRowsCount As Integer

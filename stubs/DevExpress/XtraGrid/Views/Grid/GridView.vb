@@ -143,15 +143,38 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return OptionsLayout.LayoutVersion
         End Function
 
+        ' With AutoExpandAllGroups, every group shows its rows.
+        Protected Overrides ReadOnly Property ExpandsAllGroups As Boolean
+            Get
+                Return OptionsBehavior.AutoExpandAllGroups
+            End Get
+        End Property
+
         Public Sub ExpandAllGroups()
-            DataChanged(False)
+            SetAllGroupsExpanded(True)
         End Sub
 
-        ' The groups stay shown; the code may keep each (GroupRowCollapsing) as the original does.
+        ' Collapses the groups that the code lets collapse (GroupRowCollapsing).
         Public Sub CollapseAllGroups()
             For Each h In DisplayHandles.Where(Function(x) x < 0).ToList()
-                RaiseEvent GroupRowCollapsing(Me, New RowAllowEventArgs(h, True))
+                CollapseGroupRow(h)
             Next
+        End Sub
+
+        Public Sub ExpandGroupRow(ByVal rowHandle As Integer)
+            SetRowExpanded(rowHandle, True)
+        End Sub
+
+        Public Sub CollapseGroupRow(ByVal rowHandle As Integer)
+            If Not GetRowExpanded(rowHandle) Then Return
+            Dim e As New RowAllowEventArgs(rowHandle, True)
+            RaiseEvent GroupRowCollapsing(Me, e)
+            If e.Allow Then SetRowExpanded(rowHandle, False)
+        End Sub
+
+        ' The user opens or closes a group row.
+        Private Sub ToggleGroupRow(ByVal rowHandle As Integer)
+            If GetRowExpanded(rowHandle) Then CollapseGroupRow(rowHandle) Else ExpandGroupRow(rowHandle)
         End Sub
 
         Public Sub ClearGrouping()
@@ -425,7 +448,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                                 r.Cells(0) = New DataGridViewTextBoxCell
                             End If
                             Dim info = GetGroupRowInfo(h)
-                            r.Cells(0).Value = info.GroupText
+                            r.Cells(0).Value = If(GetRowExpanded(h), "▾ ", "▸ ") & info.GroupText
                             r.DefaultCellStyle.BackColor = If(info.Appearance.BackColor.IsEmpty, SystemColors.Control, info.Appearance.BackColor)
                             If Not info.Appearance.ForeColor.IsEmpty Then r.DefaultCellStyle.ForeColor = info.Appearance.ForeColor
                             If info.Appearance.Options.UseFont Then r.DefaultCellStyle.Font = info.Appearance.Font
@@ -713,12 +736,24 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If mEditor IsNot Nothing Then CloseEditor()
         End Sub
 
-        ' Ctrl+C copies the selected cells, once the KeyDown handlers let it; F2 and Enter show
-        ' the focused cell's editor.
+        ' A double click on a group row opens or closes it.
+        Protected Friend Overrides Sub OnDoubleClick(ByVal e As EventArgs)
+            MyBase.OnDoubleClick(e)
+            Dim m = TryCast(e, MouseEventArgs)
+            If m Is Nothing Then Return
+            Dim hit = CalcHitInfo(m.Location)
+            If hit.InGroupRow Then ToggleGroupRow(hit.RowHandle)
+        End Sub
+
+        ' Ctrl+C copies the selected cells, once the KeyDown handlers let it; F2 shows the focused
+        ' cell's editor; Right and Left (+ and -) open and close a focused group row.
         Protected Friend Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
             MyBase.OnKeyDown(e)
             If e.Handled Then Return
-            If e.Control AndAlso e.KeyCode = Keys.C Then
+            If IsGroupRow(FocusedRowHandle) AndAlso (e.KeyCode = Keys.Right OrElse e.KeyCode = Keys.Add OrElse e.KeyCode = Keys.Left OrElse e.KeyCode = Keys.Subtract) Then
+                If e.KeyCode = Keys.Right OrElse e.KeyCode = Keys.Add Then ExpandGroupRow(FocusedRowHandle) Else CollapseGroupRow(FocusedRowHandle)
+                e.Handled = True
+            ElseIf e.Control AndAlso e.KeyCode = Keys.C Then
                 CopyToClipboard()
                 e.Handled = True
             ElseIf e.KeyCode = Keys.F2 AndAlso Not e.Control AndAlso Not e.Alt Then
