@@ -876,20 +876,28 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ' (CellValueChanged).
         Public Function PostEditor() As Boolean
             If mEditor Is Nothing Then Return True
-            If Not mEditor.IsModified Then Return True
             Dim value = mEditor.EditValue
+            Dim modified = mEditor.IsModified
+            ' A text typed in a look-up editor that no row shows: the code may add the row
+            ' (ProcessNewValue), which the value then takes.
             Dim lookup = TryCast(mEditor.Properties, RepositoryItemLookUpEditBase)
-            If lookup IsNot Nothing AndAlso value Is Nothing AndAlso TypeOf mEditor Is TextEdit Then
-                Dim typed = CType(mEditor, TextEdit).Text
-                If typed <> "" Then
-                    Dim pe = lookup.RaiseProcessNewValue(mEditor, typed)
-                    If pe.Handled Then value = lookup.GetKeyValueByDisplayText(typed)
+            Dim typedIn = TryCast(mEditor, TextEdit)
+            If lookup IsNot Nothing AndAlso typedIn IsNot Nothing AndAlso typedIn.Text <> "" AndAlso
+               typedIn.Text <> lookup.GetDisplayText(value) AndAlso lookup.GetKeyValueByDisplayText(typedIn.Text) Is Nothing Then
+                Dim pe = lookup.RaiseProcessNewValue(mEditor, typedIn.Text)
+                If pe.Handled Then
+                    Dim key = lookup.GetKeyValueByDisplayText(typedIn.Text)
+                    If key IsNot Nothing Then
+                        value = key
+                        modified = True
+                    End If
                 End If
             End If
+            If Not modified Then Return True
             mEditor.IsModified = False
             RaiseCellValueChanging(New CellValueChangedEventArgs(mEditorHandle, mEditorColumn, value))
-            SetRowCellValue(mEditorHandle, mEditorColumn, value)
             MarkRowModified(mEditorHandle)
+            SetRowCellValue(mEditorHandle, mEditorColumn, value)
             Return True
         End Function
 
@@ -918,7 +926,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Dim refocus = ed.ContainsFocus AndAlso mGrid IsNot Nothing
                 If ed.Parent IsNot Nothing Then ed.Parent.Controls.Remove(ed)
                 ed.DetachProperties()
-                ed.Dispose()
+                ' The editor may be in one of its own events: it goes once they are over.
+                If mGrid IsNot Nothing AndAlso mGrid.IsHandleCreated Then
+                    mGrid.BeginInvoke(New Action(AddressOf ed.Dispose))
+                Else
+                    ed.Dispose()
+                End If
                 If refocus Then mGrid.Focus()
             Finally
                 mClosingEditor = False
