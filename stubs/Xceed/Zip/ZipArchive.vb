@@ -46,10 +46,11 @@ Namespace Xceed.Zip
             End Get
         End Property
 
-        ' The full name of the file that holds the archive.
+        ' The full name of the archive's root folder with its host: the full name of the file
+        ' that holds the archive, followed by the root's own name (a separator).
         Public ReadOnly Property HostedFullName As String
             Get
-                Return mHost.FullName
+                Return mHost.FullName & FullName
             End Get
         End Property
 
@@ -123,14 +124,14 @@ Namespace Xceed.Zip
                 Next
                 archive.Dispose()
             End If
-            Throw New FileNotFoundException("The item " & name & " is not in the archive " & HostedFullName & ".", name)
+            Throw New FileNotFoundException("The item " & name & " is not in the archive " & mHost.FullName & ".", name)
         End Function
 
         Friend Sub QueueFile(ByVal name As String, ByVal source As AbstractFile, ByVal replaceExistingFiles As Boolean, ByVal events As FileSystemEvents, ByVal userData As Object)
             Dim existing As ZipEntryInfo = Find(name)
             If existing IsNot Nothing Then
                 If Not replaceExistingFiles Then
-                    Throw New IOException("The item " & name & " already exists in the archive " & HostedFullName & ".")
+                    Throw New IOException("The item " & name & " already exists in the archive " & mHost.FullName & ".")
                 End If
                 mAdded.RemoveAll(Function(e) String.Equals(e.Name, name, StringComparison.OrdinalIgnoreCase))
                 mRemoved.Add(name)
@@ -270,7 +271,7 @@ Namespace Xceed.Zip
                 Array.Copy(buffer, i, record, 0, EndRecordSize)
                 Return record
             Next
-            Throw New InvalidDataException("The file " & HostedFullName & " is not a zip archive.")
+            Throw New InvalidDataException("The file " & mHost.FullName & " is not a zip archive.")
         End Function
     End Class
 End Namespace

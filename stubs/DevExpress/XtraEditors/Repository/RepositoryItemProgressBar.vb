@@ -1,5 +1,6 @@
 ' Stand-in for DevExpress.XtraEditors.Repository.RepositoryItemProgressBar: the settings of a
-' progress bar: its range and step.
+' progress bar: its range and step. Setting the range to the value it has changes nothing and
+' leaves the bar alone.
 Imports DevExpress.XtraEditors.Controls
 
 Namespace DevExpress.XtraEditors.Repository
@@ -14,6 +15,7 @@ Namespace DevExpress.XtraEditors.Repository
                 Return mMinimum
             End Get
             Set(ByVal value As Integer)
+                If mMinimum = value Then Return
                 mMinimum = value
                 OnPropertiesChanged()
             End Set
@@ -24,6 +26,7 @@ Namespace DevExpress.XtraEditors.Repository
                 Return mMaximum
             End Get
             Set(ByVal value As Integer)
+                If mMaximum = value Then Return
                 mMaximum = value
                 OnPropertiesChanged()
             End Set
