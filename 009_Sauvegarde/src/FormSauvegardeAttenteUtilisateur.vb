@@ -131,7 +131,7 @@ Public Class FormSauvegardeAttenteUtilisateur
     ''' </summary>
     ''' <param name="ConnexionSEETEW">La connexion OleDb à la base de donnée SE_ETEW</param>
     ''' <returns>La liste des chemins ABSLUT des certificats sinon une liste vide</returns>
-    Private Function RecupererCertificats(ByVal ConnexionSEETEW As System.Data.OleDb.OleDbConnection) As Generic.List(Of String)
+    Private Function RecupererCertificats(ByVal ConnexionSEETEW As OleDbConnection) As Generic.List(Of String)
 
         Dim listeFichierCertificat As New Generic.List(Of String)
         Dim ListeCodeVecteur As New Generic.List(Of String)
@@ -150,7 +150,7 @@ Public Class FormSauvegardeAttenteUtilisateur
             ' With no connection the returned list is empty.
             If Not ConnexionSEETEW Is Nothing Then
                 sql = "SELECT CONFIG_CERT_" & strCodeVecteur & " FROM PROFILS"
-                Dim oleDbdadapterLocal As New System.Data.OleDb.OleDbDataAdapter(sql, ConnexionSEETEW)
+                Dim oleDbdadapterLocal As New OleDbDataAdapter(sql, ConnexionSEETEW)
                 oleDbdadapterLocal.Fill(dtsProfilbdd, strCodeVecteur)
 
                 Dim dtbRequeteProfilbdd As DataTable = Nothing

@@ -28,7 +28,7 @@ Module LanceurSauvegarde
                     If Not IsNothing(ConfigXMLSe.CONFIG_PATH) Then
                         ' The shared file replaces the local config only when it exists and
                         ' deserializes successfully. Otherwise the local config stays in force.
-                        If General.DeCrypter(ConfigXMLSe.PARTAGE_CONFIG) = "oui" Then
+                        If TurboDLL.General.DeCrypter(ConfigXMLSe.PARTAGE_CONFIG) = "oui" Then
                             Dim strNomFichierConfig As String = ConfigXMLSe.CONFIG_PATH
                             If System.IO.File.Exists(ConfigXMLSe.CONFIG_PATH) AndAlso ConfigXMLSe.Deserialize(ConfigXMLSe.CONFIG_PATH, False) Then
                                 ConfigXMLSe.FichierConfig = strNomFichierConfig

@@ -67,14 +67,14 @@ Module Logo
 
         ' CInt throws on a non-numeric value, and gestionLogo catches it before any image is
         ' loaded.
-        gintLogoPackage = CInt(General.LireFichierINI(strFichierLogo, "LOGO", "Logo", "0"))
-        gstrAdresseWeb = General.LireFichierINI(strFichierLogo, "LOGO", "AdresseWeb", "http://www.suite-entreprise.example")
-        gstrNomProduit = General.LireFichierINI(strFichierLogo, "LOGO", "NomProduit", "Turbo Suite Entreprise v2")
-        gstrNomProduitValnotra = General.LireFichierINI(strFichierLogo, "LOGO", "NomProduitValnotra", "Suite Entreprise Mobile")
+        gintLogoPackage = CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "Logo", "0"))
+        gstrAdresseWeb = TurboDLL.GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "AdresseWeb", "http://www.suite-entreprise.example")
+        gstrNomProduit = TurboDLL.GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "NomProduit", "Turbo Suite Entreprise v2")
+        gstrNomProduitValnotra = TurboDLL.GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "NomProduitValnotra", "Suite Entreprise Mobile")
         ' CBool accepts "true" or "false" and throws on other text.
-        gblnAfficherLogoTurbo = CBool(General.LireFichierINI(strFichierLogo, "LOGO", "AfficherLogoTurbo", "true"))
-        gblnAfficherLogoVALNOTRA = CBool(General.LireFichierINI(strFichierLogo, "LOGO", "AfficherLogoVALNOTRA", "true"))
-        gstrThemeProduit = General.LireFichierINI(strFichierLogo, "LOGO", "ThemeProduit", "Office 2007 Blue")
+        gblnAfficherLogoTurbo = CBool(TurboDLL.GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "AfficherLogoTurbo", "true"))
+        gblnAfficherLogoVALNOTRA = CBool(TurboDLL.GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "AfficherLogoVALNOTRA", "true"))
+        gstrThemeProduit = TurboDLL.GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "ThemeProduit", "Office 2007 Blue")
 
     End Sub
 
