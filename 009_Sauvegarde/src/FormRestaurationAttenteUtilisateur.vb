@@ -217,7 +217,7 @@ Public Class FormRestaurationAttenteUtilisateur
 
                 ' FichierZip must already be created; the only callers run after the archive has
                 ' been opened.
-                If FichierZip.FichierPresentDansZIP(IO.Path.GetFileName(strFichier)) = True Then
+                If FichierZip.FichierPresentDansZIP(IO.Path.GetFileName(If(blnCopierEnBAK, strFichier, IO.Path.ChangeExtension(strFichier, Nothing)))) = True Then
 
                     Dim strExt, strNomFichier As String
 
@@ -256,7 +256,7 @@ Public Class FormRestaurationAttenteUtilisateur
         For Each strFichier As String In System.IO.Directory.GetFiles(System.Windows.Forms.Application.StartupPath)
             Try
 
-                If FichierZip.FichierPresentDansZIP(IO.Path.GetFileName(strFichier)) = True Then
+                If FichierZip.FichierPresentDansZIP(IO.Path.GetFileName(If(blnCopierEnBAK, strFichier, IO.Path.ChangeExtension(strFichier, Nothing)))) = True Then
 
                     Dim strExt, strNomFichier As String
 
@@ -324,11 +324,8 @@ Public Class FormRestaurationAttenteUtilisateur
         End If
 
 
-        ' When the archive file is absent, FichierZip stays Nothing, no file is renamed, and the
-        ' flow goes straight to the completion messages.
-        If File.Exists(strCheminFichierSauvegarde) Then
-            FichierZip = New ZipClass(strCheminFichierSauvegarde, "")
-        End If
+        ' When the archive file is absent, no file is renamed and the extraction below fails.
+        FichierZip = New ZipClass(strCheminFichierSauvegarde, "")
 
         '*****************
         'RESTAURATION DES DONNEES

@@ -143,7 +143,7 @@ Public Class FormRestaurationPointDeRestauration
         End Select
     End Sub
 
-    Private Sub DataGridPointDeRestauration_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DataGridPointDeRestauration_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles gcPointDeRestauration.DoubleClick
         btnSuivant.PerformClick()
     End Sub
 

@@ -164,19 +164,19 @@ Public Class FormSauvegardeAttenteUtilisateur
                 For Each drwLigneRetourbdd In dtrLigneDonneesProfil
 
                     ' A value is "type;path". Only PKCS12 entries whose file exists are kept, for
-                    ' example "PKCS12;c:\c\a.p12" adds "C:\C\A.P12".
+                    ' example "PKCS12;c:\c\a.p12" adds "c:\c\a.p12", once whatever the case of its letters.
                     Dim tab() As String = drwLigneRetourbdd("CONFIG_CERT_" & strCodeVecteur).ToString.Split(";".ToCharArray)
 
                     If tab(0) = "PKCS12" Then
 
                         If File.Exists(tab(1)) Then
                             '--- Avec un file it existe on prend
-                            Dim strCertificatzip As String = UCase(tab(1))
+                            Dim strCertificatzip As String = tab(1)
                             Dim blnexiste As Boolean = False
 
                             '--- verfication si le certificat n'est pas déja present
                             For Each strcertificatTraite As String In listeFichierCertificat
-                                If strCertificatzip = strcertificatTraite Then
+                                If UCase(strCertificatzip) = UCase(strcertificatTraite) Then
                                     blnexiste = True
                                 End If
                             Next
@@ -268,7 +268,7 @@ Public Class FormSauvegardeAttenteUtilisateur
             If gstrNomFichierConfigXMLPartage <> "" Then
                 ' les fichiers de la liste sont par défaut dans le répertoire de l'exe 
                 File.Copy(gstrNomFichierConfigXMLPartage, Path.Combine(Application.StartupPath, _
-                        Path.GetFileNameWithoutExtension(gstrNomFichierConfigXMLPartage) & "Partage.xml"), _
+                        Path.GetFileNameWithoutExtension(gstrNomFichierConfigXMLPartage) & "Partage.XML"), _
                         True)
             End If
 

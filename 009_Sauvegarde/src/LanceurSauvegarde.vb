@@ -11,7 +11,7 @@ Module LanceurSauvegarde
     Public DefautLookAndFeelSauvegarde As DevExpress.LookAndFeel.UserLookAndFeel
 
     Public Sub Main(Optional ByVal strArguments As String() = Nothing)
-        Dim strFichierINI As String = System.IO.Path.Combine(Application.StartupPath, "Ralrerex.ini")
+        Dim strFichierINI As String = System.IO.Path.Combine(Application.StartupPath, "RalreRex.ini")
 
         Dim booModeAuto As Boolean = False
         Dim ConfigXMLLoageSuccess As Boolean = True

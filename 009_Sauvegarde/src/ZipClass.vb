@@ -476,7 +476,7 @@ Public Class ZipClass
             'Récupération du nom du profil actif du BPEuro
             For Each unFichier In lstrTousLesFichiers
 
-                If UCase(unFichier.Name) = "BPEURO.INI" Then
+                If UCase(unFichier.Name) = "RALREREX.INI" Then
                     Dim unDestinationFichier As New Xceed.FileSystem.DiskFile(unFichierBPeuroIni)
                     unFichier.CopyTo(unDestinationFichier, True)
                 End If
@@ -519,9 +519,9 @@ Public Class ZipClass
 
             Dim unFichier As AbstractFile
 
-            Dim uneEntreeInit As System.Collections.DictionaryEntry
-            For Each uneEntreeInit In LanceurSauvegarde.ListeFichiersNormalementPresentDansLaSauvegarde
-                uneEntreeInit.Value = False
+            Dim uneEntreeInit As Object
+            For Each uneEntreeInit In New ArrayList(LanceurSauvegarde.ListeFichiersNormalementPresentDansLaSauvegarde.Keys)
+                LanceurSauvegarde.ListeFichiersNormalementPresentDansLaSauvegarde(uneEntreeInit) = False
             Next
 
             'MAJ de la liste ListeFichiersNormalementPresentDansLaSauvegarde : avec les fichiers de conf qu'on ajoute par défaut => Ils sont indispensables au restore
