@@ -12,9 +12,12 @@ Namespace DevExpress.LookAndFeel
         Public Sub New()
         End Sub
 
-        ''' <summary>The settings of one control (its owner), or of a message box when Nothing.</summary>
-        Public Sub New(ByVal ownerControl As Object)
+        ' The looks of an owner (a control); Nothing for looks of their own.
+        Public Sub New(ByVal owner As Object)
+            Me.Owner = owner
         End Sub
+
+        Public ReadOnly Property Owner As Object
 
         Public Shared ReadOnly Property [Default] As UserLookAndFeel
             Get

@@ -1,10 +1,16 @@
 ' Stand-in for DevExpress.XtraEditors.Repository.RepositoryItemProgressBar: the settings of a
-' progress bar: its range and step.
+' progress bar: its range and step. Setting the range to the value it has changes nothing and
+' leaves the bar alone.
 Imports DevExpress.XtraEditors.Controls
 
 Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemProgressBar
         Inherits RepositoryItem
+
+        ' The editor that these settings make (a grid cell's editor).
+        Public Overrides Function CreateEditor() As BaseEdit
+            Return New ProgressBarControl
+        End Function
 
         Private mMinimum As Integer
         Private mMaximum As Integer = 100
@@ -14,6 +20,7 @@ Namespace DevExpress.XtraEditors.Repository
                 Return mMinimum
             End Get
             Set(ByVal value As Integer)
+                If mMinimum = value Then Return
                 mMinimum = value
                 OnPropertiesChanged()
             End Set
@@ -24,6 +31,7 @@ Namespace DevExpress.XtraEditors.Repository
                 Return mMaximum
             End Get
             Set(ByVal value As Integer)
+                If mMaximum = value Then Return
                 mMaximum = value
                 OnPropertiesChanged()
             End Set
