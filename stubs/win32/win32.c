@@ -325,3 +325,16 @@ long WritePrivateProfileStringA(const char *section, const char *key, const char
     ini_free(&ini);
     return 1;
 }
+
+/* kernel32 AttachConsole / FreeConsole (012's help text): a process started from a terminal
+   already writes to it, so attaching to the parent's console and leaving it succeed at once. */
+int AttachConsole(int process_id)
+{
+    (void)process_id;
+    return 1;
+}
+
+int FreeConsole(void)
+{
+    return 1;
+}

@@ -1,0 +1,72 @@
+''' <summary>
+''' A fresh installation for each test: Config.XML with the _DEFAULT_ profile on a new data folder
+''' (its bases made from the schemas, as at the first start), the bank directories of the
+''' programs' folder holding the banks of the test files, and the converter's state as at start.
+''' </summary>
+Public MustInherit Class Installation
+    Implements IDisposable
+
+    Protected ReadOnly strDossier As String = Path.Combine(Path.GetTempPath(), "TurboFileConverter.Tests." & Guid.NewGuid().ToString("N"))
+    Protected ReadOnly strDonnees As String = Path.Combine(strDossier, "donnees")
+
+    ' The two banks of the test files: bank code, BIC.
+    Protected Const BANQUE_EMETTEUR As String = "30002"
+    Protected Const BIC_EMETTEUR As String = "CRLYFRPP"
+    Protected Const BANQUE_BENEFICIAIRE As String = "30003"
+    Protected Const BIC_BENEFICIAIRE As String = "SOGEFRPP"
+
+    Protected Sub New()
+        Directory.CreateDirectory(strDonnees)
+        ConfigXMLSe.FichierConfig = Path.Combine(strDossier, "Config.XML")
+        File.WriteAllText(ConfigXMLSe.FichierConfig, "<CONFIG_SE><PROFILS><NOM>_DEFAULT_</NOM><CHEMINDONNEES>" & strDonnees & "</CHEMINDONNEES></PROFILS></CONFIG_SE>")
+        Assert.True(LanceurGeneral.ChargementConfigXML("_DEFAULT_"))
+        BaseDeDonnees.gstrCheminDonnees = strDonnees
+        Assert.True(BaseDeDonnees.TestPresenceBaseDeDonnees(strDonnees, True, False))
+
+        ' The directories of the programs' folder are shared by the tests: emptied, then filled.
+        For Each strRequete As String In {"DELETE FROM BANQUE", "DELETE FROM TAILLE_CODE_BANQUE",
+                                          "INSERT INTO TAILLE_CODE_BANQUE (CODE_PAYS, TAILLE, BankIdentifierPosition) VALUES ('FR', 5, 5)"}
+            Assert.True(ExecuterRequete(strRequete, ListeBDD.SWIFT_BICPlusIBAN, False) >= 0)
+        Next
+        Assert.True(ExecuterRequete("DELETE FROM LISTE_BIC_SEPA", ListeBDD.BPBICSEPA, False) >= 0)
+        For Each banque As String() In {New String() {BANQUE_EMETTEUR, BIC_EMETTEUR}, New String() {BANQUE_BENEFICIAIRE, BIC_BENEFICIAIRE}}
+            ExecuterRequete("INSERT INTO BANQUE (IbanCountryCode, UniqueIbanNationalId, IbanBicCode, UniqueBicCode, ParentBankCode) VALUES ('" & Crypter("FR") & "', '" & Crypter(banque(0)) & "', '" & Crypter(banque(1)) & "', '" & Crypter(banque(1)) & "', '" & Crypter(banque(0)) & "')", ListeBDD.SWIFT_BICPlusIBAN, False)
+            For Each strSchema As String In {"SCT", "SDD"}
+                ExecuterRequete("INSERT INTO LISTE_BIC_SEPA (CODE_BIC, SCHEME, DATE_VALIDITE) VALUES ('" & Crypter(banque(1)) & "', '" & Crypter(strSchema) & "', #1/1/2000#)", ListeBDD.BPBICSEPA, False)
+            Next
+        Next
+
+        ' The converter as at start.
+        General.NewPivot = New Pivot
+        General.gstrFileFrom = "" : General.gstrFileTo = "" : General.gstrFileErr = "" : General.gstrFileBak = ""
+        General.GblnErreurDetectee = False
+        Assert.True(BaseDeDonnees.OuvertureBasesDeDonnees(ADODB.ConnectModeEnum.adModeReadWrite, False))
+    End Sub
+
+    ''' <summary>A CFONB record: the texts at their 1-based columns, blanks elsewhere.</summary>
+    Protected Shared Function Enregistrement(ByVal intLongueur As Integer, ByVal ParamArray zones() As Object) As String
+        Dim chars() As Char = New String(" "c, intLongueur).ToCharArray()
+        For i As Integer = 0 To zones.Length - 1 Step 2
+            Dim strTexte As String = CStr(zones(i + 1))
+            strTexte.CopyTo(0, chars, CInt(zones(i)) - 1, strTexte.Length)
+        Next
+        Return New String(chars)
+    End Function
+
+    ''' <summary>Writes lines to a file of the test folder (CRLF, as the bank files).</summary>
+    Protected Function Fichier(ByVal strNom As String, ByVal ParamArray lignes() As String) As String
+        Dim strChemin As String = Path.Combine(strDossier, strNom)
+        File.WriteAllText(strChemin, String.Join(vbCrLf, lignes) & vbCrLf, Text.Encoding.ASCII)
+        Return strChemin
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        BaseDeDonnees.PurgeBddMemoire()
+        BaseDeDonnees.FermetureBasesDeDonnees()
+        Try
+            Directory.Delete(strDossier, True)
+        Catch
+        End Try
+    End Sub
+
+End Class
