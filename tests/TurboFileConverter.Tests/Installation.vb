@@ -29,8 +29,12 @@ Public MustInherit Class Installation
             Assert.True(ExecuterRequete(strRequete, ListeBDD.SWIFT_BICPlusIBAN, False) >= 0)
         Next
         Assert.True(ExecuterRequete("DELETE FROM LISTE_BIC_SEPA", ListeBDD.BPBICSEPA, False) >= 0)
+        Assert.True(ExecuterRequete("DELETE FROM BANQUE", ListeBDD.BPBQUEAG, False) >= 0)
+        Assert.True(ExecuterRequete("DELETE FROM AGENCE", ListeBDD.BPBQUEAG, False) >= 0)
         For Each banque As String() In {New String() {BANQUE_EMETTEUR, BIC_EMETTEUR}, New String() {BANQUE_BENEFICIAIRE, BIC_BENEFICIAIRE}}
-            ExecuterRequete("INSERT INTO BANQUE (IbanCountryCode, UniqueIbanNationalId, IbanBicCode, UniqueBicCode, ParentBankCode) VALUES ('" & Crypter("FR") & "', '" & Crypter(banque(0)) & "', '" & Crypter(banque(1)) & "', '" & Crypter(banque(1)) & "', '" & Crypter(banque(0)) & "')", ListeBDD.SWIFT_BICPlusIBAN, False)
+            ExecuterRequete("INSERT INTO BANQUE (IbanCountryCode, UniqueIbanNationalId, IbanBicCode, UniqueBicCode, ParentBankCode, InstitutionName) VALUES ('" & Crypter("FR") & "', '" & Crypter(banque(0)) & "', '" & Crypter(banque(1)) & "', '" & Crypter(banque(1)) & "', '" & Crypter(banque(0)) & "', '" & Crypter("BANQUE " & banque(0)) & "')", ListeBDD.SWIFT_BICPlusIBAN, False)
+            ExecuterRequete("INSERT INTO BANQUE (CODE_BANQUE, NOM_BANQUE, BIC) VALUES ('" & Crypter(banque(0)) & "', 'BANQUE " & banque(0) & "', '" & Crypter(banque(1)) & "')", ListeBDD.BPBQUEAG, False)
+            ExecuterRequete("INSERT INTO AGENCE (CODE_BANQUE, CODE_AGENCE, LIBELLE2_AGENCE) VALUES ('" & Crypter(banque(0)) & "', '" & Crypter("00001") & "', 'AGENCE CENTRALE')", ListeBDD.BPBQUEAG, False)
             For Each strSchema As String In {"SCT", "SDD"}
                 ExecuterRequete("INSERT INTO LISTE_BIC_SEPA (CODE_BIC, SCHEME, DATE_VALIDITE) VALUES ('" & Crypter(banque(1)) & "', '" & Crypter(strSchema) & "', #1/1/2000#)", ListeBDD.BPBICSEPA, False)
             Next
@@ -40,6 +44,7 @@ Public MustInherit Class Installation
         General.NewPivot = New Pivot
         General.gstrFileFrom = "" : General.gstrFileTo = "" : General.gstrFileErr = "" : General.gstrFileBak = ""
         General.GblnErreurDetectee = False
+        General.gblnCreationCompteAuto = False : General.gintLimitMandat = -1 : General.gintNbMandat = 0
         Assert.True(BaseDeDonnees.OuvertureBasesDeDonnees(ADODB.ConnectModeEnum.adModeReadWrite, False))
     End Sub
 

@@ -212,17 +212,26 @@ Partial Public Module General
         Dim strCompte As String = TransformeCStr(strRibIban, False, True).Replace(" ", "").ToUpperInvariant
         If strCompte = "" Then Return Nothing
         If Not Char.IsLetter(strCompte(0)) Then Return GetDosCodeFromRIBMemoire(strCompte, strDevise)
-        For Each drv As DataRowView In RecupererDonneesBaseMemoire(New Object() {strCompte}, New String() {"DOS_IBAN"}, ListeBDDMemoire.SE_SOC_DOMICILIATION)
-            If IsEmpty(strDevise) OrElse TransformeCStr(drv("DOS_DEVISE")) = strDevise Then Return TransformeCStr(drv("DOS_CODE"), True)
-        Next
-        Return Nothing
+        Return ChercherDosCodeMemoire(New Object() {strCompte}, New String() {"DOS_IBAN"}, strDevise)
     End Function
 
     ''' <summary>The company account of a French RIB (bank, branch, account number), from memory.</summary>
     Public Function GetDosCodeFromRIBMemoire(ByVal strRib As String, Optional ByVal strDevise As String = "") As String
         Dim strCompte As String = TransformeCStr(strRib, False, True).Replace(" ", "")
-        For Each drv As DataRowView In RecupererDonneesBaseMemoire(New Object() {GetCodeBanqueFromRIB(strCompte), GetCodeGuichetFromRIB(strCompte), GetNumeroDeCompteFromRIB(strCompte)}, New String() {"DOS_CB", "DOS_CG", "DOS_COMPTE"}, ListeBDDMemoire.SE_SOC_DOMICILIATION)
-            If IsEmpty(strDevise) OrElse TransformeCStr(drv("DOS_DEVISE")) = strDevise Then Return TransformeCStr(drv("DOS_CODE"), True)
+        Return ChercherDosCodeMemoire(New Object() {GetCodeBanqueFromRIB(strCompte), GetCodeGuichetFromRIB(strCompte), GetNumeroDeCompteFromRIB(strCompte)}, New String() {"DOS_CB", "DOS_CG", "DOS_COMPTE"}, strDevise)
+    End Function
+
+    ''' <summary>
+    ''' The DOS_CODE of the first company account in memory whose fields hold the values (in the
+    ''' currency given). An account not found is looked for once more after the accounts are read
+    ''' again from their base, as one created since (by the converter) is not in memory yet.
+    ''' </summary>
+    Private Function ChercherDosCodeMemoire(ByVal valeurs As Object(), ByVal champs As String(), ByVal strDevise As String) As String
+        For intEssai As Integer = 1 To 2
+            For Each drv As DataRowView In RecupererDonneesBaseMemoire(valeurs, champs, ListeBDDMemoire.SE_SOC_DOMICILIATION)
+                If IsEmpty(strDevise) OrElse TransformeCStr(drv("DOS_DEVISE")) = strDevise Then Return TransformeCStr(drv("DOS_CODE"), True)
+            Next
+            If intEssai = 1 Then BaseDeDonnees.InitialisationBase(ListeBDDMemoire.SE_SOC_DOMICILIATION, Nothing, Nothing, True)
         Next
         Return Nothing
     End Function

@@ -1,0 +1,71 @@
+Public Class ConversionPrelevementsTests
+    Inherits Installation
+
+    ''' <summary>A CFONB 160 file of direct debits (code 08): one batch of the issuer 654321, one debit of 50.00.</summary>
+    Private Function FichierPrelevementsCfonb160() As String
+        Return Fichier("PRE160.TXT",
+            Enregistrement(160, 1, "0308", 13, "654321", 26, "15015", 31, "SOCIETE CREANCIERE", 55, "PRE0001", 80, "E", 87, "00001", 92, "00012345678", 150, BANQUE_EMETTEUR),
+            Enregistrement(160, 1, "0608", 13, "654321", 19, "PRE000000001", 31, "DEBITEUR UN", 55, "AGENCE UN", 87, "00002", 92, "00098765432", 103, "0000000000005000", 119, "ABONNEMENT", 150, BANQUE_BENEFICIAIRE),
+            Enregistrement(160, 1, "0808", 13, "654321", 103, "0000000000005000"))
+    End Function
+
+    Private Function Rapport() As String
+        Dim s As String = String.Join(vbLf, NewPivot.Rapport.Select(Function(e) e.Contenu))
+        If NewPivot.FichierPivot IsNot Nothing Then
+            For Each r As Remise In NewPivot.FichierPivot.ListOfRemise
+                s &= vbLf & "R:" & String.Join("|", r.Messages)
+                For Each t As TransactionInformation In r.ListOfTransaction
+                    s &= vbLf & "T:" & String.Join("|", t.Messages)
+                Next
+            Next
+        End If
+        If File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "log", "SEv2Erreur.log")) Then s &= vbLf & File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "log", "SEv2Erreur.log")).Replace(vbCr, "")
+        Return s
+    End Function
+
+    <Fact>
+    Public Sub ConversionCFONB160_Prelevements_AvecCreationCompteAuto_FichierPain008EtMandatCree()
+        Dim strFichier As String = FichierPrelevementsCfonb160()
+        General.gstrFileFrom = strFichier
+        General.gblnCreationCompteAuto = True
+
+        Dim ft As General.FormatDeFichierEnEntree = Pivot.GetFileType(strFichier)
+        NewPivot.RemplirPivotCFONB_160(strFichier, ft)
+        NewPivot.ToSDD(strFichier & ".SDD")
+
+        Assert.True(File.Exists(strFichier & ".SDD"), Rapport())
+        Dim doc As New XmlDocument()
+        doc.Load(strFichier & ".SDD")
+        Dim ns As New XmlNamespaceManager(doc.NameTable)
+        ns.AddNamespace("p", "urn:iso:std:iso:20022:tech:xsd:pain.008.001.02")
+        Assert.Equal(50D, Decimal.Parse(doc.SelectSingleNode("//p:DrctDbtTxInf/p:InstdAmt", ns).InnerText, Globalization.CultureInfo.InvariantCulture))
+        Dim strRum As String = doc.SelectSingleNode("//p:DrctDbtTxInf/p:DrctDbtTx/p:MndtRltdInf/p:MndtId", ns).InnerText
+        Assert.Equal(strRum, TransformeCStr(RecupererDonneeChamp(ModuleSEPADebitDirect.BDD, "MANDAT", "MANDAT_REF")))
+        Assert.Equal("FR", Left(TransformeCStr(RecupererDonneeChamp(ModuleSociete.BDD, "NO_EMETTEUR", "DOS_EMETTEUR", "APPL_CODE = 'SDD'")), 2))
+    End Sub
+
+    <Fact>
+    Public Sub ConversionCFONB160_Prelevements_LimiteDeMandatsAtteinte_MandatRefuse()
+        ' The quota of the licence (accueil.XML, NB_MANDATS) is of one mandate, already used.
+        Dim strAccueil As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "accueil.XML")
+        File.WriteAllText(strAccueil, "<ACCUEIL><NB_MANDATS>1</NB_MANDATS></ACCUEIL>")
+        Try
+            ExecuterRequete("INSERT INTO MANDAT (SOC_CODE, DOD_CODE, MANDAT_REF, ETAT_MANDAT) VALUES (99, 99, 'AUTRE', 'RCUR')", ModuleSEPADebitDirect.BDD, False)
+            Dim strFichier As String = FichierPrelevementsCfonb160()
+            General.gstrFileFrom = strFichier
+            General.gblnCreationCompteAuto = True
+            General.gintLimitMandat = Acceuil.GetLimiteMandat
+            General.gintNbMandat = TransformeCInt(RecupererDonneesDataRow("SELECT COUNT(ID_MANDAT) FROM MANDAT", ModuleSEPADebitDirect.BDD)(0))
+
+            NewPivot.RemplirPivotCFONB_160(strFichier, Pivot.GetFileType(strFichier))
+            NewPivot.ToSDD(strFichier & ".SDD")
+
+            Assert.Contains("Limite de nombre de mandats atteintes.", NewPivot.FichierPivot.ListOfRemise(0).ListOfTransaction(0).Messages)
+            Assert.Equal(1, TransformeCInt(RecupererDonneesDataRow("SELECT COUNT(ID_MANDAT) FROM MANDAT", ModuleSEPADebitDirect.BDD)(0)))
+            Assert.False(File.Exists(strFichier & ".SDD"))
+        Finally
+            File.Delete(strAccueil)
+        End Try
+    End Sub
+
+End Class
