@@ -1003,7 +1003,7 @@ Public Module General
 
             Dim blnCheckExistenceReleve As Boolean = CheckExistenceReleveToutSmartphone()
             Dim blnCheckSynchro As Boolean = CheckSynchroSmartphoneReleve()
-            Dim blnMiseAJour As Boolean = TransformeCBool(RecupererDonneeChamp(ModuleTSS.BDD, "AUTH_SEV2", "ENVOI_RELEVE_NECESSAIRE",,, ""))
+            Dim blnMiseAJour As Boolean = TransformeCBool(RecupererDonneeChamp(ModuleTSS.BDD, "AUTH_SEV2", "ENVOI_RELEVE_NECESSAIRE"))
             ' #3.12.32 - 05/06/2024 - Vérification des conditions d'envoi des relevés et log de chaque condition
             Log.i("")
             Log.i("---------------------- Bilan Etape 3 ----------------------")
@@ -1602,8 +1602,8 @@ Public Module General
 
         For Each profil As GestionFichierXML.PROFILS In ConfigXMLSe.PROFILSCollection
             If profil.CHEMINDONNEES.ToUpper = BaseDeDonnees.gstrCheminDonnees.ToUpper AndAlso
-               Not listeDossiers.Contains(profil.CHEMINAFB.ToUpper) AndAlso
-               TurboDLL.General.isLectureRepertoireAuthorisee(profil.CHEMINAFB.ToUpper()) Then listeDossiers.Add(profil.CHEMINAFB.ToUpper)
+               Not listeDossiers.Exists(Function(d) d.ToUpper = profil.CHEMINAFB.ToUpper) AndAlso
+               TurboDLL.General.isLectureRepertoireAuthorisee(profil.CHEMINAFB) Then listeDossiers.Add(profil.CHEMINAFB)
         Next
 
         ' On marque d'un point de vue logique le début d'une intégration
@@ -1680,8 +1680,8 @@ Public Module General
 
         For Each profil As GestionFichierXML.PROFILS In ConfigXMLSe.PROFILSCollection
             If profil.CHEMINDONNEES.ToUpper = BaseDeDonnees.gstrCheminDonnees.ToUpper AndAlso
-               Not listeDossiers.Contains(profil.CHEMINAFB.ToUpper) AndAlso
-               TurboDLL.General.isLectureRepertoireAuthorisee(profil.CHEMINAFB.ToUpper()) Then listeDossiers.Add(profil.CHEMINAFB.ToUpper)
+               Not listeDossiers.Exists(Function(d) d.ToUpper = profil.CHEMINAFB.ToUpper) AndAlso
+               TurboDLL.General.isLectureRepertoireAuthorisee(profil.CHEMINAFB) Then listeDossiers.Add(profil.CHEMINAFB)
         Next
 
         TurboDLL.General.AddEntreeRapport($"{listeDossiers.Count} dossier{TurboDLL.General.Pluriel(listeDossiers.Count, False)} AFB trouvé{TurboDLL.General.Pluriel(listeDossiers.Count, False)}")
@@ -1762,8 +1762,8 @@ Public Module General
 
         For Each profil As GestionFichierXML.PROFILS In ConfigXMLSe.PROFILSCollection
             If profil.CHEMINDONNEES.ToUpper = BaseDeDonnees.gstrCheminDonnees.ToUpper AndAlso
-               Not listeDossiers.Contains(profil.CHEMINAFB.ToUpper) AndAlso
-               TurboDLL.General.isLectureRepertoireAuthorisee(profil.CHEMINAFB.ToUpper()) Then listeDossiers.Add(profil.CHEMINAFB.ToUpper)
+               Not listeDossiers.Exists(Function(d) d.ToUpper = profil.CHEMINAFB.ToUpper) AndAlso
+               TurboDLL.General.isLectureRepertoireAuthorisee(profil.CHEMINAFB) Then listeDossiers.Add(profil.CHEMINAFB)
         Next
 
         ' On marque d'un point de vue logique le début d'une intégration
@@ -1976,6 +1976,8 @@ Public Module General
                         TurboDLL.General.AddEntreeRapport("Aucun fileFormat trouvé pour cette opération")
                     End If
                 Next
+                ' The operations added through AddRequeteTransaction are written here.
+                BaseDeDonnees.CommitTransaction(ModuleTransmission.BDD)
             End If
         Catch e As Exception
             TurboDLL.General.AddErreurSev2ToLog("Erreur bloquante dans la conversion des opérations CFONB vers SEPA : " & e.Message & e.StackTrace)
