@@ -454,7 +454,7 @@ Partial Public Module General
         ' strRequeteSQL : La requete SQL a utiliser pour la connexion
         ' objConn       : La connexion a utiliser
         ' Retourne un objet datatable contenant les resultats de la requete
-        Return TurboDLL.BaseDeDonnees.RecupererDonneesBase(strRequeteSQL, "", False, objConn, -1, Nothing, Nothing)
+        Return TurboDLL.BaseDeDonnees.RecupererDonneesBase(strRequeteSQL, Nothing, False, objConn, -1, Nothing, Nothing)
     End Function
 
     ''' <summary>

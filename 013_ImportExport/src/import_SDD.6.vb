@@ -150,7 +150,7 @@ Partial Public Module import_SDD
                                     Dim limite As Integer = General.GetLimiteMandat()
 
                                     If limite <= 0 OrElse nombremandatactuel < limite Then
-                                        Dim nbMandatsInsCabExt As Int32 = TurboDLL.BaseDeDonnees.ExecuterRequete(strsql_existe_deja, "", False, objConnImp)
+                                        Dim nbMandatsInsCabExt As Int32 = TurboDLL.BaseDeDonnees.ExecuterRequete(strsql_existe_deja, Nothing, False, objConnImp)
                                         Dim rs As DataSet = Fonctions_gestion_bdd.Recup_Donnees_Base("SELECT @@IDENTITY as last_index", "MANDAT", objConnImp)
 
                                         'Récupère ID_MANDAT
@@ -318,7 +318,7 @@ Partial Public Module import_SDD
 
                                     If limite <= 0 OrElse nombremandatactuel < limite Then
 
-                                        Dim nbMandatsInsCabExt As Int32 = TurboDLL.BaseDeDonnees.ExecuterRequete(strsql_existe_deja, "", False, objConnImp)
+                                        Dim nbMandatsInsCabExt As Int32 = TurboDLL.BaseDeDonnees.ExecuterRequete(strsql_existe_deja, Nothing, False, objConnImp)
                                         Dim rs As DataSet = Fonctions_gestion_bdd.Recup_Donnees_Base("SELECT @@IDENTITY as last_index", "MANDAT", objConnImp)
                                         wLog("exécution de la requête terminée, récupération de l'ID OK")
 
@@ -517,7 +517,7 @@ Partial Public Module import_SDD
             req.add("DOS_NOMFIC", gstrNomSocieteImport & "_" & "SDD GEN " & strICS, 20)
 
             Dim strRequete As String = req.ToRequeteString
-            Dim lastID As Integer = TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, "", False, objConnSoc)
+            Dim lastID As Integer = TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, Nothing, False, objConnSoc)
             Dim rs As DataSet = Fonctions_gestion_bdd.Recup_Donnees_Base("SELECT @@IDENTITY as last_index", "DOMICILIATION_SOCIETE", objConnSoc)
             wLog("exécution de la requête terminée, id OK")
 
@@ -535,7 +535,7 @@ Partial Public Module import_SDD
             req.add("APPL_CODE", If(gstrModuleImp = "Prélèvements SEPA Business to Client" OrElse gstrModuleImp = "Destinataires de prélèvements SEPA Business to Client", "SDD", "B2B"), 0, True, "", False)
             req.add("DOS_EMETTEUR", strICS)
             strRequete = req.ToRequeteString
-            lastID = lastID + TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, "", False, objConnSoc)
+            lastID = lastID + TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, Nothing, False, objConnSoc)
 
             If (lastID = 2) Then ''on a réussi à créer le compte en base
                 'on compte le nombre de compte émetteurs créés pour informer l'utilisateur

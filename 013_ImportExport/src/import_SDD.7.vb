@@ -95,7 +95,7 @@ Partial Public Module import_SDD
                         strDonneesEnr(i) = strDonneesEnr(i).Trim()
                     End If
                 Next
-                If gstrModuleImp = "Prélèvements SEPA Business to Client" Then
+                If gstrModuleImp = "Prélèvements SEPA Business to Client" OrElse gstrModuleImp = "Prélèvements SEPA Business to Business" Then
                     Nettoyage_Donnees_Enr_SDD(strDonneesEnr, gstrChampsFichierRem)
 
                 Else

@@ -294,6 +294,23 @@ Public NotInheritable Class OleDbConnection
         Return l
     End Function
 
+    ''' <summary>The "Tables" and "Columns" collections, as GetOleDbSchemaTable gives them (the
+    ''' restrictions in the same order: catalog, schema, table, type or column).</summary>
+    Public Overrides Function GetSchema(ByVal collectionName As String) As DataTable
+        Return GetSchema(collectionName, Nothing)
+    End Function
+
+    Public Overrides Function GetSchema(ByVal collectionName As String, ByVal restrictionValues As String()) As DataTable
+        Dim restrictions As Object() = If(restrictionValues Is Nothing, Nothing, restrictionValues.Cast(Of Object)().ToArray())
+        Select Case If(collectionName, "").ToUpperInvariant()
+            Case "TABLES"
+                Return GetOleDbSchemaTable(OleDbSchemaGuid.Tables, restrictions)
+            Case "COLUMNS"
+                Return GetOleDbSchemaTable(OleDbSchemaGuid.Columns, restrictions)
+        End Select
+        Return MyBase.GetSchema(collectionName, restrictionValues)
+    End Function
+
     Public Function Clone() As Object Implements ICloneable.Clone
         Return New OleDbConnection(_chaine)
     End Function

@@ -25,6 +25,7 @@ Public Class Installation
     Public SocCode As Integer
     Public DosCode As Integer
     Private ReadOnly strArgumentsProcessus As String() = Environment.GetCommandLineArgs()
+    Private ReadOnly cultureProcessus As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     ''' <summary>
     ''' Mono's Application.StartupPath is the folder of the process's first argument: while the
@@ -40,6 +41,9 @@ Public Class Installation
         Directory.CreateDirectory(Donnees)
         Directory.CreateDirectory(Fichiers)
         mono_runtime_set_main_args(1, {Path.Combine(Programme, "TurboImport.exe")})
+        ' The program's user works in French (dates dd/MM/yyyy, decimal comma), its workers too.
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("fr-FR")
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
 
         Assert.True(BaseDeDonnees.TestPresenceBaseDeDonnees(Donnees, True, False))
         BaseDeDonnees.gstrCheminDonnees = Donnees
@@ -51,6 +55,13 @@ Public Class Installation
                   SocCode, IBAN_COMPTE, BIC_COMPTE)
         DosCode = CInt(Valeur("SE_SOCW.accdb", "SELECT MAX(DOS_CODE) FROM DOMICILIATION_SOCIETE"))
 
+        ' The BIC/IBAN directory is installed beside the program too (import_SDD opens it there).
+        ' It knows the bank of the test's accounts (its values are kept encrypted, as the program reads them).
+        Dim strRepertoireBic As String = Path.Combine(Programme, "SE_SWIFT_BICPlusIBAN.accdb")
+        File.Copy(BaseDeDonnees.CheminBase(ListeBDD.SWIFT_BICPlusIBAN), strRepertoireBic)
+        Executer(strRepertoireBic, "INSERT INTO TAILLE_CODE_BANQUE (CODE_PAYS, TAILLE, BankIdentifierPosition) VALUES ('FR', 5, 5)")
+        Executer(strRepertoireBic, "INSERT INTO BANQUE (IbanCountryCode, UniqueIbanNationalId, IbanBicCode, UniqueBicCode, ParentBankCode, InstitutionName) VALUES (?, ?, ?, ?, 'BDF', ?)",
+                 TurboDLL.General.Crypter("FR"), TurboDLL.General.Crypter("30001"), TurboDLL.General.Crypter(BIC_COMPTE), TurboDLL.General.Crypter(BIC_COMPTE), TurboDLL.General.Crypter("BANQUE DE FRANCE"))
         File.WriteAllText(Path.Combine(Programme, "bpeuro.ini"), "[IMPEXP]" & vbCrLf & "GestionAutoCycleMandat=True" & vbCrLf)
 
         Dim configuration As CONFIG_SE = CONFIG_SE.getInstance()
@@ -93,7 +104,7 @@ Public Class Installation
         Return p
     End Function
 
-    ''' <summary>A request on a base of the data folder, its values given as parameters.</summary>
+    ''' <summary>A request on a base of the data folder (or the base at the path given), its values given as parameters.</summary>
     Public Sub Executer(ByVal strBase As String, ByVal strRequete As String, ByVal ParamArray valeurs As Object())
         Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(Donnees, strBase))
             cnx.Open()
@@ -143,10 +154,19 @@ Public Class Installation
         Return r
     End Function
 
+    ''' <summary>The program's logs (log folder beside it), for the messages of a failed test.</summary>
+    Public Function Journaux() As String
+        Dim strDossier As String = Path.Combine(Programme, "log")
+        If Not Directory.Exists(strDossier) Then Return ""
+        Return String.Join(vbCrLf, Directory.GetFiles(strDossier).Select(Function(f) Path.GetFileName(f) & " : " & File.ReadAllText(f, Text.Encoding.GetEncoding(1252))))
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         BaseDeDonnees.FermetureBasesDeDonnees()
         BaseDeDonnees.PurgeBddMemoire()
         mono_runtime_set_main_args(strArgumentsProcessus.Length, strArgumentsProcessus)
+        Threading.Thread.CurrentThread.CurrentCulture = cultureProcessus
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = Nothing
         Try
             If Directory.Exists(Racine) Then Directory.Delete(Racine, True)
         Catch

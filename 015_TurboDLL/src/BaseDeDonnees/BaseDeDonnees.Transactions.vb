@@ -101,18 +101,20 @@ Partial Public Module BaseDeDonnees
     End Function
 
     ''' <summary>
-    ''' Runs a request in the base's transaction, starting one when none is pending; past
-    ''' LIMIT_NB_TRANSACTION requests the transaction is committed and the next one started. False
-    ''' when the request fails (strLog then holds the error).
+    ''' Runs a request in the base's pending transaction (OuvrirTransaction), or at once when none
+    ''' is pending (the importers that open none never commit); past LIMIT_NB_TRANSACTION requests
+    ''' the transaction is committed and the next one started. False when the request fails
+    ''' (strLog then holds the error).
     ''' </summary>
     Public Function AddRequeteTransaction(ByVal strRequeteSQL As String, ByVal bdd As ListeBDD, Optional ByVal blnAfficherMessage As Boolean = True, Optional ByRef strLog As String = "", Optional ByVal objConnexion As Object = Nothing, Optional ByVal lstParametres As Object = Nothing) As Boolean
         Try
-            If Not OuvrirTransaction(bdd) Then Throw New InvalidOperationException("La base " & NomFichierBase(bdd) & " ne peut pas être ouverte.")
             Dim cnx As DbConnection = CType(RecupererObjConnBases(bdd, False, -1), DbConnection)
+            If cnx Is Nothing Then Throw New InvalidOperationException("La base " & NomFichierBase(bdd) & " ne peut pas être ouverte.")
             SyncLock cnx
                 Using cmd As DbCommand = CreerCommande(cnx, strRequeteSQL, Nothing, lstParametres)
                     cmd.ExecuteNonQuery()
                 End Using
+                If TransactionEnCours(cnx) Is Nothing Then Return True
                 Dim lngNombre As Long
                 SyncLock _transactions
                     lngNombre = _nbRequetesTransaction(cnx) + 1

@@ -107,6 +107,7 @@ Namespace DevExpress.XtraEditors
 
         ' Raises EditValueChanged on the editor and on its Properties.
         Protected Sub RaiseEditValueChanged()
+            If Properties.IsLoading Then Return
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             Properties.RaiseEditValueChanged(Me, EventArgs.Empty)
             RaiseEvent Modified(Me, EventArgs.Empty)

@@ -84,6 +84,7 @@ Namespace DevExpress.XtraEditors
                 Next
             End If
             MyBase.OnEditValueChanged()
+            If Properties.IsLoading Then Return
             RaiseEvent CheckedChanged(Me, EventArgs.Empty)
             RaiseEvent CheckStateChanged(Me, EventArgs.Empty)
             Properties.RaiseCheckedChanged(Me, EventArgs.Empty)

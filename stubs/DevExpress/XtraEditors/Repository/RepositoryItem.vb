@@ -140,10 +140,22 @@ Namespace DevExpress.XtraEditors.Repository
             RaiseEvent EditValueChanging(sender, e)
         End Sub
 
+        ' Between BeginInit and EndInit (the designer's InitializeComponent) the editor takes the
+        ' values set but raises no events about them.
+        Private mInit As Integer
+
+        Public ReadOnly Property IsLoading As Boolean
+            Get
+                Return mInit > 0
+            End Get
+        End Property
+
         Public Overridable Sub BeginInit() Implements ISupportInitialize.BeginInit
+            mInit += 1
         End Sub
 
         Public Overridable Sub EndInit() Implements ISupportInitialize.EndInit
+            If mInit > 0 Then mInit -= 1
             OnPropertiesChanged()
         End Sub
     End Class
