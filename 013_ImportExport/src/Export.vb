@@ -16,7 +16,7 @@ Module Export
     ''' order is the order used by "/all" and by ToutExporter.
     ''' </summary>
     Friend Enum ListeBDDExportable
-        PTFW
+        PtfW
         VIRW
         PREW
         RELW
@@ -29,13 +29,13 @@ Module Export
         cofacerating
         LOGW
         PaysDevise
-        Connexion
+        CONNEXION
         Semaphore
         TSS
         SEPA_DD_B2B
         SMR
         PJ_SMR
-        Mandats
+        MANDATS
     End Enum
 
     ''' <summary>
@@ -540,8 +540,8 @@ Module Export
 
             ' Switches add bases in the order given; a repeated switch converts that base again
             ' and unknown switches are ignored. "/all" replaces the list with every enum value and
-            ' ignores later arguments. cofacerating, PaysDevise, Connexion, Semaphore, TSS, SMR,
-            ' PJ_SMR and Mandats have no switch of their own.
+            ' ignores later arguments. cofacerating, PaysDevise, CONNEXION, Semaphore, TSS, SMR,
+            ' PJ_SMR and MANDATS have no switch of their own.
             For Each strArgument In Arguments
                 Select Case strArgument
                     Case "/ete"
@@ -549,7 +549,7 @@ Module Export
                     Case "/pre"
                         objListeExportBDD.ListeBDDAExporter.Add(ListeBDDExportable.PREW)
                     Case "/ptf"
-                        objListeExportBDD.ListeBDDAExporter.Add(ListeBDDExportable.PTFW)
+                        objListeExportBDD.ListeBDDAExporter.Add(ListeBDDExportable.PtfW)
                     Case "/rlc"
                         objListeExportBDD.ListeBDDAExporter.Add(ListeBDDExportable.RELLCRW)
                     Case "/rel"

@@ -921,7 +921,7 @@ Partial Class FormExport
         Me.chkExportMDBMandats.Properties.Caption = "Mandats"
         Me.chkExportMDBMandats.Size = New System.Drawing.Size(136, 19)
         Me.chkExportMDBMandats.TabIndex = 31
-        Me.chkExportMDBMandats.Tag = "Mandats"
+        Me.chkExportMDBMandats.Tag = "MANDATS"
         '
         'chkExportMDBPaysDevise
         '
@@ -976,7 +976,7 @@ Partial Class FormExport
         Me.chkExportMDBConnexion.Properties.Caption = "Connexion"
         Me.chkExportMDBConnexion.Size = New System.Drawing.Size(89, 19)
         Me.chkExportMDBConnexion.TabIndex = 26
-        Me.chkExportMDBConnexion.Tag = "Connexion"
+        Me.chkExportMDBConnexion.Tag = "CONNEXION"
         '
         'chkExportMDBRating
         '
@@ -1108,7 +1108,7 @@ Partial Class FormExport
         Me.chkPortfeuille.Properties.Caption = "Portefeuille"
         Me.chkPortfeuille.Size = New System.Drawing.Size(83, 19)
         Me.chkPortfeuille.TabIndex = 13
-        Me.chkPortfeuille.Tag = "PTFW"
+        Me.chkPortfeuille.Tag = "PtfW"
         '
         'chkUniquementLesBases
         '
