@@ -217,7 +217,7 @@ Public Class FormRapportImportation
         Dim data() As String = listeLignesRapport(i).Split(ControlChars.Tab)
         Dim dr As DataRow = dtEnregistrements.NewRow()
         For y As Integer = 0 To data.Length - 1
-          If dr.Table.Columns(y).DataType.ToString Is GetType(Integer).ToString Then
+          If dr.Table.Columns(y).DataType.ToString = GetType(Integer).ToString Then
             If TurboDLL.General.TransformeCBool(data(y)) Then
               dr(y) = 1
             Else

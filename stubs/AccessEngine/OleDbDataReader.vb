@@ -49,16 +49,22 @@ Public NotInheritable Class OleDbDataReader
             _types(i) = typColonne
         Next
 
-        ' As in Access, a name that two columns share (SELECT * over a join) takes its table's
-        ' name: "DOMICILIATION_SOCIETE.DOS_CODE".
+        ' As in Access, a name that columns of two tables share (SELECT * over a join) takes its
+        ' table's name: "DOMICILIATION_SOCIETE.DOS_CODE". A column of one table listed twice keeps
+        ' its name (the data adapter numbers the second one).
         Dim doublons = _noms.GroupBy(Function(strNom) strNom, StringComparer.OrdinalIgnoreCase).Where(Function(g) g.Count() > 1).Select(Function(g) g.Key).ToList()
         If doublons.Count > 0 Then
             Dim schema As DataTable = _interne.GetSchemaTable()
+            Dim tables(n - 1) As String
             For i As Integer = 0 To n - 1
-                If doublons.Contains(_noms(i), StringComparer.OrdinalIgnoreCase) AndAlso i < schema.Rows.Count Then
-                    Dim strTable As String = Convert.ToString(schema.Rows(i)("BaseTableName"))
-                    If strTable <> "" Then _noms(i) = strTable & "." & _noms(i)
-                End If
+                tables(i) = If(i < schema.Rows.Count, Convert.ToString(schema.Rows(i)("BaseTableName")), "")
+            Next
+            For Each strDoublon As String In doublons
+                Dim indices As List(Of Integer) = Enumerable.Range(0, n).Where(Function(i) String.Equals(_noms(i), strDoublon, StringComparison.OrdinalIgnoreCase)).ToList()
+                If indices.Select(Function(i) tables(i)).Distinct(StringComparer.OrdinalIgnoreCase).Count() < 2 Then Continue For
+                For Each i As Integer In indices
+                    If tables(i) <> "" Then _noms(i) = tables(i) & "." & _noms(i)
+                Next
             Next
         End If
     End Sub
