@@ -2226,7 +2226,7 @@ Module Export
                                             ByVal intCountLignes As Integer, ByVal strNomChampAuto As String) As String
 
         ' The INI file is read again for every row. The setting defaults to True.
-        Dim RIBSepare As Boolean = TurboDLL.General.TransformeCBool(New GestionDesFichiersIni.GestionFichierIni(Path.Combine(System.Windows.Forms.Application.StartupPath, "RalreRex.ini")).LireINI("IMPEXP", "chkExporterRibSeparesParDesEspaces", "True"))
+        Dim RIBSepare As Boolean = TurboDLL.General.TransformeCBool(New GestionDesFichiersIni.GestionFichierIni(Path.Combine(System.Windows.Forms.Application.StartupPath, "bpeuro.ini")).LireINI("IMPEXP", "chkExporterRibSeparesParDesEspaces", "True"))
         Dim intCountColonnes As Integer
         Dim ligneRapportModif As New EntreeRapport
         Dim strRIBParent As String = String.Empty

@@ -1178,8 +1178,8 @@ Public Class FormExportEcritures
     Private Function ExporterEcritures() As String
 
         Dim lstChamps As New HashTableWithToString
-        ' Company and account names are exported only when RalreRex.ini asks for them.
-        Dim exporterNomSocieteEtNomDosIntitule As Boolean = TransformeCBool(New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(Application.StartupPath, "RalreRex.ini")).LireINI("IMPEXP", "chkExporterSocNomDosIntitule", "False"))
+        ' Company and account names are exported only when bpeuro.ini (FormParametrage) asks for them.
+        Dim exporterNomSocieteEtNomDosIntitule As Boolean = TransformeCBool(New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(Application.StartupPath, "bpeuro.ini")).LireINI("IMPEXP", "chkExporterSocNomDosIntitule", "False"))
         If exporterNomSocieteEtNomDosIntitule = True Then
             lstChamps.Add("NOM_SOCIETE", "")
             lstChamps.Add("NOM_COMPTE", "")

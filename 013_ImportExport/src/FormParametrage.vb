@@ -39,7 +39,7 @@ Public Class FormParametrage
     ''' </summary>
     Private Sub FormParametrage_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim mGestionIni As GestionFichierIni
-        mGestionIni = New GestionFichierIni(Path.Combine(Application.StartupPath, "BPEuro.ini"))
+        mGestionIni = New GestionFichierIni(Path.Combine(Application.StartupPath, "bpeuro.ini"))
         ' INI keys are the control Names, so renaming a checkbox orphans its saved value. Load
         ' reads the same keys, so both sides must match.
         mGestionIni.EcrireINI(Rubrique, chkExporterRibSeparesParDesEspaces.Name, CStr(chkExporterRibSeparesParDesEspaces.Checked))
@@ -49,7 +49,7 @@ Public Class FormParametrage
 
     Private Sub FormParametrage_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim mGestionIni As GestionFichierIni
-        mGestionIni = New GestionFichierIni(Path.Combine(Application.StartupPath, "BPEuro.ini"))
+        mGestionIni = New GestionFichierIni(Path.Combine(Application.StartupPath, "bpeuro.ini"))
         ' These defaults apply only when the key is missing, and they override the designer's
         ' EditValue of True. CBool throws on stored text that is neither a Boolean nor a number.
         chkExporterRibSeparesParDesEspaces.Checked = CBool(mGestionIni.LireINI(Rubrique, chkExporterRibSeparesParDesEspaces.Name, "True"))

@@ -2472,7 +2472,7 @@ Module Import_Vir_Eur
     ''' and gives "010", "14" and "0".
     ''' </summary>
     Private Sub getInfosBPEuroINI()
-        Dim fIniFile As New GestionDesFichiersIni.GestionFichierIni(Path.Combine(Application.StartupPath, "BPEuro.ini"))
+        Dim fIniFile As New GestionDesFichiersIni.GestionFichierIni(Path.Combine(Application.StartupPath, "bpeuro.ini"))
         strCodeEco = fIniFile.LireINI("Virements Internationaux", "CodeEco", "-1")
         strCodeFrais = fIniFile.LireINI("Virements Internationaux", "CodeFrais", "-1")
         strModeReg = fIniFile.LireINI("Virements Internationaux", "ModeReg", "-1")

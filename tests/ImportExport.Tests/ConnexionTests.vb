@@ -33,4 +33,27 @@ Public Class ConnexionTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ConfigXML_UnHashDeSecuriteQuiNeCorrespondPas_ArreteLApplication()
+        Using inst As New Installation()
+            ' The SECURITE table holds the key of another Config.XML.
+            inst.Executer("SE_SOCW.accdb", "INSERT INTO SECURITE (SECU_HASH, SECU_CONFIG_PATH) VALUES ('CLE-D-UN-AUTRE-CONFIG', ?)", inst.Config)
+            Dim r As Repondeur = inst.Lancer(Function(f) False)
+            Assert.DoesNotContain("FormAccueil", r.Fenetres)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConfigXML_ModifieHorsDeLApplication_ArreteLApplication()
+        Using inst As New Installation()
+            File.WriteAllText(inst.Config, File.ReadAllText(inst.Config).Replace("SERIE-ESSAI-013", "SERIE-MODIFIEE"))
+            Dim r As Repondeur = inst.Lancer(Function(f)
+                                                 If Repondeur.EstMessage(f) Then Repondre(f, DialogResult.OK) : Return True
+                                                 Return False
+                                             End Function)
+            Assert.DoesNotContain("FormAccueil", r.Fenetres)
+            Assert.Contains(r.Messages, Function(m) m.Contains("L'application va être arrêtée"))
+        End Using
+    End Sub
+
 End Class
