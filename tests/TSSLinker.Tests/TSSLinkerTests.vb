@@ -20,9 +20,13 @@ Public Class TSSLinkerTests
         Assert.True(TSSLinker.General.EnvoyerReleve(False))
     End Sub
 
-    ''' <summary>A record of 120 characters (CFONB 120), the fields at their 1-based positions.</summary>
+    ''' <summary>A record of 120 characters (CFONB 120) or more, the fields at their 1-based positions.</summary>
     Private Shared Function Enregistrement(ByVal ParamArray champs() As Object) As String
-        Dim ligne As Char() = New String(" "c, 120).ToCharArray()
+        Dim intLongueur As Integer = 120
+        For i As Integer = 0 To champs.Length - 1 Step 2
+            intLongueur = Math.Max(intLongueur, CInt(champs(i)) - 1 + CStr(champs(i + 1)).Length)
+        Next
+        Dim ligne As Char() = New String(" "c, intLongueur).ToCharArray()
         For i As Integer = 0 To champs.Length - 1 Step 2
             Dim strValeur As String = CStr(champs(i + 1))
             strValeur.CopyTo(0, ligne, CInt(champs(i)) - 1, strValeur.Length)
@@ -164,6 +168,45 @@ Public Class TSSLinkerTests
             Assert.Equal(0, EnvironnementTSS.Lire("SELECT * FROM ECRITURE", ListeBDD.SE_RELW).Rows.Count)
             Assert.True(File.Exists(strFichier))
             Assert.Contains("ne mène pas de son ancien solde", env.Rapport())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Integration_impayes_integre_les_impayes_CFONB_240_du_dossier_AFB()
+        Using env As New EnvironnementTSS()
+            Dim intDosCode As Integer = env.CreerCompte()
+            File.WriteAllLines(Path.Combine(env.strAFB, "REJETS.IMP"), {
+                Enregistrement(1, "31", 3, "000001", 9, "61", 11, "030124", 22, "30002", 27, "00550", 32, "0000157841Z", 240, " "),
+                Enregistrement(1, "34", 3, "000002", 9, "61", 11, "030124", 17, "E", 22, "30002", 27, "00550", 32, "0000157841Z", 43, "SOCIETE TEST",
+                               78, "10107", 83, "00123", 88, "00012345678", 99, "CLIENT MARTIN", 153, "REF-PRLV-1", 184, "ABONNEMENT", 215, "040124", 221, "000000", 227, "AM", 229, "000000012550"),
+                Enregistrement(1, "39", 3, "000003", 9, "61", 11, "030124", 240, " ")})
+
+            EnvironnementTSS.LancerTSSLinker("/integration_impayes")
+
+            Dim drImpaye As DataRow = EnvironnementTSS.Lire("SELECT * FROM IMPAYE", ListeBDD.SE_RELW).Rows.Cast(Of DataRow)().Single()
+            Assert.Equal(intDosCode, CInt(drImpaye("DOS_CODE")))
+            Assert.Equal("CLIENT MARTIN", CStr(drImpaye("NOM_DESTINATAIRE")))
+            Assert.Equal("AM", CStr(drImpaye("MOTIF_REJET")))
+            Assert.Equal(125.5, CDbl(drImpaye("MONTANT")))
+            Assert.Equal(#1/4/2024#, CDate(drImpaye("DATE_COMPENSATION")))
+            Assert.True(File.Exists(Path.Combine(env.strAFB, "ARCHIVES", "REJETS.IMP")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Integration_sepamail_garde_les_missives_recues_a_traiter()
+        Using env As New EnvironnementTSS()
+            File.WriteAllText(Path.Combine(env.strAFB, "MISSIVES.XML"),
+                "<SEPAMAIL_Fichier><MsgId>M1</MsgId><NbMsv>1</NbMsv><Msv><sepamail_missive_001><MsvHdr><SndDtTm>2024-01-05T10:00:00</SndDtTm>" &
+                "<Snd><BIC>BNPAFRPP</BIC><IBAN>FR7630002005500000157841Z25</IBAN></Snd></MsvHdr><MsvTyp>ack</MsvTyp></sepamail_missive_001></Msv></SEPAMAIL_Fichier>")
+
+            EnvironnementTSS.LancerTSSLinker("/integration_sepamail")
+
+            Dim drMissive As DataRow = EnvironnementTSS.Lire("SELECT * FROM SMR_MISSIVE_RECUE", ListeBDD.SE_SMR).Rows.Cast(Of DataRow)().Single()
+            Assert.Equal("ack", CStr(drMissive("MSV_TYP")))
+            Assert.Equal("BNPAFRPP", CStr(drMissive("SND_BIC")))
+            Assert.Equal("A_TRAITER", CStr(drMissive("ETAT")))
+            Assert.True(File.Exists(Path.Combine(env.strAFB, "ARCHIVES", "MISSIVES.XML")))
         End Using
     End Sub
 
