@@ -2,7 +2,7 @@ Imports System.Net
 
 ''' <summary>
 ''' TurboDLL.Internet: the posts to the servers of the suite (TSS) and the proxy that they go
-''' through, as the Internet settings of bpeuro.ini give it (the 007_Proxy dialog writes them).
+''' through.
 ''' </summary>
 Public Module Internet
 
@@ -31,27 +31,17 @@ Public Module Internet
     End Function
 
     ''' <summary>
-    ''' Sets the proxy of the posts from bpeuro.ini [INTERNET]: Type_Proxy Proxy_Configuration_Manuel
-    ''' (AdresseProxy, PortProxy, with LoginProxy, PasswordProxy encrypted and DomaineProxy when
-    ''' ParametrageUserPassword is OUI), Proxy_Detection_Auto or Proxy_Configuration_Proxy_Automatique
-    ''' (the system's proxy), otherwise a direct connection. The form and the test are for the
-    ''' programs with a user; a failure leaves the previous proxy.
+    ''' Sets the proxy of the posts as the Internet settings of the suite give it: the proxy
+    ''' library of the suite (proxyv2.dll beside the programs, 007_Proxy's Proxy.ClassProxy, reached
+    ''' by its name as it references TurboDLL) detects it, testing it on the TSS server when asked.
+    ''' Without that library, or on error, the proxy stays as it was.
     ''' </summary>
     Public Sub DetectionProxy(Optional ByRef FormPP As Form = Nothing, Optional ByVal TestProxy As Boolean = True)
         Try
-            Dim ini As New GestionDesFichiersIni.GestionFichierIni(GestionDesFichiersIni.gstrPathBPEuroIni)
-            Select Case ini.LireINI("INTERNET", "Type_Proxy", "")
-                Case "Proxy_Configuration_Manuel"
-                    Dim proxy As New WebProxy(ini.LireINI("INTERNET", "AdresseProxy", ""), CInt(Val(ini.LireINI("INTERNET", "PortProxy", "0"))))
-                    If UCase(ini.LireINI("INTERNET", "ParametrageUserPassword", "")) = "OUI" Then
-                        proxy.Credentials = New NetworkCredential(ini.LireINI("INTERNET", "LoginProxy", ""), DeCrypter(ini.LireINI("INTERNET", "PasswordProxy", "")), ini.LireINI("INTERNET", "DomaineProxy", ""))
-                    End If
-                    WebRequest.DefaultWebProxy = proxy
-                Case "Proxy_Detection_Auto", "Proxy_Configuration_Proxy_Automatique"
-                    WebRequest.DefaultWebProxy = WebRequest.GetSystemWebProxy()
-                Case Else
-                    WebRequest.DefaultWebProxy = New WebProxy()
-            End Select
+            Dim typeProxy As Type = Type.GetType("Proxy.ClassProxy, proxyv2")
+            If typeProxy Is Nothing Then Return
+            Dim objProxy As Object = Activator.CreateInstance(typeProxy, New Object() {FormPP})
+            WebRequest.DefaultWebProxy = CType(CallByName(objProxy, "Detection", CallType.Method, TestProxy, TSS.gstrServeurTSS), IWebProxy)
         Catch ex As Exception
             'si erreur,on ne fait rien
         End Try
