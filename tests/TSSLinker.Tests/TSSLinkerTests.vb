@@ -172,6 +172,22 @@ Public Class TSSLinkerTests
     End Sub
 
     <Fact>
+    Public Sub Bases_plus_recentes_que_le_programme_rien_n_est_integre_et_un_TurboUpdate_est_demande()
+        Using env As New EnvironnementTSS()
+            env.CreerCompte()
+            EnvironnementTSS.Executer("CREATE TABLE VERSION (NUM_VERSION LONG)", ListeBDD.SE_SOCW)
+            EnvironnementTSS.Executer("INSERT INTO VERSION (NUM_VERSION) VALUES (7)", ListeBDD.SE_SOCW)
+            File.WriteAllLines(Path.Combine(env.strAFB, "RELEVE.EXT"), {LigneCompte("01", "010124", "0000000010000{"), LigneCompte("07", "020124", "0000000010000{")})
+
+            EnvironnementTSS.LancerTSSLinker("/integration")
+
+            Assert.Equal(0, EnvironnementTSS.Lire("SELECT * FROM RELEVE", ListeBDD.SE_RELW).Rows.Count)
+            Assert.Contains("Un TurboUpdate est nécessaire", env.Rapport())
+            Assert.Contains("SE_SOCW.accdb en version 7", env.Rapport())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Integration_impayes_integre_les_impayes_CFONB_240_du_dossier_AFB()
         Using env As New EnvironnementTSS()
             Dim intDosCode As Integer = env.CreerCompte()
