@@ -1,6 +1,6 @@
+' Stands in for the TSS server: everything it keeps (etat.xml of its folder).
 Imports System.Xml.Serialization
 
-' Stands in for the TSS server: everything it keeps (etat.xml of its folder).
 Public Class EtatServeur
     Public Property Suites As New List(Of SuiteServeur)
     Public Property Smartphones As New List(Of SmartphoneServeur)

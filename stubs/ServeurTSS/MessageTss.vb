@@ -1,9 +1,9 @@
-Imports System.Security.Cryptography
-
 ' Stands in for the TSS server: a Tss_Xml message as the suite writes it (its XML is the
 ' XmlSerializer layout of TurboDLL.TSS.Tss_Xml), read and written with LINQ to XML. The signature
 ' covers the text of ContenuASigner: each field on a line, the signatures ("S:profil|date|id")
 ' then the pieces ("M:destinataires|order id|type|zip|content") after them; RSA, SHA-256, PKCS#1.
+Imports System.Security.Cryptography
+
 Public Class MessageTss
 
     Public Const FORMAT_DATE As String = "yyyy-MM-dd'T'HH:mm:ss"

@@ -1,7 +1,3 @@
-Imports System.Net
-Imports System.Security.Cryptography
-Imports System.Security.Cryptography.X509Certificates
-
 ' Stands in for the TSS (VALNOTRA) smartphone server: an HTTP listener on 127.0.0.1 that takes
 ' the signed messages of the suites (USERS, USERS_ORDER, USERS_ACK, GET_SYNC_DATES, USERS_RELEVE,
 ' historique_msg_ota) and their statistics, checks each against the certificate of the suite
@@ -10,6 +6,10 @@ Imports System.Security.Cryptography.X509Certificates
 ' (ERR-SUITE.1 unknown suite, ERR-SUITE.2 bad signature, ERR-MESSAGE.3 unreadable,
 ' ERR-MESSAGE.4 unknown kind). Its smartphones and their validations are given to it
 ' (AjouterSmartphone, AjouterValidation, or etat.xml), as the smartphones would.
+Imports System.Net
+Imports System.Security.Cryptography
+Imports System.Security.Cryptography.X509Certificates
+
 Public Class ServeurTSS
 
     Private ReadOnly _listener As New HttpListener()
