@@ -328,6 +328,19 @@ long WritePrivateProfileStringA(const char *section, const char *key, const char
     return 1;
 }
 
+/* kernel32 AttachConsole / FreeConsole (012's help text): a process started from a terminal
+   already writes to it, so attaching to the parent's console and leaving it succeed at once. */
+int AttachConsole(int process_id)
+{
+    (void)process_id;
+    return 1;
+}
+
+int FreeConsole(void)
+{
+    return 1;
+}
+
 /* ---- winhttp: the proxy settings of the machine (WinHttpVB.vb) ----
  * There is no Internet Explorer configuration and no proxy auto-configuration here: the
  * current user has no proxy set, and a proxy lookup for any address answers "no proxy"
