@@ -65,6 +65,34 @@ Public MustInherit Class Installation
         Return strChemin
     End Function
 
+    ''' <summary>
+    ''' Runs TurboFileConverter.exe from the command line, as a user or SEv2 does, on this
+    ''' installation (its Config.XML beside the program); the exit code and what it wrote.
+    ''' </summary>
+    Protected Function LancerConvertisseur(ByVal ParamArray args() As String) As Tuple(Of Integer, String)
+        BaseDeDonnees.FermetureBasesDeDonnees()
+        Dim strDossierProgramme As String = AppDomain.CurrentDomain.BaseDirectory
+        File.Copy(ConfigXMLSe.FichierConfig, Path.Combine(strDossierProgramme, "Config.XML"), True)
+        Try
+            Dim info As New ProcessStartInfo("mono", """" & Path.Combine(strDossierProgramme, "TurboFileConverter.exe") & """ " & String.Join(" ", args.Select(Function(a) """" & a & """"))) With {
+                .UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = strDossier}
+            info.EnvironmentVariables("MONO_IOMAP") = "all"
+            Using p As Process = Process.Start(info)
+                Dim strSortie As String = p.StandardOutput.ReadToEnd()
+                Assert.True(p.WaitForExit(60000))
+                Return Tuple.Create(p.ExitCode, strSortie)
+            End Using
+        Finally
+            File.Delete(Path.Combine(strDossierProgramme, "Config.XML"))
+        End Try
+    End Function
+
+    ''' <summary>The last conversion report of the program (log\RapportDeConversion.txt).</summary>
+    Protected Shared Function RapportDeConversion() As String
+        Dim strRapport As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "log", "RapportDeConversion.txt")
+        Return If(File.Exists(strRapport), File.ReadAllText(strRapport), "")
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         BaseDeDonnees.PurgeBddMemoire()
         BaseDeDonnees.FermetureBasesDeDonnees()
