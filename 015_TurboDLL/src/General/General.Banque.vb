@@ -139,17 +139,17 @@ Partial Public Module General
     End Function
 
     ''' <summary>
-    ''' Checks a BIC against the bank that the IBAN's bank code gives in the SWIFT directory
-    ''' (SWIFT_BICPlusIBAN, BANQUE, values stored encrypted). Nothing when there is nothing to
-    ''' check (no IBAN, no BIC or NOTPROVIDED, country or bank code length unknown); otherwise the
-    ''' BIC, with strErrMsg holding the message when they don't match ("" when they do).
+    ''' Tells whether a BIC can be checked against the SWIFT directory (SWIFT_BICPlusIBAN, values
+    ''' stored encrypted): Nothing when there is nothing to check (no IBAN, no BIC or NOTPROVIDED,
+    ''' country or bank code length unknown); otherwise the BIC, with strErrMsg holding the message
+    ''' when the IBAN's bank is missing from the directory ("" when it is there: the caller then
+    ''' compares the BIC with the directory's). The directory is read from its base in both modes.
     ''' </summary>
     Public Function GeneralControlerBicIban(ByVal strIBAN As String, ByVal strBic As String, ByRef strErrMsg As String, Optional ByVal blnModeSansAcces As Boolean = False) As String
         strErrMsg = ""
         strIBAN = TransformeCStr(strIBAN, False, True)
         strBic = TransformeCStr(strBic, False, True)
         If strIBAN.Length <= 4 OrElse strBic = "" OrElse strBic = "NOTPROVIDED" Then Return Nothing
-        Dim strBic8 As String = If(strBic.Length = 11 AndAlso strBic.EndsWith("XXX", StringComparison.OrdinalIgnoreCase), strBic.Substring(0, 8), strBic)
         Dim strCodePays As String = strIBAN.Substring(0, 2)
 
         Dim dtTaille As DataTable = RecupererDonneesBase("SELECT TAILLE, BankIdentifierPosition FROM TAILLE_CODE_BANQUE WHERE CODE_PAYS = @P1", ListeBDD.SWIFT_BICPlusIBAN, False, Nothing, -1, Nothing, ParametresBanque(strCodePays))
@@ -159,25 +159,10 @@ Partial Public Module General
         If intTaille <= 0 OrElse strIBAN.Length < intPosition - 1 + intTaille Then Return Nothing
         Dim strCodeBanque As String = strIBAN.Substring(intPosition - 1, intTaille)
 
-        Dim dtIban As DataTable = RecupererDonneesBase("SELECT IbanBicCode, UniqueBicCode, ParentBankCode FROM BANQUE WHERE IbanCountryCode = @P1 AND UniqueIbanNationalId = @P2", ListeBDD.SWIFT_BICPlusIBAN, False, Nothing, -1, Nothing, ParametresBanque(Crypter(strCodePays), Crypter(strCodeBanque)))
+        Dim dtIban As DataTable = RecupererDonneesBase("SELECT IbanBicCode FROM BANQUE WHERE IbanCountryCode = @P1 AND UniqueIbanNationalId = @P2", ListeBDD.SWIFT_BICPlusIBAN, False, Nothing, -1, Nothing, ParametresBanque(Crypter(strCodePays), Crypter(strCodeBanque)))
         If dtIban Is Nothing OrElse dtIban.Rows.Count = 0 Then
             strErrMsg = "Le code BIC est incohérent avec l'IBAN saisi (IBAN introuvable dans le référentiel)."
-            Return strBic
         End If
-        Dim strBicIban As String = DeCrypter(TransformeCStr(dtIban.Rows(0)("IbanBicCode"), False, True)).Trim
-        Dim strBicUnique As String = DeCrypter(TransformeCStr(dtIban.Rows(0)("UniqueBicCode"), False, True)).Trim
-        For Each strConnu As String In {strBicIban, strBicUnique}
-            If strConnu <> "" AndAlso (strConnu = strBic OrElse strConnu = strBic8 OrElse strConnu.StartsWith(strBic8) OrElse strBic.StartsWith(strConnu)) Then Return strBic
-        Next
-
-        ' Banks of one group may share a BIC: the parent bank of the BIC is then the IBAN's.
-        Dim dtBic As DataTable = RecupererDonneesBase("SELECT ParentBankCode FROM BANQUE WHERE UniqueBicCode = @P1 OR IbanBicCode = @P1", ListeBDD.SWIFT_BICPlusIBAN, False, Nothing, -1, Nothing, ParametresBanque(Crypter(strBic8)))
-        If dtBic IsNot Nothing AndAlso dtBic.Rows.Count > 0 AndAlso
-            TransformeCStr(dtBic.Rows(0)("ParentBankCode"), False, True) <> "" AndAlso
-            TransformeCStr(dtBic.Rows(0)("ParentBankCode"), False, True) = TransformeCStr(dtIban.Rows(0)("ParentBankCode"), False, True) Then
-            Return strBic
-        End If
-        strErrMsg = "Le code BIC est incohérent avec l'IBAN saisi." & If(strBicIban <> "", "(BIC associé : " & strBicIban & ")", "")
         Return strBic
     End Function
 
