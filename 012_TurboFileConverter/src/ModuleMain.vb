@@ -14,7 +14,7 @@ Imports System.Runtime.InteropServices
 ''' Entry module of the converter. Main picks one of three modes from the arguments and reports
 ''' through NewPivot, and the process exit code follows GblnErreurDetectee.
 ''' </summary>
-Module ModuleMain
+Public Module ModuleMain
     ''' <summary>
     ''' Shared handle on Bpeuro.ini, opened at the start of Main before any setting is read.
     ''' </summary>

@@ -40,7 +40,8 @@ Public MustInherit Class Installation
             Next
         Next
 
-        ' The converter as at start.
+        ' The converter as at start (Main opens Bpeuro.ini beside the program first).
+        ModuleMain.GBPEuroIni = New GestionDesFichiersIni.GestionFichierIni(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Bpeuro.ini"))
         General.NewPivot = New Pivot
         General.gstrFileFrom = "" : General.gstrFileTo = "" : General.gstrFileErr = "" : General.gstrFileBak = ""
         General.GblnErreurDetectee = False
@@ -118,6 +119,11 @@ Public MustInherit Class Installation
     Protected Shared Function RapportDeConversion() As String
         Dim strRapport As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "log", "RapportDeConversion.txt")
         Return If(File.Exists(strRapport), File.ReadAllText(strRapport), "")
+    End Function
+
+    ''' <summary>The entries of the conversion report kept by the pivot, one a line (for the failure messages).</summary>
+    Protected Shared Function RapportPivot() As String
+        Return String.Join(vbLf, NewPivot.Rapport.Select(Function(e) e.Contenu))
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
