@@ -46,6 +46,7 @@ Public MustInherit Class Installation
         General.gstrFileFrom = "" : General.gstrFileTo = "" : General.gstrFileErr = "" : General.gstrFileBak = ""
         General.GblnErreurDetectee = False
         General.gblnCreationCompteAuto = False : General.gintLimitMandat = -1 : General.gintNbMandat = 0
+        General.gIntMaxNbLignesCFONB = -1
         Assert.True(BaseDeDonnees.OuvertureBasesDeDonnees(ADODB.ConnectModeEnum.adModeReadWrite, False))
     End Sub
 
