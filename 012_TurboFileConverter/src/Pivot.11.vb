@@ -423,8 +423,8 @@ ReferenceNonTrouvee:
                             Case RegleCreation.SelectionPredefinie.NUMERO_SEQUENTIEL : strNomMandat &= ComblerString(Now.DayOfYear, True, "0", 3)
                             Case RegleCreation.SelectionPredefinie.JOUR : strNomMandat &= ComblerString(Now.Day, True, "0", 2)
                             Case RegleCreation.SelectionPredefinie.MOIS : strNomMandat &= ComblerString(Now.Month, True, "0", 2)
-                            Case RegleCreation.SelectionPredefinie.ANNEE_2CARACTERES : strNomMandat &= Now.ToString("yyyy")
-                            Case RegleCreation.SelectionPredefinie.ANNEE_4CARACTERES : strNomMandat &= Now.ToString("yy")
+                            Case RegleCreation.SelectionPredefinie.ANNEE_2CARACTERES : strNomMandat &= Now.ToString("yy")
+                            Case RegleCreation.SelectionPredefinie.ANNEE_4CARACTERES : strNomMandat &= Now.ToString("yyyy")
                             Case RegleCreation.SelectionPredefinie.DATE_SIGNATURE : strNomMandat &= Now.ToString("dd-MM-yyyy")
                             Case RegleCreation.SelectionPredefinie.DATE_SIGNATURE_TRAITEMENT : strNomMandat &= Now.ToString("MM-dd-yyyy")
                             ' For example, gintIncrementAuto 42 gives "000042".

@@ -68,4 +68,22 @@ Public Class ConversionPrelevementsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ConversionCFONB160_Prelevements_ReferenceMandatPersonnalisee_AnneeSurDeuxCaracteres()
+        ' The user's rules (PARAM_DIVERS CONVERSION_EXTERNE): "RUM", the year on 2 characters, the increment.
+        General.gblnReferenceMandatManuelle = True
+        General.gRefMandatManuelle = New TurboDLL.General.ReferenceMandatManuelle()
+        General.gRefMandatManuelle.ReglesCreation.Add(New TurboDLL.General.RegleCreation("RUM"))
+        General.gRefMandatManuelle.ReglesCreation.Add(New TurboDLL.General.RegleCreation(TurboDLL.General.RegleCreation.SelectionPredefinie.AnneeCourte))
+        General.gRefMandatManuelle.ReglesCreation.Add(New TurboDLL.General.RegleCreation(TurboDLL.General.RegleCreation.SelectionPredefinie.Increment))
+        Dim strFichier As String = FichierPrelevementsCfonb160()
+        General.gstrFileFrom = strFichier
+        General.gblnCreationCompteAuto = True
+
+        NewPivot.RemplirPivotCFONB_160(strFichier, Pivot.GetFileType(strFichier))
+        NewPivot.ToSDD(strFichier & ".SDD")
+
+        Assert.Equal("RUM" & Now.ToString("yy") & "000001", TransformeCStr(RecupererDonneeChamp(ModuleSEPADebitDirect.BDD, "MANDAT", "MANDAT_REF")))
+    End Sub
+
 End Class

@@ -47,6 +47,7 @@ Public MustInherit Class Installation
         General.GblnErreurDetectee = False
         General.gblnCreationCompteAuto = False : General.gintLimitMandat = -1 : General.gintNbMandat = 0
         General.gIntMaxNbLignesCFONB = -1
+        General.gblnReferenceMandatManuelle = False : General.gRefMandatManuelle = Nothing
         Assert.True(BaseDeDonnees.OuvertureBasesDeDonnees(ADODB.ConnectModeEnum.adModeReadWrite, False))
     End Sub
 
