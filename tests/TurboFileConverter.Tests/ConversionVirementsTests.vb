@@ -64,4 +64,32 @@ Public Class ConversionVirementsTests
         Assert.Equal({"30"}, MontantsSCTv3(lstParties(1) & ".SCT"))
     End Sub
 
+    <Fact>
+    Public Sub ConversionCFONB160_EnSCTv4_OperationNonSEPAbleEnFichierERREtRapports()
+        ' The second transfer goes to a bank missing from the directories: it is not SEPA-able.
+        Dim strFichier As String = Fichier("VIR160.TXT",
+            Enregistrement(160, 1, "0302", 13, "123456", 26, "15015", 31, "SOCIETE EMETTRICE", 55, "REF0001", 80, "E", 87, "00001", 92, "00012345678", 150, BANQUE_EMETTEUR),
+            Operation("VIR000000001", "0000000000001000"),
+            Enregistrement(160, 1, "0602", 13, "123456", 19, "VIR000000002", 31, "BENEFICIAIRE DEUX", 87, "00003", 92, "00011111111", 103, "0000000000002000", 150, "99999"),
+            Enregistrement(160, 1, "0802", 13, "123456", 103, "0000000000003000"))
+        General.gstrFileFrom = strFichier
+        General.gstrFileErr = Path.Combine(strDossier, "VIR160.ERR")
+        General.gstrFileRapportFormate = Path.Combine(strDossier, "RAPPORT.TXT")
+
+        NewPivot.RemplirPivotCFONB_160(strFichier, Pivot.GetFileType(strFichier))
+        NewPivot.ToSCTv4(strFichier & ".SCT")
+        NewPivot.GenererRapport()
+
+        Dim doc As New XmlDocument()
+        doc.Load(strFichier & ".SCT")
+        Dim ns As New XmlNamespaceManager(doc.NameTable)
+        ns.AddNamespace("p", "urn:iso:std:iso:20022:tech:xsd:pain.001.001.03")
+        Assert.Equal({"10"}, doc.SelectNodes("//p:CdtTrfTxInf/p:Amt/p:InstdAmt", ns).Cast(Of XmlNode).Select(Function(n) n.InnerText).ToArray())
+        Dim lignesErreur() As String = File.ReadAllLines(General.gstrFileErr)
+        Assert.Equal({"03", "06", "08"}, lignesErreur.Select(Function(l) l.Substring(0, 2)).ToArray())
+        Assert.Contains("BENEFICIAIRE DEUX", lignesErreur(1))
+        Assert.True(File.Exists(strFichier & ".BAK"))
+        Assert.True(File.Exists(General.gstrFileRapportFormate), RapportPivot())
+    End Sub
+
 End Class

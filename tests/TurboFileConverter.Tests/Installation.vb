@@ -44,6 +44,7 @@ Public MustInherit Class Installation
         ModuleMain.GBPEuroIni = New GestionDesFichiersIni.GestionFichierIni(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Bpeuro.ini"))
         General.NewPivot = New Pivot
         General.gstrFileFrom = "" : General.gstrFileTo = "" : General.gstrFileErr = "" : General.gstrFileBak = ""
+        General.gstrFileRapportFormate = "" : General.gstrFileRapportConversion = ""
         General.GblnErreurDetectee = False
         General.gblnCreationCompteAuto = False : General.gintLimitMandat = -1 : General.gintNbMandat = 0
         General.gIntMaxNbLignesCFONB = -1
