@@ -50,4 +50,12 @@ Public Class LigneDeCommandeTests
         Assert.False(File.Exists(strFichier & ".SCT"))
     End Sub
 
+    <Fact>
+    Public Sub IcsSansCreationCompteAuto_ConversionImpossibleAvecCode1()
+        Dim resultat = LancerConvertisseur("/fileFrom=" & Path.Combine(strDossier, "PRE160.TXT"), "/ics=FR19ZZZ654321")
+
+        Assert.Equal(1, resultat.Item1)
+        Assert.Contains("la création de compte en auto (/creationCompteAuto) n'est pas activée", RapportDeConversion())
+    End Sub
+
 End Class
