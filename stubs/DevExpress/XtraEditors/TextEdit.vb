@@ -74,7 +74,7 @@ Namespace DevExpress.XtraEditors
             mBox.SelectAll()
         End Sub
 
-        Public Sub [Select](ByVal start As Integer, ByVal length As Integer)
+        Public Overloads Sub [Select](ByVal start As Integer, ByVal length As Integer)
             mBox.Select(start, length)
         End Sub
 
