@@ -16,11 +16,17 @@ Namespace ComponentFactory.Krypton.Toolkit
         Public Event DropDownClosed As EventHandler
 
         Public Sub New()
-            mCombo = New ComboBox With {.Dock = DockStyle.Top}
+            mCombo = New InternalComboBox With {.Dock = DockStyle.Top}
             Controls.Add(mCombo)
             StateCommon = New PaletteComboBoxStates(AddressOf CommonFontChanged)
             Size = New Size(121, mCombo.Height)
         End Sub
+
+        ' The combo box inside the Krypton control, of a class of its own deriving from ComboBox (the
+        ' form's active control when the Krypton control has the focus).
+        Private Class InternalComboBox
+            Inherits ComboBox
+        End Class
 
         ' The combo box inside the Krypton control.
         Public ReadOnly Property ComboBox As ComboBox
