@@ -1,4 +1,4 @@
-Module ControleHabilitation
+Public Module ControleHabilitation
 
     Public Const Index_Virement As Integer = 1
     Public Const Index_Virement_Europeen As Integer = 2

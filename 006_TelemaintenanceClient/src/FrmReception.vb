@@ -102,7 +102,7 @@ Public Class FrmReception
                     '             les nouvelles bases
                     ' - Etape 4 : Sauvegarde des anciennes bases
                     strFichier = Application.StartupPath & _
-                                 "\intervention\" & Num_serie & strID_intervention & ".repare.zip"
+                                 "\Intervention\" & Num_serie & strID_intervention & ".repare.zip"
 
                     Call Main.Frm_Reception.bgwReception.ReportProgress(-1, Main.clsDonneesUtilisateurReception)
                     clsDonneesUtilisateurReception.TextLblMessage = "Récupération des données"

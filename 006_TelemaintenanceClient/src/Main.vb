@@ -173,7 +173,7 @@ Recommencer:
         Else
             strBddPathDefaut = GConfigXMLSe.PROFILSCollection(GConfigXMLSe.RecupIndexProfils("_DEFAULT_")).CHEMINDONNEES
         End If
-        If Right(strBddPathDefaut, 1) <> "\" Then strBddPathDefaut = strBddPathDefaut & "\"
+        If Microsoft.VisualBasic.Right(strBddPathDefaut, 1) <> "\" Then strBddPathDefaut = strBddPathDefaut & "\"
 
 
         Dim CheminIntervention As String = Application.StartupPath & "\Intervention"
@@ -213,9 +213,9 @@ Recommencer:
             If System.IO.File.Exists(Application.StartupPath & "\bpeuro.ini") Then
                 Zip.ZipAjouterFichier(Application.StartupPath & "\bpeuro.ini")
             End If
-            'Envoi du fichier bpetew.ini
-            If System.IO.File.Exists(Application.StartupPath & "\bpetew.ini") Then
-                Zip.ZipAjouterFichier(Application.StartupPath & "\bpetew.ini")
+            'Envoi du fichier bp_etew.ini
+            If System.IO.File.Exists(Application.StartupPath & "\bp_etew.ini") Then
+                Zip.ZipAjouterFichier(Application.StartupPath & "\bp_etew.ini")
             End If
             'Envoi du fichier Trace.txt
             If System.IO.File.Exists(Application.StartupPath & "\trace.txt") Then
@@ -225,9 +225,9 @@ Recommencer:
             If System.IO.File.Exists(Application.StartupPath & "\sev2erreur.log") Then
                 Zip.ZipAjouterFichier(Application.StartupPath & "\sev2erreur.log")
             End If
-            'Envoi du fichier config.xml
-            If System.IO.File.Exists(Application.StartupPath & "\config.xml") Then
-                Zip.ZipAjouterFichier(Application.StartupPath & "\config.xml")
+            'Envoi du fichier Config.XML
+            If System.IO.File.Exists(Application.StartupPath & "\Config.XML") Then
+                Zip.ZipAjouterFichier(Application.StartupPath & "\Config.XML")
             End If
 
             'Envoi des fichiers dont on a besoin ( en rapport avec les modules à la télémaintenance, effet, releve, ...)
@@ -239,7 +239,7 @@ Recommencer:
                 strListeBases = TelemaintenanceClient.Main.strListeBases
             End If
 
-            Dim strBddPathTempo As String = IO.Path.Combine(Application.StartupPath, "intervention\temp")
+            Dim strBddPathTempo As String = IO.Path.Combine(Application.StartupPath, "Intervention\temp")
             If Not Directory.Exists(strBddPathTempo) Then
                 Directory.CreateDirectory(strBddPathTempo)
             End If
@@ -266,7 +266,7 @@ Recommencer:
         Dim stream As IO.FileStream
 
         strBddPathDefaut = LireFichierINI(IniFile, "TELEMAINTENANCE", "CheminDonnees", Application.StartupPath & "\DONNEES\")
-        If Right(strBddPathDefaut, 1) <> "\" Then strBddPathDefaut = strBddPathDefaut & "\"
+        If Microsoft.VisualBasic.Right(strBddPathDefaut, 1) <> "\" Then strBddPathDefaut = strBddPathDefaut & "\"
 
         Dim CheminIntervention As String = Application.StartupPath & "\Intervention"
         Nom_Archive = Filename
@@ -330,7 +330,7 @@ Recommencer:
         Else
             strBddPathDefaut = GConfigXMLSe.PROFILSCollection(GConfigXMLSe.RecupIndexProfils("_DEFAULT_")).CHEMINDONNEES
         End If
-        If Right(strBddPathDefaut, 1) <> "\" Then strBddPathDefaut = strBddPathDefaut & "\"
+        If Microsoft.VisualBasic.Right(strBddPathDefaut, 1) <> "\" Then strBddPathDefaut = strBddPathDefaut & "\"
 
         strFiles = System.IO.Directory.GetFiles(strBddPathDefaut)
 
@@ -346,7 +346,7 @@ Recommencer:
                 Ecrit_Log("Problème lors de la sauvegarde des bases." & vbCrLf & "Message d'erreur : " & ex.Message)
                 Dim fileArray() As String = IO.Directory.GetFiles(strCheminSauvegarde, "*.bak")
                 For Each nomfich2 As String In fileArray
-                    strFichier2 = Left(IO.Path.GetFileName(nomfich2), IO.Path.GetFileName(nomfich2).Length - 4)
+                    strFichier2 = Microsoft.VisualBasic.Left(IO.Path.GetFileName(nomfich2), IO.Path.GetFileName(nomfich2).Length - 4)
                     If Not IO.File.Exists(strBddPathDefaut & strFichier2) Then
                         IO.File.Move(nomfich2, strBddPathDefaut & strFichier2)
                     End If
@@ -367,13 +367,13 @@ Recommencer:
         Else
             strBddPathDefaut = GConfigXMLSe.PROFILSCollection(GConfigXMLSe.RecupIndexProfils("_DEFAULT_")).CHEMINDONNEES
         End If
-        If Right(strBddPathDefaut, 1) <> "\" Then strBddPathDefaut = strBddPathDefaut & "\"
+        If Microsoft.VisualBasic.Right(strBddPathDefaut, 1) <> "\" Then strBddPathDefaut = strBddPathDefaut & "\"
 
         Dim strCheminSauvegarde As String = Application.StartupPath & "\Intervention\"
         Try
             Dim fileArray() As String = IO.Directory.GetFiles(strCheminSauvegarde, "*.bak")
             For Each nomfich2 As String In fileArray
-                Dim strFichier2 As String = Left(IO.Path.GetFileName(nomfich2), IO.Path.GetFileName(nomfich2).Length - 4) ' le nom fichier retire les 4 derniers caracteres ".bak"
+                Dim strFichier2 As String = Microsoft.VisualBasic.Left(IO.Path.GetFileName(nomfich2), IO.Path.GetFileName(nomfich2).Length - 4) ' le nom fichier retire les 4 derniers caracteres ".bak"
                 If IO.File.Exists(strBddPathDefaut & strFichier2) Then IO.File.Delete(strBddPathDefaut & strFichier2)
                 IO.File.Move(nomfich2, strBddPathDefaut & strFichier2)
             Next
