@@ -1,7 +1,7 @@
 Partial Public Class FormConversionGEE
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub bgwConversion_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub bgwConversion_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwConversion.DoWork
 
         ' Because the exception is caught here, the worker ends as if it succeeded.
         Try
@@ -20,7 +20,7 @@ Partial Public Class FormConversionGEE
     ''' Runs on the thread that created the worker, which is why the controls can be set here
     ''' directly.
     ''' </summary>
-    Private Sub bgwConversion_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs)
+    Private Sub bgwConversion_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwConversion.ProgressChanged
 
         ' A report without UserState changes nothing on the form.
         If Not IsNothing(e.UserState) Then
@@ -72,7 +72,7 @@ Partial Public Class FormConversionGEE
         frmApropos.ShowDialog()
     End Sub
 
-    Private Sub btnAide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAide.Click
 
         ' The help file must sit in the same folder as the executable.
         HelpProvider1.HelpNamespace = Application.StartupPath & "\Suite_Entreprise.chm"

@@ -6,7 +6,7 @@ Module General
 #Region "Déclarations des variables et constantes en global"
 
     Dim strVersion As String = ""
-    Dim objConn As New OleDb.OleDbConnection
+    Dim objConn As New OleDbConnection
     ''' <summary>
     ''' Scratch values shared by the open functions. Each open overwrites them, so they only
     ''' describe the last base opened.
@@ -22,46 +22,46 @@ Module General
     '******************************************
     ' Déclaration connexions aux bases GEE
     '******************************************
-    Dim objConnPORT_GEE1 As New OleDb.OleDbConnection
-    Dim objConnPORT_GEE2 As New OleDb.OleDbConnection
-    Dim objConnVIR_GEE1 As New OleDb.OleDbConnection
-    Dim objConnVIR_GEE2 As New OleDb.OleDbConnection
-    Dim objConnPREL_GEE1 As New OleDb.OleDbConnection
-    Dim objConnPREL_GEE2 As New OleDb.OleDbConnection
-    Dim objConnREL_GEE1 As New OleDb.OleDbConnection
-    Dim objConnREL_GEE2 As New OleDb.OleDbConnection
-    Dim objConnTRANS_GEE1 As New OleDb.OleDbConnection
-    Dim objConnTRANS_GEE2 As New OleDb.OleDbConnection
-    Dim objConnSOC_GEE1 As New OleDb.OleDbConnection
-    Dim objConnSOC_GEE2 As New OleDb.OleDbConnection
+    Dim objConnPORT_GEE1 As New OleDbConnection
+    Dim objConnPORT_GEE2 As New OleDbConnection
+    Dim objConnVIR_GEE1 As New OleDbConnection
+    Dim objConnVIR_GEE2 As New OleDbConnection
+    Dim objConnPREL_GEE1 As New OleDbConnection
+    Dim objConnPREL_GEE2 As New OleDbConnection
+    Dim objConnREL_GEE1 As New OleDbConnection
+    Dim objConnREL_GEE2 As New OleDbConnection
+    Dim objConnTRANS_GEE1 As New OleDbConnection
+    Dim objConnTRANS_GEE2 As New OleDbConnection
+    Dim objConnSOC_GEE1 As New OleDbConnection
+    Dim objConnSOC_GEE2 As New OleDbConnection
 
 
     '******************************************
     ' Déclaration connexions aux bases SE2005
     '******************************************
-    Dim objConnBPEURO_SE1 As New OleDb.OleDbConnection '>>>> Bases sources
-    Dim objConnPORT_SE1 As New OleDb.OleDbConnection
+    Dim objConnBPEURO_SE1 As New OleDbConnection '>>>> Bases sources
+    Dim objConnPORT_SE1 As New OleDbConnection
 
-    Dim objConnPORT_SE2 As New OleDb.OleDbConnection
-    Dim objConnVIR_SE1 As New OleDb.OleDbConnection
-    Dim objConnVIR_SE2 As New OleDb.OleDbConnection
-    Dim objConnVIREUR_SE1 As New OleDb.OleDbConnection
-    Dim objConnVIRINT_SE1 As New OleDb.OleDbConnection
-    Dim objConnVIRINT_SE2 As New OleDb.OleDbConnection
-    Dim objConnSCT_SE1 As New OleDb.OleDbConnection
-    Dim objConnSCT_SE2 As New OleDb.OleDbConnection
-    Dim objConnPREL_SE1 As New OleDb.OleDbConnection
-    Dim objConnPREL_SE2 As New OleDb.OleDbConnection
-    Dim objConnREL_SE1 As New OleDb.OleDbConnection
-    Dim objConnREL_SE2 As New OleDb.OleDbConnection
-    Dim objConnRELLCR_SE1 As New OleDb.OleDbConnection
-    Dim objConnRELLCR_SE2 As New OleDb.OleDbConnection
-    Dim objConnTRANS_SE1 As New OleDb.OleDbConnection
-    Dim objConnTRANS_SE2 As New OleDb.OleDbConnection
-    Dim objConnSOC_SE1 As New OleDb.OleDbConnection
-    Dim objConnSOC_SE2 As New OleDb.OleDbConnection
-    Dim objConnTURBORATING_SE1 As New OleDb.OleDbConnection '>>>> Bases sources
-    Dim objConnTURBORATING_SE2 As New OleDb.OleDbConnection
+    Dim objConnPORT_SE2 As New OleDbConnection
+    Dim objConnVIR_SE1 As New OleDbConnection
+    Dim objConnVIR_SE2 As New OleDbConnection
+    Dim objConnVIREUR_SE1 As New OleDbConnection
+    Dim objConnVIRINT_SE1 As New OleDbConnection
+    Dim objConnVIRINT_SE2 As New OleDbConnection
+    Dim objConnSCT_SE1 As New OleDbConnection
+    Dim objConnSCT_SE2 As New OleDbConnection
+    Dim objConnPREL_SE1 As New OleDbConnection
+    Dim objConnPREL_SE2 As New OleDbConnection
+    Dim objConnREL_SE1 As New OleDbConnection
+    Dim objConnREL_SE2 As New OleDbConnection
+    Dim objConnRELLCR_SE1 As New OleDbConnection
+    Dim objConnRELLCR_SE2 As New OleDbConnection
+    Dim objConnTRANS_SE1 As New OleDbConnection
+    Dim objConnTRANS_SE2 As New OleDbConnection
+    Dim objConnSOC_SE1 As New OleDbConnection
+    Dim objConnSOC_SE2 As New OleDbConnection
+    Dim objConnTURBORATING_SE1 As New OleDbConnection '>>>> Bases sources
+    Dim objConnTURBORATING_SE2 As New OleDbConnection
 
     '******************************************
     ' Noms de constantes pour appeler les bases
@@ -158,7 +158,7 @@ Module General
     ''' Parallel to gstrNomsBasesIniGEE: the same index gives the new-format name of the old base at
     ''' that position, e.g. index 2 maps BPPTFW to SE_PTFW.
     ''' </summary>
-    Public gstrNomsBasesGEE() As String = {"SE_SOCW", "SE_ETEW", "SE_PTFW", "SE_PREW", "SE_RELW", "SE_VIRW"}
+    Public gstrNomsBasesGEE() As String = {"SE_SOCW", "SE_ETEW", "SE_PtfW", "SE_PREW", "SE_RELW", "SE_VIRW"}
     ''' <summary>
     ''' Declared as String, so the flags are held as the text "True"/"False"; the "= True" tests and
     ''' CBool convert them back. The order must stay parallel to gstrNomsBasesIniGEE.
@@ -227,7 +227,7 @@ Module General
             "persist security info=false"
             ' The SOC pair is opened without a presence test because TestLancementConvGEE refuses
             ' to start when BPSOCW is absent.
-            objConnSOC_GEE1 = New OleDb.OleDbConnection(sConnection)
+            objConnSOC_GEE1 = New OleDbConnection(sConnection)
             objConnSOC_GEE1.Open()
 
             '>>>>>>>>>>> Nouvelle base
@@ -237,7 +237,7 @@ Module General
             "data source=" & _
             System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
             "persist security info=false"
-            objConnSOC_GEE2 = New OleDb.OleDbConnection(sConnection)
+            objConnSOC_GEE2 = New OleDbConnection(sConnection)
             objConnSOC_GEE2.Open()
 
 
@@ -252,7 +252,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
                 "persist security info=false"
-                objConnTRANS_GEE1 = New OleDb.OleDbConnection(sConnection)
+                objConnTRANS_GEE1 = New OleDbConnection(sConnection)
                 objConnTRANS_GEE1.Open()
 
                 '>>>>>>>>>>> Nouvelle base
@@ -262,7 +262,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
                 "persist security info=false"
-                objConnTRANS_GEE2 = New OleDb.OleDbConnection(sConnection)
+                objConnTRANS_GEE2 = New OleDbConnection(sConnection)
                 objConnTRANS_GEE2.Open()
             End If
 
@@ -275,7 +275,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
                 "persist security info=false"
-                objConnPORT_GEE1 = New OleDb.OleDbConnection(sConnection)
+                objConnPORT_GEE1 = New OleDbConnection(sConnection)
                 objConnPORT_GEE1.Open()
 
                 '>>>>>>>>>>> Nouvelle base
@@ -285,7 +285,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
                 "persist security info=false"
-                objConnPORT_GEE2 = New OleDb.OleDbConnection(sConnection)
+                objConnPORT_GEE2 = New OleDbConnection(sConnection)
                 objConnPORT_GEE2.Open()
             End If
 
@@ -298,7 +298,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
                 "persist security info=false"
-                objConnPREL_GEE1 = New OleDb.OleDbConnection(sConnection)
+                objConnPREL_GEE1 = New OleDbConnection(sConnection)
                 objConnPREL_GEE1.Open()
 
                 '>>>>>>>>>>> Nouvelle base
@@ -308,7 +308,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
                 "persist security info=false"
-                objConnPREL_GEE2 = New OleDb.OleDbConnection(sConnection)
+                objConnPREL_GEE2 = New OleDbConnection(sConnection)
                 objConnPREL_GEE2.Open()
             End If
 
@@ -321,7 +321,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
                 "persist security info=false"
-                objConnREL_GEE1 = New OleDb.OleDbConnection(sConnection)
+                objConnREL_GEE1 = New OleDbConnection(sConnection)
                 objConnREL_GEE1.Open()
 
                 '>>>>>>>>>>> Nouvelle base
@@ -331,7 +331,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
                 "persist security info=false"
-                objConnREL_GEE2 = New OleDb.OleDbConnection(sConnection)
+                objConnREL_GEE2 = New OleDbConnection(sConnection)
                 objConnREL_GEE2.Open()
             End If
 
@@ -344,7 +344,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
                 "persist security info=false"
-                objConnVIR_GEE1 = New OleDb.OleDbConnection(sConnection)
+                objConnVIR_GEE1 = New OleDbConnection(sConnection)
                 objConnVIR_GEE1.Open()
 
                 '>>>>>>>>>>> Nouvelle base
@@ -354,7 +354,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
                 "persist security info=false"
-                objConnVIR_GEE2 = New OleDb.OleDbConnection(sConnection)
+                objConnVIR_GEE2 = New OleDbConnection(sConnection)
                 objConnVIR_GEE2.Open()
             End If
 
@@ -413,7 +413,7 @@ Module General
             "data source=" & _
             System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
             "persist security info=false"
-            objConnSOC_SE1 = New OleDb.OleDbConnection(sConnection)
+            objConnSOC_SE1 = New OleDbConnection(sConnection)
             objConnSOC_SE1.Close()
             objConnSOC_SE1.Open()
 
@@ -424,7 +424,7 @@ Module General
             "data source=" & _
             System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
             "persist security info=false"
-            objConnSOC_SE2 = New OleDb.OleDbConnection(sConnection)
+            objConnSOC_SE2 = New OleDbConnection(sConnection)
             objConnSOC_SE2.Close()
             objConnSOC_SE2.Open()
 
@@ -437,7 +437,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
                 "persist security info=false"
-                objConnTRANS_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnTRANS_SE1 = New OleDbConnection(sConnection)
                 objConnTRANS_SE1.Close()
                 objConnTRANS_SE1.Open()
 
@@ -448,7 +448,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
                 "persist security info=false"
-                objConnTRANS_SE2 = New OleDb.OleDbConnection(sConnection)
+                objConnTRANS_SE2 = New OleDbConnection(sConnection)
                 objConnTRANS_SE2.Close()
                 objConnTRANS_SE2.Open()
             End If
@@ -462,7 +462,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
                 "persist security info=false"
-                objConnPORT_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnPORT_SE1 = New OleDbConnection(sConnection)
                 objConnPORT_SE1.Close()
                 objConnPORT_SE1.Open()
 
@@ -473,7 +473,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
                 "persist security info=false"
-                objConnPORT_SE2 = New OleDb.OleDbConnection(sConnection)
+                objConnPORT_SE2 = New OleDbConnection(sConnection)
                 objConnPORT_SE2.Close()
                 objConnPORT_SE2.Open()
             End If
@@ -487,7 +487,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
                 "persist security info=false"
-                objConnPREL_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnPREL_SE1 = New OleDbConnection(sConnection)
                 objConnPREL_SE1.Close()
                 objConnPREL_SE1.Open()
 
@@ -498,7 +498,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
                 "persist security info=false"
-                objConnPREL_SE2 = New OleDb.OleDbConnection(sConnection)
+                objConnPREL_SE2 = New OleDbConnection(sConnection)
                 objConnPREL_SE2.Close()
                 objConnPREL_SE2.Open()
             End If
@@ -512,7 +512,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
                 "persist security info=false"
-                objConnREL_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnREL_SE1 = New OleDbConnection(sConnection)
                 objConnREL_SE1.Close()
                 objConnREL_SE1.Open()
 
@@ -523,7 +523,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
                 "persist security info=false"
-                objConnREL_SE2 = New OleDb.OleDbConnection(sConnection)
+                objConnREL_SE2 = New OleDbConnection(sConnection)
                 objConnREL_SE2.Close()
                 objConnREL_SE2.Open()
             End If
@@ -537,7 +537,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
                 "persist security info=false"
-                objConnVIR_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnVIR_SE1 = New OleDbConnection(sConnection)
                 objConnVIR_SE1.Close()
                 objConnVIR_SE1.Open()
 
@@ -548,7 +548,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
                 "persist security info=false"
-                objConnVIR_SE2 = New OleDb.OleDbConnection(sConnection)
+                objConnVIR_SE2 = New OleDbConnection(sConnection)
                 objConnVIR_SE2.Close()
                 objConnVIR_SE2.Open()
             End If
@@ -562,7 +562,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
                 "persist security info=false"
-                objConnRELLCR_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnRELLCR_SE1 = New OleDbConnection(sConnection)
                 objConnRELLCR_SE1.Close()
                 objConnRELLCR_SE1.Open()
 
@@ -573,7 +573,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
                 "persist security info=false"
-                objConnRELLCR_SE2 = New OleDb.OleDbConnection(sConnection)
+                objConnRELLCR_SE2 = New OleDbConnection(sConnection)
                 objConnRELLCR_SE2.Close()
                 objConnRELLCR_SE2.Open()
             End If
@@ -587,7 +587,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
                 "persist security info=false"
-                objConnVIRINT_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnVIRINT_SE1 = New OleDbConnection(sConnection)
                 objConnVIRINT_SE1.Close()
                 objConnVIRINT_SE1.Open()
 
@@ -598,7 +598,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
                 "persist security info=false"
-                objConnVIRINT_SE2 = New OleDb.OleDbConnection(sConnection)
+                objConnVIRINT_SE2 = New OleDbConnection(sConnection)
                 objConnVIRINT_SE2.Close()
                 objConnVIRINT_SE2.Open()
             End If
@@ -612,7 +612,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
                 "persist security info=false"
-                objConnTURBORATING_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnTURBORATING_SE1 = New OleDbConnection(sConnection)
                 objConnTURBORATING_SE1.Close()
                 objConnTURBORATING_SE1.Open()
 
@@ -623,7 +623,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
                 "persist security info=false"
-                objConnTURBORATING_SE2 = New OleDb.OleDbConnection(sConnection)
+                objConnTURBORATING_SE2 = New OleDbConnection(sConnection)
                 objConnTURBORATING_SE2.Close()
                 objConnTURBORATING_SE2.Open()
             End If
@@ -637,7 +637,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Ini" + gstrExtentionAncienneBases) & ";" & _
                 "persist security info=false"
-                objConnSCT_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnSCT_SE1 = New OleDbConnection(sConnection)
                 objConnSCT_SE1.Close()
                 objConnSCT_SE1.Open()
 
@@ -648,7 +648,7 @@ Module General
                 "data source=" & _
                 System.IO.Path.Combine(gstrRepNouvellesBases, strNomFichier + "Temp" + gstrExtentionNouvelleBases) & ";" & _
                 "persist security info=false"
-                objConnSCT_SE2 = New OleDb.OleDbConnection(sConnection)
+                objConnSCT_SE2 = New OleDbConnection(sConnection)
                 objConnSCT_SE2.Close()
                 objConnSCT_SE2.Open()
             End If
@@ -685,7 +685,7 @@ Module General
             System.IO.Path.Combine(gstrRepAnciennesBases, strNomFichier + gstrExtentionAncienneBases) & ";" & _
             "Mode=" & intModeOuverture & ";" & _
             "persist security info=false"
-            objConnSOC_SE1 = New OleDb.OleDbConnection(sConnection)
+            objConnSOC_SE1 = New OleDbConnection(sConnection)
             objConnSOC_SE1.Close()
             objConnSOC_SE1.Open()
 
@@ -697,7 +697,7 @@ Module General
                 System.IO.Path.Combine(gstrRepAnciennesBases, strNomFichier + gstrExtentionAncienneBases) & ";" & _
                 "Mode=" & intModeOuverture & ";" & _
                 "persist security info=false"
-                objConnTRANS_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnTRANS_SE1 = New OleDbConnection(sConnection)
                 objConnTRANS_SE1.Close()
                 objConnTRANS_SE1.Open()
             End If
@@ -710,7 +710,7 @@ Module General
                 System.IO.Path.Combine(gstrRepAnciennesBases, strNomFichier + gstrExtentionAncienneBases) & ";" & _
                 "Mode=" & intModeOuverture & ";" & _
                 "persist security info=false"
-                objConnPORT_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnPORT_SE1 = New OleDbConnection(sConnection)
                 objConnPORT_SE1.Close()
                 objConnPORT_SE1.Open()
             End If
@@ -723,7 +723,7 @@ Module General
                 System.IO.Path.Combine(gstrRepAnciennesBases, strNomFichier + gstrExtentionAncienneBases) & ";" & _
                 "Mode=" & intModeOuverture & ";" & _
                 "persist security info=false"
-                objConnPREL_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnPREL_SE1 = New OleDbConnection(sConnection)
                 objConnPREL_SE1.Close()
                 objConnPREL_SE1.Open()
             End If
@@ -736,7 +736,7 @@ Module General
                 System.IO.Path.Combine(gstrRepAnciennesBases, strNomFichier + gstrExtentionAncienneBases) & ";" & _
                 "Mode=" & intModeOuverture & ";" & _
                 "persist security info=false"
-                objConnREL_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnREL_SE1 = New OleDbConnection(sConnection)
                 objConnREL_SE1.Close()
                 objConnREL_SE1.Open()
             End If
@@ -749,7 +749,7 @@ Module General
                 System.IO.Path.Combine(gstrRepAnciennesBases, strNomFichier + gstrExtentionAncienneBases) & ";" & _
                 "Mode=" & intModeOuverture & ";" & _
                 "persist security info=false"
-                objConnVIR_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnVIR_SE1 = New OleDbConnection(sConnection)
                 objConnVIR_SE1.Close()
                 objConnVIR_SE1.Open()
             End If
@@ -762,7 +762,7 @@ Module General
                 System.IO.Path.Combine(gstrRepAnciennesBases, strNomFichier + gstrExtentionAncienneBases) & ";" & _
                 "Mode=" & intModeOuverture & ";" & _
                 "persist security info=false"
-                objConnRELLCR_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnRELLCR_SE1 = New OleDbConnection(sConnection)
                 objConnRELLCR_SE1.Close()
                 objConnRELLCR_SE1.Open()
             End If
@@ -776,7 +776,7 @@ Module General
                 "persist security info=false"
                 ' This string has no Mode part, so BPVIREURW is opened in the provider's default
                 ' share mode rather than exclusively.
-                objConnVIREUR_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnVIREUR_SE1 = New OleDbConnection(sConnection)
                 objConnVIREUR_SE1.Close()
                 objConnVIREUR_SE1.Open()
             End If
@@ -789,7 +789,7 @@ Module General
                 System.IO.Path.Combine(gstrRepAnciennesBases, strNomFichier + gstrExtentionAncienneBases) & ";" & _
                 "Mode=" & intModeOuverture & ";" & _
                 "persist security info=false"
-                objConnVIRINT_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnVIRINT_SE1 = New OleDbConnection(sConnection)
                 objConnVIRINT_SE1.Close()
                 objConnVIRINT_SE1.Open()
             End If
@@ -802,7 +802,7 @@ Module General
                 System.IO.Path.Combine(gstrRepAnciennesBases, strNomFichier + gstrExtentionAncienneBases) & ";" & _
                 "Mode=" & intModeOuverture & ";" & _
                 "persist security info=false"
-                objConnTURBORATING_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnTURBORATING_SE1 = New OleDbConnection(sConnection)
                 objConnTURBORATING_SE1.Close()
                 objConnTURBORATING_SE1.Open()
             End If
@@ -815,7 +815,7 @@ Module General
                 System.IO.Path.Combine(gstrRepAnciennesBases, strNomFichier + gstrExtentionAncienneBases) & ";" & _
                 "Mode=" & intModeOuverture & ";" & _
                 "persist security info=false"
-                objConnSCT_SE1 = New OleDb.OleDbConnection(sConnection)
+                objConnSCT_SE1 = New OleDbConnection(sConnection)
                 objConnSCT_SE1.Close()
                 objConnSCT_SE1.Open()
             End If
@@ -1144,7 +1144,7 @@ Module General
     ' Fonction pour récupérer l'objet
     ' connexion ouverte
     '******************************************
-    Public Function RecupererObjConnBases(ByVal strModule As String) As OleDb.OleDbConnection
+    Public Function RecupererObjConnBases(ByVal strModule As String) As OleDbConnection
 
         ' Maps a base-name constant to its module connection field, so the constant values only
         ' need to stay distinct. Names without a case, BPEURO_SE1 among them, return Nothing.
@@ -1233,12 +1233,12 @@ Module General
         ' again afterwards.
         Dim ds As New DataSet
         Dim objTable As New DataTable
-        Dim objConnBases As System.Data.OleDb.OleDbConnection
+        Dim objConnBases As OleDbConnection
 
         objConnBases = RecupererObjConnBases(strBasedeDonnees)
 
         Try
-            Dim da As New System.Data.OleDb.OleDbDataAdapter(strRequeteSQL, objConnBases)
+            Dim da As New OleDbDataAdapter(strRequeteSQL, objConnBases)
             da.Fill(ds, "SuiteEntreprise")
             objTable = ds.Tables("SuiteEntreprise")
         Catch Exc As Exception
@@ -1262,13 +1262,13 @@ Module General
         ' cannot tell a failed statement from one that matched nothing. Passing blnAfficherMsg =
         ' False runs silently.
         Dim intRetour As Integer = 0
-        Dim objCmd As OleDb.OleDbCommand
-        Dim objConnBases As System.Data.OleDb.OleDbConnection
+        Dim objCmd As OleDbCommand
+        Dim objConnBases As OleDbConnection
 
         objConnBases = RecupererObjConnBases(strBase)
 
         Try
-            objCmd = New OleDb.OleDbCommand(strRequeteSQL, objConnBases)
+            objCmd = New OleDbCommand(strRequeteSQL, objConnBases)
 
             ' ExecuteNonQuery needs an open connection. It also throws while ExecuterTransaction
             ' has a transaction pending on the same connection, because this command is not
@@ -1297,9 +1297,9 @@ Module General
         ' first failure rolls everything back and the remaining statements are not run. An empty
         ' array commits an empty transaction and returns 0.
         Dim intRetour As Integer = 0
-        Dim objCmd As OleDb.OleDbCommand
-        Dim objConnBases As System.Data.OleDb.OleDbConnection
-        Dim objTransaction As OleDb.OleDbTransaction
+        Dim objCmd As OleDbCommand
+        Dim objConnBases As OleDbConnection
+        Dim objTransaction As OleDbTransaction
         Dim intrCmptrEnreg As Integer
 
         objConnBases = RecupererObjConnBases(strBase)
@@ -1603,8 +1603,8 @@ Module General
     Public Sub MajFichierIniGEE()
 
         'Vérifier si BPeuro 2005 et v2 existe avant et après.
-        If File.Exists(Path.Combine(gstrRepAncienneGamme, "Bpeuro.ini")) AndAlso _
-            File.Exists(Path.Combine(gstrRepNouvelleGamme, "Bpeuro.ini")) Then
+        If File.Exists(Path.Combine(gstrRepAncienneGamme, "bpeuro.ini")) AndAlso _
+            File.Exists(Path.Combine(gstrRepNouvelleGamme, "bpeuro.ini")) Then
 
             'Récupération des informations du Fichier Bpeuro.ini
             CopierFichierIni("BPEURO", "GENERAL", "Historique", "120")
@@ -1634,7 +1634,7 @@ Module General
         End If
 
         'Vérifier que le fichier BP_ETEW.ini existe avant et apres.
-        If File.Exists(Path.Combine(gstrRepAncienneGamme, "Bp_etew.ini")) AndAlso File.Exists(Path.Combine(gstrRepNouvelleGamme, "Bp_etew.ini")) Then
+        If File.Exists(Path.Combine(gstrRepAncienneGamme, "bp_etew.ini")) AndAlso File.Exists(Path.Combine(gstrRepNouvelleGamme, "bp_etew.ini")) Then
 
             'Récupération des informations du Fichier Bp_etew.ini
             CopierFichierIni("BP_ETEW", "GENERAL", "Nbre_essais", "2")
@@ -1657,7 +1657,7 @@ Module General
         'Vérification s'il n'existe pas de répertoire de profils pour la SEv2 règle fiche rtous d'incohérence
         If gstrRepNouvelleGamme IsNot Nothing AndAlso Not gstrRepNouvelleGamme = "" Then
             'Vérifier si BPeuro SE2005 et v2 existe avant et après.
-            If File.Exists(Path.Combine(gstrRepNouvelleGamme, "Bpeuro.ini")) AndAlso File.Exists(Path.Combine(gstrRepNouvelleGamme, "Bpeuro.ini")) Then
+            If File.Exists(Path.Combine(gstrRepAncienneGamme, "bpeuro.ini")) AndAlso File.Exists(Path.Combine(gstrRepNouvelleGamme, "bpeuro.ini")) Then
                 'Récupération des informations du Fichier Bpeuro.ini
                 CopierFichierIni("BPEURO", "GENERAL", "Historique", "120")
                 ' Unlike MajFichierIniGEE, CheminDonnees is not written here.
@@ -1698,7 +1698,7 @@ Module General
             End If
 
             'Vérifier que le fichier BP_ETEW.ini existe avant et apres.
-            If File.Exists(Path.Combine(gstrRepAncienneGamme, "Bp_etew.ini")) AndAlso File.Exists(Path.Combine(gstrRepNouvelleGamme, "Bp_etew.ini")) Then
+            If File.Exists(Path.Combine(gstrRepAncienneGamme, "bp_etew.ini")) AndAlso File.Exists(Path.Combine(gstrRepNouvelleGamme, "bp_etew.ini")) Then
 
                 'Récupération des informations du Fichier Bp_etew.ini
                 CopierFichierIni("BP_ETEW", "GENERAL", "Nbre_essais", "2")
@@ -1713,84 +1713,6 @@ Module General
         End If
     End Sub
 
-
-    '******************************************
-    ' Fonction de cryptage
-    '******************************************
-    Public Function Crypter(ByVal strPWD As String) As String
-        ' Each character is XORed with one key character and written as a three-digit decimal
-        ' group. The output is therefore always three times as long as the input, and DeCrypter
-        ' reads it back in groups of exactly that width.
-        Dim intCar1 As Integer
-        Dim intCar2 As Integer
-        Dim alngLGMdp As Long
-        Dim strPass As String
-        Dim sMdp As String
-
-        strPass = "<CLE_CRYPTAGE>"
-        sMdp = ""
-        ' An empty password is replaced by this sentinel so the stored value is never empty.
-        ' DeCrypter turns the same sentinel back into an empty string.
-        If strPWD = "" Then strPWD = "videvidevidevide"
-
-        For alngLGMdp = 1 To Len(strPWD)
-
-            intCar1 = Asc(Mid(strPWD, alngLGMdp, 1))
-            ' The key index is (position Mod key length) + 1. The first input character therefore
-            ' uses the second key character, and the key wraps to its first character at every
-            ' multiple of its length. DeCrypter must use the same formula for the XOR to cancel
-            ' out.
-            intCar2 = Asc(Mid(strPass, (alngLGMdp Mod Len(strPass)) + 1, 1))
-            ' Worked example: a character of code 65 XOR a key character of code 3 gives 66,
-            ' written "066". Two codes below 256 XOR to a value below 256, so three digits always
-            ' hold the result.
-            sMdp = sMdp & Format(Asc(Chr(intCar1 Xor intCar2)), "000")
-        Next alngLGMdp
-        Crypter = sMdp
-    End Function
-
-    '******************************************
-    ' Fonction de décryptage
-    '******************************************
-    Public Function DeCrypter(ByVal strPWD As String) As String
-
-        Dim intCar1 As Integer
-        Dim intCar2 As Integer
-        Dim alngLGMdp As Long
-        Dim sMdp As String
-        Dim sMdp2 As String
-        Dim strPasse As String
-
-        alngLGMdp = 0
-        intCar1 = 0
-        intCar2 = 0
-        Dim strPass As String
-        sMdp = ""
-        strPass = "<CLE_CRYPTAGE>"
-        strPasse = ""
-        sMdp2 = ""
-
-
-        ' The input must be Crypter output: digits only, with a length that is a multiple of 3. A
-        ' non-numeric group makes CInt throw, and a shorter final group is read as a smaller
-        ' number. Example: "066003" gives codes 66 and 3.
-        For alngLGMdp = 1 To Len(strPWD) Step 3
-
-            sMdp2 = sMdp2 & CStr(Chr(CInt(Mid(strPWD, alngLGMdp, 3))))
-        Next
-
-        For alngLGMdp = 1 To Len(sMdp2)
-            intCar1 = Asc(Mid(sMdp2, alngLGMdp, 1))
-            ' Same key offset as Crypter, so XOR with the same key character restores the code
-            ' that was encrypted.
-            intCar2 = Asc(Mid(strPass, (alngLGMdp Mod Len(strPass)) + 1, 1))
-            strPasse = strPasse & Chr(intCar1 Xor intCar2)
-        Next alngLGMdp
-        ' A password that really equals the sentinel cannot be told apart from it and also comes
-        ' back empty.
-        If strPasse = "videvidevidevide" Then strPasse = ""
-        DeCrypter = strPasse
-    End Function
 
     ''' <summary>
     ''' Resolves the old and new folders and checks the files. Returns False when a blank target is
@@ -1849,7 +1771,7 @@ Module General
         ' gstrRepBasesVierges.
         If Not strRepertoireDonneesSEv2PP Is Nothing Then
             gstrRepNouvelleGamme = Application.StartupPath
-            gstrRepBasesVierges = Path.Combine(Application.StartupPath, "DONNEES\BASES")
+            gstrRepBasesVierges = Path.Combine(Application.StartupPath, "Donnees\Bases")
             gstrRepNouvellesBases = strRepertoireDonneesSEv2PP
             gstrRepNouveauRemises = Path.Combine(gstrRepNouvelleGamme, "REMISES")
             gstrRepNouveauAFB = Path.Combine(gstrRepNouvelleGamme, "AFB")
@@ -2136,10 +2058,10 @@ Module General
 
         Try
             gstrTypeConversion = "GEE"
-            ' In manual mode the checks are not run here, because AndAlso skips
-            ' TestLancementConvGEE. In automatic mode a failed check opens the welcome form, and
-            ' only OK there goes on to the conversion form.
-            If gblnConversionAuto AndAlso (Not TestLancementConvGEE(strRepertoireDonneesSE2005PP, strRepertoireDonneesSEv2PP)) Then
+            ' The folders given (on the command line or in the welcome form) are checked and
+            ' taken. A failed check opens the welcome form, and only OK there goes on to the
+            ' conversion form.
+            If Not TestLancementConvGEE(strRepertoireDonneesSE2005PP, strRepertoireDonneesSEv2PP) Then
 
                 Dim frmAccueilConvBases As New FormAccueilConvBases
                 frmAccueilConvBases.ShowDialog()
@@ -2264,9 +2186,11 @@ Module General
                 End If
 
             Else
-                ' Mode manuel
-                frmFormConversionSE = New FormConversionSE2005(False, Nothing)
-                frmFormConversionSE.ShowDialog()
+                ' Mode manuel : the folders chosen in the welcome form are checked and taken.
+                If TestLancementConvSE(False, Nothing, strRepertoireDonneesSE2005PP, strRepertoireDonneesSEv2PP, strRepertoireRemisesSE2005PP, strRepertoireRemisesSEv2PP, strRepertoireAfbSE2005PP, strRepertoireAfbSEv2PP) = 0 Then
+                    frmFormConversionSE = New FormConversionSE2005(False, Nothing)
+                    frmFormConversionSE.ShowDialog()
+                End If
             End If
         Catch Exc As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show(LanceurConversion.DefautLookAndFeelConversion, _
@@ -2961,17 +2885,17 @@ Module General
 
         Friend BaseSocieteCible As New clsBasesCiblesSE("SE_SOCW")
         Friend BaseTransmissionCible As New clsBasesCiblesSE("SE_ETEW")
-        Friend BasePortefeuilleCible As New clsBasesCiblesSE("SE_PTFW")
+        Friend BasePortefeuilleCible As New clsBasesCiblesSE("SE_PtfW")
         Friend BasePrelevementCible As New clsBasesCiblesSE("SE_PREW")
         Friend BaseReleveCible As New clsBasesCiblesSE("SE_RELW")
         Friend BaseVirementCible As New clsBasesCiblesSE("SE_VIRW")
         Friend BaseReleveLCRCible As New clsBasesCiblesSE("SE_RELLCRW")
         Friend BaseVirInternationalCible As New clsBasesCiblesSE("SE_VIRINTW")
-        Friend BaseTurboRatingCible As New clsBasesCiblesSE("SE_COFACERATING")
+        Friend BaseTurboRatingCible As New clsBasesCiblesSE("SE_cofacerating")
         Friend BaseSCTCible As New clsBasesCiblesSE("SE_SEPA_CT")
         Friend BaseConnexionCible As New clsBasesCiblesSE("SE_CONNEXION")
-        Friend BaseSemaphoreCible As New clsBasesCiblesSE("SE_SEMAPHORE")
-        Friend BasePaysDeviseCible As New clsBasesCiblesSE("SE_PAYSDEVISE")
+        Friend BaseSemaphoreCible As New clsBasesCiblesSE("SE_semaphore")
+        Friend BasePaysDeviseCible As New clsBasesCiblesSE("SE_PaysDevise")
         Friend BaseLogCible As New clsBasesCiblesSE("SE_LOGW")
         Friend BaseSDDCible As New clsBasesCiblesSE("SE_SEPA_DD")
 

@@ -14,7 +14,8 @@ Friend Module LanceurConversion
         Try
 
             '--- Fixe l'aparment State à threading.ApartmentState.STA pour eviter l'erreur des ActiveX ---- 
-            System.Threading.Thread.CurrentThread.TrySetApartmentState(Threading.ApartmentState.STA)
+            ' (only when the thread is not STA already: Mono refuses the call on a running thread)
+            If System.Threading.Thread.CurrentThread.GetApartmentState() <> Threading.ApartmentState.STA Then System.Threading.Thread.CurrentThread.TrySetApartmentState(Threading.ApartmentState.STA)
             ' This form is created only to take its DefaultLookAndFeel1 setting. It is disposed
             ' below, and a new instance is shown for the interactive choice.
             Dim objLancement As New FormAccueilConvBases

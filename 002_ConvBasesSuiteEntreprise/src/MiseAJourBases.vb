@@ -180,9 +180,9 @@ Friend Module MiseAJourBases
             End If
 
             ' Récupération du numéro de version des bases : VIREUR
-            If System.IO.File.Exists(IO.Path.Combine(gstrRepAnciennesBases, "BPVirEurW.mdb")) AndAlso _
+            If System.IO.File.Exists(IO.Path.Combine(gstrRepAnciennesBases, "BPVIREURW.mdb")) AndAlso _
                 objBasesDeDonneesSE.BasesInitiales.BaseVirEuropeenInitiale.BasePresente Then
-                ' VIREUR is read only when BPVirEurW.mdb exists in gstrRepAnciennesBases and the
+                ' VIREUR is read only when BPVIREURW.mdb exists in gstrRepAnciennesBases and the
                 ' base is present; otherwise it keeps 2 and no merge is attempted. Unlike the
                 ' other bases, the value is taken without the -2 check.
                 intNumVersionClientVIREUR = RecupererNumVersion("SE_VIREUR1")
@@ -600,7 +600,7 @@ Friend Module MiseAJourBases
                         If blnNecessiteMAJBase = False Then
                             ' Les bases sont déjà ouvertes
                             FermetureBasesSE()
-                            If OuvertureBasesSE()(ADODB.ConnectModeEnum.adModeShareExclusive) = False Then
+                            If OuvertureBasesPourMajSE() = False Then
                                 Return False
                             End If
                         End If

@@ -19,8 +19,8 @@ Public Class FormAPropos
 
     Private Sub FormAPropos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Without the config file, the serial number label stays blank.
-        If IO.File.Exists(Main.GConfigXMLSe.FichierConfig) Then
-            Lblnum_serie.Text = Main.GConfigXMLSe.NUM_SERIE
+        If IO.File.Exists(CONFIG_SE.getInstance().FichierConfig) Then
+            Lblnum_serie.Text = CONFIG_SE.getInstance().NUM_SERIE
         End If
         Dim VersionNumber As String
         ' récupération du numéro de version

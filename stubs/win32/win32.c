@@ -7,7 +7,8 @@
  * regard to case, values are trimmed, and Windows paths (backslashes, mixed-case names) are
  * resolved on the Linux file system the way MONO_IOMAP=all resolves them for managed code.
  *
- * winhttp's proxy functions (at the end) report a machine without proxy settings.
+ * winhttp's proxy functions report a machine without proxy settings; mpr's WNetGetUniversalName
+ * (at the end) finds no network drive.
  */
 #include <ctype.h>
 #include <dirent.h>
@@ -405,5 +406,46 @@ int WinHttpCloseHandle(void *handle)
  * name): no auto-configuration script is found on the network. */
 int WinHttpDetectAutoProxyConfigUrl(void)
 {
+    return 0;
+}
+
+/* mpr's WNetGetUniversalName at level 2 (REMOTE_NAME_INFO_LEVEL): the network name of a path.
+ * No drive of this machine is mapped to a network share, so a local path gets
+ * ERROR_NOT_CONNECTED; a path that is already a network one (\\server\share\rest, or with
+ * slashes) is its own universal name, with \\server\share as its connection. The buffer gets
+ * the three pointers of REMOTE_NAME_INFO followed by the three strings they point to. */
+#define ERROR_NOT_CONNECTED 2250
+#define ERROR_MORE_DATA 234
+#define ERROR_BAD_DEVICE 1200
+unsigned int WNetGetUniversalName(const char *local_path, unsigned int level, void *buffer, unsigned int *size)
+{
+    char path[PATH_LEN];
+    size_t n, i, share_end, needed;
+    int slashes;
+    char **names;
+    char *strings;
+    if (!local_path || !*local_path || !size) return ERROR_BAD_DEVICE;
+    n = strlen(local_path);
+    if (n >= PATH_LEN) n = PATH_LEN - 1;
+    for (i = 0; i < n; i++) path[i] = local_path[i] == '/' ? '\\' : local_path[i];
+    path[n] = 0;
+    if (n < 3 || path[0] != '\\' || path[1] != '\\') return ERROR_NOT_CONNECTED;
+    if (level != 2) return ERROR_BAD_DEVICE;
+    /* \\server\share ends at the fourth backslash, or at the end of the path. */
+    for (i = 2, slashes = 2, share_end = n; i < n; i++)
+        if (path[i] == '\\' && ++slashes == 4) { share_end = i; break; }
+    needed = 3 * sizeof(char *) + (n + 1) + (share_end + 1) + (n - share_end + 1);
+    if (!buffer || *size < needed) { *size = (unsigned int)needed; return ERROR_MORE_DATA; }
+    names = buffer;
+    strings = (char *)buffer + 3 * sizeof(char *);
+    names[0] = strings;
+    memcpy(strings, path, n + 1);
+    strings += n + 1;
+    names[1] = strings;
+    memcpy(strings, path, share_end);
+    strings[share_end] = 0;
+    strings += share_end + 1;
+    names[2] = strings;
+    memcpy(strings, path + share_end, n - share_end + 1);
     return 0;
 }

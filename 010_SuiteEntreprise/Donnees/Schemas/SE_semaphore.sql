@@ -1,0 +1,4 @@
+-- SE_semaphore.accdb: the semaphore of the data folder (General.GeneralOuvrirSemaphore), opened
+-- alone to hold the folder while a program works on it.
+-- Plain Access CREATE TABLE statements, each ended by ";"; a fresh install makes its blank base
+-- from them (BaseDeDonnees.TestPresenceBaseDeDonnees). Each part adds the tables it uses.
