@@ -61,4 +61,33 @@ Public Class ConversionSE2005Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Un_dossier_deja_migre_fait_confirmer_les_repertoires_repris_du_rapport_de_conversion()
+        Using inst As New Installation()
+            inst.ConfigAncienne(False)
+            inst.BaseAncienne("BPSOCW", "INSERT INTO SOCIETE (SOC_CODE, SOC_NOM) VALUES (1, 'Dupont SA')")
+            ' The mark left by an earlier conversion of this folder, towards another folder.
+            Dim strAutresDonnees As String = Path.Combine(inst.NouvelleGamme, "Donnees2")
+            File.WriteAllText(Path.Combine(inst.AnciennesDonnees, "RapportConversion.txt"), String.Join(";", {"01/02/2009", "10:00", "POSTE1", inst.AnciennesDonnees, strAutresDonnees, "R1", "R2", "A1", "A2"}))
+            Dim strRepertoiresProposes As String = Nothing
+
+            Dim rep As Repondeur = Installation.LancerProgramme(Function(f)
+                                                                     If Repondeur.EstMessage(f) Then
+                                                                         f.DialogResult = DialogResult.Yes
+                                                                         Return True
+                                                                     ElseIf TypeOf f Is FormDemandeRepertoire Then
+                                                                         strRepertoiresProposes = String.Join(" ", {"txtCheminDonneesSE2005", "txtCheminDonneesSEv2", "txtCheminRemisesSEv2", "txtCheminAfbSEv2"}.Select(Function(n) Controle(f, n).Text))
+                                                                         Return Cliquer(f, "btnValider")
+                                                                     End If
+                                                                     Return TypeOf f Is FormConversionSE2005 AndAlso Cliquer(f, "btnQuitter")
+                                                                 End Function, "SE2005", inst.AncienneGamme, inst.NouvelleGamme)
+
+            Assert.StartsWith(" La conversion automatique à été interrompue car  le 01/02/2009 à 10:00, " & vbCrLf & " l'ordinateur POSTE1", Assert.Single(rep.Messages))
+            Assert.Equal(inst.AnciennesDonnees & " " & strAutresDonnees & " R2 A2", strRepertoiresProposes)
+            ' The bases go to the folder confirmed.
+            Assert.Equal({"1 DUPONT SA"}, Valeurs(Installation.Lire(Path.Combine(strAutresDonnees, "SE_SOCW.accdb"), "SELECT SOC_CODE, SOC_NOM FROM SOCIETE")))
+            Assert.False(Directory.Exists(inst.NouvellesDonnees))
+        End Using
+    End Sub
+
 End Class
