@@ -290,7 +290,7 @@ Module DiversTurboUpdate
                 Return False
             End If
         End If
-        If monfichier.ProductVersion < Version Then
+        If New Version(monfichier.ProductVersion) < New Version(Version) Then
             Return True
         Else
             Return False
@@ -319,7 +319,7 @@ Module DiversTurboUpdate
                             File.SetAttributes(NomFichier, FileAttributes.Archive)
                             File.Delete(NomFichier)
                         End If
-                        File.Move(NomFichier & ".maj", NomFichier)
+                        File.Move(Chemin & NomFichier & ".maj", NomFichier)
 
                     Case "Gamme_Entreprise"
 
@@ -359,9 +359,7 @@ ErrorHandlerGE:
 
                         Try
                             Shell("regsvr32 /s " & Chr(34) & Cheminapp & NomFichier & Chr(34), AppWinStyle.MinimizedFocus, False)
-                            Return True
                         Catch ex As Exception
-                            Return True
                         End Try
 
                     Case "Shell"
@@ -589,7 +587,7 @@ ErrorHandlerGE:
 
     Public Function MAJFaireInstallation(ByVal intInstallation As Integer) As Boolean
         Try
-            EcrireFichierINI(IO.Path.Combine(Application.StartupPath, "BPEuro.ini"), "GENERAL", "InstallationMAJ", CType(intInstallation, String))
+            EcrireFichierINI(IO.Path.Combine(Application.StartupPath, "bpeuro.ini"), "GENERAL", "InstallationMAJ", CType(intInstallation, String))
         Catch ex As Exception
             Return False
         End Try
@@ -598,7 +596,7 @@ ErrorHandlerGE:
     Public Sub MAJNBEssais(Optional ByVal intNBEssais As Integer = -1)
         Try
             Dim strNBEssais As String = ""
-            Dim CHEMIN_INI As String = IO.Path.Combine(Application.StartupPath, "BPEuro.ini")
+            Dim CHEMIN_INI As String = IO.Path.Combine(Application.StartupPath, "bpeuro.ini")
 
             If intNBEssais = -1 Then
                 ' On récupere la valeur dans le fichier ini, pour l'incrementer juste apres d'un en cas de mise à jour echouee

@@ -85,8 +85,8 @@ Public Class FrmMiseAJour   ' MODES : LIGNE DE COMMANDE : MAJTURBOMAJ SILENT = L
             End If
 
             ' Création et test du répertoire des mises à jour en Cache
-            If System.IO.Directory.Exists(Application.StartupPath & "\Turboupdate\" & gVersion_Globale) = False Then
-                System.IO.Directory.CreateDirectory(Application.StartupPath & "\Turboupdate\" & gVersion_Globale)
+            If System.IO.Directory.Exists(Application.StartupPath & "\TurboUpdate\" & gVersion_Globale) = False Then
+                System.IO.Directory.CreateDirectory(Application.StartupPath & "\TurboUpdate\" & gVersion_Globale)
             End If
 
             If Get_ServeurTelechargement("") = False Then

@@ -1,7 +1,7 @@
 Imports System.Net
 Imports System
 Imports Microsoft.Win32
-Module MainProxy
+Public Module MainProxy
 
     Public Sub mainProxy()
         Dim TestFenetreIniProxy As New FrmParamInternet
