@@ -13,7 +13,7 @@ Module Lancement
             If CmdArgs.Length > 2 Then serveur.Attente.Places = CInt(CmdArgs(2))
             If CmdArgs.Length > 3 Then serveur.TempsAttente = CInt(CmdArgs(3))
             serveur.Arret = CmdArgs.Length > 4 AndAlso CmdArgs(4).ToUpperInvariant() = "ARRET"
-            AddHandler serveur.Requete, Sub(page, parametres) Console.WriteLine(page & If(parametres.Count > 0, "?" & parametres.ToString(), ""))
+            AddHandler serveur.Requete, Sub(page, parametres) Console.WriteLine(page & " " & String.Join("&", parametres.AllKeys.Select(Function(cle) cle & "=" & parametres(cle))))
             serveur.Demarrer()
             Console.WriteLine("ServeurTurboUpdate : " & serveur.Adresse & " (mises à jour dans " & dossier & ", version courante " & If(serveur.VersionCourante, "aucune") & ")")
             ' Without a console (started in the background), the server runs until it is stopped.
