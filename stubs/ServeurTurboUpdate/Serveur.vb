@@ -109,7 +109,7 @@ Public Class Serveur
                 Case Else
                     ' A file of a version folder.
                     Dim chemin As String = Path.GetFullPath(Path.Combine(Dossier, Uri.UnescapeDataString(page.TrimStart("/"c))))
-                    If chemin.StartsWith(Path.GetFullPath(Dossier) & Path.DirectorySeparatorChar) AndAlso File.Exists(chemin) Then
+                    If chemin.StartsWith(Path.GetFullPath(Dossier).TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar) AndAlso File.Exists(chemin) Then
                         Envoyer(contexte, File.ReadAllBytes(chemin), "application/octet-stream")
                     Else
                         Repondre(contexte, "Page introuvable", 404)

@@ -81,7 +81,10 @@ Public Class MiseAJourTests
             Assert.Equal("a jour", inst.Texte("Lisezmoi.txt"))
             ' The updater's own update module, written beside it; it runs when the install ends.
             Assert.True(FlagMAJonQuit)
-            Assert.Equal("MZ", inst.Texte("MAJTurboMAJ2009.exe").Substring(0, 2))
+            Using module2009 As New MemoryStream()
+                GetType(FrmMiseAJour).Assembly.GetManifestResourceStream("MiseAJour.MAJTurboMAJ2009.exe").CopyTo(module2009)
+                Assert.Equal(module2009.ToArray(), File.ReadAllBytes(Path.Combine(inst.Programme, "MAJTurboMAJ2009.exe")))
+            End Using
             Assert.DoesNotContain("/" & Installation.Version & "/Lisezmoi.txt.zip", inst.Pages)
         End Using
     End Sub
