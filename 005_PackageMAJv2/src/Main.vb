@@ -104,9 +104,9 @@ Module Main
                     Dim strFichierCible As String = Path.Combine(Application.StartupPath & "\Design", Replace(fichierEmbedded, "PackageMAJv2.", "", 1, -1, CompareMethod.Text))
                     EcrireFichier(strFichierCible, strResourceStream)
 
-                    'MAJ DES FICHIERS XML MODELE (EN PLUS DANS Design\defaut)
+                    'MAJ DES FICHIERS XML MODELE (EN PLUS DANS Design\Defaut)
                     strResourceStream = myAdsi.GetManifestResourceStream(fichierEmbedded)
-                    strFichierCible = Path.Combine(Application.StartupPath & "\Design\defaut", Replace(fichierEmbedded, "PackageMAJv2.", "", 1, -1, CompareMethod.Text))
+                    strFichierCible = Path.Combine(Application.StartupPath & "\Design\Defaut", Replace(fichierEmbedded, "PackageMAJv2.", "", 1, -1, CompareMethod.Text))
                     EcrireFichier(strFichierCible, strResourceStream)
                 Catch e As Exception
                     Call MsgBox("Erreur lors de la mise à jour des fichiers de Design." + vbNewLine + "Veuillez relancer manuellement le programme PackageMAJv2.exe pour terminer la mise à jour." + vbNewLine + "Message d'erreur : " + e.Message)
@@ -192,8 +192,8 @@ Module Main
 
         Dim strini As String = System.IO.Path.Combine(Application.StartupPath, "logo.ini")
         If LireFichierINI(strini, "LOGO", "Logo", "1") = 11 _
-            OrElse LireFichierINI(strini, "[LOGO]", "Logo", "1") = 12 _
-            OrElse LireFichierINI(strini, "[LOGO]", "Logo", "1") = 13 Then
+            OrElse LireFichierINI(strini, "LOGO", "Logo", "1") = 12 _
+            OrElse LireFichierINI(strini, "LOGO", "Logo", "1") = 13 Then
             If LireFichierINI(strini, "LOGO", "NomProduit") = "" Then
                 EcrireFichierINI(strini, "LOGO", "AdresseWeb", "http://www.bank.example")
                 EcrireFichierINI(strini, "LOGO", "NomProduit", "Gestion Flux Banque Exemple")
@@ -256,9 +256,9 @@ Module Main
                 ' runs skip it.
                 If InStr(LireFichierINI(strFichierIni, "GENERAL", "MIGRATION", "00000"), "pala2") <= 0 Then
                     MigrationFileFormatPalatine(Path.Combine(sCheminDonnees, "SE_ETEW.accdb"))
-                    If Not strCodeBanqueMAJEffectuees.Contains("pala2") Then
-                        strCodeBanqueMAJEffectuees = strCodeBanqueMAJEffectuees & ",pala2"
-                    End If
+                End If
+                If Not strCodeBanqueMAJEffectuees.Contains("pala2") Then
+                    strCodeBanqueMAJEffectuees = strCodeBanqueMAJEffectuees & ",pala2"
                 End If
             Catch e As Exception
                 Call MsgBox("Problème lors de la création de la migration de banques dans le répertoire " & sCheminDonnees & "." + vbNewLine + "Veuillez relancer manuellement le programme PaquetMAJv2.exe pour terminer la mise à jour." + vbNewLine + "Message d'erreur : " + e.Message)
@@ -308,7 +308,7 @@ Module Main
         Next
         ' The default data folder is always added last. A profile pointing to the same folder is
         ' not removed, so that folder is processed twice.
-        LstProfils.Add(Application.StartupPath & "\DONNEES\BASES\")
+        LstProfils.Add(Application.StartupPath & "\Donnees\Bases\")
         Return LstProfils
     End Function
 
@@ -510,10 +510,10 @@ Module Main
     '
     ' ----------------------------------------------------------------------------------
 
-    Public Function ExecuterRequete(ByVal strRequeteSQL As String, ByVal strCheminAccesBases As String, Optional ByRef objConn As System.Data.OleDb.OleDbConnection = Nothing) As Integer
+    Public Function ExecuterRequete(ByVal strRequeteSQL As String, ByVal strCheminAccesBases As String, Optional ByRef objConn As OleDbConnection = Nothing) As Integer
         Dim connexionString As String = Nothing
 
-        Dim objConnLocal As System.Data.OleDb.OleDbConnection = Nothing
+        Dim objConnLocal As OleDbConnection = Nothing
         Try
             Dim objCommand As OleDbCommand
 
@@ -559,14 +559,14 @@ Module Main
     '               objConnexion contient déjà les données de la base, ces données étaient utilisées 
     '               avant par un mode de connexion différent)
     '----------------------------------------------------------------------------
-    Public Function RecupererDonneesBase(ByVal strRequeteSQL As String, ByVal strBasedeDonnees As String, Optional ByVal blnAfficherMessage As Boolean = True, Optional ByVal objConn As OleDb.OleDbConnection = Nothing, Optional ByVal intIndiceBase As Integer = -1) As DataTable
+    Public Function RecupererDonneesBase(ByVal strRequeteSQL As String, ByVal strBasedeDonnees As String, Optional ByVal blnAfficherMessage As Boolean = True, Optional ByVal objConn As OleDbConnection = Nothing, Optional ByVal intIndiceBase As Integer = -1) As DataTable
 
         Dim sConnection As String = Nothing
-        Dim varCnx As OleDb.OleDbConnection = Nothing
+        Dim varCnx As OleDbConnection = Nothing
 
         Dim dataSet As New DataSet
         Dim dataTable As New DataTable
-        Dim dataAdapter As OleDb.OleDbDataAdapter
+        Dim dataAdapter As OleDbDataAdapter
 
         If objConn Is Nothing Then
             sConnection = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=<MOT_DE_PASSE_BASE>;data source=" + strBasedeDonnees + ";persist security info=false"
@@ -577,7 +577,7 @@ Module Main
         End If
 
         Try
-            dataAdapter = New OleDb.OleDbDataAdapter(strRequeteSQL, varCnx)
+            dataAdapter = New OleDbDataAdapter(strRequeteSQL, varCnx)
             dataAdapter.Fill(dataSet, "SuiteEntreprise")
 
             dataTable = dataSet.Tables("SuiteEntreprise")
@@ -593,7 +593,7 @@ Module Main
     Public Function MigrationNomBanque(ByVal strCheminAccesBases As String, ByVal strAncienCodeBanque As String, ByVal strNouveauCodeBanque As String, _
                                        ByVal strNomDeLaNouvelleBanque As String, ByVal strAdresseDeLaNouvelleBanque1 As String, ByVal strAdresseDeLaNouvelleBanque2 As String, _
                                        ByVal strAncienCodeBIC As String, ByVal strNouveauCodeBIC As String) As Boolean
-        Dim varCnx As OleDb.OleDbConnection = Nothing
+        Dim varCnx As OleDbConnection = Nothing
         Try
             Dim sConnection As String = Nothing
             Dim strRequeteSQL As String
@@ -624,7 +624,7 @@ Module Main
     End Function
 
     Public Function CorrectionBicBTP(ByVal strCheminAccesBases As String, ByVal strCodeBanque As String, ByVal strAncienCodeBIC As String, ByVal strNouveauCodeBIC As String) As Boolean
-        Dim varCnx As OleDb.OleDbConnection = Nothing
+        Dim varCnx As OleDbConnection = Nothing
         Try
             Dim sConnection As String = Nothing
             Dim strRequeteSQL As String
@@ -655,7 +655,7 @@ Module Main
 
     Public Function MigrationEbicsFusionBanque(ByVal strCheminAccesBases As String, ByVal strAncienCodeBanque As String, ByVal strNouveauCodeBanque As String, ByVal strAcronymeNomBanque As String) As Boolean
         Dim connexionString As String = Nothing
-        Dim varCnx As OleDb.OleDbConnection = Nothing
+        Dim varCnx As OleDbConnection = Nothing
 
         Dim intIdServeur As Integer = 0
         Dim lstServeurMigres As List(Of Integer) = New List(Of Integer)
@@ -702,7 +702,7 @@ Module Main
         Return True
     End Function
 
-    Public Function MigrationDupliquerServeur(ByVal strCheminAccesBases As String, ByVal objConnEtew As OleDb.OleDbConnection, ByVal dtLstServeurs As DataTable, ByRef lstServeurMigres As List(Of Integer), ByVal strNouveauCodeBanque As String, ByVal strAcronymeNomBanque As String) As Boolean
+    Public Function MigrationDupliquerServeur(ByVal strCheminAccesBases As String, ByVal objConnEtew As OleDbConnection, ByVal dtLstServeurs As DataTable, ByRef lstServeurMigres As List(Of Integer), ByVal strNouveauCodeBanque As String, ByVal strAcronymeNomBanque As String) As Boolean
         Dim dtServeur As DataTable
         Dim strRequeteSQL As String
         Dim intIdServeur As Integer
@@ -886,7 +886,7 @@ Module Main
     End Function
 
     Public Sub MigrationFileFormatPalatine(ByVal strCheminAccesBases As String)
-        Dim varCnx As OleDb.OleDbConnection = Nothing
+        Dim varCnx As OleDbConnection = Nothing
         Try
             Dim sConnection As String
             sConnection = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=<MOT_DE_PASSE_BASE>;data source=" + strCheminAccesBases + ";persist security info=false"
@@ -935,7 +935,7 @@ Module Main
 
     Public Function ControleVersionBase(ByVal strCheminAccesBases As String) As Integer
         Dim connexionString As String = Nothing
-        Dim varCnx As OleDb.OleDbConnection = Nothing
+        Dim varCnx As OleDbConnection = Nothing
         Dim dt As DataTable
         Dim strRequeteSQL As String
         Try
@@ -958,8 +958,8 @@ Module Main
         End Try
     End Function
 
-    Public Function RecupData(ByVal strRequeteSQL As String, ByRef objConn As System.Data.OleDb.OleDbConnection) As DataTable
-        Dim dataAdapter As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter(strRequeteSQL, objConn)
+    Public Function RecupData(ByVal strRequeteSQL As String, ByRef objConn As OleDbConnection) As DataTable
+        Dim dataAdapter As OleDbDataAdapter = New OleDbDataAdapter(strRequeteSQL, objConn)
         Dim dataSet As DataSet = New DataSet
         Dim dataTable As DataTable = New DataTable
 
@@ -1063,7 +1063,7 @@ Module Main
     ''' </summary>
     Public Function RechercherTable(ByVal strTable As String, ByVal strCheminAccesBases As String) As Boolean
 
-        Dim objCnx As New System.Data.OleDb.OleDbConnection()
+        Dim objCnx As New OleDbConnection()
         Dim objTableTable As DataTable
 
         Try
@@ -1074,7 +1074,7 @@ Module Main
             ' to user tables, leaving out views and system tables.
             Dim arrResTables() As Object = {Nothing, Nothing, strTable, "TABLE"}
 
-            objTableTable = objCnx.GetOleDbSchemaTable(System.Data.OleDb.OleDbSchemaGuid.Tables, arrResTables)
+            objTableTable = objCnx.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, arrResTables)
 
             If objTableTable Is Nothing Then
                 Return False

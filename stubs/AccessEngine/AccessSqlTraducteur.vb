@@ -5,7 +5,7 @@
 ' last inserted id, IIf/IsNull/First/Last and the Access functions (Now, Date, DateAdd, DateDiff,
 ' Format, Val, CStr, Left, Mid, InStr...) are mapped. CREATE TABLE and ALTER TABLE take the Access
 ' types (COUNTER, LONG, TEXT(n), MEMO, YESNO, DATETIME, CURRENCY...); text columns compare without
-' regard to case, as in Access.
+' regard to case, as in Access. The columns that an UPDATE sets lose their table's name (SET t.x =).
 Imports System.Collections.Concurrent
 Imports System.Text
 
@@ -247,6 +247,9 @@ Friend NotInheritable Class AccessSqlTraducteur
             Ajouter(res, sb.ToString().Trim(), Nothing, False)
         ElseIf CourantEst("UPDATE") AndAlso EcrireMiseAJourMultiple() Then
             Ajouter(res, Sequence(), Nothing, False)
+        ElseIf CourantEst("UPDATE") Then
+            RetirerTableDesColonnesAffectees()
+            Ajouter(res, Sequence(), Nothing, False)
         ElseIf CourantEst("DROP") AndAlso Suivant(1) IsNot Nothing AndAlso Suivant(1).Est("INDEX") Then
             ' DROP INDEX i ON t
             _i += 2
@@ -359,6 +362,44 @@ Friend NotInheritable Class AccessSqlTraducteur
         _i = 0
         Return True
     End Function
+
+    ''' <summary>
+    ''' A one-table UPDATE whose SET names the columns with the table's name or alias, as Access
+    ''' takes it (UPDATE t SET t.x = ... WHERE t.y = ...): the columns set lose that name, which
+    ''' SQLite does not take there; the rest stays as written.
+    ''' </summary>
+    Private Sub RetirerTableDesColonnesAffectees()
+        Dim intSet As Integer = -1
+        Dim intProfondeur As Integer = 0
+        For k As Integer = 1 To _j.Count - 1
+            If _j(k).Est("(") Then intProfondeur += 1
+            If _j(k).Est(")") Then intProfondeur -= 1
+            If intProfondeur = 0 AndAlso _j(k).Est("SET") Then
+                intSet = k
+                Exit For
+            End If
+        Next
+        If intSet < 2 Then Return
+        ' The table, and its alias when one stands before SET (UPDATE t a SET, UPDATE t AS a SET).
+        Dim noms As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {_j(1).Texte, _j(intSet - 1).Texte}
+        intProfondeur = 0
+        Dim blnDebutAffectation As Boolean = True
+        Dim k2 As Integer = intSet + 1
+        While k2 < _j.Count
+            Dim t As Jeton = _j(k2)
+            If t.Est("(") Then intProfondeur += 1
+            If t.Est(")") Then intProfondeur -= 1
+            If intProfondeur = 0 AndAlso t.Est("WHERE") Then Exit While
+            If blnDebutAffectation AndAlso k2 + 2 < _j.Count AndAlso _j(k2 + 1).Est(".") AndAlso
+               (t.Genre = Genre.Mot OrElse t.Genre = Genre.Crochet) AndAlso noms.Contains(t.Texte) Then
+                _j.RemoveRange(k2, 2)
+                blnDebutAffectation = False
+                Continue While
+            End If
+            blnDebutAffectation = intProfondeur = 0 AndAlso t.Est(",")
+            k2 += 1
+        End While
+    End Sub
 
     Private Sub Ajouter(ByVal res As Resultat, ByVal strTexte As String, ByVal strTable As String, ByVal blnModification As Boolean)
         res.Instructions.Add(New Instruction With {.Texte = strTexte, .NombreParametres = _nbParametres, .Table = strTable, .Modification = blnModification})
