@@ -1,0 +1,3 @@
+-- SE_SEPA_DD.accdb in version 1 (the package carries version 2), with one debtor's account.
+INSERT INTO VERSION (NUM_VERSION) VALUES (1);
+INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_IBAN) VALUES (1, 'FR7630003000010000000000145');
