@@ -7,7 +7,18 @@ Namespace pain013
     ''' </summary>
     Public Class AccountIdentification4Choice
 
+        <XmlElement("IBAN")>
+        Public __IBAN As String
+
+        <XmlIgnore()>
         Public Property IBAN As String
+            Get
+                Return __IBAN
+            End Get
+            Set(value As String)
+                __IBAN = value
+            End Set
+        End Property
 
     End Class
 

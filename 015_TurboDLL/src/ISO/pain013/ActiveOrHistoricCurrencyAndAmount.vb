@@ -7,11 +7,31 @@ Namespace pain013
     ''' </summary>
     Public Class ActiveOrHistoricCurrencyAndAmount
 
-        <XmlAttribute()>
-        Public Property Ccy As String
+        <XmlAttribute("Ccy")>
+        Public __Ccy As String
 
-        <XmlText()>
+        <XmlText(DataType:="decimal")>
+        Public __Value As Decimal
+
+        <XmlIgnore()>
+        Public Property Ccy As String
+            Get
+                Return __Ccy
+            End Get
+            Set(value As String)
+                __Ccy = value
+            End Set
+        End Property
+
+        <XmlIgnore()>
         Public Property Value As Decimal
+            Get
+                Return __Value
+            End Get
+            Set(value As Decimal)
+                __Value = value
+            End Set
+        End Property
 
     End Class
 

@@ -7,7 +7,18 @@ Namespace pain013
     ''' </summary>
     Public Class FinancialInstitutionIdentification8
 
+        <XmlElement("BICFI")>
+        Public __BICFI As String
+
+        <XmlIgnore()>
         Public Property BICFI As String
+            Get
+                Return __BICFI
+            End Get
+            Set(value As String)
+                __BICFI = value
+            End Set
+        End Property
 
     End Class
 

@@ -1,0 +1,27 @@
+Imports System.Xml.Serialization
+
+Namespace smr
+
+    ''' <summary>
+    ''' An enrolment (a debtor who asks to receive the requests of a creditor).
+    ''' </summary>
+    Public Class PaymentActivationEnroll
+
+        <XmlElement("sepamail_message_payment_activation_enroll_001")>
+        Public __sepamail_message_payment_activation_enroll_001 As sepamail_message_payment_activation_enroll_001
+
+        ''' <summary>Created empty at the first read, so that its members can be filled at once.</summary>
+        <XmlIgnore()>
+        Public Property sepamail_message_payment_activation_enroll_001 As sepamail_message_payment_activation_enroll_001
+            Get
+                If __sepamail_message_payment_activation_enroll_001 Is Nothing Then __sepamail_message_payment_activation_enroll_001 = New sepamail_message_payment_activation_enroll_001
+                Return __sepamail_message_payment_activation_enroll_001
+            End Get
+            Set(value As sepamail_message_payment_activation_enroll_001)
+                __sepamail_message_payment_activation_enroll_001 = value
+            End Set
+        End Property
+
+    End Class
+
+End Namespace

@@ -1,0 +1,12 @@
+Imports System.Xml.Serialization
+
+Namespace smr
+
+    ''' <summary>
+    ''' The priority of a missive.
+    ''' </summary>
+    Public Enum PriorityCode
+        <XmlEnum("normal")> NORMAL
+    End Enum
+
+End Namespace
