@@ -175,7 +175,7 @@ Partial Public Class Mainform
         ' Settings from a fresh or upgraded profile can lack Preference; it is created so later
         ' code can use it.
         If My.Settings.Preference Is Nothing Then
-            My.Settings.Preference = New Preference.Preferences()
+            My.Settings.Preference = New Preference.ConfigurationPreferences()
         End If
 
 

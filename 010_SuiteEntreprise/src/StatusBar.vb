@@ -117,7 +117,7 @@ Public Module Preference
     ''' <summary>
     ''' Splitter positions are keyed by node name and checkbox states by component name.
     ''' </summary>
-    <Configuration.SettingsSerializeAs(Configuration.SettingsSerializeAs.Binary)> Public Class a
+    <Configuration.SettingsSerializeAs(Configuration.SettingsSerializeAs.Binary)> Public Class ConfigurationPreferences
     Private _dicSplitterPosition As Preference.TurboDico
     Private _dicCoches As Preference.TurboDico
     Private _blnCacherMandatConnu As Boolean
