@@ -9,20 +9,6 @@ Imports DevExpress.Data
 
 Partial Module DataGrid1
 
-    ''' <summary>
-    ''' These are plain properties, not WithEvents fields, so Handles clauses cannot target
-    ''' them.
-    ''' </summary>
-    Friend Property gvFrame2VirIntPaysDevises As Views.Grid.GridView
-    Friend Property colVirIntPaysDevisesFrame2GrilleID_PAYS_DEVISES As GridColumn
-    Friend Property colVirIntPaysDevisesFrame2GrilleIMAGE As GridColumn
-    Friend Property RIICBVirIntPaysDevisesFrame2Grille_IMAGE As RepositoryItemImageComboBox
-    Friend Property colVirIntPaysDevisesFrame2GrilleDEV_INTITULE_PAYS As GridColumn
-    Friend Property colVirIntPaysDevisesFrame2GrilleDEV_INTITULE_DEVISE As GridColumn
-    Friend Property colVirIntPaysDevisesFrame2GrilleDEV_DECIMALE As GridColumn
-    Friend Property colVirIntPaysDevisesFrame2GrilleDEV_TAUX As GridColumn
-    Friend Property colVirIntPaysDevisesFrame2GrilleDEV_ISO_PAYS As GridColumn
-    Friend Property colVirIntPaysDevisesFrame2GrilleDEV_ISO_DEVISE As GridColumn
 
     ''' <summary>
     ''' Builds the country and currency grid and docks it in gfrmMainForm.kpFrame2_84, so the

@@ -15,13 +15,6 @@ Module DataGrid1
 
 #Region "VIREUR"
 
-    ''' <summary>
-    ''' These are shared by the three fills. Each fill replaces DataTableGrid, and the group fill
-    ''' without a query reuses whatever was loaded last.
-    ''' </summary>
-    Dim DataTableGrid As DataTable
-    Dim DataViewGrid As DataView
-    Dim blnGrilleEnCoursDeChargement As Boolean
 
     ''' <summary>
     ''' Fills the beneficiary grid, adds a multi-account marker, restores the previous selection and

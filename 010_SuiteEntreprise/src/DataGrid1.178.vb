@@ -18,10 +18,6 @@ Imports SuiteEntreprise.Outil_Outlook
 
 Partial Module DataGrid1
 
-    Friend Property gcFrame2SMREncours As GridControl
-    Friend Property gvFrame2SMREncours As GridView
-    Friend Property gcFrame2SMRHistorique As GridControl
-    Friend Property gvFrame2SMRHistorique As GridView
 
 
 #Region " SEPA Mail "

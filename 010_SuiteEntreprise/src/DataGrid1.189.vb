@@ -13,11 +13,6 @@ Imports TurboDLL.AccesModules
 
 
 Module DataGrid1
-    Dim DataTableGrid As DataTable
-    Public ghshTableColor As Hashtable
-    Dim blnGrilleEnCoursDeChargement As Boolean
-    Friend Property gcFrame2ReleveEcritures As GridControl
-    Friend Property gvFrame2ReleveEcritures As GridView
 
     ''' <summary>
     ''' Rebuilds the statement entries grid from strRequeteSQL, groups linked rows, splits amounts,

@@ -11,27 +11,7 @@ Imports TurboDLL.General
 Imports System.Collections.Generic
 Partial Module DebitDirect
 
-    ''' <summary>
-    ''' Existing mandate references used for the uniqueness check. They are loaded by
-    ''' SDDRecupererReferencesMandatExistantes at the start of each generation call.
-    ''' </summary>
-    Private gListeReferencesMandatExistantes As List(Of String)
-    Private strCompteRendu As String
-    ''' <summary>
-    ''' Last default mandate number handed out. It stays in memory across calls and is read from the
-    ''' database only while it is zero.
-    ''' </summary>
-    Private mintMaxMandat As Integer
 
-    Public gParametresGenerationRUMConversionInterne As ReferenceMandatManuelle
-    Public gstrReferenceMandatPersonnalisee As String
-    ''' <summary>
-    ''' Counter used by the Increment000 rule. Each clash in SDDGenererReferenceMandat raises it in
-    ''' place.
-    ''' </summary>
-    Private gIntIncrementMandatConversionInterne As Integer
-    Private lstMessages As List(Of String)
-    Private objTableTemp As DataTable
 
 
 #Region "SEPA"

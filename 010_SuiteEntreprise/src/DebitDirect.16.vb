@@ -9,13 +9,9 @@ Imports System.Text
 Imports System.Reflection
 
 Partial Module DebitDirect
-    Private gListeReferencesMandatExistantes As List(Of String)
 
-    Private gIntDernierIncrementMandatConversionAuto As Integer
 
-    Public gParametresGenerationRUMConversionInterne As ReferenceMandatManuelle
 
-    Public gstrReferenceMandatPersonnalisee As String
 
 
 #Region "ConversionInterne"
@@ -90,7 +86,6 @@ Partial Module DebitDirect
         End If
     End Sub
 
-    Private gIntIncrementMandatConversionInterne As Integer
     Public Sub SDDRecupererDernierIncrementAutoConversionInterne(ByVal blnIsB2B As Boolean, ByVal blnConversionAuto As Boolean)
         ' -1 marks a value not yet read from PARAM_DIVERS.
         If gIntDernierIncrementMandatConversionAuto = -1 Then

@@ -31,12 +31,6 @@ Partial Module Details
 
 #Region "Création des controles"
 
-    ''' <summary>
-    ''' These are properties, not WithEvents fields, so Handles clauses cannot bind to them and
-    ''' their events need AddHandler.
-    ''' </summary>
-    Friend Property gvFrame3ReleveFichiersAIntegrerEcrituresComptables As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend Property gcFrame3ReleveFichiersAIntegrerEcrituresComptables As DevExpress.XtraGrid.GridControl
 
     ''' <summary>
     ''' Runs the three builders in sequence, each creating its own grid.

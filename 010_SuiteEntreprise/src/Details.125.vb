@@ -3,11 +3,6 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraLayout
 
 Module Details
-    ''' <summary>
-    ''' Module-level view shared by the detail routines. The history count reads its underlying
-    ''' table.
-    ''' </summary>
-    Private DataViewGrid As DataView
 
 	Friend WithEvents lblFrame3VirGroupeDeBenefReference As LabelControl
 	Friend WithEvents lblFrame3VirGroupeDeBenefLibelle As LabelControl

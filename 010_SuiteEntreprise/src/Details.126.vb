@@ -10,19 +10,7 @@ Imports DevExpress.XtraLayout
 Imports DevExpress.XtraEditors
 
 Partial Module Details
-    Friend WithEvents gcFrame3VirEuroBeneficiaires As DevExpress.XtraGrid.GridControl
-    Friend WithEvents lblFrame3VirEuroBeneficiairesCodePays As DevExpress.XtraEditors.LabelControl
 
-    Friend WithEvents lblFrame3VirEuroBeneficiairesidentifiantNational As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents lblFrame3VirEuroBeneficiairesEMail As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents lblFrame3VirEuroBeneficiairesTelephone As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents lblFrame3VirEuroBeneficiairesCpVille As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents lblFrame3VirEuroBeneficiairesComplement As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents lblFrame3VirEuroBeneficiairesAdresse As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents lblFrame3VirEuroBeneficiairesCodeBenef As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents lblFrame3VirEuroBeneficiairesNom As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents lciFrame3VirEuroBeneficiairesCpVille As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents lciFrame3VirEuroBeneficiairesComplement As DevExpress.XtraLayout.LayoutControlItem
 #Region "Vir Euro"
     ''' <summary>
     ''' Rebuilds the detail panel for the beneficiary whose ID is in gintIdElementSelectionne. The

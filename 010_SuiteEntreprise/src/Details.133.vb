@@ -2,46 +2,6 @@ Imports DevExpress.XtraEditors
 Imports TurboDLL
 
 Partial Module Details
-    Friend Property lblFrame3MT101EnAttenteDetailVirementBICBqeInter As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailVirementCodePaysBqeInter As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailVirementAD3BqeInter As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailVirementAD2BqeInter As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailVirementAD1BqeInter As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailVirementNomBqeInter As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailVirementReseignementsCompl As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailVirementAchatDevise As DevExpress.XtraEditors.LabelControl
-    Friend Property meFrame3MT101EnAttenteDetailVirementMotif As DevExpress.XtraEditors.MemoEdit
-    Friend Property lblFrame3MT101EnAttenteDetailVirementModeReglement As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailVirementFrais As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailVirementCodeEco As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailVirementCodePays As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailVirementReference As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailVirementExecutionPrev As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailVirementEquivalent As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailVirementMontant As DevExpress.XtraEditors.LabelControl
-    Friend Property lciFrame3MT101EnAttenteDetailVirementEquivalent As DevExpress.XtraLayout.LayoutControlItem
-    Friend Property lciFrame3MT101EnAttenteDetailVirementAD2BqeInter As DevExpress.XtraLayout.LayoutControlItem
-    Friend Property lciFrame3MT101EnAttenteDetailVirementAD3BqeInter As DevExpress.XtraLayout.LayoutControlItem
-    Friend Property lblFrame3MT101EnAttenteDetailBenefCodePays As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefBIC As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefAdresseBanque3 As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefAdresseBanque2 As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefAdresseBanque1 As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefNomBanque As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefCodePaysBDF As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefIdentenfiantNational As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefTelephone As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefAdresseBenef3 As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefAdresseBenef2 As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefAdresseBenef1 As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefIBAN As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefCompteBancaire As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefNomBenef As DevExpress.XtraEditors.LabelControl
-    Friend Property lblFrame3MT101EnAttenteDetailBenefCodeBenef As DevExpress.XtraEditors.LabelControl
-    Friend Property lciFrame3MT101EnAttenteDetailBenefAdresseBanque2 As DevExpress.XtraLayout.LayoutControlItem
-    Friend Property lciFrame3MT101EnAttenteDetailBenefAdresseBanque3 As DevExpress.XtraLayout.LayoutControlItem
-    Friend Property lciFrame3MT101EnAttenteDetailBenefAdresseBenef2 As DevExpress.XtraLayout.LayoutControlItem
-    Friend Property lciFrame3MT101EnAttenteDetailBenefAdresseBenef3 As DevExpress.XtraLayout.LayoutControlItem
 
 
     ''' <summary>

@@ -13,41 +13,6 @@ Imports DevExpress.XtraGauges.Core.Model
 Imports TurboDLL.Dossiers
 Partial Module Details
 
-    Friend Property lblFrame3MT101BanquesNom As LabelControl
-    Friend Property lvlFrame3MT101BanquesAdresse3 As LabelControl
-    Friend Property lvlFrame3MT101BanquesAdresse2 As LabelControl
-    Friend Property lblFrame3MT101BanquesAdresse1 As LabelControl
-    Friend Property lblFrame3MT101BanquesCodeBic As LabelControl
-    Friend Property lblFrame3MT101BanquesCodePays As LabelControl
-    Friend Property lvlFrame3MT101BanquesAdresse1 As LayoutControlItem
-    Friend Property lciFrame3MT101BanquesAdresse3 As LayoutControlItem
-    Friend Property lblFrame3MT101GroupeDeBenefDetailVirementIBAN As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailVirementCompteBancaire As LabelControl
-    Friend Property meFrame3MT101GroupeDeBenefDetailVirementMotif As MemoEdit
-    Friend Property lblFrame3MT101GroupeDeBenefDetailVirementCodePays As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailVirementReference As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailVirementEquivalent As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailVirementMontant As LabelControl
-    Friend Property lciFrame3MT101GroupeDeBenefDetailVirementEquivalent As LayoutControlItem
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefEmail As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefCodePays As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefBIC As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefAdresseBanque3 As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefAdresseBanque2 As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefAdresseBanque1 As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefNomBanque As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefCodePaysBDF As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefIdentenfiantNational As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefTelephone As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefAdresseBenef3 As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefAdresseBenef2 As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefAdresseBenef1 As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefNomBenef As LabelControl
-    Friend Property lblFrame3MT101GroupeDeBenefDetailBenefCodeBenef As LabelControl
-    Friend Property lciFrame3MT101GroupeDeBenefDetailBenefAdresseBanque2 As LayoutControlItem
-    Friend Property lciFrame3MT101GroupeDeBenefDetailBenefAdresseBanque3 As LayoutControlItem
-    Friend Property lciFrame3MT101GroupeDeBenefDetailBenefAdresseBenef2 As LayoutControlItem
-    Friend Property lciFrame3MT101GroupeDeBenefDetailBenefAdresseBenef3 As LayoutControlItem
     ''' <summary>
     ''' Fills the transfer detail panel for the row selected in DataGrid1. That row must carry
     ''' VIR_REPERE as a String and DOB_CODE and ID_BENEF as Integer values, because DirectCast

@@ -11,9 +11,6 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
 
 #Region "Déclarations"
 
-    Private _strCheminDonneesEnCours As String = BaseDeDonnees.gstrCheminDonnees
-    Private gConnexionETEW As New OleDbConnection
-    Private gConnexionSOCW As New OleDbConnection
 #End Region
 
 #Region "Chargement de la fiche"

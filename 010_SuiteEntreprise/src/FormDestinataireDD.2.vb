@@ -18,10 +18,6 @@ Partial Public Class FormDestinataireDD
 #Region "Declaration des variables privées partagées"
     Private intDodCodeSelectionne As Integer = -1
     Private blnIsModif As Boolean = False
-    ''' <summary>
-    ''' Declared without an As clause, so this field is typed Object and holds a boxed Boolean.
-    ''' </summary>
-    Private blnEditionManuelleDom = False
 
 #End Region
     'Permet de stocker les règles à appliquer pour chaque code OD , réservés au traitement des comptes destinataires
@@ -40,12 +36,6 @@ Partial Public Class FormDestinataireDD
     Private lblGroupeVideDataGridGroupe As New System.Windows.Forms.Label
     Private lblMandatVideDataGridMandat As New System.Windows.Forms.Label
 
-    ''' <summary>
-    ''' Like blnEditionManuelleDom, these two fields have no As clause and are typed Object holding
-    ''' boxed Booleans.
-    ''' </summary>
-    Private blnActiverEventCboLeave = False
-    Private blnActiverEventCboSelectChanged = False
 
     'Ndp : SEPA : Créancier
     Private donnees As String() = New String() {"", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ""}

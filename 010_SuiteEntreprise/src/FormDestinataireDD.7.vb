@@ -13,7 +13,6 @@ Partial Public Class FormDestinataireDD
     'global variabls
     'Contient tous les enregistrement de destinataire sauf celui qui va etre modifier
     ' table qui test Tous les destinataire enregistrer sauf celui qui va etre modifié
-    Dim blnActiverEventCboSelectChanged As Boolean
 
     'ID du DESTINATAIRE sélectionné
 

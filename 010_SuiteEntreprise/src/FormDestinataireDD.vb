@@ -14,7 +14,6 @@ Partial Public Class FormDestinataireDD
     ''' Both flags start False until code sets them.
     ''' </summary>
     Private blnActiverEventCboLeave As Boolean
-    Private blnActiverEventCboSelectChanged As Boolean
     Private Const GROUPE_DETAIL As Integer = 10 ' Group du grid de mandat avec Ref Mandat
     Private Const GROUPE_DEFAUT As Integer = 20 ' Group par défaut du grid de mandat 
     ''' <summary>

@@ -30,23 +30,9 @@ Partial Public Class FormDestinataireSMRGroupe
     ''' </summary>
     Private listeIdMandats As List(Of Integer)
 
-    Private intIdBanque As Integer
-    Private intIdCompte As Integer
-    Private intIdBanqueTampon As Integer
 
-    Private blnMajBanque As Boolean
-    Private blnModifAutorisee As Boolean
 
-    Private blnPoserQuestion As Boolean
 
-    ''' <summary>
-    ''' These are ordinary fields, not constants, so all three start at zero. Until they are given
-    ''' distinct values, comparing intEtatAffichageGroupes with any of them cannot tell the display
-    ''' states apart.
-    ''' </summary>
-    Private intEtatAffichageGroupes As Integer
-    Private AUTRES_GROUPES_REDUIT As Integer
-    Private AUCUN_AUTRE_GROUPE As Integer
 
     'Variables utilisés pour la gestion de l'état des mandats
     'Variables utilisés pour la gestion du type de mandat

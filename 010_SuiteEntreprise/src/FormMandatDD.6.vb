@@ -690,7 +690,7 @@ Partial Public Class FormMandatDD
                 End If
             Next
 
-            ' The list is rebuilt from the kept files. The summed score stays in FileMark.Score.
+            ' The list is rebuilt from the kept files. The summed score stays in FileMark.Mark.
             lstFile.Clear()
 
             For Each FM As FileMark In lstFM
@@ -702,25 +702,5 @@ Partial Public Class FormMandatDD
 
 #End Region
 
-#Region "Class"
-
-#Region "Class FileMark"
-
-    ''' <summary>
-    ''' Pairs a file path with the match score summed over all parameters.
-    ''' </summary>
-    Private Class FileMark
-        Public FileName As String
-        Public Score As Integer
-
-        Sub New(ByVal strFileName As String, ByVal intScore As Integer)
-            Me.FileName = strFileName
-            Me.Score = intScore
-        End Sub
-    End Class
-
-#End Region
-
-#End Region
 
 End Class

@@ -21,11 +21,8 @@ Partial Public Class FormPrelevement
     Inherits DevExpress.XtraEditors.XtraForm
 
     'DataTable: Date de version par société: code + version date
-    Private blnActiverEventCboSelectChanged As Boolean
 
     'Declaration idprel d'un prélèvement
-    Private intIdDest As Integer
-    Private intIdCompte As Integer
 
     'Indique à la procedure RemplirChampsCompte() de mettre à jour le RIB ou non
 

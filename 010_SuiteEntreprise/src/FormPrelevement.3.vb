@@ -11,8 +11,6 @@ Partial Public Class FormPrelevement
 
 #Region "Declaration des variables"
 
-    Private blnAjouterDestASocieteSelectionnee As Boolean
-    Private blnPoserQuestion As Boolean
 
 #End Region
 

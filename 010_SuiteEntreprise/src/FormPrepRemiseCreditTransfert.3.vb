@@ -6,7 +6,6 @@ Partial Public Class FormPrepRemiseCreditTransfert
 
 #Region "Déclaration de variables"
 
-    Private Const MASQUER_ULTIMATE As Integer = 40
 
 #End Region
 

@@ -5,11 +5,6 @@ Imports TurboDLL
 Partial Public Class FormPrepRemiseCreditTransfert
     Inherits DevExpress.XtraEditors.XtraForm
 
-    ''' <summary>
-    ''' Values stored in intEtatAffichageUltimate for the shown and hidden states of the initial
-    ''' payer section.
-    ''' </summary>
-    Private Const MONTRER_ULTIMATE As Integer = 30
 
     ''' <summary>
     ''' Remplis les champs Donneur d'order ultime

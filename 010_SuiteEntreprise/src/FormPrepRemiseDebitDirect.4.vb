@@ -22,10 +22,6 @@ Partial Public Class FormPrepRemiseDebitDirect
 
 
     ' dans le cas où on masque la date, on ne vas pas traiter les clients dont la date d'echeance est inférieure à la date d'aujourd'hui
-    ''' <summary>
-    ''' Modes passed to Afficher to show or hide the ultimate creditor panel.
-    ''' </summary>
-    Const MONTRER_ULTIMATE As Integer = 30
     'Declaration des variables du Formulaire par défaut
 
     ''' <summary>

@@ -10,7 +10,6 @@ Imports TurboDLL.AccesModules
 Partial Public Class FormPrepRemiseDebitDirect
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Const MONTRER_ULTIMATE As Integer = 30, MASQUER_ULTIMATE As Integer = 40
 
 #Region "Ultimate Creditor"
 #Region "Remplir Champs"

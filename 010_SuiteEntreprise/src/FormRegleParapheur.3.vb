@@ -9,15 +9,9 @@ Partial Public Class FormRegleParapheur
 
 
 #Region "Déclaration des Variables"
-    ''' <summary>
-    ''' A ceiling stored at exactly this value is shown as _strPasDeLimite instead of as an amount.
-    ''' </summary>
-    Private _dblPasDeLimite As Double = 999999999999
 
     Private _intIDService As Integer = -1
-    private _dblMontant As Double = 0.0
 
-    Public gConnexionSOCW, gConnexionETEW As New OleDbConnection
 
 #End Region
 

@@ -48,9 +48,6 @@ Partial Public Class Mainform
         DataGrid1.gcFrame2TresoRapprochementEcrPrev.RefreshDataSource()
         DataGrid1.gcFrame2TresoRapprochementEcrRel.RefreshDataSource()
     End Sub
-    Private Delegate Sub CursorModalHandler(ByRef cCurseur As Cursor)
-    Private Delegate Sub ShowModalFormHandler(ByRef Clsmsgbox As ClsModalForm)
-    Private Delegate Function ShowModalMsgBoxHandler(ByRef Clsmsgbox As ClsModalMsgBox) As DialogResult
 
 #End Region
 

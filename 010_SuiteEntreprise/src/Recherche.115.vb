@@ -14,13 +14,6 @@ Imports ClassImpression
 Imports SuiteEntreprise.Compta
 Partial Module Recherche
 #Region "Declaration des variables"
-    Friend Property cboselectionVirIntEncoursPourLeGroupe As KryptonComboBox
-    Friend Property cboselectionVirIntEncoursCodeBeneficiaire As KryptonComboBox
-    Friend Property cboselectionVirIntEncoursPourLaDevise As KryptonComboBox
-    Friend Property cbosearchMT101EnAttentePourLaDate As KryptonComboBox
-    Friend Property cbosearchMT101BeneficiairesPourLeGroupe As KryptonComboBox
-    Friend Property cesearchMT101BeneficiairesPourLeGroupe As DevExpress.XtraEditors.CheckEdit
-    Friend Property cboselectionMt101GroupesDeBenefSelectionnezUnGroupe As KryptonComboBox
 
 
 #End Region

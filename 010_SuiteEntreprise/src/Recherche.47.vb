@@ -248,9 +248,4 @@ Partial Module Recherche
     Friend WithEvents pcselectionSMRDREGroupes As DevExpress.XtraEditors.PanelControl
     Friend WithEvents teselectionSMRDREGroupesMotif As ControlUtil.TextboxAlphaNum
     Friend WithEvents teselectionSMRDREGroupesReference As DevExpress.XtraEditors.TextEdit
-    ''' <summary>
-    ''' This is declared as a Property, not WithEvents, so a Handles clause cannot refer to it. Its
-    ''' events must be wired with AddHandler.
-    ''' </summary>
-    Friend Property sbselectionEuroPrelEuroPrelGroupesBouttonAppliquer As DevExpress.XtraEditors.SimpleButton
 End Module

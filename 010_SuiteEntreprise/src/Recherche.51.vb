@@ -295,7 +295,6 @@ Partial Module Recherche
     ''' new instances at the top of the method moves the handlers to the new controls.
     ''' </summary>
     Friend WithEvents lcselectionSMRInfoCompl As DevExpress.XtraLayout.LayoutControl
-    Friend WithEvents cboselectionSMRInfoComplTypeInformations As ComponentFactory.Krypton.Toolkit.KryptonComboBox
     Friend WithEvents lcgselectionSMRInfoCompl As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents esiselectionSMRInfoComplSelectionnezVosCriteres As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents lciselectionSMRInfoComplTypeInformations As DevExpress.XtraLayout.LayoutControlItem

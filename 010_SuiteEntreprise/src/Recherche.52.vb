@@ -16,7 +16,6 @@ Partial Module Recherche
     Friend WithEvents esiselectionEuroPrelEnAttente2 As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents esiselectionEuroPrelEnAttenteSelectionnezVosCriteres As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents pcselectionEuroPrelEnAttente As DevExpress.XtraEditors.PanelControl
-    Friend WithEvents lueselectionEuroPrelEnAttenteICS As DevExpress.XtraEditors.LookUpEdit
     Friend WithEvents lciselectionEuroPrelEnAttenteICS As DevExpress.XtraLayout.LayoutControlItem
 
     Private Sub RechercheCreerPanelSelectionSDD_EN_ATTENTE()

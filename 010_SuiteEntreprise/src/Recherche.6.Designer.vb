@@ -4,8 +4,6 @@ Partial Module Recherche
     Friend WithEvents SMR_SuiviFlux_DemandesNonRepondues As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents SMR_SuiviFlux_DemandesClotureesEtPayees As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents SMR_SuiviFlux_DemandesAcceptees As DevExpress.XtraEditors.CheckEdit
-    Friend WithEvents SMR_SuiviFlux_PourLeGroupe As ComponentFactory.Krypton.Toolkit.KryptonComboBox
-    Friend WithEvents SMR_SuiviFlux_PourLeDestinataire As ComponentFactory.Krypton.Toolkit.KryptonComboBox
     Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents SMR_SuiviFlux_DemandesEnErreur As DevExpress.XtraEditors.CheckEdit
@@ -21,14 +19,10 @@ Partial Module Recherche
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
     Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents SMR_SuiviFlux_ProfondeurDanalyse_ToutesLesDemandes As DevExpress.XtraEditors.CheckEdit
-    Friend WithEvents SMR_SuiviFlux_ProfondeurDanalyse_DuChkTo As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents SMR_SuiviFlux_ProfondeurDanalyse_DuChkFrom As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents SMR_SuiviFlux_ProfondeurDanalyse_Du As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents SMR_SuiviFlux_ProfondeurDanalyse_PourLeMois As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents pcselectionSMR_SuiviFlux As DevExpress.XtraEditors.XtraScrollableControl
-    Friend WithEvents SMR_SuiviFlux_ProfondeurDanalyse_DuCboTo As ControlUtil.DateEditSuite
-    Friend WithEvents SMR_SuiviFlux_ProfondeurDanalyse_cboPourLeMois As ComponentFactory.Krypton.Toolkit.KryptonComboBox
     Friend WithEvents sbSelectionSMRSuiviFluxChoixColonnes As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents sbSelectionSMRSuiviFluxAfficherMasquerDetail As DevExpress.XtraEditors.SimpleButton
 End Module

@@ -26,7 +26,6 @@ Partial Module Recherche
     Friend WithEvents tesearchEuroPrelDestinatairesNomMin As ControlUtil.TextboxAlphaNum
     Friend WithEvents tesearchEuroPrelDestinatairesCodeDestinataireMax As ControlUtil.TextboxAlphaNum
     Friend WithEvents tesearchEuroPrelDestinatairesCodeDestinataireMin As ControlUtil.TextboxAlphaNum
-    Friend WithEvents cesearchEuroPrelDestinatairesPourLeGroupe As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents lcgsearchEuroPrelDestinataires As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents esisearchEuroPrelDestinatairesSelectionnezVosCriteres As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents lcisearchEuroPrelDestinatairesCePourLeGroupe As DevExpress.XtraLayout.LayoutControlItem

@@ -319,15 +319,6 @@ Partial Module Releves
     End Function
 
 
-    ''' <summary>
-    ''' Doubles single quotes so the value can sit inside a SQL string literal. Nothing is returned
-    ''' unchanged.
-    ''' </summary>
-    Private Function EchapperChaineSQL(ByVal strValeur As String) As String
-        If strValeur Is Nothing Then Return Nothing
-        Return strValeur.Replace("'", "''")
-    End Function
-
 
 #Region "Génération des écritures de frais"
 

@@ -312,8 +312,6 @@ Partial Module Trésorerie
 
 #End Region
 
-    Public Property FenetreRapprochementFocus As FenetreRapprochement
-
     Public Function ModificationEcritureRapprocheeSelectionnee() As Boolean
         '******************************************************
         'Modification de toutes les écritures sélectionnées

@@ -4,13 +4,6 @@ Partial Public Class XR_PORT_EncoursCCListe
 
     Inherits DevExpress.XtraReports.UI.XtraReport
 
-    Private Enum SelectionEnCoursDeTraitement As Integer
-        EnAttente = 0
-        RemiseEtNonEchus = 1
-        RemiseEtEchus = 2
-
-    End Enum
-
 
     ''' <summary>
     ''' Runs once per printing of the detail band and shows one row per call. intDetailPrecedent is

@@ -13,7 +13,6 @@ Partial Public Class XR_VIR_EnCours
     'GroupFooter
 
     'GroupHeader
-    Private Property ghbGroupHeaderEnTeteAAfficher As DevExpress.XtraReports.UI.GroupHeaderBand
 
 
     'Enum qui décrit les différentes fonctions pouvant être effectuées

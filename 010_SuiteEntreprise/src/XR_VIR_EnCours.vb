@@ -51,9 +51,6 @@ Partial Public Class XR_VIR_EnCours
 
     Private viewDataView As DataView
     Private dTable As DataTable
-    Private drRemisNonEchus() As DataRow
-    Private drRemisEchus() As DataRow
-    Private drEnTraitement() As DataRow
     ''' <summary>
     ''' These band fields are plain Private, so no Handles clause can target them; events of the
     ''' bands they point at have to be wired through the designer fields or AddHandler.
