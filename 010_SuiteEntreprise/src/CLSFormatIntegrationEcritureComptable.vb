@@ -413,7 +413,7 @@ Public Class CLSFormatIntegrationEcritureComptable
 
                 Catch ex As Exception
 
-                    General.AddErreurSev2ToLog("Erreur lors de la lecture du format XML : " + cheminFichier + vbNewLine + ex.Message + ex.StackTrace)
+                    TurboDLL.General.AddErreurSev2ToLog("Erreur lors de la lecture du format XML : " + cheminFichier + vbNewLine + ex.Message + ex.StackTrace)
                     XtraMessageBox.Show("Erreur lors de la lecture du format XML : " + ex.Message + ex.StackTrace, "Erreur lors de la lecture du format XML", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 End Try

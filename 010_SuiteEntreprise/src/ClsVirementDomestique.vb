@@ -106,7 +106,7 @@ Public Class ClsVirementDomestique
         ' A French IBAN has 27 characters: 4 for country and check digits, then bank 5, branch
         ' 5, account 11 and key 2 (4+5+5+11+2 = 27). Any other country or length leaves all
         ' four parts empty, so IsDomestique returns False.
-        If General.TransformeCStr(frm.cboCodePaysBanque.SelectedValue, False, True) = "FR" AndAlso strRib.Length = 27 Then
+        If TurboDLL.General.TransformeCStr(frm.cboCodePaysBanque.SelectedValue, False, True) = "FR" AndAlso strRib.Length = 27 Then
             strRib1 = General.GeneralSubstring(strRib, 4, 5)
             strRib2 = General.GeneralSubstring(strRib, 9, 5)
             strRib3 = General.GeneralSubstring(strRib, 14, 11)
@@ -143,7 +143,7 @@ Public Class ClsVirementDomestique
         Dim strRib As String = frm.txtIban1.Text & frm.txtIban2.Text & frm.txtIban3.Text & frm.txtIban4.Text & _
             frm.txtIban5.Text & frm.txtIban6.Text & frm.txtIban7.Text & frm.txtIban8.Text & frm.txtIban9.Text
 
-        If General.TransformeCStr(frm.cboCodePaysBanque.SelectedValue, False, True) = "FR" AndAlso strRib.Length = 27 Then
+        If TurboDLL.General.TransformeCStr(frm.cboCodePaysBanque.SelectedValue, False, True) = "FR" AndAlso strRib.Length = 27 Then
             strRib1 = General.GeneralSubstring(strRib, 4, 5)
             strRib2 = General.GeneralSubstring(strRib, 9, 5)
             strRib3 = General.GeneralSubstring(strRib, 14, 11)
@@ -201,7 +201,7 @@ Public Class ClsVirementDomestique
         ' FormaterDate's output is inserted as is. With no execution date the column gets
         ' NULL.
         If blnDateExecution Then
-            strRequete &= General.FormaterDate(dtDateExecution, False) & ", "
+            strRequete &= TurboDLL.General.FormaterDate(dtDateExecution, False) & ", "
         Else
             strRequete &= "NULL, "
         End If
@@ -236,7 +236,7 @@ Public Class ClsVirementDomestique
         ' clause, which closes the WHERE.
         If Not blnDateExecution Then
         Else
-            strChercher &= " VIR_EXECUTION = " & General.FormaterDate(dtDateExecution, False) & " " _
+            strChercher &= " VIR_EXECUTION = " & TurboDLL.General.FormaterDate(dtDateExecution, False) & " " _
                 & "AND "
         End If
         strChercher &= "VIR_MONTANT = " & strMontant & " " _

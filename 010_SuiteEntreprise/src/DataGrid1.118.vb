@@ -12,7 +12,6 @@ Imports Microsoft.Office.Interop.Access.Dao
 Imports System.Data.OleDb
 Imports System.Math
 Imports ADODB
-Imports Interop
 
 Partial Module DataGrid1
 

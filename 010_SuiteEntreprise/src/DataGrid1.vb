@@ -72,7 +72,7 @@ Partial Module DataGrid1
         CreerGrilleSOC_COMPTE_LIBRE()
 
         'TRANSMISSION
-        If AccesModules.AccesModule.NumeroSerie.Transmission OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.Transmission OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             ' Every block below uses the same test. It passes when that module's licence flag is
             ' set or when language administration is in progress. In the second case all grids are
             ' built whatever the licence.
@@ -89,7 +89,7 @@ Partial Module DataGrid1
 
 
         'PORTEFEUILLE
-        If AccesModules.AccesModule.NumeroSerie.Portefeuille OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.Portefeuille OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             CreerGrillePORT_PORTEFEUILLE()
             CreerGrillePORT_CLIENTS()
             CreerGrillePORT_RISQUE_CLIENT()
@@ -98,7 +98,7 @@ Partial Module DataGrid1
         End If
 
         'VIREMENTS
-        If AccesModules.AccesModule.NumeroSerie.Virement OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.Virement OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             CreerGrilleVIR_VIREMENT_EN_ATTENTE()
             CreerGrilleVIR_BENEFICIAIRES()
             CreerGrilleVIR_GROUPE_BENEF()
@@ -108,7 +108,7 @@ Partial Module DataGrid1
         End If
 
         'PRELEVEMENTS
-        If AccesModules.AccesModule.NumeroSerie.Prelevement OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.Prelevement OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             CreerGrillePREL_PRELEVEMENT_EN_ATTENTE()
             CreerGrillePREL_DESTINATAIRES()
             CreerGrillePREL_GROUPE_DEST()
@@ -119,7 +119,7 @@ Partial Module DataGrid1
         End If
 
         'VIREMENTS EUROPEEN
-        If AccesModules.AccesModule.NumeroSerie.VirementEuropeen OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.VirementEuropeen OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             CreerGrilleVIREUR_VIREMENT_EN_ATTENTE() 'obsolete ?
             CreerGrilleVIREUR_BENEFICIAIRES()
             CreerGrilleVIREUR_BANQUE()
@@ -130,7 +130,7 @@ Partial Module DataGrid1
         End If
 
         'SEPA - SCT
-        If AccesModules.AccesModule.NumeroSerie.SEPACreditTransfert OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.SEPACreditTransfert OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             CreerGrilleSCT_EN_ATTENTE()
             CreerGrilleSCT_BENEFICIAIRES()
             CreerGrilleSCT_GROUPE_BENEF()
@@ -140,7 +140,7 @@ Partial Module DataGrid1
         End If
 
         'SEPA - SDD
-        If AccesModules.AccesModule.NumeroSerie.SEPADebitDirect OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.SEPADebitDirect OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             CreerGrilleSDD_EN_ATTENTE()
             CreerGrilleSDD_DESTINATAIRES()
             CreerGrilleSDD_BANQUE()
@@ -153,7 +153,7 @@ Partial Module DataGrid1
         End If
 
         'SEPA - SMR
-        If AccesModules.AccesModule.NumeroSerie.SEPAmailRUBIS OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.SEPAmailRUBIS OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             CreerGrilleSMR_EN_ATTENTE()
             CreerGrilleSMR_DESTINATAIRES()
             CreerGrilleSMR_GROUPE_DEST()
@@ -166,7 +166,7 @@ Partial Module DataGrid1
         End If
 
         'SEPA - SDD B2B
-        If AccesModules.AccesModule.NumeroSerie.SEPADebitDirectB2b OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.SEPADebitDirectB2b OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             CreerGrilleSDD_B2B_EN_ATTENTE()
             CreerGrilleSDD_B2B_DESTINATAIRES()
             CreerGrilleSDD_B2B_BANQUE()
@@ -179,7 +179,7 @@ Partial Module DataGrid1
         End If
 
         'Vir international NG
-        If AccesModules.AccesModule.NumeroSerie.VirementInternational OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.VirementInternational OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             CreerGrilleVIRINT_VIREMENT_EN_ATTENTE()
             CreerGrilleVIRINT_BENEFICIAIRES()
             CreerGrilleVIRINT_BANQUE()
@@ -191,7 +191,7 @@ Partial Module DataGrid1
         End If
 
         'Virement RFT
-        If AccesModules.AccesModule.NumeroSerie.RFT OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.RFT OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             CreerGrilleMT101_VIREMENT_EN_ATTENTE()
             CreerGrilleMT101_BENEFICIAIRES()
             CreerGrilleMT101_BANQUE()
@@ -203,7 +203,7 @@ Partial Module DataGrid1
         End If
 
         'RELEVES
-        If AccesModules.AccesModule.NumeroSerie.Releve OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.Releve OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             CreerGrilleREL_FICHIERS_A_INTEGRER()
             CreerGrilleREL_RELEVE()
             CreerGrilleREL_ECRITURES()
@@ -214,28 +214,28 @@ Partial Module DataGrid1
         End If
 
         'TRESO
-        If AccesModules.AccesModule.NumeroSerie.Rapprochement OrElse AccesModules.AccesModule.NumeroSerie.Virements_Equilibrage OrElse AccesModules.AccesModule.NumeroSerie.Placement_OPCVM OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.Rapprochement OrElse AccesModules.AccesModule.NumeroSerie.Virements_Equilibrage OrElse AccesModules.AccesModule.NumeroSerie.Placement_OPCVM OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             ' The outer test is the union of the three treasury licences, and these inner tests
             ' pick the grids. A balancing-transfer or surplus-placement licence alone still builds
             ' the account-group grid, and a reconciliation licence alone does not.
-            If AccesModules.AccesModule.NumeroSerie.Rapprochement OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+            If AccesModules.AccesModule.NumeroSerie.Rapprochement OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
                 'TRESO - RAPPROCHEMENT
                 CreerGrilleTRESO_RAPPROCHEMENT()
             End If
-            If AccesModules.AccesModule.NumeroSerie.Virements_Equilibrage OrElse AccesModules.AccesModule.NumeroSerie.Placement_OPCVM OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+            If AccesModules.AccesModule.NumeroSerie.Virements_Equilibrage OrElse AccesModules.AccesModule.NumeroSerie.Placement_OPCVM OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
                 CreerGrilleTRESO_GROUPE_DE_COMPTE()
             End If
         End If
 
         'VIREMENT EQUILIBRAGE
-        If AccesModules.AccesModule.NumeroSerie.Virements_Equilibrage OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.Virements_Equilibrage OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             CreerGrilleTRESO_VIREMENTS_EQUILIBRAGE()
             CreerGrilleTRESO_HISTORIQUE_VIRE_EQUI()
         End If
 
 
         'PLACEMENT EXCEDENTS
-        If AccesModules.AccesModule.NumeroSerie.Placement_OPCVM OrElse General.gblnAdministrationDesLanguesEnCours = True Then
+        If AccesModules.AccesModule.NumeroSerie.Placement_OPCVM OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
             CreerGrilleTRESO_PLACEMENT_EXCEDENT()
             CreerGrilleTRESO_HISTORIQUE_PLACEMENT_EXCEDENT()
         End If

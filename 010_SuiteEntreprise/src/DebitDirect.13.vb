@@ -337,7 +337,7 @@ Partial Module DebitDirect
     Private Function SEPAConvDESTINATAIRE(ByVal LigneDEST As DataRow, ByRef dvDestinataireSDD As DataView) As Integer
         Try
             ' On met le destinataire dans la base SDD
-            Dim arrDESTINATAIRE As DataRowView() = dvDestinataireSDD.FindRows({General.TransformeCStr(LigneDEST.Item("DEST_CODE"), False), General.TransformeCStr(LigneDEST.Item("DEST_RS"), False)})
+            Dim arrDESTINATAIRE As DataRowView() = dvDestinataireSDD.FindRows({TurboDLL.General.TransformeCStr(LigneDEST.Item("DEST_CODE"), False), TurboDLL.General.TransformeCStr(LigneDEST.Item("DEST_RS"), False)})
 
             ' Si le destinataire existe déjà
             If arrDESTINATAIRE.Length > 0 Then

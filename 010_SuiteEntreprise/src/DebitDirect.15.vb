@@ -335,7 +335,7 @@ Partial Module DebitDirect
             ' For mandate 42 and blnWithPlusPlus True, this gives "++REF " followed by today's
             ' date as dd-MM-yyyy, a space and "000042". This default form is not checked against
             ' the list of existing references.
-            strRefMandat = strPlusPlus & "REF " & Format(Now, "dd-MM-yyyy ") & General.ComblerString(mintMaxMandat.ToString, True, "0", 6)
+            strRefMandat = strPlusPlus & "REF " & Format(Now, "dd-MM-yyyy ") & TurboDLL.General.ComblerString(mintMaxMandat.ToString, True, "0", 6)
 
             'Si c'est null on sort : sauf qu'on ne peut pas avoir de '++'
             If Not IsNothing(strRefMandat) AndAlso strRefMandat.Length > 2 AndAlso strRefMandat.StartsWith("++") Then
@@ -358,7 +358,7 @@ Partial Module DebitDirect
                 ' On parcourt le paramétrage reçu et on compose la chaine correspondante.
                 For Each maRegleCI As General.RegleCreationCI In gParametresGenerationRUMConversionInterne.ReglesCreationCI
                     intIdRegleCreationCI += 1
-                    If maRegleCI.SelectionDepuisDest <> General.RegleCreationCI.SelectionDepuisDestinataire.Aucune Then
+                    If maRegleCI.SelectionDepuisDest <> TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Aucune Then
                         'Si l'objet carnet est vide, c'est qu'il a du etre supprimé en cours de route
                         'Il ne faut donc plus tenir compte de sa valeur, donc on ne l'ajoute pas à la chaine.
                         If Not IsNothing(infosDestinataires) Then
@@ -403,7 +403,7 @@ Partial Module DebitDirect
                             End Select
                         End If
 
-                    ElseIf maRegleCI.SelectionPred <> General.RegleCreationCI.SelectionPredefinieCI.Aucune Then
+                    ElseIf maRegleCI.SelectionPred <> TurboDLL.General.RegleCreationCI.SelectionPredefinieCI.Aucune Then
                         Select Case maRegleCI.SelectionPred
                             Case General.RegleCreationCI.SelectionPredefinieCI.AnneeAA
                                 strTempoRefMandat &= Now.ToString("yy")
@@ -443,7 +443,7 @@ Partial Module DebitDirect
                 ' Keeps only letters, digits, hyphen, plus and space, then uppercases and cuts to
                 ' 35 characters. The uniqueness check below runs on this cleaned text, not on the
                 ' raw composition.
-                strValueToTreat = General.CutString(UCase(Regex.Replace(strTempoRefMandat, "[^a-zA-Z0-9\-+ ]", "").Trim()), 35) ' RM0260 ; RM0269; RM0389
+                strValueToTreat = TurboDLL.General.CutString(UCase(Regex.Replace(strTempoRefMandat, "[^a-zA-Z0-9\-+ ]", "").Trim()), 35) ' RM0260 ; RM0269; RM0389
 
                 ' A clash with an existing reference is retried only when an Increment000 rule
                 ' took part. The counter is then raised and the whole string rebuilt from the
@@ -534,7 +534,7 @@ Partial Module DebitDirect
             For Each maRegleCI As General.RegleCreationCI In gParametresGenerationRUMConversionInterne.ReglesCreationCI
 
                 intIdRegleCreationCI += 1
-                If maRegleCI.SelectionDepuisDest <> General.RegleCreationCI.SelectionDepuisDestinataire.Aucune Then
+                If maRegleCI.SelectionDepuisDest <> TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Aucune Then
                     'Si l'objet carnet est vide, c'est qu'il a du etre supprimé en cours de route
                     'Il ne faut donc plus tenir compte de sa valeur, donc on ne l'ajoute pas à la chaine.
                     If Not IsNothing(infosDestinataires) Then
@@ -573,7 +573,7 @@ Partial Module DebitDirect
                                 strTempoRefMandat &= General.CutString(infosDestinataires.Ville, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
                         End Select
                     End If
-                ElseIf maRegleCI.SelectionPred = General.RegleCreationCI.SelectionPredefinieCI.Aucune Then
+                ElseIf maRegleCI.SelectionPred = TurboDLL.General.RegleCreationCI.SelectionPredefinieCI.Aucune Then
                     If maRegleCI.TexteFixe <> String.Empty Then
                         strTempoRefMandat &= maRegleCI.TexteFixe.ToString
                     End If
@@ -589,7 +589,7 @@ Partial Module DebitDirect
 
             ' Cleaned the same way as the full reference: allowed characters only, uppercased, at
             ' most 35 characters.
-            strValueToTreat = General.CutString(UCase(Regex.Replace(strTempoRefMandat, "[^a-zA-Z0-9\-+ ]", "").Trim()), 35) ' RM0260
+            strValueToTreat = TurboDLL.General.CutString(UCase(Regex.Replace(strTempoRefMandat, "[^a-zA-Z0-9\-+ ]", "").Trim()), 35) ' RM0260
 
             If gListeReferencesMandatExistantes.Contains(strValueToTreat) Then
 

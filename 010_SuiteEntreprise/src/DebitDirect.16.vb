@@ -1,7 +1,6 @@
 #If SansBDD = 0 Then
 Imports TurboDLL
 Imports System.IO
-Imports Interop.Outlook
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid.Views.Grid

@@ -142,13 +142,13 @@ Partial Module DebitDirect
                 Dim mandatCurrent As MandatUtilise = Nothing
 
                 For Each mandat In mandatsUtilises
-                    If mandat.ReferenceMandat = General.TransformeCStr(objRow("DD_MANDAT_REF"), False, True) Then
+                    If mandat.ReferenceMandat = TurboDLL.General.TransformeCStr(objRow("DD_MANDAT_REF"), False, True) Then
                         mandatCurrent = mandat
                         Exit For
                     End If
                 Next
 
-                If mandatCurrent IsNot Nothing AndAlso mandatCurrent.ReferenceMandat <> (General.TransformeCStr(objRow("DD_MANDAT_REF"), False, True)) Then
+                If mandatCurrent IsNot Nothing AndAlso mandatCurrent.ReferenceMandat <> (TurboDLL.General.TransformeCStr(objRow("DD_MANDAT_REF"), False, True)) Then
                     mandatCurrent = Nothing
                 End If
 

@@ -32,7 +32,7 @@ Module ExportIntegre
 
             ' When the module or node matches no case, dtHistorique stays Nothing and NbExport
             ' stays 0.
-            Select Case General.gstrModuleSelectionne
+            Select Case TurboDLL.General.gstrModuleSelectionne
 
                 Case ListeModule.ModuleVirement.ValeurModule
                     Select Case General.gstrNoeudSelectionne
@@ -138,7 +138,7 @@ Module ExportIntegre
             Dim strTemp As String
 
             Try
-                Select Case General.gstrModuleSelectionne
+                Select Case TurboDLL.General.gstrModuleSelectionne
                     Case ListeModule.ModuleVirement.ValeurModule
                         Select Case General.gstrNoeudSelectionne
                             Case ListeModule.ModuleVirement.VIR_HISTORIQUE
@@ -441,7 +441,7 @@ Module ExportIntegre
         ' Cleared first so a previous export's AllOk cannot trigger the success message. In this
         ' module gthThreadExport is assigned again only by InitialisationThreadExportHistorique.
         gthThreadExport = Nothing
-        Select Case General.gstrModuleSelectionne
+        Select Case TurboDLL.General.gstrModuleSelectionne
             Case ListeModule.ModuleVirement.ValeurModule
                 Select Case General.gstrNoeudSelectionne
                     Case ListeModule.ModuleVirement.VIR_HISTORIQUE

@@ -475,7 +475,7 @@ Partial Public Class FormAccueilParamParapheur
     ' Name : SupprimerService
     ' Supprimer un service et ses paramètres associés
     ' ----------------------------------------------------------------
-    Private Sub SupprimerService(ByVal intIDServicePP As Integer) Handles btnSupprimer.Click
+    Private Sub SupprimerService(ByVal intIDServicePP As Integer)
 
         ' Each name builds one delete, for example "DELETE FROM SIGN_PANIER WHERE ID_SERVICE =
         ' 12"; the five statements run one after another on gConnexionETEW.

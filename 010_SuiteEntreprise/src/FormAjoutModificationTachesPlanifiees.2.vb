@@ -102,7 +102,7 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
     End Sub
 
     Private Sub remplirPaveSauvegarde()
-        Dim strChemin As String = General.LanmeNixIni.LireINI("GENERAL", "CheminSauvegardeAuto", "")
+        Dim strChemin As String = General.GBPEuroIni.LireINI("GENERAL", "CheminSauvegardeAuto", "")
         ' The folder from the INI is applied only when it is not empty; otherwise the editor
         ' keeps its current text.
         If TurboDLL.General.IsEmpty(strChemin, True) = False Then

@@ -220,7 +220,7 @@ Partial Public Class FormBeneficiaireCTGroupe
     End Sub
     Private Sub ViderChampsBanque(Optional ByVal blnViderCombo As Boolean = True)
         ' The unlock uses the current intIdBanque, so it must run before the id is reset.
-        Call BaseDeDonnees.ConnexionDeverrouillerElement(intIdBanque, General.ListeTypeElement.TYPE_BANQUE_SCT, gintIdUtilisateur)
+        Call BaseDeDonnees.ConnexionDeverrouillerElement(intIdBanque, TurboDLL.General.ListeTypeElement.TYPE_BANQUE_SCT, gintIdUtilisateur)
         intIdBanque = -1
         If blnViderCombo Then
             txtCodeBic.ResetText()

@@ -426,7 +426,7 @@ ValidationSaisie:
 
                 ' A lock is requested before anything is loaded. If it is refused, message 8602 is
                 ' shown and the combo returns to intIdBenef.
-                blnModifAutorisee = ConnexionVerouillerDeverouillerElement(gintIdUtilisateur, cbosCodeBenef.SelectedValue, intIdBenef, 0, 0, gintSocieteSelectionne, 0, 0, General.ListeTypeElement.TYPE_BENEFINT, -1, -1)
+                blnModifAutorisee = ConnexionVerouillerDeverouillerElement(gintIdUtilisateur, cbosCodeBenef.SelectedValue, intIdBenef, 0, 0, gintSocieteSelectionne, 0, 0, TurboDLL.General.ListeTypeElement.TYPE_BENEFINT, -1, -1)
 
                 If blnModifAutorisee = True Then
 
@@ -442,7 +442,7 @@ ValidationSaisie:
 
                     End If
 
-                    blnModifAutorisee = ConnexionVerouillerDeverouillerElement(gintIdUtilisateur, intIdBenef, cbosCodeBenef.SelectedValue, 0, 0, gintSocieteSelectionne, 0, 0, General.ListeTypeElement.TYPE_BENEFINT, -1, -1)
+                    blnModifAutorisee = ConnexionVerouillerDeverouillerElement(gintIdUtilisateur, intIdBenef, cbosCodeBenef.SelectedValue, 0, 0, gintSocieteSelectionne, 0, 0, TurboDLL.General.ListeTypeElement.TYPE_BENEFINT, -1, -1)
 
                 Else
                     AlerteAfficherMessage(8602, "", "", "")
@@ -591,7 +591,7 @@ PositionnerCurseur:
 
                 ' Same locking pattern as for the beneficiary. A refusal shows 8608 and returns
                 ' the combo to intIdBanque.
-                blnModifAutorisee = ConnexionVerouillerDeverouillerElement(gintIdUtilisateur, cbosBanque.SelectedValue, intIdBanque, 0, 0, gintSocieteSelectionne, 0, 0, General.ListeTypeElement.TYPE_BANQUEINT, -1, 0)
+                blnModifAutorisee = ConnexionVerouillerDeverouillerElement(gintIdUtilisateur, cbosBanque.SelectedValue, intIdBanque, 0, 0, gintSocieteSelectionne, 0, 0, TurboDLL.General.ListeTypeElement.TYPE_BANQUEINT, -1, 0)
 
                 If blnModifAutorisee = True Then
 
@@ -604,7 +604,7 @@ PositionnerCurseur:
                         GoTo PositionnerCurseur
                     End If
 
-                    blnModifAutorisee = ConnexionVerouillerDeverouillerElement(gintIdUtilisateur, intIdBanque, cbosBanque.SelectedValue, 0, 0, gintSocieteSelectionne, 0, 0, General.ListeTypeElement.TYPE_BANQUEINT, -1, 0)
+                    blnModifAutorisee = ConnexionVerouillerDeverouillerElement(gintIdUtilisateur, intIdBanque, cbosBanque.SelectedValue, 0, 0, gintSocieteSelectionne, 0, 0, TurboDLL.General.ListeTypeElement.TYPE_BANQUEINT, -1, 0)
 
                 Else
                     AlerteAfficherMessage(8608, "", "", "")

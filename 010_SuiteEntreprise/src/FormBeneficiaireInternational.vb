@@ -512,7 +512,7 @@ Partial Public Class FormBeneficiaireInternational
     Private Sub ViderChamps(Optional ByVal blnViderCombo As Boolean = True)
 
         If blnViderCombo Then
-            ConnexionLiberrerElements(General.gintIdUtilisateur, True)
+            ConnexionLiberrerElements(TurboDLL.General.gintIdUtilisateur, True)
             ' -1 makes the form treat the payee as a new one.
             intIdBenef = -1
             ' The selection events are switched off so that clearing the combo does not reload

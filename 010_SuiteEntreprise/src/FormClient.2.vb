@@ -178,7 +178,7 @@ Partial Public Class FormClient
         ' RIB.
         strRisque = ""
         If blnViderCombo = True Then
-            ConnexionLiberrerElements(General.gintIdUtilisateur, True)
+            ConnexionLiberrerElements(TurboDLL.General.gintIdUtilisateur, True)
             intIdClient = -1
             ' The flag is False while SelectedIndex changes so the selection-changed handlers
             ' skip. It goes back to True only after both resets.
@@ -271,7 +271,7 @@ Partial Public Class FormClient
             ' run with -1.
             If objTableClient.Rows.Count = 0 Then
                 AlerteAfficherMessage(8104)
-                ConnexionLiberrerElements(General.gintIdUtilisateur, True)
+                ConnexionLiberrerElements(TurboDLL.General.gintIdUtilisateur, True)
                 intIdClient = -1
                 Return 0   'pas de client
             End If

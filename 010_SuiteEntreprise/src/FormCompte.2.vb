@@ -123,7 +123,7 @@ Partial Public Class FormCompte
     ''' parameter.
     ''' </summary>
     Dim blnBbanIbanHasKey As Boolean = False
-    Private _strSocParDefaut As String = Nothing
+    Friend _strSocParDefaut As String = Nothing
     Private _blnEmpecherModifInterThread As Boolean = False
 
 End Class

@@ -50,7 +50,7 @@ Partial Public Class FormCompte
         ' only if the first two IBAN boxes are filled. It shows its own message and returns -2, so
         ' the caller must not display a message for -2.
         If CBool(PosIniCom.LireINI("GENERAL", "EmpecherSaisieBicIncoherent", True)) Then
-            If Not General.IsEmpty(txtIban2.Text) AndAlso Not General.IsEmpty(txtIban1.Text) Then
+            If Not TurboDLL.General.IsEmpty(txtIban2.Text) AndAlso Not TurboDLL.General.IsEmpty(txtIban1.Text) Then
                 Dim strIbanSaisi As String = txtIban1.Text & txtIban2.Text & txtIban3.Text & txtIban4.Text & txtIban5.Text & txtIban6.Text & txtIban7.Text & txtIban8.Text
                 Dim strMsg As String = General.GeneralControlerBicIban(strIbanSaisi, CStr(txtCodeBIC.Text), True)
                 If strMsg IsNot Nothing Then
@@ -144,9 +144,9 @@ Partial Public Class FormCompte
                 txtSDD.Focus()
                 Return 5117
             End If
-            If General.CutString(txtSDD.Text, 2).ToUpper = "FR" Then
+            If TurboDLL.General.CutString(txtSDD.Text, 2).ToUpper = "FR" Then
                 '--> [09/10/2015] Modif de TEC-1421 (emission IBAN)
-                If General.GeneralControlerIban(Strings.Left(txtSDD.Text, 4) & Mid(txtSDD.Text, 8)) <> "97" Then
+                If TurboDLL.General.GeneralControlerIban(Strings.Left(txtSDD.Text, 4) & Mid(txtSDD.Text, 8)) <> "97" Then
                     txtSDD.Focus()
                     Return 5617
                 End If
@@ -160,9 +160,9 @@ Partial Public Class FormCompte
                 txtSDDB2B.Focus()
                 Return 5117
             End If
-            If General.CutString(txtSDDB2B.Text, 2).ToUpper = "FR" Then
+            If TurboDLL.General.CutString(txtSDDB2B.Text, 2).ToUpper = "FR" Then
                 '--> [09/10/2015] Modif de TEC-1421 (emission IBAN)
-                If General.GeneralControlerIban(Strings.Left(txtSDDB2B.Text, 4) & Mid(txtSDDB2B.Text, 8)) <> "97" Then
+                If TurboDLL.General.GeneralControlerIban(Strings.Left(txtSDDB2B.Text, 4) & Mid(txtSDDB2B.Text, 8)) <> "97" Then
                     txtSDDB2B.Focus()
                     Return 5617
                 End If
@@ -176,7 +176,7 @@ Partial Public Class FormCompte
                 Return 5118
             End If
             ' With OrElse, Length is only read when the QXBAN is not empty.
-            If General.IsEmpty(RecupererQXBAN) OrElse RecupererQXBAN().Length < 3 Then
+            If TurboDLL.General.IsEmpty(RecupererQXBAN) OrElse RecupererQXBAN().Length < 3 Then
                 txtQXBANCle.Focus()
                 Return 5119
             Else

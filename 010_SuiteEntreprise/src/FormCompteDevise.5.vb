@@ -343,7 +343,7 @@ Partial Public Class FormCompteDevise
         blnActiverEventCboSelectChanged = True
         If _strIban <> String.Empty Then
             ' An IBAN whose country code is missing from the table leaves both combos unselected.
-            Dim rowPays As DataRow() = objTableCodesPays.Select("DEV_ISO_PAYS = '" & General.CutString(_strIban, 2) & "'")
+            Dim rowPays As DataRow() = objTableCodesPays.Select("DEV_ISO_PAYS = '" & TurboDLL.General.CutString(_strIban, 2) & "'")
             If rowPays IsNot Nothing Then
                 If rowPays.Length > 0 Then
                     cboCodePays.SelectedValue = rowPays(0)("DEV_ISO_PAYS").ToString
@@ -391,15 +391,15 @@ Partial Public Class FormCompteDevise
 
         If _strIban <> String.Empty Then
             If _isIban Then
-                txtIban2.Text = General.CutString(_strIban, 2, 2)
-                txtIban3.Text = General.CutString(_strIban, 4, 4)
-                txtIban4.Text = General.CutString(_strIban, 8, 4)
-                txtIban5.Text = General.CutString(_strIban, 12, 4)
-                txtIban6.Text = General.CutString(_strIban, 16, 4)
-                txtIban7.Text = General.CutString(_strIban, 20, 4)
-                txtIban8.Text = General.CutString(_strIban, 24, 4)
-                txtIban9.Text = General.CutString(_strIban, 28, 4)
-                txtIban10.Text = General.CutString(_strIban, 30, 3)
+                txtIban2.Text = TurboDLL.General.CutString(_strIban, 2, 2)
+                txtIban3.Text = TurboDLL.General.CutString(_strIban, 4, 4)
+                txtIban4.Text = TurboDLL.General.CutString(_strIban, 8, 4)
+                txtIban5.Text = TurboDLL.General.CutString(_strIban, 12, 4)
+                txtIban6.Text = TurboDLL.General.CutString(_strIban, 16, 4)
+                txtIban7.Text = TurboDLL.General.CutString(_strIban, 20, 4)
+                txtIban8.Text = TurboDLL.General.CutString(_strIban, 24, 4)
+                txtIban9.Text = TurboDLL.General.CutString(_strIban, 28, 4)
+                txtIban10.Text = TurboDLL.General.CutString(_strIban, 30, 3)
             Else
                 txtBban0.Text = _strIban
             End If
@@ -431,7 +431,7 @@ Partial Public Class FormCompteDevise
         ' The bank combo must already hold the imported bank, because the title is built from its
         ' value plus _strDevise.
         strBanque = cbosBanque.SelectedValue
-        strIntitule = General.CutString(strBanque, 16) & " " & _strDevise
+        strIntitule = TurboDLL.General.CutString(strBanque, 16) & " " & _strDevise
 
         txtIntitule.Text = strIntitule
         ' on coche par défaut relevé BGL pour un nouveau compte !

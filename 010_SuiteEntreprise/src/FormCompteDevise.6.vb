@@ -94,7 +94,7 @@ Partial Public Class FormCompteDevise
         Dim objDataRow As DataRow
         ' The list depends on the country selected at call time. Quotes are doubled to keep the
         ' value inside the SQL literal.
-        Dim strSql As String = "SELECT DISTINCT DOS_FRAIS_INTITULE, DOS_FRAIS_IBAN, DOS_FRAIS_DEVISE, DOS_FRAIS_TYPE FROM DOMICILIATION_SOCIETE  WHERE DOS_FRAIS_INTITULE <> '' AND DOS_FRAIS_CODE_PAYS = '" & General.TransformeCStr(Me.cboCodePaysBanque.SelectedValue, False, True).Replace("'", "''") & "' ORDER BY DOS_FRAIS_INTITULE , DOS_FRAIS_IBAN ;"
+        Dim strSql As String = "SELECT DISTINCT DOS_FRAIS_INTITULE, DOS_FRAIS_IBAN, DOS_FRAIS_DEVISE, DOS_FRAIS_TYPE FROM DOMICILIATION_SOCIETE  WHERE DOS_FRAIS_INTITULE <> '' AND DOS_FRAIS_CODE_PAYS = '" & TurboDLL.General.TransformeCStr(Me.cboCodePaysBanque.SelectedValue, False, True).Replace("'", "''") & "' ORDER BY DOS_FRAIS_INTITULE , DOS_FRAIS_IBAN ;"
         objTableComptesFrais = Nothing
         objTableComptesFrais = BaseDeDonnees.RecupererDonneesBase(strSql, AccesModules.ListeModule.ModuleSociete.BDD)
         If objTableComptesFrais IsNot Nothing Then
@@ -142,14 +142,14 @@ Partial Public Class FormCompteDevise
                 Dim strInstitutionName As String = ""
 
                 'SI REFERENCE BIC OU IBAN
-                strInstitutionName = CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, "BANQUE", "InstitutionName", "IbanBicCode = '" & General.Crypter(_strBic).Replace("'", "''") & "'"))
+                strInstitutionName = CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, "BANQUE", "InstitutionName", "IbanBicCode = '" & TurboDLL.General.Crypter(_strBic).Replace("'", "''") & "'"))
                 If strInstitutionName = "" Then
                     'SI REFERENCE BIC OU UNIQUE BIC
-                    strInstitutionName = CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, "BANQUE", "InstitutionName", "UniqueBicCode = '" & General.Crypter(_strBic).Replace("'", "''") & "'"))
+                    strInstitutionName = CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, "BANQUE", "InstitutionName", "UniqueBicCode = '" & TurboDLL.General.Crypter(_strBic).Replace("'", "''") & "'"))
                 End If
                 If strInstitutionName = "" Then
                     'SI REFERENCE BIC UNIQUE ET MAITRE
-                    strInstitutionName = CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.BPBQUEINT, "BANQUE", "BQE_NOM", "BQE_BIC = '" & General.Crypter(_strBic).Replace("'", "''") & "'"))
+                    strInstitutionName = CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.BPBQUEINT, "BANQUE", "BQE_NOM", "BQE_BIC = '" & TurboDLL.General.Crypter(_strBic).Replace("'", "''") & "'"))
                 End If
 
                 ' CStr of a missing value is Nothing, which the earlier = "" tests also treat as
@@ -159,16 +159,16 @@ Partial Public Class FormCompteDevise
                     ' The found name is added as an extra row after "Nouveau....." and shown as
                     ' the combo text.
                     objDataRow = objTableBanque.NewRow()
-                    objDataRow("DOS_BANQUE") = General.DeCrypter(strInstitutionName)
+                    objDataRow("DOS_BANQUE") = TurboDLL.General.DeCrypter(strInstitutionName)
                     objTableBanque.Rows.Add(objDataRow)
-                    Me.cbosBanque.Text = General.DeCrypter(strInstitutionName)
+                    Me.cbosBanque.Text = TurboDLL.General.DeCrypter(strInstitutionName)
 
                     'SI REFERENCE BIC UNIQUE ET MAITRE
-                    Me.txtAdresse1.Text = General.DeCrypter(CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.BPBQUEINT, "BANQUE", "BQE_AD1", "BQE_BIC = '" & General.Crypter(_strBic).Replace("'", "''") & "'")))
+                    Me.txtAdresse1.Text = TurboDLL.General.DeCrypter(CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.BPBQUEINT, "BANQUE", "BQE_AD1", "BQE_BIC = '" & TurboDLL.General.Crypter(_strBic).Replace("'", "''") & "'")))
 
-                    Me.txtAdresse2.Text = General.DeCrypter(CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.BPBQUEINT, "BANQUE", "BQE_AD2", "BQE_BIC = '" & General.Crypter(_strBic).Replace("'", "''") & "'")))
+                    Me.txtAdresse2.Text = TurboDLL.General.DeCrypter(CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.BPBQUEINT, "BANQUE", "BQE_AD2", "BQE_BIC = '" & TurboDLL.General.Crypter(_strBic).Replace("'", "''") & "'")))
 
-                    Me.txtAdresse3.Text = General.DeCrypter(CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.BPBQUEINT, "BANQUE", "BQE_AD3", "BQE_BIC = '" & General.Crypter(_strBic).Replace("'", "''") & "'")))
+                    Me.txtAdresse3.Text = TurboDLL.General.DeCrypter(CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.BPBQUEINT, "BANQUE", "BQE_AD3", "BQE_BIC = '" & TurboDLL.General.Crypter(_strBic).Replace("'", "''") & "'")))
                 End If
             Catch ex As Exception
 

@@ -245,7 +245,7 @@ Partial Public Class FormDebitDirect
         End If
 
         ' -1 is the placeholder row that RemplirComboMandat adds when no mandate exists.
-        If LookUpEditMandat.GetColumnValue("ID_MANDAT") Is Nothing OrElse General.TransformeCInt(LookUpEditMandat.GetColumnValue("ID_MANDAT"), 0D) = -1 Then
+        If LookUpEditMandat.GetColumnValue("ID_MANDAT") Is Nothing OrElse TurboDLL.General.TransformeCInt(LookUpEditMandat.GetColumnValue("ID_MANDAT"), 0D) = -1 Then
             LookUpEditMandat.Focus()
             Return 5378 'Veuillez renseigner le mandat.
         End If

@@ -184,9 +184,9 @@ Partial Public Class FormDebitDirect
         strNomBanque = txtNomBanque.Text
         ' An empty name falls back first to the agency found from the BIC, then to the BIC text
         ' itself.
-        If General.IsEmpty(strNomBanque, True) Then
-            strNomBanque = General.GetAgenceFromCodeBic(txtCodeBic.Text)
-            If General.IsEmpty(strNomBanque, True) Then
+        If TurboDLL.General.IsEmpty(strNomBanque, True) Then
+            strNomBanque = TurboDLL.General.GetAgenceFromCodeBic(txtCodeBic.Text)
+            If TurboDLL.General.IsEmpty(strNomBanque, True) Then
                 strNomBanque = txtCodeBic.Text
             End If
         End If

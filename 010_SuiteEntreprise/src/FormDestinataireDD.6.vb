@@ -26,7 +26,7 @@ Partial Public Class FormDestinataireDD
             strRequete = strRequete & "DEST_AD2= NULL, "
         End If
 
-        strRequete = strRequete & "DEST_CODEPAYS='" & General.TransformeCStr(Me.cboCodePays.SelectedValue, False, True) & "', "
+        strRequete = strRequete & "DEST_CODEPAYS='" & TurboDLL.General.TransformeCStr(Me.cboCodePays.SelectedValue, False, True) & "', "
 
         If Me.txtMail.Text <> "" Then
             strRequete = strRequete & "DEST_MAIL= '" & Replace(Me.txtMail.Text, "'", "''") & "', "
@@ -110,7 +110,7 @@ Partial Public Class FormDestinataireDD
             strRequete = "UPDATE MANDAT SET OLD_DEST_IBAN='" & Replace(gstrAncienIBAN, "'", "''") & "', OLD_UPDATE_DEST_IBAN=" & CStr(True) & " WHERE DOD_CODE=" & intIdCompte & " AND ETAT_MANDAT='" & objGestionMandat.EtatMandat.RCUR.Code & "';"
 
             'Insertion de la ligne appropriée dans la table HISTO_MANDAT
-            BaseDeDonnees.ExecuterRequete(String.Format("INSERT INTO HISTO_MANDAT (ID_MANDAT, PROFIL_SE, LIBELLE, CONVERSION) SELECT ID_MANDAT,'{1}','{2}',0 FROM MANDAT WHERE DOD_CODE = {0}", intIdCompte, Replace(General.gstrNomUtilisateurProfilEnCours, "'", "''"), Replace("Changement de compte du destinataire.  Ancien IBAN : " & gstrAncienIBAN & ", nouvel IBAN : " & strIBAN, "'", "''")), ListeModule.ModuleSEPADebitDirect.BDD())
+            BaseDeDonnees.ExecuterRequete(String.Format("INSERT INTO HISTO_MANDAT (ID_MANDAT, PROFIL_SE, LIBELLE, CONVERSION) SELECT ID_MANDAT,'{1}','{2}',0 FROM MANDAT WHERE DOD_CODE = {0}", intIdCompte, Replace(TurboDLL.General.gstrNomUtilisateurProfilEnCours, "'", "''"), Replace("Changement de compte du destinataire.  Ancien IBAN : " & gstrAncienIBAN & ", nouvel IBAN : " & strIBAN, "'", "''")), ListeModule.ModuleSEPADebitDirect.BDD())
         End If
 
         If strRequete <> "" Then
@@ -120,7 +120,7 @@ Partial Public Class FormDestinataireDD
         'En effectuant cela on risque d'insérer plusieurs modifications identique à la suite. Par exemple, si on change 3 fois d'IBAN de BIC et d'IBAN
         'Dans ce cas cela risque d'insérer trois lignes identiques
         If strNouveauBIC <> gstrAncienBIC Then
-            BaseDeDonnees.ExecuterRequete(String.Format("INSERT INTO HISTO_MANDAT (ID_MANDAT, PROFIL_SE, LIBELLE, CONVERSION) SELECT ID_MANDAT,'{1}','{2}',1 FROM MANDAT WHERE DOD_CODE = {0}", intIdCompte, Replace(General.gstrNomUtilisateurProfilEnCours, "'", "''"), "Changement de BIC du destinataire. Ancien code BIC : " & Replace(gstrAncienBIC, "'", "''") & ", nouveau code BIC : " & Replace(strNouveauBIC, "'", "''") & ". Passage à l''état -Première utilisation du mandat (FRST)-"), ListeModule.ModuleSEPADebitDirect.BDD())
+            BaseDeDonnees.ExecuterRequete(String.Format("INSERT INTO HISTO_MANDAT (ID_MANDAT, PROFIL_SE, LIBELLE, CONVERSION) SELECT ID_MANDAT,'{1}','{2}',1 FROM MANDAT WHERE DOD_CODE = {0}", intIdCompte, Replace(TurboDLL.General.gstrNomUtilisateurProfilEnCours, "'", "''"), "Changement de BIC du destinataire. Ancien code BIC : " & Replace(gstrAncienBIC, "'", "''") & ", nouveau code BIC : " & Replace(strNouveauBIC, "'", "''") & ". Passage à l''état -Première utilisation du mandat (FRST)-"), ListeModule.ModuleSEPADebitDirect.BDD())
         End If
 
         strRequete = "UPDATE DOMICILIATION_DESTINATAIRE " _
@@ -164,7 +164,7 @@ Partial Public Class FormDestinataireDD
         End If
 
         strNomBanque = txtNomBanque.Text
-        If General.IsEmpty(strNomBanque, True) Then
+        If TurboDLL.General.IsEmpty(strNomBanque, True) Then
             strNomBanque = Me.txtCodeBic.Text
         End If
 
@@ -189,7 +189,7 @@ Partial Public Class FormDestinataireDD
                      & " BQE_CODEPAYS, BQE_NOM, BQE_BIC" _
                      & " )" _
                      & " VALUES ( '" _
-                     & General.TransformeCStr(Me.cboCodePaysBanque.SelectedValue, False, True) & "', '" _
+                     & TurboDLL.General.TransformeCStr(Me.cboCodePaysBanque.SelectedValue, False, True) & "', '" _
                      & Replace(Left(strNomBanque, 70), "'", "''") & "', '" _
                      & Replace(Me.txtCodeBic.Text, "'", "''") & "' );"
         If BaseDeDonnees.ExecuterRequete(strRequete, ListeModule.ModuleSEPADebitDirect.BDD()) = 0 Then
@@ -215,13 +215,13 @@ Partial Public Class FormDestinataireDD
 
         If strNouveauBIC <> gstrAncienBIC Then
             strRequete = "UPDATE MANDAT SET OLD_DEST_BIC='" & Replace(gstrAncienBIC, "'", "''") & "', OLD_UPDATE_DEST_BIC=" & CStr(True) & ", ETAT_MANDAT='" & objGestionMandat.EtatMandat.FRST.Code & "' WHERE DOD_CODE=" & intIdCompte & " AND ETAT_MANDAT='" & objGestionMandat.EtatMandat.RCUR.Code & "';"
-            BaseDeDonnees.ExecuterRequete(String.Format("INSERT INTO HISTO_MANDAT (PROFIL_SE, CONVERSION,LIBELLE,ID_MANDAT) SELECT '{0}',0,'Passage en état first (Modification du code BIC de la domiciliation rattachée)',ID_MANDAT FROM MANDAT WHERE DOD_CODE = {1}", Replace(General.gstrNomUtilisateurProfilEnCours, "'", "''"), intIdCompte), ListeModule.ModuleSEPADebitDirect.BDD())
+            BaseDeDonnees.ExecuterRequete(String.Format("INSERT INTO HISTO_MANDAT (PROFIL_SE, CONVERSION,LIBELLE,ID_MANDAT) SELECT '{0}',0,'Passage en état first (Modification du code BIC de la domiciliation rattachée)',ID_MANDAT FROM MANDAT WHERE DOD_CODE = {1}", Replace(TurboDLL.General.gstrNomUtilisateurProfilEnCours, "'", "''"), intIdCompte), ListeModule.ModuleSEPADebitDirect.BDD())
         End If
 
         BaseDeDonnees.ExecuterRequete(strRequete, ListeModule.ModuleSEPADebitDirect.BDD())
 
         strRequete = "UPDATE BANQUE " _
-                     & "SET BQE_CODEPAYS='" & General.TransformeCStr(Me.cboCodePaysBanque.SelectedValue, False, True) & "', " _
+                     & "SET BQE_CODEPAYS='" & TurboDLL.General.TransformeCStr(Me.cboCodePaysBanque.SelectedValue, False, True) & "', " _
                      & "BQE_NOM='" & Replace(Left(Me.txtNomBanque.Text, 70), "'", "''") & "', " _
                      & "BQE_BIC='" & Replace(Me.txtCodeBic.Text, "'", "''") _
                      & "' WHERE ID_BANQUE=" & intIdBanque.ToString & ";"
@@ -260,10 +260,10 @@ Partial Public Class FormDestinataireDD
                           & " ID_DEST" _
                           & " ) VALUES ( '" _
                           & Replace(Me.cbosCodeUltimateDebtorDEST.Text, "'", "''") & "', '" _
-                          & General.TransformeCStr(Me.txtUltimateDebtorAdresse1.strDoubleApostrophe) & "', '" _
-                          & General.TransformeCStr(Me.txtUltimateDebtorAdresse2.strDoubleApostrophe) & "', '" _
+                          & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse1.strDoubleApostrophe) & "', '" _
+                          & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse2.strDoubleApostrophe) & "', '" _
                           & Me.cboUltimateDebtorCodePays.SelectedValue.ToString & "', '" _
-                          & General.TransformeCStr(Me.txtUltimateDebtorIdentification.strDoubleApostrophe) & "', " _
+                          & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorIdentification.strDoubleApostrophe) & "', " _
                           & intIdDEST & ");"
 
             If BaseDeDonnees.ExecuterRequete(strRequete, ListeModule.ModuleSEPADebitDirect.BDD()) = 0 Then
@@ -301,10 +301,10 @@ Partial Public Class FormDestinataireDD
             'construction de la requête de modification
             Dim strRequete As String
             strRequete = " UPDATE ULTIMATE_DEBTOR SET " _
-                          & " ULTDBT_AD1 = '" & General.TransformeCStr(Me.txtUltimateDebtorAdresse1.strDoubleApostrophe) _
-                          & "',  ULTDBT_AD2 = '" & General.TransformeCStr(Me.txtUltimateDebtorAdresse2.strDoubleApostrophe) _
+                          & " ULTDBT_AD1 = '" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse1.strDoubleApostrophe) _
+                          & "',  ULTDBT_AD2 = '" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse2.strDoubleApostrophe) _
                           & "',  ULTDBT_CODEPAYS = '" & Me.cboUltimateDebtorCodePays.SelectedValue.ToString _
-                          & "',  ULTDBT_IDENT = '" & General.TransformeCStr(Me.txtUltimateDebtorIdentification.strDoubleApostrophe) _
+                          & "',  ULTDBT_IDENT = '" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorIdentification.strDoubleApostrophe) _
                           & "' WHERE ULTDBT_RS = '" & Replace(Me.cbosCodeUltimateDebtorDEST.Text, "'", "''") _
                           & "' AND ID_DEST = " & intIdDEST _
                           & ";"

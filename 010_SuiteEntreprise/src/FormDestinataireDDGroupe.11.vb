@@ -15,14 +15,14 @@ Partial Public Class FormDestinataireDDGroupe
 
         ' The fields are optional only when both the account country and the bank country are
         ' "FR".
-        If General.TransformeCStr(cboCodePays.SelectedValue) = "FR" AndAlso General.TransformeCStr(cboCodePaysBanque.SelectedValue) = "FR" Then
+        If TurboDLL.General.TransformeCStr(cboCodePays.SelectedValue) = "FR" AndAlso TurboDLL.General.TransformeCStr(cboCodePaysBanque.SelectedValue) = "FR" Then
             lblPaysBDF.Text = "Pays"
             lblCodeEco.Text = "Code économique"
         Else
             ' When the account is foreign, an economic code or country still at "0" is treated as
             ' missing, so both labels get the " *" required marker. Once both have a value, the
             ' marker is removed.
-            If General.TransformeCStr(cboEco.SelectedValue) = "0" OrElse General.TransformeCStr(cboPaysBDF.SelectedValue) = "0" Then
+            If TurboDLL.General.TransformeCStr(cboEco.SelectedValue) = "0" OrElse TurboDLL.General.TransformeCStr(cboPaysBDF.SelectedValue) = "0" Then
                 lblPaysBDF.Text = "Pays *"
                 lblCodeEco.Text = "Code économique *"
             Else

@@ -235,15 +235,15 @@ Partial Public Class FormDestinataireDDGroupe
         End If
 
         '......................Motif Eco...........................
-        If cboEco.SelectedValue IsNot Nothing AndAlso General.TransformeCStr(cboEco.SelectedValue) <> "0" Then
-            strRequete &= ("'" & Replace(General.TransformeCStr(cboEco.SelectedValue), "'", "''") & "', ")
+        If cboEco.SelectedValue IsNot Nothing AndAlso TurboDLL.General.TransformeCStr(cboEco.SelectedValue) <> "0" Then
+            strRequete &= ("'" & Replace(TurboDLL.General.TransformeCStr(cboEco.SelectedValue), "'", "''") & "', ")
         Else
             strRequete &= ("NULL, ")
         End If
 
         '......................Pays Banque Française...........................
-        If General.TransformeCStr(cboPaysBDF.SelectedValue) <> "0" Then
-            strRequete &= ("'" & Replace(General.TransformeCStr(cboPaysBDF.SelectedValue), "'", "''") & "', ")
+        If TurboDLL.General.TransformeCStr(cboPaysBDF.SelectedValue) <> "0" Then
+            strRequete &= ("'" & Replace(TurboDLL.General.TransformeCStr(cboPaysBDF.SelectedValue), "'", "''") & "', ")
         Else
             strRequete &= ("NULL, ")
         End If
@@ -251,7 +251,7 @@ Partial Public Class FormDestinataireDDGroupe
         '......................Top Date...........................
         If txtDernierPrel.Text <> "" Then
             ' No trailing comma here; the optional ID_MANDAT value adds its own leading comma.
-            strRequete &= (General.FormaterDate(CDate(txtDernierPrel.EditValue)))
+            strRequete &= (TurboDLL.General.FormaterDate(CDate(txtDernierPrel.EditValue)))
         Else
             strRequete &= ("NULL ")
         End If
@@ -291,7 +291,7 @@ Partial Public Class FormDestinataireDDGroupe
                     If IsDBNull(dcr("MANDAT_DATE_SIGN")) = True Then
                         VariableTemp += " MANDAT_DATE_SIGN= NULL "
                     Else
-                        VariableTemp += " MANDAT_DATE_SIGN= " & General.FormaterDate(CType(dcr("MANDAT_DATE_SIGN"), Date)) & " "
+                        VariableTemp += " MANDAT_DATE_SIGN= " & TurboDLL.General.FormaterDate(CType(dcr("MANDAT_DATE_SIGN"), Date)) & " "
                     End If
 
                     VariableTemp += " WHERE ID_MANDAT= " & dcr("ID_MANDAT").ToString & ";"
@@ -331,7 +331,7 @@ Partial Public Class FormDestinataireDDGroupe
                         If IsDBNull(dcr("MANDAT_DATE_SIGN")) = True Then
                             VariableTemp += " NULL, "
                         Else
-                            VariableTemp += " " & General.FormaterDate(CType(dcr("MANDAT_DATE_SIGN"), Date)) & ", "
+                            VariableTemp += " " & TurboDLL.General.FormaterDate(CType(dcr("MANDAT_DATE_SIGN"), Date)) & ", "
                         End If
 
                         ' MANDAT_FIRST is set to '1' and the last use date is left NULL.

@@ -46,17 +46,17 @@ Partial Public Class FormDestinataireDD_B2B
     End Sub
 
     Private Sub barButtonAvecCoordonneesDebiteur_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barButtonAvecCoordonneesDebiteur.ItemClick
-        editerMandat(General.typeEditionMandat.AvecCoordonnesDebiteur)
+        editerMandat(TurboDLL.General.typeEditionMandat.AvecCoordonnesDebiteur)
     End Sub
 
     Private Sub barButtonComplet_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barButtonComplet.ItemClick
-        editerMandat(General.typeEditionMandat.Complet)
+        editerMandat(TurboDLL.General.typeEditionMandat.Complet)
     End Sub
     Private Sub BarButtonEditerMandatAvecCoordonneesCreancier_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonEditerMandatAvecCoordonneesCreancier.ItemClick
-        editerMandat(General.typeEditionMandat.AvecCoordonnesCreancier)
+        editerMandat(TurboDLL.General.typeEditionMandat.AvecCoordonnesCreancier)
     End Sub
     Private Sub BarButtonEditerMandatVide_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonEditerMandatVide.ItemClick
-        editerMandat(General.typeEditionMandat.Vide)
+        editerMandat(TurboDLL.General.typeEditionMandat.Vide)
     End Sub
     ''' <summary>
     ''' Builds the SEPA mandate printout in the requested layout from the focused mandate row and
@@ -74,7 +74,7 @@ Partial Public Class FormDestinataireDD_B2B
             If GridViewMandat.RowCount > 0 Then
                 ' Only the creditor and complete layouts carry the creditor identifier, reference
                 ' and mandate type; the blank and debtor layouts receive empty strings.
-                If typeMandat = General.typeEditionMandat.AvecCoordonnesCreancier OrElse typeMandat = General.typeEditionMandat.Complet Then
+                If typeMandat = TurboDLL.General.typeEditionMandat.AvecCoordonnesCreancier OrElse typeMandat = TurboDLL.General.typeEditionMandat.Complet Then
                     icsMandat = CStr(GridViewMandat.GetFocusedRowCellValue("MANDAT_ICS"))
                     refMandat = CStr(GridViewMandat.GetFocusedRowCellValue("MANDAT_REF"))
                     typeMandat2 = CStr(GridViewMandat.GetFocusedRowCellValue("MANDAT_TYPE"))

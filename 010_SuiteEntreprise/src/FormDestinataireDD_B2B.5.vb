@@ -97,7 +97,7 @@ Partial Public Class FormDestinataireDD_B2B
 
         ' An invalid reference only raises alert 5619; the row is still added to the mandate
         ' table.
-        If General.isIdentifiantInvalide(strReferenceMandat) Then
+        If TurboDLL.General.isIdentifiantInvalide(strReferenceMandat) Then
             Alerte1.AlerteAfficherMessage(5619, "", "", "")
         End If
 
@@ -226,18 +226,18 @@ Partial Public Class FormDestinataireDD_B2B
             End If
 
             'Rupture des 56 caractere pour complèter line3 
-            strAdresseComplete1A = General.TransformeCStr(Me.txtAdresse1.Text, False, True)
-            strAdresseComplete2A = General.TransformeCStr(Me.txtCodePostal.Text, False, True) & " " & General.TransformeCStr(Me.cboVille.Text, False, True)
+            strAdresseComplete1A = TurboDLL.General.TransformeCStr(Me.txtAdresse1.Text, False, True)
+            strAdresseComplete2A = TurboDLL.General.TransformeCStr(Me.txtCodePostal.Text, False, True) & " " & TurboDLL.General.TransformeCStr(Me.cboVille.Text, False, True)
 
 
             ' When postcode and town are both blank, their join is a single space that trims to
             ' "", so line two falls back to address 2. Otherwise line one is address 1, a comma
             ' and address 2, and line two is postcode, a space and town.
             If IsNothing(Trim(strAdresseComplete2A)) = True OrElse Trim(strAdresseComplete2A) = "" Then
-                strAdresseComplete2A = General.TransformeCStr(Me.txtAdresse2.Text, False, True)
+                strAdresseComplete2A = TurboDLL.General.TransformeCStr(Me.txtAdresse2.Text, False, True)
             Else
-                strAdresseComplete1A = General.TransformeCStr(Me.txtAdresse1.Text, False, True) & ", " & General.TransformeCStr(Me.txtAdresse2.Text, False, True)
-                strAdresseComplete2A = General.TransformeCStr(Me.txtCodePostal.Text, False, True) & " " & General.TransformeCStr(Me.cboVille.Text, False, True)
+                strAdresseComplete1A = TurboDLL.General.TransformeCStr(Me.txtAdresse1.Text, False, True) & ", " & TurboDLL.General.TransformeCStr(Me.txtAdresse2.Text, False, True)
+                strAdresseComplete2A = TurboDLL.General.TransformeCStr(Me.txtCodePostal.Text, False, True) & " " & TurboDLL.General.TransformeCStr(Me.cboVille.Text, False, True)
             End If
 
             objMandatSEPAB2B = New XR_B2B_Mandat(CStr(strReferenceIcs),
@@ -253,7 +253,7 @@ Partial Public Class FormDestinataireDD_B2B
                                                 Me.RecupererIban(),
                                                 strReferenceMandat,
                                                 strTypeMandat,
-                                                General.typeEditionMandat.standart)
+                                                TurboDLL.General.typeEditionMandat.standart)
 
             ' Export skips the options dialog and saves through a file dialog.
             objMandatSEPAB2B.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
@@ -309,7 +309,7 @@ Partial Public Class FormDestinataireDD_B2B
     ''' </summary>
     Private Sub AfficherPanelGroupeVide(ByVal blnAfficherAucunGroupePP As Boolean)
 
-        Me.lblGroupeVideDataGridGroupe.Text = General.Traduire("Aucun groupe associé au compte.")
+        Me.lblGroupeVideDataGridGroupe.Text = TurboDLL.General.Traduire("Aucun groupe associé au compte.")
         Me.lblGroupeVideDataGridGroupe.TextAlign = ContentAlignment.MiddleCenter
         Me.lblGroupeVideDataGridGroupe.BackColor = Color.White
         Me.lblGroupeVideDataGridGroupe.Location = New Point(8, 27)
@@ -409,7 +409,7 @@ Partial Public Class FormDestinataireDD_B2B
 
                 ' Each invalid identifier raises its own alert, so a load with several bad rows
                 ' shows several messages; the row is still kept.
-                If General.isIdentifiantInvalide(CStr(objRowInsert("DEST_REF_ID"))) Then
+                If TurboDLL.General.isIdentifiantInvalide(CStr(objRowInsert("DEST_REF_ID"))) Then
                     Alerte1.AlerteAfficherMessage(5619, "", "", "")
                 End If
 
@@ -425,7 +425,7 @@ Partial Public Class FormDestinataireDD_B2B
                     objRowInsert("MANDAT_REF") = row("MANDAT_REF")
                 End If
 
-                If General.isIdentifiantInvalide(CStr(objRowInsert("MANDAT_REF"))) Then
+                If TurboDLL.General.isIdentifiantInvalide(CStr(objRowInsert("MANDAT_REF"))) Then
                     Alerte1.AlerteAfficherMessage(5619, "", "", "")
                 End If
 
@@ -491,7 +491,7 @@ Partial Public Class FormDestinataireDD_B2B
                     strRefMandat = CStr(objDataRow.Item("MANDAT_REF").ToString)
                 End If
 
-                If General.isIdentifiantInvalide(strRefMandat) Then
+                If TurboDLL.General.isIdentifiantInvalide(strRefMandat) Then
                     Alerte1.AlerteAfficherMessage(5619, "", "", "")
                 End If
 

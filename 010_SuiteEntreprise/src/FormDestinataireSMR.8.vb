@@ -8,7 +8,7 @@ Partial Public Class FormDestinataireSMR
     Private Sub GridViewGroupe_FocusedColumnChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.FocusedColumnChangedEventArgs) Handles GridViewGroupe.FocusedColumnChanged
         ' While the focused row has no marker, focus is kept on the marker column with its editor
         ' open.
-        If General.TransformeCStr(Me.GridViewGroupe.GetFocusedRowCellValue(GridViewGroupe.Columns("DEST_REPERE"))) = "" Then
+        If TurboDLL.General.TransformeCStr(Me.GridViewGroupe.GetFocusedRowCellValue(GridViewGroupe.Columns("DEST_REPERE"))) = "" Then
             Me.GridViewGroupe.FocusedColumn = Me.GridViewGroupe.Columns("DEST_REPERE")
             Me.GridViewGroupe.SelectCell(Me.GridViewGroupe.FocusedRowHandle, Me.GridViewGroupe.Columns("DEST_REPERE"))
             Me.GridViewGroupe.ShowEditor()
@@ -33,7 +33,7 @@ Partial Public Class FormDestinataireSMR
         End If
         ' A row left without a marker takes the focus back, so the user cannot move on until it
         ' has one.
-        If General.TransformeCStr(GridViewGroupe.GetRowCellValue(intRowHandle2, "DEST_REPERE")) = "" Then
+        If TurboDLL.General.TransformeCStr(GridViewGroupe.GetRowCellValue(intRowHandle2, "DEST_REPERE")) = "" Then
 
             Me.GridViewGroupe.FocusedRowHandle = intRowHandle2
             Me.GridViewGroupe.SelectCell(intRowHandle2, Me.GridViewGroupe.Columns("DEST_REPERE"))
@@ -49,7 +49,7 @@ Partial Public Class FormDestinataireSMR
     Private Sub RepositoryItemComboBoxRepere_EditValueChanged(sender As Object, e As EventArgs) Handles RepositoryItemComboBoxRepere.EditValueChanged
 
         Dim comboEdit As DevExpress.XtraEditors.ComboBoxEdit = sender
-        If General.TransformeCStr(comboEdit.SelectedItem) <> "" Then
+        If TurboDLL.General.TransformeCStr(comboEdit.SelectedItem) <> "" Then
             Me.GridViewGroupe.SetRowCellValue(Me.GridViewGroupe.GetDataSourceRowIndex(Me.GridViewGroupe.FocusedRowHandle), "DEST_REPERE", comboEdit.SelectedItem.ToString)
             Me.colDEST_REPERE.OptionsColumn.AllowEdit = True
         End If
@@ -60,7 +60,7 @@ Partial Public Class FormDestinataireSMR
 
         Dim comboEdit As DevExpress.XtraEditors.ComboBoxEdit = sender
 
-        If General.TransformeCStr(comboEdit.SelectedItem) = "" Then
+        If TurboDLL.General.TransformeCStr(comboEdit.SelectedItem) = "" Then
             Dim iRow = GridViewGroupe.GetRowHandle(GridViewGroupe.GetDataSourceRowIndex(Me.GridViewGroupe.FocusedRowHandle))
             SelectionnerLigneOuCellule(iRow, "DEST_REPERE")
             Me.colDEST_REPERE.OptionsColumn.AllowEdit = True
@@ -69,7 +69,7 @@ Partial Public Class FormDestinataireSMR
             Dim rowfound() As DataRow
             ' Single quotes are doubled so a marker containing an apostrophe does not break the
             ' filter expression.
-            rowfound = DataTableGroupe.Select("DEST_REPERE = '" & General.TransformeCStr(comboEdit.SelectedItem).Replace("'", "''") & "'", "DEST_REPERE")
+            rowfound = DataTableGroupe.Select("DEST_REPERE = '" & TurboDLL.General.TransformeCStr(comboEdit.SelectedItem).Replace("'", "''") & "'", "DEST_REPERE")
 
             If rowfound.Length > 0 Then
                 ' After the message for an already used marker, the value is cleared and the

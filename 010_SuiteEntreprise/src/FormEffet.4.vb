@@ -5,7 +5,6 @@ Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.Utils
 Imports System.Drawing.Printing
 Imports ClassImpression
-Imports Interop.ADODB
 Imports TurboDLL.AccesModules
 Imports TurboDLL.BaseDeDonnees
 Imports TurboDLL.General

@@ -18,7 +18,7 @@ Public Class FormException
         RichTextBoxInfos.Rtf = strTexteAAfficher
         RichTextBoxDetails.Text = strDetails
         blnCacherQuitter = blnCacherQuitterPP
-        Me.Icon = General.IconeSuiteEntreprise()
+        Me.Icon = General.IconeSuiteEntreprise
         lblTitre.Text = "DOC " & TurboDLL.General.gstrNomProduit
         cn = Me
         TurboDLL.General.GeneralRechercherControlATraduire(cn)

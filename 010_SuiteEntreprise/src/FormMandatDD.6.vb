@@ -16,7 +16,7 @@ Partial Public Class FormMandatDD
     ''' combo, loads the known quick hashes, shows the folder and starts the auto-refresh timer.
     ''' </summary>
     Private Sub LoadFileBrowser()
-        Select Case General.gstrModuleSelectionne
+        Select Case TurboDLL.General.gstrModuleSelectionne
             Case AccesModules.ListeModule.ModuleSEPADebitDirect.ValeurModule, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.ValeurModule
                 strCurrentPath = My.Settings.Preference.LastPathMandatTurboBrowser
 
@@ -71,25 +71,25 @@ Partial Public Class FormMandatDD
 
         TextEditCurrentPath.Text = strCurrentPath
 
-        If General.gstrModuleSelectionne = AccesModules.ListeModule.ModuleSEPADebitDirect.ValeurModule OrElse _
-            General.gstrModuleSelectionne = AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD Then
+        If TurboDLL.General.gstrModuleSelectionne = AccesModules.ListeModule.ModuleSEPADebitDirect.ValeurModule OrElse _
+            TurboDLL.General.gstrModuleSelectionne = AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD Then
             Dim dtMandats As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT ID, HASH_RAPIDE FROM MANDATS", BaseDeDonnees.ListeBDD.MANDATS, True, Nothing, -1, Nothing, Nothing)
 
             ' Maps each quick hash to a record ID. For a duplicate hash the first ID is kept. The
             ' hide option compares files against these keys.
             For Each drMandat As DataRow In dtMandats.Rows
-                If Not dicHashRapide.ContainsKey(General.TransformeCStr(drMandat("HASH_RAPIDE"), False, True)) Then
-                    dicHashRapide.Add(General.TransformeCStr(drMandat("HASH_RAPIDE"), False, True), General.TransformeCInt(drMandat("ID"), 0))
+                If Not dicHashRapide.ContainsKey(TurboDLL.General.TransformeCStr(drMandat("HASH_RAPIDE"), False, True)) Then
+                    dicHashRapide.Add(TurboDLL.General.TransformeCStr(drMandat("HASH_RAPIDE"), False, True), TurboDLL.General.TransformeCInt(drMandat("ID"), 0))
                 End If
             Next
 
-        ElseIf General.gstrModuleSelectionne = AccesModules.ListeModule.ModuleTSS.ValeurModule Then
+        ElseIf TurboDLL.General.gstrModuleSelectionne = AccesModules.ListeModule.ModuleTSS.ValeurModule Then
             CheckEditHide.Text = "Cacher les fichiers déjà associés à un flux"
             Dim dtPieceJointe As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT ID, HASH_RAPIDE_PJ FROM PIECE_JOINTE ", BaseDeDonnees.ListeBDD.LOG, True, Nothing, -1, Nothing, Nothing)
 
             For Each drPJ As DataRow In dtPieceJointe.Rows
-                If Not dicHashRapide.ContainsKey(General.TransformeCStr(drPJ("HASH_RAPIDE_PJ"), False, True)) Then
-                    dicHashRapide.Add(General.TransformeCStr(drPJ("HASH_RAPIDE_PJ"), False, True), General.TransformeCInt(drPJ("ID"), 0))
+                If Not dicHashRapide.ContainsKey(TurboDLL.General.TransformeCStr(drPJ("HASH_RAPIDE_PJ"), False, True)) Then
+                    dicHashRapide.Add(TurboDLL.General.TransformeCStr(drPJ("HASH_RAPIDE_PJ"), False, True), TurboDLL.General.TransformeCInt(drPJ("ID"), 0))
                 End If
             Next
         End If
@@ -139,7 +139,7 @@ Partial Public Class FormMandatDD
 
                 LoadCurrentPath()
 
-                Select Case General.gstrModuleSelectionne
+                Select Case TurboDLL.General.gstrModuleSelectionne
                     Case AccesModules.ListeModule.ModuleSEPADebitDirect.ValeurModule, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.ValeurModule
                         ' The remembered folder is updated only when entering a subfolder by
                         ' double-click.
@@ -163,7 +163,7 @@ Partial Public Class FormMandatDD
         ' Ignores selections made by code while blnChargement is set.
         If blnChargement = True Then Exit Sub
 
-        TextEditCurrentPath.Text = If(cbLecteur.SelectedItem IsNot Nothing, General.TransformeCStr(CType(cbLecteur.SelectedItem, LectureEtRaccourci).Valeur, False, True), Nothing)
+        TextEditCurrentPath.Text = If(cbLecteur.SelectedItem IsNot Nothing, TurboDLL.General.TransformeCStr(CType(cbLecteur.SelectedItem, LectureEtRaccourci).Valeur, False, True), Nothing)
         strCurrentPath = TextEditCurrentPath.Text
 
         LoadCurrentPath()
@@ -214,19 +214,19 @@ Partial Public Class FormMandatDD
         If blnTrierMandatParCorrespondance = True Then
             Dim lstParam As New List(Of String)
 
-            If Not General.IsEmpty(lueCodeDestinataire.Text, True) Then
+            If Not TurboDLL.General.IsEmpty(lueCodeDestinataire.Text, True) Then
                 lstParam.Add(lueCodeDestinataire.Text)
             End If
 
-            If Not General.IsEmpty(lueCompteDestinataire.Text, True) Then
+            If Not TurboDLL.General.IsEmpty(lueCompteDestinataire.Text, True) Then
                 lstParam.Add(lueCompteDestinataire.Text)
             End If
 
-            If Not General.IsEmpty(txtRaisonSociale.Text, True) Then
+            If Not TurboDLL.General.IsEmpty(txtRaisonSociale.Text, True) Then
                 lstParam.Add(txtRaisonSociale.Text.Trim)
             End If
 
-            If Not General.IsEmpty(teRefMandat.Text, True) Then
+            If Not TurboDLL.General.IsEmpty(teRefMandat.Text, True) Then
                 lstParam.Add(teRefMandat.Text.Trim)
             End If
 
@@ -351,7 +351,7 @@ Partial Public Class FormMandatDD
         '###Gestion du contenu et visu
         Try
             Using fs As New System.IO.FileStream(strFilePath, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                btFile = General.ReadAllBytesFromStream2(fs)
+                btFile = TurboDLL.General.ReadAllBytesFromStream2(fs)
             End Using
 
             ' A file over TSS.gintTailleMaxMandatNumerise is refused with an alert, and the panel
@@ -505,19 +505,19 @@ Partial Public Class FormMandatDD
         If blnTrierMandatParCorrespondance = True Then
             Dim lstParam As New List(Of String)
 
-            If Not General.IsEmpty(lueCodeDestinataire.Text, True) Then
+            If Not TurboDLL.General.IsEmpty(lueCodeDestinataire.Text, True) Then
                 lstParam.Add(lueCodeDestinataire.Text)
             End If
 
-            If Not General.IsEmpty(lueCompteDestinataire.Text, True) Then
+            If Not TurboDLL.General.IsEmpty(lueCompteDestinataire.Text, True) Then
                 lstParam.Add(lueCompteDestinataire.Text)
             End If
 
-            If Not General.IsEmpty(txtRaisonSociale.Text, True) Then
+            If Not TurboDLL.General.IsEmpty(txtRaisonSociale.Text, True) Then
                 lstParam.Add(txtRaisonSociale.Text.Trim)
             End If
 
-            If Not General.IsEmpty(teRefMandat.Text, True) Then
+            If Not TurboDLL.General.IsEmpty(teRefMandat.Text, True) Then
                 lstParam.Add(teRefMandat.Text.Trim)
             End If
 

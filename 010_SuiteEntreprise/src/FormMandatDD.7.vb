@@ -153,31 +153,31 @@ Partial Public Class FormMandatDD
             Dim dtInfosDest As DataTable = Nothing
             dtInfosDest = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strSQLDest, TurboDLL.AccesModules.ListeModule.ModuleSEPADebitDirect.BDD(), True, Nothing, -1, Nothing, Nothing)
             ' Rows(0) throws if no DESTINATAIRE row has this code.
-            strAdresse1 = General.TransformeCStr(dtInfosDest.Rows(0).Item("DEST_AD1"), False, True)
-            strAdresse2 = General.TransformeCStr(dtInfosDest.Rows(0).Item("DEST_AD2"), False, True)
+            strAdresse1 = TurboDLL.General.TransformeCStr(dtInfosDest.Rows(0).Item("DEST_AD1"), False, True)
+            strAdresse2 = TurboDLL.General.TransformeCStr(dtInfosDest.Rows(0).Item("DEST_AD2"), False, True)
         End If
 
         If blnIsB2b = True Then 'On teste si le mandat est b2b
 
             ' On a B2B form, the ICS, reference and type are printed only for these two edition
             ' types. In every other case they are passed as empty strings.
-            If (typeMandat = General.typeEditionMandat.CoordonnesDestinataire) OrElse (typeMandat = General.typeEditionMandat.Complet) Then
+            If (typeMandat = TurboDLL.General.typeEditionMandat.CoordonnesDestinataire) OrElse (typeMandat = TurboDLL.General.typeEditionMandat.Complet) Then
                 strICS = If(IsNothing(Me.lueICSMandat.EditValue), "", Me.lueICSMandat.EditValue.ToString)
                 strRef = If(IsNothing(Me.teRefMandat.EditValue), "", Me.teRefMandat.EditValue.ToString)
                 strType = If(IsNothing(Me.lueTypeMandat.EditValue), "", Me.lueTypeMandat.EditValue.ToString)
             End If
 
             Dim xrRapport As New XR_B2B_Mandat(strICS,
-                                                    General.TransformeCStr(Me.lueCodeDestinataire.Text, False, True),
-                                                    General.TransformeCStr(Me.txtRaisonSociale.Text, False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.lueCodeDestinataire.Text, False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.txtRaisonSociale.Text, False, True),
                                                     strAdresse1,
                                                     strAdresse2,
-                                                    General.TransformeCStr(Me.lueCodeDestinataire.GetColumnValue("DEST_CODEPAYS"), False, True),
-                                                    General.TransformeCStr(Me.lueCompteDestinataire.Text, False, True),
-                                                    General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("BQE_NOM"), False, True),
-                                                    General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("BQE_BIC"), False, True),
-                                                    General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("BQE_CODEPAYS"), False, True),
-                                                    General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("DOD_IBAN"), False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.lueCodeDestinataire.GetColumnValue("DEST_CODEPAYS"), False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.lueCompteDestinataire.Text, False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("BQE_NOM"), False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("BQE_BIC"), False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("BQE_CODEPAYS"), False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("DOD_IBAN"), False, True),
                                                     strRef,
                                                     strType,
                                                     typeMandat)
@@ -198,16 +198,16 @@ Partial Public Class FormMandatDD
             strType = If(IsNothing(Me.lueTypeMandat.EditValue), "", Me.lueTypeMandat.EditValue.ToString)
 
             Dim xrRapport As New XR_SDD_Mandat(strICS,
-                                                    General.TransformeCStr(Me.lueCodeDestinataire.Text, False, True),
-                                                    General.TransformeCStr(Me.txtRaisonSociale.Text, False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.lueCodeDestinataire.Text, False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.txtRaisonSociale.Text, False, True),
                                                     strAdresse1,
                                                     strAdresse2,
-                                                    General.TransformeCStr(Me.lueCodeDestinataire.GetColumnValue("DEST_CODEPAYS"), False, True),
-                                                    General.TransformeCStr(Me.lueCompteDestinataire.Text, False, True),
-                                                    General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("BQE_NOM"), False, True),
-                                                    General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("BQE_BIC"), False, True),
-                                                    General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("BQE_CODEPAYS"), False, True),
-                                                    General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("DOD_IBAN"), False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.lueCodeDestinataire.GetColumnValue("DEST_CODEPAYS"), False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.lueCompteDestinataire.Text, False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("BQE_NOM"), False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("BQE_BIC"), False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("BQE_CODEPAYS"), False, True),
+                                                    TurboDLL.General.TransformeCStr(Me.lueCompteDestinataire.GetColumnValue("DOD_IBAN"), False, True),
                                                     strRef,
                                                     strType,
                                                     typeMandat)
@@ -222,18 +222,18 @@ Partial Public Class FormMandatDD
     End Sub
 
     Private Sub barButtonAvecCoordonneesDebiteur_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barButtonAvecCoordonneesDebiteur.ItemClick
-        editerMandat(General.typeEditionMandat.CoordonneesCreancier)
+        editerMandat(TurboDLL.General.typeEditionMandat.CoordonneesCreancier)
     End Sub
     Private Sub barButtonComplet_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barButtonComplet.ItemClick
-        editerMandat(General.typeEditionMandat.Complet)
+        editerMandat(TurboDLL.General.typeEditionMandat.Complet)
     End Sub
     Private Sub BarButtonEditerMandatAvecCoordonneesCreancier_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonEditerMandatAvecCoordonneesCreancier.ItemClick
-        editerMandat(General.typeEditionMandat.CoordonnesDestinataire)
+        editerMandat(TurboDLL.General.typeEditionMandat.CoordonnesDestinataire)
     End Sub
 
 
     Private Sub BarButtonEditerMandatVide_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonEditerMandatVide.ItemClick
-        editerMandat(General.typeEditionMandat.Vide)
+        editerMandat(TurboDLL.General.typeEditionMandat.Vide)
     End Sub
 
     ''' <summary>

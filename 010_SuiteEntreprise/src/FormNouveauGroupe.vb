@@ -10,7 +10,7 @@ Public Class FormNouveauGroupe
     Public Sub New()
 
         InitializeComponent()
-        Me.Icon = General.IconeSuiteEntreprise()
+        Me.Icon = General.IconeSuiteEntreprise
         txtGroupe.Focus()
 
         'APPEL DE LA METHODE POUR LES TRADUCTION DES CONTROLES AUTRES

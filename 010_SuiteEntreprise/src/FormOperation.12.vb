@@ -14,11 +14,11 @@ Partial Public Class FormOperation
         ' Direction "R" gets the date-range popup, with both dates reset to today. Direction "A"
         ' gets a menu offering a test parameter or a blank one. Any other direction leaves the
         ' current drop-down as it is.
-        If General.TransformeCStr(cboSensOperation.GetColumnValue("SENS_TRANSFERT")) = "R" Then
+        If TurboDLL.General.TransformeCStr(cboSensOperation.GetColumnValue("SENS_TRANSFERT")) = "R" Then
             Me.DropDownButtonAjouterParametre.DropDownControl = Me.PopupControlContainerAjouterUnParametre
             Me.DateEditDateDeDebut.DateTime = Today
             Me.DateEditDateDeFin.DateTime = Today
-        ElseIf General.TransformeCStr(cboSensOperation.GetColumnValue("SENS_TRANSFERT")) = "A" Then
+        ElseIf TurboDLL.General.TransformeCStr(cboSensOperation.GetColumnValue("SENS_TRANSFERT")) = "A" Then
             ' Create a popup menu.
             Dim pmDropDown As New DevExpress.XtraBars.PopupMenu()
 
@@ -103,7 +103,7 @@ Partial Public Class FormOperation
     Private Sub RepositoryItemTextEditOperationName_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RepositoryItemTextEditOperationName.EditValueChanged
         Dim TextEdit As DevExpress.XtraEditors.TextEdit = CType(sender, DevExpress.XtraEditors.TextEdit)
         ' An empty name is not written back to the row, so the editor cannot blank a name.
-        If General.TransformeCStr(TextEdit.Text) <> "" Then
+        If TurboDLL.General.TransformeCStr(TextEdit.Text) <> "" Then
             Me.GridViewParameters.SetRowCellValue(Me.GridViewParameters.GetDataSourceRowIndex(Me.GridViewParameters.FocusedRowHandle), "OPERATION_NAME", TextEdit.Text)
         End If
 

@@ -285,7 +285,7 @@ Partial Public Class FormOperation
         txtNomOperation.Text = ""
         ' The trailing backslash gives an empty Path.GetFileName, so validation returns 5105 until
         ' a file name is typed.
-        txtNomFichier.Text = General.gstrCheminRemises & "\"
+        txtNomFichier.Text = TurboDLL.General.gstrCheminRemises & "\"
         cboSensOperation.ItemIndex = -1
         radioHoraireOui.Checked = False
         radioHoraireNon.Checked = True

@@ -20,11 +20,11 @@ Public Class FormParametrageComptePivot
 
         'Ce appel est requis par le concepteur.
         InitializeComponent()
-        Me.Icon = TurboDLL.General.IconeSuiteEntreprise
-        Me.Logo.Image = TurboDLL.General.LogoSuiteEntreprise
-        Me.LogoEvreRa.Image = TurboDLL.General.LogoBandeau
+        Me.Icon = General.IconeSuiteEntreprise
+        Me.Logo.Image = General.LogoSuiteEntreprise
+        Me.LogoEvreRa.Image = General.LogoBandeau
 
-        If General.gblnAfficherLogoTurbo = True Then
+        If TurboDLL.General.gblnAfficherLogoTurbo = True Then
 
             Me.imgLogoTurbo.Visible = True
 
@@ -39,7 +39,7 @@ Public Class FormParametrageComptePivot
         Me.imgLogoTurbo.SizeMode = PictureBoxSizeMode.StretchImage
 
 
-        Me.imgLogoTurbo.Image = TurboDLL.General.LogoTurbo
+        Me.imgLogoTurbo.Image = General.LogoTurbo
         GeneralRechercherControlATraduire(Me)
 
         strIdGroupe = strIdGroupePP

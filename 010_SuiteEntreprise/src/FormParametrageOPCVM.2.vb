@@ -146,14 +146,14 @@ Partial Public Class FormParametrageOPCVM
         End If
 
         'Init
-        TextEditCompteTitre.Text = General.TransformeCStr(LookUpEditGroupeSicav.GetColumnValue("COMPTE_TITRE"))
+        TextEditCompteTitre.Text = TurboDLL.General.TransformeCStr(LookUpEditGroupeSicav.GetColumnValue("COMPTE_TITRE"))
 
         'recupe data portefeuille + histo
         DataTableHistorique = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM HISTO_SICAV WHERE ID_GROUPE = " & LookUpEditGroupeSicav.EditValue.ToString & " ORDER BY DATE_ENTREE DESC", ListeModule.ModuleReleve.BDD)
 
         Dim dclTotal As Decimal
         If DataTableHistorique IsNot Nothing AndAlso DataTableHistorique.Rows.Count <> 0 Then
-            dclTotal = General.TransformeCDec(DataTableHistorique.Rows(0).Item("SOLDE_AU_DERNIER_CALCUL").ToString, 0)
+            dclTotal = TurboDLL.General.TransformeCDec(DataTableHistorique.Rows(0).Item("SOLDE_AU_DERNIER_CALCUL").ToString, 0)
         End If
 
         'Maj classe portefeuille Sicav
@@ -162,7 +162,7 @@ Partial Public Class FormParametrageOPCVM
         'Calcul et maj sur l'interface
         dclTotal = portefeuille.CalculNouveauSolde(dclTotal, CInt(LookUpEditGroupeSicav.EditValue.ToString))
         ' Shown with 4 decimals, always labelled EUR.
-        lblSoldeApprox_Value.Text = General.FormaterMontant(CStr(dclTotal), 4) & " EUR"
+        lblSoldeApprox_Value.Text = TurboDLL.General.FormaterMontant(CStr(dclTotal), 4) & " EUR"
     End Sub
 
     Private Sub UpdateParametresDivers()
@@ -170,25 +170,25 @@ Partial Public Class FormParametrageOPCVM
 
         ' No row means the group was not found, so the contact fields are cleared.
         If drUpdate IsNot Nothing Then
-            TextEditSicavNomContact.Text = General.TransformeCStr(drUpdate.Item("NOM_CONTACT"))
-            TextEditSociete_Interlocuteur.Text = General.TransformeCStr(drUpdate.Item("SOCIETE_CONTACT"))
-            TextboxNumFax.Text = General.TransformeCStr(drUpdate.Item("NUMERO_FAX"))
+            TextEditSicavNomContact.Text = TurboDLL.General.TransformeCStr(drUpdate.Item("NOM_CONTACT"))
+            TextEditSociete_Interlocuteur.Text = TurboDLL.General.TransformeCStr(drUpdate.Item("SOCIETE_CONTACT"))
+            TextboxNumFax.Text = TurboDLL.General.TransformeCStr(drUpdate.Item("NUMERO_FAX"))
         Else
             TextEditSicavNomContact.Text = ""
             TextEditSociete_Interlocuteur.Text = ""
             TextboxNumFax.Text = ""
         End If
-        TextEditSicavSignataire.Text = General.TransformeCStr(LookUpEditGroupeDivers.GetColumnValue("SIGNATAIRE"))
+        TextEditSicavSignataire.Text = TurboDLL.General.TransformeCStr(LookUpEditGroupeDivers.GetColumnValue("SIGNATAIRE"))
 
         'MAJ DataView filtré
-        dvListeCompte.RowFilter = "ID_GROUPE = " & General.TransformeCStr(LookUpEditGroupeDivers.EditValue)
+        dvListeCompte.RowFilter = "ID_GROUPE = " & TurboDLL.General.TransformeCStr(LookUpEditGroupeDivers.EditValue)
 
-        LookUpEditComptePlacement.EditValue = General.TransformeCInt(LookUpEditGroupeDivers.GetColumnValue("DOS_CPT_PLACEMENT"))
+        LookUpEditComptePlacement.EditValue = TurboDLL.General.TransformeCInt(LookUpEditGroupeDivers.GetColumnValue("DOS_CPT_PLACEMENT"))
         CheckEditAutoriserDepassementDecouvert.Checked = CBool(LookUpEditGroupeDivers.GetColumnValue("DEPASSEMENT_DECOUVERT"))
         CheckEditAutoriserDepassementPiedCompte.Checked = CBool(LookUpEditGroupeDivers.GetColumnValue("DEPASSEMENT_PIED_COMPTE"))
-        SpinEditPrcSicav.Value = General.TransformeCDec(LookUpEditGroupeDivers.GetColumnValue("PRC_REPARTITION_SICAV"))
-        SpinEditPrcDat.Value = General.TransformeCDec(LookUpEditGroupeDivers.GetColumnValue("PRC_REPARTITION_DAT_BMT_CDN"))
-        SpinEditPrcEpargne.Value = General.TransformeCDec(LookUpEditGroupeDivers.GetColumnValue("PRC_REPARTITION_EPARGNE"))
+        SpinEditPrcSicav.Value = TurboDLL.General.TransformeCDec(LookUpEditGroupeDivers.GetColumnValue("PRC_REPARTITION_SICAV"))
+        SpinEditPrcDat.Value = TurboDLL.General.TransformeCDec(LookUpEditGroupeDivers.GetColumnValue("PRC_REPARTITION_DAT_BMT_CDN"))
+        SpinEditPrcEpargne.Value = TurboDLL.General.TransformeCDec(LookUpEditGroupeDivers.GetColumnValue("PRC_REPARTITION_EPARGNE"))
     End Sub
 
     Private Sub UpdateDetailsComptePlacement()
@@ -200,23 +200,23 @@ Partial Public Class FormParametrageOPCVM
         End If
 
         'recup solde 
-        Dim objSoldeValeur As Object = BaseDeDonnees.RecupererDonneeChamp(ListeModule.ModuleReleve.BDD, "TRESO_GENERALE", "SOLDE_VALEUR_PREV", "DOS_CODE = " & LookUpEditComptePlacement.EditValue.ToString & " AND DATE_COMPTABLE = (SELECT MAX(DATE_COMPTABLE) FROM TRESO_GENERALE WHERE DATE_COMPTABLE <= " & General.FormaterDate(Now.AddDays(1), False) & " AND DOS_CODE = " & LookUpEditComptePlacement.EditValue.ToString & ")")
+        Dim objSoldeValeur As Object = BaseDeDonnees.RecupererDonneeChamp(ListeModule.ModuleReleve.BDD, "TRESO_GENERALE", "SOLDE_VALEUR_PREV", "DOS_CODE = " & LookUpEditComptePlacement.EditValue.ToString & " AND DATE_COMPTABLE = (SELECT MAX(DATE_COMPTABLE) FROM TRESO_GENERALE WHERE DATE_COMPTABLE <= " & TurboDLL.General.FormaterDate(Now.AddDays(1), False) & " AND DOS_CODE = " & LookUpEditComptePlacement.EditValue.ToString & ")")
 
         'Update des labels
         If objSoldeValeur IsNot Nothing Then
             'Niveau devise
             Dim strDevise As String = CStr(BaseDeDonnees.RecupererDonneeChamp(ListeModule.ModuleSociete.BDD, "DOMICILIATION_SOCIETE", "DOS_DEVISE", "DOS_CODE = " & LookUpEditComptePlacement.EditValue.ToString))
             ' The currency is read from the company database. A blank currency is shown as EUR.
-            If General.IsEmpty(strDevise) Then strDevise = "EUR"
+            If TurboDLL.General.IsEmpty(strDevise) Then strDevise = "EUR"
 
             'Maj du label
-            lblSoldeValeurJ_Value.Text = General.FormaterMontant(objSoldeValeur.ToString, 2) & " " & strDevise
+            lblSoldeValeurJ_Value.Text = TurboDLL.General.FormaterMontant(objSoldeValeur.ToString, 2) & " " & strDevise
         Else
             lblSoldeValeurJ_Value.Text = ""
         End If
 
         'MAJ de la banque
-        lblBanque_Value.Text = General.TransformeCStr(LookUpEditComptePlacement.GetColumnValue("DOS_BANQUE"))
+        lblBanque_Value.Text = TurboDLL.General.TransformeCStr(LookUpEditComptePlacement.GetColumnValue("DOS_BANQUE"))
     End Sub
 
     Private Sub UpdateSelectionGroupe(ByVal intIdGroupe As Integer)
@@ -246,21 +246,21 @@ Partial Public Class FormParametrageOPCVM
 
         ' A change of placement account is written only after confirmation through alert 6960. If
         ' declined, the signatory, contact and percentages are still saved.
-        If General.TransformeCInt(LookUpEditComptePlacement.EditValue) <> General.TransformeCInt(BaseDeDonnees.RecupererDonneeChamp(ListeModule.ModuleReleve.BDD, "GROUPE_EQUILIBRAGE", "DOS_CPT_PLACEMENT", "ID = " & intPreviousSelectedGroup)) Then
+        If TurboDLL.General.TransformeCInt(LookUpEditComptePlacement.EditValue) <> TurboDLL.General.TransformeCInt(BaseDeDonnees.RecupererDonneeChamp(ListeModule.ModuleReleve.BDD, "GROUPE_EQUILIBRAGE", "DOS_CPT_PLACEMENT", "ID = " & intPreviousSelectedGroup)) Then
             If Alerte1.AlerteAfficherMessage(6960) = MsgBoxResult.Yes Then
                 strListeSQL.Add("UPDATE GROUPE_EQUILIBRAGE SET DOS_CPT_PLACEMENT = " & LookUpEditComptePlacement.EditValue.ToString & " WHERE ID = " & intPreviousSelectedGroup)
             End If
         End If
 
         'MAJ des infos contacts
-        If Trim(General.TransformeCStr(LookUpEditGroupeDivers.GetColumnValue("ID_CONTACT"))) = "" Then 'Ajout cas insert
+        If Trim(TurboDLL.General.TransformeCStr(LookUpEditGroupeDivers.GetColumnValue("ID_CONTACT"))) = "" Then 'Ajout cas insert
             ' This insert runs at once, outside the transaction below, because the next line reads
             ' the highest ID_CONTACT to link the group to the new contact, and that row must
             ' already exist.
             BaseDeDonnees.ExecuterRequete("INSERT INTO INTERLOCUTEUR_OPERATIONNEL (NOM_CONTACT,SOCIETE_CONTACT,NUMERO_FAX) VALUES ('" & TextEditSicavNomContact.Text.Trim.Replace("'", "''") & "', '" & TextEditSociete_Interlocuteur.Text.Trim.Replace("'", "''") & "', '" & TextboxNumFax.Text.Trim.Replace("'", "''") & "')", ListeModule.ModuleReleve.BDD)
             strListeSQL.Add("UPDATE GROUPE_EQUILIBRAGE SET ID_CONTACT = " & BaseDeDonnees.RecupererDonneeChamp(ListeModule.ModuleReleve.BDD, "INTERLOCUTEUR_OPERATIONNEL", "ID_CONTACT", "", "ID_CONTACT DESC").ToString & " WHERE ID = " & intPreviousSelectedGroup)
         Else
-            strListeSQL.Add("UPDATE INTERLOCUTEUR_OPERATIONNEL SET NOM_CONTACT = '" & TextEditSicavNomContact.Text.Trim.Replace("'", "''") & "', SOCIETE_CONTACT = '" & TextEditSociete_Interlocuteur.Text.Trim.Replace("'", "''") & "', NUMERO_FAX = '" & TextboxNumFax.Text.Trim.Replace("'", "''") & "' WHERE ID_CONTACT = " & Trim(General.TransformeCStr(LookUpEditGroupeDivers.GetColumnValue("ID_CONTACT"))))
+            strListeSQL.Add("UPDATE INTERLOCUTEUR_OPERATIONNEL SET NOM_CONTACT = '" & TextEditSicavNomContact.Text.Trim.Replace("'", "''") & "', SOCIETE_CONTACT = '" & TextEditSociete_Interlocuteur.Text.Trim.Replace("'", "''") & "', NUMERO_FAX = '" & TextboxNumFax.Text.Trim.Replace("'", "''") & "' WHERE ID_CONTACT = " & Trim(TurboDLL.General.TransformeCStr(LookUpEditGroupeDivers.GetColumnValue("ID_CONTACT"))))
         End If
 
         'MAJ des pourcentage de répartition
@@ -291,17 +291,17 @@ Partial Public Class FormParametrageOPCVM
     Private Sub UpdateDAT()
         ' blnLoading is True only while the fields are filled from the selected group.
         blnLoading = True
-        SpinEditCDNMontantMin.Value = General.TransformeCDec(LookUpEditGroupeDAT.GetColumnValue("CDN_MONTANT_MIN"))
-        SpinEditCDNDateMin.Value = General.TransformeCDec(LookUpEditGroupeDAT.GetColumnValue("CDN_DUREE_MIN"))
-        ComboBoxEditCDNPas.SelectedIndex = Trésorerie.SQLtoPas(General.TransformeCStr(LookUpEditGroupeDAT.GetColumnValue("CDN_DUREE_PAS")))
+        SpinEditCDNMontantMin.Value = TurboDLL.General.TransformeCDec(LookUpEditGroupeDAT.GetColumnValue("CDN_MONTANT_MIN"))
+        SpinEditCDNDateMin.Value = TurboDLL.General.TransformeCDec(LookUpEditGroupeDAT.GetColumnValue("CDN_DUREE_MIN"))
+        ComboBoxEditCDNPas.SelectedIndex = Trésorerie.SQLtoPas(TurboDLL.General.TransformeCStr(LookUpEditGroupeDAT.GetColumnValue("CDN_DUREE_PAS")))
 
-        SpinEditBMTMontantMin.Value = General.TransformeCDec(LookUpEditGroupeDAT.GetColumnValue("BMT_MONTANT_MIN"))
-        SpinEditBMTDateMin.Value = General.TransformeCDec(LookUpEditGroupeDAT.GetColumnValue("BMT_DUREE_MIN"))
-        ComboBoxEditBMTPas.SelectedIndex = Trésorerie.SQLtoPas(General.TransformeCStr(LookUpEditGroupeDAT.GetColumnValue("BMT_DUREE_PAS")))
+        SpinEditBMTMontantMin.Value = TurboDLL.General.TransformeCDec(LookUpEditGroupeDAT.GetColumnValue("BMT_MONTANT_MIN"))
+        SpinEditBMTDateMin.Value = TurboDLL.General.TransformeCDec(LookUpEditGroupeDAT.GetColumnValue("BMT_DUREE_MIN"))
+        ComboBoxEditBMTPas.SelectedIndex = Trésorerie.SQLtoPas(TurboDLL.General.TransformeCStr(LookUpEditGroupeDAT.GetColumnValue("BMT_DUREE_PAS")))
 
-        SpinEditDATMontantMin.Value = General.TransformeCDec(LookUpEditGroupeDAT.GetColumnValue("DAT_MONTANT_MIN"))
-        SpinEditDATDateMin.Value = General.TransformeCDec(LookUpEditGroupeDAT.GetColumnValue("DAT_DUREE_MIN"))
-        ComboBoxEditDATPas.SelectedIndex = Trésorerie.SQLtoPas(General.TransformeCStr(LookUpEditGroupeDAT.GetColumnValue("DAT_DUREE_PAS")))
+        SpinEditDATMontantMin.Value = TurboDLL.General.TransformeCDec(LookUpEditGroupeDAT.GetColumnValue("DAT_MONTANT_MIN"))
+        SpinEditDATDateMin.Value = TurboDLL.General.TransformeCDec(LookUpEditGroupeDAT.GetColumnValue("DAT_DUREE_MIN"))
+        ComboBoxEditDATPas.SelectedIndex = Trésorerie.SQLtoPas(TurboDLL.General.TransformeCStr(LookUpEditGroupeDAT.GetColumnValue("DAT_DUREE_PAS")))
         blnLoading = False
     End Sub
 

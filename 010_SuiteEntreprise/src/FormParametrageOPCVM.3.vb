@@ -118,10 +118,10 @@ Partial Public Class FormParametrageOPCVM
         For Each row As DataRowView In dvSICAV
             ' Rows without a fund name are never flagged; a named row missing its code, price or
             ' available quantity blocks closing.
-            If Trim(General.TransformeCStr(row("NOM_SICAV"), False, True)) <> "" _
-                AndAlso (Trim(General.TransformeCStr(row("CODE_VALEUR"), False, True)) = "" _
-                OrElse Trim(General.TransformeCStr(row("PRIX"), False, True)) = "" _
-                OrElse Trim(General.TransformeCStr(row("NB_DISPO"), False, True)) = "") Then
+            If Trim(TurboDLL.General.TransformeCStr(row("NOM_SICAV"), False, True)) <> "" _
+                AndAlso (Trim(TurboDLL.General.TransformeCStr(row("CODE_VALEUR"), False, True)) = "" _
+                OrElse Trim(TurboDLL.General.TransformeCStr(row("PRIX"), False, True)) = "" _
+                OrElse Trim(TurboDLL.General.TransformeCStr(row("NB_DISPO"), False, True)) = "") Then
                 Return False
             End If
         Next
@@ -137,7 +137,7 @@ Partial Public Class FormParametrageOPCVM
         For Each row As DataRowView In dvSICAV
             ' This is the same test as IsInformationsSICAVRemplies, so the rows removed here are
             ' exactly those that block closing.
-            If Trim(General.TransformeCStr(row("NOM_SICAV"), False, True)) <> "" AndAlso (Trim(General.TransformeCStr(row("CODE_VALEUR"), False, True)) = "" OrElse Trim(General.TransformeCStr(row("PRIX"), False, True)) = "" OrElse Trim(General.TransformeCStr(row("NB_DISPO"), False, True)) = "") Then
+            If Trim(TurboDLL.General.TransformeCStr(row("NOM_SICAV"), False, True)) <> "" AndAlso (Trim(TurboDLL.General.TransformeCStr(row("CODE_VALEUR"), False, True)) = "" OrElse Trim(TurboDLL.General.TransformeCStr(row("PRIX"), False, True)) = "" OrElse Trim(TurboDLL.General.TransformeCStr(row("NB_DISPO"), False, True)) = "") Then
                 datarowToDelete.Add(row.Row)
             End If
             index += 1

@@ -26,7 +26,7 @@ Partial Public Class FormPrepRemiseDebitDirect
             For i = 0 To objTable.Rows.Count - 1
                 arrstrRequetes(i) = "UPDATE DEBIT_DIRECT SET " &
                                         "REDD_NUM='" & intNumRemise.ToString & _
-                                        "', DD_EXECUTION = " & General.FormaterDate(CDate(objTable.Rows.Item(i).Item("DD_EXECUTION")), False) & _
+                                        "', DD_EXECUTION = " & TurboDLL.General.FormaterDate(CDate(objTable.Rows.Item(i).Item("DD_EXECUTION")), False) & _
                                         " WHERE DD_NUM = " & CStr(objTable.Rows.Item(i).Item(0)) & ";"
             Next i
         Else
@@ -118,13 +118,13 @@ Partial Public Class FormPrepRemiseDebitDirect
 
                 ' CDate fails on DBNull. Load cancels the form when any kept row lacks a signature
                 ' date.
-                arrstrRequetes(i) = arrstrRequetes(i) & General.FormaterDate(CDate(objTable.Rows.Item(i).Item("DD_MANDAT_DATE_SIGN")), False) & ", "
+                arrstrRequetes(i) = arrstrRequetes(i) & TurboDLL.General.FormaterDate(CDate(objTable.Rows.Item(i).Item("DD_MANDAT_DATE_SIGN")), False) & ", "
 
                 arrstrRequetes(i) = arrstrRequetes(i) & "'" & Replace(objTable.Rows.Item(i).Item("DD_DEST_TYPE_JURIDIQUE").ToString(), "'", "''") & "', "
                 ' These two values are written without quotes, so they must hold numeric text.
                 arrstrRequetes(i) = arrstrRequetes(i) & "" & objTable.Rows.Item(i).Item("DD_MIGRATION").ToString() & ", "
                 arrstrRequetes(i) = arrstrRequetes(i) & "" & objTable.Rows.Item(i).Item("DD_MIGRATION_EFFECTUEE").ToString() & ", "
-                arrstrRequetes(i) = arrstrRequetes(i) & General.FormaterDate(CDate(objTable.Rows.Item(i).Item("DD_EXECUTION")), False) & " "
+                arrstrRequetes(i) = arrstrRequetes(i) & TurboDLL.General.FormaterDate(CDate(objTable.Rows.Item(i).Item("DD_EXECUTION")), False) & " "
                 'ajout du créancier initial
                 If General.gintUltimate = 1 And gbxUltimateCreditor.Visible Then
                     If IsEmpty(cbosCodeUltimateCreditorDEST.Text, True) = False AndAlso cbosCodeUltimateCreditorDEST.Text <> "- Sélectionnez un créancier initial -" Then
@@ -234,7 +234,7 @@ Partial Public Class FormPrepRemiseDebitDirect
                 If objDT.Rows.Count = 0 OrElse objTableSDD.Select("DD_EXECUTION IS NULL").Length <> 0 Then
                     blnMasquerDate = False
                 End If
-                txtSociete.Text = General.gstrSocieteSelectionne
+                txtSociete.Text = TurboDLL.General.gstrSocieteSelectionne
                 If General.gintUltimate = 1 Then
                     btnMontrerUltimate.Visible = True
                 Else
@@ -247,7 +247,7 @@ Partial Public Class FormPrepRemiseDebitDirect
                 radDate2.Visible = False
                 ' With both date options hidden, the date picker is centred in its group box.
                 dtpDateExecution.Location = New Point(gbxDateExec.Size.Width / 2 - dtpDateExecution.Size.Width / 2, gbxDateExec.Size.Height / 2 - dtpDateExecution.Size.Height / 2)
-                txtSociete.Text = General.gstrSocieteSelectionne
+                txtSociete.Text = TurboDLL.General.gstrSocieteSelectionne
                 If General.gintUltimate = 1 Then
                     btnMontrerUltimate.Visible = True
                 Else
@@ -265,7 +265,7 @@ Partial Public Class FormPrepRemiseDebitDirect
                 ' The execution date is the first value entered in the search.
                 dtpDateExecution.DateTime = CDate(objArrayDonneesRecherche(0))
 
-                txtSociete.Text = General.gstrSocieteSelectionne
+                txtSociete.Text = TurboDLL.General.gstrSocieteSelectionne
                 If General.gintUltimate = 1 Then
                     btnMontrerUltimate.Visible = True
                 Else
@@ -290,12 +290,12 @@ Partial Public Class FormPrepRemiseDebitDirect
         End If
 
         If intContenuTotalGrille = 1 Then
-            lblTotal.Text = "1 " & TurboDLL.General.Traduire("prélèvement SEPA pour un montant de") & " " & General.FormaterMontant(dblTotalLeg, 2) & " EUR"
+            lblTotal.Text = "1 " & TurboDLL.General.Traduire("prélèvement SEPA pour un montant de") & " " & TurboDLL.General.FormaterMontant(dblTotalLeg, 2) & " EUR"
         Else
-            lblTotal.Text = intContenuTotalGrille & " " & TurboDLL.General.Traduire("prélèvements SEPA pour un montant de") & " " & General.FormaterMontant(dblTotalLeg, 2) & " EUR"
+            lblTotal.Text = intContenuTotalGrille & " " & TurboDLL.General.Traduire("prélèvements SEPA pour un montant de") & " " & TurboDLL.General.FormaterMontant(dblTotalLeg, 2) & " EUR"
         End If
         If gblnAfficherEquivalent = True Then
-            lblTotal.Text = lblTotal.Text & vbCrLf & TurboDLL.General.Traduire("Equivalent à") & " " & General.FormaterMontant(dblTotalLeg * ValeurEuro, 2) & " FRF"
+            lblTotal.Text = lblTotal.Text & vbCrLf & TurboDLL.General.Traduire("Equivalent à") & " " & TurboDLL.General.FormaterMontant(dblTotalLeg * ValeurEuro, 2) & " FRF"
         End If
 
         radDate2.Checked = True

@@ -106,7 +106,7 @@ Partial Public Class FormPrepRemiseVirementInternational
         strIban = RecupererIbanBban()
 
         If radIBAN.Checked = True Then
-            msg = General.GeneralControlerIban(strIban)
+            msg = TurboDLL.General.GeneralControlerIban(strIban)
             ' "97" is the only result from GeneralControlerIban that counts as valid. Any other
             ' string is rejected.
             If msg <> "97" Then

@@ -18,7 +18,7 @@ Partial Public Class FormPrepRemiseVirementInternational
                     Using fichierStream As New IO.FileStream(frmBrowser.SelectedFile, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
                         ' The file is read only to measure its size; if reading fails, the path is
                         ' cleared and the labels keep their old values.
-                        arrayFichierEn64 = General.ReadAllBytesFromStream2(fichierStream)
+                        arrayFichierEn64 = TurboDLL.General.ReadAllBytesFromStream2(fichierStream)
                         fichierStream.Close()
                     End Using
                 Catch ex As Exception

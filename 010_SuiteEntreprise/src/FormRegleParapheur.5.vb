@@ -43,7 +43,7 @@ Partial Public Class FormRegleParapheur
 
             ' The amount is formatted with 0 decimals and compared as text. Any value
             ' FormaterMontant renders as "0" counts as no amount.
-            If General.FormaterMontant(txtMontant.EditValue.ToString, 0) = "0" Then
+            If TurboDLL.General.FormaterMontant(txtMontant.EditValue.ToString, 0) = "0" Then
                 Alerte1.AlerteAfficherMessage(89585, "", "", "")
                 Exit Sub
             End If
@@ -78,7 +78,7 @@ Partial Public Class FormRegleParapheur
         End Select
 
         'DOUBLE SIGNATAIRE
-        If General.FormaterMontant(txtMontant.EditValue.ToString, 0) <> "0" Then
+        If TurboDLL.General.FormaterMontant(txtMontant.EditValue.ToString, 0) <> "0" Then
             _blnDoubleSignataires = True
 
             Select Case _strModeSign
@@ -231,7 +231,7 @@ Partial Public Class FormRegleParapheur
             ' MONTANT is written from _dblMontant, not from txtMontant. It is formatted with 0
             ' decimals and inserted as a quoted string.
             strReq = "INSERT INTO SIGN_SERVICE ( SOC_CODE, DOS_CODE, TYPE_OPERATION, MONTANT, NB_SIGNATAIRES, MODE ) " & _
-                    "VALUES ( " & _intSocCode & ", " & _intDosCode & ", '" & Replace(_strOperation, "'", "''") & "', '" & General.FormaterMontant(_dblMontant.ToString, 0) & "', " & _intNbSignatairesRequis & ",'" & _strModeSign & "')"
+                    "VALUES ( " & _intSocCode & ", " & _intDosCode & ", '" & Replace(_strOperation, "'", "''") & "', '" & TurboDLL.General.FormaterMontant(_dblMontant.ToString, 0) & "', " & _intNbSignatairesRequis & ",'" & _strModeSign & "')"
 
             BaseDeDonnees.ExecuterRequete(strReq, Nothing, False, gConnexionETEW, True, -1, Nothing)
 
@@ -251,8 +251,8 @@ Partial Public Class FormRegleParapheur
                             ' A limit equal to _strPasDeLimite, or blank, is stored as
                             ' _dblPasDeLimite. Any other value goes through TransformeCDbl with 0
                             ' as the fallback.
-                            Dim dblPlafondPanier As Double = If(General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, General.TransformeCDbl(dr("PLAFOND"), 0))
-                            strReq = "INSERT INTO SIGN_PANIER(ID_SERVICE, PROFIL_SE, PLAFOND) VALUES( " & _intIDService & ", '" & General.TransformeCStr(dr("PROFIL_SE"), False, True) & "'," & dblPlafondPanier & ")"
+                            Dim dblPlafondPanier As Double = If(TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, TurboDLL.General.TransformeCDbl(dr("PLAFOND"), 0))
+                            strReq = "INSERT INTO SIGN_PANIER(ID_SERVICE, PROFIL_SE, PLAFOND) VALUES( " & _intIDService & ", '" & TurboDLL.General.TransformeCStr(dr("PROFIL_SE"), False, True) & "'," & dblPlafondPanier & ")"
                             BaseDeDonnees.ExecuterRequete(strReq, Nothing, False, gConnexionETEW, True, -1, Nothing)
                         Next
 
@@ -264,14 +264,14 @@ Partial Public Class FormRegleParapheur
                         For Each dr As DataRow In DataTableGroupeA.Rows
                             ' Group A rows are stored with GROUPE 'A' and group B rows with 'B'.
                             ' The limit follows the same no-limit rule as the basket.
-                            Dim dblPlafondCollegeGrA As Double = If(General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, General.TransformeCDbl(dr("PLAFOND"), 0))
-                            strReq = "INSERT INTO SIGN_COLLEGE(ID_SERVICE, PROFIL_SE, PLAFOND, GROUPE) VALUES (" & _intIDService & ", '" & General.TransformeCStr(dr("PROFIL_SE"), False, True) & "', " & dblPlafondCollegeGrA & ", 'A'); "
+                            Dim dblPlafondCollegeGrA As Double = If(TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, TurboDLL.General.TransformeCDbl(dr("PLAFOND"), 0))
+                            strReq = "INSERT INTO SIGN_COLLEGE(ID_SERVICE, PROFIL_SE, PLAFOND, GROUPE) VALUES (" & _intIDService & ", '" & TurboDLL.General.TransformeCStr(dr("PROFIL_SE"), False, True) & "', " & dblPlafondCollegeGrA & ", 'A'); "
                             BaseDeDonnees.ExecuterRequete(strReq, Nothing, False, gConnexionETEW, True, -1, Nothing)
                         Next
 
                         For Each dr As DataRow In DataTableGroupeB.Rows
-                            Dim dblPlafondCollegeGrB As Double = If(General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, General.TransformeCDbl(dr("PLAFOND"), 0))
-                            strReq = "INSERT INTO SIGN_COLLEGE(ID_SERVICE, PROFIL_SE, PLAFOND, GROUPE) VALUES (" & _intIDService & ", '" & General.TransformeCStr(dr("PROFIL_SE"), False, True) & "', " & dblPlafondCollegeGrB & ", 'B'); "
+                            Dim dblPlafondCollegeGrB As Double = If(TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, TurboDLL.General.TransformeCDbl(dr("PLAFOND"), 0))
+                            strReq = "INSERT INTO SIGN_COLLEGE(ID_SERVICE, PROFIL_SE, PLAFOND, GROUPE) VALUES (" & _intIDService & ", '" & TurboDLL.General.TransformeCStr(dr("PROFIL_SE"), False, True) & "', " & dblPlafondCollegeGrB & ", 'B'); "
                             BaseDeDonnees.ExecuterRequete(strReq, Nothing, False, gConnexionETEW, True, -1, Nothing)
                         Next
 
@@ -287,7 +287,7 @@ Partial Public Class FormRegleParapheur
                             If Not IsDBNull(dr("PROFIL_SE_1")) AndAlso Not IsDBNull(dr("PROFIL_SE_2")) Then
                                 Dim SeProfil1 As String = dr("PROFIL_SE_1").ToString()
                                 Dim SeProfil2 As String = dr("PROFIL_SE_2").ToString()
-                                Dim dblPlafondP2P As Double = If(General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, General.TransformeCDbl(dr("PLAFOND"), 0))
+                                Dim dblPlafondP2P As Double = If(TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, TurboDLL.General.TransformeCDbl(dr("PLAFOND"), 0))
 
                                 If SeProfil1.Length > 0 AndAlso SeProfil2.Length > 0 Then
                                     ' The P2P limit is passed through FormaterMontantSQL before it
@@ -309,7 +309,7 @@ Partial Public Class FormRegleParapheur
                 ' Unlike the other signer tables, a blank PLAFOND is not mapped to _dblPasDeLimite
                 ' here. It goes through TransformeCDbl with 0 as the fallback.
                 strReq = "INSERT INTO SIGN_SUPER_SIGNATAIRE( ID_SERVICE, PROFIL_SE, PLAFOND ) VALUES ( " & _
-                         _intIDService & " , '" & General.TransformeCStr(dr("PROFIL_SE"), False, True) & "'," & If(General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite, _dblPasDeLimite, General.TransformeCDbl(dr("PLAFOND"), 0)) & ")"
+                         _intIDService & " , '" & TurboDLL.General.TransformeCStr(dr("PROFIL_SE"), False, True) & "'," & If(TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite, _dblPasDeLimite, TurboDLL.General.TransformeCDbl(dr("PLAFOND"), 0)) & ")"
 
                 BaseDeDonnees.ExecuterRequete(strReq, Nothing, False, gConnexionETEW, True, -1, Nothing)
             Next
@@ -378,7 +378,7 @@ Partial Public Class FormRegleParapheur
                           " TYPE_OPERATION = '" & Replace(_strOperation, "'", "''") & "', DOS_CODE = " & _intDosCode & ", " & _
                           " SOC_CODE = " & _intSocCode & ", " & _
                           " NB_SIGNATAIRES = " & _intNbSignatairesRequis & " , " & _
-                          " MONTANT = '" & General.FormaterMontant(_dblMontant.ToString, 0) & "', " & _
+                          " MONTANT = '" & TurboDLL.General.FormaterMontant(_dblMontant.ToString, 0) & "', " & _
                           " MODE = '" & _strModeSign & "' " & _
                           " WHERE ID_SERVICE = " & _intIDService
 
@@ -392,8 +392,8 @@ Partial Public Class FormRegleParapheur
                 Case "PANIER"
                     If _blnDoubleSignataires Then
                         For Each dr As DataRow In DataTablePanier.Rows
-                            Dim dblPlafondPanier As Double = If(General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, General.TransformeCDbl(dr("PLAFOND"), 0))
-                            strReq = "INSERT INTO SIGN_PANIER(ID_SERVICE, PROFIL_SE, PLAFOND) VALUES( " & _intIDService & ", '" & General.TransformeCStr(dr("PROFIL_SE"), False, True) & "'," & dblPlafondPanier & ")"
+                            Dim dblPlafondPanier As Double = If(TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, TurboDLL.General.TransformeCDbl(dr("PLAFOND"), 0))
+                            strReq = "INSERT INTO SIGN_PANIER(ID_SERVICE, PROFIL_SE, PLAFOND) VALUES( " & _intIDService & ", '" & TurboDLL.General.TransformeCStr(dr("PROFIL_SE"), False, True) & "'," & dblPlafondPanier & ")"
                             BaseDeDonnees.ExecuterRequete(strReq, Nothing, False, gConnexionETEW, True, -1, Nothing)
                         Next
 
@@ -403,14 +403,14 @@ Partial Public Class FormRegleParapheur
                     If _blnDoubleSignataires Then
 
                         For Each dr As DataRow In DataTableGroupeA.Rows
-                            Dim dblPlafondCollegeGrA As Double = If(General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, General.TransformeCDbl(dr("PLAFOND"), 0))
-                            strReq = "INSERT INTO SIGN_COLLEGE(ID_SERVICE, PROFIL_SE, PLAFOND, GROUPE) VALUES (" & _intIDService & ", '" & General.TransformeCStr(dr("PROFIL_SE"), False, True) & "', " & dblPlafondCollegeGrA & ", 'A'); "
+                            Dim dblPlafondCollegeGrA As Double = If(TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, TurboDLL.General.TransformeCDbl(dr("PLAFOND"), 0))
+                            strReq = "INSERT INTO SIGN_COLLEGE(ID_SERVICE, PROFIL_SE, PLAFOND, GROUPE) VALUES (" & _intIDService & ", '" & TurboDLL.General.TransformeCStr(dr("PROFIL_SE"), False, True) & "', " & dblPlafondCollegeGrA & ", 'A'); "
                             BaseDeDonnees.ExecuterRequete(strReq, Nothing, False, gConnexionETEW, True, -1, Nothing)
                         Next
 
                         For Each dr As DataRow In DataTableGroupeB.Rows
-                            Dim dblPlafondCollegeGrB As Double = If(General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, General.TransformeCDbl(dr("PLAFOND"), 0))
-                            strReq = "INSERT INTO SIGN_COLLEGE(ID_SERVICE, PROFIL_SE, PLAFOND, GROUPE) VALUES (" & _intIDService & ", '" & General.TransformeCStr(dr("PROFIL_SE"), False, True) & "', " & dblPlafondCollegeGrB & ", 'B'); "
+                            Dim dblPlafondCollegeGrB As Double = If(TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, TurboDLL.General.TransformeCDbl(dr("PLAFOND"), 0))
+                            strReq = "INSERT INTO SIGN_COLLEGE(ID_SERVICE, PROFIL_SE, PLAFOND, GROUPE) VALUES (" & _intIDService & ", '" & TurboDLL.General.TransformeCStr(dr("PROFIL_SE"), False, True) & "', " & dblPlafondCollegeGrB & ", 'B'); "
                             BaseDeDonnees.ExecuterRequete(strReq, Nothing, False, gConnexionETEW, True, -1, Nothing)
                         Next
 
@@ -423,7 +423,7 @@ Partial Public Class FormRegleParapheur
                             If Not IsDBNull(dr("PROFIL_SE_1")) AndAlso Not IsDBNull(dr("PROFIL_SE_2")) Then
                                 Dim SeProfil1 As String = dr("PROFIL_SE_1").ToString()
                                 Dim SeProfil2 As String = dr("PROFIL_SE_2").ToString()
-                                Dim dblPlafondP2P As Double = If(General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, General.TransformeCDbl(dr("PLAFOND"), 0))
+                                Dim dblPlafondP2P As Double = If(TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite OrElse TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True).Trim().Length = 0, _dblPasDeLimite, TurboDLL.General.TransformeCDbl(dr("PLAFOND"), 0))
 
                                 If SeProfil1.Length > 0 AndAlso SeProfil2.Length > 0 Then
                                     strReq = "INSERT INTO SIGN_P2P(ID_SERVICE, PROFIL_SE_1, PROFIL_SE_2,  PLAFOND) VALUES (" & _intIDService & ", '" & Replace(SeProfil1, "'", "''") & "', '" & Replace(SeProfil2, "'", "''") & "'," & BaseDeDonnees.FormaterMontantSQL(CStr(dblPlafondP2P)) & ")"
@@ -440,7 +440,7 @@ Partial Public Class FormRegleParapheur
 
             For Each dr As DataRow In DataTablePanierSuperSignataire.Rows
                 strReq = "INSERT INTO SIGN_SUPER_SIGNATAIRE( ID_SERVICE, PROFIL_SE, PLAFOND ) VALUES ( " & _
-                         _intIDService & " , '" & General.TransformeCStr(dr("PROFIL_SE"), False, True) & "'," & If(General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite, _dblPasDeLimite, General.TransformeCDbl(dr("PLAFOND"), 0)) & ")"
+                         _intIDService & " , '" & TurboDLL.General.TransformeCStr(dr("PROFIL_SE"), False, True) & "'," & If(TurboDLL.General.TransformeCStr(dr("PLAFOND"), False, True) = _strPasDeLimite, _dblPasDeLimite, TurboDLL.General.TransformeCDbl(dr("PLAFOND"), 0)) & ")"
 
                 BaseDeDonnees.ExecuterRequete(strReq, Nothing, False, gConnexionETEW, True, -1, Nothing)
             Next

@@ -120,7 +120,7 @@ My.Application.Info.DirectoryPath(), Nothing)
         cboSociete2.SelectedIndex = -1
         cboModules.SelectionStart = -1
         txtSociete1.Text = gstrSocieteSelectionne
-        Select Case General.gstrModuleSelectionne
+        Select Case TurboDLL.General.gstrModuleSelectionne
             Case AccesModules.ListeModule.ModulePortefeuille.ValeurModule
                 Label1.Text = Traduire("Sélectionnez les clients à copier dans la deuxième société") & " : "
                 lblTexte1.Text = Traduire("Société contenant les clients à copier") & " : "
@@ -138,7 +138,7 @@ My.Application.Info.DirectoryPath(), Nothing)
         General.GeneralAfficherForm(Me)
         ' The origin list on the module tab is sorted ascending by code.
         GridView4.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(colCODE, DevExpress.Data.ColumnSortOrder.Ascending)})
-        Select Case General.gstrModuleSelectionne
+        Select Case TurboDLL.General.gstrModuleSelectionne
             Case AccesModules.ListeModule.ModulePortefeuille.ValeurModule
                 TxtModuleStart.Text = Traduire("Portefeuille").ToUpper
             Case AccesModules.ListeModule.ModulePrelevement.ValeurModule
@@ -218,7 +218,7 @@ My.Application.Info.DirectoryPath(), Nothing)
         If DataTable2.Rows.Count > 0 Then
             If cboSociete2.SelectedIndex >= 0 Then
                 Dim ExecuterCopie As Boolean
-                Select Case General.gstrModuleSelectionne
+                Select Case TurboDLL.General.gstrModuleSelectionne
                     Case AccesModules.ListeModule.ModulePortefeuille.ValeurModule
                         Reponse = AlerteAfficherMessage(AlerteCode.AC_Copier_ClientVer, cboSociete2.Text)
                     Case AccesModules.ListeModule.ModulePrelevement.ValeurModule
@@ -368,7 +368,7 @@ My.Application.Info.DirectoryPath(), Nothing)
         ' BIC and bank name are read from the origin base (the selected module), while the lookup
         ' and insert below work on moduleDest. A bank can therefore be created in the destination
         ' from data held in the origin.
-        Select Case General.gstrModuleSelectionne
+        Select Case TurboDLL.General.gstrModuleSelectionne
             Case AccesModules.ListeModule.ModulePortefeuille.ValeurModule
                 strBIC = GetBicFromIban(strIBAN)
             Case AccesModules.ListeModule.ModuleSEPAmailRUBIS.ValeurModule, AccesModules.ListeModule.ModuleSEPADebitDirect.ValeurModule, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.ValeurModule
@@ -414,7 +414,7 @@ My.Application.Info.DirectoryPath(), Nothing)
             ' string, and in that case an empty name is inserted. This fallback therefore serves
             ' the portfolio path and modules not listed above.
             If strNomBanque Is Nothing Then
-                strNomBanque = General.GetNomBankFromIban(strIBAN)
+                strNomBanque = TurboDLL.General.GetNomBankFromIban(strIBAN)
             End If
 
             strRequeteInsertBanque = _

@@ -4,7 +4,6 @@ Imports SP = SuiteEntreprise.Formulaires.frmSaisiePrelevements
 Imports SU = SuiteEntreprise.Formulaires.frmSaisieVirements
 Imports SW = SuiteEntreprise.Formulaires.frmSaisieVirVIREUR
 Imports SV = SuiteEntreprise.Formulaires.frmSaisieVirINTER
-Imports TurboDLL = TurboDLL
 Imports SE = SuiteEntreprise
 
 Partial Module General

@@ -32,9 +32,7 @@ Partial Module Impression
                 Dim view As DataView
                 Dim objDatableMere As DataTable
 
-                With DataGrid1
-                    drgrouped = .DataGridRecupererLigneSelectionnee(.DatagridRecupererView())
-                End With
+                drgrouped = DataGrid1.DataGridRecupererLigneSelectionnee(DataGrid1.DatagridRecupererView())
                 ' ID_DEST is inserted unquoted as a number; DD_REPERE is quoted with single quotes
                 ' doubled.
                 Dim strRequeteSql As String = "SELECT Destinataire.ID_DEST, Destinataire.DEST_CODE, Destinataire.DEST_RS, " & _

@@ -45,7 +45,7 @@ Partial Module Impression
         RsData = BaseDeDonnees.RecupererDonneesBase(strRequete, AccesModules.ListeModule.ModulePrelevement.BDD, True, Nothing, -1, Nothing, Nothing)
 
         ' A Null PRE_REPERE is passed to the report as an empty string.
-        Rapport = New XR_PREL_GroupeDestinatairesDetail(RsData, General.gstrSocieteSelectionne, CStr(IIf(DrDonnee("PRE_REPERE") Is DBNull.Value, "", DrDonnee("PRE_REPERE"))))
+        Rapport = New XR_PREL_GroupeDestinatairesDetail(RsData, TurboDLL.General.gstrSocieteSelectionne, CStr(IIf(DrDonnee("PRE_REPERE") Is DBNull.Value, "", DrDonnee("PRE_REPERE"))))
         ' Export goes straight to a save-file dialog without showing the export options window.
         Rapport.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
         Rapport.ExportOptions.PrintPreview.SaveMode = DevExpress.XtraPrinting.SaveMode.UsingSaveFileDialog
@@ -144,7 +144,7 @@ Partial Module Impression
             arrSort(1) = 2 : arrSort(2) = 1
         End Select
 
-        Rapport = New XR_PREL_GroupeDestinatairesListe(RsJOB, strDest_RS_Debut, strDest_RS_Fin, strDest_Code_Debut, strDest_Code_Fin, CStr(blnREPERE_AUTOMATIQUE), strRepere, General.gstrSocieteSelectionne, strChampTri, strSensTri, arrstrSort, arrSort)
+        Rapport = New XR_PREL_GroupeDestinatairesListe(RsJOB, strDest_RS_Debut, strDest_RS_Fin, strDest_Code_Debut, strDest_Code_Fin, CStr(blnREPERE_AUTOMATIQUE), strRepere, TurboDLL.General.gstrSocieteSelectionne, strChampTri, strSensTri, arrstrSort, arrSort)
         Rapport.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
         Rapport.ExportOptions.PrintPreview.SaveMode = DevExpress.XtraPrinting.SaveMode.UsingSaveFileDialog
       End If
@@ -285,7 +285,7 @@ Partial Module Impression
           arrSort(1) = 1 : arrSort(2) = 0
       End Select
 
-      Rapport = New XR_PREL_PrelevementsGroupes(RsData, General.gstrSocieteSelectionne, CStr(General.gblnAfficherEquivalent), strChampTri, strSensTri, CStr(arrResultRech(0)), arrstrSort, arrSort)
+      Rapport = New XR_PREL_PrelevementsGroupes(RsData, TurboDLL.General.gstrSocieteSelectionne, CStr(General.gblnAfficherEquivalent), strChampTri, strSensTri, CStr(arrResultRech(0)), arrstrSort, arrSort)
 
       Rapport.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
       Rapport.ExportOptions.PrintPreview.SaveMode = DevExpress.XtraPrinting.SaveMode.UsingSaveFileDialog
@@ -350,7 +350,7 @@ Partial Module Impression
 
         ' Unlike the other lists, strTri is passed here, so the PRE_EXECUTION fallback chosen by
         ' the Case Else above only reaches arrstrSort.
-        Rapport = New XR_PREL_EnCours(RsData, General.gstrSocieteSelectionne, CStr(arrResultRech(0)), CStr(arrResultRech(1)), strTri, strSensTri, arrstrSort, arrSort)
+        Rapport = New XR_PREL_EnCours(RsData, TurboDLL.General.gstrSocieteSelectionne, CStr(arrResultRech(0)), CStr(arrResultRech(1)), strTri, strSensTri, arrstrSort, arrSort)
 
         Rapport.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
         Rapport.ExportOptions.PrintPreview.SaveMode = DevExpress.XtraPrinting.SaveMode.UsingSaveFileDialog

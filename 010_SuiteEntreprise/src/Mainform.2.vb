@@ -27,22 +27,22 @@ Partial Public Class Mainform
 #Region "Objets & Variables"
 
   ' Pour la gestion des différentes procédures d'importations et d'exportations
-  Private guard As Boolean = False
+  Friend guard As Boolean = False
   ' Pour la gestion de l'autorisation d'effectuer une nouvelle requête de création d'autre besoin
-  Private blnAutoriserClickGroup As Boolean = True
+  Friend blnAutoriserClickGroup As Boolean = True
   ''' <summary>
   ''' Starts True, like the group flag, so the first click on a link is accepted; the two flags
   ''' are kept separately.
   ''' </summary>
-  Private blnAutoriserClickLink As Boolean = True
+  Friend blnAutoriserClickLink As Boolean = True
   ' Pour la gestion de l'autorisation d'effectuer une nouvelle requête d'affichage de la première page alors que le démarrage de la suite n'est pas fini
-  Private blnMainEnchargement As Boolean = True
+  Friend blnMainEnchargement As Boolean = True
   ''' <summary>
   ''' These two flags start False, while the start-up flag above starts True. They are independent
   ''' of each other.
   ''' </summary>
-  Private blnAttenteFormModal As Boolean = False
-  Private blnAttenteMsgBoxModal As Boolean = False
+  Friend blnAttenteFormModal As Boolean = False
+  Friend blnAttenteMsgBoxModal As Boolean = False
 #End Region
 
 #End Region

@@ -91,10 +91,10 @@ Partial Module Recherche
                     ' RowCount is read after filtering, so the status text counts the visible
                     ' rows. With none, the detail panel is hidden.
                     If DataGrid1.gvFrame2TransmissionBoiteEnvoi.RowCount = 0 Then
-                        StatusBarChangerTexte(General.Traduire("Aucun fichier en attente."), Nothing, Nothing, False, False)
+                        StatusBarChangerTexte(TurboDLL.General.Traduire("Aucun fichier en attente."), Nothing, Nothing, False, False)
                         DetailCacherDetail(True)
                     Else
-                        StatusBarChangerTexte(DataGrid1.gvFrame2TransmissionBoiteEnvoi.RowCount & " " & General.Traduire("fichier(s)") & " " & General.Traduire("en attente d'être remis"), Nothing, Nothing, False, False)
+                        StatusBarChangerTexte(DataGrid1.gvFrame2TransmissionBoiteEnvoi.RowCount & " " & TurboDLL.General.Traduire("fichier(s)") & " " & TurboDLL.General.Traduire("en attente d'être remis"), Nothing, Nothing, False, False)
                         DetailCacherDetail(False)
                     End If
 

@@ -97,14 +97,14 @@ Partial Module Releves
                         If view.Tp.CdOrPrtry.Cd = camt_053_001_02.BalanceType12Code.OPBD Or view.Tp.CdOrPrtry.Cd = camt_053_001_02.BalanceType12Code.PRCD Then
                             montantActuel = If(view.CdtDbtInd = camt_053_001_02.CreditDebitCode.DBIT, -1, 1) * view.Amt.Value
                             ' Only the first non-empty currency found across the balances is kept.
-                            If Not General.IsEmpty(view.Amt.Ccy, True) AndAlso General.IsEmpty(strDevise, True) Then
+                            If Not TurboDLL.General.IsEmpty(view.Amt.Ccy, True) AndAlso TurboDLL.General.IsEmpty(strDevise, True) Then
                                 strDevise = view.Amt.Ccy
                             End If
                             dtStartDate = view.Dt.Dt
                         End If
                         If view.Tp.CdOrPrtry.Cd = camt_053_001_02.BalanceType12Code.CLBD Then
                             montantEndDate = If(view.CdtDbtInd = camt_053_001_02.CreditDebitCode.DBIT, -1, 1) * view.Amt.Value
-                            If Not General.IsEmpty(view.Amt.Ccy, True) AndAlso General.IsEmpty(strDevise, True) Then
+                            If Not TurboDLL.General.IsEmpty(view.Amt.Ccy, True) AndAlso TurboDLL.General.IsEmpty(strDevise, True) Then
                                 strDevise = view.Amt.Ccy
                             End If
                             dtEndDate = view.Dt.Dt
@@ -244,12 +244,12 @@ Partial Module Releves
 
 
             'Si le nom du tituaire est vide, on force la récupé de la société via paramélaire
-            If General.IsEmpty(strTitulaire, True) And Not drInfosCompte Is Nothing Then
+            If TurboDLL.General.IsEmpty(strTitulaire, True) And Not drInfosCompte Is Nothing Then
                 strTitulaire = CStr(BaseDeDonnees.RecupererDonneeChampMemoire(BaseDeDonnees.ListeBDDMemoire.SE_SOC, "SOC_NOM", New String() {TransformeCStr(drInfosCompte.Item("SOC_CODE"), False, True)}, New String() {"SOC_CODE"}))
             End If
 
             'Nom de la banque si vide
-            If General.IsEmpty(strBanque, True) And Not drInfosCompte Is Nothing Then
+            If TurboDLL.General.IsEmpty(strBanque, True) And Not drInfosCompte Is Nothing Then
                 strBanque = TransformeCStr(drInfosCompte.Item("DOS_BANQUE"), False, True)
             End If
 
@@ -263,15 +263,15 @@ Partial Module Releves
             drNewRowDetail.Item("REL_NUM") = intNoExtrait
             drNewRowDetail.Item("Nom_Fichier") = Path.GetFileName(strFichier)
             If bolRibConvertable Then
-                drNewRowDetail.Item("DOS_CB") = General.GetCodeBanqueFromRIB(strCompte.Substring(4))
-                drNewRowDetail.Item("DOS_CG") = General.GetCodeGuichetFromRIB(strCompte.Substring(4))
-                drNewRowDetail.Item("DOS_COMPTE") = General.GetNumeroDeCompteFromRIB(strCompte.Substring(4))
-                drNewRowDetail.Item("DOS_CLERIB") = General.GetClefRibFromRIB(strCompte.Substring(4))
+                drNewRowDetail.Item("DOS_CB") = TurboDLL.General.GetCodeBanqueFromRIB(strCompte.Substring(4))
+                drNewRowDetail.Item("DOS_CG") = TurboDLL.General.GetCodeGuichetFromRIB(strCompte.Substring(4))
+                drNewRowDetail.Item("DOS_COMPTE") = TurboDLL.General.GetNumeroDeCompteFromRIB(strCompte.Substring(4))
+                drNewRowDetail.Item("DOS_CLERIB") = TurboDLL.General.GetClefRibFromRIB(strCompte.Substring(4))
             Else
-                drNewRowDetail.Item("DOS_CB") = General.GetCodeBanqueFromRIB(strIban)
-                drNewRowDetail.Item("DOS_CG") = General.GetCodeGuichetFromRIB(strIban)
-                drNewRowDetail.Item("DOS_COMPTE") = General.GetNumeroDeCompteFromRIB(strIban)
-                drNewRowDetail.Item("DOS_CLERIB") = General.GetClefRibFromRIB(strIban)
+                drNewRowDetail.Item("DOS_CB") = TurboDLL.General.GetCodeBanqueFromRIB(strIban)
+                drNewRowDetail.Item("DOS_CG") = TurboDLL.General.GetCodeGuichetFromRIB(strIban)
+                drNewRowDetail.Item("DOS_COMPTE") = TurboDLL.General.GetNumeroDeCompteFromRIB(strIban)
+                drNewRowDetail.Item("DOS_CLERIB") = TurboDLL.General.GetClefRibFromRIB(strIban)
             End If
             drNewRowDetail.Item("DOS_INTITULE") = strNomDuCompte
             drNewRowDetail.Item("DOS_AGENCE") = strAgence
@@ -417,13 +417,13 @@ Partial Module Releves
                     Dim strLibPrio As String = String.Empty
                     ' Label priority is: instruction id, then remittance text, then batch payment
                     ' id, then additional info. If all four are empty, the label stays empty.
-                    If Not General.IsEmpty(strReferenceOperation, True) Then
+                    If Not TurboDLL.General.IsEmpty(strReferenceOperation, True) Then
                         strLibPrio = strReferenceOperation
-                    ElseIf Not General.IsEmpty(strRefOperation, True) Then
+                    ElseIf Not TurboDLL.General.IsEmpty(strRefOperation, True) Then
                         strLibPrio = strRefOperation
-                    ElseIf Not General.IsEmpty(strRefRemise, True) Then
+                    ElseIf Not TurboDLL.General.IsEmpty(strRefRemise, True) Then
                         strLibPrio = strRefRemise
-                    ElseIf Not General.IsEmpty(strLibelleAdditionnel, True) Then
+                    ElseIf Not TurboDLL.General.IsEmpty(strLibelleAdditionnel, True) Then
                         strLibPrio = strLibelleAdditionnel
                     End If
 
@@ -438,37 +438,37 @@ Partial Module Releves
 
                     ' Values already shown as the label or the secondary reference are not
                     ' repeated as detail rows.
-                    If Not General.IsEmpty(strReferenceOperation, True) AndAlso strLibPrio <> strReferenceOperation AndAlso strLibSec <> strReferenceOperation Then
+                    If Not TurboDLL.General.IsEmpty(strReferenceOperation, True) AndAlso strLibPrio <> strReferenceOperation AndAlso strLibSec <> strReferenceOperation Then
                         dicInformationsComplementaires.Add("Référence de l'opération", strReferenceOperation)
                     End If
 
-                    If Not General.IsEmpty(strRefRemise, True) AndAlso strLibPrio <> strRefRemise AndAlso strLibSec <> strRefRemise Then
+                    If Not TurboDLL.General.IsEmpty(strRefRemise, True) AndAlso strLibPrio <> strRefRemise AndAlso strLibSec <> strRefRemise Then
                         dicInformationsComplementaires.Add("Référence de la remise", strRefRemise)
                     End If
 
                     ' Each key is added at most once per entry, and the "LIB n" keys cannot clash
                     ' with these, so Dictionary.Add never meets a duplicate key here.
-                    If Not General.IsEmpty(strReferenceBoutenBout, True) Then
+                    If Not TurboDLL.General.IsEmpty(strReferenceBoutenBout, True) Then
                         dicInformationsComplementaires.Add("Référence bout-en-bout", strReferenceBoutenBout)
                     End If
 
-                    If Not General.IsEmpty(strNomCreancier, True) Then
+                    If Not TurboDLL.General.IsEmpty(strNomCreancier, True) Then
                         dicInformationsComplementaires.Add("Nom du créditeur", strNomCreancier)
                     End If
 
-                    If Not General.IsEmpty(strNomDebiteur, True) Then
+                    If Not TurboDLL.General.IsEmpty(strNomDebiteur, True) Then
                         dicInformationsComplementaires.Add("Nom du débiteur", strNomDebiteur)
                     End If
 
-                    If Not General.IsEmpty(strReferenceMandat, True) Then
+                    If Not TurboDLL.General.IsEmpty(strReferenceMandat, True) Then
                         dicInformationsComplementaires.Add("Mandat", strReferenceMandat)
                     End If
 
-                    If Not General.IsEmpty(strLibelleAdditionnel, True) AndAlso strLibPrio <> strLibelleAdditionnel AndAlso strLibSec <> strLibelleAdditionnel Then
+                    If Not TurboDLL.General.IsEmpty(strLibelleAdditionnel, True) AndAlso strLibPrio <> strLibelleAdditionnel AndAlso strLibSec <> strLibelleAdditionnel Then
                         dicInformationsComplementaires.Add("Informations additionnelles", strLibelleAdditionnel)
                     End If
 
-                    Dim strNumeroPiece As String = General.CutString(releve.AcctSvcrRef, 7)
+                    Dim strNumeroPiece As String = TurboDLL.General.CutString(releve.AcctSvcrRef, 7)
 
                     'Son sens 
                     Dim blnSens As Boolean = (releve.CdtDbtInd = camt_053_001_02.CreditDebitCode.CRDT)
@@ -500,8 +500,8 @@ Partial Module Releves
                     drNewRowDetail.Item("ECR_NUM") = intNoReleve
                     drNewRowDetail.Item("ECR_DATEOPE") = dtDateOpera
                     ' Label and reference are cut to 250 characters to fit their columns.
-                    drNewRowDetail.Item("ECR_LIBELLE") = General.CutString(strLibPrio, 250)
-                    drNewRowDetail.Item("ECR_REF") = General.CutString(strLibSec, 250)
+                    drNewRowDetail.Item("ECR_LIBELLE") = TurboDLL.General.CutString(strLibPrio, 250)
+                    drNewRowDetail.Item("ECR_REF") = TurboDLL.General.CutString(strLibSec, 250)
                     drNewRowDetail.Item("ECR_NUMPIECE") = strNumeroPiece
                     drNewRowDetail.Item("ECR_DATEVAL") = dtDateValeur
                     drNewRowDetail.Item("ECR_MONTANT") = dcmMontantEcritureTTC

@@ -61,7 +61,7 @@ Partial Module Releves
                     ' replaced by that row's DOS_EMETTEUR, so column 6 shows the substituted code.
                     drIcqx = objICQXSociete.Select("SOC_CODE = " & General.gintSocieteSelectionne)
                     If drIcqx IsNot Nothing AndAlso drIcqx.Length > 0 Then
-                        strDosCodeSocieteReleve = General.TransformeCStr(drIcqx(0)("DOS_EMETTEUR"), False, True)
+                        strDosCodeSocieteReleve = TurboDLL.General.TransformeCStr(drIcqx(0)("DOS_EMETTEUR"), False, True)
                     End If
                 End If
 
@@ -72,11 +72,11 @@ Partial Module Releves
                 ' code and name is used.
                 If drIcqx Is Nothing OrElse drIcqx.Length = 0 Then
                     arrlstNOMDosSocieteReleve.Add(General.gintSocieteSelectionne)
-                    arrlstNOMCodeSocieteReleve.Add(General.gstrSocieteSelectionne)
+                    arrlstNOMCodeSocieteReleve.Add(TurboDLL.General.gstrSocieteSelectionne)
                 Else
                     For Each drICQxRow As DataRow In drIcqx
                         arrlstNOMCodeSocieteReleve.Add(drICQxRow("SOC_NOM"))
-                        arrlstNOMDosSocieteReleve.Add(General.TransformeCStr(drICQxRow("SOC_CODE"), False, True))
+                        arrlstNOMDosSocieteReleve.Add(TurboDLL.General.TransformeCStr(drICQxRow("SOC_CODE"), False, True))
                     Next
                 End If
 
@@ -153,7 +153,7 @@ Partial Module Releves
                             ' giving one LIKE '*value*' term per pair, all joined by OR. For
                             ' example, three fields and two CustRef values give six terms. Because
                             ' of the wildcards, a value matches anywhere inside the field.
-                            sbTestEnroll.Append(" OR " & strCariteTestEnroll & " LIKE '*" & General.CleanSqlArgument(strChaineAMatcher, True) & "*' ")
+                            sbTestEnroll.Append(" OR " & strCariteTestEnroll & " LIKE '*" & TurboDLL.General.CleanSqlArgument(strChaineAMatcher, True) & "*' ")
                         Next
                     Next
                     ' When the criterion has no strings (no CustRef in the message), the builder
@@ -199,12 +199,12 @@ Partial Module Releves
                 ' When nothing is found, "DOM " plus the debtor agent BIC in upper case is used.
                 strSWIFTEnroll = BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, "BANQUE", "InstitutionName", _
                                                                     "UniqueBicCode = '" & _
-                                                                        General.Crypter(getBICFromQXBAN(strQxBan)) & _
+                                                                        TurboDLL.General.Crypter(getBICFromQXBAN(strQxBan)) & _
                                                                         "' OR UniqueBicCode = '" & _
-                                                                    General.Crypter(General.CutString(getBICFromQXBAN(strQxBan), 8)) & "'", "", Nothing)
+                                                                    TurboDLL.General.Crypter(TurboDLL.General.CutString(getBICFromQXBAN(strQxBan), 8)) & "'", "", Nothing)
 
-                If Not General.IsEmpty(strSWIFTEnroll, True) Then
-                    dr.Item(15) = General.DeCrypter(strSWIFTEnroll)
+                If Not TurboDLL.General.IsEmpty(strSWIFTEnroll, True) Then
+                    dr.Item(15) = TurboDLL.General.DeCrypter(strSWIFTEnroll)
                 Else
                     dr.Item(15) = "DOM " & strBICQXBAN.ToUpper
                 End If
@@ -223,7 +223,7 @@ Partial Module Releves
 
                     dr.Item(23) = 0
 
-                    Dim strQxBANDest As String = General.TransformeCStr(objMatchDestinataire(0)("DOD_QXBAN"), False, True)
+                    Dim strQxBANDest As String = TurboDLL.General.TransformeCStr(objMatchDestinataire(0)("DOD_QXBAN"), False, True)
                     ' The action is "Aucune" when the stored QxBAN equals the received one and
                     ' "Mise à jour" otherwise.
                     If strQxBan = strQxBANDest Then
@@ -247,8 +247,8 @@ Partial Module Releves
                     dr.Item(28) = objMatchDestinataire(0)("DOD_IBAN") 'Dossier IBAN
                     dr.Item(29) = strQxBan 'QxBAN
 
-                    Dim strRefDest As String = General.TransformeCStr(objMatchDestinataire(0)("DEST_REF"), False, True)
-                    Dim strRefsmr As String = General.TransformeCStr(dr.Item(21), False, True)
+                    Dim strRefDest As String = TurboDLL.General.TransformeCStr(objMatchDestinataire(0)("DEST_REF"), False, True)
+                    Dim strRefsmr As String = TurboDLL.General.TransformeCStr(dr.Item(21), False, True)
                     'Gestion du champ réfrence qui est tronqué à 16 caractères par SMR.
                     If strRefDest <> strRefsmr Then
                         ' When the stored reference and the received references differ, both are
@@ -494,7 +494,7 @@ Partial Module Releves
                         ' The flag records whether the dossier has no first-statement number set.
                         ' strCodeDossier must be numeric for CInt.
                         Dim bol_dos_num_prem_rlv_est_null As Boolean
-                        bol_dos_num_prem_rlv_est_null = General.IsEmpty(oResultat2, True)
+                        bol_dos_num_prem_rlv_est_null = TurboDLL.General.IsEmpty(oResultat2, True)
 
                         If Not Releve.RelevesIntegrationDesSoldesEtMouvementsCamt053(acctStmt, CInt(strCodeDossier), bol_dos_num_prem_rlv_est_null, Path.GetFileName(strFichier), dtDateSoldeInitial, montantTotalSoldeInitialEtMouvements _
                                                                             , dtDateSoldeFinal, montantTotalSoldeFinalEtMouvements, strCodeDevise, 0, cnxSqlTransact, trnSqlTransact) Then
@@ -520,7 +520,7 @@ Partial Module Releves
                     Try
                         trnSqlTransact.Rollback()
                     Catch EX As Exception
-                        General.AddErreurSev2ToLog("Erreur lors du rollback de la transaction : " & EX.Message & EX.StackTrace)
+                        TurboDLL.General.AddErreurSev2ToLog("Erreur lors du rollback de la transaction : " & EX.Message & EX.StackTrace)
                     End Try
                 End If
                 Return False 'Relevé Non integré.
@@ -544,7 +544,7 @@ Partial Module Releves
             ' An exception reaching this point makes the Finally block roll back instead of
             ' commit. Otherwise the Finally block commits when trnSqlTransact exists.
             blnErreurTransactionSql = True
-            General.AddErreurSev2ToLog("RelevesIntegrationCamt053 : Erreur : " & EX.Message & EX.StackTrace)
+            TurboDLL.General.AddErreurSev2ToLog("RelevesIntegrationCamt053 : Erreur : " & EX.Message & EX.StackTrace)
         Finally
             Try
                 If trnSqlTransact IsNot Nothing Then
@@ -557,7 +557,7 @@ Partial Module Releves
                     trnSqlTransact = Nothing
                 End If
             Catch EX As Exception
-                General.AddErreurSev2ToLog("RelevesIntegrationCamt053 : Erreur du commit / fermeture de la transaction SQL : " & EX.Message & EX.StackTrace)
+                TurboDLL.General.AddErreurSev2ToLog("RelevesIntegrationCamt053 : Erreur du commit / fermeture de la transaction SQL : " & EX.Message & EX.StackTrace)
             End Try
 
             Try
@@ -567,7 +567,7 @@ Partial Module Releves
                     cnxSqlTransact = Nothing
                 End If
             Catch EX As Exception
-                General.AddErreurSev2ToLog("RelevesIntegrationCamt053 : Erreur lors de la fermeture de la connexion : " & EX.Message & EX.StackTrace)
+                TurboDLL.General.AddErreurSev2ToLog("RelevesIntegrationCamt053 : Erreur lors de la fermeture de la connexion : " & EX.Message & EX.StackTrace)
             End Try
         End Try
 

@@ -48,7 +48,7 @@ Public Class ThreadAnalysePrevisionnel
             Dim dtDateEnCours As Date = dtDateDernierReleve
             Dim drEcriture As DataRow
             For Each drEcriture In dtEcritures.Rows
-                decSoldeEnCours = decSoldeEnCours + General.TransformeCDec(drEcriture("ECR_MONTANT_TRANSMIS"), 0)
+                decSoldeEnCours = decSoldeEnCours + TurboDLL.General.TransformeCDec(drEcriture("ECR_MONTANT_TRANSMIS"), 0)
                 If decSoldeEnCours < decSoldeMin Then decSoldeMin = decSoldeEnCours
                 ' The date moves one day per row, whatever date the row carries. Example: last
                 ' statement on the 1st, end on the 4th: three rows are added, and the third

@@ -10,7 +10,7 @@ Public Class ThreadIntegrationPSR
         strFilePath = strPath
         ' The total is 1 for a recognised protocol status report and 0 for anything else. A status
         ' report file counts as a single entry.
-        If General.IsPSRProtocolaireSEPAmail(strPath, docPSR) Then
+        If TurboDLL.General.IsPSRProtocolaireSEPAmail(strPath, docPSR) Then
             intNbEcrituresTotal = 1
         Else
             intNbEcrituresTotal = 0
@@ -48,14 +48,14 @@ Public Class ThreadIntegrationPSR
         Dim Archivage As String = General.GBPEuroIni.LireINI("SEPAmail", "DossierArchivage")
         ' A missing key falls back to "False", so files are kept in place unless archiving is
         ' switched on.
-        Dim ArchiverReports As Boolean = General.TransformeCBool(General.GBPEuroIni.LireINI("SEPAmail", "ArchiverReports", "False"))
+        Dim ArchiverReports As Boolean = TurboDLL.General.TransformeCBool(General.GBPEuroIni.LireINI("SEPAmail", "ArchiverReports", "False"))
 
         'Archivage du fichier SEPAMail si traité correctement
         If IsPSRProtocolaireSEPAmail(strFilePath, docPSR) Then
             ' The file is moved only when it is still recognised as a protocol status report and
             ' archiving is enabled.
             If ArchiverReports Then
-                General.archiverFichier(strFilePath, Archivage)
+                TurboDLL.General.archiverFichier(strFilePath, Archivage)
             End If
         End If
 

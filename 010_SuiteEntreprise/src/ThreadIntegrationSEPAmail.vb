@@ -315,20 +315,20 @@ Public Class ThreadIntegrationSEPAmail
 
             ' Summary lines pass blnEnd True, so they carry no batch or operation prefix.
             If blnIntegrerSmr_P14 Then
-                AddEntreeRapport(If(intNbSMR_P14_Rapproches = 0, "Aucun ActivationReport rapproché avec des demandes de règlement existantes", intNbSMR_P14_Rapproches & " demande" & General.Pluriel(intNbSMR_P14_Rapproches) & " rapprochée" & General.Pluriel(intNbSMR_P14_Rapproches)).ToString, True)
-                AddEntreeRapport(intNbSMR_P14_Rapproches & " ActivationReport" & General.Pluriel(intNbSMR_P14_Rapproches) & " SEPAmail rapproché" & General.Pluriel(intNbSMR_P14_Rapproches) & " sur " & intNbSMR_P14Total & " ActivationReport" & General.Pluriel(intNbSMR_P14Total) & " SEPAmail présent" & General.Pluriel(intNbSMR_P14Total), True)
+                AddEntreeRapport(If(intNbSMR_P14_Rapproches = 0, "Aucun ActivationReport rapproché avec des demandes de règlement existantes", intNbSMR_P14_Rapproches & " demande" & TurboDLL.General.Pluriel(intNbSMR_P14_Rapproches) & " rapprochée" & TurboDLL.General.Pluriel(intNbSMR_P14_Rapproches)).ToString, True)
+                AddEntreeRapport(intNbSMR_P14_Rapproches & " ActivationReport" & TurboDLL.General.Pluriel(intNbSMR_P14_Rapproches) & " SEPAmail rapproché" & TurboDLL.General.Pluriel(intNbSMR_P14_Rapproches) & " sur " & intNbSMR_P14Total & " ActivationReport" & TurboDLL.General.Pluriel(intNbSMR_P14Total) & " SEPAmail présent" & TurboDLL.General.Pluriel(intNbSMR_P14Total), True)
             End If
             If blnIntegrerSmr_P13 Then
-                AddEntreeRapport(If(intNbSMR_P13Fait = 0, "Aucun ActivationRequest intégrée", intNbSMR_P13Fait & " demande" & General.Pluriel(intNbSMR_P13Fait) & " de règlement intégrée" & General.Pluriel(intNbSMR_P13Fait)).ToString, True)
-                AddEntreeRapport(intNbSMR_P13Fait & " demande" & General.Pluriel(intNbSMR_P13Fait) & " de règlement intégrée" & General.Pluriel(intNbSMR_P13Fait) & " sur " & intNbSMR_P13Total & " demande" & General.Pluriel(intNbSMR_P13Total) & " présente" & General.Pluriel(intNbSMR_P13Total), True)
+                AddEntreeRapport(If(intNbSMR_P13Fait = 0, "Aucun ActivationRequest intégrée", intNbSMR_P13Fait & " demande" & TurboDLL.General.Pluriel(intNbSMR_P13Fait) & " de règlement intégrée" & TurboDLL.General.Pluriel(intNbSMR_P13Fait)).ToString, True)
+                AddEntreeRapport(intNbSMR_P13Fait & " demande" & TurboDLL.General.Pluriel(intNbSMR_P13Fait) & " de règlement intégrée" & TurboDLL.General.Pluriel(intNbSMR_P13Fait) & " sur " & intNbSMR_P13Total & " demande" & TurboDLL.General.Pluriel(intNbSMR_P13Total) & " présente" & TurboDLL.General.Pluriel(intNbSMR_P13Total), True)
             End If
             If blnIntegrerSmr_Enroll Then
-                AddEntreeRapport(If(intNbSMR_EnrollFait = 0, "Aucun ActivationEnroll intégré", intNbSMR_EnrollFait & " ActivationEnroll" & General.Pluriel(intNbSMR_EnrollFait) & " intégré" & General.Pluriel(intNbSMR_EnrollFait)).ToString, True)
-                AddEntreeRapport(intNbSMR_EnrollFait & " ActivationEnroll" & General.Pluriel(intNbSMR_EnrollFait) & " intégré" & General.Pluriel(intNbSMR_EnrollFait) & " sur " & intNbSMR_EnrollTotal & " ActivationEnroll" & General.Pluriel(intNbSMR_EnrollTotal) & " présent" & General.Pluriel(intNbSMR_EnrollTotal), True)
+                AddEntreeRapport(If(intNbSMR_EnrollFait = 0, "Aucun ActivationEnroll intégré", intNbSMR_EnrollFait & " ActivationEnroll" & TurboDLL.General.Pluriel(intNbSMR_EnrollFait) & " intégré" & TurboDLL.General.Pluriel(intNbSMR_EnrollFait)).ToString, True)
+                AddEntreeRapport(intNbSMR_EnrollFait & " ActivationEnroll" & TurboDLL.General.Pluriel(intNbSMR_EnrollFait) & " intégré" & TurboDLL.General.Pluriel(intNbSMR_EnrollFait) & " sur " & intNbSMR_EnrollTotal & " ActivationEnroll" & TurboDLL.General.Pluriel(intNbSMR_EnrollTotal) & " présent" & TurboDLL.General.Pluriel(intNbSMR_EnrollTotal), True)
             End If
             If blnIntegrerSmr_ACK Then
-                AddEntreeRapport(If(intNbSMR_ACK_Rapproches = 0, "Aucun Acknowledgement intégré", intNbSMR_ACK_Rapproches & " Acknowledgement" & General.Pluriel(intNbSMR_ACK_Rapproches) & " rapproché" & General.Pluriel(intNbSMR_ACK_Rapproches)).ToString, True)
-                AddEntreeRapport(intNbSMR_ACK_Rapproches & " Acknowledgement" & General.Pluriel(intNbSMR_ACK_Rapproches) & " intégré" & General.Pluriel(intNbSMR_ACK_Rapproches) & " sur " & intNbSMR_ACKTotal & " Acknowledgement" & General.Pluriel(intNbSMR_ACKTotal) & " présent" & General.Pluriel(intNbSMR_ACKTotal), True)
+                AddEntreeRapport(If(intNbSMR_ACK_Rapproches = 0, "Aucun Acknowledgement intégré", intNbSMR_ACK_Rapproches & " Acknowledgement" & TurboDLL.General.Pluriel(intNbSMR_ACK_Rapproches) & " rapproché" & TurboDLL.General.Pluriel(intNbSMR_ACK_Rapproches)).ToString, True)
+                AddEntreeRapport(intNbSMR_ACK_Rapproches & " Acknowledgement" & TurboDLL.General.Pluriel(intNbSMR_ACK_Rapproches) & " intégré" & TurboDLL.General.Pluriel(intNbSMR_ACK_Rapproches) & " sur " & intNbSMR_ACKTotal & " Acknowledgement" & TurboDLL.General.Pluriel(intNbSMR_ACKTotal) & " présent" & TurboDLL.General.Pluriel(intNbSMR_ACKTotal), True)
             End If
         End If
 

@@ -451,7 +451,7 @@ Partial Module Trésorerie
         Dim nbMonthAnalyse As Integer = -1
         ' on vérifie que l'onglet existe dans le paramétre divers
         If chParamDivers.IsClePresente("PROFONDEUR_ANALYSE_ECRITURE") Then
-            nbMonthAnalyse = General.TransformeCInt(chParamDivers.GetValeur("PROFONDEUR_ANALYSE_ECRITURE"))
+            nbMonthAnalyse = TurboDLL.General.TransformeCInt(chParamDivers.GetValeur("PROFONDEUR_ANALYSE_ECRITURE"))
         End If
 
         Return nbMonthAnalyse

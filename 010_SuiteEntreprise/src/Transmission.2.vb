@@ -241,7 +241,7 @@ Partial Module Transmission
                             If CreditTransferTransactionInformation.CdtrAgt IsNot Nothing Then
                                 ' Stored as "" when there is no creditor agent or its identifier
                                 ' counts as empty.
-                                rowDetailFichierDeRemise("DOM_BANCAIRE_OPERANT") = If(General.IsEmpty(CreditTransferTransactionInformation.CdtrAgt.FinInstnId.Item, True), "", CreditTransferTransactionInformation.CdtrAgt.FinInstnId.Item)
+                                rowDetailFichierDeRemise("DOM_BANCAIRE_OPERANT") = If(TurboDLL.General.IsEmpty(CreditTransferTransactionInformation.CdtrAgt.FinInstnId.Item, True), "", CreditTransferTransactionInformation.CdtrAgt.FinInstnId.Item)
                             Else
                                 rowDetailFichierDeRemise("DOM_BANCAIRE_OPERANT") = ""
                             End If
@@ -526,7 +526,7 @@ Partial Module Transmission
                             rowDetailFichierDeRemise("ID_REMISE") = numRemise
                             rowDetailFichierDeRemise("ID_LOT_OPERATION") = numLotOperation
                             '' Informations sur le créditeur 
-                            rowDetailFichierDeRemise("DOM_BANCAIRE_OPERANT") = If(General.IsEmpty(CreditTransferTransactionInformation.CdtrAgt.FinInstnId.BIC, True), "", CreditTransferTransactionInformation.CdtrAgt.FinInstnId.BIC)
+                            rowDetailFichierDeRemise("DOM_BANCAIRE_OPERANT") = If(TurboDLL.General.IsEmpty(CreditTransferTransactionInformation.CdtrAgt.FinInstnId.BIC, True), "", CreditTransferTransactionInformation.CdtrAgt.FinInstnId.BIC)
                             rowDetailFichierDeRemise("NOM_OPERANT") = CreditTransferTransactionInformation.Cdtr.Nm
                             rowDetailFichierDeRemise("IBAN_OPERANT") = CreditTransferTransactionInformation.CdtrAcct.Id.IBAN
                             rowDetailFichierDeRemise("TYPE_IBAN") = "1"
@@ -773,7 +773,7 @@ label_FinScriptFichierDeRemise:
                             rowDetailFichierDeRemise("ID_REMISE") = numRemise
                             rowDetailFichierDeRemise("ID_LOT_OPERATION") = numLotOperation
                             '' Informations sur le débiteur
-                            rowDetailFichierDeRemise("DOM_BANCAIRE_OPERANT") = If(General.IsEmpty(DirectDebitTransactionInformation.DbtrAgt.FinInstnId.BIC, True), "", DirectDebitTransactionInformation.DbtrAgt.FinInstnId.BIC)
+                            rowDetailFichierDeRemise("DOM_BANCAIRE_OPERANT") = If(TurboDLL.General.IsEmpty(DirectDebitTransactionInformation.DbtrAgt.FinInstnId.BIC, True), "", DirectDebitTransactionInformation.DbtrAgt.FinInstnId.BIC)
                             rowDetailFichierDeRemise("NOM_OPERANT") = DirectDebitTransactionInformation.Dbtr.Nm
                             rowDetailFichierDeRemise("IBAN_OPERANT") = DirectDebitTransactionInformation.DbtrAcct.Id.IBAN
                             rowDetailFichierDeRemise("TYPE_IBAN") = "1"
@@ -855,7 +855,7 @@ label_FinScriptFichierDeRemise:
                     TransmissionRemplirTableSMR(objXMLDocument, strFichierDeRemise, strMsgErreur)
                 Case Else
                     ' Only the message is set. No rows are added and no error report is made.
-                    strMsgErreur = General.Traduire("Ce fichier XML ne contient pas d'opérations bancaires connues.")
+                    strMsgErreur = TurboDLL.General.Traduire("Ce fichier XML ne contient pas d'opérations bancaires connues.")
             End Select
 
         Catch ex As Exception
@@ -863,8 +863,8 @@ label_FinScriptFichierDeRemise:
             Dim fiFichierDeRemise As New IO.FileInfo(strFichierDeRemise)
             ' The full exception text is logged only in full debug mode. Otherwise only the
             ' message is logged.
-            General.AddEntreeRapport("Problème de traitement du fichier '" & strFichierDeRemise & "' : " & If(ZALVINIA.gblnFullLogDebug, ex.ToString, ex.Message), "SEv2Erreur.log", True, False, False)
-            strMsgErreur = General.Traduire("Erreur lors du traitement du fichier.")
+            TurboDLL.General.AddEntreeRapport("Problème de traitement du fichier '" & strFichierDeRemise & "' : " & If(ZALVINIA.gblnFullLogDebug, ex.ToString, ex.Message), "SEv2Erreur.log", True, False, False)
+            strMsgErreur = TurboDLL.General.Traduire("Erreur lors du traitement du fichier.")
             ' The failure is reported against a "PII" record with the batch number that was being
             ' read when the exception occurred.
             TransmissionErreurFichierRemise(strMsgErreur, "PII", 0, numRemise, fiFichierDeRemise, Nothing)

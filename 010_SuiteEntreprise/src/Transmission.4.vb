@@ -125,7 +125,7 @@ Partial Module Transmission
                                         NouvelleLigne.Item("DOS_BANQUE") = If(.Cdtr.Id.OrgId.AnyBIC Is Nothing, Missive.sepamail_missive_001.MsvHdr.Snd.BIC, .Cdtr.Id.OrgId.AnyBIC)
                                         If IsNothing(.Cdtr.PstlAdr) = False AndAlso .Cdtr.PstlAdr.AdrLineCollection.Count > 0 Then
                                             NouvelleLigne.Item("SOC_AD1") = CType(.Cdtr.PstlAdr.AdrLineCollection.Item(0), Object)
-                                            If General.IsEmpty(.Cdtr.PstlAdr.PstCd, True) = False AndAlso General.IsEmpty(.Cdtr.PstlAdr.TwnNm, True) = False Then
+                                            If TurboDLL.General.IsEmpty(.Cdtr.PstlAdr.PstCd, True) = False AndAlso TurboDLL.General.IsEmpty(.Cdtr.PstlAdr.TwnNm, True) = False Then
                                                 ' SOC_AD2 is set only when both town and postal code
                                                 ' are non-empty, with the town first, e.g. "Lyon
                                                 ' 69001".
@@ -207,7 +207,7 @@ Partial Module Transmission
                                     NouvelleLigne.Item("DOS_BANQUE") = If(.Cdtr.Id.OrgId.AnyBIC Is Nothing, Missive.sepamail_missive_001.MsvHdr.Snd.BIC, .Cdtr.Id.OrgId.AnyBIC)
                                     If IsNothing(.Cdtr.PstlAdr) = False AndAlso .Cdtr.PstlAdr.AdrLineCollection.Count > 0 Then
                                         NouvelleLigne.Item("SOC_AD1") = CType(.Cdtr.PstlAdr.AdrLineCollection.Item(0), Object)
-                                        If General.IsEmpty(.Cdtr.PstlAdr.PstCd, True) = False AndAlso General.IsEmpty(.Cdtr.PstlAdr.TwnNm, True) = False Then
+                                        If TurboDLL.General.IsEmpty(.Cdtr.PstlAdr.PstCd, True) = False AndAlso TurboDLL.General.IsEmpty(.Cdtr.PstlAdr.TwnNm, True) = False Then
                                             NouvelleLigne.Item("SOC_AD2") = .Cdtr.PstlAdr.TwnNm & " " & .Cdtr.PstlAdr.PstCd
                                         End If
                                     End If
@@ -243,9 +243,9 @@ Partial Module Transmission
                     ' intIdLotOpe restarts at 0 for each message, so detail rows are numbered 1..n
                     ' within their message while the header keeps 0.
                     NouvelleLigne.Item("ID_LOT_OPERATION") = intIdLotOpe
-                    NouvelleLigne.Item("NOM_DEBITEUR") = General.TransformeCStr(.ReqCompl.Request.PmtInfCollection(0).Dbtr.Nm, False, True)
-                    NouvelleLigne.Item("DOM_BANCAIRE_DEBITEUR") = General.TransformeCStr(Missive.sepamail_missive_001.MsvHdr.Rcv.BIC, False, True)
-                    NouvelleLigne.Item("IBAN_DEBITEUR") = General.TransformeCStr(.ReqCompl.Request.PmtInfCollection(0).DbtrAcct.Id.IBAN, False, True)
+                    NouvelleLigne.Item("NOM_DEBITEUR") = TurboDLL.General.TransformeCStr(.ReqCompl.Request.PmtInfCollection(0).Dbtr.Nm, False, True)
+                    NouvelleLigne.Item("DOM_BANCAIRE_DEBITEUR") = TurboDLL.General.TransformeCStr(Missive.sepamail_missive_001.MsvHdr.Rcv.BIC, False, True)
+                    NouvelleLigne.Item("IBAN_DEBITEUR") = TurboDLL.General.TransformeCStr(.ReqCompl.Request.PmtInfCollection(0).DbtrAcct.Id.IBAN, False, True)
                     NouvelleLigne.Item("DATE_REMISE") = DateRemise_Globale
 
                     'CREDITEUR 
@@ -292,7 +292,7 @@ Partial Module Transmission
                     ' current culture, so the same text can be read differently on another
                     ' machine.
                     Dim DateTmp As Date = Date.MinValue
-                    If (General.IsEmpty(Missive.sepamail_missive_001.MsvBdy.sepamail_message_001.MsgHdr.MsgExpiry, True) OrElse _
+                    If (TurboDLL.General.IsEmpty(Missive.sepamail_missive_001.MsvBdy.sepamail_message_001.MsgHdr.MsgExpiry, True) OrElse _
                         Date.TryParse(Missive.sepamail_missive_001.MsvBdy.sepamail_message_001.MsgHdr.MsgExpiry, DateTmp) = False) Then
                         NouvelleLigne.Item("DATE_CONVENTION") = DateTmp
                     Else

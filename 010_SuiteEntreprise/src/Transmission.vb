@@ -126,7 +126,7 @@ Partial Module Transmission
                                     ' apostrophes doubled so the reference stays inside the quoted
                                     ' SQL literal.
                                     RequeteInsertHistorique.addInteger("ID_MANDAT", CStr(BaseDeDonnees.RecupererDonneeChamp(If(bDebiteurB2B, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, AccesModules.ListeModule.ModuleSEPADebitDirect.BDD), "MANDAT", "ID_MANDAT", "MANDAT_REF = '" & Replace(OPE.Reference_Mandat, "'", "''") & "'", "", Nothing)))
-                                    RequeteInsertHistorique.add("PROFIL_SE", General.gstrNomUtilisateurProfilEnCours, 0, True, "", False)
+                                    RequeteInsertHistorique.add("PROFIL_SE", TurboDLL.General.gstrNomUtilisateurProfilEnCours, 0, True, "", False)
                                     ' addBrut takes raw SQL, so the apostrophe inside the text is
                                     ' doubled by hand.
                                     RequeteInsertHistorique.addBrut("LIBELLE", "'Passage à l''état -Première utilisation du mandat (FRST)-'")
@@ -170,7 +170,7 @@ Partial Module Transmission
         End If
 
         ' With several files selected, this logs only the last file processed.
-        GestionLog.InsertLog(General.Traduire("Transmission"), CodeActionLog.ActionRealise, TypeElementLog.Fichier, "", True, Nothing, True, Nothing, Nothing, General.Traduire("Le fichier") & " " & strFichierDeRemise & " " & General.Traduire(" a été supprimé par") & " " & General.gstrNomUtilisateurProfilEnCours, True, Nothing, Nothing)
+        GestionLog.InsertLog(TurboDLL.General.Traduire("Transmission"), CodeActionLog.ActionRealise, TypeElementLog.Fichier, "", True, Nothing, True, Nothing, Nothing, TurboDLL.General.Traduire("Le fichier") & " " & strFichierDeRemise & " " & TurboDLL.General.Traduire(" a été supprimé par") & " " & TurboDLL.General.gstrNomUtilisateurProfilEnCours, True, Nothing, Nothing)
         Return True
     End Function
 #End Region

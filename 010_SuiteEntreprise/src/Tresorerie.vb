@@ -45,19 +45,19 @@ Partial Module Trésorerie
 
             ' Only lettered rows are walked. The saved realisée filter is ANDed in only when it is
             ' not empty, and the view keeps this filter after the method returns.
-            DataViewEcritureRecue.RowFilter = "RAPPRO IS NOT NULL AND RAPPRO <> ''" & If(General.IsEmpty(Treso_RowFilterBackup_Realisees, True), "", " AND " & Treso_RowFilterBackup_Realisees)
+            DataViewEcritureRecue.RowFilter = "RAPPRO IS NOT NULL AND RAPPRO <> ''" & If(TurboDLL.General.IsEmpty(Treso_RowFilterBackup_Realisees, True), "", " AND " & Treso_RowFilterBackup_Realisees)
 
             For Each row As DataRowView In DataViewEcritureRecue
 
                 If row("RAPPRO").ToString <> "" Then
 
-                    NumRapprochement = General.TransformeCStr(row("RAPPRO"), False, True)
+                    NumRapprochement = TurboDLL.General.TransformeCStr(row("RAPPRO"), False, True)
 
                     ' On vérifie le nombre de fois qu'il est en ecriture réalisee
-                    NombreOccurance = DataViewEcritureRecue.Table.Select("RAPPRO = '" & General.CleanSqlArgument(NumRapprochement, False) & "'").Length
+                    NombreOccurance = DataViewEcritureRecue.Table.Select("RAPPRO = '" & TurboDLL.General.CleanSqlArgument(NumRapprochement, False) & "'").Length
 
                     ' On vérifie le nombre de fois qu'il est en ecriture prev
-                    NombreOccurancePrev = DataViewEcriturePrev.Table.Select("RAPPRO = '" & General.CleanSqlArgument(NumRapprochement, False) & "'").Length
+                    NombreOccurancePrev = DataViewEcriturePrev.Table.Select("RAPPRO = '" & TurboDLL.General.CleanSqlArgument(NumRapprochement, False) & "'").Length
 
                     ' Only a many-to-many lettrage is rejected. One realisée with three
                     ' prévisionnelles passes, and so do three realisées with one prévisionnelle.
@@ -88,12 +88,12 @@ Partial Module Trésorerie
                                     row("ECR_NUM").ToString, _
                                     row2("ECR_NUM").ToString, _
                                     row2("DOS_CODE").ToString, _
-                                    General.FormaterDate(CDate(row2("ECR_DATEOPE")), False), _
-                                    General.FormaterDate(CDate(row2("ECR_DATEVAL")), False), _
+                                    TurboDLL.General.FormaterDate(CDate(row2("ECR_DATEOPE")), False), _
+                                    TurboDLL.General.FormaterDate(CDate(row2("ECR_DATEVAL")), False), _
                                     row2("ECR_CODEOPE").ToString.Replace("'", "''"), _
                                     BaseDeDonnees.FormaterMontantSQL(row2("ECR_MONTANT_TRANSMIS").ToString), _
-                                    General.CutString(row2("ECR_LIBELLE").ToString, 31).Replace("'", "''"), _
-                                    General.CutString(row2("ECR_REF").ToString, 16).Replace("'", "''"), _
+                                    TurboDLL.General.CutString(row2("ECR_LIBELLE").ToString, 31).Replace("'", "''"), _
+                                    TurboDLL.General.CutString(row2("ECR_REF").ToString, 16).Replace("'", "''"), _
                                     row2("ECR_NUMPIECE").ToString.Replace("'", "''"), _
                                     row2("ECR_COMPL").ToString.Replace("'", "''"))
 
@@ -127,7 +127,7 @@ Partial Module Trésorerie
                             rowOperations("ECR_PREV_COMPL") = row2("ECR_COMPL").ToString
                             rowOperations("ECR_PREV_GROUPE_OPE") = row2("GROUPE_OPE").ToString
 
-                            rowOperations("LETTRAGE") = General.TransformeCStr(row2("RAPPRO"), False, True)
+                            rowOperations("LETTRAGE") = TurboDLL.General.TransformeCStr(row2("RAPPRO"), False, True)
 
                             dtOperationsEffectuees.Rows.Add(rowOperations)
 

@@ -23,7 +23,7 @@ Public Class XR_CoursDevise
             'Cet appel est requis par le Concepteur Windows Form.
             InitializeComponent()
 
-            If General.gblnAdministrationDesLanguesEnCours Then Exit Sub
+            If TurboDLL.General.gblnAdministrationDesLanguesEnCours Then Exit Sub
 
             viewDataView = New DataView(dTablePP)
             strNomFichier = strNomFichierPP
@@ -36,10 +36,10 @@ Public Class XR_CoursDevise
                 MsgBox("erreur de tri pour la Form :" & Me.Name)
             End Try
 
-            Text11.Text = General.gstrNomProduit
+            Text11.Text = TurboDLL.General.gstrNomProduit
 
             'Vérification si la langue définie doit-être active
-            Call General.GeneralRechercherControlATraduireEtat(Me)
+            Call TurboDLL.General.GeneralRechercherControlATraduireEtat(Me)
 
         Catch ex As Exception
             Throw New System.Exception(ex.Message.Remove(ex.Message.Length - 1) & " dans la création de " & Me.ToString().Substring(Me.ToString.LastIndexOf(".") + 1))
@@ -55,7 +55,7 @@ Public Class XR_CoursDevise
         If Not (strNomFichier Is Nothing) Then
             lblNomFichier_Value.Text = strNomFichier
             '%%%% Conversion EUR / Devise %%%%
-            Text2.Text = General.Traduire("Conversion EUR / Devise")
+            Text2.Text = TurboDLL.General.Traduire("Conversion EUR / Devise")
         End If
 
         'gestion des nombres de colonnes du labels vides
@@ -69,7 +69,7 @@ Public Class XR_CoursDevise
             lblCodeIso_Value.Text = viewDataView.Item(intIndex)("DEV_ISO_DEVISE")
             lblDevise_Value.Text = viewDataView.Item(intIndex)("DEV_INTITULE_DEVISE")
             ' Each rate is formatted with its own row's DEV_DECIMALE.
-            lblTaux_Value.Text = General.FormaterMontant(viewDataView.Item(intIndex)("DEV_TAUX"), viewDataView.Item(intIndex)("DEV_DECIMALE"))
+            lblTaux_Value.Text = TurboDLL.General.FormaterMontant(viewDataView.Item(intIndex)("DEV_TAUX"), viewDataView.Item(intIndex)("DEV_DECIMALE"))
 
             If viewDataView.Item(intIndex)("DEV_DATE_MAJ") Is System.DBNull.Value Then
                 lblDateIntegration_Value.Text = ""
@@ -83,14 +83,14 @@ Public Class XR_CoursDevise
 
             'Changement de page seulement si changement de remise (paiement)
             XrPageBreak.Visible = (viewDataView.Item(intIndex).Row.Table.Columns.Contains("ID_REMISE") AndAlso intIndex < viewDataView.Count - 1 AndAlso _
-                                    General.TransformeCStr(viewDataView.Item(intIndex)("ID_REMISE"), False, True) <> General.TransformeCStr(viewDataView.Item(intIndex + 1)("ID_REMISE"), False, True))
+                                    TurboDLL.General.TransformeCStr(viewDataView.Item(intIndex)("ID_REMISE"), False, True) <> TurboDLL.General.TransformeCStr(viewDataView.Item(intIndex + 1)("ID_REMISE"), False, True))
 
             'Déclenchement du changement de groupe en fonction de l'affichage (que ce soit la commande des factures ou non)
             GroupFooterRecap.Visible = (intIndex = viewDataView.Count - 1 OrElse XrPageBreak.Visible)
 
             'Gestion de la date de mise à jour
             If dtPlusRecente.Date > Date.MinValue.Date Then
-                XrLabelRecap.Text = intNbDevise & " " & General.Traduire("devise(s) mise(s) à jour le") & " " & dtPlusRecente.ToShortDateString
+                XrLabelRecap.Text = intNbDevise & " " & TurboDLL.General.Traduire("devise(s) mise(s) à jour le") & " " & dtPlusRecente.ToShortDateString
             Else
                 XrLabelRecap.Text = ""
             End If

@@ -45,7 +45,7 @@ Public Class XR_PORT_EffetsStockListe
 
             ' When invoked for language administration, only the layout is built. No data, sort or
             ' filters are loaded.
-            If General.gblnAdministrationDesLanguesEnCours Then
+            If TurboDLL.General.gblnAdministrationDesLanguesEnCours Then
 
                 Exit Sub
 
@@ -72,9 +72,9 @@ Public Class XR_PORT_EffetsStockListe
                 MsgBox("erreur de tri pour la Form :" & Me.Name)
             End Try
 
-            XrLabel1.Text = General.gstrNomProduit
+            XrLabel1.Text = TurboDLL.General.gstrNomProduit
 
-            General.GeneralRechercherControlATraduireEtat(Me)
+            TurboDLL.General.GeneralRechercherControlATraduireEtat(Me)
 
         Catch ex As Exception
             ' Drops the message's last character before appending the report name, taken as the
@@ -144,9 +144,9 @@ Public Class XR_PORT_EffetsStockListe
         For Each rowView In viewDataView
 
             ' The strMemo = "-1" test makes the first row always open a new group.
-            If General.TransformeCStr(rowView.Item(strTri)) <> strMemo OrElse strMemo = "-1" Then
+            If TurboDLL.General.TransformeCStr(rowView.Item(strTri)) <> strMemo OrElse strMemo = "-1" Then
 
-                strMemo = General.TransformeCStr(rowView.Item(strTri))
+                strMemo = TurboDLL.General.TransformeCStr(rowView.Item(strTri))
                 intCompteurCT_NUM = intCompteurCT_NUM + 1
 
             End If
@@ -171,14 +171,14 @@ Public Class XR_PORT_EffetsStockListe
         For intCompteur = 0 To viewDataView.Count
 
 
-            If General.TransformeCStr(viewDataView.Item(intCompteur).Item(strTri)) <> strDD_NUMPrecedent OrElse strDD_NUMPrecedent = "-1" Then
+            If TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteur).Item(strTri)) <> strDD_NUMPrecedent OrElse strDD_NUMPrecedent = "-1" Then
 
 
                 ' Rows at or before the last handled position belong to groups already printed, so
                 ' they are skipped.
                 If intCompteur > intPositionOperationTraitee Then
 
-                    strDD_NUMPrecedent = General.TransformeCStr(viewDataView.Item(intCompteur).Item(strTri))
+                    strDD_NUMPrecedent = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteur).Item(strTri))
                     intPositionOperationTraitee = intCompteur
 
                     If strTri = "EFF_ECHEANCE" Then
@@ -188,7 +188,7 @@ Public Class XR_PORT_EffetsStockListe
                         If strDD_NUMPrecedent = "" Then
                             tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " is NULL")
                         Else
-                            tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " = " & General.FormaterDate(CDate(strDD_NUMPrecedent)))
+                            tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " = " & TurboDLL.General.FormaterDate(CDate(strDD_NUMPrecedent)))
                         End If
 
                     ElseIf strTri = "EFF_MONTANT" Then
@@ -219,7 +219,7 @@ Public Class XR_PORT_EffetsStockListe
                     Dim intCompteurMontant As Integer = 0
                     For intCompteurMontant = 0 To tabDataRowEnTraitement.Length - 1
 
-                        dblMontant = dblMontant + General.TransformeCDbl(tabDataRowEnTraitement(intCompteurMontant).Item("EFF_MONTANT"))
+                        dblMontant = dblMontant + TurboDLL.General.TransformeCDbl(tabDataRowEnTraitement(intCompteurMontant).Item("EFF_MONTANT"))
 
                     Next
 
@@ -251,7 +251,7 @@ Public Class XR_PORT_EffetsStockListe
 
                             ' The acceptance wording is taken from the first row of the group,
                             ' since every row in it shares the code.
-                            Dim strCodeAcceptation As String = General.TransformeCStr(viewDataView.Item(intCompteur).Item("EFF_ACCEPT2"))
+                            Dim strCodeAcceptation As String = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteur).Item("EFF_ACCEPT2"))
 
                             If strCodeAcceptation = "4" Then
 
@@ -321,41 +321,41 @@ Public Class XR_PORT_EffetsStockListe
     Private Sub Detail1_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail_1.BeforePrint, Detail_2.BeforePrint
 
 
-        lblCliCode.Text = General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("CLI_CODE"))
-        lblEffRs.Text = General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_RS"))
-        lblEffMontant.Text = Format(General.TransformeCDbl(viewDataView.Item(intCompteurLigne).Item("EFF_MONTANT")), "###,###,###,###,###,##0.00") & " EUR"
-        lblEffEcheance.Text = General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ECHEANCE"))
+        lblCliCode.Text = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("CLI_CODE"))
+        lblEffRs.Text = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_RS"))
+        lblEffMontant.Text = Format(TurboDLL.General.TransformeCDbl(viewDataView.Item(intCompteurLigne).Item("EFF_MONTANT")), "###,###,###,###,###,##0.00") & " EUR"
+        lblEffEcheance.Text = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ECHEANCE"))
 
         ' Code "3" prints blank. A code outside 1 to 4 leaves the label's previous text.
-        If General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "4" Then
+        If TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "4" Then
 
             lblEffAccept2.Text = "NA"
 
-        ElseIf General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "1" Then
+        ElseIf TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "1" Then
 
             lblEffAccept2.Text = "AC"
 
-        ElseIf General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "2" Then
+        ElseIf TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "2" Then
 
             lblEffAccept2.Text = "BO"
 
-        ElseIf General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "3" Then
+        ElseIf TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "3" Then
 
             lblEffAccept2.Text = ""
 
         End If
 
-        lblCliCode_2.Text = General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("CLI_CODE"))
-        lblEffRs_2.Text = General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_RS"))
-        lblEffMontant_2.Text = Format(General.TransformeCDbl(viewDataView.Item(intCompteurLigne).Item("EFF_MONTANT")), "###,###,###,###,###,##0.00") & " EUR"
+        lblCliCode_2.Text = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("CLI_CODE"))
+        lblEffRs_2.Text = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_RS"))
+        lblEffMontant_2.Text = Format(TurboDLL.General.TransformeCDbl(viewDataView.Item(intCompteurLigne).Item("EFF_MONTANT")), "###,###,###,###,###,##0.00") & " EUR"
 
         If strTri = "EFF_CATEGORIE" Then
 
-            lblEffCategorie_EffRefTire_2.Text = General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_CATEGORIE"))
+            lblEffCategorie_EffRefTire_2.Text = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_CATEGORIE"))
 
         ElseIf strTri = "EFF_REFTIRE" Then
 
-            lblEffCategorie_EffRefTire_2.Text = General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_REFTIRE"))
+            lblEffCategorie_EffRefTire_2.Text = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_REFTIRE"))
 
         Else
 
@@ -363,21 +363,21 @@ Public Class XR_PORT_EffetsStockListe
 
         End If
 
-        lblEffEcheance_2.Text = General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ECHEANCE"))
+        lblEffEcheance_2.Text = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ECHEANCE"))
 
-        If General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "4" Then
+        If TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "4" Then
 
             lblEffAccept2_2.Text = "NA"
 
-        ElseIf General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "1" Then
+        ElseIf TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "1" Then
 
             lblEffAccept2_2.Text = "AC"
 
-        ElseIf General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "2" Then
+        ElseIf TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "2" Then
 
             lblEffAccept2_2.Text = "BO"
 
-        ElseIf General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "3" Then
+        ElseIf TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne).Item("EFF_ACCEPT2")) = "3" Then
 
             lblEffAccept2_2.Text = ""
 

@@ -19,7 +19,7 @@ Public Class XR_PORT_EnCoursCBDetail
             InitializeComponent()
             ' In language administration mode, only the layout is built, for translating its
             ' labels.
-            If General.gblnAdministrationDesLanguesEnCours = True Then
+            If TurboDLL.General.gblnAdministrationDesLanguesEnCours = True Then
                 Exit Sub
             End If
             viewDataView = New DataView(dTablePP)
@@ -39,7 +39,7 @@ Public Class XR_PORT_EnCoursCBDetail
             strOrdreTri = strOrdreTriPP
             strEquivalent = strEquivalentPP
             strDateEcheance = strDateEcheancePP
-            Text11.Text = General.gstrNomProduit
+            Text11.Text = TurboDLL.General.gstrNomProduit
 
             GeneralRechercherControlATraduireEtat(Me)
 

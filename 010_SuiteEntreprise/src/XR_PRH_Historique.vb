@@ -14,15 +14,15 @@ Public Class XR_PRH_Historique
         Try
             Call InitializeComponent()
 
-            If General.gblnAdministrationDesLanguesEnCours Then Exit Sub
+            If TurboDLL.General.gblnAdministrationDesLanguesEnCours Then Exit Sub
 
             viewDataView = New DataView(dtAction)
 
             Name = "XR_PRH_Historique"
 
-            XrLabel1.Text = General.gstrNomProduit
+            XrLabel1.Text = TurboDLL.General.gstrNomProduit
 
-            General.GeneralRechercherControlATraduireEtat(Me)
+            TurboDLL.General.GeneralRechercherControlATraduireEtat(Me)
 
         Catch ex As Exception
 

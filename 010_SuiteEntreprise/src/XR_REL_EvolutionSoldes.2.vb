@@ -45,8 +45,8 @@ Partial Public Class XR_REL_EvolutionSoldes
 
             Me.Name = "XR_REL_EvolutionSoldes"
             ' The footer shows the product name taken from the shared settings.
-            Text24.Text = General.gstrNomProduit
-            General.GeneralRechercherControlATraduireEtat(Me)
+            Text24.Text = TurboDLL.General.gstrNomProduit
+            TurboDLL.General.GeneralRechercherControlATraduireEtat(Me)
 
         Catch ex As Exception
             ' Only the message text is carried over, with its last character removed and the text
@@ -69,9 +69,9 @@ Partial Public Class XR_REL_EvolutionSoldes
         If viewDataView.Count > 0 Then
             ' The Nth print of this band reads the Nth row of viewDataView. The band must print in
             ' the same order and number as the view's rows.
-            Me.lblSOC_NOM_LISTE.Text = General.TransformeCStr(viewDataView.Item(intCompteurLigneComptesEmeteurs)("SOC_NOM"), False, True)
-            Me.lblDOS_INTITULE_LISTE.Text = General.TransformeCStr(viewDataView.Item(intCompteurLigneComptesEmeteurs)("DOS_INTITULE"), False, True)
-            Me.lblDOS_RIB_LISTE.Text = General.TransformeCStr(viewDataView.Item(intCompteurLigneComptesEmeteurs)("DOS_RIB"), False, True)
+            Me.lblSOC_NOM_LISTE.Text = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigneComptesEmeteurs)("SOC_NOM"), False, True)
+            Me.lblDOS_INTITULE_LISTE.Text = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigneComptesEmeteurs)("DOS_INTITULE"), False, True)
+            Me.lblDOS_RIB_LISTE.Text = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigneComptesEmeteurs)("DOS_RIB"), False, True)
         Else
             Me.lblSOC_NOM_LISTE.Text = "-"
             Me.lblDOS_INTITULE_LISTE.Text = "-"
@@ -138,44 +138,44 @@ Partial Public Class XR_REL_EvolutionSoldes
 
             ' SOLDE COMPTABLE
             '---------------------------------------------------------
-            Me.lblSOLDE_COMPTABLE_1.Text = General.FormaterMontant(General.TransformeCStr(drFiltre(i).Item("SOLDE_COMPTABLE"), False, True), 2)
+            Me.lblSOLDE_COMPTABLE_1.Text = TurboDLL.General.FormaterMontant(TurboDLL.General.TransformeCStr(drFiltre(i).Item("SOLDE_COMPTABLE"), False, True), 2)
             ' SOLDE EN VALEUR
             '---------------------------------------------------------
-            Me.lblSOLDE_VALEUR_1.Text = General.FormaterMontant(General.TransformeCStr(drFiltre(i).Item("SOLDE_VALEUR"), False, True), 2)
+            Me.lblSOLDE_VALEUR_1.Text = TurboDLL.General.FormaterMontant(TurboDLL.General.TransformeCStr(drFiltre(i).Item("SOLDE_VALEUR"), False, True), 2)
             ' SOLDE COMPTABLE PREV
             '---------------------------------------------------------
-            Me.lblSOLDE_COMPTABLE_PREV_1.Text = General.FormaterMontant(General.TransformeCStr(drFiltre(i).Item("SOLDE_COMPTABLE_PREV"), False, True), 2)
+            Me.lblSOLDE_COMPTABLE_PREV_1.Text = TurboDLL.General.FormaterMontant(TurboDLL.General.TransformeCStr(drFiltre(i).Item("SOLDE_COMPTABLE_PREV"), False, True), 2)
             ' SOLDE EN VALEUR PREV
             '---------------------------------------------------------
-            Me.lblSOLDE_VALEUR_PREV_1.Text = General.FormaterMontant(General.TransformeCStr(drFiltre(i).Item("SOLDE_VALEUR_PREV"), False, True), 2)
+            Me.lblSOLDE_VALEUR_PREV_1.Text = TurboDLL.General.FormaterMontant(TurboDLL.General.TransformeCStr(drFiltre(i).Item("SOLDE_VALEUR_PREV"), False, True), 2)
 
             ' SOLDE COMPTABLE
             '---------------------------------------------------------
-            Me.lblSOLDE_COMPTABLE_2.Text = General.FormaterMontant(General.TransformeCStr(drFiltre(i).Item("SOLDE_COMPTABLE"), False, True), 2)
+            Me.lblSOLDE_COMPTABLE_2.Text = TurboDLL.General.FormaterMontant(TurboDLL.General.TransformeCStr(drFiltre(i).Item("SOLDE_COMPTABLE"), False, True), 2)
             ' SOLDE EN VALEUR
             '---------------------------------------------------------
-            Me.lblSOLDE_VALEUR_2.Text = General.FormaterMontant(General.TransformeCStr(drFiltre(i).Item("SOLDE_VALEUR"), False, True), 2)
+            Me.lblSOLDE_VALEUR_2.Text = TurboDLL.General.FormaterMontant(TurboDLL.General.TransformeCStr(drFiltre(i).Item("SOLDE_VALEUR"), False, True), 2)
 
             ' SOLDE COMPTABLE
             '---------------------------------------------------------
-            Me.lblSOLDE_COMPTABLE_3.Text = General.FormaterMontant(General.TransformeCStr(drFiltre(i).Item("SOLDE_COMPTABLE"), False, True), 2)
+            Me.lblSOLDE_COMPTABLE_3.Text = TurboDLL.General.FormaterMontant(TurboDLL.General.TransformeCStr(drFiltre(i).Item("SOLDE_COMPTABLE"), False, True), 2)
             ' SOLDE COMPTABLE PREVISIONNEL
             '---------------------------------------------------------
-            Me.lblSOLDE_COMPTABLE_PREV_3.Text = General.FormaterMontant(General.TransformeCStr(drFiltre(i).Item("SOLDE_COMPTABLE_PREV"), False, True), 2)
+            Me.lblSOLDE_COMPTABLE_PREV_3.Text = TurboDLL.General.FormaterMontant(TurboDLL.General.TransformeCStr(drFiltre(i).Item("SOLDE_COMPTABLE_PREV"), False, True), 2)
 
             ' SOLDE EN VALEUR PREVISION / SOLDE EN VALEUR DE BASE
             '---------------------------------------------------------
-            Me.lblSOLDE_VALEUR_4.Text = General.FormaterMontant(General.TransformeCStr(drFiltre(i).Item("SOLDE_VALEUR"), False, True), 2)
+            Me.lblSOLDE_VALEUR_4.Text = TurboDLL.General.FormaterMontant(TurboDLL.General.TransformeCStr(drFiltre(i).Item("SOLDE_VALEUR"), False, True), 2)
             '---------------------------------------------------------
-            Me.lblSOLDE_VALEUR_PREV_4.Text = General.FormaterMontant(General.TransformeCStr(drFiltre(i).Item("SOLDE_VALEUR_PREV"), False, True), 2)
+            Me.lblSOLDE_VALEUR_PREV_4.Text = TurboDLL.General.FormaterMontant(TurboDLL.General.TransformeCStr(drFiltre(i).Item("SOLDE_VALEUR_PREV"), False, True), 2)
 
             ' SOLDE COMPTABLE
             '---------------------------------------------------------
-            Me.lblSOLDE_COMPTABLE_5.Text = General.FormaterMontant(General.TransformeCStr(drFiltre(i).Item("SOLDE_COMPTABLE"), False, True), 2)
+            Me.lblSOLDE_COMPTABLE_5.Text = TurboDLL.General.FormaterMontant(TurboDLL.General.TransformeCStr(drFiltre(i).Item("SOLDE_COMPTABLE"), False, True), 2)
 
             ' SOLDE EN VALEUR
             '---------------------------------------------------------
-            Me.lblSOLDE_VALEUR_6.Text = General.FormaterMontant(General.TransformeCStr(drFiltre(i).Item("SOLDE_VALEUR"), False, True), 2)
+            Me.lblSOLDE_VALEUR_6.Text = TurboDLL.General.FormaterMontant(TurboDLL.General.TransformeCStr(drFiltre(i).Item("SOLDE_VALEUR"), False, True), 2)
         Else
             '' Pour avoir le premier solde de la journée (tri sur la date en ordre decroissant)
             viewDataView.Table.Select("DATE_COMPTABLE IS NOT NULL", "SOC_NOM ASC, DOS_INTITULE ASC, DATE_COMPTABLE DESC")

@@ -38,12 +38,12 @@ Partial Public Class XR_REL_FichierDeReleve
 
         DetailLigne1.Visible = True
 
-        If General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("CODE_ENREGISTREMENT")) <> "04" Then
+        If TurboDLL.General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("CODE_ENREGISTREMENT")) <> "04" Then
             DetailLigne1.Visible = False
         Else
             ' The option is a string compared to "True" exactly, so "true" or "1" leaves the
             ' option off.
-            If General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("REL_DEVISE")) = "EUR" And strblnEquivalent = "True" Then
+            If TurboDLL.General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("REL_DEVISE")) = "EUR" And strblnEquivalent = "True" Then
                 DetailLigne1.Visible = False
             End If
         End If
@@ -122,10 +122,10 @@ Partial Public Class XR_REL_FichierDeReleve
         ' on affiche bien cette ligne
         DetailLigne2.Visible = True
 
-        If General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("CODE_ENREGISTREMENT")) <> "04" Then
+        If TurboDLL.General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("CODE_ENREGISTREMENT")) <> "04" Then
             DetailLigne2.Visible = False
         Else
-            If General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("REL_DEVISE")) = "EUR" And strblnEquivalent = "True" Then
+            If TurboDLL.General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("REL_DEVISE")) = "EUR" And strblnEquivalent = "True" Then
                 DetailLigne2.Visible = True
             Else
                 DetailLigne2.Visible = False
@@ -191,7 +191,7 @@ Partial Public Class XR_REL_FichierDeReleve
         DetailLibelleComplementaire.Visible = True
 
         'Ajouté cette option pour un client
-        If General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("CODE_ENREGISTREMENT")) = "05" Then
+        If TurboDLL.General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("CODE_ENREGISTREMENT")) = "05" Then
             ' A "05" row carries a complementary label. It is shown only when this option string
             ' is exactly "True".
             If strAfficherLibComp = "True" Then
@@ -233,19 +233,19 @@ Partial Public Class XR_REL_FichierDeReleve
         End If
 
         ' AfficheValeurEnEuro
-        If General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("REL_DEVISE")) = "EUR" And strblnEquivalent = "True" Then
+        If TurboDLL.General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("REL_DEVISE")) = "EUR" And strblnEquivalent = "True" Then
             DetailReportTotal1.Visible = False
         Else
             DetailReportTotal1.Visible = True
         End If
 
-        If General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("REL_DEVISE")) = "EUR" And strblnEquivalent = "True" Then
+        If TurboDLL.General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("REL_DEVISE")) = "EUR" And strblnEquivalent = "True" Then
             DetailReportTotal2.Visible = True
         Else
             DetailReportTotal2.Visible = False
         End If
 
-        If General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("REL_DEVISE")) = "EUR" And strblnEquivalent = "True" Then
+        If TurboDLL.General.TransformeCStr(dRowsFichierDeReleve(intCompteurLigne).Item("REL_DEVISE")) = "EUR" And strblnEquivalent = "True" Then
             DetailReportSoldeEquivalent.Visible = True
         Else
             DetailReportSoldeEquivalent.Visible = False

@@ -61,8 +61,8 @@ Partial Public Class XR_REL_InfosComplementaires
             ' Counts distinct statements by spotting each change of ID_RELEVE between neighbouring
             ' rows, so it relies on the ID_RELEVE sort done in the constructor. For example, IDs
             ' 5,5,7,7,7,9 give 3.
-            If intIdReleve <> General.TransformeCInt(viewDataView(i)("ID_RELEVE"), 0D) Then
-                intIdReleve = General.TransformeCInt(viewDataView(i)("ID_RELEVE"), 0D)
+            If intIdReleve <> TurboDLL.General.TransformeCInt(viewDataView(i)("ID_RELEVE"), 0D) Then
+                intIdReleve = TurboDLL.General.TransformeCInt(viewDataView(i)("ID_RELEVE"), 0D)
                 intNbRecord = intNbRecord + 1
             End If
         Next

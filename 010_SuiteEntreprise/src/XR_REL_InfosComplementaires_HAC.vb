@@ -69,7 +69,7 @@ Public Class XR_REL_InfosComplementaires_HAC
             ' While language administration is running, the constructor stops right after the
             ' designer setup. No file is read, so doc213 and doc212 stay Nothing and the footer
             ' keeps its designer text.
-            If General.gblnAdministrationDesLanguesEnCours Then Exit Sub
+            If TurboDLL.General.gblnAdministrationDesLanguesEnCours Then Exit Sub
 
             Me.strNomFichier = strNomFichierPP
 
@@ -80,11 +80,11 @@ Public Class XR_REL_InfosComplementaires_HAC
             If Not Releves.IsPain212(Me.strNomFichier, Me.doc212) Then Throw New Exception("Type de fichier inconnu dans la création de " & Me.ToString.Substring(Me.ToString().LastIndexOf(".") + 1))
 
             ' Replaces the footer text set by the designer with the product name.
-            Me.Text26.Text = General.gstrNomProduit
+            Me.Text26.Text = TurboDLL.General.gstrNomProduit
 
             ' Runs after every static text is set, so the translation pass sees the final
             ' captions.
-            Call General.GeneralRechercherControlATraduireEtat(Me)
+            Call TurboDLL.General.GeneralRechercherControlATraduireEtat(Me)
 
         Catch ex
             Throw ex
@@ -1590,11 +1590,11 @@ Public Class XR_REL_InfosComplementaires_HAC
             ' in XXX and its 8-character form look up the same bank. For example "ABCDFRPPXXX"
             ' becomes "ABCDFRPP". The table stores encrypted codes, so the lookup value is
             ' encrypted too.
-            strBic = General.Crypter(strBic.Replace("XXX", ""))
+            strBic = TurboDLL.General.Crypter(strBic.Replace("XXX", ""))
 
             ' Single quotes are doubled because the value is placed inside an SQL string literal.
             ' The bank name is matched on either code column and decrypted for display.
-            Me.lblBanque_Value.Text = General.DeCrypter(CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, "BANQUE", "InstitutionName", "IbanBicCode = '" & strBic.Replace("'", "''") & "' OR UniqueBicCode = '" & strBic.Replace("'", "''") & "'", "", Nothing)))
+            Me.lblBanque_Value.Text = TurboDLL.General.DeCrypter(CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, "BANQUE", "InstitutionName", "IbanBicCode = '" & strBic.Replace("'", "''") & "' OR UniqueBicCode = '" & strBic.Replace("'", "''") & "'", "", Nothing)))
             ' With no bank name, both labels are hidden and emptied. Combined with their CanShrink
             ' and SuppressAndShrink settings, this lets the header lose the empty line.
             If String.IsNullOrEmpty(Me.lblBanque_Value.Text) Then
@@ -1637,11 +1637,11 @@ Public Class XR_REL_InfosComplementaires_HAC
 
             ' With a BIC, the bank name comes from the lookup. Without one, the initiating party's
             ' name is shown in its place.
-            If Not General.IsEmpty(Me.doc212.pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC, True) Then
+            If Not TurboDLL.General.IsEmpty(Me.doc212.pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC, True) Then
 
                 ' Same XXX removal, encryption and quote doubling as in the version 03 branch.
-                strBicCrypte = General.Crypter(Me.doc212.pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC.Replace("XXX", ""))
-                Me.lblBanque_Value.Text = General.DeCrypter(CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, "BANQUE", "InstitutionName", "IbanBicCode = '" & strBicCrypte.Replace("'", "''") & "' OR UniqueBicCode = '" & strBicCrypte.Replace("'", "''") & "'", "", Nothing)))
+                strBicCrypte = TurboDLL.General.Crypter(Me.doc212.pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC.Replace("XXX", ""))
+                Me.lblBanque_Value.Text = TurboDLL.General.DeCrypter(CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, "BANQUE", "InstitutionName", "IbanBicCode = '" & strBicCrypte.Replace("'", "''") & "' OR UniqueBicCode = '" & strBicCrypte.Replace("'", "''") & "'", "", Nothing)))
             Else
                 ''Sinon Nom Institution
 

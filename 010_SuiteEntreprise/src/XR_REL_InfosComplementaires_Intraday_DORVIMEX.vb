@@ -222,8 +222,8 @@ Public Class XR_REL_InfosComplementaires_Intraday_DORVIMEX
         Dim strNomBanque As String = CType(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.BPBQUEAG, _
                                                                                 "AGENCE", _
                                                                                 strChampLibelle2_Agence, _
-                                                                                strChampCode_Banque & " = '" & Replace(General.Crypter(CodeBanque), "'", "''") & "' AND " & _
-                                                                                strChampCode_Agence & " = '" & Replace(General.Crypter(CodeGuichet), "'", "''") & "'", _
+                                                                                strChampCode_Banque & " = '" & Replace(TurboDLL.General.Crypter(CodeBanque), "'", "''") & "' AND " & _
+                                                                                strChampCode_Agence & " = '" & Replace(TurboDLL.General.Crypter(CodeGuichet), "'", "''") & "'", _
                                                                                 "", _
                                                                                 Nothing), String)
 
@@ -231,7 +231,7 @@ Public Class XR_REL_InfosComplementaires_Intraday_DORVIMEX
         If strNomBanque Is Nothing Then
             Return ""
         Else
-            Return General.DeCrypter(strNomBanque)
+            Return TurboDLL.General.DeCrypter(strNomBanque)
         End If
     End Function
 

@@ -35,10 +35,10 @@ Public Class XR_REL_InfosComplementaires_NoteDeFrais
             strNomfichier = strNomFichierPP
             dtDataTableTraitement = dtDataTableTraitementPP
 
-            Text26.Text = General.gstrNomProduit
+            Text26.Text = TurboDLL.General.gstrNomProduit
 
             ' faire la traduction de tous les objets contenus dans l'etat
-            General.GeneralRechercherControlATraduireEtat(Me)
+            TurboDLL.General.GeneralRechercherControlATraduireEtat(Me)
         Catch ex As Exception
             ' The last character of the message is dropped before the class name is appended.
             Throw New Exception(ex.Message.Remove(ex.Message.Length - 1) & " dans la création de " & Me.ToString.Substring(Me.ToString.LastIndexOf(".") + 1))

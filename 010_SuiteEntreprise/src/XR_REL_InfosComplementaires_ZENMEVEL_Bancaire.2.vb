@@ -358,7 +358,7 @@ Partial Public Class XR_REL_InfosComplementaires_ZENMEVEL_Bancaire
                 Else
                     ' The first additional information line of the first reason is appended after
                     ' the group status.
-                    lblStatus_Value.Text += $" : {General.TransformeCStr(docPSRProtocolaireSMR.CstmrPmtStsRpt.OrgnlGrpInfAndSts.StsRsnInfCollection(0).AddtlInfCollection(0), False, True)}"
+                    lblStatus_Value.Text += $" : {TurboDLL.General.TransformeCStr(docPSRProtocolaireSMR.CstmrPmtStsRpt.OrgnlGrpInfAndSts.StsRsnInfCollection(0).AddtlInfCollection(0), False, True)}"
                 End If
             End If
 

@@ -22,9 +22,9 @@ Partial Public Class XR_REL_InfosComplementaires_ZENMEVEL_Bancaire
                 ' QXBAN wins whenever it is non-empty, otherwise IBAN is shown. The two trailing
                 ' newlines separate entries; under a French culture an amount of 1250.5 prints as
                 ' "de 1250,5 EUR".
-                strLibelleCompletZenmevel = String.Format("Demande de règlement de {0} EUR pour le {1} " & Environment.NewLine & "Destinataire : {2}" & Environment.NewLine & "IBAN/QXBAN : {3}" & Environment.NewLine & Environment.NewLine, General.TransformeCDbl(drvDRE("DRE_MONTANT"), 0), General.TransformeCDateTime(drvDRE("DRE_EXECUTION")).ToShortDateString, General.TransformeCStr(drvDRE("DEST_CODE")) & " - " & drvDRE("DRE_RS"), If(General.IsEmpty(drvDRE("DRE_QXBAN")), General.TransformeCStr(drvDRE("DRE_IBAN")), General.TransformeCStr(drvDRE("DRE_QXBAN"))))
+                strLibelleCompletZenmevel = String.Format("Demande de règlement de {0} EUR pour le {1} " & Environment.NewLine & "Destinataire : {2}" & Environment.NewLine & "IBAN/QXBAN : {3}" & Environment.NewLine & Environment.NewLine, TurboDLL.General.TransformeCDbl(drvDRE("DRE_MONTANT"), 0), TurboDLL.General.TransformeCDateTime(drvDRE("DRE_EXECUTION")).ToShortDateString, TurboDLL.General.TransformeCStr(drvDRE("DEST_CODE")) & " - " & drvDRE("DRE_RS"), If(TurboDLL.General.IsEmpty(drvDRE("DRE_QXBAN")), TurboDLL.General.TransformeCStr(drvDRE("DRE_IBAN")), TurboDLL.General.TransformeCStr(drvDRE("DRE_QXBAN"))))
             ElseIf (drvDRE IsNot Nothing) Then
-                strLibelleCompletZenmevel = String.Format("Demande de règlement de {0} EUR pour le {1} " & Environment.NewLine & "Destinataire : {2}" & Environment.NewLine & "IBAN/QXBAN : {3}" & Environment.NewLine & Environment.NewLine, General.TransformeCDbl(drvDRE("DRE_MONTANT"), 0), General.TransformeCDateTime(drvDRE("DRE_EXECUTION")).ToShortDateString, General.TransformeCStr(drvDRE("DEST_CODE")) & " - " & drvDRE("DRE_RS"), If(General.IsEmpty(drvDRE("DRE_QXBAN")), General.TransformeCStr(drvDRE("DRE_IBAN")), General.TransformeCStr(drvDRE("DRE_QXBAN"))))
+                strLibelleCompletZenmevel = String.Format("Demande de règlement de {0} EUR pour le {1} " & Environment.NewLine & "Destinataire : {2}" & Environment.NewLine & "IBAN/QXBAN : {3}" & Environment.NewLine & Environment.NewLine, TurboDLL.General.TransformeCDbl(drvDRE("DRE_MONTANT"), 0), TurboDLL.General.TransformeCDateTime(drvDRE("DRE_EXECUTION")).ToShortDateString, TurboDLL.General.TransformeCStr(drvDRE("DEST_CODE")) & " - " & drvDRE("DRE_RS"), If(TurboDLL.General.IsEmpty(drvDRE("DRE_QXBAN")), TurboDLL.General.TransformeCStr(drvDRE("DRE_IBAN")), TurboDLL.General.TransformeCStr(drvDRE("DRE_QXBAN"))))
             End If
             Me.lblInfoCompl_Value.Text = strLibelleCompletZenmevel
         Else
@@ -313,11 +313,11 @@ Partial Public Class XR_REL_InfosComplementaires_ZENMEVEL_Bancaire
             ' Every "XXX" is removed before lookup, so "ABCDFRPPXXX" is searched as "ABCDFRPP".
             ' The value is encrypted first because the stored codes are compared in their
             ' encrypted form.
-            Crypt = General.Crypter(ret.Replace("XXX", ""))
+            Crypt = TurboDLL.General.Crypter(ret.Replace("XXX", ""))
             ' The encrypted BIC may match either IbanBicCode or UniqueBicCode. Quotes are doubled
             ' to keep the SQL literal intact, and the returned institution name is decrypted for
             ' display.
-            Me.lblBanque_Value.Text = General.DeCrypter(CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, "BANQUE", "InstitutionName", "IbanBicCode = '" & Replace(Crypt, "'", "''") & "' OR UniqueBicCode = '" & Replace(Crypt, "'", "''") & "'")))
+            Me.lblBanque_Value.Text = TurboDLL.General.DeCrypter(CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, "BANQUE", "InstitutionName", "IbanBicCode = '" & Replace(Crypt, "'", "''") & "' OR UniqueBicCode = '" & Replace(Crypt, "'", "''") & "'")))
             ' An empty bank name hides both the caption and the value, so no orphan "Banque :"
             ' appears.
             If String.IsNullOrEmpty(Me.lblBanque_Value.Text) Then
@@ -347,9 +347,9 @@ Partial Public Class XR_REL_InfosComplementaires_ZENMEVEL_Bancaire
             Me.lblBic_Value.Text = doc212.pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC
             ' Without a BIC, the initiating party's name fills the bank value instead. This branch
             ' leaves the captions, visibility and lblDate untouched.
-            If Not (General.IsEmpty(doc212.pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC)) Then
-                Crypt = General.Crypter(doc212.pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC.Replace("XXX", ""))
-                Me.lblBanque_Value.Text = General.DeCrypter(CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, "BANQUE", "InstitutionName", "IbanBicCode = '" & Replace(Crypt, "'", "''") & "' OR UniqueBicCode = '" & Replace(Crypt, "'", "''") & "'")))
+            If Not (TurboDLL.General.IsEmpty(doc212.pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC)) Then
+                Crypt = TurboDLL.General.Crypter(doc212.pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC.Replace("XXX", ""))
+                Me.lblBanque_Value.Text = TurboDLL.General.DeCrypter(CStr(BaseDeDonnees.RecupererDonneeChamp(BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, "BANQUE", "InstitutionName", "IbanBicCode = '" & Replace(Crypt, "'", "''") & "' OR UniqueBicCode = '" & Replace(Crypt, "'", "''") & "'")))
             Else
                 Me.lblBanque_Value.Text = doc212.pain_002_001_02.GrpHdr.InitgPty.Nm
             End If

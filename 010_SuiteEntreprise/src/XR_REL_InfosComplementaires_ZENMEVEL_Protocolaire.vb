@@ -75,7 +75,7 @@ Public Class XR_REL_InfosComplementaires_ZENMEVEL_Protocolaire
             Me.lblRefOrigine_Value.Text = doc212.pain_002_001_02.OrgnlGrpInfAndSts.OrgnlMsgId
             ' The local original file is looked up by the original message id and the initiating
             ' party's BIC, or by the party's name when the BIC is empty.
-            objContenuFichier = ContenuFichier.GetClsContenuFichierFromOrderId(doc212.pain_002_001_02.OrgnlGrpInfAndSts.OrgnlMsgId, If(Not General.IsEmpty(doc212.__pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC, True), doc212.__pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC, doc212.__pain_002_001_02.GrpHdr.InitgPty.Nm))
+            objContenuFichier = ContenuFichier.GetClsContenuFichierFromOrderId(doc212.pain_002_001_02.OrgnlGrpInfAndSts.OrgnlMsgId, If(Not TurboDLL.General.IsEmpty(doc212.__pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC, True), doc212.__pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC, doc212.__pain_002_001_02.GrpHdr.InitgPty.Nm))
             If objContenuFichier Is Nothing Then
                 Me.lblMontantGlobal_Value.Text = ""
                 Me.lblTypeOrigine_Value.Text = ""
@@ -89,14 +89,14 @@ Public Class XR_REL_InfosComplementaires_ZENMEVEL_Protocolaire
                     ' label to "Toutes devises", and it stays there. For example, EUR 100 and EUR
                     ' 50 give a total of 150 in EUR, while EUR then USD gives "Toutes devises".
                     ' The amounts are summed whatever their currency.
-                    If General.IsEmpty(strDevise, True) Then
+                    If TurboDLL.General.IsEmpty(strDevise, True) Then
                         strDevise = objRemise.Montant_Remise.Currency
                     ElseIf Not strDevise = objRemise.Montant_Remise.Currency Then
                         strDevise = "Toutes devises"
                     End If
                 Next
-                Me.lblMontantGlobal_Value.Text = General.FormaterMontant(CStr(decTotal), 2) & " " & strDevise
-                Me.lblTypeOrigine_Value.Text = General.TransformeCStr(objContenuFichier.Type_Fichier_Complet, False, True)
+                Me.lblMontantGlobal_Value.Text = TurboDLL.General.FormaterMontant(CStr(decTotal), 2) & " " & strDevise
+                Me.lblTypeOrigine_Value.Text = TurboDLL.General.TransformeCStr(objContenuFichier.Type_Fichier_Complet, False, True)
                 ' The company is taken from the first batch's issuing account, or from the file
                 ' itself when it has no batches.
                 Me.lblSociete_Value.Text = If(objContenuFichier.RemiseCollection.Count > 0, objContenuFichier.RemiseCollection(0).Compte_Emetteur.Societe_Nom, objContenuFichier.Societe_Nom)
@@ -124,14 +124,14 @@ Public Class XR_REL_InfosComplementaires_ZENMEVEL_Protocolaire
             ' For NARR, no code text is printed and only the additional lines below fill the
             ' label. Other codes show the reject text followed by the code name in parentheses, or
             ' the bare code name when no text is found.
-            Me.lblInfoCompl_Value.Text = If(Not statusraio.StsRsn.Cd = TransactionRejectReason2Code.NARR, If(Not General.IsEmpty(strMotif, True), strMotif & " (" & System.Enum.GetName(GetType(TransactionRejectReason2Code), statusraio.StsRsn.Cd) & ")", System.Enum.GetName(GetType(TransactionRejectReason2Code), statusraio.StsRsn.Cd)), Nothing)
+            Me.lblInfoCompl_Value.Text = If(Not statusraio.StsRsn.Cd = TransactionRejectReason2Code.NARR, If(Not TurboDLL.General.IsEmpty(strMotif, True), strMotif & " (" & System.Enum.GetName(GetType(TransactionRejectReason2Code), statusraio.StsRsn.Cd) & ")", System.Enum.GetName(GetType(TransactionRejectReason2Code), statusraio.StsRsn.Cd)), Nothing)
             For Each str As String In statusraio.AddtlStsRsnInfCollection
-                If Not General.IsEmpty(str, True) Then
+                If Not TurboDLL.General.IsEmpty(str, True) Then
                     ' A line break goes only between two non-empty pieces, so blank additional
                     ' lines add no empty rows.
-                    If Not General.IsEmpty(Me.lblInfoCompl_Value.Text, True) Then Me.lblInfoCompl_Value.Text &= vbCrLf
+                    If Not TurboDLL.General.IsEmpty(Me.lblInfoCompl_Value.Text, True) Then Me.lblInfoCompl_Value.Text &= vbCrLf
                     Dim strMessage As String = Transmission.GetMessageEbicsFromCode(str)
-                    Me.lblInfoCompl_Value.Text &= If(Not General.IsEmpty(strMessage, True), strMessage & " (" & str & ")", str)
+                    Me.lblInfoCompl_Value.Text &= If(Not TurboDLL.General.IsEmpty(strMessage, True), strMessage & " (" & str & ")", str)
                 End If
             Next
             statusraio = Nothing
@@ -170,7 +170,7 @@ Public Class XR_REL_InfosComplementaires_ZENMEVEL_Protocolaire
         Me.lblSocieteRemise_Value.Text = objRemise.Compte_Emetteur.Societe_Nom
         Me.lblCompteEmetteur_Value.Text = objRemise.Compte_Emetteur.Libelle_Compte & " (" & objRemise.Compte_Emetteur.Numero_Compte & ")"
         Me.lblNbTransactionRemise_Value.Text = objRemise.Nombre_Operations
-        Me.lblMontantTotal_Valeur.Text = General.FormaterMontant(CStr(objRemise.Montant_Remise.Value), 2) & " " & objRemise.Montant_Remise.Currency
+        Me.lblMontantTotal_Valeur.Text = TurboDLL.General.FormaterMontant(CStr(objRemise.Montant_Remise.Value), 2) & " " & objRemise.Montant_Remise.Currency
         objRemise = Nothing
         Me.intCompteurRemise += 1
     End Sub
@@ -302,7 +302,7 @@ Public Class XR_REL_InfosComplementaires_ZENMEVEL_Protocolaire
             Me.lblDateEmission_Value.Text = doc212.pain_002_001_02.GrpHdr.CreDtTm.ToShortDateString
             Me.lblBic_Value.Text = doc212.pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC
             ' Shows the initiating party's name when no BIC is given.
-            If General.IsEmpty(doc212.pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC, True) Then Me.lblBic_Value.Text = doc212.pain_002_001_02.GrpHdr.InitgPty.Nm
+            If TurboDLL.General.IsEmpty(doc212.pain_002_001_02.GrpHdr.InitgPty.Id.OrgId.BIC, True) Then Me.lblBic_Value.Text = doc212.pain_002_001_02.GrpHdr.InitgPty.Nm
         End If
     End Sub
 

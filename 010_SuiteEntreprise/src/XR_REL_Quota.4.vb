@@ -57,8 +57,8 @@ Partial Public Class XR_REL_Quota
                     objCell = xrtMPRecettes.Rows(0).Cells(DirectCast(listeRecettesCodeOpeGroupePourc(drRowRecettes.Item("CODE_OPE_GROUPE")), Integer) + 1)            'on récupère le bon numéro de ligne
                     ' An empty cell is seeded with zero because the sum is read back from the text
                     ' with CDec.
-                    If objCell.Text = "" Then objCell.Text = General.FormaterMontant(0, 2)
-                    objCell.Text = General.FormaterMontant(CDec(objCell.Text) + CDec(drRowRecettes.Item("MONTANT_VALEUR1")), 2)
+                    If objCell.Text = "" Then objCell.Text = TurboDLL.General.FormaterMontant(0, 2)
+                    objCell.Text = TurboDLL.General.FormaterMontant(CDec(objCell.Text) + CDec(drRowRecettes.Item("MONTANT_VALEUR1")), 2)
 
                     'Partie pourcentage Recette Part
                     objCellPorto = Me.xrtMPRecettes.Rows(0).Cells(DirectCast(listeRecettesCodeOpeGroupePourc(drRowRecettes.Item("CODE_OPE_GROUPE")), Integer))
@@ -67,17 +67,17 @@ Partial Public Class XR_REL_Quota
                     objCellPorto.Text = (CDec(objCell.Text) / CDec(listeTotalParType(drRowRecettes.Item("CODE_OPE_GROUPE")))).ToString("#0.00%")
 
                     objCellTot = CType(Me.xrtMPRecettes.Rows(0).Cells("tcRecettes_MP_MontantTOTAL"), DevExpress.XtraReports.UI.XRTableCell)
-                    If objCellTot.Text = "" Then objCellTot.Text = General.FormaterMontant(0, 2)
-                    objCellTot.Text = General.FormaterMontant(CDec(objCellTot.Text) + CDec(drRowRecettes.Item("MONTANT_VALEUR1")), 2)
+                    If objCellTot.Text = "" Then objCellTot.Text = TurboDLL.General.FormaterMontant(0, 2)
+                    objCellTot.Text = TurboDLL.General.FormaterMontant(CDec(objCellTot.Text) + CDec(drRowRecettes.Item("MONTANT_VALEUR1")), 2)
 
                     'Partie Montant Recette Omni
                     objCell = xrtMORecettes.Rows(0).Cells(DirectCast(listeRecettesCodeOpeGroupe(drRowRecettes.Item("CODE_OPE_GROUPE")), Integer))
-                    If objCell.Text = "" Then objCell.Text = General.FormaterMontant(0, 2)
-                    objCell.Text = General.FormaterMontant(CDec(objCell.Text) + CDec(drRowRecettes.Item("MONTANT_VALEUR1")), 2)
+                    If objCell.Text = "" Then objCell.Text = TurboDLL.General.FormaterMontant(0, 2)
+                    objCell.Text = TurboDLL.General.FormaterMontant(CDec(objCell.Text) + CDec(drRowRecettes.Item("MONTANT_VALEUR1")), 2)
 
                     objCellTot = CType(Me.xrtMORecettes.Rows(0).Cells("tcRecettes_MO_MontantTOTAL"), DevExpress.XtraReports.UI.XRTableCell)
-                    If objCellTot.Text = "" Then objCellTot.Text = General.FormaterMontant(0, 2)
-                    objCellTot.Text = General.FormaterMontant(CDec(objCellTot.Text) + CDec(drRowRecettes.Item("MONTANT_VALEUR1")), 2)
+                    If objCellTot.Text = "" Then objCellTot.Text = TurboDLL.General.FormaterMontant(0, 2)
+                    objCellTot.Text = TurboDLL.General.FormaterMontant(CDec(objCellTot.Text) + CDec(drRowRecettes.Item("MONTANT_VALEUR1")), 2)
 
                     'Partie pourcentage Recette Omni
                     objCellPorto = Me.xrtPORecettes.Rows(0).Cells(DirectCast(listeRecettesCodeOpeGroupe(drRowRecettes.Item("CODE_OPE_GROUPE")), Integer))
@@ -93,13 +93,13 @@ Partial Public Class XR_REL_Quota
 
                     'Partie Montant TOTAL
                     objCellCA = xrtTotalRecettes.Rows(0).Cells(listeRecettesCodeOpeGroupe(drRowRecettes.Item("CODE_OPE_GROUPE")))                'C'est le bon NOM de CELL
-                    If objCellCA.Text = "" Then objCellCA.Text = General.FormaterMontant(0, 2)
-                    objCellCA.Text = General.FormaterMontant(CDec(objCellCA.Text) + CDec(drRowRecettes.Item("MONTANT_VALEUR1")), 2)
+                    If objCellCA.Text = "" Then objCellCA.Text = TurboDLL.General.FormaterMontant(0, 2)
+                    objCellCA.Text = TurboDLL.General.FormaterMontant(CDec(objCellCA.Text) + CDec(drRowRecettes.Item("MONTANT_VALEUR1")), 2)
                 Next
                 '1er toujours vide
                 objCellCA = xrtTotalRecettes.Rows(0).Cells(xrtTotalRecettes.Rows(0).Cells.Count - 1)     'on regarde dans la collection de cells pour savoir combien de colonne on a
-                If objCellCA.Text = "" Then objCellCA.Text = General.FormaterMontant(0, 2)
-                objCellCA.Text = General.FormaterMontant(CDec(objCellCA.Text) + CDec(Me.xrtMORecettes.Rows(0).Cells(Me.xrtMORecettes.Rows(0).Cells.Count - 1).Text), 2)
+                If objCellCA.Text = "" Then objCellCA.Text = TurboDLL.General.FormaterMontant(0, 2)
+                objCellCA.Text = TurboDLL.General.FormaterMontant(CDec(objCellCA.Text) + CDec(Me.xrtMORecettes.Rows(0).Cells(Me.xrtMORecettes.Rows(0).Cells.Count - 1).Text), 2)
                 ' Only one bank is handled per print of the band. strBanqueTraitee and
                 ' intRecettesLigneTraitee keep the place for the next print.
                 Exit For

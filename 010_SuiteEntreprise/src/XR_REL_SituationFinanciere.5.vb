@@ -36,21 +36,21 @@ Partial Public Class XR_REL_SituationFinanciere
 
         ' All four total arrays are indexed 0 to 6, one entry per column, so each must hold at
         ' least seven entries before the first footer prints.
-        Me.lblTotalColonne1_ValueSoldeValeur.Text = General.FormaterMontant(dblTotauxValeur(0).ToString, 2)
-        Me.lblTotalColonne2_ValueSoldeValeur.Text = General.FormaterMontant(dblTotauxValeur(1).ToString, 2)
-        Me.lblTotalColonne3_ValueSoldeValeur.Text = General.FormaterMontant(dblTotauxValeur(2).ToString, 2)
-        Me.lblTotalColonne4_ValueSoldeValeur.Text = General.FormaterMontant(dblTotauxValeur(3).ToString, 2)
-        Me.lblTotalColonne5_ValueSoldeValeur.Text = General.FormaterMontant(dblTotauxValeur(4).ToString, 2)
-        Me.lblTotalColonne6_ValueSoldeValeur.Text = General.FormaterMontant(dblTotauxValeur(5).ToString, 2)
-        Me.lblTotalColonne7_ValueSoldeValeur.Text = General.FormaterMontant(dblTotauxValeur(6).ToString, 2)
+        Me.lblTotalColonne1_ValueSoldeValeur.Text = TurboDLL.General.FormaterMontant(dblTotauxValeur(0).ToString, 2)
+        Me.lblTotalColonne2_ValueSoldeValeur.Text = TurboDLL.General.FormaterMontant(dblTotauxValeur(1).ToString, 2)
+        Me.lblTotalColonne3_ValueSoldeValeur.Text = TurboDLL.General.FormaterMontant(dblTotauxValeur(2).ToString, 2)
+        Me.lblTotalColonne4_ValueSoldeValeur.Text = TurboDLL.General.FormaterMontant(dblTotauxValeur(3).ToString, 2)
+        Me.lblTotalColonne5_ValueSoldeValeur.Text = TurboDLL.General.FormaterMontant(dblTotauxValeur(4).ToString, 2)
+        Me.lblTotalColonne6_ValueSoldeValeur.Text = TurboDLL.General.FormaterMontant(dblTotauxValeur(5).ToString, 2)
+        Me.lblTotalColonne7_ValueSoldeValeur.Text = TurboDLL.General.FormaterMontant(dblTotauxValeur(6).ToString, 2)
 
-        Me.lblTotalColonne1_ValueSoldeComptable.Text = General.FormaterMontant(dblTotauxComptable(0).ToString, 2)
-        Me.lblTotalColonne2_ValueSoldeComptable.Text = General.FormaterMontant(dblTotauxComptable(1).ToString, 2)
-        Me.lblTotalColonne3_ValueSoldeComptable.Text = General.FormaterMontant(dblTotauxComptable(2).ToString, 2)
-        Me.lblTotalColonne4_ValueSoldeComptable.Text = General.FormaterMontant(dblTotauxComptable(3).ToString, 2)
-        Me.lblTotalColonne5_ValueSoldeComptable.Text = General.FormaterMontant(dblTotauxComptable(4).ToString, 2)
-        Me.lblTotalColonne6_ValueSoldeComptable.Text = General.FormaterMontant(dblTotauxComptable(5).ToString, 2)
-        Me.lblTotalColonne7_ValueSoldeComptable.Text = General.FormaterMontant(dblTotauxComptable(6).ToString, 2)
+        Me.lblTotalColonne1_ValueSoldeComptable.Text = TurboDLL.General.FormaterMontant(dblTotauxComptable(0).ToString, 2)
+        Me.lblTotalColonne2_ValueSoldeComptable.Text = TurboDLL.General.FormaterMontant(dblTotauxComptable(1).ToString, 2)
+        Me.lblTotalColonne3_ValueSoldeComptable.Text = TurboDLL.General.FormaterMontant(dblTotauxComptable(2).ToString, 2)
+        Me.lblTotalColonne4_ValueSoldeComptable.Text = TurboDLL.General.FormaterMontant(dblTotauxComptable(3).ToString, 2)
+        Me.lblTotalColonne5_ValueSoldeComptable.Text = TurboDLL.General.FormaterMontant(dblTotauxComptable(4).ToString, 2)
+        Me.lblTotalColonne6_ValueSoldeComptable.Text = TurboDLL.General.FormaterMontant(dblTotauxComptable(5).ToString, 2)
+        Me.lblTotalColonne7_ValueSoldeComptable.Text = TurboDLL.General.FormaterMontant(dblTotauxComptable(6).ToString, 2)
 
         ' This has to run after the labels are filled. Nothing here clears the group arrays, so
         ' they must hold only the current group's sums when this footer prints, or earlier groups
@@ -72,21 +72,21 @@ Partial Public Class XR_REL_SituationFinanciere
     ''' </summary>
     Private Sub ReportFooter_BeforePrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles ReportFooter.BeforePrint
 
-        Me.lblTotalTotalColonne1_ValueSoldeValeur.Text = General.FormaterMontant(dblTotauxTotauxValeur(0).ToString, 2)
-        Me.lblTotalTotalColonne2_ValueSoldeValeur.Text = General.FormaterMontant(dblTotauxTotauxValeur(1).ToString, 2)
-        Me.lblTotalTotalColonne3_ValueSoldeValeur.Text = General.FormaterMontant(dblTotauxTotauxValeur(2).ToString, 2)
-        Me.lblTotalTotalColonne4_ValueSoldeValeur.Text = General.FormaterMontant(dblTotauxTotauxValeur(3).ToString, 2)
-        Me.lblTotalTotalColonne5_ValueSoldeValeur.Text = General.FormaterMontant(dblTotauxTotauxValeur(4).ToString, 2)
-        Me.lblTotalTotalColonne6_ValueSoldeValeur.Text = General.FormaterMontant(dblTotauxTotauxValeur(5).ToString, 2)
-        Me.lblTotalTotalColonne7_ValueSoldeValeur.Text = General.FormaterMontant(dblTotauxTotauxValeur(6).ToString, 2)
+        Me.lblTotalTotalColonne1_ValueSoldeValeur.Text = TurboDLL.General.FormaterMontant(dblTotauxTotauxValeur(0).ToString, 2)
+        Me.lblTotalTotalColonne2_ValueSoldeValeur.Text = TurboDLL.General.FormaterMontant(dblTotauxTotauxValeur(1).ToString, 2)
+        Me.lblTotalTotalColonne3_ValueSoldeValeur.Text = TurboDLL.General.FormaterMontant(dblTotauxTotauxValeur(2).ToString, 2)
+        Me.lblTotalTotalColonne4_ValueSoldeValeur.Text = TurboDLL.General.FormaterMontant(dblTotauxTotauxValeur(3).ToString, 2)
+        Me.lblTotalTotalColonne5_ValueSoldeValeur.Text = TurboDLL.General.FormaterMontant(dblTotauxTotauxValeur(4).ToString, 2)
+        Me.lblTotalTotalColonne6_ValueSoldeValeur.Text = TurboDLL.General.FormaterMontant(dblTotauxTotauxValeur(5).ToString, 2)
+        Me.lblTotalTotalColonne7_ValueSoldeValeur.Text = TurboDLL.General.FormaterMontant(dblTotauxTotauxValeur(6).ToString, 2)
 
-        Me.lblTotalTotalColonne1_ValueSoldeComptable.Text = General.FormaterMontant(dblTotauxTotauxComptable(0).ToString, 2)
-        Me.lblTotalTotalColonne2_ValueSoldeComptable.Text = General.FormaterMontant(dblTotauxTotauxComptable(1).ToString, 2)
-        Me.lblTotalTotalColonne3_ValueSoldeComptable.Text = General.FormaterMontant(dblTotauxTotauxComptable(2).ToString, 2)
-        Me.lblTotalTotalColonne4_ValueSoldeComptable.Text = General.FormaterMontant(dblTotauxTotauxComptable(3).ToString, 2)
-        Me.lblTotalTotalColonne5_ValueSoldeComptable.Text = General.FormaterMontant(dblTotauxTotauxComptable(4).ToString, 2)
-        Me.lblTotalTotalColonne6_ValueSoldeComptable.Text = General.FormaterMontant(dblTotauxTotauxComptable(5).ToString, 2)
-        Me.lblTotalTotalColonne7_ValueSoldeComptable.Text = General.FormaterMontant(dblTotauxTotauxComptable(6).ToString, 2)
+        Me.lblTotalTotalColonne1_ValueSoldeComptable.Text = TurboDLL.General.FormaterMontant(dblTotauxTotauxComptable(0).ToString, 2)
+        Me.lblTotalTotalColonne2_ValueSoldeComptable.Text = TurboDLL.General.FormaterMontant(dblTotauxTotauxComptable(1).ToString, 2)
+        Me.lblTotalTotalColonne3_ValueSoldeComptable.Text = TurboDLL.General.FormaterMontant(dblTotauxTotauxComptable(2).ToString, 2)
+        Me.lblTotalTotalColonne4_ValueSoldeComptable.Text = TurboDLL.General.FormaterMontant(dblTotauxTotauxComptable(3).ToString, 2)
+        Me.lblTotalTotalColonne5_ValueSoldeComptable.Text = TurboDLL.General.FormaterMontant(dblTotauxTotauxComptable(4).ToString, 2)
+        Me.lblTotalTotalColonne6_ValueSoldeComptable.Text = TurboDLL.General.FormaterMontant(dblTotauxTotauxComptable(5).ToString, 2)
+        Me.lblTotalTotalColonne7_ValueSoldeComptable.Text = TurboDLL.General.FormaterMontant(dblTotauxTotauxComptable(6).ToString, 2)
 
     End Sub
 

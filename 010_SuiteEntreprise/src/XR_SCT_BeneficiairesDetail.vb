@@ -27,7 +27,7 @@ Public Class XR_SCT_BeneficiairesDetail
             strTitre = Titre
             strNomSoc = NomSoc
             strNbLignes = NbLignes
-            Text12.Text = General.gstrNomProduit
+            Text12.Text = TurboDLL.General.gstrNomProduit
             GeneralRechercherControlATraduireEtat(Me)
 
             '***************************************************************
@@ -41,7 +41,7 @@ Public Class XR_SCT_BeneficiairesDetail
     Handles Me.BeforePrint
         lblDate.Text = Strings.Format(Now, "dd/MM/yyyy HH:mm")
         lblTitre.Text = strTitre
-        lblNomSoc.Text = General.Traduire("Société :") & " " & strNomSoc
+        lblNomSoc.Text = TurboDLL.General.Traduire("Société :") & " " & strNomSoc
 
         Dim intCount As Integer = 0
         Dim bolIsNotFirst As Boolean = False
@@ -143,9 +143,9 @@ Public Class XR_SCT_BeneficiairesDetail
                 intPositionGroupePrecedent = intLoopGroupe
                 ' An amount of 1234.5 gives "1,234.50", but the separators follow the current
                 ' culture. A null amount shows as 0.00.
-                lblGroupeBenefRepereBenefMontantBenefDevise.Text = General.Traduire("Groupe") & " " & TransformeCStr(drListeGroupe(intLoopGroupe).Item("Benef_REPERE"), False, True) & " : " & Strings.Format(TransformeCDbl(drListeGroupe(intLoopGroupe).Item("Benef_MONTANT"), 0), "###,###,###,###,###,##0.00") & " " & TransformeCStr(drListeGroupe(intLoopGroupe).Item("Benef_DEVISE"), False, True)
-                lblBenefRefId.Text = General.TransformeCStr(drListeGroupe(intLoopGroupe).Item("Benef_REF_ID"), False, True)
-                lblBenefRI.Text = General.TransformeCStr(drListeGroupe(intLoopGroupe).Item("Benef_RI"), False, True)
+                lblGroupeBenefRepereBenefMontantBenefDevise.Text = TurboDLL.General.Traduire("Groupe") & " " & TransformeCStr(drListeGroupe(intLoopGroupe).Item("Benef_REPERE"), False, True) & " : " & Strings.Format(TransformeCDbl(drListeGroupe(intLoopGroupe).Item("Benef_MONTANT"), 0), "###,###,###,###,###,##0.00") & " " & TransformeCStr(drListeGroupe(intLoopGroupe).Item("Benef_DEVISE"), False, True)
+                lblBenefRefId.Text = TurboDLL.General.TransformeCStr(drListeGroupe(intLoopGroupe).Item("Benef_REF_ID"), False, True)
+                lblBenefRI.Text = TurboDLL.General.TransformeCStr(drListeGroupe(intLoopGroupe).Item("Benef_RI"), False, True)
                 Exit Sub
             End If
         Next

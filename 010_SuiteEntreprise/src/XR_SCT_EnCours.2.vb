@@ -44,7 +44,7 @@ Partial Public Class XR_SCT_EnCours
             InitializeComponent()
             ' In language administration mode only the layout is built, and the data fields stay
             ' Nothing.
-            If General.gblnAdministrationDesLanguesEnCours Then Exit Sub
+            If TurboDLL.General.gblnAdministrationDesLanguesEnCours Then Exit Sub
             dTable = dTablePP
             viewDataView = New DataView(dTablePP)
             strTri = strTriPP
@@ -70,9 +70,9 @@ Partial Public Class XR_SCT_EnCours
             ' dTable becomes a copy laid out in the view's sort order, and the later Select calls
             ' work on that copy.
             dTable = viewDataView.ToTable
-            Me.Text44.Text = General.gstrNomProduit 'ajout variable nom produit
+            Me.Text44.Text = TurboDLL.General.gstrNomProduit 'ajout variable nom produit
             'Recherche des Etiquettes
-            General.GeneralRechercherControlATraduireEtat(Me)
+            TurboDLL.General.GeneralRechercherControlATraduireEtat(Me)
         Catch ex As Exception
             ' The rethrow drops the last character of the original message and appends the text
             ' after the last dot of Me.ToString.
@@ -92,7 +92,7 @@ Partial Public Class XR_SCT_EnCours
         DetailTraitFinDetail1.Tag = False
         ' The date shown is the moment of printing, not the date of the data.
         lblDate.Text = Format(Now, "dd/MM/yyyy - HH:mm")
-        lblNomSoc.Text = General.Traduire("Société :") & " " & strNomSoc
+        lblNomSoc.Text = TurboDLL.General.Traduire("Société :") & " " & strNomSoc
         lblTri.Text = strTri
         lblSelectionBeneficiaire.Text = strSelectionBeneficiaire
         lblSelectionGroupe.Text = strSelectionGroupe

@@ -17,7 +17,7 @@ Public Class XR_SDD_DestinatairesDetail
             strTitre = Titre
             strNomSoc = NomSoc
             strNbLignes = NbLignes
-            General.GeneralRechercherControlATraduireEtat(Me)
+            TurboDLL.General.GeneralRechercherControlATraduireEtat(Me)
             Me.Text12.Text = gstrNomProduit
 
         Catch ex As Exception
@@ -41,13 +41,13 @@ Public Class XR_SDD_DestinatairesDetail
         For Each drDestinataire As DataRow In DataTableDestinataire.Rows
             If boolPremier = False Then
                 boolPremier = True
-                Me.lblDestCode.Text = General.TransformeCStr(drDestinataire.Item("DEST_CODE"), False, True)
-                Me.lblDestRs.Text = General.TransformeCStr(drDestinataire.Item("DEST_RS"), False, True)
-                Me.lblDestRef.Text = General.TransformeCStr(drDestinataire.Item("DEST_REF"), False, True)
-                Me.lblDestAd1.Text = General.TransformeCStr(drDestinataire.Item("DEST_AD1"), False, True)
-                Me.lblDestAd2.Text = General.TransformeCStr(drDestinataire.Item("DEST_AD2"), False, True)
-                Me.lblPaysDest.Text = General.TransformeCStr(drDestinataire.Item("PAYS_DEST"), False, True)
-                Me.lblDestMail.Text = General.TransformeCStr(drDestinataire.Item("DEST_MAIL"), False, True)
+                Me.lblDestCode.Text = TurboDLL.General.TransformeCStr(drDestinataire.Item("DEST_CODE"), False, True)
+                Me.lblDestRs.Text = TurboDLL.General.TransformeCStr(drDestinataire.Item("DEST_RS"), False, True)
+                Me.lblDestRef.Text = TurboDLL.General.TransformeCStr(drDestinataire.Item("DEST_REF"), False, True)
+                Me.lblDestAd1.Text = TurboDLL.General.TransformeCStr(drDestinataire.Item("DEST_AD1"), False, True)
+                Me.lblDestAd2.Text = TurboDLL.General.TransformeCStr(drDestinataire.Item("DEST_AD2"), False, True)
+                Me.lblPaysDest.Text = TurboDLL.General.TransformeCStr(drDestinataire.Item("PAYS_DEST"), False, True)
+                Me.lblDestMail.Text = TurboDLL.General.TransformeCStr(drDestinataire.Item("DEST_MAIL"), False, True)
 
                 ' DOD_CODE must hold a boxed Integer, or DirectCast throws. A first value of -1
                 ' means the recipient has no account and is not counted.
@@ -88,11 +88,11 @@ Public Class XR_SDD_DestinatairesDetail
         For i = 0 To DataTableDestinataire.Rows.Count - 1
             If intPositionComptePrecedent = -1 OrElse (i > intPositionComptePrecedent AndAlso DirectCast(DataTableDestinataire.Rows.Item(i)("DOD_CODE"), Integer) <> DirectCast(DataTableDestinataire.Rows.Item(intPositionComptePrecedent)("DOD_CODE"), Integer)) Then
                 intPositionComptePrecedent = i
-                Me.lblDodAgence.Text = General.TransformeCStr(DataTableDestinataire.Rows.Item(i)("DOD_AGENCE"), False, True)
-                Me.lblBqeNom.Text = General.TransformeCStr(DataTableDestinataire.Rows.Item(i)("BQE_NOM"), False, True)
-                Me.lblPaysBanque.Text = General.TransformeCStr(DataTableDestinataire.Rows.Item(i)("PAYS_BANQUE"), False, True)
-                Me.lblBqeBic.Text = General.TransformeCStr(DataTableDestinataire.Rows.Item(i)("BQE_BIC"), False, True)
-                Me.lblDodIban2.Text = General.TransformeCStr(DataTableDestinataire.Rows.Item(i)("DOD_IBAN2"), False, True)
+                Me.lblDodAgence.Text = TurboDLL.General.TransformeCStr(DataTableDestinataire.Rows.Item(i)("DOD_AGENCE"), False, True)
+                Me.lblBqeNom.Text = TurboDLL.General.TransformeCStr(DataTableDestinataire.Rows.Item(i)("BQE_NOM"), False, True)
+                Me.lblPaysBanque.Text = TurboDLL.General.TransformeCStr(DataTableDestinataire.Rows.Item(i)("PAYS_BANQUE"), False, True)
+                Me.lblBqeBic.Text = TurboDLL.General.TransformeCStr(DataTableDestinataire.Rows.Item(i)("BQE_BIC"), False, True)
+                Me.lblDodIban2.Text = TurboDLL.General.TransformeCStr(DataTableDestinataire.Rows.Item(i)("DOD_IBAN2"), False, True)
                 ' Groupe
                 drListeGroupe = DataTableDestinataire.Select("DOD_CODE= " & DataTableDestinataire.Rows.Item(i)("DOD_CODE").ToString() & " AND DEST_REPERE IS NOT NULL AND DEST_REPERE<>''")
                 ' Reset so that the group band restarts at index 0 for this account.
@@ -127,9 +127,9 @@ Public Class XR_SDD_DestinatairesDetail
                 ' For example, an amount of 1234567.5 prints as 1,234,567.50, with separators
                 ' taken from the current culture. A value that cannot be converted falls back to
                 ' 0.
-                Me.lblGroupeDestRepereDestMontantDestDevise.Text = Traduire("Groupe") & ChrW(32) & General.TransformeCStr(drListeGroupe(i)("DEST_REPERE"), False, True) & " : " & Format(General.TransformeCDbl(drListeGroupe(i)("DEST_MONTANT"), 0), "###,###,###,###,###,##0.00") & ChrW(32) & General.TransformeCStr(drListeGroupe(i)("DEST_DEVISE"), False, True)
-                Me.lblDestRefId.Text = General.TransformeCStr(drListeGroupe(i)("DEST_REF_ID"), False, True)
-                Me.lblDestRI.Text = General.TransformeCStr(drListeGroupe(i)("DEST_RI"), False, True)
+                Me.lblGroupeDestRepereDestMontantDestDevise.Text = Traduire("Groupe") & ChrW(32) & TurboDLL.General.TransformeCStr(drListeGroupe(i)("DEST_REPERE"), False, True) & " : " & Format(TurboDLL.General.TransformeCDbl(drListeGroupe(i)("DEST_MONTANT"), 0), "###,###,###,###,###,##0.00") & ChrW(32) & TurboDLL.General.TransformeCStr(drListeGroupe(i)("DEST_DEVISE"), False, True)
+                Me.lblDestRefId.Text = TurboDLL.General.TransformeCStr(drListeGroupe(i)("DEST_REF_ID"), False, True)
+                Me.lblDestRI.Text = TurboDLL.General.TransformeCStr(drListeGroupe(i)("DEST_RI"), False, True)
                 Exit For
             End If
         Next

@@ -71,13 +71,13 @@ Public Class XR_SDD_Mandat
             Text2.Text = gstrNomProduit
 
             ' Default edition type, covering company, creditor and mandate data.
-            typeMandat = General.typeEditionMandat.Tous
+            typeMandat = TurboDLL.General.typeEditionMandat.Tous
             If Not IsNothing(typeEdition) Then typeMandat = typeEdition
 
             strMandatICS = MANDAT_ICS
             ' Remplissage des données société
-            If typeEdition = General.typeEditionMandat.Tous _
-            OrElse typeEdition = General.typeEditionMandat.Societe Then
+            If typeEdition = TurboDLL.General.typeEditionMandat.Tous _
+            OrElse typeEdition = TurboDLL.General.typeEditionMandat.Societe Then
                 ' Si aucun ICS n'est renseigné, on prend celui du premier MANDAT ICS non filtré par le créancier
                 ' sélectionné dans la page de recherche du module mandats
                 If strMandatICS = String.Empty Then
@@ -131,8 +131,8 @@ Public Class XR_SDD_Mandat
                 End If
             End If
             ' Remplissage des données créancier
-            If typeEdition = General.typeEditionMandat.Tous _
-            OrElse typeEdition = General.typeEditionMandat.Creancier Then
+            If typeEdition = TurboDLL.General.typeEditionMandat.Tous _
+            OrElse typeEdition = TurboDLL.General.typeEditionMandat.Creancier Then
                 strCodeBenef = cbosCodeBenef
                 strRaisonSociale = txtRaisonSociale
                 strAdresse1 = txtAdresse1
@@ -146,8 +146,8 @@ Public Class XR_SDD_Mandat
                 strMandatRef = sMandatRef
             End If
             ' Remplissage des données mandat
-            If typeEdition = General.typeEditionMandat.Tous _
-            OrElse typeEdition = General.typeEditionMandat.Societe Then
+            If typeEdition = TurboDLL.General.typeEditionMandat.Tous _
+            OrElse typeEdition = TurboDLL.General.typeEditionMandat.Societe Then
                 strMandatType = sMandatType
             End If
 
@@ -175,7 +175,7 @@ Public Class XR_SDD_Mandat
         Dim strSocieteCreance As String = gstrSocieteSelectionne
         ' For creditor or mandate-only editions the company name is blanked, so its labels keep
         ' the dotted placeholder and the authorisation text shows underscores.
-        If typeMandat = General.typeEditionMandat.Creancier OrElse typeMandat = General.typeEditionMandat.Mandat Then strSocieteCreance = String.Empty
+        If typeMandat = TurboDLL.General.typeEditionMandat.Creancier OrElse typeMandat = TurboDLL.General.typeEditionMandat.Mandat Then strSocieteCreance = String.Empty
         If Trim(strSocieteCreance) <> "" Then
             lblCreancier.Text = Traduire("Créancier :") & " " & vbCrLf & strSocieteCreance
         End If
@@ -285,7 +285,7 @@ Public Class XR_SDD_Mandat
         End If
 
         ' For other edition types the checkboxes keep their designer state, both unchecked.
-        If typeMandat = General.typeEditionMandat.Tous OrElse typeMandat = General.typeEditionMandat.Societe Then
+        If typeMandat = TurboDLL.General.typeEditionMandat.Tous OrElse typeMandat = TurboDLL.General.typeEditionMandat.Societe Then
             If Trim(strMandatType) <> "" Then
                 ' The comparison ignores case; any other non-empty type ticks one-off payment.
                 If (Trim(strMandatType).ToUpper = "Récurrent".ToUpper) Then

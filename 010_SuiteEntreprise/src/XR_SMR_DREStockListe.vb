@@ -133,7 +133,7 @@ Public Class XR_SMR_DREStockListe
                             ' match.
                             tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " is NULL")
                         Else
-                            tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " = " & General.FormaterDate(CDate(strDD_NUMPrecedent),False))
+                            tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " = " & TurboDLL.General.FormaterDate(CDate(strDD_NUMPrecedent),False))
                         End If
                     ElseIf strTri="DRE_RI" Then
                             ' Blank or whitespace-only reasons are looked up as NULL.

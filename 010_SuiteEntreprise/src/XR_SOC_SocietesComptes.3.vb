@@ -8,7 +8,7 @@ Partial Public Class XR_SOC_SocietesComptes
 
         ' On prends la société et l'adresse
         strNomSocieteEnCours = viewDataView.Item(intIndiceLigne).Row.Item("SOC_NOM").ToString
-        Me.lblSocNom.Text = General.Traduire("Liste des Comptes Bancaires pour la société") + " " + Chr(13) + strNomSocieteEnCours
+        Me.lblSocNom.Text = TurboDLL.General.Traduire("Liste des Comptes Bancaires pour la société") + " " + Chr(13) + strNomSocieteEnCours
 
         Me.lblSiret_Value.Text = viewDataView.Item(intIndiceLigne).Row.Item("SOC_SIRET").ToString
         Dim strAdresse As String

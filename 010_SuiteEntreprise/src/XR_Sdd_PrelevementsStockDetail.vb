@@ -92,25 +92,25 @@ Public Class XR_Sdd_PrelevementsStockDetail
 
         lblDdIban.Text = strIBan
 
-        Me.lblDdMontantDdDevise.Text = Format(General.TransformeCDbl(viewDataView(0).Item("DD_MONTANT"), 0), "###,###,###,###,###,##0.00") & " " & General.TransformeCStr(viewDataView(0).Item("DD_DEVISE"), False, True)
+        Me.lblDdMontantDdDevise.Text = Format(TurboDLL.General.TransformeCDbl(viewDataView(0).Item("DD_MONTANT"), 0), "###,###,###,###,###,##0.00") & " " & TurboDLL.General.TransformeCStr(viewDataView(0).Item("DD_DEVISE"), False, True)
 
         ' Only the exact, case-sensitive string "True" shows the franc equivalent.
         If strgblnAfficherEquivalent = "True" Then
             ' 6.55957 is the fixed euro-to-franc rate, so 100.00 prints as "655.96 FRF".
-            Me.lblEquivalent.Text = Traduire("Equivalent à") & " " & Format(General.TransformeCDbl(General.TransformeCDbl(viewDataView(0).Item("DD_MONTANT"), 0) * (6.55957), 0), "###,###,###,###,###,##0.00") & " FRF"
+            Me.lblEquivalent.Text = Traduire("Equivalent à") & " " & Format(TurboDLL.General.TransformeCDbl(TurboDLL.General.TransformeCDbl(viewDataView(0).Item("DD_MONTANT"), 0) * (6.55957), 0), "###,###,###,###,###,##0.00") & " FRF"
         Else
             Me.lblEquivalent.Text = ""
         End If
 
         ' A blank execution date prints as empty, and any other value goes through CDate.
-        If General.TransformeCStr(viewDataView(0).Item("DD_EXECUTION"), False, True) = "" Then
+        If TurboDLL.General.TransformeCStr(viewDataView(0).Item("DD_EXECUTION"), False, True) = "" Then
             Me.lblDdExecution.Text = ""
         Else
             Me.lblDdExecution.Text = Format(CDate(viewDataView(0).Item("DD_EXECUTION")), "dd/MM/yyyy")
         End If
 
-        Me.lblDdRefId.Text = General.TransformeCStr(viewDataView(0).Item("DD_REF_ID"), False, True)
-        Me.lblDdRi.Text = General.TransformeCStr(viewDataView(0).Item("DD_RI"), False, True)
+        Me.lblDdRefId.Text = TurboDLL.General.TransformeCStr(viewDataView(0).Item("DD_REF_ID"), False, True)
+        Me.lblDdRi.Text = TurboDLL.General.TransformeCStr(viewDataView(0).Item("DD_RI"), False, True)
 
       End Sub
 

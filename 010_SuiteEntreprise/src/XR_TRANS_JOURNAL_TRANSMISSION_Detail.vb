@@ -26,10 +26,10 @@ Public Class XR_TRANS_JOURNAL_TRANSMISSION_Detail
 
             Me.Name = "XR_TRANS_JOURNAL_TRANSMISSION_Detail"
 
-            Me.XrLabel1.Text = General.gstrNomProduit
+            Me.XrLabel1.Text = TurboDLL.General.gstrNomProduit
 
             ' La traduction des controles
-            General.GeneralRechercherControlATraduireEtat(Me)
+            TurboDLL.General.GeneralRechercherControlATraduireEtat(Me)
 
 
         Catch ex As Exception
@@ -51,7 +51,7 @@ Public Class XR_TRANS_JOURNAL_TRANSMISSION_Detail
                              GestionLogs.GetLibelleAction(CType(drAction("CODE_ACTION"), GestionLogs.CodeActionLog), True), "")
 
         ' Le code de module 6 correspond aux télétransmissions
-        Dim strModule As String = General.TransformeCStr(drAction("MODULE_ACTION"), False, True)
+        Dim strModule As String = TurboDLL.General.TransformeCStr(drAction("MODULE_ACTION"), False, True)
         ' Only module code 6 gets a label. Any other code is shown as it is stored.
         Select Case (strModule)
             Case "6"
@@ -60,15 +60,15 @@ Public Class XR_TRANS_JOURNAL_TRANSMISSION_Detail
 
         lblModuleConcerne.Text = strModule
 
-        lblPosteUtilise.Text = General.TransformeCStr(drAction("NOM_MACHINE"), False, True)
+        lblPosteUtilise.Text = TurboDLL.General.TransformeCStr(drAction("NOM_MACHINE"), False, True)
 
         lblDateAction_Value.Text = IIf(drAction("DATE_ACTION") IsNot DBNull.Value, drAction("DATE_ACTION"), "")
 
-        lblProfil_Value.Text = General.TransformeCStr(drAction("PROFIL"), False, True)
+        lblProfil_Value.Text = TurboDLL.General.TransformeCStr(drAction("PROFIL"), False, True)
 
-        lblLibelleAction_Value.Text = General.TransformeCStr(drAction("LIBELLE_ACTION"), False, True)
+        lblLibelleAction_Value.Text = TurboDLL.General.TransformeCStr(drAction("LIBELLE_ACTION"), False, True)
 
-        lblDetails.Text = General.TransformeCStr(drAction("FICHIER_ACTION"), False, True)
+        lblDetails.Text = TurboDLL.General.TransformeCStr(drAction("FICHIER_ACTION"), False, True)
 
     End Sub
 

@@ -24,10 +24,10 @@ Public Class XR_VIREUR_BeneficiairesDetail
             strNomSoc = NomSoc
 
             'Nom du produit
-            Text12.Text = General.gstrNomProduit
+            Text12.Text = TurboDLL.General.gstrNomProduit
 
             'Pour la traduction (XtraReport)
-            General.GeneralRechercherControlATraduireEtat(Me)
+            TurboDLL.General.GeneralRechercherControlATraduireEtat(Me)
 
         Catch ex As Exception
             ' This drops the last character of the message and adds the report name. The original
@@ -40,10 +40,10 @@ Public Class XR_VIREUR_BeneficiairesDetail
 
         '**********Header********************'
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
-        lblNomSoc.Text = General.Traduire("Société :") & " " & strNomSoc
+        lblNomSoc.Text = TurboDLL.General.Traduire("Société :") & " " & strNomSoc
         ' The table must hold at least one row, because the title and the beneficiary block are
         ' read from the first row only.
-        lblTitre.Text = General.Traduire("Détail du bénéficiaire européen :") & " " & General.TransformeCStr(DataTableBeneficiaire.Rows(0).Item("BENEF_CODE"), False, True)
+        lblTitre.Text = TurboDLL.General.Traduire("Détail du bénéficiaire européen :") & " " & TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(0).Item("BENEF_CODE"), False, True)
 
         '**********Compte bancaire*******************'
 
@@ -64,26 +64,26 @@ Public Class XR_VIREUR_BeneficiairesDetail
                 'On assure le passage dans la boucle pour avoir les renseignements sur le bénéficiaire
                 numComptePrecedent = True
 
-                lblBENEF_CODE.Text = General.TransformeCStr(drBANCAIRES.Item("BENEF_CODE"), False, True)
-                lblBENEF_RS.Text = General.TransformeCStr(drBANCAIRES.Item("BENEF_RS"), False, True)
-                lblBENEF_IDNAT.Text = General.TransformeCStr(drBANCAIRES.Item("BENEF_IDNAT"), False, True)
-                lblBENEF_CODEPAYS.Text = General.TransformeCStr(drBANCAIRES.Item("BENEF_CODEPAYS"), False, True)
+                lblBENEF_CODE.Text = TurboDLL.General.TransformeCStr(drBANCAIRES.Item("BENEF_CODE"), False, True)
+                lblBENEF_RS.Text = TurboDLL.General.TransformeCStr(drBANCAIRES.Item("BENEF_RS"), False, True)
+                lblBENEF_IDNAT.Text = TurboDLL.General.TransformeCStr(drBANCAIRES.Item("BENEF_IDNAT"), False, True)
+                lblBENEF_CODEPAYS.Text = TurboDLL.General.TransformeCStr(drBANCAIRES.Item("BENEF_CODEPAYS"), False, True)
 
                 strAdresse = ""
                 ' Address lines that are empty are skipped, so no blank line is printed. Only the
                 ' first two lines end with a line break.
-                If General.TransformeCStr(drBANCAIRES.Item("BENEF_AD1"), False, True) <> "" Then
-                    strAdresse = General.TransformeCStr(drBANCAIRES.Item("BENEF_AD1"), False, True) & ControlChars.CrLf
+                If TurboDLL.General.TransformeCStr(drBANCAIRES.Item("BENEF_AD1"), False, True) <> "" Then
+                    strAdresse = TurboDLL.General.TransformeCStr(drBANCAIRES.Item("BENEF_AD1"), False, True) & ControlChars.CrLf
                 End If
-                If General.TransformeCStr(drBANCAIRES.Item("BENEF_AD2"), False, True) <> "" Then
-                    strAdresse = strAdresse & General.TransformeCStr(drBANCAIRES.Item("BENEF_AD2"), False, True) & ControlChars.CrLf
+                If TurboDLL.General.TransformeCStr(drBANCAIRES.Item("BENEF_AD2"), False, True) <> "" Then
+                    strAdresse = strAdresse & TurboDLL.General.TransformeCStr(drBANCAIRES.Item("BENEF_AD2"), False, True) & ControlChars.CrLf
                 End If
-                If General.TransformeCStr(drBANCAIRES.Item("BENEF_AD3"), False, True) <> "" Then
-                    strAdresse = strAdresse & General.TransformeCStr(drBANCAIRES.Item("BENEF_AD3"), False, True)
+                If TurboDLL.General.TransformeCStr(drBANCAIRES.Item("BENEF_AD3"), False, True) <> "" Then
+                    strAdresse = strAdresse & TurboDLL.General.TransformeCStr(drBANCAIRES.Item("BENEF_AD3"), False, True)
                 End If
 
                 lblAdresse.Text = strAdresse
-                lblBENEF_TEL.Text = General.TransformeCStr(drBANCAIRES.Item("BENEF_TEL"), False, True)
+                lblBENEF_TEL.Text = TurboDLL.General.TransformeCStr(drBANCAIRES.Item("BENEF_TEL"), False, True)
 
                 ' DOB_CODE must be a boxed Integer, since DirectCast throws on DBNull or on
                 ' another numeric type. A first row with -1 means the beneficiary has no account.
@@ -129,42 +129,42 @@ Public Class XR_VIREUR_BeneficiairesDetail
             If (Me.intPositionComptePrecedent = -1) OrElse (i > Me.intPositionComptePrecedent AndAlso DirectCast(Me.DataTableBeneficiaire.Rows(i).Item("DOB_CODE"), Integer) <> DirectCast(Me.DataTableBeneficiaire.Rows(Me.intPositionComptePrecedent).Item("DOB_CODE"), Integer)) Then
                 Me.intPositionComptePrecedent = i
 
-                Me.lblDOB_AGENCE.Text = General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_AGENCE"), False, True)
-                Me.lblBQE_NOM.Text = General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("BQE_NOM"), False, True)
-                Me.lblBQE_CODEPAYS.Text = General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("BQE_CODEPAYS"), False, True)
-                lblBQE_BIC.Text = General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("BQE_BIC"), False, True)
+                Me.lblDOB_AGENCE.Text = TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_AGENCE"), False, True)
+                Me.lblBQE_NOM.Text = TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("BQE_NOM"), False, True)
+                Me.lblBQE_CODEPAYS.Text = TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("BQE_CODEPAYS"), False, True)
+                lblBQE_BIC.Text = TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("BQE_BIC"), False, True)
 
                 ' Splits the IBAN into groups of four, and the last group takes the remainder. For
                 ' example, 27 characters print as six groups of four and one group of three. The
                 ' value needs at least four characters, or Mid receives a negative length and
                 ' throws.
-                Dim iban As String = Mid(General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 1, 4)
-                If General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length >= 8 Then
-                    iban += " " & Mid(General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 5, 4)
+                Dim iban As String = Mid(TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 1, 4)
+                If TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length >= 8 Then
+                    iban += " " & Mid(TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 5, 4)
                 Else
-                    iban += " " & Mid(General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 5, General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length - 4)
+                    iban += " " & Mid(TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 5, TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length - 4)
                 End If
-                If General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length >= 12 Then
-                    iban += " " & Mid(General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 9, 4)
+                If TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length >= 12 Then
+                    iban += " " & Mid(TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 9, 4)
                 Else
-                    iban += " " & Mid(General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 9, General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length - 4)
+                    iban += " " & Mid(TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 9, TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length - 4)
                 End If
-                If General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length >= 16 Then
-                    iban += " " & Mid(General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 13, 4)
+                If TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length >= 16 Then
+                    iban += " " & Mid(TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 13, 4)
                 Else
-                    iban += " " & Mid(General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 13, General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length - 4)
+                    iban += " " & Mid(TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 13, TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length - 4)
                 End If
-                If General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length >= 20 Then
-                    iban += " " & Mid(General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 17, 4)
+                If TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length >= 20 Then
+                    iban += " " & Mid(TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 17, 4)
                 Else
-                    iban += " " & Mid(General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 17, General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length - 4)
+                    iban += " " & Mid(TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 17, TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length - 4)
                 End If
-                If General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length >= 24 Then
+                If TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length >= 24 Then
                     ' At 24 characters or more, everything from position 25 on is appended as a
                     ' single last group.
-                    iban += " " & Mid(General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 21, 4) & " " & Mid(General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 25, General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length - 4)
+                    iban += " " & Mid(TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 21, 4) & " " & Mid(TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 25, TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length - 4)
                 Else
-                    iban += " " & Mid(General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 21, General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length - 4)
+                    iban += " " & Mid(TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True), 21, TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_IBAN"), False, True).Length - 4)
                 End If
                 Me.lblIban.Text = iban
 
@@ -196,13 +196,13 @@ Public Class XR_VIREUR_BeneficiairesDetail
             ' drListeGroupe.
             If intCpt > Me.intPositionGroupePrecedent Then
                 Me.intPositionGroupePrecedent = intCpt
-                Me.lblBENEF_REPERE.Text = General.Traduire("Groupe") & " " & General.TransformeCStr(Me.drListeGroupe(intCpt).Item("BENEF_REPERE"), False, True)
+                Me.lblBENEF_REPERE.Text = TurboDLL.General.Traduire("Groupe") & " " & TurboDLL.General.TransformeCStr(Me.drListeGroupe(intCpt).Item("BENEF_REPERE"), False, True)
                 ' The group separator and decimal mark follow the current culture. For example,
                 ' 1234567.5 prints as 1,234,567.50 EUR under an English culture.
-                Me.lblBENEF_MONTANT.Text = Format(General.TransformeCDbl(Me.drListeGroupe(intCpt).Item("BENEF_MONTANT"), 0), "###,###,###,###,###,##0.00") & " EUR "
+                Me.lblBENEF_MONTANT.Text = Format(TurboDLL.General.TransformeCDbl(Me.drListeGroupe(intCpt).Item("BENEF_MONTANT"), 0), "###,###,###,###,###,##0.00") & " EUR "
 
-                If General.TransformeCStr(Me.drListeGroupe(intCpt).Item("BENEF_AUTO"), False, True) = True Then
-                    Me.lblAuto.Text = General.Traduire("Vir. Auto")
+                If TurboDLL.General.TransformeCStr(Me.drListeGroupe(intCpt).Item("BENEF_AUTO"), False, True) = True Then
+                    Me.lblAuto.Text = TurboDLL.General.Traduire("Vir. Auto")
                 Else
                     Me.lblAuto.Text = ""
                 End If

@@ -34,10 +34,10 @@ Partial Public Class XR_VIRINT_EnCours
                 intDetailPrecedent = -1
                 Select Case lstAffichageAEffectuer(intIndex)
                     Case SelectionEnCoursDeTraitement.EnAttente
-                        lblTitre1.Text = General.Traduire("virements SEPA en attente (non remis)")
-                        lblTitre2.Text = General.Traduire("virements SEPA en attente (non remis)")
-                        lblTitre3.Text = General.Traduire("virements SEPA en attente (non remis)")
-                        lblTitre4.Text = General.Traduire("virements SEPA en attente (non remis)")
+                        lblTitre1.Text = TurboDLL.General.Traduire("virements SEPA en attente (non remis)")
+                        lblTitre2.Text = TurboDLL.General.Traduire("virements SEPA en attente (non remis)")
+                        lblTitre3.Text = TurboDLL.General.Traduire("virements SEPA en attente (non remis)")
+                        lblTitre4.Text = TurboDLL.General.Traduire("virements SEPA en attente (non remis)")
                         lblTitreHeader1.Text = lblTitre1.Text
                         lblTitreHeader2.Text = lblTitre2.Text
                         lblTitreHeader3.Text = lblTitre3.Text
@@ -54,15 +54,15 @@ Partial Public Class XR_VIRINT_EnCours
                             ' prints for this group.
                             dbDetailAAfficher.Visible = False
                         End If
-                        lblTotal1.Text = General.Traduire("Nombre de virements SEPA en attente (non remis) :") & drNonRemis.Length.ToString
-                        lblTotal2.Text = General.Traduire("Nombre de virements SEPA en attente (non remis) :") & drNonRemis.Length.ToString
-                        lblTotal3.Text = General.Traduire("Nombre de virements SEPA en attente (non remis) :") & drNonRemis.Length.ToString
-                        lblTotal4.Text = General.Traduire("Nombre de virements SEPA en attente (non remis) :") & drNonRemis.Length.ToString
+                        lblTotal1.Text = TurboDLL.General.Traduire("Nombre de virements SEPA en attente (non remis) :") & drNonRemis.Length.ToString
+                        lblTotal2.Text = TurboDLL.General.Traduire("Nombre de virements SEPA en attente (non remis) :") & drNonRemis.Length.ToString
+                        lblTotal3.Text = TurboDLL.General.Traduire("Nombre de virements SEPA en attente (non remis) :") & drNonRemis.Length.ToString
+                        lblTotal4.Text = TurboDLL.General.Traduire("Nombre de virements SEPA en attente (non remis) :") & drNonRemis.Length.ToString
                     Case SelectionEnCoursDeTraitement.RemiseEtExecute
-                        lblTitre1.Text = General.Traduire("virements SEPA remis et exécutés")
-                        lblTitre2.Text = General.Traduire("virements SEPA remis et exécutés")
-                        lblTitre3.Text = General.Traduire("virements SEPA remis et exécutés")
-                        lblTitre4.Text = General.Traduire("virements SEPA remis et exécutés")
+                        lblTitre1.Text = TurboDLL.General.Traduire("virements SEPA remis et exécutés")
+                        lblTitre2.Text = TurboDLL.General.Traduire("virements SEPA remis et exécutés")
+                        lblTitre3.Text = TurboDLL.General.Traduire("virements SEPA remis et exécutés")
+                        lblTitre4.Text = TurboDLL.General.Traduire("virements SEPA remis et exécutés")
                         lblTitreHeader1.Text = lblTitre1.Text
                         lblTitreHeader2.Text = lblTitre2.Text
                         lblTitreHeader3.Text = lblTitre3.Text
@@ -75,15 +75,15 @@ Partial Public Class XR_VIRINT_EnCours
                         Else
                             dbDetailAAfficher.Visible = False
                         End If
-                        lblTotal1.Text = General.Traduire("Nombre de virements SEPA remis et exécutés :") & drRemisEchus.Length.ToString
-                        lblTotal2.Text = General.Traduire("Nombre de virements SEPA remis et exécutés :") & drRemisEchus.Length.ToString
-                        lblTotal3.Text = General.Traduire("Nombre de virements SEPA remis et exécutés :") & drRemisEchus.Length.ToString
-                        lblTotal4.Text = General.Traduire("Nombre de virements SEPA remis et exécutés :") & drRemisEchus.Length.ToString
+                        lblTotal1.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et exécutés :") & drRemisEchus.Length.ToString
+                        lblTotal2.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et exécutés :") & drRemisEchus.Length.ToString
+                        lblTotal3.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et exécutés :") & drRemisEchus.Length.ToString
+                        lblTotal4.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et exécutés :") & drRemisEchus.Length.ToString
                     Case SelectionEnCoursDeTraitement.RemiseEtNonExecute
-                        lblTitre1.Text = General.Traduire("virements SEPA remis et non exécutés")
-                        lblTitre2.Text = General.Traduire("virements SEPA remis et non exécutés")
-                        lblTitre3.Text = General.Traduire("virements SEPA remis et non exécutés")
-                        lblTitre4.Text = General.Traduire("virements SEPA remis et non exécutés")
+                        lblTitre1.Text = TurboDLL.General.Traduire("virements SEPA remis et non exécutés")
+                        lblTitre2.Text = TurboDLL.General.Traduire("virements SEPA remis et non exécutés")
+                        lblTitre3.Text = TurboDLL.General.Traduire("virements SEPA remis et non exécutés")
+                        lblTitre4.Text = TurboDLL.General.Traduire("virements SEPA remis et non exécutés")
                         lblTitreHeader1.Text = lblTitre1.Text
                         lblTitreHeader2.Text = lblTitre2.Text
                         lblTitreHeader3.Text = lblTitre3.Text
@@ -96,10 +96,10 @@ Partial Public Class XR_VIRINT_EnCours
                         Else
                             dbDetailAAfficher.Visible = False
                         End If
-                        lblTotal1.Text = General.Traduire("Nombre de virements SEPA remis et non exécutés :") & drRemisNonEchus.Length.ToString
-                        lblTotal2.Text = General.Traduire("Nombre de virements SEPA remis et non exécutés :") & drRemisNonEchus.Length.ToString
-                        lblTotal3.Text = General.Traduire("Nombre de virements SEPA remis et non exécutés :") & drRemisNonEchus.Length.ToString
-                        lblTotal4.Text = General.Traduire("Nombre de virements SEPA remis et non exécutés :") & drRemisNonEchus.Length.ToString
+                        lblTotal1.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et non exécutés :") & drRemisNonEchus.Length.ToString
+                        lblTotal2.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et non exécutés :") & drRemisNonEchus.Length.ToString
+                        lblTotal3.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et non exécutés :") & drRemisNonEchus.Length.ToString
+                        lblTotal4.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et non exécutés :") & drRemisNonEchus.Length.ToString
                 End Select
 
                 ' If the group header has already shown this heading, the detail heading band is
@@ -202,9 +202,9 @@ Partial Public Class XR_VIRINT_EnCours
         ' This is an exact, case-sensitive match on the string "True". Any other value, including
         ' Nothing, gives the standard title.
         If strbln_rft = "True" Then
-            lbltitre.Text = General.Traduire("Détail de l'encours des virements internationaux à exécution déplacée")
+            lbltitre.Text = TurboDLL.General.Traduire("Détail de l'encours des virements internationaux à exécution déplacée")
         Else
-            lbltitre.Text = General.Traduire("Détail de l'encours des virements internationaux")
+            lbltitre.Text = TurboDLL.General.Traduire("Détail de l'encours des virements internationaux")
         End If
 
     End Sub

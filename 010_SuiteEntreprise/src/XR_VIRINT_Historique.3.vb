@@ -148,7 +148,7 @@ Partial Public Class XR_VIRINT_Historique
                 Dim decMontantSaisi As Decimal = TransformeCDec(rwVirement("VIR_MONTANT"), 0D)
 
                 Dim dblCVMTEuros As Double = 0
-                dblCVMTEuros = General.getContreValeurMontantEnEuros(decMontantSaisi, strDevise, blnDetailVirementReussie)
+                dblCVMTEuros = TurboDLL.General.getContreValeurMontantEnEuros(decMontantSaisi, strDevise, blnDetailVirementReussie)
                 If blnDetailVirementReussie = False Then
                     ' Once the total is Nothing, HasValue is False below, and the loop stops
                     ' instead of adding further amounts.

@@ -876,7 +876,7 @@ Module mNavBarControl
                 End If
 
                 ' Verrouiller tout le module pour eviter les e/s en meme temps
-                If BaseDeDonnees.ConnexionVerouiller(gintIdUtilisateur, 0, 0, 0, -1, 0, General.ListeTypeElement.TYPE_RELEVE_GROUPE1) = True Then
+                If BaseDeDonnees.ConnexionVerouiller(gintIdUtilisateur, 0, 0, 0, -1, 0, TurboDLL.General.ListeTypeElement.TYPE_RELEVE_GROUPE1) = True Then
 
                     ';---------------------------------------------------------------------------------------------
                     ' Bug #20079
@@ -1724,7 +1724,7 @@ Module mNavBarControl
                         ' lock shows message 8107 and runs none of this.
                         If gblnIntegrationAuto Then
                             ' verouiller tout le module pour eviter les e/s en meme temps
-                            If BaseDeDonnees.ConnexionVerouiller(gintIdUtilisateur, 0, 0, 0, -1, 0, General.ListeTypeElement.TYPE_RELEVE_GROUPE1) = True Then
+                            If BaseDeDonnees.ConnexionVerouiller(gintIdUtilisateur, 0, 0, 0, -1, 0, TurboDLL.General.ListeTypeElement.TYPE_RELEVE_GROUPE1) = True Then
                                 System.Windows.Forms.Application.DoEvents()
                                 Dim frmTemp As FormAttenteUtilisateur = New FormAttenteUtilisateur(ListeModule.ModuleReleve.REL_FICHIERS_A_INTEGRER, True, False)
                                 frmTemp.ShowDialog(gfrmMainForm)
@@ -1771,7 +1771,7 @@ Module mNavBarControl
                         ' On est oblige ici de generer le releve 
                         ' puisque les comptes de l'utilidateur on pas encore ete généré
                         ' On genere si necessaire les balances AX/EX/CX et le releve
-                        If BaseDeDonnees.ConnexionVerouiller(gintIdUtilisateur, 0, 0, 0, -1, 0, General.ListeTypeElement.TYPE_RELEVE_GROUPE1) = True Then
+                        If BaseDeDonnees.ConnexionVerouiller(gintIdUtilisateur, 0, 0, 0, -1, 0, TurboDLL.General.ListeTypeElement.TYPE_RELEVE_GROUPE1) = True Then
                             If Releve.ReleveGenerationNecessaire() Then
                                 Dim frmTemp As FormAttenteUtilisateur
                                 frmTemp = New FormAttenteUtilisateur(ListeModule.ModuleReleve.REL_TABLEAU_DE_TRESORERIE_DETAILLE, False)
@@ -1790,7 +1790,7 @@ Module mNavBarControl
                         ' On est oblige ici de generer le releve 
                         ' puisque les comptes de l'utilidateur on pas encore ete généré
                         ' On genere si necessaire les balances AX/EX/CX et le releve
-                        If BaseDeDonnees.ConnexionVerouiller(gintIdUtilisateur, 0, 0, 0, -1, 0, General.ListeTypeElement.TYPE_RELEVE_GROUPE1) = True Then
+                        If BaseDeDonnees.ConnexionVerouiller(gintIdUtilisateur, 0, 0, 0, -1, 0, TurboDLL.General.ListeTypeElement.TYPE_RELEVE_GROUPE1) = True Then
                             ' Generation runs under the module lock before the layout, so the
                             ' detailed table is built on generated data when the lock is granted.
                             If Releve.ReleveGenerationNecessaire() Then
@@ -1843,7 +1843,7 @@ Module mNavBarControl
                         ' Balancing transfers and excess placement regenerate the statement under
                         ' the module lock, as the detailed table does, before the synchronisation
                         ' check and the layout.
-                        If BaseDeDonnees.ConnexionVerouiller(gintIdUtilisateur, 0, 0, 0, -1, 0, General.ListeTypeElement.TYPE_RELEVE_GROUPE1) = True Then
+                        If BaseDeDonnees.ConnexionVerouiller(gintIdUtilisateur, 0, 0, 0, -1, 0, TurboDLL.General.ListeTypeElement.TYPE_RELEVE_GROUPE1) = True Then
                             If Releve.ReleveGenerationNecessaire() Then
                                 Dim frmTemp As FormAttenteUtilisateur
                                 frmTemp = New FormAttenteUtilisateur(ListeModule.ModuleReleve.REL_TABLEAU_DE_TRESORERIE_DETAILLE, False)
@@ -1866,7 +1866,7 @@ Module mNavBarControl
                         RechercheMAJPanelRecherche()
 
                     Case AccesModules.ListeModule.ModuleTresorerie.TRESO_PLACEMENT_EXCEDENT
-                        If BaseDeDonnees.ConnexionVerouiller(gintIdUtilisateur, 0, 0, 0, -1, 0, General.ListeTypeElement.TYPE_RELEVE_GROUPE1) = True Then
+                        If BaseDeDonnees.ConnexionVerouiller(gintIdUtilisateur, 0, 0, 0, -1, 0, TurboDLL.General.ListeTypeElement.TYPE_RELEVE_GROUPE1) = True Then
                             If Releve.ReleveGenerationNecessaire() Then
                                 Dim frmTemp As FormAttenteUtilisateur
                                 frmTemp = New FormAttenteUtilisateur(ListeModule.ModuleReleve.REL_TABLEAU_DE_TRESORERIE_DETAILLE, False)

@@ -2,10 +2,8 @@ Imports SuiteEntreprise
 Imports TurboDLL
 Imports System.IO
 
-Namespace Global.LormeTia
 Partial Module Releves
 
-    Private TableDetailFichierInfoComplementaire As DataTable
 
 #Region "Camt054"
 
@@ -489,4 +487,3 @@ Partial Module Releves
 #End Region
 
 End Module
-End Namespace

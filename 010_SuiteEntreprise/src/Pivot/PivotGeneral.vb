@@ -4,7 +4,7 @@ Imports TurboDLL.BaseDeDonnees
 Imports TurboDLL.AccesModules
 
 Namespace Pivot
-Module PivotGeneral
+Public Module PivotGeneral
 
 #Region "Enumération"
 

@@ -259,13 +259,13 @@ Public Class TransactionInformation
         strSocCode = ValeurNumeriqueSql(strSocCode)
 
         If strNomDestinataire Is Nothing Then
-            strNomDestFinal = General.CutString(Destinataire.Nom, 24)
+            strNomDestFinal = TurboDLL.General.CutString(Destinataire.Nom, 24)
         Else
             strNomDestFinal = strNomDestinataire
         End If
 
         If strCodeDestinataire Is Nothing Then
-            strCodeDestFinal = General.CutString(Destinataire.Nom, 20)
+            strCodeDestFinal = TurboDLL.General.CutString(Destinataire.Nom, 20)
         Else
             strCodeDestFinal = strCodeDestinataire
         End If
@@ -312,11 +312,11 @@ Public Class TransactionInformation
         ' The agency table is queried with encrypted bank and branch codes and its result is
         ' decrypted, so the codes are compared in their stored encrypted form.
         Dim strAgenceCrypte As String = CStr(BaseDeDonnees.RecupererDonneeChamp(strTableKnowAgceName, strDataSearch1, strDataSearch2,
-                             "code_banque = '" & EchapperSql(General.Crypter(General.GetCodeBanqueFromRIB(Me.DomiciliationBancaireDestinataire.BBAN))) &
-                             "' AND code_agence = '" & EchapperSql(General.Crypter(General.GetCodeGuichetFromRIB(Me.DomiciliationBancaireDestinataire.BBAN))) & "'", ""))
+                             "code_banque = '" & EchapperSql(TurboDLL.General.Crypter(TurboDLL.General.GetCodeBanqueFromRIB(Me.DomiciliationBancaireDestinataire.BBAN))) &
+                             "' AND code_agence = '" & EchapperSql(TurboDLL.General.Crypter(TurboDLL.General.GetCodeGuichetFromRIB(Me.DomiciliationBancaireDestinataire.BBAN))) & "'", ""))
 
         If strAgenceCrypte IsNot Nothing Then
-            strAgence = General.DeCrypter(strAgenceCrypte)
+            strAgence = TurboDLL.General.DeCrypter(strAgenceCrypte)
         Else
             strAgence = ""
         End If
@@ -324,8 +324,8 @@ Public Class TransactionInformation
         ' The BBAN is split into bank code, branch code, account number and RIB key. Each part is
         ' escaped because it sits inside quotes.
         Dim strRequete As String = String.Format("INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_CB, DOD_CG, DOD_COMPTE, DOD_CLERIB, DOD_AGENCE) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}')",
-                                                 strIdDest, EchapperSql(General.GetCodeBanqueFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)), EchapperSql(General.GetCodeGuichetFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)),
-                                                 EchapperSql(General.GetNumeroDeCompteFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)), EchapperSql(General.GetClefRibFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)), EchapperSql(strAgence))
+                                                 strIdDest, EchapperSql(TurboDLL.General.GetCodeBanqueFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)), EchapperSql(TurboDLL.General.GetCodeGuichetFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)),
+                                                 EchapperSql(TurboDLL.General.GetNumeroDeCompteFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)), EchapperSql(TurboDLL.General.GetClefRibFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)), EchapperSql(strAgence))
 
         BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModulePrelevement.BDD)
 
@@ -352,13 +352,13 @@ Public Class TransactionInformation
         strSocCode = ValeurNumeriqueSql(strSocCode)
 
         If strNomBeneficiaire Is Nothing Then
-            strNomBenefFinal = General.CutString(Destinataire.Nom, 24)
+            strNomBenefFinal = TurboDLL.General.CutString(Destinataire.Nom, 24)
         Else
             strNomBenefFinal = strNomBeneficiaire
         End If
 
         If strCodeBeneficiaire Is Nothing Then
-            strCodeBenefFinal = General.CutString(Destinataire.Nom, 20)
+            strCodeBenefFinal = TurboDLL.General.CutString(Destinataire.Nom, 20)
         Else
             strCodeBenefFinal = strCodeBeneficiaire
         End If
@@ -398,18 +398,18 @@ Public Class TransactionInformation
         Dim strDataSearch2 As String = "libelle2_agence"
 
         Dim strAgenceCrypte As String = CStr(BaseDeDonnees.RecupererDonneeChamp(strTableKnowAgceName, strDataSearch1, strDataSearch2,
-                             "code_banque = '" & EchapperSql(General.Crypter(General.GetCodeBanqueFromRIB(Me.DomiciliationBancaireDestinataire.BBAN))) &
-                             "' AND code_agence = '" & EchapperSql(General.Crypter(General.GetCodeGuichetFromRIB(Me.DomiciliationBancaireDestinataire.BBAN))) & "'", ""))
+                             "code_banque = '" & EchapperSql(TurboDLL.General.Crypter(TurboDLL.General.GetCodeBanqueFromRIB(Me.DomiciliationBancaireDestinataire.BBAN))) &
+                             "' AND code_agence = '" & EchapperSql(TurboDLL.General.Crypter(TurboDLL.General.GetCodeGuichetFromRIB(Me.DomiciliationBancaireDestinataire.BBAN))) & "'", ""))
 
         If strAgenceCrypte IsNot Nothing Then
-            strAgence = General.DeCrypter(strAgenceCrypte)
+            strAgence = TurboDLL.General.DeCrypter(strAgenceCrypte)
         Else
             strAgence = ""
         End If
 
         Dim strRequete As String = String.Format("INSERT INTO DOMICILIATION_BENEFICIAIRE (ID_BENEF, DOB_CB, DOB_CG, DOB_COMPTE, DOB_CLERIB, DOB_AGENCE) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}')",
-                                                 strIdBenef, EchapperSql(General.GetCodeBanqueFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)), EchapperSql(General.GetCodeGuichetFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)),
-                                                 EchapperSql(General.GetNumeroDeCompteFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)), EchapperSql(General.GetClefRibFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)), EchapperSql(strAgence))
+                                                 strIdBenef, EchapperSql(TurboDLL.General.GetCodeBanqueFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)), EchapperSql(TurboDLL.General.GetCodeGuichetFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)),
+                                                 EchapperSql(TurboDLL.General.GetNumeroDeCompteFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)), EchapperSql(TurboDLL.General.GetClefRibFromRIB(Me.DomiciliationBancaireDestinataire.BBAN)), EchapperSql(strAgence))
 
         BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleVirement.BDD)
 
