@@ -431,7 +431,7 @@ Module Accueil
                                 ' 2-a) si la mise à jour automatique est activé alors on ne fait rien
                                 '   les versions sont silent
                                 ' Il va y voir que si le nombre d'essai est inférieur ou égale à 5
-                                If gstrMAJAutoRalreRex = "1" AndAlso strMAJInstalle <> "1" AndAlso IsNumeric(strNBEssaisMAJ) AndAlso strNBEssaisMAJ <= 5 Then
+                                If gstrMAJAutoBPeuro = "1" AndAlso strMAJInstalle <> "1" AndAlso IsNumeric(strNBEssaisMAJ) AndAlso strNBEssaisMAJ <= 5 Then
                                     gfrmMainForm.meFrame2DemarrageSuiteEntreprise.Text = TurboDLL.General.Traduire("Votre version est à jour")
                                     gfrmMainForm.lciFrame2DemarrageSuiteEntrepriseBouttonTurboUpdate.ContentVisible = False
                                     gfrmMainForm.lciFrame2DemarrageSuiteEntrepriseLienMAJ.ContentVisible = False
@@ -448,7 +448,7 @@ Module Accueil
                                     gfrmMainForm.lciFrame2DemarrageSuiteEntrepriseLienMAJ.ContentVisible = True
                                     ' Auto-update on with InstallationMAJ = "1" means the download
                                     ' is done and only the install click remains.
-                                    If gstrMAJAutoRalreRex = "1" AndAlso strMAJInstalle = "1" Then
+                                    If gstrMAJAutoBPeuro = "1" AndAlso strMAJInstalle = "1" Then
                                         gfrmMainForm.meFrame2DemarrageSuiteEntreprise.Text = TurboDLL.General.Traduire("Téléchargement terminé, veuillez cliquer sur le bouton") & " """ & TurboDLL.General.Traduire("Mise à jour") & """ " & TurboDLL.General.Traduire("pour mettre à jour le logiciel :") & " "
                                     Else
                                         gfrmMainForm.meFrame2DemarrageSuiteEntreprise.Text = TurboDLL.General.Traduire("Veuillez cliquer sur le bouton") & " """ & TurboDLL.General.Traduire("Mise à jour") & """ " & TurboDLL.General.Traduire("pour mettre à jour le logiciel :") & " "

@@ -169,13 +169,13 @@ Partial Module CofaceRating1
         ' result. Cancellation returns False.
         Dim blnSynchroOk, blnMarqueDateSyncroComptes As Boolean
         Dim wclsCofaceRatingInfosTireCoface As CofaceRatingInfosTireCoface = Nothing
-        Dim cn As OleDb.OleDbConnection = Nothing
+        Dim cn As OleDbConnection = Nothing
         Dim cnSql As SqlClient.SqlConnection = Nothing
         Dim MyData As New DataSet
         Dim sConnection As String = ""
         Dim strChaineRequete As String = ""
         Dim strFichierSource As String = ""
-        Dim dataAdapter As OleDb.OleDbDataAdapter
+        Dim dataAdapter As OleDbDataAdapter
         Dim dataAdapterSql As SqlClient.SqlDataAdapter
         Dim dtPortefeuillesSelectionnes As DataTable = Nothing
         Dim pos As Integer = -1
@@ -222,10 +222,10 @@ Partial Module CofaceRating1
 
             Try
                 If cnSql Is Nothing Then
-                    cn = New OleDb.OleDbConnection(sConnection)
+                    cn = New OleDbConnection(sConnection)
                     cn.Open()
 
-                    dataAdapter = New OleDb.OleDbDataAdapter(strChaineRequete, cn)
+                    dataAdapter = New OleDbDataAdapter(strChaineRequete, cn)
                     dataAdapter.Fill(MyData, "Comptes Coface")
 
                 Else
@@ -263,10 +263,10 @@ Partial Module CofaceRating1
 
                     Try
                         If cnSql Is Nothing Then
-                            cn = New OleDb.OleDbConnection(sConnection)
+                            cn = New OleDbConnection(sConnection)
                             cn.Open()
 
-                            dataAdapter = New OleDb.OleDbDataAdapter(strChaineRequete, cn)
+                            dataAdapter = New OleDbDataAdapter(strChaineRequete, cn)
                             dataAdapter.Fill(MyData, "Societes")
                         Else
                             dataAdapterSql = New SqlClient.SqlDataAdapter(strChaineRequete, cnSql)
@@ -312,10 +312,10 @@ Partial Module CofaceRating1
 
                         Try
                             If cnSql Is Nothing Then
-                                cn = New OleDb.OleDbConnection(sConnection)
+                                cn = New OleDbConnection(sConnection)
                                 cn.Open()
 
-                                Dim cmdMAJ As New OleDb.OleDbCommand(UpdLocal, cn)
+                                Dim cmdMAJ As New OleDbCommand(UpdLocal, cn)
                                 intNbLignesMAJ = cmdMAJ.ExecuteNonQuery()
                             Else
                                 Dim cmdMAJSql As New SqlClient.SqlCommand(UpdLocal, cnSql)
@@ -351,7 +351,7 @@ LibererRessources1:
         Dim listeClientsPortefeuille As DataTable = Nothing
         Dim listeSIRENPortefeuilleCoface As DataTable = Nothing
         Dim sConnection As String = ""
-        Dim cn As OleDb.OleDbConnection = Nothing
+        Dim cn As OleDbConnection = Nothing
         Dim pos As Integer = -1
         Dim dvListeClientsPortefeuilleSQl As DataView = Nothing
         Dim dvListeSIRENPortefeuilleCoface As DataView = Nothing
@@ -381,10 +381,10 @@ LibererRessources1:
 
             Try
                 If cnSql Is Nothing Then
-                    cn = New OleDb.OleDbConnection(sConnection)
+                    cn = New OleDbConnection(sConnection)
                     cn.Open()
 
-                    Dim dataAdapter As New OleDb.OleDbDataAdapter(strChaineRequete, cn)
+                    Dim dataAdapter As New OleDbDataAdapter(strChaineRequete, cn)
                     dataAdapter.Fill(MyData, "Client")
                     listeClientsPortefeuille = MyData.Tables("Client")
                 Else

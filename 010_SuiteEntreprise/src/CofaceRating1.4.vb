@@ -27,7 +27,7 @@ Partial Module CofaceRating1
         Dim mblnDeltaClient As Boolean = False
         Dim mblnDeltaHistoGammeTaux As Boolean = False
 
-        Dim dataAdapator As OleDb.OleDbDataAdapter
+        Dim dataAdapator As OleDbDataAdapter
         Dim dataAdapatorSQL As SqlClient.SqlDataAdapter
         Dim drwSociete, drwSocieteDelta As DataRow
 
@@ -179,7 +179,7 @@ Partial Module CofaceRating1
         Dim dateRecup As Date = Nothing
         Dim mblnClientExistant As Boolean = False
         Dim objConnBase As SqlClient.SqlConnection = Nothing
-        Dim dataAdapator As OleDb.OleDbDataAdapter
+        Dim dataAdapator As OleDbDataAdapter
         Dim dataAdapatorSQL As SqlClient.SqlDataAdapter
 
         If BaseDeDonnees.glstBddSql IsNot Nothing Then
@@ -355,7 +355,7 @@ clotureRecupClientCoface:
                                                                        ";Persist Security Info=False"
 
             Try
-                Dim dataAdapator As OleDb.OleDbDataAdapter
+                Dim dataAdapator As OleDbDataAdapter
                 Dim dataAdapatorSQL As SqlClient.SqlDataAdapter
                 If objConnBase Is Nothing Then
                     cnSourceClientConnecte = New OleDbConnection(strCheminBaseMDBDistante)
@@ -389,7 +389,7 @@ clotureRecupClientCoface:
                                                                            ";Persist Security Info=False"
 
             Try
-                Dim dataAdapator As OleDb.OleDbDataAdapter
+                Dim dataAdapator As OleDbDataAdapter
                 Dim dataAdapatorSQL As SqlClient.SqlDataAdapter
                 If objConnBase Is Nothing Then
                     cnSourceClientConnecte = New OleDbConnection(strCheminBaseMDBDistante)
@@ -436,7 +436,7 @@ clotureRecupClientCoface:
                                                                                    ";Persist Security Info=False"
 
                         Dim sqlCommand As SqlClient.SqlCommand
-                        Dim oleDBcommand As OleDb.OleDbCommand
+                        Dim oleDBcommand As OleDbCommand
                         Try
                             If objConnBase Is Nothing Then
                                 cnSourceClientConnecte = New OleDbConnection(strCheminBaseMDBDistante)
@@ -476,7 +476,7 @@ clotureRecupClientCoface:
                                                                                ";Persist Security Info=False"
 
                     Dim sqlCommand As SqlClient.SqlCommand
-                    Dim oleDBcommand As OleDb.OleDbCommand
+                    Dim oleDBcommand As OleDbCommand
                     Try
                         If objConnBase Is Nothing Then
                             cnSourceClientConnecte = New OleDbConnection(strCheminBaseMDBDistante)

@@ -603,7 +603,7 @@ Partial Module CofaceRating1
         Dim dtbClient As DataTable = Nothing
         Dim clsCofaceRatingInfosTireCoface As CofaceRatingInfosTireCoface = Nothing
 
-        Dim ConnexionAccessTire As OleDb.OleDbConnection = Nothing
+        Dim ConnexionAccessTire As OleDbConnection = Nothing
         Dim dtsPtfw As New DataSet
         Dim intIDSoc As Integer = -1
 
@@ -627,11 +627,11 @@ Partial Module CofaceRating1
 
             Try
                 If (connHandle Is Nothing) Then
-                    ConnexionAccessTire = New OleDb.OleDbConnection(connectionStringTire)
+                    ConnexionAccessTire = New OleDbConnection(connectionStringTire)
 
                     ConnexionAccessTire.Open()
 
-                    Dim dtaClientOle As New OleDb.OleDbDataAdapter(strRequete, ConnexionAccessTire)
+                    Dim dtaClientOle As New OleDbDataAdapter(strRequete, ConnexionAccessTire)
                     dtaClientOle.Fill(dtsPtfw, "Client")
                 Else
                     Dim dtaClientSql As New SqlClient.SqlDataAdapter(strRequete, connHandle)

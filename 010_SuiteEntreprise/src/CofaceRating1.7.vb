@@ -478,7 +478,7 @@ Partial Module CofaceRating1
         Dim sReq As String = ""
         Dim dataTableResultat As DataTable = Nothing             ' DataTable qui sert a recuperer le resultat de la requete
         Dim CofaceRatingInfosTireCoface As CofaceRatingInfosTireCoface = Nothing
-        Dim oleCnx As OleDb.OleDbConnection = Nothing
+        Dim oleCnx As OleDbConnection = Nothing
         Dim sConn As String
         Dim sBaseAUtiliser As String
         Dim dtsRequetes As New DataSet
@@ -507,9 +507,9 @@ Partial Module CofaceRating1
             'On fait un try catch pour eviter que le traitement s'arrete en cas de soucis access
             Try
                 If sqlCnx Is Nothing Then
-                    oleCnx = New OleDb.OleDbConnection(sConn)
+                    oleCnx = New OleDbConnection(sConn)
                     oleCnx.Open()
-                    Dim oleDaRq As New OleDb.OleDbDataAdapter(sReq, oleCnx)
+                    Dim oleDaRq As New OleDbDataAdapter(sReq, oleCnx)
                     ' A Nothing SIREN is sent as an empty string, which matches no row.
                     oleDaRq.SelectCommand.Parameters.AddWithValue("@CLI_SIREN", If(strSIREN, ""))
                     oleDaRq.Fill(dtsRequetes, "rating")
@@ -601,7 +601,7 @@ Partial Module CofaceRating1
     '-----------------------------------------------------
     Private Function CofaceRatingExecuterCommande(ByVal strSql As String, ByVal tabNoms() As String, ByVal tabValeurs() As Object, _
                                                   Optional ByVal dtbResultat As DataTable = Nothing) As Integer
-        Dim oleCnx As OleDb.OleDbConnection = Nothing
+        Dim oleCnx As OleDbConnection = Nothing
         Dim sqlCnx As SqlClient.SqlConnection = Nothing
         Dim cmd As System.Data.Common.DbCommand
         Dim sConn As String
@@ -613,9 +613,9 @@ Partial Module CofaceRating1
 
             If sqlCnx Is Nothing Then
                 sConn = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass() & ";Data Source=" & Path.Combine(gstrCheminDonnees, "SE_cofacerating.accdb") & ";Mode=" & ADODB.ConnectModeEnum.adModeReadWrite & ";Persist Security Info=False"
-                oleCnx = New OleDb.OleDbConnection(sConn)
+                oleCnx = New OleDbConnection(sConn)
                 oleCnx.Open()
-                cmd = New OleDb.OleDbCommand(strSql, oleCnx)
+                cmd = New OleDbCommand(strSql, oleCnx)
             Else
                 cmd = New SqlClient.SqlCommand(strSql, sqlCnx)
             End If
@@ -675,8 +675,8 @@ Partial Module CofaceRating1
         Dim dtbListeOperations As DataTable = Nothing
         Dim dtrLigneOperation As DataRow
         Dim blnValideAlimenationTableClient As Boolean = False
-        Dim cnx As OleDb.OleDbConnection = Nothing
-        Dim OleDaRq As OleDb.OleDbDataAdapter
+        Dim cnx As OleDbConnection = Nothing
+        Dim OleDaRq As OleDbDataAdapter
         Dim sqlDaRq As SqlClient.SqlDataAdapter
         Dim dtsRequetes As New DataSet
         Dim sBaseAUtiliser As String = ""
@@ -711,9 +711,9 @@ Partial Module CofaceRating1
             'on declare le try catch ici pour eviter que le thread s'arrete en cas de pb sur access
             Try
                 If sqlCnx Is Nothing Then
-                    cnx = New OleDb.OleDbConnection(sConn)
+                    cnx = New OleDbConnection(sConn)
                     cnx.Open()
-                    OleDaRq = New OleDb.OleDbDataAdapter(strSql, cnx)
+                    OleDaRq = New OleDbDataAdapter(strSql, cnx)
                     OleDaRq.Fill(dtsRequetes, "SuiteEntreprise")
                 Else
                     sqlDaRq = New SqlClient.SqlDataAdapter(strSql, sqlCnx)

@@ -230,7 +230,7 @@ Partial Module CofaceRating1
         Dim strRequeteSiren As String = ""
         Dim strCheminBase As String
         Dim strConnexionCoface As String
-        Dim cnxBddCoface As OleDb.OleDbConnection
+        Dim cnxBddCoface As OleDbConnection
         Dim cnxBddCofaceSql As SqlClient.SqlConnection
 
         cnxBddCoface = Nothing
@@ -271,10 +271,10 @@ Partial Module CofaceRating1
 
             If cnxBddCofaceSql Is Nothing Then
                 ' Ouverture de la connexion à la base COFACE
-                cnxBddCoface = New OleDb.OleDbConnection(strConnexionCoface)
+                cnxBddCoface = New OleDbConnection(strConnexionCoface)
                 cnxBddCoface.Open()
                 ' Création du dataAdaptor
-                Dim dataAdapteurCoface As New OleDb.OleDbDataAdapter(strRequeteSiren, cnxBddCoface)
+                Dim dataAdapteurCoface As New OleDbDataAdapter(strRequeteSiren, cnxBddCoface)
                 ' Remplissage du dataSet
                 dataAdapteurCoface.Fill(dataSetRecup, "Coface")
             Else
@@ -311,10 +311,10 @@ Partial Module CofaceRating1
 
             If cnxBddCofaceSql Is Nothing Then
                 ' Ouverture de la connexion à la base COFACE
-                cnxBddCoface = New OleDb.OleDbConnection(strConnexionCoface)
+                cnxBddCoface = New OleDbConnection(strConnexionCoface)
                 cnxBddCoface.Open()
                 ' Création du dataAdaptor
-                Dim dataAdapteurClientCoface As New OleDb.OleDbDataAdapter(strRequeteSiren, cnxBddCoface)
+                Dim dataAdapteurClientCoface As New OleDbDataAdapter(strRequeteSiren, cnxBddCoface)
                 dataAdapteurClientCoface.Fill(dataSetRecup, "Client")
             Else
                 Dim dataAdapteurClientCofaceSql As New SqlClient.SqlDataAdapter(strRequeteSiren, cnxBddCofaceSql)

@@ -29,9 +29,9 @@ Partial Public Class FormAccueilParamParapheur
     ''' Each connection is created without a connection string and cannot be opened until one is
     ''' assigned.
     ''' </summary>
-    Private gConnexionSOCW As New System.Data.OleDb.OleDbConnection
-    Private gConnexionETEW As New System.Data.OleDb.OleDbConnection
-    Private gConnexionLOGW As New System.Data.OleDb.OleDbConnection
+    Private gConnexionSOCW As New OleDbConnection
+    Private gConnexionETEW As New OleDbConnection
+    Private gConnexionLOGW As New OleDbConnection
     Private gConnexionSOCW_SQL As New System.Data.SqlClient.SqlConnection
     Private gConnexionETEW_SQL As New System.Data.SqlClient.SqlConnection
     Private gConnexionLOGW_SQL As New System.Data.SqlClient.SqlConnection

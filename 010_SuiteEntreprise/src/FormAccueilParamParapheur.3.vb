@@ -44,8 +44,8 @@ Partial Public Class FormAccueilParamParapheur
         Dim objConnexionLOG As Object = BaseDeDonnees.RecupererObjConnBases(BaseDeDonnees.ListeBDD.LOG, True)
         ' The LOG connection may be OleDb or SqlClient and is kept in the matching field; any
         ' other type leaves both fields untouched.
-        If (objConnexionLOG.GetType Is GetType(OleDb.OleDbConnection)) Then
-            gConnexionLOGW = CType(objConnexionLOG, OleDb.OleDbConnection)
+        If (objConnexionLOG.GetType Is GetType(OleDbConnection)) Then
+            gConnexionLOGW = CType(objConnexionLOG, OleDbConnection)
         ElseIf (objConnexionLOG.GetType Is GetType(SqlClient.SqlConnection)) Then
             gConnexionLOGW_SQL = CType(objConnexionLOG, SqlClient.SqlConnection)
         End If

@@ -88,21 +88,21 @@ Partial Public Class FormAccueilParamParapheur
             ' The returned object is either an OLE DB or a SqlClient connection. Only the matching
             ' field is replaced and the other keeps its previous value.
             objConn = RecupererObjConnBases(ListeModule.ModuleTransmission.BDD, True, -1)
-            If objConn.GetType Is GetType(OleDb.OleDbConnection) Then
+            If objConn.GetType Is GetType(OleDbConnection) Then
                 gConnexionETEW = objConn
             ElseIf objConn.GetType Is GetType(SqlClient.SqlConnection) Then
                 gConnexionETEW_SQL = objConn
             End If
 
             objConn = RecupererObjConnBases(ListeModule.ModuleSociete.BDD, True, -1)
-            If objConn.GetType Is GetType(OleDb.OleDbConnection) Then
+            If objConn.GetType Is GetType(OleDbConnection) Then
                 gConnexionSOCW = objConn
             ElseIf objConn.GetType Is GetType(SqlClient.SqlConnection) Then
                 gConnexionSOCW_SQL = objConn
             End If
 
             objConn = RecupererObjConnBases(ListeBDD.LOG, True, -1)
-            If objConn.GetType Is GetType(OleDb.OleDbConnection) Then
+            If objConn.GetType Is GetType(OleDbConnection) Then
                 gConnexionLOGW = objConn
             ElseIf objConn.GetType Is GetType(SqlClient.SqlConnection) Then
                 gConnexionLOGW_SQL = objConn

@@ -83,14 +83,14 @@ Partial Public Class FormAjoutModifProfils
         ElseIf (System.IO.Directory.Exists(txtBasesDeDonnees.Text.Trim) AndAlso System.IO.File.Exists(Path.Combine(txtBasesDeDonnees.Text.Trim, "SE_SOCW.accdb"))) Then
             'Récupération des sociétés de la base de données
             'Remplissage de la combo société
-            Dim objConn As System.Data.OleDb.OleDbConnection = Nothing
+            Dim objConn As OleDbConnection = Nothing
             Dim strConn As String
 
             'OleDbConnection
             objTableSoc = New DataTable
             Try
                 strConn = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass & ";Data Source=" & System.IO.Path.Combine(txtBasesDeDonnees.Text, "SE_SOCW.accdb") & ";Mode=" & 3 & ";Persist Security Info=False"
-                objConn = New System.Data.OleDb.OleDbConnection(strConn)
+                objConn = New OleDbConnection(strConn)
                 objConn.Open()
 
                 'Récupération des sociétés de la base de données
@@ -140,13 +140,13 @@ Partial Public Class FormAjoutModifProfils
         Dim strSql As String
         Dim GrpCode As Integer
         Dim NewRowSoc As DataRow
-        Dim objConn As System.Data.OleDb.OleDbConnection = Nothing
+        Dim objConn As OleDbConnection = Nothing
         Dim strConn As String
 
         Try
             If System.IO.File.Exists(System.IO.Path.Combine(txtBasesDeDonnees.Text, "SE_SOCW.accdb")) Then
                 strConn = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass & ";Data Source=" & System.IO.Path.Combine(txtBasesDeDonnees.Text, "SE_SOCW.accdb") & ";Mode=" & 3 & ";Persist Security Info=False"
-                objConn = New System.Data.OleDb.OleDbConnection(strConn)
+                objConn = New OleDbConnection(strConn)
                 objConn.Open()
 
                 'Affichage de la liste des sociétés + comptes bancaires

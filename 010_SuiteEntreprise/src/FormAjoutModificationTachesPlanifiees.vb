@@ -108,9 +108,9 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
     ''' Every form instance creates its own connection here, unopened and with no connection string.
     ''' It must be configured before it is opened.
     ''' </summary>
-    Public gConnexionETEW As New Data.OleDb.OleDbConnection
+    Public gConnexionETEW As New OleDbConnection
 
-    Public gConnexionSOCW As New Data.OleDb.OleDbConnection
+    Public gConnexionSOCW As New OleDbConnection
 
     ''' <summary>
     ''' Unlike the two OleDb connections, this one starts as Nothing. Test it before any use.

@@ -50,7 +50,7 @@ Public Class FormAjoutRegleRapprochement
     '-----------------------------------------------------------------------------------------
     ' CONSTRUCTEURS
     '-----------------------------------------------------------------------------------------
-    Public Sub New(ByVal BaseSOC As OleDb.OleDbConnection, ByVal BaseETEW As OleDb.OleDbConnection)
+    Public Sub New(ByVal BaseSOC As OleDbConnection, ByVal BaseETEW As OleDbConnection)
         MyBase.New()
 
         Me.InitializeComponent()

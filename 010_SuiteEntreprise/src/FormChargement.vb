@@ -122,6 +122,15 @@ Public Class FormChargement
     End Sub
 
     ''' <summary>
+    ''' Builds the main form's objects. They are made on the thread that owns the main form's
+    ''' handle (created in its constructor), through Invoke, while the worker waits for the result;
+    ''' False turns the completion into Abort.
+    ''' </summary>
+    Private Sub bgwChargement_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+        blnPrechargementOK = CBool(General.gfrmMainForm.Invoke(New PreLoadFormPrincipale_Delegate(AddressOf General.gfrmMainForm.PreChargementObjetsMainForm)))
+    End Sub
+
+    ''' <summary>
     ''' When the form is shown with ShowDialog, assigning OK or Abort ends the dialog and returns
     ''' that value to the caller.
     ''' </summary>

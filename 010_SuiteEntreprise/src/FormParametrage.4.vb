@@ -184,7 +184,7 @@ Partial Public Class FormParametrage
             End If
         ElseIf TestPresenceRepertoire(txtCheminBases.Text.Trim) = True Then
             If File.Exists(Path.Combine(txtCheminBases.Text.Trim(), "SE_SOCW.accdb")) Then
-                Dim cnBases As OleDb.OleDbConnection = Nothing
+                Dim cnBases As OleDbConnection = Nothing
                 Try
 
                     strConnexionBase = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass() & ";Data Source=" & _
@@ -193,7 +193,7 @@ Partial Public Class FormParametrage
                                         ";Persist Security Info=False"
 
                     'ouverture de connexion sur la bases de données
-                    cnBases = New OleDb.OleDbConnection(strConnexionBase)
+                    cnBases = New OleDbConnection(strConnexionBase)
 
                     'ouverture de la connexion et paralétrage
                     cnBases.Open()

@@ -28,12 +28,12 @@ Partial Public Class FormRegleParapheur
 
 #Region "Déclaration des variables GLOBALES de connexion"
 
-    Public gConnexionSOCW As New OleDb.OleDbConnection      ' pour la connexion avec la base SOC
-    Public gConnexionETEW As New OleDb.OleDbConnection      ' pour la connexion avec la base ETEW
+    Public gConnexionSOCW As New OleDbConnection      ' pour la connexion avec la base SOC
+    Public gConnexionETEW As New OleDbConnection      ' pour la connexion avec la base ETEW
 #End Region
 
 #Region "Constructeurs"
-    Public Sub New(ByVal BaseSOC As OleDb.OleDbConnection, ByVal BaseETEW As OleDb.OleDbConnection)
+    Public Sub New(ByVal BaseSOC As OleDbConnection, ByVal BaseETEW As OleDbConnection)
         MyBase.New()
 
         'This call is required by the Windows Form Designer.

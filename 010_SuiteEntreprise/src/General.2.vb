@@ -9,7 +9,7 @@ Partial Module General
     ''' the built-in default. Nothing here catches errors, so a value that CInt, CLng or CBool
     ''' cannot convert raises an exception and the settings after it are not loaded.
     ''' </summary>
-    Public Sub LireFichierIniRalrerex()
+    Public Sub LireFichierIniBpeuro()
 
         ' The path is built from the application's folder, not from the current working directory.
         Dim RepIniRalrerex = My.Application.Info.DirectoryPath & "\Ralrerex.ini"
@@ -347,9 +347,9 @@ Partial Module General
 
         ' MAJ des téléchargements
         If ObjIniRalrerex.LireINI("GENERAL", "ActiverMAJAuto", "-1") <> "-1" Then
-            gstrMAJAutoRalreRex = ObjIniRalrerex.LireINI("GENERAL", "ActiverMAJAuto", "-1")
+            gstrMAJAutoBPeuro = ObjIniRalrerex.LireINI("GENERAL", "ActiverMAJAuto", "-1")
         Else
-            gstrMAJAutoRalreRex = "1"
+            gstrMAJAutoBPeuro = "1"
         End If
 
         If ObjIniRalrerex.LireINI("CofaceRating", "DelaiAffichage", "-1") <> "-1" Then

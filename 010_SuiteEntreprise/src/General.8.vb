@@ -250,7 +250,7 @@ Partial Module General
 
             ' The target database is SE_socw.accdb in the given folder. Mode 3 opens it for
             ' reading and writing.
-            Dim cnSeSoc As New OleDb.OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & getBddPass() & ";Data Source=" & System.IO.Path.Combine(strCheminDonnees, "SE_socw.accdb") & ";Mode=" & 3 & ";Persist Security Info=False")
+            Dim cnSeSoc As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & getBddPass() & ";Data Source=" & System.IO.Path.Combine(strCheminDonnees, "SE_socw.accdb") & ";Mode=" & 3 & ";Persist Security Info=False")
             cnSeSoc.Open()
 
             BaseDeDonnees.ExecuterTransaction(Sql, cnSeSoc)

@@ -101,7 +101,7 @@ Partial Module General
         ' connection opened and closed here. Otherwise they run on the active company base.
         If Not strCheminDonnees Is Nothing Then
             ' Ouverture de la connexion sur la Socw spécifique (répertoire choisi)
-            Dim cnn As New Data.OleDb.OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & getBddPass() &
+            Dim cnn As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & getBddPass() &
                                                 ";Data Source=" & Path.Combine(strCheminDonnees, "SE_socw.accdb") & ";Mode=" & ADODB.ConnectModeEnum.adModeReadWrite &
                                                 ";Persist Security Info=False")
             cnn.Open()
@@ -120,7 +120,7 @@ Partial Module General
     ''' <param name="strCheminDonnees"></param>
     ''' <remarks></remarks>
     Public Sub SupprimerProfilXmlDesBases(ByVal strNom As String, ByVal strCheminDonnees As String)
-        Dim cnn As System.Data.OleDb.OleDbConnection
+        Dim cnn As OleDbConnection
         cnn = Nothing
         ' Only a base whose version number is 6 is changed. Any other version leaves the profile
         ' untouched without a message. cnn may be filled by this call.

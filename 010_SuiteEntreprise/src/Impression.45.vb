@@ -116,7 +116,7 @@ Module ComboSociete
         Dim strFiltreDossier As String
         Dim strFiltreSouDomiciliation As String
 
-        Dim objOleDbDataAdapter As OleDb.OleDbDataAdapter
+        Dim objOleDbDataAdapter As OleDbDataAdapter
         Dim exeException As Exception
         Dim blnExisteDeja As Boolean
 
@@ -251,7 +251,7 @@ Module ComboSociete
         End Select
 
         DataSet = New DataSet("societe")
-        objOleDbDataAdapter = New OleDb.OleDbDataAdapter(RequeteSQL, ObjConn)
+        objOleDbDataAdapter = New OleDbDataAdapter(RequeteSQL, ObjConn)
         Try
             objOleDbDataAdapter.Fill(DataSet, "societe")
             DataTable = DataSet.Tables("societe")
@@ -367,7 +367,7 @@ Module ComboSociete
         'RS RequeteSQL ok
 
 
-        Dim objOleDbDataAdapter As New OleDb.OleDbDataAdapter(RequeteSQL, ObjConn)
+        Dim objOleDbDataAdapter As New OleDbDataAdapter(RequeteSQL, ObjConn)
         DataTableTestSociete = Nothing
         ' Fill returns the number of rows it added, so any nonzero count means the SOC_CODE is
         ' still present. The rows go into a "TestSociete" table of the shared DataSet and leave

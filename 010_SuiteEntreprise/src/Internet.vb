@@ -342,4 +342,29 @@ Optional ByVal FieldName As String = "file") As String
         Return request.GetResponse()
     End Function
 
+    Private IsActivationTLSDone As Boolean = False
+
+    ''' <summary>
+    ''' Turns on TLS 1.0, 1.1 and 1.2 for every later request of the process (once), and when
+    ''' bp_etew.ini [INTERNET] NOSSLCHECK is TRUE, checks server certificates with
+    ''' ValidateCertificate. Same as TSSLinker's and IxroZo's.
+    ''' </summary>
+    Public Sub ActivationTLS()
+        Try
+            If IsActivationTLSDone Then Exit Sub
+            System.Net.ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls Or SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12
+            IsActivationTLSDone = True
+        Catch ex As Exception
+
+        End Try
+
+        If TurboDLL.GestionDesFichiersIni.LireFichierINI(System.Windows.Forms.Application.StartupPath & "\bp_etew.ini", "INTERNET", "NOSSLCHECK", "") = "TRUE" Then
+            System.Net.ServicePointManager.ServerCertificateValidationCallback = AddressOf ValidateCertificate
+        End If
+    End Sub
+
+    Public Function ValidateCertificate(ByVal sender As Object, ByVal certificate As System.Security.Cryptography.X509Certificates.X509Certificate, ByVal chain As System.Security.Cryptography.X509Certificates.X509Chain, ByVal sslPolicyErrors As System.Net.Security.SslPolicyErrors) As Boolean
+        Return sslPolicyErrors = System.Net.Security.SslPolicyErrors.None
+    End Function
+
 End Module

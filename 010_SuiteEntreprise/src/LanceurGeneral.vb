@@ -470,7 +470,7 @@ Module LanceurGeneral
     ''' </summary>
     Public Function GestionSecuriteConfigXML(ByVal GestionSecuriteConfigXMLActionPP As GestionSecuriteConfigXMLAction, Optional ByVal strNouveauHash As String = Nothing) As Boolean
 
-        Dim objConnexion As OleDb.OleDbConnection = Nothing
+        Dim objConnexion As OleDbConnection = Nothing
         Dim strNomFichierMdb As String = ""
         Dim strChemCompletBase As String = ""
         Dim strCnxString As String
@@ -488,7 +488,7 @@ Module LanceurGeneral
                                                 strNomFichierMdb) & _
                             ";Mode=" & ConnectModeEnum.adModeReadWrite & ";Persist Security Info=False"
 
-            objConnexion = New OleDb.OleDbConnection(strCnxString)
+            objConnexion = New OleDbConnection(strCnxString)
             objConnexion.Open()
 
 

@@ -14,7 +14,7 @@ Module LanceurModules
     Private BoutonModule As SimpleButton
 
     Private DataSet As New DataSet                          'Déclaration d'un nouveau dataset. Ce dataset sera utilisé pour interroger la base de données
-    Private ObjConn As OleDb.OleDbConnection
+    Private ObjConn As OleDbConnection
     ''' <summary>
     ''' Filled by LanceurModulesTestSocieteParametree and read by
     ''' LanceurModulesAuMoinsUneSocieteNonUtilisee, so the first must run before the second. In

@@ -988,10 +988,10 @@ Partial Module Toolbar1
                             gblnGestionDisposition = True
                         End If
 
-                        ' CHOISIR_SYSTEMATIQUEMENT adds IntegrerEnPrevisionnel. It also makes the
+                        ' The manual mode (Manuelle: the user chooses each time) adds IntegrerEnPrevisionnel. It also makes the
                         ' signature ticket visible even when no signing option is active. In the
                         ' other mode the ticket only shows together with the signer alert.
-                        If gintIntegrationRemise = EnumIntegrationRemise.CHOISIR_SYSTEMATIQUEMENT Then
+                        If gintIntegrationRemise = IntegRemiseEnum.Manuelle Then
                             MontrerBouton(bbiBarreDOutilTransmissionBoiteDEnvoiEnvoyerTousLesFichiers)
                             MontrerBouton(bbiBarreDOutilTransmissionBoiteDEnvoiEnvoyerLeFichier)
                             If gblnGestionDisposition Then
@@ -1030,7 +1030,7 @@ Partial Module Toolbar1
                         ' change of gintMediaUtilise takes effect on the next refresh of this
                         ' node. Only the disquette value gives the copy wording; every other media
                         ' gives the send wording. The French text is what is handed to Traduire.
-                        If gintMediaUtilise = EnumMediaUtilise.Disquette Then
+                        If gintMediaUtilise = MediaEnum.Disquette Then
                             bbiBarreDOutilTransmissionBoiteDEnvoiEnvoyerTousLesFichiers.Caption = Traduire("Copier tous les fichiers")
                             bbiBarreDOutilTransmissionBoiteDEnvoiEnvoyerLeFichier.Caption = Traduire("Copier le fichier")
                         Else
@@ -1063,10 +1063,10 @@ Partial Module Toolbar1
                     Case (AccesModules.ListeModule.ModuleTransmission.TRANS_OPERATION)
                         bblnRechercher = True
                         blnIndicate = False
-                        ' As on the outbox, only CHOISIR_SYSTEMATIQUEMENT adds
+                        ' As on the outbox, only the manual mode adds
                         ' IntegrerEnPrevisionnel. The other eleven items are the same in both
                         ' branches, so a new operations button has to go into both lists.
-                        If gintIntegrationRemise = EnumIntegrationRemise.CHOISIR_SYSTEMATIQUEMENT Then
+                        If gintIntegrationRemise = IntegRemiseEnum.Manuelle Then
                             MontrerBouton(bbiBarreDOutilTransmissionOperationsLancer)
                             MontrerBouton(bbiBarreDOutilTransmissionOperationsIntegrerEnPrevisionnel)
                             MontrerBouton(bbiBarreDOutilTransmissionOperationsNouveau)

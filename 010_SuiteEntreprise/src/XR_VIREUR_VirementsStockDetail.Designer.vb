@@ -54,9 +54,9 @@
         Me.Box1 = New DevExpress.XtraReports.UI.XRControl()
         Me.Box4 = New DevExpress.XtraReports.UI.XRControl()
         Me.Box3 = New DevExpress.XtraReports.UI.XRControl()
-        Me.OleDbDataAdapter1 = New System.Data.OleDb.OleDbDataAdapter()
-        Me.OleDbCommand1 = New System.Data.OleDb.OleDbCommand()
-        Me.OleDbConnection1 = New System.Data.OleDb.OleDbConnection()
+        Me.OleDbDataAdapter1 = New OleDbDataAdapter()
+        Me.OleDbCommand1 = New OleDbCommand()
+        Me.OleDbConnection1 = New OleDbConnection()
         Me.PageHeader = New DevExpress.XtraReports.UI.PageHeaderBand()
         Me.lblSociete = New DevExpress.XtraReports.UI.XRLabel()
         Me.Text16 = New DevExpress.XtraReports.UI.XRLabel()
@@ -677,9 +677,9 @@
     Friend WithEvents Text11 As DevExpress.XtraReports.UI.XRLabel
     Friend WithEvents Text10 As DevExpress.XtraReports.UI.XRLabel
     Friend WithEvents Text9 As DevExpress.XtraReports.UI.XRLabel
-    Friend WithEvents OleDbDataAdapter1 As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents OleDbCommand1 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbConnection1 As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbDataAdapter1 As OleDbDataAdapter
+    Friend WithEvents OleDbCommand1 As OleDbCommand
+    Friend WithEvents OleDbConnection1 As OleDbConnection
     Friend WithEvents PageHeader As DevExpress.XtraReports.UI.PageHeaderBand
     Friend WithEvents lblSociete As DevExpress.XtraReports.UI.XRLabel
     Friend WithEvents Text16 As DevExpress.XtraReports.UI.XRLabel

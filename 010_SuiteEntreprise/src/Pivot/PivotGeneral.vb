@@ -506,7 +506,7 @@ Public Module PivotGeneral
     Public Sub InitialisationBase(ByVal strNomBase As String, ByVal linkedColumn() As String)
 
         Try
-            Dim dbConn As OleDb.OleDbConnection = Nothing
+            Dim dbConn As OleDbConnection = Nothing
             Dim sqlConn As SqlClient.SqlConnection = Nothing
             Dim result As DataRowView() = {Nothing}
 
@@ -515,7 +515,7 @@ Public Module PivotGeneral
             ' A connection of neither type leaves the view Nothing. The Sort access then throws,
             ' the silent Catch leaves every view as it was, and RecupererDonneesBase returns
             ' Nothing.
-            If tempo.GetType Is GetType(OleDb.OleDbConnection) Then : dbConn = CType(tempo, OleDb.OleDbConnection)
+            If tempo.GetType Is GetType(OleDbConnection) Then : dbConn = CType(tempo, OleDbConnection)
             ElseIf tempo.GetType Is GetType(SqlClient.SqlConnection) Then : sqlConn = CType(tempo, SqlClient.SqlConnection)
             End If
 
@@ -523,10 +523,10 @@ Public Module PivotGeneral
                 Case "1000_TAILLE_CODE_BANQUE"
                     If DataView_1000_TAILLE_CODE_BANQUE Is Nothing Then
                         Dim dtbTmp As DataTable = Nothing
-                        Dim daCurrent As OleDb.OleDbDataAdapter
+                        Dim daCurrent As OleDbDataAdapter
                         Dim daCurrentSql As SqlClient.SqlDataAdapter
                         If dbConn IsNot Nothing Then
-                            daCurrent = New OleDb.OleDbDataAdapter(GetRequetePremiereInitialisation(strNomBase), dbConn)
+                            daCurrent = New OleDbDataAdapter(GetRequetePremiereInitialisation(strNomBase), dbConn)
                             dtbTmp = New DataTable
                             daCurrent.Fill(dtbTmp)
                             DataView_1000_TAILLE_CODE_BANQUE = New DataView(dtbTmp)
@@ -546,10 +546,10 @@ Public Module PivotGeneral
                     ' the flag differs from the one it was loaded with.
                     If DataView_1000_BANQUE Is Nothing OrElse blnPreviousChoiceBanque <> gblnAllBanque Then
                         Dim dtbTmp As DataTable = Nothing
-                        Dim daCurrent As OleDb.OleDbDataAdapter
+                        Dim daCurrent As OleDbDataAdapter
                         Dim daCurrentSql As SqlClient.SqlDataAdapter
                         If dbConn IsNot Nothing Then
-                            daCurrent = New OleDb.OleDbDataAdapter(GetRequetePremiereInitialisation(strNomBase), dbConn)
+                            daCurrent = New OleDbDataAdapter(GetRequetePremiereInitialisation(strNomBase), dbConn)
                             dtbTmp = New DataTable
                             daCurrent.Fill(dtbTmp)
                             DataView_1000_BANQUE = New DataView(dtbTmp)
@@ -569,10 +569,10 @@ Public Module PivotGeneral
                 Case "1100_LISTE_BIC_SEPA"
                     If DataView_1100_LISTE_BIC_SEPA Is Nothing Then
                         Dim dtbTmp As DataTable = Nothing
-                        Dim daCurrent As OleDb.OleDbDataAdapter
+                        Dim daCurrent As OleDbDataAdapter
                         Dim daCurrentSql As SqlClient.SqlDataAdapter
                         If dbConn IsNot Nothing Then
-                            daCurrent = New OleDb.OleDbDataAdapter(GetRequetePremiereInitialisation(strNomBase), dbConn)
+                            daCurrent = New OleDbDataAdapter(GetRequetePremiereInitialisation(strNomBase), dbConn)
                             dtbTmp = New DataTable
                             daCurrent.Fill(dtbTmp)
                             DataView_1100_LISTE_BIC_SEPA = New DataView(dtbTmp)

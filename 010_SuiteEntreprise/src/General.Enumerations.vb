@@ -1,0 +1,25 @@
+Partial Module General
+
+    ''' <summary>
+    ''' How remittances found in statements are integrated (gintIntegrationRemise, Bpeuro.ini
+    ''' through TurboDLL.Releve.SetModeIntegrationRemise): not at all, chosen by the user each time
+    ''' (the toolbar then offers "Intégrer en prévisionnel"), automatically for every remittance, or
+    ''' automatically remittance by remittance. The values are those FormParametrage reads back.
+    ''' </summary>
+    Public Enum IntegRemiseEnum As Integer
+        Inactive = 0
+        Manuelle = 1
+        AutoTotal = 2
+        AutoRemise = 3
+    End Enum
+
+    ''' <summary>
+    ''' The medium the remittances go out on (gintMediaUtilise, Bpeuro.ini [GENERAL] MediaUtilise):
+    ''' 1 for teletransmission, 2 for diskette, as EcrireFichierIniBpeuro writes them.
+    ''' </summary>
+    Public Enum MediaEnum As Integer
+        Teletransmission = 1
+        Disquette = 2
+    End Enum
+
+End Module
