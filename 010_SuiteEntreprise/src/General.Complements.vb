@@ -1,6 +1,12 @@
 Partial Module General
 
     ''' <summary>
+    ''' The lock connection on the semaphore base, opened by GeneralOuvrirSemaphore and closed once
+    ''' the databases have been compacted.
+    ''' </summary>
+    Private objConnSEMAPHORE As New OleDbConnection
+
+    ''' <summary>
     ''' How remittances found in statements are integrated (gintIntegrationRemise, Bpeuro.ini
     ''' through TurboDLL.Releve.SetModeIntegrationRemise): not at all, chosen by the user each time
     ''' (the toolbar then offers "Intégrer en prévisionnel"), automatically for every remittance, or
