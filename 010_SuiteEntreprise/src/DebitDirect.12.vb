@@ -681,7 +681,7 @@ Partial Module DebitDirect
             BaseDeDonnees.ConnexionLiberrerElements(TurboDLL.General.gintIdUtilisateur, True)
             BaseDeDonnees.CommitTransaction(TurboDLL.AccesModules.ListeModule.ModuleSEPADebitDirect.BDD())
 
-            SDDUpdateDenierIncrementConversionAuto()
+            SDDUpdateDenierIncrementConversionAuto(False)
 
 
             ' Each collection is keyed on the second column and holds the first, so

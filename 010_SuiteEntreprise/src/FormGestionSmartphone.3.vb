@@ -25,9 +25,9 @@ Partial Public Class FormGestionSmartphone
 
         TimerUpdateGrid.Enabled = True
 
-        LanceurGeneral.ChargementConfigXML(Nothing)
+        TurboDLL.LanceurGeneral.ChargementConfigXML(Nothing)
 
-        LanceurGeneral.LanceurGeneralMainTSS(Nothing)
+        TurboDLL.LanceurGeneral.LanceurGeneralMainTSS(Nothing)
 
         RemplirCombosBases()
 

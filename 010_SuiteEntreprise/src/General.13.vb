@@ -88,7 +88,7 @@ Partial Module General
     Public Sub UpdateNumeroSerie()
 
         'Lecture de la config XML
-        LanceurGeneral.ChargementConfigXML()
+        TurboDLL.LanceurGeneral.ChargementConfigXML()
         ' Access rights are updated after the XML config is loaded and before the nav bar and
         ' menus are rebuilt, which read them.
         LanceurGeneralMAJPosteAccesModule()

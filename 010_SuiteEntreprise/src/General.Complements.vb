@@ -28,4 +28,17 @@ Partial Module General
         Disquette = 2
     End Enum
 
+    ''' <summary>
+    ''' The Coface/Ellisphere rating switch (gintActiverCofaceRating, Bpeuro.ini [CofaceRating]
+    ''' ActiverCofaceRating): only 1 turns the rating on.
+    ''' </summary>
+    Public Enum EnumCofaceRating As Integer
+        ActivationDesCoface = 1
+    End Enum
+
+    ''' <summary>An Integer setting holding a boolean: 1 stands for True.</summary>
+    Public Enum BooleanToEnum As Integer
+        EnumVrai = 1
+    End Enum
+
 End Module
