@@ -21,7 +21,7 @@ Partial Module General
     Public blnPreventClick As Boolean = False
     Friend gfrmFormChargement As FormChargement
     Public gfrmMainForm As Mainform
-    Friend gfrmFormDonnees As Formulaires.FormDonneesFrame2et3
+    Friend gfrmFormDonnees As FormDonneesFrame2et3
     Public gintIDProcessus As Integer = -1
     Public gblnProfilEnCoursAdministrateur As Boolean = False
     Public gblnAccesParametrageAdmin As Boolean = False

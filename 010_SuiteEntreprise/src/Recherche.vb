@@ -197,7 +197,7 @@ Partial Module Recherche
         If TurboDLL.AccesModules.AccesModule.NumeroSerie.Releve OrElse TurboDLL.General.gblnAdministrationDesLanguesEnCours Then
 
             ' pour ouvrir le releve 
-            If IsNothing(My.Settings.Preference) Then My.Settings.Preference = New Preference.PreferenceUtilisateur
+            If IsNothing(My.Settings.Preference) Then My.Settings.Preference = New Preference.ConfigurationPreferences
 
             ' These release and treasury panels are built only after the user preference has been
             ' made non-null just above.

@@ -206,14 +206,14 @@ Partial Public Class XR_VIRINT_Historique
             End If
 
         ElseIf gstrModuleSelectionne = ModuleMT101.ValeurModule Then
-            If gintMediaUtilise = MediasGestion.TLT Then
+            If gintMediaUtilise = MediaEnum.Teletransmission Then
                 lblTitre.Text = Traduire("Bordereau de remise en banque de MT101 télétransmis")
             Else
                 lblTitre.Text = Traduire("Bordereau de remise en banque de MT101 magnétiques")
             End If
             lblbln_rft_Intitule.Text = Traduire("Nombre de MT101 :")
         Else
-            If gintMediaUtilise = MediasGestion.TLT Then
+            If gintMediaUtilise = MediaEnum.Teletransmission Then
                 lblTitre.Text = Traduire("Bordereau de remise en banque de Virements Internationaux ou Européens télétransmis")
             Else
                 lblTitre.Text = Traduire("Bordereau de remise en banque de Virements Internationaux ou Européens magnétiques")
