@@ -425,6 +425,45 @@ Public Class FormControleCoherenceBicIban
 
     End Sub
 
+    ''' <summary>
+    ''' Runs the check on the boxes ticked (SEPA beneficiaries, direct-debit recipients, company
+    ''' accounts): the results table starts empty and is shown in the grid, the tables are read,
+    ''' and the scan goes on in a worker thread that TimerControl_Tick follows until it ends. The
+    ''' corrections call it again to show what is left.
+    ''' </summary>
+    Private Sub SimpleButtonContrôler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButtonContrôler.Click
+        SimpleButtonContrôler.Enabled = False
+        SimpleButtonCorrectAll.Enabled = False
+        GridControlResultats.Visible = False
+        lblRes.Visible = False
+        lblInfoErreur.Visible = False
+        intNbCorrectible = 0
+
+        dtResultats = New DataTable
+        dtResultats.Columns.Add("ID", GetType(Integer))
+        For Each strColonne As String In New String() {"MODULE", "INTITULE", "ID1", "BQ_ID", "DOX", "IBAN", "BIC", "BQE_NOM", "BIC_CORRECTIF"}
+            dtResultats.Columns.Add(strColonne, GetType(String))
+        Next
+        dtResultats.Columns.Add("TAILLE_CODE_BANQUE", GetType(Integer))
+        GridControlResultats.DataSource = dtResultats
+
+        dtBenefSCT = Nothing
+        dtDestSDD = Nothing
+        dtDomSoc = Nothing
+        If CheckEditSCT.Checked Then LoadBenefSCT()
+        If CheckEditSDD.Checked Then LoadDestSDD()
+        If CheckEditSoc.Checked Then LoadCompte()
+
+        SetProgressBar()
+        lblAvertissement.Visible = True
+        threadControlcls = New ThreadControl(dtBenefSCT, dtDestSDD, dtDomSoc)
+        threadManager = New Threading.Thread(AddressOf threadControlcls.ThreadLoop)
+        threadManager.IsBackground = True
+        threadManager.Start()
+        TimerControl.Enabled = True
+        TimerControl.Start()
+    End Sub
+
     Private Sub RepositoryItemButtonEditCorrection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepositoryItemButtonEditCorrection.Click
         Dim dr As DataRow = GridViewResultats.GetFocusedDataRow
         If dr Is Nothing Then Exit Sub
