@@ -805,7 +805,7 @@ Partial Module CofaceRating1
         Dim monIniLocal As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(My.Application.Info.DirectoryPath, "RalreRex.ini"))
         Dim str As String
         Dim result As String = ""
-        Dim leXmlTextReader As Xml.XmlTextReader
+        Dim leXmlTextReader As System.Xml.XmlTextReader
         Dim sr As StringReader
         Dim aTable As DataTable
         Dim strDate As String
@@ -861,7 +861,7 @@ Partial Module CofaceRating1
             result = Internet.OpenUrl(str)
 
             sr = New StringReader(result)
-            leXmlTextReader = New Xml.XmlTextReader(sr)
+            leXmlTextReader = New System.Xml.XmlTextReader(sr)
             'creation du dataset
             Dim ds As New DataSet()
             ' lecture du buffer de xml

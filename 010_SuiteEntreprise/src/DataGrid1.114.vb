@@ -33,8 +33,8 @@ Partial Module DataGrid1
         ' processing and layout until the matching EndInit and ResumeLayout calls at the end. If
         ' anything in between throws, those calls never run and the grid stays in its initializing
         ' state.
-        CType(gcFrame2VirIntHistorique, ComponentModel.ISupportInitialize).BeginInit()
-        CType(gvFrame2VirIntHistorique, ComponentModel.ISupportInitialize).BeginInit()
+        CType(gcFrame2VirIntHistorique, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(gvFrame2VirIntHistorique, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(gfrmMainForm.kpFrame2_88, Control).SuspendLayout()
         '
         'gcFrame2VirIntHistorique
@@ -319,8 +319,8 @@ Partial Module DataGrid1
         ' The EndInit calls come in the reverse order of BeginInit, and both come before the panel
         ' resumes layout. This lets the view settle its columns and sorting before it is first
         ' sized.
-        CType(gcFrame2VirIntHistorique, ComponentModel.ISupportInitialize).EndInit()
-        CType(gvFrame2VirIntHistorique, ComponentModel.ISupportInitialize).EndInit()
+        CType(gcFrame2VirIntHistorique, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(gvFrame2VirIntHistorique, System.ComponentModel.ISupportInitialize).EndInit()
         ' Passing True performs the pending layout immediately, so the grid fills kpFrame2_88 as
         ' soon as this method returns.
         CType(gfrmMainForm.kpFrame2_88, Control).ResumeLayout(True)

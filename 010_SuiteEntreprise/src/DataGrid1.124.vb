@@ -70,11 +70,11 @@ Partial Module DataGrid1
         ' processing until the matching EndInit calls at the end. Column setup, sort info and
         ' repository links are then applied once, as a whole. Each BeginInit here must stay paired
         ' with one EndInit below.
-        CType(gcFrame2MT101MT101Groupes, ComponentModel.ISupportInitialize).BeginInit()
-        CType(gvFrame2MT101MT101Groupes, ComponentModel.ISupportInitialize).BeginInit()
-        CType(RIICBMT101MT101GroupesFrame2Grille_IMAGE, ComponentModel.ISupportInitialize).BeginInit()
-        CType(RITEMT101MT101GroupesFrame2Grille_VIR_MONTANT, ComponentModel.ISupportInitialize).BeginInit()
-        CType(RITEMT101MT101GroupesFrame2Grille_VIR_REF_OPE, ComponentModel.ISupportInitialize).BeginInit()
+        CType(gcFrame2MT101MT101Groupes, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(gvFrame2MT101MT101Groupes, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(RIICBMT101MT101GroupesFrame2Grille_IMAGE, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(RITEMT101MT101GroupesFrame2Grille_VIR_MONTANT, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(RITEMT101MT101GroupesFrame2Grille_VIR_REF_OPE, System.ComponentModel.ISupportInitialize).BeginInit()
         ' Layout of the host panel is suspended while the grid is added and docked, so docking is
         ' computed once when layout resumes rather than on every property change.
         gfrmMainForm.kpFrame2_RFT6.SuspendLayout()
@@ -942,11 +942,11 @@ Partial Module DataGrid1
         ' EndInit runs in the same order as BeginInit. The grid control comes first, then its
         ' view, then the editors. Only after these calls are the column list, the BENEF_CODE sort
         ' and the editor links fully applied.
-        CType(gcFrame2MT101MT101Groupes, ComponentModel.ISupportInitialize).EndInit()
-        CType(gvFrame2MT101MT101Groupes, ComponentModel.ISupportInitialize).EndInit()
-        CType(RIICBMT101MT101GroupesFrame2Grille_IMAGE, ComponentModel.ISupportInitialize).EndInit()
-        CType(RITEMT101MT101GroupesFrame2Grille_VIR_MONTANT, ComponentModel.ISupportInitialize).EndInit()
-        CType(RITEMT101MT101GroupesFrame2Grille_VIR_REF_OPE, ComponentModel.ISupportInitialize).EndInit()
+        CType(gcFrame2MT101MT101Groupes, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(gvFrame2MT101MT101Groupes, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(RIICBMT101MT101GroupesFrame2Grille_IMAGE, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(RITEMT101MT101GroupesFrame2Grille_VIR_MONTANT, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(RITEMT101MT101GroupesFrame2Grille_VIR_REF_OPE, System.ComponentModel.ISupportInitialize).EndInit()
         ' Passing True performs the pending layout immediately, so the docked grid is sized to the
         ' panel before the method returns.
         gfrmMainForm.kpFrame2_RFT6.ResumeLayout(True)

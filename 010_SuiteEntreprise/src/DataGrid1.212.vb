@@ -70,7 +70,7 @@ Partial Module DataGrid1
                     NewClsCreationEcriture.Montant = TurboDLL.General.TransformeCDec(drv("ECR_MONTANT_CREDIT"), 0)
                 End If
                 NewClsCreationEcriture.NumeroPiece = TurboDLL.General.TransformeCStr(drv("ECR_NUMPIECE"), False, True)
-                NewClsCreationEcriture.TypeEcriture = ClsCreationEcriture.EnumTypeEcriture.Réelle
+                NewClsCreationEcriture.TypeEcriture = ClsCreationEcriture.EnumTypeEcriture.Realisee
                 If Not TurboDLL.General.IsEmpty(drv("ECR_CODEOPE"), True) Then
                     ' The code is left-padded to two characters, so "5" becomes "05". A missing
                     ' code gives "0", which is not padded.
@@ -128,7 +128,7 @@ Partial Module DataGrid1
                     ' used for statement entries.
                     NewClsCreationEcriture.Montant = TurboDLL.General.TransformeCDec(dtEcriture.Item("ECR_MONTANT_TRANSMIS"), 0)
                     NewClsCreationEcriture.NumeroPiece = TurboDLL.General.TransformeCStr(dtEcriture.Item("ECR_NUMPIECE"), False, True)
-                    NewClsCreationEcriture.TypeEcriture = ClsCreationEcriture.EnumTypeEcriture.Réelle
+                    NewClsCreationEcriture.TypeEcriture = ClsCreationEcriture.EnumTypeEcriture.Realisee
                     If Not TurboDLL.General.IsEmpty(dtEcriture.Item("ECR_CODEOPE"), True) Then
                         ' Here the code is converted to an integer before padding, so " 5" and
                         ' "05" both give "05" and a non-numeric code gives "00".

@@ -373,6 +373,58 @@ Public Class FormReleveControlCoherence
 
     End Sub
 
+    ''' <summary>
+    ''' Runs the check on the accounts chosen (every account, the company's accounts, or the one
+    ''' selected, as SetProgressBar counts them): the results table starts empty and is shown in the
+    ''' grid grouped by company, and the scan goes on in a worker thread that TimerControl_Tick
+    ''' follows until it ends. The corrections call it again to show what is left.
+    ''' </summary>
+    Private Sub SimpleButtonContrôler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim strListeID As String = ""
+
+        If TransformeCInt(LookUpEditComptes.EditValue, 0) = -1 AndAlso TransformeCInt(LookUpEditSocietes.EditValue, 0) = -1 Then
+            strListeID = RecupererListeCompleteDOS_CODE(", ", False, False, False)
+        ElseIf TransformeCInt(LookUpEditComptes.EditValue, 0) = -1 Then
+            For Each row As DataRowView In dvCompte
+                If row("DOS_CODE").ToString <> -1 Then
+                    If strListeID.Length > 0 Then strListeID &= ","
+                    strListeID &= row("DOS_CODE").ToString
+                End If
+            Next
+        Else
+            strListeID = TransformeCInt(LookUpEditComptes.EditValue, 0)
+        End If
+        If strListeID = "" Then Exit Sub
+
+        SimpleButtonContrôler.Enabled = False
+        GridControlResultats.Visible = False
+        lblRes.Visible = False
+        lblInfoErreur.Visible = False
+        CheckEditToutDeplier.Visible = False
+
+        dtResultats = New DataTable
+        dtResultats.Columns.Add("DOS_INTITULE", GetType(String))
+        dtResultats.Columns.Add("ERREUR", GetType(String))
+        dtResultats.Columns.Add("CORRECTION", GetType(String))
+        dtResultats.Columns.Add("DOS_CODE", GetType(String))
+        dtResultats.Columns.Add("DATE_DEBUT", GetType(DateTime))
+        dtResultats.Columns.Add("DATE_FIN", GetType(DateTime))
+        dtResultats.Columns.Add("SOLDE_DEBUT", GetType(Decimal))
+        dtResultats.Columns.Add("DIFF", GetType(Decimal))
+        dtResultats.Columns.Add("REL_NUM", GetType(String))
+        dtResultats.Columns.Add("DEVISE", GetType(String))
+        dtResultats.Columns.Add("SOC_CODE", GetType(String))
+        GridControlResultats.DataSource = dtResultats
+
+        SetProgressBar()
+        threadControlcls = New ThreadControl(strListeID, CheckEditEcrRelMan.Checked)
+        threadManager = New Thread(AddressOf threadControlcls.ThreadLoop)
+        threadManager.IsBackground = True
+        threadManager.Start()
+        TimerControl.Enabled = True
+        TimerControl.Start()
+    End Sub
+
     Private Sub TimerControl_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerControl.Tick
 
 

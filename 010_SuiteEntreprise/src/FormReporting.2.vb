@@ -30,7 +30,7 @@ Partial Public Class FormReporting
 
         Me.Icon = IconeSuiteEntreprise
 
-        Me.LogoEvreRa.Image = LogoBandeau
+        Me.LogoGroupeBP.Image = LogoBandeau
 
 
         TurboDLL.General.GeneralRechercherControlATraduire(CType(Me, System.Windows.Forms.Control))

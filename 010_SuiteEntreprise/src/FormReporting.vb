@@ -63,7 +63,7 @@ Partial Public Class FormReporting
     Friend WithEvents Panel1 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents btnQuitter As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents LogoEvreRa As System.Windows.Forms.PictureBox
+    Friend WithEvents LogoGroupeBP As System.Windows.Forms.PictureBox
     Friend WithEvents PanelOptions As System.Windows.Forms.Panel
     Friend WithEvents CheckEditShowDAT As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl

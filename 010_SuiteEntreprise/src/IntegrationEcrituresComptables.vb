@@ -906,7 +906,7 @@ lab:
 
                             Case EnumerateursEcrituresComptables.EnumChamp.TypeOpe
                                 ' S'il existe une colonne signe, récupérer sa valeur.
-                                Dim intPosSigne As Integer = gFormatIntegrationEcrituresComptables.get_PositionChamp(EnumerateursEcrituresComptables.EnumChamp.Signe)
+                                Dim intPosSigne As Integer = gFormatIntegrationEcrituresComptables.PositionChamp(EnumerateursEcrituresComptables.EnumChamp.Signe)
                                 ' Si le signe est négatif...
                                 If strDonnee(intPosSigne) = gFormatIntegrationEcrituresComptables.FormatMontant.SigneMoins Then
                                     ' The sign column, read by its position in the format, decides
@@ -947,7 +947,7 @@ lab:
 
                         Dim strchamp As String = eCh
                         Dim EnumChamp As EnumerateursEcrituresComptables.EnumChamp = [Enum].Parse(GetType(EnumerateursEcrituresComptables.EnumChamp), eCh)
-                        Dim intPositionDepart As Integer = gFormatIntegrationEcrituresComptables.get_PositionChamp(EnumChamp)
+                        Dim intPositionDepart As Integer = gFormatIntegrationEcrituresComptables.PositionChamp(EnumChamp)
                         Dim intLongueur As Integer = gFormatIntegrationEcrituresComptables(EnumChamp)
                         Dim strDonneeExtraite As String = String.Empty
 
@@ -985,7 +985,7 @@ lab:
 
                             Case EnumerateursEcrituresComptables.EnumChamp.TypeOpe
 
-                                Dim intPosSigne As Integer = gFormatIntegrationEcrituresComptables.get_PositionChamp(EnumerateursEcrituresComptables.EnumChamp.Signe)
+                                Dim intPosSigne As Integer = gFormatIntegrationEcrituresComptables.PositionChamp(EnumerateursEcrituresComptables.EnumChamp.Signe)
                                 Dim intLongueurSigne As Integer = gFormatIntegrationEcrituresComptables(EnumerateursEcrituresComptables.EnumChamp.Signe)
                                 Dim strSigne As String = strDonnee.Substring(intPosSigne - 1, intLongueurSigne).Trim
 
@@ -1778,7 +1778,7 @@ lab:
                         For Each eCh As EnumerateursEcrituresComptables.EnumChamp In System.Enum.GetValues(GetType(EnumerateursEcrituresComptables.EnumChamp))
 
                             ' Récupérer la position et la longueur du champ.
-                            Dim intPositionDepart As Integer = gFormatIntegrationEcrituresComptables.get_PositionChamp(eCh)
+                            Dim intPositionDepart As Integer = gFormatIntegrationEcrituresComptables.PositionChamp(eCh)
                             ' Only fields with both a position and a length are read. Mid is
                             ' 1-based and stops at the end of the string without throwing:
                             ' Mid("ABCDEF", 5, 10) gives "EF".

@@ -11,7 +11,7 @@ Module Langues
     Public gintNBEntrees As Integer = 0 'Utilisé dans la configuration du deploiement dasn program file
     Public gstrRepertoireProjetSEv2 As String = "" 'Repertoire du projet à traiter
     Public gstrRepertoireProjetTurboDLL As String = "" 'Repertoire du projet à traiter
-    Public gstrRepertoireProjetBrilaVik As String = "" 'Repertoire du projet à traiter
+    Public gstrRepertoireProjetBPEtew As String = "" 'Repertoire du projet à traiter
     Public gintNBEntreesAjoutees As Integer = 0 'Compteur global du nombre de champs ajoutés au dictionnaire
     Friend objDonneesAAfficherAdminLangue As clsDonneesAAfficherAdminLangue = clsDonneesAAfficherAdminLangue.getInstance()
 

@@ -479,7 +479,7 @@ Partial Public Class Mainform
     Private Sub tsmiGCFrame2DecouperCeFichier_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiGCFrame2DecouperCeFichier.Click
         ' The file comes from the focused row's CHEMIN_COMPLET. The path passed to the converter
         ' comes from the selected remise instead, so both must designate the same file.
-        Dim ModParapheurValideur As ClassParapheurValideur = GetAvailableObjParapheurValideur(CStr(Me.DataGrid1.gvFrame2TransmissionBoiteEnvoi.GetFocusedRowCellValue("CHEMIN_COMPLET")))
+        Dim ModParapheurValideur As ClassParapheurValideur = GetAvailableObjParapheurValideur(CStr(DataGrid1.gvFrame2TransmissionBoiteEnvoi.GetFocusedRowCellValue("CHEMIN_COMPLET")))
 
         Dim strCommandeTFC As String
         Dim Operation As TurboDLL.Remise

@@ -74,7 +74,7 @@ Public Class XR_B2B_Mandat
                 ' dotted lines.
                 If strMandatICS = String.Empty Then
                     Try
-                        Dim listIcs As List(Of String) = Societes.GetIcsFromSociete(gintSocieteSelectionne, "B2B")
+                        Dim listIcs As List(Of String) = TurboDLL.Societes.GetIcsFromSociete(gintSocieteSelectionne, "B2B")
                         If Not IsNothing(listIcs) AndAlso listIcs.Count > 0 Then
                             strMandatICS = listIcs.Item(0)
                         End If

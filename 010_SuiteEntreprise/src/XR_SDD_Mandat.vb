@@ -84,7 +84,7 @@ Public Class XR_SDD_Mandat
                     Try
                         ' Any failure here leaves the ICS empty, so the company lookup below is
                         ' skipped and company fields stay blank.
-                        Dim lstIcs As List(Of String) = Societes.GetIcsFromSociete(General.gintSocieteSelectionne, "SDD")
+                        Dim lstIcs As List(Of String) = TurboDLL.Societes.GetIcsFromSociete(General.gintSocieteSelectionne, "SDD")
                         If Not IsNothing(lstIcs) AndAlso lstIcs.Count > 0 Then
                             strMandatICS = lstIcs.Item(0)
                         End If

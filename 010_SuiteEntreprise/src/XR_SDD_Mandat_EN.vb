@@ -78,7 +78,7 @@ Public Class XR_SDD_Mandat_EN
                     ' the creditor query below is skipped.
                     Try
                         Dim listeMandatICS As List(Of String)
-                        listeMandatICS = Societes.GetIcsFromSociete(General.gintSocieteSelectionne, "SDD")
+                        listeMandatICS = TurboDLL.Societes.GetIcsFromSociete(General.gintSocieteSelectionne, "SDD")
                         If Not IsNothing(listeMandatICS) AndAlso listeMandatICS.Count > 0 Then
                             ' Only the first SDD identifier of the selected company is used.
                             strMandatICS = listeMandatICS.Item(0)
