@@ -356,7 +356,7 @@ Partial Module DebitDirect
 
             Do
                 ' On parcourt le paramétrage reçu et on compose la chaine correspondante.
-                For Each maRegleCI As General.RegleCreationCI In gParametresGenerationRUMConversionInterne.ReglesCreationCI
+                For Each maRegleCI As TurboDLL.General.RegleCreationCI In gParametresGenerationRUMConversionInterne.ReglesCreationCI
                     intIdRegleCreationCI += 1
                     If maRegleCI.SelectionDepuisDest <> TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Aucune Then
                         'Si l'objet carnet est vide, c'est qu'il a du etre supprimé en cours de route
@@ -531,7 +531,7 @@ Partial Module DebitDirect
 
         Do
             ' On parcourt le paramétrage reçu et on compose la chaine correspondante.
-            For Each maRegleCI As General.RegleCreationCI In gParametresGenerationRUMConversionInterne.ReglesCreationCI
+            For Each maRegleCI As TurboDLL.General.RegleCreationCI In gParametresGenerationRUMConversionInterne.ReglesCreationCI
 
                 intIdRegleCreationCI += 1
                 If maRegleCI.SelectionDepuisDest <> TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Aucune Then

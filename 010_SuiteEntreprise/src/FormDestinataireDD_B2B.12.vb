@@ -62,7 +62,7 @@ Partial Public Class FormDestinataireDD_B2B
     ''' Builds the SEPA mandate printout in the requested layout from the focused mandate row and
     ''' the recipient fields, then shows it in a modal print preview.
     ''' </summary>
-    Private Sub editerMandat(ByVal typeMandat As General.typeEditionMandat)
+    Private Sub editerMandat(ByVal typeMandat As TurboDLL.General.typeEditionMandat)
         Try
             Dim icsMandat As String = ""
             Dim refMandat As String = ""

@@ -26,7 +26,7 @@ Partial Module Releves
     End Function
 
     ''' <summary>True when the file is a camt.054 notification; it is then returned in doc.</summary>
-    Public Function IsCamt054(ByVal strPath As String, ByRef doc As TurboDLL.camt_054_001_02.Document) As Boolean
+    Public Function IsCamt054(ByVal strPath As String, Optional ByRef doc As TurboDLL.camt_054_001_02.Document = Nothing) As Boolean
         doc = CType(LireDocumentXML(strPath, GetType(TurboDLL.camt_054_001_02.Document)), TurboDLL.camt_054_001_02.Document)
         Return doc IsNot Nothing
     End Function

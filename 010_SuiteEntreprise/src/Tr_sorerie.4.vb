@@ -416,7 +416,7 @@ Partial Module Trésorerie
             End If
             'Repositionnement a date de valeur
             blnSep = True
-            Dim chParamDivers As New General.Chaine(TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD, "PARAM_DIVERS", "PARAM_DIVERS", bProprieteModule:=True)
+            Dim chParamDivers As New TurboDLL.General.Chaine(TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD, "PARAM_DIVERS", "PARAM_DIVERS", bProprieteModule:=True)
             ' Without the REPOSITIONNEMENT_A_J key, the collected value-date moves are discarded.
             Dim repositionnement_a_j As Boolean = False
 
@@ -446,7 +446,7 @@ Partial Module Trésorerie
     ''' </summary>
     ''' <returns>profondeur d'analyse paramétrée, -1 si absente</returns>
     Public Function TresorerieGetProfondeurDAnalyse() As Integer
-        Dim chParamDivers As New General.Chaine(TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD, "PARAM_DIVERS", "PARAM_DIVERS", bProprieteModule:=True)
+        Dim chParamDivers As New TurboDLL.General.Chaine(TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD, "PARAM_DIVERS", "PARAM_DIVERS", bProprieteModule:=True)
         ' -1 is returned when PROFONDEUR_ANALYSE_ECRITURE is absent.
         Dim nbMonthAnalyse As Integer = -1
         ' on vérifie que l'onglet existe dans le paramétre divers
@@ -494,7 +494,7 @@ Partial Module Trésorerie
     ''' </summary>
     ''' <returns>DateTime</returns>
     Public Function TresorerieGetDateDernierRapprochementEffectue() As DateTime
-        Dim chParamDivers As New General.Chaine(TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD, "PARAM_DIVERS", "PARAM_DIVERS", bProprieteModule:=True)
+        Dim chParamDivers As New TurboDLL.General.Chaine(TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD, "PARAM_DIVERS", "PARAM_DIVERS", bProprieteModule:=True)
 
         If chParamDivers.IsClePresente("DATE_DERNIER_RAPPRO") Then
             Dim dateDernierRappro As DateTime
@@ -513,7 +513,7 @@ Partial Module Trésorerie
     ''' </summary>
     ''' <param name="dateDernierRappro">datetime qui represente la date du dernier rapprochement</param>
     Public Sub TresorerieSetDateDernierRapprochementEffectue(dateDernierRappro As DateTime)
-        Dim chParamDivers As New General.Chaine(TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD, "PARAM_DIVERS", "PARAM_DIVERS", True)
+        Dim chParamDivers As New TurboDLL.General.Chaine(TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD, "PARAM_DIVERS", "PARAM_DIVERS", True)
         ' The date is saved only when the DATE_DERNIER_RAPPRO key already exists. If the key is
         ' absent, nothing is written.
         If chParamDivers.IsClePresente("DATE_DERNIER_RAPPRO") Then

@@ -313,11 +313,11 @@ Partial Module Trésorerie
     ''' <remarks></remarks>
     Public Function CalculDateLimite() As Date
 
-        Dim chaineParam As General.Chaine
+        Dim chaineParam As TurboDLL.General.Chaine
 
         Dim DefaultDays As Integer = 90
 
-        chaineParam = New General.Chaine(AccesModules.ListeModule.ModuleReleve.BDD(), "PARAM_DIVERS", "PARAM_DIVERS", True)
+        chaineParam = New TurboDLL.General.Chaine(AccesModules.ListeModule.ModuleReleve.BDD(), "PARAM_DIVERS", "PARAM_DIVERS", True)
 
         ' Without a PROFONDEUR_ANALYSE_ECRITURE key the window is 90 days. With a value of 30, the
         ' result is now minus 30 days, time of day kept.

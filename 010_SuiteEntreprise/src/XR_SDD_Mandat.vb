@@ -34,7 +34,7 @@ Public Class XR_SDD_Mandat
     Private strMandatICS As String = ""
     Private _strTexteBD As String = ""
     Private _strImageBD As String = ""
-    Private typeMandat As General.typeEditionMandat
+    Private typeMandat As TurboDLL.General.typeEditionMandat
 
 #Region "Constructeurs"
     Public Sub New()
@@ -64,7 +64,7 @@ Public Class XR_SDD_Mandat
                     ByVal Iban As String, _
                     Optional ByVal sMandatRef As String = "", _
                     Optional ByVal sMandatType As String = "", _
-                    Optional ByVal typeEdition As General.typeEditionMandat = Nothing)
+                    Optional ByVal typeEdition As TurboDLL.General.typeEditionMandat = Nothing)
 
         Try
             InitializeComponent()
