@@ -1,0 +1,17 @@
+Partial Public Class Mainform
+
+    ' The three main-menu items that had no click handler, redirected to module Menu like the
+    ' others (Mainform.6).
+    Private Sub RedirectbbiMainMenuFichiersEuroprelevementSepa_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiMainMenuFichiersEuroprelevementSepa.ItemClick
+        SuiteEntreprise.Menu.bbiMainMenuFichiersEuroprelevementSepa_ItemClick(sender, e)
+    End Sub
+
+    Private Sub RedirectbbiMainMenuFichiersPageDeDemarrage_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiMainMenuFichiersPageDeDemarrage.ItemClick
+        SuiteEntreprise.Menu.bbiMainMenuFichiersPageDeDemarrage_ItemClick(sender, e)
+    End Sub
+
+    Private Sub RedirectbbiMainMenuUtilitairesIntegrerLesEcrituresComptables_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiMainMenuUtilitairesIntegrerLesEcrituresComptables.ItemClick
+        SuiteEntreprise.Menu.bbiMainMenuUtilitairesIntegrerLesEcrituresComptables_ItemClick(sender, e)
+    End Sub
+
+End Class
