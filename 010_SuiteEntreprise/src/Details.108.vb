@@ -83,7 +83,7 @@ Partial Module Details
         pcFrame3ReleveExtraitsHaut.Controls.Add(lblFrame3ReleveExtraitsMontantAncienSolde)
         pcFrame3ReleveExtraitsHaut.Controls.Add(lblFrame3ReleveExtraitsDateAncienSolde)
         pcFrame3ReleveExtraitsHaut.Dock = DockStyle.Top
-        pcFrame3ReleveExtraitsHaut.Location = New Drawing.Point(0, 0)
+        pcFrame3ReleveExtraitsHaut.Location = New System.Drawing.Point(0, 0)
         pcFrame3ReleveExtraitsHaut.Name = "pcFrame3ReleveExtraitsHaut"
         pcFrame3ReleveExtraitsHaut.Padding = New System.Windows.Forms.Padding(5)
         ' Dock Top sets the width. Only the height of 24 matters: padding 5 + label 13 + padding 5
@@ -94,7 +94,7 @@ Partial Module Details
         lblFrame3ReleveExtraitsMontantAncienSolde.Dock = DockStyle.Right
         ' 1008 = 1031 − 5 padding − 18 label width, the right-docked position. Docking
         ' recalculates it anyway.
-        lblFrame3ReleveExtraitsMontantAncienSolde.Location = New Drawing.Point(1008, 5)
+        lblFrame3ReleveExtraitsMontantAncienSolde.Location = New System.Drawing.Point(1008, 5)
         lblFrame3ReleveExtraitsMontantAncienSolde.Name = "lblFrame3ReleveExtraitsMontantAncienSolde"
         lblFrame3ReleveExtraitsMontantAncienSolde.Size = New System.Drawing.Size(18, 13)
         lblFrame3ReleveExtraitsMontantAncienSolde.TabIndex = 1
@@ -102,7 +102,7 @@ Partial Module Details
         lblFrame3ReleveExtraitsMontantAncienSolde.Text = "N.C"
 
         lblFrame3ReleveExtraitsDateAncienSolde.Dock = DockStyle.Left
-        lblFrame3ReleveExtraitsDateAncienSolde.Location = New Drawing.Point(5, 5)
+        lblFrame3ReleveExtraitsDateAncienSolde.Location = New System.Drawing.Point(5, 5)
         lblFrame3ReleveExtraitsDateAncienSolde.Name = "lblFrame3ReleveExtraitsDateAncienSolde"
         lblFrame3ReleveExtraitsDateAncienSolde.Size = New System.Drawing.Size(26, 13)
         lblFrame3ReleveExtraitsDateAncienSolde.TabIndex = 0
@@ -118,21 +118,21 @@ Partial Module Details
         pcFrame3ReleveExtraitsBas.Dock = DockStyle.Bottom
         ' 289 = 24 top strip + 265 grid, so the bottom strip sits under the grid in a 313-pixel
         ' host. Dock Bottom recalculates it.
-        pcFrame3ReleveExtraitsBas.Location = New Drawing.Point(0, 289)
+        pcFrame3ReleveExtraitsBas.Location = New System.Drawing.Point(0, 289)
         pcFrame3ReleveExtraitsBas.Name = "pcFrame3ReleveExtraitsBas"
         pcFrame3ReleveExtraitsBas.Padding = New System.Windows.Forms.Padding(5)
         pcFrame3ReleveExtraitsBas.Size = New System.Drawing.Size(1031, 24)
         pcFrame3ReleveExtraitsBas.TabIndex = 1
 
         lblFrame3ReleveExtraitsMontantNouveauSolde.Dock = DockStyle.Right
-        lblFrame3ReleveExtraitsMontantNouveauSolde.Location = New Drawing.Point(1008, 5)
+        lblFrame3ReleveExtraitsMontantNouveauSolde.Location = New System.Drawing.Point(1008, 5)
         lblFrame3ReleveExtraitsMontantNouveauSolde.Name = "lblFrame3ReleveExtraitsMontantNouveauSolde"
         lblFrame3ReleveExtraitsMontantNouveauSolde.Size = New System.Drawing.Size(18, 13)
         lblFrame3ReleveExtraitsMontantNouveauSolde.TabIndex = 1
         lblFrame3ReleveExtraitsMontantNouveauSolde.Text = "N.C"
 
         lblFrame3ReleveExtraitsDateNouveauSolde.Dock = DockStyle.Left
-        lblFrame3ReleveExtraitsDateNouveauSolde.Location = New Drawing.Point(5, 5)
+        lblFrame3ReleveExtraitsDateNouveauSolde.Location = New System.Drawing.Point(5, 5)
         lblFrame3ReleveExtraitsDateNouveauSolde.Name = "lblFrame3ReleveExtraitsDateNouveauSolde"
         lblFrame3ReleveExtraitsDateNouveauSolde.Size = New System.Drawing.Size(26, 13)
         lblFrame3ReleveExtraitsDateNouveauSolde.TabIndex = 0
@@ -141,7 +141,7 @@ Partial Module Details
         '################################### GRID CONTROL ######################################
 
         gcFrame3ReleveExtraits.Dock = DockStyle.Fill
-        gcFrame3ReleveExtraits.Location = New Drawing.Point(0, 24)
+        gcFrame3ReleveExtraits.Location = New System.Drawing.Point(0, 24)
         gcFrame3ReleveExtraits.MainView = gvFrame3ReleveExtraits
         gcFrame3ReleveExtraits.Margin = New Padding(0)
         gcFrame3ReleveExtraits.Name = "gcFrame3ReleveExtraits"
