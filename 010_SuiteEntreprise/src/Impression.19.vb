@@ -253,7 +253,7 @@ Partial Module Impression
       For Each drHabilitation As DataRow In dsMain.Tables("HABILITATIONS").Rows
         If drHabilitation("DOS_CODE").ToString = strDOS_CODE AndAlso drHabilitation("ID_USER").ToString = strID_USER Then
           ReDim Preserve RecupererHabilitationCorrespondante(RecupererHabilitationCorrespondante.Length)
-          RecupererHabilitationCorrespondante(RecupererHabilitationCorrespondante.Length - 1) = drHabilitation
+          RecupererHabilitationCorrespondante.SetValue(drHabilitation, RecupererHabilitationCorrespondante.Length - 1)
         End If
       Next
 

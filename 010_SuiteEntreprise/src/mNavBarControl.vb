@@ -6,6 +6,8 @@ Imports TurboDLL.AccesModules
 Imports DevExpress.XtraEditors
 
 Module mNavBarControl
+    ' The view of the selected account's information, dropped when the transmission module is chosen.
+    Private GDataView_Info_Compte As DataView
 
     Public Sub NavBarControl_nbcSocieteFrame1_NavPaneStateChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
