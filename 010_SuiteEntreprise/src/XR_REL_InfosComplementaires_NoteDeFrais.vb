@@ -61,8 +61,8 @@ Public Class XR_REL_InfosComplementaires_NoteDeFrais
         If drLignesFichierComplet.Length > 0 Then
             ' Header values come from the first matching row; with no rows the designer
             ' placeholders stay.
-            lblDateReception_Value.Text = Format(drLignesFichierComplet.Item(0).Item("DATE_RECEPTION"), "dd/MM/yyyy")
-            lblNomFichier_Value.Text = CType(drLignesFichierComplet.Item(0).Item("NOM_FICHIER"), String)
+            lblDateReception_Value.Text = Format(drLignesFichierComplet(0).Item("DATE_RECEPTION"), "dd/MM/yyyy")
+            lblNomFichier_Value.Text = CType(drLignesFichierComplet(0).Item("NOM_FICHIER"), String)
         End If
 
         lblNbEcriture_Value.Text = drLignesFichierComplet.Length
@@ -73,33 +73,33 @@ Public Class XR_REL_InfosComplementaires_NoteDeFrais
 
         ' Rows past the end of the selection print blank instead of throwing an index error.
         If intLigneFichier < drLignesFichierComplet.Length Then
-            lblDateVente_Value.Text = Format(drLignesFichierComplet.Item(intLigneFichier).Item("DATE_REGLEMENT"), "dd/MM/yyyy")
+            lblDateVente_Value.Text = Format(drLignesFichierComplet(intLigneFichier).Item("DATE_REGLEMENT"), "dd/MM/yyyy")
 
-            DT_NUMERO_CARTE.Text = drLignesFichierComplet.Item(intLigneFichier).Item("EMETEUR").ToString
+            DT_NUMERO_CARTE.Text = drLignesFichierComplet(intLigneFichier).Item("EMETEUR").ToString
 
             ' Any value other than "D", including empty, is counted as a credit.
-            If drLignesFichierComplet.Item(intLigneFichier).Item("ECR_LIBELLE2").ToString = "D" Then
+            If drLignesFichierComplet(intLigneFichier).Item("ECR_LIBELLE2").ToString = "D" Then
                 DT_SENS_TRANSACTION.Text = "Débit"
 
-                decMontantTotalDebit = decMontantTotalDebit + CDec(drLignesFichierComplet.Item(intLigneFichier).Item("ECR_MONTANT"))
-                decCommissionDebit = decCommissionDebit + CDec(drLignesFichierComplet.Item(intLigneFichier).Item("MONTANT_COMM_DEBITS"))
+                decMontantTotalDebit = decMontantTotalDebit + CDec(drLignesFichierComplet(intLigneFichier).Item("ECR_MONTANT"))
+                decCommissionDebit = decCommissionDebit + CDec(drLignesFichierComplet(intLigneFichier).Item("MONTANT_COMM_DEBITS"))
             Else
                 DT_SENS_TRANSACTION.Text = "Crédit"
 
-                decMontantTotalCredit = decMontantTotalCredit + CDec(drLignesFichierComplet.Item(intLigneFichier).Item("ECR_MONTANT"))
+                decMontantTotalCredit = decMontantTotalCredit + CDec(drLignesFichierComplet(intLigneFichier).Item("ECR_MONTANT"))
                 ' Credit commissions are read from the same MONTANT_COMM_DEBITS column as debit
                 ' ones.
-                decCommissionCredit = decCommissionCredit + CDec(drLignesFichierComplet.Item(intLigneFichier).Item("MONTANT_COMM_DEBITS"))
+                decCommissionCredit = decCommissionCredit + CDec(drLignesFichierComplet(intLigneFichier).Item("MONTANT_COMM_DEBITS"))
             End If
 
-            DT_MONTANT_TRANSACTION.Text = CDec(drLignesFichierComplet.Item(intLigneFichier).Item("ECR_MONTANT")) & " " & drLignesFichierComplet.Item(intLigneFichier).Item("ECR_MONNAIE").ToString
-            DT_MONTANT_COMMISSION.Text = CDec(drLignesFichierComplet.Item(intLigneFichier).Item("MONTANT_COMM_DEBITS")) & " " & drLignesFichierComplet.Item(intLigneFichier).Item("ECR_MONNAIE").ToString
+            DT_MONTANT_TRANSACTION.Text = CDec(drLignesFichierComplet(intLigneFichier).Item("ECR_MONTANT")) & " " & drLignesFichierComplet(intLigneFichier).Item("ECR_MONNAIE").ToString
+            DT_MONTANT_COMMISSION.Text = CDec(drLignesFichierComplet(intLigneFichier).Item("MONTANT_COMM_DEBITS")) & " " & drLignesFichierComplet(intLigneFichier).Item("ECR_MONNAIE").ToString
 
-            lblMontantRegle_Value.Text = CDec(drLignesFichierComplet.Item(intLigneFichier).Item("MONTANT_TOTAL")) & " " & drLignesFichierComplet.Item(intLigneFichier).Item("ECR_MOTIF_REJET").ToString
+            lblMontantRegle_Value.Text = CDec(drLignesFichierComplet(intLigneFichier).Item("MONTANT_TOTAL")) & " " & drLignesFichierComplet(intLigneFichier).Item("ECR_MOTIF_REJET").ToString
 
-            lblCommercant_Value.Text = drLignesFichierComplet.Item(intLigneFichier).Item("ECR_LIBELLE1").ToString
+            lblCommercant_Value.Text = drLignesFichierComplet(intLigneFichier).Item("ECR_LIBELLE1").ToString
 
-            lblCodeCollabo.Text = drLignesFichierComplet.Item(intLigneFichier).Item("ECR_LIBELLE3").ToString
+            lblCodeCollabo.Text = drLignesFichierComplet(intLigneFichier).Item("ECR_LIBELLE3").ToString
         Else
             lblDateVente_Value.Text = ""
             DT_NUMERO_CARTE.Text = ""
