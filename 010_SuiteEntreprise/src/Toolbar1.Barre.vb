@@ -118,11 +118,15 @@ Partial Module Toolbar1
 
         toolbarToolTip()
 
-        ' Action name -> its SuperToolTip, from the sttBarreDOutil fields.
+        ' Action name -> its SuperToolTip and its text, from the sttBarreDOutil and ttiBarreDOutil
+        ' fields.
         Dim dicInfobulles As New Dictionary(Of String, SuperToolTip)
+        Dim dicTextes As New Dictionary(Of String, String)
         For Each fi As FieldInfo In typeModule.GetFields(flags)
             If fi.FieldType Is GetType(SuperToolTip) AndAlso fi.Name.StartsWith("sttBarreDOutil") Then
                 dicInfobulles(fi.Name.Substring("sttBarreDOutil".Length)) = CType(fi.GetValue(Nothing), SuperToolTip)
+            ElseIf fi.FieldType Is GetType(ToolTipItem) AndAlso fi.Name.StartsWith("ttiBarreDOutil") Then
+                dicTextes(fi.Name.Substring("ttiBarreDOutil".Length)) = CType(fi.GetValue(Nothing), ToolTipItem).Text
             End If
         Next
 
@@ -149,7 +153,7 @@ Partial Module Toolbar1
                         If strCle.EndsWith(strInfobulle) AndAlso (strAction Is Nothing OrElse strInfobulle.Length > strAction.Length) Then strAction = strInfobulle
                     Next
                     If strAction IsNot Nothing Then
-                        objElement.Caption = dicInfobulles(strAction).Items(0).Text
+                        objElement.Caption = If(dicTextes.ContainsKey(strAction), dicTextes(strAction), strCle)
                         objElement.SuperTip = dicInfobulles(strAction)
                     Else
                         objElement.Caption = strCle
