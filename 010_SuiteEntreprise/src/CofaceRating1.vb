@@ -265,7 +265,7 @@ Partial Module CofaceRating1
         End If
 
         strCheminBase = "SE_cofacerating.accdb"
-        strConnexionCoface = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass() & ";Data Source=" & IO.Path.Combine(BaseDeDonnees.gstrCheminDonnees, strCheminBase) & ";Mode=" & ConnectionModeEnum.adModeReadWrite & ";Persist Security Info=False"
+        strConnexionCoface = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass() & ";Data Source=" & IO.Path.Combine(BaseDeDonnees.gstrCheminDonnees, strCheminBase) & ";Mode=" & ConnectModeEnum.adModeReadWrite & ";Persist Security Info=False"
 
         Try
 
@@ -305,7 +305,7 @@ Partial Module CofaceRating1
         strRequeteSiren = "SELECT * FROM CLIENT, SOCIETE_CLIENT WHERE CLIENT.ID_CLIENT=SOCIETE_CLIENT.ID_CLIENT;"
 
         strCheminBase = "SE_PtfW.accdb"
-        strConnexionCoface = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass() & ";Data Source=" & IO.Path.Combine(BaseDeDonnees.gstrCheminDonnees, strCheminBase) & ";Mode=" & ConnectionModeEnum.adModeReadWrite & ";Persist Security Info=False"
+        strConnexionCoface = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass() & ";Data Source=" & IO.Path.Combine(BaseDeDonnees.gstrCheminDonnees, strCheminBase) & ";Mode=" & ConnectModeEnum.adModeReadWrite & ";Persist Security Info=False"
 
         Try
 
