@@ -230,7 +230,7 @@ Partial Module CofaceRating1
         Dim strRequeteSiren As String = ""
         Dim strCheminBase As String
         Dim strConnexionCoface As String
-        Dim cnxBddCoface As OleDb.OleDbConnection
+        Dim cnxBddCoface As OleDbConnection
         Dim cnxBddCofaceSql As SqlClient.SqlConnection
 
         cnxBddCoface = Nothing
@@ -265,16 +265,16 @@ Partial Module CofaceRating1
         End If
 
         strCheminBase = "SE_cofacerating.accdb"
-        strConnexionCoface = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass() & ";Data Source=" & IO.Path.Combine(BaseDeDonnees.gstrCheminDonnees, strCheminBase) & ";Mode=" & ConnectionModeEnum.adModeReadWrite & ";Persist Security Info=False"
+        strConnexionCoface = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass() & ";Data Source=" & IO.Path.Combine(BaseDeDonnees.gstrCheminDonnees, strCheminBase) & ";Mode=" & ConnectModeEnum.adModeReadWrite & ";Persist Security Info=False"
 
         Try
 
             If cnxBddCofaceSql Is Nothing Then
                 ' Ouverture de la connexion à la base COFACE
-                cnxBddCoface = New OleDb.OleDbConnection(strConnexionCoface)
+                cnxBddCoface = New OleDbConnection(strConnexionCoface)
                 cnxBddCoface.Open()
                 ' Création du dataAdaptor
-                Dim dataAdapteurCoface As New OleDb.OleDbDataAdapter(strRequeteSiren, cnxBddCoface)
+                Dim dataAdapteurCoface As New OleDbDataAdapter(strRequeteSiren, cnxBddCoface)
                 ' Remplissage du dataSet
                 dataAdapteurCoface.Fill(dataSetRecup, "Coface")
             Else
@@ -305,16 +305,16 @@ Partial Module CofaceRating1
         strRequeteSiren = "SELECT * FROM CLIENT, SOCIETE_CLIENT WHERE CLIENT.ID_CLIENT=SOCIETE_CLIENT.ID_CLIENT;"
 
         strCheminBase = "SE_PtfW.accdb"
-        strConnexionCoface = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass() & ";Data Source=" & IO.Path.Combine(BaseDeDonnees.gstrCheminDonnees, strCheminBase) & ";Mode=" & ConnectionModeEnum.adModeReadWrite & ";Persist Security Info=False"
+        strConnexionCoface = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass() & ";Data Source=" & IO.Path.Combine(BaseDeDonnees.gstrCheminDonnees, strCheminBase) & ";Mode=" & ConnectModeEnum.adModeReadWrite & ";Persist Security Info=False"
 
         Try
 
             If cnxBddCofaceSql Is Nothing Then
                 ' Ouverture de la connexion à la base COFACE
-                cnxBddCoface = New OleDb.OleDbConnection(strConnexionCoface)
+                cnxBddCoface = New OleDbConnection(strConnexionCoface)
                 cnxBddCoface.Open()
                 ' Création du dataAdaptor
-                Dim dataAdapteurClientCoface As New OleDb.OleDbDataAdapter(strRequeteSiren, cnxBddCoface)
+                Dim dataAdapteurClientCoface As New OleDbDataAdapter(strRequeteSiren, cnxBddCoface)
                 dataAdapteurClientCoface.Fill(dataSetRecup, "Client")
             Else
                 Dim dataAdapteurClientCofaceSql As New SqlClient.SqlDataAdapter(strRequeteSiren, cnxBddCofaceSql)
