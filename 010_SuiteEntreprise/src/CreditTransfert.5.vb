@@ -18,7 +18,7 @@ Imports TurboDLL.Bdd.DonneesSQL
 
 Imports TurboDLL
 Imports SuiteEntreprise.Traitements
-Imports SuiteEntreprise.SCTv4
+Imports TurboDLL.SCTv4
 Imports Outils = TurboDLL.General
 Imports Xceed.Compression
 Imports Xceed.Compression.Formats

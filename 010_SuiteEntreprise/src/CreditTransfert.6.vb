@@ -8,7 +8,7 @@ Imports TurboDLL.BaseDeDonnees
 Imports DevExpress.XtraEditors
 Imports System.Xml.Serialization
 Imports System.Xml
-Imports SuiteEntreprise.SCTv4
+Imports TurboDLL.SCTv4
 
 Partial Module CreditTransfert
 
@@ -144,18 +144,18 @@ Partial Module CreditTransfert
     ''' Returns Nothing on any failure, with the message in strMsgErreur and a log entry; the full
     ''' exception text is logged only when gblnFullLogDebug is set.
     ''' </summary>
-    Public Function DeserialiserXMLCreditTransferSCTv4(strFilePath As String, Optional ByRef strMsgErreur As String = Nothing) As SuiteEntreprise.SCTv4.Document
+    Public Function DeserialiserXMLCreditTransferSCTv4(strFilePath As String, Optional ByRef strMsgErreur As String = Nothing) As TurboDLL.SCTv4.Document
         Dim objMyXMLReader As XmlTextReader = Nothing
         Dim objFile As IO.FileStream
         objFile = Nothing
         Dim objOverRide As XmlSerializer
         objOverRide = Nothing
-        Dim objXMLDocument As SuiteEntreprise.SCTv4.Document
+        Dim objXMLDocument As TurboDLL.SCTv4.Document
         objXMLDocument = Nothing
 
         Try
 
-            objOverRide = New XmlSerializer(GetType(SuiteEntreprise.SCTv4.Document))
+            objOverRide = New XmlSerializer(GetType(TurboDLL.SCTv4.Document))
 
 
             objFile = New IO.FileStream(strFilePath, IO.FileMode.Open, IO.FileAccess.Read)
@@ -165,7 +165,7 @@ Partial Module CreditTransfert
             ' file.
             objMyXMLReader.XmlResolver = Nothing
 
-            objXMLDocument = CType(objOverRide.Deserialize(objMyXMLReader), SuiteEntreprise.SCTv4.Document)
+            objXMLDocument = CType(objOverRide.Deserialize(objMyXMLReader), TurboDLL.SCTv4.Document)
 
         Catch ex As Exception
 

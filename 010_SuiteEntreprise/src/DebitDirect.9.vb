@@ -8,7 +8,7 @@ Imports System.IO
 Imports System.Text
 Imports System.Reflection
 Imports System.Xml.Serialization
-Imports SuiteEntreprise.SDD
+Imports TurboDLL.SDD
 Imports TurboDLL.AccesModules
 Imports System.Xml
 Imports TurboDLL.TVA

@@ -13,7 +13,7 @@ Imports TurboDLL.AccesModules.ListeModule
 Imports TurboDLL
 Imports DevExpress.XtraEditors
 Imports SuiteEntreprise.ctrlTraitementMandat
-Imports SuiteEntreprise.SDD
+Imports TurboDLL.SDD
 
 Partial Module DebitDirect
 
@@ -274,7 +274,7 @@ Partial Module DebitDirect
         Dim Stream As FileStream = Nothing
         Dim TextReader As XmlTextReader = Nothing
         Dim mySerializer As XmlSerializer = Nothing
-        Dim monDocument As SuiteEntreprise.SDD.Document = Nothing
+        Dim monDocument As TurboDLL.SDD.Document = Nothing
 
 
         objTableDebitDirect.Columns.Add("MANDAT_ICS")
@@ -303,13 +303,13 @@ Partial Module DebitDirect
         'On va dérialiser le fichier
         Try
             'On sérialize dans un objet Document afin d'utiliser les méthode d'accès au fichier existante
-            mySerializer = New XmlSerializer(GetType(SuiteEntreprise.SDD.Document))
+            mySerializer = New XmlSerializer(GetType(TurboDLL.SDD.Document))
             Stream = New FileStream(strPath, FileMode.Open, FileAccess.Read)
             TextReader = New XmlTextReader(Stream)
             ' With no resolver, external entities and DTD references in the file are not fetched
             ' while reading.
             TextReader.XmlResolver = Nothing
-            monDocument = CType(mySerializer.Deserialize(TextReader), SuiteEntreprise.SDD.Document)
+            monDocument = CType(mySerializer.Deserialize(TextReader), TurboDLL.SDD.Document)
 
         Catch ex As Exception
             AlerteAfficherMessage(55020)
@@ -331,7 +331,7 @@ Partial Module DebitDirect
             ' The file is parsed a second time, only to find the emitter dossier code used below.
             Dim CompteEmetteur As CLSContenuFichier = New CLSContenuFichier(strPath, False, True, False)
 
-            For Each objPaymentInstruction As SuiteEntreprise.SDD.PaymentInstructionInformation4 In monDocument.CstmrDrctDbtInitn.PmtInfCollection
+            For Each objPaymentInstruction As TurboDLL.SDD.PaymentInstructionInformation4 In monDocument.CstmrDrctDbtInitn.PmtInfCollection
 
                 ' Only the first Othr identifier is taken. If it is missing, the exception goes to
                 ' the outer Catch and no letters are produced.
@@ -358,7 +358,7 @@ Partial Module DebitDirect
                 Catch ex As Exception
                     'rien
                 End Try
-                For Each objTransaction As SuiteEntreprise.SDD.DirectDebitTransactionInformation9 In objPaymentInstruction.DrctDbtTxInfCollection
+                For Each objTransaction As TurboDLL.SDD.DirectDebitTransactionInformation9 In objPaymentInstruction.DrctDbtTxInfCollection
                     Dim objRowTemp As DataRow = objTableDebitDirect.NewRow
                     objRowTemp("MANDAT_ICS") = strICS
                     objRowTemp("DEST_RS") = objTransaction.Dbtr.Nm

@@ -24,7 +24,7 @@ Imports DevExpress.XtraGrid.Views
 Imports DevExpress.XtraGrid.Views.Grid
 
 Imports SuiteEntreprise.AdministrationDossier
-Imports SuiteEntreprise.SDD
+Imports TurboDLL.SDD
 
 Partial Module Details
     ''' <summary>

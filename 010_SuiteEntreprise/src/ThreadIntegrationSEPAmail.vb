@@ -64,7 +64,7 @@ Public Class ThreadIntegrationSEPAmail
 
                 ' Each type adds 1 to the total only once, however many missives carry it. The
                 ' per-type counters keep the real number of missives.
-                For Each SMR As TurboDLL.smr.Missive In docSMR.MsvCollection
+                For Each Missive_SMR As TurboDLL.smr.Missive In docSMR.MsvCollection
                     'Pas d'incrément si plusieurs "Missives" de même Type pour un  seul "Message", sinon incrément au total
                     Select Case strMsgType_SMR
                         Case smr.MessageType.camt_054_001_02.ToString 'SEPAmail Report

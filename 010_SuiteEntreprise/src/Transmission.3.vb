@@ -5,10 +5,10 @@ Imports ControlUtil
 Imports TurboDLL.TraitementDeDonnees
 Imports SuiteEntreprise.CommuniqueDeRetourCfonbHelper
 Imports TurboDLL.General
-Imports SuiteEntreprise.SCTv4.ChargeBearerType1Code
-Imports SuiteEntreprise.SCTv4
-Imports SuiteEntreprise.SCTv4.CustomerCreditTransferInitiationV03
-Imports SuiteEntreprise.SCTv4.CreditTransferTransactionInformation10
+Imports TurboDLL.SCTv4.ChargeBearerType1Code
+Imports TurboDLL.SCTv4
+Imports TurboDLL.SCTv4.CustomerCreditTransferInitiationV03
+Imports TurboDLL.SCTv4.CreditTransferTransactionInformation10
 
 Partial Module Transmission
 

@@ -73,9 +73,9 @@ Partial Module Transmission
                 Dim rsTable As DataTable = Nothing
                 Dim VueTable As New DataView
                 Dim drRechercheTable As Integer = -1
-                Dim ObjectCT As SuiteEntreprise.SCT.Document = Nothing
-                Dim ObjectCTv4 As SuiteEntreprise.SCTv4.Document = Nothing
-                Dim ObjectDD As SuiteEntreprise.SDD.Document = Nothing
+                Dim ObjectCT As TurboDLL.SCT.Document = Nothing
+                Dim ObjectCTv4 As TurboDLL.SCTv4.Document = Nothing
+                Dim ObjectDD As TurboDLL.SDD.Document = Nothing
                 Dim ObjectSEPAMAIL As TurboDLL.SEPAMAIL.SEPAMAIL_Fichier = Nothing
                 Dim strTypeObjet As String
 

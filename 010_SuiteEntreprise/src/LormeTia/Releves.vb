@@ -151,9 +151,9 @@ Partial Module Releves
 
                 drEcriture("NOM_FICHIER") = fi.Name
                 drEcriture("DATE_RECEPTION") = fi.CreationTime.ToString
-                ' Status Item0 takes the booking date. Any other status takes the value date, or
+                ' Status BOOK takes the booking date. Any other status takes the value date, or
                 ' DBNull when the value date is unset.
-                drEcriture("DATE_RELEVE") = If(entry.Sts = TurboDLL.camt_054_001_02.EntryStatus2Code.Item0, entry.BookgDt.Dt, IIf(entry.ValDt.Dt = Nothing, DBNull.Value, entry.ValDt.Dt))
+                drEcriture("DATE_RELEVE") = If(entry.Sts = TurboDLL.camt_054_001_02.EntryStatus2Code.BOOK, entry.BookgDt.Dt, IIf(entry.ValDt.Dt = Nothing, DBNull.Value, entry.ValDt.Dt))
                 drEcriture("INTEGRABLE") = True
 
                 ' Fallbacks when no date came from the entry. If the text starts with "/DTCP/",
