@@ -50,11 +50,10 @@ Namespace acmt_02z_001_01
             End Set
         End Property
 
-        ''' <summary>Created empty at the first read, so that its members can be filled at once.</summary>
+        ''' <summary>Nothing when the file has none: the party of the row is the first present of UltmtDbtr, Cdtr, UltmtCdtr.</summary>
         <XmlIgnore()>
         Public Property UltmtDbtr As PartyIdentification43
             Get
-                If objUltmtDbtr Is Nothing Then objUltmtDbtr = New PartyIdentification43
                 Return objUltmtDbtr
             End Get
             Set(value As PartyIdentification43)
@@ -62,11 +61,10 @@ Namespace acmt_02z_001_01
             End Set
         End Property
 
-        ''' <summary>Created empty at the first read, so that its members can be filled at once.</summary>
+        ''' <summary>Nothing when the file has none.</summary>
         <XmlIgnore()>
         Public Property Cdtr As PartyIdentification43
             Get
-                If objCdtr Is Nothing Then objCdtr = New PartyIdentification43
                 Return objCdtr
             End Get
             Set(value As PartyIdentification43)
@@ -86,11 +84,10 @@ Namespace acmt_02z_001_01
             End Set
         End Property
 
-        ''' <summary>Created empty at the first read, so that its members can be filled at once.</summary>
+        ''' <summary>Nothing when the file has none.</summary>
         <XmlIgnore()>
         Public Property UltmtCdtr As PartyIdentification43
             Get
-                If objUltmtCdtr Is Nothing Then objUltmtCdtr = New PartyIdentification43
                 Return objUltmtCdtr
             End Get
             Set(value As PartyIdentification43)

@@ -74,11 +74,10 @@ Namespace pain_002_001_03
             End Set
         End Property
 
-        ''' <summary>Created empty at the first read, so that its members can be filled at once.</summary>
+        ''' <summary>Nothing when the file has none (a transfer has no creditor scheme).</summary>
         <XmlIgnore()>
         Public Property CdtrSchmeId As PartyIdentification32
             Get
-                If objCdtrSchmeId Is Nothing Then objCdtrSchmeId = New PartyIdentification32
                 Return objCdtrSchmeId
             End Get
             Set(value As PartyIdentification32)
@@ -86,11 +85,10 @@ Namespace pain_002_001_03
             End Set
         End Property
 
-        ''' <summary>Created empty at the first read, so that its members can be filled at once.</summary>
+        ''' <summary>Nothing when the file has none (a transfer has no mandate).</summary>
         <XmlIgnore()>
         Public Property MndtRltdInf As MandateRelatedInformation6
             Get
-                If objMndtRltdInf Is Nothing Then objMndtRltdInf = New MandateRelatedInformation6
                 Return objMndtRltdInf
             End Get
             Set(value As MandateRelatedInformation6)
