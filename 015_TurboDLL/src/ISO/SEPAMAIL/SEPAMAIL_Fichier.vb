@@ -30,18 +30,30 @@ Namespace SEPAMAIL
         ''' </summary>
         Public Sub New(ByVal strChemin As String, ByRef strErreur As String)
             Try
-                Dim objLu As SEPAMAIL_Fichier
-                Using objLecteur As XmlReader = XmlReader.Create(strChemin, New XmlReaderSettings With {.XmlResolver = Nothing})
-                    objLu = CType(New XmlSerializer(GetType(SEPAMAIL_Fichier)).Deserialize(objLecteur), SEPAMAIL_Fichier)
-                End Using
-                MsgId = objLu.MsgId
-                DatTim = objLu.DatTim
-                NbMsv = objLu.NbMsv
-                Partner = objLu.Partner
-                MsvCollection = objLu.MsvCollection
+                Lire(strChemin)
             Catch ex As Exception
                 strErreur = ex.Message
             End Try
+        End Sub
+
+        ''' <summary>
+        ''' Reads a file; when it can't be read, the exception goes to the caller (Transmission
+        ''' catches it and adds no row).
+        ''' </summary>
+        Public Sub New(ByVal strChemin As String)
+            Lire(strChemin)
+        End Sub
+
+        Private Sub Lire(ByVal strChemin As String)
+            Dim objLu As SEPAMAIL_Fichier
+            Using objLecteur As XmlReader = XmlReader.Create(strChemin, New XmlReaderSettings With {.XmlResolver = Nothing})
+                objLu = CType(New XmlSerializer(GetType(SEPAMAIL_Fichier)).Deserialize(objLecteur), SEPAMAIL_Fichier)
+            End Using
+            MsgId = objLu.MsgId
+            DatTim = objLu.DatTim
+            NbMsv = objLu.NbMsv
+            Partner = objLu.Partner
+            MsvCollection = objLu.MsvCollection
         End Sub
 
         ''' <summary>Writes the file (UTF-8), replacing it.</summary>
