@@ -28,7 +28,6 @@ Partial Class FormListeForcagesCoface
     Friend WithEvents imgLogoTurbo As System.Windows.Forms.PictureBox
     Friend WithEvents btnQuitter As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnImprimer As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents ObjetGraph1 As SuiteEntreprise.ObjetGraph
     Friend WithEvents gbxIndice As DevExpress.XtraEditors.GroupControl
     Friend WithEvents Label1 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents Label2 As DevExpress.XtraEditors.LabelControl

@@ -12,6 +12,7 @@ Friend Class ThreadRapprochementEcriture
 
     Enum StateRappro
         FinalisationRapproManuel = 1
+        Preparation = 2
         Rapprochement = 0
     End Enum
 
