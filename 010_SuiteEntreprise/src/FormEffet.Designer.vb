@@ -29,4 +29,8 @@ Partial Class FormEffet
     Friend WithEvents pctTendance As System.Windows.Forms.PictureBox
     Friend WithEvents lblRisqueValeur As DevExpress.XtraEditors.LabelControl
     Friend WithEvents lblDateInfo As DevExpress.XtraEditors.LabelControl
+    ''' <summary>The designer layout is lost: ConstructionFormulaire builds the declared controls.</summary>
+    Private Sub InitializeComponent()
+        ConstructionFormulaire.ConstruireControles(Me, components, New System.Drawing.Size(760, 560))
+    End Sub
 End Class

@@ -17,4 +17,8 @@ Partial Class FormVirement
     Friend WithEvents pnlBenef As DevExpress.XtraEditors.PanelControl
     Friend WithEvents pnlVirement As DevExpress.XtraEditors.PanelControl
     Friend WithEvents gbxBenef As DevExpress.XtraEditors.PanelControl
+    ''' <summary>The designer layout is lost: ConstructionFormulaire builds the declared controls.</summary>
+    Private Sub InitializeComponent()
+        ConstructionFormulaire.ConstruireControles(Me, components, New System.Drawing.Size(760, 520))
+    End Sub
 End Class
