@@ -140,8 +140,8 @@ Public Class FormAjoutOperationDAT
         If Not Me.threadManager Is Nothing AndAlso Me.threadManager.IsAlive Then Me.threadManager.Abort()
         Me.decMontantDecouvert = TurboDLL.General.TransformeCDec(TurboDLL.BaseDeDonnees.RecupererDonneeChamp(TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD(), "DOMICILIATION_SOCIETE", "DOS_MONTANT_DECOUVERT", "DOS_CODE = " & Me.LookUpEditGroupe.GetColumnValue("DOS_CPT_PLACEMENT").ToString(), "", Nothing), 0)
         ' On a group change the balance comes from the pivot list rather than the database.
-        ' Item(0) throws if the list has no row for the account.
-        Me.decLastSolde = CType(Trésorerie.ListeComptePivot.FindRows(CInt(Me.LookUpEditGroupe.GetColumnValue("DOS_CPT_PLACEMENT"))).Item(0)("SOLDE_APRES_PLACEMENT"), Decimal)
+        ' (0) throws if the list has no row for the account.
+        Me.decLastSolde = CType(Trésorerie.ListeComptePivot.FindRows(CInt(Me.LookUpEditGroupe.GetColumnValue("DOS_CPT_PLACEMENT")))(0)("SOLDE_APRES_PLACEMENT"), Decimal)
         Me.dtDateDernierReleve = TurboDLL.General.TransformeCDateTime(TurboDLL.BaseDeDonnees.RecupererDonneeChamp(TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD(), "TRESO_GENERALE", "DATE_COMPTABLE", "DOS_CODE = " & Me.LookUpEditGroupe.GetColumnValue("DOS_CPT_PLACEMENT").ToString() & " AND DATE_COMPTABLE = (SELECT MAX(DATE_COMPTABLE) FROM TRESO_GENERALE WHERE DOS_CODE = " & Me.LookUpEditGroupe.GetColumnValue("DOS_CPT_PLACEMENT").ToString() & ")", "", Nothing))
         Me.dtEcritures = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT * FROM ECRITURE WHERE DOS_CODE = " & Me.LookUpEditGroupe.GetColumnValue("DOS_CPT_PLACEMENT").ToString() & " AND ECR_05 = 0 AND ECR_COMMENTAIRE = 0 AND ECR_DATEVAL > " & TurboDLL.General.FormaterDate(Me.dtDateDernierReleve, False) & " ORDER BY ECR_DATEVAL ASC", TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD(), True, Nothing, -1, Nothing, Nothing)
         Me.AnalysePrevisionnel()

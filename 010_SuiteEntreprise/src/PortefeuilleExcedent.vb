@@ -1048,7 +1048,7 @@ Public Class PortefeuilleExcedent
     ''' <summary>
     ''' A group never placed is missing from the Hashtable and reads as 0.
     ''' </summary>
-    Public ReadOnly Property SommeDisponible(ByVal intIdGroupe As Integer) As Decimal
+    Default Public ReadOnly Property SommeDisponible(ByVal intIdGroupe As Integer) As Decimal
         Get
 
 
