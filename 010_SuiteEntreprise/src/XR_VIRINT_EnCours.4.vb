@@ -154,7 +154,7 @@ Partial Public Class XR_VIRINT_EnCours
                     ' The same controls serve every row, so colour, visibility, position and band
                     ' height must be set again on each row. Otherwise a debit row's red layout
                     ' would carry over to the rows after it.
-                    If (TransformeCStr(.Item(i).Item("VIR_QUALIFIANT_MONTANT_ORDRE"), False, True) = "") Then
+                    If (TransformeCStr(drEnTraitement(i).Item("VIR_QUALIFIANT_MONTANT_ORDRE"), False, True) = "") Then
                         'Montant positif si transfert véhiculaire et CNY et écriture rouge si montant négatif (cas de débit véhiculaire ou CNY)
                         lblVIR_MONTANT2_Black1.ForeColor = System.Drawing.Color.Black
                         lblVIR_MONTANT2_Black2.ForeColor = System.Drawing.Color.Black
@@ -172,7 +172,7 @@ Partial Public Class XR_VIRINT_EnCours
                         lblRouge4.Visible = False
                         lblRouge4.Location = New Point(0, 13)
                         SousDetailSelectionBeneficiaireSelectionGroupe.Height = 26
-                    ElseIf (TransformeCStr(.Item(i).Item("VIR_QUALIFIANT_MONTANT_ORDRE"), False, True) = "D") Then
+                    ElseIf (TransformeCStr(drEnTraitement(i).Item("VIR_QUALIFIANT_MONTANT_ORDRE"), False, True) = "D") Then
                         'Montant positif si transfert véhiculaire et CNY et écriture rouge si montant négatif (cas de débit véhiculaire ou CNY)
                         lblVIR_MONTANT2_Black1.ForeColor = System.Drawing.Color.Red
                         lblVIR_MONTANT2_Black2.ForeColor = System.Drawing.Color.Red
@@ -218,49 +218,49 @@ Partial Public Class XR_VIRINT_EnCours
                     'Ajout des données du détail
                     ' Mettre à jour seulement l'affichage des données correspondant à l'entête en cours
                     'Début
-                    lblVIR_MONTANT2_Black1.Text = Format(TransformeCDbl(.Item(i).Item("VIR_MONTANT2"), 0), "###,###,###,###,###,##0.00")
-                    lblVIR_MONTANT2_Black2.Text = Format(TransformeCDbl(.Item(i).Item("VIR_MONTANT2"), 0), "###,###,###,###,###,##0.00")
-                    lblVIR_MONTANT2_Black3.Text = Format(TransformeCDbl(.Item(i).Item("VIR_MONTANT2"), 0), "###,###,###,###,###,##0.00")
-                    lblVIR_MONTANT2_Black4.Text = Format(TransformeCDbl(.Item(i).Item("VIR_MONTANT2"), 0), "###,###,###,###,###,##0.00")
+                    lblVIR_MONTANT2_Black1.Text = Format(TransformeCDbl(drEnTraitement(i).Item("VIR_MONTANT2"), 0), "###,###,###,###,###,##0.00")
+                    lblVIR_MONTANT2_Black2.Text = Format(TransformeCDbl(drEnTraitement(i).Item("VIR_MONTANT2"), 0), "###,###,###,###,###,##0.00")
+                    lblVIR_MONTANT2_Black3.Text = Format(TransformeCDbl(drEnTraitement(i).Item("VIR_MONTANT2"), 0), "###,###,###,###,###,##0.00")
+                    lblVIR_MONTANT2_Black4.Text = Format(TransformeCDbl(drEnTraitement(i).Item("VIR_MONTANT2"), 0), "###,###,###,###,###,##0.00")
 
-                    lblVIR_EXECUTION_1.Text = TransformeCStr(.Item(i).Item("VIR_EXECUTION"), False, True)
-                    Me.lblVIR_DEVISE_1.Text = TransformeCStr(.Item(i).Item("VIR_DEVISE"), False, True)
-                    lblBENEF_CODE_1.Text = TransformeCStr(.Item(i).Item("BENEF_CODE"), False, True)
-                    lblVIR_REPERE_1.Text = TransformeCStr(.Item(i).Item("VIR_REPERE"), False, True)
-                    lblVIR_RS_1.Text = TransformeCStr(.Item(i).Item("VIR_RS"), False, True)
-                    lblVIR_BQE_NOM_1.Text = TransformeCStr(.Item(i).Item("VIR_BQE_NOM"), False, True)
-                    lblVIR_IBAN2_1.Text = TransformeCStr(.Item(i).Item("VIR_IBAN2"), False, True)
-                    lblVIR_BQE_CODEPAYS_1.Text = TransformeCStr(.Item(i).Item("VIR_BQE_CODEPAYS"), False, True)
-                    lblVIR_REF_OPE_1.Text = TransformeCStr(.Item(i).Item("VIR_REF_OPE"), False, True)
+                    lblVIR_EXECUTION_1.Text = TransformeCStr(drEnTraitement(i).Item("VIR_EXECUTION"), False, True)
+                    Me.lblVIR_DEVISE_1.Text = TransformeCStr(drEnTraitement(i).Item("VIR_DEVISE"), False, True)
+                    lblBENEF_CODE_1.Text = TransformeCStr(drEnTraitement(i).Item("BENEF_CODE"), False, True)
+                    lblVIR_REPERE_1.Text = TransformeCStr(drEnTraitement(i).Item("VIR_REPERE"), False, True)
+                    lblVIR_RS_1.Text = TransformeCStr(drEnTraitement(i).Item("VIR_RS"), False, True)
+                    lblVIR_BQE_NOM_1.Text = TransformeCStr(drEnTraitement(i).Item("VIR_BQE_NOM"), False, True)
+                    lblVIR_IBAN2_1.Text = TransformeCStr(drEnTraitement(i).Item("VIR_IBAN2"), False, True)
+                    lblVIR_BQE_CODEPAYS_1.Text = TransformeCStr(drEnTraitement(i).Item("VIR_BQE_CODEPAYS"), False, True)
+                    lblVIR_REF_OPE_1.Text = TransformeCStr(drEnTraitement(i).Item("VIR_REF_OPE"), False, True)
 
-                    lblVIR_EXECUTION_2.Text = TransformeCStr(.Item(i).Item("VIR_EXECUTION"), False, True)
-                    Me.lblVIR_DEVISE_2.Text = TransformeCStr(.Item(i).Item("VIR_DEVISE"), False, True)
-                    lblVIR_IBAN2_2.Text = TransformeCStr(.Item(i).Item("VIR_IBAN2"), False, True)
-                    lblVIR_BQE_NOM_2.Text = TransformeCStr(.Item(i).Item("VIR_BQE_NOM"), False, True)
-                    lblVIR_BQE_CODEPAYS_2.Text = TransformeCStr(.Item(i).Item("VIR_BQE_CODEPAYS"), False, True)
-                    lblVIR_REPERE_2.Text = TransformeCStr(.Item(i).Item("VIR_REPERE"), False, True)
-                    lblVIR_REF_OPE_2.Text = TransformeCStr(.Item(i).Item("VIR_REF_OPE"), False, True)
+                    lblVIR_EXECUTION_2.Text = TransformeCStr(drEnTraitement(i).Item("VIR_EXECUTION"), False, True)
+                    Me.lblVIR_DEVISE_2.Text = TransformeCStr(drEnTraitement(i).Item("VIR_DEVISE"), False, True)
+                    lblVIR_IBAN2_2.Text = TransformeCStr(drEnTraitement(i).Item("VIR_IBAN2"), False, True)
+                    lblVIR_BQE_NOM_2.Text = TransformeCStr(drEnTraitement(i).Item("VIR_BQE_NOM"), False, True)
+                    lblVIR_BQE_CODEPAYS_2.Text = TransformeCStr(drEnTraitement(i).Item("VIR_BQE_CODEPAYS"), False, True)
+                    lblVIR_REPERE_2.Text = TransformeCStr(drEnTraitement(i).Item("VIR_REPERE"), False, True)
+                    lblVIR_REF_OPE_2.Text = TransformeCStr(drEnTraitement(i).Item("VIR_REF_OPE"), False, True)
 
-                    lblVIR_EXECUTION_3.Text = TransformeCStr(.Item(i).Item("VIR_EXECUTION"), False, True)
-                    Me.lblVIR_DEVISE_3.Text = TransformeCStr(.Item(i).Item("VIR_DEVISE"), False, True)
-                    lblBENEF_CODE_3.Text = TransformeCStr(.Item(i).Item("BENEF_CODE"), False, True)
-                    lblVIR_BQE_NOM_3.Text = TransformeCStr(.Item(i).Item("VIR_BQE_NOM"), False, True)
-                    lblVIR_RS_3.Text = TransformeCStr(.Item(i).Item("VIR_RS"), False, True)
-                    lblVIR_IBAN2_3.Text = TransformeCStr(.Item(i).Item("VIR_IBAN2"), False, True)
-                    lblVIR_BQE_CODEPAYS_3.Text = TransformeCStr(.Item(i).Item("VIR_BQE_CODEPAYS"), False, True)
-                    lblVIR_REF_OPE_3.Text = TransformeCStr(.Item(i).Item("VIR_REF_OPE"), False, True)
+                    lblVIR_EXECUTION_3.Text = TransformeCStr(drEnTraitement(i).Item("VIR_EXECUTION"), False, True)
+                    Me.lblVIR_DEVISE_3.Text = TransformeCStr(drEnTraitement(i).Item("VIR_DEVISE"), False, True)
+                    lblBENEF_CODE_3.Text = TransformeCStr(drEnTraitement(i).Item("BENEF_CODE"), False, True)
+                    lblVIR_BQE_NOM_3.Text = TransformeCStr(drEnTraitement(i).Item("VIR_BQE_NOM"), False, True)
+                    lblVIR_RS_3.Text = TransformeCStr(drEnTraitement(i).Item("VIR_RS"), False, True)
+                    lblVIR_IBAN2_3.Text = TransformeCStr(drEnTraitement(i).Item("VIR_IBAN2"), False, True)
+                    lblVIR_BQE_CODEPAYS_3.Text = TransformeCStr(drEnTraitement(i).Item("VIR_BQE_CODEPAYS"), False, True)
+                    lblVIR_REF_OPE_3.Text = TransformeCStr(drEnTraitement(i).Item("VIR_REF_OPE"), False, True)
 
-                    lblVIR_EXECUTION_4.Text = TransformeCStr(.Item(i).Item("VIR_EXECUTION"), False, True)
-                    Me.lblVIR_DEVISE_4.Text = TransformeCStr(.Item(i).Item("VIR_DEVISE"), False, True)
-                    lblVIR_IBAN2_4.Text = TransformeCStr(.Item(i).Item("VIR_IBAN2"), False, True)
-                    lblVIR_BQE_NOM_4.Text = TransformeCStr(.Item(i).Item("VIR_BQE_NOM"), False, True)
-                    lblVIR_BQE_CODEPAYS_4.Text = TransformeCStr(.Item(i).Item("VIR_BQE_CODEPAYS"), False, True)
-                    lblVIR_REF_OPE_4.Text = TransformeCStr(.Item(i).Item("VIR_REF_OPE"), False, True)
+                    lblVIR_EXECUTION_4.Text = TransformeCStr(drEnTraitement(i).Item("VIR_EXECUTION"), False, True)
+                    Me.lblVIR_DEVISE_4.Text = TransformeCStr(drEnTraitement(i).Item("VIR_DEVISE"), False, True)
+                    lblVIR_IBAN2_4.Text = TransformeCStr(drEnTraitement(i).Item("VIR_IBAN2"), False, True)
+                    lblVIR_BQE_NOM_4.Text = TransformeCStr(drEnTraitement(i).Item("VIR_BQE_NOM"), False, True)
+                    lblVIR_BQE_CODEPAYS_4.Text = TransformeCStr(drEnTraitement(i).Item("VIR_BQE_CODEPAYS"), False, True)
+                    lblVIR_REF_OPE_4.Text = TransformeCStr(drEnTraitement(i).Item("VIR_REF_OPE"), False, True)
                     'Fin
 
                     ' Affichage SOUS DETAIL2 / SOUS TOTAL
                     If (.Length = i + 1) OrElse _
-                        (.Item(i).Item("VIR_EXECUTION").ToString <> .Item(i + 1).Item("VIR_EXECUTION").ToString) Then
+                        (drEnTraitement(i).Item("VIR_EXECUTION").ToString <> .Item(i + 1).Item("VIR_EXECUTION").ToString) Then
                         ' The counter takes in the current row before it is printed, then goes
                         ' back to 0. Dates A, A, B give: row 0 counter 1 with no sub-total, row 1
                         ' prints 2, row 2 prints 1.
