@@ -118,12 +118,18 @@ Namespace DevExpress.XtraTab
             Return mHeaderLocation = TabHeaderLocation.Left OrElse mHeaderLocation = TabHeaderLocation.Right
         End Function
 
+        ' The headers' font: the appearance's when one is set, as DevExpress draws them; the
+        ' control's own Font, which the pages' controls inherit, is left as it is.
+        Private Function HeaderFont() As Font
+            Return If(mAppearance.Options.UseFont, mAppearance.Font, Font)
+        End Function
+
         ' Height of a header row, or width of a header column.
         Private Function HeaderThickness() As Integer
-            If Not Vertical() Then Return Font.Height + 8
+            If Not Vertical() Then Return HeaderFont().Height + 8
             Dim w = 40
             For Each p In mPages
-                If p.PageVisible Then w = Math.Max(w, TextRenderer.MeasureText(p.Text, Font).Width + 16)
+                If p.PageVisible Then w = Math.Max(w, TextRenderer.MeasureText(p.Text, HeaderFont()).Width + 16)
             Next
             Return w
         End Function
@@ -139,11 +145,11 @@ Namespace DevExpress.XtraTab
                 Dim r As Rectangle
                 If Vertical() Then
                     Dim x = If(mHeaderLocation = TabHeaderLocation.Left, 0, ClientSize.Width - h)
-                    r = New Rectangle(x, pos, h, Font.Height + 8)
+                    r = New Rectangle(x, pos, h, HeaderFont().Height + 8)
                     pos += r.Height
                 Else
                     Dim y = If(mHeaderLocation = TabHeaderLocation.Top, 0, ClientSize.Height - h)
-                    r = New Rectangle(pos, y, TextRenderer.MeasureText(p.Text, Font).Width + 16, h)
+                    r = New Rectangle(pos, y, TextRenderer.MeasureText(p.Text, HeaderFont()).Width + 16, h)
                     pos += r.Width
                 End If
                 result.Add(New KeyValuePair(Of XtraTabPage, Rectangle)(p, r))
@@ -233,7 +239,7 @@ Namespace DevExpress.XtraTab
                 End Using
                 e.Graphics.DrawRectangle(SystemPens.ControlDark, r.X, r.Y, r.Width - 1, r.Height - 1)
                 Dim fore = If(p.PageEnabled AndAlso Enabled, If(mAppearance.ForeColor.IsEmpty, ForeColor, mAppearance.ForeColor), SystemColors.GrayText)
-                TextRenderer.DrawText(e.Graphics, p.Text, Font, r, fore, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine)
+                TextRenderer.DrawText(e.Graphics, p.Text, HeaderFont(), r, fore, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine)
             Next
         End Sub
 
@@ -262,7 +268,10 @@ Namespace DevExpress.XtraTab
         End Function
 
         Private Sub mAppearance_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles mAppearance.Changed
-            mAppearance.ApplyTo(Me)
+            If Not mAppearance.ForeColor.IsEmpty Then ForeColor = mAppearance.ForeColor
+            If Not mAppearance.BackColor.IsEmpty Then BackColor = mAppearance.BackColor
+            LayoutPages()
+            Invalidate()
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
