@@ -1,7 +1,6 @@
 #If SansBDD = 0 Then
 Imports TurboDLL
 Imports System.IO
-Imports Interop.Outlook
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid.Views.Grid
@@ -9,13 +8,9 @@ Imports System.Text
 Imports System.Reflection
 
 Partial Module DebitDirect
-    Private gListeReferencesMandatExistantes As List(Of String)
 
-    Private gIntDernierIncrementMandatConversionAuto As Integer
 
-    Public gParametresGenerationRUMConversionInterne As ReferenceMandatManuelle
 
-    Public gstrReferenceMandatPersonnalisee As String
 
 
 #Region "ConversionInterne"
@@ -90,7 +85,6 @@ Partial Module DebitDirect
         End If
     End Sub
 
-    Private gIntIncrementMandatConversionInterne As Integer
     Public Sub SDDRecupererDernierIncrementAutoConversionInterne(ByVal blnIsB2B As Boolean, ByVal blnConversionAuto As Boolean)
         ' -1 marks a value not yet read from PARAM_DIVERS.
         If gIntDernierIncrementMandatConversionAuto = -1 Then

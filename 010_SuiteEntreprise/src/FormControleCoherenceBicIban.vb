@@ -425,6 +425,45 @@ Public Class FormControleCoherenceBicIban
 
     End Sub
 
+    ''' <summary>
+    ''' Runs the check on the boxes ticked (SEPA beneficiaries, direct-debit recipients, company
+    ''' accounts): the results table starts empty and is shown in the grid, the tables are read,
+    ''' and the scan goes on in a worker thread that TimerControl_Tick follows until it ends. The
+    ''' corrections call it again to show what is left.
+    ''' </summary>
+    Private Sub SimpleButtonContrôler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButtonContrôler.Click
+        SimpleButtonContrôler.Enabled = False
+        SimpleButtonCorrectAll.Enabled = False
+        GridControlResultats.Visible = False
+        lblRes.Visible = False
+        lblInfoErreur.Visible = False
+        intNbCorrectible = 0
+
+        dtResultats = New DataTable
+        dtResultats.Columns.Add("ID", GetType(Integer))
+        For Each strColonne As String In New String() {"MODULE", "INTITULE", "ID1", "BQ_ID", "DOX", "IBAN", "BIC", "BQE_NOM", "BIC_CORRECTIF"}
+            dtResultats.Columns.Add(strColonne, GetType(String))
+        Next
+        dtResultats.Columns.Add("TAILLE_CODE_BANQUE", GetType(Integer))
+        GridControlResultats.DataSource = dtResultats
+
+        dtBenefSCT = Nothing
+        dtDestSDD = Nothing
+        dtDomSoc = Nothing
+        If CheckEditSCT.Checked Then LoadBenefSCT()
+        If CheckEditSDD.Checked Then LoadDestSDD()
+        If CheckEditSoc.Checked Then LoadCompte()
+
+        SetProgressBar()
+        lblAvertissement.Visible = True
+        threadControlcls = New ThreadControl(dtBenefSCT, dtDestSDD, dtDomSoc)
+        threadManager = New Threading.Thread(AddressOf threadControlcls.ThreadLoop)
+        threadManager.IsBackground = True
+        threadManager.Start()
+        TimerControl.Enabled = True
+        TimerControl.Start()
+    End Sub
+
     Private Sub RepositoryItemButtonEditCorrection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepositoryItemButtonEditCorrection.Click
         Dim dr As DataRow = GridViewResultats.GetFocusedDataRow
         If dr Is Nothing Then Exit Sub
@@ -568,16 +607,16 @@ Public Class FormControleCoherenceBicIban
     End Sub
 
     Private Sub LoadDestSDD()
-        dtDestSDD = RecupererDonneesBase("SELECT * FROM DESTINATAIRE,DOMICILIATION_DESTINATAIRE,BANQUE WHERE DOMICILIATION_DESTINATAIRE.ID_BANQUE = BANQUE.ID_BANQUE AND DESTINATAIRE.ID_DEST = DOMICILIATION_DESTINATAIRE.ID_DEST ORDER BY DEST_RS", ListeModule.ModuleSEPADebitDirect.BDD, True, Nothing)
+        dtDestSDD = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT * FROM DESTINATAIRE,DOMICILIATION_DESTINATAIRE,BANQUE WHERE DOMICILIATION_DESTINATAIRE.ID_BANQUE = BANQUE.ID_BANQUE AND DESTINATAIRE.ID_DEST = DOMICILIATION_DESTINATAIRE.ID_DEST ORDER BY DEST_RS", ListeModule.ModuleSEPADebitDirect.BDD, True, Nothing)
     End Sub
 
 
     Private Sub LoadBenefSCT()
-        dtBenefSCT = RecupererDonneesBase("SELECT * FROM BENEFICIAIRE,DOMICILIATION_BENEFICIAIRE, BANQUE WHERE DOMICILIATION_BENEFICIAIRE.ID_BANQUE = BANQUE.ID_BANQUE AND BENEFICIAIRE.ID_BENEF = DOMICILIATION_BENEFICIAIRE.ID_BENEF ORDER BY BENEF_RS", ListeModule.ModuleSEPACreditTransfert.BDD, True, Nothing)
+        dtBenefSCT = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT * FROM BENEFICIAIRE,DOMICILIATION_BENEFICIAIRE, BANQUE WHERE DOMICILIATION_BENEFICIAIRE.ID_BANQUE = BANQUE.ID_BANQUE AND BENEFICIAIRE.ID_BENEF = DOMICILIATION_BENEFICIAIRE.ID_BENEF ORDER BY BENEF_RS", ListeModule.ModuleSEPACreditTransfert.BDD, True, Nothing)
     End Sub
 
     Private Sub LoadCompte()
-        dtDomSoc = RecupererDonneesBase("SELECT * FROM SOCIETE,DOMICILIATION_SOCIETE WHERE SOCIETE.SOC_CODE = DOMICILIATION_SOCIETE.SOC_CODE AND DOS_IBAN IS NOT NULL ORDER BY DOS_INTITULE", ListeModule.ModuleSociete.BDD, True, Nothing)
+        dtDomSoc = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT * FROM SOCIETE,DOMICILIATION_SOCIETE WHERE SOCIETE.SOC_CODE = DOMICILIATION_SOCIETE.SOC_CODE AND DOS_IBAN IS NOT NULL ORDER BY DOS_INTITULE", ListeModule.ModuleSociete.BDD, True, Nothing)
     End Sub
 
     ''' <summary>
