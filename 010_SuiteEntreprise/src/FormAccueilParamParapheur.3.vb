@@ -44,8 +44,8 @@ Partial Public Class FormAccueilParamParapheur
         Dim objConnexionLOG As Object = BaseDeDonnees.RecupererObjConnBases(BaseDeDonnees.ListeBDD.LOG, True)
         ' The LOG connection may be OleDb or SqlClient and is kept in the matching field; any
         ' other type leaves both fields untouched.
-        If (objConnexionLOG.GetType Is GetType(OleDb.OleDbConnection)) Then
-            gConnexionLOGW = CType(objConnexionLOG, OleDb.OleDbConnection)
+        If (objConnexionLOG.GetType Is GetType(OleDbConnection)) Then
+            gConnexionLOGW = CType(objConnexionLOG, OleDbConnection)
         ElseIf (objConnexionLOG.GetType Is GetType(SqlClient.SqlConnection)) Then
             gConnexionLOGW_SQL = CType(objConnexionLOG, SqlClient.SqlConnection)
         End If
@@ -475,7 +475,7 @@ Partial Public Class FormAccueilParamParapheur
     ' Name : SupprimerService
     ' Supprimer un service et ses paramètres associés
     ' ----------------------------------------------------------------
-    Private Sub SupprimerService(ByVal intIDServicePP As Integer) Handles btnSupprimer.Click
+    Private Sub SupprimerService(ByVal intIDServicePP As Integer)
 
         ' Each name builds one delete, for example "DELETE FROM SIGN_PANIER WHERE ID_SERVICE =
         ' 12"; the five statements run one after another on gConnexionETEW.
