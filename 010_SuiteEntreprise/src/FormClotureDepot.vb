@@ -79,7 +79,7 @@ Public Class FormClotureDepot
             Dim fic As New Pivot.Pivot
             Dim reqs As New List(Of String)
 
-            Dim [rem] As New Remise
+            Dim [rem] As New Pivot.Remise
 
             Dim trans As New TransactionInformation
 

@@ -1,9 +1,10 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' TurboDLL.ParapheurValideur: the signing book (PARAPHEUR of SE_ETEW: whether it is on, the
-''' rights of the profiles in PARAPHEUR_PROFIL: V validate, S sign, T transmit) and the validators
-''' of the files to send (the VALID_SERVICE rules of SE_TSS and their VALID_VALIDEUR profiles).
+''' TurboDLL.ParapheurValideur: the signing book (PARAPHEUR of SE_ETEW: whether it is on and how
+''' unsigned files are sent; the rights of the profiles in SIGN_PROFIL: V validate, S sign, T
+''' transmit; the signature rules SIGN_SERVICE and their signers) and the validators of the files
+''' to send (the VALID_SERVICE rules of SE_TSS and their VALID_VALIDEUR profiles).
 ''' </summary>
 Partial Public Module ParapheurValideur
 
@@ -22,11 +23,18 @@ Partial Public Module ParapheurValideur
 
     ''' <summary>
     ''' True when the profile (by default the one logged in) has the right of the signing book:
-    ''' V validate, S sign, T transmit (PARAPHEUR_PROFIL.DROITS).
+    ''' V validate, S sign, T transmit (SIGN_PROFIL.DROITS_V, DROITS_S, DROITS_T).
     ''' </summary>
     Public Function Parapheur_fct_droits_profil_en_cours(ByVal strDroit As String, Optional ByVal strProfil As String = Nothing) As Boolean
-        Dim dr As DataRow = BaseDeDonnees.RecupererDonneesDataRow("SELECT DROITS FROM PARAPHEUR_PROFIL WHERE PROFIL_SE = @P1", AccesModules.ListeModule.ModuleParapheur.BDD, Nothing, False, -1, Nothing, Parametres(If(strProfil, gstrNomUtilisateurProfilEnCours)))
-        Return dr IsNot Nothing AndAlso TransformeCStr(dr("DROITS")).ToUpperInvariant().Contains(TransformeCStr(strDroit).ToUpperInvariant())
+        Dim strColonne As String
+        Select Case TransformeCStr(strDroit).ToUpperInvariant()
+            Case "V" : strColonne = "DROITS_V"
+            Case "S" : strColonne = "DROITS_S"
+            Case "T" : strColonne = "DROITS_T"
+            Case Else : Return False
+        End Select
+        Dim dr As DataRow = BaseDeDonnees.RecupererDonneesDataRow("SELECT " & strColonne & " FROM SIGN_PROFIL WHERE PROFIL_SE = @P1", AccesModules.ListeModule.ModuleParapheur.BDD, Nothing, False, -1, Nothing, Parametres(If(strProfil, gstrNomUtilisateurProfilEnCours)))
+        Return dr IsNot Nothing AndAlso TransformeCBool(dr(0))
     End Function
 
     ''' <summary>
