@@ -18,6 +18,17 @@ Partial Public Module General
             DateUsuelle = 5
             DateAmer = 6
             Increment = 7
+            ' The same choices under the names of the conversion of the recipients (010,
+            ' DebitDirect): the value that each one writes.
+            Aucune = -1
+            NumeroDuJour = 0
+            NumeroDuJourDuMois = 1
+            NumeroMois = 2
+            AnneeAAAA = 3
+            AnneeAA = 4
+            DateJJMMAAAA = 5
+            DateAAAAMMJJ = 6
+            Increment000 = 7
         End Enum
 
         ''' <summary>The fields of the recipient, in the order of the choices of the rule form.</summary>
@@ -43,6 +54,11 @@ Partial Public Module General
             Groupe_créanciers
             Groupe_débiteur
             Groupe_CI
+            ''' <summary>The identification of the recipient (its reference).</summary>
+            Identifiant
+            ' The same fields under the names of the conversion of the recipients (010, DebitDirect).
+            Aucune = -1
+            Cle_RIB = CleRIB
         End Enum
 
         ''' <summary>The texts of the rule form's field list, each with its field.</summary>

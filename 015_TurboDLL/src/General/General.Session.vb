@@ -33,4 +33,7 @@ Partial Public Module General
     ''' </summary>
     Public gblnProtectionValnotra As Boolean = True
 
+    ''' <summary>The texts of the EBICS files are sent in capitals.</summary>
+    Public gblnEbicsTransformeEnMajuscule As Boolean = False
+
 End Module
