@@ -363,64 +363,64 @@ Partial Module DebitDirect
                         'Il ne faut donc plus tenir compte de sa valeur, donc on ne l'ajoute pas à la chaine.
                         If Not IsNothing(infosDestinataires) Then
                             Select Case maRegleCI.SelectionDepuisDest
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.Adresse
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Adresse
                                     ' DebutSelection is 1-based and FinSelection is inclusive.
                                     ' DebutSelection 2 and FinSelection 4 pass start index 1 and
                                     ' length 3 to CutString.
                                     strTempoRefMandat &= General.CutString(infosDestinataires.Adresse, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.Cle_RIB
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Cle_RIB
                                     strTempoRefMandat &= General.CutString(infosDestinataires.CleRib, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.Code
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Code
                                     strTempoRefMandat &= General.CutString(infosDestinataires.Code, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.CodeBanque
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.CodeBanque
                                     strTempoRefMandat &= General.CutString(infosDestinataires.CodeBanque, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.CodeGuichet
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.CodeGuichet
                                     strTempoRefMandat &= General.CutString(infosDestinataires.CodeGuichet, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.CodePostal
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.CodePostal
                                     strTempoRefMandat &= General.CutString(infosDestinataires.CodePostal, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.Complement
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Complement
                                     strTempoRefMandat &= General.CutString(infosDestinataires.Complement, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.Domiciliation
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Domiciliation
                                     strTempoRefMandat &= General.CutString(infosDestinataires.Domiciliation, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.LibelleGroupe
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.LibelleGroupe
                                     strTempoRefMandat &= General.CutString(infosDestinataires.LibelleGroupe, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.ReferenceGroupe
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.ReferenceGroupe
                                     strTempoRefMandat &= General.CutString(infosDestinataires.ReferenceGroupe, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.IntituleGroupe
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.IntituleGroupe
                                     strTempoRefMandat &= General.CutString(infosDestinataires.IntituleGroupe, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.Mail
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Mail
                                     strTempoRefMandat &= General.CutString(infosDestinataires.Mail, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.NumeroCompte
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.NumeroCompte
                                     strTempoRefMandat &= General.CutString(infosDestinataires.NumeroCompte, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.RaisonSociale
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.RaisonSociale
                                     strTempoRefMandat &= General.CutString(infosDestinataires.RaisonSociale, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.Telephone
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Telephone
                                     strTempoRefMandat &= General.CutString(infosDestinataires.Telephone, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.Ville
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Ville
                                     strTempoRefMandat &= General.CutString(infosDestinataires.Ville, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                                Case General.RegleCreationCI.SelectionDepuisDestinataire.Identifiant
+                                Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Identifiant
                                     strTempoRefMandat &= General.CutString(infosDestinataires.Identifiant, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
                             End Select
                         End If
 
                     ElseIf maRegleCI.SelectionPred <> TurboDLL.General.RegleCreationCI.SelectionPredefinieCI.Aucune Then
                         Select Case maRegleCI.SelectionPred
-                            Case General.RegleCreationCI.SelectionPredefinieCI.AnneeAA
+                            Case TurboDLL.General.RegleCreationCI.SelectionPredefinieCI.AnneeAA
                                 strTempoRefMandat &= Now.ToString("yy")
-                            Case General.RegleCreationCI.SelectionPredefinieCI.AnneeAAAA
+                            Case TurboDLL.General.RegleCreationCI.SelectionPredefinieCI.AnneeAAAA
                                 strTempoRefMandat &= Now.ToString("yyyy")
-                            Case General.RegleCreationCI.SelectionPredefinieCI.DateAAAAMMJJ
+                            Case TurboDLL.General.RegleCreationCI.SelectionPredefinieCI.DateAAAAMMJJ
                                 strTempoRefMandat &= Now.ToString("MM-dd-yyyy")
-                            Case General.RegleCreationCI.SelectionPredefinieCI.DateJJMMAAAA
+                            Case TurboDLL.General.RegleCreationCI.SelectionPredefinieCI.DateJJMMAAAA
                                 strTempoRefMandat &= Now.ToString("dd-MM-yyyy")
-                            Case General.RegleCreationCI.SelectionPredefinieCI.NumeroDuJour
+                            Case TurboDLL.General.RegleCreationCI.SelectionPredefinieCI.NumeroDuJour
                                 ' Day of year padded to 3 digits: 5 February gives "036".
                                 strTempoRefMandat &= General.ComblerString(Now.DayOfYear, True, "0", 3)
-                            Case General.RegleCreationCI.SelectionPredefinieCI.NumeroDuJourDuMois
+                            Case TurboDLL.General.RegleCreationCI.SelectionPredefinieCI.NumeroDuJourDuMois
                                 strTempoRefMandat &= General.ComblerString(Now.Day, True, "0", 2)
-                            Case General.RegleCreationCI.SelectionPredefinieCI.NumeroMois
+                            Case TurboDLL.General.RegleCreationCI.SelectionPredefinieCI.NumeroMois
                                 strTempoRefMandat &= General.ComblerString(Now.Month, True, "0", 2)
-                            Case General.RegleCreationCI.SelectionPredefinieCI.Increment000
+                            Case TurboDLL.General.RegleCreationCI.SelectionPredefinieCI.Increment000
                                 blnPresenceReglePlusPlus = True
                                 ' The counter is left-padded with zeros to 6 characters. Its
                                 ' presence is what allows the clash retry below.
@@ -539,37 +539,37 @@ Partial Module DebitDirect
                     'Il ne faut donc plus tenir compte de sa valeur, donc on ne l'ajoute pas à la chaine.
                     If Not IsNothing(infosDestinataires) Then
                         Select Case maRegleCI.SelectionDepuisDest
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.Adresse
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Adresse
                                 strTempoRefMandat &= General.CutString(infosDestinataires.Adresse, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.Cle_RIB
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Cle_RIB
                                 strTempoRefMandat &= General.CutString(infosDestinataires.CleRib, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.Code
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Code
                                 strTempoRefMandat &= General.CutString(infosDestinataires.Code, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.CodeBanque
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.CodeBanque
                                 strTempoRefMandat &= General.CutString(infosDestinataires.CodeBanque, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.CodeGuichet
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.CodeGuichet
                                 strTempoRefMandat &= General.CutString(infosDestinataires.CodeGuichet, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.CodePostal
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.CodePostal
                                 strTempoRefMandat &= General.CutString(infosDestinataires.CodePostal, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.Complement
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Complement
                                 strTempoRefMandat &= General.CutString(infosDestinataires.Complement, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.Domiciliation
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Domiciliation
                                 strTempoRefMandat &= General.CutString(infosDestinataires.Domiciliation, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.LibelleGroupe
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.LibelleGroupe
                                 strTempoRefMandat &= General.CutString(infosDestinataires.LibelleGroupe, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.ReferenceGroupe
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.ReferenceGroupe
                                 strTempoRefMandat &= General.CutString(infosDestinataires.ReferenceGroupe, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.IntituleGroupe
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.IntituleGroupe
                                 strTempoRefMandat &= General.CutString(infosDestinataires.IntituleGroupe, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.Mail
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Mail
                                 strTempoRefMandat &= General.CutString(infosDestinataires.Mail, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.NumeroCompte
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.NumeroCompte
                                 strTempoRefMandat &= General.CutString(infosDestinataires.NumeroCompte, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.RaisonSociale
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.RaisonSociale
                                 strTempoRefMandat &= General.CutString(infosDestinataires.RaisonSociale, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.Telephone
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Telephone
                                 strTempoRefMandat &= General.CutString(infosDestinataires.Telephone, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
-                            Case General.RegleCreationCI.SelectionDepuisDestinataire.Ville
+                            Case TurboDLL.General.RegleCreationCI.SelectionDepuisDestinataire.Ville
                                 strTempoRefMandat &= General.CutString(infosDestinataires.Ville, maRegleCI.DebutSelection - 1, maRegleCI.FinSelection - maRegleCI.DebutSelection + 1)
                         End Select
                     End If

@@ -77,7 +77,7 @@ Partial Module Details
             If dtBenef.Rows(0).Item("DOB_IBAN") IsNot DBNull.Value AndAlso DirectCast(dtBenef.Rows(0).Item("DOB_IBAN"), String) <> "" AndAlso _
                dtBenef.Rows(0).Item("DOB_TYPE") IsNot DBNull.Value AndAlso DirectCast(dtBenef.Rows(0).Item("DOB_TYPE"), String) <> "" AndAlso _
                dtBenef.Rows(0).Item("BENEF_CODEPAYS") IsNot DBNull.Value AndAlso DirectCast(dtBenef.Rows(0).Item("BENEF_CODEPAYS"), String) <> "" Then
-                strString = TurboDLL.General.GeneralFormaterIbanBban(dtBenef.Rows(0).Item("DOB_IBAN"), dtBenef.Rows(0).Item("DOB_TYPE"), dtBenef.Rows(0).Item("BENEF_CODEPAYS"))
+                strString = General.GeneralFormaterIbanBban(dtBenef.Rows(0).Item("DOB_IBAN"), dtBenef.Rows(0).Item("DOB_TYPE"), dtBenef.Rows(0).Item("BENEF_CODEPAYS"))
 
             Else
                 strString = ""

@@ -26,7 +26,7 @@ Partial Module Details
                 & " AND BENEFICIAIRE.ID_BENEF=" & gintIdElementSelectionne.ToString _
                 & " AND DOMICILIATION_BENEFICIAIRE.ID_BANQUE=BANQUE.ID_BANQUE" _
                 & " ORDER BY BENEFICIAIRE.BENEF_CODE;"
-        adorstDetail = RecupererDonneesBase(strSQL, BDD(ListeModule.ModuleSEPACreditTransfert), True, Nothing, -1, Nothing, Nothing)
+        adorstDetail = RecupererDonneesBase(strSQL, ListeModule.ModuleSEPACreditTransfert.BDD, True, Nothing, -1, Nothing, Nothing)
 
         ' The caption is blanked before the row test, so it is cleared even when no account is
         ' found.
@@ -96,7 +96,7 @@ Partial Module Details
                             & " ORDER BY REPERE_BENEFICIAIRE.BENEF_REPERE;"
                         ' One extra query runs for each bank account row. DOB_CODE must be a
                         ' non-null Integer, or DirectCast throws before the query is built.
-                        adorstDetailGroupe = RecupererDonneesBase(strSQL, BDD(ListeModule.ModuleSEPACreditTransfert), True, Nothing, -1, Nothing, Nothing)
+                        adorstDetailGroupe = RecupererDonneesBase(strSQL, ListeModule.ModuleSEPACreditTransfert.BDD, True, Nothing, -1, Nothing, Nothing)
 
                         '"SCTGROUPE" or "SALAIREVIR"
                         'ajout dans datagrid SCT_BENEFICIAIRES
@@ -201,7 +201,7 @@ Partial Module Details
         ' Quotes in CT_REPERE are doubled so the value stays one SQL string literal. The row must
         ' hold CT_REPERE as a String and DOB_CODE and ID_BENEF as non-null Integers, or DirectCast
         ' throws.
-        adorstDetail = RecupererDonneesBase(strSQL, BDD(ListeModule.ModuleSEPACreditTransfert), True, Nothing, -1, Nothing, Nothing)
+        adorstDetail = RecupererDonneesBase(strSQL, ListeModule.ModuleSEPACreditTransfert.BDD, True, Nothing, -1, Nothing, Nothing)
 
         lciFrame3SCTGroupeDeBenefDetailEurovirEquivalent.Text = " "
         lciFrame3SCTGroupeDeBenefDetailBenefAdresseBenef2.Text = " "
@@ -249,7 +249,7 @@ Partial Module Details
                  & " ORDER BY REPERE_BENEFICIAIRE.BENEF_REPERE;"
 
 
-            adorstDetailGroupe = RecupererDonneesBase(strSQL, BDD(ListeModule.ModuleSEPACreditTransfert), True, Nothing, -1, Nothing, Nothing)
+            adorstDetailGroupe = RecupererDonneesBase(strSQL, ListeModule.ModuleSEPACreditTransfert.BDD, True, Nothing, -1, Nothing, Nothing)
 
             ' Each pass overwrites the motif and reference, so only the last row returned is
             ' shown. With no row, both keep their earlier text.
@@ -270,7 +270,7 @@ Partial Module Details
         strSQL = "SELECT * FROM BANQUE WHERE" _
                 & " BANQUE.ID_BANQUE=" & gintIdElementSelectionne & ";"
 
-        adorstDetail = RecupererDonneesBase(strSQL, BDD(ListeModule.ModuleSEPACreditTransfert), True, Nothing, -1, Nothing, Nothing)
+        adorstDetail = RecupererDonneesBase(strSQL, ListeModule.ModuleSEPACreditTransfert.BDD, True, Nothing, -1, Nothing, Nothing)
 
         ' Rows(0) below requires that the selected ID_BANQUE exists, since only Nothing is
         ' screened.
@@ -299,7 +299,7 @@ Partial Module Details
 
         ' Details come from the copies stored on the transfer row (CT_ columns), not from the
         ' current beneficiary and bank tables.
-        adorstDetail = RecupererDonneesBase(strSQL, BDD(ListeModule.ModuleSEPACreditTransfert), True, Nothing, -1, Nothing, Nothing)
+        adorstDetail = RecupererDonneesBase(strSQL, ListeModule.ModuleSEPACreditTransfert.BDD, True, Nothing, -1, Nothing, Nothing)
 
         lciFrame3SCTEncoursDetailBenefAdresseBenef2.Text = " "
         lciFrame3SCTEncoursDetailEurovirEquivalent.Text = " "

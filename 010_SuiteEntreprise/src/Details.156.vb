@@ -86,7 +86,7 @@ Partial Module Details
                     gintIdElementSelectionne &
                     " ORDER BY Ecriture.ECR_NUM_04 ASC, Ecriture.ECR_05 DESC, Ecriture.ECR_COMMENTAIRE DESC;"
 
-        If IsBaseSQL(BDD()) = True Then
+        If IsBaseSQL(ModuleReleve.BDD()) = True Then
             Resultat = "SELECT Ecriture.ECR_DATEOPE, Ecriture.ECR_LIBELLE, Ecriture.ECR_REF, Ecriture.ECR_NUMPIECE, Ecriture.ECR_DATEVAL, Ecriture.ECR_MONTANT_TRANSMIS, Ecriture.ECR_05, Ecriture.ECR_COMPL, Ecriture.ECR_05_CODE, " &
                         "Ecriture.ECR_COMMENTAIRE,  Ecriture.ECR_NUM_04 " &
                         "FROM Ecriture WHERE Ecriture.REL_NUM=" &
@@ -96,7 +96,7 @@ Partial Module Details
 
         ' Rows keep this query's order, by ECR_NUM_04 first, because they are added to the grid
         ' one by one without re-sorting.
-        dt = TurboDLL.BaseDeDonnees.RecupererDonneesBase(Resultat, BDD(), True, Nothing, -1, Nothing, Nothing)
+        dt = TurboDLL.BaseDeDonnees.RecupererDonneesBase(Resultat, ModuleReleve.BDD(), True, Nothing, -1, Nothing, Nothing)
 
         ' The grid table is cleared before the result is checked, so an empty or failed query
         ' never leaves the previous statement's entries visible. EndLoadData below runs on every

@@ -189,7 +189,7 @@ Partial Module Details
                 & "WHERE Virement.VIR_NUM=" & gintIdElementSelectionne & " " _
                 & "ORDER BY Virement.BENEF_CODE;"
 
-        dt = RecupererDonneesBase(strSQL, BDD(ModuleVirement))
+        dt = RecupererDonneesBase(strSQL, ModuleVirement.BDD)
 
         lciFrame3VirEnAttenteComplement.Text = " "
 
@@ -266,7 +266,7 @@ Partial Module Details
                 & "AND BENEFICIAIRE.ID_BENEF=" & gintIdElementSelectionne & " " _
                 & "ORDER BY BENEFICIAIRE.BENEF_CODE;"
 
-        dt = RecupererDonneesBase(strSQL, BDD(ModuleVirement))
+        dt = RecupererDonneesBase(strSQL, ModuleVirement.BDD)
 
         lciFrame3VirBeneficiairesComplement.Text = " "
 
@@ -322,7 +322,7 @@ Partial Module Details
                             & "WHERE REPERE_BENEFICIAIRE.DOB_CODE=" & DirectCast(rowOrigine("DOB_CODE"), Integer) & " " _
                             & "ORDER BY REPERE_BENEFICIAIRE.BENEF_REPERE;"
 
-                    dtTemp = RecupererDonneesBase(strSQL, BDD(ModuleVirement))
+                    dtTemp = RecupererDonneesBase(strSQL, ModuleVirement.BDD)
 
                     If dt IsNot Nothing Then
                         ' An account with no group gets translated placeholder text instead of an

@@ -177,7 +177,7 @@ Public Class FormAttenteUtilisateur
             ' Automatic mode passes Nothing and keeps the result so Closing can start the
             ' printout.
             If blnIntegrationAuto = False Then
-                If ReleveRecupererTypeDuFichierSelectionne() = TypeFichierEnum.Releve Then
+                If ReleveRecupererTypeDuFichierSelectionne() = TurboDLL.AccesDonnees.AccesDonnees.eTypeFichiersIntegres.Releve Then
                     RelevesGestionFichiersExtraits(ReleveRecupererFichierSelectionne(True), Me)
                 Else
                     ' C'est un LCR.

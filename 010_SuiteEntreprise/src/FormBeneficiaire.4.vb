@@ -324,7 +324,7 @@ FinSelection:
                     & " AND NO_EMETTEUR.APPL_CODE = 'GTVW';"
 
         tableSociete = Nothing
-        tableSociete = RecupererDonneesBase(strSql, BDD(ListeModule.ModuleSociete), True, Nothing, -1, Nothing, Nothing)
+        tableSociete = RecupererDonneesBase(strSql, ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
         If tableSociete Is Nothing Then Exit Sub
 
         ' When the company has several issuer numbers, the user picks one, returned in the Tag of

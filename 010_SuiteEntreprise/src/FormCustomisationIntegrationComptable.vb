@@ -280,7 +280,7 @@ Public Class FormCustomisationIntegrationComptable
                 ' sauverConf wraps the Base64 text in single quotes so it is stored as a string
                 ' literal expression. The quotes are removed here before decoding.
                 Dim strObjetSerialize As String = TurboDLL.General.FromBase64(dt.DisplayExpression.Replace("'", ""))
-                Dim IntCompta As Object = TurboDLL.General.DeserializeXMLToObject(strObjetSerialize, GetType(IntegrationEcrituresComptables.IntegrationEcrituresComptablesElementsABackuperDansLeXML))
+                Dim IntCompta As Object = General.DeserializeXMLToObject(strObjetSerialize, GetType(IntegrationEcrituresComptables.IntegrationEcrituresComptablesElementsABackuperDansLeXML))
                 With CType(IntCompta, IntegrationEcrituresComptables.IntegrationEcrituresComptablesElementsABackuperDansLeXML)
                     ' Fixed width is restored only when the "Fixe" marker and at least one cut
                     ' position are both present.

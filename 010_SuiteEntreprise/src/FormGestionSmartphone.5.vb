@@ -40,7 +40,7 @@ Partial Public Class FormGestionSmartphone
                 End If
 
             Next
-            ExecuterTransaction(lstrRequetes, BDD)
+            ExecuterTransaction(lstrRequetes, ModuleTSS.BDD)
             gstrCheminDonnees = gstrCheminDonneesSave
             SaveOptions()
             LancementTSS_Linker()
@@ -78,7 +78,7 @@ Partial Public Class FormGestionSmartphone
         End If
         RemplirService()
         ' The checkbox reflects AUTH_SEV2.ACTIF of the newly opened database.
-        ckeActiverSuite.Checked = TransformeCBool(RecupererDonneeChamp(BDD, _
+        ckeActiverSuite.Checked = TransformeCBool(RecupererDonneeChamp(ModuleTSS.BDD, _
                                                                        "AUTH_SEV2", _
                                                                        "ACTIF"))
     End Sub
@@ -89,7 +89,7 @@ Partial Public Class FormGestionSmartphone
     ''' </summary>
     Private Sub sbReinit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sbReinit.Click
         If AlerteAfficherMessage(MsgTypeEnum.Reinitialisation) = MsgBoxResult.Ok Then
-            ExecuterRequete("DELETE FROM AUTH_SEV2", BDD)
+            ExecuterRequete("DELETE FROM AUTH_SEV2", ModuleTSS.BDD)
             SupprimerDonneeTSS()
             ckeActiverSuite.Checked = False
             ChargementConfigXML()
@@ -174,7 +174,7 @@ Partial Public Class FormGestionSmartphone
     End Sub
 
     Private Sub RemplirGrille()
-        dtProfils = RecupererDonneesBase("SELECT * FROM VALID_PROFIL", BDD)
+        dtProfils = RecupererDonneesBase("SELECT * FROM VALID_PROFIL", ModuleTSS.BDD)
         If dtProfils IsNot Nothing Then
             ' ETAT is not a database column. It is added after loading and filled from the
             ' smartphone states.
@@ -182,7 +182,7 @@ Partial Public Class FormGestionSmartphone
             Me.GridControlProfil.DataSource = dtProfils
         End If
 
-        dtSmarphones = RecupererDonneesBase("SELECT * FROM SMARTPHONES", BDD)
+        dtSmarphones = RecupererDonneesBase("SELECT * FROM SMARTPHONES", ModuleTSS.BDD)
         If dtSmarphones IsNot Nothing Then
             dtSmarphones.Columns.Add(New DataColumn("ETAT", GetType(Int32)))
             dtSmarphones.Columns.Add(New DataColumn("ETAT_LITERAL"))
@@ -221,7 +221,7 @@ Partial Public Class FormGestionSmartphone
     ''' Rebuilds dtSmarphones with the same state mapping as RemplirGrille.
     ''' </summary>
     Public Sub UdateGrille()
-        dtSmarphones = RecupererDonneesBase("SELECT * FROM SMARTPHONES", BDD)
+        dtSmarphones = RecupererDonneesBase("SELECT * FROM SMARTPHONES", ModuleTSS.BDD)
         If dtSmarphones IsNot Nothing Then
             dtSmarphones.Columns.Add(New DataColumn("ETAT", GetType(Int32)))
             dtSmarphones.Columns.Add(New DataColumn("ETAT_LITERAL"))
@@ -268,7 +268,7 @@ Partial Public Class FormGestionSmartphone
                                                 " FROM VALID_SERVICE, VALID_VALIDEUR" & _
                                                 " WHERE PROFIL_SE = '" & _
                                                 Replace(TransformeCStr(rowProfil("PROFIL_SE")), "'", "''") & _
-                                                "' AND VALID_SERVICE.ID_SERVICE = VALID_VALIDEUR.ID_SERVICE", BDD) Is Nothing Then
+                                                "' AND VALID_SERVICE.ID_SERVICE = VALID_VALIDEUR.ID_SERVICE", ModuleTSS.BDD) Is Nothing Then
                     If AlerteAfficherMessage(MsgTypeEnum.BDD_ProfilNonRattacheDansService, _
                                              TransformeCStr(rowProfil("PROFIL_SE"))) = MsgBoxResult.No Then
                         Return False
@@ -282,7 +282,7 @@ Partial Public Class FormGestionSmartphone
                                 " FROM VALID_SERVICE, VALID_VALIDEUR" & _
                                 " WHERE PROFIL_SE = '" & _
                                 Replace(TransformeCStr(rowProfil("PROFIL_SE")), "'", "''") & _
-                                "' AND VALID_SERVICE.ID_SERVICE = VALID_VALIDEUR.ID_SERVICE", BDD) Is Nothing = False Then
+                                "' AND VALID_SERVICE.ID_SERVICE = VALID_VALIDEUR.ID_SERVICE", ModuleTSS.BDD) Is Nothing = False Then
                     If AlerteAfficherMessage(MsgTypeEnum.BDD_ProfilInvalideEtRattacheDansService, _
                                              TransformeCStr(rowProfil("PROFIL_SE"))) = MsgBoxResult.No Then
                         Return False

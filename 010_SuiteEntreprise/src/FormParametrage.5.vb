@@ -91,9 +91,9 @@ Partial Public Class FormParametrage
         'Nombre de jours conservés dans les traces
         '-----------------------------------------
         txtnumDureeHistorique.Text = CStr(TurboDLL.General.gintDureeHistorique)
-        txtnumDelaiSauvegarde.Text = CStr(TurboDLL.General.gintDelaiSauvegarde)
-        txtDelaiRappel.Text = CStr(TurboDLL.General.gintDelaiRappel)
-        txtDelaiRappelPrelAuto.Text = CStr(TurboDLL.General.gintDelaiRappelPrelAuto)
+        txtnumDelaiSauvegarde.Text = CStr(General.gintDelaiSauvegarde)
+        txtDelaiRappel.Text = CStr(General.gintDelaiRappel)
+        txtDelaiRappelPrelAuto.Text = CStr(General.gintDelaiRappelPrelAuto)
         'Délai de prévenance RUM
         SpinEditRappelMandat.EditValue = TurboDLL.General.gintDelaiRappelExpMandat
         'Lancer l'intégration auto des remises dès l'arrivée de relevés
@@ -673,7 +673,7 @@ Partial Public Class FormParametrage
             SQLServer_chkMandatsNum.Checked = True
         End If
 
-        TurboDLL.General.GeneralAfficherForm(Me)
+        General.GeneralAfficherForm(Me)
 
         'Chargement des données pour les comparer en cas de fermeture de la fenêtre
         '--------------------------------------------------------------------------

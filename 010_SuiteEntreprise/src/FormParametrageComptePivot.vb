@@ -185,9 +185,9 @@ Public Class FormParametrageComptePivot
 
                 ' IBAN is preferred; without it the RIB is formatted with the country code.
                 If drTemp.Item("DOS_IBAN").ToString <> "" Then
-                    drTemp.Item("DOS_BBAN_IBAN") = TurboDLL.General.GeneralFormaterIbanBban(drTemp.Item("DOS_IBAN").ToString, 0, "")
+                    drTemp.Item("DOS_BBAN_IBAN") = General.GeneralFormaterIbanBban(drTemp.Item("DOS_IBAN").ToString, 0, "")
                 Else
-                    drTemp.Item("DOS_BBAN_IBAN") = TurboDLL.General.GeneralFormaterIbanBban(CStr(drTemp.Item("DOS_RIB")), 2, CStr(drTemp.Item("DOS_CODEPAYS")))
+                    drTemp.Item("DOS_BBAN_IBAN") = General.GeneralFormaterIbanBban(CStr(drTemp.Item("DOS_RIB")), 2, CStr(drTemp.Item("DOS_CODEPAYS")))
                 End If
 
             Next

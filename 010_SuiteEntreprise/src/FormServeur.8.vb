@@ -22,7 +22,7 @@ Partial Public Class FormServeur
     ''' </summary>
     Public Sub ChargerTableCorrespondance(ByVal CodeBanque As String)
         ' The ID is an Integer, so it is concatenated without quotes.
-        Dim dtCorrespondance As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM CORRESPONDANCE_OPE WHERE ID_SERVEUR = " & intIdServeur, BDD(), True, Nothing, -1, Nothing, Nothing)
+        Dim dtCorrespondance As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM CORRESPONDANCE_OPE WHERE ID_SERVEUR = " & intIdServeur, ModuleTransmission.BDD(), True, Nothing, -1, Nothing, Nothing)
         Try
             Dim dtTmp As DataTable
             Dim dtOptim As DataTable
@@ -326,7 +326,7 @@ Partial Public Class FormServeur
 
     Public Sub ChargerOptionsTransport()
         ' This query runs even for -1, but its result is read only for a stored server.
-        Dim dtServeur As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM SERV_EBICS WHERE ID_SERVEUR = " & intIdServeur, BDD(), True, Nothing, -1, Nothing, Nothing)
+        Dim dtServeur As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM SERV_EBICS WHERE ID_SERVEUR = " & intIdServeur, ModuleTransmission.BDD(), True, Nothing, -1, Nothing, Nothing)
 
         If intIdServeur <> -1 Then
             ' If there is no stored server row, both check boxes keep their current state.
@@ -342,7 +342,7 @@ Partial Public Class FormServeur
     ''' Returns True when this server has a profile named _DEFAULT_.
     ''' </summary>
     Public Function IsProfilT_Actif() As Boolean
-        Dim dtEbics As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM SERV_EBICS_PROFIL WHERE ID_SERVEUR = " & intIdServeur & " AND NOM_PROFIL_SE = '_DEFAULT_';", BDD, True, Nothing, -1, Nothing, Nothing)
+        Dim dtEbics As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM SERV_EBICS_PROFIL WHERE ID_SERVEUR = " & intIdServeur & " AND NOM_PROFIL_SE = '_DEFAULT_';", ModuleTransmission.BDD, True, Nothing, -1, Nothing, Nothing)
         Return dtEbics.Rows.Count > 0
     End Function
 
@@ -378,7 +378,7 @@ Partial Public Class FormServeur
 
             ' All statements are passed together in one call. With no grid data source,
             ' nothing is sent.
-            BaseDeDonnees.ExecuterTransaction(LstRq, BDD, Nothing)
+            BaseDeDonnees.ExecuterTransaction(LstRq, ModuleTransmission.BDD, Nothing)
         End If
     End Sub
 

@@ -80,7 +80,7 @@ Partial Public Class FormVirement
         strTempSql += ";"
 
         objTableTemp = Nothing
-        objTableTemp = BDD(True).RecupererDonneesBase(strTempSql, AccesModules.ListeModule.ModuleVirement.BDD, True, Nothing, -1, Nothing, Nothing)
+        objTableTemp = BaseDeDonnees.RecupererDonneesBase(strTempSql, AccesModules.ListeModule.ModuleVirement.BDD, True, Nothing, -1, Nothing, Nothing)
 
         If objTableTemp Is Nothing Then
             Return False
@@ -104,7 +104,7 @@ Partial Public Class FormVirement
         strTmpSQL = "SELECT ID_BENEF from BENEFICIAIRE WHERE BENEF_CODE = '" & ProtegerApostrophes(cbosCodeBenef.Text) & "' ORDER BY ID_BENEF DESC;"
 
         objTableTemp = Nothing
-        objTableTemp = BDD(True).RecupererDonneesBase(strTmpSQL, AccesModules.ListeModule.ModuleVirement.BDD, True, Nothing, -1, Nothing, Nothing)
+        objTableTemp = BaseDeDonnees.RecupererDonneesBase(strTmpSQL, AccesModules.ListeModule.ModuleVirement.BDD, True, Nothing, -1, Nothing, Nothing)
 
         If objTableTemp Is Nothing Then
             Return False
@@ -173,7 +173,7 @@ Partial Public Class FormVirement
         strTmpSQL = "SELECT DOB_CODE from DOMICILIATION_BENEFICIAIRE WHERE DOB_AGENCE = '" & ProtegerApostrophes(cbosCompte.Text) & "' AND ID_BENEF = " & intIdBenef & " ORDER BY DOB_CODE DESC;"
 
         objTableTemp = Nothing
-        objTableTemp = BDD(True).RecupererDonneesBase(strTmpSQL, AccesModules.ListeModule.ModuleVirement.BDD, True, Nothing, -1, Nothing, Nothing)
+        objTableTemp = BaseDeDonnees.RecupererDonneesBase(strTmpSQL, AccesModules.ListeModule.ModuleVirement.BDD, True, Nothing, -1, Nothing, Nothing)
 
         If objTableTemp Is Nothing Then
             Return False
@@ -261,7 +261,7 @@ Partial Public Class FormVirement
         strTmpSQL += "VIR_MONTANT = " & txtMontant.getMontant() & " ORDER BY VIR_NUM DESC; "
 
         objTableTemp = Nothing
-        objTableTemp = BDD(True).RecupererDonneesBase(strTmpSQL, AccesModules.ListeModule.ModuleVirement.BDD, True, Nothing, -1, Nothing, Nothing)
+        objTableTemp = BaseDeDonnees.RecupererDonneesBase(strTmpSQL, AccesModules.ListeModule.ModuleVirement.BDD, True, Nothing, -1, Nothing, Nothing)
 
         If objTableTemp Is Nothing Then
             Return False

@@ -1528,7 +1528,7 @@ lab:
                     Dim strConfigSpe = TransformeCStr(gFormatIntegrationEcrituresComptables.datatableCustom.DisplayExpression.Replace("'", ""))
                     Dim strConfig As String = FromBase64(strConfigSpe)
 
-                    Dim ElementsAReporter As IntegrationEcrituresComptablesElementsABackuperDansLeXML = CType(TurboDLL.General.DeserializeXMLToObject(strConfig, GetType(IntegrationEcrituresComptablesElementsABackuperDansLeXML)), IntegrationEcrituresComptablesElementsABackuperDansLeXML)
+                    Dim ElementsAReporter As IntegrationEcrituresComptablesElementsABackuperDansLeXML = CType(General.DeserializeXMLToObject(strConfig, GetType(IntegrationEcrituresComptablesElementsABackuperDansLeXML)), IntegrationEcrituresComptablesElementsABackuperDansLeXML)
 
                     Dim strdelimiteur As String = ElementsAReporter.separateurDeDonnees
                     Dim strFormatDate As String = ElementsAReporter.FormatDate

@@ -204,7 +204,7 @@ Partial Public Class XR_REL_InfosComplementaires_ZENMEVEL_Bancaire
             If OrgnlPmtInfAndSts.objStsRsnInfCollection(0).objAddtlInfCollection.Count > 0 Then
                 strStatusIsDate = False
                 For Each strAdditional In OrgnlPmtInfAndSts.objStsRsnInfCollection(0).objAddtlInfCollection
-                    If strAdditional.StartsWith("ACCT") Then Me.Cpt_Value.Text = TurboDLL.General.GeneralFormaterIbanBban(strAdditional.Replace("ACCT ", "").ToUpper, 1, "")       'lblNumCompte
+                    If strAdditional.StartsWith("ACCT") Then Me.Cpt_Value.Text = General.GeneralFormaterIbanBban(strAdditional.Replace("ACCT ", "").ToUpper, 1, "")       'lblNumCompte
                     If strAdditional.StartsWith("NAME") Then Me.Soc_Value.Text = strAdditional.Replace("NAME ", "") 'lblNomRaisonSociale
                     If strAdditional.StartsWith("DATE") Then
                         'lblDate

@@ -49,7 +49,7 @@ Public Class XR_SCT_VirementsStockListe
             Try
                 ' If the sort expression is rejected, a message is shown and the view stays
                 ' unsorted.
-                viewDataView.Sort = TurboDLL.General.strFunctionOrdre(strTabTriPP, strTabOrdreTriPP)
+                viewDataView.Sort = General.strFunctionOrdre(strTabTriPP, strTabOrdreTriPP)
             Catch ex As Exception
                 MsgBox("erreur de tri pour la Form :" & Me.Name)
             End Try

@@ -14,13 +14,13 @@ Partial Public Class XR_SDD_BordereauRemise
     Private Sub GroupHeader1_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles GroupHeader1.BeforePrint
 
         'Edition simple -----------------------------------
-        If TurboDLL.General.gblnEditerBordereauSimplifie = True AndAlso
+        If General.gblnEditerBordereauSimplifie = True AndAlso
             Not TurboDLL.General.gstrModuleSelectionne = AccesModules.ListeModule.ModuleTransmission.ValeurModule Then
             Exit Sub
         End If
         ' In the transmission module the slip is simplified unless a detailed edition was asked
         ' for.
-        If TurboDLL.General.gblnEditionDetailleeTrans = False AndAlso
+        If General.gblnEditionDetailleeTrans = False AndAlso
             TurboDLL.General.gstrModuleSelectionne = AccesModules.ListeModule.ModuleTransmission.ValeurModule Then
 
             Exit Sub

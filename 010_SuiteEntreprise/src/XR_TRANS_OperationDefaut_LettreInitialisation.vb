@@ -116,7 +116,7 @@ Public Class XR_TRANS_OperationDefaut_LettreInitialisation
                 " WHERE ID_PROFIL = " & intIdProfil & " ; "
 
         ' Only Rows(0) is used after this point; any further rows the query returns are ignored.
-        objDataTableServEbicsProfil = RecupererDonneesBase(strSql, BDD(ModuleTransmission))
+        objDataTableServEbicsProfil = RecupererDonneesBase(strSql, ModuleTransmission.BDD)
 
 
         ' With no row, an alert is shown and the method stops before any repeat count is set.

@@ -22,12 +22,12 @@ Class clsPositionFrames
         collectionPosition = New Hashtable
 
         Try
-            Dim objModule As System.Reflection.FieldInfo
+            Dim objModule As System.Type
             Dim objFrm As System.Reflection.FieldInfo
 
-            For Each objModule In ListeModule.GetType.GetFields
+            For Each objModule In GetType(ListeModule.ModuleSociete).Assembly.GetTypes().Where(Function(t) t.Namespace = GetType(ListeModule.ModuleSociete).Namespace)
 
-                For Each objFrm In objModule.FieldType.GetFields
+                For Each objFrm In objModule.GetFields
 
                     ' Static field values of each ListeModule member become keys. A duplicate key
                     ' or an instance field throws, which stops the loop and leaves later keys
