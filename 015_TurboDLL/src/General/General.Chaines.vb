@@ -6,9 +6,11 @@ Partial Public Module General
     ''' <summary>
     ''' Pads a string to intTailleMaximumDeLaString with strStringDeComblement, on the left or the
     ''' right; a longer string is cut to its left part first. ByRef: a variable passed receives the
-    ''' result too. "7", left, "0", 2 gives "07"; "AB", right, " ", 4 gives "AB  ".
+    ''' result too. "7", left, "0", 2 gives "07"; "AB", right, " ", 4 gives "AB  ". Left out, the
+    ''' text is padded on the right with blanks to 6 characters (010's CFONB fields: ComblerString("")
+    ''' gives six blanks).
     ''' </summary>
-    Public Function ComblerString(ByRef strStringACombler As String, ByVal blnComblerAGauche As Boolean, ByVal strStringDeComblement As String, ByVal intTailleMaximumDeLaString As Integer) As String
+    Public Function ComblerString(ByRef strStringACombler As String, Optional ByVal blnComblerAGauche As Boolean = False, Optional ByVal strStringDeComblement As String = " ", Optional ByVal intTailleMaximumDeLaString As Integer = 6) As String
         Dim intCompteur As Integer = 0
         Dim strTamponResultat As String = Nothing
 

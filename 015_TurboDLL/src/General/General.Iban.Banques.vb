@@ -85,6 +85,12 @@ Partial Public Module General
         Return GetDosCodeFromRibIban(strRib)
     End Function
 
+    ''' <summary>The name of the bank of a bank code, for the callers that don't want the BIC.</summary>
+    Public Function GetBanqueFromCodeBanque(ByVal strCodeBanque As String) As String
+        Dim strBic As String = ""
+        Return GetBanqueFromCodeBanque(strCodeBanque, strBic)
+    End Function
+
     ''' <summary>The branch of a bank code and a branch code, for the callers that don't want the BIC.</summary>
     Public Function GetAgenceFromCodeBanqueCodeGuichet(ByVal strCodeBanque As String, ByVal strCodeGuichet As String) As String
         Dim strBic As String = ""

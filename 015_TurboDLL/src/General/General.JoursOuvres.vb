@@ -18,4 +18,16 @@ Partial Public Module General
         Return CInt((dtCible - dtDate.Date).TotalDays)
     End Function
 
+    ''' <summary>
+    ''' The number of days that bring a date to the next working day: 0 from Monday to Friday, 2
+    ''' from a Saturday, 1 from a Sunday.
+    ''' </summary>
+    Public Function DecalageProchaineDateOuvree(ByVal dtDate As Date) As Integer
+        Select Case dtDate.DayOfWeek
+            Case DayOfWeek.Saturday : Return 2
+            Case DayOfWeek.Sunday : Return 1
+        End Select
+        Return 0
+    End Function
+
 End Module

@@ -40,6 +40,16 @@ Partial Public Module General
     End Sub
 
     ''' <summary>
+    ''' Translates the column captions of a grid's view (a view restored from its layout file keeps
+    ''' the captions of the file) into the language in use; while the administration of the
+    ''' languages runs, nothing changes.
+    ''' </summary>
+    Public Sub GeneralRechercherControlATraduire(ByVal VueATraduire As BaseView)
+        If VueATraduire Is Nothing OrElse gblnAdministrationDesLanguesEnCours Then Return
+        TraduireColonnes(VueATraduire)
+    End Sub
+
+    ''' <summary>
     ''' Translates the texts of a report (or of one of its bands or controls) into the language in
     ''' use: the text of every report control, through the bands and the tables. While the
     ''' administration of the languages runs, nothing changes.
@@ -81,12 +91,8 @@ Partial Public Module General
 
         If TypeOf ctl Is ToolStrip Then TraduireElementsMenu(DirectCast(ctl, ToolStrip).Items)
         If TypeOf ctl Is GridControl Then
-            For Each vue As Object In DirectCast(ctl, GridControl).Views
-                If TypeOf vue Is ColumnView Then
-                    For Each colonne As Columns.GridColumn In DirectCast(vue, ColumnView).Columns
-                        If Not String.IsNullOrEmpty(colonne.Caption) Then colonne.Caption = Traduire(colonne.Caption)
-                    Next
-                End If
+            For Each vue As BaseView In DirectCast(ctl, GridControl).Views
+                TraduireColonnes(vue)
             Next
         End If
         If TypeOf ctl Is NavBarControl Then
@@ -118,6 +124,13 @@ Partial Public Module General
 
         For Each ctlEnfant As Control In ctl.Controls
             TraduireControl(ctlEnfant, False)
+        Next
+    End Sub
+
+    Private Sub TraduireColonnes(ByVal vue As BaseView)
+        If Not TypeOf vue Is ColumnView Then Return
+        For Each colonne As Columns.GridColumn In DirectCast(vue, ColumnView).Columns
+            If Not String.IsNullOrEmpty(colonne.Caption) Then colonne.Caption = Traduire(colonne.Caption)
         Next
     End Sub
 
