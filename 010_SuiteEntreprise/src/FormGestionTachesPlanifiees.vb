@@ -855,7 +855,7 @@ Public Class FormGestionTachesPlanifiees
                 ' The shared configuration is written once, after all profiles, and only if at
                 ' least one path changed.
                 If blnMiseAJour Then
-                    TurboDLL.GestionFichierXML.ConfigXMLSe.Serialize(TurboDLL.GestionFichierXML.ConfigXMLSe)
+                    TurboDLL.GestionFichierXML.ConfigXMLSe.Serialize(Nothing, True)
                     lstUpdates.Add("Mise à jour du Config XML partagé correctement effectuée")
                 Else
                     lstUpdates.Add("Mise à jour des chemins de données, remises et AFB du config XML non nécessaires")

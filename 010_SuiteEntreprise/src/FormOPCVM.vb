@@ -73,7 +73,7 @@ Public Class FormOPCVM
         ' A failed query (Nothing) skips the configuration prompt. Only an empty portfolio
         ' definition triggers it.
         If Not dt Is Nothing AndAlso dt.Rows.Count = 0 Then
-            Alerte.AlerteAfficherMessage(1136)
+            Alerte1.AlerteAfficherMessage(1136)
 
             Using form As New FormParametrageOPCVM(-1)
                 form.ShowDialog()
@@ -88,7 +88,7 @@ Public Class FormOPCVM
         End If
         ' Gives the user one chance to choose the pivot account; otherwise the form closes.
         If AccesModules.AccesModule.NumeroSerie.Pivot_BP AndAlso Not General.IsComptePivotBP() Then
-            Alerte.AlerteAfficherMessage(5921)
+            Alerte1.AlerteAfficherMessage(5921)
             Using form As New FormChoixCompte()
                 form.ShowDialog()
             End Using
@@ -157,7 +157,7 @@ Public Class FormOPCVM
         UpdateDetails()
         ' Recomputing re-reads the pivot and subtracts every deposit before placing the rest in
         ' funds. Declining keeps the fund proposal computed before this deposit.
-        If Alerte.AlerteAfficherMessage(6953) = MsgBoxResult.Yes Then
+        If Alerte1.AlerteAfficherMessage(6953) = MsgBoxResult.Yes Then
             PropositionOperationsSicav()
         End If
     End Sub
@@ -930,7 +930,7 @@ Public Class FormOPCVM
                 Impression.gfrmImpressionDevExpress.ShowPreview(rep)
             End If
         Else
-            Alerte.AlerteAfficherMessage(1133)
+            Alerte1.AlerteAfficherMessage(1133)
         End If
     End Sub
 

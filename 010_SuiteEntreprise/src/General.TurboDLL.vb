@@ -16,7 +16,7 @@ Partial Module General
         Return TurboDLL.General.FormaterDate(date1, blnAddHeure)
     End Function
 
-    Public Function ComblerString(ByRef strStringACombler As String, ByVal blnComblerAGauche As Boolean, ByVal strStringDeComblement As String, ByVal intTailleMaximumDeLaString As Integer) As String
+    Public Function ComblerString(ByRef strStringACombler As String, Optional ByVal blnComblerAGauche As Boolean = False, Optional ByVal strStringDeComblement As String = " ", Optional ByVal intTailleMaximumDeLaString As Integer = 6) As String
         Return TurboDLL.General.ComblerString(strStringACombler, blnComblerAGauche, strStringDeComblement, intTailleMaximumDeLaString)
     End Function
 

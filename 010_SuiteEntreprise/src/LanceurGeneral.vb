@@ -264,7 +264,7 @@ Module LanceurGeneral
             Try
                 ''Insertion du log de déconnexion
                 If Not IsEmpty(gstrNomUtilisateurProfilEnCours) Then
-                    InsertLog(Traduire("Général"), CodeActionLog.Deconnexion, TypeElementLog.Connexion, , , , , , , Traduire("Déconnexion de l'utilisateur") & " '" & gstrNomUtilisateurProfilEnCours & "'")
+                    GestionLog.InsertLog(Traduire("Général"), CodeActionLog.Deconnexion, TypeElementLog.Connexion, , , , , , , Traduire("Déconnexion de l'utilisateur") & " '" & gstrNomUtilisateurProfilEnCours & "'")
                 End If
             Catch
                 'sometimes, under Windows 8, this call may fails
