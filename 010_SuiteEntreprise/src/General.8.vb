@@ -290,7 +290,7 @@ Partial Module General
         ' After this block and the Add below, the collection holds exactly one authorisation. The
         ' insert's column count and the Item(0) reads depend on that.
         If profil.AUTORISATIONSCollection Is Nothing Then
-            profil.AUTORISATIONSCollection = New GestionFichierXML.AUTORISATIONSCollection
+            profil.AUTORISATIONSCollection = New Install_CheckSum.AUTORISATIONSCollection
         Else
             profil.AUTORISATIONSCollection.Clear()
         End If
