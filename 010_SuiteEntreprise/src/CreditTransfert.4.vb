@@ -250,7 +250,7 @@ Partial Module CreditTransfert
                             If blnCreationDocumentOK Then
                                 If blnAddPieceJointe = True Then
                                     'on ajoute la pièce jointe une fois la remise créée
-                                    TSS.AjoutPieceJointe(FichierRemise.RecupererCheminFichierRemise(), strPathPieceJointe, strCommentairePieceJointe)
+                                    TurboDLL.TSS.AjoutPieceJointe(FichierRemise.RecupererCheminFichierRemise(), strPathPieceJointe, strCommentairePieceJointe)
                                 End If
                             End If
                             'FIN Bricolage
@@ -267,7 +267,7 @@ Partial Module CreditTransfert
                         If blnCreationDocumentOK Then
                             If blnAddPieceJointe = True Then
                                 'on ajoute la pièce jointe une fois la remise créée
-                                TSS.AjoutPieceJointe(FichierRemise.RecupererCheminFichierRemise(), strPathPieceJointe, strCommentairePieceJointe)
+                                TurboDLL.TSS.AjoutPieceJointe(FichierRemise.RecupererCheminFichierRemise(), strPathPieceJointe, strCommentairePieceJointe)
                             End If
                         End If
                     End If
@@ -278,7 +278,7 @@ Partial Module CreditTransfert
                     If blnCreationDocumentOK Then
                         If blnAddPieceJointe = True Then
                             'on ajoute la pièce jointe une fois la remise créée
-                            TSS.AjoutPieceJointe(FichierRemise.RecupererCheminFichierRemise(), strPathPieceJointe, strCommentairePieceJointe)
+                            TurboDLL.TSS.AjoutPieceJointe(FichierRemise.RecupererCheminFichierRemise(), strPathPieceJointe, strCommentairePieceJointe)
                         End If
                     End If
                 Else
@@ -291,7 +291,7 @@ Partial Module CreditTransfert
                     If blnCreationDocumentOK Then
                         If blnAddPieceJointe = True Then
                             'on ajoute la pièce jointe une fois la remise créée
-                            TSS.AjoutPieceJointe(FichierRemise.RecupererCheminFichierRemise(), strPathPieceJointe, strCommentairePieceJointe)
+                            TurboDLL.TSS.AjoutPieceJointe(FichierRemise.RecupererCheminFichierRemise(), strPathPieceJointe, strCommentairePieceJointe)
                         End If
                     End If
                 End If
@@ -303,7 +303,7 @@ Partial Module CreditTransfert
                 If blnCreationDocumentOK Then
                     If blnAddPieceJointe = True Then
                         'on ajoute la pièce jointe une fois la remise créée
-                        TSS.AjoutPieceJointe(FichierRemise.RecupererCheminFichierRemise(), strPathPieceJointe, strCommentairePieceJointe)
+                        TurboDLL.TSS.AjoutPieceJointe(FichierRemise.RecupererCheminFichierRemise(), strPathPieceJointe, strCommentairePieceJointe)
                     End If
                 End If
             End If

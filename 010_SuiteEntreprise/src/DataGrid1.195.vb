@@ -283,7 +283,7 @@ Partial Module DataGrid1
         If TryCast(gcFrame2TransmissionBoiteEnvoi.DataSource, DataView).Table.Rows.Count = 0 Then
             DataGridAfficherPanelAucunElements(True, gcFrame2TransmissionBoiteEnvoi, "Aucun élément sélectionné.", True)
             General.gintIdElementSelectionne = -1
-            TSS.LancementTSS_Linker(Nothing)
+            TurboDLL.TSS.LancementTSS_Linker(Nothing)
 
             StatusBar.StatusBarChangerTexte(TurboDLL.General.Traduire("Aucun élément sélectionné."), Brushes.Red, Nothing, False, False)
             Exit Sub
@@ -370,7 +370,7 @@ Partial Module DataGrid1
         '// On remet à jour le panel de recherche avec les filtres
         '//*********************************************************
         Recherche.RechercheMAJPanelRechercheTRANS_BOITE_ENVOI()
-        TSS.LancementTSS_Linker(Nothing)
+        TurboDLL.TSS.LancementTSS_Linker(Nothing)
 
     End Sub
 

@@ -212,7 +212,7 @@ Public Class FormGestionDesProfils
                 ' SupprimerProfilSelectionne is not checked, and the grid is rebuilt either way.
                 blnOK = TurboDLL.ParapheurValideur.Parapheur_fct_supprimer_profil(CStr(GridViewProfil.GetFocusedRowCellValue("UTILISATEUR")), CStr(GridViewProfil.GetFocusedRowCellValue("CHEMINDONNEES")))
                 If blnOK Then
-                    blnOK = TSS.SupprimerValideur(CStr(GridViewProfil.GetFocusedRowCellValue("UTILISATEUR")))
+                    blnOK = TurboDLL.TSS.SupprimerValideur(CStr(GridViewProfil.GetFocusedRowCellValue("UTILISATEUR")))
                 End If
                 If blnOK Then
                     SupprimerProfilSelectionne()
@@ -262,7 +262,7 @@ Public Class FormGestionDesProfils
                 TurboDLL.GestionFichierXML.ConfigXMLSe.Serialize(Nothing, True)
                 If TurboDLL.AccesModules.AccesModule.NumeroSerie.TSS Then
                     If TurboDLL.TSS.IsSuiteActive() Then
-                        TSS.LancementTSS_Linker(Nothing)
+                        TurboDLL.TSS.LancementTSS_Linker(Nothing)
                     End If
                 End If
             Else
@@ -275,7 +275,7 @@ Public Class FormGestionDesProfils
             Call TurboDLL.LanceurGeneral.ChargementConfigXML(Nothing)
             If TurboDLL.AccesModules.AccesModule.NumeroSerie.TSS Then
                 If TurboDLL.TSS.IsSuiteActive() Then
-                    TSS.LancementTSS_Linker(Nothing)
+                    TurboDLL.TSS.LancementTSS_Linker(Nothing)
                 End If
             End If
         End If

@@ -135,7 +135,7 @@ Partial Public Class Mainform
     Private Sub acProblemValnotra_AlertClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Alerter.AlertClickEventArgs) Handles acProblemeValnotra.AlertClick
         ' Only administrators get the dialog, and only while a conflict exists. For everyone else
         ' the click just closes the alert.
-        If gblnProfilEnCoursAdministrateur AndAlso TSS.IsSuiteEnConflit() Then
+        If gblnProfilEnCoursAdministrateur AndAlso TurboDLL.TSS.IsSuiteEnConflit() Then
             Using frmConflitValnotra As New FormResolutionConflitValnotra
                 frmConflitValnotra.ShowDialog()
             End Using
@@ -158,7 +158,7 @@ Partial Public Class Mainform
 
 
     Private Sub beiStatusBarTss_LinkerRefresh_ItemClick(sender As System.Object, e As ItemClickEventArgs) Handles beiStatusBarTss_LinkerRefresh.ItemClick
-        TSS.LancementTSS_Linker(Nothing)
+        TurboDLL.TSS.LancementTSS_Linker(Nothing)
     End Sub
 #End Region
 

@@ -8,8 +8,14 @@ Partial Public Module BaseDeDonnees
     Private Function TransactionEnCours(ByVal cnx As DbConnection) As DbTransaction
         SyncLock _transactions
             Dim tr As DbTransaction = Nothing
-            If _transactions.TryGetValue(cnx, tr) Then Return tr
-            Return Nothing
+            If Not _transactions.TryGetValue(cnx, tr) Then Return Nothing
+            ' A transaction that its caller committed or rolled back itself is over.
+            If tr.Connection Is Nothing Then
+                _transactions.Remove(cnx)
+                _nbRequetesTransaction.Remove(cnx)
+                Return Nothing
+            End If
+            Return tr
         End SyncLock
     End Function
 
