@@ -41,6 +41,8 @@ Partial Public Class CLSContenuFichier
     Public Property Hash_Fichier As String = ""
     ''' <summary>The hash of the file that the validation by the smartphones uses (SYNC_FILE_TSS.HASH_B64).</summary>
     Public Property Hash_Fichier_Valide As String = ""
+    ''' <summary>The quick hash of the file (GestionDesFichiers.CalculHashRapideFichier).</summary>
+    Public Property Hash_Rapide As String = ""
 
     Public Sub New()
     End Sub
@@ -63,6 +65,7 @@ Partial Public Class CLSContenuFichier
                 Hash_Fichier = Convert.ToBase64String(sha.ComputeHash(octets))
             End Using
             Hash_Fichier_Valide = Convert.ToBase64String(TSS.CalculHashFichierAValider(strCheminFichier))
+            Hash_Rapide = TransformeCStr(GestionDesFichiers.CalculHashRapideFichier(strCheminFichier))
             Date_Creation = File.GetLastWriteTime(strCheminFichier)
             If Transmission.isXML(strCheminFichier) Then
                 LireXML(strCheminFichier)

@@ -122,8 +122,8 @@ Public Module ContenuFichier
             Dim xs As New Xml.Serialization.XmlSerializer(GetType(CLSContenuFichier))
             Using ms As New MemoryStream()
                 xs.Serialize(ms, contenu)
-                BaseDeDonnees.ExecuterRequete("INSERT INTO Contenu_Fichier (HASH, HASH_EBICS, REFERENCE, EMETTEUR, DATE_ANALYSE, Contenu_Fichier) VALUES (@P1, @P2, @P3, @P4, @P5, @P6)", bdd, False, Nothing, True, -1,
-                                              ParapheurValideur.Parametres(contenu.Hash_Fichier, contenu.Hash_Fichier_Valide, contenu.Reference, EmetteurFichier(contenu), contenu.Date_Analyse, Convert.ToBase64String(ms.ToArray())))
+                BaseDeDonnees.ExecuterRequete("INSERT INTO Contenu_Fichier (HASH, HASH_RAPIDE, HASH_EBICS, REFERENCE, EMETTEUR, DATE_ANALYSE, Contenu_Fichier) VALUES (@P1, @P2, @P3, @P4, @P5, @P6, @P7)", bdd, False, Nothing, True, -1,
+                                              ParapheurValideur.Parametres(contenu.Hash_Fichier, contenu.Hash_Rapide, contenu.Hash_Fichier_Valide, contenu.Reference, EmetteurFichier(contenu), contenu.Date_Analyse, Convert.ToBase64String(ms.ToArray())))
             End Using
         Catch ex As Exception
             General.AddErreurSev2ToLog("EnregistrerContenuFichier : " & ex.Message)

@@ -35,6 +35,16 @@ Partial Public Module Releve
             Return "AND ECR_CODEOPE NOT IN (" & String.Join(", ", lst.Select(Function(s) "'" & s.Replace("'", "''") & "'")) & ") "
         End Function
 
+        ''' <summary>
+        ''' The value date of an operation of a bank from its date: shifted as DECALAGE_INTEGRATION_PREV
+        ''' sets it for the bank (DOS_BANQUE) and the operation code; the date itself otherwise.
+        ''' </summary>
+        Public Shared Function GetDate(ByVal dtDate As Date, ByVal strCodeOperation As String, ByVal objBanque As Object) As Date
+            Dim dr As DataRow = BaseDeDonnees.RecupererDonneesDataRow("SELECT NB_J_DECALAGE, MODE_CALCUL FROM DECALAGE_INTEGRATION_PREV WHERE DOS_BANQUE = @P1 AND ECR_CODEOPE = @P2", AccesModules.ListeModule.ModuleReleve.BDD, Nothing, False, -1, Nothing, ParametresReleve(TransformeCStr(objBanque), TransformeCStr(strCodeOperation)))
+            If dr Is Nothing Then Return dtDate
+            Return DecalerDate(dtDate, TransformeCInt(dr("NB_J_DECALAGE")), TransformeCStr(dr("MODE_CALCUL")))
+        End Function
+
     End Class
 
 End Module

@@ -68,6 +68,14 @@ Partial Public Module Releve
     End Function
 
     ''' <summary>
+    ''' The company account (DOS_CODE) of the RIB of a statement (bank, branch, account number and
+    ''' key) in its currency; Nothing when the company has no such account.
+    ''' </summary>
+    Public Function RecupererDosCodeFromCompte(ByVal strCompte As String, Optional ByVal strDevise As String = "") As String
+        Return GetDosCodeFromRibIban(strCompte, strDevise)
+    End Function
+
+    ''' <summary>
     ''' The account receives its first statement: it takes the statement's currency, its number of
     ''' decimals and its opening balance as initial balance, and the application of the statements.
     ''' False when it can't be written.

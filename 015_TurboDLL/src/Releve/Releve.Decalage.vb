@@ -34,6 +34,11 @@ Partial Public Module Releve
     Public Function ReleveDecalerDate(ByVal dtDate As Date, ByVal strCodeOperation As String, ByVal strDosCode As String) As Date
         Dim strMode As String = Nothing
         Dim intJours As Integer = ReleveDecalageDate(strCodeOperation, strDosCode, strMode)
+        Return DecalerDate(dtDate, intJours, strMode)
+    End Function
+
+    ''' <summary>A date shifted by days, calendar days or working days (mode "Ouvré": Saturdays and Sundays skipped).</summary>
+    Friend Function DecalerDate(ByVal dtDate As Date, ByVal intJours As Integer, ByVal strMode As String) As Date
         If intJours = 0 Then Return dtDate
         If Not TransformeCStr(strMode).StartsWith("Ouvr", StringComparison.OrdinalIgnoreCase) Then Return dtDate.AddDays(intJours)
         Dim dtResultat As Date = dtDate

@@ -159,14 +159,37 @@ Partial Public Module Releve
     End Sub
 
     ''' <summary>
-    ''' The CFONB operation code of a camt entry, by its proprietary code or its bank transaction
-    ''' code, as for the 240 returns (BankTransactionCodeToCodeCfonb240); blnEstAvSDD tells a
-    ''' direct debit.
+    ''' The CFONB operation code of a camt entry: its proprietary code when the bank gives one
+    ''' (its two first characters), else by its bank transaction code (domain PMNT): received credit
+    ''' transfers (RCDT) 05, issued credit transfers (ICDT) 12, issued direct debits (IDDT) B3, B4
+    ''' for the business-to-business ones (sub-family BBDD), received direct debits (RDDT) B1, B2
+    ''' for the business-to-business ones; two blanks otherwise. blnEstAvSDD tells a received
+    ''' direct debit (an advice of SEPA direct debit). The three flags of the callers (domestic,
+    ''' international, returns) leave the reading the same.
     ''' </summary>
     Public Function BankTransactionCodeToCodeCfonb(ByVal strCodeProprietaire As String, ByVal strDomaine As String, ByVal strFamille As String, ByVal strSousFamille As String,
                                                    ByVal blnNational As Boolean, ByVal blnInternational As Boolean, ByVal blnRetours As Boolean, Optional ByRef blnEstAvSDD As Boolean = False) As String
-        Dim blnRejet As Boolean
-        Return BankTransactionCodeToCodeCfonb240(strCodeProprietaire, strDomaine, strFamille, strSousFamille, blnNational, blnInternational, blnRetours, blnEstAvSDD, blnRejet)
+        Dim strFamilleMaj As String = TransformeCStr(strFamille).ToUpperInvariant()
+        Dim strSousFamilleMaj As String = TransformeCStr(strSousFamille).ToUpperInvariant()
+        blnEstAvSDD = strFamilleMaj = "RDDT"
+        If Not IsEmpty(strCodeProprietaire) Then Return CutString(TransformeCStr(strCodeProprietaire), 2).PadRight(2)
+        Select Case strFamilleMaj
+            Case "RCDT" : Return "05"
+            Case "ICDT" : Return "12"
+            Case "IDDT" : Return If(strSousFamilleMaj = "BBDD", "B4", "B3")
+            Case "RDDT" : Return If(strSousFamilleMaj = "BBDD", "B2", "B1")
+        End Select
+        Return "  "
+    End Function
+
+    ''' <summary>
+    ''' The code of a camt.054 entry that the integration of the SEPA returns handles (B3, B4 the
+    ''' returns of direct debits, 12 of credit transfers, 05 the credit transfers received), as
+    ''' BankTransactionCodeToCodeCfonb reads it; "" for another entry.
+    ''' </summary>
+    Public Function BankTransactionCodeIntegrable(ByVal strCodeProprietaire As String, ByVal strDomaine As String, ByVal strFamille As String, ByVal strSousFamille As String) As String
+        Dim strCode As String = BankTransactionCodeToCodeCfonb(strCodeProprietaire, strDomaine, strFamille, strSousFamille, False, False, True)
+        Return If({"B3", "B4", "12", "05"}.Contains(strCode), strCode, "")
     End Function
 
 End Module

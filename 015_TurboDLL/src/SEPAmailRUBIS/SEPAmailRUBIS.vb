@@ -1,7 +1,7 @@
 ''' <summary>
 ''' TurboDLL.SEPAmailRUBIS: the SEPAmail files (SMR) that the suite receives.
 ''' </summary>
-Public Module SEPAmailRUBIS
+Partial Public Module SEPAmailRUBIS
 
     ''' <summary>
     ''' A SEPAmail file read into its missives; Nothing, with the reason in the log, when it can't

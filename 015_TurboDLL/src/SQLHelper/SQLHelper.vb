@@ -3,7 +3,7 @@
 ''' SQL_SERVER_CONNECTION_STRING, and SQL_SERVER_LISTE_BDD naming the bases, e.g.
 ''' "SE_TSS,SE_RELW"); the other bases stay Access files of the data folder.
 ''' </summary>
-Public Module SQLHelper
+Partial Public Module SQLHelper
 
     ''' <summary>
     ''' Takes the SQL Server settings of the profile (by default the profile logged in):

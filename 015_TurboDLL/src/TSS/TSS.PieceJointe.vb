@@ -36,7 +36,7 @@ Partial Public Module TSS
             BaseDeDonnees.ExecuterRequete("DELETE FROM PIECE_JOINTE WHERE HASH_FICHIER = @P1 AND PATH_FICHIER = @P2", bdd, False, Nothing, True, -1, ParametresTSS(strHash, strCheminFichier))
             If BaseDeDonnees.ExecuterRequete("INSERT INTO PIECE_JOINTE (HASH_FICHIER, PATH_FICHIER, NOM_PIECE, DATA_PIECE, TEXTE_PIECE, HASH_RAPIDE_PJ) VALUES (@P1, @P2, @P3, @P4, @P5, @P6)", bdd, False, Nothing, True, -1,
                                              ParametresTSS(strHash, strCheminFichier, If(blnPiece, Path.GetFileName(strPathPieceJointe), Nothing), If(blnPiece, Convert.ToBase64String(octets), Nothing), strTexte,
-                                                           If(blnPiece, Convert.ToBase64String(SHA1.Create().ComputeHash(octets)), Nothing))) < 0 Then Return False
+                                                           If(blnPiece, GestionDesFichiers.CalculHashRapideFichier(strPathPieceJointe), Nothing))) < 0 Then Return False
             Dim code As GestionLogs.CodeActionLog = If(blnPiece AndAlso strTexte <> "", GestionLogs.CodeActionLog.CommentairePieceJointe, If(blnPiece, GestionLogs.CodeActionLog.PieceJointe, GestionLogs.CodeActionLog.Commentaire))
             GestionLogs.GestionLog.InsertLog(AccesModules.ListeModule.ModuleTSS.ValeurModule, code, GestionLogs.TypeElementLog.Fichier, Path.GetFileName(strCheminFichier), True, Nothing, True, strHash, Nothing, "", False)
             ContenuFichier.ResetContenuFichier(strCheminFichier)
