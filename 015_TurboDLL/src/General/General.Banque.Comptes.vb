@@ -15,11 +15,6 @@ Partial Public Module General
         Return TransformeCStr(dr("DOS_CODE"), True)
     End Function
 
-    ''' <summary>The company account (DOS_CODE) of an account number (a RIB, an IBAN or its national part), in the currency given; Nothing when none.</summary>
-    Public Function RecupererDosCodeFromCompte(ByVal strCompte As String, Optional ByVal strDevise As String = "") As String
-        Return GetDosCodeFromBBAN(strCompte, strDevise)
-    End Function
-
     ''' <summary>The name of the company account (DOS_INTITULE) of a RIB; "" when it is no company account.</summary>
     Public Function GetIntituleCompteFromRib(ByVal strRib As String) As String
         Return GetIntituleCompteFromRibIban(strRib)
