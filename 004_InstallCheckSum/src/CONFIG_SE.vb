@@ -9,7 +9,7 @@ Namespace Global.TurboDLL.GestionFichierXML
 ''' </summary>
 <System.Serializable(), _
 System.Xml.Serialization.XmlRootAttribute(ElementName:="CONFIG_SE", isNullable:=False)> _
-Partial Public Class CONFIG_SE
+Public Class CONFIG_SE
     ''' <summary>
     ''' Lazily created by getInstance: the configuration that every part reads, through its own
     ''' global or through the ConfigXMLSe module. Deserialize loads into it.

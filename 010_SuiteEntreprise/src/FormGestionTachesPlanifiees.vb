@@ -794,7 +794,7 @@ Public Class FormGestionTachesPlanifiees
                     Dim configLocal As New TurboDLL.GestionFichierXML.CONFIG_SE()
                     configLocal.FichierConfig = System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "Config.xml")
 
-                    If configLocal.Deserialize(configLocal, System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "Config.xml"), False) Then
+                    If configLocal.Deserialize(System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "Config.xml"), False) Then
                         ' The sharing flag is stored in encrypted form, so it is compared against
                         ' the encrypted "oui" rather than the plain text.
                         If configLocal.PARTAGE_CONFIG = TurboDLL.General.Crypter("oui") Then
@@ -806,7 +806,7 @@ Public Class FormGestionTachesPlanifiees
                                 If strCheminPartageLocal.ToUpperInvariant.StartsWith(cleLecteur.ToUpperInvariant) Then
                                     Dim strUNCConstruit As String = strCheminPartageLocal.ToUpperInvariant.Replace(cleLecteur.ToUpperInvariant, lettres(cleLecteur))
                                     configLocal.CONFIG_PATH = strUNCConstruit
-                                    configLocal.Serialize(configLocal)
+                                    configLocal.Serialize()
                                     lstUpdates.Add("Mise à jour du config XML local correctement effectuée")
                                 End If
                             Next

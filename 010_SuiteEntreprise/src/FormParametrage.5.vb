@@ -325,7 +325,7 @@ Partial Public Class FormParametrage
         ConfigXMLLocal.FichierConfig = IO.Path.Combine(Application.StartupPath, "Config.xml")
         ' If Config.xml cannot be deserialized, the shared-config controls keep their designer
         ' state.
-        If ConfigXMLLocal.Deserialize(ConfigXMLLocal, IO.Path.Combine(Application.StartupPath, "Config.xml"), False) = True Then
+        If ConfigXMLLocal.Deserialize(IO.Path.Combine(Application.StartupPath, "Config.xml"), False) = True Then
             ' The shared-config flag is stored encrypted and is compared in encrypted form. This
             ' holds only while Crypter gives the same output for the same input.
             If ConfigXMLLocal.PARTAGE_CONFIG = TurboDLL.General.Crypter("oui") Then

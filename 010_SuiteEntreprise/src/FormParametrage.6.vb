@@ -470,11 +470,11 @@ Partial Public Class FormParametrage
                             ' The flag is stored in its Crypter form, not as plain oui/non.
                             ConfigXMLLocal.PARTAGE_CONFIG = TurboDLL.General.Crypter("oui")
                             ConfigXMLLocal.CONFIG_PATH = txtCheminConfigXML.Text
-                            ConfigXMLLocal.Serialize(ConfigXMLLocal)
+                            ConfigXMLLocal.Serialize()
                         Else
                             ConfigXMLLocal.PARTAGE_CONFIG = TurboDLL.General.Crypter("non")
                             ConfigXMLLocal.CONFIG_PATH = Nothing
-                            ConfigXMLLocal.Serialize(ConfigXMLLocal)
+                            ConfigXMLLocal.Serialize()
                         End If
 
                         Alerte1.AlerteAfficherMessage(5912, "", "", "")
