@@ -10,6 +10,9 @@
 '   "NOK::<ms to wait>::<position>" while it waits, "ARRET" when the updates are stopped
 '   (Arret). "termine=true" frees the client's place ("OK").
 ' - liste_maj.php?numero_serie= : the current version's Liste_MAJ.XML.
+' - accueil.php?numero_serie= : the home page data of the suite (010's home page,
+'   TurboDLL.Acceuil.recupAccueilXml), <dossier>/accueil.XML as it is published there, signed;
+'   404 when absent.
 ' - /<version>/<file> (the download address is <server>/<version>/): the file, 404 when absent.
 ' - / : "OK" (the programs' connection and proxy tests).
 ' Credentials sent with the downloads are accepted as they come. Each request is raised as the
@@ -105,6 +108,13 @@ Public Class Serveur
                         Repondre(contexte, "Liste introuvable", 404)
                     Else
                         Envoyer(contexte, File.ReadAllBytes(liste), "text/xml")
+                    End If
+                Case "/accueil.php"
+                    Dim accueil As String = Path.Combine(Dossier, "accueil.XML")
+                    If Not File.Exists(accueil) Then
+                        Repondre(contexte, "Accueil introuvable", 404)
+                    Else
+                        Envoyer(contexte, File.ReadAllBytes(accueil), "text/xml")
                     End If
                 Case Else
                     ' A file of a version folder.

@@ -163,3 +163,40 @@ Public Class GeneralBasesTests
     End Sub
 
 End Class
+
+''' <summary>The home page data that the suite fetches from the update server (the stand-in on 127.0.0.1).</summary>
+Public Class AcceuilTests
+
+    <Fact>
+    Public Sub recupAccueilXml_DonneesDuServeurUtiliseesSeulementSiSignatureIntacte()
+        Dim strDossierServeur As String = Path.Combine(Path.GetTempPath(), "Accueil." & Guid.NewGuid().ToString("N"))
+        Dim strAccueilProgrammes As String = Path.Combine(Path.GetDirectoryName(GetType(General).Assembly.Location), "accueil.XML")
+        Using serveur As New ServeurTurboUpdate.Serveur(0, strDossierServeur)
+            serveur.Demarrer()
+            Dim strAccueilServeur As String = Path.Combine(strDossierServeur, "accueil.XML")
+            File.WriteAllText(strAccueilServeur, "<?xml version=""1.0"" encoding=""utf-8""?><ACCUEIL><NB_MANDATS>50</NB_MANDATS>" &
+                                                 "<MAJ_BANCAIRES>1</MAJ_BANCAIRES><MAJ_CORRESPONDANCES_SEPA>0</MAJ_CORRESPONDANCES_SEPA></ACCUEIL>")
+            GestionFichierXML.HashageConfigXML.GestionFichierXMLAjoutHashingXML(strAccueilServeur, "ACCUEIL")
+            File.WriteAllLines(GestionDesFichiersIni.gstrPathRalreRexIni, {"[INTERNET]", "ServeurTurboUpdate=" & serveur.Adresse})
+            Try
+                Dim blnReussite, blnMAJBancaires, blnMAJCorrespondancesSEPA As Boolean
+                Acceuil.recupAccueilXml(blnReussite, blnMAJBancaires, blnMAJCorrespondancesSEPA)
+                Assert.True(blnReussite)
+                Assert.True(blnMAJBancaires)
+                Assert.False(blnMAJCorrespondancesSEPA)
+                Assert.Equal(50, Acceuil.GetLimiteMandat())
+
+                ' The file changed after the server signed it: its contents must not be used.
+                File.WriteAllText(strAccueilServeur, File.ReadAllText(strAccueilServeur).Replace(">50<", ">5000<"))
+                Acceuil.recupAccueilXml(blnReussite, blnMAJBancaires, blnMAJCorrespondancesSEPA)
+                Assert.False(blnReussite)
+                Assert.False(blnMAJBancaires)
+            Finally
+                File.Delete(GestionDesFichiersIni.gstrPathRalreRexIni)
+                File.Delete(strAccueilProgrammes)
+                Directory.Delete(strDossierServeur, True)
+            End Try
+        End Using
+    End Sub
+
+End Class
