@@ -695,7 +695,7 @@ Partial Module Toolbar1
 
         ' The launch runs on every path, including checks that failed and dialogs closed without a
         ' batch.
-        LancementTSS_Linker(Nothing)
+        TurboDLL.TSS.LancementTSS_Linker(Nothing)
 
     End Sub
 

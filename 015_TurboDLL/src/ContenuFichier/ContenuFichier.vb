@@ -5,7 +5,7 @@
 ''' it once; the contents of each file analysed are kept in the log (LOG.Contenu_Fichier, by hash
 ''' and message id) for the history of the files sent and the bank's returns.
 ''' </summary>
-Public Module ContenuFichier
+Partial Public Module ContenuFichier
 
     Private ReadOnly _objets As New Dictionary(Of String, ParapheurValideur.ClassParapheurValideur)(StringComparer.OrdinalIgnoreCase)
     Private ReadOnly _versions As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
