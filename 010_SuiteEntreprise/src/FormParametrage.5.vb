@@ -91,9 +91,9 @@ Partial Public Class FormParametrage
         'Nombre de jours conservés dans les traces
         '-----------------------------------------
         txtnumDureeHistorique.Text = CStr(TurboDLL.General.gintDureeHistorique)
-        txtnumDelaiSauvegarde.Text = CStr(TurboDLL.General.gintDelaiSauvegarde)
-        txtDelaiRappel.Text = CStr(TurboDLL.General.gintDelaiRappel)
-        txtDelaiRappelPrelAuto.Text = CStr(TurboDLL.General.gintDelaiRappelPrelAuto)
+        txtnumDelaiSauvegarde.Text = CStr(General.gintDelaiSauvegarde)
+        txtDelaiRappel.Text = CStr(General.gintDelaiRappel)
+        txtDelaiRappelPrelAuto.Text = CStr(General.gintDelaiRappelPrelAuto)
         'Délai de prévenance RUM
         SpinEditRappelMandat.EditValue = TurboDLL.General.gintDelaiRappelExpMandat
         'Lancer l'intégration auto des remises dès l'arrivée de relevés
@@ -325,7 +325,7 @@ Partial Public Class FormParametrage
         ConfigXMLLocal.FichierConfig = IO.Path.Combine(Application.StartupPath, "Config.xml")
         ' If Config.xml cannot be deserialized, the shared-config controls keep their designer
         ' state.
-        If ConfigXMLLocal.Deserialize(ConfigXMLLocal, IO.Path.Combine(Application.StartupPath, "Config.xml"), False) = True Then
+        If ConfigXMLLocal.Deserialize(IO.Path.Combine(Application.StartupPath, "Config.xml"), False) = True Then
             ' The shared-config flag is stored encrypted and is compared in encrypted form. This
             ' holds only while Crypter gives the same output for the same input.
             If ConfigXMLLocal.PARTAGE_CONFIG = TurboDLL.General.Crypter("oui") Then
@@ -673,7 +673,7 @@ Partial Public Class FormParametrage
             SQLServer_chkMandatsNum.Checked = True
         End If
 
-        TurboDLL.General.GeneralAfficherForm(Me)
+        General.GeneralAfficherForm(Me)
 
         'Chargement des données pour les comparer en cas de fermeture de la fenêtre
         '--------------------------------------------------------------------------
