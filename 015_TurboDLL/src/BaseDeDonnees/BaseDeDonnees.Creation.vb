@@ -2,15 +2,15 @@ Partial Public Module BaseDeDonnees
 
     ''' <summary>
     ''' Makes a blank base: a copy of the blank file of the programs' folder
-    ''' (Donnees\Bases\SE_XXX.accdb), which is first made, when absent, from its schema
-    ''' (Donnees\Schemas\SE_XXX.sql, plain CREATE TABLE statements). False when neither exists or the
-    ''' schema fails.
+    ''' (Donnees\Bases\SE_XXX.accdb), which is first made, when absent or older than its schema,
+    ''' from that schema (Donnees\Schemas\SE_XXX.sql, plain CREATE TABLE statements). False when
+    ''' neither exists or the schema fails.
     ''' </summary>
     Private Function CreerBaseVierge(ByVal strNomFichier As String, ByVal strCible As String) As Boolean
         Try
             Dim strModele As String = Path.Combine(RepertoireProgramme(), "Donnees", "Bases", strNomFichier)
-            If Not File.Exists(strModele) Then
-                Dim strSchema As String = Path.Combine(RepertoireProgramme(), "Donnees", "Schemas", Path.GetFileNameWithoutExtension(strNomFichier) & ".sql")
+            Dim strSchema As String = Path.Combine(RepertoireProgramme(), "Donnees", "Schemas", Path.GetFileNameWithoutExtension(strNomFichier) & ".sql")
+            If Not File.Exists(strModele) OrElse (File.Exists(strSchema) AndAlso File.GetLastWriteTimeUtc(strSchema) > File.GetLastWriteTimeUtc(strModele)) Then
                 If Not File.Exists(strSchema) Then Return False
                 Directory.CreateDirectory(Path.GetDirectoryName(strModele))
                 Dim strTemporaire As String = strModele & "." & Guid.NewGuid().ToString("N") & ".tmp"
@@ -27,7 +27,8 @@ Partial Public Module BaseDeDonnees
                             End Using
                         End Using
                     End If
-                    If Not File.Exists(strModele) Then File.Move(strTemporaire, strModele)
+                    If File.Exists(strModele) Then File.Delete(strModele)
+                    File.Move(strTemporaire, strModele)
                 Finally
                     If File.Exists(strTemporaire) Then File.Delete(strTemporaire)
                 End Try
