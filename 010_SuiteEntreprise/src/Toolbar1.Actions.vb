@@ -1,0 +1,207 @@
+Imports DevExpress.XtraBars
+Imports TurboDLL
+Imports TurboDLL.AccesModules
+
+Partial Module Toolbar1
+
+#Region "Clic sur la barre d'outils"
+
+    ''' <summary>
+    ''' Actions of the toolbar items, as their names end (bbi/bsi/bci + "BarreDOutil" + screen +
+    ''' action). The longest one an item's name ends with is its action; every name holding
+    ''' "Supprimer" is a deletion, whatever follows.
+    ''' </summary>
+    Private ReadOnly strActionsBarreDOutil As String() = {
+        "Nouveau", "NouveauGroupe", "NouveauDAT", "NouveauSICAV", "AjouterEcrPrev", "CreationRegle",
+        "AjouterAuGroupe", "AjouterUnBeneficiaireAuGroupe", "AjouterLeBeneficiaireAuGroupe", "AjouterLeDestinataireAuGroupe",
+        "Effet", "Prelevement", "Virement", "Eurovirement", "Europrelevement", "NouvelleDemandeReglement",
+        "Modifier", "ModifierLeGroupe", "ModifierLeBeneficiaireDuGoupe", "ModifierLeDestinataireDuGoupe", "SelectionComptes",
+        "MiseAJourMontants", "PreparerRemise", "CreerRemise", "Corriger", "Rechercher", "Aide",
+        "ApercuAvantImpression", "ApercuAvantImpresssion", "ApercuAvantImpressionTout", "ApercuAvantImpressionElementSelectionne",
+        "Imprimer", "ImprimerTout", "ImprimerElementSelectionne",
+        "CopierVers", "Graphique", "Echeancier", "Rapprochement", "VirEqui", "PlacementExce", "ValidationRapprochement",
+        "PersoLettreMigration", "PersoLettreNotification", "TicketSignature", "RepresenterDRE", "AjouterUnePieceJointe"}
+
+    ''' <summary>
+    ''' The shared click of the toolbar: BarManagerMainform.ItemClick hands it the clicks of
+    ''' barBarreDOutil, and the Paramétrage menu items of the treasury, the Suite Mobile and the
+    ''' signature workflow come here too. Each item reaches the routine of its action, which works
+    ''' on the selected module and node (gstrModuleSelectionne, gstrNoeudSelectionne); a few items
+    ''' are known by their whole name. An item whose action has no routine does nothing.
+    ''' </summary>
+    Public Sub barBarreDOutil_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+        If e Is Nothing OrElse e.Item Is Nothing OrElse String.IsNullOrEmpty(e.Item.Name) Then Exit Sub
+        Dim strNom As String = e.Item.Name
+
+        ' Menu Paramétrage
+        Select Case strNom
+            Case NameOf(Mainform.bbiParametrageTresorerieParamRappro)
+                Using frm As New FormConsultationReglesRapprochement
+                    frm.ShowDialog()
+                End Using
+                Exit Sub
+            Case NameOf(Mainform.bbiParametrageTresorerieParamOPCVM)
+                Using frm As New FormOPCVM
+                    frm.ShowDialog()
+                End Using
+                Exit Sub
+            Case NameOf(Mainform.bbiParametrageSmartphones)
+                Using frm As New FormGestionSmartphone
+                    frm.ShowDialog()
+                End Using
+                Exit Sub
+            Case NameOf(Mainform.bbiParametrageParapheur)
+                Using frm As New FormAccueilParamParapheur
+                    frm.ShowDialog()
+                End Using
+                Exit Sub
+        End Select
+
+        If strNom.Length <= 14 OrElse strNom.Substring(3, 11) <> "BarreDOutil" Then Exit Sub
+
+        ' Les boutons connus par leur nom
+        Select Case strNom
+            Case NameOf(bbiBarreDOutilPageDeDemarrageSauvegardeRestauration)
+                SuiteEntreprise.Menu.bbiMainMenuUtilitairesSauvegardeEtRestauration_ItemClick(sender, e)
+            Case NameOf(bbiBarreDOutilPageDeDemarrageImportationExportation)
+                SuiteEntreprise.Menu.bbiMainMenuUtilitairesImportationsEtExportations_ItemClick(sender, e)
+            Case NameOf(bbiBarreDOutilPageDeDemarrageTurboUpdate)
+                SuiteEntreprise.Menu.bbiMainMenuUtilitairesTurboUpdate_ItemClick(sender, e)
+            Case NameOf(bbiBarreDOutilPageDeDemarrageParametrageGeneral)
+                SuiteEntreprise.Menu.bbiMainMenuParametragesParametrageGeneral_ItemClick(sender, e)
+            Case NameOf(bbiBarreDOutilReleveRelevesExport)
+                ToolbarExportReleves()
+            Case NameOf(bbiBarreDOutilReleveFichiersAIntegrerIntegrer)
+                ' As the grid's menu: a file of TYPE_FICHIER "2" holds accounting entries.
+                If DataGrid1.gvFrame2ReleveFichiersAIntegrer.GetFocusedRowCellValue("TYPE_FICHIER") IsNot Nothing AndAlso
+                   DataGrid1.gvFrame2ReleveFichiersAIntegrer.GetFocusedRowCellValue("TYPE_FICHIER").ToString() = "2" Then
+                    ToolbarIntegrerFichierEcritureComptable()
+                Else
+                    ToolbarIntegrer()
+                End If
+            Case NameOf(bbiBarreDOutilReleveFichiersAIntegrerConnexionBanque)
+                ' Le scénario de relevés ([RELEVES] RelScenario)
+                Transmission.TransmissionEnvoyerScenario(True)
+            Case NameOf(bbiBarreDOutilTransmissionBoiteDEnvoiEnvoyerLeFichier)
+                Transmission.TransmissionEnvoyerRemise(Transmission.TransmissionRecupererFichierDeRemiseSelectionne(True))
+            Case NameOf(bbiBarreDOutilTransmissionBoiteDEnvoiEnvoyerTousLesFichiers)
+                Transmission.TransmissionEnvoyerToutesRemises()
+            Case NameOf(bbiBarreDOutilTransmissionOperationsLancer)
+                Transmission.TransmissionEnvoyerRemise(Nothing, General.gintIdElementSelectionne)
+            Case NameOf(bbiBarreDOutilTransmissionScenariosLancer)
+                Transmission.TransmissionEnvoyerScenario(False)
+            Case NameOf(bbiBarreDOutilTransmissionBoiteDEnvoiAlerterSignataire)
+                Transmission.TransmissionGenererMailAlerte()
+            Case NameOf(bbiBarreDOutilParapheurFichiersEnAttenteSigner)
+                Transmission.TransmissionSignerFichierDeRemise()
+            Case NameOf(bbiBarreDOutilParapheurFichiersEnAttenteToutSigner)
+                Transmission.TransmissionSignerToutFichierDeRemise()
+            Case NameOf(bbiBarreDOutilTresorerieRapprochementParametrage)
+                Using frm As New FormConsultationReglesRapprochement
+                    frm.ShowDialog()
+                End Using
+            Case NameOf(bbiBarreDOutilTresoreriePlacementExcedentParametrage)
+                Using frm As New FormOPCVM
+                    frm.ShowDialog()
+                End Using
+            Case NameOf(bbiBarreDOutilTresorerieHistoriquePlacementExcedentLettre)
+                Trésorerie.ImpressionLettreHistoriqueCourant()
+            Case Else
+                ToolbarExecuterAction(strNom, ToolbarActionDuBouton(strNom.Substring(14)), sender, e)
+        End Select
+    End Sub
+
+    ''' <summary>The action an item's name ends with ("" when none of the known ones).</summary>
+    Private Function ToolbarActionDuBouton(ByVal strEcranEtAction As String) As String
+        Dim intSupprimer As Integer = strEcranEtAction.IndexOf("Supprimer")
+        If intSupprimer >= 0 Then Return strEcranEtAction.Substring(intSupprimer)
+        Dim strAction As String = ""
+        For Each strConnue As String In strActionsBarreDOutil
+            If strEcranEtAction.EndsWith(strConnue) AndAlso strConnue.Length > strAction.Length Then strAction = strConnue
+        Next
+        Return strAction
+    End Function
+
+    ''' <summary>
+    ''' Runs the routine of an action on the selected node. The flag the routines call
+    ''' blnCasParticulier follows the item: a new group, an operation made from the selected
+    ''' client or beneficiary, the group itself rather than its member, the account rather than the
+    ''' beneficiary, the remittance detail rather than its file, the file rather than the operation.
+    ''' </summary>
+    Private Sub ToolbarExecuterAction(ByVal strNom As String, ByVal strAction As String, ByVal sender As Object, ByVal e As ItemClickEventArgs)
+        If strAction.StartsWith("Supprimer") Then
+            Dim blnCasParticulier As Boolean = strAction = "SupprimerLeGroupe" OrElse strAction.StartsWith("SupprimerCompte") OrElse
+                                               strAction = "SupprimerRemise" OrElse strAction = "SupprimerLeFichier"
+            ToolbarSupprimer(Nothing, blnCasParticulier, strNom)
+            Exit Sub
+        End If
+
+        Select Case strAction
+            Case "Nouveau", "NouveauDAT", "NouveauSICAV"
+                ' The surplus placements tell the SICAV from the term deposit by the item's name.
+                ToolbarCreer(Nothing, False, strNom)
+            Case "AjouterEcrPrev", "CreationRegle", "AjouterAuGroupe", "AjouterUnBeneficiaireAuGroupe", "AjouterLeBeneficiaireAuGroupe", "AjouterLeDestinataireAuGroupe"
+                ToolbarCreer()
+            Case "NouveauGroupe", "Effet", "Prelevement", "Virement", "Eurovirement", "Europrelevement", "NouvelleDemandeReglement"
+                ToolbarCreer(General.gstrNoeudSelectionne, True)
+            Case "Modifier", "SelectionComptes"
+                ToolbarModifier()
+            Case "ModifierLeGroupe"
+                ToolbarModifier(Nothing, True)
+            Case "ModifierLeBeneficiaireDuGoupe", "ModifierLeDestinataireDuGoupe"
+                ' In a group of beneficiaries the member is the ordinary case; in the grouped
+                ' operations of a remittance, the ordinary case edits the amount.
+                ToolbarModifier(Nothing, Not strNom.Contains("GroupesDe"))
+            Case "MiseAJourMontants"
+                General.GeneralMAJMontants()
+            Case "PreparerRemise", "CreerRemise"
+                ToolbarCreerRemise()
+            Case "Corriger"
+                ToolbarCorriger()
+            Case "Rechercher"
+                MajBoutonRecherche()
+                General.AffichagePanelRecherche()
+            Case "Aide"
+                SuiteEntreprise.Menu.bbiMainMenuAideAppelDeLAide_ItemClick(sender, e)
+            Case "ApercuAvantImpression", "ApercuAvantImpresssion", "ApercuAvantImpressionTout"
+                Impression.ImpressionApercu(False)
+            Case "ApercuAvantImpressionElementSelectionne"
+                Impression.ImpressionApercu(True)
+            Case "Imprimer", "ImprimerTout"
+                Impression.ImpressionDirecte(False)
+            Case "ImprimerElementSelectionne"
+                Impression.ImpressionDirecte(True)
+            Case "CopierVers"
+                Using frm As New FormTransfert
+                    frm.ShowDialog()
+                End Using
+            Case "Graphique"
+                Using frm As New FormGraphique
+                    frm.ShowDialog()
+                End Using
+            Case "Echeancier"
+                Impression.ImpressionApercu(False, "EcheancierDestGroupe", Nothing, Nothing, Nothing)
+            Case "Rapprochement"
+                General.CinematiqueTresorerie(General.EtapeTresorerie.Rapprochement)
+            Case "VirEqui"
+                General.CinematiqueTresorerie(General.EtapeTresorerie.VirementEquilibrage)
+            Case "PlacementExce"
+                General.CinematiqueTresorerie(General.EtapeTresorerie.PlacementOPCVM)
+            Case "ValidationRapprochement"
+                Trésorerie.ValidationRapprochement()
+            Case "PersoLettreMigration"
+                DebitDirect.ModificationLettreMigration()
+            Case "PersoLettreNotification"
+                DebitDirect.ModificationLettreNotification()
+            Case "TicketSignature"
+                Transmission.TransmissionGenererTicketSignature()
+            Case "RepresenterDRE"
+                If General.gintIdElementSelectionne <> -1 Then SEPAmailModule.SMRRepresenterLesDRE()
+            Case "AjouterUnePieceJointe"
+                General.gfrmMainForm.tsmiGCFrame2AjoutPieceJointe_Click(sender, EventArgs.Empty)
+        End Select
+    End Sub
+
+#End Region
+
+End Module
