@@ -28,7 +28,7 @@ Partial Module CofaceRating1
         ' companies changed since strDateDebutDelta, and synchronises each matching client.
         ' Returns False on a read or HTTP failure, an error status, cancellation, or any client
         ' that fails to synchronise.
-        Dim iniFile As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+        Dim iniFile As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
         Dim strDateActuelle, strHeureActuelle, strPassWord As String
         Dim strUrl As String = ""
         Dim blnRetour, blnChangementSociete As Boolean
@@ -230,7 +230,7 @@ Terminaison:
     Private Function CofaceRatingSupprBAL(strLoginCoface As String, strMDPCoface As String) As Boolean
         ' Asks the mailbox (SuppSocBAL) to clear its companies. Signing is built the same way as
         ' in CofaceRatingRecupDeltaEtMAJ; only the page differs.
-        Dim iniFile As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+        Dim iniFile As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
         Dim strDateActuelle, strHeureActuelle, strPassWord As String
         Dim strUrl As String = ""
         Dim strAdresseHttp As String

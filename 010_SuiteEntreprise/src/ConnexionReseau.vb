@@ -85,7 +85,7 @@ Module ConnexionReseau
       ' launch returns False. The next tick then finds less than 7 days and stops retrying. If the
       ' launch throws, the INI is not written and the next tick tries again.
       If Not gblnStatsLancee Then
-        Dim myIniFile As New GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+        Dim myIniFile As New GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
         Dim dtDernieEnvoiStats As Date
         ' A missing key defaults to 10 days ago, and an unreadable date leaves Date.MinValue. Both
         ' cases pass the 7-day test. Reading and writing use the same short-date culture.
@@ -107,7 +107,7 @@ Module ConnexionReseau
 
     Try
       If (AccesModules.AccesModule.NumeroSerie.TSS = True) Then
-        Dim myIniFile As New GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+        Dim myIniFile As New GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
         Dim intNbProcess As Integer
         ' A non-numeric value makes CInt throw, which skips the whole tick, status bar included.
         Dim intRefreshTssLinker As Integer = CInt(myIniFile.LireINI("TSS", "RefreshTransmission", "6000"))

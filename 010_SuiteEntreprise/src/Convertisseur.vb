@@ -348,7 +348,7 @@ Module Convertisseur
                 Application.DoEvents()
 
                 'Appel du convertisseur de fichier
-                ParametresForApplication = "/fileFrom=""" & strPathFichier & """ " & "/profil=""" & TurboDLL.General.gstrNomUtilisateurProfilEnCours & """ /FromSev2" & If(CBool(New GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini").LireINI("GENERAL", "PasRenommageCamt54Origine", False)), """/NoRenameCamt54", "")
+                ParametresForApplication = "/fileFrom=""" & strPathFichier & """ " & "/profil=""" & TurboDLL.General.gstrNomUtilisateurProfilEnCours & """ /FromSev2" & If(CBool(New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini").LireINI("GENERAL", "PasRenommageCamt54Origine", False)), """/NoRenameCamt54", "")
 
                 ' The /NoRenameCamt54 switch is added to the arguments only when
                 ' PasRenommageCamt54Origine reads True (default False).
@@ -358,7 +358,7 @@ Module Convertisseur
             End Try
             frmAttenteUtilisateurDADVSE.Close()
 
-            Dim strPathINI As String = My.Application.Info.DirectoryPath & "\Bpeuro.ini"
+            Dim strPathINI As String = My.Application.Info.DirectoryPath & "\bpeuro.ini"
 
             Dim oGestionFichierIniBP As New GestionFichierIni(strPathINI)
 
@@ -693,7 +693,7 @@ Module Convertisseur
             End Try
             frmAttenteUtilisateurDADVSE.Close()
             If gblnConversionEffectuee Then
-                Dim strPathINI As String = My.Application.Info.DirectoryPath & "\Bpeuro.ini"
+                Dim strPathINI As String = My.Application.Info.DirectoryPath & "\bpeuro.ini"
                 Dim oGestionFichierIniBP As New GestionFichierIni(strPathINI)
 
                 ' Either ini switch (both default True) is enough to show the migration report
@@ -758,7 +758,7 @@ Module Convertisseur
 
             strFichierConvertis = ""
 
-            Dim strPathINI As String = My.Application.Info.DirectoryPath & "\Bpeuro.ini"
+            Dim strPathINI As String = My.Application.Info.DirectoryPath & "\bpeuro.ini"
             Dim oGestionFichierIniBP As New GestionFichierIni(strPathINI)
             frmAttenteUtilisateur = New FormAttenteUtilisateurExe("Vérification de fichier à convertir", "TFC.EVOL")
             frmAttenteUtilisateur.Show()
@@ -1069,7 +1069,7 @@ Module Convertisseur
                         Application.DoEvents()
 
                         'Appel du convertisseur de fichier
-                        ParametresForApplication = "/fileFrom=""" & strPathFichier & """ " & "/profil=""" & TurboDLL.General.gstrNomUtilisateurProfilEnCours & """ /FromSev2" & If(CBool(New GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini").LireINI("GENERAL", "PasRenommageCamt54Origine", False)), """/NoRenameCamt54", "")
+                        ParametresForApplication = "/fileFrom=""" & strPathFichier & """ " & "/profil=""" & TurboDLL.General.gstrNomUtilisateurProfilEnCours & """ /FromSev2" & If(CBool(New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini").LireINI("GENERAL", "PasRenommageCamt54Origine", False)), """/NoRenameCamt54", "")
                         LancerProcessus(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\" & "TurboFileConverter.exe", gfrmMainForm, ParametresForApplication)
                         ' The file is marked as checked right after the converter run. The mark is
                         ' keyed by the full hash, because False selects HASH rather than
@@ -1309,7 +1309,7 @@ Module Convertisseur
                         ' cut when it holds more remises than the threshold: with 50, a file of 51
                         ' remises is cut and one of 50 is not. Non-numeric text makes CInt throw
                         ' and ends the walk.
-                        intNbRemiseDecoupe = CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "GENERAL", "NBRemiseDecoupeFichier", "0"))
+                        intNbRemiseDecoupe = CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "GENERAL", "NBRemiseDecoupeFichier", "0"))
                         If Not (intNbRemiseDecoupe = 0) AndAlso Not objParapheurValideur.Contenu_Fichier.RemiseCollection Is Nothing AndAlso objParapheurValideur.Contenu_Fichier.RemiseCollection.Count > intNbRemiseDecoupe Then
 
                             'on découpe le fichier
@@ -1339,8 +1339,8 @@ Module Convertisseur
                             ' A missive count of 0 disables that test. The size test has no such
                             ' case: with SMRTailleMaxFichier absent or 0, any non-empty file is
                             ' over it, and only the single-missive rule below stops the cut.
-                            intNbMissiveMax = CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "SMR", "SMRNbMaxMissives", "0"))
-                            intTailleMax = CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "SMR", "SMRTailleMaxFichier", "0"))
+                            intNbMissiveMax = CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "SMR", "SMRNbMaxMissives", "0"))
+                            intTailleMax = CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "SMR", "SMRTailleMaxFichier", "0"))
 
 
                             blnMustCut = False
@@ -1540,7 +1540,7 @@ Module Convertisseur
     Public Function ConversionFichiersOperationSelectionnee(ByVal strIdOperationSelectionnee As String, ByVal strFilePath As String) As List(Of String)
 
         Dim lstrFichiers As New List(Of String)
-        Dim strPathINI As String = My.Application.Info.DirectoryPath & "\Bpeuro.ini"
+        Dim strPathINI As String = My.Application.Info.DirectoryPath & "\bpeuro.ini"
         Dim oGestionFichierIniBP As New GestionFichierIni(strPathINI)
 
 

@@ -32,7 +32,7 @@ Partial Module DataGrid1
             ' text "True" or "False" into a Boolean. Any text that is neither a Boolean word nor a
             ' number raises InvalidCastException here.
             If CBool(New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, _
-                                                                                                 "Bpeuro.ini")).LireINI( _
+                                                                                                 "bpeuro.ini")).LireINI( _
                                                                                                                     "TRANSMISSION", "BoiteEnvoiAsync", _
                                                                                                                     "True")) Then
                 ' When the outbox node is selected and the setting is true, the method returns

@@ -777,7 +777,7 @@ Partial Module DataGrid1
                         'evite que le contenu du serveur ne soit pas mis à jour.
                         TurboDLL.ContenuFichier.ResetAvailableObjParapheurValideur()
 
-                        If (New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))).LireINI("TRANSMISSION", "BoiteEnvoiAsync", "True") = True Then
+                        If (New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))).LireINI("TRANSMISSION", "BoiteEnvoiAsync", "True") = True Then
                             Call DatagridRemplirRafraichirDatagridTRANS_BOITE_DENVOI_INTELLIGENTE_ASYNC()
                         Else
                             Call DatagridRemplirRafraichirDatagridTRANS_BOITE_DENVOI_INTELLIGENTE(Nothing)
@@ -834,7 +834,7 @@ Partial Module DataGrid1
                         TurboDLL.ContenuFichier.ResetAvailableObjParapheurValideur()
 
                         '02/04/2015 - FQ 30367
-                        If (New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))).LireINI("TRANSMISSION", "BoiteEnvoiAsync", "True") = True Then
+                        If (New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))).LireINI("TRANSMISSION", "BoiteEnvoiAsync", "True") = True Then
                             Call DatagridRemplirRafraichirDatagridPARAPH_FICHIERS_EN_ATTENTE_ASYNC()
                         Else
                             Call DatagridRemplirRafraichirDatagridPARAPH_FICHIERS_EN_ATTENTE()
@@ -878,7 +878,7 @@ Partial Module DataGrid1
 
         'Pour remettre les anciens index seulement si l'on lance un process de rafraichissement normal
         If Not IsNothing(gvFrame2) Then
-            If New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini")).
+            If New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini")).
                 LireINI("TRANSMISSION", "BoiteEnvoiAsync", "True") = True _
                 AndAlso gstrNoeudSelectionne = ListeModule.ModuleTransmission.TRANS_BOITE_DENVOI Then
                 GoTo LabelGestionBoutons

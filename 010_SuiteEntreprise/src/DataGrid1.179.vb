@@ -506,7 +506,7 @@ Partial Module DataGrid1
         DetailMAJDetail()
 
         ' Intégration automatique des relevés présents dans le dossier
-        Dim integrationAuto As Boolean = CBool(GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "SEPAmail", "IntegrationAuto", "False"))
+        Dim integrationAuto As Boolean = CBool(GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "SEPAmail", "IntegrationAuto", "False"))
         ' This counts not-yet-integrated files through the view, so it stays correct whether or
         ' not already integrated files are hidden.
         Dim nbFichiermanquant As Integer = CType(gcFrame2SMRInfoCompl.DataSource, DataView).ToTable.Select("DEJA_INTEGRE = 'non'").Length

@@ -256,7 +256,7 @@ Partial Module DataGrid1
                         ' A missing key defaults to "0", which leaves splitting off. A non-numeric
                         ' value makes CInt throw, and the outer Catch then skips every remaining
                         ' step of this branch.
-                        If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "GENERAL", "NBRemiseDecoupeFichier", "0")) > 0 Then
+                        If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "GENERAL", "NBRemiseDecoupeFichier", "0")) > 0 Then
                             If Not gblnDecoupeEffectuee Then
                                 'affichage form attente utilisateur
                                 Dim lWaitFrm As FormAttenteUtilisateur = New FormAttenteUtilisateur(CStr(724), False, False)
@@ -267,7 +267,7 @@ Partial Module DataGrid1
                         End If
                         ' Either a maximum number of missives or a maximum file size above 0 turns
                         ' the SMR check on; both default to 0.
-                        If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "SMR", "SMRNbMaxMissives", "0")) > 0 OrElse CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "SMR", "SMRTailleMaxFichier", "0")) > 0 Then
+                        If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "SMR", "SMRNbMaxMissives", "0")) > 0 OrElse CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "SMR", "SMRTailleMaxFichier", "0")) > 0 Then
                             If Not gblnDecoupeSMREffectuee Then
                                 'affichage form attente utilisateur
                                 Dim lWaitFrm As FormAttenteUtilisateur = New FormAttenteUtilisateur(CStr(726), False, False)
@@ -328,7 +328,7 @@ Partial Module DataGrid1
                                 End If
                             End If
 
-                            If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "GENERAL", "NBRemiseDecoupeFichier", "0")) > 0 Then
+                            If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "GENERAL", "NBRemiseDecoupeFichier", "0")) > 0 Then
                                 If Not gblnDecoupeEffectuee Then
                                     'affichage form attente utilisateur
                                     Dim lWaitFrm As FormAttenteUtilisateur = New FormAttenteUtilisateur(CStr(724), False, False)
@@ -337,7 +337,7 @@ Partial Module DataGrid1
                                     lWaitFrm.ShowDialog()
                                 End If
                             End If
-                            If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "SMR", "SMRNbMaxMissives", "0")) > 0 OrElse CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "SMR", "SMRTailleMaxFichier", "0")) > 0 Then
+                            If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "SMR", "SMRNbMaxMissives", "0")) > 0 OrElse CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "SMR", "SMRTailleMaxFichier", "0")) > 0 Then
                                 If Not gblnDecoupeSMREffectuee Then
                                     'affichage form attente utilisateur
                                     Dim lWaitFrm As FormAttenteUtilisateur = New FormAttenteUtilisateur(CStr(726), False, False)

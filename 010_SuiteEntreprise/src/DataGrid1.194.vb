@@ -41,7 +41,7 @@ Partial Module DataGrid1
         ' stay unfilled, hidden rows are not removed and the follow-up refresh calls are skipped.
         ' The error is swallowed.
         Try
-            Dim tmpBpEuro As New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+            Dim tmpBpEuro As New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             Dim ListeFichiersNonTraites As New List(Of DataRow)()
             Dim bRestreindreSocietesComptesUser As Boolean
             Dim ListeSociete As New List(Of Integer)()
@@ -206,7 +206,7 @@ Partial Module DataGrid1
             End If
             ' Parsed once outside the loop, since only one row is filled from it.
             Dim classPVFich As New TurboDLL.ParapheurValideur.ClassParapheurValideur(strFileName, Nothing)
-            Dim tmp As New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+            Dim tmp As New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             Dim rowFichriersNonTraite As DataRow = Nothing
             For Each rowFichier As DataRow In DirectCast(gcFrame2TransmissionBoiteEnvoi.DataSource, DataView).Table.Rows
                 If TurboDLL.General.TransformeCStr(rowFichier("CHEMIN_COMPLET"), False, True) = strFileName Then
@@ -299,7 +299,7 @@ Partial Module DataGrid1
     ''' the caller and leaves later rows unfilled.
     ''' </summary>
     Public Sub FinalUpdateGvFrame2ParapheurFichiersEnAttente()
-        Dim tmpBpEuro As New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+        Dim tmpBpEuro As New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
         For i As Integer = 0 To gvFrame2ParapheurFichiersEnAttente.RowCount - 1
             ' Matches on the cell's display text, not its raw value.
@@ -366,7 +366,7 @@ Partial Module DataGrid1
     ''' </summary>
     Public Sub UpdateGvFrame2ParapheurFichiersEnAttente(ByVal strFileName As String)
         Dim classPVFich As New TurboDLL.ParapheurValideur.ClassParapheurValideur(strFileName, Nothing)
-        Dim tmpBpEuro As New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+        Dim tmpBpEuro As New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
         For i As Integer = 0 To gvFrame2ParapheurFichiersEnAttente.RowCount - 1
             ' Compares the raw cell value, while the full refresh matches on display text.

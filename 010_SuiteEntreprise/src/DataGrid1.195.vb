@@ -38,7 +38,7 @@ Partial Module DataGrid1
         Dim stIban As String
 
         ' Bpeuro.ini is read from the application directory.
-        Dim GestFichierIniDossiers As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+        Dim GestFichierIniDossiers As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
 
         '********************************
@@ -345,7 +345,7 @@ Partial Module DataGrid1
         General.gblnConversionEffectuee = False
 
         '// Si la gestion automatique permettant de couper les fichiers au-delà d'un certains nombre de remises est configurée dans Bpeuro.ini
-        If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "GENERAL", "NBRemiseDecoupeFichier", "0")) > 0 Then
+        If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "GENERAL", "NBRemiseDecoupeFichier", "0")) > 0 Then
             '// On effectue la vérification pour couper les fichiers qui comportent trop de remises
             If Not General.gblnDecoupeEffectuee Then
                 Dim frmAttenteUtilisateur As New FormAttenteUtilisateur(724, False, False)
@@ -356,7 +356,7 @@ Partial Module DataGrid1
         End If
 
         '// Si la gestion automatique permettant de couper les fichiers au-delà d'un certains nombre de remises ou d'une taille trop importantes
-        If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "SMR", "SMRNbMaxMissives", "0")) > 0 OrElse CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "SMR", "SMRTailleMaxFichier", "0")) > 0 Then
+        If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "SMR", "SMRNbMaxMissives", "0")) > 0 OrElse CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "SMR", "SMRTailleMaxFichier", "0")) > 0 Then
             '// On effectue la vérification pour couper les fichiers qui comportent trop de remises ou d'une taille trop importante
             If Not General.gblnDecoupeSMREffectuee Then
                 Dim frmAttenteUtilisateur As New FormAttenteUtilisateur(726, False, False)

@@ -66,7 +66,7 @@ Partial Module DataGrid1
 
 
             ' pour savoir si la conversion se fait au moment de l'ajout ou de la transmission
-            Dim lstrFichierIni = My.Application.Info.DirectoryPath + "\Ralrerex.ini"
+            Dim lstrFichierIni = My.Application.Info.DirectoryPath + "\RalreRex.ini"
             Dim lobjLectureEcritureIni As New GestionFichierIni(lstrFichierIni)
             lblnConversionFlux160 = lobjLectureEcritureIni.LireINI("GENERAL", "Conv160", "False")
             lblnConversionFluxAVP = lobjLectureEcritureIni.LireINI("GENERAL", "ConvAVP", "False")
@@ -149,7 +149,7 @@ NePasAjouter:
                     ' Conversion runs only when a converter option is licensed and
                     ' CorrectionBicIbanAutomatique is set in the ini file. The file is read again
                     ' for each row, so a change made during the loop applies to later rows.
-                    If CBool(New GestionFichierIni(My.Application.Info.DirectoryPath + "\Ralrerex.ini").LireINI("GENERAL", "CorrectionBicIbanAutomatique", "False")) Then
+                    If CBool(New GestionFichierIni(My.Application.Info.DirectoryPath + "\RalreRex.ini").LireINI("GENERAL", "CorrectionBicIbanAutomatique", "False")) Then
                         Dim nouveauxNomDeFichiers = Convertisseur.ConversionFichiersOperationSelectionnee(CStr(lignedeDatagrid1("OPERATION.ID_OPERATION")), CStr(lignedeDatagrid1("NOM_FICHIER")))
 
 
@@ -259,7 +259,7 @@ NePasAjouter:
 
                 'je vérifie si le scenario pas défaut est le même que le scénario parcouru
                 ' si oui, on met à true la case à cocher scénario. default
-                Dim strChemin_Fichier_Ini As String = My.Application.Info.DirectoryPath + "\Ralrerex.ini"
+                Dim strChemin_Fichier_Ini As String = My.Application.Info.DirectoryPath + "\RalreRex.ini"
                 Dim lobjLectureEcritureIni As New GestionFichierIni(strChemin_Fichier_Ini)
                 ' The default scenario is matched by name, exactly and case-sensitively, and not
                 ' by ID. If the key is missing, "-1" is returned, which marks no row. Two

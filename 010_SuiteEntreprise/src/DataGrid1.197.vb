@@ -222,7 +222,7 @@ Partial Module DataGrid1
 
         ' The setting is read from Bpeuro.ini in the application folder. The default "0" turns
         ' splitting off, and a non-numeric value makes CInt throw.
-        If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "GENERAL", "NBRemiseDecoupeFichier", "0")) > 0 AndAlso General.gblnDecoupeEffectuee = False Then
+        If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "GENERAL", "NBRemiseDecoupeFichier", "0")) > 0 AndAlso General.gblnDecoupeEffectuee = False Then
             ' ShowDialog is modal, so the refresh waits here until the form closes.
             Dim FormDecoupe As New FormAttenteUtilisateur(CStr(724), False, False)
             FormDecoupe.lblTitreAttente.Text = "Vérification des fichiers à découper"
@@ -232,7 +232,7 @@ Partial Module DataGrid1
 
         ' SMR splitting is checked when either the maximum number of missives or the maximum file
         ' size is above zero.
-        If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "SMR", "SMRNbMaxMissives", "0")) > 0 OrElse CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\Bpeuro.ini", "SMR", "SMRTailleMaxFichier", "0")) > 0 Then
+        If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "SMR", "SMRNbMaxMissives", "0")) > 0 OrElse CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "SMR", "SMRTailleMaxFichier", "0")) > 0 Then
             If General.gblnDecoupeSMREffectuee = False Then
                 Dim FormSMR As New FormAttenteUtilisateur(CStr(726), False, False)
                 FormSMR.lblTitreAttente.Text = "Vérification des fichiers à découper"

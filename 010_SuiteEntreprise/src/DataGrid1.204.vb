@@ -1601,7 +1601,7 @@ Partial Module DataGrid1
 
                         ' Bpeuro.ini is read from the application folder. Only its
                         ' GENERAL/SeparerVirementsBloquants key is used, further down.
-                        m_ConfigFile = My.Application.Info.DirectoryPath & "\Bpeuro.ini"
+                        m_ConfigFile = My.Application.Info.DirectoryPath & "\bpeuro.ini"
                         Dim GestIni As New GestionDesFichiersIni.GestionFichierIni(m_ConfigFile)
 
                         ' Shown from licence flags alone, before the file check below. These items

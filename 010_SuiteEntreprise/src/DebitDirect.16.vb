@@ -43,7 +43,7 @@ Partial Module DebitDirect
         ' récupération connexion ini société (du fichier BPEuro.ini)
         If IsNothing(gstrReferenceMandatPersonnalisee) OrElse _
            gstrReferenceMandatPersonnalisee = String.Empty Then
-            Dim myGestIniEuro As New GestionDesFichiersIni.GestionFichierIni(Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+            Dim myGestIniEuro As New GestionDesFichiersIni.GestionFichierIni(Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             ' The setting is cached as the text of a Boolean. It is only re-read while it is
             ' Nothing or empty.
             gstrReferenceMandatPersonnalisee = SDDisGenerationRUMPersonnalisee().ToString

@@ -87,7 +87,7 @@ Partial Module DebitDirect
 		End If
 
 
-		Ini = New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+		Ini = New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
 		AutoriserBanqueNonSepable = False
 		' A missing key reads as False, so non-reachable banks are refused unless the ini file
@@ -274,7 +274,7 @@ Partial Module DebitDirect
 		End If
 
 
-		Ini = New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+		Ini = New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
 
 		AutoriserBanqueNonSepable = False
@@ -447,7 +447,7 @@ Partial Module DebitDirect
 		End If
 
 
-		Ini = New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+		Ini = New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
 		AutoriserBanqueNonSepable = False
 		If CBool(Ini.LireINI("GENERAL", "AutoriserBanqueNonSepable", CStr(False))) Then

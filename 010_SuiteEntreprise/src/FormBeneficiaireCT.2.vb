@@ -493,7 +493,7 @@ Partial Public Class FormBeneficiaireCT
         End If
 
         ' The ini file is read again at every validation, from the application directory.
-        objConfigClient = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\Ralrerex.ini")
+        objConfigClient = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\RalreRex.ini")
         If CType(objConfigClient.LireINI("GENERAL", "EmpecherSaisieBicIncoherent", True), Boolean) = True Then
             Dim strMessageErreurBIC As String
             Dim strIbanTmp As String

@@ -149,7 +149,7 @@ Partial Public Class FormBeneficiaireCTGroupe
         Else
             If GeneralControlerBIC(txtCodeBic.Text) = False Then txtCodeBic.Focus() : Return 5603
             If GeneralControlerEMail(txtMail.Text) = False Then txtMail.Focus() : Return 5612
-            Dim objGestionFich As New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\Bpeuro.ini")
+            Dim objGestionFich As New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
             ' When the key is missing from Bpeuro.ini next to the executable, the setting defaults
             ' to True and the BIC/IBAN consistency check runs.
             Dim blnEmpecherSaisieBicIncoherent As Boolean = CBool(objGestionFich.LireINI("GENERAL", "EmpecherSaisieBicIncoherent", CStr(True)))

@@ -21,7 +21,7 @@ Partial Public Class FormCompte
     '******************************************************************************************************************
     Private Function TestValidationChamps() As Integer
         Dim strSql As String
-        Dim PosIniCom As New GestionFichierIni(My.Application.Info.DirectoryPath + "\Bpeuro.ini")
+        Dim PosIniCom As New GestionFichierIni(My.Application.Info.DirectoryPath + "\bpeuro.ini")
         ' When any SEPA, international, SWIFT or SMR service is enabled, MajRib derives the RIB
         ' from the IBAN boxes; otherwise MajIban derives the IBAN from the RIB. This runs before
         ' any check, so both key tests below see the same account.

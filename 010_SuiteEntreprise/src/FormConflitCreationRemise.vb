@@ -207,7 +207,7 @@ Public Class FormConflitCreationRemise
     ''' Nothing.
     ''' </summary>
     Public Function IsAuto() As Boolean
-        Dim gini As New GestionFichierIni(My.Application.Info.DirectoryPath & "\Ralrerex.ini")
+        Dim gini As New GestionFichierIni(My.Application.Info.DirectoryPath & "\RalreRex.ini")
 
         Dim intRemisePacs As Integer = TurboDLL.General.TransformeCInt(gini.LireINI("TRANSMISSION", "SiConflitRemise", "0"), 0D)
         Dim intNumFichierEnCours As Integer = 0

@@ -174,7 +174,7 @@ Public Class FormConsultationReglesRapprochement
             End If
 
 
-            Dim gestionIni As New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\BPEuro.ini")
+            Dim gestionIni As New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\bpeuro.ini")
 
             CheckEditLancementAutoRapprochement.Checked = CBool(gestionIni.LireINI("Releves", "RapprochementApresIntegration", False))
             CheckEditNePasPoserQuestionAprèsIntegration.Enabled = Not CheckEditLancementAutoRapprochement.Checked
@@ -363,7 +363,7 @@ Public Class FormConsultationReglesRapprochement
         ChaineParametres.Chaine("NB_ITERATION") = CStr(SpinEditNbIteration.Value)
         ChaineParametres.Chaine("PROFONDEUR_ANALYSE_ECRITURE") = CStr(SpinEditDateLimiteJour.Value)
 
-        Dim gestionIni As New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\BPEuro.ini")
+        Dim gestionIni As New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\bpeuro.ini")
         gestionIni.EcrireINI("Releves", "RegroupementCompteAfficherMontant", CheckEditRegroupementCompteMontant.Checked)
         gestionIni.EcrireINI("Releves", "RegroupementCompteAfficherNbEcriture", CheckEditRegroupementCompteNbEcriture.Checked)
         gestionIni.EcrireINI("Releves", "RegroupementOperationAfficherMontant", CheckEditRegroupementOpeMontant.Checked)
@@ -372,7 +372,7 @@ Public Class FormConsultationReglesRapprochement
 
     Private Sub CheckEditLancementAutoRapprochement_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckEditLancementAutoRapprochement.CheckedChanged
 
-        Dim gestionIni As New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\BPEuro.ini")
+        Dim gestionIni As New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\bpeuro.ini")
         gestionIni.EcrireINI("Releves", "RapprochementApresIntegration", CheckEditLancementAutoRapprochement.Checked)
 
         gblnLancementRapprochementApresIntegration = CheckEditLancementAutoRapprochement.Checked
@@ -468,12 +468,12 @@ Public Class FormConsultationReglesRapprochement
 #End Region
 
     Private Sub CheckEditNePasPoserQuestionAprèsIntegration_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckEditNePasPoserQuestionAprèsIntegration.CheckedChanged
-        Dim gestionIni As New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\BPEuro.ini")
+        Dim gestionIni As New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\bpeuro.ini")
         gestionIni.EcrireINI("Releves", "DontAskRappro", CheckEditNePasPoserQuestionAprèsIntegration.Checked)
     End Sub
 
     Private Sub ceEditionDeConfirmationAvantValidation_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ceEditionDeConfirmationAvantValidation.CheckedChanged
-        Dim gestionIni As New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\BPEuro.ini")
+        Dim gestionIni As New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\bpeuro.ini")
         gestionIni.EcrireINI("Releves", "EditionConfirmationRappro", ceEditionDeConfirmationAvantValidation.Checked)
     End Sub
 

@@ -364,7 +364,7 @@ Partial Public Class FormDemandeDeReglement
 
         LoadCurrentPath(False)
 
-        Dim objGestionFichierIniPJ As New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+        Dim objGestionFichierIniPJ As New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
         ' The automatic refresh timer starts only when MajAutoTurboBrowser is true. A missing key
         ' counts as "True".
         If objGestionFichierIniPJ.LireINI("GENERAL", "MajAutoTurboBrowser", "True") = True Then

@@ -353,7 +353,7 @@ Partial Public Class FormDestinataireDD
             End If
         End If
 
-        Dim objGestionFichier As New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\Bpeuro.ini")
+        Dim objGestionFichier As New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
         If CBool(objGestionFichier.LireINI("GENERAL", "EmpecherSaisieBicIncoherent", CStr(True))) Then
             ' This joins blocks 1-8 without padding, unlike RecupererIban, which pads block 1 and
             ' adds blocks 9 and 10.

@@ -181,7 +181,7 @@ Partial Public Class FormDestinataireDDGroupe
 
             'Controle BIC incoherent
             Dim FichierIni As GestionFichierIni
-            FichierIni = New GestionFichierIni(My.Application.Info.DirectoryPath & "\Bpeuro.ini")
+            FichierIni = New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
             ' When the EmpecherSaisieBicIncoherent setting in Bpeuro.ini, in the application
             ' folder, is true, a BIC that does not match the IBAN blocks the save.
             If CBool(FichierIni.LireINI("GENERAL", "EmpecherSaisieBicIncoherent", True)) Then

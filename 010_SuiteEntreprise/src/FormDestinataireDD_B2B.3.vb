@@ -389,7 +389,7 @@ Partial Public Class FormDestinataireDD_B2B
         '/////////////////////////////////////// 13/02/2023
 
         'Controler la saisie si l'iban correspond au code bic saisie
-        Dim oGestioDesFichiersIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\Bpeuro.ini")
+        Dim oGestioDesFichiersIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
         ' Only when this INI flag is on must the IBAN and the BIC be consistent.
         If CType(oGestioDesFichiersIni.LireINI("GENERAL", "EmpecherSaisieBicIncoherent", True), Boolean) Then
             ' Built from boxes 1 to 8 only, without the padding used by RecupererIban.

@@ -442,7 +442,7 @@ Partial Public Class FormDestinataireSMR
 
 		'BUA-434 : si le paramètre EmpecherSaisieBicIncoherent du fichier Bpeuro.ini est à 1, entrave la saisie des BIC dans le module destinataire en cas d'incohérence entre le BIC et l'iban
 		' recup du dossier de l'appli 
-		Dim fichierIni As New GestionFichierIni(My.Application.Info.DirectoryPath + "\Bpeuro.ini")
+		Dim fichierIni As New GestionFichierIni(My.Application.Info.DirectoryPath + "\bpeuro.ini")
 		Dim strErreurBic As String
 		' When the key is missing, the default is True, so the BIC check runs unless the ini file
 		' turns it off.

@@ -103,7 +103,7 @@ Partial Public Class FormDestinataireSMRGroupe
 
         If chkExpiration.Checked = True AndAlso TurboDLL.General.IsEmpty(txtNombreJoursExpiration.EditValue, True) = True Then txtNombreJoursExpiration.Focus() : Return 5392
 
-        Dim clGIF As New GestionFichierIni(My.Application.Info.DirectoryPath & "\Ralrerex.ini")
+        Dim clGIF As New GestionFichierIni(My.Application.Info.DirectoryPath & "\RalreRex.ini")
 
         ' If the INI key is missing, the default is True, so the BIC/IBAN coherence check runs
         ' unless the INI turns it off.

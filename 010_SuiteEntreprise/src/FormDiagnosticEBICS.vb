@@ -106,7 +106,7 @@ Public Class FormDiagnosticEBICS
         End If
 
         ' bouton diagnostic: on lit dans le fichier .ini si la version source du diagnostic (routine) est souhaitée
-        gFichierIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+        gFichierIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
         ' The default "-1" never equals "TRUE", so a missing key counts as not set.
         If gFichierIni.LireINI("GENERAL", "DIAGNOSTIC", "-1") = "TRUE" Then
         End If
@@ -245,7 +245,7 @@ Public Class FormDiagnosticEBICS
                     Dim intIDServeur As Integer = CInt(GridViewProfil.GetFocusedRowCellValue("ID_SERVEUR"))
                     Dim intID As Integer = CInt(GridViewProfil.GetFocusedRowCellValue("ID_PROFIL"))
                     ' Lancement du processus des transmissions
-                    Dim gFichierIni As TurboDLL.GestionDesFichiersIni.GestionFichierIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+                    Dim gFichierIni As TurboDLL.GestionDesFichiersIni.GestionFichierIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
                     ' A missing ETEBAC key gives "-1". File.Exists then fails, and nothing is
                     ' launched or shown.
                     Dim strPathEtebac As String = gFichierIni.LireINI("GENERAL", "ETEBAC", "-1")
@@ -448,7 +448,7 @@ Public Class FormDiagnosticEBICS
                 End Select
 
                 ' lecture du path du module Etebac (donc si le module est présent ou non
-                gFichierIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+                gFichierIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
                 ' If the ETEBAC key is missing, LireINI returns "-1". File.Exists then fails, and
                 ' message 51159 shows that path.
                 strPathEtebac = gFichierIni.LireINI("GENERAL", "ETEBAC", "-1")

@@ -204,7 +204,7 @@ Public Class FormGestionCertificatsEBICS
                 ' The client path comes from BPEuro.ini next to the executable. With the default
                 ' "-1", or with any missing file, File.Exists is false and the suspension silently
                 ' does nothing.
-                Dim GestionINI As New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+                Dim GestionINI As New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
                 strCHEMIN_ETEBAC = GestionINI.LireINI("GENERAL", "ETEBAC", "-1")
 
                 ' Il faut lancer la commande du client de transfert

@@ -13,7 +13,7 @@ Partial Public Class FormGestionSmartphone
 
     Private Sub SaveOptions()
 
-        Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\BPEuro.ini")
+        Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\bpeuro.ini")
 
         ' The interval is stored in the ini file as the spin value times 600, and LoadOptions
         ' divides by 600 to read it back. For example, 10 in the spin editor is written as 6000,
@@ -88,7 +88,7 @@ Partial Public Class FormGestionSmartphone
     End Sub
 
     Private Sub LoadOptions()
-        Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\BPEuro.ini")
+        Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\bpeuro.ini")
 
         SpinEditNbOpeReleve.EditValue = TransformeCInt(RecupererDonneeChampMemoire(ListeBDDMemoire.TSS_AUTH_SEV2, "NB_ECR_REL_MAX"))
         SpinEditNbOpeRemise.EditValue = TransformeCInt(RecupererDonneeChampMemoire(ListeBDDMemoire.TSS_AUTH_SEV2, "NB_OPE_REM_MAX"))

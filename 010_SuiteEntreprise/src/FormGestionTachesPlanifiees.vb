@@ -786,15 +786,15 @@ Public Class FormGestionTachesPlanifiees
 
             ' Mise à jour config XML local si le shared folder contient une lettre de lecteur réseau
             Dim strCheminPartageCourant As String = TurboDLL.GestionFichierXML.ConfigXMLSe.FichierConfig
-            Dim strCheminRacineConfigPareil As String = System.IO.Path.Combine(Application.StartupPath, "config.xml")
+            Dim strCheminRacineConfigPareil As String = System.IO.Path.Combine(Application.StartupPath, "Config.XML")
             ' The local Config.xml is only examined when the active configuration file is not the
             ' one beside the executable, that is, when the configuration is shared.
             If Not strCheminPartageCourant.Equals(strCheminRacineConfigPareil, StringComparison.InvariantCultureIgnoreCase) Then
                 Try
                     Dim configLocal As New TurboDLL.GestionFichierXML.CONFIG_SE()
-                    configLocal.FichierConfig = System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "Config.xml")
+                    configLocal.FichierConfig = System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "Config.XML")
 
-                    If configLocal.Deserialize(configLocal, System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "Config.xml"), False) Then
+                    If configLocal.Deserialize(configLocal, System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "Config.XML"), False) Then
                         ' The sharing flag is stored in encrypted form, so it is compared against
                         ' the encrypted "oui" rather than the plain text.
                         If configLocal.PARTAGE_CONFIG = TurboDLL.General.Crypter("oui") Then

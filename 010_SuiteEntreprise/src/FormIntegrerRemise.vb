@@ -968,7 +968,7 @@ Public Class FormIntegrerRemise
     End Sub
     Private Sub FormIntegrerRemise_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim strRequete As String
-        Dim objFichierIni As New GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+        Dim objFichierIni As New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
         Dim strChoix As String
         Dim tabIds() As Integer
         Dim listCheminsComplets As List(Of String)
@@ -1137,7 +1137,7 @@ Public Class FormIntegrerRemise
     ''' The grouping choice is saved on every close, whatever the dialog result.
     ''' </summary>
     Private Sub FormIntegrerRemise_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        Dim objFichier As New GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+        Dim objFichier As New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
         Dim intEcritureUnitaire As Integer
 
         objFichier.EcrireINI("TRESORERIE", "ChoixIntegrationEcriture", IIf(radEcritureTotale.Checked = True, "0", "1"))

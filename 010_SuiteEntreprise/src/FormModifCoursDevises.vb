@@ -300,7 +300,7 @@ Public Class FormModifCoursDevises
             Me.LblWarning.Text = ""
         End If
 
-        strFichier = My.Application.Info.DirectoryPath & "\Ralrerex.ini"
+        strFichier = My.Application.Info.DirectoryPath & "\RalreRex.ini"
         objGestionDesFichiersIni = New GestionDesFichiersIni.GestionFichierIni(strFichier)
         ' The refresh button shows only when MajCoursDevise in the ini file reads True. A missing
         ' key falls back to False.

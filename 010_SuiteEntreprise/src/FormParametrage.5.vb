@@ -44,7 +44,7 @@ Partial Public Class FormParametrage
         '------------------------------------------------------------------------------------------------------
         'Récupération du chemin d'accès du Bpeuro pour la lecture des infos contenus dans le fichier Bpeuro.ini
         '------------------------------------------------------------------------------------------------------
-        strRepertoireFichier = My.Application.Info.DirectoryPath & "\" & "Bpeuro.ini"
+        strRepertoireFichier = My.Application.Info.DirectoryPath & "\" & "bpeuro.ini"
         ' strRepertoireFichier holds the full path of Bpeuro.ini in the application folder, not a
         ' directory.
         GestionINI = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(strRepertoireFichier)
@@ -322,10 +322,10 @@ Partial Public Class FormParametrage
             End If
         End If
         'Chemin du fichier config.xml
-        ConfigXMLLocal.FichierConfig = IO.Path.Combine(Application.StartupPath, "Config.xml")
+        ConfigXMLLocal.FichierConfig = IO.Path.Combine(Application.StartupPath, "Config.XML")
         ' If Config.xml cannot be deserialized, the shared-config controls keep their designer
         ' state.
-        If ConfigXMLLocal.Deserialize(ConfigXMLLocal, IO.Path.Combine(Application.StartupPath, "Config.xml"), False) = True Then
+        If ConfigXMLLocal.Deserialize(ConfigXMLLocal, IO.Path.Combine(Application.StartupPath, "Config.XML"), False) = True Then
             ' The shared-config flag is stored encrypted and is compared in encrypted form. This
             ' holds only while Crypter gives the same output for the same input.
             If ConfigXMLLocal.PARTAGE_CONFIG = TurboDLL.General.Crypter("oui") Then

@@ -82,7 +82,7 @@ Public Class FormParametrageGestionCoface
     Private Sub btnEnregistrer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnregistrer.Click
         ' The INI file sits beside the executable; all three keys go under the CofaceRating
         ' section.
-        Dim strChemin As String = My.Application.Info.DirectoryPath & "\Bpeuro.ini"
+        Dim strChemin As String = My.Application.Info.DirectoryPath & "\bpeuro.ini"
         Dim GestionFichierIni As TurboDLL.GestionDesFichiersIni.GestionFichierIni = _
             New TurboDLL.GestionDesFichiersIni.GestionFichierIni(strChemin)
 

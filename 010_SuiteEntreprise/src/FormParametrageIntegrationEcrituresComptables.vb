@@ -68,7 +68,7 @@ Public Class FormParametrageIntegrationEcrituresComptables
 
         blnChargement = True
 
-        BPEuroINI = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+        BPEuroINI = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
         '------- Initialisation du dictionnaire
         remplirCBEFormats()

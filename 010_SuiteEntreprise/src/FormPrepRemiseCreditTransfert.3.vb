@@ -150,7 +150,7 @@ Partial Public Class FormPrepRemiseCreditTransfert
         ' The reference accepts the SEPA character set rather than letters and digits only.
         txtRefRemise.AutoriserCaractNonAlphaNumSEPA = True
 
-        strNom = My.Application.Info.DirectoryPath & "\Bpeuro.ini"
+        strNom = My.Application.Info.DirectoryPath & "\bpeuro.ini"
         cin = New GestionDesFichiersIni.GestionFichierIni(strNom)
 
         ' This always overrides the preference applied at load. "Unitaire" gives 2, "Globale"

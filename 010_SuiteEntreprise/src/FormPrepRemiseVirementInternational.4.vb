@@ -171,7 +171,7 @@ Partial Public Class FormPrepRemiseVirementInternational
         If gstrNoeudSelectionne = ModuleVIRINT.VIRINT_VIREMENTS_GROUPES OrElse gstrNoeudSelectionne = ModuleMT101.MT101_VIREMENTS_GROUPES Then
             Dim strCodeFrais As String = "14"
             Dim strTypeFrais As String = "Emetteur et bénéficiaire"
-            Dim gestioninitmodeReglement As New GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+            Dim gestioninitmodeReglement As New GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             Dim intValeur As String = gestioninitmodeReglement.LireINI("Virements Internationaux", "CodeFrais", "-1")
             If intValeur <> "14" Then
                 strCodeFrais = gestioninitmodeReglement.LireINI("Virements Internationaux", "CodeFrais", "-1")

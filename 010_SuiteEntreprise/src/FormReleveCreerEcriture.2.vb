@@ -208,7 +208,7 @@ Partial Public Class FormReleveCreerEcriture
 
         If Not objTableTypesOperations Is Nothing Then
 
-            Dim objIniGeneral As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath + "\Bpeuro.ini")
+            Dim objIniGeneral As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath + "\bpeuro.ini")
 
             If gblnUtiliseCodeOperationEtLibelle Then
                 For Each row As DataRow In objTableTypesOperations.Rows

@@ -96,8 +96,8 @@ Public Class FormRemiseDisposition
 
             Dim strConso As String = ""
             Dim strEtebac As String = ""
-            Dim EbicsIni As New GestionFichierIni(My.Application.Info.DirectoryPath & "\BP_ETEW.ini")
-            Dim EtebacIni As New GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+            Dim EbicsIni As New GestionFichierIni(My.Application.Info.DirectoryPath & "\bp_etew.ini")
+            Dim EtebacIni As New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
             strConso = EbicsIni.LireINI("LOG", "PATH_LOG_TECHNIQUE", IO.Path.Combine(Application.StartupPath, "log"))
             strEtebac = EtebacIni.LireINI("GENERAL", "ETEBAC", "-1")
 

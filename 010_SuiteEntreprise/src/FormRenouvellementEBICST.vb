@@ -680,7 +680,7 @@ Public Class FormRenouvellementEBICST
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         ' Runs on the worker thread and touches no control of this form. ETEBAC defaults to "-1"
         ' when the key is missing.
-        Dim mIniFile As New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath + "\BPEuro.ini")
+        Dim mIniFile As New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath + "\bpeuro.ini")
         Dim strEtebac As String = mIniFile.LireINI("GENERAL", "ETEBAC", "-1")
         Dim frmPrincipal As Form = General.gfrmMainForm
         General.LancerProcessus(strEtebac, frmPrincipal, e.Argument)

@@ -441,7 +441,7 @@ Public Class FormRenouvellementEBICSTS
 
         Dim IniFile As TurboDLL.GestionDesFichiersIni.GestionFichierIni
 
-        IniFile = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+        IniFile = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
         Dim strPathEtebac3 As String = IniFile.LireINI("GENERAL", "ETEBAC", "-1")
 
         If IO.File.Exists(strPathEtebac3) Then
@@ -628,7 +628,7 @@ Public Class FormRenouvellementEBICSTS
 
             Dim IniFile As TurboDLL.GestionDesFichiersIni.GestionFichierIni
 
-            IniFile = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+            IniFile = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
             Dim strPathEtebac3 As String = IniFile.LireINI("GENERAL", "ETEBAC", "-1")
 
             If IO.File.Exists(strPathEtebac3) Then

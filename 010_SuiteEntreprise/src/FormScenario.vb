@@ -289,12 +289,12 @@ Public Class FormScenario
         If chkScenarioParDefaut.Checked = True Then
             'ajout de l'info "scénario par defaut" dans le fichier .ini
             General.gstrScenarioDefaut = txtNomScenario.Text
-            Dim IniFile As New GestionFichierIni(My.Application.Info.DirectoryPath & "\Ralrerex.ini")
+            Dim IniFile As New GestionFichierIni(My.Application.Info.DirectoryPath & "\RalreRex.ini")
             IniFile.EcrireINI("Releves", "RelScenario", General.gstrScenarioDefaut)
         Else
             'suppression de "scénario par defaut" dans le fichier .ini
             General.gstrScenarioDefaut = ""
-            Dim IniFile As New GestionFichierIni(My.Application.Info.DirectoryPath & "\Ralrerex.ini")
+            Dim IniFile As New GestionFichierIni(My.Application.Info.DirectoryPath & "\RalreRex.ini")
             IniFile.EcrireINI("Releves", "RelScenario", General.gstrScenarioDefaut)
 
         End If

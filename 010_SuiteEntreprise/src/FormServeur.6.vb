@@ -207,7 +207,7 @@ Partial Public Class FormServeur
         ' FTP 
         cboFTPType.Properties.Items.AddRange(New Object() {"", _strFTP_FTP, _strFTP_FTPS_TLSImplicite, _strFTP_FTPS_TLSExplicite, _strFTP_SFTP})
 
-        Dim GestIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+        Dim GestIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
         'Si le serveur SWIFTNET est présent
         If AccesModule.NumeroSerie.SWIFTNet = True Then

@@ -180,7 +180,7 @@ Partial Public Class FormServeur
             ' profile and then tries to print its letter.
             If CType(sender, DevExpress.XtraGrid.Views.Grid.GridView).FocusedColumn.FieldName = "PRINTER" Then
 
-                Dim ficIniTransmission As GestionDesFichiersIni.GestionFichierIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+                Dim ficIniTransmission As GestionDesFichiersIni.GestionFichierIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
                 ' The executable path comes from BPEuro.ini, section GENERAL, key ETEBAC. It
                 ' defaults to "-1" when absent, and that value is shown in message 51159 when no
                 ' file exists at the path.
@@ -238,7 +238,7 @@ Partial Public Class FormServeur
     Private Sub SimpleButtonVersionServeur_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButtonVersionServeur.Click
         Dim strCmd As String
 
-        Dim ficIniTransmission As GestionDesFichiersIni.GestionFichierIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+        Dim ficIniTransmission As GestionDesFichiersIni.GestionFichierIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
         Dim cFileToExecute As String = ficIniTransmission.LireINI("GENERAL", "ETEBAC", "-1")
 
         If IO.File.Exists(cFileToExecute) = True Then

@@ -198,7 +198,7 @@ Partial Public Class FormServeurEbicsProfil
 
                 ' BPEuro.ini beside the executable gives the path of the bank-transfer program. If
                 ' no file exists at that path, message 51159 names it.
-                ficher = New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+                ficher = New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
                 strProgramme = ficher.LireINI("GENERAL", "ETEBAC", "-1")
                 If System.IO.File.Exists(strProgramme) Then
 
@@ -216,7 +216,7 @@ Partial Public Class FormServeurEbicsProfil
 
             ElseIf blnRetourEnreg = True Then
 
-                ficher = New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+                ficher = New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
                 strProgramme = ficher.LireINI("GENERAL", "ETEBAC", "-1")
                 If System.IO.File.Exists(strProgramme) Then
 

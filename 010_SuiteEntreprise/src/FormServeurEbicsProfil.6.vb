@@ -33,7 +33,7 @@ Partial Class FormServeurEbicsProfil
 
     Private Sub BtnListePKCS11Auth_Click(sender As Object, e As EventArgs) Handles BtnListePKCS11Auth.Click
 
-        Dim Registre As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+        Dim Registre As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
         ' When the ETEBAC key is missing, the default "-1" is not an existing file, so the
         ' missing-tool message is shown.
         Dim PathToETEBASOFT As String = Registre.LireINI("GENERAL", "ETEBAC", "-1")
@@ -129,7 +129,7 @@ Partial Class FormServeurEbicsProfil
 
     Private Sub BtnListePKCS11Encr_Click(sender As Object, e As EventArgs) Handles BtnListePKCS11Encr.Click
 
-        Dim Registre As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+        Dim Registre As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
         Dim PathToETEBASOFT As String = Registre.LireINI("GENERAL", "ETEBAC", "-1")
         If System.IO.File.Exists(PathToETEBASOFT) Then
             Dim str As String = " /detectionpkcs11 /mode=encr /pathcreation=" & """" & System.Windows.Forms.Application.StartupPath & """"
@@ -255,7 +255,7 @@ Partial Class FormServeurEbicsProfil
 
     Private Sub BtnListePKCS11Sign_Click(sender As Object, e As EventArgs) Handles BtnListePKCS11Sign.Click
 
-        Dim Registre As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+        Dim Registre As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
         Dim PathToETEBASOFT As String = Registre.LireINI("GENERAL", "ETEBAC", "-1")
         If System.IO.File.Exists(PathToETEBASOFT) Then
             Dim str As String = " /detectionpkcs11 /mode=sign /pathcreation=" & """" & System.Windows.Forms.Application.StartupPath & """"

@@ -394,7 +394,7 @@ filename:
 
     End Function
     Public Sub CinematiqueTresorerie(ByVal state As General.EtapeTresorerie, Optional ByVal blnPoserQuestionDebut As Boolean = False)
-        Dim objGestionFichier As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.GetDirectoryName(Application.ExecutablePath) + "\BPEuro.ini")
+        Dim objGestionFichier As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.GetDirectoryName(Application.ExecutablePath) + "\bpeuro.ini")
         Dim blnLancementRappro As Boolean
         Select Case state
 

@@ -218,7 +218,7 @@ Partial Module General
         ' renouvellements.json is shared with renouvellerCertificatsSiNecessaire; the
         ' "Correction_", "Soft_" and "Hard_" key prefixes keep each reminder's last-shown time per
         ' profile separate.
-        Dim strCheminIniBPEuro As String = Path.Combine(Application.StartupPath, "BPEuro.ini")
+        Dim strCheminIniBPEuro As String = Path.Combine(Application.StartupPath, "bpeuro.ini")
         Dim strCheminIniBPEbics As String = Path.Combine(Application.StartupPath, "bp_etew.ini")
         Dim gestIniBPEuro As GestionFichierIni = New GestionFichierIni(strCheminIniBPEuro)
 
@@ -237,7 +237,7 @@ Partial Module General
             Dim INIEbics As GestionFichierIni = New GestionFichierIni(strCheminIniBPEbics)
             strCheminLogTechBpEbics = INIEbics.LireINI("LOG", "PATH_LOG_TECHNIQUE", Path.Combine(Application.StartupPath, "log"))
         Else
-            strCheminLogTechBpEbics = Path.Combine(Path.GetDirectoryName(LireFichierINI(Path.Combine(Application.StartupPath, "BPEuro.ini"), "GENERAL", "ETEBAC", "")), "log")
+            strCheminLogTechBpEbics = Path.Combine(Path.GetDirectoryName(LireFichierINI(Path.Combine(Application.StartupPath, "bpeuro.ini"), "GENERAL", "ETEBAC", "")), "log")
         End If
 
         Dim output As String = Path.Combine(strCheminLogTechBpEbics, "renouvellements.json")
@@ -324,7 +324,7 @@ Partial Module General
             Dim INIEbics As GestionFichierIni = New GestionFichierIni(strCheminIni)
             strCheminLogTechBpEbics = INIEbics.LireINI("LOG", "PATH_LOG_TECHNIQUE", Path.Combine(Application.StartupPath, "log"))
         Else
-            strCheminLogTechBpEbics = Path.Combine(Path.GetDirectoryName(LireFichierINI(Path.Combine(Application.StartupPath, "BPEuro.ini"), "GENERAL", "ETEBAC", "")), "log")
+            strCheminLogTechBpEbics = Path.Combine(Path.GetDirectoryName(LireFichierINI(Path.Combine(Application.StartupPath, "bpeuro.ini"), "GENERAL", "ETEBAC", "")), "log")
         End If
 
         ' Created so the later WriteAllText to renouvellements.json has a directory to write into.
@@ -416,7 +416,7 @@ renouvellementHardware:
     Public Function SuppressionEcriture(ByVal ecr As TypeEcriture, moduleActuel As ModuleCourant, Optional ListeDosCode As List(Of String) = Nothing, Optional ListeEcrNum As List(Of String) = Nothing) As Integer
 
         'Vérification du fichier bpeuro.ini
-        Dim gestIni As New GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+        Dim gestIni As New GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
         'Aucune suppresion sur les écritures de type 'Réalisée' ne sont autorisées sans le fichier ini
         If ecr = TypeEcriture.Realisee AndAlso gestIni.LireINI("GENERAL", "SuppressionEcrituresAutorisees", "-1").ToUpper() <> "TRUE" Then

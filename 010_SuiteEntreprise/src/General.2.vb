@@ -12,7 +12,7 @@ Partial Module General
     Public Sub LireFichierIniBpeuro()
 
         ' The path is built from the application's folder, not from the current working directory.
-        Dim RepIniRalrerex = My.Application.Info.DirectoryPath & "\Ralrerex.ini"
+        Dim RepIniRalrerex = My.Application.Info.DirectoryPath & "\RalreRex.ini"
         Dim ObjIniRalrerex As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(RepIniRalrerex)
 
         ' Indique s'il s'agit de la 1ère installation de l'application. Est remis à VRAI par le programme d'installation 

@@ -11,7 +11,7 @@ Partial Module General
         Dim objIni As TurboDLL.GestionDesFichiersIni.GestionFichierIni
         Dim strSection As String
 
-        strPathIni = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini")
+        strPathIni = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini")
         objIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(strPathIni)
 
         'GENERAL
@@ -126,7 +126,7 @@ Partial Module General
         Dim strFichIni As String, strPathIni As String
         Dim objIni As TurboDLL.GestionDesFichiersIni.GestionFichierIni
 
-        strPathIni = My.Application.Info.DirectoryPath & "\Bpeuro.ini"
+        strPathIni = My.Application.Info.DirectoryPath & "\bpeuro.ini"
         objIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(strPathIni)
 
         'maj des chemins dans le XML

@@ -136,7 +136,7 @@ Partial Module General
             Dim sql As String
             Dim strCheminBase As String
 
-            Dim ficIni As New GestionFichierIni(Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+            Dim ficIni As New GestionFichierIni(Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             Dim nbAvantCompactage As Integer = ficIni.LireINI("GENERAL", "NbAvantCompactage", 1)
             Const nbAvantCompactageMax As Integer = 10
 

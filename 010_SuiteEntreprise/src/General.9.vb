@@ -376,7 +376,7 @@ Partial Module General
 
         Else
             'récupérer une valeur de société par défaut
-            Dim strCheminFichierIni As String = My.Application.Info.DirectoryPath & "\Bpeuro.ini"
+            Dim strCheminFichierIni As String = My.Application.Info.DirectoryPath & "\bpeuro.ini"
             Dim MyIniFile As New GestionFichierIni(strCheminFichierIni)
             ' A missing key gives -1, which is stored as the default company. This branch leaves
             ' gblnRestreindreSociete and the lists as they were.

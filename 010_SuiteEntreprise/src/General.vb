@@ -171,7 +171,7 @@ Partial Module General
     ''' The ini path is built from the executable's directory when the module initialises, not
     ''' from the working directory.
     ''' </summary>
-    Public GBPEuroIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+    Public GBPEuroIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
     ''' <summary>
     ''' Nothing on a DateTime gives DateTime.MinValue, so by default the period runs from
     ''' MinValue to MaxValue and excludes no date.

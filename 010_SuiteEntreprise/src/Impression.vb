@@ -304,7 +304,7 @@ Partial Friend Module Impression
 
                 ' Stored in Bpeuro.ini next to the executable, under GENERAL/ImprimanteDefaut.
                 ' ImpressionGetPrinterName reads it back through gstrImprimanteDefaut.
-                Dim fichIniSauvegarde As New GestionFichierIni(My.Application.Info.DirectoryPath & "\Bpeuro.ini")
+                Dim fichIniSauvegarde As New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
                 fichIniSauvegarde.EcrireINI("GENERAL", "ImprimanteDefaut", gstrImprimanteDefaut)
             End If
         Catch ex As Exception

@@ -427,7 +427,7 @@ lab:
 
         Try
 
-            Dim gestionnaireConfigIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+            Dim gestionnaireConfigIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             Dim Chemin As String = gestionnaireConfigIni.LireINI("IntegrationEcrituresComptables", "Chemin", "-1")
             Dim Format As String = gestionnaireConfigIni.LireINI("IntegrationEcrituresComptables", "Format", "-1")
 
@@ -1319,7 +1319,7 @@ lab:
 
     Public Sub RecupererInfosIntegration(ByRef strFormat As String, ByRef strChemin As String)
 
-        Dim gestionnaireConfigIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+        Dim gestionnaireConfigIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
         strChemin = gestionnaireConfigIni.LireINI("IntegrationEcrituresComptables", "Chemin", "-1")
         strFormat = gestionnaireConfigIni.LireINI("IntegrationEcrituresComptables", "Format", "-1")
 

@@ -356,7 +356,7 @@ Module LanceurGeneral
     Public Function LanceurGeneralTestPresenceBPeuro() As Boolean
 
         ' The INI file is expected next to the executable.
-        Dim strCheminEtNomFichierIni As String = Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini")
+        Dim strCheminEtNomFichierIni As String = Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini")
 
         Dim objFichierIni As New GestionFichierIni(strCheminEtNomFichierIni)
         ' Only the file's presence decides the result. VerifierFichierIniBpeuro runs only when the

@@ -54,7 +54,7 @@ Partial Public Class Mainform
             Directory.CreateDirectory(gstrCheminFichiersXML)
         End If
 
-        strCheminFichier = Path.Combine(My.Application.Info.DirectoryPath, "Ralrerex.ini")
+        strCheminFichier = Path.Combine(My.Application.Info.DirectoryPath, "RalreRex.ini")
         FichierIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(strCheminFichier)
 
 
@@ -195,8 +195,6 @@ Partial Public Class Mainform
 
         'Ecriture d'un flag dans le fichier INI
         strCheminFichier = Path.Combine(My.Application.Info.DirectoryPath, "RalreRex.ini")
-        ' Ralrerex.ini and RalreRex.ini name the same file on Windows' case-insensitive file
-        ' system.
         FichierIniGeneral = New GestionFichierIni(strCheminFichier)
         ' CStr(True) writes "True".
         FichierIniGeneral.EcrireINI("GENERAL", "SuiteDejaLancee", CStr(True))

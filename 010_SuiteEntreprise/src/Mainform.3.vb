@@ -165,7 +165,7 @@ Partial Public Class Mainform
             gfrmFormChargement.bgwChargement.ReportProgress(-1, Traduire("Création de la barre d'outils..."))
             Application.DoEvents()
 
-            Dim strCheminBPEuroINI As String = System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\BPEuro.ini"
+            Dim strCheminBPEuroINI As String = System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\bpeuro.ini"
             Dim FichierINIBP As New GestionFichierIni(strCheminBPEuroINI)
 
             ' First half of the INI handshake: a serial-number change asks for the bar layouts to
@@ -415,7 +415,7 @@ Partial Public Class Mainform
                 ComboBoxEdit1.Properties.Items.Add(sk.SkinName)
             Next sk
 
-            Dim strCheminIniCustomisation As String = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini")
+            Dim strCheminIniCustomisation As String = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini")
             Dim FichierINICustomisation As New GestionFichierIni(strCheminIniCustomisation)
             ' The skin combo becomes visible only when CUSTOMISATION exists with a value other
             ' than "-1"; a missing key reads as "-1".

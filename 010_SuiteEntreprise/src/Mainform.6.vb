@@ -124,7 +124,7 @@ Partial Public Class Mainform
 
         ' DoWork runs on a pool thread, so UpdateDevises runs off the UI thread. BPEuro.ini is
         ' read from the executable's folder.
-        Dim cheminFichierINI As String = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini")
+        Dim cheminFichierINI As String = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini")
         Dim fichierINI As New GestionFichierIni(cheminFichierINI)
 
         ' A missing key yields "False", so rates update only when CoursDeviseAuto is set. Text

@@ -141,7 +141,7 @@ Partial Module Menu
     Friend Sub bbiMainMenuParametragesParametrageCommunication_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
         ' "-1" is the default returned when the ETEBAC key is missing. The path must also point to
         ' an existing file before the process is started with /PARAM.
-        Dim objFichIni As New GestionFichierIni(My.Application.Info.DirectoryPath & "\Bpeuro.ini")
+        Dim objFichIni As New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
         Dim strCheminEtebacIni As String
         strCheminEtebacIni = objFichIni.LireINI("GENERAL", "ETEBAC", "-1")
         If strCheminEtebacIni <> "-1" AndAlso System.IO.File.Exists(strCheminEtebacIni) = True Then
@@ -358,7 +358,7 @@ Partial Module Menu
             Next
 
             ' on spécifie qu'il faudra réinitaliser l'environnement au lancement de l'interface
-            objFichIni = New GestionFichierIni(My.Application.Info.DirectoryPath & "\Bpeuro.ini")
+            objFichIni = New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
             ' CType(True, String) writes "True". The flag asks the next start to reinitialise the
             ' environment.
             objFichIni.EcrireINI("GENERAL", "CHGT_NUMERO_SERIE", CType(True, String))
@@ -536,7 +536,7 @@ Partial Module Menu
                 CheminBpeuro = Path.GetDirectoryName(Application.ExecutablePath)
                 ' Windows file names are case-insensitive, so this is the same INI file as
                 ' Bpeuro.ini.
-                CheminBpeuro = CheminBpeuro & "\BPEuro.ini"
+                CheminBpeuro = CheminBpeuro & "\bpeuro.ini"
                 objFichIni1 = New GestionFichierIni(CheminBpeuro)
 
                 objFichIni1.EcrireINI("GENERAL", "CHGT_NUMERO_SERIE", CType(True, String))
@@ -554,7 +554,7 @@ Partial Module Menu
     Friend Sub bbiMainMenuAideListeDesMisesAJours_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
         Dim objFichIni As GestionFichierIni
 
-        objFichIni = New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+        objFichIni = New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
         Dim strHttpRetour As String = "" ' Retour de la page HTML 
 

@@ -40,7 +40,7 @@ Partial Module Releves
         blnErreur = False
         intNumAttendu = 0
 
-        strCheminIni = My.Application.Info.DirectoryPath & "\Bpeuro.ini"
+        strCheminIni = My.Application.Info.DirectoryPath & "\bpeuro.ini"
         fichierIni = New GestionFichierIni(strCheminIni)
         tabTypesFichiersAutres = Nothing
 

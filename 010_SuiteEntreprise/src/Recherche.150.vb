@@ -118,7 +118,7 @@ Partial Module Recherche
                     gintAfficherSoldesPrevisionnels = 0
                 End If
                 ' ecriture du log pour sauvegarder le choix entre les deux vues
-                Dim strFichier As String = My.Application.Info.DirectoryPath & "\Bpeuro.ini"
+                Dim strFichier As String = My.Application.Info.DirectoryPath & "\bpeuro.ini"
                 ' This local shadows the module-level GBPEuroIni inside this block and points at
                 ' Bpeuro.ini in the application folder.
                 Dim GBPEuroIni As New GestionFichierIni(strFichier)
@@ -319,7 +319,7 @@ Partial Module Recherche
                     gintAfficherEcrituresPrevisionnelles = 0
                 End If
                 ' ecriture du log pour sauvegarder le choix entre les deux vues
-                Dim strFichier As String = My.Application.Info.DirectoryPath & "\Bpeuro.ini"
+                Dim strFichier As String = My.Application.Info.DirectoryPath & "\bpeuro.ini"
                 Dim GBPEuroIni As New GestionFichierIni(strFichier)
                 GBPEuroIni.EcrireINI("GENERAL", "AfficherEcrituresPrevisionnelles", gintAfficherEcrituresPrevisionnelles)
             End If
@@ -457,7 +457,7 @@ Partial Module Recherche
     ''' Portefeuille/AfficherCompteAvecLCRAPayer in BPEuro.ini beside the executable.
     ''' </summary>
     Private Sub ceSelectionReleveReponseAuxLCRAPayerAfficherUniquementCompteAvecInfo_CheckedChanged(sender As Object, e As EventArgs) Handles ceSelectionReleveReponseAuxLCRAPayerAfficherUniquementCompteAvecInfo.CheckedChanged
-        Dim inifile As New GestionFichierIni(IO.Path.GetDirectoryName(Application.ExecutablePath) & "\BPEuro.ini")
+        Dim inifile As New GestionFichierIni(IO.Path.GetDirectoryName(Application.ExecutablePath) & "\bpeuro.ini")
         inifile.EcrireINI("Portefeuille", "AfficherCompteAvecLCRAPayer", ceSelectionReleveReponseAuxLCRAPayerAfficherUniquementCompteAvecInfo.Checked)
         MAJcboselectionReleveReponseAuxLCRAPayerSociete(False, False)
         MAJcboselectionReleveReponseAuxLCRAPayerCompteBancaire(False, False)

@@ -20,7 +20,7 @@ Partial Module Recherche
     ''' </summary>
     Private Sub MAJDateSelectionnee()
         ' The settings file is read from the folder of the executable.
-        Dim objGfi As New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(Application.StartupPath, "Bpeuro.ini"))
+        Dim objGfi As New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(Application.StartupPath, "bpeuro.ini"))
         Dim dateTemp As New Date
 
         If gstrNoeudSelectionne = ListeModule.ModuleReleve.REL_TABLEAU_DE_TRESORERIE Then

@@ -44,7 +44,7 @@ Partial Module Recherche
         Dim FichierIni As String
         Dim IniFile As GestionFichierIni
         ' The file is looked up next to the executable, not in the current working directory.
-        FichierIni = Path.Combine(Application.StartupPath, "Bpeuro.ini")
+        FichierIni = Path.Combine(Application.StartupPath, "bpeuro.ini")
         IniFile = New GestionFichierIni(FichierIni)
 
         ' Without the file, the global flag keeps whatever value it already holds.

@@ -57,7 +57,7 @@ Partial Module Recherche
 
 
         ' The settings file is looked up next to the executable, not in the working directory.
-        Dim Chemin As String = System.IO.Path.Combine(Application.StartupPath, "Bpeuro.ini")
+        Dim Chemin As String = System.IO.Path.Combine(Application.StartupPath, "bpeuro.ini")
         Dim GestionFichierINI As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Chemin)
 
         ' If the file is absent, both globals keep whatever value they already hold, and the check

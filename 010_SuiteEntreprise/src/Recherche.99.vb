@@ -68,7 +68,7 @@ Partial Module Recherche
 
         ' The settings file is looked up in the application's startup folder, not the current
         ' working directory.
-        Dim CheminComplet As String = Path.Combine(Application.StartupPath, "Bpeuro.ini")
+        Dim CheminComplet As String = Path.Combine(Application.StartupPath, "bpeuro.ini")
 
         Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(CheminComplet)
 

@@ -230,7 +230,7 @@ Partial Module Recherche
         If blnActiverEvenementsRecherche Then
             Dim monIni As GestionFichierIni
 
-            cheminIni = Path.Combine(Windows.Forms.Application.StartupPath, "Bpeuro.ini")
+            cheminIni = Path.Combine(Windows.Forms.Application.StartupPath, "bpeuro.ini")
             monIni = New GestionFichierIni(cheminIni)
 
             If File.Exists(cheminIni) = True Then
@@ -435,7 +435,7 @@ Partial Module Recherche
                     gintAfficherEcrPrevNoeudEcritures = 0
                 End If
 
-                Dim cheminIni As String = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini")
+                Dim cheminIni As String = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini")
                 Dim monIni As GestionFichierIni
 
                 monIni = New GestionFichierIni(cheminIni)
@@ -453,7 +453,7 @@ Partial Module Recherche
                     End If
 
 
-                    Dim cheminIni As String = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini")
+                    Dim cheminIni As String = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini")
                     Dim monIni As GestionFichierIni
 
 

@@ -526,7 +526,7 @@ Partial Module Releves
         intLongueurLigneCourante = 0
         intLongueurLigneCourante = 0
         ' récupération des caractères Autres saisis dans le fichier Ini de L'utilisateur
-        strCheminIniFile = My.Application.Info.DirectoryPath & "\" & "Ralrerex.ini"
+        strCheminIniFile = My.Application.Info.DirectoryPath & "\" & "RalreRex.ini"
         ' The ini file is read from the executable's folder.
         IniFileVerifieImportFIC = New GestionDesFichiersIni.GestionFichierIni(strCheminIniFile)
         ' si la table n'est pas créé alors la créer sinon la vider

@@ -304,7 +304,7 @@ Partial Module Releves
         Dim drEcriture As DataRow
         ' Ralrerex.ini in the application directory controls deletion. Only the value "TRUE", in
         ' any case, allows deleting entries whose REL_TYPE_RELEVE is 0 or 1. The default is "-1".
-        ini = New GestionDesFichiersIni.GestionFichierIni(Path.Combine(My.Application.Info.DirectoryPath, "Ralrerex.ini"))
+        ini = New GestionDesFichiersIni.GestionFichierIni(Path.Combine(My.Application.Info.DirectoryPath, "RalreRex.ini"))
 
         Dim strRequete As String
         Dim intCodeDossier As Integer

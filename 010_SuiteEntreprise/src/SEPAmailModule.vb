@@ -1802,7 +1802,7 @@ Module SEPAmailModule
             dvBicSepa.Sort = "CODE_BIC"
         End If
 
-        objFichierIni = New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+        objFichierIni = New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
         blnAutoriserBanqueNonSepable = False
         If CBool(objFichierIni.LireINI("GENERAL", "AutoriserBanqueNonSepable", CStr(False))) Then
             blnAutoriserBanqueNonSepable = CBool(objFichierIni.LireINI("GENERAL", "AutoriserBanqueNonSepable", CStr(False)))

@@ -26,7 +26,7 @@ Public Class ThreadIntegrationRetourSepa
         ' before that method runs.
         TurboDLL.Releve.strFilePath = strPath
 
-        Dim gestionFichierConfig As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+        Dim gestionFichierConfig As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
         ' Read from BPEuro.ini in the executable's folder. When the key is missing the value is
         ' "False".

@@ -91,7 +91,7 @@ Partial Module Trésorerie
         Dim fichierIni As TurboDLL.GestionDesFichiersIni.GestionFichierIni
         Dim strFichierIni As String
         ' The INI file is read from the folder of the executable.
-        strFichierIni = My.Application.Info.DirectoryPath & "\Bpeuro.ini"
+        strFichierIni = My.Application.Info.DirectoryPath & "\bpeuro.ini"
         fichierIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(strFichierIni)
 
         blnAfficherRapproAutomatique = fichierIni.LireINI("TRESORERIE", "AFFICHER_RAPPRO_AUTOMATIQUE", True)
@@ -120,7 +120,7 @@ Partial Module Trésorerie
         'Selection du fichier INI
         Dim fichierIni As TurboDLL.GestionDesFichiersIni.GestionFichierIni
         Dim strFichierIni As String
-        strFichierIni = My.Application.Info.DirectoryPath & "\Bpeuro.ini"
+        strFichierIni = My.Application.Info.DirectoryPath & "\bpeuro.ini"
 
         'Chargement du fichier INI dans une class 
         fichierIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(strFichierIni)

@@ -174,7 +174,7 @@ Partial Module Trésorerie
             Dim listeRequetes As New List(Of String)
 
             ' A missing key reads as TRUE. Text that CBool cannot convert throws.
-            Dim fichierIni As New GestionFichierIni(IO.Path.GetDirectoryName(Application.ExecutablePath) & "\BPEuro.ini")
+            Dim fichierIni As New GestionFichierIni(IO.Path.GetDirectoryName(Application.ExecutablePath) & "\bpeuro.ini")
             ' Si le paramètre modèle n'est pas renseigné, initialisation à TRUE.
             Dim blnPurge As Boolean = CBool(fichierIni.LireINI("Releves", "PurgeEcritureRealiseRapprochement", "TRUE"))
 

@@ -307,7 +307,7 @@ Partial Module Trésorerie
         Dim GestionIni As GestionFichierIni
         Dim strCheminCompletDuFichierIni As String
         ' The ini file is expected in the application's own directory.
-        strCheminCompletDuFichierIni = My.Application.Info.DirectoryPath & "\" & "Ralrerex.ini"
+        strCheminCompletDuFichierIni = My.Application.Info.DirectoryPath & "\" & "RalreRex.ini"
 
         GestionIni = New GestionFichierIni(strCheminCompletDuFichierIni)
 

@@ -237,7 +237,7 @@ Partial Module Trésorerie
         ' If the INI key is missing or cannot be parsed, Date.MinValue is used, so every deposit
         ' closed this way is announced.
         Dim dateLastDepotClos As Date = Date.MinValue
-        Dim strCheminRalrerex As String = My.Application.Info.DirectoryPath & "\Ralrerex.ini"
+        Dim strCheminRalrerex As String = My.Application.Info.DirectoryPath & "\RalreRex.ini"
         Dim fichierIni As New GestionDesFichiersIni.GestionFichierIni(strCheminRalrerex)
         Try
             ' The date is stored as a short date string in the current culture and parsed back the

@@ -196,7 +196,7 @@ Partial Module Transmission
         Dim blnResultat As Boolean = True
 
         ' Vérifier la validité du paramètrage de l'application
-        Dim ParamIni As New GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+        Dim ParamIni As New GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
         ' 02072012 - Récupérer le chemin complet du fichier dans la grille des remises à envoyer si la fonction n'est pas appelée avec un paramètre
         If IsNothing(strCheminCompletFichierPP) Then
@@ -287,7 +287,7 @@ Partial Module Transmission
         Dim blnResultat As Boolean = True
 
         ' Vérifier la validité du paramètrage de l'application
-        Dim ParamIni As New GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "BPEuro.ini"))
+        Dim ParamIni As New GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
         ' 02072012 - Récupérer le chemin complet du fichier dans la grille des remises à envoyer si la fonction n'est pas appelée avec un paramètre
         If IsNothing(strCheminCompletFichierPP) Then
@@ -368,7 +368,7 @@ Partial Module Transmission
         If gintMediaUtilise = 1 Then ' TELETRANSMISSION
 
             ' On vérifie la validité du paramètrage
-            Dim ParamIni As New GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+            Dim ParamIni As New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
 
             'On regarde si le paramétrage de l'ETEBAC a été réalisé
             Dim strCheminETEBACIni As String = ParamIni.LireINI("GENERAL", "ETEBAC", "-1")
@@ -400,7 +400,7 @@ Partial Module Transmission
         ElseIf gintMediaUtilise = 2 Then ' MEDIA
 
             ' On vérifie la validité du paramètrage
-            Dim ParamIniBPE As New GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+            Dim ParamIniBPE As New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
             Dim ParamIniETEW As New GestionFichierIni(My.Application.Info.DirectoryPath & "\bp_etew.ini")
             Dim strCheminMedia As String = ""
             Dim strSuppressionFichier As String = ""
@@ -469,7 +469,7 @@ Partial Module Transmission
     Public Sub TransmissionEnvoyerScenario(Optional ByVal blnScenarioParDefaut As Boolean = False)
 
         ' On vérifie la validité du paramètrage
-        Dim ParamIni As New GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+        Dim ParamIni As New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
 
         'On regarde si le paramétrage de l'ETEBAC a été réalisé
         Dim strCheminETEBACIni As String = ParamIni.LireINI("GENERAL", "ETEBAC", "-1")
@@ -508,7 +508,7 @@ Partial Module Transmission
         If gintMediaUtilise = 1 Then
 
             ' On vérifie la validité du paramètrage
-            Dim ParamIni As New GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+            Dim ParamIni As New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
 
             'On regarde si le paramétrage de l'ETEBAC a été réalisé
             Dim strCheminETEBACIni As String = ParamIni.LireINI("GENERAL", "ETEBAC", "-1")
@@ -574,7 +574,7 @@ Partial Module Transmission
         ElseIf gintMediaUtilise = 2 Then
 
             ' On vérifie la validité du paramètrage
-            Dim ParamIniBPE As New GestionFichierIni(My.Application.Info.DirectoryPath & "\BPEuro.ini")
+            Dim ParamIniBPE As New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
             Dim ParamIniETEW As New GestionFichierIni(My.Application.Info.DirectoryPath & "\bp_etew.ini")
 
             Dim strCheminMedia As String = ""

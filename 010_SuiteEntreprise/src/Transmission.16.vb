@@ -24,7 +24,7 @@ Partial Module Transmission
                 Exit Sub
             End If
 
-            Dim clsIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+            Dim clsIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             Dim strTexteErreur As String = ""
             Dim strLigneEnCours As String = ""
             ' Starts at "03" because the first fixed-width line is checked as a header. After each

@@ -162,7 +162,7 @@ Partial Module Trésorerie
         End If
 
         ' Options go to Ralrerex.ini in the application directory, section TRESORERIE.
-        Dim cFichierIni As GestionDesFichiersIni.GestionFichierIni = New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\Ralrerex.ini")
+        Dim cFichierIni As GestionDesFichiersIni.GestionFichierIni = New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\RalreRex.ini")
         cFichierIni.EcrireINI("TRESORERIE", "AFFICHER_RAPPRO_AUTOMATIQUE", Recherche.CheckEditAfficherEcritureRapprocheeAutomatiquement.Checked)
         blnAfficherRapproAutomatique = Recherche.CheckEditAfficherEcritureRapprocheeAutomatiquement.Checked
 

@@ -94,7 +94,7 @@ Partial Public Class XR_PORT_Historique
             strDateRemise = strDateRemisePP  'date de la remise
             strDateValeur = strDateValeurPP  'date de valeur à porter en compte 
 
-            Dim gObjIniFile As New GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+            Dim gObjIniFile As New GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             '===  Récupération de l'affichage du code client dans le bouton bordereau sinon on cache le champ
             If gObjIniFile.LireINI("GENERAL", "AfficherCodeDansBordereau", "-1").ToUpper = "TRUE" Then
                 lblCodeClient.Visible = True

@@ -183,7 +183,7 @@ Public Class XR_PREL_Historique
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
         Me.lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
 
-        Dim objGestionFichierIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+        Dim objGestionFichierIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
         ' The code column is shown only outside the Transmission and Parapheur modules, and only
         ' when AfficherCodeDansBordereau in Bpeuro.ini reads TRUE in any case. A missing key

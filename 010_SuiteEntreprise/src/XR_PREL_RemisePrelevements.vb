@@ -64,7 +64,7 @@ Public Class XR_PREL_RemisePrelevements
             '***Instanciation TableDataSource***
             viewDataView = New DataView(dTablePP)
 
-            Dim objGestionFichierIniBPEURO As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+            Dim objGestionFichierIniBPEURO As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             ' Codes are shown only for the value "true" in any case. A missing key reads as "-1"
             ' and hides them.
             If objGestionFichierIniBPEURO.LireINI("GENERAL", "AfficherCodeDansBordereau", "-1").ToUpper = "TRUE" Then

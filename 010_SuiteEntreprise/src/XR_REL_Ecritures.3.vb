@@ -94,7 +94,7 @@ Partial Public Class XR_REL_Ecritures
 
 
             'récupération du fichier ini
-            oFichierIni = New GestionFichierIni(My.Application.Info.DirectoryPath & "\Bpeuro.ini")
+            oFichierIni = New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini")
 
             ' Set before sorting so the sort error message below can name the form.
             Me.Name = "XR_REL_Ecritures"

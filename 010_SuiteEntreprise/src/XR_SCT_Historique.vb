@@ -88,7 +88,7 @@ Public Class XR_SCT_Historique
 
             '========================= Affichage AfficherCodeDansBordereau ==============
 
-            Dim GestionFichierIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+            Dim GestionFichierIni As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             ' Only the text "true", in any case, shows the beneficiary code. A missing key returns
             ' "-1" and hides it.
             If GestionFichierIni.LireINI("GENERAL", "AfficherCodeDansBordereau", "-1").ToUpper = "TRUE" Then

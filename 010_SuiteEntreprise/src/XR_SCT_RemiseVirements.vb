@@ -107,7 +107,7 @@ Public Class XR_SCT_RemiseVirements
             ' The ini file is read from the application folder. Only a value of "true" (any case)
             ' shows the beneficiary code column, and a missing key defaults to "-1", which hides
             ' it.
-            Dim fIniOuAborder As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+            Dim fIniOuAborder As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             If fIniOuAborder.LireINI("GENERAL", "AfficherCodeDansBordereau", "-1").ToUpper = "TRUE" Then
                 lblCodeBeneficiaire.Visible = True
                 lblBENEF_CODE.Visible = True

@@ -26,7 +26,7 @@ Partial Public Class XR_SDD_BordereauRemise
 
         fillHeader()
 
-        Dim GFIDevises As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+        Dim GFIDevises As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
         ' The destination code column is shown only outside the Transmission and Parapheur
         ' modules, and only when the INI key reads TRUE in any case. A missing key falls back to

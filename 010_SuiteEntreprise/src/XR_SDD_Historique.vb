@@ -87,7 +87,7 @@ Public Class XR_SDD_Historique
             ' drives how many detail lines are printed.
             viewDataView = New DataView(dTablePP)
 
-            Dim instanceGest As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+            Dim instanceGest As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             ' Only "true", in any case, shows the recipient code column. A missing key reads as
             ' "-1" and hides it.
             If instanceGest.LireINI("GENERAL", "AfficherCodeDansBordereau", "-1").ToUpper = "TRUE" Then

@@ -72,7 +72,7 @@ Partial Public Class XR_SDD_RemisePrelevements
             ' view and leaves the table's own row order unchanged.
             viewDataView = New DataView(dTablePP)
             ' Bpeuro.ini is read from the application directory, not from the working directory.
-            objGestionDesFichiersIniULocal = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+            objGestionDesFichiersIniULocal = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             ' The default "-1" never equals "TRUE", so a missing file, section or key hides the
             ' code column. ToUpper makes "true", "True" and "TRUE" all show it. Any other value
             ' hides it.

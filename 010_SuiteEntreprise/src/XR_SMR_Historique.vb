@@ -93,7 +93,7 @@ Public Class XR_SMR_Historique
             Name = "XR_SMR_Historique"
 
             Dim FichierINI As GestionFichierIni
-            FichierINI = New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+            FichierINI = New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             ' Any value other than TRUE (in any case), including a missing file or key that
             ' returns "-1", hides both the recipient code header and its value.
             Select Case FichierINI.LireINI("GENERAL", "AfficherCodeDansBordereau", "-1").ToUpper

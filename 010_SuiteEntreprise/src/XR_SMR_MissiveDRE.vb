@@ -132,7 +132,7 @@ Public Class XR_SMR_MissiveDRE
 
             ' Récupérer l'option de gestion de ne pas affiché le nom de l'élément pour suprimer l'affichage des nomes de reglement et grille de choix
 
-            objGestionFichierini = New GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+            objGestionFichierini = New GestionDesFichiersIni.GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             ' The comparison with "TRUE" ignores case. A missing key yields "-1", so recipient
             ' codes are hidden by default.
             If objGestionFichierini.LireINI("GENERAL", "AfficherCodeDansBordereau", "-1").ToUpper = "TRUE" Then

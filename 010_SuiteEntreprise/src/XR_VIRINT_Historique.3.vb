@@ -19,7 +19,7 @@ Partial Public Class XR_VIRINT_Historique
             Me.strFaxContact = TransformeCStr(Me.dtEnTete.Rows(intNumeroLigneEntete)("CTC_FAX"), False, True)
         End If
 
-        Dim cIniFile As New GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+        Dim cIniFile As New GestionFichierIni(IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
         ' The beneficiary code is always hidden in the transmission module. It is shown in the
         ' parapheur module, or when the ini key reads TRUE; the default "-1" keeps it hidden when
         ' the key is missing.

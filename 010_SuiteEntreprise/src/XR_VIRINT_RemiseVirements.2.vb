@@ -54,7 +54,7 @@ Partial Public Class XR_VIRINT_RemiseVirements
 
             ' Controle s'il faut afficher les codes bénéficiaires ou pas
             Dim ModuleCurrency As GestionDesFichiersIni.GestionFichierIni
-            ModuleCurrency = New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+            ModuleCurrency = New GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             ' The default "-1" is not "TRUE", so a missing key hides the beneficiary codes. The
             ' comparison ignores case.
             Dim strView As String = ModuleCurrency.LireINI("GENERAL", "AfficherCodeDansBordereau", "-1")

@@ -41,7 +41,7 @@ Public Class XR_VIR_Historique
 
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
 
-        Dim objIniFile As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+        Dim objIniFile As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
 
         ' The beneficiary code column shows only outside the transmission and parapheur modules,
         ' and only when the ini key reads TRUE, case-insensitively. The default "-1" hides it.

@@ -33,7 +33,7 @@ Public Class XR_VIR_RemiseVirements
             End If
             Me.viewDataView = New DataView(dTablePP)
 
-            objGestionIniPP = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Bpeuro.ini"))
+            objGestionIniPP = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             ' The default "-1" is returned when the key is absent, so the beneficiary code stays
             ' hidden unless the setting is exactly TRUE, in any case.
             If objGestionIniPP.LireINI("GENERAL", "AfficherCodeDansBordereau", "-1").ToUpper = "TRUE" Then

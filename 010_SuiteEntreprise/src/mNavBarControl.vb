@@ -815,7 +815,7 @@ Module mNavBarControl
                         ' du certificat
                         renouvellerCertificatsSiNecessaire()
 
-                        Dim bpeIniFile As String = Path.Combine(System.Windows.Forms.Application.StartupPath, "ralrerex.ini")
+                        Dim bpeIniFile As String = Path.Combine(System.Windows.Forms.Application.StartupPath, "RalreRex.ini")
 
                         ' The IBAN control runs once a fixed start date has passed, or earlier
                         ' when the migration key in the ini file reads "YES". That key defaults to
