@@ -794,7 +794,7 @@ Public Class FormGestionTachesPlanifiees
                     Dim configLocal As New TurboDLL.GestionFichierXML.CONFIG_SE()
                     configLocal.FichierConfig = System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "Config.XML")
 
-                    If configLocal.Deserialize(configLocal, System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "Config.XML"), False) Then
+                    If configLocal.Deserialize(System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "Config.XML"), False) Then
                         ' The sharing flag is stored in encrypted form, so it is compared against
                         ' the encrypted "oui" rather than the plain text.
                         If configLocal.PARTAGE_CONFIG = TurboDLL.General.Crypter("oui") Then
@@ -806,7 +806,7 @@ Public Class FormGestionTachesPlanifiees
                                 If strCheminPartageLocal.ToUpperInvariant.StartsWith(cleLecteur.ToUpperInvariant) Then
                                     Dim strUNCConstruit As String = strCheminPartageLocal.ToUpperInvariant.Replace(cleLecteur.ToUpperInvariant, lettres(cleLecteur))
                                     configLocal.CONFIG_PATH = strUNCConstruit
-                                    configLocal.Serialize(configLocal)
+                                    configLocal.Serialize()
                                     lstUpdates.Add("Mise à jour du config XML local correctement effectuée")
                                 End If
                             Next
@@ -855,7 +855,7 @@ Public Class FormGestionTachesPlanifiees
                 ' The shared configuration is written once, after all profiles, and only if at
                 ' least one path changed.
                 If blnMiseAJour Then
-                    TurboDLL.GestionFichierXML.ConfigXMLSe.Serialize(TurboDLL.GestionFichierXML.ConfigXMLSe)
+                    TurboDLL.GestionFichierXML.ConfigXMLSe.Serialize(Nothing, True)
                     lstUpdates.Add("Mise à jour du Config XML partagé correctement effectuée")
                 Else
                     lstUpdates.Add("Mise à jour des chemins de données, remises et AFB du config XML non nécessaires")
