@@ -2,12 +2,18 @@ Partial Public Module GestionDesFichiersIni
 
     ''' <summary>
     ''' Makes the settings file of the suite (bpeuro.ini beside the programs) when it is missing,
-    ''' with its [GENERAL] section: every setting then takes its default until the settings forms
-    ''' write it. True when the file is there afterwards.
+    ''' with its [GENERAL] section: the transmission by teletransmission (MediaUtilise 1) through
+    ''' the program installed beside the suite (ETEBAC, read with no default of its own by the
+    ''' transmission and the settings form); every other setting takes its default until the
+    ''' settings forms write it. True when the file is there afterwards.
     ''' </summary>
     Public Function GestionFichiersIniCreerFichierINIBPeuro() As Boolean
         Try
-            If Not File.Exists(gstrPathBPEuroIni) Then File.WriteAllText(gstrPathBPEuroIni, "[GENERAL]" & vbCrLf, Text.Encoding.Default)
+            If Not File.Exists(gstrPathBPEuroIni) Then
+                File.WriteAllText(gstrPathBPEuroIni, "[GENERAL]" & vbCrLf, Text.Encoding.Default)
+                EcrireFichierINI(gstrPathBPEuroIni, "GENERAL", "MediaUtilise", "1")
+                EcrireFichierINI(gstrPathBPEuroIni, "GENERAL", "ETEBAC", Path.Combine(RepertoireProgramme(), "Turbo_Teletransmission.exe"))
+            End If
             Return File.Exists(gstrPathBPEuroIni)
         Catch ex As Exception
             General.AddErreurSev2ToLog("GestionFichiersIniCreerFichierINIBPeuro > " & gstrPathBPEuroIni & " : " & ex.Message)
