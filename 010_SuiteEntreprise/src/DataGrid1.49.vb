@@ -126,7 +126,7 @@ Partial Module DataGrid1
         '
         colSCTBeneficiairesFrame2GrilleIMAGE.ColumnEdit = RIICBSCTBeneficiairesFrame2Grille_IMAGE
         colSCTBeneficiairesFrame2GrilleIMAGE.FieldName = "IMAGE"
-        colSCTBeneficiairesFrame2GrilleIMAGE.ImageAlignment = Drawing.StringAlignment.Center
+        colSCTBeneficiairesFrame2GrilleIMAGE.ImageAlignment = System.Drawing.StringAlignment.Center
         colSCTBeneficiairesFrame2GrilleIMAGE.ImageIndex = 3
         colSCTBeneficiairesFrame2GrilleIMAGE.MinWidth = 50
         colSCTBeneficiairesFrame2GrilleIMAGE.Name = "colSCTBeneficiairesFrame2GrilleIMAGE"

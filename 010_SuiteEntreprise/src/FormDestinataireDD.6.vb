@@ -104,7 +104,7 @@ Partial Public Class FormDestinataireDD
 
         'Dans un premier temps, on va chercher à mettre à jour l'IBAN si le change que sur l'IBAN 
         'sinon on en profitera dans une autre requête pour modifier le BIC et l'IBAN
-        If Left(strNouveauBIC, 8) <> Left(gstrAncienBIC, 8) OrElse (strNouveauBIC <> gstrAncienBIC AndAlso strIBAN <> gstrAncienIBAN) Then
+        If Strings.Left(strNouveauBIC, 8) <> Strings.Left(gstrAncienBIC, 8) OrElse (strNouveauBIC <> gstrAncienBIC AndAlso strIBAN <> gstrAncienIBAN) Then
             strRequete = "UPDATE MANDAT SET OLD_DEST_BIC='" & Replace(gstrAncienBIC, "'", "''") & "', OLD_UPDATE_DEST_BIC=" & CStr(True) & ", ETAT_MANDAT='" & objGestionMandat.EtatMandat.FRST.Code & "' WHERE DOD_CODE=" & intIdCompte & " AND ETAT_MANDAT='" & objGestionMandat.EtatMandat.RCUR.Code & "';"
         ElseIf strIBAN <> gstrAncienIBAN Then
             strRequete = "UPDATE MANDAT SET OLD_DEST_IBAN='" & Replace(gstrAncienIBAN, "'", "''") & "', OLD_UPDATE_DEST_IBAN=" & CStr(True) & " WHERE DOD_CODE=" & intIdCompte & " AND ETAT_MANDAT='" & objGestionMandat.EtatMandat.RCUR.Code & "';"
@@ -190,7 +190,7 @@ Partial Public Class FormDestinataireDD
                      & " )" _
                      & " VALUES ( '" _
                      & TurboDLL.General.TransformeCStr(Me.cboCodePaysBanque.SelectedValue, False, True) & "', '" _
-                     & Replace(Left(strNomBanque, 70), "'", "''") & "', '" _
+                     & Replace(Strings.Left(strNomBanque, 70), "'", "''") & "', '" _
                      & Replace(Me.txtCodeBic.Text, "'", "''") & "' );"
         If BaseDeDonnees.ExecuterRequete(strRequete, ListeModule.ModuleSEPADebitDirect.BDD()) = 0 Then
             Return False
@@ -222,7 +222,7 @@ Partial Public Class FormDestinataireDD
 
         strRequete = "UPDATE BANQUE " _
                      & "SET BQE_CODEPAYS='" & TurboDLL.General.TransformeCStr(Me.cboCodePaysBanque.SelectedValue, False, True) & "', " _
-                     & "BQE_NOM='" & Replace(Left(Me.txtNomBanque.Text, 70), "'", "''") & "', " _
+                     & "BQE_NOM='" & Replace(Strings.Left(Me.txtNomBanque.Text, 70), "'", "''") & "', " _
                      & "BQE_BIC='" & Replace(Me.txtCodeBic.Text, "'", "''") _
                      & "' WHERE ID_BANQUE=" & intIdBanque.ToString & ";"
 

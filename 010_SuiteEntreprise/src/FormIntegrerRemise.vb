@@ -977,7 +977,7 @@ Public Class FormIntegrerRemise
         Dim drRemiseCourante As DataRow
         Dim listCheminsComplets2 As List(Of String)
         Dim drDonneeFichierRemise() As DataRow
-        Dim objView As DataView
+        Dim objView As DevExpress.XtraGrid.Views.Grid.GridView
 
         Const CST_CHOIX_INTEGRATION_ECRITURE As String = "0"
 

@@ -144,7 +144,7 @@ Partial Public Class FormMandatDD
             ' Single quotes are doubled so a quote in the reference stays inside the SQL string
             ' literal. When editing, the mandate's own ID is excluded so it does not clash with
             ' itself.
-            Dim strSQL As String = "SELECT ID_MANDAT from MANDAT WHERE MANDAT_REF = '" & Replace(objSaisieMandat.ReferenceMandat, "'", "''") & "'" & If(lstIndicesMandatAModifier Is Nothing, "", " AND ID_MANDAT <> " & lstIndicesMandatAModifier(0))
+            Dim strSQL As String = "SELECT ID_MANDAT from MANDAT WHERE MANDAT_REF = '" & Strings.Replace(objSaisieMandat.ReferenceMandat, "'", "''") & "'" & If(lstIndicesMandatAModifier Is Nothing, "", " AND ID_MANDAT <> " & lstIndicesMandatAModifier(0))
 
             ' B2B mandates are looked up in the B2B module's database, all others in the standard
             ' SEPA direct debit database.

@@ -161,11 +161,11 @@ Partial Public Class FormMandatDD
             If drv.Length > 0 Then
                 If Not blnTypeModifie = True Then
                     'je vérifie s'il y a eu une modification de valeur dans le champs action
-                    If Not TransformeCStr(drv.Item(0).Item("MANDAT_TYPE"), False, True) = strType Then
+                    If Not TransformeCStr(drv(0).Item("MANDAT_TYPE"), False, True) = strType Then
                         ' An empty string means "not seen yet", so a mandate with an empty type is
                         ' never counted as differing from the others.
                         If strType = "" Then
-                            strType = TransformeCStr(drv.Item(0).Item("MANDAT_TYPE"), False, True)
+                            strType = TransformeCStr(drv(0).Item("MANDAT_TYPE"), False, True)
                         Else
                             blnTypeModifie = True
                             ' A different type also marks the state as differing, because the
@@ -176,9 +176,9 @@ Partial Public Class FormMandatDD
                 End If
                 If Not blnEtatModifie = True Then
                     'je vérifie s'il y a eu une modification de valeur dans le champs action
-                    If Not TransformeCStr(drv.Item(0).Item("ETAT_MANDAT"), False, True) = strEtat Then
+                    If Not TransformeCStr(drv(0).Item("ETAT_MANDAT"), False, True) = strEtat Then
                         If strEtat = "" Then
-                            strEtat = TransformeCStr(drv.Item(0).Item("ETAT_MANDAT"), False, True)
+                            strEtat = TransformeCStr(drv(0).Item("ETAT_MANDAT"), False, True)
                         Else
                             blnEtatModifie = True
                         End If
@@ -186,9 +186,9 @@ Partial Public Class FormMandatDD
                 End If
                 If Not blnICSmodifie = True Then
                     'je vérifie s'il y a eu une modification de valeur dans le champs action
-                    If Not TransformeCStr(drv.Item(0).Item("MANDAT_ICS"), False, True) = strICS Then
+                    If Not TransformeCStr(drv(0).Item("MANDAT_ICS"), False, True) = strICS Then
                         If strICS = "" Then
-                            strICS = TransformeCStr(drv.Item(0).Item("MANDAT_ICS"), False, True)
+                            strICS = TransformeCStr(drv(0).Item("MANDAT_ICS"), False, True)
                         Else
                             blnICSmodifie = True
                         End If
@@ -200,9 +200,9 @@ Partial Public Class FormMandatDD
                     ' Date and obsolete use separate "initialised" flags because Nothing and False
                     ' are real values there. For example, with mandates A (not obsolete) and B
                     ' (obsolete), A sets False and B then marks the field as modified.
-                    If Not blnDateInitialise = True OrElse Not TransformeCDateTime(drv.Item(0).Item("MANDAT_DATE_SIGN")) = dtDateSignature Then
+                    If Not blnDateInitialise = True OrElse Not TransformeCDateTime(drv(0).Item("MANDAT_DATE_SIGN")) = dtDateSignature Then
                         If dtDateSignature = Nothing AndAlso Not blnDateInitialise = True Then
-                            dtDateSignature = TransformeCDateTime(drv.Item(0).Item("MANDAT_DATE_SIGN"))
+                            dtDateSignature = TransformeCDateTime(drv(0).Item("MANDAT_DATE_SIGN"))
                         Else
                             blnDateModifiee = True
                         End If
@@ -212,9 +212,9 @@ Partial Public Class FormMandatDD
 
 
                 If Not blnObsoleteModifie = True Then
-                    If Not blnObsoleteInitialise = True OrElse Not TransformeCBool(drv.Item(0).Item("MANDAT_TERMINE")) = blnObosolete Then
+                    If Not blnObsoleteInitialise = True OrElse Not TransformeCBool(drv(0).Item("MANDAT_TERMINE")) = blnObosolete Then
                         If Not blnObsoleteInitialise = True Then
-                            blnObosolete = TransformeCBool(drv.Item(0).Item("MANDAT_TERMINE"))
+                            blnObosolete = TransformeCBool(drv(0).Item("MANDAT_TERMINE"))
                         Else
                             blnObsoleteModifie = True
                         End If

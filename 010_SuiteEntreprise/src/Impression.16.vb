@@ -336,7 +336,7 @@ Partial Module Impression
 
                     Case "UNB"
                         ' TRANSMISSION_EDIFACT
-                        Dim dsEdifact As DataSet = Nothing
+                        Dim dsEdifact As DataTable = Nothing
                         Dim dtJournal As DataTable = Nothing
 
                         fichierEdifact = Transmission.TransmissionRecupererFichierDeRemiseSelectionne(False)

@@ -260,7 +260,7 @@ Partial Public Class XR_VIRINT_EnCours
 
                     ' Affichage SOUS DETAIL2 / SOUS TOTAL
                     If (.Length = i + 1) OrElse _
-                        (drEnTraitement(i).Item("VIR_EXECUTION").ToString <> .Item(i + 1).Item("VIR_EXECUTION").ToString) Then
+                        (drEnTraitement(i).Item("VIR_EXECUTION").ToString <> drEnTraitement(i + 1).Item("VIR_EXECUTION").ToString) Then
                         ' The counter takes in the current row before it is printed, then goes
                         ' back to 0. Dates A, A, B give: row 0 counter 1 with no sub-total, row 1
                         ' prints 2, row 2 prints 1.

@@ -13,6 +13,8 @@ Namespace DevExpress.Utils
         End Property
 
         Public Property AllowHtmlText As DefaultBoolean = DefaultBoolean.Default
+        ' Whether the owner (a bar item, a control) lets the texts hold HTML tags; looks only.
+        Public Property OwnerAllowHtmlText As Boolean
         Public Property FixedTooltipWidth As Boolean
         Public Property MaxWidth As Integer
         Public Property Padding As Padding

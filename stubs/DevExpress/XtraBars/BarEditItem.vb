@@ -60,6 +60,8 @@ Namespace DevExpress.XtraBars
         Public Property CanOpenEdit As Boolean = True
         Public Property AutoFillWidth As Boolean
         Public Property CaptionAlignment As HorzAlignment = HorzAlignment.Default
+        ' Whether leaving the item's editor validates the control left (its editors get it).
+        Public Property CausesValidation As Boolean = True
 
         Friend Overrides Function CreateLink() As BarItemLink
             Return New BarEditItemLink(Me)
@@ -109,6 +111,7 @@ Namespace DevExpress.XtraBars
             Dim editor As BaseEdit = CreateEditor()
             If editor Is Nothing Then Return MyBase.CreateView(link, If(kind = BarViewKind.StatusBar, kind, BarViewKind.Toolbar))
             editor.EditValue = mEditValue
+            editor.CausesValidation = CausesValidation
             AddHandler editor.EditValueChanging,
                 Sub(sender As Object, e As DevExpress.XtraEditors.Controls.ChangingEventArgs)
                     If Not mPushing Then mEdit.RaiseEditValueChanging(editor, e)

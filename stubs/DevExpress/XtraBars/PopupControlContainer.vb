@@ -14,6 +14,31 @@ Namespace DevExpress.XtraBars
             Visible = False
         End Sub
 
+        Public Sub New(ByVal container As IContainer)
+            Me.New()
+            If container IsNot Nothing Then container.Add(Me)
+        End Sub
+
+        Private ReadOnly mAppearance As New DevExpress.Utils.AppearanceObject
+        Private mBorderStyle As DevExpress.XtraEditors.Controls.BorderStyles = DevExpress.XtraEditors.Controls.BorderStyles.Default
+
+        ' The panel's colours: its back colour when set (the border colour is looks only).
+        Public ReadOnly Property Appearance As DevExpress.Utils.AppearanceObject
+            Get
+                Return mAppearance
+            End Get
+        End Property
+
+        Public Shadows Property BorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
+            Get
+                Return mBorderStyle
+            End Get
+            Set(ByVal value As DevExpress.XtraEditors.Controls.BorderStyles)
+                mBorderStyle = value
+                MyBase.BorderStyle = If(value = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder, Windows.Forms.BorderStyle.None, Windows.Forms.BorderStyle.FixedSingle)
+            End Set
+        End Property
+
         Public Property Manager As BarManager
         Public Property CloseOnOuterMouseClick As Boolean = True
         Public Property CloseOnLostFocus As Boolean = True

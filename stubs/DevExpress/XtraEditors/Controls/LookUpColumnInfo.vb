@@ -23,6 +23,16 @@ Namespace DevExpress.XtraEditors.Controls
             Me.New(fieldName, caption, width, FormatType.None, "", True, HorzAlignment.Default)
         End Sub
 
+        Public Sub New(ByVal fieldName As String, ByVal width As Integer, ByVal caption As String)
+            Me.New(fieldName, caption, width)
+        End Sub
+
+        Public Sub New(ByVal fieldName As String, ByVal caption As String, ByVal width As Integer, ByVal formatType As FormatType,
+                       ByVal formatString As String, ByVal visible As Boolean, ByVal alignment As HorzAlignment, ByVal sortOrder As DevExpress.Data.ColumnSortOrder)
+            Me.New(fieldName, caption, width, formatType, formatString, visible, alignment)
+            Me.SortOrder = sortOrder
+        End Sub
+
         Public Sub New(ByVal fieldName As String, ByVal caption As String, ByVal width As Integer, ByVal formatType As FormatType,
                        ByVal formatString As String, ByVal visible As Boolean, ByVal alignment As HorzAlignment)
             Me.FieldName = fieldName

@@ -51,6 +51,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private ReadOnly mSortInfo As GridColumnSortInfoCollection
         Private mGroupCount As Integer
         Private mFilter As String = ""
+        Private mFilterEnabled As Boolean = True
         Private mList As IList
         Private mRows As New List(Of Object)
         Private ReadOnly mGroups As New List(Of GroupRow)
@@ -182,10 +183,17 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Set
         End Property
 
-        Public ReadOnly Property ActiveFilterEnabled As Boolean
+        ' Whether the filter applies: a disabled filter is kept but keeps no row out.
+        Public Property ActiveFilterEnabled As Boolean
             Get
-                Return mFilter <> ""
+                Return mFilterEnabled AndAlso mFilter <> ""
             End Get
+            Set(ByVal value As Boolean)
+                If value = mFilterEnabled Then Return
+                mFilterEnabled = value
+                DataChanged(True)
+                RaiseEvent ColumnFilterChanged(Me, EventArgs.Empty)
+            End Set
         End Property
 
         Public Sub ClearColumnsFilter()
@@ -325,7 +333,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Next
             End If
             Dim dv = TryCast(mList, DataView)
-            If mFilter <> "" AndAlso dv IsNot Nothing AndAlso dv.Table IsNot Nothing Then
+            If mFilterEnabled AndAlso mFilter <> "" AndAlso dv IsNot Nothing AndAlso dv.Table IsNot Nothing Then
                 Dim keep As New HashSet(Of DataRow)
                 For Each drv As DataRowView In New DataView(dv.Table, mFilter, "", DataViewRowState.CurrentRows)
                     keep.Add(drv.Row)
