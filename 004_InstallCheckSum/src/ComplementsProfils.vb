@@ -158,4 +158,20 @@ Namespace Global.TurboDLL.GestionFichierXML
 
     End Class
 
+    ''' <summary>
+    ''' A company and one of its accounts that a profile may use (LISTE_SOCIETES_COMPTES), as the
+    ''' main program builds them from RESTRICTION_COMPTE_PROFIL; the empty one is for the XML reader.
+    ''' </summary>
+    Partial Public Class SOCIETE_COMPTE
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal strSocCode As String, ByVal strDosCode As String)
+            objSOC_CODE = strSocCode
+            objDOS_CODE = strDosCode
+        End Sub
+
+    End Class
+
 End Namespace

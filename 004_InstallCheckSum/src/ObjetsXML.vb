@@ -589,7 +589,7 @@ Public Class LISTE_SOCIETES_COMPTES
 End Class
 <Global.System.SerializableAttribute(),  _
  Global.System.Xml.Serialization.XmlTypeAttribute(TypeName:="SOCIETE_COMPTE")>  _
-Public Class SOCIETE_COMPTE
+Partial Public Class SOCIETE_COMPTE
 	
 	''' <summary>
 	''' The company code is the value joined by RecupListeSocietesAvecVirgules.

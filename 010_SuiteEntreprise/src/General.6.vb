@@ -25,7 +25,7 @@ Partial Module General
     ''' <remarks></remarks>
     ''' <history> Créé le 10/09/2014 </history>
     Public Function GeneralFormaterIbanBban(ByVal strTexteAFormater As String, _
-                                            ByVal intTypeIbanBban As Integer, _
+                                            Optional ByVal intTypeIbanBban As Integer = 0, _
                                             Optional ByVal strIsoPays As String = "") As String
         Dim strTexteFormate As String = ""
         Dim i As Integer = 1
@@ -192,7 +192,7 @@ Partial Module General
     ''' <history> Créé le 10/09/2014 </history>
     Public Sub GeneralMontrerChampsIbanBban(ByRef group As Control, _
                                             ByVal strIsoPays As String, _
-                                            ByVal intType As Integer, _
+                                            Optional ByVal intType As Integer = 1, _
                                             Optional ByVal strSuffixe As String = "")
         Dim cont As Control
         Dim strSQL As String
@@ -377,7 +377,7 @@ Partial Module General
     ''' <remarks></remarks>
     ''' <history> Créé le 10/09/2014 </history>
     Public Sub GeneralFormaterChampsIbanBban(ByRef group As Control, _
-                                             ByVal strIsoPays As String, _
+                                             Optional ByVal strIsoPays As String = "", _
                                              Optional ByVal strSuffixe As String = "")
         Dim cont As Control
         Dim ateFete As Control

@@ -8,7 +8,7 @@ Partial Module General
     ''' field. Any other value splits it by the country's COMPTEB_FORMAT row. strSuffixe picks which
     ''' set of named fields on the form to fill.
     ''' </summary>
-    Public Sub GeneralPreremplirChampsIbanBban(ByRef group As Control, ByVal strIban As String, ByVal intType As Integer, ByVal strIsoPays As String, Optional ByVal strSuffixe As String = "")
+    Public Sub GeneralPreremplirChampsIbanBban(ByRef group As Control, ByVal strIban As String, Optional ByVal intType As Integer = 1, Optional ByVal strIsoPays As String = "", Optional ByVal strSuffixe As String = "")
         'Lors de l'utilisation de cette fonction, on doit déjà effectuer un "select * from TOUTCONTROL where TCN_TYPE = "COMPTE_IBAN" and TCN_PAYS = iso_pays du bic"
         'le champ type correspond a:
         'intType=1 Format Iban valide
