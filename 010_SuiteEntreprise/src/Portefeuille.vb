@@ -1084,7 +1084,7 @@ Module Portefeuille
         objTableVerrouillage = DataGrid1.DataGridRecupererTable
         'CONTROLE VERROU TYPE PORTEFEUILLE        '''
 
-        blnOk = ConnexionVerouiller(gintIdUtilisateur, TypeAction.TYPE_AUCUNE, 0, gintSocieteSelectionne, -1, 0, _
+        blnOk = ConnexionVerouiller(gintIdUtilisateur, 0, 0, gintSocieteSelectionne, -1, 0, _
                                     ListeTypeElement.TYPE_REMISE_PORT_PORTEFEUILLE, -1)
 
         If blnOk = False Then

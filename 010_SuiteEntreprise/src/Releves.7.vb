@@ -134,11 +134,11 @@ Partial Module Releves
                             arrChaineToMatchEnroll = arrStrCustRef
                             arrChaineToMatchEnroll = arrStrCustRef
                             strTestenrollEnCours = "DEST_CODE;DEST_RS;DEST_REF"
-                        Case testEnroll.NOMQxBAN
+                        Case testEnroll.RaisonSociale
                             arrChaineToMatchEnroll.Add(strNomQXBAN)
                             arrChaineToMatchEnroll.Add(strNomQXBAN)
                             strTestenrollEnCours = "DEST_CODE;DEST_RS;DEST_REF"
-                        Case testEnroll.SIGLEQxBAN
+                        Case testEnroll.RaisonSocialeDUsage
                             arrChaineToMatchEnroll.Add(strSigleQXBAN)
                             arrChaineToMatchEnroll.Add(strSigleQXBAN)
 
@@ -433,7 +433,7 @@ Partial Module Releves
                 ' statement.
                 If IsEmpty(strCodeDossier, True) Then
                     Alerte1.AlerteAfficherMessage(83390, strQxBAN, "", "")
-                    Releve.AddEntreeErreurIntegration(Alerte1.GetMessageErreur(83390, strQxBAN, ""))
+                    Releve.AddEntreeErreurIntegration(TurboDLL.General.GetMessageErreur(83390, strQxBAN, ""))
                     blnStopPourErreurFichier = True
                     Exit For
                 End If

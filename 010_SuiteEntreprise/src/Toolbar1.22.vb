@@ -336,9 +336,9 @@ Partial Module Toolbar1
                         End If
                         If Not IsNothing(cls) Then
                             Dim blnValidateWeb As Boolean = False
-                            ' Only entries of type Action open the form with web validation
-                            ' enabled.
-                            If cls.TypeEcriture = ClsCreationEcriture.EnumTypeEcriture.Action Then blnValidateWeb = True
+                            ' Only forecast entries open the form restricted to forecast
+                            ' entries.
+                            If cls.TypeEcriture = ClsCreationEcriture.EnumTypeEcriture.Previsionnelle Then blnValidateWeb = True
                             Dim fnoRien As New FormReleveCreerEcriture(False, , , blnValidateWeb, cls)
                             fnoRien.ShowDialog()
                         End If

@@ -863,7 +863,7 @@ label_FinScriptFichierDeRemise:
             Dim fiFichierDeRemise As New IO.FileInfo(strFichierDeRemise)
             ' The full exception text is logged only in full debug mode. Otherwise only the
             ' message is logged.
-            TurboDLL.General.AddEntreeRapport("Problème de traitement du fichier '" & strFichierDeRemise & "' : " & If(ZALVINIA.gblnFullLogDebug, ex.ToString, ex.Message), "SEv2Erreur.log", True, False, False)
+            TurboDLL.General.AddEntreeRapport("Problème de traitement du fichier '" & strFichierDeRemise & "' : " & If(TurboDLL.TSS.gblnFullLogDebug, ex.ToString, ex.Message), "SEv2Erreur.log", True, False, False)
             strMsgErreur = TurboDLL.General.Traduire("Erreur lors du traitement du fichier.")
             ' The failure is reported against a "PII" record with the batch number that was being
             ' read when the exception occurred.

@@ -122,7 +122,7 @@ Public Class XR_SDD_Migrer_AVP_Vers_Mandat
                     lblDEST_AD2.Text = _dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_AD2").ToString
                     lblDEST_MAIL.Text = _dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_MAIL").ToString
                     lblDEST_REF.Text = _dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_REF").ToString
-                    lblTexteLettre.Text = Replace(lblTexteLettre.Text, "<<DOD_IBAN>>", GeneralFormaterIbanBban(_dtTableInfoMandatDest.Rows(_intCompteurMandat)("DOD_IBAN").ToString, IBANBase.IBAN, ""))
+                    lblTexteLettre.Text = Replace(lblTexteLettre.Text, "<<DOD_IBAN>>", GeneralFormaterIbanBban(_dtTableInfoMandatDest.Rows(_intCompteurMandat)("DOD_IBAN").ToString, ListeTypeIban.IBAN, ""))
 
                     ' ToString never returns Nothing, so only the DBNull test decides. Without a
                     ' next debit date the whole paragraph, amount included, is hidden.
