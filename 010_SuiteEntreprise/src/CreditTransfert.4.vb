@@ -38,7 +38,6 @@ Partial Module CreditTransfert
         Dim strAdress As String
         Dim strAdress1 As String
         Dim strAdress2 As String
-        Dim objIBANChecker As ClassImpression.IBANChecker
 
         blnNeedControleCoherenceBicIban = False
 

@@ -131,7 +131,7 @@ Partial Module DataGrid1
 
         StatusBarChangerTexte(strTexte)
 
-        ToolbarActiverBouton("PREPARER_REMISE")
+        ToolbarActiverBouton("PREPARER_REMISE", True)
 
         DetailMAJDetail()
 

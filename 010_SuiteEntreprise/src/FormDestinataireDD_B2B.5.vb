@@ -21,7 +21,6 @@ Partial Public Class FormDestinataireDD_B2B
     Private Sub AjouterLigneAuMandat()
 
         Dim objInformationsDEST As CLSInformationsDestinataire
-        Dim strTradOpe As String = CStr(SENS_TRAD_OPE_DEBIT)
         Dim intRowHandleGrille As Integer
         Dim objNewRow As DataRow = Me.DataTableMandat.NewRow
 

@@ -689,7 +689,21 @@ Public Class FormOPCVM
         For Each drDAT In DataTableDAT.Rows
             solde -= CDec(drDAT("MONTANT_DAT"))
         Next
-        portefeuille.PlacerMonArgentAuMieux(solde)
+        ' This screen predates the placement groups: its portfolio is the solutions of no group
+        ' (-1, read back below), the whole sum goes to fund units (no split) and its term deposits
+        ' are its own (PropositionOperationsDAT), so no deposit minimum can be reached.
+        Dim dtGroupe As New DataTable
+        For Each strColonne As String In {"ID", "TYPE_REPARTITION", "DOS_CPT_PLACEMENT", "CDN_MONTANT_MIN", "CDN_DUREE_MIN", "CDN_DUREE_PAS", "BMT_MONTANT_MIN", "BMT_DUREE_MIN", "BMT_DUREE_PAS", "DAT_MONTANT_MIN", "DAT_DUREE_MIN", "DAT_DUREE_PAS"}
+            dtGroupe.Columns.Add(strColonne, If(strColonne.EndsWith("_MONTANT_MIN"), GetType(Decimal), GetType(String)))
+        Next
+        Dim drvGroupe As DataRowView = dtGroupe.DefaultView.AddNew()
+        drvGroupe("ID") = "-1"
+        drvGroupe("TYPE_REPARTITION") = ""
+        drvGroupe("DOS_CPT_PLACEMENT") = drPivot("DOS_CODE").ToString
+        For Each strType As String In {"CDN", "BMT", "DAT"}
+            drvGroupe(strType & "_MONTANT_MIN") = Decimal.MaxValue
+        Next
+        portefeuille.PlacerMonArgentAuMieux(solde, drvGroupe)
 
         ' Récupérer la liste des solutions composant le portefeuille
         solde = portefeuille(-1)

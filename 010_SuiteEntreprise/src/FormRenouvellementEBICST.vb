@@ -2,6 +2,7 @@ Imports System.Data.SqlClient
 Imports TurboDLL
 Imports TurboDLL.AccesModules
 Imports System.Security.Cryptography.X509Certificates
+Imports DevExpress.XtraEditors
 
 Public Class FormRenouvellementEBICST
 

@@ -161,7 +161,7 @@ Partial Module Impression
     ''' Builds the automatically generated debits report for the selected month, which defaults to
     ''' next month when none is chosen.
     ''' </summary>
-    Private Sub CreerReportDocumentSDD_GENERATION_AUTOMATIQUE()
+    Private Sub CreerReportDocumentSDD_GENERATION_AUTOMATIQUE(Optional ByVal cboMois As ComponentFactory.Krypton.Toolkit.KryptonComboBox = Nothing)
 
         Dim strBase As String = "SE_DD.accdb"
 
@@ -180,8 +180,10 @@ Partial Module Impression
             'Recuperation du critere de recherche l'anti couille pour la base de donnée  les traitements de saisie sont deja fait
             '-----------------------------------------------------------------
 
-            If Recherche.cboselectionEuroPrelGenerationAutoMois.Text <> "" Then
-                strElementRecherche(0) = Recherche.cboselectionEuroPrelGenerationAutoMois.Text
+            ' The month is chosen in the search box of the screen (B2B's own one for B2B debits).
+            If cboMois Is Nothing Then cboMois = Recherche.cboselectionEuroPrelGenerationAutoMois
+            If cboMois.Text <> "" Then
+                strElementRecherche(0) = cboMois.Text
             Else
                 ' Any day of the month gives the following month and year, lowercased, with the
                 ' month name in the current culture. AddMonths may clamp the day to the end of a
@@ -292,7 +294,7 @@ Partial Module Impression
 
     'Procedure de creation des rapports SDD
     '-----------------------------------------------------------------
-    Private Sub CreerReportDocumentSDD_EN_COURS()
+    Private Sub CreerReportDocumentSDD_EN_COURS(Optional ByVal blnB2B As Boolean = False)
 
         Dim strBase As String = "SE_SEPA_DD.accdb"
 
@@ -321,7 +323,7 @@ Partial Module Impression
 
                 ' The data comes from the search query run against the database, not from the
                 ' grid, so it reflects the search criteria rather than what the grid shows.
-                dt = RecupererDonneesBase(strSelect, ListeModule.ModuleSEPADebitDirect.BDD, True)
+                dt = RecupererDonneesBase(strSelect, If(blnB2B, ListeModule.ModuleSEPADebitDirectB2B.BDD, ListeModule.ModuleSEPADebitDirect.BDD), True)
 
                 ' The column is added only when absent, because adding an existing column name
                 ' throws.
