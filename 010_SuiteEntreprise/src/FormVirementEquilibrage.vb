@@ -257,7 +257,7 @@ Public Class FormVirementEquilibrage
                         If retour > 0 Then
                             Dim ancienCheckSum As String = TurboDLL.GestionDesFichiers.Checksum(strNomCpt)
                             IO.File.Delete(strNomCpt)
-                            objPivot.ToTypeOrigine(strNomCpt, False, False)
+                            objPivot.ToTypeOrigine(strNomCpt)
                             Trésorerie.MiseAjourCheckSum(ancienCheckSum, strNomCpt)
                         End If
                     End If
