@@ -54,8 +54,9 @@ Partial Public Module Releve
     ''' Integrates a SEPAmail payment activation report (P14): the request it reports on (by the
     ''' original message id of its status report) takes the state that the report gives; the file
     ''' is recorded as integrated. intCompteur counts the requests updated, strResultat gets a line.
+    ''' False when the report can't be read or its request isn't found.
     ''' </summary>
-    Public Sub RelevesIntegrationSMR_P14(ByVal msv As smr.Missive, ByRef intCompteur As Integer, ByRef strResultat As String, ByVal strFichier As String, Optional ByVal objFichier As SEPAMAIL.SEPAMAIL_Fichier = Nothing)
+    Public Function RelevesIntegrationSMR_P14(ByVal msv As smr.Missive, ByRef intCompteur As Integer, ByRef strResultat As String, ByVal strFichier As String, Optional ByVal objFichier As SEPAMAIL.SEPAMAIL_Fichier = Nothing) As Boolean
         Dim rapport As pain_002_001_03.CustomerPaymentStatusReportV03 = Nothing
         Try
             rapport = msv.sepamail_missive_001.MsvBdy.sepamail_message_001.MsgBdy.PaymentActivationReport.sepamail_message_payment_activation_report_001.RepCompl.Report
@@ -63,13 +64,13 @@ Partial Public Module Releve
         End Try
         If rapport Is Nothing OrElse rapport.OrgnlGrpInfAndSts Is Nothing Then
             strResultat &= Path.GetFileName(strFichier) & " : report illisible" & vbCrLf
-            Return
+            Return False
         End If
         Dim typeRetour As SEPAmailRUBIS.enumTypeSMRACK
         Dim drv As DataRowView = SEPAmailRUBIS.SMRGetDemandeReglementFromMissiveId(rapport.OrgnlGrpInfAndSts.OrgnlMsgId, typeRetour)
         If drv Is Nothing Then
             strResultat &= Path.GetFileName(strFichier) & " : demande de règlement " & rapport.OrgnlGrpInfAndSts.OrgnlMsgId & " non trouvée" & vbCrLf
-            Return
+            Return False
         End If
         Dim strStatut As String = rapport.OrgnlGrpInfAndSts.GrpSts.ToString()
         Dim strMotif As String = Motifs(rapport.OrgnlGrpInfAndSts.StsRsnInfCollection)
@@ -87,21 +88,23 @@ Partial Public Module Releve
         intCompteur += MettreAJourDemandes(drv, typeRetour = SEPAmailRUBIS.enumTypeSMRACK.SMR_DEMANDES_REGLEMENT_MULTIPLES, strEtat, strMotif)
         strResultat &= Path.GetFileName(strFichier) & " : demande de règlement " & TransformeCStr(drv("DRE_REF_ID")) & " " & strEtat.ToLowerInvariant() & If(IsEmpty(strMotif), "", " (" & strMotif & ")") & vbCrLf
         AjoutIntegrationFichier(strFichier)
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>
     ''' Integrates the acknowledgement of a missive: a negative one (a status other than ACK) puts
     ''' its requests in technical error with its description; a positive one records the date. The
-    ''' file is recorded as integrated; intCompteur counts the acknowledgements taken.
+    ''' file is recorded as integrated; intCompteur counts the acknowledgements taken. False when the
+    ''' missive is empty or its request isn't found.
     ''' </summary>
-    Public Sub RelevesIntegrationSMR_ACK(ByVal objFichier As SEPAMAIL.SEPAMAIL_Fichier, ByVal msv As smr.Missive, ByRef intCompteur As Integer, ByRef strResultat As String, ByVal strFichier As String)
-        If msv Is Nothing OrElse msv.sepamail_missive_001 Is Nothing Then Return
+    Public Function RelevesIntegrationSMR_ACK(ByVal objFichier As SEPAMAIL.SEPAMAIL_Fichier, ByVal msv As smr.Missive, ByRef intCompteur As Integer, ByRef strResultat As String, ByVal strFichier As String) As Boolean
+        If msv Is Nothing OrElse msv.sepamail_missive_001 Is Nothing Then Return False
         Dim acquittement As smr.MissiveAcquittement = msv.sepamail_missive_001.MsvAcq
         Dim typeRetour As SEPAmailRUBIS.enumTypeSMRACK
         Dim drv As DataRowView = SEPAmailRUBIS.SMRGetDemandeReglementFromMissiveId(msv.sepamail_missive_001.MsvId, typeRetour)
         If drv Is Nothing Then
             strResultat &= Path.GetFileName(strFichier) & " : acquittement de " & msv.sepamail_missive_001.MsvId & " sans demande de règlement" & vbCrLf
-            Return
+            Return False
         End If
         Dim strStatut As String = If(acquittement Is Nothing, "ACK", TransformeCStr(acquittement.AcqSta).ToUpperInvariant())
         If strStatut = "ACK" Then
@@ -112,7 +115,8 @@ Partial Public Module Releve
         intCompteur += 1
         strResultat &= Path.GetFileName(strFichier) & " : acquittement " & strStatut & " de la demande de règlement " & TransformeCStr(drv("DRE_REF_ID")) & vbCrLf
         AjoutIntegrationFichier(strFichier)
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>
     ''' Integrates a payment status report of SEPAmail requests (PSR, pain.002): the requests of

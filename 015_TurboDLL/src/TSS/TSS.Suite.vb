@@ -155,15 +155,21 @@ Partial Public Module TSS
         Return "Erreur inconnue"
     End Function
 
-    ''' <summary>Starts the smartphone link agent (TSSLinker.exe, beside the programs) with its argument.</summary>
-    Public Sub LancementTSS_Linker(Optional ByVal strArgument As String = Nothing)
+    ''' <summary>
+    ''' Starts the smartphone link agent (TSSLinker.exe, beside the programs) with its argument;
+    ''' True when it was started.
+    ''' </summary>
+    Public Function LancementTSS_Linker(Optional ByVal strArgument As String = Nothing) As Boolean
         Try
             Dim strExe As String = Path.Combine(RepertoireProgramme(), "TSSLinker.exe")
-            If File.Exists(strExe) Then Process.Start(strExe, TransformeCStr(strArgument))
+            If Not File.Exists(strExe) Then Return False
+            Process.Start(strExe, TransformeCStr(strArgument))
+            Return True
         Catch ex As Exception
             AddErreurSev2ToLog("LancementTSS_Linker > " & ex.Message)
+            Return False
         End Try
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Marks the statements to be sent again to the smartphones (AUTH_SEV2.ENVOI_RELEVE_NECESSAIRE),
