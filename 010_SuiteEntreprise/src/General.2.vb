@@ -47,6 +47,7 @@ Partial Module General
         Else
             TurboDLL.TSS.gstrServeurTSS = "https://tss.editeur.example/"
         End If
+        TurboDLL.TSS.gstrServeurAdmin = If(ObjIniRalrerex.LireINI("TSS", "AdresseAdmin", "-1") <> "-1", ObjIniRalrerex.LireINI("TSS", "AdresseAdmin", "-1"), TurboDLL.TSS.gstrServeurTSS)
 
         If ObjIniRalrerex.LireINI("GENERAL", "Historique", "-1") <> "-1" Then
             '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++'
