@@ -36,7 +36,7 @@ Partial Public Module Releve
         strIbanCible = IbanRetour(strIbanCible)
         strBicDepart = TransformeCStr(strBicDepart).ToUpperInvariant()
         If IsEmpty(strIbanDepart) OrElse IsEmpty(strBicDepart) OrElse IsEmpty(strIbanCible) Then
-            MessageRetourSepa("Correction de domiciliation " & strNom & " non applicable : compte d'origine ou nouveau compte incomplet")
+            MessageRetourSepa("Correction de domiciliation" & If(IsEmpty(strNom), "", " de " & strNom) & " non applicable : compte d'origine ou nouveau compte incomplet")
             Return False
         End If
         Dim intNbComptes As Integer = 0
@@ -49,11 +49,11 @@ Partial Public Module Releve
             Next
         Catch ex As Exception
             AddErreurSev2ToLog("CorrigerDomiciliation > " & ex.Message)
-            MessageRetourSepa("Erreur lors de la correction de domiciliation " & strNom & " : " & ex.Message)
+            MessageRetourSepa("Erreur lors de la correction de domiciliation" & If(IsEmpty(strNom), "", " de " & strNom) & " : " & ex.Message)
             Return False
         End Try
         If intNbComptes = 0 Then
-            MessageRetourSepa("Aucun destinataire ni bénéficiaire n'a le compte " & strIbanDepart & " (" & strNom & ")")
+            MessageRetourSepa("Aucun destinataire ni bénéficiaire n'a le compte " & strIbanDepart & If(IsEmpty(strNom), "", " (" & strNom & ")"))
             Return False
         End If
         Return True
