@@ -34,5 +34,3 @@ CREATE TABLE DEBIT_DIRECT (DD_AD1 TEXT(255), DD_AD2 TEXT(255), DD_AGENCE TEXT(25
 -- 005 (PackageMAJv2): the version of the base, which the update package compares with its own.
 CREATE TABLE VERSION (NUM_VERSION LONG);
 -- 010 (the integration of the SEPA returns, TurboDLL Releve.RetoursSepa*): the mandate state and signature date of a waiting direct debit.
-ALTER TABLE DEBIT_DIRECT ADD COLUMN DD_ETAT_MANDAT TEXT(255);
-ALTER TABLE DEBIT_DIRECT ADD COLUMN DD_MANDAT_DATE_SIGN DATETIME;
