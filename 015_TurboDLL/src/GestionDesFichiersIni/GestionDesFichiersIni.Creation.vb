@@ -10,7 +10,7 @@ Partial Public Module GestionDesFichiersIni
     Public Function GestionFichiersIniCreerFichierINIBPeuro() As Boolean
         Try
             If Not File.Exists(gstrPathBPEuroIni) Then
-                File.WriteAllText(gstrPathBPEuroIni, "[GENERAL]" & vbCrLf, Text.Encoding.Default)
+                File.WriteAllText(gstrPathBPEuroIni, "[GENERAL]" & vbCrLf, Text.Encoding.ASCII)
                 EcrireFichierINI(gstrPathBPEuroIni, "GENERAL", "MediaUtilise", "1")
                 EcrireFichierINI(gstrPathBPEuroIni, "GENERAL", "ETEBAC", Path.Combine(RepertoireProgramme(), "Turbo_Teletransmission.exe"))
             End If

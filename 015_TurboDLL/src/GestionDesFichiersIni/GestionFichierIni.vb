@@ -28,11 +28,14 @@ Partial Public Module GestionDesFichiersIni
         ByVal lpReturnedString As StringBuilder, _
         ByVal nSize As Integer, _
         ByVal lpFileName As String) As Integer
-        Private Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" _
-       (ByVal lpApplicationName As String, _
+        ' Declared with DllImport (plain ANSI strings) rather than Declare: Mono's marshalling of
+        ' a Declare's ByVal String (VBByRefStr) fails on Nothing, which SupprimeINI passes.
+        <Runtime.InteropServices.DllImport("kernel32", EntryPoint:="WritePrivateProfileStringA", CharSet:=Runtime.InteropServices.CharSet.Ansi)>
+        Private Shared Function WritePrivateProfileString(ByVal lpApplicationName As String, _
         ByVal lpKeyName As String, _
         ByVal lpString As String, _
         ByVal lpFileName As String) As Long
+        End Function
 
         Public Sub New(ByVal FichierPP As String)
             Fichier = FichierPP

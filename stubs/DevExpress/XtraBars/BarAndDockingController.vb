@@ -3,6 +3,7 @@
 Namespace DevExpress.XtraBars
     Public Class BarAndDockingController
         Inherits Component
+        Implements ISupportInitialize
 
         Public Sub New()
         End Sub
@@ -14,5 +15,11 @@ Namespace DevExpress.XtraBars
         Public Property PaintStyleName As String = "Skin"
         Public Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
         Public Property PropertiesBar As New BarManagerProperties
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 End Namespace

@@ -4,6 +4,7 @@ Namespace DevExpress.XtraBars
     <ToolboxItem(False)>
     Public Class PopupControlContainer
         Inherits Panel
+        Implements ISupportInitialize
 
         Public Event Popup As EventHandler
         Public Event CloseUp As EventHandler
@@ -75,6 +76,12 @@ Namespace DevExpress.XtraBars
 
         Public Sub HidePopup()
             If mStrip IsNot Nothing Then mStrip.Close()
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 End Namespace
