@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FormDonneesFrame2et3
     Inherits DevExpress.XtraEditors.XtraForm
 
