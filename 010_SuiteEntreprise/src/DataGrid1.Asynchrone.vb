@@ -11,6 +11,10 @@ Partial Module DataGrid1
         FormAttente.Show()
         Application.DoEvents()
         Try
+            ' DatagridChargerSourceEtDesign leaves the send box to this refill: its grid is bound
+            ' here to the send box's table, as the other sections' grids are there.
+            DataViewGrid = New System.Data.DataView(gfrmFormDonnees.DataSetGrilleFrame2.Tables("DataTableTRANS_BOITE_DENVOI"))
+            gcFrame2TransmissionBoiteEnvoi.DataSource = DataViewGrid
             DatagridRemplirRafraichirDatagridTRANS_BOITE_DENVOI_INTELLIGENTE(Nothing)
         Finally
             FormAttente.Close()
