@@ -1,0 +1,185 @@
+Imports System.ComponentModel
+
+''' <summary>The start of the suite: first run, login, main window and its module panel, toolbar.</summary>
+Public Class DemarrageTests
+
+    Private Const NUMERO_SERIE As String = "AB-12-XYZ-9"
+
+    Private Shared Function EstMessage(ByVal f As Form, ByRef intMessages As Integer) As Boolean
+        If Not Repondeur.EstMessage(f) Then Return False
+        intMessages += 1
+        f.DialogResult = DialogResult.OK
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub PremierDemarrage_RefuseLeNumeroDeSerieVerrouille_PuisCreeLaConfigurationDuNumeroAccepte()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+            Using inst As New Installation(blnConfiguration:=False)
+                Directory.CreateDirectory(inst.Donnees)
+                Dim intNumSerie, intMdpBanque, intMessages As Integer
+                Dim r As New Repondeur(
+                    Function(f)
+                        If EstMessage(f, intMessages) Then Return True
+                        If TypeOf f Is FormNumSerie Then
+                            Dim frm As FormNumSerie = DirectCast(f, FormNumSerie)
+                            intNumSerie += 1
+                            If intNumSerie = 1 Then
+                                frm.txtNumSerie.Text = NUMERO_SERIE
+                                frm.btnOK.PerformClick()
+                                Return False
+                            End If
+                            ' The test's own call sets what the check sets for a serial it accepts: the
+                            ' form's Tag, then the close with OK, past the check.
+                            Dim controle = GetType(FormNumSerie).GetMethod("FormNumSerie_Closing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                            RemoveHandler frm.Closing, DirectCast([Delegate].CreateDelegate(GetType(CancelEventHandler), frm, controle), CancelEventHandler)
+                            frm.Tag = NUMERO_SERIE
+                            frm.DialogResult = DialogResult.OK
+                            Return True
+                        End If
+                        If TypeOf f Is FormDemandeMdpGenerique Then
+                            Dim frm As FormDemandeMdpGenerique = DirectCast(f, FormDemandeMdpGenerique)
+                            intMdpBanque += 1
+                            If intMdpBanque = 1 Then
+                                frm.txtMDP.Text = "Deverrouillage"
+                                frm.btnOK.PerformClick()
+                                Return False
+                            End If
+                            frm.btnQuitter.PerformClick()
+                            Return True
+                        End If
+                        If TypeOf f Is FormDemandeCheminBases Then
+                            Dim frm As FormDemandeCheminBases = DirectCast(f, FormDemandeCheminBases)
+                            frm.txtChemin.Text = inst.Donnees
+                            frm.BouttonOk.PerformClick()
+                            Return True
+                        End If
+                        Return False
+                    End Function, 60)
+                Try
+                    LanceurGeneral.Main(New String() {})
+                Finally
+                    r.Dispose()
+                End Try
+                Assert.Null(r.Erreur)
+
+                ' The serial form stayed open after the refused unlock password (message 8202), then
+                ' the configuration was written before the bank password, which was not given (8308).
+                Assert.Equal({"FormNumSerie", "FormDemandeMdpGenerique", "MessageBoxForm", "FormDemandeCheminBases", "FormDemandeMdpGenerique", "MessageBoxForm"}, r.Fenetres.ToArray())
+                    Assert.Equal(2, intNumSerie)
+                Assert.Contains("mot de passe est incorrect", r.Messages(0))
+                Assert.Contains(inst.Config, r.Messages(1))
+                Assert.True(File.Exists(inst.Config))
+                Assert.True(ConfigXMLSe.Deserialize(inst.Config, False))
+                Assert.Equal(NUMERO_SERIE, ConfigXMLSe.NUM_SERIE)
+                Assert.Equal("non", TurboDLL.General.DeCrypter(ConfigXMLSe.GESTION_DES_PROFILS))
+                Dim defaut As PROFILS = ConfigXMLSe.PROFILSCollection(ConfigXMLSe.RecupIndexProfils("_DEFAULT_"))
+                Assert.Equal(inst.Donnees, defaut.CHEMINDONNEES)
+                Assert.True(Directory.Exists(Path.Combine(inst.Racine, "Remises")))
+                Assert.True(Directory.Exists(Path.Combine(inst.Racine, "AFB")))
+                Assert.True(File.Exists(Path.Combine(inst.Donnees, "SE_SOCW.accdb")))
+                ' bpeuro.ini, absent, was made with the transmission program beside the suite.
+                Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "bpeuro.ini"))
+                Assert.Equal(Path.Combine(inst.Programme, "Turbo_Teletransmission.exe"), ini.LireINI("GENERAL", "ETEBAC", "-1"))
+            End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Connexion_MauvaisMotDePasseDuProfil_EstRefuseTroisFois_PuisLaSessionSeFerme()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+            Using inst As New Installation(blnGestionDesProfils:=True)
+                TurboDLL.General.gstrNomUtilisateurProfilEnCours = ""
+                Dim intMessages As Integer
+                Dim frm As New FormDemandeMdp(False)
+                Dim r As New Repondeur(
+                    Function(f)
+                        If EstMessage(f, intMessages) Then Return True
+                        If f Is frm Then
+                            frm.cboUtilisateurs.EditValue = Installation.PROFIL
+                            frm.txtMDP.Text = "Secret43"
+                            frm.btnOK.PerformClick()
+                            Return False
+                        End If
+                        Return False
+                    End Function)
+                Try
+                    frm.ShowDialog()
+                Finally
+                    r.Dispose()
+                End Try
+                Assert.Null(r.Erreur)
+                Assert.False(CBool(frm.Tag))
+                Assert.Equal(4, r.Messages.Count)
+                Assert.All(r.Messages.Take(3), Sub(m) Assert.Contains("mot de passe est incorrect", m))
+                Assert.Equal("", TurboDLL.General.gstrNomUtilisateurProfilEnCours)
+            End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DemarrageAvecConfiguration_OuvreLaFenetrePrincipale_AvecLesSeulsModulesDuNumeroDeSerie()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+            Using inst As New Installation()
+                Dim visibles As New Dictionary(Of String, Boolean)
+                Dim r As Repondeur = inst.Demarrer(
+                    Sub(modules)
+                        modules.Virement = True
+                        modules.SEPACreditTransfert = True
+                        modules.Transmission = True
+                    End Sub,
+                    Function(f)
+                        If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                        If TypeOf f IsNot Mainform Then Return False
+                        Dim m As Mainform = DirectCast(f, Mainform)
+                        For Each g As DevExpress.XtraNavBar.NavBarGroup In m.nbcModulesFrame1.Groups
+                            visibles(g.Name) = g.Visible
+                        Next
+                        m.Close()
+                        Return True
+                    End Function)
+                Assert.True(visibles("nbgVIR"))
+                Assert.True(visibles("nbgSCT"))
+                Assert.True(visibles("nbgTRANS"))
+                Assert.True(visibles("nbgSOC"))
+                Assert.False(visibles("nbgPORT"))
+                Assert.False(visibles("nbgPREL"))
+                Assert.False(visibles("nbgSDD"))
+                Assert.False(visibles("nbgREL"))
+            End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BarreDOutil_NouveauDansLeModuleSociete_OuvreLaFicheSociete()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+            Using inst As New Installation()
+                Dim fiches As New List(Of String)
+                Dim r As Repondeur = inst.Demarrer(
+                    Sub(modules) modules.Virement = True,
+                    Function(f)
+                        If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                        If TypeOf f Is FormSociete Then
+                            fiches.Add(f.Text)
+                            f.DialogResult = DialogResult.Cancel
+                            Return True
+                        End If
+                        If TypeOf f IsNot Mainform Then Return False
+                        ' The user opens the company module (its first node, the companies), then clicks New on the toolbar.
+                        Dim m As Mainform = DirectCast(f, Mainform)
+                        m.nbcModulesFrame1.ActiveGroup = m.nbgSOC
+                        Assert.Equal(ListeModule.ModuleSociete.SOC_DOMICILIATION, General.gstrNoeudSelectionne)
+                        Toolbar1.bbiBarreDOutilSocieteSocieteNouveau.Links(0).PerformClick()
+                        f.Close()
+                        Return True
+                    End Function)
+                Assert.Single(fiches)
+            End Using
+            End Sub)
+    End Sub
+
+End Class

@@ -1,0 +1,79 @@
+''' <summary>
+''' Answers the program's windows from the test thread, as a user would: a Windows Forms timer
+''' takes the window on top (the last visible one) and hands it to the test's answer. A window
+''' still open when the time is up is closed with Ignore, so that a test never hangs.
+''' </summary>
+Public NotInheritable Class Repondeur
+    Implements IDisposable
+
+    Private WithEvents minuterie As New Timer With {.Interval = 60}
+    Private ReadOnly reponse As Func(Of Form, Boolean)
+    Private fin As DateTime
+    Private ReadOnly traitees As New HashSet(Of Form)
+    Private ReadOnly vues As New HashSet(Of Form)
+    Private ReadOnly enCours As New HashSet(Of Form)
+    ''' <summary>The texts of the message boxes met, in their order.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>The windows met, by the name of their type, in their order.</summary>
+    Public ReadOnly Fenetres As New List(Of String)
+    ''' <summary>An error raised by the test's answer (or the time running out), kept for the test.</summary>
+    Public Erreur As Exception
+
+    ''' <summary>
+    ''' The answer returns True once it has acted on the window, which is then left alone; False
+    ''' to be asked again at the next tick.
+    ''' </summary>
+    Public Sub New(ByVal reponse As Func(Of Form, Boolean), Optional ByVal intSecondes As Integer = 20)
+        Me.reponse = reponse
+        fin = DateTime.Now.AddSeconds(intSecondes)
+        minuterie.Start()
+    End Sub
+
+    ''' <summary>The text of a message box (Mono's message box form keeps it in a field).</summary>
+    Public Shared Function TexteMessage(ByVal f As Form) As String
+        Dim champ = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(champ Is Nothing, f.Text, CStr(champ.GetValue(f)))
+    End Function
+
+    Public Shared Function EstMessage(ByVal f As Form) As Boolean
+        Return f.GetType().Name = "MessageBoxForm"
+    End Function
+
+    Private Sub minuterie_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles minuterie.Tick
+        Dim dessus As Form = Nothing
+        For Each f As Form In Application.OpenForms
+            If f.Visible Then dessus = f
+        Next
+        If DateTime.Now > fin Then
+            minuterie.Stop()
+            If Erreur Is Nothing Then Erreur = New TimeoutException("Fenêtre restée ouverte : " & If(dessus Is Nothing, "(aucune)", dessus.GetType().Name & " " & If(EstMessage(dessus), TexteMessage(dessus), dessus.Text)))
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+                f.DialogResult = DialogResult.Ignore
+            Next
+            Return
+        End If
+        If dessus Is Nothing OrElse traitees.Contains(dessus) OrElse enCours.Contains(dessus) Then Return
+        If vues.Add(dessus) Then
+            Fenetres.Add(dessus.GetType().Name)
+            If EstMessage(dessus) Then Messages.Add(TexteMessage(dessus))
+        End If
+        ' The answer runs from the window's message loop, not inside this tick: a window that it
+        ' opens (a message box) is then answered at the next ticks.
+        enCours.Add(dessus)
+        dessus.BeginInvoke(New MethodInvoker(Sub()
+                                                 Try
+                                                     If reponse(dessus) Then traitees.Add(dessus)
+                                                 Catch ex As Exception
+                                                     If Erreur Is Nothing Then Erreur = ex
+                                                     fin = DateTime.MinValue
+                                                 Finally
+                                                     enCours.Remove(dessus)
+                                                 End Try
+                                             End Sub))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        minuterie.Stop()
+        minuterie.Dispose()
+    End Sub
+End Class
