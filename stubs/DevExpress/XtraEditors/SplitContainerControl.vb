@@ -18,6 +18,8 @@ Namespace DevExpress.XtraEditors
         Private mHorizontal As Boolean = True
         Private mPosition As Integer = 100
         Private mVisibility As SplitPanelVisibility = SplitPanelVisibility.Both
+        ' Between BeginInit and EndInit the designer sets the initial values: no change is raised.
+        Private mInitialisation As Integer
         Private mFixedPanel As SplitFixedPanel = SplitFixedPanel.Panel1
         Private mUpdating As Boolean
 
@@ -69,7 +71,7 @@ Namespace DevExpress.XtraEditors
                 If value = mPosition Then Return
                 mPosition = value
                 PanelsChanged()
-                RaiseEvent SplitterPositionChanged(Me, EventArgs.Empty)
+                If mInitialisation = 0 Then RaiseEvent SplitterPositionChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -144,9 +146,11 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            mInitialisation += 1
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            If mInitialisation > 0 Then mInitialisation -= 1
             PanelsChanged()
         End Sub
     End Class
