@@ -182,4 +182,50 @@ Public Class DemarrageTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub PanneauDesModules_ChaqueEcranDeChaqueModuleSOuvreSansErreur()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim erreurs As New List(Of String)
+                    Dim intEcrans As Integer
+                    inst.Demarrer(
+                        Sub(modules)
+                            For Each p As Reflection.PropertyInfo In GetType(AccesNumeroSerie).GetProperties()
+                                If p.PropertyType Is GetType(Boolean) Then p.SetValue(modules, True)
+                            Next
+                        End Sub,
+                        Function(f)
+                            ' "Aucune société n'est paramétrée..." (the company has no account): No.
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormChargement Then Return False
+                            If TypeOf f IsNot Mainform Then f.Close() : Return True
+                            ' The user opens each module, then each screen of its panel.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            For Each g As DevExpress.XtraNavBar.NavBarGroup In m.nbcModulesFrame1.Groups
+                                If Not g.Visible Then Continue For
+                                Try
+                                    m.nbcModulesFrame1.ActiveGroup = g
+                                Catch ex As Exception
+                                    erreurs.Add(g.Name & " : " & ex.ToString())
+                                End Try
+                                For Each l As DevExpress.XtraNavBar.NavBarItemLink In g.ItemLinks
+                                    If Not l.Item.Visible Then Continue For
+                                    Try
+                                        m.nbcModulesFrame1.SelectedLink = l
+                                        intEcrans += 1
+                                    Catch ex As Exception
+                                        erreurs.Add(l.Item.Name & " : " & ex.ToString())
+                                    End Try
+                                Next
+                            Next
+                            m.Close()
+                            Return True
+                        End Function)
+                    Assert.True(erreurs.Count = 0, String.Join(vbLf, erreurs))
+                    Assert.True(intEcrans > 90, intEcrans & " écrans")
+                End Using
+            End Sub)
+    End Sub
+
 End Class

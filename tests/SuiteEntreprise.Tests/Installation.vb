@@ -39,6 +39,9 @@ Public Class Installation
         If Not blnConfiguration Then Return
 
         Directory.CreateDirectory(Donnees)
+        ' The folders of the remittances and of the bank files, made beside the data folder at first run.
+        Directory.CreateDirectory(Path.Combine(Racine, "AFB"))
+        Directory.CreateDirectory(Path.Combine(Racine, "Remises"))
         Assert.True(BaseDeDonnees.TestPresenceBaseDeDonnees(Donnees, True, False))
         Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(Donnees, "SE_SOCW.accdb"))
             cnx.Open()
