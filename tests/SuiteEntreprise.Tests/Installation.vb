@@ -36,6 +36,8 @@ Public Class Installation
         File.Delete(Path.Combine(Programme, "bpeuro.ini"))
         Dim configuration As CONFIG_SE = CONFIG_SE.getInstance()
         configuration.FichierConfig = Config
+        ' The configuration of an earlier test of the process is forgotten, as in a new process.
+        configuration.PROFILSCollection = Nothing
         If Not blnConfiguration Then Return
 
         Directory.CreateDirectory(Donnees)

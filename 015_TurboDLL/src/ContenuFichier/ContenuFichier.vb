@@ -12,19 +12,20 @@ Partial Public Module ContenuFichier
 
     ''' <summary>
     ''' The signing book and validation state of a file, read again when the file changed (its
-    ''' size or time) or was reset; Nothing for a file that doesn't exist. Called without a file,
-    ''' forgets every file kept.
+    ''' size or time) or was reset; for no file (none focused in a grid, or gone), an empty one
+    ''' with no content, which the toolbars read as nothing to send or sign. Called without a
+    ''' file, forgets every file kept.
     ''' </summary>
     Public Function GetAvailableObjParapheurValideur(Optional ByVal strCheminFichier As String = Nothing) As ParapheurValideur.ClassParapheurValideur
         SyncLock _objets
             If IsEmpty(strCheminFichier) Then
                 _objets.Clear()
                 _versions.Clear()
-                Return Nothing
+                Return New ParapheurValideur.ClassParapheurValideur()
             End If
             If Not File.Exists(strCheminFichier) Then
                 _objets.Remove(strCheminFichier)
-                Return Nothing
+                Return New ParapheurValideur.ClassParapheurValideur()
             End If
             Dim fi As New FileInfo(strCheminFichier)
             Dim strVersion As String = fi.Length & "|" & fi.LastWriteTimeUtc.Ticks
