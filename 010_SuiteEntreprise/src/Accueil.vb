@@ -223,7 +223,7 @@ Module Accueil
                         With dtsListeMAJ.Tables(0).Rows(inti)
                             If General.ControleMAJ(dtsListeMAJ.Tables(0).Rows(inti)("Nom"), dtsListeMAJ.Tables(0).Rows(inti)("Version"), dtsListeMAJ.Tables(0).Rows(inti)("Date_Modification")) Then
                                 If System.IO.File.Exists(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "IxroZo.exe")) Then
-                                    Shell("IxroZo.exe /TELECH_DONNEES", AppWinStyle.NormalFocus, False, -1)
+                                    Shell("""" & Path.Combine(My.Application.Info.DirectoryPath, "IxroZo.exe") & """" & " /TELECH_DONNEES", AppWinStyle.NormalFocus, False, -1)
                                 End If
                                 ' Ends the loop once an update is accepted, so the updater starts
                                 ' at most once per call, even when IxroZo.exe is not present.

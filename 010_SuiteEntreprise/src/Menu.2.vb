@@ -184,7 +184,7 @@ Partial Module Menu
                 gfrmMainForm.Close()
                 ' Shell starts the tool without waiting (Wait False), once the main form has been
                 ' asked to close.
-                Shell("Turbo_Sauvegarde.exe", AppWinStyle.NormalFocus, False, -1)
+                Shell("""" & Path.Combine(My.Application.Info.DirectoryPath, "Turbo_Sauvegarde.exe") & """", AppWinStyle.NormalFocus, False, -1)
             End If
         Else
             'Le fichier d'exécution Turbo_Sauvegarde n'existe pas
@@ -218,7 +218,7 @@ Partial Module Menu
             If varReponse = MsgBoxResult.Yes Then
                 gblnPoserQuestionFermetureApplication = False
                 gfrmMainForm.Close()
-                Shell("TurboImport.exe", AppWinStyle.NormalFocus, False, -1)
+                Shell("""" & Path.Combine(My.Application.Info.DirectoryPath, "TurboImport.exe") & """", AppWinStyle.NormalFocus, False, -1)
             End If
         Else
             'Le fichier d'exécution TurboImport n'existe pas
@@ -383,7 +383,7 @@ Partial Module Menu
             If varReponse = MsgBoxResult.Yes Then
                 gblnPoserQuestionFermetureApplication = False
                 gfrmMainForm.Close()
-                Shell("IxroZo.exe", AppWinStyle.NormalFocus, False, -1)
+                Shell("""" & Path.Combine(My.Application.Info.DirectoryPath, "IxroZo.exe") & """", AppWinStyle.NormalFocus, False, -1)
             End If
         Else
             'Le fichier d'exécution IxroZo n'existe pas
@@ -399,7 +399,7 @@ Partial Module Menu
             If varReponse = MsgBoxResult.Yes Then
                 gblnPoserQuestionFermetureApplication = False
                 gfrmMainForm.Close()
-                Shell("TurboMaintenance.exe", AppWinStyle.NormalFocus, False, -1)
+                Shell("""" & Path.Combine(My.Application.Info.DirectoryPath, "TurboMaintenance.exe") & """", AppWinStyle.NormalFocus, False, -1)
             End If
         Else
             'Le fichier d'exécution TurboMaintenance n'existe pas

@@ -228,4 +228,38 @@ Public Class DemarrageTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub MenuUtilitairesMaintenance_LanceTurboMaintenanceDuDossierDuProgramme()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' TurboMaintenance.exe in the program's folder is the stand-in that records its start.
+                    Dim strExe As String = Path.Combine(inst.Programme, "TurboMaintenance.exe")
+                    Dim strJournal As String = Path.Combine(inst.Programme, "Turbo_Teletransmission.log")
+                    File.Copy(Path.Combine(inst.Programme, "..", "..", "..", "..", "..", "bin", "Turbo_Teletransmission.exe"), strExe, True)
+                    File.Delete(strJournal)
+                    Try
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules) modules.Virement = True,
+                            Function(f)
+                                ' 6908: the suite closes to start the maintenance: Yes.
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
+                                If TypeOf f IsNot Mainform Then Return False
+                                SuiteEntreprise.Menu.bbiMainMenuUtilitairesTurboMaintenance_ItemClick(Nothing, Nothing)
+                                Return True
+                            End Function)
+                        Assert.Single(r.Messages)
+                        Dim fin As DateTime = DateTime.Now.AddSeconds(20)
+                        While Not File.Exists(strJournal) AndAlso DateTime.Now < fin
+                            Threading.Thread.Sleep(200)
+                        End While
+                        Assert.True(File.Exists(strJournal))
+                    Finally
+                        File.Delete(strExe)
+                        File.Delete(strJournal)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
 End Class
