@@ -17,6 +17,9 @@ Public MustInherit Class Installation
 
     Protected Sub New()
         Directory.CreateDirectory(strDonnees)
+        ' The program's log folder, which the converter makes beside its exe at its first report
+        ' (here the test host's folder is another one) and where it writes the formatted report.
+        Directory.CreateDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "log"))
         ConfigXMLSe.FichierConfig = Path.Combine(strDossier, "Config.XML")
         File.WriteAllText(ConfigXMLSe.FichierConfig, "<CONFIG_SE><PROFILS><NOM>_DEFAULT_</NOM><CHEMINDONNEES>" & strDonnees & "</CHEMINDONNEES></PROFILS></CONFIG_SE>")
         Assert.True(LanceurGeneral.ChargementConfigXML("_DEFAULT_"))
