@@ -10,6 +10,8 @@ Namespace DevExpress.XtraEditors
 
         Public Sub New()
             AutoScroll = True
+            ' As the control does, it takes a transparent back color (its panels are often so).
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
         End Sub
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
