@@ -8,7 +8,10 @@ Public Class SocieteTests
                 Using inst As New Installation()
                     Dim intSocietes, intComptes As Integer
                     Dim r As Repondeur = inst.Demarrer(
-                        Sub(modules) modules.Virement = True,
+                        Sub(modules)
+                            modules.Virement = True
+                            modules.SEPACreditTransfert = True
+                        End Sub,
                         Function(f)
                             ' 6206 (services added to the account, prepare the bank server?) and the like: No.
                             If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
@@ -28,10 +31,14 @@ Public Class SocieteTests
                                 intComptes += 1
                                 frm.txtIntitule.Text = "COMPTE COURANT"
                                 frm.txtAgence.Text = "PARIS BASTILLE"
-                                frm.txtnumRib1.Text = "30004"
-                                frm.txtnumRib2.Text = "00123"
-                                frm.txtRib3.Text = "00012345678"
-                                frm.txtnumRib4.Text = "43"
+                                ' A SEPA credit transfer account: the IBAN is typed, the bank codes come from it.
+                                frm.chkSCT.Checked = True
+                                frm.txtNomFichier.Text = "SCT01"
+                                Dim i As Integer = 0
+                                For Each t As Control In {frm.txtIban1, frm.txtIban2, frm.txtIban3, frm.txtIban4, frm.txtIban5, frm.txtIban6, frm.txtIban7, frm.txtIban8}
+                                    t.Text = {"FR", "76", "3000", "4001", "2300", "0123", "4567", "843"}(i)
+                                    i += 1
+                                Next
                                 frm.txtCodeBIC.Text = "BNPAFRPPXXX"
                                 frm.btnEnregistrer.PerformClick()
                                 Return True
@@ -69,8 +76,8 @@ Public Class SocieteTests
                         Assert.Equal("COMPTE COURANT", CStr(comptes.Rows(0)("DOS_INTITULE")))
                         Assert.Equal("30004", CStr(comptes.Rows(0)("DOS_CB")))
                         Assert.Equal("00012345678", CStr(comptes.Rows(0)("DOS_COMPTE")))
-                        ' A domestic account with no SEPA or international service keeps no IBAN (DOS_TYPE 2).
-                        Assert.True(IsDBNull(comptes.Rows(0)("DOS_IBAN")))
+                        Assert.Equal("43", CStr(comptes.Rows(0)("DOS_CLERIB")))
+                        Assert.Equal("FR7630004001230001234567843", CStr(comptes.Rows(0)("DOS_IBAN")))
                         Assert.Equal("BNPAFRPPXXX", CStr(comptes.Rows(0)("DOS_BIC")))
                         Assert.Equal("EUR", CStr(comptes.Rows(0)("DOS_DEVISE")))
                     End Using
