@@ -51,6 +51,16 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
+        ' DevExpress draws no image for an index outside the ImageList, where Mono's Button throws at paint.
+        Public Shadows Property ImageIndex As Integer
+            Get
+                Return MyBase.ImageIndex
+            End Get
+            Set(ByVal value As Integer)
+                If MyBase.ImageList Is Nothing OrElse value < MyBase.ImageList.Images.Count Then MyBase.ImageIndex = value
+            End Set
+        End Property
+
         Private Sub mAppearance_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles mAppearance.Changed
             mAppearance.ApplyTo(Me)
             If mAppearance.Image IsNot Nothing Then Image = mAppearance.Image
