@@ -7,16 +7,16 @@ Namespace AccesModules.ListeModule
     ''' </summary>
     Public Module ModulePrelevement
 
-        Public Const PREL_PRELEVEMENT_EN_ATTENTE As String = "31"
-        Public Const PREL_DESTINATAIRES As String = "32"
-        Public Const PREL_GROUPE_DEST As String = "33"
-        Public Const PREL_GENERATION_AUTOMATIQUE As String = "34"
-        Public Const PREL_PRELEVEMENTS_GROUPES As String = "35"
-        Public Const PREL_EN_COURS As String = "36"
-        Public Const PREL_HISTORIQUE As String = "37"
+        Public Const PREL_PRELEVEMENT_EN_ATTENTE As String = "41"
+        Public Const PREL_DESTINATAIRES As String = "42"
+        Public Const PREL_GROUPE_DEST As String = "43"
+        Public Const PREL_GENERATION_AUTOMATIQUE As String = "44"
+        Public Const PREL_PRELEVEMENTS_GROUPES As String = "45"
+        Public Const PREL_EN_COURS As String = "46"
+        Public Const PREL_HISTORIQUE As String = "47"
 
         Public Function ValeurModule() As String
-            Return "3"
+            Return "4"
         End Function
 
         Public Function BDD() As BaseDeDonnees.ListeBDD

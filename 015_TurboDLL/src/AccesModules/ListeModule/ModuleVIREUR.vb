@@ -7,16 +7,16 @@ Namespace AccesModules.ListeModule
     ''' </summary>
     Public Module ModuleVIREUR
 
-        Public Const VIREUR_VIREMENT_EN_ATTENTE As String = "81"
-        Public Const VIREUR_BENEFICIAIRES As String = "82"
-        Public Const VIREUR_BANQUE As String = "83"
-        Public Const VIREUR_GROUPE_BENEF As String = "84"
-        Public Const VIREUR_VIREMENTS_GROUPES As String = "85"
-        Public Const VIREUR_EN_COURS As String = "86"
-        Public Const VIREUR_HISTORIQUE As String = "87"
+        Public Const VIREUR_VIREMENT_EN_ATTENTE As String = "31"
+        Public Const VIREUR_BENEFICIAIRES As String = "32"
+        Public Const VIREUR_BANQUE As String = "33"
+        Public Const VIREUR_GROUPE_BENEF As String = "34"
+        Public Const VIREUR_VIREMENTS_GROUPES As String = "35"
+        Public Const VIREUR_EN_COURS As String = "36"
+        Public Const VIREUR_HISTORIQUE As String = "37"
 
         Public Function ValeurModule() As String
-            Return "8"
+            Return "3"
         End Function
 
         Public Function BDD() As BaseDeDonnees.ListeBDD

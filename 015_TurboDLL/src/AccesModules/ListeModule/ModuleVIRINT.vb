@@ -7,17 +7,17 @@ Namespace AccesModules.ListeModule
     ''' </summary>
     Public Module ModuleVIRINT
 
-        Public Const VIRINT_VIREMENT_EN_ATTENTE As String = "41"
-        Public Const VIRINT_BENEFICIAIRES As String = "42"
-        Public Const VIRINT_BANQUE As String = "43"
-        Public Const VIRINT_PAYS_DEVISES As String = "44"
-        Public Const VIRINT_GROUPE_BENEF As String = "45"
-        Public Const VIRINT_VIREMENTS_GROUPES As String = "46"
-        Public Const VIRINT_EN_COURS As String = "47"
-        Public Const VIRINT_HISTORIQUE As String = "48"
+        Public Const VIRINT_VIREMENT_EN_ATTENTE As String = "81"
+        Public Const VIRINT_BENEFICIAIRES As String = "82"
+        Public Const VIRINT_BANQUE As String = "83"
+        Public Const VIRINT_PAYS_DEVISES As String = "84"
+        Public Const VIRINT_GROUPE_BENEF As String = "85"
+        Public Const VIRINT_VIREMENTS_GROUPES As String = "86"
+        Public Const VIRINT_EN_COURS As String = "87"
+        Public Const VIRINT_HISTORIQUE As String = "88"
 
         Public Function ValeurModule() As String
-            Return "4"
+            Return "8"
         End Function
 
         Public Function BDD() As BaseDeDonnees.ListeBDD
