@@ -53,17 +53,8 @@ Public Class ClsVirementSEPA
             strIdentifiantBenef = frm.txtReferenceBenef.Text
             strEmail = frm.txtMail.Text
         End If
-        If frm.cbosCompte.BackColor = couleurVerr Then
-            strDomiciliation = frm.cbosCompte.Text
-            intIdCompte = pIdCompte
-            intIdBanque = pIdBanque
-            strNomBanque = frm.txtNomBanque.Text
-            strCodeBic = frm.txtCodeBic.Text
-            strCodePaysBanque = TransformeCStr(frm.cboCodePaysBanque.SelectedValue, False, True)
-        End If
-        If frm.txtIban2.BackColor = couleurVerr Then
-            strIban = (frm.txtIban1.Text & frm.txtIban2.Text & frm.txtIban3.Text & frm.txtIban4.Text & frm.txtIban5.Text & frm.txtIban6.Text & frm.txtIban7.Text & frm.txtIban8.Text & frm.txtIban9.Text & frm.txtIban10.Text).Replace(" ", "")
-        End If
+        LireCompte(frm.cbosCompte, pIdCompte, pIdBanque, frm.txtNomBanque, frm.txtCodeBic, frm.cboCodePaysBanque,
+                   {frm.txtIban1, frm.txtIban2, frm.txtIban3, frm.txtIban4, frm.txtIban5, frm.txtIban6, frm.txtIban7, frm.txtIban8, frm.txtIban9, frm.txtIban10})
         LireOperation(frm.txtMontant, frm.txtReferencePaiement, frm.txtMotif1, frm.cboPaysBDF, frm.pnlDateExecution, frm.chkDateExecution, frm.dtpDateExecution, frm.cboEco)
     End Sub
 
@@ -79,18 +70,25 @@ Public Class ClsVirementSEPA
             strIdentifiantDest = frm.txtReferenceDest.Text
             strEmail = frm.txtMail.Text
         End If
-        If frm.cbosCompte.BackColor = couleurVerr Then
-            strDomiciliation = frm.cbosCompte.Text
+        LireCompte(frm.cbosCompte, pIdCompte, pIdBanque, frm.txtNomBanque, frm.txtCodeBic, frm.cboCodePaysBanque,
+                   {frm.txtIban1, frm.txtIban2, frm.txtIban3, frm.txtIban4, frm.txtIban5, frm.txtIban6, frm.txtIban7, frm.txtIban8, frm.txtIban9, frm.txtIban10})
+        LireOperation(frm.txtMontant, frm.txtReferencePaiement, frm.txtMotif1, frm.cboPaysBDF, frm.pnlDateExecution, frm.chkDateExecution, frm.dtpDateExecution, frm.cboEco)
+    End Sub
+
+    ''' <summary>The account and its bank, locked together, and the IBAN (locked by its second box).</summary>
+    Private Sub LireCompte(ByVal cbosCompte As ControlUtil.ComboAlphaNum, ByVal pIdCompte As Integer, ByVal pIdBanque As Integer, ByVal txtNomBanque As Control,
+                           ByVal txtCodeBic As Control, ByVal cboCodePaysBanque As ControlUtil.ComboAlphaNum, ByVal txtIban As Control())
+        If cbosCompte.BackColor = couleurVerr Then
+            strDomiciliation = cbosCompte.Text
             intIdCompte = pIdCompte
             intIdBanque = pIdBanque
-            strNomBanque = frm.txtNomBanque.Text
-            strCodeBic = frm.txtCodeBic.Text
-            strCodePaysBanque = TransformeCStr(frm.cboCodePaysBanque.SelectedValue, False, True)
+            strNomBanque = txtNomBanque.Text
+            strCodeBic = txtCodeBic.Text
+            strCodePaysBanque = TransformeCStr(cboCodePaysBanque.SelectedValue, False, True)
         End If
-        If frm.txtIban2.BackColor = couleurVerr Then
-            strIban = (frm.txtIban1.Text & frm.txtIban2.Text & frm.txtIban3.Text & frm.txtIban4.Text & frm.txtIban5.Text & frm.txtIban6.Text & frm.txtIban7.Text & frm.txtIban8.Text & frm.txtIban9.Text & frm.txtIban10.Text).Replace(" ", "")
+        If txtIban(1).BackColor = couleurVerr Then
+            strIban = String.Concat(txtIban.Select(Function(t) t.Text)).Replace(" ", "")
         End If
-        LireOperation(frm.txtMontant, frm.txtReferencePaiement, frm.txtMotif1, frm.cboPaysBDF, frm.pnlDateExecution, frm.chkDateExecution, frm.dtpDateExecution, frm.cboEco)
     End Sub
 
     ''' <summary>The operation's own fields, each locked on its own.</summary>
