@@ -26,3 +26,6 @@ CREATE TABLE TYPE_INFO_COMPL (INFO_CODE_OPERATION TEXT(255), INFO_LIBELLE_OPERAT
 INSERT INTO OPERATION (ECR_CODEOPE, ECR_LIBOPE, DEBIT, CREDIT) VALUES ('01', 'Chèques payés', True, False);
 INSERT INTO OPERATION (ECR_CODEOPE, ECR_LIBOPE, DEBIT, CREDIT) VALUES ('02', 'Remises de chèques', False, True);
 CREATE TABLE LISTE_SERVEUR_CONFIRMATION (CODE_BANQUE TEXT(255), ADRESSE_CONFIRMATION TEXT(255), REDIRECTION LONG);
+-- The banks' EBICS servers and the file formats that their ETEBAC3 codes stand for (010's server and operation forms).
+CREATE TABLE Ebics_Serveur (Nom_Ebics_Serveur TEXT(255), CodeBanque TEXT(5), UrlEbics TEXT(255), HostId TEXT(35), UrlDeValidation TEXT(255), FileFormatPosition LONG, FileFormatLongueur LONG, ListeExhaustive YESNO DEFAULT False);
+CREATE TABLE Ebics_Etebac3_FileFormat (Nom_Ebics_Serveur TEXT(255), FileFormat TEXT(50), FileFormatLibelle TEXT(255), Code_Etebac TEXT(10), Sens TEXT(1), TYPE_FLUX TEXT(50));

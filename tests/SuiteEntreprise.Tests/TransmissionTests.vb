@@ -1,0 +1,265 @@
+''' <summary>
+''' The teletransmission module: its servers, operations and scenarios, the send box and the
+''' program that transmits (bpeuro.ini [GENERAL] ETEBAC, the stand-in that logs its start).
+''' </summary>
+Public Class TransmissionTests
+
+    Private Const CB As String = "30004"
+    Private Const CG As String = "00123"
+    Private Const COMPTE As String = "00012345678"
+
+    ''' <summary>The transmission program beside the suite, its log emptied; the log's path.</summary>
+    Private Shared Function ProgrammeDeTransmission(ByVal inst As Installation) As String
+        File.Copy(Path.Combine(inst.Programme, "..", "..", "..", "..", "..", "bin", "Turbo_Teletransmission.exe"), Path.Combine(inst.Programme, "Turbo_Teletransmission.exe"), True)
+        Dim strJournal As String = Path.Combine(inst.Programme, "Turbo_Teletransmission.log")
+        File.Delete(strJournal)
+        Return strJournal
+    End Function
+
+    Private Shared Sub RetirerProgrammeDeTransmission(ByVal inst As Installation)
+        File.Delete(Path.Combine(inst.Programme, "Turbo_Teletransmission.exe"))
+        File.Delete(Path.Combine(inst.Programme, "Turbo_Teletransmission.log"))
+    End Sub
+
+    ''' <summary>The starts of the transmission program, one a line.</summary>
+    Private Shared Function Lancements(ByVal strJournal As String) As String()
+        Return If(File.Exists(strJournal), File.ReadAllLines(strJournal), New String() {})
+    End Function
+
+    Private Shared Sub Executer(ByVal strBase As String, ByVal ParamArray requetes As String())
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & strBase)
+            cnx.Open()
+            For Each req As String In requetes
+                Using cmd As OleDbCommand = cnx.CreateCommand()
+                    cmd.CommandText = req
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+
+    Private Shared Function Lire(ByVal strBase As String, ByVal strRequete As String) As DataTable
+        Dim dt As New DataTable
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & strBase)
+            cnx.Open()
+            Using da As New OleDbDataAdapter(strRequete, cnx)
+                da.Fill(dt)
+            End Using
+        End Using
+        Return dt
+    End Function
+
+    ''' <summary>A 160-character CFONB record: each text at its place (1-based).</summary>
+    Private Shared Function Enregistrement(ByVal ParamArray zones As Object()) As String
+        Dim c As Char() = New String(" "c, 160).ToCharArray()
+        For k As Integer = 0 To zones.Length - 1 Step 2
+            Dim strTexte As String = CStr(zones(k + 1))
+            strTexte.CopyTo(0, c, CInt(zones(k)) - 1, strTexte.Length)
+        Next
+        Return New String(c)
+    End Function
+
+    ''' <summary>
+    ''' The company's account, and in the Remises folder the CFONB 160 file of two domestic
+    ''' transfers from it that the transfer module writes (123,45 and 200,00); the file's path.
+    ''' </summary>
+    Private Shared Function RemiseDeVirements(ByVal inst As Installation) As String
+        Executer(Path.Combine(inst.Donnees, "SE_SOCW.accdb"),
+                 "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
+                 "SELECT SOC_CODE, 'COMPTE COURANT', 'BANQUE ESSAI', '" & CB & "', '" & CG & "', '" & COMPTE & "', '" & TurboDLL.General.GeneralControlerRib(CB & CG & COMPTE & "00") & "', 'EUR', 'FR', 2 FROM SOCIETE")
+        Dim strDate As String = Date.Today.ToString("ddMM") & Date.Today.ToString("yy").Substring(1)
+        Dim strFichier As String = Path.Combine(inst.Racine, "Remises", "VIR160.TXT")
+        File.WriteAllLines(strFichier, {
+            Enregistrement(1, "0302", 13, "123456", 26, strDate, 31, Installation.SOCIETE, 55, "REM0001", 80, "E", 87, CG, 92, COMPTE, 150, CB),
+            Enregistrement(1, "0602", 13, "123456", 19, "FACT0001", 31, "DUPONT ET FILS", 55, "BANQUE DUPONT", 87, "00456", 92, "00098765432", 103, "0000000000012345", 119, "FACTURE 1", 150, "30003"),
+            Enregistrement(1, "0602", 13, "123456", 19, "FACT0002", 31, "MARTIN SARL", 55, "BANQUE MARTIN", 87, "00789", 92, "00011122233", 103, "0000000000020000", 119, "FACTURE 2", 150, "30002"),
+            Enregistrement(1, "0802", 13, "123456", 103, "0000000000032345")})
+        Return strFichier
+    End Function
+
+    ''' <summary>
+    ''' The answer to the windows that every test meets: the confirmations are accepted, except the
+    ''' one of the close (send the files waiting first?); an error of the program is kept.
+    ''' </summary>
+    Private Shared Function ReponseCommune(ByVal f As Form, ByRef strErreur As String) As Boolean
+        If Repondeur.EstMessage(f) Then
+            f.DialogResult = If(Repondeur.TexteMessage(f).Contains("avant de quitter"), DialogResult.No, DialogResult.Yes)
+            Return True
+        End If
+        If TypeOf f Is FormException Then
+            strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text
+            f.DialogResult = DialogResult.OK
+            Return True
+        End If
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub Serveurs_NouveauEBICSAvecSonProfil_NouveauETEBAC_ModifieEtSupprime()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strJournal As String = ProgrammeDeTransmission(inst)
+                    Try
+                        Dim strErreur As String = Nothing
+                        Dim intFiches As Integer = 0
+                        Dim intServeurs As Integer = -1
+                        Dim strBase As String = Path.Combine(inst.Donnees, "SE_ETEW.accdb")
+                        Dim ebics As DataTable = Nothing
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules)
+                                modules.Transmission = True
+                                modules.EBICS = True
+                            End Sub,
+                            Function(f)
+                                If ReponseCommune(f, strErreur) Then Return True
+                                If TypeOf f Is FormServeurEbicsProfil Then
+                                    ' The transport profile (_DEFAULT_), its certificates in the data folder's Keys.
+                                    Dim p As FormServeurEbicsProfil = DirectCast(f, FormServeurEbicsProfil)
+                                    p.txtPartnerID.Text = "PARTNER01"
+                                    p.txtUserID.Text = "USER01"
+                                    p.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormServeur Then
+                                    Dim s As FormServeur = DirectCast(f, FormServeur)
+                                    intFiches += 1
+                                    Select Case intFiches
+                                        Case 1
+                                            s.txtNomServeur.Text = "BANQUE EBICS"
+                                            s.txtnumCodeBanque.Text = CB
+                                            s.cboType.EditValue = "EBICS"
+                                            s.txtEbicsURL.Text = "https://ebics.banque-essai.fr/ebics"
+                                            s.txtEbicsHostID.Text = "HOSTESSAI"
+                                            ' Adding a profile saves the server first; the form stays open after it.
+                                            s.btnAjouterProfil.PerformClick()
+                                            Return False
+                                        Case 3
+                                            s.txtNomServeur.Text = "BANQUE ETEBAC"
+                                            s.txtnumCodeBanque.Text = "30003"
+                                            s.cboType.EditValue = "ETEBAC3"
+                                            s.txtnumTranspac.Text = "175012345"
+                                            s.txtIdentClient.Text = "CLIENT1"
+                                            s.txtnumPosIdentClient.Text = "1"
+                                            s.txtnumLongIdentClient.Text = "7"
+                                            s.txtMotDePasse.Text = "SECRET"
+                                            s.txtnumPosMotDePasse.Text = "8"
+                                            s.txtnumLongMotDePasse.Text = "6"
+                                        Case 4
+                                            Assert.Equal("BANQUE ETEBAC", s.txtNomServeur.Text)
+                                            s.txtnumTranspac.Text = "175099999"
+                                    End Select
+                                    s.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                ' The user opens the servers, adds the EBICS and the ETEBAC ones, modifies the
+                                ' second and deletes the first.
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_TransServeurs.Links(0)
+                                    Toolbar1.bbiBarreDOutilTransmissionServeursNouveau.Links(0).PerformClick()
+                                    ebics = Lire(strBase, "SELECT SERV_EBICS.URL, SERV_EBICS.HOSTID, SERV_EBICS.PAYS, PARTNERID, USERID, NOM_PROFIL_SE, CERT_AUTH_CONFIG, CERT_SIGN_CONFIG " &
+                                                 "FROM SERV_EBICS INNER JOIN SERV_EBICS_PROFIL ON SERV_EBICS.ID_SERVEUR = SERV_EBICS_PROFIL.ID_SERVEUR")
+                                    Toolbar1.bbiBarreDOutilTransmissionServeursNouveau.Links(0).PerformClick()
+                                    Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2TransmissionServeurs
+                                    gv.FocusedRowHandle = gv.LocateByValue("NOM_SERVEUR", "BANQUE ETEBAC")
+                                    Toolbar1.bbiBarreDOutilTransmissionServeursModifier.Links(0).PerformClick()
+                                    gv.FocusedRowHandle = gv.LocateByValue("NOM_SERVEUR", "BANQUE EBICS")
+                                    Toolbar1.bbiBarreDOutilTransmissionServeursSupprimer.Links(0).PerformClick()
+                                    intServeurs = gv.RowCount
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        Assert.Equal(4, intFiches)
+                        Assert.Equal(1, intServeurs)
+                        Assert.Contains("Des profils sont rattachés à ce serveur : ils vont aussi être supprimés.", r.Messages)
+
+                        ' The EBICS server, with its transport profile whose certificates lie in the data folder's Keys.
+                        Assert.Equal(1, ebics.Rows.Count)
+                        Assert.Equal("https://ebics.banque-essai.fr/ebics", CStr(ebics.Rows(0)("URL")))
+                        Assert.Equal("HOSTESSAI", CStr(ebics.Rows(0)("HOSTID")))
+                        Assert.Equal("FR", CStr(ebics.Rows(0)("PAYS")))
+                        Assert.Equal("PARTNER01", CStr(ebics.Rows(0)("PARTNERID")))
+                        Assert.Equal("USER01", CStr(ebics.Rows(0)("USERID")))
+                        Assert.Equal("_DEFAULT_", CStr(ebics.Rows(0)("NOM_PROFIL_SE")))
+                        Assert.Equal("PKCS12;" & Path.Combine(inst.Donnees, "Keys", "_DEFAULT_.AUTH.p12") & ";", CStr(ebics.Rows(0)("CERT_AUTH_CONFIG")))
+                        Assert.Equal("PKCS12;" & Path.Combine(inst.Donnees, "Keys", "_DEFAULT_.SIGN.p12") & ";", CStr(ebics.Rows(0)("CERT_SIGN_CONFIG")))
+
+                        ' The profile's save started the program on its initialisation with the bank.
+                        Assert.Equal({"""/ebi+ordertype=INITIALISATION;URL=https://ebics.banque-essai.fr/ebics;HostId=HOSTESSAI;Profil_ebics=_DEFAULT_;server_name=BANQUE EBICS;"" /profils+"}, Lancements(strJournal))
+                        Dim serveurs As DataTable = Lire(strBase, "SELECT ID_SERVEUR, NOM_SERVEUR, TYPE_SERVEUR, CODE_BANQUE FROM SERVEUR")
+                        Assert.Equal(1, serveurs.Rows.Count)
+                        Assert.Equal("ETEBAC3", CStr(serveurs.Rows(0)("TYPE_SERVEUR")))
+                        Dim etebac As DataTable = Lire(strBase, "SELECT NO_TRANSPAC, ID_CLIENT, POS_CLIENT, LONG_PWD FROM SERV_ETEBAC WHERE ID_SERVEUR = " & CInt(serveurs.Rows(0)("ID_SERVEUR")))
+                        Assert.Equal("175099999", CStr(etebac.Rows(0)("NO_TRANSPAC")))
+                        Assert.Equal("CLIENT1", CStr(etebac.Rows(0)("ID_CLIENT")))
+                        Assert.Equal(6, CInt(etebac.Rows(0)("LONG_PWD")))
+                        ' The EBICS server went with its settings and its profile.
+                        Assert.Equal(0, Lire(strBase, "SELECT * FROM SERV_EBICS").Rows.Count)
+                        Assert.Equal(0, Lire(strBase, "SELECT * FROM SERV_EBICS_PROFIL").Rows.Count)
+                        Assert.Equal(0, Lire(strBase, "SELECT * FROM PROFILS").Rows.Count)
+                    Finally
+                        RetirerProgrammeDeTransmission(inst)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Serveur_EBICSSansIdentifiantDHote_EstRefuseAvecSonMessage_EtNEstPasEnregistre()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strErreur As String = Nothing
+                    Dim intFiches As Integer = 0
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.Transmission = True
+                            modules.EBICS = True
+                        End Sub,
+                        Function(f)
+                            ' Save what was typed before leaving? No.
+                            If Repondeur.EstMessage(f) AndAlso Repondeur.TexteMessage(f).Contains("enregistrer") Then f.DialogResult = DialogResult.No : Return True
+                            If ReponseCommune(f, strErreur) Then Return True
+                            If TypeOf f Is FormServeur Then
+                                Dim s As FormServeur = DirectCast(f, FormServeur)
+                                intFiches += 1
+                                If intFiches = 1 Then
+                                    s.txtNomServeur.Text = "BANQUE EBICS"
+                                    s.txtnumCodeBanque.Text = CB
+                                    s.cboType.EditValue = "EBICS"
+                                    s.txtEbicsURL.Text = "https://ebics.banque-essai.fr/ebics"
+                                    ' Adding its profile saves the server first.
+                                    s.btnAjouterProfil.PerformClick()
+                                    Return False
+                                End If
+                                ' The form stayed open on the refused save, no profile form opened: the user leaves it.
+                                s.btnQuitter.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransServeurs.Links(0)
+                                Toolbar1.bbiBarreDOutilTransmissionServeursNouveau.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(2, intFiches)
+                    Assert.DoesNotContain("FormServeurEbicsProfil", r.Fenetres)
+                    Assert.Equal("Veuillez saisir l'identifiant d'hôte (Host ID) du serveur EBICS.", r.Messages(0))
+                    Assert.Equal(0, Lire(Path.Combine(inst.Donnees, "SE_ETEW.accdb"), "SELECT * FROM SERVEUR").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+End Class
