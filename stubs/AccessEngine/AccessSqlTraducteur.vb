@@ -20,6 +20,9 @@ Friend NotInheritable Class AccessSqlTraducteur
         Public NombreParametres As Integer
         Public Table As String
         Public Modification As Boolean
+        ''' <summary>The columns of its first SELECT that are a True/False constant, or an IIf
+        ''' between two of them, which Access gives as Integer (16 bits).</summary>
+        Public ColonnesEntier16 As List(Of Integer)
     End Class
 
     ''' <summary>The translation of one text: its SQLite statements in order.</summary>
@@ -74,6 +77,9 @@ Friend NotInheritable Class AccessSqlTraducteur
     Private ReadOnly _j As List(Of Jeton)
     Private _i As Integer
     Private _nbParametres As Integer
+    Private _intNiveau As Integer
+    Private _blnSelectLu As Boolean
+    Private ReadOnly _colonnesEntier16 As New List(Of Integer)
 
     Private Sub New(ByVal jetons As List(Of Jeton))
         _j = jetons
@@ -402,7 +408,7 @@ Friend NotInheritable Class AccessSqlTraducteur
     End Sub
 
     Private Sub Ajouter(ByVal res As Resultat, ByVal strTexte As String, ByVal strTable As String, ByVal blnModification As Boolean)
-        res.Instructions.Add(New Instruction With {.Texte = strTexte, .NombreParametres = _nbParametres, .Table = strTable, .Modification = blnModification})
+        res.Instructions.Add(New Instruction With {.Texte = strTexte, .NombreParametres = _nbParametres, .Table = strTable, .Modification = blnModification, .ColonnesEntier16 = _colonnesEntier16})
         _nbParametres = 0
     End Sub
 
@@ -412,10 +418,14 @@ Friend NotInheritable Class AccessSqlTraducteur
     Private Function Sequence() As String
         Dim parts As New List(Of String)
         Dim strLimite As String = Nothing
+        ' The place of the column in the statement's first SELECT list, -1 outside it.
+        Dim intColonne As Integer = -1
+        _intNiveau += 1
         While Courant IsNot Nothing
             Dim t As Jeton = Courant
             If t.Genre = Genre.Symbole AndAlso t.Texte = ")" Then Exit While
             If t.Genre = Genre.Symbole AndAlso t.Texte = "," Then
+                If intColonne >= 0 Then intColonne += 1
                 parts.Add(",")
                 _i += 1
                 Continue While
@@ -423,7 +433,12 @@ Friend NotInheritable Class AccessSqlTraducteur
             Dim blnFonction As Boolean = Suivant(1) IsNot Nothing AndAlso Suivant(1).Est("(") AndAlso (t.Est("LEFT") OrElse t.Est("RIGHT"))
             If t.Genre = Genre.Mot AndAlso _motsClause.Contains(t.Texte) AndAlso Not blnFonction Then
                 _i += 1
+                If Not t.Est("AS") Then intColonne = -1
                 If t.Est("SELECT") Then
+                    If _intNiveau = 1 AndAlso Not _blnSelectLu Then
+                        intColonne = 0
+                        _blnSelectLu = True
+                    End If
                     parts.Add("SELECT")
                     If CourantEst("DISTINCTROW") Then
                         parts.Add("DISTINCT")
@@ -456,11 +471,23 @@ Friend NotInheritable Class AccessSqlTraducteur
                     parts.Add(t.Texte)
                 End If
             Else
+                Dim intDebut As Integer = _i
                 parts.Add(Expression(0))
+                If intColonne >= 0 AndAlso parts.Count > 1 AndAlso parts(parts.Count - 2) <> "AS" AndAlso EstConstanteBooleenne(intDebut, _i) Then _colonnesEntier16.Add(intColonne)
             End If
         End While
+        _intNiveau -= 1
         If strLimite IsNot Nothing Then parts.Add("LIMIT " & strLimite)
         Return String.Join(" ", parts)
+    End Function
+
+    ''' <summary>True when the tokens from intDebut to intFin (excluded) are True or False, or
+    ''' IIf(c, x, y) with x and y among them.</summary>
+    Private Function EstConstanteBooleenne(ByVal intDebut As Integer, ByVal intFin As Integer) As Boolean
+        Dim booleen = Function(k As Integer) _j(k).Est("TRUE") OrElse _j(k).Est("FALSE")
+        If intFin - intDebut = 1 Then Return booleen(intDebut)
+        Return intFin - intDebut >= 8 AndAlso _j(intDebut).Est("IIF") AndAlso _j(intFin - 1).Est(")") AndAlso booleen(intFin - 2) AndAlso
+               _j(intFin - 3).Est(",") AndAlso booleen(intFin - 4) AndAlso _j(intFin - 5).Est(",")
     End Function
 
 #End Region

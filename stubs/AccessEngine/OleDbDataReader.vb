@@ -1,8 +1,9 @@
 ' Stands in for System.Data.OleDb.OleDbDataReader: the rows of an Access request, with each column
 ' in the .NET type that Access gives it (LONG and COUNTER as Integer, YESNO as Boolean, CURRENCY as
 ' Decimal, DATETIME as Date...). A column without a declared type (an expression) takes the type of
-' its first value: Count(*) and @@IDENTITY come as Integer, a stored date as Date. Columns that
-' share a name take their table's (TABLE.COLUMN), as Access names them.
+' its first value: Count(*) and @@IDENTITY come as Integer, a stored date as Date, a True/False
+' constant (or an IIf between two) as Integer (16 bits). Columns that share a name take their
+' table's (TABLE.COLUMN), as Access names them.
 Imports System.Data.Common
 
 Public NotInheritable Class OleDbDataReader
@@ -18,11 +19,17 @@ Public NotInheritable Class OleDbDataReader
     Private _blnADesLignes As Boolean
     Private _blnFerme As Boolean
 
-    Friend Sub New(ByVal commande As SqliteCommand, ByVal interne As SqliteDataReader, ByVal connexionAFermer As OleDbConnection)
+    ''' <summary>colonnesEntier16: the columns of the first result that Access gives as Integer (16 bits).</summary>
+    Friend Sub New(ByVal commande As SqliteCommand, ByVal interne As SqliteDataReader, ByVal connexionAFermer As OleDbConnection, Optional ByVal colonnesEntier16 As List(Of Integer) = Nothing)
         _commande = commande
         _interne = interne
         _connexionAFermer = connexionAFermer
         LireSchema()
+        If colonnesEntier16 IsNot Nothing Then
+            For Each i As Integer In colonnesEntier16
+                If i < _types.Length AndAlso String.IsNullOrEmpty(_declares(i)) Then _types(i) = GetType(Short)
+            Next
+        End If
     End Sub
 
     ''' <summary>

@@ -262,4 +262,124 @@ Public Class TransmissionTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub OperationsEtScenario_CreesModifiesPuisLances_DemarrentLaTeletransmissionDeLOperationEtDuScenario()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strJournal As String = ProgrammeDeTransmission(inst)
+                    Try
+                        Dim strBase As String = Path.Combine(inst.Donnees, "SE_ETEW.accdb")
+                        ' The bank's servers: an ETEBAC one (1) and a French EBICS one (2).
+                        Executer(strBase, "INSERT INTO SERVEUR (NOM_SERVEUR, TYPE_SERVEUR, CODE_BANQUE) VALUES ('BANQUE ETEBAC', 'ETEBAC3', '30003')",
+                                 "INSERT INTO SERV_ETEBAC (ID_SERVEUR, NO_TRANSPAC) VALUES (1, '175012345')",
+                                 "INSERT INTO SERVEUR (NOM_SERVEUR, TYPE_SERVEUR, CODE_BANQUE) VALUES ('BANQUE EBICS', 'EBICS', '" & CB & "')",
+                                 "INSERT INTO SERV_EBICS (ID_SERVEUR, URL, HOSTID, PAYS) VALUES (2, 'https://ebics.banque-essai.fr/ebics', 'HOSTESSAI', 'FR')")
+                        Dim strErreur As String = Nothing
+                        Dim intOperations, intScenarios As Integer
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules)
+                                modules.Transmission = True
+                                modules.EBICS = True
+                            End Sub,
+                            Function(f)
+                                If ReponseCommune(f, strErreur) Then Return True
+                                If TypeOf f Is FormOperation Then
+                                    Dim o As FormOperation = DirectCast(f, FormOperation)
+                                    intOperations += 1
+                                    Select Case intOperations
+                                        Case 1
+                                            ' Sending the transfers over ETEBAC: its parameter card and size.
+                                            o.LookUpEditServeur.EditValue = 1
+                                            o.txtNomOperation.Text = "ENVOI VIREMENTS"
+                                            o.cboSensOperation.EditValue = "A"
+                                            o.txtCarteParametre.Text = "CARTE PARAMETRE ESSAI"
+                                            o.cboTailleOperation.Text = "160"
+                                            o.txtNomFichier.Text = Path.Combine(inst.Racine, "Remises", "VIR.TXT")
+                                        Case 2
+                                            ' Receiving the statements over EBICS: a download (FDL) of its file format.
+                                            o.LookUpEditServeur.EditValue = 2
+                                            o.txtNomOperation.Text = "RELEVES"
+                                            o.cboSensOperation.EditValue = "FDL"
+                                            o.cboEbicsFranceFileFormat.EditValue = "camt.xxx.cfonb120.stm"
+                                            o.txtNomFichier.Text = Path.Combine(inst.Racine, "AFB", "RELEVE.EXT")
+                                        Case 3
+                                            Assert.Equal("ENVOI VIREMENTS", o.txtNomOperation.Text)
+                                            o.txtNomFichier.Text = Path.Combine(inst.Racine, "Remises", "VIR160.TXT")
+                                    End Select
+                                    o.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormScenario Then
+                                    Dim s As FormScenario = DirectCast(f, FormScenario)
+                                    intScenarios += 1
+                                    If intScenarios = 1 Then
+                                        s.txtNomScenario.Text = "MATIN"
+                                        For Each l As DataRow In s.DataTableScenario.Rows
+                                            l("COCHE") = 1
+                                        Next
+                                    Else
+                                        ' The scenario shows its two operations ticked; it keeps the transfers only, at 7:30.
+                                        Assert.Equal("MATIN", s.txtNomScenario.Text)
+                                        Assert.Equal({True, True}, s.DataTableScenario.Rows.Cast(Of DataRow)().Select(Function(l) CBool(l("COCHE"))).ToArray())
+                                        s.DataTableScenario.Select("NOM_OPERATION = 'RELEVES'")(0)("COCHE") = 0
+                                        s.radioProgOui.Checked = True
+                                        s.dtmHeureLancement.Value = Date.Today.AddHours(7.5)
+                                    End If
+                                    s.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_TransOperations.Links(0)
+                                    Toolbar1.bbiBarreDOutilTransmissionOperationsNouveau.Links(0).PerformClick()
+                                    Toolbar1.bbiBarreDOutilTransmissionOperationsNouveau.Links(0).PerformClick()
+                                    Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2TransmissionOperations
+                                    gv.FocusedRowHandle = gv.LocateByValue("NOM_OPERATION", "ENVOI VIREMENTS")
+                                    Toolbar1.bbiBarreDOutilTransmissionOperationsModifier.Links(0).PerformClick()
+                                    gv.FocusedRowHandle = gv.LocateByValue("NOM_OPERATION", "RELEVES")
+                                    Toolbar1.bbiBarreDOutilTransmissionOperationsLancer.Links(0).PerformClick()
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_TransScenario.Links(0)
+                                    Toolbar1.bbiBarreDOutilTransmissionScenariosNouveau.Links(0).PerformClick()
+                                    Toolbar1.bbiBarreDOutilTransmissionScenariosModifier.Links(0).PerformClick()
+                                    Toolbar1.bbiBarreDOutilTransmissionScenariosLancer.Links(0).PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        Assert.Equal(3, intOperations)
+                        Assert.Equal(2, intScenarios)
+
+                        Dim operations As DataTable = Lire(strBase, "SELECT OPERATION.ID_OPERATION, ID_SERVEUR, NOM_FICHIER, SENS_TRANSFERT, CARTE_PARAM, TAILLE, ORDER_TYPE, FILE_FORMAT " &
+                                                         "FROM (OPERATION LEFT JOIN OPE_ETEBAC ON OPERATION.ID_OPERATION = OPE_ETEBAC.ID_OPERATION) LEFT JOIN OPE_EBICS ON OPERATION.ID_OPERATION = OPE_EBICS.ID_OPERATION ORDER BY OPERATION.ID_OPERATION")
+                        Assert.Equal(2, operations.Rows.Count)
+                        Dim envoi As DataRow = operations.Rows(0)
+                        Assert.Equal(1, CInt(envoi("ID_SERVEUR")))
+                        Assert.Equal(Path.Combine(inst.Racine, "Remises", "VIR160.TXT"), CStr(envoi("NOM_FICHIER")))
+                        Assert.Equal("A", CStr(envoi("SENS_TRANSFERT")))
+                        Assert.Equal("CARTE PARAMETRE ESSAI", CStr(envoi("CARTE_PARAM")).TrimEnd())
+                        Assert.Equal(160, CInt(envoi("TAILLE")))
+                        Dim reception As DataRow = operations.Rows(1)
+                        Assert.Equal("R", CStr(reception("SENS_TRANSFERT")))
+                        Assert.Equal("FDL", CStr(reception("ORDER_TYPE")))
+                        Assert.Equal("camt.xxx.cfonb120.stm", CStr(reception("FILE_FORMAT")))
+
+                        Dim scenario As DataTable = Lire(strBase, "SELECT SCENARIO.ID_SCENARIO, PROGRAM, HEURE_LANCE, ID_OPERATION FROM SCENARIO INNER JOIN SCE_OPE ON SCENARIO.ID_SCENARIO = SCE_OPE.ID_SCENARIO WHERE NOM_SCENARIO = 'MATIN'")
+                        Assert.Equal(1, scenario.Rows.Count)
+                        Assert.Equal(CInt(envoi("ID_OPERATION")), CInt(scenario.Rows(0)("ID_OPERATION")))
+                        Assert.Equal("Oui", CStr(scenario.Rows(0)("PROGRAM")))
+
+                        ' Lancer: the receiving operation by its id, then the scenario by its name.
+                        Assert.Equal({"/ido+" & CInt(reception("ID_OPERATION")), "/sce+MATIN"}, Lancements(strJournal))
+                    Finally
+                        RetirerProgrammeDeTransmission(inst)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
 End Class

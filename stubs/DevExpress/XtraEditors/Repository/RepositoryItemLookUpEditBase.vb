@@ -21,10 +21,19 @@ Namespace DevExpress.XtraEditors.Repository
                 Return mDataSource
             End Get
             Set(ByVal value As Object)
+                Dim ancienne = TryCast(GetList(), IBindingList)
+                If ancienne IsNot Nothing Then RemoveHandler ancienne.ListChanged, AddressOf ListeModifiee
                 mDataSource = value
+                ' The list's rows may come or change later: the value is shown again then.
+                Dim nouvelle = TryCast(GetList(), IBindingList)
+                If nouvelle IsNot Nothing Then AddHandler nouvelle.ListChanged, AddressOf ListeModifiee
                 OnPropertiesChanged()
             End Set
         End Property
+
+        Private Sub ListeModifiee(ByVal sender As Object, ByVal e As ListChangedEventArgs)
+            OnPropertiesChanged()
+        End Sub
 
         Public Property DisplayMember As String
             Get
