@@ -1,6 +1,6 @@
 ' Stands in for an Outlook message (Microsoft.Office.Interop.Outlook._MailItem): recipients,
 ' subject and HTML body. Display writes it as a MIME message (.eml) in its folder and opens it
-' with the desktop's handler for that file, where the user reads and sends it.
+' with the desktop's handler for that file, when there is one, where the user reads and sends it.
 Namespace Microsoft.Office.Interop.Outlook
     Public Class _MailItem
 
@@ -34,10 +34,14 @@ Namespace Microsoft.Office.Interop.Outlook
             System.IO.File.WriteAllText(strFichier, sb.ToString(), New System.Text.UTF8Encoding(False))
         End Sub
 
-        ''' <summary>Shows the message to the user: saved, then opened by the desktop.</summary>
+        ''' <summary>Shows the message to the user: saved, then opened by the desktop when it has a
+        ''' handler for it (without one, the message stays in its folder, as Outlook keeps it).</summary>
         Public Sub Display(Optional ByVal Modal As Object = Nothing)
             Save()
-            System.Diagnostics.Process.Start(New System.Diagnostics.ProcessStartInfo(strFichier) With {.UseShellExecute = True})
+            Try
+                System.Diagnostics.Process.Start(New System.Diagnostics.ProcessStartInfo(strFichier) With {.UseShellExecute = True})
+            Catch ex As System.ComponentModel.Win32Exception
+            End Try
         End Sub
 
     End Class

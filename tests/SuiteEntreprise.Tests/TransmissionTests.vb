@@ -382,4 +382,120 @@ Public Class TransmissionTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub BoiteDEnvoi_ListeLaRemiseDeVirements_EnvoyerLeFichierPuisTousLesFichiers_LaTransmettent()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strJournal As String = ProgrammeDeTransmission(inst)
+                    Try
+                        Dim strFichier As String = RemiseDeVirements(inst)
+                        Dim strErreur As String = Nothing
+                        Dim ligne As DataRow = Nothing
+                        Dim intLignes As Integer = -1
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules)
+                                modules.Transmission = True
+                                modules.Virement = True
+                            End Sub,
+                            Function(f)
+                                If ReponseCommune(f, strErreur) Then Return True
+                                If TypeOf f IsNot Mainform Then Return False
+                                ' The user opens the send box, sends its file, then all its files.
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                    intLignes = DataGrid1.gvFrame2TransmissionBoiteEnvoi.RowCount
+                                    ligne = DataGrid1.gvFrame2TransmissionBoiteEnvoi.GetDataRow(0)
+                                    Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiEnvoyerLeFichier.Links(0).PerformClick()
+                                    Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiEnvoyerTousLesFichiers.Links(0).PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        Assert.Equal(1, intLignes)
+                        Assert.Equal("VIR160.TXT", CStr(ligne("NOM_FICHIER")))
+                        Assert.Equal(strFichier, CStr(ligne("CHEMIN_COMPLET")))
+                        Assert.Equal("Virements Domestiques", CStr(ligne("TYPE_OPERATION")))
+                        Assert.Equal(Installation.SOCIETE, CStr(ligne("SOCIETE")))
+                        Assert.Equal("BANQUE ESSAI", CStr(ligne("BANQUE")))
+                        Assert.Equal("COMPTE COURANT", CStr(ligne("LIBELLE")))
+                        Assert.Equal(323.45D, CDec(ligne("MONTANT_TOTAL")))
+                        Assert.Equal(Date.Today, CDate(ligne("DATE_REMISE")))
+
+                        ' The file by its path, then all the files through the list the program reads.
+                        Assert.Equal({"/ope+" & strFichier, "/MOPE+"}, Lancements(strJournal))
+                        Dim liste As New Xml.XmlDocument
+                        liste.Load(Path.Combine(inst.Programme, "log", "Scenario_Fichier.XML"))
+                        Assert.Equal({strFichier}, liste.SelectNodes("/Liste_Fichier/Fichier").Cast(Of Xml.XmlNode)().Select(Function(n) n.InnerText).ToArray())
+                    Finally
+                        RetirerProgrammeDeTransmission(inst)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BoiteDEnvoi_ParapheurActif_FichierNonSigneRefuse_AlerterLeSignataireEcritSonCourriel()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strJournal As String = ProgrammeDeTransmission(inst)
+                    Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "RalreRex.ini"))
+                    Try
+                        Dim strFichier As String = RemiseDeVirements(inst)
+                        ' The signing book: one signature of the profile COMPTA for every file; the mails go through Outlook.
+                        Executer(Path.Combine(inst.Donnees, "SE_ETEW.accdb"),
+                                 "INSERT INTO PARAPHEUR (ACTIF, ENVOI_MODE_T) VALUES (True, 0)",
+                                 "INSERT INTO SIGN_PROFIL (PROFIL_SE, DROITS_S, MONTANT_SIMPLE_SIGNATURE, MONTANT_DOUBLE_SIGNATURE, ADRESSEMAIL) VALUES ('" & Installation.PROFIL & "', True, 0, 0, 'signataire@societe-essai.fr')",
+                                 "INSERT INTO SIGN_SERVICE (SOC_CODE, DOS_CODE, TYPE_OPERATION, MONTANT, NB_SIGNATAIRES, MODE) VALUES (0, 0, 'TOUS', 0, 1, 'PANIER')",
+                                 "INSERT INTO SIGN_PANIER (ID_SERVICE, PROFIL_SE, PLAFOND) VALUES (1, '" & Installation.PROFIL & "', 0)")
+                        ini.EcrireINI("GENERAL", "MailDefaut", "False")
+                        ' Outlook's folders lie in the user's data folder: here the test's.
+                        Environment.SetEnvironmentVariable("XDG_DATA_HOME", inst.Racine)
+                        Dim strErreur As String = Nothing
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules)
+                                modules.Transmission = True
+                                modules.Virement = True
+                                modules.Parapheur = True
+                            End Sub,
+                            Function(f)
+                                If ReponseCommune(f, strErreur) Then Return True
+                                If TypeOf f IsNot Mainform Then Return False
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                    Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiEnvoyerLeFichier.Links(0).PerformClick()
+                                    Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiAlerterSignataire.Links(0).PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        ' The unsigned file was not sent.
+                        Assert.Equal("Le fichier " & strFichier & " n'a pas été signé : il ne peut pas être envoyé.", r.Messages(0))
+                        Assert.Empty(Lancements(strJournal))
+
+                        ' The mail to the signer, with the file and the kind of its remittance.
+                        Dim courriels As String() = Directory.GetFiles(Path.Combine(inst.Racine, "Outlook", "Outbox"), "*.eml")
+                        Assert.Single(courriels)
+                        Dim strCourriel As String = File.ReadAllText(courriels(0))
+                        Assert.Contains("To: signataire@societe-essai.fr" & vbCrLf, strCourriel)
+                        Assert.Contains("Subject: =?utf-8?B?" & Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("Votre signature est requise pour le fichier : VIR160.TXT")) & "?=", strCourriel)
+                        Assert.Contains("un fichier de remise de Virements Domestiques est en attente de votre signature.", strCourriel)
+                    Finally
+                        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Nothing)
+                        ini.SupprimeINI("GENERAL", "MailDefaut")
+                        RetirerProgrammeDeTransmission(inst)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
 End Class
