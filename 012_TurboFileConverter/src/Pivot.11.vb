@@ -313,7 +313,7 @@ ReferenceNonTrouvee:
 
                 transactionCourante.Messages.Add("Le mandat correspondant n'existe pas. Création du mandat de référence '" & strReferenceMandat & "'")
                 transactionCourante.MandatCree = 1
-                intCreationMandat += 1
+                _intNbMandatCree += 1
 
                 If IsEmpty(strReferenceMandat, True) Then
                     transactionCourante.Messages.Add("La référence du nouveau mandat créé est vide, la conversion a été annulée")

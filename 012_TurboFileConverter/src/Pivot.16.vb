@@ -74,7 +74,7 @@ Partial Public Class Pivot
                     ' padding, as is the bank code below. The record is 160 characters only when
                     ' those pieces come out at 5, 11 and 5 characters.
                     strLigneTransaction = strLigneTransaction & Mid(transaction.DomiciliationBancaireDestinataire.BBAN, 6, 5) 'Code Guichet 
-                    strLigneTransaction = strLigneTransaction & Right(transaction.DomiciliationBancaireDestinataire.BBAN, 11) 'Numéro Compte 
+                    strLigneTransaction = strLigneTransaction & Mid(transaction.DomiciliationBancaireDestinataire.BBAN, 11, 11) 'Numéro Compte 
                     strLigneTransaction = strLigneTransaction & ComblerString(FormaterMontantRemise(transaction.Montant, 2), True, "0", 16) 'Montant prélevé
                     strLigneTransaction = strLigneTransaction & ComblerString(transaction.Libelle, False, " ", 31) 'Libellé
                     strLigneTransaction = strLigneTransaction & GetCodeBanqueFromRIB(transaction.DomiciliationBancaireDestinataire.BBAN) 'Code banque domiciliataire

@@ -1,12 +1,17 @@
 Public Class ConversionPrelevementsTests
     Inherits Installation
 
-    ''' <summary>A CFONB 160 file of direct debits (code 08): one batch of the issuer 654321, one debit of 50.00.</summary>
-    Private Function FichierPrelevementsCfonb160() As String
+    ''' <summary>A CFONB 160 file of direct debits (code 08): one batch of the issuer 654321, the debits given (else one of 50.00).</summary>
+    Private Function FichierPrelevementsCfonb160(ByVal ParamArray prelevements() As String) As String
+        If prelevements.Length = 0 Then prelevements = {Prelevement("DEBITEUR UN", "00002", "00098765432")}
         Return Fichier("PRE160.TXT",
-            Enregistrement(160, 1, "0308", 13, "654321", 26, "15015", 31, "SOCIETE CREANCIERE", 55, "PRE0001", 80, "E", 87, "00001", 92, "00012345678", 150, BANQUE_EMETTEUR),
-            Enregistrement(160, 1, "0608", 13, "654321", 19, "PRE000000001", 31, "DEBITEUR UN", 55, "AGENCE UN", 87, "00002", 92, "00098765432", 103, "0000000000005000", 119, "ABONNEMENT", 150, BANQUE_BENEFICIAIRE),
-            Enregistrement(160, 1, "0808", 13, "654321", 103, "0000000000005000"))
+            {Enregistrement(160, 1, "0308", 13, "654321", 26, "15015", 31, "SOCIETE CREANCIERE", 55, "PRE0001", 80, "E", 87, "00001", 92, "00012345678", 150, BANQUE_EMETTEUR)}.Concat(prelevements).Concat(
+            {Enregistrement(160, 1, "0808", 13, "654321", 103, "0000000000005000")}).ToArray())
+    End Function
+
+    ''' <summary>A debit record (06, code 08) of 50.00 from an account of the beneficiary's bank: its branch and number.</summary>
+    Private Shared Function Prelevement(ByVal strNom As String, ByVal strGuichet As String, ByVal strCompte As String) As String
+        Return Enregistrement(160, 1, "0608", 13, "654321", 19, "PRE" & Right(strCompte, 9), 31, strNom, 55, "AGENCE UN", 87, strGuichet, 92, strCompte, 103, "0000000000005000", 119, "ABONNEMENT", 150, BANQUE_BENEFICIAIRE)
     End Function
 
     Private Function Rapport() As String
@@ -84,6 +89,37 @@ Public Class ConversionPrelevementsTests
         NewPivot.ToSDD(strFichier & ".SDD")
 
         Assert.Equal("RUM" & Now.ToString("yy") & "000001", TransformeCStr(RecupererDonneeChamp(ModuleSEPADebitDirect.BDD, "MANDAT", "MANDAT_REF")))
+    End Sub
+
+    <Fact>
+    Public Sub ConversionCFONB160_Prelevements_DeuxMandatsCrees_RapportLesCompte()
+        Dim strFichier As String = FichierPrelevementsCfonb160(Prelevement("DEBITEUR UN", "00002", "00098765432"), Prelevement("DEBITEUR DEUX", "00011", "22222222222"))
+        General.gstrFileFrom = strFichier
+        General.gblnCreationCompteAuto = True
+
+        NewPivot.RemplirPivotCFONB_160(strFichier, Pivot.GetFileType(strFichier))
+        NewPivot.ToSDD(strFichier & ".SDD")
+
+        Assert.Equal(2, TransformeCInt(RecupererDonneesDataRow("SELECT COUNT(ID_MANDAT) FROM MANDAT", ModuleSEPADebitDirect.BDD)(0)))
+        Assert.Contains("2 mandats créés", RapportPivot())
+    End Sub
+
+    <Fact>
+    Public Sub ConversionCFONB160_Prelevements_PrelevementRejete_FichierERRAvecLeCompteSansLaCleRib()
+        ' The quota of mandates is reached: the debit from the account 30003 00011 22222222222 is rejected.
+        General.gintLimitMandat = 1 : General.gintNbMandat = 1
+        Dim strFichier As String = FichierPrelevementsCfonb160(Prelevement("DEBITEUR DEUX", "00011", "22222222222"))
+        General.gstrFileFrom = strFichier
+        General.gblnCreationCompteAuto = True
+        General.gstrFileErr = Path.Combine(strDossier, "PRE160.ERR")
+
+        NewPivot.RemplirPivotCFONB_160(strFichier, Pivot.GetFileType(strFichier))
+        NewPivot.ToSDD(strFichier & ".SDD")
+
+        Dim strLigne As String = File.ReadAllLines(General.gstrFileErr).Single(Function(l) l.StartsWith("06"))
+        Assert.Equal("DEBITEUR DEUX", Mid(strLigne, 31, 24).Trim())
+        Assert.Equal("00011", Mid(strLigne, 87, 5))
+        Assert.Equal("22222222222", Mid(strLigne, 92, 11))
     End Sub
 
 End Class
