@@ -93,19 +93,16 @@ Module InstantPayment
             Dim intIndice As Integer
             For Each objPaiement As SCTv4.PaymentInstructionInformation3 In objSCT.CstmrCdtTrfInitn.PmtInfCollection
 
-                ' Looks up the debtor BIC in REFBIP. When it is absent, the whole payment block is
-                ' appended to the non-instant file.
+                ' Looks up the debtor BIC in REFBIP. When it is absent, every transfer of the block
+                ' goes to the non-instant file.
                 BaseClient = TurboDLL.BaseDeDonnees.RecupererDonneesBaseMemoire(New String() {objPaiement.DbtrAgt.FinInstnId.BIC}, New String() {"BIC"}, TurboDLL.BaseDeDonnees.ListeBDDMemoire.REFBIP, True, Nothing)
-                If BaseClient Is Nothing OrElse BaseClient.Length = 0 Then
-                    objSCTSTD.CstmrCdtTrfInitn.PmtInfCollection.Add(objPaiement)
-                Else
 
                     For Each objCreditTrans As SCTv4.CreditTransferTransactionInformation10 In objPaiement.CdtTrfTxInfCollection
                         BaseRemplacement = TurboDLL.BaseDeDonnees.RecupererDonneesBaseMemoire(New String() {objCreditTrans.CdtrAgt.FinInstnId.BIC}, New String() {"BIC"}, TurboDLL.BaseDeDonnees.ListeBDDMemoire.REFBIP, True, Nothing)
-                        ' A transfer goes to the standard file when the creditor BIC is not in
-                        ' REFBIP or the amount is above LIMITE_MONTANT_IP. An amount exactly equal
-                        ' to the limit stays instant.
-                        If (BaseRemplacement Is Nothing OrElse BaseRemplacement.Length = 0) OrElse objCreditTrans.Amt.InstdAmt.Value > TurboDLL.General.LIMITE_MONTANT_IP Then
+                        ' A transfer goes to the standard file when the debtor or creditor BIC is
+                        ' not in REFBIP or the amount is above LIMITE_MONTANT_IP. An amount exactly
+                        ' equal to the limit stays instant.
+                        If (BaseClient Is Nothing OrElse BaseClient.Length = 0) OrElse (BaseRemplacement Is Nothing OrElse BaseRemplacement.Length = 0) OrElse objCreditTrans.Amt.InstdAmt.Value > TurboDLL.General.LIMITE_MONTANT_IP Then
 
                             objSCTSTD.CstmrCdtTrfInitn.PmtInfCollection(intIndice).CdtTrfTxInfCollection.Add(objCreditTrans)
                             ' The block's NbOfTxs is text, so it is parsed, incremented and
@@ -135,8 +132,6 @@ Module InstantPayment
                         ListeIndiceVidePaiementNonLimite.Add(intIndice)
                     End If
                     intIndice += 1
-
-                End If
 
             Next
 

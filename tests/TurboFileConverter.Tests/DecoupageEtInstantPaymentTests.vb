@@ -31,4 +31,41 @@ Public Class DecoupageEtInstantPaymentTests
         Assert.True(File.Exists(strFichier & ".bak"))
     End Sub
 
+    ''' <summary>Each payment block of a file as "debtor BIC:amounts", then the header's "count/sum".</summary>
+    Private Shared Function Lots(ByVal strFichier As String) As String()
+        Dim doc As New XmlDocument()
+        doc.Load(strFichier)
+        Dim ns As New XmlNamespaceManager(doc.NameTable)
+        ns.AddNamespace("p", NS_PAIN_001_001_03)
+        Return doc.SelectNodes("//p:PmtInf", ns).Cast(Of XmlNode).Select(Function(l) l.SelectSingleNode("p:DbtrAgt/p:FinInstnId/p:BIC", ns).InnerText & ":" &
+            String.Join(",", l.SelectNodes("p:CdtTrfTxInf/p:Amt/p:InstdAmt", ns).Cast(Of XmlNode).Select(Function(n) n.InnerText))).Concat(
+            {doc.SelectSingleNode("//p:GrpHdr/p:NbOfTxs", ns).InnerText & "/" & Double.Parse(doc.SelectSingleNode("//p:GrpHdr/p:CtrlSum", ns).InnerText, Globalization.CultureInfo.InvariantCulture).ToString(Globalization.CultureInfo.InvariantCulture)}).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub ConvertIP_BanqueDuDonneurDOrdreHorsREFBIP_SonLotEntierEnNonIP_LeLotSuivantSousSonPropreCompte()
+        Assert.True(ExecuterRequete("DELETE FROM REFBIP", ListeBDD.BPEURO, False) >= 0)
+        For Each strBic As String In {BIC_EMETTEUR, BIC_BENEFICIAIRE}
+            ExecuterRequete("INSERT INTO REFBIP (BIC) VALUES ('" & strBic & "')", ListeBDD.BPEURO, False)
+        Next
+        ' Two batches of the same two transfers: the first one's debtor bank (NOIPFRPP) is not in REFBIP.
+        Dim strFichier As String = FichierSCTv4("PAIE.SCT", 10D, 20.5D)
+        Dim doc As New XmlDocument()
+        doc.Load(strFichier)
+        Dim ns As New XmlNamespaceManager(doc.NameTable)
+        ns.AddNamespace("p", NS_PAIN_001_001_03)
+        Dim lot As XmlNode = doc.SelectSingleNode("//p:PmtInf", ns)
+        Dim premierLot As XmlNode = lot.Clone()
+        premierLot.SelectSingleNode("p:DbtrAgt/p:FinInstnId/p:BIC", ns).InnerText = "NOIPFRPP"
+        lot.ParentNode.InsertBefore(premierLot, lot)
+        doc.SelectSingleNode("//p:GrpHdr/p:NbOfTxs", ns).InnerText = "4"
+        doc.SelectSingleNode("//p:GrpHdr/p:CtrlSum", ns).InnerText = "61"
+        doc.Save(strFichier)
+
+        Assert.Equal(0, LancerConvertisseur("/convertIP=" & strFichier).Item1)
+
+        Assert.Equal({"NOIPFRPP:10,20.5", BIC_EMETTEUR & ":20.5", "3/51"}, Lots(Path.Combine(strDossier, "PAIE_NonIP.SCT")))
+        Assert.Equal({BIC_EMETTEUR & ":10", "1/10"}, Lots(Path.Combine(strDossier, "PAIE_IP.SCT")))
+    End Sub
+
 End Class
