@@ -762,6 +762,9 @@ Public Module General
             Log.i("--------------- 0] Initialisations")
             Log.i("")
 
+            ' The suite's settings (AUTH_SEV2: entries a statement carries...), for /releve as for the sync.
+            RecupererParametrageSuite()
+
             ' Se remmettre à jour les dates de récupération des relevés
             glstDateSynchro = RecuperationDateDeSynchro()
 

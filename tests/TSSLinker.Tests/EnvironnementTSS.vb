@@ -32,6 +32,7 @@ Public Class EnvironnementTSS
         gblnIntegrationImpayesAuto = False : gblnConversionOperationsCFONB = False : gblnIntegrationSEPAmail = False
         gstrId = Nothing : gstrCurrentCertificatePath = Nothing : gstrProfilsXMLForRequete = Nothing
         lstIdValnotraToResendData.Clear()
+        gintNbEcrituresReleveMax = 1
         Statistic.gCurrentStatistic = Nothing
         AccesModules.AccesModule.NumeroSerie.InitialiserAccesModule(Nothing)
         BaseDeDonnees.gstrCheminDonnees = strDonnees

@@ -120,6 +120,26 @@ Public Class TSSLinkerTests
     End Sub
 
     <Fact>
+    Public Sub Releve_envoie_autant_d_ecritures_que_le_permet_NB_ECR_REL_MAX()
+        Using env As New EnvironnementTSS()
+            env.PreparerSuite()
+            Dim intDosCode As Integer = env.CreerCompte()
+            CreerReleveIntegre(intDosCode)
+            ' Two more entries of the account (NB_ECR_REL_MAX is 10).
+            For Each strLibelle As String In {"PRLV EDF", "CB CARBURANT"}
+                EnvironnementTSS.Executer("INSERT INTO ECRITURE (DOS_CODE, ECR_DATEOPE, ECR_DATEVAL, ECR_CODEOPE, ECR_LIBELLE, ECR_MONTANT_TRANSMIS) VALUES (@P1, @P2, @P3, '01', @P4, -20)", ListeBDD.SE_RELW, intDosCode, #1/3/2024#, #1/3/2024#, strLibelle)
+            Next
+            gstrId = RecupererID()
+
+            Assert.True(TSSLinker.General.EnvoyerReleve(True))
+
+            Dim recu As ServeurTSS.MessageRecu = env.Serveur.Etat.Recus.Single(Function(r) r.Type = "USERS_RELEVE")
+            Dim releve As XElement = ServeurTSS.MessageTss.Lire(XDocument.Load(recu.Fichier).Root).Pieces.Single().Contenu()
+            Assert.Equal(3, releve.Descendants("EcritureReleve").Count())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Integration_integre_les_releves_du_dossier_AFB_puis_genere_les_soldes()
         Using env As New EnvironnementTSS()
             Dim intDosCode As Integer = env.CreerCompte()
