@@ -265,6 +265,7 @@ Public Class ZipClass
 
         UnNommeFichier = UnNommeFichier.Replace("\", "_")
         UnNommeFichier = UnNommeFichier.Replace(":", "_")
+        UnNommeFichier = UnNommeFichier.Replace("/", "_")
         UnNommeFichier = UnNommeFichier.Replace("__", "_")
         UnNommeFichier = UnNommeFichier.Replace(" ", "_")
 

@@ -91,6 +91,30 @@ Public Class RestaurationTests
     End Sub
 
     <Fact>
+    Public Sub Cle_du_profil_nommee_par_un_chemin_Linux_sauvegardee_dans_Keys_puis_restauree()
+        ' The profile's key named with a Linux path, then a new backup.
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_ETEW.accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = "UPDATE PROFILS SET CONFIG_CERT_AUTH = ?, CONFIG_CERT_ENCR = ?"
+                cmd.Parameters.AddWithValue("@AUTH", "PKCS12;" & inst.Cle)
+                cmd.Parameters.AddWithValue("@ENCR", "PKCS12;" & inst.Cle)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        inst.SauvegardeAuto()
+        LanceurSauvegarde.ListeFichiersNormalementPresentDansLaSauvegarde.Clear()
+        Dim strCle As String = inst.Cle.Replace("/", "_")
+        Assert.Contains("Keys/" & strCle, Installation.Contenu(strArchive))
+
+        RestaurationManuelle(strArchive)
+
+        ' The restore puts the archive's files other than the bases beside the program.
+        Assert.Equal("La restauration s'est terminée avec succès.", strFin)
+        Assert.Equal({1, 2, 3, 4}, File.ReadAllBytes(Path.Combine(inst.Programme, strCle)))
+    End Sub
+
+    <Fact>
     Public Sub Echec_de_la_decompression_remet_les_fichiers_BAK()
         ' SE_TSS.accdb can't be written back: a folder stands at its place.
         File.Delete(Path.Combine(inst.Donnees, "SE_TSS.accdb"))
