@@ -127,6 +127,12 @@ Partial Module Recherche
                     Case TurboDLL.AccesModules.ListeModule.ModuleVIRINT.VIRINT_HISTORIQUE
                 End Select
 
+            Case TurboDLL.AccesModules.ListeModule.ModuleMT101.ValeurModule
+                ' The group screen's toolbar reads its group list from the first refresh.
+                If General.gstrNoeudSelectionne = TurboDLL.AccesModules.ListeModule.ModuleMT101.MT101_GROUPE_BENEF AndAlso (lcselectionMt101GroupesDeBenef Is Nothing OrElse lcselectionMt101GroupesDeBenef.Parent Is Nothing) Then
+                    RechercheCreerPanelRechercheMT101_GROUPE_BENEF()
+                End If
+
             Case TurboDLL.AccesModules.ListeModule.ModulePrelevement.ValeurModule
                 Select Case General.gstrNoeudSelectionne
                     Case TurboDLL.AccesModules.ListeModule.ModulePrelevement.PREL_PRELEVEMENT_EN_ATTENTE

@@ -99,6 +99,8 @@ Partial Module Recherche
         lueselectionEuroPrelGestionDesMandatsPourLeGroupe.Properties.ShowHeader = False
         lueselectionEuroPrelGestionDesMandatsPourLeGroupe.Size = New System.Drawing.Size(174, 20)
         lueselectionEuroPrelGestionDesMandatsPourLeGroupe.TabIndex = 8
+        ' Every group, until the panel fills the list: the mandates' query reads it from the first refresh.
+        lueselectionEuroPrelGestionDesMandatsPourLeGroupe.EditValue = "TOUS"
         '
         'lueselectionEuroPrelGestionDesMandatsPourLICS
         '

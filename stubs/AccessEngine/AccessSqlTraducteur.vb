@@ -6,6 +6,7 @@
 ' Format, Val, CStr, Left, Mid, InStr...) are mapped. CREATE TABLE and ALTER TABLE take the Access
 ' types (COUNTER, LONG, TEXT(n), MEMO, YESNO, DATETIME, CURRENCY...); text columns compare without
 ' regard to case, as in Access. The columns that an UPDATE sets lose their table's name (SET t.x =).
+' An INSERT INTO t SELECT without a list of columns fills t's columns by the selection's names.
 Imports System.Collections.Concurrent
 Imports System.Text
 
@@ -250,6 +251,12 @@ Friend NotInheritable Class AccessSqlTraducteur
         ElseIf CourantEst("UPDATE") Then
             RetirerTableDesColonnesAffectees()
             Ajouter(res, Sequence(), Nothing, False)
+        ElseIf CourantEst("INSERT") AndAlso Suivant(3) IsNot Nothing AndAlso Suivant(3).Est("SELECT") AndAlso NomsDeLaSelection(4) IsNot Nothing Then
+            ' INSERT INTO t SELECT ... without a list of columns: Access fills t's columns by the
+            ' names the selection gives, SQLite by their order.
+            Dim strTete As String = "INSERT INTO " & Nom(_j(2)) & " (" & String.Join(", ", NomsDeLaSelection(4)) & ") "
+            _i = 3
+            Ajouter(res, strTete & Sequence(), Nothing, False)
         ElseIf CourantEst("DROP") AndAlso Suivant(1) IsNot Nothing AndAlso Suivant(1).Est("INDEX") Then
             ' DROP INDEX i ON t
             _i += 2
@@ -258,6 +265,42 @@ Friend NotInheritable Class AccessSqlTraducteur
             Ajouter(res, Sequence(), Nothing, False)
         End If
     End Sub
+
+    ''' <summary>
+    ''' The names of the columns of the selection list that starts at token k (its alias, or the
+    ''' column's own name), Nothing when one has none (*, an expression without alias).
+    ''' </summary>
+    Private Function NomsDeLaSelection(ByVal k As Integer) As List(Of String)
+        Dim noms As New List(Of String)
+        Dim intProfondeur As Integer = 0
+        Dim dernier As Jeton = Nothing
+        Dim intElements As Integer = 0
+        While k < _j.Count
+            Dim t As Jeton = _j(k)
+            If t.Est("(") Then intProfondeur += 1
+            If t.Est(")") Then intProfondeur -= 1
+            If noms.Count = 0 AndAlso intElements = 0 AndAlso (t.Est("DISTINCT") OrElse t.Est("DISTINCTROW")) Then
+                k += 1
+                Continue While
+            End If
+            If intProfondeur = 0 AndAlso (t.Est(",") OrElse t.Est("FROM")) Then
+                If dernier Is Nothing OrElse intElements = 0 Then Return Nothing
+                noms.Add(Nom(dernier))
+                dernier = Nothing
+                intElements = 0
+                If t.Est("FROM") Then Return noms
+            ElseIf intProfondeur = 0 AndAlso (t.Genre = Genre.Mot OrElse t.Genre = Genre.Crochet) AndAlso Not _motsClause.Contains(t.Texte) AndAlso (k + 1 >= _j.Count OrElse Not _j(k + 1).Est("(")) Then
+                ' A column (t.col counts as col) or the alias after AS.
+                If intElements = 0 OrElse _j(k - 1).Est(".") OrElse _j(k - 1).Est("AS") Then dernier = t Else dernier = Nothing
+                intElements += 1
+            Else
+                If Not t.Est(".") AndAlso Not (intProfondeur = 0 AndAlso t.Est("AS")) Then dernier = Nothing
+                intElements += 1
+            End If
+            k += 1
+        End While
+        Return Nothing
+    End Function
 
     ''' <summary>
     ''' An UPDATE of several tables (UPDATE t1, t2 SET ... WHERE ..., or UPDATE t1 INNER JOIN t2 ON c

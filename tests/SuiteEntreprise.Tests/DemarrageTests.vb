@@ -183,24 +183,26 @@ Public Class DemarrageTests
     End Sub
 
     <Fact>
-    Public Sub PanneauDesModules_ChaqueEcranDeChaqueModuleSOuvreSansErreur()
+    Public Sub PanneauDesModules_ChaqueEcranDeChaqueModuleMontreSaPropreGrille()
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
+                    inst.AjouterCompte("TPFW", "GTVW", "GTAW", "TRVW", "VIREUR", "VIRINT", "RFT", "SCT", "SDD", "B2B", "SMR")
                     Dim erreurs As New List(Of String)
                     Dim intEcrans As Integer
-                    inst.Demarrer(
+                    Dim r As Repondeur = inst.Demarrer(
                         Sub(modules)
                             For Each p As Reflection.PropertyInfo In GetType(AccesNumeroSerie).GetProperties()
                                 If p.PropertyType Is GetType(Boolean) Then p.SetValue(modules, True)
                             Next
                         End Sub,
                         Function(f)
-                            ' "Aucune société n'est paramétrée..." (the company has no account): No.
-                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
+                            If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.Close() : Return True
                             If TypeOf f Is FormChargement Then Return False
-                            If TypeOf f IsNot Mainform Then f.Close() : Return True
-                            ' The user opens each module, then each screen of its panel.
+                            If f.GetType().Name.StartsWith("FormAttente") Then Return False
+                            If TypeOf f IsNot Mainform Then erreurs.Add("fenêtre " & f.GetType().Name) : f.Close() : Return True
+                            ' The user opens each module, then each screen of its panel: its grid's page shows.
                             Dim m As Mainform = DirectCast(f, Mainform)
                             For Each g As DevExpress.XtraNavBar.NavBarGroup In m.nbcModulesFrame1.Groups
                                 If Not g.Visible Then Continue For
@@ -214,6 +216,10 @@ Public Class DemarrageTests
                                     Try
                                         m.nbcModulesFrame1.SelectedLink = l
                                         intEcrans += 1
+                                        ' Its grid's page, or for a screen without grid its detail's page.
+                                        Dim n As ComponentFactory.Krypton.Navigator.KryptonNavigator = If(m.knFrame2.Pages.Cast(Of ComponentFactory.Krypton.Navigator.KryptonPage)().Any(Function(p) p.Name = "kpFrame2_" & General.gstrNoeudSelectionne), m.knFrame2, m.knFrame3)
+                                        Dim strPage As String = If(n.SelectedPage Is Nothing, "rien", n.SelectedPage.Name)
+                                        If Not strPage.EndsWith("_" & General.gstrNoeudSelectionne) Then erreurs.Add(g.Name & "/" & l.Item.Name & " (" & General.gstrNoeudSelectionne & ") montre " & strPage)
                                     Catch ex As Exception
                                         erreurs.Add(l.Item.Name & " : " & ex.ToString())
                                     End Try
@@ -222,7 +228,7 @@ Public Class DemarrageTests
                             m.Close()
                             Return True
                         End Function)
-                    Assert.True(erreurs.Count = 0, String.Join(vbLf, erreurs))
+                    Assert.True(erreurs.Count = 0, String.Join(vbLf, erreurs) & vbLf & String.Join(vbLf, r.Messages))
                     Assert.True(intEcrans > 90, intEcrans & " écrans")
                 End Using
             End Sub)

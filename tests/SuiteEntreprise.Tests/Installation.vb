@@ -68,6 +68,33 @@ Public Class Installation
         configuration.Serialize(Config, True)
     End Sub
 
+    ''' <summary>
+    ''' Gives the company a bank account (RIB, IBAN and BIC of a French bank) open to the modules of
+    ''' the application codes given (NO_EMETTEUR: TPFW, GTVW, GTAW, TRVW, VIREUR, VIRINT, RFT, SCT,
+    ''' SDD, B2B, SMR), as FormCompte records it; returns its DOS_CODE.
+    ''' </summary>
+    Public Function AjouterCompte(ByVal ParamArray strApplications As String()) As Integer
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(Donnees, "SE_SOCW.accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_AGENCE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_IBAN, DOS_BIC, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
+                    "SELECT SOC_CODE, 'COMPTE COURANT', 'BANQUE ESSAI', 'PARIS', '30004', '00123', '00012345678', '43', 'FR7630004001230001234567843', 'BNPAFRPPXXX', 'EUR', 'FR', 2 FROM SOCIETE"
+                Assert.Equal(1, cmd.ExecuteNonQuery())
+                cmd.CommandText = "SELECT MAX(DOS_CODE) FROM DOMICILIATION_SOCIETE"
+                Dim intCompte As Integer = CInt(cmd.ExecuteScalar())
+                cmd.CommandText = "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE, DOS_EMETTEUR) VALUES (?, ?, ?)"
+                For Each strApplication As String In strApplications
+                    cmd.Parameters.Clear()
+                    cmd.Parameters.AddWithValue("@p0", intCompte)
+                    cmd.Parameters.AddWithValue("@p1", strApplication)
+                    cmd.Parameters.AddWithValue("@p2", If(strApplication = "SDD" OrElse strApplication = "B2B", "FR12ZZZ123456", "123456"))
+                    cmd.ExecuteNonQuery()
+                Next
+                Return intCompte
+            End Using
+        End Using
+    End Function
+
     Private Function NouveauProfil(ByVal strNom As String, ByVal strMotDePasse As String) As PROFILS
         Dim oui As String = TurboDLL.General.Crypter("oui")
         Dim non As String = TurboDLL.General.Crypter("non")

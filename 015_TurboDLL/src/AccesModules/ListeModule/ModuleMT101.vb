@@ -7,14 +7,14 @@ Namespace AccesModules.ListeModule
     ''' </summary>
     Public Module ModuleMT101
 
-        Public Const MT101_VIREMENT_EN_ATTENTE As String = "1301"
-        Public Const MT101_BENEFICIAIRES As String = "1302"
-        Public Const MT101_BANQUE As String = "1303"
-        Public Const MT101_PAYS_DEVISES As String = "1304"
-        Public Const MT101_GROUPE_BENEF As String = "1305"
-        Public Const MT101_VIREMENTS_GROUPES As String = "1306"
-        Public Const MT101_EN_COURS As String = "1307"
-        Public Const MT101_HISTORIQUE As String = "1308"
+        Public Const MT101_VIREMENT_EN_ATTENTE As String = "RFT1"
+        Public Const MT101_BENEFICIAIRES As String = "RFT2"
+        Public Const MT101_BANQUE As String = "RFT3"
+        Public Const MT101_PAYS_DEVISES As String = "RFT4"
+        Public Const MT101_GROUPE_BENEF As String = "RFT5"
+        Public Const MT101_VIREMENTS_GROUPES As String = "RFT6"
+        Public Const MT101_EN_COURS As String = "RFT7"
+        Public Const MT101_HISTORIQUE As String = "RFT8"
 
         Public Function ValeurModule() As String
             Return "13"

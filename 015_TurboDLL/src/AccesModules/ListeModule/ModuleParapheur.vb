@@ -7,8 +7,8 @@ Namespace AccesModules.ListeModule
     ''' </summary>
     Public Module ModuleParapheur
 
-        Public Const PARAPH_FICHIERS_EN_ATTENTE As String = "1501"
-        Public Const PARAPH_HISTORIQUE As String = "1502"
+        Public Const PARAPH_FICHIERS_EN_ATTENTE As String = "PARAPH1"
+        Public Const PARAPH_HISTORIQUE As String = "PARAPH2"
 
         Public Function ValeurModule() As String
             Return "15"

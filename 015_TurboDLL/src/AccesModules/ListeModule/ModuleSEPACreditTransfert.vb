@@ -7,13 +7,13 @@ Namespace AccesModules.ListeModule
     ''' </summary>
     Public Module ModuleSEPACreditTransfert
 
-        Public Const SCT_EN_ATTENTE As String = "1001"
-        Public Const SCT_BENEFICIAIRES As String = "1002"
-        Public Const SCT_BANQUE As String = "1003"
-        Public Const SCT_GROUPE_BENEF As String = "1004"
-        Public Const SCT_GROUPES As String = "1005"
-        Public Const SCT_EN_COURS As String = "1006"
-        Public Const SCT_HISTORIQUE As String = "1007"
+        Public Const SCT_EN_ATTENTE As String = "SCT1"
+        Public Const SCT_BENEFICIAIRES As String = "SCT2"
+        Public Const SCT_BANQUE As String = "SCT3"
+        Public Const SCT_GROUPE_BENEF As String = "SCT4"
+        Public Const SCT_GROUPES As String = "SCT5"
+        Public Const SCT_EN_COURS As String = "SCT6"
+        Public Const SCT_HISTORIQUE As String = "SCT7"
 
         Public Function ValeurModule() As String
             Return "10"

@@ -7,15 +7,15 @@ Namespace AccesModules.ListeModule
     ''' </summary>
     Public Module ModuleSEPADebitDirect
 
-        Public Const SDD_EN_ATTENTE As String = "1101"
-        Public Const SDD_DESTINATAIRES As String = "1102"
-        Public Const SDD_BANQUE As String = "1103"
-        Public Const SDD_GROUPE_DEST As String = "1104"
-        Public Const SDD_GENERATION_AUTOMATIQUE As String = "1105"
-        Public Const SDD_GROUPES As String = "1106"
-        Public Const SDD_EN_COURS As String = "1107"
-        Public Const SDD_HISTORIQUE As String = "1108"
-        Public Const SDD_GESTION_DES_MANDATS As String = "1109"
+        Public Const SDD_EN_ATTENTE As String = "SDD1"
+        Public Const SDD_DESTINATAIRES As String = "SDD2"
+        Public Const SDD_BANQUE As String = "SDD3"
+        Public Const SDD_GROUPE_DEST As String = "SDD4"
+        Public Const SDD_GENERATION_AUTOMATIQUE As String = "SDD5"
+        Public Const SDD_GROUPES As String = "SDD6"
+        Public Const SDD_EN_COURS As String = "SDD7"
+        Public Const SDD_HISTORIQUE As String = "SDD8"
+        Public Const SDD_GESTION_DES_MANDATS As String = "SDD9"
 
         Public Function ValeurModule() As String
             Return "11"

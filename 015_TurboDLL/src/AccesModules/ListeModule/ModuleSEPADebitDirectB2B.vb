@@ -7,15 +7,15 @@ Namespace AccesModules.ListeModule
     ''' </summary>
     Public Module ModuleSEPADebitDirectB2B
 
-        Public Const SDD_B2B_EN_ATTENTE As String = "1601"
-        Public Const SDD_B2B_DESTINATAIRES As String = "1602"
-        Public Const SDD_B2B_BANQUE As String = "1603"
-        Public Const SDD_B2B_GROUPE_DEST As String = "1604"
-        Public Const SDD_B2B_GENERATION_AUTOMATIQUE As String = "1605"
-        Public Const SDD_B2B_GROUPES As String = "1606"
-        Public Const SDD_B2B_EN_COURS As String = "1607"
-        Public Const SDD_B2B_HISTORIQUE As String = "1608"
-        Public Const SDD_B2B_GESTION_DES_MANDATS As String = "1609"
+        Public Const SDD_B2B_EN_ATTENTE As String = "B2B1"
+        Public Const SDD_B2B_DESTINATAIRES As String = "B2B2"
+        Public Const SDD_B2B_BANQUE As String = "B2B3"
+        Public Const SDD_B2B_GROUPE_DEST As String = "B2B4"
+        Public Const SDD_B2B_GENERATION_AUTOMATIQUE As String = "B2B5"
+        Public Const SDD_B2B_GROUPES As String = "B2B6"
+        Public Const SDD_B2B_EN_COURS As String = "B2B7"
+        Public Const SDD_B2B_HISTORIQUE As String = "B2B8"
+        Public Const SDD_B2B_GESTION_DES_MANDATS As String = "B2B9"
 
         Public Function ValeurModule() As String
             Return "16"

@@ -6,15 +6,15 @@ Namespace AccesModules.ListeModule
     ''' </summary>
     Public Module ModuleSEPAmailRUBIS
 
-        Public Const SMR_EN_ATTENTE As String = "1701"
-        Public Const SMR_DESTINATAIRES As String = "1702"
-        Public Const SMR_GROUPE_DEST As String = "1703"
-        Public Const SMR_GENERATION_AUTO As String = "1704"
-        Public Const SMR_GROUPES As String = "1705"
-        Public Const SMR_EN_COURS As String = "1706"
-        Public Const SMR_HISTORIQUE As String = "1707"
-        Public Const SMR_INFOS_COMPLEMENTAIRES As String = "1708"
-        Public Const SMR_SUIVI_FLUX As String = "1709"
+        Public Const SMR_EN_ATTENTE As String = "SMR1"
+        Public Const SMR_DESTINATAIRES As String = "SMR2"
+        Public Const SMR_GROUPE_DEST As String = "SMR3"
+        Public Const SMR_GENERATION_AUTO As String = "SMR4"
+        Public Const SMR_GROUPES As String = "SMR5"
+        Public Const SMR_EN_COURS As String = "SMR6"
+        Public Const SMR_HISTORIQUE As String = "SMR8"
+        Public Const SMR_INFOS_COMPLEMENTAIRES As String = "SMR9"
+        Public Const SMR_SUIVI_FLUX As String = "SMR7"
 
         Public Function ValeurModule() As String
             Return "17"

@@ -6,12 +6,12 @@ Namespace AccesModules.ListeModule
     ''' </summary>
     Public Module ModuleTresorerie
 
-        Public Const TRESO_RAPPROCHEMENT As String = "1201"
-        Public Const TRESO_GROUPE_DE_COMPTE As String = "1202"
-        Public Const TRESO_VIREMENTS_EQUILIBRAGE As String = "1203"
-        Public Const TRESO_HISTORIQUE_VIREMENTS_EQUILIBRAGE As String = "1204"
-        Public Const TRESO_PLACEMENT_EXCEDENT As String = "1205"
-        Public Const TRESO_HISTORIQUE_PLACEMENT As String = "1206"
+        Public Const TRESO_RAPPROCHEMENT As String = "TRESORAPPRO"
+        Public Const TRESO_GROUPE_DE_COMPTE As String = "TRESOGROUPECOMPTE"
+        Public Const TRESO_VIREMENTS_EQUILIBRAGE As String = "TRESOVIREQUI"
+        Public Const TRESO_HISTORIQUE_VIREMENTS_EQUILIBRAGE As String = "TRESOHISTOVIREQUI"
+        Public Const TRESO_PLACEMENT_EXCEDENT As String = "TRESOPLACEMENT"
+        Public Const TRESO_HISTORIQUE_PLACEMENT As String = "TRESOHISTOPLACEMENT"
 
         Public Function BDD() As BaseDeDonnees.ListeBDD
             Return BaseDeDonnees.ListeBDD.SE_TRESORERIE
