@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Answers the program's windows from the test thread, as a user would: a Windows Forms timer
 ''' takes the window on top (the last visible one) and hands it to the test's answer. A window
-''' still open when the time is up is closed with Ignore, so that a test never hangs.
+''' still open when the time is up is closed (a dialog with Ignore), so that a test never hangs.
 ''' </summary>
 Public NotInheritable Class Repondeur
     Implements IDisposable
@@ -45,10 +45,12 @@ Public NotInheritable Class Repondeur
             If f.Visible Then dessus = f
         Next
         If DateTime.Now > fin Then
-            minuterie.Stop()
             If Erreur Is Nothing Then Erreur = New TimeoutException("Fenêtre restée ouverte : " & If(dessus Is Nothing, "(aucune)", dessus.GetType().Name & " " & If(EstMessage(dessus), TexteMessage(dessus), dessus.Text)))
+            ' Every window is closed, at each tick while any opens (the main window's closing may ask a question).
+            If Application.OpenForms.Count = 0 Then minuterie.Stop()
             For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
                 f.DialogResult = DialogResult.Ignore
+                If Not f.Modal Then f.Close()
             Next
             Return
         End If
