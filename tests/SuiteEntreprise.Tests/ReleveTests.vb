@@ -4,60 +4,171 @@ Public Class ReleveTests
     Private Const CB As String = "30004"
     Private Const CG As String = "00123"
     Private Const COMPTE As String = "00012345678"
+    Private Const COMPTE2 As String = "00087654321"
 
     ''' <summary>A 120-character CFONB record of the test account: code, date, label, amount (cents, sign in the last character).</summary>
-    Private Shared Function Enregistrement(ByVal strCode As String, ByVal strCodeOpe As String, ByVal strDate As String, ByVal strLibelle As String, ByVal lngCentimes As Long) As String
+    Private Shared Function Enregistrement(ByVal strCode As String, ByVal strCodeOpe As String, ByVal strDate As String, ByVal strLibelle As String, ByVal lngCentimes As Long, Optional ByVal strCompte As String = COMPTE) As String
         Dim strMontant As String = Math.Abs(lngCentimes).ToString().PadLeft(14, "0"c)
         Dim intChiffre As Integer = CInt(strMontant.Substring(13))
         Dim chrSigne As Char = If(lngCentimes >= 0, If(intChiffre = 0, "{"c, ChrW(64 + intChiffre)), If(intChiffre = 0, "}"c, ChrW(73 + intChiffre)))
-        Dim strLigne As String = strCode & CB & "    " & CG & "EUR2 " & COMPTE & strCodeOpe.PadRight(2) & strDate & "  " & If(strCode = "04", strDate, "      ") &
+        Dim strLigne As String = strCode & CB & "    " & CG & "EUR2 " & strCompte & strCodeOpe.PadRight(2) & strDate & "  " & If(strCode = "04", strDate, "      ") &
             strLibelle.PadRight(31) & "  " & "0000001" & "  " & strMontant.Substring(0, 13) & chrSigne & "REF".PadRight(16)
         Assert.Equal(120, strLigne.Length)
         Return strLigne
     End Function
 
     <Fact>
-    Public Sub FichiersAIntegrer_MontreLeFichierCFONB120DuDossierAFB()
+    Public Sub FichiersAIntegrer_MontreLeFichierCFONB120DuDossierAFB_EtRefuseUnFichierDEnregistrementsDe100Caracteres()
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
-                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SOCW.accdb"))
-                        cnx.Open()
-                        Using cmd As OleDbCommand = cnx.CreateCommand()
-                            cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
-                                "SELECT SOC_CODE, ?, ?, ?, ?, ?, ?, 'EUR', 'FR', 2 FROM SOCIETE"
-                            For Each v As String In {"COMPTE ESSAI", "BANQUE ESSAI", CB, CG, COMPTE, TurboDLL.General.GeneralControlerRib(CB & CG & COMPTE & "00")}
-                                cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
-                            Next
-                            Assert.Equal(1, cmd.ExecuteNonQuery())
-                        End Using
-                    End Using
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
                     File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "RELEVE.EXT"), {
                         Enregistrement("01", "", "011126", "", 100000),
                         Enregistrement("04", "01", "021126", "PRELEVEMENT ESSAI", -15000),
                         Enregistrement("04", "05", "031126", "VIREMENT RECU ESSAI", 25000),
                         Enregistrement("07", "", "031126", "", 110000)})
+                    ' A file whose records are cut at 100 characters.
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "COURT.EXT"), {
+                        Enregistrement("01", "", "011126", "", 100000).Substring(0, 100),
+                        Enregistrement("07", "", "031126", "", 100000).Substring(0, 100)})
 
-                    Dim intFichiers As Integer = -1
-                    Dim strErreur As String = Nothing
-                    Dim r As Repondeur = inst.Demarrer(
-                        Sub(modules) modules.Releve = True,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f IsNot Mainform Then Return False
-                            ' The user opens the statements module on its files to integrate.
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            m.nbcModulesFrame1.ActiveGroup = m.nbgREL
-                            m.nbcModulesFrame1.SelectedLink = m.nbgREL.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)().First(Function(l) l.Item Is m.nbi_RelFichiersAIntegrer)
-                            intFichiers = DataGrid1.gvFrame2ReleveFichiersAIntegrer.RowCount
-                            f.Close()
-                            Return True
-                        End Function)
-                    Assert.Null(strErreur)
-                    Assert.Equal(1, intFichiers)
+                    Dim lstFichiers As New List(Of String)
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            ' The user opens the statements module on its files to integrate, then integrates the short one.
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveFichiersAIntegrer
+                            For i As Integer = 0 To gv.RowCount - 1
+                                lstFichiers.Add(gv.GetDataRow(i)("NOM_FICHIER").ToString() & " " & gv.GetDataRow(i)("COMMENTAIRE").ToString())
+                                If gv.GetDataRow(i)("NOM_FICHIER").ToString() = "COURT.EXT" Then gv.FocusedRowHandle = i
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                        End Sub)
+                    Assert.Equal(2, lstFichiers.Count)
+                    Assert.Contains(lstFichiers, Function(s) s.StartsWith("COURT.EXT") AndAlso s.Contains("Erreur 1003"))
+                    Assert.Contains(lstFichiers, Function(s) s.StartsWith("RELEVE.EXT") AndAlso Not s.Contains("Erreur"))
+                    Assert.Equal(0, Lire(inst, "SELECT REL_NUM FROM RELEVE").Rows.Count)
+                    Assert.True(File.Exists(Path.Combine(inst.Racine, "AFB", "COURT.EXT")))
                 End Using
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Integrer_ReleveCFONB120DeDeuxComptes_ExtraitsEtEcrituresEnBase_FichierArchive_PuisRefuseUneSecondeFois()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    CreerCompte(inst, "COMPTE DEUX", COMPTE2)
+                    Dim strFichier As String = Path.Combine(inst.Racine, "AFB", "RELEVE.EXT")
+                    File.WriteAllLines(strFichier, {
+                        Enregistrement("01", "", "011126", "", 100000),
+                        Enregistrement("04", "01", "021126", "PRELEVEMENT ESSAI", -15000),
+                        Enregistrement("04", "05", "031126", "VIREMENT RECU ESSAI", 25000),
+                        Enregistrement("07", "", "031126", "", 110000),
+                        Enregistrement("01", "", "011126", "", 50000, COMPTE2),
+                        Enregistrement("04", "01", "021126", "CHEQUE ESSAI", -2000, COMPTE2),
+                        Enregistrement("07", "", "031126", "", 48000, COMPTE2)})
+                    Dim strArchive As String = Path.Combine(inst.Racine, "AFB", "ARCHIVES", "RELEVE.EXT")
+                    Dim intFichiersApres As Integer = -1
+                    Dim lstEcrituresGrille As New List(Of String)
+                    Dim apercus As New List(Of String)
+                    Dim r As Repondeur = Essayer(inst, apercus,
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            intFichiersApres = DataGrid1.gvFrame2ReleveFichiersAIntegrer.RowCount
+                            Ouvrir(m, m.nbi_RelEcritures)
+                            For i As Integer = 0 To DataGrid1.gvFrame2ReleveEcritures.RowCount - 1
+                                Dim dr As DataRow = DataGrid1.gvFrame2ReleveEcritures.GetDataRow(i)
+                                lstEcrituresGrille.Add(dr("LIBREF").ToString() & " " & dr("ECR_MONTANT_DEBIT").ToString() & "/" & dr("ECR_MONTANT_CREDIT").ToString())
+                            Next
+                            ' The same file again, from the grid's menu.
+                            File.Copy(strArchive, strFichier)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            m.tsmiGCFrame2IntegrerReleve.PerformClick()
+                        End Sub)
+
+                    Assert.Equal(0, intFichiersApres)
+                    Assert.Contains("CHEQUE ESSAI / REF 20/", lstEcrituresGrille)
+                    Dim releves As DataTable = Lire(inst, "SELECT DOS_CODE, REL_DATE_DEBUT, REL_SOLDE_DEBUT, REL_DATE_FIN, REL_SOLDE_FIN FROM RELEVE ORDER BY REL_NUM")
+                    Assert.Equal({"1 01/11/2026 1000 03/11/2026 1100", "2 01/11/2026 500 03/11/2026 480"},
+                                 releves.Rows.Cast(Of DataRow).Select(Function(d) d(0).ToString() & " " & CDate(d(1)).ToString("dd/MM/yyyy") & " " & CDbl(d(2)).ToString() & " " & CDate(d(3)).ToString("dd/MM/yyyy") & " " & CDbl(d(4)).ToString()).ToArray())
+                    Dim ecritures As DataTable = Lire(inst, "SELECT DOS_CODE, ECR_DATEOPE, ECR_CODEOPE, ECR_LIBELLE, ECR_MONTANT_TRANSMIS, ECR_DATEVAL FROM ECRITURE ORDER BY ECR_NUM")
+                    Assert.Equal({"1 02/11/2026 01 PRELEVEMENT ESSAI -150 02/11/2026", "1 03/11/2026 05 VIREMENT RECU ESSAI 250 03/11/2026", "2 02/11/2026 01 CHEQUE ESSAI -20 02/11/2026"},
+                                 ecritures.Rows.Cast(Of DataRow).Select(Function(d) d(0).ToString() & " " & CDate(d(1)).ToString("dd/MM/yyyy") & " " & CStr(d(2)) & " " & CStr(d(3)) & " " & CDbl(d(4)).ToString() & " " & CDate(d(5)).ToString("dd/MM/yyyy")).ToArray())
+                    Assert.Contains("Fichier traité : RELEVE.EXT", apercus(0))
+                    ' The second time, the statements don't follow the integrated ones: refused, the file stays.
+                    Assert.Contains(r.Messages, Function(s) s.Contains("ne se suivent pas"))
+                    Assert.Contains("Fichier rejeté : RELEVE.EXT", apercus(1))
+                    Assert.True(File.Exists(strFichier))
+                    Assert.Equal(3, Lire(inst, "SELECT ECR_NUM FROM ECRITURE").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Starts the suite with the statements module and runs the user's actions on the main window:
+    ''' messages answered OK, each print preview's text kept in apercus and the preview closed, an
+    ''' error window failing the test.
+    ''' </summary>
+    Private Shared Function Essayer(ByVal inst As Installation, ByVal apercus As List(Of String), ByVal actions As Action(Of Mainform), Optional ByVal autres As Func(Of Form, Boolean) = Nothing) As Repondeur
+        Dim strErreur As String = Nothing
+        Dim r As Repondeur = inst.Demarrer(
+            Sub(modules) modules.Releve = True,
+            Function(f)
+                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                If TypeOf f Is FormImpressionDevExpress Then
+                    Using ms As New MemoryStream
+                        DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem.ExportToText(ms)
+                        apercus.Add(Text.Encoding.UTF8.GetString(ms.ToArray()))
+                    End Using
+                    f.Close()
+                    Return True
+                End If
+                If TypeOf f IsNot Mainform Then Return autres IsNot Nothing AndAlso autres(f)
+                Try
+                    actions(DirectCast(f, Mainform))
+                Finally
+                    f.Close()
+                End Try
+                Return True
+            End Function)
+        Assert.Null(strErreur)
+        Return r
+    End Function
+
+    Private Shared Sub CreerCompte(ByVal inst As Installation, ByVal strIntitule As String, ByVal strCompte As String)
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SOCW.accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
+                    "SELECT SOC_CODE, ?, ?, ?, ?, ?, ?, 'EUR', 'FR', 2 FROM SOCIETE"
+                For Each v As String In {strIntitule, "BANQUE ESSAI", CB, CG, strCompte, TurboDLL.General.GeneralControlerRib(CB & CG & strCompte & "00")}
+                    cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
+                Next
+                Assert.Equal(1, cmd.ExecuteNonQuery())
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Lire(ByVal inst As Installation, ByVal strRequete As String, Optional ByVal strBase As String = "SE_RELW.accdb") As DataTable
+        Dim dt As New DataTable
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase))
+            cnx.Open()
+            Using da As New OleDbDataAdapter(strRequete, cnx)
+                da.Fill(dt)
+            End Using
+        End Using
+        Return dt
+    End Function
+
+    ''' <summary>The user clicks a node of the statements module.</summary>
+    Private Shared Sub Ouvrir(ByVal m As Mainform, ByVal item As DevExpress.XtraNavBar.NavBarItem)
+        m.nbcModulesFrame1.ActiveGroup = m.nbgREL
+        m.nbcModulesFrame1.SelectedLink = m.nbgREL.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)().First(Function(l) l.Item Is item)
     End Sub
 
 End Class
