@@ -473,7 +473,7 @@ Partial Module Releves
                     Dim blnTrsOk As Boolean = False
 
                     'Validation de la continuite dans l'attribution du numero de releve.
-                    If Not RelevesControleContinuite(strCodeDossier, dtDateSoldeInitial, montantTotalSoldeInitialEtMouvements, Path.GetFileName(strFichier), 0, blnTrsOk) = 0 Then
+                    If RelevesControleContinuite(strCodeDossier, dtDateSoldeInitial, montantTotalSoldeInitialEtMouvements, Path.GetFileName(strFichier), 0, blnTrsOk) = 0 Then
                         If blnTrsOk Then
                             blnStopPourErreurFichier = True
                             Exit For

@@ -5,6 +5,7 @@ Public Class ReleveTests
     Private Const CG As String = "00123"
     Private Const COMPTE As String = "00012345678"
     Private Const COMPTE2 As String = "00087654321"
+    Private Const IBAN As String = "FR7630004001230001234567843"
 
     ''' <summary>A 120-character CFONB record of the test account: code, date, label, amount (cents, sign in the last character).</summary>
     Private Shared Function Enregistrement(ByVal strCode As String, ByVal strCodeOpe As String, ByVal strDate As String, ByVal strLibelle As String, ByVal lngCentimes As Long, Optional ByVal strCompte As String = COMPTE) As String
@@ -136,17 +137,77 @@ Public Class ReleveTests
                 End Try
                 Return True
             End Function)
-        Assert.Null(strErreur)
+        Assert.True(strErreur Is Nothing, strErreur)
         Return r
     End Function
 
-    Private Shared Sub CreerCompte(ByVal inst As Installation, ByVal strIntitule As String, ByVal strCompte As String)
+    <Fact>
+    Public Sub Integrer_ReleveCamt053_ExtraitEtEcrituresEnBase_FichierArchive_PuisRefuseUneSecondeFois()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE, IBAN)
+                    Dim strFichier As String = Path.Combine(inst.Racine, "AFB", "CAMT053.EXT")
+                    File.WriteAllText(strFichier, Camt053(IBAN, 1000, 1100, {"2026-11-02|DBIT|150.00|PRELEVEMENT ESSAI|IDDT", "2026-11-03|CRDT|250.00|VIREMENT RECU ESSAI|RCDT"}))
+                    Dim blnArchive As Boolean
+                    Dim apercus As New List(Of String)
+                    Dim r As Repondeur = Essayer(inst, apercus,
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            blnArchive = Not File.Exists(strFichier) AndAlso File.Exists(Path.Combine(inst.Racine, "AFB", "ARCHIVES", "CAMT053.EXT"))
+                            ' The same file again.
+                            File.Copy(Path.Combine(inst.Racine, "AFB", "ARCHIVES", "CAMT053.EXT"), strFichier)
+                            Ouvrir(m, m.nbi_RelExtraits)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                        End Sub)
+
+                    Assert.True(blnArchive)
+                    Dim releves As DataTable = Lire(inst, "SELECT DOS_CODE, REL_DATE_DEBUT, REL_SOLDE_DEBUT, REL_DATE_FIN, REL_SOLDE_FIN FROM RELEVE")
+                    Assert.Equal({"1 01/11/2026 1000 03/11/2026 1100"},
+                                 releves.Rows.Cast(Of DataRow).Select(Function(d) d(0).ToString() & " " & CDate(d(1)).ToString("dd/MM/yyyy") & " " & CDbl(d(2)).ToString() & " " & CDate(d(3)).ToString("dd/MM/yyyy") & " " & CDbl(d(4)).ToString()).ToArray())
+                    Dim ecritures As DataTable = Lire(inst, "SELECT ECR_DATEOPE, ECR_CODEOPE, ECR_LIBELLE, ECR_MONTANT_TRANSMIS, ECR_DATEVAL FROM ECRITURE ORDER BY ECR_NUM")
+                    Assert.Equal({"02/11/2026 B3 PRELEVEMENT ESSAI -150 02/11/2026", "03/11/2026 05 VIREMENT RECU ESSAI 250 03/11/2026"},
+                                 ecritures.Rows.Cast(Of DataRow).Select(Function(d) CDate(d(0)).ToString("dd/MM/yyyy") & " " & CStr(d(1)) & " " & CStr(d(2)) & " " & CDbl(d(3)).ToString() & " " & CDate(d(4)).ToString("dd/MM/yyyy")).ToArray())
+                    ' The second time the statement doesn't follow the integrated one: refused, the file stays.
+                    Assert.Contains(r.Messages, Function(s) s.Contains("ne se suivent pas"))
+                    Assert.Contains("Problème dans la continuité de l'extrait.", apercus(1))
+                    Assert.True(File.Exists(strFichier))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>A camt.053 statement of one account: opening and closing balances, entries as "date|DBIT or CRDT|amount|label|family".</summary>
+    Private Shared Function Camt053(ByVal strIban As String, ByVal dblSoldeDebut As Double, ByVal dblSoldeFin As Double, ByVal entrees As String()) As String
+        Dim inv As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
+        Dim sb As New Text.StringBuilder
+        sb.Append("<?xml version=""1.0"" encoding=""UTF-8""?><Document xmlns=""urn:iso:std:iso:20022:tech:xsd:camt.053.001.02""><BkToCstmrStmt>")
+        sb.Append("<GrpHdr><MsgId>MSG1</MsgId><CreDtTm>2026-11-04T08:00:00</CreDtTm></GrpHdr><Stmt><Id>STMT1</Id><CreDtTm>2026-11-04T08:00:00</CreDtTm>")
+        sb.Append("<Acct><Id><IBAN>" & strIban & "</IBAN></Id><Ccy>EUR</Ccy><Ownr><Nm>SOCIETE ESSAI</Nm></Ownr><Svcr><FinInstnId><BIC>BNPAFRPPXXX</BIC></FinInstnId></Svcr></Acct>")
+        For Each s In {"OPBD|" & dblSoldeDebut.ToString("0.00", inv) & "|2026-11-01", "CLBD|" & dblSoldeFin.ToString("0.00", inv) & "|2026-11-03"}
+            Dim t As String() = s.Split("|"c)
+            sb.Append("<Bal><Tp><CdOrPrtry><Cd>" & t(0) & "</Cd></CdOrPrtry></Tp><Amt Ccy=""EUR"">" & t(1) & "</Amt><CdtDbtInd>CRDT</CdtDbtInd><Dt><Dt>" & t(2) & "</Dt></Dt></Bal>")
+        Next
+        Dim intCredits As Integer = entrees.Count(Function(s) s.Contains("|CRDT|"))
+        sb.Append("<TxsSummry><TtlNtries><NbOfNtries>" & entrees.Length & "</NbOfNtries></TtlNtries><TtlCdtNtries><NbOfNtries>" & intCredits & "</NbOfNtries></TtlCdtNtries>" &
+                  "<TtlDbtNtries><NbOfNtries>" & (entrees.Length - intCredits) & "</NbOfNtries></TtlDbtNtries></TxsSummry>")
+        For Each s In entrees
+            Dim t As String() = s.Split("|"c)
+            sb.Append("<Ntry><Amt Ccy=""EUR"">" & t(2) & "</Amt><CdtDbtInd>" & t(1) & "</CdtDbtInd><Sts>BOOK</Sts><BookgDt><Dt>" & t(0) & "</Dt></BookgDt><ValDt><Dt>" & t(0) & "</Dt></ValDt>")
+            sb.Append("<BkTxCd><Domn><Cd>PMNT</Cd><Fmly><Cd>" & t(4) & "</Cd><SubFmlyCd>ESCT</SubFmlyCd></Fmly></Domn></BkTxCd><AddtlNtryInf>" & t(3) & "</AddtlNtryInf></Ntry>")
+        Next
+        sb.Append("</Stmt></BkToCstmrStmt></Document>")
+        Return sb.ToString()
+    End Function
+
+    Private Shared Sub CreerCompte(ByVal inst As Installation, ByVal strIntitule As String, ByVal strCompte As String, Optional ByVal strIban As String = Nothing)
         Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SOCW.accdb"))
             cnx.Open()
             Using cmd As OleDbCommand = cnx.CreateCommand()
-                cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
-                    "SELECT SOC_CODE, ?, ?, ?, ?, ?, ?, 'EUR', 'FR', 2 FROM SOCIETE"
-                For Each v As String In {strIntitule, "BANQUE ESSAI", CB, CG, strCompte, TurboDLL.General.GeneralControlerRib(CB & CG & strCompte & "00")}
+                cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_IBAN, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
+                    "SELECT SOC_CODE, ?, ?, ?, ?, ?, ?, ?, 'EUR', 'FR', 2 FROM SOCIETE"
+                For Each v As Object In {strIntitule, "BANQUE ESSAI", CB, CG, strCompte, TurboDLL.General.GeneralControlerRib(CB & CG & strCompte & "00"), If(strIban, CObj(DBNull.Value))}
                     cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
                 Next
                 Assert.Equal(1, cmd.ExecuteNonQuery())

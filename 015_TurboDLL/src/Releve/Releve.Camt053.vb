@@ -7,10 +7,10 @@ Partial Public Module Releve
     ''' (opening and closing dates and balances that the caller read from its balances, in
     ''' strDevise) and an ECRITURE row for each of its entries (debits negative, the operation
     ''' code from the bank transaction code, the label and reference of the entry). The account
-    ''' takes it as its last statement, as its first when it had none (blnPremierReleveNull), and is
-    ''' marked for its balances. On SQL Server the rows go on cnxSql in trnSql; on Access in a
-    ''' transaction of the statement base, committed here when everything is written and left to
-    ''' the caller to roll back otherwise. False when a row can't be written.
+    ''' takes it as its last statement, as its first when it had none (blnPremierReleveNull), gets
+    ''' the application of the statements and is marked for its balances. On SQL Server the rows go
+    ''' on cnxSql in trnSql; on Access in a transaction of the statement base, committed here when
+    ''' everything is written and left to the caller to roll back otherwise. False when a row can't be written.
     ''' </summary>
     Public Function RelevesIntegrationDesSoldesEtMouvementsCamt053(ByVal acctStmt As camt_053_001_02.AccountStatement2, ByVal intDosCode As Integer, ByVal blnPremierReleveNull As Boolean, ByVal strNomFichier As String,
                                                                    ByVal dtDateSoldeInitial As Date, ByVal decSoldeInitial As Decimal, ByVal dtDateSoldeFinal As Date, ByVal decSoldeFinal As Decimal,
@@ -38,6 +38,7 @@ Partial Public Module Releve
             Dim bddSociete As BaseDeDonnees.ListeBDD = AccesModules.ListeModule.ModuleSociete.BDD
             If blnPremierReleveNull Then BaseDeDonnees.ExecuterRequete("UPDATE DOMICILIATION_SOCIETE SET DOS_NUM_PREM_RLV = @P1, DOS_SOLDE_INI = @P2 WHERE DOS_CODE = @P3", bddSociete, False, Nothing, True, -1, ParametresReleve(intRelNum, CDbl(decSoldeInitial), intDosCode))
             BaseDeDonnees.ExecuterRequete("UPDATE DOMICILIATION_SOCIETE SET DOS_NUM_DERN_RLV = @P1 WHERE DOS_CODE = @P2", bddSociete, False, Nothing, True, -1, ParametresReleve(intRelNum, intDosCode))
+            ReleveAjouterApplication(intDosCode, intTypeReleve)
             ReleveActiverCalculSoldes(intDosCode)
             BaseDeDonnees.PurgeBddMemoire(BaseDeDonnees.ListeBDDMemoire.SE_SOC_DOMICILIATION)
             Return True
