@@ -50,7 +50,9 @@ Partial Module DataGrid1
             DataTableGrid.EndLoadData()
         End If
 
-        If Not DirectCast(itmCriteres(4), Boolean) Then
+        ' Before the search panel is shown (the grid only emptied) no criteria are kept yet: the
+        ' column is hidden as when the remitted LCRs are not asked for.
+        If itmCriteres Is Nothing OrElse Not DirectCast(itmCriteres(4), Boolean) Then
             gvFrame2ReleveReponsesAuxLcrEnAttente.Columns("REL_LCR_DATE_REMISE").Visible = False
         Else
             gvFrame2ReleveReponsesAuxLcrEnAttente.Columns("REL_LCR_DATE_REMISE").Visible = True

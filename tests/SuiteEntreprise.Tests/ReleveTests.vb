@@ -92,7 +92,8 @@ Public Class ReleveTests
                         End Sub)
 
                     Assert.Equal(0, intFichiersApres)
-                    Assert.Contains("CHEQUE ESSAI / REF 20/", lstEcrituresGrille)
+                    ' The entries' grid shows the account chosen in its panel, the first one: debits and credits apart.
+                    Assert.Equal({"VIREMENT RECU ESSAI / REF /250", "PRELEVEMENT ESSAI / REF 150/"}, lstEcrituresGrille.ToArray())
                     Dim releves As DataTable = Lire(inst, "SELECT DOS_CODE, REL_DATE_DEBUT, REL_SOLDE_DEBUT, REL_DATE_FIN, REL_SOLDE_FIN FROM RELEVE ORDER BY REL_NUM")
                     Assert.Equal({"1 01/11/2026 1000 03/11/2026 1100", "2 01/11/2026 500 03/11/2026 480"},
                                  releves.Rows.Cast(Of DataRow).Select(Function(d) d(0).ToString() & " " & CDate(d(1)).ToString("dd/MM/yyyy") & " " & CDbl(d(2)).ToString() & " " & CDate(d(3)).ToString("dd/MM/yyyy") & " " & CDbl(d(4)).ToString()).ToArray())
@@ -110,14 +111,18 @@ Public Class ReleveTests
     End Sub
 
     ''' <summary>
-    ''' Starts the suite with the statements module and runs the user's actions on the main window:
-    ''' messages answered OK, each print preview's text kept in apercus and the preview closed, an
-    ''' error window failing the test.
+    ''' Starts the suite with the statements module (and the LCR replies when asked) and runs the
+    ''' user's actions on the main window: messages answered OK, each print preview's text kept in
+    ''' apercus and the preview closed, an error window failing the test.
     ''' </summary>
-    Private Shared Function Essayer(ByVal inst As Installation, ByVal apercus As List(Of String), ByVal actions As Action(Of Mainform), Optional ByVal autres As Func(Of Form, Boolean) = Nothing) As Repondeur
+    Private Shared Function Essayer(ByVal inst As Installation, ByVal apercus As List(Of String), ByVal actions As Action(Of Mainform), Optional ByVal autres As Func(Of Form, Boolean) = Nothing,
+                                    Optional ByVal blnReleveLCR As Boolean = False) As Repondeur
         Dim strErreur As String = Nothing
         Dim r As Repondeur = inst.Demarrer(
-            Sub(modules) modules.Releve = True,
+            Sub(modules)
+                modules.Releve = True
+                modules.ReleveLCR = blnReleveLCR
+            End Sub,
             Function(f)
                 If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
                 If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
@@ -178,6 +183,62 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ReponseAuxLCR_FichierDeReponsesIntegre_ListeSonReleveEtSesLCR()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    ' A statement of one bill of exchange to pay, drawn by a supplier on the test account.
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "REPONSES.RLC"), {
+                        EnregistrementLCR("31", 1, 11, "041126"),
+                        EnregistrementLCR("34", 2, 11, "101126", 22, "100961800000011122233", 43, "FOURNISSEUR ESSAI", 67, "101126", 131, "FACTURE 123", 155, "041126", 162, "1", 163, "REF123", 183, "011126", 229, "000000012345"),
+                        EnregistrementLCR("36", 3, 11, "101126", 17, "00000001", 25, "081126", 31, "101126", 229, "000000012345"),
+                        EnregistrementLCR("39", 4)})
+                    Dim lstFichiers As New List(Of String)
+                    Dim lstReponses As New List(Of String)
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveFichiersAIntegrer
+                            For i As Integer = 0 To gv.RowCount - 1
+                                lstFichiers.Add(gv.GetDataRow(i)("NOM_FICHIER").ToString() & " " & gv.GetDataRow(i)("TYPE_EXTRAIT").ToString())
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            Ouvrir(m, m.nbi_RelRepLcrAPayer)
+                            gv = DataGrid1.gvFrame2ReleveReponsesAuxLcrEnAttente
+                            For i As Integer = 0 To gv.RowCount - 1
+                                Dim dr As DataRow = gv.GetDataRow(i)
+                                lstReponses.Add(dr("REL_LCR_NUM_RELEVE").ToString() & " " & CDate(dr("REL_LCR_DATE_LIMITE")).ToString("dd/MM/yyyy") & " " & dr("RIB").ToString() & " " & CDbl(dr("REL_LCR_MONTANT_INITIAL")).ToString())
+                            Next
+                        End Sub, blnReleveLCR:=True)
+
+                    Assert.Equal({"REPONSES.RLC Relevé de LCR"}, lstFichiers.ToArray())
+                    Assert.Equal({"00000001 08/11/2026 30004 00123 00012345678 43 123,45"}, lstReponses.ToArray())
+                    Dim lcr As DataTable = Lire(inst, "SELECT LCR_NOM_TIREUR, LCR_COMPTE_TIREUR, LCR_DATE_ECHEANCE, LCR_MONTANT_INITIAL, LCR_LIBELLE, ID_RELEVE_LCR FROM LCR_A_PAYER", "SE_RELLCRW.accdb")
+                    Assert.Equal(1, lcr.Rows.Count)
+                    Assert.Equal("FOURNISSEUR ESSAI 00011122233 10/11/2026 123,45 FACTURE 123 1", String.Join(" ", CStr(lcr.Rows(0)(0)), CStr(lcr.Rows(0)(1)), CDate(lcr.Rows(0)(2)).ToString("dd/MM/yyyy"), CDbl(lcr.Rows(0)(3)).ToString(), CStr(lcr.Rows(0)(4)), lcr.Rows(0)(5).ToString()))
+                    Assert.True(File.Exists(Path.Combine(inst.Racine, "AFB", "ARCHIVES", "REPONSES.RLC")))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A 240-character record of a reply to bills of exchange (LCR) of the test account: code,
+    ''' number, operation 60, the test account as the drawee (columns 78-98), then the given
+    ''' zones as pairs of a column (from 1) and a text.
+    ''' </summary>
+    Private Shared Function EnregistrementLCR(ByVal strCode As String, ByVal intNumero As Integer, ByVal ParamArray zones As Object()) As String
+        Dim c As Char() = New String(" "c, 240).ToCharArray()
+        Dim lstZones As New List(Of Object) From {1, strCode & intNumero.ToString("000000") & If(strCode = "39", "", "60")}
+        If strCode <> "39" Then lstZones.AddRange({78, CB & CG & COMPTE, 99, Installation.SOCIETE})
+        lstZones.AddRange(zones)
+        For i As Integer = 0 To lstZones.Count - 1 Step 2
+            CStr(lstZones(i + 1)).CopyTo(0, c, CInt(lstZones(i)) - 1, CStr(lstZones(i + 1)).Length)
+        Next
+        Return New String(c)
+    End Function
+
     ''' <summary>A camt.053 statement of one account: opening and closing balances, entries as "date|DBIT or CRDT|amount|label|family".</summary>
     Private Shared Function Camt053(ByVal strIban As String, ByVal dblSoldeDebut As Double, ByVal dblSoldeFin As Double, ByVal entrees As String()) As String
         Dim inv As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
@@ -210,6 +271,10 @@ Public Class ReleveTests
                 For Each v As Object In {strIntitule, "BANQUE ESSAI", CB, CG, strCompte, TurboDLL.General.GeneralControlerRib(CB & CG & strCompte & "00"), If(strIban, CObj(DBNull.Value))}
                     cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
                 Next
+                Assert.Equal(1, cmd.ExecuteNonQuery())
+                ' The account is one of the statements (application TRVW), as its form sets it.
+                cmd.CommandText = "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE) SELECT MAX(DOS_CODE), 'TRVW' FROM DOMICILIATION_SOCIETE"
+                cmd.Parameters.Clear()
                 Assert.Equal(1, cmd.ExecuteNonQuery())
             End Using
         End Using
