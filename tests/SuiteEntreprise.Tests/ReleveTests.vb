@@ -110,6 +110,53 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Ecritures_AfficherLesEcrituresComplementaires_MontreLesEnregistrements05SousLeurEcriture()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "RELEVE.EXT"), {
+                        Enregistrement("01", "", "011126", "", 100000),
+                        Enregistrement("04", "05", "021126", "VIREMENT RECU ESSAI", 25000),
+                        Complement("LIB", "FACTURE 2026-117 DU 15/10"),
+                        Complement("LIB", "CLIENT DURAND SA"),
+                        Enregistrement("04", "01", "031126", "PRELEVEMENT ESSAI", -15000),
+                        Enregistrement("07", "", "031126", "", 110000)})
+                    Dim lstSans As New List(Of String)
+                    Dim lstAvec As New List(Of String)
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            Ouvrir(m, m.nbi_RelEcritures)
+                            ' The user ticks the box that shows the complementary entries.
+                            For Each lst As List(Of String) In {lstSans, lstAvec}
+                                If lst Is lstAvec Then Recherche.ceselectionReleveEcrituresAfficherEcrituresComplementaires.Checked = True
+                                For i As Integer = 0 To DataGrid1.gvFrame2ReleveEcritures.RowCount - 1
+                                    Dim dr As DataRow = DataGrid1.gvFrame2ReleveEcritures.GetDataRow(i)
+                                    lst.Add(dr("LIBREF").ToString() & " | " & dr("LIBELLE_LIAISON_ECR").ToString() & " | " & dr("ECR_COMPL_HIDE").ToString())
+                                Next
+                            Next
+                        End Sub)
+
+                    Assert.Equal({"PRELEVEMENT ESSAI / REF | PRELEVEMENT ESSAI / REF | ", "VIREMENT RECU ESSAI / REF | VIREMENT RECU ESSAI / REF | "}, lstSans.ToArray())
+                    ' Each 05 record follows its entry, under the entry's label, and the entry carries them all.
+                    Assert.Equal({"PRELEVEMENT ESSAI / REF | PRELEVEMENT ESSAI / REF | ",
+                                  "VIREMENT RECU ESSAI / REF | VIREMENT RECU ESSAI / REF | FACTURE 2026-117 DU 15/10 CLIENT DURAND SA",
+                                  "FACTURE 2026-117 DU 15/10 | VIREMENT RECU ESSAI / REF | FACTURE 2026-117 DU 15/10 CLIENT DURAND SA",
+                                  "CLIENT DURAND SA | VIREMENT RECU ESSAI / REF | FACTURE 2026-117 DU 15/10 CLIENT DURAND SA"}, lstAvec.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>A CFONB 120 complementary record (05) of the test account's last entry: its qualifier and 70 characters of information.</summary>
+    Private Shared Function Complement(ByVal strQualifiant As String, ByVal strTexte As String) As String
+        Dim strLigne As String = "05" & CB & "    " & CG & "EUR2 " & COMPTE & "  " & "      " & "     " & strQualifiant & strTexte.PadRight(70) & "  "
+        Assert.Equal(120, strLigne.Length)
+        Return strLigne
+    End Function
+
     ''' <summary>
     ''' Starts the suite with the statements module (and the LCR replies when asked) and runs the
     ''' user's actions on the main window: messages answered OK, each print preview's text kept in

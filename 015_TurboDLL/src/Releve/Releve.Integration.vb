@@ -46,9 +46,9 @@ Partial Public Module Releve
 
     ''' <summary>
     ''' Integrates one record of a CFONB 120 statement of the account intCodeCompte: "01" makes
-    ''' its statement (RELEVE, intIDExtrait), "04" an entry (ECRITURE, intID), "05" the complement
-    ''' of the last entry, "07" closes the statement (its new balance, checked against the old one
-    ''' and the entries: strMsg says why when it doesn't match) and makes it the account's last
+    ''' its statement (RELEVE, intIDExtrait), "04" an entry (ECRITURE, intID), "05" a complement
+    ''' (ECR_05) of the last entry, "07" closes the statement (its new balance, checked against the
+    ''' old one and the entries: strMsg says why when it doesn't match) and makes it the account's last
     ''' one, its first one when it has none; the account is then marked for its balances
     ''' (intCalculSolde). False when the record can't be written.
     ''' </summary>
@@ -86,9 +86,12 @@ Partial Public Module Releve
                     intNbEcrituresFaites += 1
                 Case "05"
                     If intID <= 0 OrElse intIDExtrait <= 0 Then Return True
-                    If BaseDeDonnees.ExecuterRequete("INSERT INTO ECRITURE (DOS_CODE, REL_NUM, ECR_DATEOPE, ECR_DATEVAL, ECR_PREV, ECR_MONTANT_TRANSMIS, ECR_CODEOPE, ECR_COMPL, ECR_NUM_04, ECR_05, ECR_COMMENTAIRE) " &
-                                                     "VALUES (@P1, @P2, @P3, @P4, False, 0, @P5, @P6, @P7, False, True)", bdd, False, Nothing, True, -1,
-                                                     ParametresReleve(intCodeCompte, intIDExtrait, _dtDernier04, _dtDernierValeur04, _strDernierCode04, strLigne.Substring(45, 73).Trim(), intID)) < 0 Then Return False
+                    ' A complement (ECR_05) of its entry: its qualifier (columns 46-48) and its 70 characters;
+                    ' the entry points to itself (ECR_NUM_04), as an entry with its comment does.
+                    If BaseDeDonnees.ExecuterRequete("INSERT INTO ECRITURE (DOS_CODE, REL_NUM, ECR_DATEOPE, ECR_DATEVAL, ECR_PREV, ECR_MONTANT_TRANSMIS, ECR_CODEOPE, ECR_05_CODE, ECR_COMPL, ECR_NUM_04, ECR_05, ECR_COMMENTAIRE) " &
+                                                     "VALUES (@P1, @P2, @P3, @P4, False, 0, @P5, @P6, @P7, @P8, True, False)", bdd, False, Nothing, True, -1,
+                                                     ParametresReleve(intCodeCompte, intIDExtrait, _dtDernier04, _dtDernierValeur04, _strDernierCode04, strLigne.Substring(45, 3).Trim(), strLigne.Substring(48, 70).Trim(), intID)) < 0 Then Return False
+                    BaseDeDonnees.ExecuterRequete("UPDATE ECRITURE SET ECR_NUM_04 = @P1 WHERE ECR_NUM = @P2", bdd, False, Nothing, True, -1, ParametresReleve(intID, intID))
                 Case "07"
                     If intIDExtrait <= 0 Then Return False
                     Dim dtFin As Date = RelevesFormaterDates(strLigne.Substring(34, 6))
