@@ -150,6 +150,81 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ControleDeCoherenceDesComptes_ListeLeReleveDontLeSoldeNeSuitPas()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    ' Two statements of the account: the second opens at 1200 where the first closed at 1100.
+                    Executer(inst, "INSERT INTO RELEVE (DOS_CODE, REL_DATE_DEBUT, REL_SOLDE_DEBUT, REL_DATE_FIN, REL_SOLDE_FIN, REL_DEVISE, REL_TYPE_RELEVE) VALUES (1, #11/01/2026#, 1000, #11/03/2026#, 1100, 'EUR', 0)")
+                    Executer(inst, "INSERT INTO ECRITURE (DOS_CODE, REL_NUM, ECR_DATEOPE, ECR_DATEVAL, ECR_MONTANT_TRANSMIS, ECR_LIBELLE) VALUES (1, 1, #11/02/2026#, #11/02/2026#, 100, 'VIREMENT RECU ESSAI')")
+                    Executer(inst, "INSERT INTO RELEVE (DOS_CODE, REL_DATE_DEBUT, REL_SOLDE_DEBUT, REL_DATE_FIN, REL_SOLDE_FIN, REL_DEVISE, REL_TYPE_RELEVE) VALUES (1, #11/03/2026#, 1200, #11/05/2026#, 1200, 'EUR', 0)")
+                    Dim lstIncoherences As New List(Of String)
+                    Dim blnLance As Boolean
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelExtraits)
+                            m.bbiMainMenuUtilitairesControlCoherence.PerformClick()
+                        End Sub,
+                        Function(f)
+                            If TypeOf f IsNot FormReleveControlCoherence Then Return False
+                            Dim frm As FormReleveControlCoherence = DirectCast(f, FormReleveControlCoherence)
+                            ' The user runs the check on every account, then reads its results.
+                            If Not blnLance Then frm.SimpleButtonContrôler.PerformClick() : blnLance = True : Return False
+                            If Not frm.GridControlResultats.Visible Then Return False
+                            For Each dr As DataRow In DirectCast(frm.GridControlResultats.DataSource, DataTable).Rows
+                                lstIncoherences.Add(dr("DOS_INTITULE").ToString() & " : " & dr("ERREUR").ToString())
+                            Next
+                            lstIncoherences.Add(frm.lblInfoErreur.Text)
+                            frm.btnQuitter.PerformClick()
+                            Return True
+                        End Function)
+
+                    Assert.Equal({"COMPTE ESSAI : Solde incohérent entre le relevé du 03/11/2026 et son précédent", "1 incohérence"}, lstIncoherences.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InitialisationDesComptes_VideLesRelevesEtEcrituresDuCompteChoisi()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    CreerCompte(inst, "COMPTE DEUX", COMPTE2)
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "RELEVE.EXT"), {
+                        Enregistrement("01", "", "011126", "", 100000),
+                        Enregistrement("04", "05", "021126", "VIREMENT RECU ESSAI", 10000),
+                        Enregistrement("07", "", "031126", "", 110000),
+                        Enregistrement("01", "", "011126", "", 50000, COMPTE2),
+                        Enregistrement("04", "01", "021126", "CHEQUE ESSAI", -2000, COMPTE2),
+                        Enregistrement("07", "", "031126", "", 48000, COMPTE2)})
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            m.bbiMainMenuUtilitairesInitialisationDesComptesBancaires.PerformClick()
+                        End Sub,
+                        Function(f)
+                            If TypeOf f IsNot FormReleveInitCompte Then Return False
+                            ' The user chooses the company, then its account COMPTE DEUX, and initialises it.
+                            Dim frm As FormReleveInitCompte = DirectCast(f, FormReleveInitCompte)
+                            frm.cboSociete.SelectedIndex = 0
+                            frm.cboIntitule.SelectedIndex = frm.cboIntitule.FindStringExact("COMPTE DEUX")
+                            frm.btnInitialiser.PerformClick()
+                            frm.DialogResult = DialogResult.Cancel
+                            Return True
+                        End Function, reponseMessages:=DialogResult.Yes)
+
+                    ' Question 6910 asked, then the account's statements and entries are gone; the other's stay.
+                    Assert.Contains(r.Messages, Function(s) s.Contains("COMPTE DEUX"))
+                    Assert.Equal({"1", "1"}, Lire(inst, "SELECT DOS_CODE FROM RELEVE UNION ALL SELECT DOS_CODE FROM ECRITURE").Rows.Cast(Of DataRow).Select(Function(d) d(0).ToString()).ToArray())
+                    Assert.True(IsDBNull(Lire(inst, "SELECT DOS_NUM_DERN_RLV FROM DOMICILIATION_SOCIETE WHERE DOS_CODE = 2", "SE_SOCW.accdb").Rows(0)(0)))
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>A CFONB 120 complementary record (05) of the test account's last entry: its qualifier and 70 characters of information.</summary>
     Private Shared Function Complement(ByVal strQualifiant As String, ByVal strTexte As String) As String
         Dim strLigne As String = "05" & CB & "    " & CG & "EUR2 " & COMPTE & "  " & "      " & "     " & strQualifiant & strTexte.PadRight(70) & "  "
@@ -159,11 +234,12 @@ Public Class ReleveTests
 
     ''' <summary>
     ''' Starts the suite with the statements module (and the LCR replies when asked) and runs the
-    ''' user's actions on the main window: messages answered OK, each print preview's text kept in
-    ''' apercus and the preview closed, an error window failing the test.
+    ''' user's actions on the main window: messages answered OK (or as asked), each print
+    ''' preview's text kept in apercus and the preview closed, an error window failing the test;
+    ''' the other windows go to autres.
     ''' </summary>
     Private Shared Function Essayer(ByVal inst As Installation, ByVal apercus As List(Of String), ByVal actions As Action(Of Mainform), Optional ByVal autres As Func(Of Form, Boolean) = Nothing,
-                                    Optional ByVal blnReleveLCR As Boolean = False) As Repondeur
+                                    Optional ByVal blnReleveLCR As Boolean = False, Optional ByVal reponseMessages As DialogResult = DialogResult.OK) As Repondeur
         Dim strErreur As String = Nothing
         Dim r As Repondeur = inst.Demarrer(
             Sub(modules)
@@ -171,7 +247,7 @@ Public Class ReleveTests
                 modules.ReleveLCR = blnReleveLCR
             End Sub,
             Function(f)
-                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                If Repondeur.EstMessage(f) Then f.DialogResult = reponseMessages : Return True
                 If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
                 If TypeOf f Is FormImpressionDevExpress Then
                     Using ms As New MemoryStream
@@ -309,19 +385,30 @@ Public Class ReleveTests
         Return sb.ToString()
     End Function
 
+    ''' <summary>An account of the test company as its form writes it (type 1 with an IBAN, else 2), one of the statements.</summary>
     Private Shared Sub CreerCompte(ByVal inst As Installation, ByVal strIntitule As String, ByVal strCompte As String, Optional ByVal strIban As String = Nothing)
         Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SOCW.accdb"))
             cnx.Open()
             Using cmd As OleDbCommand = cnx.CreateCommand()
-                cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_IBAN, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
-                    "SELECT SOC_CODE, ?, ?, ?, ?, ?, ?, ?, 'EUR', 'FR', 2 FROM SOCIETE"
-                For Each v As Object In {strIntitule, "BANQUE ESSAI", CB, CG, strCompte, TurboDLL.General.GeneralControlerRib(CB & CG & strCompte & "00"), If(strIban, CObj(DBNull.Value))}
+                cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_IBAN, DOS_TYPE, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
+                    "SELECT SOC_CODE, ?, ?, ?, ?, ?, ?, ?, ?, 'EUR', 'FR', 2 FROM SOCIETE"
+                For Each v As Object In {strIntitule, "BANQUE ESSAI", CB, CG, strCompte, TurboDLL.General.GeneralControlerRib(CB & CG & strCompte & "00"), If(strIban, CObj(DBNull.Value)), If(strIban Is Nothing, 2, 1)}
                     cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
                 Next
                 Assert.Equal(1, cmd.ExecuteNonQuery())
                 ' The account is one of the statements (application TRVW), as its form sets it.
                 cmd.CommandText = "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE) SELECT MAX(DOS_CODE), 'TRVW' FROM DOMICILIATION_SOCIETE"
                 cmd.Parameters.Clear()
+                Assert.Equal(1, cmd.ExecuteNonQuery())
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Sub Executer(ByVal inst As Installation, ByVal strRequete As String, Optional ByVal strBase As String = "SE_RELW.accdb")
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = strRequete
                 Assert.Equal(1, cmd.ExecuteNonQuery())
             End Using
         End Using
