@@ -225,6 +225,51 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub RemiseADisposition_DemandeLesRelevesDeLaPeriodeALaBanqueParSonOperationEBICS()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' An EBICS server and its operation that downloads the statements.
+                    Executer(inst, "INSERT INTO SERVEUR (NOM_SERVEUR, TYPE_SERVEUR) VALUES ('BANQUE EBICS', 'EBICS')", "SE_ETEW.accdb")
+                    Executer(inst, "INSERT INTO OPERATION (ID_SERVEUR, TYPE_SERVEUR, NOM_OPERATION, NOM_FICHIER, SENS_TRANSFERT) VALUES (1, 'EBICS', 'RELEVES DU JOUR', 'RELEVE.EXT', 'R')", "SE_ETEW.accdb")
+                    Executer(inst, "INSERT INTO OPE_EBICS (ID_OPERATION, ORDER_TYPE, FILE_FORMAT) VALUES (1, 'FDL', 'camt.fin')", "SE_ETEW.accdb")
+                    Dim strTeletransmission As String = Path.GetFullPath(Path.Combine(inst.Programme, "..", "..", "..", "..", "..", "bin", "Turbo_Teletransmission.exe"))
+                    Dim strJournal As String = Path.ChangeExtension(strTeletransmission, ".log")
+                    Dim intLignes As Integer = If(File.Exists(strJournal), File.ReadAllLines(strJournal).Length, 0)
+                    Dim intOperations As Integer = -1
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            ' The transmission program of the install.
+                            Dim ini As New GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "bpeuro.ini"))
+                            ini.EcrireINI("GENERAL", "ETEBAC", strTeletransmission)
+                            Ouvrir(m, m.nbi_RelExtraits)
+                            m.bbiMainMenuUtilitairesRemiseDispo.PerformClick()
+                        End Sub,
+                        Function(f)
+                            If TypeOf f IsNot FormRemiseDisposition Then Return False
+                            ' The user ticks the operation, gives it the period, then asks the bank.
+                            Dim frm As FormRemiseDisposition = DirectCast(f, FormRemiseDisposition)
+                            Dim dv As DataView = DirectCast(frm.gcListeOpe.DataSource, DataView)
+                            intOperations = dv.Count
+                            dv(0)("SELECTED") = True
+                            frm.DateEditFin.EditValue = #11/05/2026#
+                            frm.DateEditDebut.EditValue = #11/02/2026#
+                            frm.spAdd.PerformClick()
+                            frm.SimpleButtonLancerComm.PerformClick()
+                            frm.btnAnnuler.PerformClick()
+                            Return True
+                        End Function)
+
+                    Assert.Equal(1, intOperations)
+                    Assert.Equal("DATE DE DEBUT;02/11/2026;#DATE DE FIN;05/11/2026;#", CStr(Lire(inst, "SELECT _Parameters FROM OPE_EBICS", "SE_ETEW.accdb").Rows(0)(0)))
+                    ' The transmission program is started on the operations to run again, listed beside it.
+                    Assert.Equal({"/MOPE+"}, File.ReadAllLines(strJournal).Skip(intLignes).ToArray())
+                    Assert.Contains("RELEVE.EXT", File.ReadAllText(Path.Combine(inst.Programme, "log", "Scenario_Fichier.XML")))
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>A CFONB 120 complementary record (05) of the test account's last entry: its qualifier and 70 characters of information.</summary>
     Private Shared Function Complement(ByVal strQualifiant As String, ByVal strTexte As String) As String
         Dim strLigne As String = "05" & CB & "    " & CG & "EUR2 " & COMPTE & "  " & "      " & "     " & strQualifiant & strTexte.PadRight(70) & "  "
