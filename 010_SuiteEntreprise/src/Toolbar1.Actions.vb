@@ -18,6 +18,7 @@ Partial Module Toolbar1
         "Modifier", "ModifierLeGroupe", "ModifierLeBeneficiaireDuGoupe", "ModifierLeDestinataireDuGoupe", "SelectionComptes",
         "MiseAJourMontants", "PreparerRemise", "CreerRemise", "Corriger", "Rechercher", "Aide",
         "ApercuAvantImpression", "ApercuAvantImpresssion", "ApercuAvantImpressionTout", "ApercuAvantImpressionElementSelectionne",
+        "ApercuDeTousLesReleves", "ApercuDuReleveSelectionne",
         "Imprimer", "ImprimerTout", "ImprimerElementSelectionne",
         "CopierVers", "Graphique", "Echeancier", "Rapprochement", "VirEqui", "PlacementExce", "ValidationRapprochement",
         "PersoLettreMigration", "PersoLettreNotification", "TicketSignature", "RepresenterDRE", "AjouterUnePieceJointe"}
@@ -163,9 +164,9 @@ Partial Module Toolbar1
                 General.AffichagePanelRecherche()
             Case "Aide"
                 SuiteEntreprise.Menu.bbiMainMenuAideAppelDeLAide_ItemClick(sender, e)
-            Case "ApercuAvantImpression", "ApercuAvantImpresssion", "ApercuAvantImpressionTout"
+            Case "ApercuAvantImpression", "ApercuAvantImpresssion", "ApercuAvantImpressionTout", "ApercuDeTousLesReleves"
                 Impression.ImpressionApercu(False)
-            Case "ApercuAvantImpressionElementSelectionne"
+            Case "ApercuAvantImpressionElementSelectionne", "ApercuDuReleveSelectionne"
                 Impression.ImpressionApercu(True)
             Case "Imprimer", "ImprimerTout"
                 Impression.ImpressionDirecte(False)

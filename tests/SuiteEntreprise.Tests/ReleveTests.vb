@@ -270,6 +270,52 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Essai_Export()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "RELEVE.EXT"), {
+                        Enregistrement("01", "", "011126", "", 100000),
+                        Enregistrement("04", "05", "021126", "VIREMENT RECU ESSAI", 25000),
+                        Enregistrement("04", "01", "031126", "PRELEVEMENT ESSAI", -15000),
+                        Enregistrement("07", "", "031126", "", 110000)})
+                    Dim apercus As New List(Of String)
+                    Dim r As Repondeur = Essayer(inst, apercus,
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            Ouvrir(m, m.nbi_RelExtraits)
+                            Console.WriteLine("EXTRAITS " & DataGrid1.gvFrame2ReleveExtraits.RowCount)
+                            For Each b In {Toolbar1.bbiBarreDOutilReleveRelevesApercuDuReleveSelectionne, Toolbar1.bbiBarreDOutilReleveRelevesApercuDeTousLesReleves}
+                                Console.WriteLine("BOUTON " & b.Name & " " & b.Enabled & " " & b.Visibility.ToString())
+                                Try
+                                    b.Links(0).PerformClick()
+                                Catch ex As Exception
+                                    Console.WriteLine(ex.ToString())
+                                End Try
+                            Next
+                            Ouvrir(m, m.nbi_RelEcritures)
+                            Dim b2 = Toolbar1.bbiBarreDOutilReleveEcrituresApercuAvantImpression
+                            Console.WriteLine("BOUTON " & b2.Name & " " & b2.Enabled)
+                            Try
+                                b2.Links(0).PerformClick()
+                            Catch ex As Exception
+                                Console.WriteLine(ex.ToString())
+                            End Try
+                        End Sub, Function(f)
+                                     Console.WriteLine("AUTRE " & f.GetType().Name & " " & f.Text)
+                                     Return False
+                                 End Function)
+                    Console.WriteLine(String.Join(vbLf & "=====" & vbLf, apercus))
+                    Console.WriteLine(String.Join(", ", r.Fenetres))
+                    Console.WriteLine(String.Join(" | ", r.Messages))
+                    Console.WriteLine(File.ReadAllText(Path.Combine(inst.Programme, "bpeuro.ini")))
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>A CFONB 120 complementary record (05) of the test account's last entry: its qualifier and 70 characters of information.</summary>
     Private Shared Function Complement(ByVal strQualifiant As String, ByVal strTexte As String) As String
         Dim strLigne As String = "05" & CB & "    " & CG & "EUR2 " & COMPTE & "  " & "      " & "     " & strQualifiant & strTexte.PadRight(70) & "  "
@@ -286,6 +332,7 @@ Public Class ReleveTests
     Private Shared Function Essayer(ByVal inst As Installation, ByVal apercus As List(Of String), ByVal actions As Action(Of Mainform), Optional ByVal autres As Func(Of Form, Boolean) = Nothing,
                                     Optional ByVal blnReleveLCR As Boolean = False, Optional ByVal reponseMessages As DialogResult = DialogResult.OK) As Repondeur
         Dim strErreur As String = Nothing
+        Dim documents As New HashSet(Of DevExpress.XtraPrinting.PrintingSystem)
         Dim r As Repondeur = inst.Demarrer(
             Sub(modules)
                 modules.Releve = True
@@ -295,12 +342,17 @@ Public Class ReleveTests
                 If Repondeur.EstMessage(f) Then f.DialogResult = reponseMessages : Return True
                 If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
                 If TypeOf f Is FormImpressionDevExpress Then
-                    Using ms As New MemoryStream
-                        DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem.ExportToText(ms)
-                        apercus.Add(Text.Encoding.UTF8.GetString(ms.ToArray()))
-                    End Using
+                    ' The suite shows every preview in one window: each report is read once, and
+                    ' the window is answered again when it comes back with the next one.
+                    Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                    If documents.Add(ps) Then
+                        Using ms As New MemoryStream
+                            ps.ExportToText(ms)
+                            apercus.Add(Text.Encoding.UTF8.GetString(ms.ToArray()))
+                        End Using
+                    End If
                     f.Close()
-                    Return True
+                    Return False
                 End If
                 If TypeOf f IsNot Mainform Then Return autres IsNot Nothing AndAlso autres(f)
                 Try
@@ -365,6 +417,8 @@ Public Class ReleveTests
                         EnregistrementLCR("39", 4)})
                     Dim lstFichiers As New List(Of String)
                     Dim lstReponses As New List(Of String)
+                    ' As in a new process, no search criteria are kept from an earlier test's screens.
+                    Recherche.RecherchePurgerElementRecherche()
                     Dim r As Repondeur = Essayer(inst, New List(Of String),
                         Sub(m)
                             Ouvrir(m, m.nbi_RelFichiersAIntegrer)
@@ -435,9 +489,9 @@ Public Class ReleveTests
         Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SOCW.accdb"))
             cnx.Open()
             Using cmd As OleDbCommand = cnx.CreateCommand()
-                cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_IBAN, DOS_TYPE, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
-                    "SELECT SOC_CODE, ?, ?, ?, ?, ?, ?, ?, ?, 'EUR', 'FR', 2 FROM SOCIETE"
-                For Each v As Object In {strIntitule, "BANQUE ESSAI", CB, CG, strCompte, TurboDLL.General.GeneralControlerRib(CB & CG & strCompte & "00"), If(strIban, CObj(DBNull.Value)), If(strIban Is Nothing, 2, 1)}
+                cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_AGENCE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_IBAN, DOS_TYPE, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
+                    "SELECT SOC_CODE, ?, ?, ?, ?, ?, ?, ?, ?, ?, 'EUR', 'FR', 2 FROM SOCIETE"
+                For Each v As Object In {strIntitule, "BANQUE ESSAI", "PARIS BASTILLE", CB, CG, strCompte, TurboDLL.General.GeneralControlerRib(CB & CG & strCompte & "00"), If(strIban, CObj(DBNull.Value)), If(strIban Is Nothing, 2, 1)}
                     cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
                 Next
                 Assert.Equal(1, cmd.ExecuteNonQuery())

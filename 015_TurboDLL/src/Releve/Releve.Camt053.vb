@@ -31,6 +31,9 @@ Partial Public Module Releve
                     Dim strCode As String = CodeOperationEntree(ntry)
                     If Executer("INSERT INTO ECRITURE (DOS_CODE, REL_NUM, ECR_DATEOPE, ECR_DATEVAL, ECR_PREV, ECR_MONTANT_TRANSMIS, ECR_LIBELLE, ECR_REF, ECR_NUMPIECE, ECR_CODEOPE, ECR_05, ECR_COMMENTAIRE) VALUES (@P1, @P2, @P3, @P4, False, @P5, @P6, @P7, @P8, @P9, False, False)",
                                 ParametresReleve(intDosCode, intRelNum, dtOperation, dtValeur, CDbl(decMontant), CutString(TransformeCStr(ntry.AddtlNtryInf), 255), CutString(TransformeCStr(ntry.NtryRef), 16), CutString(TransformeCStr(ntry.AcctSvcrRef), 7), strCode), cnxSql, trnSql) < 0 Then Return False
+                    ' The entry heads its group (ECR_NUM_04, its own number), as a CFONB 120 entry does.
+                    Dim intEcrNum As Integer = DernierId(cnxSql, trnSql)
+                    If Executer("UPDATE ECRITURE SET ECR_NUM_04 = @P1 WHERE ECR_NUM = @P2", ParametresReleve(intEcrNum, intEcrNum), cnxSql, trnSql) < 0 Then Return False
                     intNbEcrituresFaites += 1
                 Next
             End If

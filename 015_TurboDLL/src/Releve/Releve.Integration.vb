@@ -79,6 +79,9 @@ Partial Public Module Releve
                                                      "VALUES (@P1, @P2, @P3, @P4, False, @P5, @P6, @P7, @P8, @P9, @P10, False, False)", bdd, False, Nothing, True, -1,
                                                      ParametresReleve(intCodeCompte, intIDExtrait, dtOperation, dtValeur, dblMontant, strLigne.Substring(48, 31).Trim(), strLigne.Substring(104, 16).Trim(), strLigne.Substring(81, 7).Trim(), strCode, strLigne.Substring(40, 2).Trim())) < 0 Then Return False
                     intID = BaseDeDonnees.RecupererDonneeIdDernierChampInserer(bdd)
+                    ' The entry heads its group (ECR_NUM_04, its own number): its complements join it,
+                    ' and the screens and reports order and total the entries by it.
+                    BaseDeDonnees.ExecuterRequete("UPDATE ECRITURE SET ECR_NUM_04 = @P1 WHERE ECR_NUM = @P2", bdd, False, Nothing, True, -1, ParametresReleve(intID, intID))
                     _dtDernier04 = dtOperation
                     _dtDernierValeur04 = dtValeur
                     _strDernierCode04 = strCode
@@ -86,12 +89,10 @@ Partial Public Module Releve
                     intNbEcrituresFaites += 1
                 Case "05"
                     If intID <= 0 OrElse intIDExtrait <= 0 Then Return True
-                    ' A complement (ECR_05) of its entry: its qualifier (columns 46-48) and its 70 characters;
-                    ' the entry points to itself (ECR_NUM_04), as an entry with its comment does.
+                    ' A complement (ECR_05) of its entry: its qualifier (columns 46-48) and its 70 characters.
                     If BaseDeDonnees.ExecuterRequete("INSERT INTO ECRITURE (DOS_CODE, REL_NUM, ECR_DATEOPE, ECR_DATEVAL, ECR_PREV, ECR_MONTANT_TRANSMIS, ECR_CODEOPE, ECR_05_CODE, ECR_COMPL, ECR_NUM_04, ECR_05, ECR_COMMENTAIRE) " &
                                                      "VALUES (@P1, @P2, @P3, @P4, False, 0, @P5, @P6, @P7, @P8, True, False)", bdd, False, Nothing, True, -1,
                                                      ParametresReleve(intCodeCompte, intIDExtrait, _dtDernier04, _dtDernierValeur04, _strDernierCode04, strLigne.Substring(45, 3).Trim(), strLigne.Substring(48, 70).Trim(), intID)) < 0 Then Return False
-                    BaseDeDonnees.ExecuterRequete("UPDATE ECRITURE SET ECR_NUM_04 = @P1 WHERE ECR_NUM = @P2", bdd, False, Nothing, True, -1, ParametresReleve(intID, intID))
                 Case "07"
                     If intIDExtrait <= 0 Then Return False
                     Dim dtFin As Date = RelevesFormaterDates(strLigne.Substring(34, 6))
