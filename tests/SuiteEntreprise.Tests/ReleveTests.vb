@@ -271,47 +271,66 @@ Public Class ReleveTests
     End Sub
 
     <Fact>
-    Public Sub Essai_Export()
+    Public Sub ApercusDesRelevesEtDesEcritures_PuisExportDesReleves()
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
                     CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    ' Two statements of the account in one file.
                     File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "RELEVE.EXT"), {
                         Enregistrement("01", "", "011126", "", 100000),
                         Enregistrement("04", "05", "021126", "VIREMENT RECU ESSAI", 25000),
                         Enregistrement("04", "01", "031126", "PRELEVEMENT ESSAI", -15000),
-                        Enregistrement("07", "", "031126", "", 110000)})
+                        Enregistrement("07", "", "031126", "", 110000),
+                        Enregistrement("01", "", "031126", "", 110000),
+                        Enregistrement("04", "01", "041126", "CHEQUE ESSAI", -2000),
+                        Enregistrement("07", "", "051126", "", 108000)})
                     Dim apercus As New List(Of String)
+                    Dim blnErreurExport As Boolean
                     Dim r As Repondeur = Essayer(inst, apercus,
                         Sub(m)
                             Ouvrir(m, m.nbi_RelFichiersAIntegrer)
                             Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            ' The statements: the one selected (the first of the grid), then all of them.
                             Ouvrir(m, m.nbi_RelExtraits)
-                            Console.WriteLine("EXTRAITS " & DataGrid1.gvFrame2ReleveExtraits.RowCount)
-                            For Each b In {Toolbar1.bbiBarreDOutilReleveRelevesApercuDuReleveSelectionne, Toolbar1.bbiBarreDOutilReleveRelevesApercuDeTousLesReleves}
-                                Console.WriteLine("BOUTON " & b.Name & " " & b.Enabled & " " & b.Visibility.ToString())
-                                Try
-                                    b.Links(0).PerformClick()
-                                Catch ex As Exception
-                                    Console.WriteLine(ex.ToString())
-                                End Try
-                            Next
+                            DataGrid1.gvFrame2ReleveExtraits.FocusedRowHandle = 0
+                            Toolbar1.bbiBarreDOutilReleveRelevesApercuDuReleveSelectionne.Links(0).PerformClick()
+                            Toolbar1.bbiBarreDOutilReleveRelevesApercuDeTousLesReleves.Links(0).PerformClick()
+                            ' The entries.
                             Ouvrir(m, m.nbi_RelEcritures)
-                            Dim b2 = Toolbar1.bbiBarreDOutilReleveEcrituresApercuAvantImpression
-                            Console.WriteLine("BOUTON " & b2.Name & " " & b2.Enabled)
+                            Toolbar1.bbiBarreDOutilReleveEcrituresApercuAvantImpression.Links(0).PerformClick()
+                            ' The export of all the statements hands its criteria to TurboImport.exe, which
+                            ' this folder of the tests doesn't hold: the program says so, then throws.
+                            Ouvrir(m, m.nbi_RelExtraits)
+                            Recherche.ceselectionReleveExtraitsTousLesReleves.Checked = True
                             Try
-                                b2.Links(0).PerformClick()
-                            Catch ex As Exception
-                                Console.WriteLine(ex.ToString())
+                                Toolbar1.bbiBarreDOutilReleveRelevesExport.Links(0).PerformClick()
+                            Catch ex As Exception When ex.GetType() Is GetType(Exception)
+                                blnErreurExport = True
                             End Try
-                        End Sub, Function(f)
-                                     Console.WriteLine("AUTRE " & f.GetType().Name & " " & f.Text)
-                                     Return False
-                                 End Function)
-                    Console.WriteLine(String.Join(vbLf & "=====" & vbLf, apercus))
-                    Console.WriteLine(String.Join(", ", r.Fenetres))
-                    Console.WriteLine(String.Join(" | ", r.Messages))
-                    Console.WriteLine(File.ReadAllText(Path.Combine(inst.Programme, "bpeuro.ini")))
+                        End Sub)
+
+                    ' The integration report, then the three previews (their spaces as one).
+                    Assert.Equal(4, apercus.Count)
+                    Dim textes As String() = apercus.Select(Function(a) Text.RegularExpressions.Regex.Replace(a, "\s+", " ")).ToArray()
+                    ' The selected statement alone: the first of the grid, the last one.
+                    For Each s As String In {"Relevé de compte du 03/11/2026 au 05/11/2026", "Solde créditeur au 03/11/2026 : 1 100,00 EUR", "CHEQUE ESSAI / REF", "TOTAL 20,00 Solde"}
+                        Assert.Contains(s, textes(1))
+                    Next
+                    Assert.DoesNotContain("VIREMENT RECU ESSAI", textes(1))
+                    For Each s As String In {"Relevé de compte du 01/11/2026 au 05/11/2026", "Solde créditeur au 01/11/2026 : 1 000,00 EUR", "VIREMENT RECU ESSAI / REF", "CHEQUE ESSAI / REF",
+                                             "TOTAL 170,00 250,00", "Solde créditeur au 05/11/2026 : 1 080,00 EUR"}
+                        Assert.Contains(s, textes(2))
+                    Next
+                    For Each s As String In {"Liste des écritures bancaires sélectionnées", "Période analysée : 02/11/2026 au 04/11/2026", "Somme des écritures Crédit : 250,00 EUR", "Somme des écritures Débit : 170,00 EUR", "Nb écritures sélectionnées : 3"}
+                        Assert.Contains(s, textes(3))
+                    Next
+                    ' The export's period and account, kept in bpeuro.ini for TurboImport.
+                    Dim ini As New GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "bpeuro.ini"))
+                    Assert.Equal(Date.Now.AddDays(1).Date, CDate(ini.LireINI("IMPEXP", "dateFinReleve", "")))
+                    Assert.Equal("1", ini.LireINI("IMPEXP", "cboCompteExport", ""))
+                    Assert.True(blnErreurExport)
+                    Assert.Contains(r.Messages, Function(s) s.Contains("TurboImport.exe"))
                 End Using
             End Sub)
     End Sub
