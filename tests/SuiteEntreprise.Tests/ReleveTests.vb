@@ -1,4 +1,4 @@
-''' <summary>The bank statements: a CFONB 120 file dropped into the AFB folder of the profile.</summary>
+''' <summary>The bank statements (Relevé): the files of the profile's AFB folder integrated, their screens, utilities and reports.</summary>
 Public Class ReleveTests
 
     Private Const CB As String = "30004"
@@ -106,6 +106,85 @@ Public Class ReleveTests
                     Assert.Contains("Fichier rejeté : RELEVE.EXT", apercus(1))
                     Assert.True(File.Exists(strFichier))
                     Assert.Equal(3, Lire(inst, "SELECT ECR_NUM FROM ECRITURE").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Integrer_ReleveCamt053_ExtraitEtEcrituresEnBase_FichierArchive_PuisRefuseUneSecondeFois()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE, IBAN)
+                    Dim strFichier As String = Path.Combine(inst.Racine, "AFB", "CAMT053.EXT")
+                    File.WriteAllText(strFichier, Camt053(IBAN, 1000, 1100, {"2026-11-02|DBIT|150.00|PRELEVEMENT ESSAI|IDDT", "2026-11-03|CRDT|250.00|VIREMENT RECU ESSAI|RCDT"}))
+                    Dim blnArchive As Boolean
+                    Dim apercus As New List(Of String)
+                    Dim r As Repondeur = Essayer(inst, apercus,
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            blnArchive = Not File.Exists(strFichier) AndAlso File.Exists(Path.Combine(inst.Racine, "AFB", "ARCHIVES", "CAMT053.EXT"))
+                            ' The same file again.
+                            File.Copy(Path.Combine(inst.Racine, "AFB", "ARCHIVES", "CAMT053.EXT"), strFichier)
+                            Ouvrir(m, m.nbi_RelExtraits)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                        End Sub)
+
+                    Assert.True(blnArchive)
+                    Dim releves As DataTable = Lire(inst, "SELECT DOS_CODE, REL_DATE_DEBUT, REL_SOLDE_DEBUT, REL_DATE_FIN, REL_SOLDE_FIN FROM RELEVE")
+                    Assert.Equal({"1 01/11/2026 1000 03/11/2026 1100"},
+                                 releves.Rows.Cast(Of DataRow).Select(Function(d) d(0).ToString() & " " & CDate(d(1)).ToString("dd/MM/yyyy") & " " & CDbl(d(2)).ToString() & " " & CDate(d(3)).ToString("dd/MM/yyyy") & " " & CDbl(d(4)).ToString()).ToArray())
+                    Dim ecritures As DataTable = Lire(inst, "SELECT ECR_DATEOPE, ECR_CODEOPE, ECR_LIBELLE, ECR_MONTANT_TRANSMIS, ECR_DATEVAL FROM ECRITURE ORDER BY ECR_NUM")
+                    Assert.Equal({"02/11/2026 B3 PRELEVEMENT ESSAI -150 02/11/2026", "03/11/2026 05 VIREMENT RECU ESSAI 250 03/11/2026"},
+                                 ecritures.Rows.Cast(Of DataRow).Select(Function(d) CDate(d(0)).ToString("dd/MM/yyyy") & " " & CStr(d(1)) & " " & CStr(d(2)) & " " & CDbl(d(3)).ToString() & " " & CDate(d(4)).ToString("dd/MM/yyyy")).ToArray())
+                    ' The second time the statement doesn't follow the integrated one: refused, the file stays.
+                    Assert.Contains(r.Messages, Function(s) s.Contains("ne se suivent pas"))
+                    Assert.Contains("Problème dans la continuité de l'extrait.", apercus(1))
+                    Assert.True(File.Exists(strFichier))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReponseAuxLCR_FichierDeReponsesIntegre_ListeSonReleveEtSesLCR()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    ' A statement of one bill of exchange to pay, drawn by a supplier on the test account.
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "REPONSES.RLC"), {
+                        EnregistrementLCR("31", 1, 11, "041126"),
+                        EnregistrementLCR("34", 2, 11, "101126", 22, "100961800000011122233", 43, "FOURNISSEUR ESSAI", 67, "101126", 131, "FACTURE 123", 155, "041126", 162, "1", 163, "REF123", 183, "011126", 229, "000000012345"),
+                        EnregistrementLCR("36", 3, 11, "101126", 17, "00000001", 25, "081126", 31, "101126", 229, "000000012345"),
+                        EnregistrementLCR("39", 4)})
+                    Dim lstFichiers As New List(Of String)
+                    Dim lstReponses As New List(Of String)
+                    ' As in a new process, no search criteria are kept from an earlier test's screens.
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveFichiersAIntegrer
+                            For i As Integer = 0 To gv.RowCount - 1
+                                lstFichiers.Add(gv.GetDataRow(i)("NOM_FICHIER").ToString() & " " & gv.GetDataRow(i)("TYPE_EXTRAIT").ToString())
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            Ouvrir(m, m.nbi_RelRepLcrAPayer)
+                            gv = DataGrid1.gvFrame2ReleveReponsesAuxLcrEnAttente
+                            For i As Integer = 0 To gv.RowCount - 1
+                                Dim dr As DataRow = gv.GetDataRow(i)
+                                lstReponses.Add(dr("REL_LCR_NUM_RELEVE").ToString() & " " & CDate(dr("REL_LCR_DATE_LIMITE")).ToString("dd/MM/yyyy") & " " & dr("RIB").ToString() & " " & CDbl(dr("REL_LCR_MONTANT_INITIAL")).ToString())
+                            Next
+                        End Sub, blnReleveLCR:=True)
+
+                    Assert.Equal({"REPONSES.RLC Relevé de LCR"}, lstFichiers.ToArray())
+                    Assert.Equal({"00000001 08/11/2026 30004 00123 00012345678 43 123,45"}, lstReponses.ToArray())
+                    Dim lcr As DataTable = Lire(inst, "SELECT LCR_NOM_TIREUR, LCR_COMPTE_TIREUR, LCR_DATE_ECHEANCE, LCR_MONTANT_INITIAL, LCR_LIBELLE, ID_RELEVE_LCR FROM LCR_A_PAYER", "SE_RELLCRW.accdb")
+                    Assert.Equal(1, lcr.Rows.Count)
+                    Assert.Equal("FOURNISSEUR ESSAI 00011122233 10/11/2026 123,45 FACTURE 123 1", String.Join(" ", CStr(lcr.Rows(0)(0)), CStr(lcr.Rows(0)(1)), CDate(lcr.Rows(0)(2)).ToString("dd/MM/yyyy"), CDbl(lcr.Rows(0)(3)).ToString(), CStr(lcr.Rows(0)(4)), lcr.Rows(0)(5).ToString()))
+                    Assert.True(File.Exists(Path.Combine(inst.Racine, "AFB", "ARCHIVES", "REPONSES.RLC")))
                 End Using
             End Sub)
     End Sub
@@ -384,85 +463,6 @@ Public Class ReleveTests
         Assert.True(strErreur Is Nothing, strErreur)
         Return r
     End Function
-
-    <Fact>
-    Public Sub Integrer_ReleveCamt053_ExtraitEtEcrituresEnBase_FichierArchive_PuisRefuseUneSecondeFois()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                Using inst As New Installation()
-                    CreerCompte(inst, "COMPTE ESSAI", COMPTE, IBAN)
-                    Dim strFichier As String = Path.Combine(inst.Racine, "AFB", "CAMT053.EXT")
-                    File.WriteAllText(strFichier, Camt053(IBAN, 1000, 1100, {"2026-11-02|DBIT|150.00|PRELEVEMENT ESSAI|IDDT", "2026-11-03|CRDT|250.00|VIREMENT RECU ESSAI|RCDT"}))
-                    Dim blnArchive As Boolean
-                    Dim apercus As New List(Of String)
-                    Dim r As Repondeur = Essayer(inst, apercus,
-                        Sub(m)
-                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
-                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
-                            blnArchive = Not File.Exists(strFichier) AndAlso File.Exists(Path.Combine(inst.Racine, "AFB", "ARCHIVES", "CAMT053.EXT"))
-                            ' The same file again.
-                            File.Copy(Path.Combine(inst.Racine, "AFB", "ARCHIVES", "CAMT053.EXT"), strFichier)
-                            Ouvrir(m, m.nbi_RelExtraits)
-                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
-                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
-                        End Sub)
-
-                    Assert.True(blnArchive)
-                    Dim releves As DataTable = Lire(inst, "SELECT DOS_CODE, REL_DATE_DEBUT, REL_SOLDE_DEBUT, REL_DATE_FIN, REL_SOLDE_FIN FROM RELEVE")
-                    Assert.Equal({"1 01/11/2026 1000 03/11/2026 1100"},
-                                 releves.Rows.Cast(Of DataRow).Select(Function(d) d(0).ToString() & " " & CDate(d(1)).ToString("dd/MM/yyyy") & " " & CDbl(d(2)).ToString() & " " & CDate(d(3)).ToString("dd/MM/yyyy") & " " & CDbl(d(4)).ToString()).ToArray())
-                    Dim ecritures As DataTable = Lire(inst, "SELECT ECR_DATEOPE, ECR_CODEOPE, ECR_LIBELLE, ECR_MONTANT_TRANSMIS, ECR_DATEVAL FROM ECRITURE ORDER BY ECR_NUM")
-                    Assert.Equal({"02/11/2026 B3 PRELEVEMENT ESSAI -150 02/11/2026", "03/11/2026 05 VIREMENT RECU ESSAI 250 03/11/2026"},
-                                 ecritures.Rows.Cast(Of DataRow).Select(Function(d) CDate(d(0)).ToString("dd/MM/yyyy") & " " & CStr(d(1)) & " " & CStr(d(2)) & " " & CDbl(d(3)).ToString() & " " & CDate(d(4)).ToString("dd/MM/yyyy")).ToArray())
-                    ' The second time the statement doesn't follow the integrated one: refused, the file stays.
-                    Assert.Contains(r.Messages, Function(s) s.Contains("ne se suivent pas"))
-                    Assert.Contains("Problème dans la continuité de l'extrait.", apercus(1))
-                    Assert.True(File.Exists(strFichier))
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ReponseAuxLCR_FichierDeReponsesIntegre_ListeSonReleveEtSesLCR()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                Using inst As New Installation()
-                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
-                    ' A statement of one bill of exchange to pay, drawn by a supplier on the test account.
-                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "REPONSES.RLC"), {
-                        EnregistrementLCR("31", 1, 11, "041126"),
-                        EnregistrementLCR("34", 2, 11, "101126", 22, "100961800000011122233", 43, "FOURNISSEUR ESSAI", 67, "101126", 131, "FACTURE 123", 155, "041126", 162, "1", 163, "REF123", 183, "011126", 229, "000000012345"),
-                        EnregistrementLCR("36", 3, 11, "101126", 17, "00000001", 25, "081126", 31, "101126", 229, "000000012345"),
-                        EnregistrementLCR("39", 4)})
-                    Dim lstFichiers As New List(Of String)
-                    Dim lstReponses As New List(Of String)
-                    ' As in a new process, no search criteria are kept from an earlier test's screens.
-                    Recherche.RecherchePurgerElementRecherche()
-                    Dim r As Repondeur = Essayer(inst, New List(Of String),
-                        Sub(m)
-                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
-                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveFichiersAIntegrer
-                            For i As Integer = 0 To gv.RowCount - 1
-                                lstFichiers.Add(gv.GetDataRow(i)("NOM_FICHIER").ToString() & " " & gv.GetDataRow(i)("TYPE_EXTRAIT").ToString())
-                            Next
-                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
-                            Ouvrir(m, m.nbi_RelRepLcrAPayer)
-                            gv = DataGrid1.gvFrame2ReleveReponsesAuxLcrEnAttente
-                            For i As Integer = 0 To gv.RowCount - 1
-                                Dim dr As DataRow = gv.GetDataRow(i)
-                                lstReponses.Add(dr("REL_LCR_NUM_RELEVE").ToString() & " " & CDate(dr("REL_LCR_DATE_LIMITE")).ToString("dd/MM/yyyy") & " " & dr("RIB").ToString() & " " & CDbl(dr("REL_LCR_MONTANT_INITIAL")).ToString())
-                            Next
-                        End Sub, blnReleveLCR:=True)
-
-                    Assert.Equal({"REPONSES.RLC Relevé de LCR"}, lstFichiers.ToArray())
-                    Assert.Equal({"00000001 08/11/2026 30004 00123 00012345678 43 123,45"}, lstReponses.ToArray())
-                    Dim lcr As DataTable = Lire(inst, "SELECT LCR_NOM_TIREUR, LCR_COMPTE_TIREUR, LCR_DATE_ECHEANCE, LCR_MONTANT_INITIAL, LCR_LIBELLE, ID_RELEVE_LCR FROM LCR_A_PAYER", "SE_RELLCRW.accdb")
-                    Assert.Equal(1, lcr.Rows.Count)
-                    Assert.Equal("FOURNISSEUR ESSAI 00011122233 10/11/2026 123,45 FACTURE 123 1", String.Join(" ", CStr(lcr.Rows(0)(0)), CStr(lcr.Rows(0)(1)), CDate(lcr.Rows(0)(2)).ToString("dd/MM/yyyy"), CDbl(lcr.Rows(0)(3)).ToString(), CStr(lcr.Rows(0)(4)), lcr.Rows(0)(5).ToString()))
-                    Assert.True(File.Exists(Path.Combine(inst.Racine, "AFB", "ARCHIVES", "REPONSES.RLC")))
-                End Using
-            End Sub)
-    End Sub
 
     ''' <summary>
     ''' A 240-character record of a reply to bills of exchange (LCR) of the test account: code,
