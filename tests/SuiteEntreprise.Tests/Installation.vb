@@ -34,6 +34,9 @@ Public Class Installation
         Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("fr-FR")
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
         File.Delete(Path.Combine(Programme, "bpeuro.ini"))
+        ' The update server that the start page asks is this machine's, where none listens: the
+        ' page opens without its news at once, as when the bank's server can't be reached.
+        File.WriteAllLines(Path.Combine(Programme, "RalreRex.ini"), {"[INTERNET]", "ServeurTurboUpdate=http://127.0.0.1:9/"})
         Dim configuration As CONFIG_SE = CONFIG_SE.getInstance()
         configuration.FichierConfig = Config
         ' The configuration of an earlier test of the process is forgotten, as in a new process.
@@ -203,6 +206,7 @@ Public Class Installation
     Public Sub Dispose() Implements IDisposable.Dispose
         BaseDeDonnees.FermetureBasesDeDonnees()
         BaseDeDonnees.PurgeBddMemoire()
+        File.Delete(Path.Combine(Programme, "RalreRex.ini"))
         mono_runtime_set_main_args(strArgumentsProcessus.Length, strArgumentsProcessus)
         Globalization.CultureInfo.DefaultThreadCurrentCulture = Nothing
         Try
