@@ -1,0 +1,259 @@
+''' <summary>
+''' The European transfers (Virement européen): beneficiaries, waiting transfers and groups, the
+''' remittance file, the nodes' print previews, each reached from the main window.
+''' </summary>
+Public Class VirementEuropeenTests
+
+    Private Const IBAN_ALLEMAND As String = "DE89370400440532013000"
+
+    ''' <summary>The company's address and its euro account, open to the European transfers (issuer number of VIREUR).</summary>
+    Private Shared Sub CompteVirementEuropeen(ByVal inst As Installation)
+        Executer(inst, "SE_SOCW",
+            "UPDATE SOCIETE SET SOC_AD1 = '12 RUE DES LILAS', SOC_CP = '75011', SOC_VILLE = 'PARIS', SOC_SIRET = '73282932000074'",
+            "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_NOMFIC, DOS_INTITULE, DOS_AGENCE, DOS_BANQUE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_IBAN, DOS_BIC, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
+            "SELECT SOC_CODE, 'VEUR01', 'COMPTE EURO', 'PARIS BASTILLE', 'BANQUE ESSAI', '30004', '00123', '00012345678', '43', 'FR7630004001230001234567843', 'BNPAFRPPXXX', 'EUR', 'FR', 2 FROM SOCIETE",
+            "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE, DOS_EMETTEUR) SELECT DOS_CODE, 'VIREUR', '123456' FROM DOMICILIATION_SOCIETE")
+    End Sub
+
+    ''' <summary>A German beneficiary of the company with its account and bank, as the beneficiary form writes them.</summary>
+    Private Shared Sub BeneficiaireAllemand(ByVal inst As Installation)
+        Executer(inst, "SE_VIRINTW",
+            "INSERT INTO BANQUE (BQE_NOM, BQE_BIC, BQE_CODEPAYS) VALUES ('COMMERZBANK', 'COBADEFFXXX', 'DE')",
+            "INSERT INTO BENEFICIAIRE (BENEF_CODE, BENEF_RS, BENEF_AD1, BENEF_CODEPAYS) VALUES ('MULLER', 'MULLER GMBH', 'HAUPTSTRASSE 5', 'DE')",
+            "INSERT INTO DOMICILIATION_BENEFICIAIRE (DOB_AGENCE, DOB_IBAN, DOB_TYPE, ID_BANQUE, ID_BENEF) VALUES ('BERLIN MITTE', '" & IBAN_ALLEMAND & "', '1', 1, 1)",
+            "INSERT INTO SOCIETE_BENEFICIAIRE (ID_BENEF, SOC_CODE) VALUES (1, 1)")
+    End Sub
+
+    ''' <summary>A waiting European transfer to the German beneficiary, as the transfer form writes it.</summary>
+    Private Shared Sub VirementEnAttente(ByVal inst As Installation, ByVal strMontant As String, ByVal strReference As String)
+        Executer(inst, "SE_VIRINTW",
+            "INSERT INTO VIREMENT (SOC_CODE, DOB_CODE, BENEF_CODE, ID_BENEF, VIR_RS, VIR_AD1, VIR_BENEF_CODEPAYS, VIR_AGENCE, ID_BANQUE, VIR_BQE_NOM, VIR_BQE_CODEPAYS, VIR_BQE_BIC, VIR_IBAN, VIR_TYPE, VIR_MONTANT, VIR_DEVISE, VIR_NBDECIMALE, VIR_REF_OPE, VIR_MOTIF1, VIR_REPERE, VIR_ECO, VIR_FRAIS, VIR_MODE_REG, VIR_MODULE) " &
+            "VALUES (1, 1, 'MULLER', 1, 'MULLER GMBH', 'HAUPTSTRASSE 5', 'DE', 'BERLIN MITTE', 1, 'COMMERZBANK', 'DE', 'COBADEFFXXX', '" & IBAN_ALLEMAND & "', '1', " & strMontant & ", 'EUR', 2, '" & strReference & "', 'FACTURE', '', '010', '14', '0', 1)")
+    End Sub
+
+    Private Shared Function Connexion(ByVal inst As Installation, ByVal strBase As String) As OleDbConnection
+        Dim cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase & ".accdb"))
+        cnx.Open()
+        Return cnx
+    End Function
+
+    Private Shared Sub Executer(ByVal inst As Installation, ByVal strBase As String, ParamArray strRequetes As String())
+        Using cnx As OleDbConnection = Connexion(inst, strBase)
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                For Each strRequete As String In strRequetes
+                    cmd.CommandText = strRequete
+                    Assert.Equal(1, cmd.ExecuteNonQuery())
+                Next
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Lignes(ByVal inst As Installation, ByVal strBase As String, ByVal strRequete As String) As DataTable
+        Dim dt As New DataTable
+        Using cnx As OleDbConnection = Connexion(inst, strBase)
+            Using da As New OleDbDataAdapter(strRequete, cnx)
+                da.Fill(dt)
+            End Using
+        End Using
+        Return dt
+    End Function
+
+    ''' <summary>The boxes of an IBAN, in their order: country, key, then groups of four.</summary>
+    Private Shared Sub SaisirIban(ByVal cases As Control(), ByVal strIban As String)
+        Dim i As Integer = 0
+        For Each c As Control In cases
+            Dim intLongueur As Integer = If(i < 2, 2, 4)
+            c.Text = If(strIban.Length > 0, strIban.Substring(0, Math.Min(intLongueur, strIban.Length)), "")
+            strIban = strIban.Substring(Math.Min(intLongueur, strIban.Length))
+            i += 1
+        Next
+    End Sub
+
+    ''' <summary>A message box: Yes to a deletion, No to the other questions (and the notices close).</summary>
+    Private Shared Function RepondreMessage(ByVal f As Form) As Boolean
+        f.DialogResult = If(Repondeur.TexteMessage(f).Contains("supprimer"), DialogResult.Yes, DialogResult.No)
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub Beneficiaires_IbanFauxRefuse_PuisNouveauModifieSupprime()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteVirementEuropeen(inst)
+                    Dim strErreur As String = Nothing
+                    Dim intFormulaires As Integer = 0
+                    Dim intApresRefus As Integer = -1
+                    Dim dtCree As DataTable = Nothing, dtModifie As DataTable = Nothing
+                    Dim intLignesApresSuppression As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.VirementEuropeen = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormBeneficiaireEuropeen Then
+                                Dim frm As FormBeneficiaireEuropeen = DirectCast(f, FormBeneficiaireEuropeen)
+                                Dim cases As Control() = {frm.txtIban1, frm.txtIban2, frm.txtIban3, frm.txtIban4, frm.txtIban5, frm.txtIban6, frm.txtIban7}
+                                intFormulaires += 1
+                                If intFormulaires = 1 Then
+                                    ' The bank's country shapes the IBAN boxes, so it comes before the IBAN.
+                                    frm.cbosCodeBenef.Text = "MULLER"
+                                    frm.txtRaisonSociale.Text = "MULLER GMBH"
+                                    frm.txtAdresse1.Text = "HAUPTSTRASSE 5"
+                                    frm.cboCodePays.SelectedValue = "DE"
+                                    frm.cbosCompte.Text = "BERLIN MITTE"
+                                    frm.cbosBanque.Text = "COMMERZBANK"
+                                    frm.cboCodePaysBanque.SelectedValue = "DE"
+                                    frm.txtCodeBic.Text = "COBADEFFXXX"
+                                    ' A wrong key (88 for 89): refused, nothing written.
+                                    SaisirIban(cases, "DE88370400440532013000")
+                                    frm.btnEnregistrer.PerformClick()
+                                    intApresRefus = Lignes(inst, "SE_VIRINTW", "SELECT * FROM BENEFICIAIRE").Rows.Count
+                                    SaisirIban(cases, IBAN_ALLEMAND)
+                                Else
+                                    frm.txtRaisonSociale.Text = "MULLER UND SOHN GMBH"
+                                End If
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user opens the beneficiaries, clicks New, then modifies and deletes the one made.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurBenef.Links(0)
+                                Toolbar1.bbiBarreDOutilVirementEuropeenBeneficiairesNouveau.Links(0).PerformClick()
+                                dtCree = Lignes(inst, "SE_VIRINTW", "SELECT BENEF_CODE, BENEF_RS, BENEF_CODEPAYS, DOB_AGENCE, DOB_IBAN, BQE_NOM, BQE_BIC, BQE_CODEPAYS, SOC_CODE " &
+                                    "FROM BENEFICIAIRE, DOMICILIATION_BENEFICIAIRE, BANQUE, SOCIETE_BENEFICIAIRE WHERE DOMICILIATION_BENEFICIAIRE.ID_BENEF = BENEFICIAIRE.ID_BENEF " &
+                                    "AND BANQUE.ID_BANQUE = DOMICILIATION_BENEFICIAIRE.ID_BANQUE AND SOCIETE_BENEFICIAIRE.ID_BENEF = BENEFICIAIRE.ID_BENEF")
+                                DataGrid1.gvFrame2VirEuroBeneficiaires.FocusedRowHandle = 0
+                                Toolbar1.bbiBarreDOutilVirementEuropeenBeneficiairesModifier.Links(0).PerformClick()
+                                dtModifie = Lignes(inst, "SE_VIRINTW", "SELECT BENEF_CODE, BENEF_RS FROM BENEFICIAIRE")
+                                Toolbar1.bsiBarreDOutilVirementEuropeenBeneficiairesSupprimer.Links(0).PerformClick()
+                                intLignesApresSuppression = DataGrid1.gvFrame2VirEuroBeneficiaires.RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(2, intFormulaires)
+                    Assert.Contains("L'IBAN saisi n'est pas valide : vérifiez sa clé et sa longueur.", r.Messages)
+                    Assert.Equal(0, intApresRefus)
+                    Assert.Equal(1, dtCree.Rows.Count)
+                    Assert.Equal({"MULLER", "MULLER GMBH", "DE", "BERLIN MITTE", IBAN_ALLEMAND, "COMMERZBANK", "COBADEFFXXX", "DE", "1"},
+                                 dtCree.Rows(0).ItemArray.Select(Function(o) o.ToString()).ToArray())
+                    Assert.Equal("MULLER UND SOHN GMBH", CStr(dtModifie.Rows.Cast(Of DataRow).Single()("BENEF_RS")))
+                    Assert.Contains("Voulez-vous supprimer ce bénéficiaire ?", r.Messages)
+                    Assert.Equal(0, intLignesApresSuppression)
+                    Assert.Equal(0, Lignes(inst, "SE_VIRINTW", "SELECT * FROM BENEFICIAIRE").Rows.Count)
+                    Assert.Equal(0, Lignes(inst, "SE_VIRINTW", "SELECT * FROM DOMICILIATION_BENEFICIAIRE").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VirementsEnAttente_MontantVideRefuse_PuisNouveauModifieSupprime_GroupeEtVirementsGroupes()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteVirementEuropeen(inst)
+                    BeneficiaireAllemand(inst)
+                    Dim strErreur As String = Nothing
+                    Dim intFormulaires As Integer = 0
+                    Dim intApresRefus As Integer = -1
+                    Dim dtCree As DataTable = Nothing, dtModifie As DataTable = Nothing
+                    Dim intApresSuppression As Integer = -1
+                    Dim strGroupe As String = Nothing
+                    Dim intMembres, intVirementsGroupes As Integer
+                    Dim objMontantGroupe As Object = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.VirementEuropeen = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormVirementEuropeen Then
+                                Dim frm As FormVirementEuropeen = DirectCast(f, FormVirementEuropeen)
+                                intFormulaires += 1
+                                If intFormulaires = 1 Then
+                                    ' The beneficiary chosen fills its account and bank; without an amount, refused.
+                                    frm.cbosCodeBenef.SelectedValue = 1
+                                    frm.txtReference.Text = "FACT 17"
+                                    frm.txtMotif1.Text = "FACTURE 17"
+                                    frm.btnEnregistrer.PerformClick()
+                                    intApresRefus = Lignes(inst, "SE_VIRINTW", "SELECT * FROM VIREMENT").Rows.Count
+                                    frm.txtMontant.getTextbox().Text = "1250,50"
+                                    frm.btnEnregistrer.PerformClick()
+                                Else
+                                    frm.txtMontant.getTextbox().Text = "980"
+                                    frm.btnEnregistrerModif.PerformClick()
+                                End If
+                                Return True
+                            End If
+                            If TypeOf f Is FormNouveauGroupe Then
+                                DirectCast(f, FormNouveauGroupe).txtGroupe.Text = "FOURNIS"
+                                DirectCast(f, FormNouveauGroupe).btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormBeneficiaireEuropeenGroupe Then
+                                ' The beneficiary's line of the group: amount and reference in the grid, the motive in its box.
+                                Dim frm As FormBeneficiaireEuropeenGroupe = DirectCast(f, FormBeneficiaireEuropeenGroupe)
+                                frm.cbosCodeBenef.SelectedValue = 1
+                                frm.GridViewGroupe.SetRowCellValue(0, "BENEF_MONTANT", 300)
+                                frm.GridViewGroupe.SetRowCellValue(0, "BENEF_REF_OPE", "LOYER")
+                                frm.txtMotif1.Text = "LOYER MARS"
+                                frm.txtMotif1.Focus()
+                                frm.btnEnregistrer.Focus()
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                ' A new waiting transfer, modified, then deleted.
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurEnAttente.Links(0)
+                                Toolbar1.bbiBarreDOutilVirementEuropeenVirementsEuropeensEnAttenteNouveau.Links(0).PerformClick()
+                                dtCree = Lignes(inst, "SE_VIRINTW", "SELECT VIR_NUM, BENEF_CODE, VIR_RS, VIR_IBAN, VIR_BQE_BIC, VIR_MONTANT, VIR_DEVISE, VIR_REF_OPE, VIR_MOTIF1, REV_NUM FROM VIREMENT")
+                                DataGrid1.gvFrame2VirEuroEnAttente.FocusedRowHandle = 0
+                                Toolbar1.bbiBarreDOutilVirementEuropeenVirementsEuropeensEnAttenteModifier.Links(0).PerformClick()
+                                dtModifie = Lignes(inst, "SE_VIRINTW", "SELECT VIR_MONTANT FROM VIREMENT")
+                                Toolbar1.bbiBarreDOutilVirementEuropeenVirementsEuropeensEnAttenteSupprimer.Links(0).PerformClick()
+                                intApresSuppression = Lignes(inst, "SE_VIRINTW", "SELECT * FROM VIREMENT").Rows.Count
+                                ' A group, the beneficiary added to it, and the group's transfers.
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurGroupesBenef.Links(0)
+                                Toolbar1.bbiBarreDOutilVirementEuropeenGroupesDeBeneficiairesNouveauGroupe.Links(0).PerformClick()
+                                Toolbar1.bbiBarreDOutilVirementEuropeenGroupesDeBeneficiairesAjouterAuGroupe.Links(0).PerformClick()
+                                intMembres = DataGrid1.gvFrame2VirEuroGroupeDeBenef.RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurGroupes.Links(0)
+                                strGroupe = Recherche.cboselectionVirEuroVirGroupesSelectionnezUnGroupe.Text
+                                intVirementsGroupes = DataGrid1.gvFrame2VirEuroVirGroupes.RowCount
+                                If intVirementsGroupes > 0 Then objMontantGroupe = DataGrid1.gvFrame2VirEuroVirGroupes.GetDataRow(0)("VIR_MONTANT")
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Contains("Veuillez saisir le montant.", r.Messages)
+                    Assert.Equal(0, intApresRefus)
+                    Assert.Equal(1, dtCree.Rows.Count)
+                    Dim v As DataRow = dtCree.Rows(0)
+                    Assert.Equal({"MULLER", "MULLER GMBH", IBAN_ALLEMAND, "COBADEFFXXX", "EUR", "FACT 17", "FACTURE 17"},
+                                 {v("BENEF_CODE"), v("VIR_RS"), v("VIR_IBAN"), v("VIR_BQE_BIC"), v("VIR_DEVISE"), v("VIR_REF_OPE"), v("VIR_MOTIF1")}.Select(Function(o) o.ToString()).ToArray())
+                    Assert.Equal(1250.5D, CDec(v("VIR_MONTANT")))
+                    Assert.Equal(DBNull.Value, v("REV_NUM"))
+                    Assert.Equal(980D, CDec(dtModifie.Rows.Cast(Of DataRow).Single()("VIR_MONTANT")))
+                    Assert.Contains("Voulez-vous supprimer ce virement ?", r.Messages)
+                    Assert.Equal(0, intApresSuppression)
+                    Dim dtGroupe As DataTable = Lignes(inst, "SE_VIRINTW", "SELECT BENEF_REPERE, ID_BENEF, DOB_CODE, BENEF_MONTANT, BENEF_REF_OPE, BENEF_MOTIF1 FROM REPERE_BENEFICIAIRE")
+                    Assert.Equal({"FOURNIS", "1", "1", "300", "LOYER", "LOYER MARS"}, dtGroupe.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) o.ToString()).ToArray())
+                    Assert.Equal(1, intMembres)
+                    Assert.Equal("FOURNIS", strGroupe)
+                    Assert.Equal(1, intVirementsGroupes)
+                    Assert.Equal(300D, CDec(objMontantGroupe))
+                End Using
+            End Sub)
+    End Sub
+
+End Class
