@@ -58,6 +58,13 @@ Public Class VirementEuropeenTests
         Return dt
     End Function
 
+    ''' <summary>A grid's row kept after the grid is emptied.</summary>
+    Private Shared Function Copie(ByVal dr As DataRow) As DataRow
+        Dim dt As DataTable = dr.Table.Clone()
+        dt.ImportRow(dr)
+        Return dt.Rows(0)
+    End Function
+
     ''' <summary>The boxes of an IBAN, in their order: country, key, then groups of four.</summary>
     Private Shared Sub SaisirIban(ByVal cases As Control(), ByVal strIban As String)
         Dim i As Integer = 0
@@ -252,6 +259,101 @@ Public Class VirementEuropeenTests
                     Assert.Equal("FOURNIS", strGroupe)
                     Assert.Equal(1, intVirementsGroupes)
                     Assert.Equal(300D, CDec(objMontantGroupe))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PreparerRemise_ReferenceVideRefusee_PuisFichierDansRemisesEtBoiteDEnvoi_VirementsEnEncoursEtHistorique()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteVirementEuropeen(inst)
+                    BeneficiaireAllemand(inst)
+                    VirementEnAttente(inst, "1250.5", "FACT 17")
+                    VirementEnAttente(inst, "80", "FACT 18")
+                    Dim strRemises As String = Path.Combine(inst.Racine, "Remises")
+                    Dim strErreur As String = Nothing
+                    Dim strTotal As String = Nothing
+                    Dim intFichiersApresRefus As Integer = -1, intRemisesApresRefus As Integer = -1
+                    Dim intEnAttente As Integer = -1, intEnCours As Integer = -1
+                    Dim drHistorique As DataRow = Nothing, drBoite As DataRow = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.VirementEuropeen = True
+                            modules.Transmission = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepRemiseVirementEuropeen Then
+                                ' The company's only account comes chosen; without a remittance number, refused.
+                                Dim frm As FormPrepRemiseVirementEuropeen = DirectCast(f, FormPrepRemiseVirementEuropeen)
+                                strTotal = Text.RegularExpressions.Regex.Replace(frm.lblTotal.Text, "\s", " ")
+                                frm.btnValider.PerformClick()
+                                intFichiersApresRefus = Directory.GetFiles(strRemises).Length
+                                intRemisesApresRefus = Lignes(inst, "SE_VIRINTW", "SELECT * FROM REMISE_VIREMENT").Rows.Count
+                                frm.txtRefRemise.Text = "REMISE 1"
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                ' The user selects the waiting transfers and prepares their remittance.
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurEnAttente.Links(0)
+                                DataGrid1.gvFrame2VirEuroEnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilVirementEuropeenVirementsEuropeensEnAttentePreparerRemise.Links(0).PerformClick()
+                                intEnAttente = DataGrid1.gvFrame2VirEuroEnAttente.RowCount
+                                ' Encours: the remitted transfers, once the box of the executed ones is clicked.
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurEnCours.Links(0)
+                                Dim ce As DevExpress.XtraEditors.CheckEdit = Recherche.ceselectionVirEuroEncoursRemisEtExecutes
+                                ce.Checked = True
+                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ce.Controls(0), {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                intEnCours = DataGrid1.gvFrame2VirEuroEncours.RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurHistorique.Links(0)
+                                If DataGrid1.gvFrame2VirEuroHistorique.RowCount = 1 Then drHistorique = Copie(DataGrid1.gvFrame2VirEuroHistorique.GetDataRow(0))
+                                ' Transmission > Boîte d'envoi
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                If DataGrid1.gvFrame2TransmissionBoiteEnvoi.RowCount = 1 Then drBoite = Copie(DataGrid1.gvFrame2TransmissionBoiteEnvoi.GetDataRow(0))
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("2 virements pour un montant de 1 330,50 EUR", strTotal)
+                    Assert.Contains("Veuillez saisir le numéro de remise.", r.Messages)
+                    Assert.Equal(0, intFichiersApresRefus)
+                    Assert.Equal(0, intRemisesApresRefus)
+
+                    ' The remittance file of the account (DOS_NOMFIC and .ETR): each transfer's amount, IBAN and BIC, then the total.
+                    Dim strLignes As String() = File.ReadAllLines(Path.Combine(strRemises, "VEUR01.ETR"))
+                    Assert.StartsWith("03PI", strLignes(0))
+                    Assert.Contains("REMISE 1", strLignes(0))
+                    Dim strVirements As String() = strLignes.Where(Function(l) l.StartsWith("04")).ToArray()
+                    Assert.Equal(2, strVirements.Length)
+                    Assert.All(strVirements, Sub(l) Assert.Contains(IBAN_ALLEMAND, l))
+                    Assert.Contains("FACT 17", strVirements(0))
+                    Assert.Contains("000000001250502", strVirements(0))
+                    Assert.Contains("FACT 18", strVirements(1))
+                    Assert.Contains("000000000080002", strVirements(1))
+                    Assert.Equal(2, strLignes.Count(Function(l) l.StartsWith("05") AndAlso l.Contains("COBADEFFXXX")))
+                    Assert.StartsWith("08", strLignes.Last())
+                    Assert.Contains("000000000000133050", strLignes.Last())
+
+                    Dim dtVirements As DataTable = Lignes(inst, "SE_VIRINTW", "SELECT VIREMENT.REV_NUM, REV_REFERENCE FROM VIREMENT, REMISE_VIREMENT WHERE VIREMENT.REV_NUM = REMISE_VIREMENT.REV_NUM")
+                    Assert.Equal(2, dtVirements.Rows.Count)
+                    Assert.All(dtVirements.Rows.Cast(Of DataRow), Sub(l) Assert.Equal("REMISE 1", CStr(l("REV_REFERENCE"))))
+                    Assert.Equal(0, intEnAttente)
+                    Assert.Equal(2, intEnCours)
+                    Assert.Equal("REMISE 1", CStr(drHistorique("REV_REFERENCE")))
+                    Assert.Equal(2, CInt(drHistorique("NB_VIREMENTS")))
+                    Assert.Equal(1330.5D, CDec(drHistorique("VIR_MONTANT")))
+                    Assert.Equal("VEUR01.ETR", CStr(drBoite("NOM_FICHIER")))
+                    Assert.Equal(1330.5D, CDec(drBoite("MONTANT_TOTAL")))
                 End Using
             End Sub)
     End Sub

@@ -109,6 +109,10 @@ Namespace DevExpress.XtraEditors
             OnClick(e)
         End Sub
 
+        Private Sub mBox_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles mBox.MouseUp
+            OnMouseUp(e)
+        End Sub
+
         Private Sub mBox_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles mBox.KeyPress
             OnKeyPress(e)
         End Sub
