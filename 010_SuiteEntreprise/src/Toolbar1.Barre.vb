@@ -179,6 +179,9 @@ Partial Module Toolbar1
                 If strNom.Length > 14 + paire.Key.Length AndAlso strNom.Substring(14).StartsWith(paire.Key) Then
                     paire.Value.AddItem(dicElements(strNom))
                     lstSousElements.Add(strNom)
+                    ' A click in the drop-down is on no bar, which the manager's handler needs: the
+                    ' item's own click goes to the toolbar's actions.
+                    AddHandler dicElements(strNom).ItemClick, AddressOf barBarreDOutil_ItemClick
                 End If
             Next
         Next

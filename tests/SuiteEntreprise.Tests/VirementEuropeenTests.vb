@@ -358,4 +358,80 @@ Public Class VirementEuropeenTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApercusAvantImpression_RapportsDesNoeudsDuModule()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteVirementEuropeen(inst)
+                    BeneficiaireAllemand(inst)
+                    VirementEnAttente(inst, "1250.5", "FACT 17")
+                    Executer(inst, "SE_VIRINTW", "INSERT INTO REPERE_BENEFICIAIRE (ID_BENEF, DOB_CODE, BENEF_REPERE, BENEF_MONTANT, BENEF_DEVISE, BENEF_NBDECIMALE, BENEF_REF_OPE, BENEF_MOTIF1, BENEF_AUTO) " &
+                                                 "VALUES (1, 1, 'LOYERS', 300, 'EUR', 2, 'LOYER', 'LOYER MARS', False)")
+                    Dim strErreur As String = Nothing
+                    Dim strBouton As String = Nothing
+                    Dim apercus As New Dictionary(Of String, String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.VirementEuropeen = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The preview window is kept for the next one: asked again when shown again.
+                                apercus(strBouton) = Text.RegularExpressions.Regex.Replace(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText, "\s+", " ")
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' Each node's preview, of the whole list or of the selected line (the drop-down of its Aperçu button).
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
+                                For Each etape In {Tuple.Create(m.nbi_VirEurEnAttente, CType(Toolbar1.bbiBarreDOutilVirementEuropeenVirementsEuropeensEnAttenteApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirEurEnAttente, CType(Toolbar1.bbiBarreDOutilVirementEuropeenVirementsEuropeensEnAttenteApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirEurBenef, CType(Toolbar1.bbiBarreDOutilVirementEuropeenBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirEurBenef, CType(Toolbar1.bbiBarreDOutilVirementEuropeenBeneficiairesApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirEurGroupesBenef, CType(Toolbar1.bbiBarreDOutilVirementEuropeenGroupesDeBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirEurGroupesBenef, CType(Toolbar1.bbiBarreDOutilVirementEuropeenGroupesDeBeneficiairesApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirEurGroupes, CType(Toolbar1.bbiBarreDOutilVirementEuropeenVirementsEuropeensGroupesApercuAvantImpression, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirEurEnCours, CType(Toolbar1.bbiBarreDOutilVirementEuropeenEnCoursApercuAvantImpressionTout, DevExpress.XtraBars.BarItem))}
+                                    m.nbcModulesFrame1.SelectedLink = etape.Item1.Links(0)
+                                    DataGrid1.DatagridRecupererView().FocusedRowHandle = 0
+                                    DataGrid1.DatagridRecupererView().SelectRow(0)
+                                    strBouton = etape.Item2.Name.Substring("bbiBarreDOutilVirementEuropeen".Length)
+                                    etape.Item2.Links(0).PerformClick()
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(8, apercus.Count)
+                    ' XR_VIREUR_VirementsStockListe, XR_VIREUR_VirementsStockDetail
+                    Assert.Contains("Liste des virements européens en attente", apercus("VirementsEuropeensEnAttenteApercuAvantImpressionTout"))
+                    Assert.Contains("MULLER MULLER GMBH COMMERZBANK FACT 17 1 250,50 EUR", apercus("VirementsEuropeensEnAttenteApercuAvantImpressionTout"))
+                    Assert.Contains("Détail du virement européen", apercus("VirementsEuropeensEnAttenteApercuAvantImpressionElementSelectionne"))
+                    Assert.Contains("IBAN : DE89 3704 0044 0532 0130 00", apercus("VirementsEuropeensEnAttenteApercuAvantImpressionElementSelectionne"))
+                    Assert.Contains("Montant : 1 250,50 EUR", apercus("VirementsEuropeensEnAttenteApercuAvantImpressionElementSelectionne"))
+                    ' XR_VIREUR_BeneficiairesListe, XR_VIREUR_BeneficiairesDetail
+                    Assert.Contains("Liste des bénéficiaires européens", apercus("BeneficiairesApercuAvantImpressionTout"))
+                    Assert.Contains("MULLER MULLER GMBH LOYERS DE BERLIN MITTE DE89 3704 0044 0532 0130 00 COMMERZBANK COBADEFFXXX DE", apercus("BeneficiairesApercuAvantImpressionTout"))
+                    Assert.Contains("Détail du bénéficiaire européen : MULLER", apercus("BeneficiairesApercuAvantImpressionElementSelectionne"))
+                    Assert.Contains("Groupe LOYERS 300,00 EUR", apercus("BeneficiairesApercuAvantImpressionElementSelectionne"))
+                    ' XR_VIREUR_GroupeBeneficiairesListe, XR_VIREUR_GroupeBeneficiairesDetail
+                    Assert.Contains("Groupe : LOYERS", apercus("GroupesDeBeneficiairesApercuAvantImpressionTout"))
+                    Assert.Contains("LOYER 300,00 EUR", apercus("GroupesDeBeneficiairesApercuAvantImpressionTout"))
+                    Assert.Contains("Détail du destinataire : MULLER GMBH", apercus("GroupesDeBeneficiairesApercuAvantImpressionElementSelectionne"))
+                    Assert.Contains("Référence : LOYER", apercus("GroupesDeBeneficiairesApercuAvantImpressionElementSelectionne"))
+                    ' XR_VIREUR_VirementsGroupes
+                    Assert.Contains("Liste des virements européens groupés", apercus("VirementsEuropeensGroupesApercuAvantImpression"))
+                    Assert.Contains("Montant total : 300,00 EUR", apercus("VirementsEuropeensGroupesApercuAvantImpression"))
+                    ' XR_VIREUR_EnCours
+                    Assert.Contains("Détail de l'encours des virements européens", apercus("EnCoursApercuAvantImpressionTout"))
+                    Assert.Contains("Nombre de virements en attente (non remis) :1", apercus("EnCoursApercuAvantImpressionTout"))
+                End Using
+            End Sub)
+    End Sub
+
 End Class
