@@ -44,6 +44,14 @@ Friend Module ConstructionFormulaire
             pi.SetValue(frm, objElement, Nothing)
             If ctl Is Nothing Then Continue For
             If TypeOf ctl Is DevExpress.XtraEditors.SimpleButton Then
+                ' As the forms of the same kind set them in their designer: the save buttons close
+                ' with OK, the quit buttons with Cancel; the form's Closing then saves or asks.
+                Select Case pi.Name
+                    Case "btnEnregistrer", "btnEnrEtNouveau", "btnEnregistrerModif"
+                        CType(ctl, DevExpress.XtraEditors.SimpleButton).DialogResult = DialogResult.OK
+                    Case "btnQuitter", "btnAnnuler"
+                        CType(ctl, DevExpress.XtraEditors.SimpleButton).DialogResult = DialogResult.Cancel
+                End Select
                 flpBoutons.Controls.Add(ctl)
             ElseIf TypeOf ctl Is DevExpress.XtraEditors.PanelControl OrElse TypeOf ctl Is Panel OrElse TypeOf ctl Is GroupBox Then
                 ' Containers: their children are not known.

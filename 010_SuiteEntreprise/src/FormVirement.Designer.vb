@@ -20,5 +20,10 @@ Partial Class FormVirement
     ''' <summary>The designer layout is lost: ConstructionFormulaire builds the declared controls.</summary>
     Private Sub InitializeComponent()
         ConstructionFormulaire.ConstruireControles(Me, components, New System.Drawing.Size(760, 520))
+        ' The names, addresses and texts take spaces and punctuation, as in FormBeneficiaire.
+        For Each txt As ControlUtil.TextboxAlphaNum In {txtRaisonSociale, txtAdresse1, txtAdresse2, txtVille, txtLibelle, txtReference}
+            txt.AutoriserCaractEspace = True
+            txt.AutoriserCaractNonAlphaNum = True
+        Next
     End Sub
 End Class

@@ -259,11 +259,12 @@ Partial Module Toolbar1
                 blnRetour = BaseDeDonnees.ConnexionVerouiller(gintIdUtilisateur, gintIdElementSelectionne, 0, gintSocieteSelectionne, -1, ListeTypeElement.TYPE_BENEF, 0, -1)
                 If blnRetour = True Then
 
-                    ' An empty button name, or either beneficiary deletion control, deletes the
+                    ' An empty button name, or a beneficiary deletion control, deletes the
                     ' beneficiary directly. Any other button checks its accounts in the current
                     ' company first.
                     If IsEmpty(strNomBouton, True) = True OrElse _
                        strNomBouton = bsiBarreDOutilVirementBeneficiairesSupprimer.Name OrElse _
+                       strNomBouton = bciBarreDOutilVirementBeneficiairesSupprimerBeneficiaire.Name OrElse _
                        strNomBouton = gfrmMainForm.tsmiGCFrame2SupprimerBeneficiaire.Name Then
                         VirementsSupprimerBeneficiaire(-1)
                     Else

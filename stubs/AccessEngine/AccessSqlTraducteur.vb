@@ -6,6 +6,7 @@
 ' Format, Val, CStr, Left, Mid, InStr...) are mapped. CREATE TABLE and ALTER TABLE take the Access
 ' types (COUNTER, LONG, TEXT(n), MEMO, YESNO, DATETIME, CURRENCY...); text columns compare without
 ' regard to case, as in Access. The columns that an UPDATE sets lose their table's name (SET t.x =).
+' A column of a SELECT list may name the alias of an earlier one, as Access allows.
 Imports System.Collections.Concurrent
 Imports System.Text
 
@@ -74,6 +75,9 @@ Friend NotInheritable Class AccessSqlTraducteur
     Private ReadOnly _j As List(Of Jeton)
     Private _i As Integer
     Private _nbParametres As Integer
+    ''' <summary>While a SELECT list is read: its aliases so far and their expressions, which a
+    ''' later column may name as Access allows (SQLite does not); else Nothing.</summary>
+    Private _aliasSelection As Dictionary(Of String, String)
 
     Private Sub New(ByVal jetons As List(Of Jeton))
         _j = jetons
@@ -412,6 +416,7 @@ Friend NotInheritable Class AccessSqlTraducteur
     Private Function Sequence() As String
         Dim parts As New List(Of String)
         Dim strLimite As String = Nothing
+        Dim aliasEnglobants As Dictionary(Of String, String) = _aliasSelection
         While Courant IsNot Nothing
             Dim t As Jeton = Courant
             If t.Genre = Genre.Symbole AndAlso t.Texte = ")" Then Exit While
@@ -423,7 +428,17 @@ Friend NotInheritable Class AccessSqlTraducteur
             Dim blnFonction As Boolean = Suivant(1) IsNot Nothing AndAlso Suivant(1).Est("(") AndAlso (t.Est("LEFT") OrElse t.Est("RIGHT"))
             If t.Genre = Genre.Mot AndAlso _motsClause.Contains(t.Texte) AndAlso Not blnFonction Then
                 _i += 1
+                If t.Est("AS") AndAlso _aliasSelection IsNot Nothing AndAlso parts.Count > 0 AndAlso Courant IsNot Nothing Then
+                    ' A column's alias: a later column of the list may name it.
+                    parts.Add("AS")
+                    If Not _aliasSelection.ContainsKey(Courant.Texte) Then _aliasSelection(Courant.Texte) = parts(parts.Count - 2)
+                    parts.Add(Nom(Courant))
+                    _i += 1
+                    Continue While
+                End If
+                If t.Est("FROM") OrElse t.Est("WHERE") OrElse t.Est("GROUP") OrElse t.Est("ORDER") OrElse t.Est("HAVING") OrElse t.Est("UNION") Then _aliasSelection = Nothing
                 If t.Est("SELECT") Then
+                    _aliasSelection = New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
                     parts.Add("SELECT")
                     If CourantEst("DISTINCTROW") Then
                         parts.Add("DISTINCT")
@@ -460,6 +475,7 @@ Friend NotInheritable Class AccessSqlTraducteur
             End If
         End While
         If strLimite IsNot Nothing Then parts.Add("LIMIT " & strLimite)
+        _aliasSelection = aliasEnglobants
         Return String.Join(" ", parts)
     End Function
 
@@ -599,6 +615,11 @@ Friend NotInheritable Class AccessSqlTraducteur
             End Select
             If CourantEst("(") Then Return Fonction(t.Texte)
         End If
+
+        ' An alias of an earlier column of the SELECT list stands for its expression.
+        Dim strExpressionAlias As String = Nothing
+        If t.Genre = Genre.Mot AndAlso _aliasSelection IsNot Nothing AndAlso Not (CourantEst(".") OrElse CourantEst("!")) AndAlso
+           _aliasSelection.TryGetValue(t.Texte, strExpressionAlias) Then Return "(" & strExpressionAlias & ")"
 
         ' A name, perhaps qualified: t.col, [t].[col], t.*, t!col.
         Dim strNom As String = Nom(t)

@@ -38,6 +38,7 @@ Namespace DevExpress.XtraBars
             End Get
             Set(ByVal value As Object)
                 mDropDownControl = value
+                If TypeOf value Is PopupMenu Then DirectCast(value, PopupMenu).BoutonProprietaire = Me
                 RefreshHosts()
             End Set
         End Property

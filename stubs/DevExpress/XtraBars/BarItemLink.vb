@@ -34,7 +34,7 @@ Namespace DevExpress.XtraBars
             End Get
         End Property
 
-        ' The item whose submenu holds the link; Nothing on a bar or in a popup menu.
+        ' The item whose submenu or drop-down holds the link; Nothing on a bar or in a context menu.
         Public ReadOnly Property OwnerItem As BarItem
             Get
                 Return If(Host Is Nothing, Nothing, Host.HostItem)

@@ -7,7 +7,7 @@ Namespace DevExpress.XtraBars
         ReadOnly Property HostManager As BarManager
         ' The bar a link of this holder is on: the bar itself, Nothing for a submenu or a popup.
         ReadOnly Property HostBar As Bar
-        ' The item whose submenu holds the links (Nothing for a bar or a popup menu).
+        ' The item whose submenu or drop-down holds the links (Nothing for a bar or a context menu).
         ReadOnly Property HostItem As BarItem
         ' The links were added, removed or moved: the holder shows them again.
         Sub LinksChanged()

@@ -144,9 +144,13 @@ Namespace DevExpress.XtraBars
             End Get
         End Property
 
+        ' The button this menu drops down from: its links' owner item, whose bar the manager's
+        ' ItemClick handlers look at for a link of a drop-down (Nothing for a context menu).
+        Friend Property BoutonProprietaire As BarItem
+
         Private ReadOnly Property HostItem As BarItem Implements ILinksHost.HostItem
             Get
-                Return Nothing
+                Return BoutonProprietaire
             End Get
         End Property
 
