@@ -153,7 +153,15 @@ Partial Module Toolbar1
                 ' operations of a remittance, the ordinary case edits the amount.
                 ToolbarModifier(Nothing, Not strNom.Contains("GroupesDe"))
             Case "MiseAJourMontants"
-                General.GeneralMAJMontants()
+                ' The groups of beneficiaries or recipients change their standing amounts in
+                ' FormMAJMontants; the grouped operations save the amounts edited in their grid.
+                If strNom.Contains("GroupesDe") Then
+                    Using frm As New FormMAJMontants
+                        frm.ShowDialog()
+                    End Using
+                Else
+                    General.GeneralMAJMontants()
+                End If
             Case "PreparerRemise", "CreerRemise"
                 ToolbarCreerRemise()
             Case "Corriger"

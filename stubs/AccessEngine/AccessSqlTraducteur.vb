@@ -6,7 +6,8 @@
 ' Format, Val, CStr, Left, Mid, InStr...) are mapped. CREATE TABLE and ALTER TABLE take the Access
 ' types (COUNTER, LONG, TEXT(n), MEMO, YESNO, DATETIME, CURRENCY...); text columns compare without
 ' regard to case, as in Access. The columns that an UPDATE sets lose their table's name (SET t.x =).
-' A column of a SELECT list may name the alias of an earlier one, as Access allows.
+' A column of a SELECT list may name the alias of an earlier one, as Access allows. A text
+' compared with = or <> loses its trailing spaces, which Access does not count.
 Imports System.Collections.Concurrent
 Imports System.Text
 
@@ -520,7 +521,15 @@ Friend NotInheritable Class AccessSqlTraducteur
 
             If t.Genre = Genre.Symbole Then
                 Select Case t.Texte
-                    Case "=", "<>", "<", ">", "<=", ">=" : g = g & " " & t.Texte & " " & Expression(5)
+                    Case "=", "<>"
+                        ' Access compares texts without their trailing spaces: a text given as is
+                        ' loses them.
+                        Dim jDroite As Jeton = Courant
+                        Dim intDebut As Integer = _i
+                        Dim strDroite As String = Expression(5)
+                        If jDroite IsNot Nothing AndAlso jDroite.Genre = Genre.Chaine AndAlso _i = intDebut + 1 Then strDroite = Citer(jDroite.Texte.TrimEnd(" "c))
+                        g = g & " " & t.Texte & " " & strDroite
+                    Case "<", ">", "<=", ">=" : g = g & " " & t.Texte & " " & Expression(5)
                     Case "=<" : g = g & " <= " & Expression(5)
                     Case "=>" : g = g & " >= " & Expression(5)
                     Case "!=" : g = g & " <> " & Expression(5)
