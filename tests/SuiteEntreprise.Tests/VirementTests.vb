@@ -233,6 +233,7 @@ Public Class VirementTests
                     Dim intLignesGrille As Integer = -1
                     Dim strErreur As String = Nothing
                     Dim apresCreation As DataTable = Nothing, apresModification As DataTable = Nothing
+                    Dim strNoeud As String = Nothing
                     Dim r As Repondeur = inst.Demarrer(
                         Sub(modules) modules.Virement = True,
                         Function(f)
@@ -258,11 +259,12 @@ Public Class VirementTests
                                 Return True
                             End If
                             If TypeOf f IsNot Mainform Then Return False
-                            ' The user opens the pending transfers, clicks New, then Modify and Delete on the row saved.
+                            ' The user opens the module from the menu Fichiers > Virement on its pending transfers,
+                            ' clicks New, then Modify and Delete on the row saved.
                             Dim m As Mainform = DirectCast(f, Mainform)
                             Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIR
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEnAttente.Links(0)
+                                m.bbiMainMenuFichiersVirement.Links(0).PerformClick()
+                                strNoeud = General.gstrNoeudSelectionne
                                 Toolbar1.bbiBarreDOutilVirementVirementsEnAttenteNouveau.Links(0).PerformClick()
                                 apresCreation = Lire(inst, "SELECT BENEF_CODE, VIR_RS, VIR_MONTANT, VIR_LIBELLE, VIR_CB, VIR_CG, VIR_COMPTE, VIR_CLERIB, REV_NUM FROM VIREMENT")
                                 intLignesGrille = DataGrid1.gvFrame2VirEnAttente.RowCount
@@ -279,6 +281,7 @@ Public Class VirementTests
                             Return True
                         End Function)
                     Assert.Null(strErreur)
+                    Assert.Equal(ListeModule.ModuleVirement.VIR_VIREMENT_EN_ATTENTE, strNoeud)
                     Assert.Equal(3, intFiches)
                     Assert.Equal("Veuillez saisir le montant.", r.Messages(0))
                     Assert.Equal(1, apresCreation.Rows.Count)
