@@ -106,10 +106,11 @@ Public Class VirementTests
                     Assert.Equal(3, intFiches)
                     Assert.Equal("Le RIB saisi n'est pas valide : vérifiez sa clé.", r.Messages(0))
                     Assert.Equal(1, apresCreation.Rows.Count)
-                    Assert.Equal({"MARTIN", "MARTIN SA", "", "30002", "00550", "0000157841Z", CLE_RIB}, apresCreation.Rows(0).ItemArray.Take(7).Select(Function(v) v.ToString()).ToArray())
+                    Assert.Equal({"MARTIN", "MARTIN SA", "", "30002", "00550", "0000157841Z", CLE_RIB, "1"}, apresCreation.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
                     Assert.Equal(1, intLignesGrille)
                     Assert.Equal("12 RUE DES LILAS", apresModification.Rows(0)(0).ToString())
-                    Assert.True(Lire(inst, "SELECT * FROM BENEFICIAIRE").Rows.Count = 0, String.Join(" | ", r.Messages) & " / " & String.Join(", ", r.Fenetres))
+                    Assert.Equal("Voulez-vous supprimer ce bénéficiaire ?", r.Messages(1))
+                    Assert.Equal(0, Lire(inst, "SELECT * FROM BENEFICIAIRE").Rows.Count)
                     Assert.Equal(0, Lire(inst, "SELECT * FROM DOMICILIATION_BENEFICIAIRE").Rows.Count)
                 End Using
             End Sub)
@@ -288,7 +289,8 @@ Public Class VirementTests
                     Assert.Equal({"MARTIN", "MARTIN SA", "1234,56", "FACTURE 42", "30002", "00550", "0000157841Z", CLE_RIB, ""}, apresCreation.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
                     Assert.Equal(1, intLignesGrille)
                     Assert.Equal(99.9D, CDec(apresModification.Rows(0)(0)))
-                    Assert.True(Lire(inst, "SELECT * FROM VIREMENT").Rows.Count = 0, String.Join(" | ", r.Messages))
+                    Assert.Equal("Voulez-vous supprimer ce virement ?", r.Messages(1))
+                    Assert.Equal(0, Lire(inst, "SELECT * FROM VIREMENT").Rows.Count)
                 End Using
             End Sub)
     End Sub
@@ -381,7 +383,7 @@ Public Class VirementTests
                     Assert.Equal(dtmExecution.ToString("ddMM") & dtmExecution.ToString("yy").Substring(1), lignes(0).Substring(25, 5))
                     Assert.Equal("SOCIETE ESSAI", lignes(0).Substring(30, 24).Trim())
                     Assert.Equal("REM1", lignes(0).Substring(54, 7).Trim())
-                    Assert.Equal(CG & COMPTE & "", lignes(0).Substring(86, 16))
+                    Assert.Equal(CG & COMPTE, lignes(0).Substring(86, 16))
                     Assert.Equal(CB, lignes(0).Substring(149, 5))
                     Dim virements As String() = lignes.Skip(1).Take(2).Select(Function(l) l.Substring(30, 24).Trim() & "|" & l.Substring(86, 16) & "|" & l.Substring(102, 16) & "|" & l.Substring(118, 31).Trim() & "|" & l.Substring(149, 5)).OrderBy(Function(v) v).ToArray()
                     Assert.Equal({"DURAND SARL|005500000157841Z|0000000000010010|LOYER MARS|30002", "MARTIN SA|005500000157841Z|0000000000123456|FACTURE 42|30002"}, virements)
