@@ -34,6 +34,8 @@ Partial Module DataGrid1
         Dim intIndiceLigne As Integer = 0
         Dim LigneEnCours As DataRow = Nothing
         Dim dt As DataTable = Nothing
+        ' The files found, in the case of their path (a file system may tell case), each once
+        ' whatever its case.
         Dim fichiersOk As New List(Of String)
         Dim stIban As String
 
