@@ -18,6 +18,7 @@ Partial Module Toolbar1
         "Modifier", "ModifierLeGroupe", "ModifierLeBeneficiaireDuGoupe", "ModifierLeDestinataireDuGoupe", "SelectionComptes",
         "MiseAJourMontants", "PreparerRemise", "CreerRemise", "Corriger", "Rechercher", "Aide",
         "ApercuAvantImpression", "ApercuAvantImpresssion", "ApercuAvantImpressionTout", "ApercuAvantImpressionElementSelectionne",
+        "ApercuDeTousLesReleves", "ApercuDuReleveSelectionne",
         "Imprimer", "ImprimerTout", "ImprimerElementSelectionne",
         "CopierVers", "Graphique", "Echeancier", "Rapprochement", "VirEqui", "PlacementExce", "ValidationRapprochement",
         "PersoLettreMigration", "PersoLettreNotification", "TicketSignature", "RepresenterDRE", "AjouterUnePieceJointe"}
@@ -153,7 +154,15 @@ Partial Module Toolbar1
                 ' operations of a remittance, the ordinary case edits the amount.
                 ToolbarModifier(Nothing, Not strNom.Contains("GroupesDe"))
             Case "MiseAJourMontants"
-                General.GeneralMAJMontants()
+                ' The groups of beneficiaries or recipients change their standing amounts in
+                ' FormMAJMontants; the grouped operations save the amounts edited in their grid.
+                If strNom.Contains("GroupesDe") Then
+                    Using frm As New FormMAJMontants
+                        frm.ShowDialog()
+                    End Using
+                Else
+                    General.GeneralMAJMontants()
+                End If
             Case "PreparerRemise", "CreerRemise"
                 ToolbarCreerRemise()
             Case "Corriger"
@@ -163,9 +172,9 @@ Partial Module Toolbar1
                 General.AffichagePanelRecherche()
             Case "Aide"
                 SuiteEntreprise.Menu.bbiMainMenuAideAppelDeLAide_ItemClick(sender, e)
-            Case "ApercuAvantImpression", "ApercuAvantImpresssion", "ApercuAvantImpressionTout"
+            Case "ApercuAvantImpression", "ApercuAvantImpresssion", "ApercuAvantImpressionTout", "ApercuDeTousLesReleves"
                 Impression.ImpressionApercu(False)
-            Case "ApercuAvantImpressionElementSelectionne"
+            Case "ApercuAvantImpressionElementSelectionne", "ApercuDuReleveSelectionne"
                 Impression.ImpressionApercu(True)
             Case "Imprimer", "ImprimerTout"
                 Impression.ImpressionDirecte(False)

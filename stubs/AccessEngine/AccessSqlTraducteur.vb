@@ -6,6 +6,9 @@
 ' Format, Val, CStr, Left, Mid, InStr...) are mapped. CREATE TABLE and ALTER TABLE take the Access
 ' types (COUNTER, LONG, TEXT(n), MEMO, YESNO, DATETIME, CURRENCY...); text columns compare without
 ' regard to case, as in Access. The columns that an UPDATE sets lose their table's name (SET t.x =).
+' An INSERT INTO t SELECT without a list of columns fills t's columns by the selection's names.
+' A column of a SELECT list may name the alias of an earlier one, as Access allows. A text
+' compared with = or <> loses its trailing spaces, which Access does not count.
 Imports System.Collections.Concurrent
 Imports System.Text
 
@@ -80,6 +83,9 @@ Friend NotInheritable Class AccessSqlTraducteur
     Private _intNiveau As Integer
     Private _blnSelectLu As Boolean
     Private ReadOnly _colonnesEntier16 As New List(Of Integer)
+    ''' <summary>While a SELECT list is read: its aliases so far and their expressions, which a
+    ''' later column may name as Access allows (SQLite does not); else Nothing.</summary>
+    Private _aliasSelection As Dictionary(Of String, String)
 
     Private Sub New(ByVal jetons As List(Of Jeton))
         _j = jetons
@@ -256,13 +262,102 @@ Friend NotInheritable Class AccessSqlTraducteur
         ElseIf CourantEst("UPDATE") Then
             RetirerTableDesColonnesAffectees()
             Ajouter(res, Sequence(), Nothing, False)
+        ElseIf CourantEst("INSERT") AndAlso Suivant(3) IsNot Nothing AndAlso Suivant(3).Est("SELECT") AndAlso NomsDeLaSelection(4) IsNot Nothing Then
+            ' INSERT INTO t SELECT ... without a list of columns: Access fills t's columns by the
+            ' names the selection gives, SQLite by their order.
+            Dim strTete As String = "INSERT INTO " & Nom(_j(2)) & " (" & String.Join(", ", NomsDeLaSelection(4)) & ") "
+            _i = 3
+            Ajouter(res, strTete & Sequence(), Nothing, False)
         ElseIf CourantEst("DROP") AndAlso Suivant(1) IsNot Nothing AndAlso Suivant(1).Est("INDEX") Then
             ' DROP INDEX i ON t
             _i += 2
             Ajouter(res, "DROP INDEX " & Nom(Courant), Nothing, False)
         Else
+            RemplacerAliasDeLaListe()
             Ajouter(res, Sequence(), Nothing, False)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The names of the columns of the selection list that starts at token k (its alias, or the
+    ''' column's own name), Nothing when one has none (*, an expression without alias).
+    ''' </summary>
+    Private Function NomsDeLaSelection(ByVal k As Integer) As List(Of String)
+        Dim noms As New List(Of String)
+        Dim intProfondeur As Integer = 0
+        Dim dernier As Jeton = Nothing
+        Dim intElements As Integer = 0
+        While k < _j.Count
+            Dim t As Jeton = _j(k)
+            If t.Est("(") Then intProfondeur += 1
+            If t.Est(")") Then intProfondeur -= 1
+            If noms.Count = 0 AndAlso intElements = 0 AndAlso (t.Est("DISTINCT") OrElse t.Est("DISTINCTROW")) Then
+                k += 1
+                Continue While
+            End If
+            If intProfondeur = 0 AndAlso (t.Est(",") OrElse t.Est("FROM")) Then
+                If dernier Is Nothing OrElse intElements = 0 Then Return Nothing
+                noms.Add(Nom(dernier))
+                dernier = Nothing
+                intElements = 0
+                If t.Est("FROM") Then Return noms
+            ElseIf intProfondeur = 0 AndAlso (t.Genre = Genre.Mot OrElse t.Genre = Genre.Crochet) AndAlso Not _motsClause.Contains(t.Texte) AndAlso (k + 1 >= _j.Count OrElse Not _j(k + 1).Est("(")) Then
+                ' A column (t.col counts as col) or the alias after AS.
+                If intElements = 0 OrElse _j(k - 1).Est(".") OrElse _j(k - 1).Est("AS") Then dernier = t Else dernier = Nothing
+                intElements += 1
+            Else
+                If Not t.Est(".") AndAlso Not (intProfondeur = 0 AndAlso t.Est("AS")) Then dernier = Nothing
+                intElements += 1
+            End If
+            k += 1
+        End While
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Access lets a column of the SELECT list name the alias of an earlier one (x AS A, A + 1 AS
+    ''' B), which SQLite does not: the alias named there is replaced by its expression, in
+    ''' parentheses. An alias that its own expression names as a column is left as it is.
+    ''' </summary>
+    Private Sub RemplacerAliasDeLaListe()
+        If Not CourantEst("SELECT") Then Return
+        Dim expressions As New Dictionary(Of String, List(Of Jeton))(StringComparer.OrdinalIgnoreCase)
+        Dim intDebut As Integer = 1
+        If _j.Count > 1 AndAlso (_j(1).Est("DISTINCT") OrElse _j(1).Est("DISTINCTROW") OrElse _j(1).Est("ALL")) Then intDebut = 2
+        Dim intProfondeur As Integer = 0
+        Dim k As Integer = intDebut
+        While k < _j.Count
+            Dim t As Jeton = _j(k)
+            If t.Est("(") Then intProfondeur += 1
+            If t.Est(")") Then intProfondeur -= 1
+            Dim blnFin As Boolean = intProfondeur = 0 AndAlso t.Est("FROM")
+            If intProfondeur = 0 AndAlso (t.Est(",") OrElse blnFin) Then
+                ' The names of earlier aliases in this column give way to their expressions.
+                Dim m As Integer = intDebut
+                While m < k
+                    Dim n As Jeton = _j(m)
+                    If (n.Genre = Genre.Mot OrElse n.Genre = Genre.Crochet) AndAlso expressions.ContainsKey(n.Texte) AndAlso
+                       Not (_j(m - 1).Est(".") OrElse _j(m - 1).Est("AS")) AndAlso Not (_j(m + 1).Est(".") OrElse _j(m + 1).Est("(")) Then
+                        Dim expr As List(Of Jeton) = expressions(n.Texte)
+                        _j(m) = New Jeton(Genre.Symbole, ")")
+                        _j.InsertRange(m, expr)
+                        _j.Insert(m, New Jeton(Genre.Symbole, "("))
+                        m += expr.Count + 2
+                        k += expr.Count + 1
+                        Continue While
+                    End If
+                    m += 1
+                End While
+                If k - intDebut >= 3 AndAlso _j(k - 2).Est("AS") Then
+                    Dim strAlias As String = _j(k - 1).Texte
+                    Dim expr As List(Of Jeton) = _j.GetRange(intDebut, k - 2 - intDebut)
+                    If Not expr.Any(Function(e) e.Genre <> Genre.Chaine AndAlso String.Equals(e.Texte, strAlias, StringComparison.OrdinalIgnoreCase)) Then expressions(strAlias) = expr
+                End If
+                If blnFin Then Exit While
+                intDebut = k + 1
+            End If
+            k += 1
+        End While
     End Sub
 
     ''' <summary>
@@ -421,6 +516,7 @@ Friend NotInheritable Class AccessSqlTraducteur
         ' The place of the column in the statement's first SELECT list, -1 outside it.
         Dim intColonne As Integer = -1
         _intNiveau += 1
+        Dim aliasEnglobants As Dictionary(Of String, String) = _aliasSelection
         While Courant IsNot Nothing
             Dim t As Jeton = Courant
             If t.Genre = Genre.Symbole AndAlso t.Texte = ")" Then Exit While
@@ -433,12 +529,22 @@ Friend NotInheritable Class AccessSqlTraducteur
             Dim blnFonction As Boolean = Suivant(1) IsNot Nothing AndAlso Suivant(1).Est("(") AndAlso (t.Est("LEFT") OrElse t.Est("RIGHT"))
             If t.Genre = Genre.Mot AndAlso _motsClause.Contains(t.Texte) AndAlso Not blnFonction Then
                 _i += 1
+                If t.Est("AS") AndAlso _aliasSelection IsNot Nothing AndAlso parts.Count > 0 AndAlso Courant IsNot Nothing Then
+                    ' A column's alias: a later column of the list may name it.
+                    parts.Add("AS")
+                    If Not _aliasSelection.ContainsKey(Courant.Texte) Then _aliasSelection(Courant.Texte) = parts(parts.Count - 2)
+                    parts.Add(Nom(Courant))
+                    _i += 1
+                    Continue While
+                End If
                 If Not t.Est("AS") Then intColonne = -1
+                If t.Est("FROM") OrElse t.Est("WHERE") OrElse t.Est("GROUP") OrElse t.Est("ORDER") OrElse t.Est("HAVING") OrElse t.Est("UNION") Then _aliasSelection = Nothing
                 If t.Est("SELECT") Then
                     If _intNiveau = 1 AndAlso Not _blnSelectLu Then
                         intColonne = 0
                         _blnSelectLu = True
                     End If
+                    _aliasSelection = New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
                     parts.Add("SELECT")
                     If CourantEst("DISTINCTROW") Then
                         parts.Add("DISTINCT")
@@ -478,6 +584,7 @@ Friend NotInheritable Class AccessSqlTraducteur
         End While
         _intNiveau -= 1
         If strLimite IsNot Nothing Then parts.Add("LIMIT " & strLimite)
+        _aliasSelection = aliasEnglobants
         Return String.Join(" ", parts)
     End Function
 
@@ -531,7 +638,15 @@ Friend NotInheritable Class AccessSqlTraducteur
 
             If t.Genre = Genre.Symbole Then
                 Select Case t.Texte
-                    Case "=", "<>", "<", ">", "<=", ">=" : g = g & " " & t.Texte & " " & Expression(5)
+                    Case "=", "<>"
+                        ' Access compares texts without their trailing spaces: a text given as is
+                        ' loses them.
+                        Dim jDroite As Jeton = Courant
+                        Dim intDebut As Integer = _i
+                        Dim strDroite As String = Expression(5)
+                        If jDroite IsNot Nothing AndAlso jDroite.Genre = Genre.Chaine AndAlso _i = intDebut + 1 Then strDroite = Citer(jDroite.Texte.TrimEnd(" "c))
+                        g = g & " " & t.Texte & " " & strDroite
+                    Case "<", ">", "<=", ">=" : g = g & " " & t.Texte & " " & Expression(5)
                     Case "=<" : g = g & " <= " & Expression(5)
                     Case "=>" : g = g & " >= " & Expression(5)
                     Case "!=" : g = g & " <> " & Expression(5)
@@ -626,6 +741,11 @@ Friend NotInheritable Class AccessSqlTraducteur
             End Select
             If CourantEst("(") Then Return Fonction(t.Texte)
         End If
+
+        ' An alias of an earlier column of the SELECT list stands for its expression.
+        Dim strExpressionAlias As String = Nothing
+        If t.Genre = Genre.Mot AndAlso _aliasSelection IsNot Nothing AndAlso Not (CourantEst(".") OrElse CourantEst("!")) AndAlso
+           _aliasSelection.TryGetValue(t.Texte, strExpressionAlias) Then Return "(" & strExpressionAlias & ")"
 
         ' A name, perhaps qualified: t.col, [t].[col], t.*, t!col.
         Dim strNom As String = Nom(t)

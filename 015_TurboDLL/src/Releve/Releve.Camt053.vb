@@ -7,10 +7,10 @@ Partial Public Module Releve
     ''' (opening and closing dates and balances that the caller read from its balances, in
     ''' strDevise) and an ECRITURE row for each of its entries (debits negative, the operation
     ''' code from the bank transaction code, the label and reference of the entry). The account
-    ''' takes it as its last statement, as its first when it had none (blnPremierReleveNull), and is
-    ''' marked for its balances. On SQL Server the rows go on cnxSql in trnSql; on Access in a
-    ''' transaction of the statement base, committed here when everything is written and left to
-    ''' the caller to roll back otherwise. False when a row can't be written.
+    ''' takes it as its last statement, as its first when it had none (blnPremierReleveNull), gets
+    ''' the application of the statements and is marked for its balances. On SQL Server the rows go
+    ''' on cnxSql in trnSql; on Access in a transaction of the statement base, committed here when
+    ''' everything is written and left to the caller to roll back otherwise. False when a row can't be written.
     ''' </summary>
     Public Function RelevesIntegrationDesSoldesEtMouvementsCamt053(ByVal acctStmt As camt_053_001_02.AccountStatement2, ByVal intDosCode As Integer, ByVal blnPremierReleveNull As Boolean, ByVal strNomFichier As String,
                                                                    ByVal dtDateSoldeInitial As Date, ByVal decSoldeInitial As Decimal, ByVal dtDateSoldeFinal As Date, ByVal decSoldeFinal As Decimal,
@@ -31,6 +31,9 @@ Partial Public Module Releve
                     Dim strCode As String = CodeOperationEntree(ntry)
                     If Executer("INSERT INTO ECRITURE (DOS_CODE, REL_NUM, ECR_DATEOPE, ECR_DATEVAL, ECR_PREV, ECR_MONTANT_TRANSMIS, ECR_LIBELLE, ECR_REF, ECR_NUMPIECE, ECR_CODEOPE, ECR_05, ECR_COMMENTAIRE) VALUES (@P1, @P2, @P3, @P4, False, @P5, @P6, @P7, @P8, @P9, False, False)",
                                 ParametresReleve(intDosCode, intRelNum, dtOperation, dtValeur, CDbl(decMontant), CutString(TransformeCStr(ntry.AddtlNtryInf), 255), CutString(TransformeCStr(ntry.NtryRef), 16), CutString(TransformeCStr(ntry.AcctSvcrRef), 7), strCode), cnxSql, trnSql) < 0 Then Return False
+                    ' The entry heads its group (ECR_NUM_04, its own number), as a CFONB 120 entry does.
+                    Dim intEcrNum As Integer = DernierId(cnxSql, trnSql)
+                    If Executer("UPDATE ECRITURE SET ECR_NUM_04 = @P1 WHERE ECR_NUM = @P2", ParametresReleve(intEcrNum, intEcrNum), cnxSql, trnSql) < 0 Then Return False
                     intNbEcrituresFaites += 1
                 Next
             End If
@@ -38,6 +41,7 @@ Partial Public Module Releve
             Dim bddSociete As BaseDeDonnees.ListeBDD = AccesModules.ListeModule.ModuleSociete.BDD
             If blnPremierReleveNull Then BaseDeDonnees.ExecuterRequete("UPDATE DOMICILIATION_SOCIETE SET DOS_NUM_PREM_RLV = @P1, DOS_SOLDE_INI = @P2 WHERE DOS_CODE = @P3", bddSociete, False, Nothing, True, -1, ParametresReleve(intRelNum, CDbl(decSoldeInitial), intDosCode))
             BaseDeDonnees.ExecuterRequete("UPDATE DOMICILIATION_SOCIETE SET DOS_NUM_DERN_RLV = @P1 WHERE DOS_CODE = @P2", bddSociete, False, Nothing, True, -1, ParametresReleve(intRelNum, intDosCode))
+            ReleveAjouterApplication(intDosCode, intTypeReleve)
             ReleveActiverCalculSoldes(intDosCode)
             BaseDeDonnees.PurgeBddMemoire(BaseDeDonnees.ListeBDDMemoire.SE_SOC_DOMICILIATION)
             Return True
