@@ -18,7 +18,7 @@ Partial Module Toolbar1
         "Modifier", "ModifierLeGroupe", "ModifierLeBeneficiaireDuGoupe", "ModifierLeDestinataireDuGoupe", "SelectionComptes",
         "MiseAJourMontants", "PreparerRemise", "CreerRemise", "Corriger", "Rechercher", "Aide",
         "ApercuAvantImpression", "ApercuAvantImpresssion", "ApercuAvantImpressionTout", "ApercuAvantImpressionElementSelectionne",
-        "ApercuDeTousLesReleves", "ApercuDuReleveSelectionne",
+        "ApercuDeTousLesReleves", "ApercuDuReleveSelectionne", "ApercuAvantImpressionDetail",
         "Imprimer", "ImprimerTout", "ImprimerElementSelectionne",
         "CopierVers", "Graphique", "Echeancier", "Rapprochement", "VirEqui", "PlacementExce", "ValidationRapprochement",
         "PersoLettreMigration", "PersoLettreNotification", "TicketSignature", "RepresenterDRE", "AjouterUnePieceJointe"}
@@ -174,7 +174,7 @@ Partial Module Toolbar1
                 SuiteEntreprise.Menu.bbiMainMenuAideAppelDeLAide_ItemClick(sender, e)
             Case "ApercuAvantImpression", "ApercuAvantImpresssion", "ApercuAvantImpressionTout", "ApercuDeTousLesReleves"
                 Impression.ImpressionApercu(False)
-            Case "ApercuAvantImpressionElementSelectionne", "ApercuDuReleveSelectionne"
+            Case "ApercuAvantImpressionElementSelectionne", "ApercuDuReleveSelectionne", "ApercuAvantImpressionDetail"
                 Impression.ImpressionApercu(True)
             Case "Imprimer", "ImprimerTout"
                 Impression.ImpressionDirecte(False)

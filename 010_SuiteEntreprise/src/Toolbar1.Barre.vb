@@ -180,7 +180,9 @@ Partial Module Toolbar1
                     paire.Value.AddItem(dicElements(strNom))
                     lstSousElements.Add(strNom)
                     ' A click in the drop-down is on no bar, which the manager's handler needs: the
-                    ' item's own click goes to the toolbar's actions.
+                    ' item's own click goes to the toolbar's actions (once, when a new main window
+                    ' builds the toolbar again over the same items).
+                    RemoveHandler dicElements(strNom).ItemClick, AddressOf barBarreDOutil_ItemClick
                     AddHandler dicElements(strNom).ItemClick, AddressOf barBarreDOutil_ItemClick
                 End If
             Next

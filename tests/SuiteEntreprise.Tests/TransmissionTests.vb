@@ -498,4 +498,92 @@ Public Class TransmissionTests
             End Sub)
     End Sub
 
+    ''' <summary>The text of a preview's pages.</summary>
+    Private Shared Function TexteApercu(ByVal f As Form) As String
+        Using ms As New MemoryStream()
+            DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem.ExportToText(ms)
+            Return Text.Encoding.UTF8.GetString(ms.ToArray())
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub JournalDesActionsEtJournalDeTeletransmission_ListentCeQuiAEteFait_EtLeursEtatsSApercoivent()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strFichier As String = RemiseDeVirements(inst)
+                    ' The transmission program's own entry of its sending (code 15, an execution).
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_LOGW.accdb"))
+                        cnx.Open()
+                        Using cmd As OleDbCommand = cnx.CreateCommand()
+                            cmd.CommandText = "INSERT INTO LOG (CODE_ACTION, MODULE_ACTION, TYPE_ELEMENT, FICHIER_ACTION, LIBELLE_ACTION, SUCCES, PRIORITAIRE, PROFIL, NOM_MACHINE, DATE_ACTION) " &
+                                              "VALUES (15, '6', 1, ?, ?, True, True, '_DEFAULT_', 'POSTE-ESSAI', ?)"
+                            cmd.Parameters.AddWithValue("@p0", "Serveur BANQUE EBICS, fichier VIR.TXT, 2 opérations")
+                            cmd.Parameters.AddWithValue("@p1", "Envoi du fichier VIR.TXT")
+                            cmd.Parameters.AddWithValue("@p2", Date.Today.AddHours(8))
+                            cmd.ExecuteNonQuery()
+                        End Using
+                    End Using
+                    Dim strErreur As String = Nothing
+                    Dim apercus As New List(Of String)
+                    Dim actions, teletransmissions As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.Transmission = True
+                            modules.Virement = True
+                        End Sub,
+                        Function(f)
+                            If ReponseCommune(f, strErreur) Then Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The one preview window shows each report: it is read and closed each time.
+                                apercus.Add(TexteApercu(f))
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user deletes the file of the send box, then opens each journal and its report.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiSupprimerFichier.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransJournalAction.Links(0)
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2TransmissionJournalAction
+                                For i As Integer = 0 To gv.RowCount - 1
+                                    actions.Add(CStr(gv.GetRowCellValue(i, "ACTION_EFFECTUEE")))
+                                Next
+                                Toolbar1.bbiBarreDOutilTransmissionJournalActionApercuAvantImpression.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransJournalTransmission.Links(0)
+                                gv = DataGrid1.gvFrame2TransmissionJournalTeletransmission
+                                For i As Integer = 0 To gv.RowCount - 1
+                                    teletransmissions.Add(CStr(gv.GetRowCellValue(i, "ACTION_EFFECTUEE")) & " | " & CStr(gv.GetRowCellValue(i, "TYPE_ACTION")))
+                                Next
+                                Toolbar1.bbiBarreDOutilTransmissionJournalTeletransmissionApercuAvantImpression.Links(0).PerformClick()
+                                ' The detail of the entry, whose details the program wrote.
+                                Toolbar1.bbiBarreDOutilTransmissionJournalTeletransmissionApercuAvantImpressionDetail.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Contains("Voulez-vous supprimer ce fichier de remise ?", r.Messages)
+                    Assert.False(File.Exists(strFichier))
+                    ' The action journal: the deletion; the teletransmission journal: the program's sending.
+                    Assert.Equal({"Le fichier " & strFichier & "  a été supprimé par "}, actions)
+                    Assert.Equal({"Envoi du fichier VIR.TXT | Exécution"}, teletransmissions)
+                    Assert.Equal(3, apercus.Count)
+                    Assert.Contains("Liste des actions effectuées", apercus(0))
+                    Assert.Contains("Action réalisée", apercus(0))
+                    Assert.DoesNotContain("Envoi du fichier", apercus(0))
+                    Assert.Contains("Envoi du fichier VIR.TXT", apercus(1))
+                    Assert.DoesNotContain("supprimé", apercus(1))
+                    Assert.Contains("Détail de l'action effectuée", apercus(2))
+                    Assert.Contains("Module concerné : Télétransmission", apercus(2))
+                    Assert.Contains("Poste utilisé : POSTE-ESSAI", apercus(2))
+                    Assert.Contains("Serveur BANQUE EBICS, fichier VIR.TXT, 2 opérations", apercus(2))
+                End Using
+            End Sub)
+    End Sub
+
 End Class
