@@ -26,6 +26,8 @@ Friend NotInheritable Class AccessSqlTraducteur
         ''' <summary>The columns of its first SELECT that are a True/False constant, or an IIf
         ''' between two of them, which Access gives as Integer (16 bits).</summary>
         Public ColonnesEntier16 As List(Of Integer)
+        ''' <summary>The tables its FROM clause names under an alias, by their name.</summary>
+        Public AliasDesTables As Dictionary(Of String, String)
     End Class
 
     ''' <summary>The translation of one text: its SQLite statements in order.</summary>
@@ -83,6 +85,7 @@ Friend NotInheritable Class AccessSqlTraducteur
     Private _intNiveau As Integer
     Private _blnSelectLu As Boolean
     Private ReadOnly _colonnesEntier16 As New List(Of Integer)
+    Private _aliasDesTables As Dictionary(Of String, String)
     ''' <summary>While a SELECT list is read: its aliases so far and their expressions, which a
     ''' later column may name as Access allows (SQLite does not); else Nothing.</summary>
     Private _aliasSelection As Dictionary(Of String, String)
@@ -245,6 +248,7 @@ Friend NotInheritable Class AccessSqlTraducteur
 #Region "Instructions"
 
     Private Sub TraduireInstruction(ByVal res As Resultat)
+        _aliasDesTables = AliasDesTables()
         If CourantEst("CREATE") AndAlso Suivant(1) IsNot Nothing AndAlso Suivant(1).Est("TABLE") Then
             TraduireCreationTable(res)
         ElseIf CourantEst("ALTER") AndAlso Suivant(1) IsNot Nothing AndAlso Suivant(1).Est("TABLE") Then
@@ -502,8 +506,29 @@ Friend NotInheritable Class AccessSqlTraducteur
         End While
     End Sub
 
+    ''' <summary>
+    ''' The tables that the statement's FROM clause names under an alias (FROM PROFILS p, JOIN
+    ''' SERV_EBICS AS se): Access names their columns by the alias (p.NOM_PROFIL_SE).
+    ''' </summary>
+    Private Function AliasDesTables() As Dictionary(Of String, String)
+        Dim dic As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+        Dim operateurs As String() = {"AND", "OR", "NOT", "LIKE", "IS", "IN", "BETWEEN", "MOD", "XOR"}
+        Dim blnFrom As Boolean = False
+        For k As Integer = 1 To _j.Count - 2
+            If _j(k - 1).Est("FROM") Then blnFrom = True
+            Dim avant As Jeton = _j(k - 1)
+            If Not blnFrom OrElse Not (avant.Est("FROM") OrElse avant.Est("JOIN") OrElse avant.Est(",") OrElse avant.Est("(")) Then Continue For
+            If _j(k).Genre <> Genre.Mot AndAlso _j(k).Genre <> Genre.Crochet Then Continue For
+            Dim kAlias As Integer = If(_j(k + 1).Est("AS"), k + 2, k + 1)
+            If kAlias >= _j.Count Then Continue For
+            Dim jAlias As Jeton = _j(kAlias)
+            If jAlias.Genre = Genre.Crochet OrElse (jAlias.Genre = Genre.Mot AndAlso Not _motsClause.Contains(jAlias.Texte) AndAlso Not operateurs.Any(Function(o) jAlias.Est(o))) Then dic(_j(k).Texte) = jAlias.Texte
+        Next
+        Return dic
+    End Function
+
     Private Sub Ajouter(ByVal res As Resultat, ByVal strTexte As String, ByVal strTable As String, ByVal blnModification As Boolean)
-        res.Instructions.Add(New Instruction With {.Texte = strTexte, .NombreParametres = _nbParametres, .Table = strTable, .Modification = blnModification, .ColonnesEntier16 = _colonnesEntier16})
+        res.Instructions.Add(New Instruction With {.Texte = strTexte, .NombreParametres = _nbParametres, .Table = strTable, .Modification = blnModification, .ColonnesEntier16 = _colonnesEntier16, .AliasDesTables = _aliasDesTables})
         _nbParametres = 0
     End Sub
 

@@ -197,7 +197,7 @@ Public NotInheritable Class OleDbCommand
         Dim intNombre As Integer = res.Instructions.Sum(Function(i) i.NombreParametres)
         Dim cmd As SqliteCommand = CommandeInterne(res.Texte, 0, intNombre)
         Try
-            Return New OleDbDataReader(cmd, cmd.ExecuteReader(behavior And Not CommandBehavior.CloseConnection), If((behavior And CommandBehavior.CloseConnection) <> 0, _connexion, Nothing), res.Instructions.FirstOrDefault()?.ColonnesEntier16)
+            Return New OleDbDataReader(cmd, cmd.ExecuteReader(behavior And Not CommandBehavior.CloseConnection), If((behavior And CommandBehavior.CloseConnection) <> 0, _connexion, Nothing), res.Instructions.FirstOrDefault()?.ColonnesEntier16, res.Instructions.FirstOrDefault()?.AliasDesTables)
         Catch ex As Exception
             cmd.Dispose()
             Throw Erreur(ex, res.Texte)

@@ -3,7 +3,7 @@
 ' Decimal, DATETIME as Date...). A column without a declared type (an expression) takes the type of
 ' its first value: Count(*) and @@IDENTITY come as Integer, a stored date as Date, a True/False
 ' constant (or an IIf between two) as Integer (16 bits). Columns that share a name take their
-' table's (TABLE.COLUMN), as Access names them.
+' table's (TABLE.COLUMN), or its alias's, as Access names them.
 Imports System.Data.Common
 
 Public NotInheritable Class OleDbDataReader
@@ -18,12 +18,14 @@ Public NotInheritable Class OleDbDataReader
     Private _blnLignePendante As Boolean
     Private _blnADesLignes As Boolean
     Private _blnFerme As Boolean
+    Private ReadOnly _aliasDesTables As Dictionary(Of String, String)
 
     ''' <summary>colonnesEntier16: the columns of the first result that Access gives as Integer (16 bits).</summary>
-    Friend Sub New(ByVal commande As SqliteCommand, ByVal interne As SqliteDataReader, ByVal connexionAFermer As OleDbConnection, Optional ByVal colonnesEntier16 As List(Of Integer) = Nothing)
+    Friend Sub New(ByVal commande As SqliteCommand, ByVal interne As SqliteDataReader, ByVal connexionAFermer As OleDbConnection, Optional ByVal colonnesEntier16 As List(Of Integer) = Nothing, Optional ByVal aliasDesTables As Dictionary(Of String, String) = Nothing)
         _commande = commande
         _interne = interne
         _connexionAFermer = connexionAFermer
+        _aliasDesTables = aliasDesTables
         LireSchema()
         If colonnesEntier16 IsNot Nothing Then
             For Each i As Integer In colonnesEntier16
@@ -65,6 +67,8 @@ Public NotInheritable Class OleDbDataReader
             Dim tables(n - 1) As String
             For i As Integer = 0 To n - 1
                 tables(i) = If(i < schema.Rows.Count, Convert.ToString(schema.Rows(i)("BaseTableName")), "")
+                Dim strAlias As String = Nothing
+                If _aliasDesTables IsNot Nothing AndAlso _aliasDesTables.TryGetValue(tables(i), strAlias) Then tables(i) = strAlias
             Next
             For Each strDoublon As String In doublons
                 Dim indices As List(Of Integer) = Enumerable.Range(0, n).Where(Function(i) String.Equals(_noms(i), strDoublon, StringComparison.OrdinalIgnoreCase)).ToList()

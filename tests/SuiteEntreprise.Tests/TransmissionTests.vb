@@ -586,4 +586,222 @@ Public Class TransmissionTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The French EBICS server (1) of the bank and its transport profile (1), its PKCS12
+    ''' certificates in the data folder's Keys, their X509 (a made-up self-signed certificate
+    ''' valid until the 15th of December 2026, so that its renewal is due).
+    ''' </summary>
+    Private Shared Sub ServeurEBICS(ByVal inst As Installation)
+        Const CERTIFICAT As String = "MIICCjCCAXOgAwIBAgIUaxgw7m5W8wR7hc2Vg/1eJVf6S+UwDQYJKoZIhvcNAQELBQAwFzEVMBMGA1UEAwwMVVNFUjAxIEVTU0FJMB4XDTI2MTIxNDIyNDk0NVoXDTI2MTIxNTIyNDk0NVowFzEVMBMGA1UEAwwMVVNFUjAxIEVTU0FJMIGfMA0GCSqGSIb3DQEBAQUAA4GNADCBiQKBgQDZRorTbda/u5L+eflkBBSq66c+yn6m+VgjcyoN1409A13tj/emJDpKHAM8Q2xJL23VEIqmaEuQmhc1jd4EtYVaGRgRBH/2XbBCuuWLPKbel67jYRogRrvKq1clgolMg6Ve0c/595TYDD/ov327KwZQdrNpIKqpsV7EIuN6vjDYuQIDAQABo1MwUTAdBgNVHQ4EFgQUyliA+hjiiTSg+8JImet12RyGK5swHwYDVR0jBBgwFoAUyliA+hjiiTSg+8JImet12RyGK5swDwYDVR0TAQH/BAUwAwEB/zANBgkqhkiG9w0BAQsFAAOBgQBKtTGS+QzDaOBs5x4aEILN5pjozpHz/ObkOKGvi0zQFSKKLgBOCtkMr3c9HWZrLoegyPo5/GhT/hATIcI1vLBUvCctv8RD+3661qk3cQkSMAg8AncEGU8Mbv2clbgNcM2ahqRtRweQbkkH/VRdjywSFMiwOBbyJzcZOx41IT3JBw=="
+        Dim strCles As String = Path.Combine(inst.Donnees, "Keys")
+        Executer(Path.Combine(inst.Donnees, "SE_ETEW.accdb"),
+                 "INSERT INTO SERVEUR (NOM_SERVEUR, TYPE_SERVEUR, CODE_BANQUE) VALUES ('BANQUE EBICS', 'EBICS', '" & CB & "')",
+                 "INSERT INTO SERV_EBICS (ID_SERVEUR, URL, HOSTID, VERSION_SERV, PAYS, PROFIL_T_ALLER, PROFIL_T_RETOUR) VALUES (1, 'https://ebics.banque-essai.fr/ebics', 'HOSTESSAI', '2.4', 'FR', True, True)",
+                 "INSERT INTO SERV_EBICS_PROFIL (ID_SERVEUR, NOM_PROFIL_SE, PARTNERID, USERID, CERT_AUTH_CONFIG, CERT_ENCR_CONFIG, CERT_SIGN_CONFIG, CERT_AUTH_X509, CERT_ENCR_X509, CERT_SIGN_X509, AUTHENTIFICATIONVERSION, ENCRYPTIONVERSION, SIGNATUREVERSION, INI, HIA) " &
+                 "VALUES (1, '_DEFAULT_', 'PARTNER01', 'USER01', 'PKCS12;" & Path.Combine(strCles, "_DEFAULT_.AUTH.p12") & ";', 'PKCS12;" & Path.Combine(strCles, "_DEFAULT_.ENCR.p12") & ";', 'PKCS12;" & Path.Combine(strCles, "_DEFAULT_.SIGN.p12") & ";', " &
+                 "'" & CERTIFICAT & "', '" & CERTIFICAT & "', '" & CERTIFICAT & "', 'X002', 'E002', 'A005', 'OK', 'OK')",
+                 "INSERT INTO PROFILS (ID_PROFIL, NOM_PROFIL_SE) VALUES (1, '_DEFAULT_')")
+    End Sub
+
+    <Fact>
+    Public Sub CertificatsEBICS_RenouvellementDuTripletQuiExpire_PuisGestionDiagnosticEtRenouvellementDuProfil()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strJournal As String = ProgrammeDeTransmission(inst)
+                    Try
+                        ServeurEBICS(inst)
+                        Dim strBase As String = Path.Combine(inst.Donnees, "SE_ETEW.accdb")
+                        Dim strCles As String = Path.Combine(inst.Donnees, "Keys")
+                        Dim strErreur As String = Nothing
+                        Dim triplets As New List(Of String)
+                        Dim grille As New List(Of String)
+                        Dim reglages As String = Nothing
+                        Dim etapes As New List(Of String)
+                        Dim renouvellement As DataTable = Nothing
+                        Dim intGestion As Integer
+                        inst.Demarrer(
+                            Sub(modules)
+                                modules.Transmission = True
+                                modules.EBICS = True
+                            End Sub,
+                            Function(f)
+                                If ReponseCommune(f, strErreur) Then Return True
+                                If TypeOf f Is FormRenouvellementEBICST Then
+                                    ' The certificates due: the user gives their new password and renews them.
+                                    Dim t As FormRenouvellementEBICST = DirectCast(f, FormRenouvellementEBICST)
+                                    For i As Integer = 0 To t.GridView1.RowCount - 1
+                                        triplets.Add(t.GridView1.GetRowCellValue(i, "NomProfil").ToString() & " | " & t.GridView1.GetRowCellValue(i, "NomServeur").ToString() & " | " & t.GridView1.GetRowCellValue(i, "Certificat").ToString())
+                                    Next
+                                    t.MdP.Text = "Nouveau1"
+                                    t.MdP2.Text = "Nouveau1"
+                                    t.BtnAuto.PerformClick()
+                                    Dim fin As Date = Date.Now.AddSeconds(30)
+                                    While t.LabelPB.Text <> "Renouvellement complété." AndAlso Date.Now < fin
+                                        Application.DoEvents()
+                                        Threading.Thread.Sleep(50)
+                                    End While
+                                    renouvellement = Lire(strBase, "SELECT CERT_AUTH_CONFIG_NEW, CERT_ENCR_CONFIG_NEW, CERT_SIGN_CONFIG_NEW, CONFIG_CERT_SIGN FROM SERV_EBICS_PROFIL INNER JOIN PROFILS ON SERV_EBICS_PROFIL.ID_PROFIL = PROFILS.ID_PROFIL")
+                                    t.Close()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormGestionCertificatsEBICS Then
+                                    ' The profiles' certificates: the user runs the diagnostic, then renews them by hand.
+                                    Dim g As FormGestionCertificatsEBICS = DirectCast(f, FormGestionCertificatsEBICS)
+                                    intGestion += 1
+                                    If intGestion > 1 Then
+                                        g.btnQuitter.PerformClick()
+                                        Return True
+                                    End If
+                                    For i As Integer = 0 To g.GridViewProfil.RowCount - 1
+                                        grille.Add(String.Join(" | ", {"SERVEUR", "PROFIL", "PARTNERID", "USERID", "ETAT"}.Select(Function(c) g.GridViewProfil.GetRowCellValue(i, c).ToString())))
+                                    Next
+                                    g.btnDiagnostic.PerformClick()
+                                    g.btnMonoRenouveler.PerformClick()
+                                    Return False
+                                End If
+                                If TypeOf f Is FormDiagnosticEBICS Then
+                                    ' The settings it checks, its steps; the user starts the first one (the server's version).
+                                    Dim d As FormDiagnosticEBICS = DirectCast(f, FormDiagnosticEBICS)
+                                    reglages = String.Join(" | ", {d.lblURL.Text, d.lblHostID.Text, d.lblPartnerID.Text, d.lblUserID.Text, d.lblProfil.Text})
+                                    For i As Integer = 0 To d.GridViewProfil.RowCount - 1
+                                        etapes.Add(d.GridViewProfil.GetRowCellValue(i, "ORDERTYPE").ToString())
+                                    Next
+                                    d.GridViewProfil.FocusedRowHandle = 0
+                                    d.GridViewProfil.FocusedColumn = d.GridViewProfil.Columns("LANCER")
+                                    d.GridViewProfil.ShowEditor()
+                                    Dim bouton As DevExpress.XtraEditors.ButtonEdit = DirectCast(d.GridViewProfil.ActiveEditor, DevExpress.XtraEditors.ButtonEdit)
+                                    bouton.PerformClick(bouton.Properties.Buttons(0))
+                                    d.btnQuitter.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormServeurEbicsProfil Then
+                                    ' The new certificate files, typed in their boxes one after the other.
+                                    Dim p As FormServeurEbicsProfil = DirectCast(f, FormServeurEbicsProfil)
+                                    Assert.False(p.txtPartnerID.Enabled)
+                                    For Each boite As Control In {p.txtAuthPKSC12Location, p.txtEncrPKSC12Location, p.txtSignPKSC12Location}
+                                        p.ActiveControl = boite
+                                        boite.Text = Path.Combine(strCles, "NOUVEAU." & boite.Name.Substring(3, 4).ToUpper() & ".p12")
+                                    Next
+                                    p.ActiveControl = p.btnEnregistrer
+                                    p.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.bbiMainMenuRenewCertLog.PerformClick()
+                                    m.bbiMainMenuParametragesGestionCertificatsEBICS.PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+
+                        ' The renewal of the triplet due: its new files' names, in the profile and for the program.
+                        Assert.Equal({"Transport (Tous utilisateurs) | BANQUE EBICS | _DEFAULT_"}, triplets)
+                        Dim strSuffixe As String = "__" & Date.Now.Month & "_" & Date.Now.Year
+                        Assert.Equal("PKCS12;" & Path.Combine(strCles, "_DEFAULT_" & strSuffixe & ".AUTH.p12"), CStr(renouvellement.Rows(0)("CERT_AUTH_CONFIG_NEW")))
+                        Assert.Equal("PKCS12;" & Path.Combine(strCles, "_DEFAULT_" & strSuffixe & ".SIGN.p12"), CStr(renouvellement.Rows(0)("CERT_SIGN_CONFIG_NEW")))
+                        Assert.Equal("PKCS12;" & Path.Combine(strCles, "_DEFAULT_" & strSuffixe & ".SIGN.p12"), CStr(renouvellement.Rows(0)("CONFIG_CERT_SIGN")))
+                        Dim strListe As String = Path.Combine(inst.Programme, "log", "Certificate_To_Renew.tmp")
+                        Dim strHCS As String = "/ebi+""ordertype=HCS;URL=https://ebics.banque-essai.fr/ebics;HostId=HOSTESSAI;Profil_ebics=_DEFAULT_;server_name=BANQUE EBICS;"" /profils+""_DEFAULT_"""
+                        Assert.Equal({strHCS}, File.ReadAllLines(strListe))
+
+                        ' The management: the profile, the diagnostic's settings and steps, its renewal.
+                        Assert.Equal({"BANQUE EBICS | Transport (Tous utilisateurs) | PARTNER01 | USER01 | 1"}, grille)
+                        Assert.Equal("https://ebics.banque-essai.fr/ebics | HOSTESSAI | PARTNER01 | USER01 | Profil :  Transport (Tous utilisateurs)", reglages)
+                        Assert.Equal({"HEV", "INI", "HIA", "-", "HPB", "HTD", "PTK"}, etapes)
+                        Dim profil As DataTable = Lire(strBase, "SELECT CERT_AUTH_CONFIG, CERT_AUTH_CONFIG_NEW, CERT_ENCR_CONFIG_NEW, CERT_SIGN_CONFIG_NEW FROM SERV_EBICS_PROFIL")
+                        Assert.Equal("PKCS12;" & Path.Combine(strCles, "_DEFAULT_.AUTH.p12") & ";", CStr(profil.Rows(0)("CERT_AUTH_CONFIG")))
+                        Assert.Equal("PKCS12;" & Path.Combine(strCles, "NOUVEAU.AUTH.p12") & ";", CStr(profil.Rows(0)("CERT_AUTH_CONFIG_NEW")))
+                        Assert.Equal("PKCS12;" & Path.Combine(strCles, "NOUVEAU.ENCR.p12") & ";", CStr(profil.Rows(0)("CERT_ENCR_CONFIG_NEW")))
+                        Assert.Equal("PKCS12;" & Path.Combine(strCles, "NOUVEAU.SIGN.p12") & ";", CStr(profil.Rows(0)("CERT_SIGN_CONFIG_NEW")))
+
+                        ' The program: the renewal of the list, the diagnostic's step, the profile's renewal.
+                        Dim strServeur As String = "URL=https://ebics.banque-essai.fr/ebics;HostId=HOSTESSAI;Profil_ebics=_DEFAULT_;server_name=BANQUE EBICS;"" /profils+"
+                        Assert.Equal({"/renewcert+ /profils=_DEFAULT_;filename=" & strListe & ";mdp=Nouveau1 /profils+_DEFAULT_",
+                                      """/ebi+ordertype=HEV;" & strServeur,
+                                      """/ebi+ordertype=HCS;" & strServeur}, Lancements(strJournal))
+                    Finally
+                        RetirerProgrammeDeTransmission(inst)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConversionETEBAC3VersEBICS_SansServeursRefusee_PuisLOperationPasseAuServeurEBICS()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strBase As String = Path.Combine(inst.Donnees, "SE_ETEW.accdb")
+                    ' An ETEBAC server (1) and its sending operation, a French EBICS server (2).
+                    Executer(strBase, "INSERT INTO SERVEUR (NOM_SERVEUR, TYPE_SERVEUR, CODE_BANQUE) VALUES ('BANQUE ETEBAC', 'ETEBAC3', '30003')",
+                             "INSERT INTO SERV_ETEBAC (ID_SERVEUR, NO_TRANSPAC) VALUES (1, '175012345')",
+                             "INSERT INTO SERVEUR (NOM_SERVEUR, TYPE_SERVEUR, CODE_BANQUE) VALUES ('BANQUE EBICS', 'EBICS', '" & CB & "')",
+                             "INSERT INTO SERV_EBICS (ID_SERVEUR, URL, HOSTID, PAYS) VALUES (2, 'https://ebics.banque-essai.fr/ebics', 'HOSTESSAI', 'FR')",
+                             "INSERT INTO OPERATION (ID_SERVEUR, TYPE_SERVEUR, NOM_OPERATION, NOM_FICHIER, SENS_TRANSFERT, PLAGE_HORAIRE) VALUES (1, 'ETEBAC3', 'ENVOI VIREMENTS', '" & Path.Combine(inst.Racine, "Remises", "VIR160.TXT") & "', 'A', 'Non')",
+                             "INSERT INTO OPE_ETEBAC (ID_OPERATION, CARTE_PARAM, TRAME, RANG, TAILLE) VALUES (1, 'A0000160 CARTE ESSAI', 'Non', 0, 160)")
+                    Dim strErreur As String = Nothing
+                    Dim intConversions As Integer
+                    Dim strAConvertir As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.Transmission = True
+                            modules.EBICS = True
+                        End Sub,
+                        Function(f)
+                            If ReponseCommune(f, strErreur) Then Return True
+                            If TypeOf f Is FormConvOperationsETEBAC Then
+                                ' The one window of the menu, opened twice: asked each time.
+                                Dim c As FormConvOperationsETEBAC = DirectCast(f, FormConvOperationsETEBAC)
+                                intConversions += 1
+                                If intConversions = 2 Then
+                                    c.LookUpEditServeurETEBAC3.EditValue = 1
+                                    c.LookUpEditServeurEBICS.EditValue = 2
+                                    strAConvertir = c.lblNombreOpeAConvertir.Text
+                                End If
+                                If intConversions <= 2 Then c.btnValider.PerformClick()
+                                Return False
+                            End If
+                            If TypeOf f Is FormOperation Then
+                                ' The operation on the EBICS server: the user gives its EBICS direction and file format.
+                                Dim o As FormOperation = DirectCast(f, FormOperation)
+                                Assert.Equal("ENVOI VIREMENTS", o.txtNomOperation.Text)
+                                Assert.Equal("BANQUE EBICS", o.LookUpEditServeur.Text)
+                                o.cboSensOperation.EditValue = "FUL"
+                                o.cboEbicsFranceFileFormat.EditValue = "pain.xxx.cfonb160.dct"
+                                o.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user opens the conversion without choosing the servers, then again with them.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.bbiMainMenuUtilitairesConversionDesOperationsETEBAC3enEBICS.PerformClick()
+                                Assert.Equal(1, Lire(strBase, "SELECT * FROM OPE_ETEBAC").Rows.Count)
+                                m.bbiMainMenuUtilitairesConversionDesOperationsETEBAC3enEBICS.PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal({"Veuillez choisir le serveur ETEBAC duquel vous voulez convertir les opérations et le serveur EBICS vers lequel vous voulez les convertir.",
+                                  "1 conversions sur 1 ont été effectuées avec succès."}, r.Messages)
+                    Assert.Equal("1", strAConvertir)
+                    Dim operation As DataTable = Lire(strBase, "SELECT ID_SERVEUR, TYPE_SERVEUR, SENS_TRANSFERT, ORDER_TYPE, FILE_FORMAT FROM OPERATION INNER JOIN OPE_EBICS ON OPERATION.ID_OPERATION = OPE_EBICS.ID_OPERATION")
+                    Assert.Equal(1, operation.Rows.Count)
+                    Assert.Equal(2, CInt(operation.Rows(0)("ID_SERVEUR")))
+                    Assert.Equal("EBICS", CStr(operation.Rows(0)("TYPE_SERVEUR")))
+                    Assert.Equal("A", CStr(operation.Rows(0)("SENS_TRANSFERT")))
+                    Assert.Equal("FUL", CStr(operation.Rows(0)("ORDER_TYPE")))
+                    Assert.Equal("pain.xxx.cfonb160.dct", CStr(operation.Rows(0)("FILE_FORMAT")))
+                    Assert.Equal(0, Lire(strBase, "SELECT * FROM OPE_ETEBAC").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
