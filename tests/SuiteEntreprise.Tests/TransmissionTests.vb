@@ -332,7 +332,9 @@ Public Class TransmissionTests
                                 If TypeOf f IsNot Mainform Then Return False
                                 Dim m As Mainform = DirectCast(f, Mainform)
                                 Try
-                                    m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                    ' Fichiers > Transmission opens the module; then its operations.
+                                    m.bbiMainMenuFichiersTransmission.PerformClick()
+                                    Assert.Same(m.nbgTRANS, m.nbcModulesFrame1.ActiveGroup)
                                     m.nbcModulesFrame1.SelectedLink = m.nbi_TransOperations.Links(0)
                                     Toolbar1.bbiBarreDOutilTransmissionOperationsNouveau.Links(0).PerformClick()
                                     Toolbar1.bbiBarreDOutilTransmissionOperationsNouveau.Links(0).PerformClick()
@@ -345,6 +347,8 @@ Public Class TransmissionTests
                                     Toolbar1.bbiBarreDOutilTransmissionScenariosNouveau.Links(0).PerformClick()
                                     Toolbar1.bbiBarreDOutilTransmissionScenariosModifier.Links(0).PerformClick()
                                     Toolbar1.bbiBarreDOutilTransmissionScenariosLancer.Links(0).PerformClick()
+                                    ' Paramétrage > Communication: the program's own settings.
+                                    m.bbiMainMenuParametragesParametrageCommunication.PerformClick()
                                 Finally
                                     f.Close()
                                 End Try
@@ -373,8 +377,8 @@ Public Class TransmissionTests
                         Assert.Equal(CInt(envoi("ID_OPERATION")), CInt(scenario.Rows(0)("ID_OPERATION")))
                         Assert.Equal("Oui", CStr(scenario.Rows(0)("PROGRAM")))
 
-                        ' Lancer: the receiving operation by its id, then the scenario by its name.
-                        Assert.Equal({"/ido+" & CInt(reception("ID_OPERATION")), "/sce+MATIN"}, Lancements(strJournal))
+                        ' Lancer: the receiving operation by its id, then the scenario by its name; then the settings.
+                        Assert.Equal({"/ido+" & CInt(reception("ID_OPERATION")), "/sce+MATIN", "/PARAM"}, Lancements(strJournal))
                     Finally
                         RetirerProgrammeDeTransmission(inst)
                     End Try
