@@ -39,7 +39,11 @@ Public Class Installation
         File.WriteAllLines(Path.Combine(Programme, "RalreRex.ini"), {"[INTERNET]", "ServeurTurboUpdate=http://127.0.0.1:9/"})
         Dim configuration As CONFIG_SE = CONFIG_SE.getInstance()
         configuration.FichierConfig = Config
-        ' The configuration of an earlier test of the process is forgotten, as in a new process.
+        ' The configuration of an earlier test of the process is forgotten, as in a new process;
+        ' so are the toolbar's items, which a new main window makes again.
+        For Each pi As Reflection.PropertyInfo In GetType(Toolbar1).GetProperties(Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+            If GetType(DevExpress.XtraBars.BarItem).IsAssignableFrom(pi.PropertyType) OrElse GetType(DevExpress.XtraBars.PopupMenu).IsAssignableFrom(pi.PropertyType) Then pi.SetValue(Nothing, Nothing)
+        Next
         configuration.PROFILSCollection = Nothing
         If Not blnConfiguration Then Return
 
