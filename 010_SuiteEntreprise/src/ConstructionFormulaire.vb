@@ -11,6 +11,20 @@ Imports System.Reflection
 ''' </summary>
 Friend Module ConstructionFormulaire
 
+    ''' <summary>
+    ''' The result of the buttons as the forms' designers give it (FormVirementEuropeen's, laid out
+    ''' alike): the forms' Closing saves on OK and asks before quitting on Cancel.
+    ''' </summary>
+    Private ReadOnly dicResultatsBoutons As New Dictionary(Of String, DialogResult) From {
+        {"btnEnregistrer", DialogResult.OK}, {"btnEnrEtNouveau", DialogResult.OK}, {"btnEnregistrerModif", DialogResult.OK},
+        {"btnQuitter", DialogResult.Cancel}, {"btnAnnuler", DialogResult.Cancel}}
+
+    ''' <summary>
+    ''' The free texts (name, addresses, town, label, reference) take spaces and punctuation, in
+    ''' capitals, as the same fields of the designers that remain (FormDestinataire, FormBeneficiaire).
+    ''' </summary>
+    Private ReadOnly strTextesLibres As String() = {"txtRaisonSociale", "txtAdresse1", "txtAdresse2", "txtAdresse3", "txtVille", "txtLibelle", "txtReference"}
+
     Friend Sub ConstruireControles(ByVal frm As Form, ByRef components As IContainer, ByVal tailleClient As Size)
         If components Is Nothing Then components = New Container
         frm.SuspendLayout()
@@ -41,9 +55,17 @@ Friend Module ConstructionFormulaire
                     ctl.Text = NomLisible(pi.Name)
                 End If
             End If
+            If TypeOf ctl Is ControlUtil.TextboxUtil AndAlso strTextesLibres.Contains(pi.Name) Then
+                With DirectCast(ctl, ControlUtil.TextboxUtil)
+                    .AutoriserCaractEspace = True
+                    .AutoriserCaractNonAlphaNum = True
+                    .CharacterCasing = "Upper"
+                End With
+            End If
             pi.SetValue(frm, objElement, Nothing)
             If ctl Is Nothing Then Continue For
             If TypeOf ctl Is DevExpress.XtraEditors.SimpleButton Then
+                If dicResultatsBoutons.ContainsKey(pi.Name) Then DirectCast(ctl, Button).DialogResult = dicResultatsBoutons(pi.Name)
                 flpBoutons.Controls.Add(ctl)
             ElseIf TypeOf ctl Is DevExpress.XtraEditors.PanelControl OrElse TypeOf ctl Is Panel OrElse TypeOf ctl Is GroupBox Then
                 ' Containers: their children are not known.

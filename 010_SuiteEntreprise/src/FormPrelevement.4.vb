@@ -497,7 +497,7 @@ Validation:
                 blnModifAutorisee = ConnexionVerouillerDeverouillerElement(gintIdUtilisateur, CInt(cbosCodeDest.SelectedValue), intIdDest, 0, 0, gintSocieteSelectionne, 0, 0, ListeTypeElement.TYPE_DEST, -1, -1)
                 If blnModifAutorisee Then
                     ' Vider les controles
-                    ViderChamps()
+                    ViderChamps(False)
 
                     ' On affiche les champs
                     If RemplirChampsDest(CInt(cbosCodeDest.SelectedValue)) <> 0 Then
@@ -555,7 +555,7 @@ Validation:
                 SauvegarderDonnees()
             Else
                 'Vider les controles
-                ViderChamps()
+                ViderChamps(False)
                 'Déverrouiller tous les éléments verrouillés par Utilisateur
                 ConnexionLiberrerElements(gintIdUtilisateur, True)
                 intIdDest = -1
@@ -615,7 +615,7 @@ Validation:
                 'compte sur lequel on clique pour modifier les champs
                 If blnMajRIB = True Then
                     'Vider les controles
-                    ViderChampsCompte()
+                    ViderChampsCompte(False)
                     SauvegarderDonnees(True)
                 End If
             End If

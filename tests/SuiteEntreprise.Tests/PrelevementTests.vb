@@ -1,0 +1,205 @@
+''' <summary>The domestic direct debits (Prélèvement): recipients, groups, direct debits, remittances.</summary>
+Public Class PrelevementTests
+
+    Private Const CB As String = "30004"
+    Private Const CG As String = "00123"
+    Private Const COMPTE As String = "00012345678"
+    Private Const EMETTEUR As String = "123456"
+
+    ''' <summary>The company's bank account, open to the direct debits (emitter number of the GTAW application).</summary>
+    Private Shared Sub CompteOuvertAuxPrelevements(ByVal inst As Installation)
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SOCW.accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_AGENCE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
+                    "SELECT SOC_CODE, ?, ?, ?, ?, ?, ?, ?, 'EUR', 'FR', 2 FROM SOCIETE"
+                For Each v As String In {"COMPTE ESSAI", "BANQUE ESSAI", "AGENCE ESSAI", CB, CG, COMPTE, TurboDLL.General.GeneralControlerRib(CB & CG & COMPTE & "00")}
+                    cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
+                Next
+                Assert.Equal(1, cmd.ExecuteNonQuery())
+                cmd.Parameters.Clear()
+                cmd.CommandText = "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE, DOS_EMETTEUR) SELECT DOS_CODE, 'GTAW', ? FROM DOMICILIATION_SOCIETE"
+                cmd.Parameters.AddWithValue("@p0", EMETTEUR)
+                Assert.Equal(1, cmd.ExecuteNonQuery())
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Table(ByVal inst As Installation, ByVal strRequete As String) As DataTable
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_PREW.accdb"))
+            cnx.Open()
+            Dim dt As New DataTable
+            Using da As New OleDbDataAdapter(strRequete, cnx)
+                da.Fill(dt)
+            End Using
+            Return dt
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Destinataires_CleRibFausseRefusee_PuisNouveauModifierSupprimer()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteOuvertAuxPrelevements(inst)
+                    Dim strErreur As String = Nothing
+                    Dim intFiches As Integer
+                    Dim intEcrits As Integer = -1
+                    Dim strModifie As String = Nothing
+                    Dim intApresSuppression As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Prelevement = True,
+                        Function(f)
+                            ' 6406 (delete the recipient?): Yes.
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormDestinataire Then
+                                Dim frm As FormDestinataire = DirectCast(f, FormDestinataire)
+                                intFiches += 1
+                                If intFiches = 1 Then
+                                    frm.cbosCodeDest.Text = "DUPONT"
+                                    frm.txtRaisonSociale.Text = "DUPONT SA"
+                                    frm.txtAdresse1.Text = "1 RUE DU MOULIN"
+                                    frm.txtnumCodePostal.Text = "69001"
+                                    frm.txtVille.Text = "LYON"
+                                    frm.cbosCompte.Text = "LCL LYON"
+                                    frm.txtnumRib1.Text = "30002"
+                                    frm.txtnumRib2.Text = "00550"
+                                    frm.txtRib3.Text = "0000157841Z"
+                                    frm.txtnumRib4.Text = "99"
+                                    frm.btnEnregistrer.PerformClick()
+                                    ' The wrong key is refused: the form stays open and nothing is written.
+                                    intEcrits = Table(inst, "SELECT ID_DEST FROM DESTINATAIRE").Rows.Count + Table(inst, "SELECT DOD_CODE FROM DOMICILIATION_DESTINATAIRE").Rows.Count
+                                    frm.txtnumRib4.Text = TurboDLL.General.GeneralControlerRib("30002005500000157841Z00")
+                                    frm.btnEnregistrer.PerformClick()
+                                Else
+                                    frm.txtRaisonSociale.Text = "DUPONT ET CIE"
+                                    frm.btnEnregistrer.PerformClick()
+                                End If
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user opens the recipients, makes one, modifies it, then deletes it.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPREL
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PrelDest.Links(0)
+                                Toolbar1.bbiBarreDOutilPrelevementDestinatairesNouveau.Links(0).PerformClick()
+                                Toolbar1.bbiBarreDOutilPrelevementDestinatairesModifier.Links(0).PerformClick()
+                                strModifie = CStr(Table(inst, "SELECT DEST_RS FROM DESTINATAIRE").Rows(0)(0))
+                                Toolbar1.bsiBarreDOutilPrelevementDestinatairesSupprimer.Links(0).PerformClick()
+                                intApresSuppression = DataGrid1.DatagridRecupererView().RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(2, intFiches)
+                    Assert.Equal(0, intEcrits)
+                    Assert.Equal("Le RIB saisi n'est pas valide : vérifiez sa clé.", r.Messages(0))
+                    Assert.Equal("DUPONT ET CIE", strModifie)
+                    Assert.Equal(0, intApresSuppression)
+                    Assert.Equal(0, Table(inst, "SELECT ID_DEST FROM DESTINATAIRE").Rows.Count)
+                    Assert.Equal(0, Table(inst, "SELECT DOD_CODE FROM DOMICILIATION_DESTINATAIRE").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>A recipient of the company, with its bank account; returns its ID_DEST.</summary>
+    Private Shared Function Destinataire(ByVal inst As Installation, ByVal strCode As String, ByVal strRaisonSociale As String) As Integer
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_PREW.accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = "INSERT INTO DESTINATAIRE (DEST_CODE, DEST_RS, DEST_AD1, DEST_AD2, DEST_CP, DEST_VILLE, DEST_TEL) VALUES (?, ?, '1 RUE DU MOULIN', '', '69001', 'LYON', '')"
+                cmd.Parameters.AddWithValue("@p0", strCode)
+                cmd.Parameters.AddWithValue("@p1", strRaisonSociale)
+                cmd.ExecuteNonQuery()
+                cmd.Parameters.Clear()
+                cmd.CommandText = "SELECT MAX(ID_DEST) FROM DESTINATAIRE"
+                Dim intId As Integer = CInt(cmd.ExecuteScalar())
+                cmd.CommandText = "INSERT INTO SOCIETE_DESTINATAIRE (SOC_CODE, ID_DEST) VALUES (1, " & intId & ")"
+                cmd.ExecuteNonQuery()
+                cmd.CommandText = "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_CB, DOD_CG, DOD_COMPTE, DOD_CLERIB, DOD_AGENCE) VALUES (" & intId & ", '30002', '00550', '0000157841Z', ?, 'LCL LYON')"
+                cmd.Parameters.AddWithValue("@p0", TurboDLL.General.GeneralControlerRib("30002005500000157841Z00"))
+                cmd.ExecuteNonQuery()
+                Return intId
+            End Using
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub EnAttente_MontantVideRefuse_PuisNouveauPrelevementModifierSupprimer()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteOuvertAuxPrelevements(inst)
+                    Dim intIdDest As Integer = Destinataire(inst, "DUPONT", "DUPONT SA")
+                    Dim strErreur As String = Nothing
+                    Dim intFiches As Integer
+                    Dim intEcrits As Integer = -1
+                    Dim dtCree As DataTable = Nothing
+                    Dim intLignes As Integer = -1
+                    Dim strModifie As String = Nothing
+                    Dim intApresSuppression As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Prelevement = True,
+                        Function(f)
+                            ' 6406 (delete the direct debit?): Yes.
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrelevement Then
+                                Dim frm As FormPrelevement = DirectCast(f, FormPrelevement)
+                                intFiches += 1
+                                If intFiches = 1 Then
+                                    ' The recipient chosen fills its address and account.
+                                    frm.cbosCodeDest.SelectedValue = intIdDest
+                                    frm.txtLibelle.Text = "FACTURE 12"
+                                    frm.txtReference.Text = "REF12"
+                                    ' Without an amount the form refuses and writes nothing.
+                                    frm.btnEnregistrer.PerformClick()
+                                    intEcrits = Table(inst, "SELECT PRE_NUM FROM PRELEVEMENT").Rows.Count
+                                    frm.txtMontant.getTextbox().Text = "150,25"
+                                    frm.btnEnregistrer.PerformClick()
+                                Else
+                                    frm.txtMontant.getTextbox().Text = "99"
+                                    frm.btnEnregistrerModif.PerformClick()
+                                End If
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user makes a direct debit in En attente, modifies it, then deletes it.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPREL
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PrelEnAttente.Links(0)
+                                Toolbar1.bbiBarreDOutilPrelevementPrelevementEnAttenteNouveau.Links(0).PerformClick()
+                                dtCree = Table(inst, "SELECT SOC_CODE, ID_DEST, PRE_RS, PRE_AD1, PRE_CB, PRE_CG, PRE_COMPTE, PRE_AGENCE, PRE_MONTANT, PRE_LIBELLE, PRE_REF, REP_NUM FROM PRELEVEMENT")
+                                intLignes = DataGrid1.DatagridRecupererView().RowCount
+                                Toolbar1.bbiBarreDOutilPrelevementPrelevementEnAttenteModifier.Links(0).PerformClick()
+                                strModifie = CDbl(Table(inst, "SELECT PRE_MONTANT FROM PRELEVEMENT").Rows(0)(0)).ToString(Globalization.CultureInfo.InvariantCulture)
+                                Toolbar1.bbiBarreDOutilPrelevementPrelevementEnAttenteSupprimer.Links(0).PerformClick()
+                                intApresSuppression = DataGrid1.DatagridRecupererView().RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(2, intFiches)
+                    Assert.Equal("Veuillez saisir le montant.", r.Messages(0))
+                    Assert.Equal(0, intEcrits)
+                    Assert.Equal(1, dtCree.Rows.Count)
+                    Dim p As DataRow = dtCree.Rows(0)
+                    Assert.Equal({"1", CStr(intIdDest), "DUPONT SA", "1 RUE DU MOULIN", "30002", "00550", "0000157841Z", "LCL LYON", "FACTURE 12", "REF12", ""},
+                                 {CStr(p("SOC_CODE")), CStr(p("ID_DEST")), CStr(p("PRE_RS")), CStr(p("PRE_AD1")), CStr(p("PRE_CB")), CStr(p("PRE_CG")), CStr(p("PRE_COMPTE")), CStr(p("PRE_AGENCE")), CStr(p("PRE_LIBELLE")), CStr(p("PRE_REF")), p("REP_NUM").ToString()})
+                    Assert.Equal(150.25, CDbl(p("PRE_MONTANT")))
+                    Assert.Equal(1, intLignes)
+                    Assert.Equal("99", strModifie)
+                    Assert.Equal(0, intApresSuppression)
+                    Assert.Equal(0, Table(inst, "SELECT PRE_NUM FROM PRELEVEMENT").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+End Class
