@@ -255,8 +255,55 @@ Friend NotInheritable Class AccessSqlTraducteur
             _i += 2
             Ajouter(res, "DROP INDEX " & Nom(Courant), Nothing, False)
         Else
+            RemplacerAliasDeLaListe()
             Ajouter(res, Sequence(), Nothing, False)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Access lets a column of the SELECT list name the alias of an earlier one (x AS A, A + 1 AS
+    ''' B), which SQLite does not: the alias named there is replaced by its expression, in
+    ''' parentheses. An alias that its own expression names as a column is left as it is.
+    ''' </summary>
+    Private Sub RemplacerAliasDeLaListe()
+        If Not CourantEst("SELECT") Then Return
+        Dim expressions As New Dictionary(Of String, List(Of Jeton))(StringComparer.OrdinalIgnoreCase)
+        Dim intDebut As Integer = 1
+        If _j.Count > 1 AndAlso (_j(1).Est("DISTINCT") OrElse _j(1).Est("DISTINCTROW") OrElse _j(1).Est("ALL")) Then intDebut = 2
+        Dim intProfondeur As Integer = 0
+        Dim k As Integer = intDebut
+        While k < _j.Count
+            Dim t As Jeton = _j(k)
+            If t.Est("(") Then intProfondeur += 1
+            If t.Est(")") Then intProfondeur -= 1
+            Dim blnFin As Boolean = intProfondeur = 0 AndAlso t.Est("FROM")
+            If intProfondeur = 0 AndAlso (t.Est(",") OrElse blnFin) Then
+                ' The names of earlier aliases in this column give way to their expressions.
+                Dim m As Integer = intDebut
+                While m < k
+                    Dim n As Jeton = _j(m)
+                    If (n.Genre = Genre.Mot OrElse n.Genre = Genre.Crochet) AndAlso expressions.ContainsKey(n.Texte) AndAlso
+                       Not (_j(m - 1).Est(".") OrElse _j(m - 1).Est("AS")) AndAlso Not (_j(m + 1).Est(".") OrElse _j(m + 1).Est("(")) Then
+                        Dim expr As List(Of Jeton) = expressions(n.Texte)
+                        _j(m) = New Jeton(Genre.Symbole, ")")
+                        _j.InsertRange(m, expr)
+                        _j.Insert(m, New Jeton(Genre.Symbole, "("))
+                        m += expr.Count + 2
+                        k += expr.Count + 1
+                        Continue While
+                    End If
+                    m += 1
+                End While
+                If k - intDebut >= 3 AndAlso _j(k - 2).Est("AS") Then
+                    Dim strAlias As String = _j(k - 1).Texte
+                    Dim expr As List(Of Jeton) = _j.GetRange(intDebut, k - 2 - intDebut)
+                    If Not expr.Any(Function(e) e.Genre <> Genre.Chaine AndAlso String.Equals(e.Texte, strAlias, StringComparison.OrdinalIgnoreCase)) Then expressions(strAlias) = expr
+                End If
+                If blnFin Then Exit While
+                intDebut = k + 1
+            End If
+            k += 1
+        End While
     End Sub
 
     ''' <summary>

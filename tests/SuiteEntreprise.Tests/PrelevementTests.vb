@@ -11,9 +11,9 @@ Public Class PrelevementTests
         Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SOCW.accdb"))
             cnx.Open()
             Using cmd As OleDbCommand = cnx.CreateCommand()
-                cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_AGENCE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
-                    "SELECT SOC_CODE, ?, ?, ?, ?, ?, ?, ?, 'EUR', 'FR', 2 FROM SOCIETE"
-                For Each v As String In {"COMPTE ESSAI", "BANQUE ESSAI", "AGENCE ESSAI", CB, CG, COMPTE, TurboDLL.General.GeneralControlerRib(CB & CG & COMPTE & "00")}
+                cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_AGENCE, DOS_NOMFIC, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
+                    "SELECT SOC_CODE, ?, ?, ?, ?, ?, ?, ?, ?, 'EUR', 'FR', 2 FROM SOCIETE"
+                For Each v As String In {"COMPTE ESSAI", "BANQUE ESSAI", "AGENCE ESSAI", "PREL01", CB, CG, COMPTE, TurboDLL.General.GeneralControlerRib(CB & CG & COMPTE & "00")}
                     cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
                 Next
                 Assert.Equal(1, cmd.ExecuteNonQuery())
@@ -198,6 +198,110 @@ Public Class PrelevementTests
                     Assert.Equal("99", strModifie)
                     Assert.Equal(0, intApresSuppression)
                     Assert.Equal(0, Table(inst, "SELECT PRE_NUM FROM PRELEVEMENT").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>A pending direct debit of the company (no remittance yet) to the recipient's account.</summary>
+    Private Shared Sub Prelevement(ByVal inst As Installation, ByVal intIdDest As Integer, ByVal dblMontant As Double, ByVal strLibelle As String, ByVal strRef As String)
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_PREW.accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = "INSERT INTO PRELEVEMENT (SOC_CODE, DOD_CODE, DEST_CODE, ID_DEST, PRE_MONTANT, PRE_MONNAIE, PRE_LIBELLE, PRE_REF, PRE_RS, PRE_AD1, PRE_AD2, PRE_CP, PRE_VILLE, PRE_TEL, PRE_CB, PRE_CG, PRE_COMPTE, PRE_CLERIB, PRE_REPERE, PRE_AGENCE) " &
+                    "SELECT 1, DOD_CODE, DEST_CODE, DESTINATAIRE.ID_DEST, ?, 'E', ?, ?, DEST_RS, DEST_AD1, DEST_AD2, DEST_CP, DEST_VILLE, DEST_TEL, DOD_CB, DOD_CG, DOD_COMPTE, DOD_CLERIB, '', DOD_AGENCE " &
+                    "FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE WHERE DESTINATAIRE.ID_DEST = DOMICILIATION_DESTINATAIRE.ID_DEST AND DESTINATAIRE.ID_DEST = " & intIdDest
+                cmd.Parameters.AddWithValue("@p0", dblMontant)
+                cmd.Parameters.AddWithValue("@p1", strLibelle)
+                cmd.Parameters.AddWithValue("@p2", strRef)
+                Assert.Equal(1, cmd.ExecuteNonQuery())
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PreparerRemise_DatePasseeRefusee_PuisFichierCFONB160EnBoiteDEnvoi_PrelevementsEnCoursEtHistorique()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteOuvertAuxPrelevements(inst)
+                    Prelevement(inst, Destinataire(inst, "DUPONT", "DUPONT SA"), 150.25, "FACTURE 12", "REF12")
+                    Prelevement(inst, Destinataire(inst, "MARTIN", "MARTIN SARL"), 80, "FACTURE 13", "REF13")
+                    Dim dtmExecution As Date = Today.AddDays(5)
+                    Dim strErreur As String = Nothing
+                    Dim strFichiers As String() = Nothing
+                    Dim intRemises As Integer = -1
+                    Dim intEnAttente, intEnCours, intHistorique As Integer
+                    Dim strBoiteDEnvoi As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Prelevement = True,
+                        Function(f)
+                            ' 6906 (print the remittance slip?), and those of the closing: No.
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepRemisePrel Then
+                                Dim frm As FormPrepRemisePrel = DirectCast(f, FormPrepRemisePrel)
+                                frm.txtRefRemise.Text = "REM01"
+                                frm.radDate1.Checked = True
+                                ' A date already past is refused: no file, no remittance.
+                                frm.dtpDateExecution.DateTime = Today.AddDays(-1)
+                                frm.btnValider.PerformClick()
+                                strFichiers = Directory.GetFiles(Path.Combine(inst.Racine, "Remises"))
+                                intRemises = Table(inst, "SELECT REP_NUM FROM REMISE_PRELEVEMENT").Rows.Count
+                                frm.dtpDateExecution.DateTime = dtmExecution
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormAttenteInfinieUtilisateur Then Return False
+                            If TypeOf f IsNot Mainform Then f.Close() : Return True
+                            ' The user selects the pending direct debits and prepares their remittance,
+                            ' then looks at Encours (remitted, not yet executed), Historique and the send box.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPREL
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PrelEnAttente.Links(0)
+                                DataGrid1.DatagridRecupererView().SelectAll()
+                                Toolbar1.bbiBarreDOutilPrelevementPrelevementEnAttentePreparerRemise.Links(0).PerformClick()
+                                intEnAttente = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PrelEnCours.Links(0)
+                                Recherche.ceselectionPrelEncoursEnAttente.Checked = False
+                                Recherche.ceselectionPrelEncoursRemisEtNonExecutes.Checked = True
+                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Recherche.ceselectionPrelEncoursRemisEtNonExecutes, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                intEnCours = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PrelHistorique.Links(0)
+                                intHistorique = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                Dim b As DataRow = DataGrid1.DatagridRecupererView().GetDataRow(0)
+                                strBoiteDEnvoi = DataGrid1.DatagridRecupererView().RowCount & " " & CStr(b("NOM_FICHIER")) & " " & CStr(b("TYPE_OPERATION")) & " " & CDbl(b("MONTANT_TOTAL")).ToString(Globalization.CultureInfo.InvariantCulture)
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("La date d'exécution ne peut pas être antérieure à la date du jour.", r.Messages(0))
+                    Assert.Empty(strFichiers)
+                    Assert.Equal(0, intRemises)
+
+                    ' The CFONB 160 file: header (emitter, date, company, reference, account), one
+                    ' line per direct debit, total.
+                    Dim strLignes As String() = File.ReadAllLines(Path.Combine(inst.Racine, "Remises", "PREL01.AVP"))
+                    Assert.Equal(4, strLignes.Length)
+                    Assert.All(strLignes, Sub(l) Assert.Equal(160, l.Length))
+                    Assert.Equal("0308        " & EMETTEUR & "       " & dtmExecution.ToString("ddMM") & dtmExecution.ToString("yyyy").Substring(3) & "SOCIETE ESSAI".PadRight(24) & "REM01  ", strLignes(0).Substring(0, 61))
+                    Assert.Equal("E     " & CG & COMPTE, strLignes(0).Substring(80, 22))
+                    Assert.Equal(CB, strLignes(0).Substring(149, 5))
+                    Assert.Equal("0608        " & EMETTEUR & "REF12".PadRight(12) & "DUPONT SA".PadRight(24) & "LCL LYON".PadRight(24) & Space(8) & "005500000157841Z" & "0000000000015025" & "FACTURE 12".PadRight(31) & "30002", strLignes(1).Substring(0, 154))
+                    Assert.Equal("0000000000008000", strLignes(2).Substring(102, 16))
+                    Assert.Equal("0808        " & EMETTEUR, strLignes(3).Substring(0, 18))
+                    Assert.Equal("0000000000023025", strLignes(3).Substring(102, 16))
+
+                    ' The remittance and its direct debits, moved out of En attente into Encours and Historique.
+                    Dim remise As DataRow = Table(inst, "SELECT REP_NUM, TYP_CODE, REP_REFERENCE, REP_DATE FROM REMISE_PRELEVEMENT").Rows(0)
+                    Assert.Equal("08 REM01 " & dtmExecution.ToShortDateString(), CStr(remise("TYP_CODE")) & " " & CStr(remise("REP_REFERENCE")) & " " & CDate(remise("REP_DATE")).ToShortDateString())
+                    Assert.Equal(2, Table(inst, "SELECT PRE_NUM FROM PRELEVEMENT WHERE REP_NUM = " & CInt(remise("REP_NUM"))).Rows.Count)
+                    Assert.Equal({0, 2, 1}, {intEnAttente, intEnCours, intHistorique})
+                    Assert.Equal("1 PREL01.AVP Avis de prélèvements 230.25", strBoiteDEnvoi)
                 End Using
             End Sub)
     End Sub

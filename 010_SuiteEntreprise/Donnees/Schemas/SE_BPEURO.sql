@@ -25,4 +25,7 @@ CREATE TABLE TYPE_INFO_COMPL (INFO_CODE_OPERATION TEXT(255), INFO_LIBELLE_OPERAT
 -- The bank operation codes (CFONB): at least one debit and one credit, which the accounting integration's lists need.
 INSERT INTO OPERATION (ECR_CODEOPE, ECR_LIBOPE, DEBIT, CREDIT) VALUES ('01', 'Chèques payés', True, False);
 INSERT INTO OPERATION (ECR_CODEOPE, ECR_LIBOPE, DEBIT, CREDIT) VALUES ('02', 'Remises de chèques', False, True);
+-- The domestic direct debit types (CFONB 160 operation codes) that the remittance form lists, by label; the second is its default.
+INSERT INTO TYPE_PRELEVEMENT (TYP_CODE, TYP_LIBELLE) VALUES ('08', 'Prélèvement ordinaire');
+INSERT INTO TYPE_PRELEVEMENT (TYP_CODE, TYP_LIBELLE) VALUES ('85', 'Prélèvement accéléré');
 CREATE TABLE LISTE_SERVEUR_CONFIRMATION (CODE_BANQUE TEXT(255), ADRESSE_CONFIRMATION TEXT(255), REDIRECTION LONG);
