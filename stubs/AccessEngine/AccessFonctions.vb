@@ -103,6 +103,12 @@ Friend Class AccessFonctions
                 Return EnTexte(a(0))
             Case "CINT", "CLNG", "CBYTE" : Return CLng(Math.Round(EnDouble(a(0)), MidpointRounding.ToEven))
             Case "CDBL", "CSNG" : Return EnDouble(a(0))
+            Case "NOMBRE"
+                ' A text stored in a number column: Access reads it by the regional settings.
+                Dim dblNombre As Double
+                Dim strNombre As String = EnTexte(a(0)).Trim()
+                If Double.TryParse(strNombre, NumberStyles.Float, CultureInfo.CurrentCulture, dblNombre) OrElse Double.TryParse(strNombre, NumberStyles.Float, Invariant, dblNombre) Then Return dblNombre
+                Return a(0)
             Case "CCUR", "CDEC" : Return Math.Round(EnDouble(a(0)), 4, MidpointRounding.ToEven)
             Case "CBOOL" : Return If(EstVrai(a(0)), -1L, 0L)
             Case "LEFT"

@@ -281,9 +281,10 @@ Friend NotInheritable Class AccessMoteur
     End Function
 
     ''' <summary>
-    ''' Access keeps what it stores in a Yes/No column as -1 or 0 and what it stores in a date column
-    ''' as a date: two triggers per table do the same after each insert and update (a non-zero
-    ''' number becomes -1, a date written as text takes the stored date form).
+    ''' Access keeps what it stores in a Yes/No column as -1 or 0, what it stores in a date column
+    ''' as a date and in a number column as a number: two triggers per table do the same after each
+    ''' insert and update (a non-zero number becomes -1, a date written as text takes the stored
+    ''' date form, a number written as text in the regional form, '45,5', its number).
     ''' </summary>
     Friend Shared Sub CreerDeclencheurs(ByVal connexion As SqliteConnection, ByVal transaction As SqliteTransaction, ByVal strTable As String)
         SupprimerDeclencheurs(connexion, transaction, strTable)
@@ -299,6 +300,8 @@ Friend NotInheritable Class AccessMoteur
                         lstAffectations.Add(strColonne & " = CASE WHEN " & strColonne & " IS NULL OR " & strColonne & " = 0 OR " & strColonne & " = -1 THEN " & strColonne & " ELSE -1 END")
                     ElseIf typColonne Is GetType(DateTime) Then
                         lstAffectations.Add(strColonne & " = CASE WHEN " & strColonne & " IS NULL OR " & strColonne & " GLOB '[0-9][0-9][0-9][0-9]-[0-9][0-9]-[0-9][0-9] [0-9][0-9]:[0-9][0-9]:[0-9][0-9]' THEN " & strColonne & " ELSE ACCESS('CDATE', " & strColonne & ") END")
+                    ElseIf CInt(r("pk")) = 0 AndAlso {GetType(Integer), GetType(Short), GetType(Byte), GetType(Long), GetType(Decimal), GetType(Double), GetType(Single)}.Contains(typColonne) Then
+                        lstAffectations.Add(strColonne & " = CASE WHEN typeof(" & strColonne & ") = 'text' THEN ACCESS('NOMBRE', " & strColonne & ") ELSE " & strColonne & " END")
                     End If
                 End While
             End Using

@@ -306,4 +306,114 @@ Public Class PrelevementTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Groupes_NomVideRefuse_PuisDestinataireAuGroupe_RemisePrelevementsGroupes_EtGenerationAutomatique()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteOuvertAuxPrelevements(inst)
+                    Dim intIdDest As Integer = Destinataire(inst, "DUPONT", "DUPONT SA")
+                    Dim strErreur As String = Nothing
+                    Dim intNouveauxGroupes, intRemises As Integer
+                    Dim intGroupesEcrits As Integer = -1
+                    Dim intMembres, intPrelGroupes, intGeneres, intGeneresApres As Integer
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Prelevement = True,
+                        Function(f)
+                            ' 6906 (print the slip?), and those of the closing: No.
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormNouveauGroupe Then
+                                Dim frm As FormNouveauGroupe = DirectCast(f, FormNouveauGroupe)
+                                intNouveauxGroupes += 1
+                                ' Without a name the group is refused and nothing is written.
+                                frm.btnValider.PerformClick()
+                                intGroupesEcrits = Table(inst, "SELECT DEST_REPERE FROM REPERE_DESTINATAIRE").Rows.Count
+                                frm.txtGroupe.Text = "MENSUEL"
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormDestinataireGroupe Then
+                                ' The recipient joins the group for a monthly automatic direct debit, twelve times from today.
+                                Dim frm As FormDestinataireGroupe = DirectCast(f, FormDestinataireGroupe)
+                                frm.cbosCodeDest.SelectedValue = intIdDest
+                                Dim g As DataRow = frm.DataTableGroupe.Rows(0)
+                                g("DEST_MONTANT") = 45.5
+                                g("DEST_LIBELLE") = "ABONNEMENT"
+                                g("DEST_REF") = "ABO1"
+                                g("DEST_AUTO") = True
+                                g("DEST_PERIODICITE") = 1
+                                g("DEST_PREMIER_AVP") = Today
+                                g("DEST_NB_AVP") = 12
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormPrepRemisePrel Then
+                                Dim frm As FormPrepRemisePrel = DirectCast(f, FormPrepRemisePrel)
+                                intRemises += 1
+                                frm.txtRefRemise.Text = "REM0" & intRemises
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormConflitCreationRemise Then
+                                ' The remittance file exists: the new remittance is added to it.
+                                Dim frm As FormConflitCreationRemise = DirectCast(f, FormConflitCreationRemise)
+                                frm.RadioGroupChoixRemise.EditValue = "ADD"
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user makes a group and adds the recipient to it, then remits the
+                            ' group's direct debits, then those that the automatic generation
+                            ' gives up to the end of next month.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPREL
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PrelGroupeDest.Links(0)
+                                Toolbar1.bbiBarreDOutilPrelevementGroupesDeDestinatairesNouveauGroupe.Links(0).PerformClick()
+                                Toolbar1.bbiBarreDOutilPrelevementGroupesDeDestinatairesAjouterAuGroupe.Links(0).PerformClick()
+                                intMembres = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PrelGroupes.Links(0)
+                                intPrelGroupes = DataGrid1.DatagridRecupererView().RowCount
+                                Toolbar1.bbiBarreDOutilPrelevementPrelevementsGroupesCreerRemise.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PrelGeneAuto.Links(0)
+                                intGeneres = DataGrid1.DatagridRecupererView().RowCount
+                                DataGrid1.DatagridRecupererView().SelectAll()
+                                Toolbar1.bbiBarreDOutilPrelevementGenerationAutomatiqueCreerRemise.Links(0).PerformClick()
+                                intGeneresApres = DataGrid1.DatagridRecupererView().RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(1, intNouveauxGroupes)
+                    Assert.Equal("Veuillez saisir le nom du groupe.", r.Messages(0))
+                    Assert.Equal(0, intGroupesEcrits)
+
+                    ' The group's member (it takes the place of the empty group's row).
+                    Dim reperes As DataTable = Table(inst, "SELECT ID_DEST, DEST_REPERE, DEST_MONTANT, DEST_LIBELLE, DEST_REF, DEST_AUTO, DEST_PERIODICITE, DEST_NB_AVP FROM REPERE_DESTINATAIRE")
+                    Assert.Equal(1, reperes.Rows.Count)
+                    Dim membre As DataRow = reperes.Rows(0)
+                    Assert.Equal(intIdDest & " MENSUEL ABONNEMENT ABO1 True 1 12", String.Join(" ", {membre("ID_DEST"), membre("DEST_REPERE"), membre("DEST_LIBELLE"), membre("DEST_REF"), membre("DEST_AUTO"), membre("DEST_PERIODICITE"), membre("DEST_NB_AVP")}))
+                    Assert.Equal(45.5, CDbl(membre("DEST_MONTANT")))
+                    Assert.Equal({1, 1, 2, 0}, {intMembres, intPrelGroupes, intGeneres, intGeneresApres})
+
+                    ' Three remittances: the group's direct debit, then the two generated ones (one
+                    ' a date), each direct debit of 45,50 kept with its remittance; the next
+                    ' generation starts after the last date remitted.
+                    Dim prel As DataTable = Table(inst, "SELECT PRE_EXECUTION, PRE_MONTANT, PRE_REPERE, REMISE_PRELEVEMENT.REP_REFERENCE FROM PRELEVEMENT, REMISE_PRELEVEMENT WHERE PRELEVEMENT.REP_NUM = REMISE_PRELEVEMENT.REP_NUM ORDER BY PRE_NUM")
+                    Assert.Equal(3, prel.Rows.Count)
+                    Assert.All(prel.Rows.Cast(Of DataRow)(), Sub(p) Assert.Equal(45.5, CDbl(p("PRE_MONTANT"))))
+                    Assert.Equal({"REM01", "REM02", "REM02"}, prel.Rows.Cast(Of DataRow)().Select(Function(p) CStr(p("REP_REFERENCE"))).ToArray())
+                    Assert.Equal({Today, Today.AddMonths(1)}, {CDate(prel.Rows(1)("PRE_EXECUTION")), CDate(prel.Rows(2)("PRE_EXECUTION"))})
+                    Assert.Equal(Today.AddMonths(1), CDate(Table(inst, "SELECT DEST_TOP_DATE FROM REPERE_DESTINATAIRE WHERE ID_DEST = " & intIdDest).Rows(0)(0)))
+                    Dim strLignes As String() = File.ReadAllLines(Path.Combine(inst.Racine, "Remises", "PREL01.AVP"))
+                    Assert.Equal({"03", "06", "08", "03", "06", "08", "03", "06", "08"}, strLignes.Select(Function(l) l.Substring(0, 2)).ToArray())
+                    Assert.All(strLignes.Where(Function(l) l.StartsWith("06")), Sub(l) Assert.Equal("ABO1".PadRight(12) & "DUPONT SA", l.Substring(18, 21)))
+                    Assert.All(strLignes.Where(Function(l) Not l.StartsWith("03")), Sub(l) Assert.Equal("0000000000004550", l.Substring(102, 16)))
+                End Using
+            End Sub)
+    End Sub
+
 End Class
