@@ -178,6 +178,9 @@ Partial Module Toolbar1
             For Each strNom As String In dicElements.Keys
                 If strNom.Length > 14 + paire.Key.Length AndAlso strNom.Substring(14).StartsWith(paire.Key) Then
                     paire.Value.AddItem(dicElements(strNom))
+                    ' A popup menu's link is on no bar, which the manager's click goes by: the
+                    ' item's own click reaches the toolbar's actions.
+                    AddHandler dicElements(strNom).ItemClick, AddressOf barBarreDOutil_ItemClick
                     lstSousElements.Add(strNom)
                 End If
             Next

@@ -416,4 +416,82 @@ Public Class PrelevementTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApercuAvantImpression_ChaqueNoeudMontreSonEtat()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' A pending direct debit, two recipients, a group member for a monthly
+                    ' automatic debit from today, a remittance of one direct debit to be executed.
+                    CompteOuvertAuxPrelevements(inst)
+                    Dim intIdDest As Integer = Destinataire(inst, "DUPONT", "DUPONT SA")
+                    Dim intIdDest2 As Integer = Destinataire(inst, "MARTIN", "MARTIN SARL")
+                    Prelevement(inst, intIdDest, 150.25, "FACTURE 12", "REF12")
+                    Prelevement(inst, intIdDest2, 80, "FACTURE 13", "REF13")
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_PREW.accdb"))
+                        cnx.Open()
+                        Using cmd As OleDbCommand = cnx.CreateCommand()
+                            cmd.CommandText = "INSERT INTO REPERE_DESTINATAIRE (ID_DEST, DOD_CODE, DEST_REPERE, DEST_MONTANT, DEST_MONNAIE, DEST_LIBELLE, DEST_REF, DEST_AUTO, DEST_PERIODICITE, DEST_PREMIER_AVP, DEST_NB_AVP) SELECT ID_DEST, DOD_CODE, 'MENSUEL', 45.5, 'E', 'ABONNEMENT', 'ABO1', True, 1, Date(), 12 FROM DOMICILIATION_DESTINATAIRE WHERE ID_DEST = " & intIdDest
+                            cmd.ExecuteNonQuery()
+                            cmd.CommandText = "INSERT INTO REMISE_PRELEVEMENT (TYP_CODE, DOS_CODE, REP_CREATION, REP_DATE, REP_CB, REP_CG, REP_COMPTE, REP_CLERIB, REP_AGENCE, REP_BANQUE, REP_REFERENCE) VALUES ('08', 1, Date(), Date() + 5, '30004', '00123', '00012345678', '43', 'AGENCE ESSAI', 'BANQUE ESSAI', 'REM01')"
+                            cmd.ExecuteNonQuery()
+                            cmd.CommandText = "UPDATE PRELEVEMENT SET REP_NUM = 1, PRE_EXECUTION = Date() + 5 WHERE ID_DEST = " & intIdDest2
+                            cmd.ExecuteNonQuery()
+                        End Using
+                    End Using
+                    Dim strErreur As String = Nothing
+                    Dim apercus As New List(Of String)
+                    Dim etats As New Dictionary(Of String, String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Prelevement = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The preview, read then closed; the same window shows the next one.
+                                apercus.Add(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText)
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user opens each screen of the module and its print preview (all the rows).
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPREL
+                                For Each e As Tuple(Of DevExpress.XtraNavBar.NavBarItem, DevExpress.XtraBars.BarItem) In {
+                                        Tuple.Create(m.nbi_PrelEnAttente, CType(Toolbar1.bbiBarreDOutilPrelevementPrelevementEnAttenteApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                        Tuple.Create(m.nbi_PrelDest, CType(Toolbar1.bbiBarreDOutilPrelevementDestinatairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                        Tuple.Create(m.nbi_PrelGroupeDest, CType(Toolbar1.bbiBarreDOutilPrelevementGroupesDeDestinatairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                        Tuple.Create(m.nbi_PrelGeneAuto, CType(Toolbar1.bbiBarreDOutilPrelevementGenerationAutomatiqueApercuAvantImpression, DevExpress.XtraBars.BarItem)),
+                                        Tuple.Create(m.nbi_PrelGroupes, CType(Toolbar1.bbiBarreDOutilPrelevementPrelevementsGroupesApercuAvantImpression, DevExpress.XtraBars.BarItem)),
+                                        Tuple.Create(m.nbi_PrelEnCours, CType(Toolbar1.bbiBarreDOutilPrelevementEnCoursApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                        Tuple.Create(m.nbi_PrelHistorique, CType(Toolbar1.bbiBarreDOutilPrelevementHistoriqueApercuAvantImpression, DevExpress.XtraBars.BarItem))}
+                                    m.nbcModulesFrame1.SelectedLink = e.Item1.Links(0)
+                                    apercus.Clear()
+                                    e.Item2.Links(0).PerformClick()
+                                    etats(e.Item1.Name) = String.Join(vbLf, apercus)
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    For Each attendu As String() In {
+                            New String() {"nbi_PrelEnAttente", "Liste des prélèvements en attente", "DUPONT SA", "Montant total : 150,25 EUR"},
+                            New String() {"nbi_PrelDest", "Liste des destinataires", "MARTIN SARL", "Nombre de destinataires sélectionnés : 2"},
+                            New String() {"nbi_PrelGroupeDest", "Groupe : MENSUEL", "ABONNEMENT", "45,50 EUR"},
+                            New String() {"nbi_PrelGeneAuto", "Liste des prélèvements en génération automatique", "Nombre total de prélèvements : 2", "Montant total : 91,00 EUR"},
+                            New String() {"nbi_PrelGroupes", "Liste des prélèvements groupés", "ABO1", "Montant total : 45,50 EUR"},
+                            New String() {"nbi_PrelEnCours", "Détail de l'encours des prélèvements", "FACTURE 12", "150,25 EUR"},
+                            New String() {"nbi_PrelHistorique", "Bordereau de remise en banque de Prélèvements", "Référence remise : REM01", "Montant remise (EUR) : 80,00"}}
+                        Assert.True(etats.ContainsKey(attendu(0)), attendu(0))
+                        For Each strTexte As String In attendu.Skip(1)
+                            Assert.True(etats(attendu(0)).Contains(strTexte), attendu(0) & " : " & strTexte & vbLf & etats(attendu(0)))
+                        Next
+                    Next
+                End Using
+            End Sub)
+    End Sub
+
 End Class
