@@ -1,63 +1,552 @@
-''' <summary>The bank statements: a CFONB 120 file dropped into the AFB folder of the profile.</summary>
+''' <summary>The bank statements (Relevé): the files of the profile's AFB folder integrated, their screens, utilities and reports.</summary>
 Public Class ReleveTests
 
     Private Const CB As String = "30004"
     Private Const CG As String = "00123"
     Private Const COMPTE As String = "00012345678"
+    Private Const COMPTE2 As String = "00087654321"
+    Private Const IBAN As String = "FR7630004001230001234567843"
 
     ''' <summary>A 120-character CFONB record of the test account: code, date, label, amount (cents, sign in the last character).</summary>
-    Private Shared Function Enregistrement(ByVal strCode As String, ByVal strCodeOpe As String, ByVal strDate As String, ByVal strLibelle As String, ByVal lngCentimes As Long) As String
+    Private Shared Function Enregistrement(ByVal strCode As String, ByVal strCodeOpe As String, ByVal strDate As String, ByVal strLibelle As String, ByVal lngCentimes As Long, Optional ByVal strCompte As String = COMPTE) As String
         Dim strMontant As String = Math.Abs(lngCentimes).ToString().PadLeft(14, "0"c)
         Dim intChiffre As Integer = CInt(strMontant.Substring(13))
         Dim chrSigne As Char = If(lngCentimes >= 0, If(intChiffre = 0, "{"c, ChrW(64 + intChiffre)), If(intChiffre = 0, "}"c, ChrW(73 + intChiffre)))
-        Dim strLigne As String = strCode & CB & "    " & CG & "EUR2 " & COMPTE & strCodeOpe.PadRight(2) & strDate & "  " & If(strCode = "04", strDate, "      ") &
+        Dim strLigne As String = strCode & CB & "    " & CG & "EUR2 " & strCompte & strCodeOpe.PadRight(2) & strDate & "  " & If(strCode = "04", strDate, "      ") &
             strLibelle.PadRight(31) & "  " & "0000001" & "  " & strMontant.Substring(0, 13) & chrSigne & "REF".PadRight(16)
         Assert.Equal(120, strLigne.Length)
         Return strLigne
     End Function
 
     <Fact>
-    Public Sub FichiersAIntegrer_MontreLeFichierCFONB120DuDossierAFB()
+    Public Sub FichiersAIntegrer_MontreLeFichierCFONB120DuDossierAFB_EtRefuseUnFichierDEnregistrementsDe100Caracteres()
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
-                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SOCW.accdb"))
-                        cnx.Open()
-                        Using cmd As OleDbCommand = cnx.CreateCommand()
-                            cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
-                                "SELECT SOC_CODE, ?, ?, ?, ?, ?, ?, 'EUR', 'FR', 2 FROM SOCIETE"
-                            For Each v As String In {"COMPTE ESSAI", "BANQUE ESSAI", CB, CG, COMPTE, TurboDLL.General.GeneralControlerRib(CB & CG & COMPTE & "00")}
-                                cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
-                            Next
-                            Assert.Equal(1, cmd.ExecuteNonQuery())
-                        End Using
-                    End Using
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
                     File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "RELEVE.EXT"), {
                         Enregistrement("01", "", "011126", "", 100000),
                         Enregistrement("04", "01", "021126", "PRELEVEMENT ESSAI", -15000),
                         Enregistrement("04", "05", "031126", "VIREMENT RECU ESSAI", 25000),
                         Enregistrement("07", "", "031126", "", 110000)})
+                    ' A file whose records are cut at 100 characters.
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "COURT.EXT"), {
+                        Enregistrement("01", "", "011126", "", 100000).Substring(0, 100),
+                        Enregistrement("07", "", "031126", "", 100000).Substring(0, 100)})
 
-                    Dim intFichiers As Integer = -1
-                    Dim strErreur As String = Nothing
-                    Dim r As Repondeur = inst.Demarrer(
-                        Sub(modules) modules.Releve = True,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f IsNot Mainform Then Return False
-                            ' The user opens the statements module on its files to integrate.
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            m.nbcModulesFrame1.ActiveGroup = m.nbgREL
-                            m.nbcModulesFrame1.SelectedLink = m.nbgREL.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)().First(Function(l) l.Item Is m.nbi_RelFichiersAIntegrer)
-                            intFichiers = DataGrid1.gvFrame2ReleveFichiersAIntegrer.RowCount
-                            f.Close()
-                            Return True
-                        End Function)
-                    Assert.Null(strErreur)
-                    Assert.Equal(1, intFichiers)
+                    Dim lstFichiers As New List(Of String)
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            ' The user opens the statements module on its files to integrate, then integrates the short one.
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveFichiersAIntegrer
+                            For i As Integer = 0 To gv.RowCount - 1
+                                lstFichiers.Add(gv.GetDataRow(i)("NOM_FICHIER").ToString() & " " & gv.GetDataRow(i)("COMMENTAIRE").ToString())
+                                If gv.GetDataRow(i)("NOM_FICHIER").ToString() = "COURT.EXT" Then gv.FocusedRowHandle = i
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                        End Sub)
+                    Assert.Equal(2, lstFichiers.Count)
+                    Assert.Contains(lstFichiers, Function(s) s.StartsWith("COURT.EXT") AndAlso s.Contains("Erreur 1003"))
+                    Assert.Contains(lstFichiers, Function(s) s.StartsWith("RELEVE.EXT") AndAlso Not s.Contains("Erreur"))
+                    Assert.Equal(0, Lire(inst, "SELECT REL_NUM FROM RELEVE").Rows.Count)
+                    Assert.True(File.Exists(Path.Combine(inst.Racine, "AFB", "COURT.EXT")))
                 End Using
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Integrer_ReleveCFONB120DeDeuxComptes_ExtraitsEtEcrituresEnBase_FichierArchive_PuisRefuseUneSecondeFois()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    CreerCompte(inst, "COMPTE DEUX", COMPTE2)
+                    Dim strFichier As String = Path.Combine(inst.Racine, "AFB", "RELEVE.EXT")
+                    File.WriteAllLines(strFichier, {
+                        Enregistrement("01", "", "011126", "", 100000),
+                        Enregistrement("04", "01", "021126", "PRELEVEMENT ESSAI", -15000),
+                        Enregistrement("04", "05", "031126", "VIREMENT RECU ESSAI", 25000),
+                        Enregistrement("07", "", "031126", "", 110000),
+                        Enregistrement("01", "", "011126", "", 50000, COMPTE2),
+                        Enregistrement("04", "01", "021126", "CHEQUE ESSAI", -2000, COMPTE2),
+                        Enregistrement("07", "", "031126", "", 48000, COMPTE2)})
+                    Dim strArchive As String = Path.Combine(inst.Racine, "AFB", "ARCHIVES", "RELEVE.EXT")
+                    Dim intFichiersApres As Integer = -1
+                    Dim lstEcrituresGrille As New List(Of String)
+                    Dim apercus As New List(Of String)
+                    Dim r As Repondeur = Essayer(inst, apercus,
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            intFichiersApres = DataGrid1.gvFrame2ReleveFichiersAIntegrer.RowCount
+                            Ouvrir(m, m.nbi_RelEcritures)
+                            For i As Integer = 0 To DataGrid1.gvFrame2ReleveEcritures.RowCount - 1
+                                Dim dr As DataRow = DataGrid1.gvFrame2ReleveEcritures.GetDataRow(i)
+                                lstEcrituresGrille.Add(dr("LIBREF").ToString() & " " & dr("ECR_MONTANT_DEBIT").ToString() & "/" & dr("ECR_MONTANT_CREDIT").ToString())
+                            Next
+                            ' The same file again, from the grid's menu.
+                            File.Copy(strArchive, strFichier)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            m.tsmiGCFrame2IntegrerReleve.PerformClick()
+                        End Sub)
+
+                    Assert.Equal(0, intFichiersApres)
+                    ' The entries' grid shows the account chosen in its panel, the first one: debits and credits apart.
+                    Assert.Equal({"VIREMENT RECU ESSAI / REF /250", "PRELEVEMENT ESSAI / REF 150/"}, lstEcrituresGrille.ToArray())
+                    Dim releves As DataTable = Lire(inst, "SELECT DOS_CODE, REL_DATE_DEBUT, REL_SOLDE_DEBUT, REL_DATE_FIN, REL_SOLDE_FIN FROM RELEVE ORDER BY REL_NUM")
+                    Assert.Equal({"1 01/11/2026 1000 03/11/2026 1100", "2 01/11/2026 500 03/11/2026 480"},
+                                 releves.Rows.Cast(Of DataRow).Select(Function(d) d(0).ToString() & " " & CDate(d(1)).ToString("dd/MM/yyyy") & " " & CDbl(d(2)).ToString() & " " & CDate(d(3)).ToString("dd/MM/yyyy") & " " & CDbl(d(4)).ToString()).ToArray())
+                    Dim ecritures As DataTable = Lire(inst, "SELECT DOS_CODE, ECR_DATEOPE, ECR_CODEOPE, ECR_LIBELLE, ECR_MONTANT_TRANSMIS, ECR_DATEVAL FROM ECRITURE ORDER BY ECR_NUM")
+                    Assert.Equal({"1 02/11/2026 01 PRELEVEMENT ESSAI -150 02/11/2026", "1 03/11/2026 05 VIREMENT RECU ESSAI 250 03/11/2026", "2 02/11/2026 01 CHEQUE ESSAI -20 02/11/2026"},
+                                 ecritures.Rows.Cast(Of DataRow).Select(Function(d) d(0).ToString() & " " & CDate(d(1)).ToString("dd/MM/yyyy") & " " & CStr(d(2)) & " " & CStr(d(3)) & " " & CDbl(d(4)).ToString() & " " & CDate(d(5)).ToString("dd/MM/yyyy")).ToArray())
+                    Assert.Contains("Fichier traité : RELEVE.EXT", apercus(0))
+                    ' The second time, the statements don't follow the integrated ones: refused, the file stays.
+                    Assert.Contains(r.Messages, Function(s) s.Contains("ne se suivent pas"))
+                    Assert.Contains("Fichier rejeté : RELEVE.EXT", apercus(1))
+                    Assert.True(File.Exists(strFichier))
+                    Assert.Equal(3, Lire(inst, "SELECT ECR_NUM FROM ECRITURE").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Integrer_ReleveCamt053_ExtraitEtEcrituresEnBase_FichierArchive_PuisRefuseUneSecondeFois()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE, IBAN)
+                    Dim strFichier As String = Path.Combine(inst.Racine, "AFB", "CAMT053.EXT")
+                    File.WriteAllText(strFichier, Camt053(IBAN, 1000, 1100, {"2026-11-02|DBIT|150.00|PRELEVEMENT ESSAI|IDDT", "2026-11-03|CRDT|250.00|VIREMENT RECU ESSAI|RCDT"}))
+                    Dim blnArchive As Boolean
+                    Dim apercus As New List(Of String)
+                    Dim r As Repondeur = Essayer(inst, apercus,
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            blnArchive = Not File.Exists(strFichier) AndAlso File.Exists(Path.Combine(inst.Racine, "AFB", "ARCHIVES", "CAMT053.EXT"))
+                            ' The same file again.
+                            File.Copy(Path.Combine(inst.Racine, "AFB", "ARCHIVES", "CAMT053.EXT"), strFichier)
+                            Ouvrir(m, m.nbi_RelExtraits)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                        End Sub)
+
+                    Assert.True(blnArchive)
+                    Dim releves As DataTable = Lire(inst, "SELECT DOS_CODE, REL_DATE_DEBUT, REL_SOLDE_DEBUT, REL_DATE_FIN, REL_SOLDE_FIN FROM RELEVE")
+                    Assert.Equal({"1 01/11/2026 1000 03/11/2026 1100"},
+                                 releves.Rows.Cast(Of DataRow).Select(Function(d) d(0).ToString() & " " & CDate(d(1)).ToString("dd/MM/yyyy") & " " & CDbl(d(2)).ToString() & " " & CDate(d(3)).ToString("dd/MM/yyyy") & " " & CDbl(d(4)).ToString()).ToArray())
+                    Dim ecritures As DataTable = Lire(inst, "SELECT ECR_DATEOPE, ECR_CODEOPE, ECR_LIBELLE, ECR_MONTANT_TRANSMIS, ECR_DATEVAL FROM ECRITURE ORDER BY ECR_NUM")
+                    Assert.Equal({"02/11/2026 B3 PRELEVEMENT ESSAI -150 02/11/2026", "03/11/2026 05 VIREMENT RECU ESSAI 250 03/11/2026"},
+                                 ecritures.Rows.Cast(Of DataRow).Select(Function(d) CDate(d(0)).ToString("dd/MM/yyyy") & " " & CStr(d(1)) & " " & CStr(d(2)) & " " & CDbl(d(3)).ToString() & " " & CDate(d(4)).ToString("dd/MM/yyyy")).ToArray())
+                    ' The second time the statement doesn't follow the integrated one: refused, the file stays.
+                    Assert.Contains(r.Messages, Function(s) s.Contains("ne se suivent pas"))
+                    Assert.Contains("Problème dans la continuité de l'extrait.", apercus(1))
+                    Assert.True(File.Exists(strFichier))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReponseAuxLCR_FichierDeReponsesIntegre_ListeSonReleveEtSesLCR()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    ' A statement of one bill of exchange to pay, drawn by a supplier on the test account.
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "REPONSES.RLC"), {
+                        EnregistrementLCR("31", 1, 11, "041126"),
+                        EnregistrementLCR("34", 2, 11, "101126", 22, "100961800000011122233", 43, "FOURNISSEUR ESSAI", 67, "101126", 131, "FACTURE 123", 155, "041126", 162, "1", 163, "REF123", 183, "011126", 229, "000000012345"),
+                        EnregistrementLCR("36", 3, 11, "101126", 17, "00000001", 25, "081126", 31, "101126", 229, "000000012345"),
+                        EnregistrementLCR("39", 4)})
+                    Dim lstFichiers As New List(Of String)
+                    Dim lstReponses As New List(Of String)
+                    ' As in a new process, no search criteria are kept from an earlier test's screens.
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveFichiersAIntegrer
+                            For i As Integer = 0 To gv.RowCount - 1
+                                lstFichiers.Add(gv.GetDataRow(i)("NOM_FICHIER").ToString() & " " & gv.GetDataRow(i)("TYPE_EXTRAIT").ToString())
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            Ouvrir(m, m.nbi_RelRepLcrAPayer)
+                            gv = DataGrid1.gvFrame2ReleveReponsesAuxLcrEnAttente
+                            For i As Integer = 0 To gv.RowCount - 1
+                                Dim dr As DataRow = gv.GetDataRow(i)
+                                lstReponses.Add(dr("REL_LCR_NUM_RELEVE").ToString() & " " & CDate(dr("REL_LCR_DATE_LIMITE")).ToString("dd/MM/yyyy") & " " & dr("RIB").ToString() & " " & CDbl(dr("REL_LCR_MONTANT_INITIAL")).ToString())
+                            Next
+                        End Sub, blnReleveLCR:=True)
+
+                    Assert.Equal({"REPONSES.RLC Relevé de LCR"}, lstFichiers.ToArray())
+                    Assert.Equal({"00000001 08/11/2026 30004 00123 00012345678 43 123,45"}, lstReponses.ToArray())
+                    Dim lcr As DataTable = Lire(inst, "SELECT LCR_NOM_TIREUR, LCR_COMPTE_TIREUR, LCR_DATE_ECHEANCE, LCR_MONTANT_INITIAL, LCR_LIBELLE, ID_RELEVE_LCR FROM LCR_A_PAYER", "SE_RELLCRW.accdb")
+                    Assert.Equal(1, lcr.Rows.Count)
+                    Assert.Equal("FOURNISSEUR ESSAI 00011122233 10/11/2026 123,45 FACTURE 123 1", String.Join(" ", CStr(lcr.Rows(0)(0)), CStr(lcr.Rows(0)(1)), CDate(lcr.Rows(0)(2)).ToString("dd/MM/yyyy"), CDbl(lcr.Rows(0)(3)).ToString(), CStr(lcr.Rows(0)(4)), lcr.Rows(0)(5).ToString()))
+                    Assert.True(File.Exists(Path.Combine(inst.Racine, "AFB", "ARCHIVES", "REPONSES.RLC")))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Ecritures_AfficherLesEcrituresComplementaires_MontreLesEnregistrements05SousLeurEcriture()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "RELEVE.EXT"), {
+                        Enregistrement("01", "", "011126", "", 100000),
+                        Enregistrement("04", "05", "021126", "VIREMENT RECU ESSAI", 25000),
+                        Complement("LIB", "FACTURE 2026-117 DU 15/10"),
+                        Complement("LIB", "CLIENT DURAND SA"),
+                        Enregistrement("04", "01", "031126", "PRELEVEMENT ESSAI", -15000),
+                        Enregistrement("07", "", "031126", "", 110000)})
+                    Dim lstSans As New List(Of String)
+                    Dim lstAvec As New List(Of String)
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            Ouvrir(m, m.nbi_RelEcritures)
+                            ' The user ticks the box that shows the complementary entries.
+                            For Each lst As List(Of String) In {lstSans, lstAvec}
+                                If lst Is lstAvec Then Recherche.ceselectionReleveEcrituresAfficherEcrituresComplementaires.Checked = True
+                                For i As Integer = 0 To DataGrid1.gvFrame2ReleveEcritures.RowCount - 1
+                                    Dim dr As DataRow = DataGrid1.gvFrame2ReleveEcritures.GetDataRow(i)
+                                    lst.Add(dr("LIBREF").ToString() & " | " & dr("LIBELLE_LIAISON_ECR").ToString() & " | " & dr("ECR_COMPL_HIDE").ToString())
+                                Next
+                            Next
+                        End Sub)
+
+                    Assert.Equal({"PRELEVEMENT ESSAI / REF | PRELEVEMENT ESSAI / REF | ", "VIREMENT RECU ESSAI / REF | VIREMENT RECU ESSAI / REF | "}, lstSans.ToArray())
+                    ' Each 05 record follows its entry, under the entry's label, and the entry carries them all.
+                    Assert.Equal({"PRELEVEMENT ESSAI / REF | PRELEVEMENT ESSAI / REF | ",
+                                  "VIREMENT RECU ESSAI / REF | VIREMENT RECU ESSAI / REF | FACTURE 2026-117 DU 15/10 CLIENT DURAND SA",
+                                  "FACTURE 2026-117 DU 15/10 | VIREMENT RECU ESSAI / REF | FACTURE 2026-117 DU 15/10 CLIENT DURAND SA",
+                                  "CLIENT DURAND SA | VIREMENT RECU ESSAI / REF | FACTURE 2026-117 DU 15/10 CLIENT DURAND SA"}, lstAvec.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ControleDeCoherenceDesComptes_ListeLeReleveDontLeSoldeNeSuitPas()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    ' Two statements of the account: the second opens at 1200 where the first closed at 1100.
+                    Executer(inst, "INSERT INTO RELEVE (DOS_CODE, REL_DATE_DEBUT, REL_SOLDE_DEBUT, REL_DATE_FIN, REL_SOLDE_FIN, REL_DEVISE, REL_TYPE_RELEVE) VALUES (1, #11/01/2026#, 1000, #11/03/2026#, 1100, 'EUR', 0)")
+                    Executer(inst, "INSERT INTO ECRITURE (DOS_CODE, REL_NUM, ECR_DATEOPE, ECR_DATEVAL, ECR_MONTANT_TRANSMIS, ECR_LIBELLE) VALUES (1, 1, #11/02/2026#, #11/02/2026#, 100, 'VIREMENT RECU ESSAI')")
+                    Executer(inst, "INSERT INTO RELEVE (DOS_CODE, REL_DATE_DEBUT, REL_SOLDE_DEBUT, REL_DATE_FIN, REL_SOLDE_FIN, REL_DEVISE, REL_TYPE_RELEVE) VALUES (1, #11/03/2026#, 1200, #11/05/2026#, 1200, 'EUR', 0)")
+                    Dim lstIncoherences As New List(Of String)
+                    Dim blnLance As Boolean
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelExtraits)
+                            m.bbiMainMenuUtilitairesControlCoherence.PerformClick()
+                        End Sub,
+                        Function(f)
+                            If TypeOf f IsNot FormReleveControlCoherence Then Return False
+                            Dim frm As FormReleveControlCoherence = DirectCast(f, FormReleveControlCoherence)
+                            ' The user runs the check on every account, then reads its results.
+                            If Not blnLance Then frm.SimpleButtonContrôler.PerformClick() : blnLance = True : Return False
+                            If Not frm.GridControlResultats.Visible Then Return False
+                            For Each dr As DataRow In DirectCast(frm.GridControlResultats.DataSource, DataTable).Rows
+                                lstIncoherences.Add(dr("DOS_INTITULE").ToString() & " : " & dr("ERREUR").ToString())
+                            Next
+                            lstIncoherences.Add(frm.lblInfoErreur.Text)
+                            frm.btnQuitter.PerformClick()
+                            Return True
+                        End Function)
+
+                    Assert.Equal({"COMPTE ESSAI : Solde incohérent entre le relevé du 03/11/2026 et son précédent", "1 incohérence"}, lstIncoherences.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InitialisationDesComptes_VideLesRelevesEtEcrituresDuCompteChoisi()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    CreerCompte(inst, "COMPTE DEUX", COMPTE2)
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "RELEVE.EXT"), {
+                        Enregistrement("01", "", "011126", "", 100000),
+                        Enregistrement("04", "05", "021126", "VIREMENT RECU ESSAI", 10000),
+                        Enregistrement("07", "", "031126", "", 110000),
+                        Enregistrement("01", "", "011126", "", 50000, COMPTE2),
+                        Enregistrement("04", "01", "021126", "CHEQUE ESSAI", -2000, COMPTE2),
+                        Enregistrement("07", "", "031126", "", 48000, COMPTE2)})
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            m.bbiMainMenuUtilitairesInitialisationDesComptesBancaires.PerformClick()
+                        End Sub,
+                        Function(f)
+                            If TypeOf f IsNot FormReleveInitCompte Then Return False
+                            ' The user chooses the company, then its account COMPTE DEUX, and initialises it.
+                            Dim frm As FormReleveInitCompte = DirectCast(f, FormReleveInitCompte)
+                            frm.cboSociete.SelectedIndex = 0
+                            frm.cboIntitule.SelectedIndex = frm.cboIntitule.FindStringExact("COMPTE DEUX")
+                            frm.btnInitialiser.PerformClick()
+                            frm.DialogResult = DialogResult.Cancel
+                            Return True
+                        End Function, reponseMessages:=DialogResult.Yes)
+
+                    ' Question 6910 asked, then the account's statements and entries are gone; the other's stay.
+                    Assert.Contains(r.Messages, Function(s) s.Contains("COMPTE DEUX"))
+                    Assert.Equal({"1", "1"}, Lire(inst, "SELECT DOS_CODE FROM RELEVE UNION ALL SELECT DOS_CODE FROM ECRITURE").Rows.Cast(Of DataRow).Select(Function(d) d(0).ToString()).ToArray())
+                    Assert.True(IsDBNull(Lire(inst, "SELECT DOS_NUM_DERN_RLV FROM DOMICILIATION_SOCIETE WHERE DOS_CODE = 2", "SE_SOCW.accdb").Rows(0)(0)))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RemiseADisposition_DemandeLesRelevesDeLaPeriodeALaBanqueParSonOperationEBICS()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' An EBICS server and its operation that downloads the statements.
+                    Executer(inst, "INSERT INTO SERVEUR (NOM_SERVEUR, TYPE_SERVEUR) VALUES ('BANQUE EBICS', 'EBICS')", "SE_ETEW.accdb")
+                    Executer(inst, "INSERT INTO OPERATION (ID_SERVEUR, TYPE_SERVEUR, NOM_OPERATION, NOM_FICHIER, SENS_TRANSFERT) VALUES (1, 'EBICS', 'RELEVES DU JOUR', 'RELEVE.EXT', 'R')", "SE_ETEW.accdb")
+                    Executer(inst, "INSERT INTO OPE_EBICS (ID_OPERATION, ORDER_TYPE, FILE_FORMAT) VALUES (1, 'FDL', 'camt.fin')", "SE_ETEW.accdb")
+                    Dim strTeletransmission As String = Path.GetFullPath(Path.Combine(inst.Programme, "..", "..", "..", "..", "..", "bin", "Turbo_Teletransmission.exe"))
+                    Dim strJournal As String = Path.ChangeExtension(strTeletransmission, ".log")
+                    Dim intLignes As Integer = If(File.Exists(strJournal), File.ReadAllLines(strJournal).Length, 0)
+                    Dim intOperations As Integer = -1
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            ' The transmission program of the install.
+                            Dim ini As New GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "bpeuro.ini"))
+                            ini.EcrireINI("GENERAL", "ETEBAC", strTeletransmission)
+                            Ouvrir(m, m.nbi_RelExtraits)
+                            m.bbiMainMenuUtilitairesRemiseDispo.PerformClick()
+                        End Sub,
+                        Function(f)
+                            If TypeOf f IsNot FormRemiseDisposition Then Return False
+                            ' The user ticks the operation, gives it the period, then asks the bank.
+                            Dim frm As FormRemiseDisposition = DirectCast(f, FormRemiseDisposition)
+                            Dim dv As DataView = DirectCast(frm.gcListeOpe.DataSource, DataView)
+                            intOperations = dv.Count
+                            dv(0)("SELECTED") = True
+                            frm.DateEditFin.EditValue = #11/05/2026#
+                            frm.DateEditDebut.EditValue = #11/02/2026#
+                            frm.spAdd.PerformClick()
+                            frm.SimpleButtonLancerComm.PerformClick()
+                            frm.btnAnnuler.PerformClick()
+                            Return True
+                        End Function)
+
+                    Assert.Equal(1, intOperations)
+                    Assert.Equal("DATE DE DEBUT;02/11/2026;#DATE DE FIN;05/11/2026;#", CStr(Lire(inst, "SELECT _Parameters FROM OPE_EBICS", "SE_ETEW.accdb").Rows(0)(0)))
+                    ' The transmission program is started on the operations to run again, listed beside it.
+                    Assert.Equal({"/MOPE+"}, File.ReadAllLines(strJournal).Skip(intLignes).ToArray())
+                    Assert.Contains("RELEVE.EXT", File.ReadAllText(Path.Combine(inst.Programme, "log", "Scenario_Fichier.XML")))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ApercusDesRelevesEtDesEcritures_PuisExportDesReleves()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    ' Two statements of the account in one file.
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "RELEVE.EXT"), {
+                        Enregistrement("01", "", "011126", "", 100000),
+                        Enregistrement("04", "05", "021126", "VIREMENT RECU ESSAI", 25000),
+                        Enregistrement("04", "01", "031126", "PRELEVEMENT ESSAI", -15000),
+                        Enregistrement("07", "", "031126", "", 110000),
+                        Enregistrement("01", "", "031126", "", 110000),
+                        Enregistrement("04", "01", "041126", "CHEQUE ESSAI", -2000),
+                        Enregistrement("07", "", "051126", "", 108000)})
+                    Dim apercus As New List(Of String)
+                    Dim blnErreurExport As Boolean
+                    Dim r As Repondeur = Essayer(inst, apercus,
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            ' The statements: the one selected (the first of the grid), then all of them.
+                            Ouvrir(m, m.nbi_RelExtraits)
+                            DataGrid1.gvFrame2ReleveExtraits.FocusedRowHandle = 0
+                            Toolbar1.bbiBarreDOutilReleveRelevesApercuDuReleveSelectionne.Links(0).PerformClick()
+                            Toolbar1.bbiBarreDOutilReleveRelevesApercuDeTousLesReleves.Links(0).PerformClick()
+                            ' The entries.
+                            Ouvrir(m, m.nbi_RelEcritures)
+                            Toolbar1.bbiBarreDOutilReleveEcrituresApercuAvantImpression.Links(0).PerformClick()
+                            ' The export of all the statements hands its criteria to TurboImport.exe, which
+                            ' this folder of the tests doesn't hold: the program says so, then throws.
+                            Ouvrir(m, m.nbi_RelExtraits)
+                            Recherche.ceselectionReleveExtraitsTousLesReleves.Checked = True
+                            Try
+                                Toolbar1.bbiBarreDOutilReleveRelevesExport.Links(0).PerformClick()
+                            Catch ex As Exception When ex.GetType() Is GetType(Exception)
+                                blnErreurExport = True
+                            End Try
+                        End Sub)
+
+                    ' The integration report, then the three previews (their spaces as one).
+                    Assert.Equal(4, apercus.Count)
+                    Dim textes As String() = apercus.Select(Function(a) Text.RegularExpressions.Regex.Replace(a, "\s+", " ")).ToArray()
+                    ' The selected statement alone: the first of the grid, the last one.
+                    For Each s As String In {"Relevé de compte du 03/11/2026 au 05/11/2026", "Solde créditeur au 03/11/2026 : 1 100,00 EUR", "CHEQUE ESSAI / REF", "TOTAL 20,00 Solde"}
+                        Assert.Contains(s, textes(1))
+                    Next
+                    Assert.DoesNotContain("VIREMENT RECU ESSAI", textes(1))
+                    For Each s As String In {"Relevé de compte du 01/11/2026 au 05/11/2026", "Solde créditeur au 01/11/2026 : 1 000,00 EUR", "VIREMENT RECU ESSAI / REF", "CHEQUE ESSAI / REF",
+                                             "TOTAL 170,00 250,00", "Solde créditeur au 05/11/2026 : 1 080,00 EUR"}
+                        Assert.Contains(s, textes(2))
+                    Next
+                    For Each s As String In {"Liste des écritures bancaires sélectionnées", "Période analysée : 02/11/2026 au 04/11/2026", "Somme des écritures Crédit : 250,00 EUR", "Somme des écritures Débit : 170,00 EUR", "Nb écritures sélectionnées : 3"}
+                        Assert.Contains(s, textes(3))
+                    Next
+                    ' The export's period and account, kept in bpeuro.ini for TurboImport.
+                    Dim ini As New GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "bpeuro.ini"))
+                    Assert.Equal(Date.Now.AddDays(1).Date, CDate(ini.LireINI("IMPEXP", "dateFinReleve", "")))
+                    Assert.Equal("1", ini.LireINI("IMPEXP", "cboCompteExport", ""))
+                    Assert.True(blnErreurExport)
+                    Assert.Contains(r.Messages, Function(s) s.Contains("TurboImport.exe"))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>A CFONB 120 complementary record (05) of the test account's last entry: its qualifier and 70 characters of information.</summary>
+    Private Shared Function Complement(ByVal strQualifiant As String, ByVal strTexte As String) As String
+        Dim strLigne As String = "05" & CB & "    " & CG & "EUR2 " & COMPTE & "  " & "      " & "     " & strQualifiant & strTexte.PadRight(70) & "  "
+        Assert.Equal(120, strLigne.Length)
+        Return strLigne
+    End Function
+
+    ''' <summary>
+    ''' Starts the suite with the statements module (and the LCR replies when asked) and runs the
+    ''' user's actions on the main window: messages answered OK (or as asked), each print
+    ''' preview's text kept in apercus and the preview closed, an error window failing the test;
+    ''' the other windows go to autres.
+    ''' </summary>
+    Private Shared Function Essayer(ByVal inst As Installation, ByVal apercus As List(Of String), ByVal actions As Action(Of Mainform), Optional ByVal autres As Func(Of Form, Boolean) = Nothing,
+                                    Optional ByVal blnReleveLCR As Boolean = False, Optional ByVal reponseMessages As DialogResult = DialogResult.OK) As Repondeur
+        Dim strErreur As String = Nothing
+        Dim documents As New HashSet(Of DevExpress.XtraPrinting.PrintingSystem)
+        Dim r As Repondeur = inst.Demarrer(
+            Sub(modules)
+                modules.Releve = True
+                modules.ReleveLCR = blnReleveLCR
+            End Sub,
+            Function(f)
+                If Repondeur.EstMessage(f) Then f.DialogResult = reponseMessages : Return True
+                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                If TypeOf f Is FormImpressionDevExpress Then
+                    ' The suite shows every preview in one window: each report is read once, and
+                    ' the window is answered again when it comes back with the next one.
+                    Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                    If documents.Add(ps) Then
+                        Using ms As New MemoryStream
+                            ps.ExportToText(ms)
+                            apercus.Add(Text.Encoding.UTF8.GetString(ms.ToArray()))
+                        End Using
+                    End If
+                    f.Close()
+                    Return False
+                End If
+                If TypeOf f IsNot Mainform Then Return autres IsNot Nothing AndAlso autres(f)
+                Try
+                    actions(DirectCast(f, Mainform))
+                Finally
+                    f.Close()
+                End Try
+                Return True
+            End Function)
+        Assert.True(strErreur Is Nothing, strErreur)
+        Return r
+    End Function
+
+    ''' <summary>
+    ''' A 240-character record of a reply to bills of exchange (LCR) of the test account: code,
+    ''' number, operation 60, the test account as the drawee (columns 78-98), then the given
+    ''' zones as pairs of a column (from 1) and a text.
+    ''' </summary>
+    Private Shared Function EnregistrementLCR(ByVal strCode As String, ByVal intNumero As Integer, ByVal ParamArray zones As Object()) As String
+        Dim c As Char() = New String(" "c, 240).ToCharArray()
+        Dim lstZones As New List(Of Object) From {1, strCode & intNumero.ToString("000000") & If(strCode = "39", "", "60")}
+        If strCode <> "39" Then lstZones.AddRange({78, CB & CG & COMPTE, 99, Installation.SOCIETE})
+        lstZones.AddRange(zones)
+        For i As Integer = 0 To lstZones.Count - 1 Step 2
+            CStr(lstZones(i + 1)).CopyTo(0, c, CInt(lstZones(i)) - 1, CStr(lstZones(i + 1)).Length)
+        Next
+        Return New String(c)
+    End Function
+
+    ''' <summary>A camt.053 statement of one account: opening and closing balances, entries as "date|DBIT or CRDT|amount|label|family".</summary>
+    Private Shared Function Camt053(ByVal strIban As String, ByVal dblSoldeDebut As Double, ByVal dblSoldeFin As Double, ByVal entrees As String()) As String
+        Dim inv As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
+        Dim sb As New Text.StringBuilder
+        sb.Append("<?xml version=""1.0"" encoding=""UTF-8""?><Document xmlns=""urn:iso:std:iso:20022:tech:xsd:camt.053.001.02""><BkToCstmrStmt>")
+        sb.Append("<GrpHdr><MsgId>MSG1</MsgId><CreDtTm>2026-11-04T08:00:00</CreDtTm></GrpHdr><Stmt><Id>STMT1</Id><CreDtTm>2026-11-04T08:00:00</CreDtTm>")
+        sb.Append("<Acct><Id><IBAN>" & strIban & "</IBAN></Id><Ccy>EUR</Ccy><Ownr><Nm>SOCIETE ESSAI</Nm></Ownr><Svcr><FinInstnId><BIC>BNPAFRPPXXX</BIC></FinInstnId></Svcr></Acct>")
+        For Each s In {"OPBD|" & dblSoldeDebut.ToString("0.00", inv) & "|2026-11-01", "CLBD|" & dblSoldeFin.ToString("0.00", inv) & "|2026-11-03"}
+            Dim t As String() = s.Split("|"c)
+            sb.Append("<Bal><Tp><CdOrPrtry><Cd>" & t(0) & "</Cd></CdOrPrtry></Tp><Amt Ccy=""EUR"">" & t(1) & "</Amt><CdtDbtInd>CRDT</CdtDbtInd><Dt><Dt>" & t(2) & "</Dt></Dt></Bal>")
+        Next
+        Dim intCredits As Integer = entrees.Count(Function(s) s.Contains("|CRDT|"))
+        sb.Append("<TxsSummry><TtlNtries><NbOfNtries>" & entrees.Length & "</NbOfNtries></TtlNtries><TtlCdtNtries><NbOfNtries>" & intCredits & "</NbOfNtries></TtlCdtNtries>" &
+                  "<TtlDbtNtries><NbOfNtries>" & (entrees.Length - intCredits) & "</NbOfNtries></TtlDbtNtries></TxsSummry>")
+        For Each s In entrees
+            Dim t As String() = s.Split("|"c)
+            sb.Append("<Ntry><Amt Ccy=""EUR"">" & t(2) & "</Amt><CdtDbtInd>" & t(1) & "</CdtDbtInd><Sts>BOOK</Sts><BookgDt><Dt>" & t(0) & "</Dt></BookgDt><ValDt><Dt>" & t(0) & "</Dt></ValDt>")
+            sb.Append("<BkTxCd><Domn><Cd>PMNT</Cd><Fmly><Cd>" & t(4) & "</Cd><SubFmlyCd>ESCT</SubFmlyCd></Fmly></Domn></BkTxCd><AddtlNtryInf>" & t(3) & "</AddtlNtryInf></Ntry>")
+        Next
+        sb.Append("</Stmt></BkToCstmrStmt></Document>")
+        Return sb.ToString()
+    End Function
+
+    ''' <summary>An account of the test company as its form writes it (type 1 with an IBAN, else 2), one of the statements.</summary>
+    Private Shared Sub CreerCompte(ByVal inst As Installation, ByVal strIntitule As String, ByVal strCompte As String, Optional ByVal strIban As String = Nothing)
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SOCW.accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_AGENCE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_IBAN, DOS_TYPE, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
+                    "SELECT SOC_CODE, ?, ?, ?, ?, ?, ?, ?, ?, ?, 'EUR', 'FR', 2 FROM SOCIETE"
+                For Each v As Object In {strIntitule, "BANQUE ESSAI", "PARIS BASTILLE", CB, CG, strCompte, TurboDLL.General.GeneralControlerRib(CB & CG & strCompte & "00"), If(strIban, CObj(DBNull.Value)), If(strIban Is Nothing, 2, 1)}
+                    cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
+                Next
+                Assert.Equal(1, cmd.ExecuteNonQuery())
+                ' The account is one of the statements (application TRVW), as its form sets it.
+                cmd.CommandText = "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE) SELECT MAX(DOS_CODE), 'TRVW' FROM DOMICILIATION_SOCIETE"
+                cmd.Parameters.Clear()
+                Assert.Equal(1, cmd.ExecuteNonQuery())
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Sub Executer(ByVal inst As Installation, ByVal strRequete As String, Optional ByVal strBase As String = "SE_RELW.accdb")
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = strRequete
+                Assert.Equal(1, cmd.ExecuteNonQuery())
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Lire(ByVal inst As Installation, ByVal strRequete As String, Optional ByVal strBase As String = "SE_RELW.accdb") As DataTable
+        Dim dt As New DataTable
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase))
+            cnx.Open()
+            Using da As New OleDbDataAdapter(strRequete, cnx)
+                da.Fill(dt)
+            End Using
+        End Using
+        Return dt
+    End Function
+
+    ''' <summary>The user clicks a node of the statements module.</summary>
+    Private Shared Sub Ouvrir(ByVal m As Mainform, ByVal item As DevExpress.XtraNavBar.NavBarItem)
+        m.nbcModulesFrame1.ActiveGroup = m.nbgREL
+        m.nbcModulesFrame1.SelectedLink = m.nbgREL.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)().First(Function(l) l.Item Is item)
     End Sub
 
 End Class
