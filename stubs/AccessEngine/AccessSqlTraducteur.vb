@@ -273,42 +273,6 @@ Friend NotInheritable Class AccessSqlTraducteur
     End Sub
 
     ''' <summary>
-    ''' The names of the columns of the selection list that starts at token k (its alias, or the
-    ''' column's own name), Nothing when one has none (*, an expression without alias).
-    ''' </summary>
-    Private Function NomsDeLaSelection(ByVal k As Integer) As List(Of String)
-        Dim noms As New List(Of String)
-        Dim intProfondeur As Integer = 0
-        Dim dernier As Jeton = Nothing
-        Dim intElements As Integer = 0
-        While k < _j.Count
-            Dim t As Jeton = _j(k)
-            If t.Est("(") Then intProfondeur += 1
-            If t.Est(")") Then intProfondeur -= 1
-            If noms.Count = 0 AndAlso intElements = 0 AndAlso (t.Est("DISTINCT") OrElse t.Est("DISTINCTROW")) Then
-                k += 1
-                Continue While
-            End If
-            If intProfondeur = 0 AndAlso (t.Est(",") OrElse t.Est("FROM")) Then
-                If dernier Is Nothing OrElse intElements = 0 Then Return Nothing
-                noms.Add(Nom(dernier))
-                dernier = Nothing
-                intElements = 0
-                If t.Est("FROM") Then Return noms
-            ElseIf intProfondeur = 0 AndAlso (t.Genre = Genre.Mot OrElse t.Genre = Genre.Crochet) AndAlso Not _motsClause.Contains(t.Texte) AndAlso (k + 1 >= _j.Count OrElse Not _j(k + 1).Est("(")) Then
-                ' A column (t.col counts as col) or the alias after AS.
-                If intElements = 0 OrElse _j(k - 1).Est(".") OrElse _j(k - 1).Est("AS") Then dernier = t Else dernier = Nothing
-                intElements += 1
-            Else
-                If Not t.Est(".") AndAlso Not (intProfondeur = 0 AndAlso t.Est("AS")) Then dernier = Nothing
-                intElements += 1
-            End If
-            k += 1
-        End While
-        Return Nothing
-    End Function
-
-    ''' <summary>
     ''' Access lets a column of the SELECT list name the alias of an earlier one (x AS A, A + 1 AS
     ''' B), which SQLite does not: the alias named there is replaced by its expression, in
     ''' parentheses. An alias that its own expression names as a column is left as it is.
@@ -353,6 +317,42 @@ Friend NotInheritable Class AccessSqlTraducteur
             k += 1
         End While
     End Sub
+
+    ''' <summary>
+    ''' The names of the columns of the selection list that starts at token k (its alias, or the
+    ''' column's own name), Nothing when one has none (*, an expression without alias).
+    ''' </summary>
+    Private Function NomsDeLaSelection(ByVal k As Integer) As List(Of String)
+        Dim noms As New List(Of String)
+        Dim intProfondeur As Integer = 0
+        Dim dernier As Jeton = Nothing
+        Dim intElements As Integer = 0
+        While k < _j.Count
+            Dim t As Jeton = _j(k)
+            If t.Est("(") Then intProfondeur += 1
+            If t.Est(")") Then intProfondeur -= 1
+            If noms.Count = 0 AndAlso intElements = 0 AndAlso (t.Est("DISTINCT") OrElse t.Est("DISTINCTROW")) Then
+                k += 1
+                Continue While
+            End If
+            If intProfondeur = 0 AndAlso (t.Est(",") OrElse t.Est("FROM")) Then
+                If dernier Is Nothing OrElse intElements = 0 Then Return Nothing
+                noms.Add(Nom(dernier))
+                dernier = Nothing
+                intElements = 0
+                If t.Est("FROM") Then Return noms
+            ElseIf intProfondeur = 0 AndAlso (t.Genre = Genre.Mot OrElse t.Genre = Genre.Crochet) AndAlso Not _motsClause.Contains(t.Texte) AndAlso (k + 1 >= _j.Count OrElse Not _j(k + 1).Est("(")) Then
+                ' A column (t.col counts as col) or the alias after AS.
+                If intElements = 0 OrElse _j(k - 1).Est(".") OrElse _j(k - 1).Est("AS") Then dernier = t Else dernier = Nothing
+                intElements += 1
+            Else
+                If Not t.Est(".") AndAlso Not (intProfondeur = 0 AndAlso t.Est("AS")) Then dernier = Nothing
+                intElements += 1
+            End If
+            k += 1
+        End While
+        Return Nothing
+    End Function
 
     ''' <summary>
     ''' An UPDATE of several tables (UPDATE t1, t2 SET ... WHERE ..., or UPDATE t1 INNER JOIN t2 ON c
