@@ -235,8 +235,9 @@ Partial Public Class FormAjoutModifProfils
         Dim SocCode As Integer
         Dim rowhandle As Integer
 
-        ' Without a user name there is no profile to look up, so nothing is preselected.
-        If txtNomUtilisateur.Text = "" Then Exit Sub
+        ' Without a saved profile of that name (none typed yet, or a new profile) there is nothing
+        ' to preselect.
+        If txtNomUtilisateur.Text = "" OrElse TurboDLL.GestionFichierXML.ConfigXMLSe.RecupIndexProfils(txtNomUtilisateur.Text) = -1 Then Exit Sub
 
         '*************************************************************************
         For Each SocCompte As TurboDLL.GestionFichierXML.SOCIETE_COMPTE In TurboDLL.GestionFichierXML.ConfigXMLSe.PROFILSCollection.Item(TurboDLL.GestionFichierXML.ConfigXMLSe.RecupIndexProfils(txtNomUtilisateur.Text)).LISTE_SOCIETES_COMPTES.SOCIETE_COMPTECollection

@@ -96,7 +96,7 @@ Partial Public Class XR_EtatProfil
             lblAccesModuleSociete_Value.Text = General.FirstLetterUpperCase(TurboDLL.General.DeCrypter(autorisationCourant.ACCES_SOC))
 
             '' accès module Prelevement
-            lblAccesModulePrelevement_Value.Text = General.FirstLetterUpperCase(TurboDLL.General.DeCrypter(autorisationCourant.ACCES_REL))
+            lblAccesModulePrelevement_Value.Text = General.FirstLetterUpperCase(TurboDLL.General.DeCrypter(autorisationCourant.ACCES_PREL))
 
             '' accès module SCT
             lblAccesModuleSCT_Value.Text = General.FirstLetterUpperCase(TurboDLL.General.DeCrypter(autorisationCourant.ACCES_SCT))

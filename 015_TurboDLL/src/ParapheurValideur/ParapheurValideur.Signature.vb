@@ -82,12 +82,14 @@ Partial Public Module ParapheurValideur
             "DELETE FROM SIGN_PANIER WHERE PROFIL_SE = @P1",
             "DELETE FROM SIGN_COLLEGE WHERE PROFIL_SE = @P1",
             "DELETE FROM SIGN_SUPER_SIGNATAIRE WHERE PROFIL_SE = @P1",
-            "DELETE FROM SIGN_P2P WHERE PROFIL_SE_1 = @P1 OR PROFIL_SE_2 = @P1",
+            "DELETE FROM SIGN_P2P WHERE PROFIL_SE_1 = @P1 OR PROFIL_SE_2 = @P2",
             "DELETE FROM SIGN_PROFIL WHERE PROFIL_SE = @P1"}
+        ' The parameters are taken in their order: the profile once for each of them.
+        Dim parametresDe = Function(r As String) If(r.Contains("@P2"), Parametres(strProfil, strProfil), Parametres(strProfil))
         Dim bdd As BaseDeDonnees.ListeBDD = AccesModules.ListeModule.ModuleParapheur.BDD
         Try
             If IsEmpty(strCheminDonnees) OrElse String.Equals(Path.GetFullPath(strCheminDonnees).TrimEnd(Path.DirectorySeparatorChar), Path.GetFullPath(TransformeCStr(BaseDeDonnees.gstrCheminDonnees, False, True) & "/").TrimEnd(Path.DirectorySeparatorChar), StringComparison.OrdinalIgnoreCase) Then
-                Return BaseDeDonnees.ExecuterTransaction(lstRequetes, bdd, lstRequetes.Select(Function(r) CObj(Parametres(strProfil))).ToList()) >= 0
+                Return BaseDeDonnees.ExecuterTransaction(lstRequetes, bdd, lstRequetes.Select(Function(r) CObj(parametresDe(r))).ToList()) >= 0
             End If
             Dim strFichier As String = Path.Combine(strCheminDonnees, BaseDeDonnees.NomFichierBase(bdd))
             If Not File.Exists(strFichier) Then Return True
@@ -96,7 +98,9 @@ Partial Public Module ParapheurValideur
                 For Each strRequete As String In lstRequetes
                     Using cmd As OleDbCommand = cnx.CreateCommand()
                         cmd.CommandText = strRequete
-                        cmd.Parameters.AddWithValue("@P1", strProfil)
+                        For Each p As SqlParameter In parametresDe(strRequete)
+                            cmd.Parameters.AddWithValue(p.ParameterName, p.Value)
+                        Next
                         cmd.ExecuteNonQuery()
                     End Using
                 Next

@@ -1,0 +1,186 @@
+Imports System.Xml.Linq
+
+''' <summary>The profiles and the login, the general settings, the serial number, the language administration.</summary>
+Public Class ProfilsTests
+
+    ''' <summary>A bank account of the install's company, that a profile can be restricted to.</summary>
+    Private Shared Sub AjouterCompte(ByVal inst As Installation)
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SOCW.accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
+                    "SELECT SOC_CODE, 'COMPTE PAIE', 'BANQUE ESSAI', '30004', '00123', '00012345678', '21', 'EUR', 'FR', 2 FROM SOCIETE"
+                Assert.Equal(1, cmd.ExecuteNonQuery())
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>A profile as Config.XML holds it (Nothing when it is not there).</summary>
+    Private Shared Function ProfilDuFichier(ByVal inst As Installation, ByVal strNom As String) As XElement
+        Return XDocument.Load(inst.Config).Root.Elements("PROFILS").FirstOrDefault(Function(p) CStr(p.Element("NOM")) = strNom)
+    End Function
+
+    Private Shared Function Droit(ByVal p As XElement, ByVal strChemin As String) As String
+        Dim e As XElement = p
+        For Each n As String In strChemin.Split("/"c)
+            e = e.Element(n)
+        Next
+        Return TurboDLL.General.DeCrypter(CStr(e))
+    End Function
+
+    ''' <summary>A click of the user on the row of a profile in the grid of the profiles.</summary>
+    Private Shared Sub CliquerLigne(ByVal gv As DevExpress.XtraGrid.Views.Grid.GridView, ByVal strProfil As String)
+        gv.FocusedRowHandle = gv.LocateByValue("UTILISATEUR", strProfil)
+        GetType(DevExpress.XtraGrid.Views.Base.BaseView).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(gv, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub GestionDesProfils_AjoutModificationEtatSuppression_EcriventConfigXML()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' A first install: profiles off, the _DEFAULT_ profile alone.
+                    Assert.True(ConfigXMLSe.Deserialize(inst.Config, False))
+                    ConfigXMLSe.DeleteProfil(Installation.PROFIL)
+                    ConfigXMLSe.Serialize(inst.Config, True)
+                    AjouterCompte(inst)
+                    TurboDLL.General.gstrNomUtilisateurProfilEnCours = ""
+                    Dim intFiches As Integer
+                    Dim strErreur As String = Nothing
+                    Dim strApercu As String = Nothing
+                    Dim blnRefusEcrit As Boolean = True
+                    Dim lignes As New List(Of String)
+                    Dim comptable As XElement = Nothing
+                    Try
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules)
+                                modules.Virement = True
+                                modules.SEPACreditTransfert = True
+                                modules.Releve = True
+                            End Sub,
+                            Function(f)
+                                ' 6414 (delete the profile?): Yes.
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormParametrageGestionDesProfils Then
+                                    Dim frm As FormParametrageGestionDesProfils = DirectCast(f, FormParametrageGestionDesProfils)
+                                    frm.radActiverGestion.Checked = True
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormAjoutModifProfils Then
+                                    Dim frm As FormAjoutModifProfils = DirectCast(f, FormAjoutModifProfils)
+                                    intFiches += 1
+                                    Select Case intFiches
+                                        Case 1
+                                            ' No name: refused (8116), nothing written, the form stays.
+                                            frm.btnEnregistrer.PerformClick()
+                                            blnRefusEcrit = ProfilDuFichier(inst, "") IsNot Nothing OrElse XDocument.Load(inst.Config).Root.Elements("PROFILS").Count() <> 1
+                                            frm.txtNomUtilisateur.Text = "TRESORIER"
+                                            frm.txtMDP.Text = "Tresor7"
+                                            frm.chxVirements.Checked = True
+                                            frm.chxEuroVirementsSEPA.Checked = True
+                                            frm.chxReleve.Checked = True
+                                            frm.chxSociete.Checked = True
+                                        Case 2
+                                            ' Not an administrator, restricted to the company's account.
+                                            frm.txtNomUtilisateur.Text = "COMPTABLE"
+                                            frm.txtMDP.Text = "Compta8"
+                                            frm.chxDroitsAdministrateur.Checked = False
+                                            frm.chxReleve.Checked = True
+                                            frm.XtraTabControl.SelectedTabPage = frm.XtraTabPageRestrictionCompte
+                                            frm.chkVerrouSociete.Checked = True
+                                            Dim h As Integer = frm.gvProfilListeSocCompte.LocateByValue("DOS_INTITULE", "COMPTE PAIE")
+                                            frm.gvProfilListeSocCompte.SelectRow(h)
+                                        Case Else
+                                            Assert.Equal("COMPTABLE", frm.txtNomUtilisateur.Text)
+                                            frm.chxVirements.Checked = True
+                                    End Select
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormImpressionDevExpress Then
+                                    strApercu = DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText
+                                    f.Close()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormGestionDesProfils Then
+                                    Dim frm As FormGestionDesProfils = DirectCast(f, FormGestionDesProfils)
+                                    Dim gv = frm.GridViewProfil
+                                    frm.btnAjouter.PerformClick()
+                                    frm.btnAjouter.PerformClick()
+                                    For h As Integer = 0 To gv.RowCount - 1
+                                        lignes.Add(CStr(gv.GetRowCellValue(h, "UTILISATEUR")))
+                                    Next
+                                    ' The accountant's profile modified, then its report, then it is deleted.
+                                    CliquerLigne(gv, "COMPTABLE")
+                                    frm.btnModifier.PerformClick()
+                                    comptable = ProfilDuFichier(inst, "COMPTABLE")
+                                    CliquerLigne(gv, "COMPTABLE")
+                                    gv.FocusedColumn = frm.colIMPRESSION
+                                    gv.ShowEditor()
+                                    Dim bouton As DevExpress.XtraEditors.ButtonEdit = DirectCast(gv.ActiveEditor, DevExpress.XtraEditors.ButtonEdit)
+                                    bouton.PerformClick(bouton.Properties.Buttons(0))
+                                    gv.HideEditor()
+                                    CliquerLigne(gv, "COMPTABLE")
+                                    frm.btnSupprimer.PerformClick()
+                                    frm.btnQuitter.PerformClick()
+                                    Return True
+                                End If
+                                ' Profiles now on, the session is asked for one: Cancel keeps the session.
+                                If TypeOf f Is FormDemandeMdp Then
+                                    f.DialogResult = DialogResult.Cancel
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                m.bbiMainMenuUtilitairesGestionDeProfils.Links(0).PerformClick()
+                                m.Close()
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        Assert.Equal("Veuillez saisir le nom de l'utilisateur.", r.Messages(0))
+                        Assert.False(blnRefusEcrit)
+                        Assert.Equal({"TRESORIER", "COMPTABLE"}, lignes.ToArray())
+                        ' Config.XML: profiles on, the treasurer kept with its rights, the accountant gone.
+                        Assert.True(ConfigXMLSe.Deserialize(inst.Config, False))
+                        Assert.Equal("oui", TurboDLL.General.DeCrypter(ConfigXMLSe.GESTION_DES_PROFILS))
+                        Dim tresorier As XElement = ProfilDuFichier(inst, "TRESORIER")
+                        Assert.Equal("Tresor7", Droit(tresorier, "PASSWORD"))
+                        Assert.Equal("oui", Droit(tresorier, "DROITS_ADMINISTRATEUR"))
+                        Assert.Equal("oui", Droit(tresorier, "AUTORISATIONS/ACCES_REL"))
+                        Assert.Equal("non", Droit(tresorier, "AUTORISATIONS/ACCES_PORT"))
+                        Assert.Equal(inst.Donnees, CStr(tresorier.Element("CHEMINDONNEES")))
+                        Assert.Null(ProfilDuFichier(inst, "COMPTABLE"))
+                        ' The accountant as it was before its deletion: modified, restricted to the account.
+                        Assert.Equal("non", Droit(comptable, "DROITS_ADMINISTRATEUR"))
+                        Assert.Equal("oui", Droit(comptable, "AUTORISATIONS/ACCES_VIR"))
+                        Assert.Equal("true", CStr(comptable.Element("RESTREINDRE_SOCIETES_COMPTES")))
+                        Assert.Single(comptable.Descendants("SOCIETE_COMPTE"))
+                        Assert.Contains("Etat du profil COMPTABLE", strApercu)
+                        Assert.Contains("Accès module virements :                Oui", strApercu)
+                        Assert.Contains("Accès module prélèvements :             Non", strApercu)
+                        Assert.Contains("Accès module relevé - trésorerie :      Oui", strApercu)
+                        Assert.Contains("- Compte : COMPTE PAIE", strApercu)
+                        ' The profiles as the company base keeps them: the accountant marked deleted.
+                        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SOCW.accdb"))
+                            cnx.Open()
+                            Dim profils As New DataTable
+                            Using da As New OleDbDataAdapter("SELECT PROFIL_SE, PROFIL_SUPPRIME, DROIT_ADMIN, ACCES_REL, ACCES_VIR FROM PROFILS_SE ORDER BY PROFIL_SE", cnx)
+                                da.Fill(profils)
+                            End Using
+                            Assert.Equal({"COMPTABLE", "TRESORIER"}, profils.Rows.Cast(Of DataRow)().Select(Function(l) CStr(l("PROFIL_SE"))).ToArray())
+                            Assert.True(CBool(profils.Rows(0)("PROFIL_SUPPRIME")))
+                            Assert.True(CBool(profils.Rows(0)("ACCES_VIR")))
+                            Assert.False(CBool(profils.Rows(1)("PROFIL_SUPPRIME")))
+                            Assert.True(CBool(profils.Rows(1)("DROIT_ADMIN")))
+                            Assert.True(CBool(profils.Rows(1)("ACCES_REL")))
+                        End Using
+                    Finally
+                        TurboDLL.General.gstrNomUtilisateurProfilEnCours = ""
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
+End Class
