@@ -107,11 +107,19 @@ Public Class Installation
                 TurboDLL.General.gstrCheminRemises = p.CHEMINREMISES
                 TurboDLL.General.gstrCheminAFB = p.CHEMINAFB
                 BaseDeDonnees.gstrCheminDonnees = p.CHEMINDONNEES
+            Else
+                TurboDLL.General.gblnGestionDesProfilsActivee = True
             End If
             TurboDLL.General.gintIdUtilisateur = TurboDLL.General.rnd.Next(0, 1000000000)
 
             ' Behind the serial number check
             TurboDLL.General.GeneralConstruireDictionnaire()
+            If TurboDLL.General.gblnGestionDesProfilsActivee Then
+                ' The login, as Main asks it: the answer of the test chooses the profile.
+                Dim frmMdp As New FormDemandeMdp(False)
+                Assert.Equal(DialogResult.OK, frmMdp.ShowDialog())
+                Assert.True(CBool(frmMdp.Tag))
+            End If
             Assert.True(General.ComparerHashingConfigXMLSe(False))
             TurboDLL.General.LanceurGeneralMAJPosteAccesModule()
             modules(AccesModule.NumeroSerie)

@@ -183,4 +183,75 @@ Public Class ProfilsTests
             End Sub)
     End Sub
 
+    ''' <summary>A profile of the install with the transfers alone, its password given.</summary>
+    Private Shared Sub AjouterProfilVirements(ByVal inst As Installation, ByVal strNom As String, ByVal strMotDePasse As String)
+        Dim oui As String = TurboDLL.General.Crypter("oui")
+        Dim non As String = TurboDLL.General.Crypter("non")
+        Assert.True(ConfigXMLSe.Deserialize(inst.Config, False))
+        Dim p As New PROFILS With {.NOM = strNom, .PASSWORD = TurboDLL.General.Crypter(strMotDePasse), .CHEMINDONNEES = inst.Donnees,
+            .CHEMINAFB = Path.Combine(inst.Racine, "AFB"), .CHEMINREMISES = Path.Combine(inst.Racine, "Remises"), .SOCIETE_DEFAUT = "-1",
+            .DROITS_ADMINISTRATEUR = non, .DROITS_MANAGER_RISQUE = non, .INTERDIRE_GESTION_CLIENT = non, .INTERDIRE_HISTORIQUE = non}
+        p.AUTORISATIONSCollection.Add(New AUTORISATIONS With {.ACCES_PORT = non, .ACCES_VIR = oui, .ACCES_VIREUR = non, .ACCES_PREL = non, .ACCES_REL = non,
+            .ACCES_TRANS = non, .ACCES_SOC = non, .ACCES_VIRINT = non, .ACCES_OPESWIFT = non, .ACCES_SCT = non, .ACCES_SDD = non})
+        ConfigXMLSe.PROFILSCollection.Add(p)
+        ConfigXMLSe.Serialize(inst.Config, True)
+    End Sub
+
+    <Fact>
+    Public Sub ChangementDeProfil_LaSessionPasseAuProfilEtNeMontreQueSesModules()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(blnGestionDesProfils:=True)
+                    AjouterProfilVirements(inst, "CAISSIER", "Caisse5")
+                    Dim intConnexions As Integer
+                    Dim strErreur As String = Nothing
+                    Dim avant As New Dictionary(Of String, Boolean)
+                    Dim apres As New Dictionary(Of String, Boolean)
+                    Dim strProfil As String = Nothing
+                    Try
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules)
+                                modules.Virement = True
+                                modules.SEPACreditTransfert = True
+                                modules.Releve = True
+                                modules.Transmission = True
+                            End Sub,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormDemandeMdp Then
+                                    ' The start with the accountant, every module his; then the change to the cashier.
+                                    Dim frm As FormDemandeMdp = DirectCast(f, FormDemandeMdp)
+                                    intConnexions += 1
+                                    frm.cboUtilisateurs.EditValue = If(intConnexions = 1, Installation.PROFIL, "CAISSIER")
+                                    frm.txtMDP.Text = If(intConnexions = 1, Installation.MOT_DE_PASSE, "Caisse5")
+                                    frm.btnOK.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                For Each g As DevExpress.XtraNavBar.NavBarGroup In m.nbcModulesFrame1.Groups
+                                    avant(g.Name) = g.Visible
+                                Next
+                                m.bbiMainMenuUtilitairesChangementDeProfilUtilisateur.Links(0).PerformClick()
+                                For Each g As DevExpress.XtraNavBar.NavBarGroup In m.nbcModulesFrame1.Groups
+                                    apres(g.Name) = g.Visible
+                                Next
+                                strProfil = m.bsiStatusBarProfil.Caption
+                                m.Close()
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        Assert.True(avant("nbgREL") AndAlso avant("nbgSCT") AndAlso avant("nbgTRANS") AndAlso avant("nbgSOC"))
+                        Assert.Equal({"nbgVIR", "nbgDemarrage"}, apres.Where(Function(g) g.Value).Select(Function(g) g.Key).ToArray())
+                        Assert.EndsWith("CAISSIER", strProfil)
+                        Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "RalreRex.ini"))
+                        Assert.Equal("CAISSIER", ini.LireINI("GENERAL", "Profil", ""))
+                    Finally
+                        TurboDLL.General.gstrNomUtilisateurProfilEnCours = ""
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
 End Class
