@@ -4,15 +4,16 @@ Partial Module General
 
 
     ''' <summary>
-    ''' Loads the Ralrerex.ini file from the executable's folder into global settings. Each key is
-    ''' read with "-1" as its default, so a missing key, or one whose value is literally "-1", gets
-    ''' the built-in default. Nothing here catches errors, so a value that CInt, CLng or CBool
+    ''' Loads bpeuro.ini from the executable's folder into global settings: the file that
+    ''' EcrireFichierIniBpeuro, VerifierFichierIniBpeuro and the general settings form write (it read
+    ''' RalreRex.ini, where none of them writes). Each key is read with "-1" as its default, so a
+    ''' missing key, or one whose value is literally "-1", gets the built-in default. Nothing here catches errors, so a value that CInt, CLng or CBool
     ''' cannot convert raises an exception and the settings after it are not loaded.
     ''' </summary>
     Public Sub LireFichierIniBpeuro()
 
         ' The path is built from the application's folder, not from the current working directory.
-        Dim RepIniRalrerex = My.Application.Info.DirectoryPath & "\RalreRex.ini"
+        Dim RepIniRalrerex = My.Application.Info.DirectoryPath & "\bpeuro.ini"
         Dim ObjIniRalrerex As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(RepIniRalrerex)
 
         ' Indique s'il s'agit de la 1ère installation de l'application. Est remis à VRAI par le programme d'installation 

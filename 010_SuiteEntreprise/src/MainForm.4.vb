@@ -193,8 +193,8 @@ Partial Public Class Mainform
         ConnexionReseau.TimerTSS_ProcessTssLinker.Enabled = True
 
 
-        'Ecriture d'un flag dans le fichier INI
-        strCheminFichier = Path.Combine(My.Application.Info.DirectoryPath, "RalreRex.ini")
+        'Ecriture d'un flag dans le fichier INI (bpeuro.ini, where LireFichierIniBpeuro reads it)
+        strCheminFichier = Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini")
         FichierIniGeneral = New GestionFichierIni(strCheminFichier)
         ' CStr(True) writes "True".
         FichierIniGeneral.EcrireINI("GENERAL", "SuiteDejaLancee", CStr(True))

@@ -254,4 +254,115 @@ Public Class ProfilsTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ParametrageGeneral_ReglagesDeChaqueOngletEnregistres_RelusAuDemarrageSuivant()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strErreur As String = Nothing
+                    Dim intOuvertures As Integer
+                    Dim strRefus As String = Nothing
+                    Dim strInternet As String = Nothing
+                    Dim lus As New Dictionary(Of String, String)
+                    Dim strIni As String = Path.Combine(inst.Programme, "bpeuro.ini")
+                    Dim strTeletrans As String = Path.GetFullPath(Path.Combine(inst.Programme, "..", "..", "..", "..", "..", "bin", "Turbo_Teletransmission.exe"))
+                    Dim strArchives As String = Path.Combine(inst.Racine, "Archives")
+                    Directory.CreateDirectory(strArchives)
+                    Dim messages As New List(Of String)
+                    For intDemarrage As Integer = 1 To 2
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(m)
+                                m.Virement = True
+                                m.SEPADebitDirect = True
+                                m.ConvertisseurSDD = True
+                                m.Releve = True
+                                m.Rapprochement = True
+                                m.SEPAmailRUBIS = True
+                            End Sub,
+                            Function(f)
+                                ' At the second start, the form left unchanged: "save the changes?" (the
+                                ' empty economic codes list leaves its code unselected): No.
+                                If Repondeur.EstMessage(f) Then f.DialogResult = If(intDemarrage = 2, DialogResult.No, DialogResult.OK) : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is Proxy.FrmParamInternet Then strInternet = f.Text : f.Close() : Return True
+                                If TypeOf f Is FormParametrage Then
+                                    Dim frm As FormParametrage = DirectCast(f, FormParametrage)
+                                    intOuvertures += 1
+                                    If intOuvertures = 1 Then
+                                        ' Général, then Chemins: the teletransmission without its program is refused.
+                                        frm.txtnumDureeHistorique.Text = "45"
+                                        frm.chkEditionSimplifiee.Checked = True
+                                        frm.radMailOutlook.Checked = True
+                                        frm.btnTesteOutlook.PerformClick()
+                                        frm.radTeletransmission.Checked = True
+                                        frm.txtCheminTeletrans.Text = ""
+                                        frm.btnEnregistrer.PerformClick()
+                                        strRefus = File.ReadAllText(strIni)
+                                        frm.txtCheminTeletrans.Text = strTeletrans
+                                        frm.txtScenario.Text = "RELEVES DU MATIN"
+                                        ' Relevé, SEPA, SEPAmail.
+                                        frm.radRapprochement.Checked = True
+                                        frm.chkArchivageReleves.Checked = True
+                                        frm.beDossierDArchivage.Text = strArchives
+                                        frm.CheckEditConv160.Checked = True
+                                        frm.cbeConvSDDConflitNouveauCompte.SelectedIndex = 1
+                                        frm.DateExpiration.Checked = True
+                                        frm.NbJours.Text = "12"
+                                        frm.btnEnregistrer.PerformClick()
+                                        If frm.DialogResult <> DialogResult.OK Then Throw New Exception("Paramétrage non enregistré")
+                                    Else
+                                        lus("Historique") = frm.txtnumDureeHistorique.Text
+                                        lus("EditionSimplifiee") = frm.chkEditionSimplifiee.Checked.ToString()
+                                        lus("Outlook") = frm.radMailOutlook.Checked.ToString()
+                                        lus("Teletransmission") = frm.radTeletransmission.Checked.ToString() & " " & frm.txtCheminTeletrans.Text & " " & frm.txtScenario.Text
+                                        lus("Rapprochement") = frm.radRapprochement.Checked.ToString()
+                                        lus("Archivage") = frm.chkArchivageReleves.Checked.ToString() & " " & frm.beDossierDArchivage.Text
+                                        lus("Conv160") = frm.CheckEditConv160.Checked.ToString()
+                                        lus("ConflitNouveauCompte") = frm.cbeConvSDDConflitNouveauCompte.SelectedIndex.ToString()
+                                        lus("SEPAmail") = frm.DateExpiration.Checked.ToString() & " " & frm.NbJours.Text
+                                        frm.btnQuitter.PerformClick()
+                                    End If
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                m.bbiMainMenuParametragesParametrageGeneral.Links(0).PerformClick()
+                                If intDemarrage = 2 Then m.bbiMainMenuParametragesConfigurationInternet.Links(0).PerformClick()
+                                m.Close()
+                                Return True
+                            End Function)
+                        messages.AddRange(r.Messages)
+                    Next
+                    Assert.Null(strErreur)
+                    ' The refusal wrote nothing; the Outlook stand-in answered the test of Outlook.
+                    Assert.Equal("La version d'Outlook installée est compatible.", messages(0))
+                    Assert.Contains("télétransmission", messages(1))
+                    Assert.DoesNotContain("Historique=45", strRefus)
+                    Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(strIni)
+                    Assert.Equal("45", ini.LireINI("GENERAL", "Historique", ""))
+                    Assert.Equal("0", ini.LireINI("GENERAL", "MailDefaut", ""))
+                    Assert.Equal("RELEVES DU MATIN", ini.LireINI("Releves", "RelScenario", ""))
+                    Assert.Equal("12", ini.LireINI("SEPAmail", "DateExpiration", ""))
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SEPA_DD.accdb"))
+                        cnx.Open()
+                        Using cmd As New OleDbCommand("SELECT VALEUR_PARAM FROM PARAM_DIVERS WHERE NOM_PARAM = 'CONV_NOUVEAU_COMPTE'", cnx)
+                            Assert.Equal("1", CStr(cmd.ExecuteScalar()))
+                        End Using
+                    End Using
+                    ' The next start reads every tab back.
+                    Assert.Equal("45", lus("Historique"))
+                    Assert.Equal("True", lus("EditionSimplifiee"))
+                    Assert.Equal("True", lus("Outlook"))
+                    Assert.Equal("True " & strTeletrans & " RELEVES DU MATIN", lus("Teletransmission"))
+                    Assert.Equal("True", lus("Rapprochement"))
+                    Assert.Equal("True " & strArchives, lus("Archivage"))
+                    Assert.Equal("True", lus("Conv160"))
+                    Assert.Equal("1", lus("ConflitNouveauCompte"))
+                    Assert.Equal("True 12", lus("SEPAmail"))
+                    ' Paramétrage > Configuration Internet: 007's dialog.
+                    Assert.NotNull(strInternet)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
