@@ -365,4 +365,63 @@ Public Class ProfilsTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ChangementDeNumeroDeSerie_SansLeMotDePasseDeDeverrouillage_EstRefuse()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim intNumSerie, intMdpBanque As Integer
+                    Dim strActuel As String = Nothing
+                    Dim strErreur As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(m) m.Virement = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormNumSerie Then
+                                ' A new serial: the change is locked behind the bank's unlock password,
+                                ' which the user doesn't have. The serial form stays; then Annuler.
+                                Dim frm As FormNumSerie = DirectCast(f, FormNumSerie)
+                                intNumSerie += 1
+                                If intNumSerie = 1 Then
+                                    strActuel = frm.txtNumSerie.Text
+                                    frm.txtNumSerie.Text = "CD-34-UVW-7"
+                                    frm.btnOK.PerformClick()
+                                    Return False
+                                End If
+                                frm.btnAnnuler.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormDemandeMdpGenerique Then
+                                Dim frm As FormDemandeMdpGenerique = DirectCast(f, FormDemandeMdpGenerique)
+                                intMdpBanque += 1
+                                If intMdpBanque = 1 Then
+                                    frm.txtMDP.Text = "Deverrouillage"
+                                    frm.btnOK.PerformClick()
+                                    Return False
+                                End If
+                                frm.btnQuitter.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Assert.True(m.bbiMainMenuAideChangementNumSerie.Enabled)
+                            m.bbiMainMenuAideChangementNumSerie.Links(0).PerformClick()
+                            m.Close()
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("SERIE-ESSAI-010", strActuel)
+                    Assert.Equal({"Mainform", "FormNumSerie", "FormDemandeMdpGenerique", "MessageBoxForm"}, r.Fenetres.Where(Function(n) n <> "FormChargement").ToArray())
+                    Assert.Contains("mot de passe est incorrect", r.Messages(0))
+                    Assert.Equal(2, intNumSerie)
+                    ' The serial number of the configuration is the one it was.
+                    Assert.True(ConfigXMLSe.Deserialize(inst.Config, False))
+                    Assert.Equal("SERIE-ESSAI-010", ConfigXMLSe.NUM_SERIE)
+                    Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "bpeuro.ini"))
+                    Assert.NotEqual("True", ini.LireINI("GENERAL", "CHGT_NUMERO_SERIE", ""))
+                End Using
+            End Sub)
+    End Sub
+
 End Class
