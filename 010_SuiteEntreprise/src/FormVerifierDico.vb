@@ -52,12 +52,6 @@ Public Class FormVerifierDico
         btnPrecedent.Visible = False
         btnTermine.Visible = True
 
-        If gintNBEntreesAjoutees = 0 Then
-            lblResumeTraitement.Text = "Tous les textes du projet sont dans le dictionnaire."
-        Else
-            lblResumeTraitement.Text = CStr(gintNBEntreesAjoutees) & " textes ont été ajoutés au dictionnaires. Penser à les traduire."
-        End If
-
     End Sub
 
     Private Sub bgwAdminLangues_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwAdminLangues.DoWork
@@ -92,6 +86,13 @@ Public Class FormVerifierDico
 
     Private Sub bgwAdminLangues_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwAdminLangues.RunWorkerCompleted
         btnTermine.Enabled = True
+
+        ' The summary tells the texts that the check added, once it has run.
+        If gintNBEntreesAjoutees = 0 Then
+            lblResumeTraitement.Text = "Tous les textes du projet sont dans le dictionnaire."
+        Else
+            lblResumeTraitement.Text = CStr(gintNBEntreesAjoutees) & " textes ont été ajoutés au dictionnaires. Penser à les traduire."
+        End If
     End Sub
 
 #End Region

@@ -87,7 +87,7 @@ Public Class Installation
     ''' a valid one), then the start goes on, through the loading window, to the main window, which
     ''' the answer of the test sees and closes.
     ''' </summary>
-    Public Function Demarrer(ByVal modules As Action(Of AccesNumeroSerie), ByVal reponse As Func(Of Form, Boolean)) As Repondeur
+    Public Function Demarrer(ByVal modules As Action(Of AccesNumeroSerie), ByVal reponse As Func(Of Form, Boolean), Optional ByVal strArgument As String = Nothing) As Repondeur
         Dim r As New Repondeur(reponse, 120)
         Try
             ' Main's head
@@ -137,7 +137,12 @@ Public Class Installation
             End While
             LanceurGeneral.strModuleALancer = ListeModule.ModulePageDemarrage.ValeurModule
             Assert.Equal(DialogResult.OK, General.gfrmFormChargement.DialogResult)
-            Application.Run(General.gfrmMainForm)
+            ' The start's argument as Main reads it: /ADMINLANGUES opens the language administration, then the program ends.
+            If strArgument = "/ADMINLANGUES" Then
+                LanguesDemarrageAdministrationLangues()
+            Else
+                Application.Run(General.gfrmMainForm)
+            End If
         Finally
             r.Dispose()
         End Try

@@ -424,4 +424,108 @@ Public Class ProfilsTests
             End Sub)
     End Sub
 
+    ''' <summary>A dictionary of the language administration (.dico): its texts and their translations, its language.</summary>
+    Private Shared Sub EcrireDictionnaire(ByVal strFichier As String, ByVal ParamArray textes As String())
+        Dim ds As New DataSet("DICTIONNAIRE")
+        Dim dico As DataTable = ds.Tables.Add("DICO")
+        dico.Columns.Add("TEXT_FR", GetType(String))
+        dico.Columns.Add("TEXT_TRADUIT", GetType(String))
+        dico.Columns.Add("NUM_TEXT", GetType(Integer))
+        For i As Integer = 0 To textes.Length - 1 Step 2
+            dico.Rows.Add(textes(i), textes(i + 1), dico.Rows.Count + 1)
+        Next
+        Dim info As DataTable = ds.Tables.Add("INFODICO")
+        info.Columns.Add("LANGUE", GetType(String))
+        info.Columns.Add("CODE_ISO", GetType(String))
+        info.Rows.Add("English", "ENG")
+        ds.WriteXml(strFichier, XmlWriteMode.WriteSchema)
+    End Sub
+
+    <Fact>
+    Public Sub AdministrationDesLangues_VerifierLeDictionnaire_AjouteLesTextesManquants_PuisLeProgrammeSArrete()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strDico As String = Path.Combine(inst.Racine, "Dico_ENG.dico")
+                    EcrireDictionnaire(strDico, "Fichier", "File", "Enregistrer", "Save")
+                    Dim strDicoAvant As String = File.ReadAllText(strDico)
+                    ' The projects whose texts the dictionary must hold; the third is missing at first.
+                    Dim projets As String() = {"SEv2", "TurboDLL", "BPEtew"}.Select(Function(p) Path.Combine(inst.Racine, p)).ToArray()
+                    Directory.CreateDirectory(projets(0))
+                    Directory.CreateDirectory(projets(1))
+                    File.WriteAllText(Path.Combine(projets(0), "Module1.vb"), "Module Module1" & vbCrLf & "    Dim s As String = Traduire(""Texte à traduire"")" & vbCrLf & "End Module" & vbCrLf)
+                    File.WriteAllText(Path.Combine(projets(1), "General.vb"), "Module General" & vbCrLf & "    Dim s As String = Traduire(""Enregistrer"")" & vbCrLf & "End Module" & vbCrLf)
+                    Dim strErreur As String = Nothing
+                    Dim accueil As New List(Of String)
+                    Dim resumes As New List(Of String)
+                    Dim phases As New List(Of String)
+                    Dim messages As New List(Of String)
+                    Dim strDicoApresRefus As String = Nothing
+                    For intDemarrage As Integer = 1 To 2
+                        Dim blnVerifie As Boolean = False
+                        If intDemarrage = 2 Then Directory.CreateDirectory(projets(2))
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(m) m.Virement = True,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormAccueilAdministrationDesLangues Then
+                                    ' At first the dictionary and the projects are typed; at the next start they are there.
+                                    Dim frm As FormAccueilAdministrationDesLangues = DirectCast(f, FormAccueilAdministrationDesLangues)
+                                    If intDemarrage = 1 Then
+                                        frm.txtFichierDico.Text = strDico
+                                        frm.txtRepProjetSEv2.Text = projets(0)
+                                        frm.txtRepProjetTurboDLL.Text = projets(1)
+                                        frm.txtRepProjetBPEtew.Text = projets(2)
+                                    End If
+                                    accueil.Add(frm.txtFichierDico.Text & " " & frm.lblLangueDico.Text & " " & frm.lblCodeIsoDico.Text & " " & frm.lblNBEntreesDico.Text & " " & frm.txtRepProjetBPEtew.Text)
+                                    frm.btnSuivant.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormVerifierDico Then
+                                    Dim frm As FormVerifierDico = DirectCast(f, FormVerifierDico)
+                                    If Not blnVerifie Then
+                                        blnVerifie = True
+                                        frm.btnVerifier.PerformClick()
+                                        Return False
+                                    End If
+                                    If frm.bgwAdminLangues.IsBusy Then Return False
+                                    resumes.Add(frm.lblResumeTraitement.Text)
+                                    If intDemarrage = 1 Then
+                                        strDicoApresRefus = File.ReadAllText(strDico)
+                                    Else
+                                        For Each l As ListViewItem In frm.ListViewAvancement.Items
+                                            phases.Add(l.SubItems(1).Text)
+                                        Next
+                                    End If
+                                    frm.btnTermine.PerformClick()
+                                    Return True
+                                End If
+                                Return False
+                            End Function, "/ADMINLANGUES")
+                        messages.AddRange(r.Messages)
+                        ' The program ends after the language administration: no main window.
+                        Assert.DoesNotContain("Mainform", r.Fenetres)
+                    Next
+                    Assert.Null(strErreur)
+                    ' The administration opens on the dictionary (its language, code and texts), and
+                    ' the next start finds it and the projects again.
+                    Assert.Equal(strDico & " English ENG 2 " & projets(2), accueil(0))
+                    Assert.Equal(accueil(0), accueil(1))
+                    ' A missing project is refused and the dictionary is left as it was.
+                    Assert.Contains(projets(2), messages(0))
+                    Assert.Equal(strDicoAvant, strDicoApresRefus)
+                    ' The check reports the texts that the dictionary lacked, added to be translated.
+                    Assert.Equal(7, phases.Count)
+                    Assert.All(phases, Sub(p) Assert.Equal("Traité", p))
+                    Dim ds As New DataSet
+                    ds.ReadXml(strDico)
+                    Dim textes As Dictionary(Of String, String) = ds.Tables("DICO").Rows.Cast(Of DataRow)().ToDictionary(Function(l) CStr(l("TEXT_FR")), Function(l) CStr(l("TEXT_TRADUIT")))
+                    Assert.Equal("File", textes("Fichier"))
+                    Assert.Equal("", textes("Texte à traduire"))
+                    Assert.Equal((textes.Count - 2) & " textes ont été ajoutés au dictionnaires. Penser à les traduire.", resumes(1))
+                End Using
+            End Sub)
+    End Sub
+
 End Class

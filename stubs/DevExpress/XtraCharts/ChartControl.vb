@@ -30,7 +30,8 @@ Namespace DevExpress.XtraCharts
 
         Public Sub New()
             mSeries = New SeriesCollection(Me)
-            SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.AllPaintingInWmPaint, True)
+            ' A transparent back color is taken, as the control does (the chart then shows its parent).
+            SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.SupportsTransparentBackColor, True)
             BackColor = Color.White
             Size = New Size(300, 200)
         End Sub

@@ -30,6 +30,19 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
+        Private mBorderStyle As DevExpress.XtraEditors.Controls.BorderStyles = DevExpress.XtraEditors.Controls.BorderStyles.Default
+
+        ' The label's frame: none by default (and NoBorder), else a line around it.
+        Public Shadows Property BorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
+            Get
+                Return mBorderStyle
+            End Get
+            Set(ByVal value As DevExpress.XtraEditors.Controls.BorderStyles)
+                mBorderStyle = value
+                MyBase.BorderStyle = If(value = DevExpress.XtraEditors.Controls.BorderStyles.Default OrElse value = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder, Windows.Forms.BorderStyle.None, Windows.Forms.BorderStyle.FixedSingle)
+            End Set
+        End Property
+
         Public Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
         Public Property LineVisible As Boolean
         Public Property AllowHtmlString As Boolean

@@ -20,10 +20,11 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
-        ' The text of a progress bar is its value's text; setting it sets the value.
+        ' The text of a progress bar is its value's text (its position, "50", where the bar shows its
+        ' title, "50%"); setting it sets the value.
         Public Overrides Property Text As String
             Get
-                Return DisplayText
+                Return Convert.ToString(EditValue)
             End Get
             Set(ByVal value As String)
                 EditValue = value
