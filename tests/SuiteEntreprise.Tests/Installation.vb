@@ -139,7 +139,10 @@ Public Class Installation
             Assert.Equal(DialogResult.OK, General.gfrmFormChargement.DialogResult)
             ' The start's argument as Main reads it: /ADMINLANGUES opens the language administration, then the program ends.
             If strArgument = "/ADMINLANGUES" Then
+                Dim frmChargement As FormChargement = General.gfrmFormChargement
                 LanguesDemarrageAdministrationLangues()
+                ' The program ends there, and its loading window with it.
+                frmChargement.Close()
             Else
                 Application.Run(General.gfrmMainForm)
             End If

@@ -524,6 +524,10 @@ Public Class ProfilsTests
                     Assert.Equal("File", textes("Fichier"))
                     Assert.Equal("", textes("Texte à traduire"))
                     Assert.Equal((textes.Count - 2) & " textes ont été ajoutés au dictionnaires. Penser à les traduire.", resumes(1))
+                    ' The forms that the check made go with the program.
+                    For Each frm As Form In Langues.objDonneesAAfficherAdminLangue.lstCollectionFormsProjet
+                        frm.Dispose()
+                    Next
                 End Using
             End Sub)
     End Sub
