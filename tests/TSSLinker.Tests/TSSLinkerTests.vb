@@ -175,8 +175,7 @@ Public Class TSSLinkerTests
     Public Sub Bases_plus_recentes_que_le_programme_rien_n_est_integre_et_un_TurboUpdate_est_demande()
         Using env As New EnvironnementTSS()
             env.CreerCompte()
-            EnvironnementTSS.Executer("CREATE TABLE VERSION (NUM_VERSION LONG)", ListeBDD.SE_SOCW)
-            EnvironnementTSS.Executer("INSERT INTO VERSION (NUM_VERSION) VALUES (7)", ListeBDD.SE_SOCW)
+            EnvironnementTSS.Executer("UPDATE VERSION SET NUM_VERSION = 7", ListeBDD.SE_SOCW)
             File.WriteAllLines(Path.Combine(env.strAFB, "RELEVE.EXT"), {LigneCompte("01", "010124", "0000000010000{"), LigneCompte("07", "020124", "0000000010000{")})
 
             EnvironnementTSS.LancerTSSLinker("/integration")
