@@ -121,7 +121,7 @@ Public Class Installation
     ''' a valid one), then the start goes on, through the loading window, to the main window, which
     ''' the answer of the test sees and closes.
     ''' </summary>
-    Public Function Demarrer(ByVal modules As Action(Of AccesNumeroSerie), ByVal reponse As Func(Of Form, Boolean)) As Repondeur
+    Public Function Demarrer(ByVal modules As Action(Of AccesNumeroSerie), ByVal reponse As Func(Of Form, Boolean), Optional ByVal strArgument As String = Nothing) As Repondeur
         Dim r As New Repondeur(reponse, 120)
         Try
             ' Main's head
@@ -141,11 +141,19 @@ Public Class Installation
                 TurboDLL.General.gstrCheminRemises = p.CHEMINREMISES
                 TurboDLL.General.gstrCheminAFB = p.CHEMINAFB
                 BaseDeDonnees.gstrCheminDonnees = p.CHEMINDONNEES
+            Else
+                TurboDLL.General.gblnGestionDesProfilsActivee = True
             End If
             TurboDLL.General.gintIdUtilisateur = TurboDLL.General.rnd.Next(0, 1000000000)
 
             ' Behind the serial number check
             TurboDLL.General.GeneralConstruireDictionnaire()
+            If TurboDLL.General.gblnGestionDesProfilsActivee Then
+                ' The login, as Main asks it: the answer of the test chooses the profile.
+                Dim frmMdp As New FormDemandeMdp(False)
+                Assert.Equal(DialogResult.OK, frmMdp.ShowDialog())
+                Assert.True(CBool(frmMdp.Tag))
+            End If
             Assert.True(General.ComparerHashingConfigXMLSe(False))
             TurboDLL.General.LanceurGeneralMAJPosteAccesModule()
             modules(AccesModule.NumeroSerie)
@@ -163,7 +171,15 @@ Public Class Installation
             End While
             LanceurGeneral.strModuleALancer = ListeModule.ModulePageDemarrage.ValeurModule
             Assert.Equal(DialogResult.OK, General.gfrmFormChargement.DialogResult)
-            Application.Run(General.gfrmMainForm)
+            ' The start's argument as Main reads it: /ADMINLANGUES opens the language administration, then the program ends.
+            If strArgument = "/ADMINLANGUES" Then
+                Dim frmChargement As FormChargement = General.gfrmFormChargement
+                LanguesDemarrageAdministrationLangues()
+                ' The program ends there, and its loading window with it.
+                frmChargement.Close()
+            Else
+                Application.Run(General.gfrmMainForm)
+            End If
         Finally
             r.Dispose()
         End Try
