@@ -37,7 +37,9 @@ Namespace DevExpress.XtraBars
                 Return mDropDownControl
             End Get
             Set(ByVal value As Object)
+                If TypeOf mDropDownControl Is PopupMenu AndAlso DirectCast(mDropDownControl, PopupMenu).DropDownOwner Is Me Then DirectCast(mDropDownControl, PopupMenu).DropDownOwner = Nothing
                 mDropDownControl = value
+                If TypeOf value Is PopupMenu Then DirectCast(value, PopupMenu).DropDownOwner = Me
                 RefreshHosts()
             End Set
         End Property

@@ -34,7 +34,8 @@ Namespace DevExpress.XtraBars
             End Get
         End Property
 
-        ' The item whose submenu holds the link; Nothing on a bar or in a popup menu.
+        ' The item whose submenu holds the link (or whose drop-down menu does); Nothing on a bar or in
+        ' another popup menu.
         Public ReadOnly Property OwnerItem As BarItem
             Get
                 Return If(Host Is Nothing, Nothing, Host.HostItem)

@@ -144,9 +144,12 @@ Namespace DevExpress.XtraBars
             End Get
         End Property
 
+        ' The button whose drop-down the menu is: its links belong to it as a submenu's to its item.
+        Friend Property DropDownOwner As BarItem
+
         Private ReadOnly Property HostItem As BarItem Implements ILinksHost.HostItem
             Get
-                Return Nothing
+                Return DropDownOwner
             End Get
         End Property
 

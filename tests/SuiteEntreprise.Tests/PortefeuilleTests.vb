@@ -1,0 +1,158 @@
+''' <summary>
+''' The bills of exchange portfolio (Portefeuille): its clients, the bills waiting, their
+''' remittance as a CFONB 160 LCR file, the outstanding and history, the charts and the reports.
+''' </summary>
+Public Class PortefeuilleTests
+
+    Private Const CB As String = "30004"
+    Private Const CG As String = "00123"
+    Private Const COMPTE As String = "00012345678"
+
+    ''' <summary>The company's SIRET and bank account, with its emitter number for the bills (NO_EMETTEUR TPFW).</summary>
+    Private Shared Sub CompteLCR(ByVal inst As Installation)
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SOCW.accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = "UPDATE SOCIETE SET SOC_SIRET = '73282932000074'"
+                cmd.ExecuteNonQuery()
+                cmd.CommandText = "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_BANQUE, DOS_AGENCE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_NOMFIC, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
+                    "SELECT SOC_CODE, 'COMPTE ESSAI', 'BANQUE ESSAI', 'PARIS', ?, ?, ?, ?, 'LCR01', 'EUR', 'FR', 2 FROM SOCIETE"
+                For Each v As String In {CB, CG, COMPTE, TurboDLL.General.GeneralControlerRib(CB & CG & COMPTE & "00")}
+                    cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
+                Next
+                cmd.ExecuteNonQuery()
+                cmd.CommandText = "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE, DOS_EMETTEUR) SELECT DOS_CODE, 'TPFW', '123456' FROM DOMICILIATION_SOCIETE"
+                cmd.Parameters.Clear()
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The client MARTIN SARL of the company, its account, and its bills: amount, due date, state (EFF_ACCEPT) each.</summary>
+    Private Shared Sub ClientEtEffets(ByVal inst As Installation, ByVal ParamArray effets As Object())
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_PtfW.accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = "INSERT INTO CLIENT (CLI_CODE, CLI_RS, CLI_AD1, CLI_CP, CLI_VILLE) VALUES ('CLI001', 'MARTIN SARL', '3 RUE HAUTE', '69001', 'LYON')"
+                cmd.ExecuteNonQuery()
+                cmd.CommandText = "INSERT INTO SOCIETE_CLIENT (ID_CLIENT, SOC_CODE) VALUES (1, 1)"
+                cmd.ExecuteNonQuery()
+                cmd.CommandText = "INSERT INTO DOMICILIATION_CLIENT (DOC_AGENCE, DOC_CB, DOC_CG, DOC_COMPTE, DOC_CLERIB, ID_CLIENT) VALUES ('COMPTE MARTIN', '30004', '00123', '00012345678', '43', 1)"
+                cmd.ExecuteNonQuery()
+                cmd.CommandText = "INSERT INTO EFFET (SOC_CODE, DOC_CODE, CLI_CODE, ID_CLIENT, EFF_MONTANT, EFF_MONNAIE, EFF_CREATION, EFF_ECHEANCE, EFF_ACCEPT, EFF_RS, EFF_AD1, EFF_CP, EFF_VILLE, EFF_CB, EFF_CG, EFF_COMPTE, EFF_CLERIB, EFF_AGENCE) " &
+                    "VALUES (1, 1, 'CLI001', 1, ?, 'E', ?, ?, ?, 'MARTIN SARL', '3 RUE HAUTE', '69001', 'LYON', '30004', '00123', '00012345678', '43', 'COMPTE MARTIN')"
+                For i As Integer = 0 To effets.Length - 1 Step 3
+                    cmd.Parameters.Clear()
+                    cmd.Parameters.AddWithValue("@p0", CDec(effets(i)))
+                    cmd.Parameters.AddWithValue("@p1", Today)
+                    cmd.Parameters.AddWithValue("@p2", CDate(effets(i + 1)))
+                    cmd.Parameters.AddWithValue("@p3", CStr(effets(i + 2)))
+                    cmd.ExecuteNonQuery()
+                Next
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Lire(ByVal inst As Installation, ByVal strSql As String) As DataTable
+        Dim dt As New DataTable
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_PtfW.accdb"))
+            Using da As New OleDbDataAdapter(strSql, cnx)
+                da.Fill(dt)
+            End Using
+        End Using
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' The answers every test gives: a deletion or the transmission asked is confirmed, other
+    ''' questions get No, the other messages OK; an error of the program is kept; a preview's text is
+    ''' kept and the preview closed (the program shows the same preview window again for each report).
+    ''' </summary>
+    Private Shared Function Repondre(ByVal f As Form, ByVal erreurs As List(Of String), ByVal apercus As List(Of String)) As Boolean
+        If Repondeur.EstMessage(f) Then
+            Dim strTexte As String = Repondeur.TexteMessage(f)
+            f.DialogResult = If(strTexte.Contains("supprimer") OrElse strTexte.Contains("transmettre la remise maintenant"), DialogResult.Yes, If(strTexte.Contains("?"), DialogResult.No, DialogResult.OK))
+            Return True
+        End If
+        If TypeOf f Is FormException Then
+            erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text)
+            f.DialogResult = DialogResult.OK
+            Return True
+        End If
+        If TypeOf f Is FormImpressionDevExpress Then
+            Using ms As New MemoryStream()
+                DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem.ExportToText(ms)
+                apercus.Add(Text.Encoding.UTF8.GetString(ms.ToArray()))
+            End Using
+            f.Close()
+        End If
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub Clients_NouveauModifieSupprime_EnregistreLeClientEtSaDomiciliation()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteLCR(inst)
+                    Dim erreurs As New List(Of String), apercus As New List(Of String)
+                    Dim intClients As Integer
+                    Dim dtApresCreation As DataTable = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Portefeuille = True,
+                        Function(f)
+                            If TypeOf f Is FormClient Then
+                                Dim frm As FormClient = DirectCast(f, FormClient)
+                                intClients += 1
+                                If intClients = 1 Then
+                                    frm.cbosCodeClient.Text = "CLI001"
+                                    frm.txtRaisonSociale.Text = "MARTIN SARL"
+                                    frm.txtAdresse1.Text = "3 RUE HAUTE"
+                                    frm.txtnumCodePostal.Text = "69001"
+                                    frm.txtVille.Text = "LYON"
+                                    frm.cbosCompte.Text = "COMPTE MARTIN"
+                                    frm.txtnumRib1.Text = CB
+                                    frm.txtnumRib2.Text = CG
+                                    frm.txtRib3.Text = COMPTE
+                                    frm.txtnumRib4.Text = TurboDLL.General.GeneralControlerRib(CB & CG & COMPTE & "00")
+                                Else
+                                    Assert.Equal("MARTIN SARL", frm.txtRaisonSociale.Text)
+                                    frm.txtVille.Text = "VILLEURBANNE"
+                                End If
+                                frm.btnEnregistrer.PerformClick()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return Repondre(f, erreurs, apercus)
+                            ' The user opens the clients, creates one, then changes and deletes it.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortClients.Links(0)
+                                Toolbar1.bbiBarreDOutilPortefeuilleClientsNouveau.Links(0).PerformClick()
+                                Assert.Equal(1, DataGrid1.gvFrame2PortClients.RowCount)
+                                dtApresCreation = Lire(inst, "SELECT CLIENT.CLI_CODE, CLI_RS, CLI_VILLE, DOC_AGENCE, DOC_CB, DOC_CG, DOC_COMPTE, DOC_CLERIB, SOC_CODE FROM CLIENT, DOMICILIATION_CLIENT, SOCIETE_CLIENT " &
+                                                           "WHERE DOMICILIATION_CLIENT.ID_CLIENT = CLIENT.ID_CLIENT AND SOCIETE_CLIENT.ID_CLIENT = CLIENT.ID_CLIENT")
+                                DataGrid1.gvFrame2PortClients.FocusedRowHandle = 0
+                                Toolbar1.bbiBarreDOutilPortefeuilleClientsModifier.Links(0).PerformClick()
+                                Assert.Equal("VILLEURBANNE", CStr(Lire(inst, "SELECT CLI_VILLE FROM CLIENT").Rows(0)(0)))
+                                Toolbar1.bciBarreDOutilPortefeuilleClientsSupprimerClient.Links(0).PerformClick()
+                                Assert.Equal(0, DataGrid1.gvFrame2PortClients.RowCount)
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    Assert.Equal(2, intClients)
+                    Assert.Equal(1, dtApresCreation.Rows.Count)
+                    Assert.Equal({"CLI001", "MARTIN SARL", "LYON", "COMPTE MARTIN", CB, CG, COMPTE, "43"}, dtApresCreation.Rows(0).ItemArray.Take(8).Select(Function(o) CStr(o)).ToArray())
+                    Assert.Equal(1, CInt(dtApresCreation.Rows(0)("SOC_CODE")))
+                    Assert.Contains("Voulez-vous supprimer ce client ?", r.Messages)
+                    Assert.Equal(0, Lire(inst, "SELECT * FROM CLIENT").Rows.Count)
+                    Assert.Equal(0, Lire(inst, "SELECT * FROM DOMICILIATION_CLIENT").Rows.Count)
+                    Assert.Equal(0, Lire(inst, "SELECT * FROM SOCIETE_CLIENT").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+End Class
