@@ -44,6 +44,12 @@ Friend Module ConstructionFormulaire
             pi.SetValue(frm, objElement, Nothing)
             If ctl Is Nothing Then Continue For
             If TypeOf ctl Is DevExpress.XtraEditors.SimpleButton Then
+                ' As the suite's designers set them: the save buttons close with OK (the Closing
+                ' handler saves), quit and cancel with Cancel.
+                Select Case pi.Name
+                    Case "btnEnregistrer", "btnEnrEtNouveau", "btnEnregistrerModif" : DirectCast(ctl, Button).DialogResult = DialogResult.OK
+                    Case "btnQuitter", "btnAnnuler" : DirectCast(ctl, Button).DialogResult = DialogResult.Cancel
+                End Select
                 flpBoutons.Controls.Add(ctl)
             ElseIf TypeOf ctl Is DevExpress.XtraEditors.PanelControl OrElse TypeOf ctl Is Panel OrElse TypeOf ctl Is GroupBox Then
                 ' Containers: their children are not known.

@@ -32,5 +32,20 @@ Partial Class FormEffet
     ''' <summary>The designer layout is lost: ConstructionFormulaire builds the declared controls.</summary>
     Private Sub InitializeComponent()
         ConstructionFormulaire.ConstruireControles(Me, components, New System.Drawing.Size(760, 560))
+        ' The client's fields take what FormClient's designer gives the same fields: letters,
+        ' spaces and signs in the codes, names and addresses; the mail in its own characters.
+        For Each cbo As ControlUtil.ComboAlphaNum In {cbosCodeClient, cbosCompte, cboVilles, cbosCategorie}
+            cbo.AutoriserCaractAlpha = True
+            cbo.AutoriserCaractEspace = True
+            cbo.AutoriserCaractNonAlphaNum = True
+            cbo.CharacterCasing = CharacterCasing.Upper
+        Next
+        For Each txt As ControlUtil.TextboxAlphaNum In {txtRaisonSociale, txtAdresse1, txtAdresse2, txtVille, txtRefTire, txtRefTireur}
+            txt.AutoriserCaractEspace = True
+            txt.AutoriserCaractNonAlphaNum = True
+        Next
+        txtMail.AutoriserCaractEspace = True
+        txtMail.AutoriserCaractSpeciaux = "abcdefghijklmnopqrstuvwxyz-_.@".Select(Function(c) CStr(c)).ToArray()
+        txtMail.CharacterCasing = "Normal"
     End Sub
 End Class

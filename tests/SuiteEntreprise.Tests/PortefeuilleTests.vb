@@ -155,4 +155,124 @@ Public Class PortefeuilleTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub EffetsEnAttente_NouvelEffetModifieSupprime_LeRisqueClientFaitLaSommeDesEffets()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteLCR(inst)
+                    ClientEtEffets(inst, 450D, Today.AddDays(45), "2")
+                    Dim erreurs As New List(Of String), apercus As New List(Of String)
+                    Dim intEffets As Integer
+                    Dim dtNouvel As DataTable = Nothing
+                    Dim dblRisque As Double
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Portefeuille = True,
+                        Function(f)
+                            If TypeOf f Is FormEffet Then
+                                Dim frm As FormEffet = DirectCast(f, FormEffet)
+                                intEffets += 1
+                                If intEffets = 1 Then
+                                    ' A bill of the client, its account and address taken from the client's.
+                                    frm.cbosCodeClient.SelectedValue = 1
+                                    frm.txtMontant.getTextbox().Text = "1500,25"
+                                    frm.dtpEcheance.DateTime = Today.AddDays(30)
+                                    frm.radAccepte.Checked = True
+                                    frm.btnEnregistrer.PerformClick()
+                                Else
+                                    Assert.Equal("1500.25", frm.txtMontant.getMontant())
+                                    frm.txtMontant.getTextbox().Text = "1600"
+                                    frm.btnEnregistrerModif.PerformClick()
+                                End If
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return Repondre(f, erreurs, apercus)
+                            ' The user creates a bill, changes its amount, looks at the client's risk,
+                            ' then deletes the other bill.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortEnAttente.Links(0)
+                                Toolbar1.bbiBarreDOutilPortefeuilleEffetsEnStockNouveau.Links(0).PerformClick()
+                                dtNouvel = Lire(inst, "SELECT EFF_NUM, CLI_CODE, EFF_RS, EFF_AD1, EFF_MONTANT, EFF_ECHEANCE, EFF_ACCEPT, EFF_CB, EFF_CG, EFF_COMPTE, EFF_CLERIB, DOC_CODE, SOC_CODE FROM EFFET WHERE EFF_MONTANT > 1000")
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2PortEnAttente
+                                Assert.Equal(2, gv.RowCount)
+                                gv.FocusedRowHandle = Enumerable.Range(0, 2).First(Function(h) CDbl(gv.GetRowCellValue(h, "EFF_MONTANT")) > 1000)
+                                Toolbar1.bbiBarreDOutilPortefeuilleEffetsEnStockModifier.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortGestionRisqueClient.Links(0)
+                                Assert.Equal(1, DataGrid1.gvFrame2PortGestionRisqueClient.RowCount)
+                                dblRisque = CDbl(DataGrid1.gvFrame2PortGestionRisqueClient.GetRowCellValue(0, "EFF_MONTANT"))
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortEnAttente.Links(0)
+                                gv.FocusedRowHandle = Enumerable.Range(0, 2).First(Function(h) CDbl(gv.GetRowCellValue(h, "EFF_MONTANT")) = 450)
+                                Toolbar1.bbiBarreDOutilPortefeuilleEffetsEnStockSupprimer.Links(0).PerformClick()
+                                Assert.Equal(1, gv.RowCount)
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    Assert.Equal(2, intEffets)
+                    Assert.Equal(1, dtNouvel.Rows.Count)
+                    Dim d As DataRow = dtNouvel.Rows(0)
+                    Assert.Equal({"CLI001", "MARTIN SARL", "3 RUE HAUTE"}, {CStr(d("CLI_CODE")), CStr(d("EFF_RS")), CStr(d("EFF_AD1"))})
+                    Assert.Equal(1500.25D, CDec(d("EFF_MONTANT")))
+                    Assert.Equal(Today.AddDays(30), CDate(d("EFF_ECHEANCE")))
+                    Assert.Equal("1", CStr(d("EFF_ACCEPT")))
+                    Assert.Equal(CB & CG & COMPTE & "43", CStr(d("EFF_CB")) & CStr(d("EFF_CG")) & CStr(d("EFF_COMPTE")) & CStr(d("EFF_CLERIB")))
+                    Assert.Equal({1, 1}, {CInt(d("DOC_CODE")), CInt(d("SOC_CODE"))})
+                    Assert.Equal(450D + 1600D, dblRisque)
+                    Assert.Contains("Voulez-vous supprimer cet effet ?", r.Messages)
+                    Dim dtReste As DataTable = Lire(inst, "SELECT EFF_NUM, EFF_MONTANT FROM EFFET")
+                    Assert.Equal(1, dtReste.Rows.Count)
+                    Assert.Equal(CInt(d("EFF_NUM")), CInt(dtReste.Rows(0)("EFF_NUM")))
+                    Assert.Equal(1600D, CDec(dtReste.Rows(0)("EFF_MONTANT")))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NouvelEffet_SansMontant_DonneLeMessageEtNEnregistreRien()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteLCR(inst)
+                    ClientEtEffets(inst)
+                    Dim erreurs As New List(Of String), apercus As New List(Of String)
+                    Dim intEnregistrements As Integer
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Portefeuille = True,
+                        Function(f)
+                            If TypeOf f Is FormEffet Then
+                                Dim frm As FormEffet = DirectCast(f, FormEffet)
+                                intEnregistrements += 1
+                                If intEnregistrements = 1 Then
+                                    frm.cbosCodeClient.SelectedValue = 1
+                                    frm.radAccepte.Checked = True
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return False
+                                End If
+                                ' The form stayed open after the message: the user leaves it.
+                                frm.btnQuitter.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return Repondre(f, erreurs, apercus)
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortEnAttente.Links(0)
+                                Toolbar1.bbiBarreDOutilPortefeuilleEffetsEnStockNouveau.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    Assert.Equal(2, intEnregistrements)
+                    Assert.Equal("Veuillez saisir le montant.", r.Messages(0))
+                    Assert.Equal(0, Lire(inst, "SELECT * FROM EFFET").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
