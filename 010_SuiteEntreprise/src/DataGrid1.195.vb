@@ -74,10 +74,10 @@ Partial Module DataGrid1
                                     Dim fichier As String
                                     For Each fichier In fichiersImportés
                                         '// On ne prend pas les fichiers BAK et SIG
-                                        If Not fichiersOk.Contains(fichier.ToUpper) AndAlso _
+                                        If Not fichiersOk.Contains(fichier, StringComparer.OrdinalIgnoreCase) AndAlso _
                                            UCase(IO.Path.GetExtension(fichier)) <> ".BAK" AndAlso _
                                            UCase(IO.Path.GetExtension(fichier)) <> ".SIG" Then
-                                            fichiersOk.Add(fichier.ToUpper)
+                                            fichiersOk.Add(fichier)
                                         End If
                                     Next
                                 End If
@@ -97,11 +97,11 @@ Partial Module DataGrid1
                 If General.isLectureFichierAuthorisee(fichierEnvoi) Then
                     ' Files already found through an operation are skipped, so a file in the
                     ' remittance folder appears only once.
-                    If Not fichiersOk.Contains(fichierEnvoi.ToUpper) Then
+                    If Not fichiersOk.Contains(fichierEnvoi, StringComparer.OrdinalIgnoreCase) Then
                         '// On ne prend pas les fichiers BAK et SIG
                         If UCase(Path.GetExtension(fichierEnvoi)) <> ".BAK" AndAlso _
                         UCase(IO.Path.GetExtension(fichierEnvoi)) <> ".SIG" Then
-                            fichiersOk.Add(fichierEnvoi.ToUpper)
+                            fichiersOk.Add(fichierEnvoi)
                         End If
                     End If
                 End If

@@ -224,18 +224,18 @@ Public Class FormPrepRemiseEffet
     ''' <summary>
     ''' Enter moves focus to the next control, like Tab.
     ''' </summary>
-    Private Sub Form_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Form_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Return Then
             SendKeys.Send("{TAB}")
         End If
     End Sub
 
-    Private Sub FormPrepRemiseEffet_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs)
+    Private Sub FormPrepRemiseEffet_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested
         Aide.AideMajParametres(TurboDLL.AccesModules.ListeModule.ModulePortefeuille.PORT_PORTEFEUILLE, "", "REMISE EFFETS")
         General.gfrmMainForm.MainForm_HelpRequested(sender, hlpevent)
     End Sub
 
-    Private Sub FormPrepRemiseEffet_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormPrepRemiseEffet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         lblTaille_Value.Text = ""
         lblType_Value.Text = ""
         dtpDateRemise.DateTime = Today
@@ -277,7 +277,7 @@ Public Class FormPrepRemiseEffet
     ''' dialog open so the user can fix the input. On success, Tag receives a copy of the updated
     ''' bills. On cancel or a failed generation, Tag is Nothing.
     ''' </summary>
-    Private Sub FormPrepRemiseEffet_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub FormPrepRemiseEffet_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Dim dteDateValeur As Date
         Dim i As Integer = 0
         dteDateValeur = Nothing

@@ -6,6 +6,7 @@
 ' Format, Val, CStr, Left, Mid, InStr...) are mapped. CREATE TABLE and ALTER TABLE take the Access
 ' types (COUNTER, LONG, TEXT(n), MEMO, YESNO, DATETIME, CURRENCY...); text columns compare without
 ' regard to case, as in Access. The columns that an UPDATE sets lose their table's name (SET t.x =).
+' An expression of a select list may name an earlier one by its alias, as Access allows.
 Imports System.Collections.Concurrent
 Imports System.Text
 
@@ -74,6 +75,7 @@ Friend NotInheritable Class AccessSqlTraducteur
     Private ReadOnly _j As List(Of Jeton)
     Private _i As Integer
     Private _nbParametres As Integer
+    Private _aliasSelect As Dictionary(Of String, String)
 
     Private Sub New(ByVal jetons As List(Of Jeton))
         _j = jetons
@@ -412,6 +414,9 @@ Friend NotInheritable Class AccessSqlTraducteur
     Private Function Sequence() As String
         Dim parts As New List(Of String)
         Dim strLimite As String = Nothing
+        ' The aliases of the select list being read, at this level only (see Prefixe).
+        Dim aliasParent As Dictionary(Of String, String) = _aliasSelect
+        _aliasSelect = Nothing
         While Courant IsNot Nothing
             Dim t As Jeton = Courant
             If t.Genre = Genre.Symbole AndAlso t.Texte = ")" Then Exit While
@@ -423,7 +428,15 @@ Friend NotInheritable Class AccessSqlTraducteur
             Dim blnFonction As Boolean = Suivant(1) IsNot Nothing AndAlso Suivant(1).Est("(") AndAlso (t.Est("LEFT") OrElse t.Est("RIGHT"))
             If t.Genre = Genre.Mot AndAlso _motsClause.Contains(t.Texte) AndAlso Not blnFonction Then
                 _i += 1
-                If t.Est("SELECT") Then
+                If Not t.Est("AS") Then _aliasSelect = Nothing
+                If t.Est("AS") AndAlso _aliasSelect IsNot Nothing AndAlso parts.Count > 0 AndAlso Courant IsNot Nothing AndAlso (Courant.Genre = Genre.Mot OrElse Courant.Genre = Genre.Crochet) Then
+                    ' Access lets the next expressions of the list name this one by its alias.
+                    parts.Add("AS")
+                    parts.Add(Nom(Courant))
+                    _aliasSelect(Courant.Texte) = parts(parts.Count - 3)
+                    _i += 1
+                ElseIf t.Est("SELECT") Then
+                    _aliasSelect = New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
                     parts.Add("SELECT")
                     If CourantEst("DISTINCTROW") Then
                         parts.Add("DISTINCT")
@@ -460,6 +473,7 @@ Friend NotInheritable Class AccessSqlTraducteur
             End If
         End While
         If strLimite IsNot Nothing Then parts.Add("LIMIT " & strLimite)
+        _aliasSelect = aliasParent
         Return String.Join(" ", parts)
     End Function
 
@@ -600,7 +614,10 @@ Friend NotInheritable Class AccessSqlTraducteur
             If CourantEst("(") Then Return Fonction(t.Texte)
         End If
 
-        ' A name, perhaps qualified: t.col, [t].[col], t.*, t!col.
+        ' A name, perhaps qualified: t.col, [t].[col], t.*, t!col. A bare name that an earlier
+        ' expression of the select list takes as its alias stands for that expression.
+        Dim strAliase As String = Nothing
+        If _aliasSelect IsNot Nothing AndAlso Not CourantEst(".") AndAlso Not CourantEst("!") AndAlso _aliasSelect.TryGetValue(t.Texte, strAliase) Then Return "(" & strAliase & ")"
         Dim strNom As String = Nom(t)
         While Courant IsNot Nothing AndAlso (CourantEst(".") OrElse CourantEst("!")) AndAlso Suivant(1) IsNot Nothing
             _i += 1

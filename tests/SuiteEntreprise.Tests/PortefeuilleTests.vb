@@ -275,4 +275,87 @@ Public Class PortefeuilleTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub PreparerRemise_EcritLaRemiseLCREnCFONB160_LaListeDansLaBoiteDEnvoi_EtPasseLesEffetsEnEncoursEtHistorique()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteLCR(inst)
+                    ClientEtEffets(inst, 1500.25D, Today.AddDays(30), "1", 800D, Today.AddDays(60), "2")
+                    Dim erreurs As New List(Of String), apercus As New List(Of String)
+                    Dim strBoite As String = Nothing
+                    Dim intEnAttente, intEncours, intHistorique As Integer
+                    Dim dblHistorique As Double
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.Portefeuille = True
+                            modules.Transmission = True
+                        End Sub,
+                        Function(f)
+                            If TypeOf f Is FormPrepRemiseEffet Then
+                                Dim frm As FormPrepRemiseEffet = DirectCast(f, FormPrepRemiseEffet)
+                                ' The company's only LCR account is chosen; the user picks the type.
+                                Assert.Equal("PARIS - COMPTE ESSAI", frm.cboCompte.Text)
+                                frm.cboTypeRemise.SelectedIndex = 0
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return Repondre(f, erreurs, apercus)
+                            ' The user prepares the remittance of the bills waiting, then says yes to
+                            ' its transmission (the outbox opens), then looks at the portfolio.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortEnAttente.Links(0)
+                                DataGrid1.gvFrame2PortEnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilPortefeuilleEffetsEnStockPreparerRemise.Links(0).PerformClick()
+                                Assert.Equal(ListeModule.ModuleTransmission.TRANS_BOITE_DENVOI, General.gstrNoeudSelectionne)
+                                strBoite = String.Join("|", Enumerable.Range(0, DataGrid1.gvFrame2TransmissionBoiteEnvoi.RowCount).Select(Function(h) CStr(DataGrid1.gvFrame2TransmissionBoiteEnvoi.GetRowCellValue(h, "NOM_FICHIER"))))
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortEnAttente.Links(0)
+                                intEnAttente = DataGrid1.gvFrame2PortEnAttente.RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortEncours.Links(0)
+                                Recherche.ceselectionPortEncoursNonRemis.Checked = False
+                                Recherche.ceselectionPortEncoursRemisEtNonEchus.Checked = True
+                                intEncours = DataGrid1.gvFrame2PortEncoursCC.RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortHistorique.Links(0)
+                                intHistorique = DataGrid1.gvFrame2PortHistorique.RowCount
+                                dblHistorique = CDbl(DataGrid1.gvFrame2PortHistorique.GetRowCellValue(0, "EFF_MONTANT"))
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    Assert.Contains("Voulez-vous transmettre la remise maintenant ?", r.Messages)
+
+                    ' The file of the account (DOS_NOMFIC) in the profile's Remises folder: header,
+                    ' each bill with its address record, total; 160 characters a record.
+                    Dim lignes As String() = File.ReadAllLines(Path.Combine(inst.Racine, "Remises", "LCR01.LCR"))
+                    Assert.Equal(6, lignes.Length)
+                    Assert.All(lignes, Sub(l) Assert.Equal(160, l.Length))
+                    Assert.Equal({"03", "06", "16", "06", "16", "08"}, lignes.Select(Function(l) l.Substring(0, 2)).ToArray())
+                    Assert.StartsWith("036000000001123456      " & Today.ToString("ddMMyy") & "SOCIETE ESSAI", lignes(0))
+                    Assert.Equal("10E" & CB & CG & COMPTE, lignes(0).Substring(78, 24))
+                    Assert.Equal("73282932000074", lignes(0).Substring(134, 15).Trim())
+                    Assert.Equal("MARTIN SARL", lignes(1).Substring(30, 24).Trim())
+                    Assert.Equal("1  " & CB & CG & COMPTE & "000000150025", lignes(1).Substring(78, 36))
+                    Assert.Equal(Today.AddDays(30).ToString("ddMMyy") & Today.ToString("ddMMyy"), lignes(1).Substring(118, 12))
+                    Assert.Equal("2  " & CB & CG & COMPTE & "000000080000", lignes(3).Substring(78, 36))
+                    Assert.Contains("3 RUE HAUTE", lignes(2))
+                    Assert.Equal("000000230025", lignes(5).Substring(102, 12))
+
+                    Assert.Equal("LCR01.LCR", strBoite)
+                    Dim dtRemise As DataTable = Lire(inst, "SELECT REE_NUM, TYR_CODE, DOS_CODE, REE_CB, REE_COMPTE FROM REMISE_EFFET")
+                    Assert.Equal(1, dtRemise.Rows.Count)
+                    Assert.Equal({"1", "1", CB, COMPTE}, {CStr(dtRemise.Rows(0)("TYR_CODE")), CStr(dtRemise.Rows(0)("DOS_CODE")), CStr(dtRemise.Rows(0)("REE_CB")), CStr(dtRemise.Rows(0)("REE_COMPTE"))})
+                    Assert.Equal(2, Lire(inst, "SELECT * FROM EFFET WHERE REE_NUM = " & CInt(dtRemise.Rows(0)("REE_NUM"))).Rows.Count)
+                    Assert.Equal(0, intEnAttente)
+                    Assert.Equal(2, intEncours)
+                    Assert.Equal(1, intHistorique)
+                    Assert.Equal(2300.25, dblHistorique)
+                End Using
+            End Sub)
+    End Sub
+
 End Class

@@ -25,4 +25,9 @@ CREATE TABLE TYPE_INFO_COMPL (INFO_CODE_OPERATION TEXT(255), INFO_LIBELLE_OPERAT
 -- The bank operation codes (CFONB): at least one debit and one credit, which the accounting integration's lists need.
 INSERT INTO OPERATION (ECR_CODEOPE, ECR_LIBOPE, DEBIT, CREDIT) VALUES ('01', 'Chèques payés', True, False);
 INSERT INTO OPERATION (ECR_CODEOPE, ECR_LIBOPE, DEBIT, CREDIT) VALUES ('02', 'Remises de chèques', False, True);
+-- The bills' remittance types (the LCR header's entry code, CFONB 160; 3, the collection, takes no value date) and cession types (the Dailly code, the list's index).
+INSERT INTO TYPE_REMISE (TYR_CODE, TYR_LIBELLE) VALUES ('1', 'Escompte');
+INSERT INTO TYPE_REMISE (TYR_CODE, TYR_LIBELLE) VALUES ('2', 'Escompte en valeur');
+INSERT INTO TYPE_REMISE (TYR_CODE, TYR_LIBELLE) VALUES ('3', 'Encaissement');
+INSERT INTO TYPE_CESSION (TYC_CODE, TYC_LIBELLE) VALUES ('0', 'Sans cession');
 CREATE TABLE LISTE_SERVEUR_CONFIRMATION (CODE_BANQUE TEXT(255), ADRESSE_CONFIRMATION TEXT(255), REDIRECTION LONG);

@@ -498,7 +498,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If mRefreshing OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
             Dim h = HandleOfGridRow(e.RowIndex)
             Dim col = TryCast(mGrid.Columns(e.ColumnIndex).Tag, GridColumn)
-            If h < 0 OrElse col Is Nothing Then Return
+            ' A grid row whose data row the view no longer holds (its list changed before the
+            ' grid was drawn again) is not the code's to draw.
+            If h < 0 OrElse col Is Nothing OrElse Not IsDataRow(h) Then Return
             Dim look As New AppearanceObject
             MergeInto(look, mAppearance.Row)
             ' The grid's rows are the rows shown, in order: the grid row's place is the visible index.
