@@ -358,4 +358,91 @@ Public Class PortefeuilleTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub GraphiqueDuRisqueEtApercusDesNoeuds_ReprennentLesEffets()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteLCR(inst)
+                    ClientEtEffets(inst, 800D, Today.AddDays(20), "1", 450D, Today.AddDays(45), "2", 300D, Today.AddDays(10), "1", 200D, Today.AddDays(15), "1")
+                    ' The last two bills were remitted ten and three days ago.
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_PtfW.accdb"))
+                        cnx.Open()
+                        Using cmd As OleDbCommand = cnx.CreateCommand()
+                            For Each intJours As Integer In {10, 3}
+                                cmd.CommandText = "INSERT INTO REMISE_EFFET (TYR_CODE, TYC_CODE, DOS_CODE, REE_CREATION, REE_DATE, REE_CB, REE_CG, REE_COMPTE, REE_CLERIB) VALUES ('1', '0', 1, ?, ?, '30004', '00123', '00012345678', '43')"
+                                cmd.Parameters.Clear()
+                                cmd.Parameters.AddWithValue("@p0", Today.AddDays(-intJours))
+                                cmd.Parameters.AddWithValue("@p1", Today.AddDays(-intJours))
+                                cmd.ExecuteNonQuery()
+                            Next
+                            cmd.Parameters.Clear()
+                            cmd.CommandText = "UPDATE EFFET SET REE_NUM = 1 WHERE EFF_MONTANT = 300"
+                            cmd.ExecuteNonQuery()
+                            cmd.CommandText = "UPDATE EFFET SET REE_NUM = 2 WHERE EFF_MONTANT = 200"
+                            cmd.ExecuteNonQuery()
+                        End Using
+                    End Using
+                    Dim erreurs As New List(Of String), apercus As New List(Of String)
+                    Dim graphes As New Dictionary(Of String, String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Portefeuille = True,
+                        Function(f)
+                            If TypeOf f Is FormGraphique Then
+                                ' The points of the chart's series, from the data the chart is bound to.
+                                graphes(General.gstrNoeudSelectionne) = String.Join(" ; ", DirectCast(f, FormGraphique).ChartControl1.Series.Cast(Of DevExpress.XtraCharts.Series)().SelectMany(
+                                    Function(s) s.Points.Cast(Of DevExpress.XtraCharts.SeriesPoint)().Select(Function(pt) s.Name & " " & pt.Argument & "=" & pt.Values(0))))
+                                f.Close()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return Repondre(f, erreurs, apercus)
+                            ' The user opens each screen of the portfolio and its report, and the risk's chart.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortEnAttente.Links(0)
+                                Toolbar1.bbiBarreDOutilPortefeuilleEffetsEnStockApercuAvantImpressionTout.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortClients.Links(0)
+                                Toolbar1.bbiBarreDOutilPortefeuilleClientsApercuAvantImpressionTout.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortGestionRisqueClient.Links(0)
+                                Toolbar1.bbiBarreDOutilPortefeuilleGestionRisqueClientGraphique.Links(0).PerformClick()
+                                Toolbar1.bbiBarreDOutilPortefeuilleGestionRisqueClientApercuAvantImpresssion.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortEncours.Links(0)
+                                Recherche.ceselectionPortEncoursRemisEtNonEchus.Checked = True
+                                Toolbar1.bbiBarreDOutilPortefeuilleEnCoursCodeClientApercuAvantImpressionTout.Links(0).PerformClick()
+                                Recherche.ceselectionPortEncoursCompteBancaire.Checked = True
+                                Toolbar1.bbiBarreDOutilPortefeuilleEnCoursCompteBancaireApercuAvantImpressionTout.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortHistorique.Links(0)
+                                Toolbar1.bbiBarreDOutilPortefeuilleHistoriqueApercuAvantImpression.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    ' The risk screen's chart: each client's outstanding (bills waiting, and remitted
+                    ' not yet due). The other screens show their chart with the Coface rating only.
+                    Assert.Equal(1, graphes.Count)
+                    Assert.Equal("Encours MARTIN SARL=1750", graphes(ListeModule.ModulePortefeuille.PORT_RISQUE_CLIENT))
+                    ' The reports of the screens, in their order.
+                    Dim textes As String() = apercus.Select(Function(t) t.Replace(ChrW(160), " ").Replace(ChrW(&H202F), " ")).ToArray()
+                    Assert.Equal(6, textes.Length)
+                    Assert.Contains("Liste des effets en portefeuille", textes(0))
+                    Assert.Contains("Montant total : 1 250,00 EUR", textes(0))
+                    Assert.Contains("Liste des clients", textes(1))
+                    Assert.Contains("30004 00123 00012345678 43", textes(1))
+                    Assert.Contains("Risque encours client", textes(2))
+                    Assert.Contains("Encours (EUR) :  1 750,00", textes(2))
+                    Assert.Contains("Détail de l'encours", textes(3))
+                    Assert.Contains("Nombre d'effets en attente (non remis) : 2", textes(3))
+                    Assert.Contains("Nombre d'effets remis et non échus : 2", textes(3))
+                    ' By account: the remitted bills falling due, by due date.
+                    Assert.Contains("Domiciliation : COMPTE ESSAI - 30004 00123 00012345678 43", textes(4))
+                    Assert.Contains(Today.AddDays(10).ToString("dd/MM/yyyy") & "                                 200,00 EUR                 300,00 EUR", textes(4))
+                    Assert.Contains("Bordereau de remise en banque de LCR", textes(5))
+                    Assert.Contains("Montant remise :   300,00 EUR", textes(5))
+                End Using
+            End Sub)
+    End Sub
+
 End Class

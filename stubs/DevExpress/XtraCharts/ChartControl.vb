@@ -90,7 +90,7 @@ Namespace DevExpress.XtraCharts
                     If mSeries.Count > 0 AndAlso TypeOf mSeries(0).View Is PieSeriesView Then
                         mDiagram = New SimpleDiagram
                     Else
-                        Diagram = New XYDiagram
+                        Me.Diagram = New XYDiagram
                     End If
                 End If
                 Return mDiagram
@@ -98,7 +98,10 @@ Namespace DevExpress.XtraCharts
             Set(ByVal value As Diagram)
                 mDiagram = value
                 Dim xy As XYDiagram = TryCast(value, XYDiagram)
-                If xy IsNot Nothing Then xy.Chart = Me
+                If xy IsNot Nothing Then
+                    xy.Chart = Me
+                    xy.AxisX.Range.AutoBounds = AddressOf ArgumentBounds
+                End If
                 Invalidate()
             End Set
         End Property
@@ -113,6 +116,14 @@ Namespace DevExpress.XtraCharts
                 RefreshData()
             End Set
         End Property
+
+        ' The smallest and largest argument of the points (dates or numbers), Nothing without any.
+        Private Function ArgumentBounds() As Object()
+            Dim args As List(Of Object) = mSeries.Cast(Of Series)().SelectMany(Function(s) s.Points.Cast(Of SeriesPoint)()).Select(Function(p) p.ArgumentValue).Where(Function(a) a IsNot Nothing).ToList()
+            If args.Count > 0 AndAlso args.All(Function(a) TypeOf a Is Date) Then Return {args.Min(Function(a) CDate(a)), args.Max(Function(a) CDate(a))}
+            If args.Count > 0 AndAlso args.All(Function(a) IsNumeric(a)) Then Return {args.Min(Function(a) CDbl(a)), args.Max(Function(a) CDbl(a))}
+            Return {Nothing, Nothing}
+        End Function
 
         Public Sub RefreshData()
             For Each s As Series In mSeries

@@ -1,4 +1,5 @@
-' Stand-in for DevExpress.XtraCharts.Range: the shown part of an axis; MinValue/MaxValue are kept as set (Auto off).
+' Stand-in for DevExpress.XtraCharts.Range: the shown part of an axis; MinValue/MaxValue are kept as set (Auto off),
+' else those of the data shown.
 Namespace DevExpress.XtraCharts
     Public Class RangeBase
         Inherits ChartElement
@@ -9,8 +10,12 @@ Namespace DevExpress.XtraCharts
         Private mMinValue As Object
         Private mMaxValue As Object
 
+        ' The bounds of the data shown, which an unset range gives (the chart of the axis sets it).
+        Friend AutoBounds As Func(Of Object())
+
         Public Property MinValue As Object
             Get
+                If mMinValue Is Nothing AndAlso AutoBounds IsNot Nothing Then Return AutoBounds()(0)
                 Return mMinValue
             End Get
             Set(ByVal value As Object)
@@ -21,6 +26,7 @@ Namespace DevExpress.XtraCharts
 
         Public Property MaxValue As Object
             Get
+                If mMaxValue Is Nothing AndAlso AutoBounds IsNot Nothing Then Return AutoBounds()(1)
                 Return mMaxValue
             End Get
             Set(ByVal value As Object)
