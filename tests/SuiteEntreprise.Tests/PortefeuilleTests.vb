@@ -445,4 +445,36 @@ Public Class PortefeuilleTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub PreparerRemise_DUnEffetEnAttenteDAcceptation_EstRefuseeSansFichier()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteLCR(inst)
+                    ClientEtEffets(inst, 1500.25D, Today.AddDays(30), "1", 800D, Today.AddDays(60), "3")
+                    Dim erreurs As New List(Of String), apercus As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Portefeuille = True,
+                        Function(f)
+                            If TypeOf f IsNot Mainform Then Return Repondre(f, erreurs, apercus)
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortEnAttente.Links(0)
+                                DataGrid1.gvFrame2PortEnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilPortefeuilleEffetsEnStockPreparerRemise.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    Assert.DoesNotContain("FormPrepRemiseEffet", r.Fenetres)
+                    Assert.Contains("Un des effets a été rejeté ou n'a pas été accepté : il ne peut pas être remis.", r.Messages)
+                    Assert.Empty(Directory.GetFiles(Path.Combine(inst.Racine, "Remises")))
+                    Assert.Equal(0, Lire(inst, "SELECT * FROM REMISE_EFFET").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
