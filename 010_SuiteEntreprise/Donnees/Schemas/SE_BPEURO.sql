@@ -28,6 +28,11 @@ INSERT INTO OPERATION (ECR_CODEOPE, ECR_LIBOPE, DEBIT, CREDIT) VALUES ('02', 'Re
 -- The domestic direct debit types (CFONB 160 operation codes) that the remittance form lists, by label; the second is its default.
 INSERT INTO TYPE_PRELEVEMENT (TYP_CODE, TYP_LIBELLE) VALUES ('08', 'Prélèvement ordinaire');
 INSERT INTO TYPE_PRELEVEMENT (TYP_CODE, TYP_LIBELLE) VALUES ('85', 'Prélèvement accéléré');
+-- The bills' remittance types (the LCR header's entry code, CFONB 160; 3, the collection, takes no value date) and cession types (the Dailly code, the list's index).
+INSERT INTO TYPE_REMISE (TYR_CODE, TYR_LIBELLE) VALUES ('1', 'Escompte');
+INSERT INTO TYPE_REMISE (TYR_CODE, TYR_LIBELLE) VALUES ('2', 'Escompte en valeur');
+INSERT INTO TYPE_REMISE (TYR_CODE, TYR_LIBELLE) VALUES ('3', 'Encaissement');
+INSERT INTO TYPE_CESSION (TYC_CODE, TYC_LIBELLE) VALUES ('0', 'Sans cession');
 CREATE TABLE LISTE_SERVEUR_CONFIRMATION (CODE_BANQUE TEXT(255), ADRESSE_CONFIRMATION TEXT(255), REDIRECTION LONG);
 -- The countries of the European Union and of the European Economic Area (the SEPA transfer screens' lists): ISO code, name, member flags, IBAN length.
 INSERT INTO CODE_PAYS (FOR_CODE, FOR_LIBELLE, FOR_UE, FOR_EEE, FOR_LONGUEUR) VALUES ('AT', 'AUTRICHE', True, True, 20);
