@@ -39,11 +39,7 @@ Public Class Installation
         File.WriteAllLines(Path.Combine(Programme, "RalreRex.ini"), {"[INTERNET]", "ServeurTurboUpdate=http://127.0.0.1:9/"})
         Dim configuration As CONFIG_SE = CONFIG_SE.getInstance()
         configuration.FichierConfig = Config
-        ' The configuration of an earlier test of the process is forgotten, as in a new process;
-        ' so are the toolbar's items, which a new main window makes again.
-        For Each pi As Reflection.PropertyInfo In GetType(Toolbar1).GetProperties(Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
-            If GetType(DevExpress.XtraBars.BarItem).IsAssignableFrom(pi.PropertyType) OrElse GetType(DevExpress.XtraBars.PopupMenu).IsAssignableFrom(pi.PropertyType) Then pi.SetValue(Nothing, Nothing)
-        Next
+        ' The configuration of an earlier test of the process is forgotten, as in a new process.
         configuration.PROFILSCollection = Nothing
         If Not blnConfiguration Then Return
 
@@ -123,6 +119,11 @@ Public Class Installation
     ''' </summary>
     Public Function Demarrer(ByVal modules As Action(Of AccesNumeroSerie), ByVal reponse As Func(Of Form, Boolean), Optional ByVal strArgument As String = Nothing) As Repondeur
         Dim r As New Repondeur(reponse, 120)
+        ' The toolbar's items of an earlier start are forgotten, as in a new process: the new main
+        ' window makes them again.
+        For Each pi As Reflection.PropertyInfo In GetType(Toolbar1).GetProperties(Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+            If GetType(DevExpress.XtraBars.BarItem).IsAssignableFrom(pi.PropertyType) OrElse GetType(DevExpress.XtraBars.PopupMenu).IsAssignableFrom(pi.PropertyType) Then pi.SetValue(Nothing, Nothing)
+        Next
         Try
             ' Main's head
             Internet.ActivationTLS()
