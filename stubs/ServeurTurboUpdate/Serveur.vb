@@ -10,6 +10,10 @@
 '   "NOK::<ms to wait>::<position>" while it waits, "ARRET" when the updates are stopped
 '   (Arret). "termine=true" frees the client's place ("OK").
 ' - liste_maj.php?numero_serie= : the current version's Liste_MAJ.XML.
+' - /se2/liste_MAJ.php : the list of the versions published, newest first, as the suite's ? > Liste
+'   des mises à jour reads it (its server is bpeuro.ini [Internet] ServeurWeb): a TURBOUPDATE row a
+'   version folder, with its VERSION and its EVOLUTIONS (the version's Evolutions.txt, when published),
+'   in Latin-1.
 ' - accueil.php?numero_serie= : the home page data of the suite (010's home page,
 '   TurboDLL.Acceuil.recupAccueilXml), <dossier>/accueil.XML as it is published there, signed;
 '   404 when absent.
@@ -109,6 +113,9 @@ Public Class Serveur
                     Else
                         Envoyer(contexte, File.ReadAllBytes(liste), "text/xml")
                     End If
+                Case "/se2/liste_maj.php"
+                    ' In Latin-1, a byte a character, as the suite reads the page.
+                    Envoyer(contexte, Encoding.GetEncoding("iso-8859-1").GetBytes(ListeDesVersions()), "text/xml; charset=iso-8859-1")
                 Case "/accueil.php"
                     Dim accueil As String = Path.Combine(Dossier, "accueil.XML")
                     If Not File.Exists(accueil) Then
@@ -133,6 +140,21 @@ Public Class Serveur
             End Try
         End Try
     End Sub
+
+    Private Function ListeDesVersions() As String
+        Dim liste As New XElement("LISTE_MAJ")
+        Dim versions = From d In Directory.GetDirectories(Dossier)
+                       Let nom = Path.GetFileName(d)
+                       Where nom <> "" AndAlso nom.All(Function(c) Char.IsDigit(c))
+                       Order By Decimal.Parse(nom) Descending
+                       Select d
+        For Each dossierVersion As String In versions
+            Dim evolutions As String = Path.Combine(dossierVersion, "Evolutions.txt")
+            liste.Add(New XElement("TURBOUPDATE", New XElement("VERSION", Path.GetFileName(dossierVersion)),
+                                   New XElement("EVOLUTIONS", If(File.Exists(evolutions), File.ReadAllText(evolutions), ""))))
+        Next
+        Return liste.ToString()
+    End Function
 
     Private Function EtatFileAttente(ByVal q As Specialized.NameValueCollection, ByVal Version As String) As String
         Dim serie As String = q("numero_serie")
