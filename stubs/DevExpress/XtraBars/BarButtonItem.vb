@@ -37,6 +37,7 @@ Namespace DevExpress.XtraBars
                 Return mDropDownControl
             End Get
             Set(ByVal value As Object)
+                If TypeOf mDropDownControl Is PopupMenu AndAlso DirectCast(mDropDownControl, PopupMenu).BoutonProprietaire Is Me Then DirectCast(mDropDownControl, PopupMenu).BoutonProprietaire = Nothing
                 mDropDownControl = value
                 If TypeOf value Is PopupMenu Then DirectCast(value, PopupMenu).BoutonProprietaire = Me
                 RefreshHosts()
