@@ -106,7 +106,7 @@ Partial Module Toolbar1
     ''' Creates every toolbar item declared in this module (the Friend WithEvents bbi/bsi/bci items
     ''' and the pum popup menus) in the main form's bar manager, under the field's name. An item
     ''' takes the caption and SuperToolTip of the longest action name (Nouveau, Imprimer, Tout,
-    ''' PreparerRemise...) its name ends with. A pum popup menu belongs to the bsi item of the same
+    ''' PreparerRemise...) its name ends with. A pum popup menu belongs to the bsi (or bbi) item of the same
     ''' name, shown as its drop-down, and holds the items whose names go on from that name (Tout,
     ''' ElementSelectionne, SupprimerClient...); every other item is a link of barBarreDOutil,
     ''' hidden until ToolbarModifierToolbar shows the ones of the selected node.
@@ -168,10 +168,12 @@ Partial Module Toolbar1
         Dim lstSousElements As New List(Of String)
         For Each paire As KeyValuePair(Of String, PopupMenu) In dicMenus
             Dim objBouton As BarItem = Nothing
-            If dicElements.TryGetValue("bsiBarreDOutil" & paire.Key, objBouton) AndAlso TypeOf objBouton Is BarButtonItem Then
+            ' A bbi item of that name (Supprimer > fichier, remise...) keeps its own click beside
+            ' the arrow of its drop-down.
+            If (dicElements.TryGetValue("bsiBarreDOutil" & paire.Key, objBouton) OrElse dicElements.TryGetValue("bbiBarreDOutil" & paire.Key, objBouton)) AndAlso TypeOf objBouton Is BarButtonItem Then
                 With CType(objBouton, BarButtonItem)
                     .ButtonStyle = BarButtonStyle.DropDown
-                    .ActAsDropDown = True
+                    .ActAsDropDown = objBouton.Name.StartsWith("bsi")
                     .DropDownControl = paire.Value
                 End With
             End If

@@ -448,16 +448,17 @@ Public Class TransmissionTests
             Sub()
                 Using inst As New Installation()
                     Dim strJournal As String = ProgrammeDeTransmission(inst)
-                    Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "RalreRex.ini"))
                     Try
                         Dim strFichier As String = RemiseDeVirements(inst)
-                        ' The signing book: one signature of the profile COMPTA for every file; the mails go through Outlook.
+                        ' The signing book: one signature of the profile COMPTA for every file; the mails go
+                        ' through Outlook (MailDefaut 0, as Paramétrage général writes it).
                         Executer(Path.Combine(inst.Donnees, "SE_ETEW.accdb"),
                                  "INSERT INTO PARAPHEUR (ACTIF, ENVOI_MODE_T) VALUES (True, 0)",
                                  "INSERT INTO SIGN_PROFIL (PROFIL_SE, DROITS_S, MONTANT_SIMPLE_SIGNATURE, MONTANT_DOUBLE_SIGNATURE, ADRESSEMAIL) VALUES ('" & Installation.PROFIL & "', True, 0, 0, 'signataire@societe-essai.fr')",
                                  "INSERT INTO SIGN_SERVICE (SOC_CODE, DOS_CODE, TYPE_OPERATION, MONTANT, NB_SIGNATAIRES, MODE) VALUES (0, 0, 'TOUS', 0, 1, 'PANIER')",
                                  "INSERT INTO SIGN_PANIER (ID_SERVICE, PROFIL_SE, PLAFOND) VALUES (1, '" & Installation.PROFIL & "', 0)")
-                        ini.EcrireINI("GENERAL", "MailDefaut", "False")
+                        Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "bpeuro.ini"))
+                        ini.EcrireINI("GENERAL", "MailDefaut", "0")
                         ' Outlook's folders lie in the user's data folder: here the test's.
                         Environment.SetEnvironmentVariable("XDG_DATA_HOME", inst.Racine)
                         Dim strErreur As String = Nothing
@@ -495,7 +496,6 @@ Public Class TransmissionTests
                         Assert.Contains("un fichier de remise de Virements Domestiques est en attente de votre signature.", strCourriel)
                     Finally
                         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Nothing)
-                        ini.SupprimeINI("GENERAL", "MailDefaut")
                         RetirerProgrammeDeTransmission(inst)
                     End Try
                 End Using
