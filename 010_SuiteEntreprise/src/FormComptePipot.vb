@@ -316,7 +316,7 @@ Public Class FormComptePipot
         ' Single quotes are doubled so the title and bank name can be embedded in SQL string
         ' literals.
         strRequete = strRequete + _
-            "VALUES ( " + _
+            "VALUES ( " & _
             TransformeCInt(Me.LookUpEditSociete.EditValue) & _
             ", ' ', '" & Me.txtIntitule.Text.Trim().Replace("'", "''") & "','" & Me.TextEditBanque.Text.Trim().Replace("'", "''") & "', ' ', "
 

@@ -1,5 +1,43 @@
-''' <summary>The company module: a new company, then its bank account, through the toolbar's New.</summary>
+''' <summary>
+''' The company module (companies, bank, currency and free accounts, their reports), the conversion
+''' of the companies into beneficiaries and the currency rates, through the main window.
+''' </summary>
 Public Class SocieteTests
+
+    Private Const CB As String = "30004"
+    Private Const CG As String = "00123"
+    Private Const COMPTE As String = "00012345678"
+
+    Private Shared Function Connexion(ByVal inst As Installation, ByVal strBase As String) As OleDbConnection
+        Dim cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase))
+        cnx.Open()
+        Return cnx
+    End Function
+
+    Private Shared Sub Executer(ByVal inst As Installation, ByVal strBase As String, ByVal ParamArray strRequetes As String())
+        Using cnx As OleDbConnection = Connexion(inst, strBase)
+            For Each strRequete As String In strRequetes
+                Using cmd As OleDbCommand = cnx.CreateCommand()
+                    cmd.CommandText = strRequete
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+
+    Private Shared Function Lire(ByVal inst As Installation, ByVal strBase As String, ByVal strRequete As String) As DataTable
+        Dim dt As New DataTable
+        Using cnx As OleDbConnection = Connexion(inst, strBase), da As New OleDbDataAdapter(strRequete, cnx)
+            da.Fill(dt)
+        End Using
+        Return dt
+    End Function
+
+    ''' <summary>A bank account of the company in euros, with its RIB (DOS_TYPE 2).</summary>
+    Private Shared Function InsererCompte(ByVal strSociete As String, ByVal strIntitule As String) As String
+        Return "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_TYPE, DOS_INTITULE, DOS_BANQUE, DOS_AGENCE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
+            "SELECT SOC_CODE, '2', '" & strIntitule & "', 'BANQUE ESSAI', 'PARIS BASTILLE', '" & CB & "', '" & CG & "', '" & COMPTE & "', '" & TurboDLL.General.GeneralControlerRib(CB & CG & COMPTE & "00") & "', 'EUR', 'FR', 2 FROM SOCIETE WHERE SOC_NOM = '" & strSociete & "'"
+    End Function
 
     <Fact>
     Public Sub NouvelleSociete_PuisNouveauCompteBancaire_EnregistrentSocieteEtDomiciliation()
@@ -81,6 +119,185 @@ Public Class SocieteTests
                         Assert.Equal("BNPAFRPPXXX", CStr(comptes.Rows(0)("DOS_BIC")))
                         Assert.Equal("EUR", CStr(comptes.Rows(0)("DOS_DEVISE")))
                     End Using
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SocieteEtCompteModifies_PuisSupprimes_AvecLesOperationsDuCompte_SocieteSansNomRefusee()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Executer(inst, "SE_SOCW.accdb", InsererCompte(Installation.SOCIETE, "COMPTE ESSAI"))
+                    ' The account's operations: an entry of its statements, a SEPA transfer remittance.
+                    Executer(inst, "SE_RELW.accdb", "INSERT INTO ECRITURE (DOS_CODE, ECR_LIBELLE, ECR_MONTANT) VALUES (1, 'VIREMENT RECU ESSAI', 250)")
+                    Executer(inst, "SE_SEPA_CT.accdb", "INSERT INTO REMISE_CT (DOS_CODE, SOC_CODE) VALUES (1, 1)", "INSERT INTO CREDIT_TRANSFERT (RECT_NUM, BENEF_CODE) VALUES (1, 'DURAND')")
+                    Dim strNomRefuse As String = Nothing
+                    Dim intSocietesApresRefus As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.Releve = True
+                            modules.SEPACreditTransfert = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then
+                                ' Yes to the deletions; no new company once the last one is gone.
+                                f.DialogResult = If(Repondeur.TexteMessage(f).StartsWith("Voulez-vous supprimer"), DialogResult.Yes, DialogResult.No)
+                                Return True
+                            End If
+                            If TypeOf f Is FormException Then Throw New Exception(DirectCast(f, FormException).RichTextBoxInfos.Text)
+                            If TypeOf f Is FormSociete Then
+                                Dim frm As FormSociete = DirectCast(f, FormSociete)
+                                ' The name emptied: the form's message, the form stays, nothing written.
+                                frm.txtRaisonSociale.Text = ""
+                                frm.txtAdresse1.Text = "5 AVENUE FOCH"
+                                frm.txtnumCodePostal.Text = "69006"
+                                frm.txtVille.Text = "LYON"
+                                frm.txtNumeroSiret.Text = "73282932000074"
+                                frm.btnEnregistrer.PerformClick()
+                                strNomRefuse = CStr(Lire(inst, "SE_SOCW.accdb", "SELECT SOC_NOM FROM SOCIETE WHERE SOC_VILLE IS NULL").Rows(0)(0))
+                                frm.txtRaisonSociale.Text = "SOCIETE RENOMMEE"
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormCompte Then
+                                Dim frm As FormCompte = DirectCast(f, FormCompte)
+                                frm.txtIntitule.Text = "COMPTE RENOMME"
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' Sociétés: Modifier; Comptes bancaires: Modifier; Sociétés: Supprimer (refused while
+                            ' it has an account); Comptes bancaires: Supprimer; Sociétés: Supprimer.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSOC
+                                Toolbar1.bbiBarreDOutilSocieteSocieteModifier.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SOCComptesBancaires.Links(0)
+                                Toolbar1.bbiBarreDOutilSocieteComptesBancairesModifier.Links(0).PerformClick()
+                                Dim comptes As DataTable = Lire(inst, "SE_SOCW.accdb", "SELECT SOC_NOM, SOC_VILLE, DOS_INTITULE FROM SOCIETE, DOMICILIATION_SOCIETE WHERE SOCIETE.SOC_CODE = DOMICILIATION_SOCIETE.SOC_CODE")
+                                Assert.Equal("SOCIETE RENOMMEE", CStr(comptes.Rows(0)("SOC_NOM")))
+                                Assert.Equal("LYON", CStr(comptes.Rows(0)("SOC_VILLE")))
+                                Assert.Equal("COMPTE RENOMME", CStr(comptes.Rows(0)("DOS_INTITULE")))
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SOCSociete.Links(0)
+                                Toolbar1.bbiBarreDOutilSocieteSocieteSupprimer.Links(0).PerformClick()
+                                intSocietesApresRefus = Lire(inst, "SE_SOCW.accdb", "SELECT SOC_CODE FROM SOCIETE").Rows.Count
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SOCComptesBancaires.Links(0)
+                                Toolbar1.bbiBarreDOutilSocieteComptesBancairesSupprimer.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SOCSociete.Links(0)
+                                Toolbar1.bbiBarreDOutilSocieteSocieteSupprimer.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Equal(Installation.SOCIETE, strNomRefuse)
+                    Assert.Equal(1, intSocietesApresRefus)
+                    Assert.Equal({"Veuillez saisir la raison sociale du bénéficiaire.",
+                                  "Cette société ne peut pas être supprimée : elle a encore des comptes bancaires. Supprimez d'abord ses comptes.",
+                                  "Voulez-vous supprimer ce compte bancaire ?", "Voulez-vous supprimer cette société ?"}, r.Messages.Take(4).ToArray())
+                    Assert.Equal(0, Lire(inst, "SE_SOCW.accdb", "SELECT SOC_CODE FROM SOCIETE").Rows.Count)
+                    Assert.Equal(0, Lire(inst, "SE_SOCW.accdb", "SELECT DOS_CODE FROM DOMICILIATION_SOCIETE").Rows.Count)
+                    Assert.Equal(0, Lire(inst, "SE_RELW.accdb", "SELECT ECR_NUM FROM ECRITURE").Rows.Count)
+                    Assert.Equal(0, Lire(inst, "SE_SEPA_CT.accdb", "SELECT RECT_NUM FROM REMISE_CT").Rows.Count)
+                    Assert.Equal(0, Lire(inst, "SE_SEPA_CT.accdb", "SELECT RECT_NUM FROM CREDIT_TRANSFERT").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ComptesDevisesEtComptesLibres_CreesPuisModifies_CompteSansApplicationRefuse()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Executer(inst, "SE_PaysDevise.accdb",
+                        "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('EURO', 'EUR', 2, 1)",
+                        "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('DOLLAR US', 'USD', 2, 0.9)",
+                        "INSERT INTO PAYS (DEV_INTITULE_PAYS, DEV_ISO_PAYS, ID_DEVISE) VALUES ('FRANCE', 'FR', 1)")
+                    ' The free accounts' node shows when RalreRex.ini says so ([GENERAL] CompteLibre).
+                    Dim strIni As String = Path.Combine(inst.Programme, "RalreRex.ini")
+                    Dim strIniAvant As String = File.ReadAllText(strIni)
+                    Call New TurboDLL.GestionDesFichiersIni.GestionFichierIni(strIni).EcrireINI("GENERAL", "CompteLibre", "True")
+                    Dim intComptesApresRefus As Integer = -1
+                    Dim intLignesDevises As Integer = -1
+                    Dim r As Repondeur
+                    Try
+                        r = inst.Demarrer(
+                            Sub(modules) modules.Releve = True,
+                            Function(f)
+                                ' No server to preselect for the account's operations (6206).
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                                If TypeOf f Is FormException Then Throw New Exception(DirectCast(f, FormException).RichTextBoxInfos.Text)
+                                If TypeOf f Is FormCompteDevise Then
+                                    Dim frm As FormCompteDevise = DirectCast(f, FormCompteDevise)
+                                    If frm.txtIntitule.Text = "" Then
+                                        ' A USD account at a French bank, its IBAN typed; no application ticked first.
+                                        frm.txtIntitule.Text = "COMPTE DOLLARS"
+                                        frm.cboDevise.SelectedValue = "USD"
+                                        frm.cboCodePaysBanque.SelectedValue = "FR"
+                                        frm.cbosBanque.Text = "BANQUE ESSAI"
+                                        Dim i As Integer = 0
+                                        For Each t As Control In {frm.txtIban1, frm.txtIban2, frm.txtIban3, frm.txtIban4, frm.txtIban5, frm.txtIban6, frm.txtIban7, frm.txtIban8}
+                                            t.Text = {"FR", "76", "3000", "4001", "2300", "0123", "4567", "843"}(i)
+                                            i += 1
+                                        Next
+                                        frm.btnEnregistrer.PerformClick()
+                                        intComptesApresRefus = Lire(inst, "SE_SOCW.accdb", "SELECT DOS_CODE FROM DOMICILIATION_SOCIETE").Rows.Count
+                                        frm.chkReleve.Checked = True
+                                    Else
+                                        frm.txtIntitule.Text = "COMPTE USD"
+                                    End If
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormComptePipot Then
+                                    Dim frm As FormComptePipot = DirectCast(f, FormComptePipot)
+                                    If frm.txtIntitule.Text = "" Then
+                                        frm.txtIntitule.Text = "CAISSE"
+                                        frm.TextEditBanque.Text = "COFFRE"
+                                        frm.SpinEditSolde.EditValue = 150D
+                                    Else
+                                        frm.txtIntitule.Text = "CAISSE CENTRALE"
+                                    End If
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                ' Comptes devises: Nouveau, Modifier; Comptes libres: Nouveau, Modifier.
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgSOC
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_SOCComptesDevises.Links(0)
+                                    Toolbar1.bbiBarreDOutilSocieteComptesEnDevisesNouveau.Links(0).PerformClick()
+                                    intLignesDevises = DataGrid1.gvFrame2SocieteComptesEnDevises.RowCount
+                                    Toolbar1.bbiBarreDOutilSocieteComptesEnDevisesModifier.Links(0).PerformClick()
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_SOCComptesLibres.Links(0)
+                                    Toolbar1.bbiBarreDOutilSocieteComptesLibresNouveau.Links(0).PerformClick()
+                                    Toolbar1.bbiBarreDOutilSocieteComptesLibresModifier.Links(0).PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                    Finally
+                        File.WriteAllText(strIni, strIniAvant)
+                    End Try
+                    Assert.Equal(0, intComptesApresRefus)
+                    Assert.Equal("Veuillez cocher au moins une application rattachée au compte.", r.Messages(0))
+                    Assert.Equal(1, intLignesDevises)
+
+                    Dim comptes As DataTable = Lire(inst, "SE_SOCW.accdb", "SELECT DOS_CODE, DOS_TYPE, DOS_INTITULE, DOS_BANQUE, DOS_DEVISE, DOS_IBAN, DOS_CB, DOS_COMPTE FROM DOMICILIATION_SOCIETE ORDER BY DOS_CODE")
+                    Assert.Equal(2, comptes.Rows.Count)
+                    Assert.Equal({"1", "COMPTE USD", "BANQUE ESSAI", "USD", "FR7630004001230001234567843", "30004", "00012345678"},
+                                 {"DOS_TYPE", "DOS_INTITULE", "DOS_BANQUE", "DOS_DEVISE", "DOS_IBAN", "DOS_CB", "DOS_COMPTE"}.Select(Function(c) CStr(comptes.Rows(0)(c))).ToArray())
+                    Assert.Equal({"3", "CAISSE CENTRALE", "COFFRE", "EUR"},
+                                 {"DOS_TYPE", "DOS_INTITULE", "DOS_BANQUE", "DOS_DEVISE"}.Select(Function(c) CStr(comptes.Rows(1)(c))).ToArray())
+                    ' Both are statement accounts; the free one has its opening statement of 150.
+                    Assert.Equal(2, Lire(inst, "SE_SOCW.accdb", "SELECT DOS_CODE FROM NO_EMETTEUR WHERE APPL_CODE = 'TRVW'").Rows.Count)
+                    Dim releves As DataTable = Lire(inst, "SE_RELW.accdb", "SELECT DOS_CODE, REL_SOLDE_FIN FROM RELEVE")
+                    Assert.Equal(1, releves.Rows.Count)
+                    Assert.Equal(CInt(comptes.Rows(1)("DOS_CODE")), CInt(releves.Rows(0)("DOS_CODE")))
+                    Assert.Equal(150.0, CDbl(releves.Rows(0)("REL_SOLDE_FIN")))
                 End Using
             End Sub)
     End Sub
