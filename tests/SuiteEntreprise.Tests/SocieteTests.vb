@@ -302,4 +302,59 @@ Public Class SocieteTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ConversionDesSocietesEnBeneficiaires_CreeLesBeneficiairesDeVirement_SelectionVideRefusee()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Executer(inst, "SE_SOCW.accdb",
+                        "INSERT INTO SOCIETE (SOC_NOM, SOC_AD1, SOC_CP, SOC_VILLE, SOC_CODEPAYS) VALUES ('FILIALE NORD', '3 RUE DU PORT', '59000', 'LILLE', 'FR')",
+                        InsererCompte("FILIALE NORD", "COMPTE LILLE"))
+                    Dim intBenefsApresRefus As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Virement = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormException Then Throw New Exception(DirectCast(f, FormException).RichTextBoxInfos.Text)
+                            If TypeOf f Is FormConvComptesEnBeneficiaires Then
+                                Dim frm As FormConvComptesEnBeneficiaires = DirectCast(f, FormConvComptesEnBeneficiaires)
+                                ' A selection of companies with none selected, then all the companies.
+                                frm.radSelectionSocietes.Checked = True
+                                frm.btnEnregistrer.PerformClick()
+                                intBenefsApresRefus = Lire(inst, "SE_VIRW.accdb", "SELECT ID_BENEF FROM BENEFICIAIRE").Rows.Count
+                                frm.radToutesSocietes.Checked = True
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user picks the company in the main window, then Utilitaires > Conversion des
+                            ' sociétés en bénéficiaires.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.kcbFrame1Societes.SelectedIndex = m.kcbFrame1Societes.FindStringExact(Installation.SOCIETE)
+                                ComboSociete.ComboSociete_kcbFrame1Societes_SelectionChangeCommitted(m.kcbFrame1Societes, EventArgs.Empty)
+                                m.bbiMainMenuUtilitairesConversionDesSocieteesEnBeneficiaires.PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Equal(0, intBenefsApresRefus)
+                    Assert.Equal("Veuillez sélectionner au moins une société.", r.Messages(0))
+                    Assert.Contains("Bénéficiaires créés : 1", r.Messages(1))
+                    Assert.Contains("Comptes créés : 1", r.Messages(1))
+
+                    ' FILIALE NORD, with its account, is a beneficiary of SOCIETE ESSAI's transfers, in the
+                    ' group CPT A CPT; SOCIETE ESSAI, without an account, is not.
+                    Dim benefs As DataTable = Lire(inst, "SE_VIRW.accdb", "SELECT BENEFICIAIRE.ID_BENEF, BENEF_RS, BENEF_VILLE, SOC_CODE FROM BENEFICIAIRE, SOCIETE_BENEFICIAIRE WHERE BENEFICIAIRE.ID_BENEF = SOCIETE_BENEFICIAIRE.ID_BENEF")
+                    Assert.Equal(1, benefs.Rows.Count)
+                    Assert.Equal("FILIALE NORD", CStr(benefs.Rows(0)("BENEF_RS")))
+                    Assert.Equal("LILLE", CStr(benefs.Rows(0)("BENEF_VILLE")))
+                    Assert.Equal(CInt(Lire(inst, "SE_SOCW.accdb", "SELECT SOC_CODE FROM SOCIETE WHERE SOC_NOM = '" & Installation.SOCIETE & "'").Rows(0)(0)), CInt(benefs.Rows(0)("SOC_CODE")))
+                    Dim comptes As DataTable = Lire(inst, "SE_VIRW.accdb", "SELECT DOB_AGENCE, DOB_CB, DOB_CG, DOB_COMPTE, BENEF_REPERE FROM DOMICILIATION_BENEFICIAIRE, REPERE_BENEFICIAIRE WHERE DOMICILIATION_BENEFICIAIRE.DOB_CODE = REPERE_BENEFICIAIRE.DOB_CODE AND DOMICILIATION_BENEFICIAIRE.ID_BENEF = " & CInt(benefs.Rows(0)("ID_BENEF")))
+                    Assert.Equal({"COMPTE LILLE", CB, CG, COMPTE, "CPT A CPT"}, comptes.Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
 End Class
