@@ -77,7 +77,10 @@ Module CoursDevise1
   Public Function UpdateDevises() As Boolean
 
     Try
-      Dim xmlData As String = Internet.OpenUrl("http://www.ecb.europa.eu/stats/eurofxref/eurofxref-daily.xml")
+      ' The address of the daily file of rates: RalreRex.ini [INTERNET] CoursDevise, the central
+      ' bank's file when the key is missing.
+      Dim strAdresse As String = New GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\RalreRex.ini").LireINI("INTERNET", "CoursDevise", "http://www.ecb.europa.eu/stats/eurofxref/eurofxref-daily.xml")
+      Dim xmlData As String = Internet.OpenUrl(strAdresse)
       If xmlData IsNot Nothing Then
 
         Dim xmlDoc As New Xml.XmlDocument

@@ -8,6 +8,14 @@ Public Class SocieteTests
     Private Const CG As String = "00123"
     Private Const COMPTE As String = "00012345678"
 
+    ''' <summary>The ECB daily file of the test (made-up rates of one day): units of currency for one euro.</summary>
+    Private Const FICHIER_BCE As String = "<?xml version=""1.0"" encoding=""UTF-8""?>" & vbLf &
+        "<gesmes:Envelope xmlns:gesmes=""http://www.gesmes.org/xml/2002-08-01"" xmlns=""http://www.ecb.int/vocabulary/2002-08-01/eurofxref"">" & vbLf &
+        "<gesmes:subject>Reference rates</gesmes:subject>" & vbLf &
+        "<gesmes:Sender><gesmes:name>European Central Bank</gesmes:name></gesmes:Sender>" & vbLf &
+        "<Cube><Cube time='2026-03-02'><Cube currency='USD' rate='1.25'/><Cube currency='GBP' rate='0.8'/></Cube></Cube>" & vbLf &
+        "</gesmes:Envelope>"
+
     Private Shared Function Connexion(ByVal inst As Installation, ByVal strBase As String) As OleDbConnection
         Dim cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase))
         cnx.Open()
@@ -37,6 +45,14 @@ Public Class SocieteTests
     Private Shared Function InsererCompte(ByVal strSociete As String, ByVal strIntitule As String) As String
         Return "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_TYPE, DOS_INTITULE, DOS_BANQUE, DOS_AGENCE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_DEVISE, DOS_CODEPAYS, DOS_NBDECIMALE) " &
             "SELECT SOC_CODE, '2', '" & strIntitule & "', 'BANQUE ESSAI', 'PARIS BASTILLE', '" & CB & "', '" & CG & "', '" & COMPTE & "', '" & TurboDLL.General.GeneralControlerRib(CB & CG & COMPTE & "00") & "', 'EUR', 'FR', 2 FROM SOCIETE WHERE SOC_NOM = '" & strSociete & "'"
+    End Function
+
+    ''' <summary>The text of the report that the print preview shows.</summary>
+    Private Shared Function TexteApercu(ByVal f As Form) As String
+        Using ms As New MemoryStream
+            DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem.ExportToText(ms)
+            Return Text.Encoding.UTF8.GetString(ms.ToArray())
+        End Using
     End Function
 
     <Fact>
@@ -353,6 +369,111 @@ Public Class SocieteTests
                     Assert.Equal(CInt(Lire(inst, "SE_SOCW.accdb", "SELECT SOC_CODE FROM SOCIETE WHERE SOC_NOM = '" & Installation.SOCIETE & "'").Rows(0)(0)), CInt(benefs.Rows(0)("SOC_CODE")))
                     Dim comptes As DataTable = Lire(inst, "SE_VIRW.accdb", "SELECT DOB_AGENCE, DOB_CB, DOB_CG, DOB_COMPTE, BENEF_REPERE FROM DOMICILIATION_BENEFICIAIRE, REPERE_BENEFICIAIRE WHERE DOMICILIATION_BENEFICIAIRE.DOB_CODE = REPERE_BENEFICIAIRE.DOB_CODE AND DOMICILIATION_BENEFICIAIRE.ID_BENEF = " & CInt(benefs.Rows(0)("ID_BENEF")))
                     Assert.Equal({"COMPTE LILLE", CB, CG, COMPTE, "CPT A CPT"}, comptes.Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CoursDeDevises_LusDuFichierBCE_ModifiesALaMain_EtImprimes_SiteIndisponibleSignale()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Executer(inst, "SE_PaysDevise.accdb",
+                        "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('DOLLAR US', 'USD', 4, 1)",
+                        "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('LIVRE STERLING', 'GBP', 4, 1)",
+                        "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('FRANC SUISSE', 'CHF', 4, 1)")
+                    ' The bank's site on this machine: out of service at the first request, then its file.
+                    Dim intPort As Integer
+                    Dim libre As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+                    libre.Start()
+                    intPort = CType(libre.LocalEndpoint, Net.IPEndPoint).Port
+                    libre.Stop()
+                    Dim intRequetes As Integer = 0
+                    Dim strChemin As String = Nothing
+                    Dim site As New Net.HttpListener()
+                    site.Prefixes.Add("http://127.0.0.1:" & intPort & "/")
+                    site.Start()
+                    Dim filSite As New Threading.Thread(
+                        Sub()
+                            Try
+                                While True
+                                    Dim ctx As Net.HttpListenerContext = site.GetContext()
+                                    intRequetes += 1
+                                    strChemin = ctx.Request.Url.AbsolutePath
+                                    If intRequetes = 1 Then
+                                        ctx.Response.StatusCode = 503
+                                    Else
+                                        Dim b As Byte() = Text.Encoding.UTF8.GetBytes(FICHIER_BCE)
+                                        ctx.Response.OutputStream.Write(b, 0, b.Length)
+                                    End If
+                                    ctx.Response.Close()
+                                End While
+                            Catch ex As Exception
+                                ' The site closed.
+                            End Try
+                        End Sub) With {.IsBackground = True}
+                    filSite.Start()
+                    ' RalreRex.ini: the refresh button shown, the address of the rates' file.
+                    Dim strIni As String = Path.Combine(inst.Programme, "RalreRex.ini")
+                    Dim strIniAvant As String = File.ReadAllText(strIni)
+                    Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(strIni)
+                    ini.EcrireINI("GENERAL", "MajCoursDevise", "True")
+                    ini.EcrireINI("INTERNET", "CoursDevise", "http://127.0.0.1:" & intPort & "/stats/eurofxref/eurofxref-daily.xml")
+                    Dim strTauxApresPanne As String = Nothing
+                    Dim strGrille As String = Nothing
+                    Dim strApercu As String = Nothing
+                    Dim r As Repondeur
+                    Try
+                        r = inst.Demarrer(
+                            Sub(modules)
+                            End Sub,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormException Then Throw New Exception(DirectCast(f, FormException).RichTextBoxInfos.Text)
+                                If TypeOf f Is FormImpressionDevExpress Then
+                                    strApercu = TexteApercu(f)
+                                    f.Close()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormModifCoursDevises Then
+                                    Dim frm As FormModifCoursDevises = DirectCast(f, FormModifCoursDevises)
+                                    frm.SimpleButtonMajCours.PerformClick()
+                                    strTauxApresPanne = String.Join(" ", frm.DataTableDevise.Rows.Cast(Of DataRow)().Select(Function(l) l("DEV_ISO_DEVISE") & "=" & l("DEV_TAUX")))
+                                    frm.SimpleButtonMajCours.PerformClick()
+                                    strGrille = String.Join(" ", frm.DataTableDevise.Rows.Cast(Of DataRow)().Select(Function(l) l("DEV_ISO_DEVISE") & "=" & l("DEV_TAUX")))
+                                    frm.btnImpressionCoursDeDevise.PerformClick()
+                                    ' The Swiss franc's rate typed in the grid, then saved.
+                                    frm.GridViewDevise.SetRowCellValue(frm.GridViewDevise.LocateByValue("DEV_ISO_DEVISE", "CHF"), "DEV_TAUX", 0.95)
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                ' Paramétrage > Cours de devises.
+                                Try
+                                    DirectCast(f, Mainform).bbiMainMenuParametragesCoursDeDevises.PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                    Finally
+                        site.Close()
+                        File.WriteAllText(strIni, strIniAvant)
+                    End Try
+                    Assert.Equal("/stats/eurofxref/eurofxref-daily.xml", strChemin)
+                    Assert.Equal({"Problème lors de la mise à jour des cours des devises.", "Les cours des devises ont été mis à jour."}, r.Messages.ToArray())
+                    Assert.Equal("CHF=1 GBP=1 USD=1", strTauxApresPanne)
+                    ' The file gives units for one euro: the suite keeps euros for one unit.
+                    Assert.Equal("CHF=1 GBP=1,25 USD=0,8", strGrille)
+                    Assert.Contains("Cours des devises", strApercu)
+                    Assert.Matches("USD +02/03/2026 +DOLLAR US +0,8000", strApercu)
+                    Assert.Matches("GBP +02/03/2026 +LIVRE STERLING +1,2500", strApercu)
+
+                    Dim devises As DataTable = Lire(inst, "SE_PaysDevise.accdb", "SELECT DEV_ISO_DEVISE, DEV_TAUX, DEV_DATE_MAJ FROM DEVISE ORDER BY DEV_ISO_DEVISE")
+                    Assert.Equal({"CHF", "GBP", "USD"}, devises.Rows.Cast(Of DataRow)().Select(Function(l) CStr(l("DEV_ISO_DEVISE"))).ToArray())
+                    Assert.Equal({0.95, 1.25, 0.8}, devises.Rows.Cast(Of DataRow)().Select(Function(l) CDbl(l("DEV_TAUX"))).ToArray())
+                    Assert.Equal(DBNull.Value, devises.Rows(0)("DEV_DATE_MAJ"))
+                    Assert.Equal(New Date(2026, 3, 2), CDate(devises.Rows(2)("DEV_DATE_MAJ")))
                 End Using
             End Sub)
     End Sub
