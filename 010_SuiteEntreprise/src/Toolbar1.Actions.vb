@@ -20,7 +20,8 @@ Partial Module Toolbar1
         "ApercuAvantImpression", "ApercuAvantImpresssion", "ApercuAvantImpressionTout", "ApercuAvantImpressionElementSelectionne",
         "Imprimer", "ImprimerTout", "ImprimerElementSelectionne",
         "CopierVers", "Graphique", "Echeancier", "Rapprochement", "VirEqui", "PlacementExce", "ValidationRapprochement",
-        "PersoLettreMigration", "PersoLettreNotification", "TicketSignature", "RepresenterDRE", "AjouterUnePieceJointe"}
+        "PersoLettreMigration", "PersoLettreNotification", "TicketSignature", "RepresenterDRE", "AjouterUnePieceJointe",
+        "ApercuRIBEmetteur"}
 
     ''' <summary>
     ''' The shared click of the toolbar: BarManagerMainform.ItemClick hands it the clicks of
@@ -167,6 +168,9 @@ Partial Module Toolbar1
                 Impression.ImpressionApercu(False)
             Case "ApercuAvantImpressionElementSelectionne"
                 Impression.ImpressionApercu(True)
+            Case "ApercuRIBEmetteur"
+                ' The RIB of the selected account of the company (XR_SOC_RIB).
+                Impression.ImpressionApercu(True, "RIBEMETTEUR")
             Case "Imprimer", "ImprimerTout"
                 Impression.ImpressionDirecte(False)
             Case "ImprimerElementSelectionne"

@@ -478,4 +478,55 @@ Public Class SocieteTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApercuDesSocietesEtComptes_EtDuRIBEmetteur()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Executer(inst, "SE_SOCW.accdb",
+                        "UPDATE SOCIETE SET SOC_AD1 = '12 RUE DES LILAS', SOC_CP = '75011', SOC_VILLE = 'PARIS', SOC_SIRET = '73282932000074'",
+                        InsererCompte(Installation.SOCIETE, "COMPTE COURANT"),
+                        "UPDATE DOMICILIATION_SOCIETE SET DOS_TYPE = '1', DOS_IBAN = 'FR7630004001230001234567843', DOS_BIC = 'BNPAFRPPXXX'")
+                    Dim apercus As New List(Of String)
+                    Dim vus As New HashSet(Of Object)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormException Then Throw New Exception(DirectCast(f, FormException).RichTextBoxInfos.Text)
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' One preview window serves every preview: it is asked again when it shows again,
+                                ' with the printing system of its new report.
+                                If vus.Add(DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem) Then apercus.Add(TexteApercu(f))
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' Sociétés: Aperçu avant impression; Comptes bancaires: Aperçu RIB émetteur.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSOC
+                                Toolbar1.bbiBarreDOutilSocieteSocieteApercuAvantImpression.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SOCComptesBancaires.Links(0)
+                                Toolbar1.bbiBarreDOutilSocieteComptesBancairesApercuRIBEmetteur.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Equal(2, apercus.Count)
+                    Assert.Contains("Liste des Comptes Bancaires pour la société", apercus(0))
+                    Assert.Contains("Siret :  73282932000074", apercus(0))
+                    Assert.Matches("PARIS BASTILLE +COMPTE COURANT +30004 00123 00012345678 43", apercus(0))
+                    Assert.Contains("TOTAL : 1 compte pour la société SOCIETE ESSAI", apercus(0))
+                    Assert.Contains("Relevé d'identité bancaire", apercus(1))
+                    Assert.Matches("30004 +00123 +00012345678 +43", apercus(1))
+                    Assert.Contains("BIC - SWIFT : BNPAFRPPXXX", apercus(1))
+                    Assert.Contains("IBAN : FR76 3000 4001 2300 0123 4567", apercus(1))
+                    Assert.Contains("Titulaire du compte : SOCIETE ESSAI", apercus(1))
+                End Using
+            End Sub)
+    End Sub
+
 End Class
