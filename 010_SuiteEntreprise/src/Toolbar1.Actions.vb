@@ -21,7 +21,8 @@ Partial Module Toolbar1
         "ApercuDeTousLesReleves", "ApercuDuReleveSelectionne", "ApercuAvantImpressionDetail",
         "Imprimer", "ImprimerTout", "ImprimerElementSelectionne",
         "CopierVers", "Graphique", "Echeancier", "Rapprochement", "VirEqui", "PlacementExce", "ValidationRapprochement",
-        "PersoLettreMigration", "PersoLettreNotification", "TicketSignature", "RepresenterDRE", "AjouterUnePieceJointe"}
+        "PersoLettreMigration", "PersoLettreNotification", "TicketSignature", "RepresenterDRE", "AjouterUnePieceJointe",
+        "ApercuRIBEmetteur"}
 
     ''' <summary>
     ''' The shared click of the toolbar: BarManagerMainform.ItemClick hands it the clicks of
@@ -176,6 +177,9 @@ Partial Module Toolbar1
                 Impression.ImpressionApercu(False)
             Case "ApercuAvantImpressionElementSelectionne", "ApercuDuReleveSelectionne", "ApercuAvantImpressionDetail"
                 Impression.ImpressionApercu(True)
+            Case "ApercuRIBEmetteur"
+                ' The RIB of the selected account of the company (XR_SOC_RIB).
+                Impression.ImpressionApercu(True, "RIBEMETTEUR")
             Case "Imprimer", "ImprimerTout"
                 Impression.ImpressionDirecte(False)
             Case "ImprimerElementSelectionne"
