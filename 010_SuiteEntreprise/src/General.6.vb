@@ -121,7 +121,7 @@ Partial Module General
             End While
 
             If strTexteAFormater.Length >= 1 Then
-                strTexteFormate &= " " & strTexteAFormater
+                strTexteFormate &= strTexteAFormater
             End If
         End If
 

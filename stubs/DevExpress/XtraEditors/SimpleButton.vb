@@ -61,6 +61,31 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
+        ' A button with a DialogResult gives it to its modal form, then raises Click: .NET's form
+        ' closes on it after the handlers (its modal loop sees it), Mono's as soon as it is set,
+        ' before them. The result is kept on the form here, the handlers run, then the form closes
+        ' on the result they left (None keeps it open), as on Windows.
+        Protected Overrides Sub OnClick(ByVal e As EventArgs)
+            Dim f As Form = FindForm()
+            Dim resultat As DialogResult = DialogResult
+            If resultat = DialogResult.None OrElse f Is Nothing OrElse Not f.Modal Then
+                MyBase.OnClick(e)
+                Return
+            End If
+            Dim blnFermeture As Boolean = False
+            Dim fermeture As ComponentModel.CancelEventHandler = Sub(o, args) blnFermeture = True
+            GetType(Form).GetField("dialog_result", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, resultat)
+            DialogResult = DialogResult.None
+            AddHandler f.Closing, fermeture
+            Try
+                MyBase.OnClick(e)
+            Finally
+                RemoveHandler f.Closing, fermeture
+                DialogResult = resultat
+            End Try
+            If Not blnFermeture AndAlso f.Modal AndAlso f.DialogResult <> DialogResult.None Then f.DialogResult = f.DialogResult
+        End Sub
+
         Private Sub mAppearance_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles mAppearance.Changed
             mAppearance.ApplyTo(Me)
             If mAppearance.Image IsNot Nothing Then Image = mAppearance.Image
