@@ -27,20 +27,20 @@ Partial Public Class FormVirementInternational
     Private blnActiverEventCboLeave As Boolean
     Private blnActiverEventCboSelectChanged As Boolean
     ''' <summary>
-    ''' Both arrays stay Nothing until they are assigned. Reading Length or an index before then
-    ''' throws NullReferenceException.
+    ''' donnees stays Nothing until SauvegarderDonnees fills it. donneesBase holds the 44 fields of
+    ''' a blank new transfer in SauvegarderDonnees' order (amount "0", the check boxes False).
     ''' </summary>
     Private donnees() As String
-    Private donneesBase() As String
+    Private donneesBase() As String = {"", "", "", "", "", "", "", "", "", False, "", "", "", "", "", "", "", "", "0", "", "", "", "", "", "", "", False, "", "", "", "", "", "", False, "", "", "", False, "", "", "", "", "", ""}
     ''' <summary>
-    ''' These Integer fields read 0 until they are set, so an id of 0 cannot be told apart from one
-    ''' that was never assigned.
+    ''' -1 means no record: a new transfer, no beneficiary, account or bank chosen yet, and (the
+    ''' last one) no beneficiary to choose at load, as in edit mode.
     ''' </summary>
-    Dim intIdVir As Integer 'id du virement à modifier
-    Dim intIdBenef As Integer 'id du bénéficiaire choisit
-    Dim intIdCompte As Integer 'id du compte choisit
-    Dim intIdBanque As Integer 'id de la banque choisie
-    Dim intIdBenefPreremplissage As Integer  'Utiliser pour empêcher de supprimer un bénéficiaire en modification, à patir de la page mes virements
+    Dim intIdVir As Integer = -1 'id du virement à modifier
+    Dim intIdBenef As Integer = -1 'id du bénéficiaire choisit
+    Dim intIdCompte As Integer = -1 'id du compte choisit
+    Dim intIdBanque As Integer = -1 'id de la banque choisie
+    Dim intIdBenefPreremplissage As Integer = -1 'Utiliser pour empêcher de supprimer un bénéficiaire en modification, à patir de la page mes virements
     ''' <summary>
     ''' These Boolean flags start False, so anything that depends on them stays off until a flag is
     ''' set to True.
@@ -68,7 +68,11 @@ Partial Public Class FormVirementInternational
     Dim blnMajBanque As Boolean
     Dim blnRemplirCombo As Boolean  'Remplir la cbo
 
-    Dim strDonneesVirInt() As String
+    ''' <summary>
+    ''' The second page's values (0 to 13, see PreRemplirChampsVirement): Nothing for a field not
+    ''' loaded, and the flags of the currency purchase (3) and of the intermediary bank (7) False.
+    ''' </summary>
+    Dim strDonneesVirInt() As String = {Nothing, Nothing, Nothing, False, Nothing, Nothing, Nothing, False, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing}
 
 
     ''' <summary>

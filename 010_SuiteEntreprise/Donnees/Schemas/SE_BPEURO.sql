@@ -67,3 +67,11 @@ INSERT INTO CODE_PAYS (FOR_CODE, FOR_LIBELLE, FOR_UE, FOR_EEE, FOR_LONGUEUR) VAL
 INSERT INTO CODE_PAYS (FOR_CODE, FOR_LIBELLE, FOR_UE, FOR_EEE, FOR_LONGUEUR) VALUES ('NO', 'NORVEGE', False, True, 15);
 -- The CFONB 160 transfer types (operation code of the 03 records) that Préparer la remise offers.
 INSERT INTO TYPE_VIREMENT (TYV_CODE, TYV_LIBELLE) VALUES ('02', 'Virements ordinaires');
+-- The international transfers' codes (CFONB 320) that their forms list and that the settings' defaults name: economic code 010, charges 13, 14 (shared, the default) and 15, settlement 0 (a transfer; 1 and 2, the cheques, are written without account).
+INSERT INTO CODE_ECONOMIQUE (CODE, LIBELLE) VALUES ('010', 'Marchandises');
+INSERT INTO CODE_FRAIS (CODE, LIBELLE) VALUES ('13', 'Frais à la charge du donneur d''ordre');
+INSERT INTO CODE_FRAIS (CODE, LIBELLE) VALUES ('14', 'Frais partagés');
+INSERT INTO CODE_FRAIS (CODE, LIBELLE) VALUES ('15', 'Frais à la charge du bénéficiaire');
+INSERT INTO CODE_REGLEMENT (CODE, LIBELLE) VALUES ('0', 'Virement');
+INSERT INTO CODE_REGLEMENT (CODE, LIBELLE) VALUES ('1', 'Chèque remis au donneur d''ordre');
+INSERT INTO CODE_REGLEMENT (CODE, LIBELLE) VALUES ('2', 'Chèque envoyé au bénéficiaire');
