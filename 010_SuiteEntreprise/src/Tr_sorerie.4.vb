@@ -191,6 +191,12 @@ Partial Module Trésorerie
                 DevExpress.XtraEditors.XtraMessageBox.Show("Erreur lors de l'enregistrement des rapprochements effectués : " & strResultatEnregistrement, "Erreur lors de l'enregistrement des rapprochements", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 Return False
             Else
+                ' The reconciliations about to be made are printed first when the settings ask for
+                ' it (Edition de confirmation avant validation).
+                If CBool(fichierIni.LireINI("Releves", "EditionConfirmationRappro", "False")) AndAlso dtOperationsEffectuees.Rows.Count > 0 Then
+                    Impression.gfrmImpressionDevExpress = New FormImpressionDevExpress
+                    Impression.gfrmImpressionDevExpress.ShowPreview(Impression.CreerReportDocumentREL_RapproEffectues(dtOperationsEffectuees))
+                End If
                 ' Balances are recomputed for every bank code collected while the statements were
                 ' built.
                 TurboDLL.Releve.ReleveActiverCalculSoldes(listDOS_CODE)
