@@ -20,7 +20,7 @@ Partial Module Toolbar1
         "ApercuAvantImpression", "ApercuAvantImpresssion", "ApercuAvantImpressionTout", "ApercuAvantImpressionElementSelectionne",
         "ApercuDeTousLesReleves", "ApercuDuReleveSelectionne",
         "Imprimer", "ImprimerTout", "ImprimerElementSelectionne",
-        "CopierVers", "Graphique", "Echeancier", "Rapprochement", "VirEqui", "PlacementExce", "ValidationRapprochement",
+        "CopierVers", "Graphique", "Echeancier", "Rapprochement", "VirEqui", "PlacementExce", "ValidationRapprochement", "Validation", "PropositionParDefaut",
         "PersoLettreMigration", "PersoLettreNotification", "TicketSignature", "RepresenterDRE", "AjouterUnePieceJointe"}
 
     ''' <summary>
@@ -198,6 +198,16 @@ Partial Module Toolbar1
                 General.CinematiqueTresorerie(General.EtapeTresorerie.PlacementOPCVM)
             Case "ValidationRapprochement"
                 Trésorerie.ValidationRapprochement()
+            Case "Validation", "PropositionParDefaut"
+                ' The balancing transfers validated, then (as for the proposal by default) the
+                ' proposals made again on the balances their entries give.
+                If strAction = "Validation" AndAlso Trésorerie.ValidationVirementsEquilibrage() = 0 Then Exit Select
+                If Releve.ReleveGenerationNecessaire() Then
+                    Using frm As New FormAttenteUtilisateur(ListeModule.ModuleReleve.REL_TABLEAU_DE_TRESORERIE_DETAILLE, False)
+                        frm.ShowDialog()
+                    End Using
+                End If
+                DataGrid1.DatagridRemplirRafraichirDatagrid(Nothing)
             Case "PersoLettreMigration"
                 DebitDirect.ModificationLettreMigration()
             Case "PersoLettreNotification"

@@ -5,7 +5,7 @@ Imports TurboDLL.AccesModules
 ''' <summary>
 ''' The treasury pieces that the grids, the detail frame and the forms call: the detail of the
 ''' balancing transfer proposed (emitter and receiver, their balances and the overdraft warning)
-''' and its recalculation after an amount is typed, the history of the balancing transfers done,
+''' and its recalculation after an amount is typed, their validation, the history of the balancing transfers done,
 ''' the detail of a surplus placement and the balances of the placement accounts after the
 ''' placements, the letters of a term deposit, and the checksum a rewritten payment file is known
 ''' by.
@@ -130,6 +130,93 @@ Partial Module Trésorerie
         Next
         StatusBar.StatusBarChangerTexte(CStr(intNb) & " " & TurboDLL.General.Traduire("virement(s) d'équilibrage effectué(s) pour un total de") & " " & TurboDLL.General.FormaterMontant(CStr(decTotal), 2) & " EUR", Nothing, Nothing, False, False)
     End Sub
+
+
+    ''' <summary>
+    ''' Validation of the balancing transfers proposed (the rows of the grid shown, with an amount
+    ''' and an operation allowed): each treasury (V.S.O.T.) or ordinary transfer is issued as a
+    ''' waiting transfer of the emitting account's company to the receiving account (Virement >
+    ''' En attente, remitted from there); every one gives the two accounts their forecast entries
+    ''' (the emitter's debit, the receiver's credit) and is kept in the history (VIR_EQUI_HISTO,
+    ''' the group's pivot with its balances before and after, the other account with its own).
+    ''' Returns the number of transfers validated.
+    ''' </summary>
+    Public Function ValidationVirementsEquilibrage() As Integer
+        If DataViewVirementsEquilibrage Is Nothing Then Return 0
+        Dim objBdd = ListeModule.ModuleReleve.BDD()
+        Dim pivotVirements As New Pivot.Pivot
+        Dim pivotEcritures As New Pivot.Pivot With {.FichierPivot = New Pivot.Fichier}
+        Dim remiseEcritures As New Pivot.Remise
+        pivotEcritures.FichierPivot.ListOfRemise.Add(remiseEcritures)
+        Dim lstComptes As New List(Of String)
+        Dim intNb As Integer = 0
+        For Each drv As DataRowView In DataViewVirementsEquilibrage
+            Dim decMontant As Decimal = TurboDLL.General.TransformeCDec(drv("MONTANT"), 0)
+            Dim strType As String = TurboDLL.General.TransformeCStr(drv("TYPE_OPE"), False, True)
+            If decMontant <= 0 OrElse strType = "Aucune opération" Then Continue For
+            Dim strEmetteur As String = drv("DOS_CODE_EMETTEUR").ToString
+            Dim strDest As String = drv("DOS_CODE_DEST").ToString
+            Dim strNature As String = If(strType = "Virement normal", "02", CStr(Pivot.Nature.VirementDeFondParDefaut))
+            If strType <> "Virement SEPA" Then
+                If pivotVirements.FichierPivot Is Nothing Then
+                    Dim fichier As Pivot.Fichier = Nothing
+                    InitialisationFichierPivot(strEmetteur, fichier)
+                    pivotVirements.FichierPivot = fichier
+                End If
+                Dim remise As New Pivot.Remise
+                remise.DomiciliationBancaireEmetteur.BBAN = TurboDLL.General.TransformeCStr(BaseDeDonnees.RecupererDonneeChamp(objBdd, "VIR_EQUI", "DOS_RIB", "DOS_CODE = " & CInt(strEmetteur), ""), False, True)
+                remise.DomiciliationBancaireEmetteur.CodeDomiciliation = strEmetteur
+                remise.ListOfTransaction.Add(TransactionEquilibrage(strDest, drv("NOM_CPT_DEST").ToString, decMontant, strNature))
+                remise.ListOfTransaction(0).DomiciliationBancaireDestinataire.BBAN = TurboDLL.General.TransformeCStr(BaseDeDonnees.RecupererDonneeChamp(objBdd, "VIR_EQUI", "DOS_RIB", "DOS_CODE = " & CInt(strDest), ""), False, True)
+                pivotVirements.FichierPivot.ListOfRemise.Add(remise)
+            End If
+            remiseEcritures.ListOfTransaction.Add(TransactionEquilibrage(strDest, drv("NOM_CPT_DEST").ToString, decMontant, strNature))
+            remiseEcritures.ListOfTransaction.Add(TransactionEquilibrage(strEmetteur, drv("NOM_CPT_EMETTEUR").ToString, -decMontant, strNature))
+
+            ' The group's pivot receives (SENS_OPE 1) or sends; without a pivot the emitter stands for it.
+            Dim blnVersPivot As Boolean = drv("TYPE_EQUI").ToString = "CPT_PIVOT" AndAlso drv("SENS_OPE").ToString = "1"
+            Dim objPivot() As Object = {drv("DOS_CODE_EMETTEUR"), drv("NOM_CPT_EMETTEUR"), drv("SOLDE_VALEUR_PREV_EMETTEUR"), drv("SOLDE_APRES_EQUI_EMETTEUR")}
+            Dim objEsclave() As Object = {drv("DOS_CODE_DEST"), drv("NOM_CPT_DEST"), drv("SOLDE_VALEUR_PREV"), drv("SOLDE_APRES_EQUI")}
+            If blnVersPivot Then
+                Dim objEchange() As Object = objPivot
+                objPivot = objEsclave
+                objEsclave = objEchange
+            End If
+            BaseDeDonnees.ExecuterRequete("INSERT INTO VIR_EQUI_HISTO (ID_GROUPE, TYPE_EQUI, DOS_DATE, DOS_CODE_PIVOT, DOS_CODE_ESCLAVE, DOS_INTITULE_PIVOT, DOS_INTITULE_ESCLAVE, DOS_TYPE_OPE, DOS_MONTANT, DOS_SENS, " &
+                                          "DOS_SOLDE_INITIAL_PIVOT, DOS_SOLDE_APRES_EQUI_PIVOT, DOS_SOLDE_INITIAL_ESCLAVE, DOS_SOLDE_APRES_EQUI_ESCLAVE) VALUES (@P1, @P2, @P3, @P4, @P5, @P6, @P7, @P8, @P9, @P10, @P11, @P12, @P13, @P14)",
+                                          objBdd, True, Nothing, True, -1, New List(Of SqlParameter) From {
+                                              New SqlParameter("@P1", TurboDLL.General.TransformeCInt(drv("ID_GROUPE"), -1)), New SqlParameter("@P2", "VIR_EQUI_" & drv("TYPE_EQUI").ToString),
+                                              New SqlParameter("@P3", Today), New SqlParameter("@P4", CInt(objPivot(0))), New SqlParameter("@P5", CInt(objEsclave(0))),
+                                              New SqlParameter("@P6", objPivot(1).ToString), New SqlParameter("@P7", objEsclave(1).ToString), New SqlParameter("@P8", strType),
+                                              New SqlParameter("@P9", decMontant), New SqlParameter("@P10", TurboDLL.General.TransformeCInt(drv("SENS_OPE"), 0)),
+                                              New SqlParameter("@P11", TurboDLL.General.TransformeCDec(objPivot(2), 0)), New SqlParameter("@P12", TurboDLL.General.TransformeCDec(objPivot(3), 0)),
+                                              New SqlParameter("@P13", TurboDLL.General.TransformeCDec(objEsclave(2), 0)), New SqlParameter("@P14", TurboDLL.General.TransformeCDec(objEsclave(3), 0))})
+            For Each strCompte As String In {strEmetteur, strDest}
+                If Not lstComptes.Contains(strCompte) Then lstComptes.Add(strCompte)
+            Next
+            intNb += 1
+        Next
+        If intNb = 0 Then Return 0
+
+        If pivotVirements.FichierPivot IsNot Nothing Then pivotVirements.ToVirementEnAttente()
+        BaseDeDonnees.ExecuterTransaction(pivotEcritures.ToEcrituresPrevisionelles(), objBdd)
+        TurboDLL.Releve.ReleveActiverCalculSoldes(lstComptes)
+        Return intNb
+    End Function
+
+    ''' <summary>A balancing transfer of today to an account (its code), "VIREMENT EQUILIBRAGE" referenced "VIR EQUI".</summary>
+    Private Function TransactionEquilibrage(ByVal strDosCode As String, ByVal strIntitule As String, ByVal decMontant As Decimal, ByVal strNature As String) As Pivot.TransactionInformation
+        Dim transaction As New Pivot.TransactionInformation
+        transaction.Destinataire.Nom = strIntitule
+        transaction.DomiciliationBancaireDestinataire.CodeDomiciliation = strDosCode
+        transaction.DomiciliationBancaireDestinataire.Devise = "EUR"
+        transaction.Montant = decMontant
+        transaction.Nature = strNature
+        transaction.Libelle = "VIREMENT EQUILIBRAGE"
+        transaction.Reference = "VIR EQUI"
+        transaction.DateEcheance = Today
+        Return transaction
+    End Function
 
 #End Region
 

@@ -67,6 +67,71 @@ Public Class TresorerieTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub GroupeDeComptesAvecPivot_VirementsDEquilibrageProposesDesSoldes_ValidesEnAttenteEtHistorique()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE PIVOT", "00011111111", 1000)
+                    CreerCompte(inst, "COMPTE FILIALE", "00022222222", 300)
+                    CreerCompte(inst, "COMPTE DEBITEUR", "00033333333", -200)
+                    Dim lstGroupes As New List(Of String)
+                    Dim lstPropositions As New List(Of String)
+                    Dim lstHistorique As New List(Of String)
+                    Dim intGroupesSansNom As Integer = -1
+                    Dim intPropositionsApres As Integer = -1
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            ' The user makes the group of the three accounts around the pivot.
+                            Ouvrir(m, m.nbi_TresoGroupeDeCompte)
+                            Toolbar1.bbiBarreDOutilTresorerieGroupeDeCompteNouveau.Links(0).PerformClick()
+                            For i As Integer = 0 To DataGrid1.gvFrame2TresorerieGroupeCompte.RowCount - 1
+                                Dim dr As DataRow = DataGrid1.gvFrame2TresorerieGroupeCompte.GetDataRow(i)
+                                lstGroupes.Add(String.Join(" ", dr("GROUP_NAME"), dr("TYPE_EQUI"), dr("DOS_INTITULE"), dr("NB_COMPTE")))
+                            Next
+                            ' The transfers proposed from the balances, then validated.
+                            Ouvrir(m, m.nbi_TresoVirementsEquilibrage)
+                            For Each d As DataRowView In Trésorerie.DataViewVirementsEquilibrage
+                                lstPropositions.Add(String.Join(" ", d("NOM_CPT_EMETTEUR"), d("NOM_CPT_DEST"), d("MONTANT"), d("TYPE_OPE"), d("SOLDE_APRES_EQUI_EMETTEUR"), d("SOLDE_APRES_EQUI")))
+                            Next
+                            Toolbar1.bbiBarreDOutilTresorerieVirementsEquilibrageValidation.Links(0).PerformClick()
+                            intPropositionsApres = Trésorerie.DataViewVirementsEquilibrage.Count
+                            Ouvrir(m, m.nbi_TresoHistoVirEqui)
+                            For i As Integer = 0 To DataGrid1.gvFrame2TresorerieHistoriqueVirementEquilibrage.RowCount - 1
+                                Dim dr As DataRow = DataGrid1.gvFrame2TresorerieHistoriqueVirementEquilibrage.GetDataRow(i)
+                                If dr IsNot Nothing Then lstHistorique.Add(String.Join(" ", dr("DOS_INTITULE_PIVOT"), dr("DOS_INTITULE_ESCLAVE"), dr("DOS_MONTANT"), dr("DOS_SOLDE_APRES_EQUI_PIVOT")))
+                            Next
+                        End Sub,
+                        Function(f)
+                            If TypeOf f IsNot FormSelectionCompteGroupe Then Return False
+                            ' Its accounts and pivot chosen, OK first without a name.
+                            Dim frm As FormSelectionCompteGroupe = DirectCast(f, FormSelectionCompteGroupe)
+                            For i As Integer = 0 To frm.clbComptes.Items.Count - 1
+                                frm.clbComptes.SetItemChecked(i, True)
+                            Next
+                            frm.cboPivot.SelectedIndex = frm.cboPivot.FindStringExact("COMPTE PIVOT")
+                            frm.sbOK.PerformClick()
+                            intGroupesSansNom = Lire(inst, "SELECT ID FROM GROUPE_EQUILIBRAGE").Rows.Count
+                            frm.txtNom.Text = "GROUPE ESSAI"
+                            frm.sbOK.PerformClick()
+                            Return True
+                        End Function)
+
+                    Assert.Equal(0, intGroupesSansNom)
+                    Assert.Equal({"GROUPE ESSAI CPT_PIVOT COMPTE PIVOT 3"}, lstGroupes.ToArray())
+                    ' The subsidiary's surplus goes up to the pivot, which tops the debtor up to its floor (0).
+                    Assert.Equal({"COMPTE FILIALE COMPTE PIVOT 300 V.S.O.T. (Vir. Trésorerie) 0 1100", "COMPTE PIVOT COMPTE DEBITEUR 200 V.S.O.T. (Vir. Trésorerie) 1100 0"}, lstPropositions.ToArray())
+                    ' Made: the waiting transfers of the company, the accounts' forecasts, and nothing left to propose.
+                    Assert.Equal({"COMPTE PIVOT 300 VIREMENT EQUILIBRAGE 30004 00123 00011111111", "COMPTE DEBITEUR 200 VIREMENT EQUILIBRAGE 30004 00123 00033333333"},
+                                 Lire(inst, "SELECT VIR_RS, VIR_MONTANT, VIR_LIBELLE, VIR_CB, VIR_CG, VIR_COMPTE FROM VIREMENT", "SE_VIRW.accdb").Rows.Cast(Of DataRow).Select(Function(d) String.Join(" ", d.ItemArray)).ToArray())
+                    Assert.Equal({"1 300", "2 -300", "3 200", "1 -200"}, Lire(inst, "SELECT DOS_CODE, ECR_MONTANT_TRANSMIS FROM ECRITURE WHERE ECR_PREV = True ORDER BY ECR_NUM").Rows.Cast(Of DataRow).Select(Function(d) String.Join(" ", d.ItemArray)).ToArray())
+                    Assert.Equal(0, intPropositionsApres)
+                    ' Kept in their history.
+                    Assert.Equal({"COMPTE PIVOT COMPTE FILIALE 300 1100", "COMPTE PIVOT COMPTE DEBITEUR 200 1100"}, lstHistorique.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>
     ''' An account of the test company (RIB of the test bank), open to the treasury transfers
     ''' (GTVW) and the statements (TRVW), with one statement closed yesterday at the balance given,
@@ -133,6 +198,7 @@ Public Class TresorerieTests
                 modules.Rapprochement = True
                 modules.Placement_OPCVM = True
                 modules.Virements_Equilibrage = True
+                modules.Virement = True
             End Sub,
             Function(f)
                 If Repondeur.EstMessage(f) Then f.DialogResult = reponseMessages : Return True
@@ -148,6 +214,7 @@ Public Class TresorerieTests
                     f.Close()
                     Return False
                 End If
+                If f.GetType().Name.StartsWith("FormAttente") OrElse TypeOf f Is FormChargement Then Return False
                 If TypeOf f IsNot Mainform Then Return autres IsNot Nothing AndAlso autres(f)
                 Try
                     actions(DirectCast(f, Mainform))

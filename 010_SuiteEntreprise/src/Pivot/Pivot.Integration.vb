@@ -119,7 +119,7 @@ Namespace Pivot
                         Dim strDomiciliation As String = TurboDLL.General.TransformeCStr(TurboDLL.BaseDeDonnees.RecupererDonneeChamp(bdd,
                             If(blnVirements, "DOMICILIATION_BENEFICIAIRE", "DOMICILIATION_DESTINATAIRE"), strPrefixe & "_CODE",
                             If(blnVirements, "ID_BENEF = ", "ID_DEST = ") & CLng(strId) & " AND " & strPrefixe & "_CB = " & Sql(strCB) & " AND " & strPrefixe & "_CG = " & Sql(strCG) & " AND " & strPrefixe & "_COMPTE = " & Sql(strCompte), ""), True)
-                        If strDomiciliation Is Nothing Then
+                        If strDomiciliation = "" Then
                             strDomiciliation = If(blnVirements, transaction.CreationDomiciliationBeneficiaireVirement(strId, strAgence), transaction.CreationDomiciliationDestinatairePrelevement(strId, strAgence))
                         Else
                             strAgence = TurboDLL.General.TransformeCStr(TurboDLL.BaseDeDonnees.RecupererDonneeChamp(bdd, If(blnVirements, "DOMICILIATION_BENEFICIAIRE", "DOMICILIATION_DESTINATAIRE"),
