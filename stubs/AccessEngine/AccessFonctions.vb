@@ -107,7 +107,7 @@ Friend Class AccessFonctions
                 ' A text stored in a number column: Access reads it by the regional settings.
                 Dim dblNombre As Double
                 Dim strNombre As String = EnTexte(a(0)).Trim()
-                If Double.TryParse(strNombre, NumberStyles.Float, CultureInfo.CurrentCulture, dblNombre) OrElse Double.TryParse(strNombre, NumberStyles.Float, Invariant, dblNombre) Then Return dblNombre
+                If Double.TryParse(strNombre, NumberStyles.Float Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture, dblNombre) OrElse Double.TryParse(strNombre, NumberStyles.Float, Invariant, dblNombre) Then Return dblNombre
                 Return a(0)
             Case "CCUR", "CDEC" : Return Math.Round(EnDouble(a(0)), 4, MidpointRounding.ToEven)
             Case "CBOOL" : Return If(EstVrai(a(0)), -1L, 0L)

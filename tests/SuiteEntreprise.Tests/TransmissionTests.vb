@@ -453,7 +453,7 @@ Public Class TransmissionTests
                         ' The signing book: one signature of the profile COMPTA for every file; the mails go
                         ' through Outlook (MailDefaut 0, as Paramétrage général writes it).
                         Executer(Path.Combine(inst.Donnees, "SE_ETEW.accdb"),
-                                 "INSERT INTO PARAPHEUR (ACTIF, ENVOI_MODE_T) VALUES (True, 0)",
+                                 "UPDATE PARAPHEUR SET ACTIF = True, ENVOI_MODE_T = 0",
                                  "INSERT INTO SIGN_PROFIL (PROFIL_SE, DROITS_S, MONTANT_SIMPLE_SIGNATURE, MONTANT_DOUBLE_SIGNATURE, ADRESSEMAIL) VALUES ('" & Installation.PROFIL & "', True, 0, 0, 'signataire@societe-essai.fr')",
                                  "INSERT INTO SIGN_SERVICE (SOC_CODE, DOS_CODE, TYPE_OPERATION, MONTANT, NB_SIGNATAIRES, MODE) VALUES (0, 0, 'TOUS', 0, 1, 'PANIER')",
                                  "INSERT INTO SIGN_PANIER (ID_SERVICE, PROFIL_SE, PLAFOND) VALUES (1, '" & Installation.PROFIL & "', 0)")
