@@ -59,6 +59,9 @@ Partial Class FormAttenteUtilisateur3
                     ExportIntegre.gthThreadExportManager.Start()
             End Select
         ElseIf strMode = "MAINTENANCE_BASES" Then
+            ' The maintenance asks its question (69684) first: the timer, which closes the window
+            ' while it has no job, waits for the answer.
+            TimerMain.Stop()
             General.threadClsMaintenanceBases = General.InitialisationThreadMaintenanceBase()
             ProgressBarMain.Properties.Maximum = General.threadClsMaintenanceBases.NbModule
             travail = AddressOf General.threadClsMaintenanceBases.ThreadLoop
@@ -68,6 +71,7 @@ Partial Class FormAttenteUtilisateur3
             DataGrid1.threadManager = New Thread(travail) With {.IsBackground = True}
             DataGrid1.threadManager.Start()
         End If
+        TimerMain.Start()
     End Sub
 
 End Class

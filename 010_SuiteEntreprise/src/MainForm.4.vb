@@ -274,9 +274,10 @@ Partial Public Class Mainform
 
             'Compactage avec access de la base turbo.mdb
             If gintActiverCompressionBase = 1 Then
-                ' The counter is reset to 1 only after a successful compaction.
+                ' The counter is reset to 1 only after a successful compaction, in bpeuro.ini where
+                ' CompacterBase counts the starts.
                 If (CompacterBase() = True) Then
-                    ComptLog.EcrireINI("GENERAL", "NbAvantCompactage", CStr(1))
+                    General.GBPEuroIni.EcrireINI("GENERAL", "NbAvantCompactage", CStr(1))
                 End If
             End If
 

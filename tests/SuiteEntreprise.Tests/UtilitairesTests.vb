@@ -1,0 +1,228 @@
+''' <summary>The utilities: scheduled tasks, maintenance of the bases, conversions, the other programs, printing and export.</summary>
+Public Class UtilitairesTests
+
+    ''' <summary>
+    ''' Starts the suite with the transfer modules, does the user's actions on the main window, then
+    ''' closes it; the other windows go to the answer given (message boxes: OK unless it answers).
+    ''' </summary>
+    Private Shared Function Essayer(ByVal inst As Installation, ByVal actions As Action(Of Mainform), ByVal autres As Func(Of Form, Boolean)) As Repondeur
+        Dim strErreur As String = Nothing
+        Dim r As Repondeur = inst.Demarrer(
+            Sub(modules)
+                modules.Virement = True
+                modules.Releve = True
+                modules.Transmission = True
+            End Sub,
+            Function(f)
+                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                If TypeOf f Is FormDemandeMdp Then
+                    ' With profiles, the login of the test's profile.
+                    Dim frm As FormDemandeMdp = DirectCast(f, FormDemandeMdp)
+                    frm.cboUtilisateurs.EditValue = Installation.PROFIL
+                    frm.txtMDP.Text = Installation.MOT_DE_PASSE
+                    frm.btnOK.PerformClick()
+                    Return True
+                End If
+                If TypeOf f IsNot Mainform Then
+                    If autres(f) Then Return True
+                    If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                    Return False
+                End If
+                Try
+                    actions(DirectCast(f, Mainform))
+                Finally
+                    f.Close()
+                End Try
+                Return True
+            End Function)
+        Assert.True(strErreur Is Nothing, strErreur)
+        Return r
+    End Function
+
+    ''' <summary>Writes in a base of the data folder, as another program or workstation would.</summary>
+    Private Shared Sub Executer(ByVal inst As Installation, ByVal strBase As String, ByVal strSql As String)
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase))
+            cnx.Open()
+            Using cmd As New OleDbCommand(strSql, cnx)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Lire(ByVal inst As Installation, ByVal strBase As String, ByVal strSql As String) As DataTable
+        Dim dt As New DataTable
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase))
+            cnx.Open()
+            Using da As New OleDbDataAdapter(strSql, cnx)
+                da.Fill(dt)
+            End Using
+        End Using
+        Return dt
+    End Function
+
+    <Fact>
+    Public Sub TachesPlanifiees_CreationModificationSuppression_EcriventLeBatchEtLaTache()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(blnGestionDesProfils:=True)
+                    ' The scheduler stand-in keeps its tasks in the user's data folder: the test's own.
+                    Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(inst.Racine, "share"))
+                    Executer(inst, "SE_ETEW.accdb", "INSERT INTO SCENARIO (NOM_SCENARIO, PROGRAM) VALUES ('Releves du matin', 'ETEBAC')")
+                    Executer(inst, "SE_ETEW.accdb", "INSERT INTO OPERATION (NOM_OPERATION, NOM_FICHIER, SENS_TRANSFERT) VALUES ('RECEPTION RELEVES', 'RELEVES.OPE', 'R')")
+                    Dim strVirements As String = Path.Combine(inst.Racine, "Remises", "VIR01.VIR")
+                    Dim intFiches As Integer
+                    Dim lignes As New List(Of String)
+                    Try
+                        Dim r As Repondeur = Essayer(inst,
+                            Sub(m) m.bbiMainMenuUtilitairesCreationBatch.PerformClick(),
+                            Function(f)
+                                If Repondeur.EstMessage(f) AndAlso Repondeur.TexteMessage(f).StartsWith("Supprimer la tâche") Then f.DialogResult = DialogResult.Yes : Return True
+                                If TypeOf f Is FormGestionTachesPlanifiees Then
+                                    ' The user creates four tasks, changes the backup's time, then deletes the conversion.
+                                    Dim frm As FormGestionTachesPlanifiees = DirectCast(f, FormGestionTachesPlanifiees)
+                                    For i As Integer = 1 To 4
+                                        frm.sbNouveau.PerformClick()
+                                    Next
+                                    For h As Integer = 0 To frm.GridView1.RowCount - 1
+                                        lignes.Add(CStr(frm.GridView1.GetRowCellValue(h, "Nom")) & " : " & CStr(frm.GridView1.GetRowCellValue(h, "Type")))
+                                    Next
+                                    frm.GridView1.FocusedRowHandle = frm.GridView1.LocateByValue("Nom", "TurboSEv2 SAUVEGARDE DU SOIR")
+                                    frm.sbModifier.PerformClick()
+                                    frm.GridView1.FocusedRowHandle = frm.GridView1.LocateByValue("Nom", "TurboSEv2 CONVERSION DES VIREMENTS")
+                                    frm.sbDelete.PerformClick()
+                                    frm.sbOK.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormAjoutModificationTachesPlanifiees Then
+                                    Dim frm As FormAjoutModificationTachesPlanifiees = DirectCast(f, FormAjoutModificationTachesPlanifiees)
+                                    intFiches += 1
+                                    Select Case intFiches
+                                        Case 1
+                                            frm.cboAction.SelectedIndex = 5
+                                            frm.txtIntituleTache.Text = "SAUVEGARDE DU SOIR"
+                                        Case 2
+                                            ' Every scenario is ticked for a new task.
+                                            frm.cboAction.SelectedIndex = 0
+                                            frm.txtIntituleTache.Text = "SCENARIO DU MATIN"
+                                        Case 3
+                                            ' The statements' operation (return), then their integration.
+                                            frm.cboAction.SelectedIndex = 3
+                                            frm.txtIntituleTache.Text = "RELEVES"
+                                            frm.chkOperationSensRetour.Checked = True
+                                            frm.clbOperations.CheckAll()
+                                            frm.chkOperationIntegrationAuto.Checked = True
+                                        Case 4
+                                            frm.cboAction.SelectedIndex = 1
+                                            frm.txtIntituleTache.Text = "CONVERSION DES VIREMENTS"
+                                            frm.chkConversionFichier.Checked = True
+                                            frm.sbConversionFileFrom.Text = strVirements
+                                        Case Else
+                                            frm.teLancementTache.EditValue = New DateTime(2030, 1, 1, 22, 30, 0)
+                                    End Select
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormLoginMotDePasseWindows Then
+                                    Dim frm As FormLoginMotDePasseWindows = DirectCast(f, FormLoginMotDePasseWindows)
+                                    frm.TextEdit1.Text = "comptable"
+                                    frm.TextEdit2.Text = "Windows1"
+                                    frm.sbOK.PerformClick()
+                                    Return True
+                                End If
+                                Return False
+                            End Function)
+
+                        Assert.Equal(5, intFiches)
+                        Assert.Equal({"Tache correctement insérée", "Tache correctement insérée", "Tache correctement insérée", "Tache correctement insérée", "Tache correctement mise à jour"}, r.Messages.Take(5).ToArray())
+                        ' The list: each task with the kind read back from its batch. (The conversion's
+                        ' kind is read from its "/" switches, which the paths here also hold.)
+                        Assert.Equal(4, lignes.Count)
+                        Assert.Contains("TurboSEv2 SAUVEGARDE DU SOIR : Sauvegarde SEv2", lignes)
+                        Assert.Contains("TurboSEv2 SCENARIO DU MATIN : Scénarios", lignes)
+                        Assert.Contains("TurboSEv2 RELEVES : Opérations", lignes)
+
+                        ' The batch files in the data folder, with the programs of the suite's folder.
+                        Dim prog As Func(Of String, String) = Function(exe) """" & Path.Combine(inst.Programme, exe) & """"
+                        Dim lire As Func(Of String, String()) = Function(nom) File.ReadAllLines(Path.Combine(inst.Donnees, nom))
+                        Assert.Equal({prog("Turbo_Sauvegarde.exe") & " 1 1 COMPTA"}, lire("TurboSEv2_Sauvegarde_SEv2001.BAT"))
+                        Assert.Equal({prog("Turbo_Teletransmission.exe") & " /sce+""RELEVES DU MATIN"" /profils+""COMPTA"" /auto+ /autoclose+ /service", prog("TSSLinker.exe") & " /integration"}, lire("TurboSEv2_Scenario001.BAT"))
+                        Assert.Equal({prog("Turbo_Teletransmission.exe") & " /ope+""RELEVES.OPE"" /profils+""COMPTA"" /auto+ /autoclose+ /service", prog("TSSLinker.exe") & " /integration"}, lire("TurboSEv2_Operation001.BAT"))
+                        Dim strSans As String = strVirements.Substring(0, strVirements.Length - 4)
+                        Assert.Equal({prog("TurboFileConverter.exe") & " /profil=""COMPTA"" /fileFrom=""" & strVirements & """ /fileTo=""" & strVirements & ".SCT"" /fileErr=""" & strSans & ".ERR"" /fileBak=""" & strSans & ".BAK"""}, lire("TurboSEv2_Conversion001.BAT"))
+
+                        ' The scheduled tasks: each starts its batch; the backup's at its new time; the conversion gone.
+                        Using ts As New Microsoft.Win32.TaskScheduler.TaskService
+                            Assert.Equal(3, ts.RootFolder.Tasks.Count)
+                            Assert.Null(ts.FindTask("TurboSEv2 CONVERSION DES VIREMENTS"))
+                            Dim tache As Microsoft.Win32.TaskScheduler.Task = ts.FindTask("TurboSEv2 SAUVEGARDE DU SOIR")
+                            Assert.Equal(Path.Combine(inst.Donnees, "TurboSEv2_Sauvegarde_SEv2001.BAT"), DirectCast(tache.Definition.Actions(0), Microsoft.Win32.TaskScheduler.ExecAction).Path)
+                            Assert.Equal(New TimeSpan(22, 30, 0), tache.Definition.Triggers(0).StartBoundary.TimeOfDay)
+                            Assert.Equal(Path.Combine(inst.Donnees, "TurboSEv2_Scenario001.BAT"), DirectCast(ts.FindTask("TurboSEv2 SCENARIO DU MATIN").Definition.Actions(0), Microsoft.Win32.TaskScheduler.ExecAction).Path)
+                        End Using
+                    Finally
+                        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Nothing)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReorganisationDesBases_RapportEtEcrituresOrphelinesSupprimees_DeverrouillageVideLesVerrous_BasesCompacteesALaFermeture()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("GTVW")
+                    ' A statement with its entry, and an entry whose statement is gone.
+                    Executer(inst, "SE_RELW.accdb", "INSERT INTO RELEVE (DOS_CODE, REL_DATE_DEBUT, REL_SOLDE_DEBUT, REL_DATE_FIN, REL_SOLDE_FIN, REL_DEVISE, REL_TYPE_RELEVE) VALUES (1, #11/01/2026#, 1000, #11/03/2026#, 1100, 'EUR', 0)")
+                    Executer(inst, "SE_RELW.accdb", "INSERT INTO ECRITURE (DOS_CODE, REL_NUM, ECR_DATEOPE, ECR_DATEVAL, ECR_MONTANT_TRANSMIS, ECR_LIBELLE) VALUES (1, 1, #11/02/2026#, #11/02/2026#, 100, 'VIREMENT RECU')")
+                    Executer(inst, "SE_RELW.accdb", "INSERT INTO ECRITURE (DOS_CODE, REL_NUM, ECR_DATEOPE, ECR_DATEVAL, ECR_MONTANT_TRANSMIS, ECR_LIBELLE) VALUES (1, 7, #10/02/2026#, #10/02/2026#, -40, 'ECRITURE ORPHELINE')")
+                    ' A lock that a stopped workstation left, and an operation waiting to be sent again.
+                    Executer(inst, "SE_CONNEXION.accdb", "INSERT INTO CONNEXION (idUtilisateur, idModule, idSociete, AccesSociete, idElement, TypeElement, EtatVerrou, Heure) VALUES ('424242', 'REL', 0, -1, 0, " & CInt(TurboDLL.General.ListeTypeElement.TYPE_RELEVE_GROUPE1) & ", 0, #11/02/2026#)")
+                    Executer(inst, "SE_ETEW.accdb", "INSERT INTO RELANCE (ID_RELANCE, NOM_OPERATION) VALUES (1, 'RELEVES')")
+                    ' Space left free in the log base, which a compaction gives back.
+                    For i As Integer = 1 To 40
+                        Executer(inst, "SE_LOGW.accdb", "INSERT INTO PIECE_JOINTE (NOM_PIECE, DATA_PIECE) VALUES ('ESSAI', '" & New String("x"c, 4000) & "')")
+                    Next
+                    Executer(inst, "SE_LOGW.accdb", "DELETE FROM PIECE_JOINTE")
+                    Dim strLog As String = Path.Combine(inst.Donnees, "SE_LOGW.accdb")
+                    Dim strRapport As String = Nothing
+                    Dim intVerrous, intRelances As Integer
+                    Dim lngAvant As Long
+                    Dim r As Repondeur = Essayer(inst,
+                        Sub(m)
+                            m.bbiMainMenuUtilitairesReorganisationDesBasesDeDonnees.PerformClick()
+                            m.bbiMainMenuUtilitairesDeverrouillage.PerformClick()
+                            intVerrous = Lire(inst, "SE_CONNEXION.accdb", "SELECT * FROM CONNEXION WHERE idUtilisateur = '424242'").Rows.Count
+                            intRelances = Lire(inst, "SE_ETEW.accdb", "SELECT * FROM RELANCE").Rows.Count
+                            ' The tenth start: the bases are compacted as the suite closes.
+                            lngAvant = New FileInfo(strLog).Length
+                            General.GBPEuroIni.EcrireINI("GENERAL", "NbAvantCompactage", "10")
+                        End Sub,
+                        Function(f)
+                            ' 69683 (reorganise?), 69684 (delete the entries without statement?): Yes.
+                            If Repondeur.EstMessage(f) AndAlso Repondeur.TexteMessage(f).Contains("?") Then f.DialogResult = DialogResult.Yes : Return True
+                            If TypeOf f Is FormListeMAJ Then
+                                strRapport = DirectCast(f, FormListeMAJ).rtbListeMAJ.Text
+                                f.Close()
+                                Return True
+                            End If
+                            Return False
+                        End Function)
+
+                    Assert.Contains("La base va être déverrouillée", r.Messages(2))
+                    Assert.Contains("Maintenance des bases du Module de Virement", strRapport)
+                    Assert.Contains("Maintenance des bases du Module de Relevés", strRapport)
+                    Assert.Contains("1 non liée à un relevé supprimée", strRapport)
+                    Assert.Equal({"VIREMENT RECU"}, Lire(inst, "SE_RELW.accdb", "SELECT ECR_LIBELLE FROM ECRITURE").Rows.Cast(Of DataRow)().Select(Function(d) CStr(d(0))).ToArray())
+                    Assert.Equal(-1, CInt(Lire(inst, "SE_SOCW.accdb", "SELECT DOS_GEN_SOLDE FROM DOMICILIATION_SOCIETE").Rows(0)(0)))
+                    Assert.Equal(0, intVerrous)
+                    Assert.Equal(0, intRelances)
+                    ' Compacted (its free space given back, its rows kept), and the count of starts begins again.
+                    Assert.True(New FileInfo(strLog).Length < lngAvant, New FileInfo(strLog).Length & " >= " & lngAvant)
+                    Assert.Equal(Installation.SOCIETE, CStr(Lire(inst, "SE_SOCW.accdb", "SELECT SOC_NOM FROM SOCIETE").Rows(0)(0)))
+                    Assert.Equal("1", New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "bpeuro.ini")).LireINI("GENERAL", "NbAvantCompactage", "-1"))
+                End Using
+            End Sub)
+    End Sub
+
+End Class
