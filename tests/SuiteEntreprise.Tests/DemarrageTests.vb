@@ -234,6 +234,69 @@ Public Class DemarrageTests
             End Sub)
     End Sub
 
+    ''' <summary>One beneficiary or debtor of the company in a module's base, with its bank and account.</summary>
+    Private Shared Sub Tiers(ByVal inst As Installation, ByVal strBase As String, ByVal strTable As String, ByVal strId As String, ByVal strPrefixe As String, ByVal strDomiciliation As String, ByVal strNom As String)
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase & ".accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                For Each strRequete As String In {
+                    "INSERT INTO BANQUE (BQE_NOM, BQE_BIC, BQE_CODEPAYS) VALUES ('BANQUE DETAIL', 'BNPAFRPPXXX', 'FR')",
+                    "INSERT INTO " & strTable & " (" & strPrefixe & "_CODE, " & strPrefixe & "_RS, " & strPrefixe & "_CODEPAYS) VALUES ('DETAIL', '" & strNom & "', 'FR')",
+                    "INSERT INTO DOMICILIATION_" & strTable & " (" & strDomiciliation & "_AGENCE, " & strDomiciliation & "_IBAN, ID_BANQUE, " & strId & ") VALUES ('PARIS', 'FR7630004001230001234567843', 1, 1)",
+                    "INSERT INTO SOCIETE_" & strTable & " (" & strId & ", SOC_CODE) VALUES (1, 1)"}
+                    cmd.CommandText = strRequete
+                    cmd.ExecuteNonQuery()
+                Next
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PanneauDesModules_UneLigneDeLaGrilleMontreSonDetail()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT", "SDD", "B2B", "SMR", "RFT")
+                    Tiers(inst, "SE_SEPA_CT", "BENEFICIAIRE", "ID_BENEF", "BENEF", "DOB", "DETAIL SCT")
+                    Tiers(inst, "SE_VIRINTW", "BENEFICIAIRE", "ID_BENEF", "BENEF", "DOB", "DETAIL RFT")
+                    Tiers(inst, "SE_SEPA_DD", "DESTINATAIRE", "ID_DEST", "DEST", "DOD", "DETAIL SDD")
+                    Tiers(inst, "SE_SEPA_DD_B2B", "DESTINATAIRE", "ID_DEST", "DEST", "DOD", "DETAIL B2B")
+                    Tiers(inst, "SE_SMR", "DESTINATAIRE", "ID_DEST", "DEST", "DOD", "DETAIL SMR")
+                    Dim erreurs As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPACreditTransfert = True : modules.SEPADebitDirect = True : modules.SEPADebitDirectB2b = True
+                            modules.SEPAmailRUBIS = True : modules.RFT = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
+                            If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.Close() : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' Each module's screen of its beneficiaries or debtors: the grid's row shows in the detail beside it.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            For Each ecran In {Tuple.Create(m.nbgSCT, "SCT2", "DETAIL SCT"), Tuple.Create(m.nbgMT101, "RFT2", "DETAIL RFT"), Tuple.Create(m.nbgSDD, "SDD2", "DETAIL SDD"),
+                                               Tuple.Create(m.nbgSDD_B2B, "B2B2", "DETAIL B2B"), Tuple.Create(m.nbgSMR, "SMR2", "DETAIL SMR")}
+                                m.nbcModulesFrame1.ActiveGroup = ecran.Item1
+                                For Each l As DevExpress.XtraNavBar.NavBarItemLink In ecran.Item1.ItemLinks
+                                    m.nbcModulesFrame1.SelectedLink = l
+                                    If General.gstrNoeudSelectionne = ecran.Item2 Then Exit For
+                                Next
+                                Dim textes As New List(Of String)
+                                Dim lire As Action(Of Control) = Sub(c)
+                                                                     textes.Add(c.Text)
+                                                                     For Each e As Control In c.Controls : lire(e) : Next
+                                                                 End Sub
+                                lire(m.knFrame3.Pages("kpFrame3_" & ecran.Item2))
+                                If Not textes.Any(Function(t) t.Contains(ecran.Item3)) Then erreurs.Add(ecran.Item2 & " : " & String.Join("|", textes.Where(Function(t) t.Trim() <> "")))
+                            Next
+                            m.Close()
+                            Return True
+                        End Function)
+                    Assert.True(erreurs.Count = 0, String.Join(vbLf, erreurs) & vbLf & String.Join(vbLf, r.Messages))
+                End Using
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub MenuUtilitairesMaintenance_LanceTurboMaintenanceDuDossierDuProgramme()
         Installation.SurLeFilDeLInterface(

@@ -378,7 +378,8 @@ Public Class SocieteTests
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
-                    Executer(inst, "SE_PaysDevise.accdb",
+                    ' The test's own three currencies in place of those the base ships with.
+                    Executer(inst, "SE_PaysDevise.accdb", "DELETE FROM DEVISE",
                         "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('DOLLAR US', 'USD', 4, 1)",
                         "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('LIVRE STERLING', 'GBP', 4, 1)",
                         "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('FRANC SUISSE', 'CHF', 4, 1)")

@@ -759,10 +759,11 @@ Public Class TransmissionTests
                         Function(f)
                             If ReponseCommune(f, strErreur) Then Return True
                             If TypeOf f Is FormConvOperationsETEBAC Then
-                                ' The one window of the menu, opened twice: asked each time.
+                                ' The window of the menu: refused without the servers, it stays open for the user to choose them.
                                 Dim c As FormConvOperationsETEBAC = DirectCast(f, FormConvOperationsETEBAC)
                                 intConversions += 1
                                 If intConversions = 2 Then
+                                    Assert.Equal(1, Lire(strBase, "SELECT * FROM OPE_ETEBAC").Rows.Count)
                                     c.LookUpEditServeurETEBAC3.EditValue = 1
                                     c.LookUpEditServeurEBICS.EditValue = 2
                                     strAConvertir = c.lblNombreOpeAConvertir.Text
@@ -781,11 +782,9 @@ Public Class TransmissionTests
                                 Return True
                             End If
                             If TypeOf f IsNot Mainform Then Return False
-                            ' The user opens the conversion without choosing the servers, then again with them.
+                            ' The user opens the conversion and starts it without choosing the servers, then with them.
                             Dim m As Mainform = DirectCast(f, Mainform)
                             Try
-                                m.bbiMainMenuUtilitairesConversionDesOperationsETEBAC3enEBICS.PerformClick()
-                                Assert.Equal(1, Lire(strBase, "SELECT * FROM OPE_ETEBAC").Rows.Count)
                                 m.bbiMainMenuUtilitairesConversionDesOperationsETEBAC3enEBICS.PerformClick()
                             Finally
                                 f.Close()

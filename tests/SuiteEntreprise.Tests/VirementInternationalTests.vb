@@ -54,6 +54,7 @@ Public Class VirementInternationalTests
             Sub()
                 Using inst As New Installation()
                     inst.AjouterCompte("VIRINT", "RFT")
+                    SansPaysNiDevises(inst)
                     Dim strErreur As String = Nothing
                     Dim intPays, intBanques, intBanquesGrille As Integer
                     Dim intApresRefus As Integer = -1
@@ -70,13 +71,15 @@ Public Class VirementInternationalTests
                                 Dim frm As FormPaysDevises = DirectCast(f, FormPaysDevises)
                                 intPays += 1
                                 If intPays = 1 Then
-                                    ' A country without its ISO code: refused, nothing written.
+                                    ' A country without its ISO code: refused when the form closes, it stays open.
                                     frm.txtIntitulePays.Text = "JAPON"
                                     frm.cbosIntituleDevise.Text = "YEN"
                                     frm.txtIsoDevise.Text = "JPY"
                                     frm.txtDecimales.Text = "0"
                                     frm.txtCours.Text = "0,0061"
                                     frm.btnEnregistrer.PerformClick()
+                                    Return False
+                                ElseIf intPays = 2 Then
                                     intApresRefus = Lignes(inst, "SE_PaysDevise", "SELECT * FROM PAYS").Rows.Count + Lignes(inst, "SE_PaysDevise", "SELECT * FROM DEVISE").Rows.Count
                                     frm.txtIsoPays.Text = "JP"
                                 Else
@@ -127,7 +130,7 @@ Public Class VirementInternationalTests
                     Assert.Contains("Veuillez saisir le code ISO du pays.", r.Messages)
                     Assert.Contains("Cette devise existe déjà. Voulez-vous la modifier ?", r.Messages)
                     Assert.Equal(0, intApresRefus)
-                    Assert.Equal(2, intPays)
+                    Assert.Equal(3, intPays)
                     Assert.Equal({"JAPON", "JP", "YEN", "JPY", "0", "0.0065"}, dtPays.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) Convert.ToString(o, Globalization.CultureInfo.InvariantCulture)).ToArray())
                     Assert.Equal(2, intBanques)
                     Assert.Equal(1, intBanquesGrille)
@@ -136,11 +139,22 @@ Public Class VirementInternationalTests
             End Sub)
     End Sub
 
+    ''' <summary>The test's own countries and currencies in place of those the base ships with.</summary>
+    Private Shared Sub SansPaysNiDevises(ByVal inst As Installation)
+        Using cnx As OleDbConnection = Connexion(inst, "SE_PaysDevise"), cmd As OleDbCommand = cnx.CreateCommand()
+            For Each strTable As String In {"PAYS", "DEVISE"}
+                cmd.CommandText = "DELETE FROM " & strTable
+                cmd.ExecuteNonQuery()
+            Next
+        End Using
+    End Sub
+
     ''' <summary>Japan and its yen, the United States and their dollar, as the countries and currencies screen writes them.</summary>
     Private Shared Sub PaysEtDevises(ByVal inst As Installation)
+        SansPaysNiDevises(inst)
         Executer(inst, "SE_PaysDevise",
-            "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_BDF_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('YEN', 'JPY', '', 0, 0.0061)",
-            "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_BDF_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('DOLLAR US', 'USD', '', 2, 0.92)",
+            "INSERT INTO DEVISE (ID_DEVISE, DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_BDF_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES (1, 'YEN', 'JPY', '', 0, 0.0061)",
+            "INSERT INTO DEVISE (ID_DEVISE, DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_BDF_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES (2, 'DOLLAR US', 'USD', '', 2, 0.92)",
             "INSERT INTO PAYS (DEV_INTITULE_PAYS, DEV_ISO_PAYS, DEV_BDF_PAYS, ID_DEVISE) VALUES ('JAPON', 'JP', '', 1)",
             "INSERT INTO PAYS (DEV_INTITULE_PAYS, DEV_ISO_PAYS, DEV_BDF_PAYS, ID_DEVISE) VALUES ('ETATS-UNIS', 'US', '', 2)")
     End Sub
