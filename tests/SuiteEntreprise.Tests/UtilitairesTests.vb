@@ -225,4 +225,64 @@ Public Class UtilitairesTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ConversionDesOperationsBancaires_AncienCheminInconnuRefuse_PuisOperationsConverties_EtDernierRapport()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strAncien As String = Path.Combine(inst.Racine, "SE2005")
+                    Dim strNouveau As String = Path.Combine(inst.Racine, "SEv2")
+                    Executer(inst, "SE_ETEW.accdb", "INSERT INTO OPERATION (NOM_OPERATION, NOM_FICHIER, SENS_TRANSFERT) VALUES ('RELEVES', '" & Path.Combine(strAncien, "OPE", "RELEVES.OPE") & "', 'R')")
+                    Executer(inst, "SE_ETEW.accdb", "INSERT INTO OPERATION (NOM_OPERATION, NOM_FICHIER, SENS_TRANSFERT) VALUES ('VIREMENTS', '" & Path.Combine(strAncien, "OPE", "VIR.OPE") & "', 'A')")
+                    Executer(inst, "SE_ETEW.accdb", "INSERT INTO OPERATION (NOM_OPERATION, NOM_FICHIER, SENS_TRANSFERT) VALUES ('AUTRE', '/srv/autre/AUTRE.OPE', 'A')")
+                    ' The last conversion's report, as the file converter leaves it in the program's log folder.
+                    Dim strLog As String = Path.Combine(inst.Programme, "log")
+                    Directory.CreateDirectory(strLog)
+                    File.WriteAllLines(Path.Combine(strLog, "RapportFormate.txt"), {
+                        "VIR01.VIR;1;DUPONT ET FILS;FR7630004001230001234567843;1;MARTIN SA;FR7630004000031234567890143;1;;",
+                        "VIR01.VIR;1;DUPONT ET FILS;FR7630004001230001234567843;2;DURAND;FR76300040000312345678901;0;;IBAN du bénéficiaire incorrect"})
+                    Dim intEssais As Integer
+                    Dim strInfo As String = Nothing
+                    Dim rapport As DataTable = Nothing
+                    Try
+                        Dim r As Repondeur = Essayer(inst,
+                            Sub(m)
+                                m.bbiMainMenuUtilitairesConversionDesOperationsBancaires.PerformClick()
+                                m.bbiMainMenuUtilitairesDerniersRapportsConversion.PerformClick()
+                            End Sub,
+                            Function(f)
+                                If Repondeur.EstMessage(f) AndAlso Repondeur.TexteMessage(f).Contains("?") Then f.DialogResult = DialogResult.Yes : Return True
+                                If TypeOf f Is FormConvOpeBancaire Then
+                                    ' A folder that no operation names first, then the old one.
+                                    Dim frm As FormConvOpeBancaire = DirectCast(f, FormConvOpeBancaire)
+                                    intEssais += 1
+                                    frm.txtAncienRepertoireSE2005.Text = If(intEssais = 1, Path.Combine(inst.Racine, "SE2004"), strAncien)
+                                    frm.txtNouveauRepertoireSE2005.Text = strNouveau
+                                    frm.btnValider.PerformClick()
+                                    Return intEssais = 2
+                                End If
+                                If TypeOf f Is FormRapportMigration Then
+                                    Dim frm As FormRapportMigration = DirectCast(f, FormRapportMigration)
+                                    strInfo = frm.lblNbInfo.Text
+                                    rapport = DirectCast(frm.GridControlRapport.DataSource, DataTable)
+                                    frm.Close()
+                                    Return True
+                                End If
+                                Return False
+                            End Function)
+                        Assert.Equal({"Aucune opération bancaire ne correspond à l'ancien chemin.",
+                                      "2 opération(s) utilisent l'ancien répertoire. Voulez-vous les mettre à jour avec le nouveau répertoire ?",
+                                      "Conversion terminée : 2 élément(s) mis à jour."}, r.Messages.ToArray())
+                    Finally
+                        File.Delete(Path.Combine(strLog, "RapportFormate.txt"))
+                    End Try
+                    Dim fichiers As String() = Lire(inst, "SE_ETEW.accdb", "SELECT NOM_FICHIER FROM OPERATION ORDER BY NOM_OPERATION").Rows.Cast(Of DataRow)().Select(Function(l) CStr(l(0))).ToArray()
+                    Assert.Equal({"/srv/autre/AUTRE.OPE", (strNouveau & "/OPE/RELEVES.OPE").ToUpper(), (strNouveau & "/OPE/VIR.OPE").ToUpper()}, fichiers)
+                    Assert.Equal("2 information(s)", strInfo)
+                    Assert.Equal({"MARTIN SA|1", "DURAND|0"}, rapport.Rows.Cast(Of DataRow)().Select(Function(l) l("NOM_DEST") & "|" & l("CONVERTIT")).ToArray())
+                    Assert.Equal("IBAN du bénéficiaire incorrect", rapport.Rows(1)("MESSAGES"))
+                End Using
+            End Sub)
+    End Sub
+
 End Class
