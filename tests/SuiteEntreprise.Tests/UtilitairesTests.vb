@@ -285,4 +285,44 @@ Public Class UtilitairesTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ConfigurationDImpression_ImprimanteEnregistree_PuisImpressionDeLaGrilleDesSocietes()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' A printer of another workstation in the settings: the dialog proposes the machine's.
+                    Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "bpeuro.ini"))
+                    ini.EcrireINI("GENERAL", "ImprimanteDefaut", "ANCIENNE")
+                    Dim intDialogues As Integer
+                    Dim strImprimante As String = Nothing
+                    Dim strImprime As String = Nothing
+                    Essayer(inst,
+                        Sub(m)
+                            m.bbiMainMenuFichiersConfigurationDImpression.PerformClick()
+                            strImprimante = ini.LireINI("GENERAL", "ImprimanteDefaut")
+                            ' Fichiers > Impression on the companies' grid.
+                            m.nbcModulesFrame1.ActiveGroup = m.nbgSOC
+                            m.bbiMainMenuFichiersImpression.PerformClick()
+                        End Sub,
+                        Function(f)
+                            If f.GetType().FullName <> "System.Windows.Forms.CommonDialog+DialogForm" Then Return False
+                            intDialogues += 1
+                            If intDialogues = 2 Then
+                                ' The report about to be printed.
+                                Dim rapport = DirectCast(GetType(Impression).GetField("Rapport", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), DevExpress.XtraReports.UI.XtraReport)
+                                Using ms As New MemoryStream()
+                                    rapport.PrintingSystem.ExportToText(ms)
+                                    strImprime = Text.Encoding.UTF8.GetString(ms.ToArray())
+                                End Using
+                            End If
+                            f.DialogResult = DialogResult.OK
+                            Return True
+                        End Function)
+                    Assert.Equal(2, intDialogues)
+                    Assert.Equal("Essai", strImprimante)
+                    Assert.Contains(Installation.SOCIETE, strImprime)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
