@@ -149,4 +149,100 @@ Public Class VirementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Banques_BicVideRefuse_PuisBanqueUtiliseeParUnBeneficiaire_GroupeEtVirementsGroupes()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT")
+                    Dim strErreur As String = Nothing
+                    Dim intApresRefus As Integer = -1
+                    Dim strBanques As String = Nothing, strMembres As String = Nothing, strVirementsGroupes As String = Nothing, strGroupe As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPACreditTransfert = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormBanqueCT Then
+                                ' A German bank: without its BIC, refused.
+                                Dim frm As FormBanqueCT = DirectCast(f, FormBanqueCT)
+                                frm.txtNomBanque.Text = "COMMERZBANK"
+                                frm.cboCodePaysBanque.SelectedValue = "DE"
+                                frm.btnEnregistrer.PerformClick()
+                                intApresRefus = Lignes(inst, "SE_SEPA_CT", "SELECT * FROM BANQUE").Rows.Count
+                                ' The BIC names the bank after the directory (none here: the BIC itself), then the user names it.
+                                frm.txtCodeBic.Text = "COBADEFFXXX"
+                                frm.txtNomBanque.Text = "COMMERZBANK"
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormBeneficiaireCT Then
+                                ' A beneficiary at that bank, known by its BIC.
+                                Dim frm As FormBeneficiaireCT = DirectCast(f, FormBeneficiaireCT)
+                                frm.cbosCodeBenef.Text = "MULLER"
+                                frm.txtRaisonSociale.Text = "MULLER GMBH"
+                                frm.cboCodePays.SelectedValue = "DE"
+                                frm.cbosCompte.Text = "BERLIN MITTE"
+                                frm.cboCodePaysBanque.SelectedValue = "DE"
+                                frm.txtCodeBic.Text = "COBADEFFXXX"
+                                SaisirIban({frm.txtIban1, frm.txtIban2, frm.txtIban3, frm.txtIban4, frm.txtIban5, frm.txtIban6, frm.txtIban7, frm.txtIban8, frm.txtIban9, frm.txtIban10}, IBAN_ALLEMAND)
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormNouveauGroupe Then
+                                DirectCast(f, FormNouveauGroupe).txtGroupe.Text = "FOURNIS"
+                                DirectCast(f, FormNouveauGroupe).btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormBeneficiaireCTGroupe Then
+                                ' The beneficiary's line in the group: its amount, reference and remittance information.
+                                Dim frm As FormBeneficiaireCTGroupe = DirectCast(f, FormBeneficiaireCTGroupe)
+                                frm.cbosCodeBenef.SelectedValue = 1
+                                ' The form names the account after the bank that the BIC directory gives, empty here
+                                ' (no directory): the user types the account's name again.
+                                frm.cbosCompte.Text = "BERLIN MITTE"
+                                frm.txtMontant.Text = "300"
+                                frm.txtReferenceGroupe.Text = "LOYER"
+                                frm.txtMotif1.Text = "LOYER MARS"
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctBanques.Links(0)
+                                Toolbar1.bbiBarreDOutilEurovirementBanquesNouveau.Links(0).PerformClick()
+                                strBanques = Grille("BQE_NOM", "BQE_BIC", "BQE_CODEPAYS")
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctBenef.Links(0)
+                                Toolbar1.bbiBarreDOutilEurovirementBeneficiairesNouveau.Links(0).PerformClick()
+                                ' A group, the beneficiary added to it, and the group's transfers.
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctGroupesBenef.Links(0)
+                                Toolbar1.bbiBarreDOutilEurovirementGroupesDeBeneficiairesNouveauGroupe.Links(0).PerformClick()
+                                Toolbar1.bbiBarreDOutilEurovirementGroupesDeBeneficiairesAjouterAuGroupe.Links(0).PerformClick()
+                                strMembres = Grille("BENEF_CODE", "CT_MONTANT")
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctGroupes.Links(0)
+                                strGroupe = Recherche.cboselectionEuroVirEuroVirGroupesGroupe.Text
+                                strVirementsGroupes = Grille("BENEF_CODE", "CT_MONTANT")
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("Veuillez saisir le code BIC de la banque du bénéficiaire.", r.Messages(0))
+                    Assert.Equal(0, intApresRefus)
+                    Assert.Equal("COMMERZBANK COBADEFFXXX DE", strBanques)
+                    ' The beneficiary's account is at the bank entered, which is not added again.
+                    Assert.Equal("1", Lignes(inst, "SE_SEPA_CT", "SELECT ID_BANQUE FROM DOMICILIATION_BENEFICIAIRE").Rows.Cast(Of DataRow).Single()(0).ToString())
+                    Assert.Equal(1, Lignes(inst, "SE_SEPA_CT", "SELECT * FROM BANQUE").Rows.Count)
+                    Dim dtGroupe As DataTable = Lignes(inst, "SE_SEPA_CT", "SELECT BENEF_REPERE, ID_BENEF, DOB_CODE, BENEF_MONTANT, BENEF_REF_ID, BENEF_RI FROM REPERE_BENEFICIAIRE")
+                    Assert.Equal({"FOURNIS", "1", "1", "300", "LOYER", "LOYER MARS"}, dtGroupe.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) o.ToString()).ToArray())
+                    Assert.Equal("MULLER 300", strMembres)
+                    Assert.Equal("FOURNIS", strGroupe)
+                    Assert.Equal("MULLER 300", strVirementsGroupes)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
