@@ -66,6 +66,31 @@ Public Class VirementSEPATests
         Return String.Join(" | ", Enumerable.Range(0, gv.RowCount).Select(Function(i) String.Join(" ", strColonnes.Select(Function(c) gv.GetDataRow(i)(c).ToString()))).OrderBy(Function(l) l))
     End Function
 
+    ''' <summary>A German beneficiary of the test company, MULLER, with its account at its bank.</summary>
+    Private Shared Sub AjouterBeneficiaire(ByVal inst As Installation)
+        Executer(inst, "SE_SEPA_CT",
+                 "INSERT INTO BANQUE (BQE_NOM, BQE_BIC, BQE_CODEPAYS) VALUES ('COMMERZBANK', 'COBADEFFXXX', 'DE')",
+                 "INSERT INTO BENEFICIAIRE (BENEF_CODE, BENEF_RS, BENEF_AD1, BENEF_CODEPAYS) VALUES ('MULLER', 'MULLER GMBH', 'HAUPTSTRASSE 5', 'DE')",
+                 "INSERT INTO DOMICILIATION_BENEFICIAIRE (ID_BENEF, DOB_AGENCE, DOB_IBAN, ID_BANQUE) VALUES (1, 'BERLIN MITTE', '" & IBAN_ALLEMAND & "', 1)",
+                 "INSERT INTO SOCIETE_BENEFICIAIRE (ID_BENEF, SOC_CODE) VALUES (1, 1)")
+    End Sub
+
+    ''' <summary>
+    ''' The BIC of MULLER's bank in (or out of) the directory of the BICs reachable in SEPA
+    ''' (SE_BICSEPA, beside the program, as its updates fill it: the values hidden by Crypter).
+    ''' </summary>
+    Private Shared Sub BicSepa(ByVal inst As Installation, ByVal blnInscrire As Boolean)
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Programme, "SE_BICSEPA.accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = If(blnInscrire, "INSERT INTO LISTE_BIC_SEPA (CODE_BIC, SCHEME, DATE_VALIDITE) VALUES (?, ?, #01/01/2020#)", "DELETE FROM LISTE_BIC_SEPA WHERE CODE_BIC = ? AND SCHEME = ?")
+                cmd.Parameters.AddWithValue("CODE_BIC", TurboDLL.General.Crypter("COBADEFF"))
+                cmd.Parameters.AddWithValue("SCHEME", TurboDLL.General.Crypter("SCT"))
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Beneficiaires_IbanFauxRefuse_PuisNouveauModifieSupprime()
         Installation.SurLeFilDeLInterface(
@@ -241,6 +266,77 @@ Public Class VirementSEPATests
                     Assert.Equal("MULLER 300", strMembres)
                     Assert.Equal("FOURNIS", strGroupe)
                     Assert.Equal("MULLER 300", strVirementsGroupes)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EnAttente_MontantVideRefuse_PuisNouveauModifieSupprime()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT")
+                    AjouterBeneficiaire(inst)
+                    BicSepa(inst, True)
+                    Dim strErreur As String = Nothing
+                    Dim intFormulaires As Integer = 0
+                    Dim intApresRefus As Integer = -1
+                    Dim dtCree As DataTable = Nothing
+                    Dim strGrille As String = Nothing, strGrilleApresSuppression As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPACreditTransfert = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormCreditTransfert Then
+                                Dim frm As FormCreditTransfert = DirectCast(f, FormCreditTransfert)
+                                intFormulaires += 1
+                                If intFormulaires = 1 Then
+                                    ' The beneficiary chosen, its account's name typed again (no BIC directory names it);
+                                    ' without an amount the transfer is refused and nothing is written.
+                                    frm.cbosCodeBenef.SelectedValue = 1
+                                    frm.cbosCompte.Text = "BERLIN MITTE"
+                                    frm.txtReferencePaiement.Text = "FACT001"
+                                    frm.txtMotif1.Text = "FACTURE 001"
+                                    frm.btnEnregistrer.PerformClick()
+                                    intApresRefus = Lignes(inst, "SE_SEPA_CT", "SELECT * FROM CREDIT_TRANSFERT").Rows.Count
+                                    frm.txtMontant.getTextbox().Text = "1250,50"
+                                    frm.btnEnregistrer.PerformClick()
+                                Else
+                                    ' The modification's own panel of buttons.
+                                    frm.txtMontant.getTextbox().Text = "1300"
+                                    frm.btnEnregistrerModif.PerformClick()
+                                End If
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctEnAttente.Links(0)
+                                Toolbar1.bbiBarreDOutilEurovirementEurovirementsEnAttenteNouveau.Links(0).PerformClick()
+                                dtCree = Lignes(inst, "SE_SEPA_CT", "SELECT SOC_CODE, BENEF_CODE, CT_RS, CT_AGENCE, CT_IBAN, CT_BQE_BIC, CT_MONTANT, CT_REF_ID, CT_RI FROM CREDIT_TRANSFERT")
+                                FocaliserLigne("BENEF_CODE", "MULLER")
+                                Toolbar1.bbiBarreDOutilEurovirementEurovirementsEnAttenteModifier.Links(0).PerformClick()
+                                strGrille = Grille("BENEF_CODE", "CT_MONTANT", "CT_REF_ID")
+                                FocaliserLigne("BENEF_CODE", "MULLER")
+                                Toolbar1.bbiBarreDOutilEurovirementEurovirementsEnAttenteSupprimer.Links(0).PerformClick()
+                                strGrilleApresSuppression = Grille("BENEF_CODE")
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    BicSepa(inst, False)
+                    Assert.Null(strErreur)
+                    Assert.Equal(2, intFormulaires)
+                    Assert.Equal("Veuillez saisir le montant.", r.Messages(0))
+                    Assert.Equal(0, intApresRefus)
+                    Assert.Equal({"1", "MULLER", "MULLER GMBH", "BERLIN MITTE", IBAN_ALLEMAND, "COBADEFFXXX", "1250.5", "FACT001", "FACTURE 001"},
+                                 dtCree.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) Convert.ToString(o, Globalization.CultureInfo.InvariantCulture)).ToArray())
+                    Assert.Equal("MULLER 1300 FACT001", strGrille)
+                    Assert.Equal("", strGrilleApresSuppression)
+                    Assert.Equal(0, Lignes(inst, "SE_SEPA_CT", "SELECT * FROM CREDIT_TRANSFERT").Rows.Count)
                 End Using
             End Sub)
     End Sub
