@@ -1,3 +1,5 @@
+Imports System.Xml.Linq
+
 ''' <summary>
 ''' The SEPA credit transfers (Virement SEPA, pain.001): beneficiaries, banks, groups, waiting
 ''' transfers, the remittance file, the conversion of the domestic beneficiaries, the BIC-IBAN
@@ -337,6 +339,89 @@ Public Class VirementSEPATests
                     Assert.Equal("MULLER 1300 FACT001", strGrille)
                     Assert.Equal("", strGrilleApresSuppression)
                     Assert.Equal(0, Lignes(inst, "SE_SEPA_CT", "SELECT * FROM CREDIT_TRANSFERT").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PreparerRemise_ReferenceVideRefusee_PuisFichierPain001DansRemisesEtBoiteDEnvoi_VirementsEnEncoursEtHistorique()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT")
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'SCT01'")
+                    AjouterBeneficiaire(inst)
+                    For Each strVirement As String In {"1250.5, 'FACT 17'", "80, 'FACT 18'"}
+                        Executer(inst, "SE_SEPA_CT", "INSERT INTO CREDIT_TRANSFERT (SOC_CODE, DOB_CODE, BENEF_CODE, ID_BENEF, CT_RS, CT_AD1, CT_BENEF_CODEPAYS, CT_AGENCE, ID_BANQUE, CT_BQE_NOM, CT_BQE_CODEPAYS, CT_BQE_BIC, CT_IBAN, CT_MONTANT, CT_REF_ID, CT_DEVISE, CT_RI) " &
+                                 "VALUES (1, 1, 'MULLER', 1, 'MULLER GMBH', 'HAUPTSTRASSE 5', 'DE', 'BERLIN MITTE', 1, 'COMMERZBANK', 'DE', 'COBADEFFXXX', '" & IBAN_ALLEMAND & "', " & strVirement & ", 'EUR', 'FACTURE')")
+                    Next
+                    Dim strRemises As String = Path.Combine(inst.Racine, "Remises")
+                    Dim strErreur As String = Nothing
+                    Dim intFichiersApresRefus As Integer = -1, intRemisesApresRefus As Integer = -1
+                    Dim intEnAttente As Integer = -1, intEnCours As Integer = -1, intHistorique As Integer = -1
+                    Dim drBoite As DataRow = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPACreditTransfert = True
+                            modules.Transmission = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepRemiseCreditTransfert Then
+                                ' The company's only account comes chosen; without a remittance reference, refused.
+                                Dim frm As FormPrepRemiseCreditTransfert = DirectCast(f, FormPrepRemiseCreditTransfert)
+                                frm.btnValider.PerformClick()
+                                intFichiersApresRefus = Directory.GetFiles(strRemises).Length
+                                intRemisesApresRefus = Lignes(inst, "SE_SEPA_CT", "SELECT * FROM REMISE_CT").Rows.Count
+                                frm.txtRefRemise.Text = "REMISE 1"
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctEnAttente.Links(0)
+                                DataGrid1.gvFrame2SCTEnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilEurovirementEurovirementsEnAttentePreparerRemise.Links(0).PerformClick()
+                                intEnAttente = DataGrid1.gvFrame2SCTEnAttente.RowCount
+                                ' Encours: the remitted transfers, once the box of the executed ones is clicked.
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctEnCours.Links(0)
+                                Dim ce As DevExpress.XtraEditors.CheckEdit = Recherche.ceselectionEuroVirEncoursRemisEtExecutes
+                                ce.Checked = True
+                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ce.Controls(0), {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                intEnCours = DataGrid1.gvFrame2SCTEncours.RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctHistorique.Links(0)
+                                intHistorique = DataGrid1.gvFrame2SCTHistorique.RowCount
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                If DataGrid1.gvFrame2TransmissionBoiteEnvoi.RowCount = 1 Then drBoite = DataGrid1.gvFrame2TransmissionBoiteEnvoi.GetDataRow(0).Table.Copy().Rows(0)
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Contains("Veuillez saisir le numéro de remise.", r.Messages)
+                    Assert.Equal(0, intFichiersApresRefus)
+                    Assert.Equal(0, intRemisesApresRefus)
+                    ' The account's file (DOS_NOMFIC and .SCT), pain.001.001.02 by default (bpeuro.ini [SCT]
+                    ' ActiverSCTv4 off): the count, the control sum, each transfer's reference, amount, BIC and IBAN.
+                    Dim doc As XDocument = XDocument.Load(Path.Combine(strRemises, "SCT01.SCT"))
+                    Dim ns As XNamespace = "urn:iso:std:iso:20022:tech:xsd:pain.001.001.02"
+                    Assert.Equal("2", doc.Descendants(ns + "NbOfTxs").Single().Value)
+                    Assert.Equal("1330.5", doc.Descendants(ns + "CtrlSum").Single().Value)
+                    Assert.Equal({"FACT 17 1250.5 COBADEFFXXX " & IBAN_ALLEMAND, "FACT 18 80 COBADEFFXXX " & IBAN_ALLEMAND},
+                                 doc.Descendants(ns + "CdtTrfTxInf").Select(Function(t) String.Join(" ", t.Element(ns + "PmtId").Element(ns + "EndToEndId").Value,
+                                     t.Descendants(ns + "InstdAmt").Single().Value, t.Descendants(ns + "BIC").Single().Value, t.Descendants(ns + "IBAN").Single().Value)).OrderBy(Function(l) l).ToArray())
+                    ' The remittance's reference takes its sequence number, as the file's PmtInfId.
+                    Assert.Equal(2, Lignes(inst, "SE_SEPA_CT", "SELECT * FROM CREDIT_TRANSFERT, REMISE_CT WHERE CREDIT_TRANSFERT.RECT_NUM = REMISE_CT.RECT_NUM AND RECT_REF_ID = 'REMISE 1 00001'").Rows.Count)
+                    Assert.Equal(0, intEnAttente)
+                    Assert.Equal(2, intEnCours)
+                    Assert.Equal(1, intHistorique)
+                    Assert.Equal("SCT01.SCT", CStr(drBoite("NOM_FICHIER")))
+                    Assert.Equal(1330.5D, CDec(drBoite("MONTANT_TOTAL")))
                 End Using
             End Sub)
     End Sub
