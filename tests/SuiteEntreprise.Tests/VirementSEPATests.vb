@@ -93,6 +93,12 @@ Public Class VirementSEPATests
         End Using
     End Sub
 
+    ''' <summary>A waiting transfer to MULLER (amount as SQL, reference).</summary>
+    Private Shared Sub AjouterVirement(ByVal inst As Installation, ByVal strMontant As String, ByVal strReference As String)
+        Executer(inst, "SE_SEPA_CT", "INSERT INTO CREDIT_TRANSFERT (SOC_CODE, DOB_CODE, BENEF_CODE, ID_BENEF, CT_RS, CT_AD1, CT_BENEF_CODEPAYS, CT_AGENCE, ID_BANQUE, CT_BQE_NOM, CT_BQE_CODEPAYS, CT_BQE_BIC, CT_IBAN, CT_MONTANT, CT_REF_ID, CT_DEVISE, CT_RI) " &
+                 "VALUES (1, 1, 'MULLER', 1, 'MULLER GMBH', 'HAUPTSTRASSE 5', 'DE', 'BERLIN MITTE', 1, 'COMMERZBANK', 'DE', 'COBADEFFXXX', '" & IBAN_ALLEMAND & "', " & strMontant & ", '" & strReference & "', 'EUR', 'FACTURE')")
+    End Sub
+
     <Fact>
     Public Sub Beneficiaires_IbanFauxRefuse_PuisNouveauModifieSupprime()
         Installation.SurLeFilDeLInterface(
@@ -351,10 +357,8 @@ Public Class VirementSEPATests
                     inst.AjouterCompte("SCT")
                     Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'SCT01'")
                     AjouterBeneficiaire(inst)
-                    For Each strVirement As String In {"1250.5, 'FACT 17'", "80, 'FACT 18'"}
-                        Executer(inst, "SE_SEPA_CT", "INSERT INTO CREDIT_TRANSFERT (SOC_CODE, DOB_CODE, BENEF_CODE, ID_BENEF, CT_RS, CT_AD1, CT_BENEF_CODEPAYS, CT_AGENCE, ID_BANQUE, CT_BQE_NOM, CT_BQE_CODEPAYS, CT_BQE_BIC, CT_IBAN, CT_MONTANT, CT_REF_ID, CT_DEVISE, CT_RI) " &
-                                 "VALUES (1, 1, 'MULLER', 1, 'MULLER GMBH', 'HAUPTSTRASSE 5', 'DE', 'BERLIN MITTE', 1, 'COMMERZBANK', 'DE', 'COBADEFFXXX', '" & IBAN_ALLEMAND & "', " & strVirement & ", 'EUR', 'FACTURE')")
-                    Next
+                    AjouterVirement(inst, "1250.5", "FACT 17")
+                    AjouterVirement(inst, "80", "FACT 18")
                     Dim strRemises As String = Path.Combine(inst.Racine, "Remises")
                     Dim strErreur As String = Nothing
                     Dim intFichiersApresRefus As Integer = -1, intRemisesApresRefus As Integer = -1
@@ -422,6 +426,74 @@ Public Class VirementSEPATests
                     Assert.Equal(1, intHistorique)
                     Assert.Equal("SCT01.SCT", CStr(drBoite("NOM_FICHIER")))
                     Assert.Equal(1330.5D, CDec(drBoite("MONTANT_TOTAL")))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ApercusAvantImpression_RapportsDesNoeudsDuModule()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT")
+                    AjouterBeneficiaire(inst)
+                    AjouterVirement(inst, "1250.5", "FACT 17")
+                    Executer(inst, "SE_SEPA_CT", "INSERT INTO REPERE_BENEFICIAIRE (BENEF_REPERE, ID_BENEF, DOB_CODE, BENEF_MONTANT, BENEF_REF_ID, BENEF_RI) VALUES ('LOYERS', 1, 1, 300, 'LOYER', 'LOYER MARS')")
+                    Dim strErreur As String = Nothing
+                    Dim strBouton As String = Nothing
+                    Dim apercus As New Dictionary(Of String, String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPACreditTransfert = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The preview window is kept for the next one: asked again when shown again.
+                                apercus(strBouton) = Text.RegularExpressions.Regex.Replace(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText, "\s+", " ")
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' Each node's preview, of the whole list or of the selected line (the drop-down of its Aperçu button).
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
+                                For Each etape In {Tuple.Create(m.nbi_SctEnAttente, CType(Toolbar1.bbiBarreDOutilEurovirementEurovirementsEnAttenteApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SctEnAttente, CType(Toolbar1.bbiBarreDOutilEurovirementEurovirementsEnAttenteApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SctBenef, CType(Toolbar1.bbiBarreDOutilEurovirementBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SctBenef, CType(Toolbar1.bbiBarreDOutilEurovirementBeneficiairesApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SctBanques, CType(Toolbar1.bbiBarreDOutilEurovirementBanquesApercuAvantImpression, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SctGroupesBenef, CType(Toolbar1.bbiBarreDOutilEurovirementGroupesDeBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SctGroupesBenef, CType(Toolbar1.bbiBarreDOutilEurovirementGroupesDeBeneficiairesApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SctGroupes, CType(Toolbar1.bbiBarreDOutilEurovirementEurovirementsGroupesApercuAvantImpression, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SctEnCours, CType(Toolbar1.bbiBarreDOutilEurovirementEnCoursApercuAvantImpressionTout, DevExpress.XtraBars.BarItem))}
+                                    m.nbcModulesFrame1.SelectedLink = etape.Item1.Links(0)
+                                    DataGrid1.DatagridRecupererView().FocusedRowHandle = 0
+                                    DataGrid1.DatagridRecupererView().SelectRow(0)
+                                    strBouton = etape.Item2.Name.Substring("bbiBarreDOutilEurovirement".Length)
+                                    etape.Item2.Links(0).PerformClick()
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(9, apercus.Count)
+                    Assert.Contains("Liste des Virements SEPA en attente", apercus("EurovirementsEnAttenteApercuAvantImpressionTout"))
+                    Assert.Contains("MULLER MULLER GMBH COMMERZBANK FACT 17 1 250,50 DE DE89 3704 0044 0532 0130 00 FACTURE", apercus("EurovirementsEnAttenteApercuAvantImpressionTout"))
+                    Assert.Contains("Détail du Virement SEPA", apercus("EurovirementsEnAttenteApercuAvantImpressionElementSelectionne"))
+                    Assert.Contains("Montant : 1 250,50 EUR", apercus("EurovirementsEnAttenteApercuAvantImpressionElementSelectionne"))
+                    Assert.Contains("MULLER MULLER GMBH DE BERLIN MITTE COMMERZBANK COBADEFFXXX LOYERS DE89 3704 0044 0532 0130 00", apercus("BeneficiairesApercuAvantImpressionTout"))
+                    Assert.Contains("Groupe LOYERS : 300,00 Référence : LOYER Motif : LOYER MARS", apercus("BeneficiairesApercuAvantImpressionElementSelectionne"))
+                    Assert.Contains("COMMERZBANK ALLEMAGNEDE COBADEFFXXX", apercus("BanquesApercuAvantImpression"))
+                    Assert.Contains("Groupe : LOYERS", apercus("GroupesDeBeneficiairesApercuAvantImpressionTout"))
+                    Assert.Contains("MULLER MULLER GMBH DE BERLIN MITTE LOYER 300,00 COMMERZBANK LOYER MARS", apercus("GroupesDeBeneficiairesApercuAvantImpressionTout"))
+                    Assert.Contains("Détail du bénéficiaire : MULLER", apercus("GroupesDeBeneficiairesApercuAvantImpressionElementSelectionne"))
+                    Assert.Contains("Liste des Virements SEPA groupés", apercus("EurovirementsGroupesApercuAvantImpression"))
+                    Assert.Contains("LOYER 300,00 EUR COMMERZBANK", apercus("EurovirementsGroupesApercuAvantImpression"))
+                    Assert.Contains("Détail de l'encours des Virements SEPA", apercus("EnCoursApercuAvantImpressionTout"))
+                    Assert.Contains("Nombre de virements SEPA en attente (non remis) :1", apercus("EnCoursApercuAvantImpressionTout"))
                 End Using
             End Sub)
     End Sub
