@@ -93,6 +93,23 @@ Public Class VirementSEPATests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The French bank of the RIB 30002 00550 in (or out of) the SWIFT BIC and IBAN directory
+    ''' (SE_SWIFT_BICPlusIBAN, beside the program, as its updates fill it: the values hidden by Crypter).
+    ''' </summary>
+    Private Shared Sub AnnuaireSwift(ByVal inst As Installation, ByVal blnInscrire As Boolean)
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Programme, "SE_SWIFT_BICPlusIBAN.accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = If(blnInscrire, "INSERT INTO BANQUE (UniqueIbanNationalId, IbanCountryCode, IbanBicCode, InstitutionName) VALUES (?, ?, ?, ?)", "DELETE FROM BANQUE WHERE UniqueIbanNationalId = ?")
+                For Each strValeur As String In {"3000200550", "FR", "CRLYFRPPXXX", "LE CREDIT LYONNAIS"}.Take(If(blnInscrire, 4, 1))
+                    cmd.Parameters.AddWithValue("P" & cmd.Parameters.Count, TurboDLL.General.Crypter(strValeur))
+                Next
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>A waiting transfer to MULLER (amount as SQL, reference).</summary>
     Private Shared Sub AjouterVirement(ByVal inst As Installation, ByVal strMontant As String, ByVal strReference As String)
         Executer(inst, "SE_SEPA_CT", "INSERT INTO CREDIT_TRANSFERT (SOC_CODE, DOB_CODE, BENEF_CODE, ID_BENEF, CT_RS, CT_AD1, CT_BENEF_CODEPAYS, CT_AGENCE, ID_BANQUE, CT_BQE_NOM, CT_BQE_CODEPAYS, CT_BQE_BIC, CT_IBAN, CT_MONTANT, CT_REF_ID, CT_DEVISE, CT_RI) " &
@@ -494,6 +511,64 @@ Public Class VirementSEPATests
                     Assert.Contains("LOYER 300,00 EUR COMMERZBANK", apercus("EurovirementsGroupesApercuAvantImpression"))
                     Assert.Contains("Détail de l'encours des Virements SEPA", apercus("EnCoursApercuAvantImpressionTout"))
                     Assert.Contains("Nombre de virements SEPA en attente (non remis) :1", apercus("EnCoursApercuAvantImpressionTout"))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConversionDesBeneficiairesEnSEPA_BeneficiaireDomestiqueAvecRib()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT", "TRVW")
+                    Dim strCle As String = TurboDLL.General.GeneralControlerRib("30002" & "00550" & "0000157841Z" & "00")
+                    Executer(inst, "SE_VIRW",
+                             "INSERT INTO BENEFICIAIRE (BENEF_CODE, BENEF_RS, BENEF_AD1) VALUES ('DURAND', 'DURAND SARL', '3 RUE HAUTE')",
+                             "INSERT INTO DOMICILIATION_BENEFICIAIRE (ID_BENEF, DOB_AGENCE, DOB_CB, DOB_CG, DOB_COMPTE, DOB_CLERIB) VALUES (1, 'LYON', '30002', '00550', '0000157841Z', '" & strCle & "')",
+                             "INSERT INTO SOCIETE_BENEFICIAIRE (ID_BENEF, SOC_CODE) VALUES (1, 1)",
+                             "INSERT INTO BENEFICIAIRE (BENEF_CODE, BENEF_RS) VALUES ('MARTIN', 'MARTIN SA')",
+                             "INSERT INTO DOMICILIATION_BENEFICIAIRE (ID_BENEF, DOB_AGENCE, DOB_CB, DOB_CG, DOB_COMPTE, DOB_CLERIB) VALUES (2, 'NANTES', '10107', '00175', '00012345678', '" & TurboDLL.General.GeneralControlerRib("10107" & "00175" & "00012345678" & "00") & "')",
+                             "INSERT INTO SOCIETE_BENEFICIAIRE (ID_BENEF, SOC_CODE) VALUES (2, 1)")
+                    AnnuaireSwift(inst, True)
+                    Dim strErreur As String = Nothing
+                    Dim strRapport As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPACreditTransfert = True
+                            modules.Virement = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then
+                                ' Yes to the conversion of the domestic beneficiaries, No to the others.
+                                f.DialogResult = If(Repondeur.TexteMessage(f).Contains("base des virements"), DialogResult.Yes, DialogResult.No)
+                                Return True
+                            End If
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormRapportMigration Then
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DirectCast(f, FormRapportMigration).GridViewRapport
+                                strRapport = String.Join(" | ", Enumerable.Range(0, gv.RowCount).Select(Function(i) String.Join(" ", gv.GetDataRow(i).ItemArray)))
+                                f.Close()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.bbiMainMenuUtilitairesConversionDesBeneficiairesEnEurovirementSepa.PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    AnnuaireSwift(inst, False)
+                    Assert.Null(strErreur)
+                    ' DURAND's RIB becomes its IBAN (key 97), its bank's BIC and name from the directory; MARTIN's
+                    ' bank, unknown to the directory, is not converted and the report says why.
+                    Dim dtConverti As DataTable = Lignes(inst, "SE_SEPA_CT", "SELECT BENEF_CODE, BENEF_RS, DOB_AGENCE, DOB_IBAN, BQE_BIC, BQE_NOM, SOC_CODE FROM BENEFICIAIRE, DOMICILIATION_BENEFICIAIRE, BANQUE, SOCIETE_BENEFICIAIRE " &
+                        "WHERE DOMICILIATION_BENEFICIAIRE.ID_BENEF = BENEFICIAIRE.ID_BENEF AND BANQUE.ID_BANQUE = DOMICILIATION_BENEFICIAIRE.ID_BANQUE AND SOCIETE_BENEFICIAIRE.ID_BENEF = BENEFICIAIRE.ID_BENEF")
+                    Assert.Equal({"DURAND", "DURAND SARL", "LYON", "FR3330002005500000157841Z25", "CRLYFRPPXXX", "LE CREDIT LYONNAIS", "1"},
+                                 dtConverti.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) o.ToString()).ToArray())
+                    Assert.Equal("97", TurboDLL.General.GeneralControlerIban("FR3330002005500000157841Z25"))
+                    Assert.Contains("Compte non converti car le code banque 10107 et le code guichet 00175 sont inconnus", strRapport)
                 End Using
             End Sub)
     End Sub
