@@ -94,7 +94,7 @@ Public Class VirementSEPATests
     End Sub
 
     ''' <summary>
-    ''' The French bank of the RIB 30002 00550 in (or out of) the SWIFT BIC and IBAN directory
+    ''' The French banks of the RIBs 30002 00550 and 30004 00123 (the company's) in (or out of) the SWIFT BIC and IBAN directory
     ''' (SE_SWIFT_BICPlusIBAN, beside the program, as its updates fill it: the values hidden by Crypter).
     ''' </summary>
     Private Shared Sub AnnuaireSwift(ByVal inst As Installation, ByVal blnInscrire As Boolean)
@@ -102,12 +102,25 @@ Public Class VirementSEPATests
             cnx.Open()
             Using cmd As OleDbCommand = cnx.CreateCommand()
                 cmd.CommandText = If(blnInscrire, "INSERT INTO BANQUE (UniqueIbanNationalId, IbanCountryCode, IbanBicCode, InstitutionName) VALUES (?, ?, ?, ?)", "DELETE FROM BANQUE WHERE UniqueIbanNationalId = ?")
-                For Each strValeur As String In {"3000200550", "FR", "CRLYFRPPXXX", "LE CREDIT LYONNAIS"}.Take(If(blnInscrire, 4, 1))
-                    cmd.Parameters.AddWithValue("P" & cmd.Parameters.Count, TurboDLL.General.Crypter(strValeur))
+                For Each strBanque As String() In {({"3000200550", "FR", "CRLYFRPPXXX", "LE CREDIT LYONNAIS"}), ({"3000400123", "FR", "BNPAFRPPXXX", "BNP PARIBAS"})}
+                    cmd.Parameters.Clear()
+                    For Each strValeur As String In strBanque.Take(If(blnInscrire, 4, 1))
+                        cmd.Parameters.AddWithValue("P" & cmd.Parameters.Count, TurboDLL.General.Crypter(strValeur))
+                    Next
+                    cmd.ExecuteNonQuery()
                 Next
+                ' A French IBAN's national id: the 10 characters of bank and branch codes, from the 5th.
+                cmd.Parameters.Clear()
+                cmd.CommandText = If(blnInscrire, "INSERT INTO TAILLE_CODE_BANQUE (CODE_PAYS, TAILLE, BankIdentifierPosition) VALUES ('FR', 10, 5)", "DELETE FROM TAILLE_CODE_BANQUE WHERE CODE_PAYS = 'FR'")
                 cmd.ExecuteNonQuery()
             End Using
         End Using
+        ' The copies in memory that the screens made of the directory go with it.
+        If Not blnInscrire Then
+            TurboDLL.BaseDeDonnees.PurgeBddMemoire()
+            Pivot.PivotGeneral.DataView_1000_BANQUE = Nothing
+            Pivot.PivotGeneral.DataView_1000_TAILLE_CODE_BANQUE = Nothing
+        End If
     End Sub
 
     ''' <summary>A waiting transfer to MULLER (amount as SQL, reference).</summary>
@@ -569,6 +582,71 @@ Public Class VirementSEPATests
                                  dtConverti.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) o.ToString()).ToArray())
                     Assert.Equal("97", TurboDLL.General.GeneralControlerIban("FR3330002005500000157841Z25"))
                     Assert.Contains("Compte non converti car le code banque 10107 et le code guichet 00175 sont inconnus", strRapport)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ControleCoherenceBicIban_BeneficiaireIncoherentListePuisCorrige()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT")
+                    ' DURAND's IBAN is at LE CREDIT LYONNAIS (30002 00550) but its bank has BNP PARIBAS's BIC.
+                    Executer(inst, "SE_SEPA_CT",
+                             "INSERT INTO BANQUE (BQE_NOM, BQE_BIC, BQE_CODEPAYS) VALUES ('BNP PARIBAS', 'BNPAFRPPXXX', 'FR')",
+                             "INSERT INTO BENEFICIAIRE (BENEF_CODE, BENEF_RS, BENEF_CODEPAYS) VALUES ('DURAND', 'DURAND SARL', 'FR')",
+                             "INSERT INTO DOMICILIATION_BENEFICIAIRE (ID_BENEF, DOB_AGENCE, DOB_IBAN, ID_BANQUE) VALUES (1, 'LYON', 'FR3330002005500000157841Z25', 1)",
+                             "INSERT INTO SOCIETE_BENEFICIAIRE (ID_BENEF, SOC_CODE) VALUES (1, 1)")
+                    AnnuaireSwift(inst, True)
+                    Dim strErreur As String = Nothing
+                    Dim strResultats As String = Nothing, strApresCorrection As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPACreditTransfert = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormControleCoherenceBicIban Then
+                                Dim frm As FormControleCoherenceBicIban = DirectCast(f, FormControleCoherenceBicIban)
+                                Dim controler As Func(Of String) =
+                                    Function()
+                                        frm.SimpleButtonContrôler.PerformClick()
+                                        Dim fin As Date = Now.AddSeconds(20)
+                                        Do While (frm.TimerControl.Enabled OrElse Not frm.SimpleButtonContrôler.Enabled) AndAlso Now < fin
+                                            Application.DoEvents()
+                                            Threading.Thread.Sleep(20)
+                                        Loop
+                                        Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = frm.GridViewResultats
+                                        Return String.Join(" | ", Enumerable.Range(0, gv.RowCount).Select(Function(i) String.Join(" ", {"MODULE", "INTITULE", "IBAN", "BIC", "BIC_CORRECTIF"}.Select(Function(c) gv.GetDataRow(i)(c).ToString()))))
+                                    End Function
+                                strResultats = controler()
+                                ' Corriger on the line: the correction's button of the grid.
+                                frm.GridViewResultats.FocusedRowHandle = 0
+                                GetType(DevExpress.XtraEditors.Repository.RepositoryItem).GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.RepositoryItemButtonEditCorrection, {frm.RepositoryItemButtonEditCorrection, EventArgs.Empty})
+                                Dim fin2 As Date = Now.AddSeconds(20)
+                                Do While (frm.TimerControl.Enabled OrElse Not frm.SimpleButtonContrôler.Enabled) AndAlso Now < fin2
+                                    Application.DoEvents()
+                                    Threading.Thread.Sleep(20)
+                                Loop
+                                strApresCorrection = frm.lblInfoErreur.Text & " / " & frm.GridViewResultats.RowCount
+                                f.Close()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.bbiMainMenuUtilitairesControleCoherenceBicIban.PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    AnnuaireSwift(inst, False)
+                    Assert.Null(strErreur)
+                    ' Listed: DURAND's account with the directory's BIC to put; the company's account agrees and is not.
+                    Assert.Equal("SCT DURAND SARL FR3330002005500000157841Z25 BNPAFRPPXXX CRLYFRPPXXX", strResultats)
+                    Assert.Equal("0 incohérence / 0", strApresCorrection)
+                    Assert.Equal("CRLYFRPPXXX", CStr(Lignes(inst, "SE_SEPA_CT", "SELECT BQE_BIC FROM DOMICILIATION_BENEFICIAIRE, BANQUE WHERE BANQUE.ID_BANQUE = DOMICILIATION_BENEFICIAIRE.ID_BANQUE").Rows.Cast(Of DataRow).Single()(0)))
                 End Using
             End Sub)
     End Sub

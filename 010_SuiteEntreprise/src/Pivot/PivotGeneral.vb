@@ -468,10 +468,17 @@ Public Module PivotGeneral
         ' returns an empty array when there is no match.
         Dim drvResult() As DataRowView = {Nothing}
 
-        Try
-            InitialisationBase(strNomTableDataView, linkedColumn)
+        ' The callers name the view by TurboDLL's ListeBDDMemoire (its number), the views here
+        ' by their base and table.
+        Dim strVue As String = strNomTableDataView
+        If strVue = CStr(CInt(ListeBDDMemoire.SWIFT_BICPlusIBAN_Banque)) Then strVue = "1000_BANQUE"
+        If strVue = CStr(CInt(ListeBDDMemoire.SWIFT_BICPlusIBAN_TailleCodeBanque)) Then strVue = "1000_TAILLE_CODE_BANQUE"
+        If strVue = CStr(CInt(ListeBDDMemoire.BPBICSEPA)) Then strVue = "1100_LISTE_BIC_SEPA"
 
-            Select Case strNomTableDataView
+        Try
+            InitialisationBase(strVue, linkedColumn)
+
+            Select Case strVue
 
                 Case "1000_TAILLE_CODE_BANQUE"
                     drvResult = DataView_1000_TAILLE_CODE_BANQUE.FindRows(conditions)
@@ -511,7 +518,8 @@ Public Module PivotGeneral
             Dim result As DataRowView() = {Nothing}
 
             'ouvrir connecttion
-            Dim tempo As Object = TurboDLL.BaseDeDonnees.RecupererObjConnBases(strNomBase, True, -1)
+            ' The views of LISTE_BIC_SEPA are in the SEPA BICs' base, the others in the SWIFT directory.
+            Dim tempo As Object = TurboDLL.BaseDeDonnees.RecupererObjConnBases(If(strNomBase.StartsWith("1100_"), ListeBDD.BPBICSEPA, ListeBDD.SWIFT_BICPlusIBAN), True, -1)
             ' A connection of neither type leaves the view Nothing. The Sort access then throws,
             ' the silent Catch leaves every view as it was, and RecupererDonneesBase returns
             ' Nothing.
