@@ -601,7 +601,7 @@ Public Module ModuleEllisphere
             Dim tabCotes(4) As String, tabDates(4) As Object
             For i As Integer = 0 To 4
                 tabCotes(i) = ValeurScore(tabHistorique(i))
-                tabDates(i) = If(tabHistorique(i) Is Nothing OrElse tabCotes(i) = "", CObj(DBNull.Value), CObj(tabHistorique(i).update))
+                tabDates(i) = If(tabHistorique(i) Is Nothing OrElse tabCotes(i) = "" OrElse tabHistorique(i).update Is Nothing OrElse Not IsDate(tabHistorique(i).update.Value), CObj(DBNull.Value), CObj(CDate(tabHistorique(i).update.Value)))
             Next
             objInfos.CA1 = tabCotes(0) : objInfos.CA2 = tabCotes(1) : objInfos.CA3 = tabCotes(2) : objInfos.CA4 = tabCotes(3) : objInfos.CA5 = tabCotes(4)
             objInfos.DA1 = tabDates(0) : objInfos.DA2 = tabDates(1) : objInfos.DA3 = tabDates(2) : objInfos.DA4 = tabDates(3) : objInfos.DA5 = tabDates(4)
