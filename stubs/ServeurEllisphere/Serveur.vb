@@ -182,7 +182,7 @@ Public Class Serveur
 
     Private Function Rapport(ByVal e As String()) As XElement
         Dim score As New XElement("scoreModule", New XElement("actualScore", New XElement("score", e(9)), New XElement("update", Date.Today.ToString("yyyy-MM-dd"))))
-        If e(10) <> "" Then score.Add(New XElement("historicalScoreS1", New XElement("score", e(10)), New XElement("update", Date.Today.AddYears(-1).ToString("yyyy-MM-dd"))))
+        If e(10) <> "" Then score.Add(New XElement("historicalScoreS-1", New XElement("score", e(10)), New XElement("update", Date.Today.AddYears(-1).ToString("yyyy-MM-dd"))))
         Return New XElement("report",
                             New XElement("identityModule", New XElement("companyId", New XAttribute("type", "SIREN"), e(0)), New XElement("officialCompanyName", e(1)),
                                          New XElement("headEstablishment", New XElement("phoneNumber", e(5)),

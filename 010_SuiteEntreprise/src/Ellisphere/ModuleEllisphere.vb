@@ -636,7 +636,7 @@ Public Module ModuleEllisphere
             For i As Integer = 0 To lstValeurs.Count - 1 Step 2
                 lstNoms.Add(CStr(lstValeurs(i)))
             Next
-            Dim strColonnes As String = String.Join(", ", lstNoms.Select(Function(n) If(n.StartsWith("@CA"), "CLI_RATING_ANTERIEUR" & n.Substring(3), If(n.StartsWith("@DA"), "DATE_RATING_ANTERIEURE" & n.Substring(3), n.Substring(1)))))
+            Dim strColonnes As String = String.Join(", ", lstNoms.Select(Function(n) If(n.Length = 4 AndAlso n.StartsWith("@CA"), "CLI_RATING_ANTERIEUR" & n.Substring(3), If(n.Length = 4 AndAlso n.StartsWith("@DA"), "DATE_RATING_ANTERIEURE" & n.Substring(3), n.Substring(1)))))
             ExecuterRequete("INSERT INTO RATING (" & strColonnes & ") VALUES (" & String.Join(", ", lstNoms) & ");", ListeBDD.COFACERATING, False, Nothing, True, -1, Parametres(lstValeurs.ToArray()))
         End If
     End Sub
