@@ -43,8 +43,8 @@ Public Class EllisphereTests
 
     ''' <summary>
     ''' Starts the suite with the rating service opened (what the rights would have set) and
-    ''' RalreRex.ini [Ellisphere] URL pointing at the stand-in; the rating's settings are forgotten
-    ''' at the end, as in a new process.
+    ''' RalreRex.ini [Ellisphere] URL pointing at the stand-in; the rating's settings and the
+    ''' profile's rights are forgotten at the end, as in a new process.
     ''' </summary>
     Private Shared Function Demarrer(ByVal inst As Installation, ByVal reponse As Func(Of Form, Boolean)) As Repondeur
         Using serveur As New ServeurEllisphere.Serveur(0, Path.Combine(inst.Programme, "ServeurEllisphere"))
@@ -59,6 +59,8 @@ Public Class EllisphereTests
                 TurboDLL.General.gblnAccessCoface = False
                 General.gintActiverCofaceRating = 0
                 General.gblnEllisphereFonctionnel = False
+                General.gblnDroitsManagerRisque = False
+                TurboDLL.General.gstrNomUtilisateurProfilEnCours = ""
             End Try
         End Using
     End Function
@@ -191,6 +193,148 @@ Public Class EllisphereTests
                     Assert.Equal("8", dtNotes.Rows(0)("CLI_RATING"))
                     Assert.Equal("7", dtNotes.Rows(1)("CLI_RATING"))
                     Assert.Equal("5", dtNotes.Rows(1)("CLI_RATING_ANTERIEUR1"))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DemanderUnRapport_DepuisLeMenuDesClients_ArchiveLeRapportDuService()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("TPFW")
+                    AccesEtClients(inst, "DURAND MENUISERIE", "69003", "LYON")
+                    Executer(inst, "SE_PtfW.accdb", "UPDATE CLIENT SET CLI_SIREN = '552100554'",
+                             "INSERT INTO DOMICILIATION_CLIENT (DOC_AGENCE, DOC_CB, DOC_CG, DOC_COMPTE, DOC_CLERIB, ID_CLIENT) VALUES ('COMPTE DURAND', '30004', '00123', '00012345678', '43', 1)")
+                    Dim blnMenu As Boolean
+                    Demarrer(inst,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                ' The user opens the clients, and asks the report of the client from its menu.
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortClients.Links(0)
+                                DataGrid1.gvFrame2PortClients.FocusedRowHandle = 0
+                                DataGrid1.DataGridGestionClickDroit(True)
+                                blnMenu = m.tsmiGCFrame2DemanderUnRapport.Enabled
+                                m.tsmiGCFrame2DemanderUnRapport.PerformClick()
+                            Finally
+                                m.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.True(blnMenu)
+                    ' The report ordered from the service, archived (encrypted) by day and SIREN, and
+                    ' handed to the report viewer; Mono starts no viewer for it here (no desktop).
+                    Dim strArchive As String = Path.Combine(inst.Donnees, "Rapports JSON", Format(Today, "dd-MM-yyyy") & " 552100554.js")
+                    Assert.True(File.Exists(strArchive))
+                    Dim strRapport As String = TurboDLL.General.DeCrypter(File.ReadAllText(strArchive, Text.Encoding.Default))
+                    Assert.Contains("DURAND MENUISERIE", strRapport)
+                    Dim strVisionneuse As String = Path.Combine(inst.Programme, "rapportturborating")
+                    Try
+                        Assert.Equal(strRapport, File.ReadAllText(Path.Combine(strVisionneuse, "data", "rapport_new_total.json")))
+                    Finally
+                        Directory.Delete(strVisionneuse, True)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OperationsFiltrees_EffetHorsLimitesForce_ListeEtValidationDuForcage()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(blnGestionDesProfils:=True)
+                    ' The accountant records the bills; the risk manager, a profile of his own, manages the risk.
+                    Dim oui As String = TurboDLL.General.Crypter("oui")
+                    Dim non As String = TurboDLL.General.Crypter("non")
+                    Assert.True(ConfigXMLSe.Deserialize(inst.Config, False))
+                    Dim p As New PROFILS With {.NOM = "RISQUES", .PASSWORD = TurboDLL.General.Crypter("Risque7"), .CHEMINDONNEES = inst.Donnees,
+                        .CHEMINAFB = Path.Combine(inst.Racine, "AFB"), .CHEMINREMISES = Path.Combine(inst.Racine, "Remises"), .SOCIETE_DEFAUT = "-1",
+                        .DROITS_ADMINISTRATEUR = non, .DROITS_MANAGER_RISQUE = oui, .INTERDIRE_GESTION_CLIENT = non, .INTERDIRE_HISTORIQUE = non}
+                    p.AUTORISATIONSCollection.Add(New AUTORISATIONS With {.ACCES_PORT = oui, .ACCES_VIR = non, .ACCES_VIREUR = non, .ACCES_PREL = non, .ACCES_REL = non,
+                        .ACCES_TRANS = non, .ACCES_SOC = non, .ACCES_VIRINT = non, .ACCES_OPESWIFT = non, .ACCES_SCT = non, .ACCES_SDD = non})
+                    ConfigXMLSe.PROFILSCollection.Add(p)
+                    ConfigXMLSe.Serialize(inst.Config, True)
+                    inst.AjouterCompte("TPFW")
+                    AccesEtClients(inst, "BOULANGERIE MARTIN", "33000", "BORDEAUX")
+                    ' The client's score 3, from the service; the company's limits: 10 % of the outstanding at score 3.
+                    Executer(inst, "SE_PtfW.accdb", "UPDATE CLIENT SET CLI_SIREN = '732829320', CLI_AD1 = '3 PLACE DU MARCHE'",
+                             "INSERT INTO DOMICILIATION_CLIENT (DOC_AGENCE, DOC_CB, DOC_CG, DOC_COMPTE, DOC_CLERIB, ID_CLIENT) VALUES ('COMPTE MARTIN', '30004', '00123', '00012345678', '43', 1)")
+                    Executer(inst, "SE_cofacerating.accdb", "INSERT INTO RATING (CLI_SIREN, CLI_RATING, DATE_RATING) VALUES ('732829320', '3', #12/01/2026#)")
+                    Executer(inst, "SE_SOCW.accdb", "INSERT INTO RISQUE (SOC_CODE, RIS_ACTIVE, RIS_POURC_1, RIS_POURC_2, RIS_POURC_3, RIS_POURC_FORT, RIS_SAISIE_MONTANT_1, RIS_SAISIE_MONTANT_2, RIS_SAISIE_MONTANT_3, RIS_SAISIE_MONTANT_FORT, RIS_FILTRER_NON_SCORE) VALUES (1, True, 10, 10, 10, 20, False, False, False, False, False)")
+                    Dim intConnexions, intEffets As Integer
+                    Dim dtAvantValidation As DataTable = Nothing
+                    Dim lstFiltrees As New List(Of String)
+                    Dim r As Repondeur = Demarrer(inst,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = If(Repondeur.TexteMessage(f).Contains("?"), DialogResult.Yes, DialogResult.OK) : Return True
+                            If TypeOf f Is FormDemandeMdp Then
+                                ' The accountant, then the risk manager.
+                                Dim frm As FormDemandeMdp = DirectCast(f, FormDemandeMdp)
+                                intConnexions += 1
+                                frm.cboUtilisateurs.EditValue = If(intConnexions = 1, Installation.PROFIL, "RISQUES")
+                                frm.txtMDP.Text = If(intConnexions = 1, Installation.MOT_DE_PASSE, "Risque7")
+                                frm.btnOK.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormEffet Then
+                                Dim frm As FormEffet = DirectCast(f, FormEffet)
+                                intEffets += 1
+                                If intEffets = 1 Then
+                                    frm.cbosCodeClient.SelectedValue = 1
+                                    frm.txtMontant.getTextbox().Text = "1000"
+                                    frm.dtpEcheance.DateTime = Today.AddDays(30)
+                                    frm.radAccepte.Checked = True
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return False
+                                End If
+                                f.Close()
+                                Return True
+                            End If
+                            If TypeOf f Is FormListeForcagesCoface Then
+                                Dim frm As FormListeForcagesCoface = DirectCast(f, FormListeForcagesCoface)
+                                For i As Integer = 0 To frm.DataTableOperation.Rows.Count - 1
+                                    Dim dr As DataRow = frm.DataTableOperation.Rows(i)
+                                    lstFiltrees.Add(dr("CLI_RS").ToString() & " " & dr("EFF_MONTANT").ToString() & " " & dr("CONT_PROFIL").ToString() & " " & dr("RISQUE").ToString() & " " & dr("EFF_ETAT").ToString())
+                                Next
+                                dtAvantValidation = Lire(inst, "SE_PtfW.accdb", "SELECT CONT_PROFIL, CONT_PROFIL_VALID FROM CONTEXTE_FORCAGE")
+                                frm.DataTableOperation.Rows(0)("VALIDER") = True
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                ' The accountant records a bill of the client.
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortEnAttente.Links(0)
+                                Toolbar1.bbiBarreDOutilPortefeuilleEffetsEnStockNouveau.Links(0).PerformClick()
+                                ' The risk manager lists the filtered bills and validates the forcing.
+                                m.bbiMainMenuUtilitairesChangementDeProfilUtilisateur.Links(0).PerformClick()
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortEnAttente.Links(0)
+                                m.bbiMainMenuTurboRatingListeDesOperationsFiltrees.PerformClick(m.bbiMainMenuTurboRatingListeDesOperationsFiltrees.Links(0))
+                            Finally
+                                m.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Equal(2, intConnexions)
+                    Assert.Contains(r.Messages, Function(m) m.Contains("(Pourcentage trop important pour le risque fort)") AndAlso m.Contains("Voulez-vous quand même enregistrer cet effet ?"))
+                    ' The bill waits for the manager (EFF_ACCEPT 3), with the forcing of the accountant.
+                    Dim dtEffet As DataTable = Lire(inst, "SE_PtfW.accdb", "SELECT EFF_NUM, EFF_MONTANT, EFF_ACCEPT, EFF_SIREN FROM EFFET")
+                    Assert.Equal(1, dtEffet.Rows.Count)
+                    Assert.Equal({"1000", "3", "732829320"}, {CDec(dtEffet.Rows(0)("EFF_MONTANT")).ToString(), CStr(dtEffet.Rows(0)("EFF_ACCEPT")), CStr(dtEffet.Rows(0)("EFF_SIREN"))})
+                    Assert.Equal({"BOULANGERIE MARTIN 1000 COMPTA 3 Non remis"}, lstFiltrees)
+                    Assert.Equal(DBNull.Value, dtAvantValidation.Rows(0)("CONT_PROFIL_VALID"))
+                    Dim dtForcage As DataTable = Lire(inst, "SE_PtfW.accdb", "SELECT EFF_NUM, CONT_PROFIL, CONT_RISQUE, CONT_RISQUE_3_APRES, CONT_RISQUE_3_LIMITE, CONT_PROFIL_VALID FROM CONTEXTE_FORCAGE")
+                    Assert.Equal(1, dtForcage.Rows.Count)
+                    Assert.Equal(CInt(dtEffet.Rows(0)("EFF_NUM")), CInt(dtForcage.Rows(0)("EFF_NUM")))
+                    Assert.Equal({"COMPTA", "3", "RISQUES"}, {CStr(dtForcage.Rows(0)("CONT_PROFIL")), CStr(dtForcage.Rows(0)("CONT_RISQUE")), CStr(dtForcage.Rows(0)("CONT_PROFIL_VALID"))})
+                    Assert.Equal({100.0, 10.0}, {CDbl(dtForcage.Rows(0)("CONT_RISQUE_3_APRES")), CDbl(dtForcage.Rows(0)("CONT_RISQUE_3_LIMITE"))})
                 End Using
             End Sub)
     End Sub
