@@ -9,6 +9,7 @@ Public NotInheritable Class Repondeur
     Private WithEvents minuterie As New Timer With {.Interval = 60}
     Private ReadOnly reponse As Func(Of Form, Boolean)
     Private fin As DateTime
+    Private destruction As DateTime = DateTime.MaxValue
     Private ReadOnly traitees As New HashSet(Of Form)
     Private ReadOnly vues As New HashSet(Of Form)
     Private ReadOnly enCours As New HashSet(Of Form)
@@ -48,9 +49,13 @@ Public NotInheritable Class Repondeur
             If Erreur Is Nothing Then Erreur = New TimeoutException("Fenêtre restée ouverte : " & If(dessus Is Nothing, "(aucune)", dessus.GetType().Name & " " & If(EstMessage(dessus), TexteMessage(dessus), dessus.Text)))
             ' Every window is closed, at each tick while any opens (the main window's closing may ask a question).
             If Application.OpenForms.Count = 0 Then minuterie.Stop()
+            ' A window whose closing refuses Ignore (a check in its Closing) is disposed after 5 s.
+            If destruction = DateTime.MaxValue Then destruction = DateTime.Now.AddSeconds(5)
+            Dim blnDetruire As Boolean = DateTime.Now > destruction
             For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
                 f.DialogResult = DialogResult.Ignore
                 If Not f.Modal Then f.Close()
+                If blnDetruire Then f.Dispose()
             Next
             Return
         End If
