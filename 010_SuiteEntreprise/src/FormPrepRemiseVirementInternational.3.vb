@@ -125,7 +125,7 @@ Partial Public Class FormPrepRemiseVirementInternational
     End Function
 
     Private Sub Form_KeyDown(ByVal sender As Object, _
-        ByVal e As System.Windows.Forms.KeyEventArgs)
+        ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         If (e.KeyCode = Keys.Enter) OrElse (e.KeyCode = Keys.Enter) Then
             ' Enter moves focus to the next field, as Tab does.
@@ -133,14 +133,14 @@ Partial Public Class FormPrepRemiseVirementInternational
         End If
     End Sub
 
-    Private Sub FormPrepRemiseVirINT_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs)
+    Private Sub FormPrepRemiseVirINT_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested
         'Appeler l'aide en ligne avec l'URL
         AideMajParametres(gstrNoeudSelectionne, "", "REMISE VIREMENTS")
         ' The help parameters are set for this page before the main form's help handler runs.
         gfrmMainForm.MainForm_HelpRequested(sender, hlpevent)
     End Sub
 
-    Private Sub FormPrepRemiseVirINT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormPrepRemiseVirINT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim ctlControl As Control
         Dim dblTotal As Double
         Dim i As Integer

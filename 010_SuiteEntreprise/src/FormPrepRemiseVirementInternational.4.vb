@@ -11,7 +11,7 @@ Partial Public Class FormPrepRemiseVirementInternational
     ''' dialog open. On success Tag receives a copy of the transfer table carrying the batch
     ''' numbers, totals and dates.
     ''' </summary>
-    Private Sub FormPrepRemiseVirINT_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub FormPrepRemiseVirINT_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         'fermeture du form par test d'erreur
 
         Dim objTableVir1 As DataView 'pour la gestion des différentes devises de la remise

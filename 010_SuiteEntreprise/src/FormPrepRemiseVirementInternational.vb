@@ -19,11 +19,11 @@ Partial Public Class FormPrepRemiseVirementInternational
     Private blnMultiDevises As Boolean
     Private blnActiverEvent As Boolean
     ''' <summary>
-    ''' These arrays have no bounds declared, so they are Nothing until assigned. Reading an element
-    ''' before that throws.
+    ''' Country code (0) and account type (1) of the account, of its charges account and of its RFT
+    ''' account, set by RemplirChampsCompte.
     ''' </summary>
-    Private strCompte() As String
-    Private strCompteFrais() As String
+    Private strCompte(1) As String
+    Private strCompteFrais(1) As String
     ''' <summary>
     ''' Handlers declared with Handles follow these WithEvents fields. Assigning a new control to a
     ''' field unhooks them from the old control and hooks them to the new one. Setting a field to
@@ -32,7 +32,7 @@ Partial Public Class FormPrepRemiseVirementInternational
     Friend WithEvents dtpDateExecution As ControlUtil.DateEditSuite
     Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
-    Private strCompteRFT() As String
+    Private strCompteRFT(1) As String
     Friend WithEvents CheckEditAddPieceJointe As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents PanelControlPieceJointe As DevExpress.XtraEditors.PanelControl
     Friend WithEvents TextEditCommentaire As DevExpress.XtraEditors.TextEdit

@@ -71,16 +71,16 @@ Public Class VirementInternationalTests
                                 intPays += 1
                                 If intPays = 1 Then
                                     ' A country without its ISO code: refused, nothing written.
-                                    frm.txtIntitulePays.Text = "JAPON"
-                                    frm.cbosIntituleDevise.Text = "YEN"
-                                    frm.txtIsoDevise.Text = "JPY"
-                                    frm.txtDecimales.Text = "0"
-                                    frm.txtCours.Text = "0,0061"
+                                    frm.txtIntitulePays.Text = "BRESIL"
+                                    frm.cbosIntituleDevise.Text = "REAL BRESILIEN"
+                                    frm.txtIsoDevise.Text = "BRL"
+                                    frm.txtDecimales.Text = "2"
+                                    frm.txtCours.Text = "0,17"
                                     frm.btnEnregistrer.PerformClick()
-                                    intApresRefus = Lignes(inst, "SE_PaysDevise", "SELECT * FROM PAYS").Rows.Count + Lignes(inst, "SE_PaysDevise", "SELECT * FROM DEVISE").Rows.Count
-                                    frm.txtIsoPays.Text = "JP"
+                                    intApresRefus = Lignes(inst, "SE_PaysDevise", "SELECT * FROM PAYS WHERE DEV_INTITULE_PAYS = 'BRESIL'").Rows.Count + Lignes(inst, "SE_PaysDevise", "SELECT * FROM DEVISE WHERE DEV_ISO_DEVISE = 'BRL'").Rows.Count
+                                    frm.txtIsoPays.Text = "BR"
                                 Else
-                                    frm.txtCours.Text = "0,0065"
+                                    frm.txtCours.Text = "0,18"
                                 End If
                                 frm.btnEnregistrer.PerformClick()
                                 Return True
@@ -107,9 +107,10 @@ Public Class VirementInternationalTests
                                 m.nbcModulesFrame1.ActiveGroup = m.nbgVIRINT
                                 m.nbcModulesFrame1.SelectedLink = m.nbi_VirIntPayesDevises.Links(0)
                                 Toolbar1.bbiBarreDOutilVirementInternationalPaysEtDevisesNouveau.Links(0).PerformClick()
-                                DataGrid1.gvFrame2VirIntPaysDevises.FocusedRowHandle = 0
+                                ' The list shipped with the suite holds the other countries: the new one is found by its name.
+                                DataGrid1.gvFrame2VirIntPaysDevises.FocusedRowHandle = Enumerable.Range(0, DataGrid1.gvFrame2VirIntPaysDevises.RowCount).First(Function(i) CStr(DataGrid1.gvFrame2VirIntPaysDevises.GetDataRow(i)("DEV_INTITULE_PAYS")) = "BRESIL")
                                 Toolbar1.bbiBarreDOutilVirementInternationalPaysEtDevisesModifier.Links(0).PerformClick()
-                                dtPays = Lignes(inst, "SE_PaysDevise", "SELECT DEV_INTITULE_PAYS, DEV_ISO_PAYS, DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX FROM PAYS, DEVISE WHERE PAYS.ID_DEVISE = DEVISE.ID_DEVISE")
+                                dtPays = Lignes(inst, "SE_PaysDevise", "SELECT DEV_INTITULE_PAYS, DEV_ISO_PAYS, DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX FROM PAYS, DEVISE WHERE PAYS.ID_DEVISE = DEVISE.ID_DEVISE AND DEV_ISO_PAYS = 'BR'")
                                 ' The banks from the MT101 module, which shares them.
                                 m.nbcModulesFrame1.ActiveGroup = m.nbgMT101
                                 m.nbcModulesFrame1.SelectedLink = m.nbi_Mt101Banques.Links(0)
@@ -128,21 +129,12 @@ Public Class VirementInternationalTests
                     Assert.Contains("Cette devise existe déjà. Voulez-vous la modifier ?", r.Messages)
                     Assert.Equal(0, intApresRefus)
                     Assert.Equal(2, intPays)
-                    Assert.Equal({"JAPON", "JP", "YEN", "JPY", "0", "0.0065"}, dtPays.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) Convert.ToString(o, Globalization.CultureInfo.InvariantCulture)).ToArray())
+                    Assert.Equal({"BRESIL", "BR", "REAL BRESILIEN", "BRL", "2", "0.18"}, dtPays.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) Convert.ToString(o, Globalization.CultureInfo.InvariantCulture)).ToArray())
                     Assert.Equal(2, intBanques)
                     Assert.Equal(1, intBanquesGrille)
                     Assert.Equal({"BANK OF TOKYO", "JP", "2 MARUNOUCHI", "CHIYODA TOKYO", "BOTKJPJTXXX"}, dtBanque.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) o.ToString()).ToArray())
                 End Using
             End Sub)
-    End Sub
-
-    ''' <summary>Japan and its yen, the United States and their dollar, as the countries and currencies screen writes them.</summary>
-    Private Shared Sub PaysEtDevises(ByVal inst As Installation)
-        Executer(inst, "SE_PaysDevise",
-            "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_BDF_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('YEN', 'JPY', '', 0, 0.0061)",
-            "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_BDF_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('DOLLAR US', 'USD', '', 2, 0.92)",
-            "INSERT INTO PAYS (DEV_INTITULE_PAYS, DEV_ISO_PAYS, DEV_BDF_PAYS, ID_DEVISE) VALUES ('JAPON', 'JP', '', 1)",
-            "INSERT INTO PAYS (DEV_INTITULE_PAYS, DEV_ISO_PAYS, DEV_BDF_PAYS, ID_DEVISE) VALUES ('ETATS-UNIS', 'US', '', 2)")
     End Sub
 
     <Fact>
@@ -151,7 +143,6 @@ Public Class VirementInternationalTests
             Sub()
                 Using inst As New Installation()
                     inst.AjouterCompte("VIRINT")
-                    PaysEtDevises(inst)
                     Dim strErreur As String = Nothing
                     Dim intFormulaires As Integer = 0
                     Dim intApresRefus As Integer = -1
@@ -230,7 +221,6 @@ Public Class VirementInternationalTests
             Sub()
                 Using inst As New Installation()
                     inst.AjouterCompte("VIRINT")
-                    PaysEtDevises(inst)
                     BeneficiaireJaponais(inst)
                     Dim strErreur As String = Nothing
                     Dim intFormulaires As Integer = 0
@@ -327,6 +317,120 @@ Public Class VirementInternationalTests
                     Assert.Equal("FOURNIS", strGroupe)
                     Assert.Equal(1, intVirementsGroupes)
                     Assert.Equal(40000D, CDec(objMontantGroupe))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>A waiting transfer in yen to the Japanese beneficiary, as the transfer form writes it (VIR_MODULE 0, the international transfers; -1, MT101).</summary>
+    Private Shared Sub VirementEnAttente(ByVal inst As Installation, ByVal strMontant As String, ByVal strReference As String, Optional ByVal intModule As Integer = 0)
+        Executer(inst, "SE_VIRINTW",
+            "INSERT INTO VIREMENT (SOC_CODE, DOB_CODE, BENEF_CODE, ID_BENEF, VIR_RS, VIR_AD1, VIR_AD2, VIR_AD3, VIR_BENEF_CODEPAYS, VIR_AGENCE, ID_BANQUE, VIR_BQE_NOM, VIR_BQE_CODEPAYS, VIR_BQE_AD1, VIR_BQE_AD2, VIR_BQE_AD3, VIR_BQE_BIC, VIR_IBAN, VIR_TYPE, VIR_MONTANT, VIR_DEVISE, VIR_NBDECIMALE, VIR_REF_OPE, VIR_MOTIF1, VIR_REPERE, VIR_ECO, VIR_FRAIS, VIR_MODE_REG, VIR_MODULE, VIR_QUALIFIANT_MONTANT_ORDRE) " &
+            "VALUES (1, 1, 'TANAKA', 1, 'TANAKA TRADING', '1-2 GINZA', '104-0061 TOKYO', '', 'JP', 'TOKYO GINZA', 1, 'BANK OF TOKYO', 'JP', '', '', '', 'BOTKJPJTXXX', '1234567', '2', " & strMontant & ", 'JPY', 0, '" & strReference & "', 'FACTURE', '', '010', '14', '0', " & intModule & ", 0)")
+    End Sub
+
+    ''' <summary>The company's address and SIRET, and its account given as an IBAN with the name of its remittance files.</summary>
+    Private Shared Sub CompteDeRemise(ByVal inst As Installation, ByVal strNomFichier As String)
+        Executer(inst, "SE_SOCW", "UPDATE SOCIETE SET SOC_AD1 = '12 RUE DES LILAS', SOC_CP = '75011', SOC_VILLE = 'PARIS', SOC_SIRET = '73282932000074'",
+                 "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = '" & strNomFichier & "', DOS_TYPE = '1'")
+    End Sub
+
+    Private Shared Function Copie(ByVal dr As DataRow) As DataRow
+        Dim dt As DataTable = dr.Table.Clone()
+        dt.ImportRow(dr)
+        Return dt.Rows(0)
+    End Function
+
+    <Fact>
+    Public Sub PreparerRemise_ReferenceVideRefusee_PuisFichierCFONB320DansRemisesEtBoiteDEnvoi_VirementsEnEncoursEtHistorique()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("VIRINT")
+                    BeneficiaireJaponais(inst)
+                    CompteDeRemise(inst, "VINT01")
+                    VirementEnAttente(inst, "250000", "FACT 17")
+                    VirementEnAttente(inst, "12000", "FACT 18")
+                    Dim strRemises As String = Path.Combine(inst.Racine, "Remises")
+                    Dim strErreur As String = Nothing
+                    Dim strTotal As String = Nothing
+                    Dim intFichiersApresRefus As Integer = -1, intRemisesApresRefus As Integer = -1
+                    Dim intEnAttente As Integer = -1, intEnCours As Integer = -1
+                    Dim drHistorique As DataRow = Nothing, drBoite As DataRow = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.VirementInternational = True
+                            modules.Transmission = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepRemiseVirementInternational Then
+                                ' The company's only account comes chosen; without a remittance number, refused.
+                                Dim frm As FormPrepRemiseVirementInternational = DirectCast(f, FormPrepRemiseVirementInternational)
+                                strTotal = Text.RegularExpressions.Regex.Replace(frm.lblTotal.Text, "\s", " ")
+                                frm.btnValider.PerformClick()
+                                intFichiersApresRefus = Directory.GetFiles(strRemises).Length
+                                intRemisesApresRefus = Lignes(inst, "SE_VIRINTW", "SELECT * FROM REMISE_VIREMENT").Rows.Count
+                                frm.txtRefRemise.Text = "REMISE 1"
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                ' The user selects the waiting transfers and prepares their remittance.
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIRINT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirIntEnAttente.Links(0)
+                                DataGrid1.gvFrame2VirIntEnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttentePreparerRemise.Links(0).PerformClick()
+                                intEnAttente = DataGrid1.gvFrame2VirIntEnAttente.RowCount
+                                ' Encours: the remitted transfers, once the box of the executed ones is clicked.
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirIntEnCours.Links(0)
+                                Dim ce As DevExpress.XtraEditors.CheckEdit = Recherche.ceselectionVirIntEncoursRemisEtExecutes
+                                ce.Checked = True
+                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ce.Controls(0), {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                intEnCours = DataGrid1.gvFrame2VirIntEncours.RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirIntHistorique.Links(0)
+                                If DataGrid1.gvFrame2VirIntHistorique.RowCount = 1 Then drHistorique = Copie(DataGrid1.gvFrame2VirIntHistorique.GetDataRow(0))
+                                ' Transmission > Boîte d'envoi
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                If DataGrid1.gvFrame2TransmissionBoiteEnvoi.RowCount = 1 Then drBoite = Copie(DataGrid1.gvFrame2TransmissionBoiteEnvoi.GetDataRow(0))
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("2 virements pour un montant de 262 000 JPY", strTotal)
+                    Assert.Contains("Veuillez saisir le numéro de remise.", r.Messages)
+                    Assert.Equal(0, intFichiersApresRefus)
+                    Assert.Equal(0, intRemisesApresRefus)
+
+                    ' The CFONB 320 file of the account (DOS_NOMFIC and .ETR): the header with the remittance's
+                    ' reference and currency, each transfer's beneficiary, reference and amount in yen (14 digits,
+                    ' then 0 decimals) with its bank's BIC, then the total.
+                    Dim strLignes As String() = File.ReadAllLines(Path.Combine(strRemises, "VINT01.ETR"))
+                    Assert.All(strLignes, Sub(l) Assert.Equal(320, l.Length))
+                    Assert.StartsWith("03PI", strLignes(0))
+                    Assert.Equal("REMISE 1", strLignes(0).Substring(172, 16).Trim())
+                    Assert.Equal("JPY", strLignes(0).Substring(317, 3))
+                    Dim strVirements As String() = strLignes.Where(Function(l) l.StartsWith("04PI")).ToArray()
+                    Assert.Equal(2, strVirements.Length)
+                    Assert.All(strVirements, Sub(l) Assert.Equal("TANAKA TRADING", l.Substring(45, 35).Trim()))
+                    Assert.Equal({"FACT 17", "FACT 18"}, strVirements.Select(Function(l) l.Substring(204, 16).Trim()).ToArray())
+                    Assert.Equal({"000000002500000", "000000000120000"}, strVirements.Select(Function(l) l.Substring(225, 15)).ToArray())
+                    Assert.Equal(2, strLignes.Count(Function(l) l.StartsWith("05PI") AndAlso l.Contains("BOTKJPJTXXX")))
+                    Assert.StartsWith("08PI", strLignes.Last())
+                    Assert.Contains("000000000000262000", strLignes.Last())
+
+                    Dim dtVirements As DataTable = Lignes(inst, "SE_VIRINTW", "SELECT REV_REFERENCE FROM VIREMENT, REMISE_VIREMENT WHERE VIREMENT.REV_NUM = REMISE_VIREMENT.REV_NUM")
+                    Assert.Equal({"REMISE 1", "REMISE 1"}, dtVirements.Rows.Cast(Of DataRow).Select(Function(l) CStr(l("REV_REFERENCE"))).ToArray())
+                    Assert.Equal(0, intEnAttente)
+                    Assert.Equal(2, intEnCours)
+                    Assert.Equal({"REMISE 1", "2", "262000", "JPY"}, {drHistorique("REV_REFERENCE"), drHistorique("NB_VIREMENTS"), drHistorique("VIR_MONTANT"), drHistorique("VIR_DEVISE")}.Select(Function(o) o.ToString()).ToArray())
+                    Assert.Equal("VINT01.ETR", CStr(drBoite("NOM_FICHIER")))
+                    Assert.Equal(262000D, CDec(drBoite("MONTANT_TOTAL")))
                 End Using
             End Sub)
     End Sub

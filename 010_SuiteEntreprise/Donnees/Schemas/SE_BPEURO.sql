@@ -78,3 +78,8 @@ INSERT INTO CODE_FRAIS (CODE, LIBELLE) VALUES ('15', 'Frais à la charge du bén
 INSERT INTO CODE_REGLEMENT (CODE, LIBELLE) VALUES ('0', 'Virement');
 INSERT INTO CODE_REGLEMENT (CODE, LIBELLE) VALUES ('1', 'Chèque remis au donneur d''ordre');
 INSERT INTO CODE_REGLEMENT (CODE, LIBELLE) VALUES ('2', 'Chèque envoyé au bénéficiaire');
+-- The remittance structures of the international transfers and MT101 (an account's DOS_STRUCT_REMISE names one by its code): 1 one remittance per execution date and currency, 2 per date, 3 per currency, 4 one remittance.
+INSERT INTO STRUCT_REMISE (STR_CODE, STR_LIBELLE) VALUES (1, 'Une remise par date d''exécution et par devise');
+INSERT INTO STRUCT_REMISE (STR_CODE, STR_LIBELLE) VALUES (2, 'Une remise par date d''exécution');
+INSERT INTO STRUCT_REMISE (STR_CODE, STR_LIBELLE) VALUES (3, 'Une remise par devise');
+INSERT INTO STRUCT_REMISE (STR_CODE, STR_LIBELLE) VALUES (4, 'Une remise unique');

@@ -130,10 +130,13 @@ Partial Public Class CLSContenuFichier
         If Mid(strLigne, 11, 1) = "2" AndAlso strIban.Length > 4 Then strIban = strIban.Substring(4)
         Dim decMontant As Decimal
         Decimal.TryParse(Mid(strLigne, 226, 14).Trim(), NumberStyles.Integer, CultureInfo.InvariantCulture, decMontant)
+        ' The amount's number of decimals follows it (0 for the yen, 2 for the euro...).
+        Dim intDecimales As Integer
+        If Not Integer.TryParse(Mid(strLigne, 240, 1), intDecimales) Then intDecimales = 2
         Dim ope As New TSS.Operation With {
             .Nom_Operant = Mid(strLigne, 46, 35).Trim(),
             .Reference = Mid(strLigne, 205, 16).Trim(),
-            .Montant = New MontantDevise(decMontant / 100D, objRemise.Montant_Remise.Currency)}
+            .Montant = New MontantDevise(decMontant / CDec(10 ^ intDecimales), objRemise.Montant_Remise.Currency)}
         ope.Compte_Destinataire = New Compte_Destinataire With {.Numero_Compte = strIban, .Nom = ope.Nom_Operant}
         Return ope
     End Function
