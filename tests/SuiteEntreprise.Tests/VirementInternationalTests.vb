@@ -321,7 +321,7 @@ Public Class VirementInternationalTests
             End Sub)
     End Sub
 
-    ''' <summary>A waiting transfer in yen to the Japanese beneficiary, as the transfer form writes it (VIR_MODULE 0, the international transfers; -1, MT101).</summary>
+    ''' <summary>A waiting transfer in yen to the Japanese beneficiary, as the transfer form writes it (VIR_MODULE 0, the international transfers; 2, MT101).</summary>
     Private Shared Sub VirementEnAttente(ByVal inst As Installation, ByVal strMontant As String, ByVal strReference As String, Optional ByVal intModule As Integer = 0)
         Executer(inst, "SE_VIRINTW",
             "INSERT INTO VIREMENT (SOC_CODE, DOB_CODE, BENEF_CODE, ID_BENEF, VIR_RS, VIR_AD1, VIR_AD2, VIR_AD3, VIR_BENEF_CODEPAYS, VIR_AGENCE, ID_BANQUE, VIR_BQE_NOM, VIR_BQE_CODEPAYS, VIR_BQE_AD1, VIR_BQE_AD2, VIR_BQE_AD3, VIR_BQE_BIC, VIR_IBAN, VIR_TYPE, VIR_MONTANT, VIR_DEVISE, VIR_NBDECIMALE, VIR_REF_OPE, VIR_MOTIF1, VIR_REPERE, VIR_ECO, VIR_FRAIS, VIR_MODE_REG, VIR_MODULE, VIR_QUALIFIANT_MONTANT_ORDRE) " &
@@ -431,6 +431,99 @@ Public Class VirementInternationalTests
                     Assert.Equal({"REMISE 1", "2", "262000", "JPY"}, {drHistorique("REV_REFERENCE"), drHistorique("NB_VIREMENTS"), drHistorique("VIR_MONTANT"), drHistorique("VIR_DEVISE")}.Select(Function(o) o.ToString()).ToArray())
                     Assert.Equal("VINT01.ETR", CStr(drBoite("NOM_FICHIER")))
                     Assert.Equal(262000D, CDec(drBoite("MONTANT_TOTAL")))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PreparerRemiseMT101_DateDepasseeRefusee_PuisFichierRFTDansRemisesEtBoiteDEnvoi_VirementsEnEncoursEtHistorique()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("RFT")
+                    BeneficiaireJaponais(inst)
+                    CompteDeRemise(inst, "VMT01")
+                    ' The account to debit abroad, in dollars, that the company's account orders through MT101.
+                    Executer(inst, "SE_SOCW", "INSERT INTO COMPTE_RFT (DOS_CODE, DOS_BANQUE_RFT, DOS_BIC_RFT, DOS_CODEPAYS_RFT, DOS_DEVISE_RFT, DOS_NBDECIMALE_RFT, DOS_IBAN_RFT, DOS_TYPE_RFT) " &
+                                             "VALUES (1, 'BANK OF AMERICA', 'BOFAUS3NXXX', 'US', 'USD', 2, '123456789', '2')")
+                    VirementEnAttente(inst, "250000", "FACT 17", 2)
+                    VirementEnAttente(inst, "12000", "FACT 18", 2)
+                    Dim strRemises As String = Path.Combine(inst.Racine, "Remises")
+                    Dim dtDemain As Date = Today.AddDays(1)
+                    Dim strErreur As String = Nothing
+                    Dim strCompte As String = Nothing
+                    Dim intFichiersApresRefus As Integer = -1
+                    Dim intEnAttente As Integer = -1, intEnCours As Integer = -1
+                    Dim drHistorique As DataRow = Nothing, drBoite As DataRow = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.OperationSwift = True
+                            modules.Transmission = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepRemiseVirementInternational Then
+                                ' The account to debit comes chosen; an execution date already past is refused.
+                                Dim frm As FormPrepRemiseVirementInternational = DirectCast(f, FormPrepRemiseVirementInternational)
+                                strCompte = frm.cboCompte.Text
+                                frm.txtRefRemise.Text = "MT101 1"
+                                frm.dtpDateExecution.DateTime = Today.AddDays(-1)
+                                frm.btnValider.PerformClick()
+                                intFichiersApresRefus = Directory.GetFiles(strRemises).Length
+                                frm.dtpDateExecution.DateTime = dtDemain
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgMT101
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_Mt101EnAttente.Links(0)
+                                DataGrid1.gvFrame2MT101EnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilMT101MT101EnAttentePreparerRemise.Links(0).PerformClick()
+                                intEnAttente = DataGrid1.gvFrame2MT101EnAttente.RowCount
+                                ' Encours: the transfers remitted and not yet executed (tomorrow), once their box is clicked.
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_Mt101EnCours.Links(0)
+                                Dim ce As DevExpress.XtraEditors.CheckEdit = Recherche.ceselectionMT101EncoursRemisEtNonExecutes
+                                ce.Checked = True
+                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ce.Controls(0), {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                intEnCours = DataGrid1.gvFrame2MT101Encours.RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_Mt101Historique.Links(0)
+                                If DataGrid1.gvFrame2MT101Historique.RowCount = 1 Then drHistorique = Copie(DataGrid1.gvFrame2MT101Historique.GetDataRow(0))
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                If DataGrid1.gvFrame2TransmissionBoiteEnvoi.RowCount = 1 Then drBoite = Copie(DataGrid1.gvFrame2TransmissionBoiteEnvoi.GetDataRow(0))
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("BANK OF AMERICA", strCompte)
+                    Assert.Contains("La date d'exécution ne peut pas être antérieure à la date du jour.", r.Messages)
+                    Assert.Equal(0, intFichiersApresRefus)
+
+                    ' The MT101 file (.RFT, CFONB 320 with code RF): the header names the account to debit abroad (BIC,
+                    ' number, currency), the company's account and the execution date; then each transfer, and the total.
+                    Dim strLignes As String() = File.ReadAllLines(Path.Combine(strRemises, "VMT01.RFT"))
+                    Assert.All(strLignes, Sub(l) Assert.Equal(320, l.Length))
+                    Dim strEntete As String = strLignes(0)
+                    Assert.StartsWith("03RF", strEntete)
+                    Assert.Equal({"MT101 1", "BOFAUS3NXXX", "123456789", "USD", "FR7630004001230001234567843", dtDemain.ToString("yyyyMMdd"), "JPY"},
+                                 {strEntete.Substring(172, 16).Trim(), strEntete.Substring(188, 11), strEntete.Substring(200, 34).Trim(), strEntete.Substring(234, 3),
+                                  strEntete.Substring(254, 34).Trim(), strEntete.Substring(309, 8), strEntete.Substring(317, 3)})
+                    Dim strVirements As String() = strLignes.Where(Function(l) l.StartsWith("04RF")).ToArray()
+                    Assert.Equal({"FACT 17", "FACT 18"}, strVirements.Select(Function(l) l.Substring(204, 16).Trim()).ToArray())
+                    Assert.Equal({"000000002500000", "000000000120000"}, strVirements.Select(Function(l) l.Substring(225, 15)).ToArray())
+                    Assert.StartsWith("08RF", strLignes.Last())
+                    Assert.Contains("000000000000262000", strLignes.Last())
+
+                    Assert.Equal(0, intEnAttente)
+                    Assert.Equal(2, intEnCours)
+                    Assert.Equal({"MT101 1", "2", "262000", "JPY", "MT101"}, {drHistorique("REV_REFERENCE"), drHistorique("NB_VIREMENTS"), drHistorique("VIR_MONTANT"), drHistorique("VIR_DEVISE"), drHistorique("TYPE_VIREMENT")}.Select(Function(o) o.ToString()).ToArray())
+                    ' The send box reads the file: the company's account that sends it, the total in yen.
+                    Assert.Equal({"VMT01.RFT", "Virements MT101", "COMPTE COURANT", "262000"}, {drBoite("NOM_FICHIER"), drBoite("TYPE_OPERATION"), drBoite("LIBELLE"), drBoite("MONTANT_TOTAL")}.Select(Function(o) o.ToString()).ToArray())
                 End Using
             End Sub)
     End Sub

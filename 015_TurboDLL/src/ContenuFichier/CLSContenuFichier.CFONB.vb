@@ -2,7 +2,7 @@ Partial Public Class CLSContenuFichier
 
     ''' <summary>
     ''' Reads a CFONB file: a batch from each header record (03) to its total record (08), an
-    ''' operation for each detail record (06; 04 for the 320-character international transfers).
+    ''' operation for each detail record (06; 04 for the 320-character international transfers and MT101).
     ''' The operation code of the first header gives the kind of the file: 02, 27, 28, 73, 77, 78
     ''' transfers, 76 treasury transfers, 08, 86 direct debits, 85 accelerated direct debits, 60,
     ''' 62 LCR, PI international transfers (320 characters), RF MT101.
@@ -19,7 +19,7 @@ Partial Public Class CLSContenuFichier
                 Dim strCode As String = Mid(strLigne, 3, 2).Trim().ToUpperInvariant()
                 If Type_Fichier = "INCONNU" AndAlso strEnregistrement = "03" Then DefinirTypeCFONB(strCode)
                 If Type_Fichier = "INCONNU" Then Continue While
-                Dim blnLong As Boolean = strCode = "PI"
+                Dim blnLong As Boolean = strCode = "PI" OrElse strCode = "RF"
                 Select Case strEnregistrement
                     Case "03"
                         objRemise = If(blnLong, EnteteCFONB320(strLigne), EnteteCFONB160(strLigne, strCode))
@@ -111,14 +111,18 @@ Partial Public Class CLSContenuFichier
 
     ''' <summary>The header of a 320-character international transfer batch (the converter's layout).</summary>
     Private Function EnteteCFONB320(ByVal strLigne As String) As Remise
-        Dim strIban As String = Mid(strLigne, 201, 34).Trim().ToUpperInvariant()
-        If Mid(strLigne, 200, 1) = "2" AndAlso strIban.Length > 4 Then strIban = strIban.Substring(4)
+        ' The issuing account at 200 (type), 201 (number) and 235 (currency); an MT101 (RF) file names
+        ' there the account to debit abroad and the company's own account at 254, 255 and 289.
+        ' An account of type 2 (not an IBAN) starts after four characters.
+        Dim intCompte As Integer = If(Mid(strLigne, 3, 2) = "RF", 254, 200)
+        Dim blnBban As Boolean = Mid(strLigne, intCompte, 1) = "2"
+        Dim strIban As String = Mid(strLigne, If(blnBban, intCompte + 5, intCompte + 1), If(blnBban, 30, 34)).Trim().ToUpperInvariant()
         Dim strDevise As String = Mid(strLigne, 318, 3).Trim()
         Dim objRemise As New Remise With {
             .Type_Remise = Type_Fichier,
             .Reference_Remise = Mid(strLigne, 173, 16).Trim(),
             .DateExecution = DateAAAAMMJJ(Mid(strLigne, 310, 8))}
-        objRemise.Compte_Emetteur = New Compte_Emetteur(strIban, "", Mid(strLigne, 235, 3).Trim()) With {
+        objRemise.Compte_Emetteur = New Compte_Emetteur(strIban, "", Mid(strLigne, intCompte + 35, 3).Trim()) With {
             .Numero_Emetteur = Mid(strLigne, 238, 16).Trim(),
             .Nom_Emetteur = Mid(strLigne, 19, 35).Trim()}
         objRemise.Montant_Remise.Currency = If(strDevise = "", objRemise.Compte_Emetteur.Devise, strDevise)
@@ -126,8 +130,8 @@ Partial Public Class CLSContenuFichier
     End Function
 
     Private Function OperationCFONB320(ByVal strLigne As String, ByVal objRemise As Remise) As TSS.Operation
-        Dim strIban As String = Mid(strLigne, 12, 34).Trim().ToUpperInvariant()
-        If Mid(strLigne, 11, 1) = "2" AndAlso strIban.Length > 4 Then strIban = strIban.Substring(4)
+        Dim blnBban As Boolean = Mid(strLigne, 11, 1) = "2"
+        Dim strIban As String = Mid(strLigne, If(blnBban, 16, 12), If(blnBban, 30, 34)).Trim().ToUpperInvariant()
         Dim decMontant As Decimal
         Decimal.TryParse(Mid(strLigne, 226, 14).Trim(), NumberStyles.Integer, CultureInfo.InvariantCulture, decMontant)
         ' The amount's number of decimals follows it (0 for the yen, 2 for the euro...).
