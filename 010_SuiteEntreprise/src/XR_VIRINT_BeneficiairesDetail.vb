@@ -136,8 +136,9 @@ Public Class XR_VIRINT_BeneficiairesDetail
             If i > intPositionGroupePrecedent Then
                 intPositionGroupePrecedent = i
                 Me.lblBENEF_REPERE.Text = Traduire("Groupe") & " " & TransformeCStr(drListeGroupe(i)("BENEF_REPERE"), False, True)
-                ' With the current culture's separators, 1234567.5 prints as "1,234,567.50 EUR ".
-                Me.lblBENEF_MONTANT.Text = Format(TransformeCDbl(drListeGroupe(i)("BENEF_MONTANT"), 0), "###,###,###,###,###,##0.00") & " EUR "
+                ' With the current culture's separators, 1234567.5 prints as "1,234,567.50"; its currency is
+                ' the next label's.
+                Me.lblBENEF_MONTANT.Text = Format(TransformeCDbl(drListeGroupe(i)("BENEF_MONTANT"), 0), "###,###,###,###,###,##0.00")
                 Me.lblBENEF_DEVISE.Text = TransformeCStr(drListeGroupe(i)("BENEF_DEVISE"), False, True)
                 Me.lblBENEF_REF_OPE.Text = TransformeCStr(drListeGroupe(i)("BENEF_REF_OPE"), False, True)
                 Exit For

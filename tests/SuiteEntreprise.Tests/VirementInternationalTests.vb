@@ -528,4 +528,94 @@ Public Class VirementInternationalTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApercusAvantImpression_RapportsDesNoeudsDuModule()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("VIRINT")
+                    BeneficiaireJaponais(inst)
+                    CompteDeRemise(inst, "VINT01")
+                    VirementEnAttente(inst, "250000", "FACT 17")
+                    ' A transfer already remitted, and a group of the beneficiary.
+                    VirementEnAttente(inst, "90000", "FACT 16")
+                    Executer(inst, "SE_VIRINTW", "INSERT INTO REMISE_VIREMENT (DOS_CODE, REV_CREATION, REV_DATE, REV_BANQUE, REV_REFERENCE, REV_MODULE, REV_RFT) VALUES (1, Date(), Date(), 'BANQUE ESSAI', 'REMISE 1', '0', False)",
+                             "UPDATE VIREMENT SET REV_NUM = 1, VIR_EXECUTION = Date() WHERE VIR_REF_OPE = 'FACT 16'",
+                             "INSERT INTO REPERE_BENEFICIAIRE (ID_BENEF, DOB_CODE, BENEF_REPERE, BENEF_MONTANT, BENEF_DEVISE, BENEF_NBDECIMALE, BENEF_REF_OPE, BENEF_MOTIF1, BENEF_AUTO) VALUES (1, 1, 'FOURNIS', 40000, 'JPY', 0, 'LOYER', 'LOYER MARS', False)")
+                    Dim strErreur As String = Nothing
+                    Dim strBouton As String = Nothing
+                    Dim apercus As New Dictionary(Of String, String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.VirementInternational = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The preview window is kept for the next one: asked again when shown again.
+                                apercus(strBouton) = Text.RegularExpressions.Regex.Replace(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText, "\s+", " ")
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' Each node's preview, of the whole list or of the selected line (the drop-down of its Aperçu button).
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIRINT
+                                For Each etape In {Tuple.Create(m.nbi_VirIntEnAttente, CType(Toolbar1.bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntEnAttente, CType(Toolbar1.bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntBenef, CType(Toolbar1.bbiBarreDOutilVirementInternationalBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntBenef, CType(Toolbar1.bbiBarreDOutilVirementInternationalBeneficiairesApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntBanques, CType(Toolbar1.bbiBarreDOutilVirementInternationalBanquesApercuAvantImpression, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntPayesDevises, CType(Toolbar1.bbiBarreDOutilVirementInternationalPaysEtDevisesApercuAvantImpression, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntGroupesBenef, CType(Toolbar1.bbiBarreDOutilVirementInternationalGroupesDeBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntGroupesBenef, CType(Toolbar1.bbiBarreDOutilVirementInternationalGroupesDeBeneficiairesApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntGroupes, CType(Toolbar1.bbiBarreDOutilVirementInternationalVirementsInternationauxGroupesApercuAvantImpression, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntEnCours, CType(Toolbar1.bbiBarreDOutilVirementInternationalEnCoursApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntEnCours, CType(Toolbar1.bbiBarreDOutilVirementInternationalEnCoursApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntHistorique, CType(Toolbar1.bbiBarreDOutilVirementInternationalHistoriqueApercuAvantImpression, DevExpress.XtraBars.BarItem))}
+                                    m.nbcModulesFrame1.SelectedLink = etape.Item1.Links(0)
+                                    DataGrid1.DatagridRecupererView().FocusedRowHandle = 0
+                                    DataGrid1.DatagridRecupererView().SelectRow(0)
+                                    strBouton = etape.Item2.Name.Substring("bbiBarreDOutilVirementInternational".Length)
+                                    etape.Item2.Links(0).PerformClick()
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(12, apercus.Count)
+                    ' XR_VIRINT_VirementsStockListe, XR_VIRINT_VirementsStockDetail (also the selected line of Encours)
+                    Assert.Contains("Liste des virements internationaux en attente", apercus("VirementsInternationauxEnAttenteApercuAvantImpressionTout"))
+                    Assert.Contains("TANAKA TANAKA TRADING JP 250 000 JPY BANK OF TOKYO FACT 17", apercus("VirementsInternationauxEnAttenteApercuAvantImpressionTout"))
+                    For Each strBoutonDetail In {"VirementsInternationauxEnAttenteApercuAvantImpressionElementSelectionne", "EnCoursApercuAvantImpressionElementSelectionne"}
+                        Assert.Contains("Détail du virement international", apercus(strBoutonDetail))
+                        Assert.Contains("Code BIC : BOTKJPJTXXX IBAN / BBAN : 1234567", apercus(strBoutonDetail))
+                        Assert.Contains("Montant : 250 000 JPY", apercus(strBoutonDetail))
+                    Next
+                    ' XR_VIRINT_BeneficiairesListe, XR_VIRINT_BeneficiairesDetail
+                    Assert.Contains("TANAKA TANAKA TRADING JP TOKYO GINZA 1234567 FOURNIS BANK OF TOKYO JP BOTKJPJTXXX", apercus("BeneficiairesApercuAvantImpressionTout"))
+                    Assert.Contains("Détail du bénéficiaire : TANAKA", apercus("BeneficiairesApercuAvantImpressionElementSelectionne"))
+                    Assert.Contains("Groupe FOURNIS 40 000,00 JPY LOYER", apercus("BeneficiairesApercuAvantImpressionElementSelectionne"))
+                    ' XR_VIRINT_BanquesListe, XR_VIRINT_PaysDevisesListe
+                    Assert.Contains("Liste des banques internationales Tri par banque Nom Pays Code BIC Adresse BANK OF TOKYO JP BOTKJPJTXXX", apercus("BanquesApercuAvantImpression"))
+                    Assert.Contains("Liste des pays et devises", apercus("PaysEtDevisesApercuAvantImpression"))
+                    Assert.Contains("JP JAPON JPY YEN 0", apercus("PaysEtDevisesApercuAvantImpression"))
+                    ' XR_VIRINT_GroupeBeneficiairesListe, XR_VIRINT_GroupeBeneficiairesDetail, XR_VIRINT_VirementGroupe
+                    Assert.Contains("Groupe : FOURNIS", apercus("GroupesDeBeneficiairesApercuAvantImpressionTout"))
+                    Assert.Contains("BOTKJPJTXXX LOYER 40 000,00 JPY", apercus("GroupesDeBeneficiairesApercuAvantImpressionTout"))
+                    Assert.Contains("Détail du destinataire : TANAKA TRADING", apercus("GroupesDeBeneficiairesApercuAvantImpressionElementSelectionne"))
+                    Assert.Contains("Montant : 40000JPY Référence : LOYER", apercus("GroupesDeBeneficiairesApercuAvantImpressionElementSelectionne"))
+                    Assert.Contains("Liste des virements internationaux groupés", apercus("VirementsInternationauxGroupesApercuAvantImpression"))
+                    Assert.Contains("BOTKJPJTXXX 40 000 JPY LOYER", apercus("VirementsInternationauxGroupesApercuAvantImpression"))
+                    ' XR_VIRINT_EnCours: the waiting transfers; XR_VIRINT_Historique: the slip of the remittance
+                    Assert.Contains("Détail de l'encours des virements internationaux", apercus("EnCoursApercuAvantImpressionTout"))
+                    Assert.Contains("250 000,00 JPY TANAKA TANAKA TRADING 1234567 BANK OF TOKYO JP FACT 17", apercus("EnCoursApercuAvantImpressionTout"))
+                    Assert.Contains("Bordereau de remise en banque de Virements Internationaux", apercus("HistoriqueApercuAvantImpression"))
+                    Assert.Contains("Référence remise : REMISE 1 Nombre de virements : 1 Somme de contrôle interne banque : 90 000", apercus("HistoriqueApercuAvantImpression"))
+                End Using
+            End Sub)
+    End Sub
+
 End Class

@@ -30,12 +30,12 @@ Partial Public Module General
         Return Nothing
     End Function
 
-    ''' <summary>A value as a Decimal (a text with a comma or a point); valeurParDefaut when it isn't one.</summary>
+    ''' <summary>A value as a Decimal (a text with a comma or a point, its thousands spaces left out); valeurParDefaut when it isn't one.</summary>
     Public Function TransformeCDec(ByVal objObject As Object, Optional ByVal valeurParDefaut As Decimal = 0) As Decimal
         If objObject Is Nothing OrElse IsDBNull(objObject) Then Return valeurParDefaut
         If TypeOf objObject Is Decimal OrElse TypeOf objObject Is Double OrElse TypeOf objObject Is Single OrElse TypeOf objObject Is Integer OrElse TypeOf objObject Is Long OrElse TypeOf objObject Is Short Then Return Convert.ToDecimal(objObject)
         Dim decValeur As Decimal
-        Dim strValeur As String = objObject.ToString().Trim().Replace(" ", "")
+        Dim strValeur As String = objObject.ToString().Trim().Replace(" ", "").Replace(ChrW(&HA0), "").Replace(ChrW(&H202F), "")
         If Decimal.TryParse(strValeur.Replace(",", "."), NumberStyles.Number, CultureInfo.InvariantCulture, decValeur) Then Return decValeur
         Return valeurParDefaut
     End Function
