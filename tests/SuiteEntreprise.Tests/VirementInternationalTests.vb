@@ -356,6 +356,7 @@ Public Class VirementInternationalTests
                     Dim intFichiersApresRefus As Integer = -1, intRemisesApresRefus As Integer = -1
                     Dim intEnAttente As Integer = -1, intEnCours As Integer = -1
                     Dim drHistorique As DataRow = Nothing, drBoite As DataRow = Nothing
+                    Dim objGroupe As Object = Nothing
                     Dim r As Repondeur = inst.Demarrer(
                         Sub(modules)
                             modules.VirementInternational = True
@@ -378,8 +379,9 @@ Public Class VirementInternationalTests
                             If TypeOf f IsNot Mainform Then Return False
                             Dim m As Mainform = DirectCast(f, Mainform)
                             Try
-                                ' The user selects the waiting transfers and prepares their remittance.
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIRINT
+                                ' The user opens Fichiers > Virement international, selects the waiting transfers and prepares their remittance.
+                                m.bbiMainMenuFichiersVirementInternational.PerformClick(m.bbiMainMenuFichiersVirementInternational.Links(0))
+                                objGroupe = m.nbcModulesFrame1.ActiveGroup
                                 m.nbcModulesFrame1.SelectedLink = m.nbi_VirIntEnAttente.Links(0)
                                 DataGrid1.gvFrame2VirIntEnAttente.SelectAll()
                                 Toolbar1.bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttentePreparerRemise.Links(0).PerformClick()
@@ -402,6 +404,7 @@ Public Class VirementInternationalTests
                             Return True
                         End Function)
                     Assert.Null(strErreur)
+                    Assert.Equal("nbgVIRINT", DirectCast(objGroupe, DevExpress.XtraNavBar.NavBarGroup).Name)
                     Assert.Equal("2 virements pour un montant de 262 000 JPY", strTotal)
                     Assert.Contains("Veuillez saisir le numéro de remise.", r.Messages)
                     Assert.Equal(0, intFichiersApresRefus)
@@ -455,6 +458,7 @@ Public Class VirementInternationalTests
                     Dim intFichiersApresRefus As Integer = -1
                     Dim intEnAttente As Integer = -1, intEnCours As Integer = -1
                     Dim drHistorique As DataRow = Nothing, drBoite As DataRow = Nothing
+                    Dim objGroupe As Object = Nothing
                     Dim r As Repondeur = inst.Demarrer(
                         Sub(modules)
                             modules.OperationSwift = True
@@ -478,7 +482,9 @@ Public Class VirementInternationalTests
                             If TypeOf f IsNot Mainform Then Return False
                             Dim m As Mainform = DirectCast(f, Mainform)
                             Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgMT101
+                                ' Fichiers > MT101
+                                m.bbiMainMenuFichiersMt101.PerformClick(m.bbiMainMenuFichiersMt101.Links(0))
+                                objGroupe = m.nbcModulesFrame1.ActiveGroup
                                 m.nbcModulesFrame1.SelectedLink = m.nbi_Mt101EnAttente.Links(0)
                                 DataGrid1.gvFrame2MT101EnAttente.SelectAll()
                                 Toolbar1.bbiBarreDOutilMT101MT101EnAttentePreparerRemise.Links(0).PerformClick()
@@ -500,6 +506,7 @@ Public Class VirementInternationalTests
                             Return True
                         End Function)
                     Assert.Null(strErreur)
+                    Assert.Equal("nbgMT101", DirectCast(objGroupe, DevExpress.XtraNavBar.NavBarGroup).Name)
                     Assert.Equal("BANK OF AMERICA", strCompte)
                     Assert.Contains("La date d'exécution ne peut pas être antérieure à la date du jour.", r.Messages)
                     Assert.Equal(0, intFichiersApresRefus)
