@@ -454,7 +454,7 @@ Public Class VirementInternationalTests
                     Dim strRemises As String = Path.Combine(inst.Racine, "Remises")
                     Dim dtDemain As Date = Today.AddDays(1)
                     Dim strErreur As String = Nothing
-                    Dim strCompte As String = Nothing
+                    Dim strCompte As String = Nothing, strBordereau As String = Nothing
                     Dim intFichiersApresRefus As Integer = -1
                     Dim intEnAttente As Integer = -1, intEnCours As Integer = -1
                     Dim drHistorique As DataRow = Nothing, drBoite As DataRow = Nothing
@@ -465,6 +465,13 @@ Public Class VirementInternationalTests
                             modules.Transmission = True
                         End Sub,
                         Function(f)
+                            ' The remittance's slip is printed (its preview read), the other questions are answered No.
+                            If Repondeur.EstMessage(f) AndAlso Repondeur.TexteMessage(f).Contains("bordereau") Then f.DialogResult = DialogResult.Yes : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                strBordereau = Text.RegularExpressions.Regex.Replace(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText, "\s+", " ")
+                                f.Close()
+                                Return False
+                            End If
                             If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
                             If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
                             If TypeOf f Is FormPrepRemiseVirementInternational Then
@@ -510,6 +517,10 @@ Public Class VirementInternationalTests
                     Assert.Equal("BANK OF AMERICA", strCompte)
                     Assert.Contains("La date d'exécution ne peut pas être antérieure à la date du jour.", r.Messages)
                     Assert.Equal(0, intFichiersApresRefus)
+                    ' XR_VIRINT_RemiseVirements: the slip names the company's account and the account to debit abroad.
+                    Assert.Contains("Bordereau de remise en banque de MT101", strBordereau)
+                    Assert.Contains("Compte à débiter : Banque : BANK OF AMERICA IBAN : 123456789 Devise du compte : USD Date d'exécution : " & dtDemain.ToString("dd/MM/yyyy") & " Référence remise : MT101 1 Nombre de MT101 : 2", strBordereau)
+                    Assert.Contains("Montant par devise : 262 000 JPY", strBordereau)
 
                     ' The MT101 file (.RFT, CFONB 320 with code RF): the header names the account to debit abroad (BIC,
                     ' number, currency), the company's account and the execution date; then each transfer, and the total.
