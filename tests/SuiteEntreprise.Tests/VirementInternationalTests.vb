@@ -439,7 +439,7 @@ Public Class VirementInternationalTests
     End Sub
 
     <Fact>
-    Public Sub PreparerRemiseMT101_DateDepasseeRefusee_PuisFichierRFTDansRemisesEtBoiteDEnvoi_VirementsEnEncoursEtHistorique()
+    Public Sub MT101_NouveauVirementPuisRemise_DateDepasseeRefusee_FichierRFTDansRemisesEtBoiteDEnvoi_VirementsEnEncoursEtHistorique()
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
@@ -450,7 +450,6 @@ Public Class VirementInternationalTests
                     Executer(inst, "SE_SOCW", "INSERT INTO COMPTE_RFT (DOS_CODE, DOS_BANQUE_RFT, DOS_BIC_RFT, DOS_CODEPAYS_RFT, DOS_DEVISE_RFT, DOS_NBDECIMALE_RFT, DOS_IBAN_RFT, DOS_TYPE_RFT) " &
                                              "VALUES (1, 'BANK OF AMERICA', 'BOFAUS3NXXX', 'US', 'USD', 2, '123456789', '2')")
                     VirementEnAttente(inst, "250000", "FACT 17", 2)
-                    VirementEnAttente(inst, "12000", "FACT 18", 2)
                     Dim strRemises As String = Path.Combine(inst.Racine, "Remises")
                     Dim dtDemain As Date = Today.AddDays(1)
                     Dim strErreur As String = Nothing
@@ -474,6 +473,17 @@ Public Class VirementInternationalTests
                             End If
                             If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
                             If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormVirementInternational Then
+                                ' A new MT101 transfer in yen to the beneficiary.
+                                Dim frm As FormVirementInternational = DirectCast(f, FormVirementInternational)
+                                frm.cbosCodeBenef.SelectedValue = 1
+                                frm.cboDevise.SelectedValue = "JPY"
+                                frm.txtReference.Text = "FACT 18"
+                                frm.txtMotif1.Text = "FACTURE 18"
+                                frm.txtMontant.getTextbox().Text = "12000"
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
                             If TypeOf f Is FormPrepRemiseVirementInternational Then
                                 ' The account to debit comes chosen; an execution date already past is refused.
                                 Dim frm As FormPrepRemiseVirementInternational = DirectCast(f, FormPrepRemiseVirementInternational)
@@ -493,6 +503,7 @@ Public Class VirementInternationalTests
                                 m.bbiMainMenuFichiersMt101.PerformClick(m.bbiMainMenuFichiersMt101.Links(0))
                                 objGroupe = m.nbcModulesFrame1.ActiveGroup
                                 m.nbcModulesFrame1.SelectedLink = m.nbi_Mt101EnAttente.Links(0)
+                                Toolbar1.bbiBarreDOutilMT101MT101EnAttenteNouveau.Links(0).PerformClick()
                                 DataGrid1.gvFrame2MT101EnAttente.SelectAll()
                                 Toolbar1.bbiBarreDOutilMT101MT101EnAttentePreparerRemise.Links(0).PerformClick()
                                 intEnAttente = DataGrid1.gvFrame2MT101EnAttente.RowCount
