@@ -657,10 +657,10 @@ Module mNavBarControl
 
         ' Propager la valeur de blnRFTEnCours afin de differencier les modules de RFT et virement international
         If gstrModuleSelectionne = AccesModules.ListeModule.ModuleMT101.ValeurModule And blnRFTEnCours = True Then
-            ' gblnModuleRFTEnCours is written only for MT101 or international transfers with
-            ' blnRFTEnCours True. In every other case it keeps its previous value.
+            ' gblnModuleRFTEnCours is written only for MT101 and international transfers (whose
+            ' blnRFTEnCours is False). In every other module it keeps its previous value.
             gblnModuleRFTEnCours = True
-        ElseIf gstrModuleSelectionne = AccesModules.ListeModule.ModuleVIRINT.ValeurModule And blnRFTEnCours = True Then
+        ElseIf gstrModuleSelectionne = AccesModules.ListeModule.ModuleVIRINT.ValeurModule And blnRFTEnCours = False Then
             gblnModuleRFTEnCours = False
         End If
 
