@@ -334,6 +334,12 @@ Public Class VirementInternationalTests
                  "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = '" & strNomFichier & "', DOS_TYPE = '1'")
     End Sub
 
+    ''' <summary>The account to debit abroad, in dollars, that the company's account orders through MT101.</summary>
+    Private Shared Sub CompteADebiterALEtranger(ByVal inst As Installation)
+        Executer(inst, "SE_SOCW", "INSERT INTO COMPTE_RFT (DOS_CODE, DOS_BANQUE_RFT, DOS_BIC_RFT, DOS_CODEPAYS_RFT, DOS_DEVISE_RFT, DOS_NBDECIMALE_RFT, DOS_IBAN_RFT, DOS_TYPE_RFT) " &
+                                 "VALUES (1, 'BANK OF AMERICA', 'BOFAUS3NXXX', 'US', 'USD', 2, '123456789', '2')")
+    End Sub
+
     Private Shared Function Copie(ByVal dr As DataRow) As DataRow
         Dim dt As DataTable = dr.Table.Clone()
         dt.ImportRow(dr)
@@ -446,9 +452,7 @@ Public Class VirementInternationalTests
                     inst.AjouterCompte("RFT")
                     BeneficiaireJaponais(inst)
                     CompteDeRemise(inst, "VMT01")
-                    ' The account to debit abroad, in dollars, that the company's account orders through MT101.
-                    Executer(inst, "SE_SOCW", "INSERT INTO COMPTE_RFT (DOS_CODE, DOS_BANQUE_RFT, DOS_BIC_RFT, DOS_CODEPAYS_RFT, DOS_DEVISE_RFT, DOS_NBDECIMALE_RFT, DOS_IBAN_RFT, DOS_TYPE_RFT) " &
-                                             "VALUES (1, 'BANK OF AMERICA', 'BOFAUS3NXXX', 'US', 'USD', 2, '123456789', '2')")
+                    CompteADebiterALEtranger(inst)
                     VirementEnAttente(inst, "250000", "FACT 17", 2)
                     Dim strRemises As String = Path.Combine(inst.Racine, "Remises")
                     Dim dtDemain As Date = Today.AddDays(1)
@@ -562,10 +566,12 @@ Public Class VirementInternationalTests
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
-                    inst.AjouterCompte("VIRINT")
+                    inst.AjouterCompte("VIRINT", "RFT")
                     BeneficiaireJaponais(inst)
                     CompteDeRemise(inst, "VINT01")
+                    CompteADebiterALEtranger(inst)
                     VirementEnAttente(inst, "250000", "FACT 17")
+                    VirementEnAttente(inst, "5000", "FACT 19", 2)
                     ' A transfer already remitted, and a group of the beneficiary.
                     VirementEnAttente(inst, "90000", "FACT 16")
                     Executer(inst, "SE_VIRINTW", "INSERT INTO REMISE_VIREMENT (DOS_CODE, REV_CREATION, REV_DATE, REV_BANQUE, REV_REFERENCE, REV_MODULE, REV_RFT) VALUES (1, Date(), Date(), 'BANQUE ESSAI', 'REMISE 1', '0', False)",
@@ -575,7 +581,10 @@ Public Class VirementInternationalTests
                     Dim strBouton As String = Nothing
                     Dim apercus As New Dictionary(Of String, String)
                     Dim r As Repondeur = inst.Demarrer(
-                        Sub(modules) modules.VirementInternational = True,
+                        Sub(modules)
+                            modules.VirementInternational = True
+                            modules.OperationSwift = True
+                        End Sub,
                         Function(f)
                             If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
                             If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
@@ -589,6 +598,11 @@ Public Class VirementInternationalTests
                             ' Each node's preview, of the whole list or of the selected line (the drop-down of its Aperçu button).
                             Dim m As Mainform = DirectCast(f, Mainform)
                             Try
+                                ' First the MT101 list (its transfers "à exécution déplacée"), then the international transfers' nodes.
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgMT101
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_Mt101EnAttente.Links(0)
+                                strBouton = "MT101EnAttente"
+                                Toolbar1.bbiBarreDOutilMT101MT101EnAttenteApercuAvantImpressionTout.Links(0).PerformClick()
                                 m.nbcModulesFrame1.ActiveGroup = m.nbgVIRINT
                                 For Each etape In {Tuple.Create(m.nbi_VirIntEnAttente, CType(Toolbar1.bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
                                                    Tuple.Create(m.nbi_VirIntEnAttente, CType(Toolbar1.bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
@@ -614,9 +628,9 @@ Public Class VirementInternationalTests
                             Return True
                         End Function)
                     Assert.Null(strErreur)
-                    Assert.Equal(12, apercus.Count)
+                    Assert.Equal(13, apercus.Count)
                     ' XR_VIRINT_VirementsStockListe, XR_VIRINT_VirementsStockDetail (also the selected line of Encours)
-                    Assert.Contains("Liste des virements internationaux en attente", apercus("VirementsInternationauxEnAttenteApercuAvantImpressionTout"))
+                    Assert.Contains("Liste des virements internationaux en attente Société", apercus("VirementsInternationauxEnAttenteApercuAvantImpressionTout"))
                     Assert.Contains("TANAKA TANAKA TRADING JP 250 000 JPY BANK OF TOKYO FACT 17", apercus("VirementsInternationauxEnAttenteApercuAvantImpressionTout"))
                     For Each strBoutonDetail In {"VirementsInternationauxEnAttenteApercuAvantImpressionElementSelectionne", "EnCoursApercuAvantImpressionElementSelectionne"}
                         Assert.Contains("Détail du virement international", apercus(strBoutonDetail))
@@ -643,6 +657,8 @@ Public Class VirementInternationalTests
                     Assert.Contains("250 000,00 JPY TANAKA TANAKA TRADING 1234567 BANK OF TOKYO JP FACT 17", apercus("EnCoursApercuAvantImpressionTout"))
                     Assert.Contains("Bordereau de remise en banque de Virements Internationaux", apercus("HistoriqueApercuAvantImpression"))
                     Assert.Contains("Référence remise : REMISE 1 Nombre de virements : 1 Somme de contrôle interne banque : 90 000", apercus("HistoriqueApercuAvantImpression"))
+                    Assert.Contains("Liste des virements internationaux à exécution déplacée en attente", apercus("MT101EnAttente"))
+                    Assert.Contains("TANAKA TANAKA TRADING JP 5 000 JPY BANK OF TOKYO FACT 19", apercus("MT101EnAttente"))
                 End Using
             End Sub)
     End Sub
