@@ -399,6 +399,9 @@ Public Class CLSFormatIntegrationEcritureComptable
             Case "Spécifique"
                 Dim dt As New DataTable
                 Dim cheminFichier As String = IO.Path.Combine(BaseDeDonnees.gstrCheminDonnees, "FormatIntegrationEcrituresComptables.xml")
+                ' A data folder without a format of its own reads the plain one shipped beside the
+                ' program (Donnees), the one the customisation form shows when it finds none.
+                If Not File.Exists(cheminFichier) Then cheminFichier = IO.Path.Combine(My.Application.Info.DirectoryPath, "Donnees", "FormatIntegrationEcrituresComptables.xml")
 
                 Try
                     ' A missing custom file is not an error. The object stays empty and

@@ -442,7 +442,9 @@ lab:
             ' returns False.
             Dim CheminDossier As String = Chemin.Substring(0, Chemin.Length - NomFichier.Length - 1)
 
-            If Not tExp.IsMatch(CheminDossier) Then Return False
+            ' The shape is a Windows one (drive or share, backslashes): no path of a system whose
+            ' separator is the slash has it.
+            If IO.Path.DirectorySeparatorChar = "\"c AndAlso Not tExp.IsMatch(CheminDossier) Then Return False
 
             Try
 

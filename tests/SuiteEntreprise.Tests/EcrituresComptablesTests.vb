@@ -76,6 +76,89 @@ Public Class EcrituresComptablesTests
     End Sub
 
     ''' <summary>
+    ''' Relevé > Fichiers à intégrer lists the files of entries of the settings' folder that the
+    ''' format (the plain one shipped: semicolons, dates jjmmaaaa) reads (a file whose first line
+    ''' has no date is not listed); one is integrated from the toolbar: the file's account and
+    ''' operation codes asked once, the preview shows its entries (a line without a date left out
+    ''' and written in the log), then they are written as forecast entries of SE_RELW and the
+    ''' file is renamed .BAK; the other from the grid's menu, with the codes kept.
+    ''' </summary>
+    <Fact>
+    Public Sub IntegrationEcrituresComptables_DepuisLeReleve()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim intCompte As Integer = inst.AjouterCompte("TRVW")
+                    Dim strDossier As String = Path.Combine(inst.Racine, "Compta")
+                    Directory.CreateDirectory(strDossier)
+                    File.WriteAllLines(Path.Combine(strDossier, "ECRITURES.CSV"), {"512000;VIR;C;250,00;VIREMENT CLIENT;03112026", "512000;PRLV;D;150,00;PRELEVEMENT EDF;04112026", "512000;VIR;C;99,00;SANS DATE;31-11-2026"})
+                    File.WriteAllLines(Path.Combine(strDossier, "NOVEMBRE.CSV"), {"512000;PRLV;D;80,00;PRELEVEMENT GAZ;05112026"})
+                    File.WriteAllLines(Path.Combine(strDossier, "ERREURS.CSV"), {"512000;VIR;C;10,00;SANS DATE;2026-11-03"})
+                    File.WriteAllLines(Path.Combine(inst.Programme, "bpeuro.ini"), {"[IntegrationEcrituresComptables]", "Chemin=" & Path.Combine(strDossier, "*.CSV"), "Format=Spécifique"})
+                    Dim strJournal As String = Path.Combine(inst.Programme, "log", "logIntegrationEcritures.txt")
+                    File.Delete(strJournal)
+                    Dim lstFichiers As New List(Of String), lstQuestions As New List(Of String), lstApercus As New List(Of String)
+                    Dim r As Repondeur = Essayer(inst,
+                        Sub(m)
+                            m.nbcModulesFrame1.ActiveGroup = m.nbgREL
+                            m.nbcModulesFrame1.SelectedLink = m.nbgREL.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)().First(Function(l) l.Item Is m.nbi_RelFichiersAIntegrer)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveFichiersAIntegrer
+                            For i As Integer = 0 To gv.RowCount - 1
+                                lstFichiers.Add(gv.GetDataRow(i)("NOM_FICHIER").ToString() & " " & gv.GetDataRow(i)("TYPE_FICHIER").ToString())
+                            Next
+                            Selectionner(gv, "ECRITURES.CSV")
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            Selectionner(gv, "NOVEMBRE.CSV")
+                            m.tsmiGCFrame2IntegrerFichierEcrituresComptables.PerformClick()
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormSelection Then
+                                lstQuestions.Add(f.Text)
+                                DirectCast(f, FormSelection).SimpleButton1.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormApercuIntegration Then
+                                Dim frm = DirectCast(f, FormApercuIntegration)
+                                Dim lst As New List(Of String) From {frm.lblNbEcritures.Text}
+                                For i As Integer = 0 To frm.GridView1.RowCount - 1
+                                    Dim d As DataRow = frm.GridView1.GetDataRow(i)
+                                    If d IsNot Nothing Then lst.Add(String.Join("|", d("DOS_INTITULE"), d("CODE_OPERATION"), d("LIBELLE_OPERATION"), d("MONTANT_OPERATION"), CDate(d("DATE_ECHEANCE")).ToString("dd/MM/yyyy")))
+                                Next
+                                lstApercus.Add(String.Join(" / ", lst))
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            Return False
+                        End Function)
+                    Assert.Equal({"ECRITURES.CSV 2", "NOVEMBRE.CSV 2"}, lstFichiers.OrderBy(Function(s) s))
+                    Assert.Equal({"Veuillez sélectionner le compte à associer", "Veuillez sélectionner l'opération à associer", "Veuillez sélectionner l'opération à associer"}, lstQuestions)
+                    Assert.Equal({"2 écriture(s) en attente d'intégration / COMPTE COURANT|2|VIREMENT CLIENT|250 EUR|03/11/2026 / COMPTE COURANT|1|PRELEVEMENT EDF|-150 EUR|04/11/2026",
+                                  "1 écriture(s) en attente d'intégration / COMPTE COURANT|1|PRELEVEMENT GAZ|-80 EUR|05/11/2026"}, lstApercus)
+                    Assert.Equal({"2 écriture(s) comptable(s) intégrée(s)", "1 écriture(s) comptable(s) intégrée(s)"}, r.Messages)
+                    Assert.Contains("Aucune date d'opération ni de valeur trouvée", File.ReadAllText(strJournal))
+                    Assert.Equal({"ECRITURES.CSV.BAK", "ERREURS.CSV", "NOVEMBRE.CSV.BAK"}, Directory.GetFiles(strDossier).Select(Function(s) Path.GetFileName(s)).OrderBy(Function(s) s))
+
+                    Dim dt As New DataTable
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_RELW.accdb"))
+                        cnx.Open()
+                        Using da As New OleDbDataAdapter("SELECT DOS_CODE, ECR_CODEOPE, ECR_LIBELLE, ECR_MONTANT_TRANSMIS, ECR_DATEOPE, ECR_PREV FROM ECRITURE ORDER BY ECR_NUM", cnx)
+                            da.Fill(dt)
+                        End Using
+                    End Using
+                    Assert.Equal({intCompte & "|02|VIREMENT CLIENT|250|03/11/2026|True", intCompte & "|01|PRELEVEMENT EDF|-150|04/11/2026|True", intCompte & "|01|PRELEVEMENT GAZ|-80|05/11/2026|True"},
+                                 dt.Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d(0), d(1), d(2), d(3), CDate(d(4)).ToString("dd/MM/yyyy"), CBool(d(5)))))
+                End Using
+            End Sub)
+    End Sub
+
+    Private Shared Sub Selectionner(ByVal gv As DevExpress.XtraGrid.Views.Grid.GridView, ByVal strFichier As String)
+        For i As Integer = 0 To gv.RowCount - 1
+            If gv.GetDataRow(i)("NOM_FICHIER").ToString() = strFichier Then gv.FocusedRowHandle = i
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Starts the suite with the statements and their reconciliation (which opens the accounting
     ''' entries) and runs the user's actions on the main window: an error window fails the test,
     ''' the other windows go to autres.

@@ -179,6 +179,9 @@ Namespace DevExpress.XtraGrid
             End If
             Dim dt = TryCast(mDataSource, DataTable)
             If dt IsNot Nothing Then Return dt.DefaultView
+            ' A view is its table's list as well, whatever member the designer left (a table's name).
+            Dim dv = TryCast(mDataSource, DataView)
+            If dv IsNot Nothing Then Return dv
             Return TryCast(ListBindingHelper.GetList(mDataSource, mDataMember), IList)
         End Function
 
