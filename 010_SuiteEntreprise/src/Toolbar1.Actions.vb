@@ -73,6 +73,9 @@ Partial Module Toolbar1
                 SuiteEntreprise.Menu.bbiMainMenuParametragesParametrageGeneral_ItemClick(sender, e)
             Case NameOf(bbiBarreDOutilReleveRelevesExport)
                 ToolbarExportReleves()
+            Case NameOf(bbiBarreDOutilEurovirementHistoriqueExport)
+                ' The history's export of the module and node selected (ExportIntegre).
+                ExportIntegre.ExporterHistorique()
             Case NameOf(bbiBarreDOutilReleveFichiersAIntegrerIntegrer)
                 ' As the grid's menu: a file of TYPE_FICHIER "2" holds accounting entries.
                 If DataGrid1.gvFrame2ReleveFichiersAIntegrer.GetFocusedRowCellValue("TYPE_FICHIER") IsNot Nothing AndAlso

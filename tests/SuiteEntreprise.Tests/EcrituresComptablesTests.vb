@@ -152,6 +152,78 @@ Public Class EcrituresComptablesTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Virement SEPA > Historique > Export: the remittances' transfers of the dates chosen written
+    ''' to the file chosen (a path in no folder refused), one line a transfer with the
+    ''' beneficiary's account (IBAN, BIC) and its amount, under the columns' line.
+    ''' </summary>
+    <Fact>
+    Public Sub ExportHistoriqueVirementsSEPA_FichierDesVirementsRemis()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim intCompte As Integer = inst.AjouterCompte("SCT")
+                    Dim intSociete As Integer
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SOCW.accdb"))
+                        cnx.Open()
+                        intSociete = CInt(New OleDbCommand("SELECT SOC_CODE FROM SOCIETE", cnx).ExecuteScalar())
+                    End Using
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SEPA_CT.accdb"))
+                        cnx.Open()
+                        Using cmd As OleDbCommand = cnx.CreateCommand()
+                            cmd.CommandText = "INSERT INTO REMISE_CT (DOS_CODE, RECT_CREATION, RECT_DATE, RECT_REF_ID, SOC_CODE) VALUES (?, ?, ?, 'REMISE-1', ?)"
+                            For Each v As Object In {intCompte, New Date(2026, 11, 2), New Date(2026, 11, 3), intSociete}
+                                cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
+                            Next
+                            Assert.Equal(1, cmd.ExecuteNonQuery())
+                            For Each v As Object() In {New Object() {"DUPONT", "DUPONT SA", "FR7630006000011234567890189", "AGRIFRPPXXX", 1250.5}, New Object() {"MARTIN", "MARTIN SARL", "FR7610107001011234567890129", "BREDFRPPXXX", 80.0}}
+                                cmd.CommandText = "INSERT INTO CREDIT_TRANSFERT (SOC_CODE, RECT_NUM, BENEF_CODE, CT_RS, CT_IBAN, CT_BQE_BIC, CT_MONTANT, CT_EXECUTION, CT_REF_ID, CODE_OPE) VALUES (?, 1, ?, ?, ?, ?, ?, ?, 'REF', 'SCT')"
+                                cmd.Parameters.Clear()
+                                For Each o As Object In {intSociete, v(0), v(1), v(2), v(3), v(4), New Date(2026, 11, 3)}
+                                    cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, o)
+                                Next
+                                Assert.Equal(1, cmd.ExecuteNonQuery())
+                            Next
+                        End Using
+                    End Using
+                    Dim strExport As String = Path.Combine(inst.Racine, "Export", "HISTORIQUE.CSV")
+                    Directory.CreateDirectory(Path.GetDirectoryName(strExport))
+                    Dim intRemises As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPACreditTransfert = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormChoixPlageDateExport Then
+                                Dim frm = DirectCast(f, FormChoixPlageDateExport)
+                                frm.TextEditPath.Text = Path.Combine(inst.Racine, "Absent", "HISTORIQUE.CSV")
+                                frm.SimpleButtonValider.PerformClick()
+                                If Not frm.Visible Then Return True
+                                frm.TextEditPath.Text = strExport
+                                frm.SimpleButtonValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctHistorique.Links(0)
+                                intRemises = DataGrid1.gvFrame2SCTHistorique.RowCount
+                                Toolbar1.bbiBarreDOutilEurovirementHistoriqueExport.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Equal(1, intRemises)
+                    Assert.Equal({"Le chemin du fichier d'export n'est pas valide.", "L'export est terminé. Les fichiers se trouvent dans le répertoire " & strExport & "."}, r.Messages)
+                    Dim strLignes As String() = File.ReadAllLines(strExport)
+                    Assert.Equal("BENEF_CODE;CT_RS;CT_AD1;CT_AD2;CT_BENEF_MAIL;CT_BENEF_REF;CT_BENEF_CODEPAYS;CT_IBAN;CT_AGENCE;CT_BQE_BIC;CT_BQE_NOM;CT_BQE_CODEPAYS;CT_MONTANT;CT_EXECUTION;CT_REF_ID;CT_CODEPAYS_BDF;CT_RI;CT_ECO", strLignes(0))
+                    Assert.Equal({"DUPONT|FR7630006000011234567890189|AGRIFRPPXXX|1250,5|03/11/2026", "MARTIN|FR7610107001011234567890129|BREDFRPPXXX|80|03/11/2026"},
+                                 strLignes.Skip(1).Select(Function(l) l.Split(";"c)).Select(Function(c) String.Join("|", c(0), c(7), c(9), c(12), c(13))).OrderBy(Function(l) l))
+                End Using
+            End Sub)
+    End Sub
+
     Private Shared Sub Selectionner(ByVal gv As DevExpress.XtraGrid.Views.Grid.GridView, ByVal strFichier As String)
         For i As Integer = 0 To gv.RowCount - 1
             If gv.GetDataRow(i)("NOM_FICHIER").ToString() = strFichier Then gv.FocusedRowHandle = i
