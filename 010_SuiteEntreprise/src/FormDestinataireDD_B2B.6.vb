@@ -102,9 +102,9 @@ Partial Public Class FormDestinataireDD_B2B
 
         strRequete = strRequete & ");"
 
-        If Not (TurboDLL.BaseDeDonnees.ExecuterRequete( _
+        If TurboDLL.BaseDeDonnees.ExecuterRequete( _
                                   strRequete, _
-                                  AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True)) Then
+                                  AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) <= 0 Then
             ' Exit Function returns the default False, and no link to the company is attempted.
             Exit Function
         End If
@@ -145,7 +145,7 @@ Partial Public Class FormDestinataireDD_B2B
         strRequete = "INSERT INTO SOCIETE_DESTINATAIRE ( SOC_CODE, ID_DEST ) " & _
                             "VALUES ( '" & General.gintSocieteSelectionne & "', '" & intIdDEST & "');"
 
-        If Not TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) Then Return False
+        If TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) <= 0 Then Return False
         Return True
 
     End Function
@@ -219,7 +219,7 @@ Partial Public Class FormDestinataireDD_B2B
         ' Only the row of intIdDEST is changed, so that id must be loaded before saving.
         strRequete = strRequete & "WHERE ID_DEST=" & intIdDEST & ";"
 
-        If Not TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) Then Return False
+        If TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) <= 0 Then Return False
         Return True
 
     End Function
@@ -242,7 +242,7 @@ Partial Public Class FormDestinataireDD_B2B
                             "VALUES ( '" & intIdDEST & "', '" & Replace(IBAN, "'", "''") & "', " & intIdBanque & ", '" & Replace(cbosCompte.Text, "'", "''") & "' );"
 
         ' On failure Exit Function returns False and intIdCompte keeps its previous value.
-        If Not TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) Then Exit Function
+        If TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) <= 0 Then Exit Function
 
         ' The account id is read back by agency label and debtor. When labels repeat, the highest
         ' DOD_CODE is taken.
@@ -347,7 +347,7 @@ Partial Public Class FormDestinataireDD_B2B
 
         ' The mandate updates and the history rows are written before the account row, and nothing
         ' undoes them. Only this last update's failure makes the function return False.
-        If Not TurboDLL.BaseDeDonnees.ExecuterRequete(strrequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) Then Return False
+        If TurboDLL.BaseDeDonnees.ExecuterRequete(strrequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) <= 0 Then Return False
 
         Return True
 
@@ -415,7 +415,7 @@ Partial Public Class FormDestinataireDD_B2B
                      "'" & Replace(txtCodeBic.Text, "'", "''") & "' );"
 
 
-        If Not TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) Then
+        If TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) <= 0 Then
             Return False
         End If
 
@@ -470,7 +470,7 @@ Partial Public Class FormDestinataireDD_B2B
                                & "BQE_BIC='" & Replace(txtCodeBic.Text, "'", "''") & "' " _
                                & "WHERE ID_BANQUE=" & intIdBanque.ToString & ";"
 
-        If Not TurboDLL.BaseDeDonnees.ExecuterRequete(strrequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) Then Return False
+        If TurboDLL.BaseDeDonnees.ExecuterRequete(strrequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) <= 0 Then Return False
         Return True
 
     End Function
@@ -524,7 +524,7 @@ Partial Public Class FormDestinataireDD_B2B
                          TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorIdentification.strDoubleApostrophe, False, True) & "', " & _
                          intIdDEST & ");"
 
-            If Not (TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True)) Then
+            If TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) <= 0 Then
                 Return False
             End If
 
@@ -564,7 +564,7 @@ Partial Public Class FormDestinataireDD_B2B
                          " ULTDBT_IDENT = '" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorIdentification.strDoubleApostrophe, False, True) & "' " & _
                          "WHERE ULTDBT_RS = '" & Replace(cbosCodeUltimateDebtorDEST.Text, "'", "''") & "' AND ID_DEST = " & intIdDEST & ";"
 
-            If Not TurboDLL.BaseDeDonnees.ExecuterRequete(strrequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) Then Return False
+            If TurboDLL.BaseDeDonnees.ExecuterRequete(strrequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True) <= 0 Then Return False
 
         End If
 

@@ -55,7 +55,7 @@ Partial Public Module General
             If strCode.Length = 8 Then lstCodes.Add(strCode & "XXX")
             If strCode.Length = 11 AndAlso strCode.EndsWith("XXX") Then lstCodes.Add(strCode.Substring(0, 8))
             For Each strBicCherche As String In lstCodes
-                Dim dr As DataRow = BaseDeDonnees.RecupererDonneesDataRow("SELECT InstitutionName FROM BANQUE WHERE IbanBicCode = @P1 OR UniqueBicCode = @P1", ListeBDD.SWIFT_BICPlusIBAN, Nothing, False, -1, Nothing, ParametresBanque(Crypter(strBicCherche)))
+                Dim dr As DataRow = BaseDeDonnees.RecupererDonneesDataRow("SELECT InstitutionName FROM BANQUE WHERE IbanBicCode = @P1 OR UniqueBicCode = @P2", ListeBDD.SWIFT_BICPlusIBAN, Nothing, False, -1, Nothing, ParametresBanque(Crypter(strBicCherche), Crypter(strBicCherche)))
                 If dr IsNot Nothing AndAlso Not IsEmpty(dr(0)) Then Return DeCrypter(TransformeCStr(dr(0)))
             Next
         Catch ex As Exception

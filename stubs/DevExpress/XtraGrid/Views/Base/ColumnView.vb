@@ -702,8 +702,10 @@ Namespace DevExpress.XtraGrid.Views.Base
         Friend Overridable Sub BestFitColumn(ByVal column As GridColumn)
         End Sub
 
+        ' A view whose row is focused and whose column is not chosen yet has its first shown column focused.
         Public Property FocusedColumn As GridColumn
             Get
+                If mFocusedColumn Is Nothing AndAlso FocusedRowHandle >= 0 Then Return ShownColumns.FirstOrDefault()
                 Return mFocusedColumn
             End Get
             Set(ByVal value As GridColumn)

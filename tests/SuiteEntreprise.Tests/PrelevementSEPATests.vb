@@ -1,0 +1,165 @@
+''' <summary>
+''' The SEPA direct debits, CORE and B2B (Prélèvement SEPA): recipients and their mandates, the
+''' debits waiting, groups and automatic generation, the pain.008 remittance, the mandates'
+''' management and letters, the conversion of the domestic recipients, the print previews.
+''' </summary>
+Public Class PrelevementSEPATests
+
+    Private Const IBAN_DEBITEUR As String = "FR3330002005500000157841Z25"
+
+    Private Shared Function Connexion(ByVal inst As Installation, ByVal strBase As String) As OleDbConnection
+        Dim cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase & ".accdb"))
+        cnx.Open()
+        Return cnx
+    End Function
+
+    Private Shared Function Lignes(ByVal inst As Installation, ByVal strBase As String, ByVal strRequete As String) As DataTable
+        Dim dt As New DataTable
+        Using cnx As OleDbConnection = Connexion(inst, strBase)
+            Using da As New OleDbDataAdapter(strRequete, cnx)
+                da.Fill(dt)
+            End Using
+        End Using
+        Return dt
+    End Function
+
+    Private Shared Sub Executer(ByVal inst As Installation, ByVal strBase As String, ParamArray strRequetes As String())
+        Using cnx As OleDbConnection = Connexion(inst, strBase)
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                For Each strRequete As String In strRequetes
+                    cmd.CommandText = strRequete
+                    Assert.Equal(1, cmd.ExecuteNonQuery())
+                Next
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>France in the countries' list (a fresh install's list is empty), as the recipients' country.</summary>
+    Private Shared Sub PaysFrance(ByVal inst As Installation)
+        Executer(inst, "SE_PaysDevise", "INSERT INTO PAYS (DEV_INTITULE_PAYS, DEV_ISO_PAYS, DEV_BDF_PAYS) VALUES ('FRANCE', 'FR', '001')")
+    End Sub
+
+    ''' <summary>An IBAN typed into its boxes, each taking as many characters as it holds (the bank's country shapes them).</summary>
+    Private Shared Sub SaisirIban(ByVal cases As DevExpress.XtraEditors.TextEdit(), ByVal strIban As String)
+        For Each c As DevExpress.XtraEditors.TextEdit In cases
+            Dim intLongueur As Integer = Math.Min(If(c.Visible, c.Properties.MaxLength, 0), strIban.Length)
+            c.Text = strIban.Substring(0, intLongueur)
+            strIban = strIban.Substring(intLongueur)
+        Next
+    End Sub
+
+    ''' <summary>A control of a form, by its name (the CORE and B2B forms hold the same ones).</summary>
+    Private Shared Function Champ(Of T)(ByVal f As Form, ByVal strNom As String) As T
+        Return DirectCast(f.GetType().GetProperty(strNom, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(f), T)
+    End Function
+
+    ''' <summary>The toolbar's item of a module's screen and action, by its name.</summary>
+    Private Shared Function Bouton(ByVal strModule As String, ByVal strAction As String, Optional ByVal strPrefixe As String = "bbi") As DevExpress.XtraBars.BarItemLink
+        Return DirectCast(GetType(Toolbar1).GetProperty(strPrefixe & "BarreDOutil" & strModule & strAction, Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(Nothing), DevExpress.XtraBars.BarItem).Links(0)
+    End Function
+
+    ''' <summary>The user leaves a field (tabs out of it): its Leave handlers run.</summary>
+    Private Shared Sub Quitter(ByVal c As Control)
+        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function RepondreMessage(ByVal f As Form) As Boolean
+        f.DialogResult = If(Repondeur.TexteMessage(f).Contains("supprimer"), DialogResult.Yes, DialogResult.No)
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub Destinataires_IbanFauxRefuse_PuisNouveauAvecMandatModifieSupprime_CoreEtB2B()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD", "B2B")
+                    PaysFrance(inst)
+                    Dim strErreur As String = Nothing
+                    Dim strBase As String = Nothing
+                    Dim intFormulaires As Integer = 0
+                    Dim apresRefus As New List(Of Integer)
+                    Dim crees As New List(Of DataTable), modifies As New List(Of DataTable), mandats As New List(Of DataTable)
+                    Dim apresSuppression As New List(Of Integer)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPADebitDirect = True
+                            modules.SEPADebitDirectB2b = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormDestinataireDD OrElse TypeOf f Is FormDestinataireDD_B2B Then
+                                Dim cases As DevExpress.XtraEditors.TextEdit() = Enumerable.Range(1, 10).Select(Function(i) Champ(Of DevExpress.XtraEditors.TextEdit)(f, "txtIban" & i)).ToArray()
+                                intFormulaires += 1
+                                If f.Text.StartsWith("Nouveau") Then
+                                    Champ(Of Control)(f, "cbosCodeDEST").Text = "DUPONT"
+                                    Champ(Of Control)(f, "txtRaisonSociale").Text = "DUPONT SA"
+                                    Champ(Of Control)(f, "txtAdresse1").Text = "1 RUE DU MOULIN"
+                                    Champ(Of Control)(f, "txtAdresse2").Text = "69001 LYON"
+                                    Champ(Of ControlUtil.ComboAlphaNum)(f, "cboCodePays").SelectedValue = "FR"
+                                    ' The bank's BIC names the account, which the user then renames.
+                                    Champ(Of ControlUtil.ComboAlphaNum)(f, "cboCodePaysBanque").SelectedValue = "FR"
+                                    Champ(Of Control)(f, "txtCodeBic").Text = "CRLYFRPPXXX"
+                                    Champ(Of Control)(f, "cbosCompte").Text = "LCL LYON"
+                                    Quitter(Champ(Of Control)(f, "cbosCompte"))
+                                    ' A wrong key (34 for 33): refused, nothing written.
+                                    SaisirIban(cases, "FR3430002005500000157841Z25")
+                                    Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnEnregistrer").PerformClick()
+                                    apresRefus.Add(Lignes(inst, strBase, "SELECT * FROM DESTINATAIRE").Rows.Count)
+                                    SaisirIban(cases, IBAN_DEBITEUR)
+                                    ' A mandate: its reference is made from the recipient, signed today.
+                                    Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnAssocierMandat").PerformClick()
+                                    Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = Champ(Of DevExpress.XtraGrid.Views.Grid.GridView)(f, "GridViewMandat")
+                                    gv.SetRowCellValue(gv.FocusedRowHandle, "MANDAT_DATE_SIGN", Today)
+                                Else
+                                    Champ(Of Control)(f, "txtRaisonSociale").Text = "DUPONT ET FILS"
+                                End If
+                                Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnEnregistrer").PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' In each module the user makes a recipient with its mandate, modifies it, then deletes it.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                For Each e In {Tuple.Create(m.nbgSDD, m.nbi_SddDestinataires, "SE_SEPA_DD", "Europrelevement"), Tuple.Create(m.nbgSDD_B2B, m.nbi_SddB2bDestinataires, "SE_SEPA_DD_B2B", "SDD_B2B_")}
+                                    strBase = e.Item3
+                                    m.nbcModulesFrame1.ActiveGroup = e.Item1
+                                    m.nbcModulesFrame1.SelectedLink = e.Item2.Links(0)
+                                    Bouton(e.Item4, "DestinatairesNouveau").PerformClick()
+                                    crees.Add(Lignes(inst, strBase, "SELECT DEST_CODE, DEST_RS, DEST_AD1, DEST_CODEPAYS, DOD_AGENCE, DOD_IBAN, BQE_BIC, BQE_CODEPAYS, SOC_CODE " &
+                                        "FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, BANQUE, SOCIETE_DESTINATAIRE WHERE DOMICILIATION_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST " &
+                                        "AND BANQUE.ID_BANQUE = DOMICILIATION_DESTINATAIRE.ID_BANQUE AND SOCIETE_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST"))
+                                    mandats.Add(Lignes(inst, strBase, "SELECT MANDAT_REF, MANDAT_TYPE, ETAT_MANDAT, MANDAT_DATE_SIGN, MANDAT_ICS, DOD_CODE FROM MANDAT"))
+                                    DataGrid1.DatagridRecupererView().FocusedRowHandle = 0
+                                    DataGrid1.DatagridRecupererView().SelectRow(0)
+                                    Bouton(e.Item4, "DestinatairesModifier").PerformClick()
+                                    modifies.Add(Lignes(inst, strBase, "SELECT DEST_CODE, DEST_RS FROM DESTINATAIRE"))
+                                    Bouton(e.Item4, "DestinatairesSupprimer", "bsi").PerformClick()
+                                    apresSuppression.Add(DataGrid1.DatagridRecupererView().RowCount)
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(2, r.Messages.Where(Function(m) m.Contains("L'IBAN saisi n'est pas valide")).Count())
+                    Assert.Equal({0, 0}, apresRefus.ToArray())
+                    For i As Integer = 0 To 1
+                        Assert.Equal({"DUPONT", "DUPONT SA", "1 RUE DU MOULIN", "FR", "LCL LYON", IBAN_DEBITEUR, "CRLYFRPPXXX", "FR", "1"},
+                                     crees(i).Rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                        ' The mandate: a unique reference, the account's creditor identifier, signed today, first debit to come.
+                        Dim mandat As DataRow = mandats(i).Rows.Cast(Of DataRow)().Single()
+                        Assert.StartsWith("REF ", CStr(mandat("MANDAT_REF")))
+                        Assert.Equal({"Récurrent", "FRST", "FR12ZZZ123456"}, {CStr(mandat("MANDAT_TYPE")), CStr(mandat("ETAT_MANDAT")), CStr(mandat("MANDAT_ICS"))})
+                        Assert.Equal(Today, CDate(mandat("MANDAT_DATE_SIGN")))
+                        Assert.Equal("DUPONT ET FILS", CStr(modifies(i).Rows.Cast(Of DataRow)().Single()("DEST_RS")))
+                    Next
+                    Assert.NotEqual(mandats(0).Rows(0)("MANDAT_REF"), mandats(1).Rows(0)("MANDAT_REF"))
+                    Assert.Equal({0, 0}, apresSuppression.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+End Class
