@@ -39,6 +39,32 @@ Public Class PrelevementSEPATests
         Executer(inst, "SE_PaysDevise", "INSERT INTO PAYS (DEV_INTITULE_PAYS, DEV_ISO_PAYS, DEV_BDF_PAYS) VALUES ('FRANCE', 'FR', '001')")
     End Sub
 
+    ''' <summary>
+    ''' A recipient of the company (as the recipient form writes it): its bank, its account and a
+    ''' signed mandate under the account's creditor identifier, in a group when strGroupe is given;
+    ''' returns its ID_DEST.
+    ''' </summary>
+    Private Shared Function DestinataireAvecMandat(ByVal inst As Installation, ByVal strBase As String, ByVal strCode As String, ByVal strRs As String, Optional ByVal strGroupe As String = Nothing) As Integer
+        Executer(inst, strBase, "INSERT INTO BANQUE (BQE_CODEPAYS, BQE_NOM, BQE_BIC) VALUES ('FR', 'LCL " & strCode & "', 'CRLYFRPPXXX')",
+                 "INSERT INTO DESTINATAIRE (DEST_CODE, DEST_RS, DEST_AD1, DEST_AD2, DEST_CODEPAYS) VALUES ('" & strCode & "', '" & strRs & "', '1 RUE DU MOULIN', '69001 LYON', 'FR')")
+        Dim intIdDest As Integer = CInt(Lignes(inst, strBase, "SELECT MAX(ID_DEST) FROM DESTINATAIRE").Rows(0)(0))
+        Executer(inst, strBase, "INSERT INTO SOCIETE_DESTINATAIRE (SOC_CODE, ID_DEST) VALUES (1, " & intIdDest & ")",
+                 "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, ID_BANQUE, DOD_AGENCE, DOD_IBAN) SELECT " & intIdDest & ", MAX(ID_BANQUE), 'LCL LYON', '" & IBAN_DEBITEUR & "' FROM BANQUE",
+                 "INSERT INTO MANDAT (SOC_CODE, DOD_CODE, MANDAT_REF, MANDAT_TYPE, MANDAT_DATE_SIGN, ETAT_MANDAT, MANDAT_ICS, DATE_CREATION) SELECT 1, MAX(DOD_CODE), 'MANDAT-" & strCode & "', 'Récurrent', Date() - 10, 'FRST', 'FR12ZZZ123456', Date() - 10 FROM DOMICILIATION_DESTINATAIRE")
+        If strGroupe IsNot Nothing Then
+            Executer(inst, strBase, "INSERT INTO REPERE_DESTINATAIRE (ID_DEST, DOD_CODE, ID_MANDAT, DEST_REPERE, DEST_MONTANT, DEST_REF_ID, DEST_RI) SELECT " & intIdDest & ", DOD_CODE, ID_MANDAT, '" & strGroupe & "', 45.5, 'ABO-" & strCode & "', 'ABONNEMENT' FROM MANDAT WHERE ID_MANDAT = (SELECT MAX(ID_MANDAT) FROM MANDAT)")
+        End If
+        Return intIdDest
+    End Function
+
+    ''' <summary>A direct debit of a recipient under its mandate, waiting, or remitted (to a remittance) to be executed in 5 days.</summary>
+    Private Shared Sub PrelevementSEPA(ByVal inst As Installation, ByVal strBase As String, ByVal intIdDest As Integer, ByVal dblMontant As Double, ByVal strRefId As String, Optional ByVal strGroupe As String = "", Optional ByVal blnRemis As Boolean = False)
+        If blnRemis Then Executer(inst, strBase, "INSERT INTO REMISE_DD (DOS_CODE, REDD_CREATION, REDD_DATE, REDD_REF_ID, SOC_CODE) VALUES (1, Date(), Date() + 5, 'REM-" & strRefId & "', 1)")
+        Executer(inst, strBase, "INSERT INTO DEBIT_DIRECT (SOC_CODE, ID_DEST, DOD_CODE, ID_MANDAT, DEST_CODE, DD_RS, DD_AD1, DD_DEST_CODEPAYS, DD_IBAN, DD_BQE_BIC, DD_BQE_CODEPAYS, DD_MONTANT, DD_EXECUTION, DD_REF_ID, DD_RI, DD_REPERE, DD_MANDAT_REF, DD_ETAT_MANDAT, DD_MANDAT_DATE_SIGN, DD_DEVISE, REDD_NUM) " &
+                 "SELECT 1, DESTINATAIRE.ID_DEST, MANDAT.DOD_CODE, ID_MANDAT, DEST_CODE, DEST_RS, DEST_AD1, DEST_CODEPAYS, DOD_IBAN, 'CRLYFRPPXXX', 'FR', " & dblMontant.ToString(Globalization.CultureInfo.InvariantCulture) & ", Date() + 5, '" & strRefId & "', 'FACTURE " & strRefId & "', '" & strGroupe & "', MANDAT_REF, ETAT_MANDAT, MANDAT_DATE_SIGN, 'EUR', " &
+                 If(blnRemis, "(SELECT MAX(REDD_NUM) FROM REMISE_DD)", "NULL") & " FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, MANDAT WHERE DOMICILIATION_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST AND MANDAT.DOD_CODE = DOMICILIATION_DESTINATAIRE.DOD_CODE AND DESTINATAIRE.ID_DEST = " & intIdDest)
+    End Sub
+
     ''' <summary>An IBAN typed into its boxes, each taking as many characters as it holds (the bank's country shapes them).</summary>
     Private Shared Sub SaisirIban(ByVal cases As DevExpress.XtraEditors.TextEdit(), ByVal strIban As String)
         For Each c As DevExpress.XtraEditors.TextEdit In cases
@@ -158,6 +184,69 @@ Public Class PrelevementSEPATests
                     Next
                     Assert.NotEqual(mandats(0).Rows(0)("MANDAT_REF"), mandats(1).Rows(0)("MANDAT_REF"))
                     Assert.Equal({0, 0}, apresSuppression.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Encours_ApercuDansChaqueSelection_DestinataireEtGroupe_AvecSesTotaux()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    ' Two recipients, one in the group MENSUEL; a waiting debit each, and one remitted to be executed.
+                    Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA", "MENSUEL")
+                    Dim intMartin As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 150.25, "F12", "MENSUEL")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 80, "F13")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 20.5, "F14", "", True)
+                    Dim strErreur As String = Nothing
+                    Dim apercus As New List(Of String)
+                    Dim etats As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                apercus.Add(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText)
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user shows all the debits of Encours, then one recipient's, one group's, both, and previews each.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnCours.Links(0)
+                                Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes.Checked = True
+                                For Each selection In {Tuple.Create("TOUS", "TOUS"), Tuple.Create("MARTIN", "TOUS"), Tuple.Create("TOUS", "MENSUEL"), Tuple.Create("DUPONT", "MENSUEL")}
+                                    Recherche.cboselectionEuroPrelEncoursCodeDest.Text = selection.Item1
+                                    Recherche.cboselectionEuroPrelEncoursGroupe.Text = selection.Item2
+                                    GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                    apercus.Clear()
+                                    Toolbar1.bbiBarreDOutilEuroprelevementEnCoursApercuAvantImpressionTout.Links(0).PerformClick()
+                                    etats.Add(DataGrid1.DatagridRecupererView().RowCount & vbLf & String.Join(vbLf, apercus))
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' Each selection shows its rows, its sections' titles and counts (the joined handlers), and only its debits.
+                    For Each attendu In {
+                            Tuple.Create(0, "3", {"Code Destinataire : TOUS", "DUPONT SA", "FACTURE F13", "FACTURE F14", "Nombre de prélèvements pour cette date d'exécution : 2", "Nombre de prélèvements en attente (non remis) :2", "Prélèvements remis et non exécutés", "Nombre de prélèvements remis et non exécutés :1"}, "(none)"),
+                            Tuple.Create(1, "2", {"Code Destinataire : MARTIN", "FACTURE F13", "FACTURE F14", "Nombre de prélèvements en attente (non remis) :1", "Nombre de prélèvements remis et non exécutés :1"}, "F12"),
+                            Tuple.Create(2, "1", {"Groupe :        MENSUEL", "DUPONT SA", "150,25 EUR", "Nombre de prélèvements en attente (non remis) :1"}, "remis et non exécutés"),
+                            Tuple.Create(3, "1", {"Code Destinataire : DUPONT", "FACTURE F12", "Nombre de prélèvements en attente (non remis) :1"}, "F13")}
+                        Dim etat As String() = etats(attendu.Item1).Split({vbLf}, 2, StringSplitOptions.None)
+                        Assert.Equal(attendu.Item2, etat(0))
+                        For Each strTexte As String In attendu.Item3
+                            Assert.True(etat(1).Contains(strTexte), strTexte & vbLf & etat(1))
+                        Next
+                        Assert.DoesNotContain(attendu.Item4, etat(1))
+                    Next
                 End Using
             End Sub)
     End Sub
