@@ -251,4 +251,74 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub EnAttente_SansMontantRefuse_PuisNouveauPrelevementSousMandatModifieSupprime()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    PaysFrance(inst)
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
+                    Dim strErreur As String = Nothing
+                    Dim intFormulaire As Integer = 0
+                    Dim crees As DataTable = Nothing, modifies As DataTable = Nothing
+                    Dim intApresRefus As Integer = -1, intApresSuppression As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormDebitDirect Then
+                                Dim fd As FormDebitDirect = DirectCast(f, FormDebitDirect)
+                                intFormulaire += 1
+                                If intFormulaire = 1 Then
+                                    ' The recipient chosen: its account, bank and mandate fill the form; no amount yet.
+                                    fd.cbosCodeDest.SelectedIndex = fd.cbosCodeDest.FindStringExact("DUPONT")
+                                    fd.cbosCompte.SelectedIndex = 0
+                                    fd.btnEnregistrer.PerformClick()
+                                    intApresRefus = Lignes(inst, "SE_SEPA_DD", "SELECT * FROM DEBIT_DIRECT").Rows.Count
+                                    fd.txtMontant.getTextbox().Text = "150,25"
+                                    fd.txtReferencePaiement.Text = "F12"
+                                    fd.txtMotif1.Text = "FACTURE F12"
+                                    fd.chkDateExecution.Checked = True
+                                    fd.dtpDateExecution.EditValue = Today.AddDays(5)
+                                    fd.btnEnregistrer.PerformClick()
+                                Else
+                                    fd.txtMontant.getTextbox().Text = "99"
+                                    fd.btnEnregistrerModif.PerformClick()
+                                End If
+                                If fd.Visible Then fd.Close()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user makes a direct debit for a recipient under its mandate, modifies it, then deletes it.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnAttente.Links(0)
+                                Toolbar1.bbiBarreDOutilEuroprelevementEuroprelevementsEnAttenteNouveau.Links(0).PerformClick()
+                                crees = Lignes(inst, "SE_SEPA_DD", "SELECT DEST_CODE, DD_RS, DD_IBAN, DD_BQE_BIC, DD_MONTANT, DD_EXECUTION, DD_REF_ID, DD_RI, DD_MANDAT_REF, DD_ETAT_MANDAT, ID_MANDAT, REDD_NUM FROM DEBIT_DIRECT")
+                                DataGrid1.DatagridRecupererView().FocusedRowHandle = 0
+                                DataGrid1.DatagridRecupererView().SelectRow(0)
+                                Toolbar1.bbiBarreDOutilEuroprelevementEuroprelevementsEnAttenteModifier.Links(0).PerformClick()
+                                modifies = Lignes(inst, "SE_SEPA_DD", "SELECT DD_MONTANT FROM DEBIT_DIRECT")
+                                Toolbar1.bbiBarreDOutilEuroprelevementEuroprelevementsEnAttenteSupprimer.Links(0).PerformClick()
+                                intApresSuppression = Lignes(inst, "SE_SEPA_DD", "SELECT * FROM DEBIT_DIRECT").Rows.Count
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' No amount: the form's message, nothing written; then the debit under the recipient's mandate, its amount changed, deleted.
+                    Assert.Contains("Veuillez saisir le montant.", r.Messages)
+                    Assert.Equal(0, intApresRefus)
+                    Assert.Equal({"DUPONT", "DUPONT SA", IBAN_DEBITEUR, "CRLYFRPPXXX", "150,25", Today.AddDays(5).ToString(), "F12", "FACTURE F12", "MANDAT-DUPONT", "FRST", "", ""},
+                                 crees.Rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                    Assert.Equal(99.0, CDbl(modifies.Rows.Cast(Of DataRow)().Single()(0)))
+                    Assert.Equal(0, intApresSuppression)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
