@@ -18,10 +18,11 @@ Partial Module Toolbar1
         "Modifier", "ModifierLeGroupe", "ModifierLeBeneficiaireDuGoupe", "ModifierLeDestinataireDuGoupe", "SelectionComptes",
         "MiseAJourMontants", "PreparerRemise", "CreerRemise", "Corriger", "Rechercher", "Aide",
         "ApercuAvantImpression", "ApercuAvantImpresssion", "ApercuAvantImpressionTout", "ApercuAvantImpressionElementSelectionne",
-        "ApercuDeTousLesReleves", "ApercuDuReleveSelectionne",
+        "ApercuDeTousLesReleves", "ApercuDuReleveSelectionne", "ApercuAvantImpressionDetail",
         "Imprimer", "ImprimerTout", "ImprimerElementSelectionne",
-        "CopierVers", "Graphique", "Echeancier", "Rapprochement", "VirEqui", "PlacementExce", "ValidationRapprochement",
-        "PersoLettreMigration", "PersoLettreNotification", "TicketSignature", "RepresenterDRE", "AjouterUnePieceJointe"}
+        "CopierVers", "Graphique", "Echeancier", "Rapprochement", "VirEqui", "PlacementExce", "ValidationRapprochement", "Validation", "PropositionParDefaut",
+        "PersoLettreMigration", "PersoLettreNotification", "TicketSignature", "RepresenterDRE", "AjouterUnePieceJointe",
+        "ApercuRIBEmetteur"}
 
     ''' <summary>
     ''' The shared click of the toolbar: BarManagerMainform.ItemClick hands it the clicks of
@@ -174,8 +175,11 @@ Partial Module Toolbar1
                 SuiteEntreprise.Menu.bbiMainMenuAideAppelDeLAide_ItemClick(sender, e)
             Case "ApercuAvantImpression", "ApercuAvantImpresssion", "ApercuAvantImpressionTout", "ApercuDeTousLesReleves"
                 Impression.ImpressionApercu(False)
-            Case "ApercuAvantImpressionElementSelectionne", "ApercuDuReleveSelectionne"
+            Case "ApercuAvantImpressionElementSelectionne", "ApercuDuReleveSelectionne", "ApercuAvantImpressionDetail"
                 Impression.ImpressionApercu(True)
+            Case "ApercuRIBEmetteur"
+                ' The RIB of the selected account of the company (XR_SOC_RIB).
+                Impression.ImpressionApercu(True, "RIBEMETTEUR")
             Case "Imprimer", "ImprimerTout"
                 Impression.ImpressionDirecte(False)
             Case "ImprimerElementSelectionne"
@@ -198,6 +202,16 @@ Partial Module Toolbar1
                 General.CinematiqueTresorerie(General.EtapeTresorerie.PlacementOPCVM)
             Case "ValidationRapprochement"
                 Trésorerie.ValidationRapprochement()
+            Case "Validation", "PropositionParDefaut"
+                ' The balancing transfers validated, then (as for the proposal by default) the
+                ' proposals made again on the balances their entries give.
+                If strAction = "Validation" AndAlso Trésorerie.ValidationVirementsEquilibrage() = 0 Then Exit Select
+                If Releve.ReleveGenerationNecessaire() Then
+                    Using frm As New FormAttenteUtilisateur(ListeModule.ModuleReleve.REL_TABLEAU_DE_TRESORERIE_DETAILLE, False)
+                        frm.ShowDialog()
+                    End Using
+                End If
+                DataGrid1.DatagridRemplirRafraichirDatagrid(Nothing)
             Case "PersoLettreMigration"
                 DebitDirect.ModificationLettreMigration()
             Case "PersoLettreNotification"

@@ -23,6 +23,11 @@ Friend NotInheritable Class AccessSqlTraducteur
         Public NombreParametres As Integer
         Public Table As String
         Public Modification As Boolean
+        ''' <summary>The columns of its first SELECT that are a True/False constant, or an IIf
+        ''' between two of them, which Access gives as Integer (16 bits).</summary>
+        Public ColonnesEntier16 As List(Of Integer)
+        ''' <summary>The tables its FROM clause names under an alias, by their name.</summary>
+        Public AliasDesTables As Dictionary(Of String, String)
     End Class
 
     ''' <summary>The translation of one text: its SQLite statements in order.</summary>
@@ -77,6 +82,10 @@ Friend NotInheritable Class AccessSqlTraducteur
     Private ReadOnly _j As List(Of Jeton)
     Private _i As Integer
     Private _nbParametres As Integer
+    Private _intNiveau As Integer
+    Private _blnSelectLu As Boolean
+    Private ReadOnly _colonnesEntier16 As New List(Of Integer)
+    Private _aliasDesTables As Dictionary(Of String, String)
     ''' <summary>While a SELECT list is read: its aliases so far and their expressions, which a
     ''' later column may name as Access allows (SQLite does not); else Nothing.</summary>
     Private _aliasSelection As Dictionary(Of String, String)
@@ -239,6 +248,7 @@ Friend NotInheritable Class AccessSqlTraducteur
 #Region "Instructions"
 
     Private Sub TraduireInstruction(ByVal res As Resultat)
+        _aliasDesTables = AliasDesTables()
         If CourantEst("CREATE") AndAlso Suivant(1) IsNot Nothing AndAlso Suivant(1).Est("TABLE") Then
             TraduireCreationTable(res)
         ElseIf CourantEst("ALTER") AndAlso Suivant(1) IsNot Nothing AndAlso Suivant(1).Est("TABLE") Then
@@ -449,8 +459,29 @@ Friend NotInheritable Class AccessSqlTraducteur
         End While
     End Sub
 
+    ''' <summary>
+    ''' The tables that the statement's FROM clause names under an alias (FROM PROFILS p, JOIN
+    ''' SERV_EBICS AS se): Access names their columns by the alias (p.NOM_PROFIL_SE).
+    ''' </summary>
+    Private Function AliasDesTables() As Dictionary(Of String, String)
+        Dim dic As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+        Dim operateurs As String() = {"AND", "OR", "NOT", "LIKE", "IS", "IN", "BETWEEN", "MOD", "XOR"}
+        Dim blnFrom As Boolean = False
+        For k As Integer = 1 To _j.Count - 2
+            If _j(k - 1).Est("FROM") Then blnFrom = True
+            Dim avant As Jeton = _j(k - 1)
+            If Not blnFrom OrElse Not (avant.Est("FROM") OrElse avant.Est("JOIN") OrElse avant.Est(",") OrElse avant.Est("(")) Then Continue For
+            If _j(k).Genre <> Genre.Mot AndAlso _j(k).Genre <> Genre.Crochet Then Continue For
+            Dim kAlias As Integer = If(_j(k + 1).Est("AS"), k + 2, k + 1)
+            If kAlias >= _j.Count Then Continue For
+            Dim jAlias As Jeton = _j(kAlias)
+            If jAlias.Genre = Genre.Crochet OrElse (jAlias.Genre = Genre.Mot AndAlso Not _motsClause.Contains(jAlias.Texte) AndAlso Not operateurs.Any(Function(o) jAlias.Est(o))) Then dic(_j(k).Texte) = jAlias.Texte
+        Next
+        Return dic
+    End Function
+
     Private Sub Ajouter(ByVal res As Resultat, ByVal strTexte As String, ByVal strTable As String, ByVal blnModification As Boolean)
-        res.Instructions.Add(New Instruction With {.Texte = strTexte, .NombreParametres = _nbParametres, .Table = strTable, .Modification = blnModification})
+        res.Instructions.Add(New Instruction With {.Texte = strTexte, .NombreParametres = _nbParametres, .Table = strTable, .Modification = blnModification, .ColonnesEntier16 = _colonnesEntier16, .AliasDesTables = _aliasDesTables})
         _nbParametres = 0
     End Sub
 
@@ -460,11 +491,15 @@ Friend NotInheritable Class AccessSqlTraducteur
     Private Function Sequence() As String
         Dim parts As New List(Of String)
         Dim strLimite As String = Nothing
+        ' The place of the column in the statement's first SELECT list, -1 outside it.
+        Dim intColonne As Integer = -1
+        _intNiveau += 1
         Dim aliasEnglobants As Dictionary(Of String, String) = _aliasSelection
         While Courant IsNot Nothing
             Dim t As Jeton = Courant
             If t.Genre = Genre.Symbole AndAlso t.Texte = ")" Then Exit While
             If t.Genre = Genre.Symbole AndAlso t.Texte = "," Then
+                If intColonne >= 0 Then intColonne += 1
                 parts.Add(",")
                 _i += 1
                 Continue While
@@ -480,8 +515,13 @@ Friend NotInheritable Class AccessSqlTraducteur
                     _i += 1
                     Continue While
                 End If
+                If Not t.Est("AS") Then intColonne = -1
                 If t.Est("FROM") OrElse t.Est("WHERE") OrElse t.Est("GROUP") OrElse t.Est("ORDER") OrElse t.Est("HAVING") OrElse t.Est("UNION") Then _aliasSelection = Nothing
                 If t.Est("SELECT") Then
+                    If _intNiveau = 1 AndAlso Not _blnSelectLu Then
+                        intColonne = 0
+                        _blnSelectLu = True
+                    End If
                     _aliasSelection = New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
                     parts.Add("SELECT")
                     If CourantEst("DISTINCTROW") Then
@@ -515,12 +555,24 @@ Friend NotInheritable Class AccessSqlTraducteur
                     parts.Add(t.Texte)
                 End If
             Else
+                Dim intDebut As Integer = _i
                 parts.Add(Expression(0))
+                If intColonne >= 0 AndAlso parts.Count > 1 AndAlso parts(parts.Count - 2) <> "AS" AndAlso EstConstanteBooleenne(intDebut, _i) Then _colonnesEntier16.Add(intColonne)
             End If
         End While
+        _intNiveau -= 1
         If strLimite IsNot Nothing Then parts.Add("LIMIT " & strLimite)
         _aliasSelection = aliasEnglobants
         Return String.Join(" ", parts)
+    End Function
+
+    ''' <summary>True when the tokens from intDebut to intFin (excluded) are True or False, or
+    ''' IIf(c, x, y) with x and y among them.</summary>
+    Private Function EstConstanteBooleenne(ByVal intDebut As Integer, ByVal intFin As Integer) As Boolean
+        Dim booleen = Function(k As Integer) _j(k).Est("TRUE") OrElse _j(k).Est("FALSE")
+        If intFin - intDebut = 1 Then Return booleen(intDebut)
+        Return intFin - intDebut >= 8 AndAlso _j(intDebut).Est("IIF") AndAlso _j(intFin - 1).Est(")") AndAlso booleen(intFin - 2) AndAlso
+               _j(intFin - 3).Est(",") AndAlso booleen(intFin - 4) AndAlso _j(intFin - 5).Est(",")
     End Function
 
 #End Region

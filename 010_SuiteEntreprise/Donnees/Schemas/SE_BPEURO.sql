@@ -34,6 +34,9 @@ INSERT INTO TYPE_REMISE (TYR_CODE, TYR_LIBELLE) VALUES ('2', 'Escompte en valeur
 INSERT INTO TYPE_REMISE (TYR_CODE, TYR_LIBELLE) VALUES ('3', 'Encaissement');
 INSERT INTO TYPE_CESSION (TYC_CODE, TYC_LIBELLE) VALUES ('0', 'Sans cession');
 CREATE TABLE LISTE_SERVEUR_CONFIRMATION (CODE_BANQUE TEXT(255), ADRESSE_CONFIRMATION TEXT(255), REDIRECTION LONG);
+-- The banks' EBICS servers and the file formats that their ETEBAC3 codes stand for (010's server and operation forms).
+CREATE TABLE Ebics_Serveur (Nom_Ebics_Serveur TEXT(255), CodeBanque TEXT(5), UrlEbics TEXT(255), HostId TEXT(35), UrlDeValidation TEXT(255), FileFormatPosition LONG, FileFormatLongueur LONG, ListeExhaustive YESNO DEFAULT False);
+CREATE TABLE Ebics_Etebac3_FileFormat (Nom_Ebics_Serveur TEXT(255), FileFormat TEXT(50), FileFormatLibelle TEXT(255), Code_Etebac TEXT(10), Sens TEXT(1), TYPE_FLUX TEXT(50));
 -- The countries of the European Union and of the European Economic Area (the SEPA transfer screens' lists): ISO code, name, member flags, IBAN length.
 INSERT INTO CODE_PAYS (FOR_CODE, FOR_LIBELLE, FOR_UE, FOR_EEE, FOR_LONGUEUR) VALUES ('AT', 'AUTRICHE', True, True, 20);
 INSERT INTO CODE_PAYS (FOR_CODE, FOR_LIBELLE, FOR_UE, FOR_EEE, FOR_LONGUEUR) VALUES ('BE', 'BELGIQUE', True, True, 16);
@@ -67,3 +70,11 @@ INSERT INTO CODE_PAYS (FOR_CODE, FOR_LIBELLE, FOR_UE, FOR_EEE, FOR_LONGUEUR) VAL
 INSERT INTO CODE_PAYS (FOR_CODE, FOR_LIBELLE, FOR_UE, FOR_EEE, FOR_LONGUEUR) VALUES ('NO', 'NORVEGE', False, True, 15);
 -- The CFONB 160 transfer types (operation code of the 03 records) that Préparer la remise offers.
 INSERT INTO TYPE_VIREMENT (TYV_CODE, TYV_LIBELLE) VALUES ('02', 'Virements ordinaires');
+-- The international transfers' codes (CFONB 320) that their forms list and that the settings' defaults name: economic code 010, charges 13, 14 (shared, the default) and 15, settlement 0 (a transfer; 1 and 2, the cheques, are written without account).
+INSERT INTO CODE_ECONOMIQUE (CODE, LIBELLE) VALUES ('010', 'Marchandises');
+INSERT INTO CODE_FRAIS (CODE, LIBELLE) VALUES ('13', 'Frais à la charge du donneur d''ordre');
+INSERT INTO CODE_FRAIS (CODE, LIBELLE) VALUES ('14', 'Frais partagés');
+INSERT INTO CODE_FRAIS (CODE, LIBELLE) VALUES ('15', 'Frais à la charge du bénéficiaire');
+INSERT INTO CODE_REGLEMENT (CODE, LIBELLE) VALUES ('0', 'Virement');
+INSERT INTO CODE_REGLEMENT (CODE, LIBELLE) VALUES ('1', 'Chèque remis au donneur d''ordre');
+INSERT INTO CODE_REGLEMENT (CODE, LIBELLE) VALUES ('2', 'Chèque envoyé au bénéficiaire');
