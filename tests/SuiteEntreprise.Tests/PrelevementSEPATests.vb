@@ -57,13 +57,45 @@ Public Class PrelevementSEPATests
         Return intIdDest
     End Function
 
-    ''' <summary>A direct debit of a recipient under its mandate, waiting, or remitted (to a remittance) to be executed in 5 days.</summary>
+    ''' <summary>A direct debit of a recipient under its mandate (as the direct debit form writes it), waiting, or remitted (to a remittance) to be executed in 5 days.</summary>
     Private Shared Sub PrelevementSEPA(ByVal inst As Installation, ByVal strBase As String, ByVal intIdDest As Integer, ByVal dblMontant As Double, ByVal strRefId As String, Optional ByVal strGroupe As String = "", Optional ByVal blnRemis As Boolean = False)
         If blnRemis Then Executer(inst, strBase, "INSERT INTO REMISE_DD (DOS_CODE, REDD_CREATION, REDD_DATE, REDD_REF_ID, SOC_CODE) VALUES (1, Date(), Date() + 5, 'REM-" & strRefId & "', 1)")
-        Executer(inst, strBase, "INSERT INTO DEBIT_DIRECT (SOC_CODE, ID_DEST, DOD_CODE, ID_MANDAT, DEST_CODE, DD_RS, DD_AD1, DD_DEST_CODEPAYS, DD_IBAN, DD_BQE_BIC, DD_BQE_CODEPAYS, DD_MONTANT, DD_EXECUTION, DD_REF_ID, DD_RI, DD_REPERE, DD_MANDAT_REF, DD_ETAT_MANDAT, DD_MANDAT_DATE_SIGN, DD_DEVISE, REDD_NUM) " &
-                 "SELECT 1, DESTINATAIRE.ID_DEST, MANDAT.DOD_CODE, ID_MANDAT, DEST_CODE, DEST_RS, DEST_AD1, DEST_CODEPAYS, DOD_IBAN, 'CRLYFRPPXXX', 'FR', " & dblMontant.ToString(Globalization.CultureInfo.InvariantCulture) & ", Date() + 5, '" & strRefId & "', 'FACTURE " & strRefId & "', '" & strGroupe & "', MANDAT_REF, ETAT_MANDAT, MANDAT_DATE_SIGN, 'EUR', " &
+        Executer(inst, strBase, "INSERT INTO DEBIT_DIRECT (SOC_CODE, ID_DEST, DOD_CODE, ID_MANDAT, DEST_CODE, DD_RS, DD_AD1, DD_DEST_CODEPAYS, DD_IBAN, DD_BQE_BIC, DD_BQE_CODEPAYS, DD_MONTANT, DD_EXECUTION, DD_REF_ID, DD_RI, DD_REPERE, DD_MANDAT_REF, DD_ETAT_MANDAT, DD_MANDAT_DATE_SIGN, DD_DEVISE, DD_DEST_TYPE_JURIDIQUE, DD_MIGRATION, DD_MIGRATION_EFFECTUEE, REDD_NUM) " &
+                 "SELECT 1, DESTINATAIRE.ID_DEST, MANDAT.DOD_CODE, ID_MANDAT, DEST_CODE, DEST_RS, DEST_AD1, DEST_CODEPAYS, DOD_IBAN, 'CRLYFRPPXXX', 'FR', " & dblMontant.ToString(Globalization.CultureInfo.InvariantCulture) & ", Date() + 5, '" & strRefId & "', 'FACTURE " & strRefId & "', '" & strGroupe & "', MANDAT_REF, ETAT_MANDAT, MANDAT_DATE_SIGN, 'EUR', '" & If(strBase.EndsWith("B2B"), "B2B", "CORE") & "', MIGRATION, MIGRATION_EFFECTUEE, " &
                  If(blnRemis, "(SELECT MAX(REDD_NUM) FROM REMISE_DD)", "NULL") & " FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, MANDAT WHERE DOMICILIATION_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST AND MANDAT.DOD_CODE = DOMICILIATION_DESTINATAIRE.DOD_CODE AND DESTINATAIRE.ID_DEST = " & intIdDest)
     End Sub
+
+    ''' <summary>
+    ''' The debtors' bank among the banks reachable in SEPA direct debits (the bank's list, which the
+    ''' reference base beside the program holds, crypted as the program reads it), for the test's time.
+    ''' </summary>
+    Private Shared Function BanqueJoignable() As IDisposable
+        Dim strBase As String = Path.Combine(Path.GetDirectoryName(GetType(Mainform).Assembly.Location), "SE_BICSEPA.accdb")
+        Dim strBic As String = TurboDLL.General.Crypter("CRLYFRPPXXX")
+        Dim retrait As New Retrait(strBase, "DELETE FROM LISTE_BIC_SEPA WHERE CODE_BIC = '" & strBic & "'")
+        retrait.Executer("INSERT INTO LISTE_BIC_SEPA (CODE_BIC, SCHEME, DATE_VALIDITE) VALUES ('" & strBic & "', '" & TurboDLL.General.Crypter("SDD") & "', #2020-01-01#)")
+        Return retrait
+    End Function
+
+    ''' <summary>A row of a reference base that a test adds, taken away at its end.</summary>
+    Private Class Retrait
+        Implements IDisposable
+        Private ReadOnly strBase As String, strRequete As String
+        Public Sub New(ByVal strBasePP As String, ByVal strRequetePP As String)
+            strBase = strBasePP : strRequete = strRequetePP
+        End Sub
+        Public Sub Executer(ByVal strRequeteSql As String)
+            Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & strBase)
+                cnx.Open()
+                Using cmd As New OleDbCommand(strRequeteSql, cnx)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Executer(strRequete)
+        End Sub
+    End Class
 
     ''' <summary>An IBAN typed into its boxes, each taking as many characters as it holds (the bank's country shapes them).</summary>
     Private Shared Sub SaisirIban(ByVal cases As DevExpress.XtraEditors.TextEdit(), ByVal strIban As String)
@@ -317,6 +349,92 @@ Public Class PrelevementSEPATests
                                  crees.Rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
                     Assert.Equal(99.0, CDbl(modifies.Rows.Cast(Of DataRow)().Single()(0)))
                     Assert.Equal(0, intApresSuppression)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PreparerRemise_SansReferenceRefusee_PuisFichierPain008DansRemises_EncoursHistoriqueEtEtatDuMandat()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(), banque As IDisposable = BanqueJoignable()
+                    inst.AjouterCompte("SDD")
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'SDD01'")
+                    Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
+                    Dim intMartin As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL")
+                    ' DUPONT's mandate has not been used yet (FRST), MARTIN's has (RCUR).
+                    Executer(inst, "SE_SEPA_DD", "UPDATE MANDAT SET ETAT_MANDAT = 'RCUR' WHERE MANDAT_REF = 'MANDAT-MARTIN'")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 150.25, "F12")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 80, "F13")
+                    Dim strRemises As String = Path.Combine(inst.Racine, "Remises")
+                    Dim strErreur As String = Nothing
+                    Dim strTotal As String = Nothing
+                    Dim intFichiersApresRefus As Integer = -1, intRemisesApresRefus As Integer = -1
+                    Dim intEnAttente As Integer = -1, intEnCours As Integer = -1, intHistorique As Integer = -1, intBoite As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPADebitDirect = True
+                            modules.Transmission = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then f.Close() : Return False
+                            If TypeOf f Is FormPrepRemiseDebitDirect Then
+                                Dim frm As FormPrepRemiseDebitDirect = DirectCast(f, FormPrepRemiseDebitDirect)
+                                strTotal = Text.RegularExpressions.Regex.Replace(frm.lblTotal.Text, "\s", " ")
+                                ' The company's only account comes chosen; without a remittance reference, refused.
+                                frm.txtRefRemise.Text = ""
+                                frm.btnValider.PerformClick()
+                                intFichiersApresRefus = If(Directory.Exists(strRemises), Directory.GetFiles(strRemises).Length, 0)
+                                intRemisesApresRefus = Lignes(inst, "SE_SEPA_DD", "SELECT * FROM REMISE_DD").Rows.Count
+                                frm.txtRefRemise.Text = "REMISE 1"
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user selects the waiting debits and prepares their remittance, then looks at Encours, Historique and the send box.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnAttente.Links(0)
+                                DataGrid1.DatagridRecupererView().SelectAll()
+                                Toolbar1.bbiBarreDOutilEuroprelevementEuroprelevementsEnAttentePreparerRemise.Links(0).PerformClick()
+                                intEnAttente = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnCours.Links(0)
+                                Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes.Checked = True
+                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                intEnCours = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddHistorique.Links(0)
+                                intHistorique = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                intBoite = DataGrid1.DatagridRecupererView().RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' Without a remittance reference: the form's message, no file, no remittance.
+                    Assert.Equal("2 prélèvements SEPA pour un montant de 230,25 EUR", strTotal)
+                    Assert.Contains("Veuillez saisir le numéro de remise.", r.Messages)
+                    Assert.Equal(0, intFichiersApresRefus)
+                    Assert.Equal(0, intRemisesApresRefus)
+                    ' The pain.008 file of the account (DOS_NOMFIC, CORE): the totals, then a batch per
+                    ' sequence type, first debit (FRST) or recurrent (RCUR) as each mandate's state said.
+                    Dim ns As XNamespace = "urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"
+                    Dim doc As XDocument = XDocument.Load(Path.Combine(strRemises, "SDD01.B2C.SDD"))
+                    Dim entete As XElement = doc.Descendants(ns + "GrpHdr").Single()
+                    Assert.Equal({"2", "230.25"}, {entete.Element(ns + "NbOfTxs").Value, entete.Element(ns + "CtrlSum").Value})
+                    Dim lots = doc.Descendants(ns + "PmtInf").Select(Function(p) String.Join(" ", p.Descendants(ns + "SeqTp").Single().Value, p.Descendants(ns + "Cd").Last().Value,
+                                    p.Element(ns + "NbOfTxs").Value, p.Element(ns + "CtrlSum").Value, p.Descendants(ns + "CdtrSchmeId").Single().Descendants(ns + "Id").Last().Value,
+                                    p.Descendants(ns + "MndtId").Single().Value, p.Descendants(ns + "InstdAmt").Single().Value, p.Descendants(ns + "EndToEndId").Single().Value,
+                                    p.Descendants(ns + "DbtrAcct").Single().Value)).ToArray()
+                    Assert.Equal({"FRST CORE 1 150.25 FR12ZZZ123456 MANDAT-DUPONT 150.25 F12 " & IBAN_DEBITEUR, "RCUR CORE 1 80 FR12ZZZ123456 MANDAT-MARTIN 80 F13 " & IBAN_DEBITEUR}, lots)
+                    ' The debits left En attente for Encours and Historique; the file waits in the send box; the first debit's mandate is now recurrent.
+                    Assert.Equal({0, 2, 2, 1}, {intEnAttente, intEnCours, intHistorique, intBoite})
+                    Assert.Equal({"RCUR", "RCUR"}, Lignes(inst, "SE_SEPA_DD", "SELECT ETAT_MANDAT FROM MANDAT ORDER BY MANDAT_REF").Rows.Cast(Of DataRow)().Select(Function(l) CStr(l(0))).ToArray())
                 End Using
             End Sub)
     End Sub
