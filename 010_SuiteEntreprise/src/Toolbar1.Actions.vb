@@ -22,7 +22,9 @@ Partial Module Toolbar1
         "Imprimer", "ImprimerTout", "ImprimerElementSelectionne",
         "CopierVers", "Graphique", "Echeancier", "Rapprochement", "VirEqui", "PlacementExce", "ValidationRapprochement", "Validation", "PropositionParDefaut",
         "PersoLettreMigration", "PersoLettreNotification", "TicketSignature", "RepresenterDRE", "AjouterUnePieceJointe",
-        "ApercuRIBEmetteur"}
+        "ApercuRIBEmetteur", "ApercuAvantImpressionFr", "ApercuAvantImpressionEN", "ApercuAvantImpressionES", "ApercuAvantImpressionDE", "ApercuAvantImpressionIT",
+        "ApercuAvantImpressionLettreMigrationTout", "ApercuAvantImpressionLettreMigrationElementSelectionne",
+        "ApercuAvantImpressionLettreMAJMandatTout", "ApercuAvantImpressionLettreMAJMandatElementSelectionne"}
 
     ''' <summary>
     ''' The shared click of the toolbar: BarManagerMainform.ItemClick hands it the clicks of
@@ -177,6 +179,15 @@ Partial Module Toolbar1
                 Impression.ImpressionApercu(False)
             Case "ApercuAvantImpressionElementSelectionne", "ApercuDuReleveSelectionne", "ApercuAvantImpressionDetail"
                 Impression.ImpressionApercu(True)
+            Case "ApercuAvantImpressionFr", "ApercuAvantImpressionEN", "ApercuAvantImpressionES", "ApercuAvantImpressionDE", "ApercuAvantImpressionIT"
+                ' The mandate form of the selected mandate, in the language the item's last two letters name.
+                Impression.ImpressionApercu(True, "MANDAT_" & strAction.Substring(strAction.Length - 2).ToUpperInvariant())
+            Case "ApercuAvantImpressionLettreMigrationTout", "ApercuAvantImpressionLettreMigrationElementSelectionne"
+                ' The migration letter of the selected mandate, or merged for all of them.
+                Impression.ImpressionApercu(strAction.EndsWith("ElementSelectionne"), "MIGRATION")
+            Case "ApercuAvantImpressionLettreMAJMandatTout", "ApercuAvantImpressionLettreMAJMandatElementSelectionne"
+                ' The letter telling the debtors of their mandates' amendments.
+                Impression.ImpressionApercu(strAction.EndsWith("ElementSelectionne"), "MAJMANDAT")
             Case "ApercuRIBEmetteur"
                 ' The RIB of the selected account of the company (XR_SOC_RIB).
                 Impression.ImpressionApercu(True, "RIBEMETTEUR")

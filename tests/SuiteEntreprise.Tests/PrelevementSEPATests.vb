@@ -439,4 +439,67 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub GestionDesMandats_MandatsListesAvecLeurEtat_FormulairesDeMandatApercus_CoreEtB2B()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD", "B2B")
+                    For Each strBase In {"SE_SEPA_DD", "SE_SEPA_DD_B2B"}
+                        DestinataireAvecMandat(inst, strBase, "DUPONT", "DUPONT SA")
+                        DestinataireAvecMandat(inst, strBase, "MARTIN", "MARTIN SARL")
+                        Executer(inst, strBase, "UPDATE MANDAT SET ETAT_MANDAT = 'RCUR' WHERE MANDAT_REF = 'MANDAT-MARTIN'")
+                    Next
+                    Dim strErreur As String = Nothing
+                    Dim apercus As New List(Of String)
+                    Dim grilles As New List(Of String)
+                    Dim formulaires As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPADebitDirect = True
+                            modules.SEPADebitDirectB2b = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                apercus.Add(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText)
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' In each module the user lists the mandates, selects the first and previews its form in French and in English.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                For Each e In {Tuple.Create(m.nbgSDD, m.nbi_SddGestionMandats, "Europrelevement", "SDD_SEQUENCE_MANDAT"), Tuple.Create(m.nbgSDD_B2B, m.nbi_SddB2bGestionMandats, "SDD_B2B_", "ETAT_MANDAT_TXT")}
+                                    m.nbcModulesFrame1.ActiveGroup = e.Item1
+                                    m.nbcModulesFrame1.SelectedLink = e.Item2.Links(0)
+                                    Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.DatagridRecupererView()
+                                    grilles.Add(String.Join(", ", Enumerable.Range(0, gv.RowCount).Select(Function(i) Convert.ToString(gv.GetRowCellValue(i, "MANDAT_REF")) & " " & Convert.ToString(gv.GetRowCellValue(i, e.Item4)) & " " & Convert.ToString(gv.GetRowCellValue(i, "MANDAT_ICS")))))
+                                    gv.FocusedRowHandle = 0
+                                    gv.ClearSelection()
+                                    gv.SelectRow(0)
+                                    For Each strLangue In {"Fr", "EN"}
+                                        apercus.Clear()
+                                        Bouton(e.Item3, "GestionDesMandatsApercuAvantImpression" & strLangue).PerformClick()
+                                        formulaires.Add(String.Join(vbLf, apercus))
+                                    Next
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal({"MANDAT-DUPONT FRST FR12ZZZ123456, MANDAT-MARTIN RCUR FR12ZZZ123456", "MANDAT-DUPONT FRST FR12ZZZ123456, MANDAT-MARTIN RCUR FR12ZZZ123456"}, grilles.ToArray())
+                    ' The forms of the selected mandate: its title in the language, reference, debtor, account, creditor identifier.
+                    For Each attendu In {Tuple.Create(0, "MANDAT de Prélèvement SEPA"), Tuple.Create(1, "SEPA Direct Debit Mandate"), Tuple.Create(2, "MANDAT de Prélèvement Interentreprise"), Tuple.Create(3, "SEPA Business-to-Business Direct Debit Mandate")}
+                        For Each strTexte As String In {attendu.Item2, "MANDAT-DUPONT", "DUPONT SA", "FR33 3000 2005 5000 0015 7841 Z25", "CRLYFRPPXXX", "FR12ZZZ123456"}
+                            Assert.True(formulaires(attendu.Item1).Contains(strTexte), strTexte & vbLf & formulaires(attendu.Item1))
+                        Next
+                    Next
+                End Using
+            End Sub)
+    End Sub
+
 End Class
