@@ -70,10 +70,25 @@ Public Class PrelevementSEPATests
     ''' reference base beside the program holds, crypted as the program reads it), for the test's time.
     ''' </summary>
     Private Shared Function BanqueJoignable() As IDisposable
-        Dim strBase As String = Path.Combine(Path.GetDirectoryName(GetType(Mainform).Assembly.Location), "SE_BICSEPA.accdb")
         Dim strBic As String = TurboDLL.General.Crypter("CRLYFRPPXXX")
-        Dim retrait As New Retrait(strBase, "DELETE FROM LISTE_BIC_SEPA WHERE CODE_BIC = '" & strBic & "'")
-        retrait.Executer("INSERT INTO LISTE_BIC_SEPA (CODE_BIC, SCHEME, DATE_VALIDITE) VALUES ('" & strBic & "', '" & TurboDLL.General.Crypter("SDD") & "', #2020-01-01#)")
+        Return LigneDeReference("SE_BICSEPA", "INSERT INTO LISTE_BIC_SEPA (CODE_BIC, SCHEME, DATE_VALIDITE) VALUES ('" & strBic & "', '" & TurboDLL.General.Crypter("SDD") & "', #2020-01-01#)",
+                                "DELETE FROM LISTE_BIC_SEPA WHERE CODE_BIC = '" & strBic & "'")
+    End Function
+
+    ''' <summary>
+    ''' The debtors' bank and branch (30002 00550) in the banks' directory (the reference base beside
+    ''' the program, crypted as the program reads it), for the test's time.
+    ''' </summary>
+    Private Shared Function BanqueDeLAnnuaire() As IDisposable
+        Dim strCode As String = TurboDLL.General.Crypter("3000200550")
+        Return LigneDeReference("SE_SWIFT_BICPlusIBAN", "INSERT INTO BANQUE (IbanCountryCode, UniqueIbanNationalId, IbanBicCode, UniqueBicCode, InstitutionName) VALUES ('" &
+                                String.Join("', '", {"FR", "3000200550", "CRLYFRPPXXX", "CRLYFRPPXXX", "LCL LYON"}.Select(Function(v) TurboDLL.General.Crypter(v))) & "')",
+                                "DELETE FROM BANQUE WHERE UniqueIbanNationalId = '" & strCode & "'")
+    End Function
+
+    Private Shared Function LigneDeReference(ByVal strNomBase As String, ByVal strAjout As String, ByVal strRetrait As String) As IDisposable
+        Dim retrait As New Retrait(Path.Combine(Path.GetDirectoryName(GetType(Mainform).Assembly.Location), strNomBase & ".accdb"), strRetrait)
+        retrait.Executer(strAjout)
         Return retrait
     End Function
 
@@ -498,6 +513,55 @@ Public Class PrelevementSEPATests
                             Assert.True(formulaires(attendu.Item1).Contains(strTexte), strTexte & vbLf & formulaires(attendu.Item1))
                         Next
                     Next
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConversionDesDestinataires_DestinataireDomestiqueDevientDestinataireSEPA_AvecIbanEtBic()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(), annuaire As IDisposable = BanqueDeLAnnuaire()
+                    inst.AjouterCompte("SDD", "GTAW")
+                    ' A recipient of the domestic direct debits, with its RIB.
+                    Executer(inst, "SE_PREW", "INSERT INTO DESTINATAIRE (DEST_CODE, DEST_RS, DEST_AD1, DEST_AD2, DEST_CP, DEST_VILLE, DEST_TEL) VALUES ('DUPONT', 'DUPONT SA', '1 RUE DU MOULIN', '', '69001', 'LYON', '')")
+                    Dim intIdDest As Integer = CInt(Lignes(inst, "SE_PREW", "SELECT MAX(ID_DEST) FROM DESTINATAIRE").Rows(0)(0))
+                    Executer(inst, "SE_PREW", "INSERT INTO SOCIETE_DESTINATAIRE (SOC_CODE, ID_DEST) VALUES (1, " & intIdDest & ")",
+                             "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_CB, DOD_CG, DOD_COMPTE, DOD_CLERIB, DOD_AGENCE) VALUES (" & intIdDest & ", '30002', '00550', '0000157841Z', '25', 'LCL LYON')")
+                    Dim strErreur As String = Nothing
+                    Dim strRapport As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPADebitDirect = True
+                            modules.Prelevement = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = If(Repondeur.TexteMessage(f).Contains("convertir"), DialogResult.Yes, DialogResult.No) : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then f.Close() : Return False
+                            If TypeOf f Is FormRapportMigration Then
+                                strRapport = DirectCast(f, FormRapportMigration).lblNbInfo.Text
+                                f.Close()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user converts the domestic recipients from the Utilitaires menu.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.bbiMainMenuUtilitairesConversionDesDestinatairesEnEuroprelevementSepa.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.NotNull(strRapport)
+                    ' The recipient in the SEPA base, its IBAN made from its RIB, its bank's BIC from the directory, with a mandate under the account's creditor identifier.
+                    Assert.Equal({"DUPONT", "DUPONT SA", IBAN_DEBITEUR, "CRLYFRPPXXX"},
+                                 Lignes(inst, "SE_SEPA_DD", "SELECT DEST_CODE, DEST_RS, DOD_IBAN, BQE_BIC FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, BANQUE WHERE DOMICILIATION_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST AND BANQUE.ID_BANQUE = DOMICILIATION_DESTINATAIRE.ID_BANQUE").Rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(o) CStr(o)).ToArray())
+                    Dim mandat As DataRow = Lignes(inst, "SE_SEPA_DD", "SELECT MANDAT_REF, ETAT_MANDAT, MANDAT_ICS FROM MANDAT").Rows.Cast(Of DataRow)().Single()
+                    Assert.StartsWith("REF ", CStr(mandat("MANDAT_REF")))
+                    Assert.Equal({"FRST", "FR12ZZZ123456"}, {CStr(mandat("ETAT_MANDAT")), CStr(mandat("MANDAT_ICS"))})
                 End Using
             End Sub)
     End Sub
