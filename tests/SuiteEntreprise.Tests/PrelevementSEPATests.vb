@@ -566,4 +566,73 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApercuAvantImpression_ChaqueNoeudMontreSonEtat()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA", "MENSUEL")
+                    Dim intMartin As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL")
+                    ' A waiting debit, a remitted one (Historique).
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 150.25, "F12", "MENSUEL")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 20.5, "F14", "", True)
+                    ' DUPONT is debited monthly from today in its group (automatic generation).
+                    Executer(inst, "SE_SEPA_DD", "UPDATE REPERE_DESTINATAIRE SET DEST_AUTO = True, DEST_PERIODICITE = '1', DEST_PREMIER_AVP = Date(), DEST_NB_AVP = 12")
+                    Dim erreurs As New List(Of String)
+                    Dim apercus As New List(Of String)
+                    Dim etats As New Dictionary(Of String, String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                apercus.Add(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText)
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then f.Close() : Return True
+                            ' The user opens each screen of the module and its print preview (all the rows).
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                For Each e In {Tuple.Create(m.nbi_SddEnAttente, "EuroprelevementsEnAttenteApercuAvantImpressionTout"),
+                                               Tuple.Create(m.nbi_SddDestinataires, "DestinatairesApercuAvantImpressionTout"),
+                                               Tuple.Create(m.nbi_SddBanques, "BanquesApercuAvantImpression"),
+                                               Tuple.Create(m.nbi_SddGroupesDest, "GroupesDeDestinatairesApercuAvantImpressionTout"),
+                                               Tuple.Create(m.nbi_SddGeneAuto, "GenerationAutomatiqueApercuAvantImpression"),
+                                               Tuple.Create(m.nbi_SddGroupes, "EuroprelevementsGroupesApercuAvantImpression"),
+                                               Tuple.Create(m.nbi_SddHistorique, "HistoriqueApercuAvantImpression")}
+                                    m.nbcModulesFrame1.SelectedLink = e.Item1.Links(0)
+                                    apercus.Clear()
+                                    Try
+                                        Bouton("Europrelevement", e.Item2).PerformClick()
+                                    Catch ex As Exception
+                                        erreurs.Add(e.Item2 & " : " & ex.Message)
+                                    End Try
+                                    etats(e.Item1.Name) = String.Join(vbLf, apercus)
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    For Each attendu As String() In {
+                            New String() {"nbi_SddEnAttente", "Liste des prélèvements SEPA en attente", "FACTURE F12", "Montant total : 150,25 EUR"},
+                            New String() {"nbi_SddDestinataires", "Liste des destinataires de prélèvement SEPA", "MARTIN SARL", "Nombre de destinataires sélectionnés : 2"},
+                            New String() {"nbi_SddBanques", "Liste des banques internationales", "LCL DUPONT", "FRANCE - FR"},
+                            New String() {"nbi_SddGroupesDest", "Groupe : MENSUEL", "ABO-DUPONT", "45,50"},
+                            New String() {"nbi_SddGeneAuto", "Liste des prélèvements SEPA en génération automatique", "Nombre total de prélèvements : 2", "Montant total : 91,00 EUR"},
+                            New String() {"nbi_SddGroupes", "Liste des prélèvements SEPA groupés", "ABO-DUPONT", "45,50 EUR"},
+                            New String() {"nbi_SddHistorique", "Référence remise :     REM-F14", "FR12ZZZ123456", "Montant de la remise (EUR) : 20,50"}}
+                        For Each strTexte As String In attendu.Skip(1)
+                            Assert.True(etats(attendu(0)).Contains(strTexte), attendu(0) & " : " & strTexte & vbLf & etats(attendu(0)))
+                        Next
+                    Next
+                End Using
+            End Sub)
+    End Sub
+
 End Class
