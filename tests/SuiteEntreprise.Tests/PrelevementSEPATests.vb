@@ -34,11 +34,6 @@ Public Class PrelevementSEPATests
         End Using
     End Sub
 
-    ''' <summary>France in the countries' list (a fresh install's list is empty), as the recipients' country.</summary>
-    Private Shared Sub PaysFrance(ByVal inst As Installation)
-        Executer(inst, "SE_PaysDevise", "INSERT INTO PAYS (DEV_INTITULE_PAYS, DEV_ISO_PAYS, DEV_BDF_PAYS) VALUES ('FRANCE', 'FR', '001')")
-    End Sub
-
     ''' <summary>
     ''' A recipient of the company (as the recipient form writes it): its bank, its account and a
     ''' signed mandate under the account's creditor identifier, in a group when strGroupe is given;
@@ -147,7 +142,6 @@ Public Class PrelevementSEPATests
             Sub()
                 Using inst As New Installation()
                     inst.AjouterCompte("SDD", "B2B")
-                    PaysFrance(inst)
                     Dim strErreur As String = Nothing
                     Dim strBase As String = Nothing
                     Dim intFormulaires As Integer = 0
@@ -304,7 +298,6 @@ Public Class PrelevementSEPATests
             Sub()
                 Using inst As New Installation()
                     inst.AjouterCompte("SDD")
-                    PaysFrance(inst)
                     DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
                     Dim strErreur As String = Nothing
                     Dim intFormulaire As Integer = 0
