@@ -225,4 +225,104 @@ Public Class UtilitairesTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ConversionDesOperationsBancaires_AncienCheminInconnuRefuse_PuisOperationsConverties_EtDernierRapport()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strAncien As String = Path.Combine(inst.Racine, "SE2005")
+                    Dim strNouveau As String = Path.Combine(inst.Racine, "SEv2")
+                    Executer(inst, "SE_ETEW.accdb", "INSERT INTO OPERATION (NOM_OPERATION, NOM_FICHIER, SENS_TRANSFERT) VALUES ('RELEVES', '" & Path.Combine(strAncien, "OPE", "RELEVES.OPE") & "', 'R')")
+                    Executer(inst, "SE_ETEW.accdb", "INSERT INTO OPERATION (NOM_OPERATION, NOM_FICHIER, SENS_TRANSFERT) VALUES ('VIREMENTS', '" & Path.Combine(strAncien, "OPE", "VIR.OPE") & "', 'A')")
+                    Executer(inst, "SE_ETEW.accdb", "INSERT INTO OPERATION (NOM_OPERATION, NOM_FICHIER, SENS_TRANSFERT) VALUES ('AUTRE', '/srv/autre/AUTRE.OPE', 'A')")
+                    ' The last conversion's report, as the file converter leaves it in the program's log folder.
+                    Dim strLog As String = Path.Combine(inst.Programme, "log")
+                    Directory.CreateDirectory(strLog)
+                    File.WriteAllLines(Path.Combine(strLog, "RapportFormate.txt"), {
+                        "VIR01.VIR;1;DUPONT ET FILS;FR7630004001230001234567843;1;MARTIN SA;FR7630004000031234567890143;1;;",
+                        "VIR01.VIR;1;DUPONT ET FILS;FR7630004001230001234567843;2;DURAND;FR76300040000312345678901;0;;IBAN du bénéficiaire incorrect"})
+                    Dim intEssais As Integer
+                    Dim strInfo As String = Nothing
+                    Dim rapport As DataTable = Nothing
+                    Try
+                        Dim r As Repondeur = Essayer(inst,
+                            Sub(m)
+                                m.bbiMainMenuUtilitairesConversionDesOperationsBancaires.PerformClick()
+                                m.bbiMainMenuUtilitairesDerniersRapportsConversion.PerformClick()
+                            End Sub,
+                            Function(f)
+                                If Repondeur.EstMessage(f) AndAlso Repondeur.TexteMessage(f).Contains("?") Then f.DialogResult = DialogResult.Yes : Return True
+                                If TypeOf f Is FormConvOpeBancaire Then
+                                    ' A folder that no operation names first, then the old one.
+                                    Dim frm As FormConvOpeBancaire = DirectCast(f, FormConvOpeBancaire)
+                                    intEssais += 1
+                                    frm.txtAncienRepertoireSE2005.Text = If(intEssais = 1, Path.Combine(inst.Racine, "SE2004"), strAncien)
+                                    frm.txtNouveauRepertoireSE2005.Text = strNouveau
+                                    frm.btnValider.PerformClick()
+                                    Return intEssais = 2
+                                End If
+                                If TypeOf f Is FormRapportMigration Then
+                                    Dim frm As FormRapportMigration = DirectCast(f, FormRapportMigration)
+                                    strInfo = frm.lblNbInfo.Text
+                                    rapport = DirectCast(frm.GridControlRapport.DataSource, DataTable)
+                                    frm.Close()
+                                    Return True
+                                End If
+                                Return False
+                            End Function)
+                        Assert.Equal({"Aucune opération bancaire ne correspond à l'ancien chemin.",
+                                      "2 opération(s) utilisent l'ancien répertoire. Voulez-vous les mettre à jour avec le nouveau répertoire ?",
+                                      "Conversion terminée : 2 élément(s) mis à jour."}, r.Messages.ToArray())
+                    Finally
+                        File.Delete(Path.Combine(strLog, "RapportFormate.txt"))
+                    End Try
+                    Dim fichiers As String() = Lire(inst, "SE_ETEW.accdb", "SELECT NOM_FICHIER FROM OPERATION ORDER BY NOM_OPERATION").Rows.Cast(Of DataRow)().Select(Function(l) CStr(l(0))).ToArray()
+                    Assert.Equal({"/srv/autre/AUTRE.OPE", (strNouveau & "/OPE/RELEVES.OPE").ToUpper(), (strNouveau & "/OPE/VIR.OPE").ToUpper()}, fichiers)
+                    Assert.Equal("2 information(s)", strInfo)
+                    Assert.Equal({"MARTIN SA|1", "DURAND|0"}, rapport.Rows.Cast(Of DataRow)().Select(Function(l) l("NOM_DEST") & "|" & l("CONVERTIT")).ToArray())
+                    Assert.Equal("IBAN du bénéficiaire incorrect", rapport.Rows(1)("MESSAGES"))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurationDImpression_ImprimanteEnregistree_PuisImpressionDeLaGrilleDesSocietes()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' A printer of another workstation in the settings: the dialog proposes the machine's.
+                    Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "bpeuro.ini"))
+                    ini.EcrireINI("GENERAL", "ImprimanteDefaut", "ANCIENNE")
+                    Dim intDialogues As Integer
+                    Dim strImprimante As String = Nothing
+                    Dim strImprime As String = Nothing
+                    Essayer(inst,
+                        Sub(m)
+                            m.bbiMainMenuFichiersConfigurationDImpression.PerformClick()
+                            strImprimante = ini.LireINI("GENERAL", "ImprimanteDefaut")
+                            ' Fichiers > Impression on the companies' grid.
+                            m.nbcModulesFrame1.ActiveGroup = m.nbgSOC
+                            m.bbiMainMenuFichiersImpression.PerformClick()
+                        End Sub,
+                        Function(f)
+                            If f.GetType().FullName <> "System.Windows.Forms.CommonDialog+DialogForm" Then Return False
+                            intDialogues += 1
+                            If intDialogues = 2 Then
+                                ' The report about to be printed.
+                                Dim rapport = DirectCast(GetType(Impression).GetField("Rapport", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), DevExpress.XtraReports.UI.XtraReport)
+                                Using ms As New MemoryStream()
+                                    rapport.PrintingSystem.ExportToText(ms)
+                                    strImprime = Text.Encoding.UTF8.GetString(ms.ToArray())
+                                End Using
+                            End If
+                            f.DialogResult = DialogResult.OK
+                            Return True
+                        End Function)
+                    Assert.Equal(2, intDialogues)
+                    Assert.Equal("Essai", strImprimante)
+                    Assert.Contains(Installation.SOCIETE, strImprime)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
