@@ -1,0 +1,631 @@
+''' <summary>
+''' The SEPA direct debits, CORE and B2B (Prélèvement SEPA): recipients and their mandates, the
+''' debits waiting, groups and automatic generation, the pain.008 remittance, the mandates'
+''' management and letters, the conversion of the domestic recipients, the print previews.
+''' </summary>
+Public Class PrelevementSEPATests
+
+    Private Const IBAN_DEBITEUR As String = "FR3330002005500000157841Z25"
+
+    Private Shared Function Connexion(ByVal inst As Installation, ByVal strBase As String) As OleDbConnection
+        Dim cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase & ".accdb"))
+        cnx.Open()
+        Return cnx
+    End Function
+
+    Private Shared Function Lignes(ByVal inst As Installation, ByVal strBase As String, ByVal strRequete As String) As DataTable
+        Dim dt As New DataTable
+        Using cnx As OleDbConnection = Connexion(inst, strBase)
+            Using da As New OleDbDataAdapter(strRequete, cnx)
+                da.Fill(dt)
+            End Using
+        End Using
+        Return dt
+    End Function
+
+    Private Shared Sub Executer(ByVal inst As Installation, ByVal strBase As String, ParamArray strRequetes As String())
+        Using cnx As OleDbConnection = Connexion(inst, strBase)
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                For Each strRequete As String In strRequetes
+                    cmd.CommandText = strRequete
+                    Assert.Equal(1, cmd.ExecuteNonQuery())
+                Next
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A recipient of the company (as the recipient form writes it): its bank, its account and a
+    ''' signed mandate under the account's creditor identifier, in a group when strGroupe is given;
+    ''' returns its ID_DEST.
+    ''' </summary>
+    Private Shared Function DestinataireAvecMandat(ByVal inst As Installation, ByVal strBase As String, ByVal strCode As String, ByVal strRs As String, Optional ByVal strGroupe As String = Nothing) As Integer
+        Executer(inst, strBase, "INSERT INTO BANQUE (BQE_CODEPAYS, BQE_NOM, BQE_BIC) VALUES ('FR', 'LCL " & strCode & "', 'CRLYFRPPXXX')",
+                 "INSERT INTO DESTINATAIRE (DEST_CODE, DEST_RS, DEST_AD1, DEST_AD2, DEST_CODEPAYS) VALUES ('" & strCode & "', '" & strRs & "', '1 RUE DU MOULIN', '69001 LYON', 'FR')")
+        Dim intIdDest As Integer = CInt(Lignes(inst, strBase, "SELECT MAX(ID_DEST) FROM DESTINATAIRE").Rows(0)(0))
+        Executer(inst, strBase, "INSERT INTO SOCIETE_DESTINATAIRE (SOC_CODE, ID_DEST) VALUES (1, " & intIdDest & ")",
+                 "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, ID_BANQUE, DOD_AGENCE, DOD_IBAN) SELECT " & intIdDest & ", MAX(ID_BANQUE), 'LCL LYON', '" & IBAN_DEBITEUR & "' FROM BANQUE",
+                 "INSERT INTO MANDAT (SOC_CODE, DOD_CODE, MANDAT_REF, MANDAT_TYPE, MANDAT_DATE_SIGN, ETAT_MANDAT, MANDAT_ICS, DATE_CREATION) SELECT 1, MAX(DOD_CODE), 'MANDAT-" & strCode & "', 'Récurrent', Date() - 10, 'FRST', 'FR12ZZZ123456', Date() - 10 FROM DOMICILIATION_DESTINATAIRE")
+        If strGroupe IsNot Nothing Then
+            Executer(inst, strBase, "INSERT INTO REPERE_DESTINATAIRE (ID_DEST, DOD_CODE, ID_MANDAT, DEST_REPERE, DEST_MONTANT, DEST_REF_ID, DEST_RI) SELECT " & intIdDest & ", DOD_CODE, ID_MANDAT, '" & strGroupe & "', 45.5, 'ABO-" & strCode & "', 'ABONNEMENT' FROM MANDAT WHERE ID_MANDAT = (SELECT MAX(ID_MANDAT) FROM MANDAT)")
+        End If
+        Return intIdDest
+    End Function
+
+    ''' <summary>A direct debit of a recipient under its mandate (as the direct debit form writes it), waiting, or remitted (to a remittance) to be executed in 5 days.</summary>
+    Private Shared Sub PrelevementSEPA(ByVal inst As Installation, ByVal strBase As String, ByVal intIdDest As Integer, ByVal dblMontant As Double, ByVal strRefId As String, Optional ByVal strGroupe As String = "", Optional ByVal blnRemis As Boolean = False)
+        If blnRemis Then Executer(inst, strBase, "INSERT INTO REMISE_DD (DOS_CODE, REDD_CREATION, REDD_DATE, REDD_REF_ID, SOC_CODE) VALUES (1, Date(), Date() + 5, 'REM-" & strRefId & "', 1)")
+        Executer(inst, strBase, "INSERT INTO DEBIT_DIRECT (SOC_CODE, ID_DEST, DOD_CODE, ID_MANDAT, DEST_CODE, DD_RS, DD_AD1, DD_DEST_CODEPAYS, DD_IBAN, DD_BQE_BIC, DD_BQE_CODEPAYS, DD_MONTANT, DD_EXECUTION, DD_REF_ID, DD_RI, DD_REPERE, DD_MANDAT_REF, DD_ETAT_MANDAT, DD_MANDAT_DATE_SIGN, DD_DEVISE, DD_DEST_TYPE_JURIDIQUE, DD_MIGRATION, DD_MIGRATION_EFFECTUEE, REDD_NUM) " &
+                 "SELECT 1, DESTINATAIRE.ID_DEST, MANDAT.DOD_CODE, ID_MANDAT, DEST_CODE, DEST_RS, DEST_AD1, DEST_CODEPAYS, DOD_IBAN, 'CRLYFRPPXXX', 'FR', " & dblMontant.ToString(Globalization.CultureInfo.InvariantCulture) & ", Date() + 5, '" & strRefId & "', 'FACTURE " & strRefId & "', '" & strGroupe & "', MANDAT_REF, ETAT_MANDAT, MANDAT_DATE_SIGN, 'EUR', '" & If(strBase.EndsWith("B2B"), "B2B", "CORE") & "', MIGRATION, MIGRATION_EFFECTUEE, " &
+                 If(blnRemis, "(SELECT MAX(REDD_NUM) FROM REMISE_DD)", "NULL") & " FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, MANDAT WHERE DOMICILIATION_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST AND MANDAT.DOD_CODE = DOMICILIATION_DESTINATAIRE.DOD_CODE AND DESTINATAIRE.ID_DEST = " & intIdDest)
+    End Sub
+
+    ''' <summary>
+    ''' The debtors' bank among the banks reachable in SEPA direct debits (the bank's list, which the
+    ''' reference base beside the program holds, crypted as the program reads it), for the test's time.
+    ''' </summary>
+    Private Shared Function BanqueJoignable() As IDisposable
+        Dim strBic As String = TurboDLL.General.Crypter("CRLYFRPPXXX")
+        Return LigneDeReference("SE_BICSEPA", "INSERT INTO LISTE_BIC_SEPA (CODE_BIC, SCHEME, DATE_VALIDITE) VALUES ('" & strBic & "', '" & TurboDLL.General.Crypter("SDD") & "', #2020-01-01#)",
+                                "DELETE FROM LISTE_BIC_SEPA WHERE CODE_BIC = '" & strBic & "'")
+    End Function
+
+    ''' <summary>
+    ''' The debtors' bank and branch (30002 00550) in the banks' directory (the reference base beside
+    ''' the program, crypted as the program reads it), for the test's time.
+    ''' </summary>
+    Private Shared Function BanqueDeLAnnuaire() As IDisposable
+        Dim strCode As String = TurboDLL.General.Crypter("3000200550")
+        Return LigneDeReference("SE_SWIFT_BICPlusIBAN", "INSERT INTO BANQUE (IbanCountryCode, UniqueIbanNationalId, IbanBicCode, UniqueBicCode, InstitutionName) VALUES ('" &
+                                String.Join("', '", {"FR", "3000200550", "CRLYFRPPXXX", "CRLYFRPPXXX", "LCL LYON"}.Select(Function(v) TurboDLL.General.Crypter(v))) & "')",
+                                "DELETE FROM BANQUE WHERE UniqueIbanNationalId = '" & strCode & "'")
+    End Function
+
+    Private Shared Function LigneDeReference(ByVal strNomBase As String, ByVal strAjout As String, ByVal strRetrait As String) As IDisposable
+        Dim retrait As New Retrait(Path.Combine(Path.GetDirectoryName(GetType(Mainform).Assembly.Location), strNomBase & ".accdb"), strRetrait)
+        retrait.Executer(strAjout)
+        Return retrait
+    End Function
+
+    ''' <summary>A row of a reference base that a test adds, taken away at its end.</summary>
+    Private Class Retrait
+        Implements IDisposable
+        Private ReadOnly strBase As String, strRequete As String
+        Public Sub New(ByVal strBasePP As String, ByVal strRequetePP As String)
+            strBase = strBasePP : strRequete = strRequetePP
+        End Sub
+        Public Sub Executer(ByVal strRequeteSql As String)
+            Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & strBase)
+                cnx.Open()
+                Using cmd As New OleDbCommand(strRequeteSql, cnx)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Executer(strRequete)
+        End Sub
+    End Class
+
+    ''' <summary>An IBAN typed into its boxes, each taking as many characters as it holds (the bank's country shapes them).</summary>
+    Private Shared Sub SaisirIban(ByVal cases As DevExpress.XtraEditors.TextEdit(), ByVal strIban As String)
+        For Each c As DevExpress.XtraEditors.TextEdit In cases
+            Dim intLongueur As Integer = Math.Min(If(c.Visible, c.Properties.MaxLength, 0), strIban.Length)
+            c.Text = strIban.Substring(0, intLongueur)
+            strIban = strIban.Substring(intLongueur)
+        Next
+    End Sub
+
+    ''' <summary>A control of a form, by its name (the CORE and B2B forms hold the same ones).</summary>
+    Private Shared Function Champ(Of T)(ByVal f As Form, ByVal strNom As String) As T
+        Return DirectCast(f.GetType().GetProperty(strNom, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(f), T)
+    End Function
+
+    ''' <summary>The toolbar's item of a module's screen and action, by its name.</summary>
+    Private Shared Function Bouton(ByVal strModule As String, ByVal strAction As String, Optional ByVal strPrefixe As String = "bbi") As DevExpress.XtraBars.BarItemLink
+        Return DirectCast(GetType(Toolbar1).GetProperty(strPrefixe & "BarreDOutil" & strModule & strAction, Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(Nothing), DevExpress.XtraBars.BarItem).Links(0)
+    End Function
+
+    ''' <summary>The user leaves a field (tabs out of it): its Leave handlers run.</summary>
+    Private Shared Sub Quitter(ByVal c As Control)
+        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function RepondreMessage(ByVal f As Form) As Boolean
+        f.DialogResult = If(Repondeur.TexteMessage(f).Contains("supprimer"), DialogResult.Yes, DialogResult.No)
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub Destinataires_IbanFauxRefuse_PuisNouveauAvecMandatModifieSupprime_CoreEtB2B()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD", "B2B")
+                    Dim strErreur As String = Nothing
+                    Dim strBase As String = Nothing
+                    Dim intFormulaires As Integer = 0
+                    Dim apresRefus As New List(Of Integer)
+                    Dim crees As New List(Of DataTable), modifies As New List(Of DataTable), mandats As New List(Of DataTable)
+                    Dim apresSuppression As New List(Of Integer)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPADebitDirect = True
+                            modules.SEPADebitDirectB2b = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormDestinataireDD OrElse TypeOf f Is FormDestinataireDD_B2B Then
+                                Dim cases As DevExpress.XtraEditors.TextEdit() = Enumerable.Range(1, 10).Select(Function(i) Champ(Of DevExpress.XtraEditors.TextEdit)(f, "txtIban" & i)).ToArray()
+                                intFormulaires += 1
+                                If f.Text.StartsWith("Nouveau") Then
+                                    Champ(Of Control)(f, "cbosCodeDEST").Text = "DUPONT"
+                                    Champ(Of Control)(f, "txtRaisonSociale").Text = "DUPONT SA"
+                                    Champ(Of Control)(f, "txtAdresse1").Text = "1 RUE DU MOULIN"
+                                    Champ(Of Control)(f, "txtAdresse2").Text = "69001 LYON"
+                                    Champ(Of ControlUtil.ComboAlphaNum)(f, "cboCodePays").SelectedValue = "FR"
+                                    ' The bank's BIC names the account, which the user then renames.
+                                    Champ(Of ControlUtil.ComboAlphaNum)(f, "cboCodePaysBanque").SelectedValue = "FR"
+                                    Champ(Of Control)(f, "txtCodeBic").Text = "CRLYFRPPXXX"
+                                    Champ(Of Control)(f, "cbosCompte").Text = "LCL LYON"
+                                    Quitter(Champ(Of Control)(f, "cbosCompte"))
+                                    ' A wrong key (34 for 33): refused, nothing written.
+                                    SaisirIban(cases, "FR3430002005500000157841Z25")
+                                    Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnEnregistrer").PerformClick()
+                                    apresRefus.Add(Lignes(inst, strBase, "SELECT * FROM DESTINATAIRE").Rows.Count)
+                                    SaisirIban(cases, IBAN_DEBITEUR)
+                                    ' A mandate: its reference is made from the recipient, signed today.
+                                    Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnAssocierMandat").PerformClick()
+                                    Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = Champ(Of DevExpress.XtraGrid.Views.Grid.GridView)(f, "GridViewMandat")
+                                    gv.SetRowCellValue(gv.FocusedRowHandle, "MANDAT_DATE_SIGN", Today)
+                                Else
+                                    Champ(Of Control)(f, "txtRaisonSociale").Text = "DUPONT ET FILS"
+                                End If
+                                Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnEnregistrer").PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' In each module the user makes a recipient with its mandate, modifies it, then deletes it.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                For Each e In {Tuple.Create(m.nbgSDD, m.nbi_SddDestinataires, "SE_SEPA_DD", "Europrelevement"), Tuple.Create(m.nbgSDD_B2B, m.nbi_SddB2bDestinataires, "SE_SEPA_DD_B2B", "SDD_B2B_")}
+                                    strBase = e.Item3
+                                    m.nbcModulesFrame1.ActiveGroup = e.Item1
+                                    m.nbcModulesFrame1.SelectedLink = e.Item2.Links(0)
+                                    Bouton(e.Item4, "DestinatairesNouveau").PerformClick()
+                                    crees.Add(Lignes(inst, strBase, "SELECT DEST_CODE, DEST_RS, DEST_AD1, DEST_CODEPAYS, DOD_AGENCE, DOD_IBAN, BQE_BIC, BQE_CODEPAYS, SOC_CODE " &
+                                        "FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, BANQUE, SOCIETE_DESTINATAIRE WHERE DOMICILIATION_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST " &
+                                        "AND BANQUE.ID_BANQUE = DOMICILIATION_DESTINATAIRE.ID_BANQUE AND SOCIETE_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST"))
+                                    mandats.Add(Lignes(inst, strBase, "SELECT MANDAT_REF, MANDAT_TYPE, ETAT_MANDAT, MANDAT_DATE_SIGN, MANDAT_ICS, DOD_CODE FROM MANDAT"))
+                                    DataGrid1.DatagridRecupererView().FocusedRowHandle = 0
+                                    DataGrid1.DatagridRecupererView().SelectRow(0)
+                                    Bouton(e.Item4, "DestinatairesModifier").PerformClick()
+                                    modifies.Add(Lignes(inst, strBase, "SELECT DEST_CODE, DEST_RS FROM DESTINATAIRE"))
+                                    Bouton(e.Item4, "DestinatairesSupprimer", "bsi").PerformClick()
+                                    apresSuppression.Add(DataGrid1.DatagridRecupererView().RowCount)
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(2, r.Messages.Where(Function(m) m.Contains("L'IBAN saisi n'est pas valide")).Count())
+                    Assert.Equal({0, 0}, apresRefus.ToArray())
+                    For i As Integer = 0 To 1
+                        Assert.Equal({"DUPONT", "DUPONT SA", "1 RUE DU MOULIN", "FR", "LCL LYON", IBAN_DEBITEUR, "CRLYFRPPXXX", "FR", "1"},
+                                     crees(i).Rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                        ' The mandate: a unique reference, the account's creditor identifier, signed today, first debit to come.
+                        Dim mandat As DataRow = mandats(i).Rows.Cast(Of DataRow)().Single()
+                        Assert.StartsWith("REF ", CStr(mandat("MANDAT_REF")))
+                        Assert.Equal({"Récurrent", "FRST", "FR12ZZZ123456"}, {CStr(mandat("MANDAT_TYPE")), CStr(mandat("ETAT_MANDAT")), CStr(mandat("MANDAT_ICS"))})
+                        Assert.Equal(Today, CDate(mandat("MANDAT_DATE_SIGN")))
+                        Assert.Equal("DUPONT ET FILS", CStr(modifies(i).Rows.Cast(Of DataRow)().Single()("DEST_RS")))
+                    Next
+                    Assert.NotEqual(mandats(0).Rows(0)("MANDAT_REF"), mandats(1).Rows(0)("MANDAT_REF"))
+                    Assert.Equal({0, 0}, apresSuppression.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Encours_ApercuDansChaqueSelection_DestinataireEtGroupe_AvecSesTotaux()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    ' Two recipients, one in the group MENSUEL; a waiting debit each, and one remitted to be executed.
+                    Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA", "MENSUEL")
+                    Dim intMartin As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 150.25, "F12", "MENSUEL")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 80, "F13")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 20.5, "F14", "", True)
+                    Dim strErreur As String = Nothing
+                    Dim apercus As New List(Of String)
+                    Dim etats As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                apercus.Add(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText)
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user shows all the debits of Encours, then one recipient's, one group's, both, and previews each.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnCours.Links(0)
+                                Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes.Checked = True
+                                For Each selection In {Tuple.Create("TOUS", "TOUS"), Tuple.Create("MARTIN", "TOUS"), Tuple.Create("TOUS", "MENSUEL"), Tuple.Create("DUPONT", "MENSUEL")}
+                                    Recherche.cboselectionEuroPrelEncoursCodeDest.Text = selection.Item1
+                                    Recherche.cboselectionEuroPrelEncoursGroupe.Text = selection.Item2
+                                    GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                    apercus.Clear()
+                                    Toolbar1.bbiBarreDOutilEuroprelevementEnCoursApercuAvantImpressionTout.Links(0).PerformClick()
+                                    etats.Add(DataGrid1.DatagridRecupererView().RowCount & vbLf & String.Join(vbLf, apercus))
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' Each selection shows its rows, its sections' titles and counts (the joined handlers), and only its debits.
+                    For Each attendu In {
+                            Tuple.Create(0, "3", {"Code Destinataire : TOUS", "DUPONT SA", "FACTURE F13", "FACTURE F14", "Nombre de prélèvements pour cette date d'exécution : 2", "Nombre de prélèvements en attente (non remis) :2", "Prélèvements remis et non exécutés", "Nombre de prélèvements remis et non exécutés :1"}, "(none)"),
+                            Tuple.Create(1, "2", {"Code Destinataire : MARTIN", "FACTURE F13", "FACTURE F14", "Nombre de prélèvements en attente (non remis) :1", "Nombre de prélèvements remis et non exécutés :1"}, "F12"),
+                            Tuple.Create(2, "1", {"Groupe :        MENSUEL", "DUPONT SA", "150,25 EUR", "Nombre de prélèvements en attente (non remis) :1"}, "remis et non exécutés"),
+                            Tuple.Create(3, "1", {"Code Destinataire : DUPONT", "FACTURE F12", "Nombre de prélèvements en attente (non remis) :1"}, "F13")}
+                        Dim etat As String() = etats(attendu.Item1).Split({vbLf}, 2, StringSplitOptions.None)
+                        Assert.Equal(attendu.Item2, etat(0))
+                        For Each strTexte As String In attendu.Item3
+                            Assert.True(etat(1).Contains(strTexte), strTexte & vbLf & etat(1))
+                        Next
+                        Assert.DoesNotContain(attendu.Item4, etat(1))
+                    Next
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EnAttente_SansMontantRefuse_PuisNouveauPrelevementSousMandatModifieSupprime()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
+                    Dim strErreur As String = Nothing
+                    Dim intFormulaire As Integer = 0
+                    Dim crees As DataTable = Nothing, modifies As DataTable = Nothing
+                    Dim intApresRefus As Integer = -1, intApresSuppression As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormDebitDirect Then
+                                Dim fd As FormDebitDirect = DirectCast(f, FormDebitDirect)
+                                intFormulaire += 1
+                                If intFormulaire = 1 Then
+                                    ' The recipient chosen: its account, bank and mandate fill the form; no amount yet.
+                                    fd.cbosCodeDest.SelectedIndex = fd.cbosCodeDest.FindStringExact("DUPONT")
+                                    fd.cbosCompte.SelectedIndex = 0
+                                    fd.btnEnregistrer.PerformClick()
+                                    intApresRefus = Lignes(inst, "SE_SEPA_DD", "SELECT * FROM DEBIT_DIRECT").Rows.Count
+                                    fd.txtMontant.getTextbox().Text = "150,25"
+                                    fd.txtReferencePaiement.Text = "F12"
+                                    fd.txtMotif1.Text = "FACTURE F12"
+                                    fd.chkDateExecution.Checked = True
+                                    fd.dtpDateExecution.EditValue = Today.AddDays(5)
+                                    fd.btnEnregistrer.PerformClick()
+                                Else
+                                    fd.txtMontant.getTextbox().Text = "99"
+                                    fd.btnEnregistrerModif.PerformClick()
+                                End If
+                                If fd.Visible Then fd.Close()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user makes a direct debit for a recipient under its mandate, modifies it, then deletes it.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnAttente.Links(0)
+                                Toolbar1.bbiBarreDOutilEuroprelevementEuroprelevementsEnAttenteNouveau.Links(0).PerformClick()
+                                crees = Lignes(inst, "SE_SEPA_DD", "SELECT DEST_CODE, DD_RS, DD_IBAN, DD_BQE_BIC, DD_MONTANT, DD_EXECUTION, DD_REF_ID, DD_RI, DD_MANDAT_REF, DD_ETAT_MANDAT, ID_MANDAT, REDD_NUM FROM DEBIT_DIRECT")
+                                DataGrid1.DatagridRecupererView().FocusedRowHandle = 0
+                                DataGrid1.DatagridRecupererView().SelectRow(0)
+                                Toolbar1.bbiBarreDOutilEuroprelevementEuroprelevementsEnAttenteModifier.Links(0).PerformClick()
+                                modifies = Lignes(inst, "SE_SEPA_DD", "SELECT DD_MONTANT FROM DEBIT_DIRECT")
+                                Toolbar1.bbiBarreDOutilEuroprelevementEuroprelevementsEnAttenteSupprimer.Links(0).PerformClick()
+                                intApresSuppression = Lignes(inst, "SE_SEPA_DD", "SELECT * FROM DEBIT_DIRECT").Rows.Count
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' No amount: the form's message, nothing written; then the debit under the recipient's mandate, its amount changed, deleted.
+                    Assert.Contains("Veuillez saisir le montant.", r.Messages)
+                    Assert.Equal(0, intApresRefus)
+                    Assert.Equal({"DUPONT", "DUPONT SA", IBAN_DEBITEUR, "CRLYFRPPXXX", "150,25", Today.AddDays(5).ToString(), "F12", "FACTURE F12", "MANDAT-DUPONT", "FRST", "", ""},
+                                 crees.Rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                    Assert.Equal(99.0, CDbl(modifies.Rows.Cast(Of DataRow)().Single()(0)))
+                    Assert.Equal(0, intApresSuppression)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PreparerRemise_SansReferenceRefusee_PuisFichierPain008DansRemises_EncoursHistoriqueEtEtatDuMandat()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(), banque As IDisposable = BanqueJoignable()
+                    inst.AjouterCompte("SDD")
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'SDD01'")
+                    Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
+                    Dim intMartin As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL")
+                    ' DUPONT's mandate has not been used yet (FRST), MARTIN's has (RCUR).
+                    Executer(inst, "SE_SEPA_DD", "UPDATE MANDAT SET ETAT_MANDAT = 'RCUR' WHERE MANDAT_REF = 'MANDAT-MARTIN'")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 150.25, "F12")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 80, "F13")
+                    Dim strRemises As String = Path.Combine(inst.Racine, "Remises")
+                    Dim strErreur As String = Nothing
+                    Dim strTotal As String = Nothing
+                    Dim intFichiersApresRefus As Integer = -1, intRemisesApresRefus As Integer = -1
+                    Dim intEnAttente As Integer = -1, intEnCours As Integer = -1, intHistorique As Integer = -1, intBoite As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPADebitDirect = True
+                            modules.Transmission = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then f.Close() : Return False
+                            If TypeOf f Is FormPrepRemiseDebitDirect Then
+                                Dim frm As FormPrepRemiseDebitDirect = DirectCast(f, FormPrepRemiseDebitDirect)
+                                strTotal = Text.RegularExpressions.Regex.Replace(frm.lblTotal.Text, "\s", " ")
+                                ' The company's only account comes chosen; without a remittance reference, refused.
+                                frm.txtRefRemise.Text = ""
+                                frm.btnValider.PerformClick()
+                                intFichiersApresRefus = If(Directory.Exists(strRemises), Directory.GetFiles(strRemises).Length, 0)
+                                intRemisesApresRefus = Lignes(inst, "SE_SEPA_DD", "SELECT * FROM REMISE_DD").Rows.Count
+                                frm.txtRefRemise.Text = "REMISE 1"
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user selects the waiting debits and prepares their remittance, then looks at Encours, Historique and the send box.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnAttente.Links(0)
+                                DataGrid1.DatagridRecupererView().SelectAll()
+                                Toolbar1.bbiBarreDOutilEuroprelevementEuroprelevementsEnAttentePreparerRemise.Links(0).PerformClick()
+                                intEnAttente = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnCours.Links(0)
+                                Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes.Checked = True
+                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                intEnCours = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddHistorique.Links(0)
+                                intHistorique = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                intBoite = DataGrid1.DatagridRecupererView().RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' Without a remittance reference: the form's message, no file, no remittance.
+                    Assert.Equal("2 prélèvements SEPA pour un montant de 230,25 EUR", strTotal)
+                    Assert.Contains("Veuillez saisir le numéro de remise.", r.Messages)
+                    Assert.Equal(0, intFichiersApresRefus)
+                    Assert.Equal(0, intRemisesApresRefus)
+                    ' The pain.008 file of the account (DOS_NOMFIC, CORE): the totals, then a batch per
+                    ' sequence type, first debit (FRST) or recurrent (RCUR) as each mandate's state said.
+                    Dim ns As XNamespace = "urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"
+                    Dim doc As XDocument = XDocument.Load(Path.Combine(strRemises, "SDD01.B2C.SDD"))
+                    Dim entete As XElement = doc.Descendants(ns + "GrpHdr").Single()
+                    Assert.Equal({"2", "230.25"}, {entete.Element(ns + "NbOfTxs").Value, entete.Element(ns + "CtrlSum").Value})
+                    Dim lots = doc.Descendants(ns + "PmtInf").Select(Function(p) String.Join(" ", p.Descendants(ns + "SeqTp").Single().Value, p.Descendants(ns + "Cd").Last().Value,
+                                    p.Element(ns + "NbOfTxs").Value, p.Element(ns + "CtrlSum").Value, p.Descendants(ns + "CdtrSchmeId").Single().Descendants(ns + "Id").Last().Value,
+                                    p.Descendants(ns + "MndtId").Single().Value, p.Descendants(ns + "InstdAmt").Single().Value, p.Descendants(ns + "EndToEndId").Single().Value,
+                                    p.Descendants(ns + "DbtrAcct").Single().Value)).ToArray()
+                    Assert.Equal({"FRST CORE 1 150.25 FR12ZZZ123456 MANDAT-DUPONT 150.25 F12 " & IBAN_DEBITEUR, "RCUR CORE 1 80 FR12ZZZ123456 MANDAT-MARTIN 80 F13 " & IBAN_DEBITEUR}, lots)
+                    ' The debits left En attente for Encours and Historique; the file waits in the send box; the first debit's mandate is now recurrent.
+                    Assert.Equal({0, 2, 2, 1}, {intEnAttente, intEnCours, intHistorique, intBoite})
+                    Assert.Equal({"RCUR", "RCUR"}, Lignes(inst, "SE_SEPA_DD", "SELECT ETAT_MANDAT FROM MANDAT ORDER BY MANDAT_REF").Rows.Cast(Of DataRow)().Select(Function(l) CStr(l(0))).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GestionDesMandats_MandatsListesAvecLeurEtat_FormulairesDeMandatApercus_CoreEtB2B()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD", "B2B")
+                    For Each strBase In {"SE_SEPA_DD", "SE_SEPA_DD_B2B"}
+                        DestinataireAvecMandat(inst, strBase, "DUPONT", "DUPONT SA")
+                        DestinataireAvecMandat(inst, strBase, "MARTIN", "MARTIN SARL")
+                        Executer(inst, strBase, "UPDATE MANDAT SET ETAT_MANDAT = 'RCUR' WHERE MANDAT_REF = 'MANDAT-MARTIN'")
+                    Next
+                    Dim strErreur As String = Nothing
+                    Dim apercus As New List(Of String)
+                    Dim grilles As New List(Of String)
+                    Dim formulaires As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPADebitDirect = True
+                            modules.SEPADebitDirectB2b = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                apercus.Add(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText)
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' In each module the user lists the mandates, selects the first and previews its form in French and in English.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                For Each e In {Tuple.Create(m.nbgSDD, m.nbi_SddGestionMandats, "Europrelevement", "SDD_SEQUENCE_MANDAT"), Tuple.Create(m.nbgSDD_B2B, m.nbi_SddB2bGestionMandats, "SDD_B2B_", "ETAT_MANDAT_TXT")}
+                                    m.nbcModulesFrame1.ActiveGroup = e.Item1
+                                    m.nbcModulesFrame1.SelectedLink = e.Item2.Links(0)
+                                    Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.DatagridRecupererView()
+                                    grilles.Add(String.Join(", ", Enumerable.Range(0, gv.RowCount).Select(Function(i) Convert.ToString(gv.GetRowCellValue(i, "MANDAT_REF")) & " " & Convert.ToString(gv.GetRowCellValue(i, e.Item4)) & " " & Convert.ToString(gv.GetRowCellValue(i, "MANDAT_ICS")))))
+                                    gv.FocusedRowHandle = 0
+                                    gv.ClearSelection()
+                                    gv.SelectRow(0)
+                                    For Each strLangue In {"Fr", "EN"}
+                                        apercus.Clear()
+                                        Bouton(e.Item3, "GestionDesMandatsApercuAvantImpression" & strLangue).PerformClick()
+                                        formulaires.Add(String.Join(vbLf, apercus))
+                                    Next
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal({"MANDAT-DUPONT FRST FR12ZZZ123456, MANDAT-MARTIN RCUR FR12ZZZ123456", "MANDAT-DUPONT FRST FR12ZZZ123456, MANDAT-MARTIN RCUR FR12ZZZ123456"}, grilles.ToArray())
+                    ' The forms of the selected mandate: its title in the language, reference, debtor, account, creditor identifier.
+                    For Each attendu In {Tuple.Create(0, "MANDAT de Prélèvement SEPA"), Tuple.Create(1, "SEPA Direct Debit Mandate"), Tuple.Create(2, "MANDAT de Prélèvement Interentreprise"), Tuple.Create(3, "SEPA Business-to-Business Direct Debit Mandate")}
+                        For Each strTexte As String In {attendu.Item2, "MANDAT-DUPONT", "DUPONT SA", "FR33 3000 2005 5000 0015 7841 Z25", "CRLYFRPPXXX", "FR12ZZZ123456"}
+                            Assert.True(formulaires(attendu.Item1).Contains(strTexte), strTexte & vbLf & formulaires(attendu.Item1))
+                        Next
+                    Next
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConversionDesDestinataires_DestinataireDomestiqueDevientDestinataireSEPA_AvecIbanEtBic()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(), annuaire As IDisposable = BanqueDeLAnnuaire()
+                    inst.AjouterCompte("SDD", "GTAW")
+                    ' A recipient of the domestic direct debits, with its RIB.
+                    Executer(inst, "SE_PREW", "INSERT INTO DESTINATAIRE (DEST_CODE, DEST_RS, DEST_AD1, DEST_AD2, DEST_CP, DEST_VILLE, DEST_TEL) VALUES ('DUPONT', 'DUPONT SA', '1 RUE DU MOULIN', '', '69001', 'LYON', '')")
+                    Dim intIdDest As Integer = CInt(Lignes(inst, "SE_PREW", "SELECT MAX(ID_DEST) FROM DESTINATAIRE").Rows(0)(0))
+                    Executer(inst, "SE_PREW", "INSERT INTO SOCIETE_DESTINATAIRE (SOC_CODE, ID_DEST) VALUES (1, " & intIdDest & ")",
+                             "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_CB, DOD_CG, DOD_COMPTE, DOD_CLERIB, DOD_AGENCE) VALUES (" & intIdDest & ", '30002', '00550', '0000157841Z', '25', 'LCL LYON')")
+                    Dim strErreur As String = Nothing
+                    Dim strRapport As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPADebitDirect = True
+                            modules.Prelevement = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = If(Repondeur.TexteMessage(f).Contains("convertir"), DialogResult.Yes, DialogResult.No) : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then f.Close() : Return False
+                            If TypeOf f Is FormRapportMigration Then
+                                strRapport = DirectCast(f, FormRapportMigration).lblNbInfo.Text
+                                f.Close()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user converts the domestic recipients from the Utilitaires menu.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.bbiMainMenuUtilitairesConversionDesDestinatairesEnEuroprelevementSepa.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.NotNull(strRapport)
+                    ' The recipient in the SEPA base, its IBAN made from its RIB, its bank's BIC from the directory, with a mandate under the account's creditor identifier.
+                    Assert.Equal({"DUPONT", "DUPONT SA", IBAN_DEBITEUR, "CRLYFRPPXXX"},
+                                 Lignes(inst, "SE_SEPA_DD", "SELECT DEST_CODE, DEST_RS, DOD_IBAN, BQE_BIC FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, BANQUE WHERE DOMICILIATION_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST AND BANQUE.ID_BANQUE = DOMICILIATION_DESTINATAIRE.ID_BANQUE").Rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(o) CStr(o)).ToArray())
+                    Dim mandat As DataRow = Lignes(inst, "SE_SEPA_DD", "SELECT MANDAT_REF, ETAT_MANDAT, MANDAT_ICS FROM MANDAT").Rows.Cast(Of DataRow)().Single()
+                    Assert.StartsWith("REF ", CStr(mandat("MANDAT_REF")))
+                    Assert.Equal({"FRST", "FR12ZZZ123456"}, {CStr(mandat("ETAT_MANDAT")), CStr(mandat("MANDAT_ICS"))})
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ApercuAvantImpression_ChaqueNoeudMontreSonEtat()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA", "MENSUEL")
+                    Dim intMartin As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL")
+                    ' A waiting debit, a remitted one (Historique).
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 150.25, "F12", "MENSUEL")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 20.5, "F14", "", True)
+                    ' DUPONT is debited monthly from today in its group (automatic generation).
+                    Executer(inst, "SE_SEPA_DD", "UPDATE REPERE_DESTINATAIRE SET DEST_AUTO = True, DEST_PERIODICITE = '1', DEST_PREMIER_AVP = Date(), DEST_NB_AVP = 12")
+                    Dim erreurs As New List(Of String)
+                    Dim apercus As New List(Of String)
+                    Dim etats As New Dictionary(Of String, String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                apercus.Add(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText)
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then f.Close() : Return True
+                            ' The user opens each screen of the module and its print preview (all the rows).
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                For Each e In {Tuple.Create(m.nbi_SddEnAttente, "EuroprelevementsEnAttenteApercuAvantImpressionTout"),
+                                               Tuple.Create(m.nbi_SddDestinataires, "DestinatairesApercuAvantImpressionTout"),
+                                               Tuple.Create(m.nbi_SddBanques, "BanquesApercuAvantImpression"),
+                                               Tuple.Create(m.nbi_SddGroupesDest, "GroupesDeDestinatairesApercuAvantImpressionTout"),
+                                               Tuple.Create(m.nbi_SddGeneAuto, "GenerationAutomatiqueApercuAvantImpression"),
+                                               Tuple.Create(m.nbi_SddGroupes, "EuroprelevementsGroupesApercuAvantImpression"),
+                                               Tuple.Create(m.nbi_SddHistorique, "HistoriqueApercuAvantImpression")}
+                                    m.nbcModulesFrame1.SelectedLink = e.Item1.Links(0)
+                                    apercus.Clear()
+                                    Try
+                                        Bouton("Europrelevement", e.Item2).PerformClick()
+                                    Catch ex As Exception
+                                        erreurs.Add(e.Item2 & " : " & ex.Message)
+                                    End Try
+                                    etats(e.Item1.Name) = String.Join(vbLf, apercus)
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    For Each attendu As String() In {
+                            New String() {"nbi_SddEnAttente", "Liste des prélèvements SEPA en attente", "FACTURE F12", "Montant total : 150,25 EUR"},
+                            New String() {"nbi_SddDestinataires", "Liste des destinataires de prélèvement SEPA", "MARTIN SARL", "Nombre de destinataires sélectionnés : 2"},
+                            New String() {"nbi_SddBanques", "Liste des banques internationales", "LCL DUPONT", "FRANCE - FR"},
+                            New String() {"nbi_SddGroupesDest", "Groupe : MENSUEL", "ABO-DUPONT", "45,50"},
+                            New String() {"nbi_SddGeneAuto", "Liste des prélèvements SEPA en génération automatique", "Nombre total de prélèvements : 2", "Montant total : 91,00 EUR"},
+                            New String() {"nbi_SddGroupes", "Liste des prélèvements SEPA groupés", "ABO-DUPONT", "45,50 EUR"},
+                            New String() {"nbi_SddHistorique", "Référence remise :     REM-F14", "FR12ZZZ123456", "Montant de la remise (EUR) : 20,50"}}
+                        For Each strTexte As String In attendu.Skip(1)
+                            Assert.True(etats(attendu(0)).Contains(strTexte), attendu(0) & " : " & strTexte & vbLf & etats(attendu(0)))
+                        Next
+                    Next
+                End Using
+            End Sub)
+    End Sub
+
+End Class
