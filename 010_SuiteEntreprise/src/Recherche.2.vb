@@ -402,6 +402,10 @@ Partial Module Recherche
                         If Details.pcFrame3ParapheurHistorique Is Nothing OrElse Details.pcFrame3ParapheurHistorique.Parent Is Nothing Then
                             RechercheCreerPanelRecherchePARAPH_HISTORIQUE()
                         End If
+                    Case TurboDLL.AccesModules.ListeModule.ModuleParapheur.PARAPH_FICHIERS_EN_ATTENTE
+                        If lcSelectionParapheurFichierEnAttente Is Nothing OrElse lcSelectionParapheurFichierEnAttente.Parent Is Nothing Then
+                            RechercheCreerPanelRecherchePARAPH_FICHIERS_EN_ATTENTE()
+                        End If
                 End Select
 
             Case TurboDLL.AccesModules.ListeModule.ModuleSociete.ValeurModule

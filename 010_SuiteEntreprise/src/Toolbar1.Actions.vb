@@ -207,7 +207,12 @@ Partial Module Toolbar1
             Case "PersoLettreNotification"
                 DebitDirect.ModificationLettreNotification()
             Case "TicketSignature"
-                Transmission.TransmissionGenererTicketSignature()
+                ' The history's ticket is its focused signature's; the send box's, its focused file's.
+                If General.gstrNoeudSelectionne = ListeModule.ModuleParapheur.PARAPH_HISTORIQUE Then
+                    Impression.CreerReportDocumentPARAPH_TICKET_SIGNATURE()
+                Else
+                    Transmission.TransmissionGenererTicketSignature()
+                End If
             Case "RepresenterDRE"
                 If General.gintIdElementSelectionne <> -1 Then SEPAmailModule.SMRRepresenterLesDRE()
             Case "AjouterUnePieceJointe"

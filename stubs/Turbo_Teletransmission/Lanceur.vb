@@ -1,6 +1,7 @@
 ' Stand-in for Turbo_Teletransmission.exe, the transmission program of the suite (no part holds
 ' it): it runs no scenario; it appends the arguments it was started with, one start a line, to
-' Turbo_Teletransmission.log beside it (an argument holding a space is written in quotes), and ends.
+' Turbo_Teletransmission.log beside it (an argument holding a space is written in quotes), signs
+' the files of the signing book when started to sign them (Signature.vb), and ends.
 Imports System.IO
 
 Module Lanceur
@@ -19,6 +20,7 @@ Module Lanceur
         Dim emplacement As String = Reflection.Assembly.GetExecutingAssembly().Location.Replace("\"c, Path.DirectorySeparatorChar)
         Dim fichier As String = Path.Combine(Path.GetDirectoryName(emplacement), "Turbo_Teletransmission.log")
         File.AppendAllText(fichier, String.Join(" ", arguments) & Environment.NewLine)
+        If CmdArgs.Length > 0 AndAlso (CmdArgs(0) = "/sign" OrElse CmdArgs(0) = "/msign") Then Signature.Signer(CmdArgs, Path.GetDirectoryName(emplacement))
     End Sub
 
 End Module

@@ -119,6 +119,191 @@ Public Class ParapheurTests
             End Sub)
     End Sub
 
+    ''' <summary>Runs statements on a base of the install's data folder.</summary>
+    Private Shared Sub Executer(ByVal inst As Installation, ByVal strBase As String, ByVal ParamArray requetes As String())
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase & ".accdb"))
+            cnx.Open()
+            For Each strRequete As String In requetes
+                Using cmd As OleDbCommand = cnx.CreateCommand()
+                    cmd.CommandText = strRequete
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The signing book switched on (unsigned files not sent), the accountant and the director
+    ''' allowed to sign without limit, and the rule that Paramétrage > Parapheur saves: the domestic
+    ''' transfers of the company's account ask for one signature of the basket, two from 1 000 EUR on.
+    ''' </summary>
+    Private Shared Sub RegleDeDoubleSignature(ByVal inst As Installation)
+        Executer(inst, "SE_ETEW", "UPDATE PARAPHEUR SET ACTIF = True, ENVOI_MODE_T = 0",
+                 "INSERT INTO SIGN_PROFIL (PROFIL_SE, DROITS_T, DROITS_S, DROITS_V, MONTANT_SIMPLE_SIGNATURE, MONTANT_DOUBLE_SIGNATURE, ADRESSEMAIL) VALUES ('COMPTA', 0, 1, 0, 999999999999, 999999999999, '')",
+                 "INSERT INTO SIGN_PROFIL (PROFIL_SE, DROITS_T, DROITS_S, DROITS_V, MONTANT_SIMPLE_SIGNATURE, MONTANT_DOUBLE_SIGNATURE, ADRESSEMAIL) VALUES ('DIRECTEUR', 0, 1, 0, 999999999999, 999999999999, '')",
+                 "INSERT INTO SIGN_SERVICE (SOC_CODE, DOS_CODE, TYPE_OPERATION, MONTANT, NB_SIGNATAIRES, MODE) VALUES (1, 1, 'VIR', 1000, 2, 'PANIER')",
+                 "INSERT INTO SIGN_PANIER (ID_SERVICE, PROFIL_SE, PLAFOND) VALUES (1, 'COMPTA', 999999999999)",
+                 "INSERT INTO SIGN_PANIER (ID_SERVICE, PROFIL_SE, PLAFOND) VALUES (1, 'DIRECTEUR', 999999999999)")
+    End Sub
+
+    ''' <summary>A 160-character CFONB record: each text at its place (1-based).</summary>
+    Private Shared Function Enregistrement(ByVal ParamArray zones As Object()) As String
+        Dim c As Char() = New String(" "c, 160).ToCharArray()
+        For k As Integer = 0 To zones.Length - 1 Step 2
+            CStr(zones(k + 1)).CopyTo(0, c, CInt(zones(k)) - 1, CStr(zones(k + 1)).Length)
+        Next
+        Return New String(c)
+    End Function
+
+    ''' <summary>
+    ''' The CFONB 160 transfer remittance that the transfers' module writes in the Remises folder
+    ''' from the company's account (Installation.AjouterCompte): two transfers, 1 234,56 EUR.
+    ''' </summary>
+    Private Shared Function RemiseDeVirements(ByVal inst As Installation) As String
+        Dim strDate As String = Date.Today.ToString("ddMM") & Date.Today.ToString("yy").Substring(1)
+        Dim strFichier As String = Path.Combine(inst.Racine, "Remises", "VIR160.TXT")
+        File.WriteAllLines(strFichier, {
+            Enregistrement(1, "0302", 13, "123456", 26, strDate, 31, Installation.SOCIETE, 55, "REM0001", 80, "E", 87, "00123", 92, "00012345678", 150, "30004"),
+            Enregistrement(1, "0602", 13, "123456", 19, "FACT0001", 31, "DUPONT ET FILS", 55, "BANQUE DUPONT", 87, "00456", 92, "00098765432", 103, "0000000000100000", 119, "FACTURE 1", 150, "30003"),
+            Enregistrement(1, "0602", 13, "123456", 19, "FACT0002", 31, "MARTIN SARL", 55, "BANQUE MARTIN", 87, "00789", 92, "00011122233", 103, "0000000000023456", 119, "FACTURE 2", 150, "30002"),
+            Enregistrement(1, "0802", 13, "123456", 103, "0000000000123456")})
+        Return strFichier
+    End Function
+
+    ''' <summary>
+    ''' The transmission program, which signs, beside the suite with the configuration (Config.XML)
+    ''' as an install has them, and named in RalreRex.ini [GENERAL] ETEBAC; its log's path.
+    ''' </summary>
+    Private Shared Function ProgrammeDeSignature(ByVal inst As Installation) As String
+        Dim strProgramme As String = Path.Combine(inst.Programme, "Turbo_Teletransmission.exe")
+        File.Copy(Path.Combine(inst.Programme, "..", "..", "..", "..", "..", "bin", "Turbo_Teletransmission.exe"), strProgramme, True)
+        File.Copy(inst.Config, Path.Combine(inst.Programme, "Config.XML"), True)
+        Dim strJournal As String = Path.Combine(inst.Programme, "Turbo_Teletransmission.log")
+        File.Delete(strJournal)
+        Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "RalreRex.ini"))
+        ini.EcrireINI("GENERAL", "ETEBAC", strProgramme)
+        Return strJournal
+    End Function
+
+    Private Shared Sub RetirerProgrammeDeSignature(ByVal inst As Installation)
+        For Each strFichier As String In {"Turbo_Teletransmission.exe", "Turbo_Teletransmission.log", "Config.XML"}
+            File.Delete(Path.Combine(inst.Programme, strFichier))
+        Next
+    End Sub
+
+    ''' <summary>The rows of a grid: the values of the columns given, joined by "|".</summary>
+    Private Shared Function Lignes(ByVal gv As DevExpress.XtraGrid.Views.Grid.GridView, ByVal ParamArray colonnes As String()) As String()
+        Return Enumerable.Range(0, gv.RowCount).Select(Function(i) String.Join("|", colonnes.Select(Function(c) Convert.ToString(gv.GetRowCellValue(i, c))))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub SignerEtToutSigner_LaRegleAtteinte_LeFichierPasseSigneALaBoiteDEnvoi_HistoriqueEtTickets()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(blnGestionDesProfils:=True)
+                    inst.AjouterCompte("GTVW")
+                    AjouterProfil(inst, DIRECTEUR, "Direction1")
+                    RegleDeDoubleSignature(inst)
+                    Dim strFichier As String = RemiseDeVirements(inst)
+                    Dim strJournal As String = ProgrammeDeSignature(inst)
+                    Dim strErreur As String = Nothing
+                    Dim intConnexions As Integer
+                    Dim etapes As New List(Of String)
+                    Dim apercus As New List(Of String)
+                    Try
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules)
+                                modules.Virement = True
+                                modules.Transmission = True
+                                modules.Parapheur = True
+                            End Sub,
+                            Function(f)
+                                ' The files are not sent when the suite closes.
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormDemandeMdp Then
+                                    intConnexions += 1
+                                    If intConnexions = 1 Then Connecter(f, Installation.PROFIL, Installation.MOT_DE_PASSE) Else Connecter(f, DIRECTEUR, "Direction1")
+                                    Return True
+                                End If
+                                If TypeOf f Is FormImpressionDevExpress Then
+                                    apercus.Add(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText.Replace(ChrW(160), " ").Replace(ChrW(&H202F), " "))
+                                    f.Close()
+                                    Return False
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Dim attente = Sub()
+                                                  ' Through the history, so that the waiting files are read again.
+                                                  m.nbcModulesFrame1.ActiveGroup = m.nbgPARAPH
+                                                  m.nbcModulesFrame1.SelectedLink = m.nbi_ParaphHistorique.Links(0)
+                                                  m.nbcModulesFrame1.SelectedLink = m.nbi_ParaphFichiersEnAttente.Links(0)
+                                                  etapes.Add("attente " & String.Join(" / ", Lignes(DataGrid1.gvFrame2ParapheurFichiersEnAttente, "NOM_FICHIER", "MONTANT_TOTAL", "SIGNATURES_EFFECTUEES")))
+                                              End Sub
+                                Dim boiteDEnvoi = Sub()
+                                                      m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                                      m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                                      etapes.Add("envoi " & String.Join(" / ", Lignes(DataGrid1.gvFrame2TransmissionBoiteEnvoi, "NOM_FICHIER", "FLUX_SIGNE")))
+                                                  End Sub
+                                Try
+                                    ' The accountant signs the file, twice by mistake: the second is refused.
+                                    attente()
+                                    Toolbar1.bbiBarreDOutilParapheurFichiersEnAttenteSigner.Links(0).PerformClick()
+                                    Toolbar1.bbiBarreDOutilParapheurFichiersEnAttenteSigner.Links(0).PerformClick()
+                                    attente()
+                                    boiteDEnvoi()
+                                    ' The director signs all that waits for him: the rule is met.
+                                    m.bbiMainMenuUtilitairesChangementDeProfilUtilisateur.Links(0).PerformClick()
+                                    attente()
+                                    Toolbar1.bbiBarreDOutilParapheurFichiersEnAttenteToutSigner.Links(0).PerformClick()
+                                    attente()
+                                    boiteDEnvoi()
+                                    Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiTicketSignature.Links(0).PerformClick()
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgPARAPH
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_ParaphHistorique.Links(0)
+                                    etapes.Add("historique " & String.Join(" / ", Lignes(DataGrid1.gvFrame2ParapheurHistorique, "NOM_PROFIL", "TYPE_ACTION").Where(Function(l) l.EndsWith("Signature"))))
+                                    Toolbar1.bbiBarreDOutilParapheurHistoriqueTicketSignature.Links(0).PerformClick()
+                                    Toolbar1.bbiBarreDOutilParapheurHistoriqueApercuAvantImpression.Links(0).PerformClick()
+                                Catch ex As Exception
+                                    strErreur = ex.ToString()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        Assert.Equal({"attente VIR160.TXT|1234,56|", "attente ", "envoi VIR160.TXT|1",
+                                      "attente VIR160.TXT|1234,56|COMPTA", "attente ", "envoi VIR160.TXT|0",
+                                      "historique DIRECTEUR|Signature / COMPTA|Signature"}, etapes.ToArray())
+                        ' The transmission program was started to sign for the profile logged in, and refused the
+                        ' accountant's second signature.
+                        Assert.Equal({"/sign /pathfichier=" & strFichier & " /profils+COMPTA",
+                                      "Fichier " & strFichier & " signé par le profil 'COMPTA'",
+                                      "/sign /pathfichier=" & strFichier & " /profils+COMPTA",
+                                      "Signature refusée : le profil 'COMPTA' ne peut pas signer le fichier " & strFichier,
+                                      "/msign /profils+DIRECTEUR",
+                                      "Fichier " & strFichier & " signé par le profil 'DIRECTEUR'"}, File.ReadAllLines(strJournal))
+                        Assert.Equal({"COMPTA", "DIRECTEUR"}, File.ReadAllLines(strFichier & ".SIG").Select(Function(l) l.Split("|"c)(0)).ToArray())
+                        Assert.Equal(2, Lire(inst, "SE_LOGW", "SELECT * FROM LOG WHERE CODE_ACTION = 6 AND FICHIER_ACTION = 'VIR160.TXT'").Rows.Count)
+
+                        ' The tickets of the send box and of the history, then the history's report.
+                        Assert.Equal(3, apercus.Count)
+                        For Each strTicket As String In apercus.Take(2)
+                            Assert.Contains("Ticket de signature", strTicket)
+                            Assert.Contains("Société émettrice : SOCIETE ESSAI", strTicket)
+                            Assert.Contains("Montant total : 1 234,56 EUR", strTicket)
+                        Next
+                        Assert.Contains("Nombre de signataire : 2", apercus(0))
+                        Assert.Contains("Liste des actions effectuées", apercus(2))
+                        Assert.Contains("DIRECTEUR Signature du fichier 'VIR160.TXT'           Signature", apercus(2))
+                    Finally
+                        TurboDLL.General.gstrNomUtilisateurProfilEnCours = ""
+                        RetirerProgrammeDeSignature(inst)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
     Private Shared Function Lire(ByVal inst As Installation, ByVal strBase As String, ByVal strRequete As String) As DataTable
         Dim dt As New DataTable
         Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase & ".accdb"))

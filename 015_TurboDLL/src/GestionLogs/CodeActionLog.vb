@@ -10,6 +10,7 @@ Partial Public Module GestionLogs
         Suppression = 3
         Connexion = 4
         Action5 = 5
+        Signature = 6
         Deconnexion = 7
         Parametrage = 8
         Annulation = 9
@@ -67,6 +68,7 @@ Partial Public Module GestionLogs
             Case CodeActionLog.CodeLogCorrection, CodeActionLog.LogCorrection, CodeActionLog.LogCorrectionRemise, CodeActionLog.CORRECTION
                 strLibelle = "Correction"
             Case CodeActionLog.Connexion, CodeActionLog.Action5 : strLibelle = "Connexion"
+            Case CodeActionLog.Signature : strLibelle = "Signature"
             Case CodeActionLog.Deconnexion : strLibelle = "Déconnexion"
             Case CodeActionLog.Parametrage : strLibelle = "Paramétrage"
             Case CodeActionLog.Annulation, CodeActionLog.ActionLogReversed : strLibelle = "Annulation"
