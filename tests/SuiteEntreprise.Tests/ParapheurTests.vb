@@ -304,6 +304,71 @@ Public Class ParapheurTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub DiagnosticParapheur_FichierInexistantPuisRemiseDeVirements_VerificationsRapportees()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(blnGestionDesProfils:=True)
+                    inst.AjouterCompte("GTVW")
+                    RegleDeDoubleSignature(inst)
+                    ' The bank's EBICS server, on which the accountant has his EBICS profile.
+                    Executer(inst, "SE_ETEW", "INSERT INTO SERVEUR (NOM_SERVEUR, TYPE_SERVEUR, CODE_BANQUE) VALUES ('BANQUE ESSAI', 'EBICS', '30004')",
+                             "INSERT INTO SERV_EBICS (ID_SERVEUR, URL, HOSTID) VALUES (1, 'https://127.0.0.1/ebics', 'ESSAI')",
+                             "INSERT INTO SERV_EBICS_PROFIL (ID_SERVEUR, NOM_PROFIL_SE, NOM_PROFIL_EBICS) VALUES (1, '" & Installation.PROFIL & "', 'COMPTA')")
+                    Dim strFichier As String = RemiseDeVirements(inst)
+                    Dim strErreur As String = Nothing
+                    Dim rapports As New List(Of String)
+                    Try
+                        inst.Demarrer(
+                            Sub(modules)
+                                modules.Virement = True
+                                modules.Transmission = True
+                                modules.Parapheur = True
+                            End Sub,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormDemandeMdp Then Connecter(f, Installation.PROFIL, Installation.MOT_DE_PASSE) : Return True
+                                If TypeOf f Is FormDiagnosticParapheur Then
+                                    Dim frm As FormDiagnosticParapheur = DirectCast(f, FormDiagnosticParapheur)
+                                    ' A path mistyped first, then the remittance.
+                                    For Each strChemin As String In {strFichier & ".ABSENT", strFichier}
+                                        frm.teFilePath.Text = strChemin
+                                        frm.spDiagnostic.PerformClick()
+                                        rapports.Add(frm.meDiagnostic.Text)
+                                    Next
+                                    f.Close()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Try
+                                    DirectCast(f, Mainform).bbiMainMenuUtilitairesDiagnosticParapheur.Links(0).PerformClick()
+                                Catch ex As Exception
+                                    strErreur = ex.ToString()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                    Finally
+                        TurboDLL.General.gstrNomUtilisateurProfilEnCours = ""
+                    End Try
+                    Assert.Null(strErreur)
+                    Assert.Equal(2, rapports.Count)
+                    Assert.Contains("Vérification de l'existence du fichier ..." & vbCrLf & "Le fichier n'existe pas.", rapports(0))
+                    Assert.EndsWith("Il y a au moins une erreur bloquante. Ce flux ne peut pas être signé", rapports(0))
+                    ' Each check of the remittance passes: the accountant signs, the rule of the account's transfers
+                    ' holds him, and the server of the account's bank (30004) knows him.
+                    Assert.Equal({"Vérification de l'existence du fichier ...", "OK", "Vérification de l'analyse du fichier ...", "OK",
+                                  "Vérification de l'état de signataire du profil ...", "OK", "Vérification du flux ...", "OK",
+                                  "Vérification de l'existence d'un service adéquat ...", "Profil OK", "OK",
+                                  "Vérification de l'existence d'une association Serveur/Opération adéquate ...",
+                                  "Il y a 1 serveur associé au code banque '30004' référençant ce profil", "OK", "Le flux peut être signé"},
+                                 rapports(1).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries))
+                End Using
+            End Sub)
+    End Sub
+
     Private Shared Function Lire(ByVal inst As Installation, ByVal strBase As String, ByVal strRequete As String) As DataTable
         Dim dt As New DataTable
         Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase & ".accdb"))
