@@ -79,7 +79,9 @@ Partial Public Class FormGestionSmartphone
 
     Private Sub bgwActivationVALNOTRA_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwActivationVALNOTRA.RunWorkerCompleted
         activationVALNOTRATerminee()
-        ' frmAttente must be set before the worker starts, or this Close fails.
+        ' frmAttente must be set before the worker starts, or this Close fails. Its progress stops
+        ' too, else its timer goes on ticking once it is closed.
+        frmAttente.ArreterProgression()
         frmAttente.Close()
     End Sub
 

@@ -2,6 +2,8 @@
 Public Class ParapheurTests
 
     Private Const DIRECTEUR As String = "DIRECTEUR"
+    ''' <summary>The matricule of the serial number, which names the suite's key for the smartphone server.</summary>
+    Private Const MATRICULE As String = "TEST01"
 
     ''' <summary>A profile of the install's data folder, with the transfers' and transmission's rights (not administrator).</summary>
     Private Shared Sub AjouterProfil(ByVal inst As Installation, ByVal strNom As String, ByVal strMotDePasse As String)
@@ -365,6 +367,136 @@ Public Class ParapheurTests
                                   "Vérification de l'existence d'une association Serveur/Opération adéquate ...",
                                   "Il y a 1 serveur associé au code banque '30004' référençant ce profil", "OK", "Le flux peut être signé"},
                                  rapports(1).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The smartphone server stand-in on 127.0.0.1, named in bpeuro.ini [TSS] Adresse; it knows the
+    ''' suite by its serial's matricule and certificate, whose key is in the data folder (Keys\TSS),
+    ''' and the suite holds the server's public key (AUTH_SEV2.CLE_TSS), as the bank hands them.
+    ''' </summary>
+    Private Shared Function ServeurSmartphones(ByVal inst As Installation) As ServeurTSS.ServeurTSS
+        Dim ecoute As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        ecoute.Start()
+        Dim intPort As Integer = CType(ecoute.LocalEndpoint, Net.IPEndPoint).Port
+        ecoute.Stop()
+        Dim serveur As New ServeurTSS.ServeurTSS(Path.Combine(inst.Racine, "ServeurTSS"), intPort)
+        serveur.Demarrer()
+        File.WriteAllLines(Path.Combine(inst.Programme, "bpeuro.ini"), {"[TSS]", "Adresse=" & serveur.Url, "AdresseAdmin=" & serveur.Url})
+        Dim strCle As String = Path.Combine(inst.Donnees, "Keys", "TSS", MATRICULE & ".p12")
+        Directory.CreateDirectory(Path.GetDirectoryName(strCle))
+        File.Copy(Path.Combine(inst.Programme, "Donnees", MATRICULE & ".p12"), strCle)
+        serveur.EnregistrerSuite(MATRICULE, New Security.Cryptography.X509Certificates.X509Certificate2(strCle, MATRICULE))
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_TSS.accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = "INSERT INTO AUTH_SEV2 (ACTIF, NB_ECR_REL_MAX, NB_OPE_REM_MAX, CLE_TSS) VALUES (False, 10, 10, ?)"
+                cmd.Parameters.AddWithValue("@p0", serveur.ClePublique)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Return serveur
+    End Function
+
+    <Fact>
+    Public Sub SuiteMobile_SuiteActiveeSmartphoneAssocieEtRegleDeValidation_Enregistres()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("GTVW")
+                    Dim serveur As ServeurTSS.ServeurTSS = ServeurSmartphones(inst)
+                    Dim strErreur As String = Nothing
+                    Dim intRegles As Integer
+                    Dim etapes As New List(Of String)
+                    Try
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules)
+                                modules.Virement = True
+                                modules.Transmission = True
+                                modules.TSS = True
+                                modules.Matricule = MATRICULE
+                            End Sub,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormNomEquipement Then
+                                    DirectCast(f, FormNomEquipement).TextEditNom.Text = "TELEPHONE COMPTA"
+                                    DirectCast(f, FormNomEquipement).btnValider.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormGestionSmartphone Then
+                                    Dim frm As FormGestionSmartphone = DirectCast(f, FormGestionSmartphone)
+                                    ' The form read the serial number again, whose check opens nothing for the test's: what a
+                                    ' serial with the Suite Mobile would have set.
+                                    AccesModule.NumeroSerie.TSS = True
+                                    AccesModule.NumeroSerie.Matricule = MATRICULE
+                                    TurboDLL.TSS.gstrCurrentCertificatePath = Path.Combine(inst.Donnees, "Keys", "TSS", MATRICULE & ".p12")
+                                    etapes.Add("ouverture " & frm.SimpleButtonActiverSuite.Enabled & " " & frm.SimpleButtonAdd.Enabled)
+                                    frm.ckeActiverSuite.Checked = True
+                                    etapes.Add("activer " & frm.SimpleButtonActiverSuite.Enabled)
+                                    frm.SimpleButtonActiverSuite.PerformClick()
+                                    etapes.Add("activee " & frm.lblIdSuite_Value.Text & " " & frm.SimpleButtonAdd.Enabled & " " & frm.LabelControlInfoActivation.Text)
+                                    Dim i As Integer = frm.GridViewProfil.LocateByValue("PROFIL_SE", Installation.PROFIL)
+                                    etapes.Add("profil " & i & " " & frm.GridViewProfil.RowCount)
+                                    frm.GridViewProfil.FocusedRowHandle = i
+                                    frm.SimpleButtonAdd.PerformClick()
+                                    etapes.Add("smartphones " & String.Join(" / ", Enumerable.Range(0, frm.GridViewSmartphone.RowCount).Select(Function(k) frm.GridViewSmartphone.GetRowCellDisplayText(k, "PROFIL_SE") & "|" & frm.GridViewSmartphone.GetRowCellDisplayText(k, "OTP") & "|" & frm.GridViewSmartphone.GetRowCellDisplayText(k, "COMMENTAIRE"))))
+                                    ' The accountant validates the files; then a rule on the Services tab.
+                                    frm.GridViewProfil.SetRowCellValue(i, "VALIDATION", True)
+                                    frm.XtraTabControl.SelectedTabPage = frm.XtraTabPageService
+                                    frm.btnNouveau.PerformClick()
+                                    etapes.Add("regles " & String.Join(" / ", Enumerable.Range(0, frm.GridViewServices.RowCount).Select(Function(k) String.Join("|", frm.GridViewServices.Columns.Cast(Of DevExpress.XtraGrid.Columns.GridColumn).Select(Function(c) c.FieldName & "=" & frm.GridViewServices.GetRowCellDisplayText(k, c))))))
+                                    frm.btnValider.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormRegleSmartphone Then
+                                    ' Saved first without a validator: refused; then with the accountant.
+                                    Dim frm As FormRegleSmartphone = DirectCast(f, FormRegleSmartphone)
+                                    intRegles += 1
+                                    If intRegles = 1 Then
+                                        frm.lueSociete.EditValue = 1
+                                        frm.lueCompte.EditValue = 1
+                                        frm.btnEnregistrer.PerformClick()
+                                        etapes.Add("regle refusee " & Lire(inst, "SE_TSS", "SELECT * FROM VALID_SERVICE").Rows.Count)
+                                        Return False
+                                    End If
+                                    frm.ListProfilsDispo.SelectedItem = Installation.PROFIL
+                                    frm.AjouterAuPanier.PerformClick()
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.bbiParametrageSmartphones.Links(0).PerformClick()
+                                Catch ex As Exception
+                                    strErreur = ex.ToString()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        ' The suite enrolled on the server under its matricule, the accountant's smartphone waits for its
+                        ' one-time code, a rule without a validator refused, then saved with the accountant.
+                        Assert.Equal({"USERS"}, serveur.Etat.Recus.Select(Function(x) x.Type).ToArray())
+                        Dim suite As DataRow = Lire(inst, "SE_TSS", "SELECT ID_SUITE, ACTIF FROM AUTH_SEV2").Rows(0)
+                        Assert.Equal(MATRICULE, suite("ID_SUITE").ToString())
+                        Assert.True(CBool(suite("ACTIF")))
+                        Dim smartphone As DataRow = Lire(inst, "SE_TSS", "SELECT PROFIL_SE, STATE, OTP, COMMENTAIRE FROM SMARTPHONES").Rows.Cast(Of DataRow).Single()
+                        Assert.Matches("^[0-9]{9}$", smartphone("OTP").ToString())
+                        Assert.Equal({"ouverture False False", "activer True", "activee " & MATRICULE & " True ", "profil 0 1",
+                                      "smartphones COMPTA|" & smartphone("OTP").ToString() & "|TELEPHONE COMPTA", "regle refusee 0",
+                                      "regles SOC_NOM=SOCIETE ESSAI|DOS_INTITULE=COMPTE COURANT|LIBELLE=Toutes Opérations|MONTANT=0 €"}, etapes.ToArray())
+                        Assert.Equal("COMPTA|WAITING|TELEPHONE COMPTA", smartphone("PROFIL_SE").ToString() & "|" & smartphone("STATE").ToString() & "|" & smartphone("COMMENTAIRE").ToString())
+                        Assert.Equal({"Veuillez ajouter au moins un valideur à la règle."}, r.Messages.ToArray())
+                        Assert.True(CBool(Lire(inst, "SE_TSS", "SELECT VALIDATION FROM VALID_PROFIL WHERE PROFIL_SE = 'COMPTA'").Rows(0)(0)))
+                        Assert.Equal({"1", "1", "1", "0", "0"}, Lire(inst, "SE_TSS", "SELECT * FROM VALID_SERVICE").Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(v) v.ToString()).ToArray())
+                        Assert.Equal({"1", "COMPTA"}, Lire(inst, "SE_TSS", "SELECT * FROM VALID_VALIDEUR").Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(v) v.ToString()).ToArray())
+                    Finally
+                        serveur.Arreter()
+                    End Try
                 End Using
             End Sub)
     End Sub

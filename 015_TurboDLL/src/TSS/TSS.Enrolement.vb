@@ -77,20 +77,15 @@ Partial Public Module TSS
     End Function
 
     ''' <summary>
-    ''' Makes the one-time code with which a smartphone of the profile enrols: a new smartphone of
-    ''' the profile waiting for it (SMARTPHONES, STATE WAITING), valid 24 hours. The code, nine
-    ''' digits; Nothing when it can't be recorded.
+    ''' Makes the one-time code with which a smartphone of the profile enrols, nine digits; the
+    ''' caller records the smartphone waiting for it (SMARTPHONES, STATE WAITING, with its name).
     ''' </summary>
     Public Function ActivationSmartphone(ByVal strProfil As String) As String
         Dim octets(3) As Byte
         Using rng As RandomNumberGenerator = RandomNumberGenerator.Create()
             rng.GetBytes(octets)
         End Using
-        Dim strOTP As String = (BitConverter.ToUInt32(octets, 0) Mod 1000000000UI).ToString("000000000")
-        If BaseDeDonnees.ExecuterRequete("INSERT INTO SMARTPHONES (PROFIL_SE, STATE, OTP, DATE_ACTIVATION, DATE_INVALIDE, CAPABLE_ZIP) VALUES (@P1, @P2, @P3, @P4, @P5, @P6)", AccesModules.ListeModule.ModuleTSS.BDD, False, Nothing, True, -1,
-                                         ParametresTSS(strProfil, "WAITING", strOTP, Now, Now.AddHours(24), False)) < 0 Then Return Nothing
-        BaseDeDonnees.PurgeBddMemoire(AccesModules.ListeModule.ModuleTSS.BDD)
-        Return strOTP
+        Return (BitConverter.ToUInt32(octets, 0) Mod 1000000000UI).ToString("000000000")
     End Function
 
     ''' <summary>A one-time code as shown: its digits in groups of intTailleGroupe separated by spaces (123 456 789).</summary>
