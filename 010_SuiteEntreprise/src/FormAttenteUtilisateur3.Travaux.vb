@@ -30,10 +30,9 @@ Partial Class FormAttenteUtilisateur3
                     travail = AddressOf DataGrid1.threadClsVirementsEquilibrageAutomatique.ThreadLoop
 
                 Case ListeModule.ModuleTresorerie.TRESO_PLACEMENT_EXCEDENT
-                    ' The placements are computed on the portfolio of placement solutions, read once.
-                    If Trésorerie.PortefeuilleCourant Is Nothing Then
-                        Trésorerie.PortefeuilleCourant = New PortefeuilleExcedent(TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT * FROM PORTEFEUILLE_SOLUTION", ListeModule.ModuleReleve.BDD(), True, Nothing, -1, Nothing, Nothing))
-                    End If
+                    ' The placements are computed on the portfolio of placement solutions as stored
+                    ' (its settings may have changed, and a computation moves its units).
+                    Trésorerie.PortefeuilleCourant = New PortefeuilleExcedent(TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT * FROM PORTEFEUILLE_SOLUTION", ListeModule.ModuleReleve.BDD(), True, Nothing, -1, Nothing, Nothing))
                     DataGrid1.threadClsPlacementExcedentAutomatique = New ThreadPlacementExcedent()
                     travail = AddressOf DataGrid1.threadClsPlacementExcedentAutomatique.ThreadLoop
 

@@ -19,7 +19,7 @@ Partial Public Class FormParametrageOPCVM
     Private Sub LoadGroupe()
         Dim dtListeGroupe As DataTable
 
-        dtListeGroupe = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT * FROM VIR_EQUI WHERE ID_GROUPE <> -1 AND ID_GROUPE <> NULL ORDER BY DOS_INTITULE ASC", ListeModule.ModuleReleve.BDD())
+        dtListeGroupe = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT * FROM VIR_EQUI WHERE ID_GROUPE <> -1 AND ID_GROUPE IS NOT NULL ORDER BY DOS_INTITULE ASC", ListeModule.ModuleReleve.BDD())
         ' dvListeCompte keeps the accounts of every group. UpdateParametresDivers narrows it later
         ' with RowFilter.
         dvListeCompte = New DataView(dtListeGroupe)

@@ -43,7 +43,7 @@ Partial Module Toolbar1
                 End Using
                 Exit Sub
             Case NameOf(Mainform.bbiParametrageTresorerieParamOPCVM)
-                Using frm As New FormOPCVM
+                Using frm As New FormParametrageOPCVM(-1)
                     frm.ShowDialog()
                 End Using
                 Exit Sub
@@ -103,7 +103,8 @@ Partial Module Toolbar1
                     frm.ShowDialog()
                 End Using
             Case NameOf(bbiBarreDOutilTresoreriePlacementExcedentParametrage)
-                Using frm As New FormOPCVM
+                ' The settings of the focused placement's group.
+                Using frm As New FormParametrageOPCVM(Trésorerie.GroupePlacementSelectionne())
                     frm.ShowDialog()
                 End Using
             Case NameOf(bbiBarreDOutilTresorerieHistoriquePlacementExcedentLettre)
@@ -203,9 +204,10 @@ Partial Module Toolbar1
             Case "ValidationRapprochement"
                 Trésorerie.ValidationRapprochement()
             Case "Validation", "PropositionParDefaut"
-                ' The balancing transfers validated, then (as for the proposal by default) the
-                ' proposals made again on the balances their entries give.
-                If strAction = "Validation" AndAlso Trésorerie.ValidationVirementsEquilibrage() = 0 Then Exit Select
+                ' The balancing transfers or the surplus placements validated, then (as for the
+                ' proposal by default) the proposals made again on the balances their entries give.
+                If strAction = "Validation" AndAlso If(General.gstrNoeudSelectionne = ListeModule.ModuleTresorerie.TRESO_PLACEMENT_EXCEDENT,
+                                                       Trésorerie.ValidationPlacementExcedent(), Trésorerie.ValidationVirementsEquilibrage()) = 0 Then Exit Select
                 If Releve.ReleveGenerationNecessaire() Then
                     Using frm As New FormAttenteUtilisateur(ListeModule.ModuleReleve.REL_TABLEAU_DE_TRESORERIE_DETAILLE, False)
                         frm.ShowDialog()

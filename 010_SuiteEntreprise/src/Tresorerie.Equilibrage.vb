@@ -5,10 +5,10 @@ Imports TurboDLL.AccesModules
 ''' <summary>
 ''' The treasury pieces that the grids, the detail frame and the forms call: the detail of the
 ''' balancing transfer proposed (emitter and receiver, their balances and the overdraft warning)
-''' and its recalculation after an amount is typed, their validation, the history of the balancing transfers done,
-''' the detail of a surplus placement and the balances of the placement accounts after the
-''' placements, the letters of a term deposit, and the checksum a rewritten payment file is known
-''' by.
+''' and its recalculation after an amount is typed, their validation, the history of the
+''' balancing transfers done, the detail of a surplus placement and the balances of the placement
+''' accounts after the placements, their validation, the letters of a term deposit, and the
+''' checksum a rewritten payment file is known by.
 ''' </summary>
 Partial Module Trésorerie
 
@@ -340,6 +340,65 @@ Partial Module Trésorerie
             dicMouvements(strIdGroupe) = decMontant
         End If
     End Sub
+
+    ''' <summary>
+    ''' Validation of the surplus placements proposed (the rows of the grid shown): a SICAV
+    ''' subscription or redemption is kept in the history (HISTO_SICAV: the fund, the group's
+    ''' securities account and contact, the placement account's balance after the placements) and
+    ''' moves the units held (the portfolio saved); a term deposit is kept (HISTO_DAT, opened today
+    ''' to its term) and its opening letter printed; each is a forecast entry of the group's
+    ''' placement account (a subscription or a deposit takes the money out, a redemption brings it
+    ''' back). Returns the number of placements validated.
+    ''' </summary>
+    Public Function ValidationPlacementExcedent() As Integer
+        If DataViewPlacementExcedent Is Nothing OrElse PortefeuilleCourant Is Nothing Then Return 0
+        Dim objBdd = ListeModule.ModuleReleve.BDD()
+        Dim pivotEcritures As New Pivot.Pivot With {.FichierPivot = New Pivot.Fichier}
+        Dim remiseEcritures As New Pivot.Remise
+        pivotEcritures.FichierPivot.ListOfRemise.Add(remiseEcritures)
+        Dim lstComptes As New List(Of String)
+        Dim lstDepots As New List(Of DepotATerme)
+        For Each drv As DataRowView In DataViewPlacementExcedent
+            Dim drGroupe As DataRow = BaseDeDonnees.RecupererDonneesDataRow("SELECT GE.DOS_CPT_PLACEMENT, GE.COMPTE_TITRE, IE.NOM_CONTACT FROM GROUPE_EQUILIBRAGE AS GE LEFT JOIN INTERLOCUTEUR_OPERATIONNEL AS IE ON GE.ID_CONTACT = IE.ID_CONTACT WHERE GE.ID = " & TurboDLL.General.TransformeCInt(drv("ID_GROUPE"), -1), objBdd)
+            If drGroupe Is Nothing OrElse IsDBNull(drGroupe("DOS_CPT_PLACEMENT")) Then Continue For
+            Dim decMontant As Decimal
+            If drv("TYPE_PLACEMENT").ToString = "OPCVM" Then
+                Dim ope As OperationExcedent = TryCast(PortefeuilleCourant.GetOperation(PlacementExcedent.TypePlacementExcedent.Sicav, drv("ID_PLACEMENT").ToString), OperationExcedent)
+                If ope Is Nothing OrElse ope.NbAchat = 0 Then Continue For
+                Dim sol As SolutionPlacement = PortefeuilleCourant.GetSolution(ope.IdSolution)
+                decMontant = If(ope.SensOperation = "Rachat", ope.MontantTotal, -ope.MontantTotal)
+                BaseDeDonnees.ExecuterRequete("INSERT INTO HISTO_SICAV (ID_GROUPE, ID_SICAV, DATE_ENTREE, TYPE_OPE, NB_ACHAT, PRIX, MONTANT, SOLDE_AU_DERNIER_CALCUL, NOM_SICAV, CODE_VALEUR, FRAIS, COMPTE_TITRE, NOM_CONTACT) " &
+                                              "VALUES (@P1, @P2, @P3, @P4, @P5, @P6, @P7, @P8, @P9, @P10, @P11, @P12, @P13)", objBdd, True, Nothing, True, -1, New List(Of SqlParameter) From {
+                                                  New SqlParameter("@P1", CInt(ope.IdGroupe)), New SqlParameter("@P2", CInt(ope.IdSolution)), New SqlParameter("@P3", Now), New SqlParameter("@P4", ope.SensOperation),
+                                                  New SqlParameter("@P5", ope.NbAchat), New SqlParameter("@P6", ope.MontantUnitaire), New SqlParameter("@P7", ope.MontantTotal),
+                                                  New SqlParameter("@P8", TurboDLL.General.TransformeCDec(drv("SOLDE_APRES_PLACEMENT"), 0)), New SqlParameter("@P9", sol.Name), New SqlParameter("@P10", sol.CodeValeur),
+                                                  New SqlParameter("@P11", sol.Frais), New SqlParameter("@P12", drGroupe("COMPTE_TITRE").ToString), New SqlParameter("@P13", drGroupe("NOM_CONTACT").ToString)})
+            Else
+                Dim ope As OperationDepot = TryCast(PortefeuilleCourant.GetOperation(PlacementExcedent.TypePlacementExcedent.DepotTerme, drv("ID_PLACEMENT").ToString), OperationDepot)
+                If ope Is Nothing Then Continue For
+                Dim depot As DepotATerme = ope.DepotConcerne
+                decMontant = -depot.Capital
+                BaseDeDonnees.ExecuterRequete("INSERT INTO HISTO_DAT (ID_GROUPE, CAPITAL, TAUX, DATE_OUVERTURE, DATE_CLOTURE, TYPE_DEPOT) VALUES (@P1, @P2, @P3, @P4, @P5, @P6)", objBdd, True, Nothing, True, -1,
+                                              New List(Of SqlParameter) From {New SqlParameter("@P1", depot.IdGroupe), New SqlParameter("@P2", depot.Capital), New SqlParameter("@P3", depot.Taux),
+                                                                              New SqlParameter("@P4", depot.DateDebut.Date), New SqlParameter("@P5", depot.DateCloture.Date), New SqlParameter("@P6", depot.TypeDepot.ToString)})
+                lstDepots.Add(depot)
+            End If
+            Dim strCompte As String = drGroupe("DOS_CPT_PLACEMENT").ToString
+            Dim transaction As Pivot.TransactionInformation = TransactionEquilibrage(strCompte, "", decMontant, CStr(Pivot.Nature.VirementDeFondParDefaut))
+            transaction.Libelle = drv("COMMENTAIRE").ToString
+            remiseEcritures.ListOfTransaction.Add(transaction)
+            If Not lstComptes.Contains(strCompte) Then lstComptes.Add(strCompte)
+        Next
+        If remiseEcritures.ListOfTransaction.Count = 0 Then Return 0
+
+        PortefeuilleCourant.Save()
+        BaseDeDonnees.ExecuterTransaction(pivotEcritures.ToEcrituresPrevisionelles(), objBdd)
+        TurboDLL.Releve.ReleveActiverCalculSoldes(lstComptes)
+        For Each depot As DepotATerme In lstDepots
+            ImpressionLettreDAT(depot)
+        Next
+        Return remiseEcritures.ListOfTransaction.Count
+    End Function
 
     ''' <summary>The letter asking the bank to open the term deposit (LettreOuvertureDAT.rtf of the data folder, merged with the deposit).</summary>
     Public Sub ImpressionLettreDAT(ByVal depot As DepotATerme)

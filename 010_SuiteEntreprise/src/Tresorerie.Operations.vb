@@ -28,7 +28,7 @@ Partial Module Trésorerie
     End Sub
 
     ''' <summary>The group of the focused placement, or -1.</summary>
-    Private Function GroupePlacementSelectionne() As Integer
+    Public Function GroupePlacementSelectionne() As Integer
         If DataGrid1.gvFrame2TresoreriePlacementExcedent Is Nothing Then Return -1
         Dim drPlacement As DataRow = DataGrid1.gvFrame2TresoreriePlacementExcedent.GetFocusedDataRow()
         If drPlacement Is Nothing Then Return -1

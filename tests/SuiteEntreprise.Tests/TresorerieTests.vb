@@ -132,6 +132,115 @@ Public Class TresorerieTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub PlacementDExcedent_ParametrageSicavDatCompte_PropositionDesSoldes_ValidationHistoriqueEtLettre()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE COURANT", "00011111111", 1000)
+                    CreerCompte(inst, "COMPTE PLACEMENT", "00022222222", 250000)
+                    Executer(inst, "INSERT INTO GROUPE_EQUILIBRAGE (GROUP_NAME, TYPE_EQUI) VALUES ('GROUPE ESSAI', 'INTRA_SOC')")
+                    Dim lstParametrage As New List(Of String)
+                    Dim lstPropositions As New List(Of String)
+                    Dim lstHistorique As New List(Of String)
+                    Dim intSicavSansCode As Integer = -1
+                    Dim lstPropositionsApres As New List(Of String)
+                    Dim apercus As New List(Of String)
+                    Dim r As Repondeur = Essayer(inst, apercus,
+                        Sub(m)
+                            ' The group's accounts (VIR_EQUI, filled when the node opens) joined to the group.
+                            Ouvrir(m, m.nbi_TresoGroupeDeCompte)
+                            Executer(inst, "UPDATE VIR_EQUI SET ID_GROUPE = 1", blnUneLigne:=False)
+                            m.bbiParametrageTresorerieParamOPCVM.PerformClick()
+                            ' The placements proposed from the placement account's balance, then validated.
+                            Ouvrir(m, m.nbi_TresoPlacementExcedent)
+                            For Each d As DataRowView In Trésorerie.DataViewPlacementExcedent
+                                lstPropositions.Add(String.Join("|", d("TYPE_PLACEMENT"), d("NAME"), d("MONTANT"), d("SOLDE_VALEUR_PREV"), d("SOLDE_APRES_PLACEMENT"), d("COMMENTAIRE").ToString().Replace(ChrW(160), " ")))
+                            Next
+                            Toolbar1.bbiBarreDOutilTresoreriePlacementExcedentValidation.Links(0).PerformClick()
+                            For Each d As DataRowView In Trésorerie.DataViewPlacementExcedent
+                                lstPropositionsApres.Add(d("COMMENTAIRE").ToString())
+                            Next
+                            ' Their history, the deposit's letter printed again.
+                            Ouvrir(m, m.nbi_TresoHistoPlacementExcedent)
+                            Dim gvh = DataGrid1.gvFrame2TresorerieHistoriquePlacement
+                            For i As Integer = 0 To gvh.DataRowCount - 1
+                                Dim dr As DataRow = gvh.GetDataRow(i)
+                                lstHistorique.Add(String.Join("|", dr("GROUPE"), dr("TYPE_PLACEMENT"), dr("LIBELLE"), dr("MONTANT")))
+                            Next
+                            gvh.FocusedRowHandle = gvh.LocateByValue("TYPE_PLACEMENT", "Fond de placement")
+                            Toolbar1.bbiBarreDOutilTresorerieHistoriquePlacementExcedentLettre.Links(0).PerformClick()
+                        End Sub,
+                        Function(f)
+                            If TypeOf f Is FormParametrageOPCVM Then
+                                Dim frm As FormParametrageOPCVM = DirectCast(f, FormParametrageOPCVM)
+                                ' The placement account, and the shares: the SICAV's give way to the deposits'.
+                                frm.LookUpEditComptePlacement.EditValue = 2
+                                frm.SpinEditPrcSicav.Value = 100
+                                frm.SpinEditPrcDat.Value = 30
+                                lstParametrage.Add(String.Join(" ", frm.lblBanque_Value.Text, frm.SpinEditPrcSicav.Value, frm.SpinEditPrcDat.Value, frm.SpinEditPrcEpargne.Value))
+                                ' A SICAV added, a second added and removed; Valider first without its code.
+                                frm.XtraTabControl.SelectedTabPage = frm.XtraTabPageSicav
+                                Dim gv = frm.GridViewSicav
+                                frm.btnNewSicav.PerformClick()
+                                gv.SetRowCellValue(gv.FocusedRowHandle, "NOM_SICAV", "SICAV MONETAIRE")
+                                gv.SetRowCellValue(gv.FocusedRowHandle, "PRIX", 1000)
+                                gv.SetRowCellValue(gv.FocusedRowHandle, "NB_DISPO", 0)
+                                frm.btnNewSicav.PerformClick()
+                                gv.SetRowCellValue(gv.FocusedRowHandle, "NOM_SICAV", "SICAV A RETIRER")
+                                lstParametrage.Add(CStr(gv.RowCount))
+                                frm.btnSupprimerSicav.PerformClick()
+                                lstParametrage.Add(CStr(gv.RowCount))
+                                frm.btnValider.PerformClick()
+                                intSicavSansCode = Lire(inst, "SELECT ID_SICAV FROM PORTEFEUILLE_SOLUTION").Rows.Count
+                                gv.FocusedRowHandle = 0
+                                gv.SetRowCellValue(0, "CODE_VALEUR", "FR0000000001")
+                                ' The deposit's opening letter personalised.
+                                frm.XtraTabControl.SelectedTabPage = frm.XtraTabPageDAT
+                                frm.sbChangeLettre.PerformClick()
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormLettreDeFusion Then
+                                Dim rtb As RichTextBox = Controles(f).OfType(Of RichTextBox)().First()
+                                rtb.Text = "Veuillez ouvrir un << TYPE DE DEPOT >> de << CAPITAL >> pour << DUREE >> sur le compte << INTITULE COMPTE EMETTEUR >>."
+                                Controles(f).OfType(Of DevExpress.XtraEditors.SimpleButton)().First(Function(b) b.Text = "Enregistrer").PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormAssociationDatTauxGroupe Then
+                                ' The history asks the rate of the deposit opened: 2.5 %.
+                                Dim frmTaux As FormAssociationDatTauxGroupe = DirectCast(f, FormAssociationDatTauxGroupe)
+                                frmTaux.GridViewListeDat.SetRowCellValue(0, frmTaux.GridColumnTaux, 2.5D)
+                                frmTaux.SimpleButtonValider.PerformClick()
+                                Return True
+                            End If
+                            Return False
+                        End Function, reponseMessages:=DialogResult.Yes)
+                    ' The settings: the placement account (its change confirmed), the shares kept to 100, the SICAV kept alone, refused first without its code.
+                    Assert.Equal({"BANQUE ESSAI 70 30 0", "2", "1"}, lstParametrage.ToArray())
+                    Assert.Contains("Le code, le prix ou la quantité disponible d'une SICAV n'est pas renseigné.", r.Messages)
+                    Assert.Contains("Voulez-vous changer le compte de placement ?", r.Messages)
+                    Assert.Equal(0, intSicavSansCode)
+                    Assert.Equal("2|70|30|0", String.Join("|", Lire(inst, "SELECT DOS_CPT_PLACEMENT, PRC_REPARTITION_SICAV, PRC_REPARTITION_DAT_BMT_CDN, PRC_REPARTITION_EPARGNE FROM GROUPE_EQUILIBRAGE").Rows(0).ItemArray))
+                    ' The placement account's 250 000 placed: 70 % in the SICAV, 30 % in a term deposit.
+                    Assert.Equal({"OPCVM|SICAV MONETAIRE|175000|250000|0,0|Souscription de 175 'SICAV MONETAIRE' a 1 000,00 EUR pour 175 000,00 EUR",
+                                  "Dépôt à terme|Dépôt À Terme|75000,0|250000|0,0|Ouverture d'un Dépôt À Terme pour un capital de 75 000,00 sur une durée de 5 ans"}, lstPropositions.ToArray())
+                    ' Validated: the units held, the history, the account's forecasts, the deposit's letter; not proposed again.
+                    Assert.Equal("SICAV MONETAIRE|FR0000000001|175", String.Join("|", Lire(inst, "SELECT NOM_SICAV, CODE_VALEUR, NB_DISPO FROM PORTEFEUILLE_SOLUTION").Rows(0).ItemArray))
+                    Assert.Equal("1|Souscription|175|1000|175000", String.Join("|", Lire(inst, "SELECT ID_GROUPE, TYPE_OPE, NB_ACHAT, PRIX, MONTANT FROM HISTO_SICAV").Rows(0).ItemArray))
+                    Assert.Equal({"1|75000|2,5|DAT|" & Date.Today.AddYears(5).ToShortDateString()}, Lire(inst, "SELECT ID_GROUPE, CAPITAL, TAUX, TYPE_DEPOT, DATE_CLOTURE FROM HISTO_DAT").Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d(0), d(1), d(2), d(3), CDate(d(4)).ToShortDateString())).ToArray())
+                    Assert.Equal({"2 -175000", "2 -75000"}, Lire(inst, "SELECT DOS_CODE, ECR_MONTANT_TRANSMIS FROM ECRITURE WHERE ECR_PREV = True ORDER BY ECR_NUM").Rows.Cast(Of DataRow).Select(Function(d) String.Join(" ", d.ItemArray)).ToArray())
+                    Assert.DoesNotContain(lstPropositionsApres, Function(s) s.StartsWith("Souscription") OrElse s.StartsWith("Ouverture"))
+                    Assert.Equal(2, apercus.Count)
+                    Assert.Contains("Veuillez ouvrir un Dépôt À Terme de 75 000,00 EUR pour 5 ans sur le compte COMPTE PLACEMENT.", apercus(0))
+                    ' The history of the group, the SICAV's letter printed from it.
+                    Assert.Equal({"GROUPE ESSAI|Fond de placement|Souscription de 175 SICAV MONETAIRE|175000"}, lstHistorique.Where(Function(s) s.Contains("SICAV")).ToArray())
+                    Assert.Equal(2, lstHistorique.Count)
+                    Assert.Contains("Cent soixante-quinze (175) SICAV MONETAIRE code valeur FR0000000001", apercus(1))
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>
     ''' An account of the test company (RIB of the test bank), open to the treasury transfers
     ''' (GTVW) and the statements (TRVW), with one statement closed yesterday at the balance given,
@@ -161,12 +270,13 @@ Public Class TresorerieTests
         Return intCompte
     End Function
 
-    Private Shared Sub Executer(ByVal inst As Installation, ByVal strRequete As String, Optional ByVal strBase As String = "SE_RELW.accdb")
+    Private Shared Sub Executer(ByVal inst As Installation, ByVal strRequete As String, Optional ByVal strBase As String = "SE_RELW.accdb", Optional ByVal blnUneLigne As Boolean = True)
         Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase))
             cnx.Open()
             Using cmd As OleDbCommand = cnx.CreateCommand()
                 cmd.CommandText = strRequete
-                Assert.Equal(1, cmd.ExecuteNonQuery())
+                Dim intLignes As Integer = cmd.ExecuteNonQuery()
+                If blnUneLigne Then Assert.Equal(1, intLignes)
             End Using
         End Using
     End Sub
@@ -208,7 +318,7 @@ Public Class TresorerieTests
                     If documents.Add(ps) Then
                         Using ms As New MemoryStream
                             ps.ExportToText(ms)
-                            apercus.Add(Text.RegularExpressions.Regex.Replace(Text.Encoding.UTF8.GetString(ms.ToArray()), "[ \t]+", " "))
+                            apercus.Add(Text.RegularExpressions.Regex.Replace(Text.Encoding.UTF8.GetString(ms.ToArray()), "[ \t\u00A0]+", " "))
                         End Using
                     End If
                     f.Close()
@@ -225,6 +335,10 @@ Public Class TresorerieTests
             End Function)
         Assert.True(strErreur Is Nothing, strErreur)
         Return r
+    End Function
+
+    Private Shared Function Controles(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Controles(x)))
     End Function
 
     ''' <summary>A day from today (0: today) as Access writes a date.</summary>

@@ -1,14 +1,21 @@
 ' Stand-in for DevExpress.XtraEditors.SpinEdit: a number editor. Its value (EditValue, Value) is
 ' a Decimal kept within Properties.MinValue and MaxValue; a spin adds or takes away
-' Properties.Increment.
+' Properties.Increment. ValueChanged follows each change of the value, after EditValueChanged.
 Imports DevExpress.XtraEditors.Repository
 
 Namespace DevExpress.XtraEditors
     Public Class SpinEdit
         Inherits BaseSpinEdit
 
+        Public Event ValueChanged As EventHandler
+
         Public Sub New()
             MyBase.EditValue = 0D
+        End Sub
+
+        Protected Overrides Sub OnEditValueChanged()
+            MyBase.OnEditValueChanged()
+            If Not Properties.IsLoading Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End Sub
 
         Protected Overrides Function CreateRepositoryItem() As RepositoryItem
