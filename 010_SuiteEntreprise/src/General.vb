@@ -344,6 +344,9 @@ Partial Module General
     Public Sub AfficherPanelSelection(ByVal blnAfficherSelection As Boolean, _
                                       Optional ByVal blnRafraichirContenu As Boolean = True)
         Recherche.RechercheCreerPanelRecherche(False)
+        ' A panel to show is shown first, so that the refresh runs its search (and keeps its
+        ' criteria, which the grid of the node reads) rather than refilling the grid without them.
+        If blnAfficherSelection Then gfrmMainForm.PanelSelection.Visible = True
 
         If blnRafraichirContenu = True Then
             ' Pass blnRafraichirContenu = False to skip reloading the search contents when

@@ -109,6 +109,20 @@ Partial Module Toolbar1
                 End Using
             Case NameOf(bbiBarreDOutilTresorerieHistoriquePlacementExcedentLettre)
                 Trésorerie.ImpressionLettreHistoriqueCourant()
+            Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieQuotas)
+                ' The treasury table's other reports (Impression's special states of the table).
+                Impression.ImpressionApercu(False, "Quotas")
+            Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieEvolution)
+                Impression.ImpressionApercu(False, "EvolutionSoldes")
+            Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieApercuSituationParBanque)
+                Impression.ImpressionApercu(False, "SITUATION BANQUE")
+            Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieApercuSituationParSociete)
+                Impression.ImpressionApercu(False, "SITUATION SOCIETE")
+            Case NameOf(bbiBarreDOutilTresorerieHistoriquePlacementExcedentReporting)
+                ' The charts of the placements' history (outstanding and evolution of the funds, deposits).
+                Using frm As New FormReporting
+                    frm.ShowDialog()
+                End Using
             Case Else
                 ToolbarExecuterAction(strNom, ToolbarActionDuBouton(strNom.Substring(14)), sender, e)
         End Select

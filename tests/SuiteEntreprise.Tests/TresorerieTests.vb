@@ -145,6 +145,7 @@ Public Class TresorerieTests
                     Dim lstHistorique As New List(Of String)
                     Dim intSicavSansCode As Integer = -1
                     Dim lstPropositionsApres As New List(Of String)
+                    Dim lstReporting As New List(Of String)
                     Dim apercus As New List(Of String)
                     Dim r As Repondeur = Essayer(inst, apercus,
                         Sub(m)
@@ -170,6 +171,7 @@ Public Class TresorerieTests
                             Next
                             gvh.FocusedRowHandle = gvh.LocateByValue("TYPE_PLACEMENT", "Fond de placement")
                             Toolbar1.bbiBarreDOutilTresorerieHistoriquePlacementExcedentLettre.Links(0).PerformClick()
+                            Toolbar1.bbiBarreDOutilTresorerieHistoriquePlacementExcedentReporting.Links(0).PerformClick()
                         End Sub,
                         Function(f)
                             If TypeOf f Is FormParametrageOPCVM Then
@@ -207,6 +209,14 @@ Public Class TresorerieTests
                                 Controles(f).OfType(Of DevExpress.XtraEditors.SimpleButton)().First(Function(b) b.Text = "Enregistrer").PerformClick()
                                 Return True
                             End If
+                            If TypeOf f Is FormReporting Then
+                                ' The outstanding of the placements, by kind.
+                                For Each pt As DevExpress.XtraCharts.SeriesPoint In DirectCast(f, FormReporting).ChartControlEncoursTotal.Series(0).Points
+                                    lstReporting.Add(pt.Argument & " " & pt.Values(0))
+                                Next
+                                f.Close()
+                                Return True
+                            End If
                             If TypeOf f Is FormAssociationDatTauxGroupe Then
                                 ' The history asks the rate of the deposit opened: 2.5 %.
                                 Dim frmTaux As FormAssociationDatTauxGroupe = DirectCast(f, FormAssociationDatTauxGroupe)
@@ -237,6 +247,77 @@ Public Class TresorerieTests
                     Assert.Equal({"GROUPE ESSAI|Fond de placement|Souscription de 175 SICAV MONETAIRE|175000"}, lstHistorique.Where(Function(s) s.Contains("SICAV")).ToArray())
                     Assert.Equal(2, lstHistorique.Count)
                     Assert.Contains("Cent soixante-quinze (175) SICAV MONETAIRE code valeur FR0000000001", apercus(1))
+                    ' The reporting of the placements: the outstanding of the SICAV and of the deposit.
+                    Assert.Equal({"Fonds de placement 175000", "Dépôts à terme 75000"}, lstReporting.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TableauDeTresorerie_SoldesEtDetail_GraphiqueApercuEtConditionsBancairesEtQuota()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim intCompte As Integer = CreerCompte(inst, "COMPTE COURANT", "00012345678", 1000)
+                    ' A forecast of today: the forecast balance of today grows by it.
+                    Executer(inst, "INSERT INTO ECRITURE (DOS_CODE, ECR_DATEOPE, ECR_DATEVAL, ECR_CODEOPE, ECR_MONTANT_TRANSMIS, ECR_LIBELLE, ECR_PREV, ECR_DEVISE_TRANSMISE) VALUES (" & intCompte & ", " & DateAccess(0) & ", " & DateAccess(0) & ", '02', 250, 'CHEQUES PREVUS', True, 'EUR')")
+                    Dim lstTableau As New List(Of String)
+                    Dim lstDetail As New List(Of String)
+                    Dim lstGraphique As New List(Of String)
+                    Dim apercus As New List(Of String)
+                    Dim r As Repondeur = Essayer(inst, apercus,
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelTabTreso)
+                            For Each d As DataRowView In DirectCast(DataGrid1.gcFrame2ReleveTableauTreso.DataSource, DataView)
+                                lstTableau.Add(String.Join("|", d("DOS_INTITULE_IMP"), d("TYPE_SOLDE"), d("DATE6"), d("DATE7")).Replace(ChrW(160), " "))
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieGraphique.Links(0).PerformClick()
+                            Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieApercuAvantImpression.Links(0).PerformClick()
+                            For Each b As DevExpress.XtraBars.BarItem In {Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieQuotas, Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieEvolution, Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieApercuSituationParBanque}
+                                b.Links(0).PerformClick()
+                            Next
+                            Ouvrir(m, m.nbi_RelTabTresoDetaille)
+                            For Each d As DataRowView In DirectCast(DataGrid1.gcFrame2ReleveTableauTresoDetaille.DataSource, DataView)
+                                lstDetail.Add(String.Join("|", d(1), d(9)).Replace(ChrW(160), " "))
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieDetailleApercuAvantImpression.Links(0).PerformClick()
+                            m.bbiMainMenuParametragesIntegrationPrevisionelle.PerformClick()
+                        End Sub,
+                        Function(f)
+                            If TypeOf f Is FormGraphique Then
+                                For Each se As DevExpress.XtraCharts.Series In DirectCast(f, FormGraphique).ChartControl1.Series
+                                    lstGraphique.Add(se.Name & " " & se.Points.Cast(Of DevExpress.XtraCharts.SeriesPoint).Last().Values(0))
+                                Next
+                                f.Close()
+                                Return True
+                            End If
+                            If TypeOf f Is FormParametrageDateIntegration Then
+                                Dim frm As FormParametrageDateIntegration = DirectCast(f, FormParametrageDateIntegration)
+                                Dim dv As DataView = DirectCast(frm.GridControlDate.DataSource, DataView)
+                                ' The cheques remitted (02) reach the account two days later, out of the quota.
+                                For Each d As DataRowView In dv
+                                    If d("ECR_CODEOPE").ToString() <> "02" Then Continue For
+                                    d("NB_J_DECALAGE") = 2
+                                    d("QUOTA") = False
+                                Next
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            Return False
+                        End Function)
+                    ' The balances of the last days: the forecast of today in the forecast balance.
+                    Assert.Equal({"COMPTE COURANT|SV|1 000,00|1 000,00", "COMPTE COURANT|SVP|1 000,00|1 250,00"}, lstTableau.ToArray())
+                    Assert.Equal({"Solde Valeur 1000", "Solde Valeur Prev 1000", "Solde Comptable 1000", "Solde Comptable Prev 1000"}, lstGraphique.ToArray())
+                    Assert.Equal(5, apercus.Count)
+                    Assert.Contains("COMPTE COURANT - PARIS(EUR) SVP Non disponible Non disponible 1 000,00 1 000,00 1 000,00 1 000,00 1 250,00", apercus(0))
+                    Assert.Contains("Quotas Dépenses/Recettes par Banque", apercus(1))
+                    Assert.Contains(Date.Today.ToShortDateString() & " 1 000,00 1 250,00", apercus(2))
+                    Assert.Contains("BANQUE ESSAI", apercus(3))
+                    ' Its detail: the opening balance of the account.
+                    Assert.Equal({"Solde initial|1 000,00"}, lstDetail.ToArray())
+                    Assert.Contains("Soldes initiaux 1 000,00", apercus(4))
+                    ' The bank's conditions: the cheques remitted two days later, out of the quota.
+                    Assert.Equal({"BANQUE ESSAI|01|0|Calendaire|True", "BANQUE ESSAI|02|2|Calendaire|False"}, Lire(inst, "SELECT DOS_BANQUE, ECR_CODEOPE, NB_J_DECALAGE, MODE_CALCUL, QUOTA FROM DECALAGE_INTEGRATION_PREV ORDER BY ECR_CODEOPE").Rows.Cast(Of DataRow).Select(Function(row) String.Join("|", row.ItemArray)).ToArray())
                 End Using
             End Sub)
     End Sub
