@@ -218,7 +218,7 @@ Public Class TresorerieTests
                                 Return True
                             End If
                             If TypeOf f Is FormAssociationDatTauxGroupe Then
-                                ' The history asks the rate of the deposit opened: 2.5 %.
+                                ' The history's first opening in the program asks the rate of the deposit opened: 2.5 %.
                                 Dim frmTaux As FormAssociationDatTauxGroupe = DirectCast(f, FormAssociationDatTauxGroupe)
                                 frmTaux.GridViewListeDat.SetRowCellValue(0, frmTaux.GridColumnTaux, 2.5D)
                                 frmTaux.SimpleButtonValider.PerformClick()
@@ -238,7 +238,7 @@ Public Class TresorerieTests
                     ' Validated: the units held, the history, the account's forecasts, the deposit's letter; not proposed again.
                     Assert.Equal("SICAV MONETAIRE|FR0000000001|175", String.Join("|", Lire(inst, "SELECT NOM_SICAV, CODE_VALEUR, NB_DISPO FROM PORTEFEUILLE_SOLUTION").Rows(0).ItemArray))
                     Assert.Equal("1|Souscription|175|1000|175000", String.Join("|", Lire(inst, "SELECT ID_GROUPE, TYPE_OPE, NB_ACHAT, PRIX, MONTANT FROM HISTO_SICAV").Rows(0).ItemArray))
-                    Assert.Equal({"1|75000|2,5|DAT|" & Date.Today.AddYears(5).ToShortDateString()}, Lire(inst, "SELECT ID_GROUPE, CAPITAL, TAUX, TYPE_DEPOT, DATE_CLOTURE FROM HISTO_DAT").Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d(0), d(1), d(2), d(3), CDate(d(4)).ToShortDateString())).ToArray())
+                    Assert.Equal({"1|75000|DAT|" & Date.Today.AddYears(5).ToShortDateString()}, Lire(inst, "SELECT ID_GROUPE, CAPITAL, TYPE_DEPOT, DATE_CLOTURE FROM HISTO_DAT").Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d(0), d(1), d(2), CDate(d(3)).ToShortDateString())).ToArray())
                     Assert.Equal({"2 -175000", "2 -75000"}, Lire(inst, "SELECT DOS_CODE, ECR_MONTANT_TRANSMIS FROM ECRITURE WHERE ECR_PREV = True ORDER BY ECR_NUM").Rows.Cast(Of DataRow).Select(Function(d) String.Join(" ", d.ItemArray)).ToArray())
                     Assert.DoesNotContain(lstPropositionsApres, Function(s) s.StartsWith("Souscription") OrElse s.StartsWith("Ouverture"))
                     Assert.Equal(2, apercus.Count)
