@@ -45,7 +45,7 @@ Partial Module Toolbar1
                 End Using
                 Exit Sub
             Case NameOf(Mainform.bbiParametrageTresorerieParamOPCVM)
-                Using frm As New FormOPCVM
+                Using frm As New FormParametrageOPCVM(-1)
                     frm.ShowDialog()
                 End Using
                 Exit Sub
@@ -108,11 +108,26 @@ Partial Module Toolbar1
                     frm.ShowDialog()
                 End Using
             Case NameOf(bbiBarreDOutilTresoreriePlacementExcedentParametrage)
-                Using frm As New FormOPCVM
+                ' The settings of the focused placement's group.
+                Using frm As New FormParametrageOPCVM(Trésorerie.GroupePlacementSelectionne())
                     frm.ShowDialog()
                 End Using
             Case NameOf(bbiBarreDOutilTresorerieHistoriquePlacementExcedentLettre)
                 Trésorerie.ImpressionLettreHistoriqueCourant()
+            Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieQuotas)
+                ' The treasury table's other reports (Impression's special states of the table).
+                Impression.ImpressionApercu(False, "Quotas")
+            Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieEvolution)
+                Impression.ImpressionApercu(False, "EvolutionSoldes")
+            Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieApercuSituationParBanque)
+                Impression.ImpressionApercu(False, "SITUATION BANQUE")
+            Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieApercuSituationParSociete)
+                Impression.ImpressionApercu(False, "SITUATION SOCIETE")
+            Case NameOf(bbiBarreDOutilTresorerieHistoriquePlacementExcedentReporting)
+                ' The charts of the placements' history (outstanding and evolution of the funds, deposits).
+                Using frm As New FormReporting
+                    frm.ShowDialog()
+                End Using
             Case Else
                 ToolbarExecuterAction(strNom, ToolbarActionDuBouton(strNom.Substring(14)), sender, e)
         End Select
@@ -217,9 +232,10 @@ Partial Module Toolbar1
             Case "ValidationRapprochement"
                 Trésorerie.ValidationRapprochement()
             Case "Validation", "PropositionParDefaut"
-                ' The balancing transfers validated, then (as for the proposal by default) the
-                ' proposals made again on the balances their entries give.
-                If strAction = "Validation" AndAlso Trésorerie.ValidationVirementsEquilibrage() = 0 Then Exit Select
+                ' The balancing transfers or the surplus placements validated, then (as for the
+                ' proposal by default) the proposals made again on the balances their entries give.
+                If strAction = "Validation" AndAlso If(General.gstrNoeudSelectionne = ListeModule.ModuleTresorerie.TRESO_PLACEMENT_EXCEDENT,
+                                                       Trésorerie.ValidationPlacementExcedent(), Trésorerie.ValidationVirementsEquilibrage()) = 0 Then Exit Select
                 If Releve.ReleveGenerationNecessaire() Then
                     Using frm As New FormAttenteUtilisateur(ListeModule.ModuleReleve.REL_TABLEAU_DE_TRESORERIE_DETAILLE, False)
                         frm.ShowDialog()
