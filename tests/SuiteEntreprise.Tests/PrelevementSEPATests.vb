@@ -628,4 +628,88 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub B2B_GroupesEtPrelevementsGroupes_NouveauPrelevementEnAttente_PreparerRemisePain008B2B_EncoursHistorique()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(), banque As IDisposable = BanqueJoignable()
+                    inst.AjouterCompte("B2B")
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'B2B01'")
+                    ' DUPONT in the group MENSUEL (45,50 each time), MARTIN's mandate already used (RCUR).
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD_B2B", "DUPONT", "DUPONT SA", "MENSUEL")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD_B2B", "MARTIN", "MARTIN SARL")
+                    Executer(inst, "SE_SEPA_DD_B2B", "UPDATE MANDAT SET ETAT_MANDAT = 'RCUR' WHERE MANDAT_REF = 'MANDAT-MARTIN'")
+                    Dim strRemises As String = Path.Combine(inst.Racine, "Remises")
+                    Dim strErreur As String = Nothing
+                    Dim grilles As New List(Of String)
+                    Dim intEnAttente As Integer = -1, intEnCours As Integer = -1, intHistorique As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirectB2b = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then f.Close() : Return False
+                            If TypeOf f Is FormDebitDirect Then
+                                Dim fd As FormDebitDirect = DirectCast(f, FormDebitDirect)
+                                fd.cbosCodeDest.SelectedIndex = fd.cbosCodeDest.FindStringExact("MARTIN")
+                                fd.cbosCompte.SelectedIndex = 0
+                                fd.txtMontant.getTextbox().Text = "80"
+                                fd.txtReferencePaiement.Text = "F13"
+                                fd.txtMotif1.Text = "FACTURE F13"
+                                fd.chkDateExecution.Checked = True
+                                fd.dtpDateExecution.EditValue = Today.AddDays(5)
+                                fd.btnEnregistrer.PerformClick()
+                                If fd.Visible Then fd.Close()
+                                Return True
+                            End If
+                            If TypeOf f Is FormPrepRemiseDebitDirect Then
+                                Dim frm As FormPrepRemiseDebitDirect = DirectCast(f, FormPrepRemiseDebitDirect)
+                                frm.txtRefRemise.Text = "REMISE B2B"
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user looks at the groups and the grouped debits, makes a waiting debit for MARTIN and prepares its remittance.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD_B2B
+                                For Each e In {Tuple.Create(m.nbi_SddB2bGroupesDest, "DEST_REF_ID"), Tuple.Create(m.nbi_SddB2bGroupes, "DD_REF_ID")}
+                                    m.nbcModulesFrame1.SelectedLink = e.Item1.Links(0)
+                                    Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.DatagridRecupererView()
+                                    grilles.Add(String.Join(", ", Enumerable.Range(0, gv.RowCount).Select(Function(i) String.Join(" ", {"DEST_CODE", "DD_REPERE", "DD_MONTANT", e.Item2}.Select(Function(c) Convert.ToString(gv.GetRowCellValue(i, c))).ToArray())).ToArray()))
+                                Next
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddB2bEnAttente.Links(0)
+                                Toolbar1.bbiBarreDOutilSDD_B2B_EuroPrelevementsEnAttenteNouveau.Links(0).PerformClick()
+                                DataGrid1.DatagridRecupererView().SelectAll()
+                                Toolbar1.bbiBarreDOutilSDD_B2B_EuroPrelevementsEnAttentePreparerRemise.Links(0).PerformClick()
+                                intEnAttente = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddB2bEnCours.Links(0)
+                                Recherche.ceselectionEuroPrel_B2BEncoursRemisEtNonExecutes.Checked = True
+                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Recherche.ceselectionEuroPrel_B2BEncoursRemisEtNonExecutes, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                intEnCours = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddB2bHistorique.Links(0)
+                                intHistorique = DataGrid1.DatagridRecupererView().RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' The group MENSUEL with DUPONT and its standing amount, in both screens.
+                    Assert.Equal({"DUPONT MENSUEL 45,5 ABO-DUPONT", "DUPONT MENSUEL 45,5 ABO-DUPONT"}, grilles.ToArray())
+                    ' The B2B pain.008 file of the account: MARTIN's debit, recurrent as its mandate says, under the creditor identifier.
+                    Dim ns As XNamespace = "urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"
+                    Dim doc As XDocument = XDocument.Load(Path.Combine(strRemises, "B2B01.B2B.SDD"))
+                    Dim entete As XElement = doc.Descendants(ns + "GrpHdr").Single()
+                    Dim lot As XElement = doc.Descendants(ns + "PmtInf").Single()
+                    Assert.Equal({"1", "80", "B2B", "RCUR", "FR12ZZZ123456", "MANDAT-MARTIN", "80", "F13", "MARTIN SARL", IBAN_DEBITEUR},
+                                 {entete.Element(ns + "NbOfTxs").Value, entete.Element(ns + "CtrlSum").Value, lot.Descendants(ns + "LclInstrm").Single().Value, lot.Descendants(ns + "SeqTp").Single().Value,
+                                  lot.Descendants(ns + "CdtrSchmeId").Single().Descendants(ns + "Id").Last().Value, lot.Descendants(ns + "MndtId").Single().Value, lot.Descendants(ns + "InstdAmt").Single().Value,
+                                  lot.Descendants(ns + "EndToEndId").Single().Value, lot.Descendants(ns + "Dbtr").Single().Element(ns + "Nm").Value, lot.Descendants(ns + "DbtrAcct").Single().Value})
+                    ' The debit left En attente for Encours and Historique.
+                    Assert.Equal({0, 1, 1}, {intEnAttente, intEnCours, intHistorique})
+                End Using
+            End Sub)
+    End Sub
+
 End Class
