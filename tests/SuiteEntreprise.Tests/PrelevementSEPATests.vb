@@ -712,4 +712,103 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ReglesDeMandat_TexteFixeVideRefuse_PuisRegleCreeeDonneLaReferenceDuNouveauMandat()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    Dim strErreur As String = Nothing
+                    Dim intRegles As Integer = 0
+                    Dim intRestesOuverts As Integer = 0
+                    Dim mandats As DataTable = Nothing
+                    Try
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules) modules.SEPADebitDirect = True,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormParametrage Then
+                                    ' Paramétrage général: the mandate references made by the user's rules.
+                                    Dim frm As FormParametrage = DirectCast(f, FormParametrage)
+                                    frm.txtCheminTeletrans.Text = Path.GetFullPath(Path.Combine(inst.Programme, "..", "..", "..", "..", "..", "bin", "Turbo_Teletransmission.exe"))
+                                    frm.XtraTabControl.SelectedTabPage = frm.XtraTabPageUtilitaire
+                                    frm.CheckEditRefMan.Checked = True
+                                    frm.sbRefMan.PerformClick()
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormGenerationReferenceMandat Then
+                                    ' The default rules taken away, then a fixed text and the recipient's code.
+                                    Dim frm As FormGenerationReferenceMandat = DirectCast(f, FormGenerationReferenceMandat)
+                                    For i As Integer = 1 To frm.ListBoxControlSelectionCI.Items.Count
+                                        frm.ListBoxControlSelectionCI.SelectedIndex = 0
+                                        frm.sbSupprimerCI.PerformClick()
+                                    Next
+                                    frm.sbNewCI.PerformClick()
+                                    frm.sbNewCI.PerformClick()
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormCreationRegleMandatCI Then
+                                    Dim frm As FormCreationRegleMandatCI = DirectCast(f, FormCreationRegleMandatCI)
+                                    intRegles += 1
+                                    If intRegles = 1 Then
+                                        ' A fixed text left empty: the form's message, it stays open.
+                                        frm.ceTexteFixe.Checked = True
+                                        frm.btnEnregistrer.PerformClick()
+                                        If frm.Visible Then intRestesOuverts += 1
+                                        frm.TextEditFixe.Text = "ABO-"
+                                    Else
+                                        frm.ceSelection.Checked = True
+                                        frm.SpinEdit2.EditValue = 6
+                                    End If
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormDestinataireDD Then
+                                    Champ(Of Control)(f, "cbosCodeDEST").Text = "DUPONT"
+                                    Champ(Of Control)(f, "txtRaisonSociale").Text = "DUPONT SA"
+                                    Champ(Of Control)(f, "txtAdresse1").Text = "1 RUE DU MOULIN"
+                                    Champ(Of Control)(f, "txtAdresse2").Text = "69001 LYON"
+                                    Champ(Of ControlUtil.ComboAlphaNum)(f, "cboCodePays").SelectedValue = "FR"
+                                    Champ(Of ControlUtil.ComboAlphaNum)(f, "cboCodePaysBanque").SelectedValue = "FR"
+                                    Champ(Of Control)(f, "txtCodeBic").Text = "CRLYFRPPXXX"
+                                    Champ(Of Control)(f, "cbosCompte").Text = "LCL LYON"
+                                    Quitter(Champ(Of Control)(f, "cbosCompte"))
+                                    SaisirIban(Enumerable.Range(1, 10).Select(Function(i) Champ(Of DevExpress.XtraEditors.TextEdit)(f, "txtIban" & i)).ToArray(), IBAN_DEBITEUR)
+                                    Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnAssocierMandat").PerformClick()
+                                    Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = Champ(Of DevExpress.XtraGrid.Views.Grid.GridView)(f, "GridViewMandat")
+                                    gv.SetRowCellValue(gv.FocusedRowHandle, "MANDAT_DATE_SIGN", Today)
+                                    Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnEnregistrer").PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                ' The user sets the rule in Paramétrage général, then makes a recipient with its mandate.
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.bbiMainMenuParametragesParametrageGeneral.Links(0).PerformClick()
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_SddDestinataires.Links(0)
+                                    Bouton("Europrelevement", "DestinatairesNouveau").PerformClick()
+                                    mandats = Lignes(inst, "SE_SEPA_DD", "SELECT MANDAT_REF FROM MANDAT")
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        ' The empty fixed text refused by the rule's form, which stayed open; the new mandate's reference made by the two rules.
+                        Assert.Contains("Veuillez saisir le texte fixe.", r.Messages)
+                        Assert.Equal(1, intRestesOuverts)
+                        Assert.Equal("ABO-DUPONT", CStr(mandats.Rows.Cast(Of DataRow)().Single()(0)))
+                    Finally
+                        ' The rules' setting, kept by the program for the session, read again from the next base.
+                        DebitDirect.gstrReferenceMandatPersonnalisee = Nothing
+                        DebitDirect.gParametresGenerationRUMConversionInterne = Nothing
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
 End Class
