@@ -103,6 +103,18 @@ Partial Module Toolbar1
                 Transmission.TransmissionSignerFichierDeRemise()
             Case NameOf(bbiBarreDOutilParapheurFichiersEnAttenteToutSigner)
                 Transmission.TransmissionSignerToutFichierDeRemise()
+            Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieDetail)
+                ' The detailed table of the selected account, as the grid's double-click.
+                Recherche.RechercheDetailREL_TABLEAU_DE_TRESORERIE()
+            Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieConsolider), NameOf(bbiBarreDOutilReleveTableauDeTresorerieConsoliderAnnuler)
+                ' The consolidation's items shown and the table searched again with consolidation
+                ' (the accounts' rows clicked then add up), or back to the table.
+                Dim blnConsolider As Boolean = strNom = NameOf(bbiBarreDOutilReleveTableauDeTresorerieConsolider)
+                ToolbarModifierToolbar(blnConsolider)
+                Recherche.RechercheMAJPanelRecherche(False, Nothing, blnConsolider)
+            Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieConsoliderToutSelectionner), NameOf(bbiBarreDOutilReleveTableauDeTresorerieConsoliderToutDeselectionner)
+                DataGrid1.DataGridToutSelectionner(strNom = NameOf(bbiBarreDOutilReleveTableauDeTresorerieConsoliderToutSelectionner))
+                DataGrid1.DatagridConsolidationDesSoldes()
             Case NameOf(bbiBarreDOutilTresorerieRapprochementParametrage)
                 Using frm As New FormConsultationReglesRapprochement
                     frm.ShowDialog()

@@ -254,7 +254,7 @@ Public Class TresorerieTests
     End Sub
 
     <Fact>
-    Public Sub TableauDeTresorerie_SoldesEtDetail_GraphiqueApercuEtConditionsBancairesEtQuota()
+    Public Sub TableauDeTresorerie_SoldesConsolidationEtDetail_GraphiqueApercusSituationsEtConditionsBancairesEtQuota()
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
@@ -264,6 +264,8 @@ Public Class TresorerieTests
                     Dim lstTableau As New List(Of String)
                     Dim lstDetail As New List(Of String)
                     Dim lstGraphique As New List(Of String)
+                    Dim lstConsolidation As New List(Of String)
+                    Dim intLignesApresAnnuler As Integer = -1
                     Dim apercus As New List(Of String)
                     Dim r As Repondeur = Essayer(inst, apercus,
                         Sub(m)
@@ -273,10 +275,18 @@ Public Class TresorerieTests
                             Next
                             Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieGraphique.Links(0).PerformClick()
                             Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieApercuAvantImpression.Links(0).PerformClick()
-                            For Each b As DevExpress.XtraBars.BarItem In {Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieQuotas, Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieEvolution, Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieApercuSituationParBanque}
+                            For Each b As DevExpress.XtraBars.BarItem In {Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieQuotas, Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieEvolution, Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieApercuSituationParBanque, Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieApercuSituationParSociete}
                                 b.Links(0).PerformClick()
                             Next
-                            Ouvrir(m, m.nbi_RelTabTresoDetaille)
+                            ' Consolider: every account chosen, the consolidated balances; then back, and the selected account's detail.
+                            Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieConsolider.Links(0).PerformClick()
+                            Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieConsoliderToutSelectionner.Links(0).PerformClick()
+                            For Each d As DataRowView In DirectCast(DataGrid1.gcFrame2ReleveTableauTreso.DataSource, DataView)
+                                If d("COLONNE_TRIE").ToString().StartsWith("ZZZ") Then lstConsolidation.Add(String.Join("|", d("TYPE_SOLDE"), d("DATE7")).Replace(ChrW(160), " "))
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieConsoliderAnnuler.Links(0).PerformClick()
+                            intLignesApresAnnuler = DirectCast(DataGrid1.gcFrame2ReleveTableauTreso.DataSource, DataView).Count
+                            Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieDetail.Links(0).PerformClick()
                             For Each d As DataRowView In DirectCast(DataGrid1.gcFrame2ReleveTableauTresoDetaille.DataSource, DataView)
                                 lstDetail.Add(String.Join("|", d(1), d(9)).Replace(ChrW(160), " "))
                             Next
@@ -308,14 +318,23 @@ Public Class TresorerieTests
                     ' The balances of the last days: the forecast of today in the forecast balance.
                     Assert.Equal({"COMPTE COURANT|SV|1 000,00|1 000,00", "COMPTE COURANT|SVP|1 000,00|1 250,00"}, lstTableau.ToArray())
                     Assert.Equal({"Solde Valeur 1000", "Solde Valeur Prev 1000", "Solde Comptable 1000", "Solde Comptable Prev 1000"}, lstGraphique.ToArray())
-                    Assert.Equal(5, apercus.Count)
+                    Assert.Equal(6, apercus.Count)
                     Assert.Contains("COMPTE COURANT - PARIS(EUR) SVP Non disponible Non disponible 1 000,00 1 000,00 1 000,00 1 000,00 1 250,00", apercus(0))
                     Assert.Contains("Quotas Dépenses/Recettes par Banque", apercus(1))
                     Assert.Contains(Date.Today.ToShortDateString() & " 1 000,00 1 250,00", apercus(2))
-                    Assert.Contains("BANQUE ESSAI", apercus(3))
+                    ' The situations by bank and by company: the company's and the account's balances, their totals.
+                    Assert.Contains("BANQUE ESSAI" & vbLf & " SOCIETE ESSAI SVP 0,00 0,00 1 000,00 1 000,00 1 000,00 1 000,00 1 250,00", apercus(3).Replace(vbCr, ""))
+                    Assert.Contains("SOCIETE ESSAI" & vbLf & " COMPTE COURANT SVP 0,00 0,00 1 000,00 1 000,00 1 000,00 1 000,00 1 250,00", apercus(4).Replace(vbCr, ""))
+                    For Each strSituation As String In {apercus(3), apercus(4)}
+                        Assert.Contains("TOTAL : SVP 0,00 0,00 1 000,00 1 000,00 1 000,00 1 000,00 1 250,00", strSituation)
+                        Assert.DoesNotContain("XrTableCell", strSituation)
+                    Next
+                    ' Consolidated: the balances of the accounts chosen; none left after Annuler.
+                    Assert.Equal({"SV|1 000,00", "SVP|1 250,00"}, lstConsolidation.ToArray())
+                    Assert.Equal(2, intLignesApresAnnuler)
                     ' Its detail: the opening balance of the account.
                     Assert.Equal({"Solde initial|1 000,00"}, lstDetail.ToArray())
-                    Assert.Contains("Soldes initiaux 1 000,00", apercus(4))
+                    Assert.Contains("Soldes initiaux 1 000,00", apercus(5))
                     ' The bank's conditions: the cheques remitted two days later, out of the quota.
                     Assert.Equal({"BANQUE ESSAI|01|0|Calendaire|True", "BANQUE ESSAI|02|2|Calendaire|False"}, Lire(inst, "SELECT DOS_BANQUE, ECR_CODEOPE, NB_J_DECALAGE, MODE_CALCUL, QUOTA FROM DECALAGE_INTEGRATION_PREV ORDER BY ECR_CODEOPE").Rows.Cast(Of DataRow).Select(Function(row) String.Join("|", row.ItemArray)).ToArray())
                 End Using

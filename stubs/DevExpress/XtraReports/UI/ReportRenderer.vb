@@ -459,7 +459,8 @@ Namespace DevExpress.XtraReports.UI
                     For Each cell As XRTableCell In cells
                         Dim w As Double = table.Width * If(cell.Weight > 0, cell.Weight, 1.0) / cellWeight
                         If PreparePrint(cell) Then
-                            AddItem(cell, CInt(x), CInt(y), CInt(w), CInt(h), items)
+                            ' A cell that holds controls shows them, not its own text.
+                            If cell.Controls.Count = 0 Then AddItem(cell, CInt(x), CInt(y), CInt(w), CInt(h), items)
                             If cell.Controls.Count > 0 Then CollectItems(cell.Controls, CInt(x), CInt(y), items)
                             cell.RaiseAfterPrint()
                         End If
