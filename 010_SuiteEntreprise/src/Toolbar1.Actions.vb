@@ -129,7 +129,7 @@ Partial Module Toolbar1
             Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieQuotas)
                 ' The treasury table's other reports (Impression's special states of the table).
                 Impression.ImpressionApercu(False, "Quotas")
-            Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieEvolution)
+            Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieEvolution), NameOf(bbiBarreDOutilReleveTableauDeTresorerieConsoliderEvolution)
                 Impression.ImpressionApercu(False, "EvolutionSoldes")
             Case NameOf(bbiBarreDOutilReleveTableauDeTresorerieApercuSituationParBanque)
                 Impression.ImpressionApercu(False, "SITUATION BANQUE")

@@ -284,6 +284,7 @@ Public Class TresorerieTests
                             For Each d As DataRowView In DirectCast(DataGrid1.gcFrame2ReleveTableauTreso.DataSource, DataView)
                                 If d("COLONNE_TRIE").ToString().StartsWith("ZZZ") Then lstConsolidation.Add(String.Join("|", d("TYPE_SOLDE"), d("DATE7")).Replace(ChrW(160), " "))
                             Next
+                            Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieConsoliderEvolution.Links(0).PerformClick()
                             Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieConsoliderAnnuler.Links(0).PerformClick()
                             intLignesApresAnnuler = DirectCast(DataGrid1.gcFrame2ReleveTableauTreso.DataSource, DataView).Count
                             Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieDetail.Links(0).PerformClick()
@@ -318,7 +319,7 @@ Public Class TresorerieTests
                     ' The balances of the last days: the forecast of today in the forecast balance.
                     Assert.Equal({"COMPTE COURANT|SV|1 000,00|1 000,00", "COMPTE COURANT|SVP|1 000,00|1 250,00"}, lstTableau.ToArray())
                     Assert.Equal({"Solde Valeur 1000", "Solde Valeur Prev 1000", "Solde Comptable 1000", "Solde Comptable Prev 1000"}, lstGraphique.ToArray())
-                    Assert.Equal(6, apercus.Count)
+                    Assert.Equal(7, apercus.Count)
                     Assert.Contains("COMPTE COURANT - PARIS(EUR) SVP Non disponible Non disponible 1 000,00 1 000,00 1 000,00 1 000,00 1 250,00", apercus(0))
                     Assert.Contains("Quotas Dépenses/Recettes par Banque", apercus(1))
                     Assert.Contains(Date.Today.ToShortDateString() & " 1 000,00 1 250,00", apercus(2))
@@ -329,12 +330,13 @@ Public Class TresorerieTests
                         Assert.Contains("TOTAL : SVP 0,00 0,00 1 000,00 1 000,00 1 000,00 1 000,00 1 250,00", strSituation)
                         Assert.DoesNotContain("XrTableCell", strSituation)
                     Next
-                    ' Consolidated: the balances of the accounts chosen; none left after Annuler.
+                    ' Consolidated: the balances of the accounts chosen, their evolution; none left after Annuler.
                     Assert.Equal({"SV|1 000,00", "SVP|1 250,00"}, lstConsolidation.ToArray())
+                    Assert.Contains(Date.Today.ToShortDateString() & " 1 000,00 1 250,00", apercus(5))
                     Assert.Equal(2, intLignesApresAnnuler)
                     ' Its detail: the opening balance of the account.
                     Assert.Equal({"Solde initial|1 000,00"}, lstDetail.ToArray())
-                    Assert.Contains("Soldes initiaux 1 000,00", apercus(5))
+                    Assert.Contains("Soldes initiaux 1 000,00", apercus(6))
                     ' The bank's conditions: the cheques remitted two days later, out of the quota.
                     Assert.Equal({"BANQUE ESSAI|01|0|Calendaire|True", "BANQUE ESSAI|02|2|Calendaire|False"}, Lire(inst, "SELECT DOS_BANQUE, ECR_CODEOPE, NB_J_DECALAGE, MODE_CALCUL, QUOTA FROM DECALAGE_INTEGRATION_PREV ORDER BY ECR_CODEOPE").Rows.Cast(Of DataRow).Select(Function(row) String.Join("|", row.ItemArray)).ToArray())
                 End Using
