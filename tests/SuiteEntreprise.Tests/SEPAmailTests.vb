@@ -1,0 +1,150 @@
+''' <summary>
+''' The SEPAmail payment requests (RUBIS): recipients, payment requests, the request file, the
+''' SEPAmail returns and the nodes' print previews, each reached from the main window.
+''' </summary>
+Public Class SEPAmailTests
+
+    Private Const IBAN_DURAND As String = "FR1420041010050500013M02606"
+    ''' <summary>The SEPAmail address of the recipient (QXBAN): "QX", its key, the BIC of its bank, its number there.</summary>
+    Private Const QXBAN_DURAND As String = "QX09PSSTFRPP000123"
+
+    ''' <summary>The company's account open to the SEPAmail requests, and France among the recipients' countries.</summary>
+    Private Shared Sub CompteSEPAmail(ByVal inst As Installation)
+        inst.AjouterCompte("SMR")
+        Executer(inst, "SE_PaysDevise", "INSERT INTO PAYS (DEV_INTITULE_PAYS, DEV_ISO_PAYS, DEV_BDF_PAYS) VALUES ('FRANCE', 'FR', '001')")
+    End Sub
+
+    ''' <summary>The recipient DURAND of the company, its account and bank, as the recipient form writes them.</summary>
+    Private Shared Sub DestinataireDurand(ByVal inst As Installation)
+        Executer(inst, "SE_SMR",
+            "INSERT INTO BANQUE (BQE_NOM, BQE_BIC, BQE_CODEPAYS) VALUES ('LA BANQUE POSTALE', 'PSSTFRPPXXX', 'FR')",
+            "INSERT INTO DESTINATAIRE (DEST_CODE, DEST_RS, DEST_AD1, DEST_CODEPAYS, DEST_MAIL) VALUES ('DURAND', 'DURAND SARL', '3 RUE DU PORT', 'FR', 'compta@durand.fr')",
+            "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_IBAN, DOD_QXBAN, ID_BANQUE, DOD_AGENCE) VALUES (1, '" & IBAN_DURAND & "', '" & QXBAN_DURAND & "', 1, 'LYON')",
+            "INSERT INTO SOCIETE_DESTINATAIRE (SOC_CODE, ID_DEST) VALUES (1, 1)")
+    End Sub
+
+    Private Shared Function Connexion(ByVal inst As Installation, ByVal strBase As String) As OleDbConnection
+        Dim cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase & ".accdb"))
+        cnx.Open()
+        Return cnx
+    End Function
+
+    Private Shared Sub Executer(ByVal inst As Installation, ByVal strBase As String, ParamArray strRequetes As String())
+        Using cnx As OleDbConnection = Connexion(inst, strBase)
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                For Each strRequete As String In strRequetes
+                    cmd.CommandText = strRequete
+                    Assert.Equal(1, cmd.ExecuteNonQuery())
+                Next
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Lignes(ByVal inst As Installation, ByVal strBase As String, ByVal strRequete As String) As DataTable
+        Dim dt As New DataTable
+        Using cnx As OleDbConnection = Connexion(inst, strBase)
+            Using da As New OleDbDataAdapter(strRequete, cnx)
+                da.Fill(dt)
+            End Using
+        End Using
+        Return dt
+    End Function
+
+    ''' <summary>The boxes of an IBAN, in their order: country, key, then groups of four.</summary>
+    Private Shared Sub SaisirIban(ByVal cases As Control(), ByVal strIban As String)
+        Dim i As Integer = 0
+        For Each c As Control In cases
+            Dim intLongueur As Integer = If(i < 2, 2, 4)
+            c.Text = If(strIban.Length > 0, strIban.Substring(0, Math.Min(intLongueur, strIban.Length)), "")
+            strIban = strIban.Substring(Math.Min(intLongueur, strIban.Length))
+            i += 1
+        Next
+    End Sub
+
+    ''' <summary>A message box: Yes to a deletion, No to the other questions (and the notices close).</summary>
+    Private Shared Function RepondreMessage(ByVal f As Form) As Boolean
+        f.DialogResult = If(Repondeur.TexteMessage(f).Contains("supprimer"), DialogResult.Yes, DialogResult.No)
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub Destinataires_IbanFauxRefuse_PuisNouveauAvecAdresseSEPAmail_ModifieSupprime()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    Dim strErreur As String = Nothing
+                    Dim intFormulaires As Integer = 0
+                    Dim intApresRefus As Integer = -1
+                    Dim dtCree As DataTable = Nothing, dtModifie As DataTable = Nothing
+                    Dim intLignesApresSuppression As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormDestinataireSMR Then
+                                Dim frm As FormDestinataireSMR = DirectCast(f, FormDestinataireSMR)
+                                Dim cases As Control() = {frm.txtIban1, frm.txtIban2, frm.txtIban3, frm.txtIban4, frm.txtIban5, frm.txtIban6, frm.txtIban7, frm.txtIban8}
+                                intFormulaires += 1
+                                If intFormulaires = 1 Then
+                                    ' The BIC names the account; the SEPAmail address after the "QX" the form gives.
+                                    frm.cbosCodeDest.Text = "DURAND"
+                                    frm.txtRaisonSociale.Text = "DURAND SARL"
+                                    frm.txtAdresse1.Text = "3 RUE DU PORT"
+                                    frm.cboCodePays.SelectedValue = "FR"
+                                    frm.txtCodeBic.Text = "PSSTFRPPXXX"
+                                    frm.cbosCompte.Text = "LYON"
+                                    frm.txtQXBANCle.Text = QXBAN_DURAND.Substring(2, 2)
+                                    frm.txtQXBANBIC.Text = QXBAN_DURAND.Substring(4, 8)
+                                    frm.txtQXBANIdentifiantInterneBIC.Text = QXBAN_DURAND.Substring(12)
+                                    ' A wrong key (15 for 14): refused, nothing written.
+                                    SaisirIban(cases, "FR15" & IBAN_DURAND.Substring(4))
+                                    frm.btnEnregistrer.PerformClick()
+                                    intApresRefus = Lignes(inst, "SE_SMR", "SELECT * FROM DESTINATAIRE").Rows.Count
+                                    SaisirIban(cases, IBAN_DURAND)
+                                Else
+                                    frm.txtRaisonSociale.Text = "DURAND ET FILS"
+                                End If
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user opens the recipients, clicks New, then modifies and deletes the one made.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrDestinataires.Links(0)
+                                Toolbar1.bbiBarreDOutilSMRBeneficiairesNouveau.Links(0).PerformClick()
+                                dtCree = Lignes(inst, "SE_SMR", "SELECT DEST_CODE, DEST_RS, DEST_AD1, DEST_CODEPAYS, DOD_AGENCE, DOD_IBAN, DOD_QXBAN, BQE_BIC, SOC_CODE " &
+                                    "FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, BANQUE, SOCIETE_DESTINATAIRE WHERE DOMICILIATION_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST " &
+                                    "AND BANQUE.ID_BANQUE = DOMICILIATION_DESTINATAIRE.ID_BANQUE AND SOCIETE_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST")
+                                ' The search of the saved form lists the recipients of a group only: the node clicked again lists them all.
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnAttente.Links(0)
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrDestinataires.Links(0)
+                                DataGrid1.gvFrame2SMRDestinataires.FocusedRowHandle = 0
+                                Toolbar1.bbiBarreDOutilSMRBeneficiairesModifier.Links(0).PerformClick()
+                                dtModifie = Lignes(inst, "SE_SMR", "SELECT DEST_CODE, DEST_RS FROM DESTINATAIRE")
+                                Toolbar1.bciBarreDOutilSMRBeneficiairesSupprimerBeneficiaire.Links(0).PerformClick()
+                                intLignesApresSuppression = DataGrid1.gvFrame2SMRDestinataires.RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(2, intFormulaires)
+                    Assert.Contains("L'IBAN saisi n'est pas valide : vérifiez sa clé et sa longueur.", r.Messages)
+                    Assert.Equal(0, intApresRefus)
+                    Assert.Equal({"DURAND", "DURAND SARL", "3 RUE DU PORT", "FR", "LYON", IBAN_DURAND, QXBAN_DURAND, "PSSTFRPPXXX", "1"},
+                                 dtCree.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) o.ToString()).ToArray())
+                    Assert.Equal("DURAND ET FILS", CStr(dtModifie.Rows.Cast(Of DataRow).Single()("DEST_RS")))
+                    Assert.Contains("Voulez-vous supprimer ce destinataire ?", r.Messages)
+                    Assert.Equal(0, intLignesApresSuppression)
+                    Assert.Equal(0, Lignes(inst, "SE_SMR", "SELECT * FROM DESTINATAIRE").Rows.Count)
+                    Assert.Equal(0, Lignes(inst, "SE_SMR", "SELECT * FROM DOMICILIATION_DESTINATAIRE").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+End Class
