@@ -453,7 +453,7 @@ Public Class TransmissionTests
                         ' The signing book: one signature of the profile COMPTA for every file; the mails go
                         ' through Outlook (MailDefaut 0, as Paramétrage général writes it).
                         Executer(Path.Combine(inst.Donnees, "SE_ETEW.accdb"),
-                                 "INSERT INTO PARAPHEUR (ACTIF, ENVOI_MODE_T) VALUES (True, 0)",
+                                 "UPDATE PARAPHEUR SET ACTIF = True, ENVOI_MODE_T = 0",
                                  "INSERT INTO SIGN_PROFIL (PROFIL_SE, DROITS_S, MONTANT_SIMPLE_SIGNATURE, MONTANT_DOUBLE_SIGNATURE, ADRESSEMAIL) VALUES ('" & Installation.PROFIL & "', True, 0, 0, 'signataire@societe-essai.fr')",
                                  "INSERT INTO SIGN_SERVICE (SOC_CODE, DOS_CODE, TYPE_OPERATION, MONTANT, NB_SIGNATAIRES, MODE) VALUES (0, 0, 'TOUS', 0, 1, 'PANIER')",
                                  "INSERT INTO SIGN_PANIER (ID_SERVICE, PROFIL_SE, PLAFOND) VALUES (1, '" & Installation.PROFIL & "', 0)")
@@ -759,10 +759,11 @@ Public Class TransmissionTests
                         Function(f)
                             If ReponseCommune(f, strErreur) Then Return True
                             If TypeOf f Is FormConvOperationsETEBAC Then
-                                ' The one window of the menu, opened twice: asked each time.
+                                ' The window of the menu: refused without the servers, it stays open for the user to choose them.
                                 Dim c As FormConvOperationsETEBAC = DirectCast(f, FormConvOperationsETEBAC)
                                 intConversions += 1
                                 If intConversions = 2 Then
+                                    Assert.Equal(1, Lire(strBase, "SELECT * FROM OPE_ETEBAC").Rows.Count)
                                     c.LookUpEditServeurETEBAC3.EditValue = 1
                                     c.LookUpEditServeurEBICS.EditValue = 2
                                     strAConvertir = c.lblNombreOpeAConvertir.Text
@@ -781,11 +782,9 @@ Public Class TransmissionTests
                                 Return True
                             End If
                             If TypeOf f IsNot Mainform Then Return False
-                            ' The user opens the conversion without choosing the servers, then again with them.
+                            ' The user opens the conversion and starts it without choosing the servers, then with them.
                             Dim m As Mainform = DirectCast(f, Mainform)
                             Try
-                                m.bbiMainMenuUtilitairesConversionDesOperationsETEBAC3enEBICS.PerformClick()
-                                Assert.Equal(1, Lire(strBase, "SELECT * FROM OPE_ETEBAC").Rows.Count)
                                 m.bbiMainMenuUtilitairesConversionDesOperationsETEBAC3enEBICS.PerformClick()
                             Finally
                                 f.Close()
