@@ -8,10 +8,9 @@ Public Class SEPAmailTests
     ''' <summary>The SEPAmail address of the recipient (QXBAN): "QX", its key, the BIC of its bank, its number there.</summary>
     Private Const QXBAN_DURAND As String = "QX09PSSTFRPP000123"
 
-    ''' <summary>The company's account open to the SEPAmail requests, and France among the recipients' countries.</summary>
+    ''' <summary>The company's account open to the SEPAmail requests.</summary>
     Private Shared Sub CompteSEPAmail(ByVal inst As Installation)
         inst.AjouterCompte("SMR")
-        Executer(inst, "SE_PaysDevise", "INSERT INTO PAYS (DEV_INTITULE_PAYS, DEV_ISO_PAYS, DEV_BDF_PAYS) VALUES ('FRANCE', 'FR', '001')")
     End Sub
 
     ''' <summary>The recipient DURAND of the company, its account and bank, as the recipient form writes them.</summary>
@@ -146,5 +145,114 @@ Public Class SEPAmailTests
                 End Using
             End Sub)
     End Sub
+
+    ''' <summary>The company's folder of invoices, holding the one the requests attach.</summary>
+    Private Shared Function DossierPiecesJointes(ByVal inst As Installation) As String
+        Dim strPJ As String = Path.Combine(inst.Racine, "PJ")
+        Directory.CreateDirectory(strPJ)
+        File.WriteAllText(Path.Combine(strPJ, "facture 17.pdf"), "%PDF-1.4" & vbLf & "1 0 obj << >> endobj" & vbLf & "%%EOF" & vbLf)
+        Return strPJ
+    End Function
+
+    <Fact>
+    Public Sub DemandesEnAttente_NouvelleAvecPieceJointe_ReferenceVideRefusee_Modifiee_NouvelleEtSupprimeeParLeMenuDeLaGrille()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    DestinataireDurand(inst)
+                    Dim strPJ As String = DossierPiecesJointes(inst)
+                    Dim strErreur As String = Nothing
+                    Dim intFormulaires As Integer = 0
+                    Dim intApresRefus As Integer = -1
+                    Dim strDestinataireMenu As String = Nothing
+                    Dim dtCree As DataTable = Nothing, dtPJ As DataTable = Nothing
+                    Dim objModifie As Object = Nothing
+                    Dim intGrille, intGrilleApresSuppression As Integer
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot FormDemandeDeReglement Then Return TypeOf f Is Mainform AndAlso DemandesEnAttente(inst, DirectCast(f, Mainform), dtCree, dtPJ, objModifie, intGrille, intGrilleApresSuppression)
+                            Dim frm As FormDemandeDeReglement = DirectCast(f, FormDemandeDeReglement)
+                            intFormulaires += 1
+                            If intFormulaires = 1 Then
+                                ' The recipient chosen fills its account and bank; the invoice attached from its folder.
+                                frm.cbosCodeDest.SelectedValue = 1
+                                frm.txtMontant.getTextbox().Text = "1250,50"
+                                frm.txtMotif1.Text = "FACTURE 17"
+                                frm.XtraTabControl1.SelectedTabPage = frm.XTPPJ
+                                frm.TextEditCurrentPath.Text = strPJ
+                                frm.sbRefresh.PerformClick()
+                                frm.lvBrowse.Items(0).Selected = True
+                                frm.sbSelectionner.PerformClick()
+                                ' Without its reference: refused, nothing written.
+                                frm.btnEnregistrer.PerformClick()
+                                intApresRefus = Lignes(inst, "SE_SMR", "SELECT * FROM DEMANDE_REGLEMENT").Rows.Count
+                                frm.txtReferencePaiement.Text = "FACT 17"
+                                frm.btnEnregistrer.PerformClick()
+                            ElseIf intFormulaires = 2 Then
+                                frm.txtMontant.getTextbox().Text = "980"
+                                frm.btnEnregistrerModif.PerformClick()
+                            Else
+                                ' From the recipient's line: the form opens on that recipient.
+                                strDestinataireMenu = frm.cbosCodeDest.Text
+                                frm.txtMontant.getTextbox().Text = "75"
+                                frm.txtReferencePaiement.Text = "FACT 18"
+                                frm.btnEnregistrer.PerformClick()
+                            End If
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(3, intFormulaires)
+                    Assert.Contains("Veuillez saisir la référence.", r.Messages)
+                    Assert.Equal(0, intApresRefus)
+                    Assert.Equal({"1", "DURAND", "DURAND SARL", IBAN_DURAND, QXBAN_DURAND, "PSSTFRPPXXX", "1250,5", "EUR", "FACT 17", "FACTURE 17", "1"},
+                                 dtCree.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                    Assert.Equal({"1", "facture 17.pdf"}, dtPJ.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                    Assert.Equal(980.0, CDbl(objModifie))
+                    Assert.Equal("DURAND", strDestinataireMenu)
+                    Assert.Equal(2, intGrille)
+                    Assert.Contains("Voulez-vous supprimer les demandes de règlement sélectionnées (1) ?", r.Messages)
+                    Assert.Equal(1, intGrilleApresSuppression)
+                    ' The first request and its attachment gone; the one made from the menu stays.
+                    Assert.Equal({"75", "FACT 18"}, Lignes(inst, "SE_SMR", "SELECT DRE_MONTANT, DRE_REF_ID FROM DEMANDE_REGLEMENT").Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                    Assert.Equal(0, Lignes(inst, "SE_PJ_SMR", "SELECT * FROM SMR").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The user's steps on the waiting requests: one new from the toolbar, modified, one new from the
+    ''' recipients grid's menu, the first deleted from the waiting requests grid's menu.
+    ''' </summary>
+    Private Shared Function DemandesEnAttente(ByVal inst As Installation, ByVal m As Mainform, ByRef dtCree As DataTable, ByRef dtPJ As DataTable,
+                                              ByRef objModifie As Object, ByRef intGrille As Integer, ByRef intGrilleApresSuppression As Integer) As Boolean
+        Try
+            ' The made-up bank's BIC is in no SEPA list here: the general setting lets a request keep it.
+            Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "bpeuro.ini"))
+            ini.EcrireINI("GENERAL", "EmpecherSaisieBicIncoherent", "False")
+            m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+            m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnAttente.Links(0)
+            Toolbar1.bbiBarreDOutilSMRSMRsEnAttenteNouveau.Links(0).PerformClick()
+            dtCree = Lignes(inst, "SE_SMR", "SELECT DRE_NUM, DEST_CODE, DRE_RS, DRE_IBAN, DRE_QXBAN, DRE_BQE_BIC, DRE_MONTANT, DRE_DEVISE, DRE_REF_ID, DRE_RI, ID_PIECE_JOINTE FROM DEMANDE_REGLEMENT")
+            dtPJ = Lignes(inst, "SE_PJ_SMR", "SELECT ID, NOM_FICHIER FROM SMR")
+            DataGrid1.gvFrame2SMREnAttente.FocusedRowHandle = 0
+            Toolbar1.bbiBarreDOutilSMRSMRsEnAttenteModifier.Links(0).PerformClick()
+            objModifie = Lignes(inst, "SE_SMR", "SELECT DRE_MONTANT FROM DEMANDE_REGLEMENT").Rows(0)(0)
+            m.nbcModulesFrame1.SelectedLink = m.nbi_SmrDestinataires.Links(0)
+            DataGrid1.gvFrame2SMRDestinataires.FocusedRowHandle = 0
+            m.tsmiGCFrame2DRENouveau.PerformClick()
+            m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnAttente.Links(0)
+            intGrille = DataGrid1.gvFrame2SMREnAttente.RowCount
+            DataGrid1.gvFrame2SMREnAttente.FocusedRowHandle = 0
+            m.tsmiGCFrame2DRESupprimer.PerformClick()
+            intGrilleApresSuppression = DataGrid1.gvFrame2SMREnAttente.RowCount
+        Finally
+            m.Close()
+        End Try
+        Return True
+    End Function
 
 End Class

@@ -41,8 +41,8 @@ Partial Public Module Releve
         If drv Is Nothing Then Return 0
         If dtEtat = Nothing Then dtEtat = Now
         Dim bdd As BaseDeDonnees.ListeBDD = AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD
-        Dim strCondition As String = If(blnToutLaRemise AndAlso Not IsDBNull(drv("REDRE_NUM")), "REDRE_NUM = @P4", "ID_DRE = @P4")
-        Dim objCle As Object = If(blnToutLaRemise AndAlso Not IsDBNull(drv("REDRE_NUM")), drv("REDRE_NUM"), drv("ID_DRE"))
+        Dim strCondition As String = If(blnToutLaRemise AndAlso Not IsDBNull(drv("REDRE_NUM")), "REDRE_NUM = @P4", "DRE_NUM = @P4")
+        Dim objCle As Object = If(blnToutLaRemise AndAlso Not IsDBNull(drv("REDRE_NUM")), drv("REDRE_NUM"), drv("DRE_NUM"))
         Dim blnAcceptee As Boolean = strEtat = "ACCEPTE" OrElse strEtat = "ACCEPTE_PARTIEL"
         Dim intLignes As Integer = BaseDeDonnees.ExecuterRequete("UPDATE DEMANDE_REGLEMENT SET ETAT_DRE = @P1, DATE_LAST_ETAT = @P2, DRE_COMMENTAIRE = @P3" & If(blnAcceptee, ", DATE_ACCEPTE = @P5", "") & " WHERE " & strCondition,
                                                                  bdd, False, Nothing, True, -1, If(blnAcceptee, ParametresReleve(strEtat, dtEtat, strCommentaire, objCle, dtEtat), ParametresReleve(strEtat, dtEtat, strCommentaire, objCle)))
@@ -192,8 +192,8 @@ Partial Public Module Releve
                 Dim demandes As DataRowView() = If(IsEmpty(strReference), New DataRowView() {}, BaseDeDonnees.RecupererDonneesBaseMemoire(New Object() {strReference}, New String() {"DRE_REF_ID"}, BaseDeDonnees.ListeBDDMemoire.SMR_DEMANDE_REGLEMENT))
                 Dim blnPaye As Boolean = False
                 If demandes.Length > 0 Then
-                    blnPaye = BaseDeDonnees.ExecuterRequete("UPDATE DEMANDE_REGLEMENT SET ETAT_DRE = 'PAYE', PAYE = True, DATE_PAYE = @P1, MONTANT_PAYE = @P2, DATE_LAST_ETAT = @P3 WHERE ID_DRE = @P4", AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD, False, Nothing, True, -1,
-                                                            ParametresReleve(dtOperation, decMontant, Now, demandes(0)("ID_DRE"))) > 0
+                    blnPaye = BaseDeDonnees.ExecuterRequete("UPDATE DEMANDE_REGLEMENT SET ETAT_DRE = 'PAYE', PAYE = True, DATE_PAYE = @P1, MONTANT_PAYE = @P2, DATE_LAST_ETAT = @P3 WHERE DRE_NUM = @P4", AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD, False, Nothing, True, -1,
+                                                            ParametresReleve(dtOperation, decMontant, Now, demandes(0)("DRE_NUM"))) > 0
                     If blnPaye Then intCompteurNbOpe += 1
                 End If
                 dt.Rows.Add(strReference, strNomDebiteur, strIban, decMontant, dtOperation, demandes.Length > 0)
