@@ -255,4 +255,83 @@ Public Class SEPAmailTests
         Return True
     End Function
 
+    ''' <summary>A request of DURAND waiting, as the request form writes it (its id 1).</summary>
+    Private Shared Sub DemandeDurand(ByVal inst As Installation)
+        Executer(inst, "SE_SMR", "INSERT INTO DEMANDE_REGLEMENT (SOC_CODE, DOD_CODE, DEST_CODE, ID_DEST, DRE_RS, DRE_AD1, DRE_DEST_CODEPAYS, DRE_DEST_MAIL, DRE_AGENCE, ID_BANQUE, DRE_BQE_NOM, DRE_BQE_CODEPAYS, DRE_BQE_BIC, DRE_IBAN, DRE_QXBAN, DRE_MONTANT, DRE_DEVISE, DRE_REF_ID, DRE_RI, MODIF_MONTANT_ACCEPTEE, PAIEMENT_IMMEDIAT) " &
+                 "VALUES (1, 1, 'DURAND', 1, 'DURAND SARL', '3 RUE DU PORT', 'FR', 'compta@durand.fr', 'LYON', 1, 'LA BANQUE POSTALE', 'FR', 'PSSTFRPPXXX', '" & IBAN_DURAND & "', '" & QXBAN_DURAND & "', 1250.5, 'EUR', 'FACT 17', 'FACTURE 17', False, False)")
+    End Sub
+
+    <Fact>
+    Public Sub DemandesEnAttente_PreparerLaRemise_FichierSEPAmailDansRemises_BoiteDEnvoi_Encours()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    ' The account's own SEPAmail address and the name of its remittance file.
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_QXBAN = 'QX21BDFEFRPP000777', DOS_NOMFIC = 'SMR01'")
+                    DestinataireDurand(inst)
+                    DemandeDurand(inst)
+                    Dim strErreur As String = Nothing
+                    Dim strTotal As String = Nothing
+                    Dim intEnAttente As Integer = -1, intEnCours As Integer = -1, intBoite As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPAmailRUBIS = True
+                            modules.Transmission = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepDemandeDeReglement Then
+                                ' The company's only account comes chosen.
+                                Dim frm As FormPrepDemandeDeReglement = DirectCast(f, FormPrepDemandeDeReglement)
+                                strTotal = Text.RegularExpressions.Regex.Replace(frm.lblTotal.Text, "\s", " ")
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnAttente.Links(0)
+                                DataGrid1.gvFrame2SMREnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilSMRSMRsEnAttentePreparerRemise.Links(0).PerformClick()
+                                intEnAttente = DataGrid1.gvFrame2SMREnAttente.RowCount
+                                ' Encours: the remitted requests not yet executed, once their box is clicked.
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnCours.Links(0)
+                                Dim ce As DevExpress.XtraEditors.CheckEdit = Recherche.ceselectionSMREncoursRemisEtNonExecutes
+                                ce.Checked = True
+                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ce.Controls(0), {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                intEnCours = DataGrid1.gvFrame2SMREncours.RowCount
+                                ' Transmission > Boîte d'envoi
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                intBoite = DataGrid1.gvFrame2TransmissionBoiteEnvoi.RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("1 demande de règlement SEPAmail pour un montant de 1 250,50 EUR", strTotal)
+                    ' The SEPAmail file of the account (DOS_NOMFIC and .SMR): from the company's address to the recipient's, the request.
+                    Dim strFichier As String = File.ReadAllText(Path.Combine(inst.Racine, "Remises", "SMR01.SMR"))
+                    Assert.Contains("<MsgTyp>sepamail_message_payment_activation_request_001</MsgTyp>", strFichier)
+                    Assert.Matches("<Rcv>\s*<BIC>PSSTFRPPXXX</BIC>\s*<IBAN>" & QXBAN_DURAND & "</IBAN>", strFichier)
+                    Assert.Matches("<Dbtr>\s*<Nm>DURAND SARL</Nm>", strFichier)
+                    Assert.Contains("<EndToEndId>FACT 17                      000001</EndToEndId>", strFichier)
+                    Assert.Contains("<InstdAmt Ccy=""EUR"">1250.5</InstdAmt>", strFichier)
+                    Assert.Matches("<Cdtr>\s*<Nm>SOCIETE ESSAI</Nm>", strFichier)
+                    Assert.Contains("<Ustrd>FACTURE 17</Ustrd>", strFichier)
+                    ' The remittance and its request, which left the waiting ones for Encours.
+                    Dim drRemise As DataRow = Lignes(inst, "SE_SMR", "SELECT REDRE_NUM, DOS_CODE, REDRE_EXPIRATION FROM REMISE_DRE").Rows.Cast(Of DataRow).Single()
+                    Assert.Equal({"1", "1"}, {CStr(drRemise(0)), CStr(drRemise(1))})
+                    Assert.Equal({"1", "SMR"}, Lignes(inst, "SE_SMR", "SELECT REDRE_NUM, CODE_OPE FROM DEMANDE_REGLEMENT").Rows(0).ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                    Assert.Equal(0, intEnAttente)
+                    Assert.Equal(1, intEnCours)
+                    Assert.Equal(1, intBoite)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
