@@ -334,4 +334,75 @@ Public Class SEPAmailTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApercusAvantImpression_RapportsDesNoeudsDuModule()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    DestinataireDurand(inst)
+                    DemandeDurand(inst)
+                    ' A second request, remitted on 2 December and refused by the recipient.
+                    DemandeDurand(inst)
+                    Executer(inst, "SE_SMR", "INSERT INTO REMISE_DRE (SOC_CODE, DOS_CODE, REDRE_REF_ID, REDRE_CREATION, REDRE_DATE, REDRE_AGENCE, REDRE_IBAN) VALUES (1, 1, 'REMISE 1', #2026-12-01#, #2026-12-02#, 'PARIS', 'FR7630004001230001234567843')",
+                             "UPDATE DEMANDE_REGLEMENT SET REDRE_NUM = 1, DRE_EXECUTION = #2026-12-02#, CODE_OPE = 'SMR', ETAT_DRE = 'REFUSE', DRE_REF_ID = 'FACT 16' WHERE DRE_NUM = 2")
+                    Dim strErreur As String = Nothing
+                    Dim strBouton As String = Nothing
+                    Dim apercus As New Dictionary(Of String, String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The preview window is kept for the next one: asked again when shown again.
+                                apercus(strBouton) = Text.RegularExpressions.Regex.Replace(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText, "\s+", " ")
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' Each node's preview, of the whole list or of the selected line.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                For Each etape In {Tuple.Create(m.nbi_SmrEnAttente, CType(Toolbar1.bbiBarreDOutilSMRSMRsEnAttenteApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SmrEnAttente, CType(Toolbar1.bbiBarreDOutilSMRSMRsEnAttenteApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SmrDestinataires, CType(Toolbar1.bbiBarreDOutilSMRBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SmrEnCours, CType(Toolbar1.bbiBarreDOutilSMREnCoursApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SmrHistorique, CType(Toolbar1.bbiBarreDOutilSMRHistoriqueApercuAvantImpression, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SmrSuiviFlux, CType(Toolbar1.bbiBarreDOutilSMRSuiviDeFluxApercuAvantImpressionTout, DevExpress.XtraBars.BarItem))}
+                                    m.nbcModulesFrame1.SelectedLink = etape.Item1.Links(0)
+                                    DataGrid1.DatagridRecupererView().FocusedRowHandle = 0
+                                    DataGrid1.DatagridRecupererView().SelectRow(0)
+                                    strBouton = etape.Item2.Name.Substring("bbiBarreDOutilSMR".Length)
+                                    etape.Item2.Links(0).PerformClick()
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(6, apercus.Count)
+                    ' XR_SMR_DREStockListe, XR_SMR_DREStockDetail
+                    Assert.Contains("Liste des demandes de règlements en attente SEPAmail", apercus("SMRsEnAttenteApercuAvantImpressionTout"))
+                    Assert.Contains("DURAND DURAND SARL LA BANQUE POSTALE FACT 17 1 250,50 FR QX09PSSTFRPP000123 FACTURE 17", apercus("SMRsEnAttenteApercuAvantImpressionTout"))
+                    Assert.Contains("Détail de la demande de règlement SEPAmail", apercus("SMRsEnAttenteApercuAvantImpressionElementSelectionne"))
+                    Assert.Contains("IBAN / QXBAN : QX09PSSTFRPP000123 Demande de règlement Montant : 1 250,50 EUR", apercus("SMRsEnAttenteApercuAvantImpressionElementSelectionne"))
+                    ' XR_SMR_DestinatairesListe
+                    Assert.Contains("Liste des destinataires de demande de règlement SEPAmail", apercus("BeneficiairesApercuAvantImpressionTout"))
+                    Assert.Contains("DURAND DURAND SARL FR LYON LA BANQUE POSTALE PSSTFRPPXXX QX09PSSTFRPP000123", apercus("BeneficiairesApercuAvantImpressionTout"))
+                    ' XR_SMR_EnCours
+                    Assert.Contains("Détail de l'encours des demandes de règlement", apercus("EnCoursApercuAvantImpressionTout"))
+                    Assert.Contains("1 250,50 EUR DURAND DURAND SARL LA BANQUE POSTALE FACT 17", apercus("EnCoursApercuAvantImpressionTout"))
+                    ' XR_SMR_BordereauRemise
+                    Assert.Contains("Bordereau de remise en banque de SEPAmail télétransmis", apercus("HistoriqueApercuAvantImpression"))
+                    Assert.Contains("Date d'exécution : 02/12/2026 Référence remise : REMISE 1 Nombre d'opération : 1 Montant de la remise (EUR) : 1 250,50", apercus("HistoriqueApercuAvantImpression"))
+                    ' XR_SMR_SuiviFlux
+                    Assert.Contains("Suivi des demandes de règlement SEPAmail", apercus("SuiviDeFluxApercuAvantImpressionTout"))
+                    Assert.Contains("DURAND Refusée 1 250,50 EUR - FACT 16 non QX09PSSTFRPP000123 02/12/2026", apercus("SuiviDeFluxApercuAvantImpressionTout"))
+                End Using
+            End Sub)
+    End Sub
+
 End Class
