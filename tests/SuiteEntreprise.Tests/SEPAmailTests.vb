@@ -405,4 +405,58 @@ Public Class SEPAmailTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SuiviDesFlux_DemandeRefuseeRepresentee_RevientEnAttente()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    DestinataireDurand(inst)
+                    ' The request, remitted on 2 December, refused by the recipient, its refusal in the history.
+                    DemandeDurand(inst)
+                    Executer(inst, "SE_SMR", "INSERT INTO REMISE_DRE (SOC_CODE, DOS_CODE, REDRE_REF_ID, REDRE_CREATION, REDRE_DATE, REDRE_AGENCE, REDRE_IBAN) VALUES (1, 1, 'REMISE 1', #2026-12-01#, #2026-12-02#, 'PARIS', 'FR7630004001230001234567843')",
+                             "UPDATE DEMANDE_REGLEMENT SET REDRE_NUM = 1, DRE_EXECUTION = #2026-12-02#, CODE_OPE = 'SMR', ETAT_DRE = 'REFUSE', MSGID = 'MSG1', MSVID = 'MSV1' WHERE DRE_NUM = 1",
+                             "INSERT INTO HISTO_DRE (DRE_NUM, DATE_INFO, LIBELLE_INFO, TYPE_INFO) VALUES (1, #2026-12-03#, 'Refusée', 'REFUSE')")
+                    Dim strErreur As String = Nothing
+                    Dim strEtat As String = Nothing
+                    Dim intSuivi As Integer = -1, intEnAttente As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then
+                                ' Yes to the re-presentation.
+                                f.DialogResult = If(Repondeur.TexteMessage(f).Contains("relancer"), DialogResult.Yes, DialogResult.OK)
+                                Return True
+                            End If
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrSuiviFlux.Links(0)
+                                strEtat = CStr(DataGrid1.gvFrame2SMR_SuiviFlux.GetDataRow(0)("ETAT_DRE_TXT"))
+                                DataGrid1.gvFrame2SMR_SuiviFlux.FocusedRowHandle = 0
+                                DataGrid1.gvFrame2SMR_SuiviFlux.SelectRow(0)
+                                Toolbar1.bbiBarreDOutilSMRSuiviDeFluxRepresenterDRE.Links(0).PerformClick()
+                                intSuivi = DataGrid1.gvFrame2SMR_SuiviFlux.RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnAttente.Links(0)
+                                intEnAttente = DataGrid1.gvFrame2SMREnAttente.RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("Refusée", strEtat)
+                    Assert.Contains("Voulez-vous relancer les 1 demandes de règlement sélectionnées ?", r.Messages)
+                    Assert.Contains("1 demande(s) de règlement représentée(s).", r.Messages)
+                    ' Out of its remittance, waiting again, its history cleared.
+                    Assert.Equal(0, intSuivi)
+                    Assert.Equal(1, intEnAttente)
+                    Assert.Equal({"", "EN_ATTENTE", "", ""}, Lignes(inst, "SE_SMR", "SELECT REDRE_NUM, ETAT_DRE, DRE_EXECUTION, MSVID FROM DEMANDE_REGLEMENT").Rows(0).ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                    Assert.Equal(0, Lignes(inst, "SE_SMR", "SELECT * FROM HISTO_DRE").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
