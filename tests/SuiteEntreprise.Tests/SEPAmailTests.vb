@@ -1,0 +1,462 @@
+''' <summary>
+''' The SEPAmail payment requests (RUBIS): recipients, payment requests, the request file, the
+''' SEPAmail returns and the nodes' print previews, each reached from the main window.
+''' </summary>
+Public Class SEPAmailTests
+
+    Private Const IBAN_DURAND As String = "FR1420041010050500013M02606"
+    ''' <summary>The SEPAmail address of the recipient (QXBAN): "QX", its key, the BIC of its bank, its number there.</summary>
+    Private Const QXBAN_DURAND As String = "QX09PSSTFRPP000123"
+
+    ''' <summary>The company's account open to the SEPAmail requests.</summary>
+    Private Shared Sub CompteSEPAmail(ByVal inst As Installation)
+        inst.AjouterCompte("SMR")
+    End Sub
+
+    ''' <summary>The recipient DURAND of the company, its account and bank, as the recipient form writes them.</summary>
+    Private Shared Sub DestinataireDurand(ByVal inst As Installation)
+        Executer(inst, "SE_SMR",
+            "INSERT INTO BANQUE (BQE_NOM, BQE_BIC, BQE_CODEPAYS) VALUES ('LA BANQUE POSTALE', 'PSSTFRPPXXX', 'FR')",
+            "INSERT INTO DESTINATAIRE (DEST_CODE, DEST_RS, DEST_AD1, DEST_CODEPAYS, DEST_MAIL) VALUES ('DURAND', 'DURAND SARL', '3 RUE DU PORT', 'FR', 'compta@durand.fr')",
+            "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_IBAN, DOD_QXBAN, ID_BANQUE, DOD_AGENCE) VALUES (1, '" & IBAN_DURAND & "', '" & QXBAN_DURAND & "', 1, 'LYON')",
+            "INSERT INTO SOCIETE_DESTINATAIRE (SOC_CODE, ID_DEST) VALUES (1, 1)")
+    End Sub
+
+    Private Shared Function Connexion(ByVal inst As Installation, ByVal strBase As String) As OleDbConnection
+        Dim cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase & ".accdb"))
+        cnx.Open()
+        Return cnx
+    End Function
+
+    Private Shared Sub Executer(ByVal inst As Installation, ByVal strBase As String, ParamArray strRequetes As String())
+        Using cnx As OleDbConnection = Connexion(inst, strBase)
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                For Each strRequete As String In strRequetes
+                    cmd.CommandText = strRequete
+                    Assert.Equal(1, cmd.ExecuteNonQuery())
+                Next
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Lignes(ByVal inst As Installation, ByVal strBase As String, ByVal strRequete As String) As DataTable
+        Dim dt As New DataTable
+        Using cnx As OleDbConnection = Connexion(inst, strBase)
+            Using da As New OleDbDataAdapter(strRequete, cnx)
+                da.Fill(dt)
+            End Using
+        End Using
+        Return dt
+    End Function
+
+    ''' <summary>The boxes of an IBAN, in their order: country, key, then groups of four.</summary>
+    Private Shared Sub SaisirIban(ByVal cases As Control(), ByVal strIban As String)
+        Dim i As Integer = 0
+        For Each c As Control In cases
+            Dim intLongueur As Integer = If(i < 2, 2, 4)
+            c.Text = If(strIban.Length > 0, strIban.Substring(0, Math.Min(intLongueur, strIban.Length)), "")
+            strIban = strIban.Substring(Math.Min(intLongueur, strIban.Length))
+            i += 1
+        Next
+    End Sub
+
+    ''' <summary>A message box: Yes to a deletion, No to the other questions (and the notices close).</summary>
+    Private Shared Function RepondreMessage(ByVal f As Form) As Boolean
+        f.DialogResult = If(Repondeur.TexteMessage(f).Contains("supprimer"), DialogResult.Yes, DialogResult.No)
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub Destinataires_IbanFauxRefuse_PuisNouveauAvecAdresseSEPAmail_ModifieSupprime()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    Dim strErreur As String = Nothing
+                    Dim intFormulaires As Integer = 0
+                    Dim intApresRefus As Integer = -1
+                    Dim dtCree As DataTable = Nothing, dtModifie As DataTable = Nothing
+                    Dim intLignesApresSuppression As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormDestinataireSMR Then
+                                Dim frm As FormDestinataireSMR = DirectCast(f, FormDestinataireSMR)
+                                Dim cases As Control() = {frm.txtIban1, frm.txtIban2, frm.txtIban3, frm.txtIban4, frm.txtIban5, frm.txtIban6, frm.txtIban7, frm.txtIban8}
+                                intFormulaires += 1
+                                If intFormulaires = 1 Then
+                                    ' The BIC names the account; the SEPAmail address after the "QX" the form gives.
+                                    frm.cbosCodeDest.Text = "DURAND"
+                                    frm.txtRaisonSociale.Text = "DURAND SARL"
+                                    frm.txtAdresse1.Text = "3 RUE DU PORT"
+                                    frm.cboCodePays.SelectedValue = "FR"
+                                    frm.txtCodeBic.Text = "PSSTFRPPXXX"
+                                    frm.cbosCompte.Text = "LYON"
+                                    frm.txtQXBANCle.Text = QXBAN_DURAND.Substring(2, 2)
+                                    frm.txtQXBANBIC.Text = QXBAN_DURAND.Substring(4, 8)
+                                    frm.txtQXBANIdentifiantInterneBIC.Text = QXBAN_DURAND.Substring(12)
+                                    ' A wrong key (15 for 14): refused, nothing written.
+                                    SaisirIban(cases, "FR15" & IBAN_DURAND.Substring(4))
+                                    frm.btnEnregistrer.PerformClick()
+                                    intApresRefus = Lignes(inst, "SE_SMR", "SELECT * FROM DESTINATAIRE").Rows.Count
+                                    SaisirIban(cases, IBAN_DURAND)
+                                Else
+                                    frm.txtRaisonSociale.Text = "DURAND ET FILS"
+                                End If
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user opens the recipients, clicks New, then modifies and deletes the one made.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrDestinataires.Links(0)
+                                Toolbar1.bbiBarreDOutilSMRBeneficiairesNouveau.Links(0).PerformClick()
+                                dtCree = Lignes(inst, "SE_SMR", "SELECT DEST_CODE, DEST_RS, DEST_AD1, DEST_CODEPAYS, DOD_AGENCE, DOD_IBAN, DOD_QXBAN, BQE_BIC, SOC_CODE " &
+                                    "FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, BANQUE, SOCIETE_DESTINATAIRE WHERE DOMICILIATION_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST " &
+                                    "AND BANQUE.ID_BANQUE = DOMICILIATION_DESTINATAIRE.ID_BANQUE AND SOCIETE_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST")
+                                ' The search of the saved form lists the recipients of a group only: the node clicked again lists them all.
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnAttente.Links(0)
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrDestinataires.Links(0)
+                                DataGrid1.gvFrame2SMRDestinataires.FocusedRowHandle = 0
+                                Toolbar1.bbiBarreDOutilSMRBeneficiairesModifier.Links(0).PerformClick()
+                                dtModifie = Lignes(inst, "SE_SMR", "SELECT DEST_CODE, DEST_RS FROM DESTINATAIRE")
+                                Toolbar1.bciBarreDOutilSMRBeneficiairesSupprimerBeneficiaire.Links(0).PerformClick()
+                                intLignesApresSuppression = DataGrid1.gvFrame2SMRDestinataires.RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(2, intFormulaires)
+                    Assert.Contains("L'IBAN saisi n'est pas valide : vérifiez sa clé et sa longueur.", r.Messages)
+                    Assert.Equal(0, intApresRefus)
+                    Assert.Equal({"DURAND", "DURAND SARL", "3 RUE DU PORT", "FR", "LYON", IBAN_DURAND, QXBAN_DURAND, "PSSTFRPPXXX", "1"},
+                                 dtCree.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) o.ToString()).ToArray())
+                    Assert.Equal("DURAND ET FILS", CStr(dtModifie.Rows.Cast(Of DataRow).Single()("DEST_RS")))
+                    Assert.Contains("Voulez-vous supprimer ce destinataire ?", r.Messages)
+                    Assert.Equal(0, intLignesApresSuppression)
+                    Assert.Equal(0, Lignes(inst, "SE_SMR", "SELECT * FROM DESTINATAIRE").Rows.Count)
+                    Assert.Equal(0, Lignes(inst, "SE_SMR", "SELECT * FROM DOMICILIATION_DESTINATAIRE").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>The company's folder of invoices, holding the one the requests attach.</summary>
+    Private Shared Function DossierPiecesJointes(ByVal inst As Installation) As String
+        Dim strPJ As String = Path.Combine(inst.Racine, "PJ")
+        Directory.CreateDirectory(strPJ)
+        File.WriteAllText(Path.Combine(strPJ, "facture 17.pdf"), "%PDF-1.4" & vbLf & "1 0 obj << >> endobj" & vbLf & "%%EOF" & vbLf)
+        Return strPJ
+    End Function
+
+    <Fact>
+    Public Sub DemandesEnAttente_NouvelleAvecPieceJointe_ReferenceVideRefusee_Modifiee_NouvelleEtSupprimeeParLeMenuDeLaGrille()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    DestinataireDurand(inst)
+                    Dim strPJ As String = DossierPiecesJointes(inst)
+                    Dim strErreur As String = Nothing
+                    Dim intFormulaires As Integer = 0
+                    Dim intApresRefus As Integer = -1
+                    Dim strDestinataireMenu As String = Nothing
+                    Dim dtCree As DataTable = Nothing, dtPJ As DataTable = Nothing
+                    Dim objModifie As Object = Nothing
+                    Dim intGrille, intGrilleApresSuppression As Integer
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot FormDemandeDeReglement Then Return TypeOf f Is Mainform AndAlso DemandesEnAttente(inst, DirectCast(f, Mainform), dtCree, dtPJ, objModifie, intGrille, intGrilleApresSuppression)
+                            Dim frm As FormDemandeDeReglement = DirectCast(f, FormDemandeDeReglement)
+                            intFormulaires += 1
+                            If intFormulaires = 1 Then
+                                ' The recipient chosen fills its account and bank; the invoice attached from its folder.
+                                frm.cbosCodeDest.SelectedValue = 1
+                                frm.txtMontant.getTextbox().Text = "1250,50"
+                                frm.txtMotif1.Text = "FACTURE 17"
+                                frm.XtraTabControl1.SelectedTabPage = frm.XTPPJ
+                                frm.TextEditCurrentPath.Text = strPJ
+                                frm.sbRefresh.PerformClick()
+                                frm.lvBrowse.Items(0).Selected = True
+                                frm.sbSelectionner.PerformClick()
+                                ' Without its reference: refused, nothing written.
+                                frm.btnEnregistrer.PerformClick()
+                                intApresRefus = Lignes(inst, "SE_SMR", "SELECT * FROM DEMANDE_REGLEMENT").Rows.Count
+                                frm.txtReferencePaiement.Text = "FACT 17"
+                                frm.btnEnregistrer.PerformClick()
+                            ElseIf intFormulaires = 2 Then
+                                frm.txtMontant.getTextbox().Text = "980"
+                                frm.btnEnregistrerModif.PerformClick()
+                            Else
+                                ' From the recipient's line: the form opens on that recipient.
+                                strDestinataireMenu = frm.cbosCodeDest.Text
+                                frm.txtMontant.getTextbox().Text = "75"
+                                frm.txtReferencePaiement.Text = "FACT 18"
+                                frm.btnEnregistrer.PerformClick()
+                            End If
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(3, intFormulaires)
+                    Assert.Contains("Veuillez saisir la référence.", r.Messages)
+                    Assert.Equal(0, intApresRefus)
+                    Assert.Equal({"1", "DURAND", "DURAND SARL", IBAN_DURAND, QXBAN_DURAND, "PSSTFRPPXXX", "1250,5", "EUR", "FACT 17", "FACTURE 17", "1"},
+                                 dtCree.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                    Assert.Equal({"1", "facture 17.pdf"}, dtPJ.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                    Assert.Equal(980.0, CDbl(objModifie))
+                    Assert.Equal("DURAND", strDestinataireMenu)
+                    Assert.Equal(2, intGrille)
+                    Assert.Contains("Voulez-vous supprimer les demandes de règlement sélectionnées (1) ?", r.Messages)
+                    Assert.Equal(1, intGrilleApresSuppression)
+                    ' The first request and its attachment gone; the one made from the menu stays.
+                    Assert.Equal({"75", "FACT 18"}, Lignes(inst, "SE_SMR", "SELECT DRE_MONTANT, DRE_REF_ID FROM DEMANDE_REGLEMENT").Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                    Assert.Equal(0, Lignes(inst, "SE_PJ_SMR", "SELECT * FROM SMR").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The user's steps on the waiting requests: one new from the toolbar, modified, one new from the
+    ''' recipients grid's menu, the first deleted from the waiting requests grid's menu.
+    ''' </summary>
+    Private Shared Function DemandesEnAttente(ByVal inst As Installation, ByVal m As Mainform, ByRef dtCree As DataTable, ByRef dtPJ As DataTable,
+                                              ByRef objModifie As Object, ByRef intGrille As Integer, ByRef intGrilleApresSuppression As Integer) As Boolean
+        Try
+            ' The made-up bank's BIC is in no SEPA list here: the general setting lets a request keep it.
+            Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "bpeuro.ini"))
+            ini.EcrireINI("GENERAL", "EmpecherSaisieBicIncoherent", "False")
+            m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+            m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnAttente.Links(0)
+            Toolbar1.bbiBarreDOutilSMRSMRsEnAttenteNouveau.Links(0).PerformClick()
+            dtCree = Lignes(inst, "SE_SMR", "SELECT DRE_NUM, DEST_CODE, DRE_RS, DRE_IBAN, DRE_QXBAN, DRE_BQE_BIC, DRE_MONTANT, DRE_DEVISE, DRE_REF_ID, DRE_RI, ID_PIECE_JOINTE FROM DEMANDE_REGLEMENT")
+            dtPJ = Lignes(inst, "SE_PJ_SMR", "SELECT ID, NOM_FICHIER FROM SMR")
+            DataGrid1.gvFrame2SMREnAttente.FocusedRowHandle = 0
+            Toolbar1.bbiBarreDOutilSMRSMRsEnAttenteModifier.Links(0).PerformClick()
+            objModifie = Lignes(inst, "SE_SMR", "SELECT DRE_MONTANT FROM DEMANDE_REGLEMENT").Rows(0)(0)
+            m.nbcModulesFrame1.SelectedLink = m.nbi_SmrDestinataires.Links(0)
+            DataGrid1.gvFrame2SMRDestinataires.FocusedRowHandle = 0
+            m.tsmiGCFrame2DRENouveau.PerformClick()
+            m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnAttente.Links(0)
+            intGrille = DataGrid1.gvFrame2SMREnAttente.RowCount
+            DataGrid1.gvFrame2SMREnAttente.FocusedRowHandle = 0
+            m.tsmiGCFrame2DRESupprimer.PerformClick()
+            intGrilleApresSuppression = DataGrid1.gvFrame2SMREnAttente.RowCount
+        Finally
+            m.Close()
+        End Try
+        Return True
+    End Function
+
+    ''' <summary>A request of DURAND waiting, as the request form writes it (its id 1).</summary>
+    Private Shared Sub DemandeDurand(ByVal inst As Installation)
+        Executer(inst, "SE_SMR", "INSERT INTO DEMANDE_REGLEMENT (SOC_CODE, DOD_CODE, DEST_CODE, ID_DEST, DRE_RS, DRE_AD1, DRE_DEST_CODEPAYS, DRE_DEST_MAIL, DRE_AGENCE, ID_BANQUE, DRE_BQE_NOM, DRE_BQE_CODEPAYS, DRE_BQE_BIC, DRE_IBAN, DRE_QXBAN, DRE_MONTANT, DRE_DEVISE, DRE_REF_ID, DRE_RI, MODIF_MONTANT_ACCEPTEE, PAIEMENT_IMMEDIAT) " &
+                 "VALUES (1, 1, 'DURAND', 1, 'DURAND SARL', '3 RUE DU PORT', 'FR', 'compta@durand.fr', 'LYON', 1, 'LA BANQUE POSTALE', 'FR', 'PSSTFRPPXXX', '" & IBAN_DURAND & "', '" & QXBAN_DURAND & "', 1250.5, 'EUR', 'FACT 17', 'FACTURE 17', False, False)")
+    End Sub
+
+    <Fact>
+    Public Sub DemandesEnAttente_PreparerLaRemise_FichierSEPAmailDansRemises_BoiteDEnvoi_Encours()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    ' The account's own SEPAmail address and the name of its remittance file.
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_QXBAN = 'QX21BDFEFRPP000777', DOS_NOMFIC = 'SMR01'")
+                    DestinataireDurand(inst)
+                    DemandeDurand(inst)
+                    Dim strErreur As String = Nothing
+                    Dim strTotal As String = Nothing
+                    Dim intEnAttente As Integer = -1, intEnCours As Integer = -1, intBoite As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPAmailRUBIS = True
+                            modules.Transmission = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepDemandeDeReglement Then
+                                ' The company's only account comes chosen.
+                                Dim frm As FormPrepDemandeDeReglement = DirectCast(f, FormPrepDemandeDeReglement)
+                                strTotal = Text.RegularExpressions.Regex.Replace(frm.lblTotal.Text, "\s", " ")
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnAttente.Links(0)
+                                DataGrid1.gvFrame2SMREnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilSMRSMRsEnAttentePreparerRemise.Links(0).PerformClick()
+                                intEnAttente = DataGrid1.gvFrame2SMREnAttente.RowCount
+                                ' Encours: the remitted requests not yet executed, once their box is clicked.
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnCours.Links(0)
+                                Dim ce As DevExpress.XtraEditors.CheckEdit = Recherche.ceselectionSMREncoursRemisEtNonExecutes
+                                ce.Checked = True
+                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ce.Controls(0), {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                intEnCours = DataGrid1.gvFrame2SMREncours.RowCount
+                                ' Transmission > Boîte d'envoi
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                intBoite = DataGrid1.gvFrame2TransmissionBoiteEnvoi.RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("1 demande de règlement SEPAmail pour un montant de 1 250,50 EUR", strTotal)
+                    ' The SEPAmail file of the account (DOS_NOMFIC and .SMR): from the company's address to the recipient's, the request.
+                    Dim strFichier As String = File.ReadAllText(Path.Combine(inst.Racine, "Remises", "SMR01.SMR"))
+                    Assert.Contains("<MsgTyp>sepamail_message_payment_activation_request_001</MsgTyp>", strFichier)
+                    Assert.Matches("<Rcv>\s*<BIC>PSSTFRPPXXX</BIC>\s*<IBAN>" & QXBAN_DURAND & "</IBAN>", strFichier)
+                    Assert.Matches("<Dbtr>\s*<Nm>DURAND SARL</Nm>", strFichier)
+                    Assert.Contains("<EndToEndId>FACT 17                      000001</EndToEndId>", strFichier)
+                    Assert.Contains("<InstdAmt Ccy=""EUR"">1250.5</InstdAmt>", strFichier)
+                    Assert.Matches("<Cdtr>\s*<Nm>SOCIETE ESSAI</Nm>", strFichier)
+                    Assert.Contains("<Ustrd>FACTURE 17</Ustrd>", strFichier)
+                    ' The remittance and its request, which left the waiting ones for Encours.
+                    Dim drRemise As DataRow = Lignes(inst, "SE_SMR", "SELECT REDRE_NUM, DOS_CODE, REDRE_EXPIRATION FROM REMISE_DRE").Rows.Cast(Of DataRow).Single()
+                    Assert.Equal({"1", "1"}, {CStr(drRemise(0)), CStr(drRemise(1))})
+                    Assert.Equal({"1", "SMR"}, Lignes(inst, "SE_SMR", "SELECT REDRE_NUM, CODE_OPE FROM DEMANDE_REGLEMENT").Rows(0).ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                    Assert.Equal(0, intEnAttente)
+                    Assert.Equal(1, intEnCours)
+                    Assert.Equal(1, intBoite)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ApercusAvantImpression_RapportsDesNoeudsDuModule()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    DestinataireDurand(inst)
+                    DemandeDurand(inst)
+                    ' A second request, remitted on 2 December and refused by the recipient.
+                    DemandeDurand(inst)
+                    Executer(inst, "SE_SMR", "INSERT INTO REMISE_DRE (SOC_CODE, DOS_CODE, REDRE_REF_ID, REDRE_CREATION, REDRE_DATE, REDRE_AGENCE, REDRE_IBAN) VALUES (1, 1, 'REMISE 1', #2026-12-01#, #2026-12-02#, 'PARIS', 'FR7630004001230001234567843')",
+                             "UPDATE DEMANDE_REGLEMENT SET REDRE_NUM = 1, DRE_EXECUTION = #2026-12-02#, CODE_OPE = 'SMR', ETAT_DRE = 'REFUSE', DRE_REF_ID = 'FACT 16' WHERE DRE_NUM = 2")
+                    Dim strErreur As String = Nothing
+                    Dim strBouton As String = Nothing
+                    Dim apercus As New Dictionary(Of String, String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The preview window is kept for the next one: asked again when shown again.
+                                apercus(strBouton) = Text.RegularExpressions.Regex.Replace(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText, "\s+", " ")
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' Each node's preview, of the whole list or of the selected line.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                For Each etape In {Tuple.Create(m.nbi_SmrEnAttente, CType(Toolbar1.bbiBarreDOutilSMRSMRsEnAttenteApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SmrEnAttente, CType(Toolbar1.bbiBarreDOutilSMRSMRsEnAttenteApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SmrDestinataires, CType(Toolbar1.bbiBarreDOutilSMRBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SmrEnCours, CType(Toolbar1.bbiBarreDOutilSMREnCoursApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SmrHistorique, CType(Toolbar1.bbiBarreDOutilSMRHistoriqueApercuAvantImpression, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_SmrSuiviFlux, CType(Toolbar1.bbiBarreDOutilSMRSuiviDeFluxApercuAvantImpressionTout, DevExpress.XtraBars.BarItem))}
+                                    m.nbcModulesFrame1.SelectedLink = etape.Item1.Links(0)
+                                    DataGrid1.DatagridRecupererView().FocusedRowHandle = 0
+                                    DataGrid1.DatagridRecupererView().SelectRow(0)
+                                    strBouton = etape.Item2.Name.Substring("bbiBarreDOutilSMR".Length)
+                                    etape.Item2.Links(0).PerformClick()
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(6, apercus.Count)
+                    ' XR_SMR_DREStockListe, XR_SMR_DREStockDetail
+                    Assert.Contains("Liste des demandes de règlements en attente SEPAmail", apercus("SMRsEnAttenteApercuAvantImpressionTout"))
+                    Assert.Contains("DURAND DURAND SARL LA BANQUE POSTALE FACT 17 1 250,50 FR QX09PSSTFRPP000123 FACTURE 17", apercus("SMRsEnAttenteApercuAvantImpressionTout"))
+                    Assert.Contains("Détail de la demande de règlement SEPAmail", apercus("SMRsEnAttenteApercuAvantImpressionElementSelectionne"))
+                    Assert.Contains("IBAN / QXBAN : QX09PSSTFRPP000123 Demande de règlement Montant : 1 250,50 EUR", apercus("SMRsEnAttenteApercuAvantImpressionElementSelectionne"))
+                    ' XR_SMR_DestinatairesListe
+                    Assert.Contains("Liste des destinataires de demande de règlement SEPAmail", apercus("BeneficiairesApercuAvantImpressionTout"))
+                    Assert.Contains("DURAND DURAND SARL FR LYON LA BANQUE POSTALE PSSTFRPPXXX QX09PSSTFRPP000123", apercus("BeneficiairesApercuAvantImpressionTout"))
+                    ' XR_SMR_EnCours
+                    Assert.Contains("Détail de l'encours des demandes de règlement", apercus("EnCoursApercuAvantImpressionTout"))
+                    Assert.Contains("1 250,50 EUR DURAND DURAND SARL LA BANQUE POSTALE FACT 17", apercus("EnCoursApercuAvantImpressionTout"))
+                    ' XR_SMR_BordereauRemise
+                    Assert.Contains("Bordereau de remise en banque de SEPAmail télétransmis", apercus("HistoriqueApercuAvantImpression"))
+                    Assert.Contains("Date d'exécution : 02/12/2026 Référence remise : REMISE 1 Nombre d'opération : 1 Montant de la remise (EUR) : 1 250,50", apercus("HistoriqueApercuAvantImpression"))
+                    ' XR_SMR_SuiviFlux
+                    Assert.Contains("Suivi des demandes de règlement SEPAmail", apercus("SuiviDeFluxApercuAvantImpressionTout"))
+                    Assert.Contains("DURAND Refusée 1 250,50 EUR - FACT 16 non QX09PSSTFRPP000123 02/12/2026", apercus("SuiviDeFluxApercuAvantImpressionTout"))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SuiviDesFlux_DemandeRefuseeRepresentee_RevientEnAttente()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    DestinataireDurand(inst)
+                    ' The request, remitted on 2 December, refused by the recipient, its refusal in the history.
+                    DemandeDurand(inst)
+                    Executer(inst, "SE_SMR", "INSERT INTO REMISE_DRE (SOC_CODE, DOS_CODE, REDRE_REF_ID, REDRE_CREATION, REDRE_DATE, REDRE_AGENCE, REDRE_IBAN) VALUES (1, 1, 'REMISE 1', #2026-12-01#, #2026-12-02#, 'PARIS', 'FR7630004001230001234567843')",
+                             "UPDATE DEMANDE_REGLEMENT SET REDRE_NUM = 1, DRE_EXECUTION = #2026-12-02#, CODE_OPE = 'SMR', ETAT_DRE = 'REFUSE', MSGID = 'MSG1', MSVID = 'MSV1' WHERE DRE_NUM = 1",
+                             "INSERT INTO HISTO_DRE (DRE_NUM, DATE_INFO, LIBELLE_INFO, TYPE_INFO) VALUES (1, #2026-12-03#, 'Refusée', 'REFUSE')")
+                    Dim strErreur As String = Nothing
+                    Dim strEtat As String = Nothing
+                    Dim intSuivi As Integer = -1, intEnAttente As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then
+                                ' Yes to the re-presentation.
+                                f.DialogResult = If(Repondeur.TexteMessage(f).Contains("relancer"), DialogResult.Yes, DialogResult.OK)
+                                Return True
+                            End If
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrSuiviFlux.Links(0)
+                                strEtat = CStr(DataGrid1.gvFrame2SMR_SuiviFlux.GetDataRow(0)("ETAT_DRE_TXT"))
+                                DataGrid1.gvFrame2SMR_SuiviFlux.FocusedRowHandle = 0
+                                DataGrid1.gvFrame2SMR_SuiviFlux.SelectRow(0)
+                                Toolbar1.bbiBarreDOutilSMRSuiviDeFluxRepresenterDRE.Links(0).PerformClick()
+                                intSuivi = DataGrid1.gvFrame2SMR_SuiviFlux.RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnAttente.Links(0)
+                                intEnAttente = DataGrid1.gvFrame2SMREnAttente.RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("Refusée", strEtat)
+                    Assert.Contains("Voulez-vous relancer les 1 demandes de règlement sélectionnées ?", r.Messages)
+                    Assert.Contains("1 demande(s) de règlement représentée(s).", r.Messages)
+                    ' Out of its remittance, waiting again, its history cleared.
+                    Assert.Equal(0, intSuivi)
+                    Assert.Equal(1, intEnAttente)
+                    Assert.Equal({"", "EN_ATTENTE", "", ""}, Lignes(inst, "SE_SMR", "SELECT REDRE_NUM, ETAT_DRE, DRE_EXECUTION, MSVID FROM DEMANDE_REGLEMENT").Rows(0).ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                    Assert.Equal(0, Lignes(inst, "SE_SMR", "SELECT * FROM HISTO_DRE").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+End Class
