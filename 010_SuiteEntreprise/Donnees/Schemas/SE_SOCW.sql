@@ -50,3 +50,5 @@ CREATE TABLE RESTRICTION_COMPTE_PROFIL (PROFIL_SE TEXT(255), SOC_CODE LONG, DOS_
 -- 010 (FormPersonnalisation and the SEPA mandate forms XR_SDD_Mandat*, XR_B2B_Mandat*): the company's logo (Base64) and text printed on its mandates.
 ALTER TABLE SOCIETE ADD COLUMN LOGO MEMO;
 ALTER TABLE SOCIETE ADD COLUMN TEXTE MEMO;
+-- 010 (SEPAmail RUBIS): the account's SEPAmail address (QXBAN), which the account forms write and the payment requests' remittance reads.
+ALTER TABLE DOMICILIATION_SOCIETE ADD COLUMN DOS_QXBAN TEXT(255);
