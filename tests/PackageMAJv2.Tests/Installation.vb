@@ -36,13 +36,14 @@ Public Class Installation
         Next
     End Sub
 
-    ''' <summary>A data folder of the previous version: each base from its schema, then its old rows.</summary>
+    ''' <summary>A data folder of the previous version: each base from its schema's tables (without the rows that this version ships), then its old rows.</summary>
     Public Function DossierAncienneVersion(ByVal strNom As String, Optional ByVal bases As String() = Nothing) As String
         Dim strDossier As String = Path.Combine(Racine, strNom)
         Directory.CreateDirectory(strDossier)
         For Each strBase As String In If(bases, BasesAncienneVersion)
-            CreerBase(Path.Combine(strDossier, strBase & ".accdb"),
-                      Path.Combine(DossierTest, "Donnees", "Schemas", strBase & ".sql"),
+            Dim strTables As String = Path.Combine(Racine, strBase & ".tables.sql")
+            File.WriteAllLines(strTables, File.ReadAllLines(Path.Combine(DossierTest, "Donnees", "Schemas", strBase & ".sql")).Where(Function(l) Not l.StartsWith("INSERT")))
+            CreerBase(Path.Combine(strDossier, strBase & ".accdb"), strTables,
                       Path.Combine(DossierTest, "Donnees", "AncienneVersion", strBase & ".sql"))
         Next
         Return strDossier
