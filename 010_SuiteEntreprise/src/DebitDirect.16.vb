@@ -284,9 +284,21 @@ Partial Module DebitDirect
     End Function
 #End Region
 
+    ''' <summary>
+    ''' The path of a letter's template (LettreMigration.rtf, LettreNotification.rtf) in the data
+    ''' folder; a data folder without its own first gets the plain one shipped beside the program
+    ''' (Donnees), which the user then personalises there.
+    ''' </summary>
+    Public Function CheminLettre(ByVal strNomFichier As String) As String
+        Dim strChemin As String = gstrCheminDonnees & "\" & strNomFichier
+        Dim strModele As String = Path.Combine(My.Application.Info.DirectoryPath, "Donnees", strNomFichier)
+        If Not File.Exists(strChemin) AndAlso File.Exists(strModele) Then File.Copy(strModele, strChemin)
+        Return strChemin
+    End Function
+
     Public Sub ModificationLettreMigration()
 
-        Dim myFileName As String = gstrCheminDonnees & "\" & "LettreMigration.rtf"
+        Dim myFileName As String = CheminLettre("LettreMigration.rtf")
 
         ' The letter editor is modal and is disposed when closed.
         Using myFrmLettreDeFusion As New FormLettreDeFusion(myFileName, False, Nothing, True)
@@ -300,7 +312,7 @@ Partial Module DebitDirect
     ''' </summary>
     Public Sub ModificationLettreNotification()
 
-        Dim myFileName As String = gstrCheminDonnees & "\" & "LettreNotification.rtf"
+        Dim myFileName As String = CheminLettre("LettreNotification.rtf")
 
         Using myFrmLettreDeFusion As New FormLettreDeFusion(myFileName, False, Nothing, True)
             myFrmLettreDeFusion.ShowDialog()

@@ -88,7 +88,7 @@ Partial Module DebitDirect
         ''' Récupération du contenu du fichier RTF à parser.
         Dim strContenuRTF As String = ""
         ''' On lit le contenu du fichier
-        Using srReadRTF As StreamReader = New StreamReader(gstrCheminDonnees & "\LettreNotification.rtf", System.Text.Encoding.Default)
+        Using srReadRTF As StreamReader = New StreamReader(CheminLettre("LettreNotification.rtf"), System.Text.Encoding.Default)
             strContenuRTF = srReadRTF.ReadToEnd()
             srReadRTF.Close()
         End Using

@@ -112,7 +112,7 @@ Partial Module Impression
                         ' The merge letter takes LettreMigration.rtf from the data folder and
                         ' fills it from the recipient row dr1 and the company row dr2, in that
                         ' order.
-                        Rapport = New XR_Impression_Lettre_Fusion(BaseDeDonnees.gstrCheminDonnees & "\LettreMigration.rtf", gstrNoeudSelectionne, {dr1, dr2})
+                        Rapport = New XR_Impression_Lettre_Fusion(DebitDirect.CheminLettre("LettreMigration.rtf"), gstrNoeudSelectionne, {dr1, dr2})
                         Rapport.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
                         Rapport.ExportOptions.PrintPreview.SaveMode = SaveMode.UsingSaveFileDialog
                     Else

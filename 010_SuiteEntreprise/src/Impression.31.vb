@@ -19,7 +19,7 @@ Partial Module Impression
                                  AccesModules.ListeModule.ModuleSociete.BDD(), True, Nothing, -1, Nothing, Nothing)
         'Ajout Lettre RTF - Lecture du fichier RTF
         Dim strChaineRtfLu As String = ""
-        Using monReader As New IO.StreamReader(BaseDeDonnees.gstrCheminDonnees & "\" & "LettreMigration.rtf", System.Text.Encoding.Default)
+        Using monReader As New IO.StreamReader(DebitDirect.CheminLettre("LettreMigration.rtf"), System.Text.Encoding.Default)
             strChaineRtfLu = monReader.ReadToEnd
             monReader.Close()
         End Using

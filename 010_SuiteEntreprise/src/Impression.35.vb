@@ -39,7 +39,7 @@ Partial Module Impression
 
                     Dim drSociete As DataRow = BaseDeDonnees.RecupererDonneesDataRow(Sql, AccesModules.ListeModule.ModuleSociete.BDD)
                     ' The report receives the mandate row first, then the company row.
-                    Rapport = New XR_Impression_Lettre_Fusion(gstrCheminDonnees & "\LettreMigration.rtf", gstrNoeudSelectionne, New DataRow() {dr, drSociete})
+                    Rapport = New XR_Impression_Lettre_Fusion(DebitDirect.CheminLettre("LettreMigration.rtf"), gstrNoeudSelectionne, New DataRow() {dr, drSociete})
                     ' The preview exports without the options dialog and overwrites an existing
                     ' file when saving.
                     Rapport.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
@@ -130,7 +130,7 @@ Partial Module Impression
                     ' The template is read with the system ANSI code page but written below with a
                     ' UTF8Encoding without a byte-order mark. Any change to either encoding alters
                     ' how non-ASCII bytes of the template reach the output.
-                    Using srReaderI As New StreamReader(gstrCheminDonnees & "\LettreMigration.rtf", Encoding.Default)
+                    Using srReaderI As New StreamReader(DebitDirect.CheminLettre("LettreMigration.rtf"), Encoding.Default)
                         ImpRtf = srReaderI.ReadToEnd
                         srReaderI.Close()
                     End Using
@@ -265,12 +265,12 @@ Partial Module Impression
                 If blnElementSelectionne Then
                     ' The id of the selected mandate is passed. When nothing is selected, -1 is
                     ' passed.
-                    Rapport = New XR_SDD_Mise_A_Jour_Mandat(False, gintIdElementSelectionne)
+                    Rapport = New XR_SDD_Mise_A_Jour_Mandat(True, gintIdElementSelectionne)
                     Rapport.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
                     Rapport.ExportOptions.PrintPreview.SaveMode = DevExpress.XtraPrinting.SaveMode.AllowOverwrite
                     Return Rapport
                 Else
-                    Rapport = New XR_SDD_Mise_A_Jour_Mandat(False, -1)
+                    Rapport = New XR_SDD_Mise_A_Jour_Mandat(True, -1)
                     Rapport.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
                     Rapport.ExportOptions.PrintPreview.SaveMode = DevExpress.XtraPrinting.SaveMode.AllowOverwrite
                     Return Rapport

@@ -208,7 +208,9 @@ Public Class XR_Impression_Lettre_Fusion
                                 ' time.
                                 htKeyValeur.Add(strColumn, DebitDirect.setDateProchainPrelevement(drMandat, False))
                             Case "REFERENCE_DESTINATAIRE"
-                                htKeyValeur.Add(strColumn, TransformeCStr(drMandat("DEST_REF")))
+                                ' The recipient's reference: the mandate's row joins the recipient's
+                                ' groups, which hold a DEST_REF of their own.
+                                htKeyValeur.Add(strColumn, TransformeCStr(drMandat("DESTINATAIRE.DEST_REF")))
                             Case "MAIL DESTINATAIRE"
                                 htKeyValeur.Add(strColumn, TransformeCStr(drMandat("DEST_MAIL")))
                             Case "DATE DU JOUR"

@@ -114,7 +114,7 @@ Public Class XR_SDD_Mise_A_Jour_Mandat
             lblDEST_AD1.Text = _dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_AD1").ToString
             lblDEST_AD2.Text = _dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_AD2").ToString
             lblDEST_MAIL.Text = _dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_MAIL").ToString
-            lblDEST_REF.Text = _dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_REF").ToString
+            lblDEST_REF.Text = _dtTableInfoMandatDest.Rows(_intCompteurMandat)("DESTINATAIRE.DEST_REF").ToString
 
             ' The name-change paragraph shows only when an old creditor name exists. Otherwise it
             ' is hidden.

@@ -811,4 +811,78 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub GestionDesMandats_LettreDeMigrationPersonnaliseeEtApercue_SonModeleMisDansLeDossierDesDonnees_LettreDeMiseAJourB2B()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD", "B2B")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
+                    ' A B2B mandate whose creditor changed its name.
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD_B2B", "MARTIN", "MARTIN SARL")
+                    Executer(inst, "SE_SEPA_DD_B2B", "UPDATE MANDAT SET OLD_CREDITOR_NAME = 'ANCIEN CREANCIER'")
+                    Dim strLettreMaj As String = Nothing
+                    Dim strErreur As String = Nothing
+                    Dim strEditeur As String = Nothing
+                    Dim apercus As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPADebitDirect = True
+                            modules.SEPADebitDirectB2b = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                apercus.Add(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText)
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f Is FormLettreDeFusion Then strEditeur = f.Text : f.Close() : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user opens the migration letter to personalise it, then previews it for the selected mandate.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddGestionMandats.Links(0)
+                                Toolbar1.bbiBarreDOutilEuroprelevementGestionDesMandatsPersoLettreMigration.Links(0).PerformClick()
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.DatagridRecupererView()
+                                gv.FocusedRowHandle = 0
+                                gv.ClearSelection()
+                                gv.SelectRow(0)
+                                Toolbar1.bbiBarreDOutilEuroprelevementGestionDesMandatsApercuAvantImpressionLettreMigrationElementSelectionne.Links(0).PerformClick()
+                                ' In B2B, the letter telling the debtor of its mandate's amendment.
+                                Dim strLettreMigration As String = String.Join(vbLf, apercus)
+                                apercus.Clear()
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD_B2B
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddB2bGestionMandats.Links(0)
+                                gv = DataGrid1.DatagridRecupererView()
+                                gv.FocusedRowHandle = 0
+                                gv.ClearSelection()
+                                gv.SelectRow(0)
+                                Toolbar1.bbiBarreDOutilSDD_B2B_GestionDesMandatsApercuAvantImpressionLettreMAJMandatElementSelectionne.Links(0).PerformClick()
+                                strLettreMaj = String.Join(vbLf, apercus)
+                                apercus.Clear()
+                                apercus.Add(strLettreMigration)
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.NotNull(strEditeur)
+                    ' The plain template now in the data folder, merged with the mandate and its recipient.
+                    Assert.True(File.Exists(Path.Combine(inst.Donnees, "LettreMigration.rtf")))
+                    Dim strLettre As String = String.Join(vbLf, apercus)
+                    For Each strTexte As String In {"DUPONT SA", "MANDAT-DUPONT", "FR12ZZZ123456"}
+                        Assert.True(strLettre.Contains(strTexte), strTexte & vbLf & strLettre)
+                    Next
+                    ' The B2B mandate's amendment letter: its recipient and reference.
+                    For Each strTexte As String In {"MARTIN SARL", "MANDAT-MARTIN"}
+                        Assert.True(strLettreMaj.Contains(strTexte), strTexte & vbLf & strLettreMaj)
+                    Next
+                End Using
+            End Sub)
+    End Sub
+
 End Class
