@@ -248,7 +248,7 @@ Partial Module DataGrid1
                 End If
             Case ModuleReleve.REL_INFORMATIONS_COMPLEMENTAIRES
 
-                If gvFrame2ReleveInfoCompl.GetFocusedRowCellValue("COMMENTAIRES") = "" Then
+                If TurboDLL.General.TransformeCStr(gvFrame2ReleveInfoCompl.GetFocusedRowCellValue("COMMENTAIRES"), False, True) = "" Then
                     'TESTE QUE LE RELEVE AIT AU MOINS UNE ECRITURE POUR POUVOIR ETRE IMPRIME,
                     'SAUF POUR LE RELEVE AVEC NOUVEAUX SOLDES PAR APPUEL OU LES DEVISES
                     If Not gblnEditionExtraitsVides Then

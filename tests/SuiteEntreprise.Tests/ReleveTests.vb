@@ -414,6 +414,87 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub InformationsComplementaires_ReleveDebitsCarteBancaire_ListeDansLaGrilleEtSonDetail()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "CARTES.TXT"), ReleveCarte())
+                    Dim lstFichiers As New List(Of String)
+                    Dim lstDetail As New List(Of String)
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
+                            For i As Integer = 0 To gv.RowCount - 1
+                                Dim dr As DataRow = gv.GetDataRow(i)
+                                lstFichiers.Add(String.Join(" | ", dr("NOM_FICHIER"), dr("TYPE_INFO"), dr("NB_INFO"), dr("NB_ECRITURES"), dr("DEJA_INTEGRE"), dr("COMMENTAIRES")))
+                            Next
+                            For Each drv As DataRowView In DirectCast(Details.gcFrame3ReleveInfoCompl.DataSource, DataView)
+                                lstDetail.Add(String.Join(" | ", drv("TYPE_INFO"), drv("RIB"), drv("MONTANT"), drv("NB_ECRITURES")))
+                            Next
+                        End Sub)
+
+                    ' One line for the file, its two card payments; the detail shows its statement.
+                    Assert.Equal({"CARTES.TXT | Relevé Débits Carte Bancaire | 1 | 2 | non | "}, lstFichiers.ToArray())
+                    Assert.Equal({"Relevé Débits Carte Bancaire | 30004 00123 00012345678  | 17,5 | 2"}, lstDetail.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InformationsComplementaires_ExportExcel_EcritLeFichierCSVDesDebitsCarteBancaire()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "CARTES.TXT"), ReleveCarte())
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            ' The folder the export's dialog opens on.
+                            General.GBPEuroIni.EcrireINI("GENERAL", "CheminExportCSV", inst.Racine)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            m.tsmiGCFrame2ExportXLS.PerformClick()
+                        End Sub,
+                        Function(f)
+                            ' The user exports the columns shown, then saves under the name proposed.
+                            If TypeOf f Is FormExportXLS Then DirectCast(f, FormExportXLS).btnExporter.PerformClick() : Return True
+                            If TypeOf f.AcceptButton Is Button Then DirectCast(f.AcceptButton, Button).PerformClick() : Return True
+                            Return False
+                        End Function)
+
+                    Dim strFichier As String = Path.Combine(inst.Racine, "Export_CB_Debit_" & Date.Now.ToString("dd-MM-yyyy") & ".CSV")
+                    Assert.True(File.Exists(strFichier))
+                    ' One line per card payment under its statement's header (the reception date, second, left aside).
+                    Dim lignes As String() = File.ReadAllLines(strFichier, Text.Encoding.GetEncoding(1252)).Select(Function(l) String.Join(";", l.Split(";"c).Where(Function(c, k) k <> 1))).ToArray()
+                    Assert.Equal({"Fichier analysé;Numéro Relevé;Domiciliation Bancaire (CB);Domiciliation Bancaire (CG);Domiciliation Bancaire (Compte);Domiciliation Bancaire (Clé RIB);Banque;Date de vente;Montant brut de la transaction;Numéro de Pièce;Numéro Carte;RIB",
+                                  "CARTES.TXT;1;30004;00123;00012345678;43;;02/11/2026;4,5;FAC000100000000;497010123456;300040012300012345678",
+                                  "CARTES.TXT;1;30004;00123;00012345678;43;;03/11/2026;13;FAC000200000000;497010123456;300040012300012345678"}, lignes)
+                    Assert.Contains(r.Messages, Function(s) s.Contains("Export terminé"))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>A statement of card debits (records of 105 characters): its 01 of the test account, the card (04 S), two payments, the end (07).</summary>
+    Private Shared Function ReleveCarte() As String()
+        Return {EnregistrementCarte(1, "01", 22, COMPTE, 33, CB, 38, CG, 91, "0000000000175{"),
+                EnregistrementCarte(1, "04", 8, "S", 72, "497010123456"),
+                EnregistrementCarte(1, "04", 18, "BOULANGERIE", 33, "261102", 84, "FAC0001", 91, "0000000000045{"),
+                EnregistrementCarte(1, "04", 18, "LIBRAIRIE", 33, "261103", 84, "FAC0002", 91, "0000000000130{"),
+                EnregistrementCarte(1, "07")}
+    End Function
+
+    ''' <summary>A 105-character record of a card statement: the given zones as pairs of a column (from 1) and a text, the last column filled.</summary>
+    Private Shared Function EnregistrementCarte(ByVal ParamArray zones As Object()) As String
+        Dim c As Char() = New String(" "c, 105).ToCharArray()
+        c(104) = "0"c
+        For i As Integer = 0 To zones.Length - 1 Step 2
+            CStr(zones(i + 1)).CopyTo(0, c, CInt(zones(i)) - 1, CStr(zones(i + 1)).Length)
+        Next
+        Return New String(c)
+    End Function
+
     ''' <summary>A CFONB 120 complementary record (05) of the test account's last entry: its qualifier and 70 characters of information.</summary>
     Private Shared Function Complement(ByVal strQualifiant As String, ByVal strTexte As String) As String
         Dim strLigne As String = "05" & CB & "    " & CG & "EUR2 " & COMPTE & "  " & "      " & "     " & strQualifiant & strTexte.PadRight(70) & "  "
