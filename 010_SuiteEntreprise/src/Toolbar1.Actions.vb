@@ -21,7 +21,7 @@ Partial Module Toolbar1
         "ApercuDeTousLesReleves", "ApercuDuReleveSelectionne", "ApercuAvantImpressionDetail",
         "Imprimer", "ImprimerTout", "ImprimerElementSelectionne",
         "CopierVers", "Graphique", "Echeancier", "Rapprochement", "VirEqui", "PlacementExce", "ValidationRapprochement", "Validation", "PropositionParDefaut",
-        "PersoLettreMigration", "PersoLettreNotification", "TicketSignature", "RepresenterDRE", "AjouterUnePieceJointe",
+        "PersoLettreMigration", "PersoLettreNotification", "TicketSignature", "RepresenterDRE", "RecevoirRetoursSEPAmail", "AjouterUnePieceJointe",
         "ApercuRIBEmetteur", "ApercuAvantImpressionFr", "ApercuAvantImpressionEN", "ApercuAvantImpressionES", "ApercuAvantImpressionDE", "ApercuAvantImpressionIT",
         "ApercuAvantImpressionLettreMigrationTout", "ApercuAvantImpressionLettreMigrationElementSelectionne",
         "ApercuAvantImpressionLettreMAJMandatTout", "ApercuAvantImpressionLettreMAJMandatElementSelectionne"}
@@ -255,6 +255,13 @@ Partial Module Toolbar1
                 End If
             Case "RepresenterDRE"
                 If General.gintIdElementSelectionne <> -1 Then SEPAmailModule.SMRRepresenterLesDRE()
+            Case "RecevoirRetoursSEPAmail"
+                ' The SEPAmail returns of the profile's folder integrated (as Informations
+                ' complémentaires does on its own when set so), then the node's search run again.
+                Using frm As New FormAttenteUtilisateur("725", False, False)
+                    frm.ShowDialog()
+                End Using
+                Recherche.RechercheMAJPanelRecherche()
             Case "AjouterUnePieceJointe"
                 General.gfrmMainForm.tsmiGCFrame2AjoutPieceJointe_Click(sender, EventArgs.Empty)
         End Select

@@ -459,4 +459,69 @@ Public Class SEPAmailTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A SEPAmail file of activation reports (P14), as the recipients' bank sends them back: one missive
+    ''' per request, its report giving the status of the original message (the request's MSGID).
+    ''' </summary>
+    Private Shared Function FichierRetours(ByVal ParamArray retours As String()()) As String
+        Dim strMissives As String = ""
+        For Each retour As String() In retours
+            strMissives &= "<Msv><sepamail_missive_001><MsvId>R" & retour(0) & "</MsvId><MsvTyp>message</MsvTyp><MsvPri>normal</MsvPri>" &
+                "<MsvHdr><Snd><BIC>PSSTFRPPXXX</BIC><IBAN>" & QXBAN_DURAND & "</IBAN></Snd><SndDtTm>2026-12-03T10:00:00</SndDtTm><Rcv><BIC>BDFEFRPPXXX</BIC><IBAN>QX21BDFEFRPP000777</IBAN></Rcv></MsvHdr>" &
+                "<MsvBdy><sepamail_message_001><MsgHdr><MsgId>R" & retour(0) & "</MsgId><MsgTyp>sepamail_message_payment_activation_report_001</MsgTyp></MsgHdr>" &
+                "<MsgBdy><PaymentActivationReport><sepamail_message_payment_activation_report_001><RepCompl><Report>" &
+                "<OrgnlGrpInfAndSts xmlns=""urn:iso:std:iso:20022:tech:xsd:pain.002.001.03""><OrgnlMsgId>" & retour(0) & "</OrgnlMsgId><OrgnlMsgNmId>pain.013.001.01</OrgnlMsgNmId><GrpSts>" & retour(1) & "</GrpSts>" &
+                If(retour.Length > 2, "<StsRsnInf><Rsn><Cd>" & retour(2) & "</Cd></Rsn></StsRsnInf>", "") & "</OrgnlGrpInfAndSts>" &
+                "</Report></RepCompl></sepamail_message_payment_activation_report_001></PaymentActivationReport></MsgBdy></sepamail_message_001></MsvBdy></sepamail_missive_001></Msv>"
+        Next
+        Return "<?xml version=""1.0"" encoding=""utf-8""?><SEPAMAIL_Fichier><MsgId>RETOURS1</MsgId><DatTim>2026-12-03T10:00:00</DatTim><NbMsv>" & retours.Length & "</NbMsv><Partner />" & strMissives & "</SEPAMAIL_Fichier>"
+    End Function
+
+    <Fact>
+    Public Sub SuiviDesFlux_RecevoirLesRetoursSEPAmail_DemandeAccepteeEtDemandeRefusee_RetourSansDemandeLaisse()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    DestinataireDurand(inst)
+                    ' Two requests remitted on 2 December, each sent as its own message (MSGID).
+                    DemandeDurand(inst)
+                    DemandeDurand(inst)
+                    Executer(inst, "SE_SMR", "INSERT INTO REMISE_DRE (SOC_CODE, DOS_CODE, REDRE_REF_ID, REDRE_CREATION, REDRE_DATE, REDRE_AGENCE, REDRE_IBAN) VALUES (1, 1, 'REMISE 1', #2026-12-01#, #2026-12-02#, 'PARIS', 'FR7630004001230001234567843')",
+                             "UPDATE DEMANDE_REGLEMENT SET REDRE_NUM = 1, DRE_EXECUTION = #2026-12-02#, CODE_OPE = 'SMR', ETAT_DRE = 'EN_ATTENTE', MSGID = 'SMR0120261201093000000_0' WHERE DRE_NUM = 1",
+                             "UPDATE DEMANDE_REGLEMENT SET REDRE_NUM = 1, DRE_EXECUTION = #2026-12-02#, CODE_OPE = 'SMR', ETAT_DRE = 'EN_ATTENTE', MSGID = 'SMR0120261201093000000_1', DRE_REF_ID = 'FACT 16' WHERE DRE_NUM = 2")
+                    ' The replies in the profile's folder: the first accepted, the second refused (account closed);
+                    ' a reply to a message the suite never sent is left where it is.
+                    File.WriteAllText(Path.Combine(inst.Racine, "AFB", "RETOURS.xml"), FichierRetours({"SMR0120261201093000000_0", "ACCP"}, {"SMR0120261201093000000_1", "RJCT", "AC04"}))
+                    File.WriteAllText(Path.Combine(inst.Racine, "AFB", "INCONNU.xml"), FichierRetours({"SMR0120261130093000000_0", "ACCP"}))
+                    Dim strErreur As String = Nothing
+                    Dim etats As String() = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrSuiviFlux.Links(0)
+                                Toolbar1.bbiBarreDOutilSMRSuiviDeFluxRecevoirRetoursSEPAmail.Links(0).PerformClick()
+                                etats = Enumerable.Range(0, DataGrid1.gvFrame2SMR_SuiviFlux.RowCount).Select(Function(i) DataGrid1.gvFrame2SMR_SuiviFlux.GetDataRow(i)).
+                                    OrderBy(Function(dr) CInt(dr("DRE_NUM"))).Select(Function(dr) CStr(dr("DRE_REF_ID")) & " " & CStr(dr("ETAT_DRE_TXT"))).ToArray()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal({"FACT 17 Acceptée", "FACT 16 Refusée (AC04)"}, etats)
+                    Assert.Equal({"1 ACCEPTE True", "2 REFUSE False"}, Lignes(inst, "SE_SMR", "SELECT DRE_NUM, ETAT_DRE, DATE_ACCEPTE FROM DEMANDE_REGLEMENT ORDER BY DRE_NUM").Rows.Cast(Of DataRow).
+                                 Select(Function(dr) dr(0).ToString() & " " & dr(1).ToString() & " " & (Not IsDBNull(dr(2))).ToString()).ToArray())
+                    ' The reply integrated is recorded, the other one not.
+                    Assert.Equal({"RETOURS.xml"}, Lignes(inst, "SE_RELW", "SELECT DISTINCT NOM_FICHIER FROM FICHIER_INTEGRE").Rows.Cast(Of DataRow).Select(Function(dr) CStr(dr(0))).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
 End Class

@@ -41,11 +41,13 @@ Partial Public Module Releve
         If drv Is Nothing Then Return 0
         If dtEtat = Nothing Then dtEtat = Now
         Dim bdd As BaseDeDonnees.ListeBDD = AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD
-        Dim strCondition As String = If(blnToutLaRemise AndAlso Not IsDBNull(drv("REDRE_NUM")), "REDRE_NUM = @P4", "DRE_NUM = @P4")
-        Dim objCle As Object = If(blnToutLaRemise AndAlso Not IsDBNull(drv("REDRE_NUM")), drv("REDRE_NUM"), drv("DRE_NUM"))
+        ' The parameters go in the order the statement names them (the OleDb ones are positional).
         Dim blnAcceptee As Boolean = strEtat = "ACCEPTE" OrElse strEtat = "ACCEPTE_PARTIEL"
-        Dim intLignes As Integer = BaseDeDonnees.ExecuterRequete("UPDATE DEMANDE_REGLEMENT SET ETAT_DRE = @P1, DATE_LAST_ETAT = @P2, DRE_COMMENTAIRE = @P3" & If(blnAcceptee, ", DATE_ACCEPTE = @P5", "") & " WHERE " & strCondition,
-                                                                 bdd, False, Nothing, True, -1, If(blnAcceptee, ParametresReleve(strEtat, dtEtat, strCommentaire, objCle, dtEtat), ParametresReleve(strEtat, dtEtat, strCommentaire, objCle)))
+        Dim strCle As String = If(blnAcceptee, "@P5", "@P4")
+        Dim strCondition As String = If(blnToutLaRemise AndAlso Not IsDBNull(drv("REDRE_NUM")), "REDRE_NUM = ", "DRE_NUM = ") & strCle
+        Dim objCle As Object = If(blnToutLaRemise AndAlso Not IsDBNull(drv("REDRE_NUM")), drv("REDRE_NUM"), drv("DRE_NUM"))
+        Dim intLignes As Integer = BaseDeDonnees.ExecuterRequete("UPDATE DEMANDE_REGLEMENT SET ETAT_DRE = @P1, DATE_LAST_ETAT = @P2, DRE_COMMENTAIRE = @P3" & If(blnAcceptee, ", DATE_ACCEPTE = @P4", "") & " WHERE " & strCondition,
+                                                                 bdd, False, Nothing, True, -1, If(blnAcceptee, ParametresReleve(strEtat, dtEtat, strCommentaire, dtEtat, objCle), ParametresReleve(strEtat, dtEtat, strCommentaire, objCle)))
         BaseDeDonnees.PurgeBddMemoire(BaseDeDonnees.ListeBDDMemoire.SMR_DEMANDE_REGLEMENT)
         Return Math.Max(intLignes, 0)
     End Function
