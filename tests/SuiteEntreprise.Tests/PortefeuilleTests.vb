@@ -80,10 +80,7 @@ Public Class PortefeuilleTests
             Return True
         End If
         If TypeOf f Is FormImpressionDevExpress Then
-            Using ms As New MemoryStream()
-                DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem.ExportToText(ms)
-                apercus.Add(Text.Encoding.UTF8.GetString(ms.ToArray()))
-            End Using
+            apercus.Add(Repondeur.TexteApercu(f))
             f.Close()
         End If
         Return False

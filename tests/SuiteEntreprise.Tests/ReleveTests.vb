@@ -524,12 +524,7 @@ Public Class ReleveTests
                     ' The suite shows every preview in one window: each report is read once, and
                     ' the window is answered again when it comes back with the next one.
                     Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                    If documents.Add(ps) Then
-                        Using ms As New MemoryStream
-                            ps.ExportToText(ms)
-                            apercus.Add(Text.Encoding.UTF8.GetString(ms.ToArray()))
-                        End Using
-                    End If
+                    If documents.Add(ps) Then apercus.Add(Repondeur.TexteApercu(ps))
                     f.Close()
                     Return False
                 End If

@@ -36,6 +36,19 @@ Public NotInheritable Class Repondeur
         Return If(champ Is Nothing, f.Text, CStr(champ.GetValue(f)))
     End Function
 
+    ''' <summary>The text of a report's pages, as its text export writes them.</summary>
+    Public Shared Function TexteApercu(ByVal ps As DevExpress.XtraPrinting.PrintingSystem) As String
+        Using ms As New MemoryStream()
+            ps.ExportToText(ms)
+            Return Text.Encoding.UTF8.GetString(ms.ToArray())
+        End Using
+    End Function
+
+    ''' <summary>The text of the report that a print preview window (FormImpressionDevExpress) shows.</summary>
+    Public Shared Function TexteApercu(ByVal f As Form) As String
+        Return TexteApercu(DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem)
+    End Function
+
     Public Shared Function EstMessage(ByVal f As Form) As Boolean
         Return f.GetType().Name = "MessageBoxForm"
     End Function

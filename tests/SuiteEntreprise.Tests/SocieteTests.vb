@@ -48,13 +48,6 @@ Public Class SocieteTests
     End Function
 
     ''' <summary>The text of the report that the print preview shows.</summary>
-    Private Shared Function TexteApercu(ByVal f As Form) As String
-        Using ms As New MemoryStream
-            DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem.ExportToText(ms)
-            Return Text.Encoding.UTF8.GetString(ms.ToArray())
-        End Using
-    End Function
-
     <Fact>
     Public Sub NouvelleSociete_PuisNouveauCompteBancaire_EnregistrentSocieteEtDomiciliation()
         Installation.SurLeFilDeLInterface(
@@ -432,7 +425,7 @@ Public Class SocieteTests
                                 If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
                                 If TypeOf f Is FormException Then Throw New Exception(DirectCast(f, FormException).RichTextBoxInfos.Text)
                                 If TypeOf f Is FormImpressionDevExpress Then
-                                    strApercu = TexteApercu(f)
+                                    strApercu = Repondeur.TexteApercu(f)
                                     f.Close()
                                     Return True
                                 End If
@@ -499,7 +492,7 @@ Public Class SocieteTests
                             If TypeOf f Is FormImpressionDevExpress Then
                                 ' One preview window serves every preview: it is asked again when it shows again,
                                 ' with the printing system of its new report.
-                                If vus.Add(DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem) Then apercus.Add(TexteApercu(f))
+                                If vus.Add(DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem) Then apercus.Add(Repondeur.TexteApercu(f))
                                 f.Close()
                                 Return False
                             End If

@@ -503,13 +503,6 @@ Public Class TransmissionTests
     End Sub
 
     ''' <summary>The text of a preview's pages.</summary>
-    Private Shared Function TexteApercu(ByVal f As Form) As String
-        Using ms As New MemoryStream()
-            DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem.ExportToText(ms)
-            Return Text.Encoding.UTF8.GetString(ms.ToArray())
-        End Using
-    End Function
-
     <Fact>
     Public Sub JournalDesActionsEtJournalDeTeletransmission_ListentCeQuiAEteFait_EtLeursEtatsSApercoivent()
         Installation.SurLeFilDeLInterface(
@@ -540,7 +533,7 @@ Public Class TransmissionTests
                             If ReponseCommune(f, strErreur) Then Return True
                             If TypeOf f Is FormImpressionDevExpress Then
                                 ' The one preview window shows each report: it is read and closed each time.
-                                apercus.Add(TexteApercu(f))
+                                apercus.Add(Repondeur.TexteApercu(f))
                                 f.Close()
                                 Return False
                             End If

@@ -417,12 +417,7 @@ Public Class TresorerieTests
                 If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
                 If TypeOf f Is FormImpressionDevExpress Then
                     Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                    If documents.Add(ps) Then
-                        Using ms As New MemoryStream
-                            ps.ExportToText(ms)
-                            apercus.Add(Text.RegularExpressions.Regex.Replace(Text.Encoding.UTF8.GetString(ms.ToArray()), "[ \t\u00A0]+", " "))
-                        End Using
-                    End If
+                    If documents.Add(ps) Then apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "[ \t\u00A0]+", " "))
                     f.Close()
                     Return False
                 End If

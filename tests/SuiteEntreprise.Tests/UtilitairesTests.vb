@@ -310,10 +310,7 @@ Public Class UtilitairesTests
                             If intDialogues = 2 Then
                                 ' The report about to be printed.
                                 Dim rapport = DirectCast(GetType(Impression).GetField("Rapport", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), DevExpress.XtraReports.UI.XtraReport)
-                                Using ms As New MemoryStream()
-                                    rapport.PrintingSystem.ExportToText(ms)
-                                    strImprime = Text.Encoding.UTF8.GetString(ms.ToArray())
-                                End Using
+                                strImprime = Repondeur.TexteApercu(rapport.PrintingSystem)
                             End If
                             f.DialogResult = DialogResult.OK
                             Return True
