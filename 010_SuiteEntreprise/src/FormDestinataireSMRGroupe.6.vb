@@ -392,7 +392,7 @@ fin:
                                                                                           ListeTypeElement.TYPE_DEST_SMR, -1, -1)
 
             If blnModifAutorisee Then
-                ViderChamps()
+                ViderChamps(False)
                 Dim intRetour = RemplirChampsDest(cbosCodeDest.SelectedValue, -1)
                 ' A non-zero result skips the second call and leaves the combo on the newly
                 ' selected code.
