@@ -628,4 +628,261 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub B2B_GroupesEtPrelevementsGroupes_NouveauPrelevementEnAttente_PreparerRemisePain008B2B_EncoursHistorique()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(), banque As IDisposable = BanqueJoignable()
+                    inst.AjouterCompte("B2B")
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'B2B01'")
+                    ' DUPONT in the group MENSUEL (45,50 each time), MARTIN's mandate already used (RCUR).
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD_B2B", "DUPONT", "DUPONT SA", "MENSUEL")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD_B2B", "MARTIN", "MARTIN SARL")
+                    Executer(inst, "SE_SEPA_DD_B2B", "UPDATE MANDAT SET ETAT_MANDAT = 'RCUR' WHERE MANDAT_REF = 'MANDAT-MARTIN'")
+                    Dim strRemises As String = Path.Combine(inst.Racine, "Remises")
+                    Dim strErreur As String = Nothing
+                    Dim grilles As New List(Of String)
+                    Dim intEnAttente As Integer = -1, intEnCours As Integer = -1, intHistorique As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirectB2b = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then f.Close() : Return False
+                            If TypeOf f Is FormDebitDirect Then
+                                Dim fd As FormDebitDirect = DirectCast(f, FormDebitDirect)
+                                fd.cbosCodeDest.SelectedIndex = fd.cbosCodeDest.FindStringExact("MARTIN")
+                                fd.cbosCompte.SelectedIndex = 0
+                                fd.txtMontant.getTextbox().Text = "80"
+                                fd.txtReferencePaiement.Text = "F13"
+                                fd.txtMotif1.Text = "FACTURE F13"
+                                fd.chkDateExecution.Checked = True
+                                fd.dtpDateExecution.EditValue = Today.AddDays(5)
+                                fd.btnEnregistrer.PerformClick()
+                                If fd.Visible Then fd.Close()
+                                Return True
+                            End If
+                            If TypeOf f Is FormPrepRemiseDebitDirect Then
+                                Dim frm As FormPrepRemiseDebitDirect = DirectCast(f, FormPrepRemiseDebitDirect)
+                                frm.txtRefRemise.Text = "REMISE B2B"
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user looks at the groups and the grouped debits, makes a waiting debit for MARTIN and prepares its remittance.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD_B2B
+                                For Each e In {Tuple.Create(m.nbi_SddB2bGroupesDest, "DEST_REF_ID"), Tuple.Create(m.nbi_SddB2bGroupes, "DD_REF_ID")}
+                                    m.nbcModulesFrame1.SelectedLink = e.Item1.Links(0)
+                                    Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.DatagridRecupererView()
+                                    grilles.Add(String.Join(", ", Enumerable.Range(0, gv.RowCount).Select(Function(i) String.Join(" ", {"DEST_CODE", "DD_REPERE", "DD_MONTANT", e.Item2}.Select(Function(c) Convert.ToString(gv.GetRowCellValue(i, c))).ToArray())).ToArray()))
+                                Next
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddB2bEnAttente.Links(0)
+                                Toolbar1.bbiBarreDOutilSDD_B2B_EuroPrelevementsEnAttenteNouveau.Links(0).PerformClick()
+                                DataGrid1.DatagridRecupererView().SelectAll()
+                                Toolbar1.bbiBarreDOutilSDD_B2B_EuroPrelevementsEnAttentePreparerRemise.Links(0).PerformClick()
+                                intEnAttente = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddB2bEnCours.Links(0)
+                                Recherche.ceselectionEuroPrel_B2BEncoursRemisEtNonExecutes.Checked = True
+                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Recherche.ceselectionEuroPrel_B2BEncoursRemisEtNonExecutes, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                intEnCours = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddB2bHistorique.Links(0)
+                                intHistorique = DataGrid1.DatagridRecupererView().RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' The group MENSUEL with DUPONT and its standing amount, in both screens.
+                    Assert.Equal({"DUPONT MENSUEL 45,5 ABO-DUPONT", "DUPONT MENSUEL 45,5 ABO-DUPONT"}, grilles.ToArray())
+                    ' The B2B pain.008 file of the account: MARTIN's debit, recurrent as its mandate says, under the creditor identifier.
+                    Dim ns As XNamespace = "urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"
+                    Dim doc As XDocument = XDocument.Load(Path.Combine(strRemises, "B2B01.B2B.SDD"))
+                    Dim entete As XElement = doc.Descendants(ns + "GrpHdr").Single()
+                    Dim lot As XElement = doc.Descendants(ns + "PmtInf").Single()
+                    Assert.Equal({"1", "80", "B2B", "RCUR", "FR12ZZZ123456", "MANDAT-MARTIN", "80", "F13", "MARTIN SARL", IBAN_DEBITEUR},
+                                 {entete.Element(ns + "NbOfTxs").Value, entete.Element(ns + "CtrlSum").Value, lot.Descendants(ns + "LclInstrm").Single().Value, lot.Descendants(ns + "SeqTp").Single().Value,
+                                  lot.Descendants(ns + "CdtrSchmeId").Single().Descendants(ns + "Id").Last().Value, lot.Descendants(ns + "MndtId").Single().Value, lot.Descendants(ns + "InstdAmt").Single().Value,
+                                  lot.Descendants(ns + "EndToEndId").Single().Value, lot.Descendants(ns + "Dbtr").Single().Element(ns + "Nm").Value, lot.Descendants(ns + "DbtrAcct").Single().Value})
+                    ' The debit left En attente for Encours and Historique.
+                    Assert.Equal({0, 1, 1}, {intEnAttente, intEnCours, intHistorique})
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReglesDeMandat_TexteFixeVideRefuse_PuisRegleCreeeDonneLaReferenceDuNouveauMandat()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    Dim strErreur As String = Nothing
+                    Dim intRegles As Integer = 0
+                    Dim intRestesOuverts As Integer = 0
+                    Dim mandats As DataTable = Nothing
+                    Try
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules) modules.SEPADebitDirect = True,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormParametrage Then
+                                    ' Paramétrage général: the mandate references made by the user's rules.
+                                    Dim frm As FormParametrage = DirectCast(f, FormParametrage)
+                                    frm.txtCheminTeletrans.Text = Path.GetFullPath(Path.Combine(inst.Programme, "..", "..", "..", "..", "..", "bin", "Turbo_Teletransmission.exe"))
+                                    frm.XtraTabControl.SelectedTabPage = frm.XtraTabPageUtilitaire
+                                    frm.CheckEditRefMan.Checked = True
+                                    frm.sbRefMan.PerformClick()
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormGenerationReferenceMandat Then
+                                    ' The default rules taken away, then a fixed text and the recipient's code.
+                                    Dim frm As FormGenerationReferenceMandat = DirectCast(f, FormGenerationReferenceMandat)
+                                    For i As Integer = 1 To frm.ListBoxControlSelectionCI.Items.Count
+                                        frm.ListBoxControlSelectionCI.SelectedIndex = 0
+                                        frm.sbSupprimerCI.PerformClick()
+                                    Next
+                                    frm.sbNewCI.PerformClick()
+                                    frm.sbNewCI.PerformClick()
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormCreationRegleMandatCI Then
+                                    Dim frm As FormCreationRegleMandatCI = DirectCast(f, FormCreationRegleMandatCI)
+                                    intRegles += 1
+                                    If intRegles = 1 Then
+                                        ' A fixed text left empty: the form's message, it stays open.
+                                        frm.ceTexteFixe.Checked = True
+                                        frm.btnEnregistrer.PerformClick()
+                                        If frm.Visible Then intRestesOuverts += 1
+                                        frm.TextEditFixe.Text = "ABO-"
+                                    Else
+                                        frm.ceSelection.Checked = True
+                                        frm.SpinEdit2.EditValue = 6
+                                    End If
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormDestinataireDD Then
+                                    Champ(Of Control)(f, "cbosCodeDEST").Text = "DUPONT"
+                                    Champ(Of Control)(f, "txtRaisonSociale").Text = "DUPONT SA"
+                                    Champ(Of Control)(f, "txtAdresse1").Text = "1 RUE DU MOULIN"
+                                    Champ(Of Control)(f, "txtAdresse2").Text = "69001 LYON"
+                                    Champ(Of ControlUtil.ComboAlphaNum)(f, "cboCodePays").SelectedValue = "FR"
+                                    Champ(Of ControlUtil.ComboAlphaNum)(f, "cboCodePaysBanque").SelectedValue = "FR"
+                                    Champ(Of Control)(f, "txtCodeBic").Text = "CRLYFRPPXXX"
+                                    Champ(Of Control)(f, "cbosCompte").Text = "LCL LYON"
+                                    Quitter(Champ(Of Control)(f, "cbosCompte"))
+                                    SaisirIban(Enumerable.Range(1, 10).Select(Function(i) Champ(Of DevExpress.XtraEditors.TextEdit)(f, "txtIban" & i)).ToArray(), IBAN_DEBITEUR)
+                                    Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnAssocierMandat").PerformClick()
+                                    Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = Champ(Of DevExpress.XtraGrid.Views.Grid.GridView)(f, "GridViewMandat")
+                                    gv.SetRowCellValue(gv.FocusedRowHandle, "MANDAT_DATE_SIGN", Today)
+                                    Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnEnregistrer").PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                ' The user sets the rule in Paramétrage général, then makes a recipient with its mandate.
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.bbiMainMenuParametragesParametrageGeneral.Links(0).PerformClick()
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_SddDestinataires.Links(0)
+                                    Bouton("Europrelevement", "DestinatairesNouveau").PerformClick()
+                                    mandats = Lignes(inst, "SE_SEPA_DD", "SELECT MANDAT_REF FROM MANDAT")
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        ' The empty fixed text refused by the rule's form, which stayed open; the new mandate's reference made by the two rules.
+                        Assert.Contains("Veuillez saisir le texte fixe.", r.Messages)
+                        Assert.Equal(1, intRestesOuverts)
+                        Assert.Equal("ABO-DUPONT", CStr(mandats.Rows.Cast(Of DataRow)().Single()(0)))
+                    Finally
+                        ' The rules' setting, kept by the program for the session, read again from the next base.
+                        DebitDirect.gstrReferenceMandatPersonnalisee = Nothing
+                        DebitDirect.gParametresGenerationRUMConversionInterne = Nothing
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GestionDesMandats_LettreDeMigrationPersonnaliseeEtApercue_SonModeleMisDansLeDossierDesDonnees_LettreDeMiseAJourB2B()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD", "B2B")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
+                    ' A B2B mandate whose creditor changed its name.
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD_B2B", "MARTIN", "MARTIN SARL")
+                    Executer(inst, "SE_SEPA_DD_B2B", "UPDATE MANDAT SET OLD_CREDITOR_NAME = 'ANCIEN CREANCIER'")
+                    Dim strLettreMaj As String = Nothing
+                    Dim strErreur As String = Nothing
+                    Dim strEditeur As String = Nothing
+                    Dim apercus As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPADebitDirect = True
+                            modules.SEPADebitDirectB2b = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                apercus.Add(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText)
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f Is FormLettreDeFusion Then strEditeur = f.Text : f.Close() : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user opens the migration letter to personalise it, then previews it for the selected mandate.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddGestionMandats.Links(0)
+                                Toolbar1.bbiBarreDOutilEuroprelevementGestionDesMandatsPersoLettreMigration.Links(0).PerformClick()
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.DatagridRecupererView()
+                                gv.FocusedRowHandle = 0
+                                gv.ClearSelection()
+                                gv.SelectRow(0)
+                                Toolbar1.bbiBarreDOutilEuroprelevementGestionDesMandatsApercuAvantImpressionLettreMigrationElementSelectionne.Links(0).PerformClick()
+                                ' In B2B, the letter telling the debtor of its mandate's amendment.
+                                Dim strLettreMigration As String = String.Join(vbLf, apercus)
+                                apercus.Clear()
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD_B2B
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddB2bGestionMandats.Links(0)
+                                gv = DataGrid1.DatagridRecupererView()
+                                gv.FocusedRowHandle = 0
+                                gv.ClearSelection()
+                                gv.SelectRow(0)
+                                Toolbar1.bbiBarreDOutilSDD_B2B_GestionDesMandatsApercuAvantImpressionLettreMAJMandatElementSelectionne.Links(0).PerformClick()
+                                strLettreMaj = String.Join(vbLf, apercus)
+                                apercus.Clear()
+                                apercus.Add(strLettreMigration)
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.NotNull(strEditeur)
+                    ' The plain template now in the data folder, merged with the mandate and its recipient.
+                    Assert.True(File.Exists(Path.Combine(inst.Donnees, "LettreMigration.rtf")))
+                    Dim strLettre As String = String.Join(vbLf, apercus)
+                    For Each strTexte As String In {"DUPONT SA", "MANDAT-DUPONT", "FR12ZZZ123456"}
+                        Assert.True(strLettre.Contains(strTexte), strTexte & vbLf & strLettre)
+                    Next
+                    ' The B2B mandate's amendment letter: its recipient and reference.
+                    For Each strTexte As String In {"MARTIN SARL", "MANDAT-MARTIN"}
+                        Assert.True(strLettreMaj.Contains(strTexte), strTexte & vbLf & strLettreMaj)
+                    Next
+                End Using
+            End Sub)
+    End Sub
+
 End Class
