@@ -308,7 +308,7 @@ Suite:
         ' Single quotes are doubled for the SQL literals. DOS_AGENCE is read by combo index, so
         ' the combo must stay bound to objTableComptes.
         strRequete = strRequete & "'" & Replace(objTableComptes.Rows(Me.cboCompte.SelectedIndex).Item("DOS_AGENCE").ToString, "'", "''") & "', '" & Replace(strIBAN, "'", "''") & _
-                                 "' ,'" & Replace(Me.txtQXBANQX.Text & Me.txtQXBANCle.Text & Me.txtQXBANIdentifiantInterneBIC.Text & Me.txtQXBANCle.Text, "'", "''") & _
+                                 "' ,'" & Replace(Me.txtQXBANQX.Text & Me.txtQXBANCle.Text & Me.txtQXBANBIC.Text & Me.txtQXBANIdentifiantInterneBIC.Text, "'", "''") & _
                                  "' , '" & Replace(Me.txtEmetteur.Text, "'", "''") & "',  '" & Replace(strRefRemise, "'", "''") & "' "
 
         If gintUltimate = 1 And gbxUltimateDebtor.Visible = True Then

@@ -324,8 +324,8 @@ Public Class SEPAmailTests
                     Assert.Matches("<Cdtr>\s*<Nm>SOCIETE ESSAI</Nm>", strFichier)
                     Assert.Contains("<Ustrd>FACTURE 17</Ustrd>", strFichier)
                     ' The remittance and its request, which left the waiting ones for Encours.
-                    Dim drRemise As DataRow = Lignes(inst, "SE_SMR", "SELECT REDRE_NUM, DOS_CODE, REDRE_EXPIRATION FROM REMISE_DRE").Rows.Cast(Of DataRow).Single()
-                    Assert.Equal({"1", "1"}, {CStr(drRemise(0)), CStr(drRemise(1))})
+                    Dim drRemise As DataRow = Lignes(inst, "SE_SMR", "SELECT REDRE_NUM, DOS_CODE, REDRE_QXBAN FROM REMISE_DRE").Rows.Cast(Of DataRow).Single()
+                    Assert.Equal({"1", "1", "QX21BDFEFRPP000777"}, {CStr(drRemise(0)), CStr(drRemise(1)), CStr(drRemise(2))})
                     Assert.Equal({"1", "SMR"}, Lignes(inst, "SE_SMR", "SELECT REDRE_NUM, CODE_OPE FROM DEMANDE_REGLEMENT").Rows(0).ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
                     Assert.Equal(0, intEnAttente)
                     Assert.Equal(1, intEnCours)
