@@ -322,4 +322,79 @@ Public Class UtilitairesTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Set for this test's run in a test host of its own, where it does the job (its End ends that
+    ''' host): the file where that run writes its data folder and the messages it met.
+    ''' </summary>
+    Private Const ENFANT_REINITIALISATION As String = "SE010_REINITIALISATION"
+
+    <Fact>
+    Public Sub ReinitialisationDeLInterface_SansDispositionsParDefautRefusee_PuisDispositionsRemisesEtProgrammeArrete_LesBarresRefaitesAuDemarrage()
+        Dim strResultat As String = Environment.GetEnvironmentVariable(ENFANT_REINITIALISATION)
+        If strResultat IsNot Nothing Then
+            Installation.SurLeFilDeLInterface(
+                Sub()
+                    Dim inst As New Installation()
+                    File.AppendAllText(strResultat, inst.Racine & vbLf)
+                    Essayer(inst, Sub(m) m.bbiMainMenuUtilitairesReinitialisationDeLInterface.PerformClick(),
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then File.AppendAllText(strResultat, Repondeur.TexteMessage(f) & vbLf)
+                            Return False
+                        End Function)
+                End Sub)
+            Return
+        End If
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strDesign As String = Path.Combine(inst.Programme, "Design")
+                    Dim strDefaut As String = Path.Combine(strDesign, "Defaut")
+                    Dim strGraphique As String = Path.Combine(strDesign, "54.xcxyd.xml")
+                    Dim strBarres As String = Path.Combine(strDesign, "barmanager.xml")
+                    Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "bpeuro.ini"))
+                    ' A layout of the user's, read-only.
+                    File.WriteAllText(strGraphique, "<Graphique/>")
+                    File.SetAttributes(strGraphique, FileAttributes.ReadOnly)
+                    Try
+                        ' Without the default layouts: the code's message, nothing replaced.
+                        Directory.Move(strDefaut, strDefaut & ".absent")
+                        Dim r As Repondeur
+                        Try
+                            r = Essayer(inst, Sub(m) m.bbiMainMenuUtilitairesReinitialisationDeLInterface.PerformClick(), Function(f) False)
+                        Finally
+                            Directory.Move(strDefaut & ".absent", strDefaut)
+                        End Try
+                        Assert.Contains("Erreur lors du remplacement des fichiers de paramétrage", r.Messages.Single())
+                        Assert.Equal("<Graphique/>", File.ReadAllText(strGraphique))
+                        Assert.Equal("False", ini.LireINI("GENERAL", "CHGT_NUMERO_SERIE", "False"))
+
+                        ' The job, in a test host of its own.
+                        strResultat = Path.Combine(inst.Racine, "reinitialisation.txt")
+                        Dim psi As New Diagnostics.ProcessStartInfo("dotnet", "test """ & GetType(UtilitairesTests).Assembly.Location & """ --filter ""FullyQualifiedName=" & GetType(UtilitairesTests).FullName & "." & NameOf(ReinitialisationDeLInterface_SansDispositionsParDefautRefusee_PuisDispositionsRemisesEtProgrammeArrete_LesBarresRefaitesAuDemarrage) & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+                        psi.EnvironmentVariables(ENFANT_REINITIALISATION) = strResultat
+                        Dim strSortie As String
+                        Using p As Diagnostics.Process = Diagnostics.Process.Start(psi)
+                            strSortie = p.StandardOutput.ReadToEnd()
+                            p.WaitForExit()
+                        End Using
+                        Dim lignes As String() = File.ReadAllLines(strResultat)
+                        Directory.Delete(lignes(0), True)
+                        Assert.True({"Le numéro de série a été modifié. La Suite Entreprise va être arrêtée ; relancez-la pour prendre en compte le changement."}.SequenceEqual(lignes.Skip(1)), strSortie)
+                        Assert.Equal(File.ReadAllText(Path.Combine(strDefaut, "54.xcxyd.xml")), File.ReadAllText(strGraphique))
+                        Assert.Equal("True", ini.LireINI("GENERAL", "CHGT_NUMERO_SERIE", "False"))
+
+                        ' The next start makes the bars' layouts again, and once only.
+                        File.WriteAllText(strBarres, "<Barres/>")
+                        Essayer(inst, Sub(m) Exit Sub, Function(f) False)
+                        Assert.NotEqual("<Barres/>", File.ReadAllText(strBarres))
+                        Assert.Equal("False", ini.LireINI("GENERAL", "CHGT_NUMERO_SERIE", "False"))
+                        Assert.Equal("False", ini.LireINI("GENERAL", "GenererBarManadgerXML", "False"))
+                    Finally
+                        File.SetAttributes(strGraphique, FileAttributes.Normal)
+                        File.Copy(Path.Combine(strDefaut, "54.xcxyd.xml"), strGraphique, True)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
 End Class
