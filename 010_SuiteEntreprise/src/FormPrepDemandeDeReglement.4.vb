@@ -84,7 +84,9 @@ Partial Public Class FormPrepDemandeDeReglement
                 objUpdate.add("DRE_REF_ID", CleanSqlArgument(strRefID, True))
                 objUpdate.addWhereInteger("DRE_NUM", objTableDRE.Rows(x).Item("DRE_NUM"))
 
-                lstReq.Add(objUpdate.toRequeteString)
+                ' Only the waiting requests are rows of DEMANDE_REGLEMENT: the grouped and generated ones
+                ' are numbered by their line in the grid and inserted with their reference afterwards.
+                If gstrNoeudSelectionne = AccesModules.ListeModule.ModuleSEPAmailRUBIS.SMR_EN_ATTENTE Then lstReq.Add(objUpdate.toRequeteString)
                 objUpdate = Nothing
 
                 ' The in-memory row is kept equal to the value sent to the database, so the

@@ -2450,6 +2450,8 @@ Module SEPAmailModule
             docSEPAmail = New TurboDLL.SEPAMAIL.SEPAMAIL_Fichier
             docSEPAmail.MsgId = strRefRemise
             docSEPAmail.DatTim = Now.ToString("yyyy-MM-ddTHH:mm:ss")
+            ' Added to an existing file (ADD): its missives stay ahead of the new ones.
+            If docSEPAmailExistant IsNot Nothing Then docSEPAmail.MsvCollection.AddRange(docSEPAmailExistant.MsvCollection)
             ' The partner receiver is the BIC taken from the society's QXBAN, and otherwise
             ' DOS_BIC.
             If objDonneesEntete("DOS_QXBAN") IsNot Nothing AndAlso getBICFromQXBAN(CStr(objDonneesEntete("DOS_QXBAN"))) IsNot Nothing Then

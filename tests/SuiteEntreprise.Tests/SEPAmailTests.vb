@@ -524,4 +524,96 @@ Public Class SEPAmailTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Groupes_DestinataireAuGroupeSansReferenceRefuse_PuisRemiseDesDemandesGroupees_EtDeLaGenerationAutomatique()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_QXBAN = 'QX21BDFEFRPP000777', DOS_NOMFIC = 'SMR01'")
+                    DestinataireDurand(inst)
+                    Dim strErreur As String = Nothing
+                    Dim intApresRefus As Integer = -1
+                    Dim intMembres, intGroupees, intGeneres, intGeneresApres As Integer
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormNouveauGroupe Then
+                                DirectCast(f, FormNouveauGroupe).txtGroupe.Text = "ABONNES"
+                                DirectCast(f, FormNouveauGroupe).btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormDestinataireSMRGroupe Then
+                                ' DURAND's account, a monthly request of 45,50 twelve times from today.
+                                Dim frm As FormDestinataireSMRGroupe = DirectCast(f, FormDestinataireSMRGroupe)
+                                frm.cbosCodeDest.SelectedValue = 1
+                                frm.cbosCompte.Text = "LYON"
+                                frm.txtMontant.Text = "45,5"
+                                frm.txtMotif1.Text = "ABONNEMENT"
+                                ' Without its reference: refused, nothing written.
+                                frm.btnEnregistrer.PerformClick()
+                                intApresRefus = Lignes(inst, "SE_SMR", "SELECT * FROM REPERE_DESTINATAIRE WHERE ID_DEST = 1").Rows.Count
+                                frm.txtReferenceGroupe.Text = "ABO 1"
+                                frm.chkDemRegAuto.Checked = True
+                                frm.txtnumPeriodicite.EditValue = 1
+                                frm.dtpPremierDem.EditValue = Today
+                                frm.radDureeNbTotalDemReg.Checked = True
+                                frm.txtnumNbPrel.EditValue = 12
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormConflitCreationRemise Then
+                                ' The remittance file exists: the new remittance is added to it.
+                                DirectCast(f, FormConflitCreationRemise).RadioGroupChoixRemise.EditValue = "ADD"
+                                DirectCast(f, FormConflitCreationRemise).btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormPrepDemandeDeReglement Then DirectCast(f, FormPrepDemandeDeReglement).btnValider.PerformClick() : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' A group, the recipient added to it; the group's requests remitted, then
+                            ' those the automatic generation gives up to the end of next month.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrGroupesDeDest.Links(0)
+                                Toolbar1.bbiBarreDOutilSMRGroupesDeDestinatairesNouveauGroupe.Links(0).PerformClick()
+                                Toolbar1.bbiBarreDOutilSMRGroupesDeDestinatairesAjouterAuGroupe.Links(0).PerformClick()
+                                intMembres = DataGrid1.DatagridRecupererView().RowCount
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrGroupes.Links(0)
+                                intGroupees = DataGrid1.DatagridRecupererView().RowCount
+                                Toolbar1.bbiBarreDOutilSMRSMRsGroupesCreerRemise.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrGenerationAutomatique.Links(0)
+                                intGeneres = DataGrid1.DatagridRecupererView().RowCount
+                                DataGrid1.DatagridRecupererView().SelectAll()
+                                Toolbar1.bbiBarreDOutilSMRGenerationAutomatiqueCreerRemise.Links(0).PerformClick()
+                                intGeneresApres = DataGrid1.DatagridRecupererView().RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Contains("Veuillez saisir la référence.", r.Messages)
+                    Assert.Equal(0, intApresRefus)
+                    Assert.Equal({"1 1 ABONNES 45,5 ABO 1 ABONNEMENT True 1 12 " & Today.ToShortDateString() & " " & Today.AddMonths(1).ToShortDateString()},
+                                 Lignes(inst, "SE_SMR", "SELECT ID_DEST, DOD_CODE, DEST_REPERE, DEST_MONTANT, DEST_REF_ID, DEST_RI, DEST_AUTO, DEST_PERIODICITE, DEST_NB_DRE, DEST_PREMIER_DRE, DEST_TOP_DATE FROM REPERE_DESTINATAIRE").Rows.Cast(Of DataRow).
+                                 Select(Function(dr) String.Join(" ", dr.ItemArray.Select(Function(o) If(TypeOf o Is Date, CDate(o).ToShortDateString(), Convert.ToString(o))))).ToArray())
+                    Assert.Equal({1, 1, 2, 0}, {intMembres, intGroupees, intGeneres, intGeneresApres})
+                    ' Three requests of 45,50 in three remittances, each its own reference number (the
+                    ' generation's numbering rewrote none of the requests already remitted).
+                    Assert.Equal({"1 ABONNES 45,5 ABO 1                        000001", "2 ABONNES 45,5 ABO 1                        000002", "3 ABONNES 45,5 ABO 1                        000003"},
+                                 Lignes(inst, "SE_SMR", "SELECT REDRE_NUM, DRE_REPERE, DRE_MONTANT, DRE_REF_ID FROM DEMANDE_REGLEMENT ORDER BY DRE_NUM").Rows.Cast(Of DataRow).
+                                 Select(Function(dr) String.Join(" ", dr.ItemArray.Select(Function(o) Convert.ToString(o)))).ToArray())
+                    ' The generation's remittance added to the file of the first one.
+                    Dim strFichier As String = File.ReadAllText(Path.Combine(inst.Racine, "Remises", "SMR01.SMR"))
+                    For Each strNumero As String In {"000001", "000002", "000003"}
+                        Assert.Contains("<EndToEndId>ABO 1                        " & strNumero & "</EndToEndId>", strFichier)
+                    Next
+                    Assert.Equal(3, Text.RegularExpressions.Regex.Matches(strFichier, "<Rcv>\s*<BIC>PSSTFRPPXXX</BIC>\s*<IBAN>" & QXBAN_DURAND & "</IBAN>").Count)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
