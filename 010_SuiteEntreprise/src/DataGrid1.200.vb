@@ -304,7 +304,7 @@ EtApresTest:
             Case ModuleSEPAmailRUBIS.SMR_INFOS_COMPLEMENTAIRES
                 ToolbarActiverBouton(Toolbar1.bbiBarreDOutilSMRInformationsComplementairesRecevoirRetoursSEPAmail, True)
 
-                If gvFrame2SMRInfoCompl.GetFocusedRowCellValue("COMMENTAIRES") = "" Then
+                If TurboDLL.General.TransformeCStr(gvFrame2SMRInfoCompl.GetFocusedRowCellValue("COMMENTAIRES"), False, True) = "" Then
                     ' Print and preview need either permission to print empty statements or an
                     ' NB_INFO greater than 0. Integration is only set inside this branch.
                     If gblnEditionExtraitsVides OrElse (Not gblnEditionExtraitsVides AndAlso gvFrame2SMRInfoCompl.GetFocusedRowCellValue("NB_INFO") IsNot DBNull.Value AndAlso Integer.Parse(gvFrame2SMRInfoCompl.GetFocusedRowCellValue("NB_INFO")) > 0) Then

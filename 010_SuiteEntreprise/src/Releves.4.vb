@@ -245,6 +245,9 @@ Partial Module Releves
 
 
                     If gotoEnroll Then
+                        ' FormEnroll's report (EntreeRapport) written where it is shown below, as the integration via SEPAmail (725) does.
+                        TurboDLL.General.EntreeRapport.CheminRapport = System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "log\RapportSMR.txt")
+                        TurboDLL.General.EntreeRapport.creerNouveau()
                         Using frme As New FormEnroll()
                             frme.ShowDialog()
 

@@ -86,6 +86,9 @@ Partial Module Toolbar1
                 Else
                     ToolbarIntegrer()
                 End If
+            Case NameOf(bbiBarreDOutilSMRInformationsComplementairesIntegration)
+                ' The SEPAmail file focused in the node integrated as its type says (an enrolment opens FormEnroll).
+                Releves.IntegrerFichierInfoComplementaire(IO.Path.Combine(TurboDLL.General.gstrCheminAFB, TurboDLL.General.TransformeCStr(DataGrid1.gvFrame2SMRInfoCompl.GetFocusedDataRow()("NOM_FICHIER"), False, True)), True)
             Case NameOf(bbiBarreDOutilReleveFichiersAIntegrerConnexionBanque)
                 ' Le scénario de relevés ([RELEVES] RelScenario)
                 Transmission.TransmissionEnvoyerScenario(True)

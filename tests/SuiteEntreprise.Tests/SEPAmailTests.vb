@@ -616,4 +616,77 @@ Public Class SEPAmailTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A SEPAmail file of one enrolment: the debtor MARTIN, known to its bank by its SEPAmail address,
+    ''' enrolled with the company (its creditor ICQX) under its customer reference.
+    ''' </summary>
+    Private Shared Function FichierEnrolement(ByVal strIcqx As String, ByVal strQxban As String) As String
+        Return "<?xml version=""1.0"" encoding=""utf-8""?><SEPAMAIL_Fichier><MsgId>ENROL1</MsgId><DatTim>2026-12-03T10:00:00</DatTim><NbMsv>1</NbMsv><Partner />" &
+            "<Msv><sepamail_missive_001><MsvId>E1</MsvId><MsvTyp>message</MsvTyp><MsvPri>normal</MsvPri>" &
+            "<MsvHdr><Snd><BIC>CCBPFRPPXXX</BIC><IBAN>" & strQxban & "</IBAN></Snd><SndDtTm>2026-12-03T10:00:00</SndDtTm><Rcv><BIC>BDFEFRPPXXX</BIC><IBAN>QX21BDFEFRPP000777</IBAN></Rcv></MsvHdr>" &
+            "<MsvBdy><sepamail_message_001><MsgHdr><MsgId>E1</MsgId><MsgTyp>sepamail_message_client_bank_details_update_001</MsgTyp></MsgHdr>" &
+            "<MsgBdy><PaymentActivationEnroll><sepamail_message_payment_activation_enroll_001><CdtrICQX>" & strIcqx & "</CdtrICQX><DbtrName>MARTIN SA</DbtrName><DbtrDsplName>MARTIN</DbtrDsplName>" &
+            "<DbtrAcct><Id><IBAN>" & strQxban & "</IBAN></Id></DbtrAcct><DbtrAgt><FinInstnId><BIC>CCBPFRPPXXX</BIC></FinInstnId></DbtrAgt><CustRef>CLI042</CustRef>" &
+            "<CommCond><Enrolled>true</Enrolled><SendFullInvoice>false</SendFullInvoice></CommCond>" &
+            "</sepamail_message_payment_activation_enroll_001></PaymentActivationEnroll></MsgBdy></sepamail_message_001></MsvBdy></sepamail_missive_001></Msv></SEPAMAIL_Fichier>"
+    End Function
+
+    <Fact>
+    Public Sub InformationsComplementaires_IntegrationDUnEnrolement_FormEnrollCreeLeDestinataire()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    File.WriteAllText(Path.Combine(inst.Racine, "AFB", "ENROL.xml"), FichierEnrolement("123456", "QX55CCBPFRPP004242"))
+                    Dim strErreur As String = Nothing
+                    Dim strType As String = Nothing, strProposition As String = Nothing, strRapport As String = Nothing
+                    Dim intApres As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormEnroll Then
+                                ' The recipient the file enrols, unknown here: its creation proposed under its customer reference.
+                                Dim dr As DataRow = SEPAmailModule.dtResultEnroll.Rows.Cast(Of DataRow).Single()
+                                strProposition = String.Join(" ", {dr(12), dr(24), dr(25), dr(29)})
+                                DirectCast(f, FormEnroll).btnIntegrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormRapport Then
+                                strRapport = File.ReadAllText(Path.Combine(Application.StartupPath, "log", "RapportSMR.txt"), Text.Encoding.GetEncoding(1252))
+                                f.Close()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The file listed in the node, integrated from the toolbar.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrInfosComplementaires.Links(0)
+                                strType = CStr(DataGrid1.gvFrame2SMRInfoCompl.GetDataRow(0)("CODE_ENREGISTREMENT"))
+                                DataGrid1.gvFrame2SMRInfoCompl.FocusedRowHandle = 0
+                                Toolbar1.bbiBarreDOutilSMRInformationsComplementairesIntegration.Links(0).PerformClick()
+                                intApres = DataGrid1.gvFrame2SMRInfoCompl.RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("SEPAmail", strType)
+                    Assert.Contains("Voulez-vous intégrer ce fichier ?", r.Messages)
+                    Assert.Equal("MARTIN SA Création CLI042 QX55CCBPFRPP004242", strProposition)
+                    ' The recipient, its SEPAmail address and its company, as the form wrote them, and its report.
+                    Assert.Equal({"CLI042 MARTIN SA CLI042 QX55CCBPFRPP004242 1"}, Lignes(inst, "SE_SMR", "SELECT DEST_CODE, DEST_RS, DEST_REF, DOD_QXBAN, SOC_CODE FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, SOCIETE_DESTINATAIRE " &
+                                 "WHERE DOMICILIATION_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST AND SOCIETE_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST").Rows.Cast(Of DataRow).
+                                 Select(Function(dr) String.Join(" ", dr.ItemArray.Select(Function(o) Convert.ToString(o)))).ToArray())
+                    Assert.Contains("Ajout du destinataire effectué|Ajout de la domiciliation effectué|Rattachement à la société SOCIETE ESSAI effectué", strRapport)
+                    ' The file recorded as integrated, out of the node's list.
+                    Assert.Equal(0, intApres)
+                    Assert.Equal({"ENROL.xml"}, Lignes(inst, "SE_RELW", "SELECT NOM_FICHIER FROM FICHIER_INTEGRE").Rows.Cast(Of DataRow).Select(Function(dr) CStr(dr(0))).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
 End Class
