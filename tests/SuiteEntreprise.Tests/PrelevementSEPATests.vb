@@ -448,6 +448,75 @@ Public Class PrelevementSEPATests
     End Sub
 
     <Fact>
+    Public Sub LettresDeNotification_UneParDebiteurALaPreparationDeLaRemiseEtDepuisLHistorique_AucunePourUnPrelevementSansMontant()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(), banque As IDisposable = BanqueJoignable()
+                    inst.AjouterCompte("SDD")
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'SDD01'")
+                    Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 150.25, "F12")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL"), 80, "F13")
+                    ' A remittance of a debit without amount.
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 0, "F14", "", True)
+                    Dim strLettre As String = Path.Combine(Path.GetDirectoryName(GetType(Mainform).Assembly.Location), "LettreRTF.rtf")
+                    File.Delete(strLettre)
+                    Dim strErreur As String = Nothing
+                    Dim lettres As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = If(Repondeur.TexteMessage(f).Contains("lettres de notification"), DialogResult.Yes, DialogResult.No) : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then f.Close() : Return False
+                            If TypeOf f Is FormPrepRemiseDebitDirect Then
+                                Dim frm As FormPrepRemiseDebitDirect = DirectCast(f, FormPrepRemiseDebitDirect)
+                                frm.txtRefRemise.Text = "REMISE 1"
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user prepares the remittance of the waiting debits and edits its letters, then those of each remittance of Historique.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnAttente.Links(0)
+                                DataGrid1.DatagridRecupererView().SelectAll()
+                                Toolbar1.bbiBarreDOutilEuroprelevementEuroprelevementsEnAttentePreparerRemise.Links(0).PerformClick()
+                                lettres.Add(If(File.Exists(strLettre), File.ReadAllText(strLettre), ""))
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddHistorique.Links(0)
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.DatagridRecupererView()
+                                For i As Integer = 0 To gv.RowCount - 1
+                                    File.Delete(strLettre)
+                                    gv.FocusedRowHandle = i
+                                    gv.ClearSelection()
+                                    gv.SelectRow(i)
+                                    m.tsmiGCFrame2LettreNotification.PerformClick()
+                                    lettres.Add(gv.GetFocusedRowCellValue("REDD_REF_ID").ToString() & vbLf & If(File.Exists(strLettre), File.ReadAllText(strLettre), ""))
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    File.Delete(strLettre)
+                    Assert.Null(strErreur)
+                    ' One letter a debtor (a page each), with its mandate, amount and debit date, under the company's creditor identifier.
+                    Dim strDate As String = Today.AddDays(5).ToShortDateString()
+                    For Each strTexte As String In {"DUPONT SA", "MANDAT-DUPONT", "150,25 EUR", "MARTIN SARL", "MANDAT-MARTIN", "80,00 EUR", "le " & strDate, "ICS FR12ZZZ123456", "\page"}
+                        Assert.True(lettres(0).Contains(strTexte), strTexte & vbLf & lettres(0))
+                    Next
+                    Assert.Equal(3, lettres.Count)
+                    ' From Historique: the same letters for the remittance; none for the debit without amount.
+                    Dim strRemise As String = lettres.Single(Function(l) l.StartsWith("REMISE 1"))
+                    Assert.Equal(lettres(0), strRemise.Substring(strRemise.IndexOf(vbLf) + 1))
+                    Dim strSansMontant As String = lettres.Single(Function(l) l.StartsWith("REM-F14"))
+                    Assert.True(strSansMontant.Contains("{\rtf1") AndAlso Not strSansMontant.Contains("DUPONT"), strSansMontant)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GestionDesMandats_MandatsListesAvecLeurEtat_FormulairesDeMandatApercus_CoreEtB2B()
         Installation.SurLeFilDeLInterface(
             Sub()
@@ -807,6 +876,113 @@ Public Class PrelevementSEPATests
                         DebitDirect.gstrReferenceMandatPersonnalisee = Nothing
                         DebitDirect.gParametresGenerationRUMConversionInterne = Nothing
                     End Try
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>A debtor's record (06) of a CFONB 160 direct debits file: its reference, name, bank, account and amount in their columns.</summary>
+    Private Shared Function Ligne06(ByVal strReference As String, ByVal strNom As String, ByVal strMontant As String) As String
+        Return "0608        123456" & strReference.PadRight(12) & strNom.PadRight(24) & "LCL LYON".PadRight(24) & Space(8) & "00550" & "00001578412" & strMontant.PadLeft(16, "0"c) & "FACTURE".PadRight(31) & "30002" & Space(6)
+    End Function
+
+    <Fact>
+    Public Sub ReglesDeConversionExterne_TexteFixeVideRefuse_PuisReglesEnregistreesEtReferencesDuFichierExemple()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    ' The user's example: a CFONB 160 direct debits file of two debtors.
+                    Dim strExemple As String = Path.Combine(inst.Racine, "PRELEVEMENTS.160")
+                    File.WriteAllLines(strExemple, {"0308        123456" & Space(142), Ligne06("F12", "DUPONT SA", "15025"), Ligne06("F13", "MARTIN SARL", "8000"), "0808        123456" & Space(142)})
+                    Dim strErreur As String = Nothing
+                    Dim intRegles As Integer = 0
+                    Dim blnAjoutSansTexte As Boolean = True, blnRestee As Boolean = False, blnOngletVisible As Boolean = False
+                    Dim strErreurFormat As String = Nothing, blnEnregistrerSansFormat As Boolean = True
+                    Dim resultats As String() = Nothing
+                    Try
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules)
+                                modules.SEPADebitDirect = True
+                                modules.ConvertisseurSDD = True
+                            End Sub,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormParametrage Then
+                                    ' Paramétrage général, SEPA: the mandate references made by the user's rules.
+                                    Dim frm As FormParametrage = DirectCast(f, FormParametrage)
+                                    frm.txtCheminTeletrans.Text = Path.GetFullPath(Path.Combine(inst.Programme, "..", "..", "..", "..", "..", "bin", "Turbo_Teletransmission.exe"))
+                                    frm.XtraTabControl.SelectedTabPage = frm.XtraTabPageUtilitaire
+                                    frm.CheckEditRefMan.Checked = True
+                                    frm.sbRefMan.PerformClick()
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormGenerationReferenceMandat Then
+                                    ' The files' conversion tab: the example read, a fixed text and the debtor's name.
+                                    Dim frm As FormGenerationReferenceMandat = DirectCast(f, FormGenerationReferenceMandat)
+                                    blnOngletVisible = frm.XtraTabPage1.PageVisible
+                                    frm.XtraTabControl1.SelectedTabPage = frm.XtraTabPage1
+                                    frm.TextEditAvpEx.Text = strExemple
+                                    frm.sbExemple.PerformClick()
+                                    frm.sbNew.PerformClick()
+                                    frm.sbNew.PerformClick()
+                                    resultats = frm.ListBoxResultat.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToArray()
+                                    ' The signature date's format left empty: the field's message, no saving.
+                                    frm.TextEditFormatDateSig.Text = ""
+                                    strErreurFormat = frm.TextEditFormatDateSig.ErrorText
+                                    blnEnregistrerSansFormat = frm.btnEnregistrer.Enabled
+                                    frm.TextEditFormatDateSig.Text = "DDMMYY"
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormCreationRegleMandat Then
+                                    Dim frm As FormCreationRegleMandat = DirectCast(f, FormCreationRegleMandat)
+                                    intRegles += 1
+                                    If intRegles = 1 Then
+                                        ' A fixed text left empty: Ajouter refused, the form stays open.
+                                        frm.ceTexteFixe.Checked = True
+                                        blnAjoutSansTexte = frm.btnEnregistrer.Enabled
+                                        frm.btnEnregistrer.PerformClick()
+                                        blnRestee = frm.Visible
+                                        frm.TextEditFixe.Text = "RUM-"
+                                    Else
+                                        ' Columns 31 to 54 of the 06 record.
+                                        frm.ceSelection.Checked = True
+                                        frm.ceMan.Checked = True
+                                        frm.SpinEditDe.EditValue = 31
+                                        frm.SpinEditA.EditValue = 54
+                                    End If
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Try
+                                    DirectCast(f, Mainform).bbiMainMenuParametragesParametrageGeneral.Links(0).PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                    Finally
+                        DebitDirect.gstrReferenceMandatPersonnalisee = Nothing
+                        DebitDirect.gParametresGenerationRUMConversionInterne = Nothing
+                    End Try
+                    Assert.Null(strErreur)
+                    Assert.True(blnOngletVisible)
+                    Assert.False(blnAjoutSansTexte)
+                    Assert.True(blnRestee)
+                    Assert.Equal("La chaine de format ne peut-être vide", strErreurFormat)
+                    Assert.False(blnEnregistrerSansFormat)
+                    ' Each debtor's reference as the rules make it from its record.
+                    Assert.Equal({"RUM-DUPONT SA", "RUM-MARTIN SARL"}, resultats)
+                    ' The rules kept for the converter (PARAM_DIVERS, as it reads them), the references made by them.
+                    Dim regles As TurboDLL.General.ReferenceMandatManuelle
+                    Using flux As New MemoryStream(Convert.FromBase64String(CStr(Lignes(inst, "SE_SEPA_DD", "SELECT VALEUR_PARAM FROM PARAM_DIVERS WHERE NOM_PARAM = 'CONVERSION_EXTERNE'").Rows(0)(0))))
+                        regles = DirectCast(New Xml.Serialization.XmlSerializer(GetType(TurboDLL.General.ReferenceMandatManuelle)).Deserialize(flux), TurboDLL.General.ReferenceMandatManuelle)
+                    End Using
+                    Assert.Equal({"RUM- -1 -1 6", " 31 54 6"}, regles.ReglesCreation.Select(Function(g) g.TexteFixe & " " & g.DebutSelection & " " & g.FinSelection & " " & g.CodeEnregistrement).ToArray())
+                    Assert.True(TurboDLL.General.SDDisGenerationRUMPersonnalisee())
                 End Using
             End Sub)
     End Sub
