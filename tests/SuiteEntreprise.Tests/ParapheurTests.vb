@@ -501,6 +501,108 @@ Public Class ParapheurTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' What the smartphone link TSSLinker (which the suite starts, TSS.LancementTSS_Linker) does for a
+    ''' synchronisation once past its serial gates, as its Main: the suite's id and key, its
+    ''' smartphones from the server, then the files waiting for validation sent and the validations
+    ''' received. TSSLinker is read from the install folder (bin/), not put beside the suite, which
+    ''' would start it.
+    ''' </summary>
+    Private Shared Sub Synchroniser(ByVal inst As Installation)
+        TurboDLL.TSS.gstrProfilsXMLForRequete = TurboDLL.TSS.GetProfilWithSmartphoneForRequest()
+        TurboDLL.TSS.gstrId = TurboDLL.TSS.RecupererID()
+        TurboDLL.TSS.gstrCurrentCertificatePath = Path.Combine(inst.Donnees, "Keys", "TSS", MATRICULE & ".p12")
+        TSSLinker.General.RecupererParametrageSuite()
+        Assert.True(TurboDLL.TSS.SynchronisationVALNOTRA())
+        TurboDLL.TSS.ghtSmartList = TurboDLL.TSS.Valnotra.GetAllMiniSmart()
+        Dim lstOrderId As New List(Of TurboDLL.TSS.Order_Id)
+        Dim lstValidations As New List(Of TurboDLL.TSS.Tss_Xml)
+        Assert.True(TSSLinker.General.RecuperationFluxEtValidation(lstOrderId, lstValidations))
+        Assert.True(TSSLinker.General.UpdateFluxAValider(lstOrderId, lstValidations))
+    End Sub
+
+    <Fact>
+    Public Sub SuiteMobile_FichierEnvoyeAuxSmartphones_LaValidationRevientEtValideLeFichier()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(blnGestionDesProfils:=True)
+                    inst.AjouterCompte("GTVW")
+                    RegleDeDoubleSignature(inst)
+                    Dim strFichier As String = RemiseDeVirements(inst)
+                    Dim serveur As ServeurTSS.ServeurTSS = ServeurSmartphones(inst)
+                    ' The suite enrolled, the accountant's smartphone S1 in service on both sides, and a rule:
+                    ' the accountant validates every file of the company's account.
+                    Executer(inst, "SE_TSS", "UPDATE AUTH_SEV2 SET ID_SUITE = '" & MATRICULE & "', ACTIF = True",
+                             "INSERT INTO SMARTPHONES (ID_TSS, PROFIL_SE, STATE, COMMENTAIRE, CAPABLE_ZIP) VALUES ('S1', 'COMPTA', 'OK', 'TELEPHONE COMPTA', False)",
+                             "INSERT INTO VALID_PROFIL (PROFIL_SE, VALIDATION, RELEVE) VALUES ('COMPTA', True, False)",
+                             "INSERT INTO VALID_SERVICE (SOC_CODE, DOS_CODE, TYPE_OPERATION, MONTANT) VALUES (1, 1, '0', 0)",
+                             "INSERT INTO VALID_VALIDEUR (ID_SERVICE, PROFIL_SE) VALUES (1, 'COMPTA')")
+                    serveur.AjouterSmartphone(New ServeurTSS.SmartphoneServeur With {.Id = "S1", .IdSuite = MATRICULE, .Profil = Installation.PROFIL})
+                    Dim strLinker As String = Path.GetFullPath(Path.Combine(inst.Programme, "..", "..", "..", "..", "..", "bin", "TSSLinker.exe"))
+                    Dim chargerLinker As ResolveEventHandler = Function(s, e) If(New Reflection.AssemblyName(e.Name).Name = "TSSLinker", Reflection.Assembly.LoadFrom(strLinker), Nothing)
+                    AddHandler AppDomain.CurrentDomain.AssemblyResolve, chargerLinker
+                    Dim strErreur As String = Nothing
+                    Dim etapes As New List(Of String)
+                    Try
+                        inst.Demarrer(
+                            Sub(modules)
+                                modules.Virement = True
+                                modules.Transmission = True
+                                modules.Parapheur = True
+                                modules.TSS = True
+                                modules.Matricule = MATRICULE
+                            End Sub,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormDemandeMdp Then Connecter(f, Installation.PROFIL, Installation.MOT_DE_PASSE) : Return True
+                                If TypeOf f IsNot Mainform Then Return False
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Dim attente = Sub()
+                                                  m.nbcModulesFrame1.ActiveGroup = m.nbgPARAPH
+                                                  m.nbcModulesFrame1.SelectedLink = m.nbi_ParaphHistorique.Links(0)
+                                                  m.nbcModulesFrame1.SelectedLink = m.nbi_ParaphFichiersEnAttente.Links(0)
+                                                  etapes.Add("attente " & String.Join(" / ", Lignes(DataGrid1.gvFrame2ParapheurFichiersEnAttente, "NOM_FICHIER", "FLUX_VALIDE")) & " " & Details.lblFrame3ParapheurFichiersEnAttenteEtatDuFlux2.Text)
+                                              End Sub
+                                Try
+                                    attente()
+                                    ' TSSLinker sends the file to the smartphone; the smartphone validates it on the server.
+                                    Synchroniser(inst)
+                                    serveur.AjouterValidation(New ServeurTSS.ValidationServeur With {.IdSuite = MATRICULE, .IdValnotra = "S1", .Hashes = serveur.Etat.Ordres.Single().Hash, .Action = "ACCEPTED"})
+                                    ' The next synchronisation brings the validation back.
+                                    Synchroniser(inst)
+                                    etapes.Add("nouvelle validation " & Lire(inst, "SE_TSS", "SELECT NOUVELLE_VALIDATION FROM AUTH_SEV2").Rows(0)(0).ToString())
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                    etapes.Add("envoi " & String.Join(" / ", Lignes(DataGrid1.gvFrame2TransmissionBoiteEnvoi, "NOM_FICHIER", "FLUX_SIGNE", "FLUX_VALIDE")))
+                                    etapes.Add("nouvelle validation " & Lire(inst, "SE_TSS", "SELECT NOUVELLE_VALIDATION FROM AUTH_SEV2").Rows(0)(0).ToString())
+                                    attente()
+                                Catch ex As Exception
+                                    strErreur = ex.ToString()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                    Finally
+                        RemoveHandler AppDomain.CurrentDomain.AssemblyResolve, chargerLinker
+                        TurboDLL.General.gstrNomUtilisateurProfilEnCours = ""
+                        serveur.Arreter()
+                    End Try
+                    Assert.Null(strErreur)
+                    ' The file went to the smartphone (USERS_ORDER) and its validation was acknowledged to the server.
+                    Assert.Equal({"USERS", "USERS", "USERS_ORDER", "USERS", "USERS", "USERS_ACK"}, serveur.Etat.Recus.Select(Function(x) x.Type).ToArray())
+                    Assert.Equal("ACCEPTED", serveur.Etat.Ordres.Single().Action)
+                    Assert.Equal({strFichier, "ACCEPTED", "S1"}, Lire(inst, "SE_TSS", "SELECT NOM_FICHIER, ETAT, ACTEUR FROM SYNC_FILE_TSS").Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(v) v.ToString()).ToArray())
+                    ' In the suite: waiting for validation (2), then validated (0) in the send box, still to be
+                    ' signed (FLUX_SIGNE 1), and in the signature book with its validator; the mark of new
+                    ' validations is taken off once the send box shows them.
+                    Assert.Equal({"attente VIR160.TXT|2 Flux en attente de validation", "nouvelle validation True", "envoi VIR160.TXT|1|0", "nouvelle validation False"}, etapes.Take(4).ToArray())
+                    Assert.Matches("^attente VIR160\.TXT\|0 Flux validé par COMPTA le \d\d/\d\d/\d{4} à \d\d:\d\d$", etapes(4))
+                End Using
+            End Sub)
+    End Sub
+
     Private Shared Function Lire(ByVal inst As Installation, ByVal strBase As String, ByVal strRequete As String) As DataTable
         Dim dt As New DataTable
         Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase & ".accdb"))
