@@ -586,6 +586,7 @@ Public Class ParapheurTests
                             End Function)
                     Finally
                         RemoveHandler AppDomain.CurrentDomain.AssemblyResolve, chargerLinker
+                        TurboDLL.TSS.gstrId = Nothing : TurboDLL.TSS.gstrCurrentCertificatePath = Nothing
                         TurboDLL.General.gstrNomUtilisateurProfilEnCours = ""
                         serveur.Arreter()
                     End Try
