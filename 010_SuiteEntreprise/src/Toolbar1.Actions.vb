@@ -86,6 +86,11 @@ Partial Module Toolbar1
                 Else
                     ToolbarIntegrer()
                 End If
+            Case NameOf(bbiBarreDOutilReleveInformationsComplementairesIntegration), NameOf(bbiBarreDOutilSMRInformationsComplementairesIntegration)
+                ' The focused file of the complementary information, by its type (SEPA returns, currency rates...).
+                If DataGrid1.DatagridRecupererView.GetFocusedDataRow() IsNot Nothing Then
+                    Releves.IntegrerFichierInfoComplementaire(ReleveRecupererFichierSelectionne(True), strNom = NameOf(bbiBarreDOutilSMRInformationsComplementairesIntegration))
+                End If
             Case NameOf(bbiBarreDOutilReleveFichiersAIntegrerConnexionBanque)
                 ' Le scénario de relevés ([RELEVES] RelScenario)
                 Transmission.TransmissionEnvoyerScenario(True)

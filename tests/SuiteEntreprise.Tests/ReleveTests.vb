@@ -476,6 +476,85 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub InformationsComplementaires_IntegrationRetourSepaCamt054_VirementRejeteRemisEnAttente_CompteInconnuNonIntegre()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE, IBAN)
+                    ' The account is one of the SEPA transfers and direct debits, whose returns the integration checks it is open to.
+                    Executer(inst, "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE) VALUES (1, 'SCT')", "SE_SOCW.accdb")
+                    Executer(inst, "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE) VALUES (1, 'SDD')", "SE_SOCW.accdb")
+                    ' Two transfers of the test account returned by the bank, and one of an account the Suite doesn't hold.
+                    File.WriteAllText(Path.Combine(inst.Racine, "AFB", "RETOURS.XML"), Camt054(
+                        {IBAN & "|FOURNISSEUR ESSAI|FR7610096000301234567890188|150.00|FACTURE 117|AC04", IBAN & "|DUPONT SARL|FR7630002005500000157845Z02|80.50|FACTURE 118|MS03",
+                         "FR7610107001011234567890129|AUTRE SOCIETE|FR7617515900000812345678911|20.00|FACTURE 119|AC04"}))
+                    Dim lstFichiers As New List(Of String)
+                    Dim lstDetail As New List(Of String)
+                    Dim intFichiersApres As Integer = -1
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
+                            For i As Integer = 0 To gv.RowCount - 1
+                                Dim dr As DataRow = gv.GetDataRow(i)
+                                lstFichiers.Add(String.Join(" | ", dr("NOM_FICHIER"), dr("TYPE_INFO"), dr("NB_ECRITURES"), dr("DEJA_INTEGRE")))
+                            Next
+                            For Each drv As DataRowView In DirectCast(Details.gcFrame3ReleveInfoCompl.DataSource, DataView)
+                                lstDetail.Add(String.Join(" | ", drv("TYPE_INFO"), drv("RIB"), drv("MONTANT"), drv("NB_ECRITURES")))
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
+                            intFichiersApres = gv.RowCount
+                        End Sub, blnSCT:=True, reponseMessage:=Function(t) If(t.Contains("n'existe pas"), DialogResult.No, DialogResult.Yes))
+                    ' The file listed before, its returns by account in the detail; integrated, it leaves the list of the files not integrated.
+                    Assert.Equal({"RETOURS.XML | Autres | 3 | non"}, lstFichiers.ToArray())
+                    Assert.Equal({"Autres | " & IBAN & "    | 230,5 | 2", "Autres | FR7610107001011234567890129    | 20 | 1"}, lstDetail.ToArray())
+                    Assert.Equal(0, intFichiersApres)
+                    Assert.Equal(1, Lire(inst, "SELECT NOM_FICHIER FROM FICHIER_INTEGRE WHERE NOM_FICHIER = 'RETOURS.XML'").Rows.Count)
+                    ' Each returned transfer of the test account is waiting again, for its beneficiary created from the file.
+                    Dim ct As DataTable = Lire(inst, "SELECT CT_RS, CT_IBAN, CT_MONTANT, CT_REF_ID, CT_RI, SOC_CODE FROM CREDIT_TRANSFERT ORDER BY CT_MONTANT DESC", "SE_SEPA_CT.accdb")
+                    Assert.Equal({"FOURNISSEUR ESSAI|FR7610096000301234567890188|150|FACTURE117|FACTURE 117|1", "DUPONT SARL|FR7630002005500000157845Z02|80,5|FACTURE118|FACTURE 118|1"},
+                                 ct.Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d.ItemArray)).ToArray())
+                    Assert.Equal(2, Lire(inst, "SELECT ID_BENEF FROM BENEFICIAIRE", "SE_SEPA_CT.accdb").Rows.Count)
+                    ' The account the Suite doesn't hold: its creation refused, its return left out and written in the report.
+                    Assert.Equal({"Voulez-vous intégrer ce fichier ?", "Le compte FR7610107001011234567890129 n'existe pas. Voulez-vous le créer ?"}, r.Messages.ToArray())
+                    Assert.StartsWith("0;;Le compte débiteur FR7610107001011234567890129 n'est pas un compte de la Suite", File.ReadAllLines(Path.Combine(inst.Programme, "log", "RapportFormate.txt")).Last())
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A camt.054 notification of SEPA credit transfers returned by the bank, one account a
+    ''' notification: each given as "account's IBAN|beneficiary|his IBAN|amount|label|reason".
+    ''' </summary>
+    Private Shared Function Camt054(ByVal retours As String()) As String
+        Dim sb As New Text.StringBuilder
+        sb.Append("<?xml version=""1.0"" encoding=""UTF-8""?><Document xmlns=""urn:iso:std:iso:20022:tech:xsd:camt.054.001.02""><BkToCstmrDbtCdtNtfctn>")
+        sb.Append("<GrpHdr><MsgId>NTF1</MsgId><CreDtTm>2026-11-04T08:00:00</CreDtTm></GrpHdr>")
+        Dim intNtfctn As Integer = 0
+        For Each notification In retours.GroupBy(Function(s) s.Split("|"c)(0))
+            intNtfctn += 1
+            Dim somme As Decimal = notification.Sum(Function(s) Decimal.Parse(s.Split("|"c)(3), Globalization.CultureInfo.InvariantCulture))
+            sb.Append("<Ntfctn><Id>NTF1-" & intNtfctn & "</Id><CreDtTm>2026-11-04T08:00:00</CreDtTm>")
+            sb.Append("<Acct><Id><IBAN>" & notification.Key & "</IBAN></Id><Ccy>EUR</Ccy><Nm>COMPTE</Nm><Svcr><FinInstnId><BIC>BNPAFRPPXXX</BIC></FinInstnId></Svcr></Acct>")
+            sb.Append("<TxsSummry><TtlNtries><NbOfNtries>" & notification.Count() & "</NbOfNtries></TtlNtries><TtlCdtNtries><NbOfNtries>" & notification.Count() & "</NbOfNtries><Sum>" & somme.ToString(Globalization.CultureInfo.InvariantCulture) & "</Sum></TtlCdtNtries>" &
+                      "<TtlDbtNtries><NbOfNtries>0</NbOfNtries><Sum>0</Sum></TtlDbtNtries></TxsSummry>")
+            For Each s In notification
+                Dim t As String() = s.Split("|"c)
+                sb.Append("<Ntry><Amt Ccy=""EUR"">" & t(3) & "</Amt><CdtDbtInd>CRDT</CdtDbtInd><Sts>BOOK</Sts><BookgDt><Dt>2026-11-03</Dt></BookgDt><ValDt><Dt>2026-11-03</Dt></ValDt>")
+                sb.Append("<BkTxCd><Domn><Cd>PMNT</Cd><Fmly><Cd>ICDT</Cd><SubFmlyCd>RRTN</SubFmlyCd></Fmly></Domn></BkTxCd>")
+                sb.Append("<NtryDtls><TxDtls><Refs><EndToEndId>" & t(4).Replace(" ", "") & "</EndToEndId></Refs><AmtDtls><InstdAmt><Amt Ccy=""EUR"">" & t(3) & "</Amt></InstdAmt></AmtDtls>")
+                sb.Append("<RltdPties><Cdtr><Nm>" & t(1) & "</Nm></Cdtr><CdtrAcct><Id><IBAN>" & t(2) & "</IBAN></Id></CdtrAcct></RltdPties>")
+                sb.Append("<RltdAgts><CdtrAgt><FinInstnId><BIC>CMCIFRPPXXX</BIC></FinInstnId></CdtrAgt></RltdAgts><RmtInf><Ustrd>" & t(4) & "</Ustrd></RmtInf>")
+                sb.Append("<RtrInf><Rsn><Cd>" & t(5) & "</Cd></Rsn><AddtlInf>/RTYP/RJCT</AddtlInf></RtrInf></TxDtls></NtryDtls></Ntry>")
+            Next
+            sb.Append("</Ntfctn>")
+        Next
+        sb.Append("</BkToCstmrDbtCdtNtfctn></Document>")
+        Return sb.ToString()
+    End Function
+
     ''' <summary>A statement of card debits (records of 105 characters): its 01 of the test account, the card (04 S), two payments, the end (07).</summary>
     Private Shared Function ReleveCarte() As String()
         Return {EnregistrementCarte(1, "01", 22, COMPTE, 33, CB, 38, CG, 91, "0000000000175{"),
@@ -509,16 +588,18 @@ Public Class ReleveTests
     ''' the other windows go to autres.
     ''' </summary>
     Private Shared Function Essayer(ByVal inst As Installation, ByVal apercus As List(Of String), ByVal actions As Action(Of Mainform), Optional ByVal autres As Func(Of Form, Boolean) = Nothing,
-                                    Optional ByVal blnReleveLCR As Boolean = False, Optional ByVal reponseMessages As DialogResult = DialogResult.OK) As Repondeur
+                                    Optional ByVal blnReleveLCR As Boolean = False, Optional ByVal reponseMessages As DialogResult = DialogResult.OK, Optional ByVal blnSCT As Boolean = False,
+                                    Optional ByVal reponseMessage As Func(Of String, DialogResult) = Nothing) As Repondeur
         Dim strErreur As String = Nothing
         Dim documents As New HashSet(Of DevExpress.XtraPrinting.PrintingSystem)
         Dim r As Repondeur = inst.Demarrer(
             Sub(modules)
                 modules.Releve = True
                 modules.ReleveLCR = blnReleveLCR
+                modules.SEPACreditTransfert = blnSCT
             End Sub,
             Function(f)
-                If Repondeur.EstMessage(f) Then f.DialogResult = reponseMessages : Return True
+                If Repondeur.EstMessage(f) Then f.DialogResult = If(reponseMessage Is Nothing, reponseMessages, reponseMessage(Repondeur.TexteMessage(f))) : Return True
                 If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
                 If TypeOf f Is FormImpressionDevExpress Then
                     ' The suite shows every preview in one window: each report is read once, and
