@@ -524,6 +524,49 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub InformationsComplementaires_IntegrationChangementsDeDomiciliationAFB240_MetAJourLeCompteDuDestinataire()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    ' A recipient of direct debits whose bank moved his account, and one that the file doesn't name.
+                    Executer(inst, "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_CB, DOD_CG, DOD_COMPTE, DOD_CLERIB) VALUES (1, '10096', '00030', '12345678901', '" & TurboDLL.General.GeneralControlerRib("100960003012345678901" & "00") & "')", "SE_PREW.accdb")
+                    Executer(inst, "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_CB, DOD_CG, DOD_COMPTE, DOD_CLERIB) VALUES (2, '10096', '00030', '99999999999', '11')", "SE_PREW.accdb")
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "CDM.TXT"), {
+                        Enregistrement240(1, "31000001830411260", 22, CB & CG & COMPTE, 43, "BANQUE ESSAI"),
+                        Enregistrement240(1, "34000002830411260", 78, "100960003012345678901", 99, "CLIENT DURAND", 185, "30002005500000157845Z"),
+                        Enregistrement240(1, "39000003")})
+                    Dim lstFichiers As New List(Of String)
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
+                            For i As Integer = 0 To gv.RowCount - 1
+                                lstFichiers.Add(String.Join(" | ", gv.GetDataRow(i)("NOM_FICHIER"), gv.GetDataRow(i)("TYPE_INFO"), gv.GetDataRow(i)("NB_ECRITURES"), gv.GetDataRow(i)("COMMENTAIRES")))
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
+                        End Sub, reponseMessages:=DialogResult.Yes)
+                    Dim dod As DataTable = Lire(inst, "SELECT DOD_CB, DOD_CG, DOD_COMPTE, DOD_CLERIB FROM DOMICILIATION_DESTINATAIRE ORDER BY DOD_CODE", "SE_PREW.accdb")
+                    Assert.Equal({"CDM.TXT | Autres | 1 | "}, lstFichiers.ToArray())
+                    ' The change's old account replaced by the new one (its key computed); the account the file doesn't name stays.
+                    Assert.Equal({"Voulez-vous intégrer les informations complémentaires de ce fichier ?", "1 domiciliation(s) mise(s) à jour pour 1 changement(s) de coordonnées bancaires reçu(s)."}, r.Messages.ToArray())
+                    Assert.Equal({"30002|00550|0000157845Z|02", "10096|00030|99999999999|11"}, dod.Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d.ItemArray)).ToArray())
+                    Assert.Equal(1, Lire(inst, "SELECT NOM_FICHIER FROM FICHIER_INTEGRE WHERE NOM_FICHIER = 'CDM.TXT'").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>A 240-character CFONB record: the given zones as pairs of a column (from 1) and a text.</summary>
+    Private Shared Function Enregistrement240(ByVal ParamArray zones As Object()) As String
+        Dim c As Char() = New String(" "c, 240).ToCharArray()
+        For i As Integer = 0 To zones.Length - 1 Step 2
+            CStr(zones(i + 1)).CopyTo(0, c, CInt(zones(i)) - 1, CStr(zones(i + 1)).Length)
+        Next
+        Return New String(c)
+    End Function
+
     ''' <summary>
     ''' A camt.054 notification of SEPA credit transfers returned by the bank, one account a
     ''' notification: each given as "account's IBAN|beneficiary|his IBAN|amount|label|reason".
