@@ -525,6 +525,36 @@ Public Class ReleveTests
     End Sub
 
     <Fact>
+    Public Sub InformationsComplementaires_IntegrationVirementsRecusCamt054_PaieLaDemandeDeReglementDeSaReference()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE, IBAN)
+                    Executer(inst, "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE) VALUES (1, 'SCT')", "SE_SOCW.accdb")
+                    ' Two payment requests of the company; the file pays the first.
+                    Executer(inst, "INSERT INTO DEMANDE_REGLEMENT (SOC_CODE, DRE_RS, DRE_MONTANT, DRE_REF_ID, ETAT_DRE) VALUES (1, 'CLIENT DURAND', 150, 'DRE0001', 'ACCEPTE')", "SE_SMR.accdb")
+                    Executer(inst, "INSERT INTO DEMANDE_REGLEMENT (SOC_CODE, DRE_RS, DRE_MONTANT, DRE_REF_ID, ETAT_DRE) VALUES (1, 'CLIENT MARTIN', 80, 'DRE0002', 'ACCEPTE')", "SE_SMR.accdb")
+                    File.WriteAllText(Path.Combine(inst.Racine, "AFB", "RECUS.XML"), Camt054({IBAN & "|CLIENT DURAND|FR7610096000301234567890188|150.00|DRE0001|"}, True))
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
+                        End Sub,
+                        Function(f)
+                            ' The SEPAmail integration report that an earlier run may have left is closed.
+                            If TypeOf f Is FormRapport Then f.Close()
+                            Return TypeOf f Is FormRapport
+                        End Function, blnSCT:=True, reponseMessages:=DialogResult.Yes)
+                    Dim dre As DataTable = Lire(inst, "SELECT DRE_REF_ID, ETAT_DRE, PAYE, MONTANT_PAYE, DATE_PAYE FROM DEMANDE_REGLEMENT ORDER BY DRE_NUM", "SE_SMR.accdb")
+                    Assert.Equal({"DRE0001|PAYE|True|150|03/11/2026", "DRE0002|ACCEPTE|False||"},
+                                 dre.Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d(0), d(1), d(2), d(3), If(IsDBNull(d(4)), "", CDate(d(4)).ToString("dd/MM/yyyy")))).ToArray())
+                    Assert.Equal("RECUS.XML;Virement reçu;CLIENT DURAND;;CLIENT DURAND;FR7610096000301234567890188;1;Demande de règlement DRE0001 payée", File.ReadAllLines(Path.Combine(inst.Programme, "log", "RapportFormate.txt")).Last())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub InformationsComplementaires_IntegrationChangementsDeDomiciliationAFB240_MetAJourLeCompteDuDestinataire()
         Installation.SurLeFilDeLInterface(
             Sub()
@@ -568,10 +598,12 @@ Public Class ReleveTests
     End Function
 
     ''' <summary>
-    ''' A camt.054 notification of SEPA credit transfers returned by the bank, one account a
-    ''' notification: each given as "account's IBAN|beneficiary|his IBAN|amount|label|reason".
+    ''' A camt.054 notification of SEPA credit transfers returned by the bank (or received, with
+    ''' blnRecus), one account a notification: each given as "account's IBAN|beneficiary (payer)|his
+    ''' IBAN|amount|label|reason".
     ''' </summary>
-    Private Shared Function Camt054(ByVal retours As String()) As String
+    Private Shared Function Camt054(ByVal retours As String(), Optional ByVal blnRecus As Boolean = False) As String
+        Dim strPartie As String = If(blnRecus, "Dbtr", "Cdtr")
         Dim sb As New Text.StringBuilder
         sb.Append("<?xml version=""1.0"" encoding=""UTF-8""?><Document xmlns=""urn:iso:std:iso:20022:tech:xsd:camt.054.001.02""><BkToCstmrDbtCdtNtfctn>")
         sb.Append("<GrpHdr><MsgId>NTF1</MsgId><CreDtTm>2026-11-04T08:00:00</CreDtTm></GrpHdr>")
@@ -586,11 +618,11 @@ Public Class ReleveTests
             For Each s In notification
                 Dim t As String() = s.Split("|"c)
                 sb.Append("<Ntry><Amt Ccy=""EUR"">" & t(3) & "</Amt><CdtDbtInd>CRDT</CdtDbtInd><Sts>BOOK</Sts><BookgDt><Dt>2026-11-03</Dt></BookgDt><ValDt><Dt>2026-11-03</Dt></ValDt>")
-                sb.Append("<BkTxCd><Domn><Cd>PMNT</Cd><Fmly><Cd>ICDT</Cd><SubFmlyCd>RRTN</SubFmlyCd></Fmly></Domn></BkTxCd>")
+                sb.Append("<BkTxCd><Domn><Cd>PMNT</Cd><Fmly><Cd>" & If(blnRecus, "RCDT</Cd><SubFmlyCd>ESCT", "ICDT</Cd><SubFmlyCd>RRTN") & "</SubFmlyCd></Fmly></Domn></BkTxCd>")
                 sb.Append("<NtryDtls><TxDtls><Refs><EndToEndId>" & t(4).Replace(" ", "") & "</EndToEndId></Refs><AmtDtls><InstdAmt><Amt Ccy=""EUR"">" & t(3) & "</Amt></InstdAmt></AmtDtls>")
-                sb.Append("<RltdPties><Cdtr><Nm>" & t(1) & "</Nm></Cdtr><CdtrAcct><Id><IBAN>" & t(2) & "</IBAN></Id></CdtrAcct></RltdPties>")
-                sb.Append("<RltdAgts><CdtrAgt><FinInstnId><BIC>CMCIFRPPXXX</BIC></FinInstnId></CdtrAgt></RltdAgts><RmtInf><Ustrd>" & t(4) & "</Ustrd></RmtInf>")
-                sb.Append("<RtrInf><Rsn><Cd>" & t(5) & "</Cd></Rsn><AddtlInf>/RTYP/RJCT</AddtlInf></RtrInf></TxDtls></NtryDtls></Ntry>")
+                sb.Append("<RltdPties><" & strPartie & "><Nm>" & t(1) & "</Nm></" & strPartie & "><" & strPartie & "Acct><Id><IBAN>" & t(2) & "</IBAN></Id></" & strPartie & "Acct></RltdPties>")
+                sb.Append("<RltdAgts><" & strPartie & "Agt><FinInstnId><BIC>CMCIFRPPXXX</BIC></FinInstnId></" & strPartie & "Agt></RltdAgts><RmtInf><Ustrd>" & t(4) & "</Ustrd></RmtInf>")
+                sb.Append(If(blnRecus, "", "<RtrInf><Rsn><Cd>" & t(5) & "</Cd></Rsn><AddtlInf>/RTYP/RJCT</AddtlInf></RtrInf>") & "</TxDtls></NtryDtls></Ntry>")
             Next
             sb.Append("</Ntfctn>")
         Next
