@@ -476,6 +476,160 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub InformationsComplementaires_IntegrationRetourSepaCamt054_VirementRejeteRemisEnAttente_CompteInconnuNonIntegre()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE, IBAN)
+                    ' The account is one of the SEPA transfers and direct debits, whose returns the integration checks it is open to.
+                    Executer(inst, "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE) VALUES (1, 'SCT')", "SE_SOCW.accdb")
+                    Executer(inst, "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE) VALUES (1, 'SDD')", "SE_SOCW.accdb")
+                    ' Two transfers of the test account returned by the bank, and one of an account the Suite doesn't hold.
+                    File.WriteAllText(Path.Combine(inst.Racine, "AFB", "RETOURS.XML"), Camt054(
+                        {IBAN & "|FOURNISSEUR ESSAI|FR7610096000301234567890188|150.00|FACTURE 117|AC04", IBAN & "|DUPONT SARL|FR7630002005500000157845Z02|80.50|FACTURE 118|MS03",
+                         "FR7610107001011234567890129|AUTRE SOCIETE|FR7617515900000812345678911|20.00|FACTURE 119|AC04"}))
+                    Dim lstFichiers As New List(Of String)
+                    Dim lstDetail As New List(Of String)
+                    Dim intFichiersApres As Integer = -1
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
+                            For i As Integer = 0 To gv.RowCount - 1
+                                Dim dr As DataRow = gv.GetDataRow(i)
+                                lstFichiers.Add(String.Join(" | ", dr("NOM_FICHIER"), dr("TYPE_INFO"), dr("NB_ECRITURES"), dr("DEJA_INTEGRE")))
+                            Next
+                            For Each drv As DataRowView In DirectCast(Details.gcFrame3ReleveInfoCompl.DataSource, DataView)
+                                lstDetail.Add(String.Join(" | ", drv("TYPE_INFO"), drv("RIB"), drv("MONTANT"), drv("NB_ECRITURES")))
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
+                            intFichiersApres = gv.RowCount
+                        End Sub, blnSCT:=True, reponseMessage:=Function(t) If(t.Contains("n'existe pas"), DialogResult.No, DialogResult.Yes))
+                    ' The file listed before, its returns by account in the detail; integrated, it leaves the list of the files not integrated.
+                    Assert.Equal({"RETOURS.XML | Autres | 3 | non"}, lstFichiers.ToArray())
+                    Assert.Equal({"Autres | " & IBAN & "    | 230,5 | 2", "Autres | FR7610107001011234567890129    | 20 | 1"}, lstDetail.ToArray())
+                    Assert.Equal(0, intFichiersApres)
+                    Assert.Equal(1, Lire(inst, "SELECT NOM_FICHIER FROM FICHIER_INTEGRE WHERE NOM_FICHIER = 'RETOURS.XML'").Rows.Count)
+                    ' Each returned transfer of the test account is waiting again, for its beneficiary created from the file.
+                    Dim ct As DataTable = Lire(inst, "SELECT CT_RS, CT_IBAN, CT_MONTANT, CT_REF_ID, CT_RI, SOC_CODE FROM CREDIT_TRANSFERT ORDER BY CT_MONTANT DESC", "SE_SEPA_CT.accdb")
+                    Assert.Equal({"FOURNISSEUR ESSAI|FR7610096000301234567890188|150|FACTURE117|FACTURE 117|1", "DUPONT SARL|FR7630002005500000157845Z02|80,5|FACTURE118|FACTURE 118|1"},
+                                 ct.Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d.ItemArray)).ToArray())
+                    Assert.Equal(2, Lire(inst, "SELECT ID_BENEF FROM BENEFICIAIRE", "SE_SEPA_CT.accdb").Rows.Count)
+                    ' The account the Suite doesn't hold: its creation refused, its return left out and written in the report.
+                    Assert.Equal({"Voulez-vous intégrer ce fichier ?", "Le compte FR7610107001011234567890129 n'existe pas. Voulez-vous le créer ?"}, r.Messages.ToArray())
+                    Assert.StartsWith("0;;Le compte débiteur FR7610107001011234567890129 n'est pas un compte de la Suite", File.ReadAllLines(Path.Combine(inst.Programme, "log", "RapportFormate.txt")).Last())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InformationsComplementaires_IntegrationVirementsRecusCamt054_PaieLaDemandeDeReglementDeSaReference()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE, IBAN)
+                    Executer(inst, "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE) VALUES (1, 'SCT')", "SE_SOCW.accdb")
+                    ' Two payment requests of the company; the file pays the first.
+                    Executer(inst, "INSERT INTO DEMANDE_REGLEMENT (SOC_CODE, DRE_RS, DRE_MONTANT, DRE_REF_ID, ETAT_DRE) VALUES (1, 'CLIENT DURAND', 150, 'DRE0001', 'ACCEPTE')", "SE_SMR.accdb")
+                    Executer(inst, "INSERT INTO DEMANDE_REGLEMENT (SOC_CODE, DRE_RS, DRE_MONTANT, DRE_REF_ID, ETAT_DRE) VALUES (1, 'CLIENT MARTIN', 80, 'DRE0002', 'ACCEPTE')", "SE_SMR.accdb")
+                    File.WriteAllText(Path.Combine(inst.Racine, "AFB", "RECUS.XML"), Camt054({IBAN & "|CLIENT DURAND|FR7610096000301234567890188|150.00|DRE0001|"}, True))
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
+                        End Sub,
+                        Function(f)
+                            ' The SEPAmail integration report that an earlier run may have left is closed.
+                            If TypeOf f Is FormRapport Then f.Close()
+                            Return TypeOf f Is FormRapport
+                        End Function, blnSCT:=True, reponseMessages:=DialogResult.Yes)
+                    Dim dre As DataTable = Lire(inst, "SELECT DRE_REF_ID, ETAT_DRE, PAYE, MONTANT_PAYE, DATE_PAYE FROM DEMANDE_REGLEMENT ORDER BY DRE_NUM", "SE_SMR.accdb")
+                    Assert.Equal({"DRE0001|PAYE|True|150|03/11/2026", "DRE0002|ACCEPTE|False||"},
+                                 dre.Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d(0), d(1), d(2), d(3), If(IsDBNull(d(4)), "", CDate(d(4)).ToString("dd/MM/yyyy")))).ToArray())
+                    Assert.Equal("RECUS.XML;Virement reçu;CLIENT DURAND;;CLIENT DURAND;FR7610096000301234567890188;1;Demande de règlement DRE0001 payée", File.ReadAllLines(Path.Combine(inst.Programme, "log", "RapportFormate.txt")).Last())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InformationsComplementaires_IntegrationChangementsDeDomiciliationAFB240_MetAJourLeCompteDuDestinataire()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    ' A recipient of direct debits whose bank moved his account, and one that the file doesn't name.
+                    Executer(inst, "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_CB, DOD_CG, DOD_COMPTE, DOD_CLERIB) VALUES (1, '10096', '00030', '12345678901', '" & TurboDLL.General.GeneralControlerRib("100960003012345678901" & "00") & "')", "SE_PREW.accdb")
+                    Executer(inst, "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_CB, DOD_CG, DOD_COMPTE, DOD_CLERIB) VALUES (2, '10096', '00030', '99999999999', '11')", "SE_PREW.accdb")
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "CDM.TXT"), {
+                        Enregistrement240(1, "31000001830411260", 22, CB & CG & COMPTE, 43, "BANQUE ESSAI"),
+                        Enregistrement240(1, "34000002830411260", 78, "100960003012345678901", 99, "CLIENT DURAND", 185, "30002005500000157845Z"),
+                        Enregistrement240(1, "39000003")})
+                    Dim lstFichiers As New List(Of String)
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
+                            For i As Integer = 0 To gv.RowCount - 1
+                                lstFichiers.Add(String.Join(" | ", gv.GetDataRow(i)("NOM_FICHIER"), gv.GetDataRow(i)("TYPE_INFO"), gv.GetDataRow(i)("NB_ECRITURES"), gv.GetDataRow(i)("COMMENTAIRES")))
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
+                        End Sub, reponseMessages:=DialogResult.Yes)
+                    Dim dod As DataTable = Lire(inst, "SELECT DOD_CB, DOD_CG, DOD_COMPTE, DOD_CLERIB FROM DOMICILIATION_DESTINATAIRE ORDER BY DOD_CODE", "SE_PREW.accdb")
+                    Assert.Equal({"CDM.TXT | Autres | 1 | "}, lstFichiers.ToArray())
+                    ' The change's old account replaced by the new one (its key computed); the account the file doesn't name stays.
+                    Assert.Equal({"Voulez-vous intégrer les informations complémentaires de ce fichier ?", "1 domiciliation(s) mise(s) à jour pour 1 changement(s) de coordonnées bancaires reçu(s)."}, r.Messages.ToArray())
+                    Assert.Equal({"30002|00550|0000157845Z|02", "10096|00030|99999999999|11"}, dod.Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d.ItemArray)).ToArray())
+                    Assert.Equal(1, Lire(inst, "SELECT NOM_FICHIER FROM FICHIER_INTEGRE WHERE NOM_FICHIER = 'CDM.TXT'").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>A 240-character CFONB record: the given zones as pairs of a column (from 1) and a text.</summary>
+    Private Shared Function Enregistrement240(ByVal ParamArray zones As Object()) As String
+        Dim c As Char() = New String(" "c, 240).ToCharArray()
+        For i As Integer = 0 To zones.Length - 1 Step 2
+            CStr(zones(i + 1)).CopyTo(0, c, CInt(zones(i)) - 1, CStr(zones(i + 1)).Length)
+        Next
+        Return New String(c)
+    End Function
+
+    ''' <summary>
+    ''' A camt.054 notification of SEPA credit transfers returned by the bank (or received, with
+    ''' blnRecus), one account a notification: each given as "account's IBAN|beneficiary (payer)|his
+    ''' IBAN|amount|label|reason".
+    ''' </summary>
+    Private Shared Function Camt054(ByVal retours As String(), Optional ByVal blnRecus As Boolean = False) As String
+        Dim strPartie As String = If(blnRecus, "Dbtr", "Cdtr")
+        Dim sb As New Text.StringBuilder
+        sb.Append("<?xml version=""1.0"" encoding=""UTF-8""?><Document xmlns=""urn:iso:std:iso:20022:tech:xsd:camt.054.001.02""><BkToCstmrDbtCdtNtfctn>")
+        sb.Append("<GrpHdr><MsgId>NTF1</MsgId><CreDtTm>2026-11-04T08:00:00</CreDtTm></GrpHdr>")
+        Dim intNtfctn As Integer = 0
+        For Each notification In retours.GroupBy(Function(s) s.Split("|"c)(0))
+            intNtfctn += 1
+            Dim somme As Decimal = notification.Sum(Function(s) Decimal.Parse(s.Split("|"c)(3), Globalization.CultureInfo.InvariantCulture))
+            sb.Append("<Ntfctn><Id>NTF1-" & intNtfctn & "</Id><CreDtTm>2026-11-04T08:00:00</CreDtTm>")
+            sb.Append("<Acct><Id><IBAN>" & notification.Key & "</IBAN></Id><Ccy>EUR</Ccy><Nm>COMPTE</Nm><Svcr><FinInstnId><BIC>BNPAFRPPXXX</BIC></FinInstnId></Svcr></Acct>")
+            sb.Append("<TxsSummry><TtlNtries><NbOfNtries>" & notification.Count() & "</NbOfNtries></TtlNtries><TtlCdtNtries><NbOfNtries>" & notification.Count() & "</NbOfNtries><Sum>" & somme.ToString(Globalization.CultureInfo.InvariantCulture) & "</Sum></TtlCdtNtries>" &
+                      "<TtlDbtNtries><NbOfNtries>0</NbOfNtries><Sum>0</Sum></TtlDbtNtries></TxsSummry>")
+            For Each s In notification
+                Dim t As String() = s.Split("|"c)
+                sb.Append("<Ntry><Amt Ccy=""EUR"">" & t(3) & "</Amt><CdtDbtInd>CRDT</CdtDbtInd><Sts>BOOK</Sts><BookgDt><Dt>2026-11-03</Dt></BookgDt><ValDt><Dt>2026-11-03</Dt></ValDt>")
+                sb.Append("<BkTxCd><Domn><Cd>PMNT</Cd><Fmly><Cd>" & If(blnRecus, "RCDT</Cd><SubFmlyCd>ESCT", "ICDT</Cd><SubFmlyCd>RRTN") & "</SubFmlyCd></Fmly></Domn></BkTxCd>")
+                sb.Append("<NtryDtls><TxDtls><Refs><EndToEndId>" & t(4).Replace(" ", "") & "</EndToEndId></Refs><AmtDtls><InstdAmt><Amt Ccy=""EUR"">" & t(3) & "</Amt></InstdAmt></AmtDtls>")
+                sb.Append("<RltdPties><" & strPartie & "><Nm>" & t(1) & "</Nm></" & strPartie & "><" & strPartie & "Acct><Id><IBAN>" & t(2) & "</IBAN></Id></" & strPartie & "Acct></RltdPties>")
+                sb.Append("<RltdAgts><" & strPartie & "Agt><FinInstnId><BIC>CMCIFRPPXXX</BIC></FinInstnId></" & strPartie & "Agt></RltdAgts><RmtInf><Ustrd>" & t(4) & "</Ustrd></RmtInf>")
+                sb.Append(If(blnRecus, "", "<RtrInf><Rsn><Cd>" & t(5) & "</Cd></Rsn><AddtlInf>/RTYP/RJCT</AddtlInf></RtrInf>") & "</TxDtls></NtryDtls></Ntry>")
+            Next
+            sb.Append("</Ntfctn>")
+        Next
+        sb.Append("</BkToCstmrDbtCdtNtfctn></Document>")
+        Return sb.ToString()
+    End Function
+
     ''' <summary>A statement of card debits (records of 105 characters): its 01 of the test account, the card (04 S), two payments, the end (07).</summary>
     Private Shared Function ReleveCarte() As String()
         Return {EnregistrementCarte(1, "01", 22, COMPTE, 33, CB, 38, CG, 91, "0000000000175{"),
@@ -509,16 +663,18 @@ Public Class ReleveTests
     ''' the other windows go to autres.
     ''' </summary>
     Private Shared Function Essayer(ByVal inst As Installation, ByVal apercus As List(Of String), ByVal actions As Action(Of Mainform), Optional ByVal autres As Func(Of Form, Boolean) = Nothing,
-                                    Optional ByVal blnReleveLCR As Boolean = False, Optional ByVal reponseMessages As DialogResult = DialogResult.OK) As Repondeur
+                                    Optional ByVal blnReleveLCR As Boolean = False, Optional ByVal reponseMessages As DialogResult = DialogResult.OK, Optional ByVal blnSCT As Boolean = False,
+                                    Optional ByVal reponseMessage As Func(Of String, DialogResult) = Nothing) As Repondeur
         Dim strErreur As String = Nothing
         Dim documents As New HashSet(Of DevExpress.XtraPrinting.PrintingSystem)
         Dim r As Repondeur = inst.Demarrer(
             Sub(modules)
                 modules.Releve = True
                 modules.ReleveLCR = blnReleveLCR
+                modules.SEPACreditTransfert = blnSCT
             End Sub,
             Function(f)
-                If Repondeur.EstMessage(f) Then f.DialogResult = reponseMessages : Return True
+                If Repondeur.EstMessage(f) Then f.DialogResult = If(reponseMessage Is Nothing, reponseMessages, reponseMessage(Repondeur.TexteMessage(f))) : Return True
                 If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
                 If TypeOf f Is FormImpressionDevExpress Then
                     ' The suite shows every preview in one window: each report is read once, and
