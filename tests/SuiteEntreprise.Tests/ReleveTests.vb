@@ -781,4 +781,47 @@ Public Class ReleveTests
         m.nbcModulesFrame1.SelectedLink = m.nbgREL.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)().First(Function(l) l.Item Is item)
     End Sub
 
+    <Fact>
+    Public Sub InformationsComplementaires_IntegrationImpayesDePrelevementAFB240_PrelevementRemisEnAttente_CompteInconnuIgnore()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    ' A direct debit of the test account sent back unpaid (type 81), and one of an account the Suite doesn't hold.
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "IMPAYES.TXT"), {
+                        Enregistrement240(1, "31000001810411260", 22, CB & CG & COMPTE, 43, "BANQUE ESSAI"),
+                        Enregistrement240(1, "34000002810411260", 22, CB & CG & COMPTE, 78, "100960003012345678901", 99, "CLIENT DURAND", 153, "REF PRE 42", 184, "COTISATION NOVEMBRE", 215, "031126", 227, "AM", 229, "000000004550"),
+                        Enregistrement240(1, "34000003810411260", 22, CB & CG & "00099999999", 78, "300020055000001578450", 99, "CLIENT MARTIN", 153, "REF PRE 43", 184, "COTISATION NOVEMBRE", 215, "031126", 227, "AM", 229, "000000002000"),
+                        Enregistrement240(1, "39000004810411260", 22, CB & CG & COMPTE, 229, "000000006550")})
+                    Dim lstFichiers As New List(Of String)
+                    Dim strRapport As String = Nothing
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
+                            For i As Integer = 0 To gv.RowCount - 1
+                                lstFichiers.Add(String.Join(" | ", gv.GetDataRow(i)("NOM_FICHIER"), gv.GetDataRow(i)("CODE_ENREGISTREMENT"), gv.GetDataRow(i)("NB_ECRITURES")))
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
+                        End Sub,
+                        Function(f)
+                            ' The integration's report.
+                            If TypeOf f IsNot FormListeMAJ Then Return False
+                            strRapport = DirectCast(f, FormListeMAJ).rtbListeMAJ.Text
+                            f.Close()
+                            Return True
+                        End Function, reponseMessages:=DialogResult.Yes)
+                    Assert.Equal({"IMPAYES.TXT | IMP_PREL | 2"}, lstFichiers.ToArray())
+                    ' The unpaid debit of the test account is waiting again, to its debtor created from the file.
+                    Dim pre As DataTable = Lire(inst, "SELECT DEST_CODE, PRE_RS, PRE_MONTANT, PRE_LIBELLE, PRE_REF, PRE_CB, PRE_CG, PRE_COMPTE, PRE_EXECUTION FROM PRELEVEMENT", "SE_PREW.accdb")
+                    Assert.Equal({"CLIENT DURAND|CLIENT DURAND|45,5|COTISATION NOVEMBRE|REF PRE 42|10096|00030|12345678901|"}, pre.Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d.ItemArray)).ToArray())
+                    Assert.Equal(1, Lire(inst, "SELECT NOM_FICHIER FROM FICHIER_INTEGRE WHERE NOM_FICHIER = 'IMPAYES.TXT'").Rows.Count)
+                    ' The account the Suite doesn't hold: its unpaid debit left out, said in the report.
+                    Assert.Contains("Compte " & CB & CG & "00099999999", strRapport)
+                    Assert.Contains("1 prélèvement(s) remis en attente", strRapport)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
