@@ -824,4 +824,51 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub InformationsComplementaires_IntegrationReponsesAuxLCR_LCRAPayerEnBase_FichierArchive_CompteInconnuRefuse()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    ' A statement of one bill of exchange to pay, drawn by a supplier on the test account.
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "REPONSES.RLC"), {
+                        EnregistrementLCR("31", 1, 11, "041126"),
+                        EnregistrementLCR("34", 2, 11, "101126", 22, "100961800000011122233", 43, "FOURNISSEUR ESSAI", 67, "101126", 131, "FACTURE 123", 155, "041126", 162, "1", 163, "REF123", 183, "011126", 229, "000000012345"),
+                        EnregistrementLCR("36", 3, 11, "101126", 17, "00000001", 25, "081126", 31, "101126", 229, "000000012345"),
+                        EnregistrementLCR("39", 4)})
+                    ' The same statement of an account the Suite doesn't hold.
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "AUTRE.RLC"), File.ReadAllLines(Path.Combine(inst.Racine, "AFB", "REPONSES.RLC")).Select(Function(l) l.Replace(CB & CG & COMPTE, CB & CG & COMPTE2)))
+                    Dim lstFichiers As New List(Of String)
+                    Dim intLCRAutre As Integer = -1
+                    Dim intFichiersApres As Integer = -1
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
+                            For i As Integer = 0 To gv.RowCount - 1
+                                lstFichiers.Add(String.Join(" | ", gv.GetDataRow(i)("NOM_FICHIER"), gv.GetDataRow(i)("CODE_ENREGISTREMENT"), gv.GetDataRow(i)("NB_ECRITURES")))
+                            Next
+                            ' The other account's file first, then the test account's.
+                            For Each strFichier As String In {"AUTRE.RLC", "REPONSES.RLC"}
+                                gv.FocusedRowHandle = Enumerable.Range(0, gv.RowCount).First(Function(i) gv.GetDataRow(i)("NOM_FICHIER").ToString() = strFichier)
+                                Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
+                                If intLCRAutre = -1 Then intLCRAutre = Lire(inst, "SELECT * FROM LCR_A_PAYER", "SE_RELLCRW.accdb").Rows.Count
+                            Next
+                            intFichiersApres = gv.RowCount
+                        End Sub, blnReleveLCR:=True, reponseMessage:=Function(t) If(t.Contains("n'existe pas"), DialogResult.No, DialogResult.Yes))
+                    Assert.Equal({"AUTRE.RLC | RLCR | 1", "REPONSES.RLC | RLCR | 1"}, lstFichiers.ToArray())
+                    Dim lcr As DataTable = Lire(inst, "SELECT LCR_NOM_TIREUR, LCR_COMPTE_TIREUR, LCR_MONTANT_INITIAL, LCR_LIBELLE FROM LCR_A_PAYER", "SE_RELLCRW.accdb")
+                    Assert.Equal({"FOURNISSEUR ESSAI|00011122233|123,45|FACTURE 123"}, lcr.Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d.ItemArray)).ToArray())
+                    Assert.True(File.Exists(Path.Combine(inst.Racine, "AFB", "ARCHIVES", "REPONSES.RLC")))
+                    ' The other account's file: refused, nothing written, left in the folder and the list.
+                    Assert.Equal(0, intLCRAutre)
+                    Assert.Equal("L'intégration du relevé de LCR a échoué. Les données de ce fichier ont été annulées.", r.Messages.Last())
+                    Assert.All(r.Messages.Take(r.Messages.Count - 1), Sub(t) Assert.Equal("Le compte 30004 00123 00087654321 (EUR) n'existe pas. Voulez-vous le créer ?", t))
+                    Assert.True(File.Exists(Path.Combine(inst.Racine, "AFB", "AUTRE.RLC")))
+                    Assert.Equal(1, intFichiersApres)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
