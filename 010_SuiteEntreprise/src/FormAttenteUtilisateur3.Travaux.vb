@@ -8,7 +8,7 @@ Partial Class FormAttenteUtilisateur3
     ''' from the node selected, the reconciliation, the balancing transfer proposals, the surplus
     ''' placements, the integration of a SEPA return or of a SEPAmail missive (the file focused in
     ''' the complementary information), or the export of a history; from the mode, the maintenance
-    ''' of the bases or the credit transfers received of a camt.054. Each job is made by its Initialisation function and runs on
+    ''' of the bases, the credit transfers received of a camt.054 or a status report of SEPAmail requests (ZENMEVEL). Each job is made by its Initialisation function and runs on
     ''' DataGrid1.threadManager (the export on ExportIntegre.gthThreadExportManager). With no job
     ''' for the node, the first tick closes the window.
     ''' </summary>
@@ -63,6 +63,12 @@ Partial Class FormAttenteUtilisateur3
             Releves.threadClsIntegrationRetourSepa = Releves.InitialisationThreadIntegrationRetourSepa(General.gstrNoeudSelectionne = ListeModule.ModuleSEPAmailRUBIS.SMR_INFOS_COMPLEMENTAIRES)
             ProgressBarMain.Properties.Maximum = TurboDLL.Releve.intNbEcrituresTotal
             travail = AddressOf Releves.threadClsIntegrationRetourSepa.ThreadLoop
+        ElseIf strMode = "ZENMEVEL" Then
+            ' A status report of SEPAmail requests (Releves.IntegrerFichierInfoComplementaire): the
+            ' PSR job on the file focused in the SEPAmail complementary information.
+            Releves.threadClsIntegrationPSR = Releves.InitialisationThreadIntegrationPSR()
+            ProgressBarMain.Properties.Maximum = TurboDLL.Releve.intNbEcrituresTotal
+            travail = AddressOf Releves.threadClsIntegrationPSR.ThreadLoop
         ElseIf strMode = "MAINTENANCE_BASES" Then
             ' The maintenance asks its question (69684) first: the timer, which closes the window
             ' while it has no job, waits for the answer.

@@ -689,4 +689,64 @@ Public Class SEPAmailTests
             End Sub)
     End Sub
 
+    ''' <summary>A status report (pain.002.001.03) of the SEPAmail request sent as the given message: its group status and reason.</summary>
+    Private Shared Function FichierStatut(ByVal strMsgId As String, ByVal strStatut As String, ByVal strMotif As String) As String
+        Return "<?xml version=""1.0"" encoding=""utf-8""?><Document xmlns=""urn:iso:std:iso:20022:tech:xsd:pain.002.001.03""><CstmrPmtStsRpt>" &
+            "<GrpHdr><MsgId>PSR1</MsgId><CreDtTm>2026-12-03T10:00:00</CreDtTm><InitgPty><Id><OrgId><BICOrBEI>PSSTFRPPXXX</BICOrBEI></OrgId></Id></InitgPty></GrpHdr>" &
+            "<OrgnlGrpInfAndSts><OrgnlMsgId>" & strMsgId & "</OrgnlMsgId><OrgnlMsgNmId>pain.013.001.01</OrgnlMsgNmId><GrpSts>" & strStatut & "</GrpSts><StsRsnInf><Rsn><Cd>" & strMotif & "</Cd></Rsn></StsRsnInf></OrgnlGrpInfAndSts>" &
+            "</CstmrPmtStsRpt></Document>"
+    End Function
+
+    <Fact>
+    Public Sub InformationsComplementaires_IntegrationDUnStatutDeDemande_DemandeRefusee_StatutSansDemandeLaisseLaDemande()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    DestinataireDurand(inst)
+                    DemandeDurand(inst)
+                    Executer(inst, "SE_SMR", "UPDATE DEMANDE_REGLEMENT SET DRE_EXECUTION = #2026-12-02#, CODE_OPE = 'SMR', ETAT_DRE = 'EN_ATTENTE', MSGID = 'SMR0120261201093000000_0' WHERE DRE_NUM = 1")
+                    ' The bank's status report refusing the request (account closed), and one of a message the suite never sent.
+                    File.WriteAllText(Path.Combine(inst.Racine, "AFB", "STATUT.xml"), FichierStatut("SMR0120261201093000000_0", "RJCT", "AC04"))
+                    File.WriteAllText(Path.Combine(inst.Racine, "AFB", "STATUT2.xml"), FichierStatut("SMR0120261130093000000_0", "ACCP", "NARR"))
+                    Dim strErreur As String = Nothing
+                    Dim lstTypes As New List(Of String)
+                    Dim lstEtats As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPAmailRUBIS = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = If(Repondeur.TexteMessage(f).Contains("imprimer"), DialogResult.No, DialogResult.Yes) : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            ' The integration's report, closed.
+                            If TypeOf f Is FormRapportMigration Then f.Close() : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrInfosComplementaires.Links(0)
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2SMRInfoCompl
+                                For Each strFichier As String In {"STATUT.xml", "STATUT2.xml"}
+                                    gv.FocusedRowHandle = Enumerable.Range(0, gv.RowCount).First(Function(i) gv.GetDataRow(i)("NOM_FICHIER").ToString() = strFichier)
+                                    lstTypes.Add(strFichier & " " & CStr(gv.GetFocusedDataRow()("CODE_ENREGISTREMENT")))
+                                    Toolbar1.bbiBarreDOutilSMRInformationsComplementairesIntegration.Links(0).PerformClick()
+                                    lstEtats.Add(Lignes(inst, "SE_SMR", "SELECT ETAT_DRE FROM DEMANDE_REGLEMENT").Rows(0)(0).ToString())
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal({"STATUT.xml ZENMEVEL", "STATUT2.xml ZENMEVEL"}, lstTypes.ToArray())
+                    ' The request refused by the report; the report of no request leaves it so.
+                    Assert.Equal({"REFUSE", "REFUSE"}, lstEtats.ToArray())
+                    Dim rapport As String() = File.ReadAllLines(Path.Combine(Application.StartupPath, "log", "RapportFormate.txt"))
+                    Assert.Contains("STATUT.xml;PSR;DURAND SARL;" & QXBAN_DURAND & ";;;1;REFUSE (AC04)", rapport)
+                    Assert.Equal("STATUT2.xml;PSR;;;;;0;Demande de règlement SMR0120261130093000000_0 non trouvée", rapport.Last())
+                End Using
+            End Sub)
+    End Sub
+
 End Class
