@@ -588,6 +588,55 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub InformationsComplementaires_IntegrationCoursDeDevise_MetAJourLesCoursEtAjouteLaDevise_UnFichierPlusAncienNIntegreRien()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' A file of currency rates (records of at most 80 characters): the dollar known to the Suite, a currency it doesn't hold;
+                    ' then an older file of the dollar.
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "COURS.TXT"), {
+                        Enregistrement240(1, "03", 27, "041126").TrimEnd(),
+                        Enregistrement240(1, "06", 15, "USDDOLLAR US", 64, "00000000125004").TrimEnd(),
+                        Enregistrement240(1, "06", 15, "MURROUPIE MAURICIENNE", 64, "00000000050002").TrimEnd(),
+                        Enregistrement240(1, "08", 15, "041126", 29, "002").TrimEnd()})
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "ANCIENS.TXT"), {
+                        Enregistrement240(1, "03", 27, "011126").TrimEnd(),
+                        Enregistrement240(1, "06", 15, "USDDOLLAR US", 64, "00000000110004").TrimEnd(),
+                        Enregistrement240(1, "08", 15, "011126", 29, "001").TrimEnd()})
+                    Dim lstFichiers As New List(Of String)
+                    Dim apercus As New List(Of String)
+                    Dim blnIntegration As Boolean = False
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, apercus,
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
+                            For i As Integer = 0 To gv.RowCount - 1
+                                lstFichiers.Add(String.Join(" | ", gv.GetDataRow(i)("NOM_FICHIER"), gv.GetDataRow(i)("CODE_ENREGISTREMENT"), gv.GetDataRow(i)("NB_ECRITURES"), gv.GetDataRow(i)("COMMENTAIRES")))
+                            Next
+                            For Each strFichier As String In {"COURS.TXT", "ANCIENS.TXT"}
+                                gv.FocusedRowHandle = gv.LocateByValue("NOM_FICHIER", strFichier)
+                                blnIntegration = Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Enabled
+                                Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
+                            Next
+                        End Sub, reponseMessages:=DialogResult.Yes)
+                    Assert.Equal({"ANCIENS.TXT | COURS_DEVISE | 1 | Cours de devise", "COURS.TXT | COURS_DEVISE | 2 | Cours de devise"}, lstFichiers.OrderBy(Function(s) s).ToArray())
+                    Assert.True(blnIntegration)
+                    ' The Suite keeps euros for one unit: the file's rate inverted; the new currency added; the date of the file's rates.
+                    Dim dev As DataTable = Lire(inst, "SELECT DEV_ISO_DEVISE, DEV_INTITULE_DEVISE, DEV_TAUX, DEV_DATE_MAJ FROM DEVISE WHERE DEV_ISO_DEVISE IN ('USD', 'MUR') ORDER BY DEV_ISO_DEVISE", "SE_PaysDevise.accdb")
+                    Assert.Equal({"MUR|ROUPIE MAURICIENNE|0,02|04/11/2026", "USD|DOLLAR DES ETATS-UNIS|0,8|04/11/2026"},
+                                 dev.Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d(0), d(1), d(2), CDate(d(3)).ToString("dd/MM/yyyy"))).ToArray())
+                    ' The rates printed; the older file's dollar left as it was, the file not recorded.
+                    Assert.Equal(1, apercus.Count)
+                    Assert.Matches("MUR.+ROUPIE MAURICIENNE", apercus(0))
+                    Assert.Equal({"Voulez-vous intégrer les cours des devises de ce fichier ?", "Les cours des devises ont été intégrés. Voulez-vous les imprimer ?",
+                                  "Voulez-vous intégrer les cours des devises de ce fichier ?", "Les cours des devises sont déjà à jour (1 cours à la date la plus récente du fichier)."}, r.Messages.ToArray())
+                    Assert.Equal({"COURS.TXT"}, Lire(inst, "SELECT NOM_FICHIER FROM FICHIER_INTEGRE").Rows.Cast(Of DataRow).Select(Function(d) CStr(d(0))).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>A 240-character CFONB record: the given zones as pairs of a column (from 1) and a text.</summary>
     Private Shared Function Enregistrement240(ByVal ParamArray zones As Object()) As String
         Dim c As Char() = New String(" "c, 240).ToCharArray()
