@@ -589,6 +589,39 @@ Public Class ReleveTests
     End Sub
 
     <Fact>
+    Public Sub InformationsComplementaires_IntegrationChangementsDeDomiciliationAFB240_MetAJourLeCompteDuBeneficiaire_ChangementSansCompteConnuSansEffet()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    ' A beneficiary of transfers whose bank moved his account.
+                    Executer(inst, "INSERT INTO DOMICILIATION_BENEFICIAIRE (ID_BENEF, DOB_CB, DOB_CG, DOB_COMPTE, DOB_CLERIB) VALUES (1, '10096', '00030', '12345678901', '" & TurboDLL.General.GeneralControlerRib("100960003012345678901" & "00") & "')", "SE_VIRW.accdb")
+                    ' Changes of transfer beneficiaries (type 23): his, then one of an account no beneficiary has.
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "CDMVIR.TXT"), {
+                        Enregistrement240(1, "31000001230411260", 22, CB & CG & COMPTE, 43, "BANQUE ESSAI"),
+                        Enregistrement240(1, "34000002230411260", 78, "100960003012345678901", 99, "FOURNISSEUR DUPONT", 185, "30002005500000157845Z"),
+                        Enregistrement240(1, "34000003230411260", 78, "175150000008123456789", 99, "FOURNISSEUR INCONNU", 185, "101070010112345678901"),
+                        Enregistrement240(1, "39000004")})
+                    Dim lstFichiers As New List(Of String)
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
+                            For i As Integer = 0 To gv.RowCount - 1
+                                lstFichiers.Add(String.Join(" | ", gv.GetDataRow(i)("NOM_FICHIER"), gv.GetDataRow(i)("CODE_ENREGISTREMENT"), gv.GetDataRow(i)("NB_ECRITURES")))
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
+                        End Sub, reponseMessages:=DialogResult.Yes)
+                    Assert.Equal({"CDMVIR.TXT | CDM | 2"}, lstFichiers.ToArray())
+                    ' The beneficiary's old account replaced by the new one; the change that no beneficiary's account matches is counted, and updates nothing.
+                    Assert.Equal({"Voulez-vous intégrer les informations complémentaires de ce fichier ?", "1 domiciliation(s) mise(s) à jour pour 2 changement(s) de coordonnées bancaires reçu(s)."}, r.Messages.ToArray())
+                    Assert.Equal({"30002|00550|0000157845Z|02"}, Lire(inst, "SELECT DOB_CB, DOB_CG, DOB_COMPTE, DOB_CLERIB FROM DOMICILIATION_BENEFICIAIRE", "SE_VIRW.accdb").Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d.ItemArray)).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub InformationsComplementaires_IntegrationCoursDeDevise_MetAJourLesCoursEtAjouteLaDevise_UnFichierPlusAncienNIntegreRien()
         Installation.SurLeFilDeLInterface(
             Sub()
@@ -637,6 +670,59 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub InformationsComplementaires_IntegrationCorrectionsDeDomiciliationAcmt022_NouveauCompteDuDestinataireEtDuBeneficiaire_CompteInconnuNonCorrige()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Const ANCIEN As String = "FR7610096000301234567890188"
+                    Const NOUVEAU As String = "FR7630002005500000157845Z02"
+                    ' The customer DURAND, a recipient of SEPA direct debits (his mandate in use) and a beneficiary of SEPA transfers (one waiting), at his old bank.
+                    Executer(inst, "INSERT INTO DESTINATAIRE (ID_DEST, DEST_CODE, DEST_RS) VALUES (1, 'DURAND', 'CLIENT DURAND')", "SE_SEPA_DD.accdb")
+                    Executer(inst, "INSERT INTO DOMICILIATION_DESTINATAIRE (DOD_CODE, ID_DEST, DOD_IBAN) VALUES (1, 1, '" & ANCIEN & "')", "SE_SEPA_DD.accdb")
+                    Executer(inst, "INSERT INTO MANDAT (SOC_CODE, DOD_CODE, MANDAT_REF, ETAT_MANDAT) VALUES (1, 1, 'RUM0001', 'RCUR')", "SE_SEPA_DD.accdb")
+                    Executer(inst, "INSERT INTO BENEFICIAIRE (ID_BENEF, BENEF_CODE, BENEF_RS) VALUES (1, 'DURAND', 'CLIENT DURAND')", "SE_SEPA_CT.accdb")
+                    Executer(inst, "INSERT INTO DOMICILIATION_BENEFICIAIRE (DOB_CODE, ID_BENEF, DOB_IBAN) VALUES (1, 1, '" & ANCIEN & "')", "SE_SEPA_CT.accdb")
+                    Executer(inst, "INSERT INTO CREDIT_TRANSFERT (SOC_CODE, ID_BENEF, DOB_CODE, CT_RS, CT_IBAN, CT_MONTANT) VALUES (1, 1, 1, 'CLIENT DURAND', '" & ANCIEN & "', 150)", "SE_SEPA_CT.accdb")
+                    ' His new account at another bank; a customer the Suite doesn't know.
+                    File.WriteAllText(Path.Combine(inst.Racine, "AFB", "MOBILITE.XML"), Acmt022(
+                        {"CLIENT DURAND|" & ANCIEN & "|CMCIFRPPXXX|" & NOUVEAU & "|CRLYFRPPXXX|CREDIT LYONNAIS", "CLIENT INCONNU|FR7617515900000812345678911|CEPAFRPPXXX|FR7610107001011234567890129|BREDFRPPXXX|BRED"}))
+                    Dim lstFichiers As New List(Of String)
+                    Dim lstRapport As New List(Of String)
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
+                            For i As Integer = 0 To gv.RowCount - 1
+                                lstFichiers.Add(String.Join(" | ", gv.GetDataRow(i)("NOM_FICHIER"), gv.GetDataRow(i)("TYPE_INFO"), gv.GetDataRow(i)("CODE_ENREGISTREMENT"), gv.GetDataRow(i)("NB_ECRITURES")))
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
+                        End Sub,
+                        Function(f)
+                            ' The integration's report: one line per correction.
+                            If TypeOf f IsNot FormRapportMigration Then Return False
+                            For Each dr As DataRow In DirectCast(DirectCast(f, FormRapportMigration).GridControlRapport.DataSource, DataTable).Rows
+                                lstRapport.Add(String.Join(" | ", dr("NOM_EMETTEUR"), dr("DOM_EMETTEUR"), dr("NOM_DEST"), dr("DOM_DEST"), dr("CONVERTIT"), dr("MESSAGES")))
+                            Next
+                            f.Close()
+                            Return True
+                        End Function, reponseMessages:=DialogResult.Yes, blnRestitutionSepa:=True)
+                    Assert.Equal({"MOBILITE.XML | Corrections de domiciliation applicables | CDM_ACMT | 2"}, lstFichiers.ToArray())
+                    ' The recipient's and the beneficiary's account moved to the new bank; the mandate in use starts again (FRST) with the old BIC kept; the waiting transfer follows.
+                    Assert.Equal(NOUVEAU & "|CREDIT LYONNAIS", String.Join("|", Lire(inst, "SELECT DOD_IBAN, DOD_AGENCE FROM DOMICILIATION_DESTINATAIRE", "SE_SEPA_DD.accdb").Rows(0).ItemArray))
+                    Assert.Equal("FRST|CMCIFRPPXXX", String.Join("|", Lire(inst, "SELECT ETAT_MANDAT, OLD_DEST_BIC FROM MANDAT", "SE_SEPA_DD.accdb").Rows(0).ItemArray))
+                    Assert.Equal(NOUVEAU & "|CREDIT LYONNAIS", String.Join("|", Lire(inst, "SELECT DOB_IBAN, DOB_AGENCE FROM DOMICILIATION_BENEFICIAIRE", "SE_SEPA_CT.accdb").Rows(0).ItemArray))
+                    Assert.Equal(NOUVEAU & "|CRLYFRPPXXX", String.Join("|", Lire(inst, "SELECT CT_IBAN, CT_BQE_BIC FROM CREDIT_TRANSFERT", "SE_SEPA_CT.accdb").Rows(0).ItemArray))
+                    Assert.Equal(1, Lire(inst, "SELECT NOM_FICHIER FROM FICHIER_INTEGRE WHERE NOM_FICHIER = 'MOBILITE.XML'").Rows.Count)
+                    ' The report: the correction done for the recipient and the beneficiary; the unknown customer's account corrected nowhere.
+                    Assert.Equal({"CMCIFRPPXXX | " & ANCIEN & " | CRLYFRPPXXX | " & NOUVEAU & " | 1 | Destinataire CLIENT DURAND : compte " & ANCIEN & " remplacé par " & NOUVEAU & vbCrLf & "Bénéficiaire CLIENT DURAND : compte " & ANCIEN & " remplacé par " & NOUVEAU,
+                                  "CEPAFRPPXXX | FR7617515900000812345678911 | BREDFRPPXXX | FR7610107001011234567890129 | 0 | Aucun destinataire ni bénéficiaire n'a le compte FR7617515900000812345678911 (CLIENT INCONNU)"}, lstRapport.ToArray())
+                    Assert.Equal({"Voulez-vous intégrer les informations complémentaires de ce fichier ?"}, r.Messages.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>A 240-character CFONB record: the given zones as pairs of a column (from 1) and a text.</summary>
     Private Shared Function Enregistrement240(ByVal ParamArray zones As Object()) As String
         Dim c As Char() = New String(" "c, 240).ToCharArray()
@@ -679,6 +765,21 @@ Public Class ReleveTests
         Return sb.ToString()
     End Function
 
+    ''' <summary>An acmt.022 of corrections of bank details, each given as "holder|old IBAN|old BIC|new IBAN|new BIC|new bank's name".</summary>
+    Private Shared Function Acmt022(ByVal corrections As String()) As String
+        Dim sb As New Text.StringBuilder
+        sb.Append("<?xml version=""1.0"" encoding=""UTF-8""?><Document xmlns=""urn:iso:std:iso:20022:tech:xsd:acmt.022.001.02""><IdModAdvc>")
+        sb.Append("<Assgnmt><MsgId>ACMT1</MsgId><CreDtTm>2026-11-04T08:00:00</CreDtTm><Cretr><Pty><Nm>BANQUE ESSAI</Nm></Pty><Agt><FinInstnId><BICFI>BNPAFRPPXXX</BICFI></FinInstnId></Agt></Cretr>")
+        sb.Append("<Assgnr><Agt><FinInstnId><BICFI>BNPAFRPPXXX</BICFI></FinInstnId></Agt></Assgnr><Assgne><Pty><Nm>" & Installation.SOCIETE & "</Nm></Pty><Agt><FinInstnId><BICFI>BNPAFRPPXXX</BICFI></FinInstnId></Agt></Assgne></Assgnmt>")
+        For Each c As String In corrections
+            Dim t As String() = c.Split("|"c)
+            sb.Append("<Mod><Id>" & t(1) & "</Id><OrgnlPtyAndAcctId><Pty><Nm>" & t(0) & "</Nm></Pty><Acct><IBAN>" & t(1) & "</IBAN></Acct><Agt><FinInstnId><BICFI>" & t(2) & "</BICFI></FinInstnId></Agt></OrgnlPtyAndAcctId>")
+            sb.Append("<UpdtdPtyAndAcctId><Acct><IBAN>" & t(3) & "</IBAN></Acct><Agt><FinInstnId><BICFI>" & t(4) & "</BICFI><Nm>" & t(5) & "</Nm></FinInstnId></Agt></UpdtdPtyAndAcctId></Mod>")
+        Next
+        sb.Append("</IdModAdvc></Document>")
+        Return sb.ToString()
+    End Function
+
     ''' <summary>A statement of card debits (records of 105 characters): its 01 of the test account, the card (04 S), two payments, the end (07).</summary>
     Private Shared Function ReleveCarte() As String()
         Return {EnregistrementCarte(1, "01", 22, COMPTE, 33, CB, 38, CG, 91, "0000000000175{"),
@@ -713,7 +814,7 @@ Public Class ReleveTests
     ''' </summary>
     Private Shared Function Essayer(ByVal inst As Installation, ByVal apercus As List(Of String), ByVal actions As Action(Of Mainform), Optional ByVal autres As Func(Of Form, Boolean) = Nothing,
                                     Optional ByVal blnReleveLCR As Boolean = False, Optional ByVal reponseMessages As DialogResult = DialogResult.OK, Optional ByVal blnSCT As Boolean = False,
-                                    Optional ByVal reponseMessage As Func(Of String, DialogResult) = Nothing) As Repondeur
+                                    Optional ByVal reponseMessage As Func(Of String, DialogResult) = Nothing, Optional ByVal blnRestitutionSepa As Boolean = False) As Repondeur
         Dim strErreur As String = Nothing
         Dim documents As New HashSet(Of DevExpress.XtraPrinting.PrintingSystem)
         Dim r As Repondeur = inst.Demarrer(
@@ -721,6 +822,7 @@ Public Class ReleveTests
                 modules.Releve = True
                 modules.ReleveLCR = blnReleveLCR
                 modules.SEPACreditTransfert = blnSCT
+                modules.Restitution_SEPA = blnRestitutionSepa
             End Sub,
             Function(f)
                 If Repondeur.EstMessage(f) Then f.DialogResult = If(reponseMessage Is Nothing, reponseMessages, reponseMessage(Repondeur.TexteMessage(f))) : Return True

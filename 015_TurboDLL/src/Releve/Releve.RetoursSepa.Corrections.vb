@@ -22,19 +22,21 @@ Partial Public Module Releve
     End Function
 
     ''' <summary>
-    ''' A correction of bank details, which starts its own line of the formatted report: applicable
+    ''' A correction of bank details, which starts its own line of the formatted report (the file,
+    ''' the original BIC and IBAN, its number, the new BIC and IBAN, as FormRapportMigration reads
+    ''' them before the result and the messages that the job adds): applicable
     ''' only when it gives the original account's IBAN and BIC and the new IBAN (as the analysis of
     ''' the file counts them). Every recipient and beneficiary account with the original IBAN takes
     ''' the new one; their waiting operations too. False when it isn't applicable or no account had
     ''' the original IBAN.
     ''' </summary>
     Private Function CorrigerDomiciliation(ByVal strNom As String, ByVal strIbanDepart As String, ByVal strBicDepart As String, ByVal strIbanCible As String, ByVal strBicCible As String, ByVal strNomBanqueCible As String) As Boolean
-        strLigneCouranteRapport = Nothing
         lstMessagesCourant.Clear()
         strNom = TransformeCStr(strNom)
         strIbanDepart = IbanRetour(strIbanDepart)
         strIbanCible = IbanRetour(strIbanCible)
         strBicDepart = TransformeCStr(strBicDepart).ToUpperInvariant()
+        strLigneCouranteRapport = String.Join(";", Path.GetFileName(strFilePath), "", strBicDepart, strIbanDepart, intIndiceNotif + 1, TransformeCStr(strBicCible), strIbanCible, "")
         If IsEmpty(strIbanDepart) OrElse IsEmpty(strBicDepart) OrElse IsEmpty(strIbanCible) Then
             MessageRetourSepa("Correction de domiciliation" & If(IsEmpty(strNom), "", " de " & strNom) & " non applicable : compte d'origine ou nouveau compte incomplet")
             Return False
