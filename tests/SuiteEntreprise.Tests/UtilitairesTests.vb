@@ -370,11 +370,12 @@ Public Class UtilitairesTests
 
                         ' The job, in a test host of its own.
                         strResultat = Path.Combine(inst.Racine, "reinitialisation.txt")
-                        Dim psi As New Diagnostics.ProcessStartInfo("dotnet", "test """ & GetType(UtilitairesTests).Assembly.Location & """ --filter ""FullyQualifiedName=" & GetType(UtilitairesTests).FullName & "." & NameOf(ReinitialisationDeLInterface_SansDispositionsParDefautRefusee_PuisDispositionsRemisesEtProgrammeArrete_LesBarresRefaitesAuDemarrage) & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+                        Dim psi As New Diagnostics.ProcessStartInfo("dotnet", "test """ & GetType(UtilitairesTests).Assembly.Location & """ --filter ""FullyQualifiedName=" & GetType(UtilitairesTests).FullName & "." & NameOf(ReinitialisationDeLInterface_SansDispositionsParDefautRefusee_PuisDispositionsRemisesEtProgrammeArrete_LesBarresRefaitesAuDemarrage) & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
                         psi.EnvironmentVariables(ENFANT_REINITIALISATION) = strResultat
                         Dim strSortie As String
                         Using p As Diagnostics.Process = Diagnostics.Process.Start(psi)
-                            strSortie = p.StandardOutput.ReadToEnd()
+                            Dim erreurs As Threading.Tasks.Task(Of String) = p.StandardError.ReadToEndAsync()
+                            strSortie = p.StandardOutput.ReadToEnd() & erreurs.Result
                             p.WaitForExit()
                         End Using
                         Dim lignes As String() = File.ReadAllLines(strResultat)
