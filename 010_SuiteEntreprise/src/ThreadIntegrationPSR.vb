@@ -62,8 +62,14 @@ Public Class ThreadIntegrationPSR
         'Ecriture du fichier contenant le rapport sur chaque ligne
         If lstRapportFormate.Count > 0 Then
             '''''Writing
+            ' In the SEPAmail module the lines go to the report with a header that FormRapport reads
+            ' (log\RapportSMR.txt), as ThreadIntegrationRetourSepa writes them.
+            Dim blnSMR As Boolean = TurboDLL.General.gstrModuleSelectionne = TurboDLL.AccesModules.ListeModule.ModuleSEPAmailRUBIS.ValeurModule()
+            Dim strRapport As String = My.Application.Info.DirectoryPath & If(blnSMR, "\log\RapportSMR.txt", "\log\RapportFormate.txt")
+            Dim blnEntete As Boolean = blnSMR AndAlso (Not IO.File.Exists(strRapport) OrElse New IO.FileInfo(strRapport).Length = 0)
             'Creation du fichier réception et lecture des données 
-            Using sw As New IO.StreamWriter(My.Application.Info.DirectoryPath & "\log\RapportFormate.txt", True)
+            Using sw As New IO.StreamWriter(strRapport, True)
+                If blnEntete Then sw.WriteLine("Nom du fichier;Type de donnée;Destinataire;QXBAN Destinataire;Emetteur;QXBAN Emetteur;Résultat ;Commentaire")
                 For Each laLigneFormate As String In lstRapportFormate
                     sw.WriteLine(laLigneFormate)
                 Next

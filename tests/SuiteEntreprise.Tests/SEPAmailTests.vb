@@ -742,7 +742,7 @@ Public Class SEPAmailTests
                     Assert.Equal({"STATUT.xml ZENMEVEL", "STATUT2.xml ZENMEVEL"}, lstTypes.ToArray())
                     ' The request refused by the report; the report of no request leaves it so.
                     Assert.Equal({"REFUSE", "REFUSE"}, lstEtats.ToArray())
-                    Dim rapport As String() = File.ReadAllLines(Path.Combine(Application.StartupPath, "log", "RapportFormate.txt"))
+                    Dim rapport As String() = File.ReadAllLines(Path.Combine(Application.StartupPath, "log", "RapportSMR.txt"))
                     Assert.Contains("STATUT.xml;PSR;DURAND SARL;" & QXBAN_DURAND & ";;;1;REFUSE (AC04)", rapport)
                     Assert.Equal("STATUT2.xml;PSR;;;;;0;Demande de règlement SMR0120261130093000000_0 non trouvée", rapport.Last())
                 End Using
