@@ -186,7 +186,7 @@ Public Class Serveur
         Return New XElement("report",
                             New XElement("identityModule", New XElement("companyId", New XAttribute("type", "SIREN"), e(0)), New XElement("officialCompanyName", e(1)),
                                          New XElement("headEstablishment", New XElement("phoneNumber", e(5)),
-                                                      New XElement("address", New XElement("postalDelivery", e(3) & " " & e(4)), New XElement("address", e(2))),
+                                                      New XElement("address", New XAttribute("postalDelivery", e(3) & " " & e(4)), New XAttribute("address", e(2))),
                                                       New XElement("email", e(6)))),
                             score)
     End Function

@@ -339,4 +339,70 @@ Public Class EllisphereTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub FicheClient_RechercheDuTire_LaSocieteChoisieRemplitLaFiche()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("TPFW")
+                    AccesEtClients(inst, "MARTIN", "", "")
+                    Executer(inst, "SE_PtfW.accdb", "INSERT INTO DOMICILIATION_CLIENT (DOC_AGENCE, DOC_CB, DOC_CG, DOC_COMPTE, DOC_CLERIB, ID_CLIENT) VALUES ('COMPTE MARTIN', '30004', '00123', '00012345678', '43', 1)")
+                    Dim intChoix As Integer
+                    Dim lstVide As New List(Of String), lstProposees As New List(Of String), lstFiche As New List(Of String)
+                    Dim r As Repondeur = Demarrer(inst,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormEllisphereChoixSociete Then
+                                Dim frm As FormEllisphereChoixSociete = DirectCast(f, FormEllisphereChoixSociete)
+                                intChoix += 1
+                                If intChoix = 1 Then
+                                    ' Nothing found: the form says so, the user cancels.
+                                    lstVide.Add(frm.LblNbSocietetrouvee.Text)
+                                    lstVide.AddRange(frm.GridControlSociete.Controls.OfType(Of DevExpress.XtraEditors.LabelControl)().Where(Function(l) l.Visible).Select(Function(l) l.Text))
+                                    frm.btnAnnuler.PerformClick()
+                                    Return True
+                                End If
+                                For i As Integer = 0 To frm.GridViewSociete.RowCount - 1
+                                    lstProposees.Add(CStr(frm.GridViewSociete.GetRowCellValue(i, "RAISON_SOCIALE")))
+                                    If lstProposees(i) = "MARTIN TRANSPORTS" Then frm.GridViewSociete.FocusedRowHandle = i
+                                Next
+                                frm.BtnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormClient Then
+                                Dim frm As FormClient = DirectCast(f, FormClient)
+                                ' No name, SIREN nor phone: the form's message; then a name the service doesn't know; then the client's.
+                                frm.txtRaisonSociale.Text = ""
+                                frm.btnCoface.PerformClick()
+                                frm.txtRaisonSociale.Text = "INCONNUE"
+                                frm.btnCoface.PerformClick()
+                                frm.txtRaisonSociale.Text = "MARTIN"
+                                frm.btnCoface.PerformClick()
+                                lstFiche.AddRange({frm.txtRaisonSociale.Text, frm.txtnumSiren.Text, frm.txtAdresse1.Text, frm.txtnumCodePostal.Text, frm.txtVille.Text, frm.txtnumTelephone.Text, frm.lblRisqueCouleur.Text})
+                                f.Close()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortClients.Links(0)
+                                DataGrid1.gvFrame2PortClients.FocusedRowHandle = 0
+                                Toolbar1.bbiBarreDOutilPortefeuilleClientsModifier.Links(0).PerformClick()
+                            Finally
+                                m.Close()
+                            End Try
+                            Return True
+                        End Function)
+
+                    Assert.Contains("Veuillez saisir au moins la raison sociale ou le SIREN pour lancer la recherche.", r.Messages)
+                    Assert.Equal({"Nombre de sociétés trouvées : 0", "Aucune réponse à votre demande."}, lstVide)
+                    Assert.Equal({"BOULANGERIE MARTIN", "MARTIN TRANSPORTS"}, lstProposees)
+                    Assert.Equal({"MARTIN TRANSPORTS", "401234567", "45 AVENUE JEAN JAURES", "31000", "TOULOUSE", "0561000003", "Risque faible"}, lstFiche)
+                    ' The chosen company's rating, kept from its report.
+                    Assert.Equal("8", CStr(Lire(inst, "SE_cofacerating.accdb", "SELECT CLI_RATING FROM RATING WHERE CLI_SIREN = '401234567'").Rows(0)(0)))
+                End Using
+            End Sub)
+    End Sub
+
 End Class

@@ -381,15 +381,15 @@ Public Module ModuleEllisphere
     End Function
 
     ''' <summary>
-    ''' The client form's look-up: by SIREN when typed, else by name and place; several companies
-    ''' are offered in FormEllisphereChoixSociete, whose choice comes back with its report.
+    ''' The client form's look-up: by SIREN when typed, else by name and place; several companies (or none,
+    ''' which it says) are offered in FormEllisphereChoixSociete, whose choice comes back with its report.
     ''' </summary>
     Public Function EllisphereRecupInfoSociete(ByVal objSaisie As clsEllisphereInfosTireSaisieClient) As clsEllisphereInfosTireIssuEllisphere
         If Trim(objSaisie.SIREN) <> "" Then
             Return EllisphereSynchroUnitaireReturnObj(Trim(objSaisie.SIREN), objSaisie.idSociete, , , , , False)
         End If
         Dim objRecherche As clsEllisphereInfosTireIssuEllisphere = EllisphereRechercherSociete(objSaisie.idSociete, , , , , objSaisie.RS, objSaisie.CP, objSaisie.Ville, objSaisie.Adresse1, False)
-        If objRecherche.ProblemeEllisphere OrElse objRecherche.ProblemeAutre OrElse objRecherche.TableSocietes.Rows.Count = 0 Then Return objRecherche
+        If objRecherche.ProblemeEllisphere OrElse objRecherche.ProblemeAutre Then Return objRecherche
         If objRecherche.TableSocietes.Rows.Count = 1 Then
             Return EllisphereSynchroUnitaireReturnObj(objRecherche.TableSocietes.Rows(0)("SIREN").ToString, objSaisie.idSociete, , , , , False)
         End If
