@@ -379,7 +379,7 @@ Public Class EllisphereTests
                                 frm.txtRaisonSociale.Text = "MARTIN"
                                 frm.btnCoface.PerformClick()
                                 lstFiche.AddRange({frm.txtRaisonSociale.Text, frm.txtnumSiren.Text, frm.txtAdresse1.Text, frm.txtnumCodePostal.Text, frm.txtVille.Text, frm.txtnumTelephone.Text, frm.lblRisqueCouleur.Text})
-                                f.Close()
+                                frm.btnEnregistrer.PerformClick()
                                 Return True
                             End If
                             If TypeOf f IsNot Mainform Then Return False
@@ -399,7 +399,8 @@ Public Class EllisphereTests
                     Assert.Equal({"Nombre de sociétés trouvées : 0", "Aucune réponse à votre demande."}, lstVide)
                     Assert.Equal({"BOULANGERIE MARTIN", "MARTIN TRANSPORTS"}, lstProposees)
                     Assert.Equal({"MARTIN TRANSPORTS", "401234567", "45 AVENUE JEAN JAURES", "31000", "TOULOUSE", "0561000003", "Risque faible"}, lstFiche)
-                    ' The chosen company's rating, kept from its report.
+                    ' The client saved with the chosen company's data, its rating kept from its report.
+                    Assert.Equal({"MARTIN TRANSPORTS", "401234567", "45 AVENUE JEAN JAURES", "31000", "TOULOUSE"}, Lire(inst, "SE_PtfW.accdb", "SELECT CLI_RS, CLI_SIREN, CLI_AD1, CLI_CP, CLI_VILLE FROM CLIENT").Rows(0).ItemArray.Select(Function(o) CStr(o)).ToArray())
                     Assert.Equal("8", CStr(Lire(inst, "SE_cofacerating.accdb", "SELECT CLI_RATING FROM RATING WHERE CLI_SIREN = '401234567'").Rows(0)(0)))
                 End Using
             End Sub)

@@ -617,11 +617,11 @@ Public Module ModuleEllisphere
         Return If(objElement.score.Value, "")
     End Function
 
-    ''' <summary>The drawee's rating in RATING (rating base); the history too when blnHistorique.</summary>
+    ''' <summary>The drawee's rating and trend in RATING (rating base); the history too when blnHistorique.</summary>
     Private Sub EllisphereEnregistrerRating(ByVal objInfos As clsEllisphereInfosTireIssuEllisphere, ByVal blnHistorique As Boolean)
         If objInfos.SIREN = "" Then Exit Sub
-        Dim lstValeurs As New List(Of Object) From {"@CLI_RATING", objInfos.Cote, "@DATE_RATING", Date.Now}
-        Dim strSet As String = "CLI_RATING=@CLI_RATING, DATE_RATING=@DATE_RATING"
+        Dim lstValeurs As New List(Of Object) From {"@CLI_RATING", objInfos.Cote, "@CLI_TENDANCE", objInfos.Tendance, "@DATE_RATING", Date.Now}
+        Dim strSet As String = "CLI_RATING=@CLI_RATING, CLI_TENDANCE=@CLI_TENDANCE, DATE_RATING=@DATE_RATING"
         If blnHistorique Then
             Dim tabCotes() As String = {objInfos.CA1, objInfos.CA2, objInfos.CA3, objInfos.CA4, objInfos.CA5}
             Dim tabDates() As Object = {objInfos.DA1, objInfos.DA2, objInfos.DA3, objInfos.DA4, objInfos.DA5}
