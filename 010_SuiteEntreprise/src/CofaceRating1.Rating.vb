@@ -16,7 +16,7 @@ Partial Module CofaceRating1
         Dim dtbExistant As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT CLI_RATING FROM RATING WHERE CLI_SIREN=@CLI_SIREN;", BaseDeDonnees.ListeBDD.COFACERATING, True, Nothing, -1, Nothing,
                                                                           New List(Of SqlParameter) From {New SqlParameter("@CLI_SIREN", strSIREN)})
 
-        Dim lstNoms As New List(Of String) From {"NUM_SCRL", "CLI_RATING", "CLI_TENDANCE", "DATE_RATING", "CLI_COMMENTAIRE_RATING"}
+        Dim lstNoms As New List(Of String) From {"NUM_SCRL", "CLI_RATING", "CLI_TENDANCE", "DATE_RATING", "COMMENTAIRE"}
         Dim lstValeurs As New List(Of Object) From {If(objInfos.SCRL, ""), If(objInfos.Cote, ""), If(objInfos.Tendance, ""), Date.Now, If(objInfos.Commentaire, "")}
         Dim tabCotes() As String = {objInfos.CA1, objInfos.CA2, objInfos.CA3, objInfos.CA4, objInfos.CA5}
         Dim tabDates() As String = {objInfos.DA1, objInfos.DA2, objInfos.DA3, objInfos.DA4, objInfos.DA5}
@@ -45,7 +45,8 @@ Partial Module CofaceRating1
     ''' Companies answering to the drawee's name and place (CS_NSCRL, CS_RAISOC, CS_ADR, CS_CPOS,
     ''' CS_VILLE, CS_LACT... rows of the answer) in TableSocietes, asked with the same signed request
     ''' as CofaceRatingRequeteEtRecupDonneesFichierXML, the name, postal code and town taking the place
-    ''' of the SIREN. Probleme "4": no account for the company; "1": no readable answer.
+    ''' of the SIREN. Probleme "4": no account for the company, or the request refused (CS_RET 01);
+    ''' "5": CS_RET 02; "1": no readable answer.
     ''' </summary>
     Public Function CofaceRatingRequeteEtRecupDonneesFichierXMLSociete(ByVal objSaisie As CofaceRatingInfosTireSE2005, ByVal intIDSociete As Integer) As CofaceRatingInfosTireCoface
         Dim objRetour As New CofaceRatingInfosTireCoface
@@ -79,6 +80,13 @@ Partial Module CofaceRating1
                 If dtb.Columns.Contains("CS_NSCRL") Then objRetour.TableSocietes = dtb
             Next
             objRetour.Probleme = "0"
+            ' A refused request answers its code alone, read as the report's reader does (01: "4", 02: "5").
+            If dtsReponse.Tables.Contains("REPONSE") AndAlso dtsReponse.Tables("REPONSE").Columns.Contains("CS_RET") Then
+                Select Case dtsReponse.Tables("REPONSE").Rows(0)("CS_RET").ToString()
+                    Case "01" : objRetour.Probleme = "4"
+                    Case "02" : objRetour.Probleme = "5"
+                End Select
+            End If
         Catch ex As Exception
             objRetour.Probleme = "1"
         End Try

@@ -406,4 +406,66 @@ Public Class EllisphereTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub FicheClient_RechercheDuTireSansContratEllisphere_LeServiceCofaceRemplitLaFiche()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(), coface As New ServeurEllisphere.ServeurCoface(0)
+                    ' The company's older access (no Ellisphere contract): the older service, with its own account and companies.
+                    inst.AjouterCompte("TPFW")
+                    File.WriteAllLines(Path.Combine(inst.Programme, "bpeuro.ini"), {"[CofaceRating]", "ActiverCofaceRating=1"})
+                    File.AppendAllLines(Path.Combine(inst.Programme, "RalreRex.ini"), {"[CofaceRating]", "URL=" & coface.Adresse})
+                    coface.Comptes("ESSAI") = "Autre"
+                    coface.Societes.AddRange({"732829320;BOULANGERIE MARTIN;3 PLACE DU MARCHE;33000;BORDEAUX;0556000002;;1071C;Boulangerie;3;4",
+                                              "401234562;MARTIN TRANSPORTS;45 AVENUE JEAN JAURES;31000;TOULOUSE;0561000003;;4941A;Transports routiers;8;6"})
+                    coface.Demarrer()
+                    Executer(inst, "SE_SOCW.accdb", "INSERT INTO COMPTE_COFACE (LOGIN, MDP) VALUES ('ESSAI', '" & TurboDLL.General.Crypter("Secret42") & "')", "UPDATE SOCIETE SET ID_COFACE = '1'")
+                    Executer(inst, "SE_PtfW.accdb", "INSERT INTO CLIENT (CLI_CODE, CLI_RS) VALUES ('C0', 'MARTIN')", "INSERT INTO SOCIETE_CLIENT (ID_CLIENT, SOC_CODE) SELECT MAX(ID_CLIENT), 1 FROM CLIENT",
+                             "INSERT INTO DOMICILIATION_CLIENT (DOC_AGENCE, DOC_CB, DOC_CG, DOC_COMPTE, DOC_CLERIB, ID_CLIENT) VALUES ('COMPTE MARTIN', '30004', '00123', '00012345678', '43', 1)")
+                    Dim lstProposees As New List(Of String), lstFiche As New List(Of String)
+                    Dim r As Repondeur = Demarrer(inst,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormCOFACEChoixSociete Then
+                                Dim frm As FormCOFACEChoixSociete = DirectCast(f, FormCOFACEChoixSociete)
+                                For i As Integer = 0 To frm.GridViewSociete.RowCount - 1
+                                    lstProposees.Add(CStr(frm.GridViewSociete.GetRowCellValue(i, "CS_RAISOC")))
+                                    If lstProposees(i) = "MARTIN TRANSPORTS" Then frm.GridViewSociete.FocusedRowHandle = i
+                                Next
+                                frm.BtnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormClient Then
+                                Dim frm As FormClient = DirectCast(f, FormClient)
+                                ' The password changed at the service: the request refused; then the right one.
+                                frm.btnCoface.PerformClick()
+                                coface.Comptes("ESSAI") = "Secret42"
+                                frm.btnCoface.PerformClick()
+                                lstFiche.AddRange({frm.txtRaisonSociale.Text, frm.txtnumSiren.Text, frm.txtAdresse1.Text, frm.txtnumCodePostal.Text, frm.txtVille.Text, frm.txtnumTelephone.Text, frm.lblRisqueCouleur.Text})
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortClients.Links(0)
+                                DataGrid1.gvFrame2PortClients.FocusedRowHandle = 0
+                                Toolbar1.bbiBarreDOutilPortefeuilleClientsModifier.Links(0).PerformClick()
+                            Finally
+                                m.Close()
+                            End Try
+                            Return True
+                        End Function)
+
+                    Assert.Equal({"Les informations n'ont pas pu être récupérées : l'utilisateur du service de notation est bloqué ou la société n'est pas disponible."}, r.Messages)
+                    Assert.Equal({"BOULANGERIE MARTIN", "MARTIN TRANSPORTS"}, lstProposees)
+                    Assert.Equal({"MARTIN TRANSPORTS", "401234562", "45 AVENUE JEAN JAURES", "31000", "TOULOUSE", "0561000003", "Risque faible"}, lstFiche)
+                    Assert.Equal({"MARTIN TRANSPORTS", "401234562", "45 AVENUE JEAN JAURES", "31000", "TOULOUSE"}, Lire(inst, "SE_PtfW.accdb", "SELECT CLI_RS, CLI_SIREN, CLI_AD1, CLI_CP, CLI_VILLE FROM CLIENT").Rows(0).ItemArray.Select(Function(o) CStr(o)).ToArray())
+                    Dim dtNote As DataTable = Lire(inst, "SE_cofacerating.accdb", "SELECT CLI_RATING, CLI_RATING_ANTERIEUR1, CLI_TENDANCE FROM RATING WHERE CLI_SIREN = '401234562'")
+                    Assert.Equal({"8", "6", "+"}, dtNote.Rows(0).ItemArray.Select(Function(o) CStr(o)).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
 End Class
