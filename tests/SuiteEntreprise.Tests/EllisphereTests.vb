@@ -65,6 +65,18 @@ Public Class EllisphereTests
         End Using
     End Function
 
+    ''' <summary>Portefeuille > Clients, the first client, toolbar Modifier (its form, FormClient, answered by the test); the main window then closes.</summary>
+    Private Shared Sub ModifierLePremierClient(ByVal m As Mainform)
+        Try
+            m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+            m.nbcModulesFrame1.SelectedLink = m.nbi_PortClients.Links(0)
+            DataGrid1.gvFrame2PortClients.FocusedRowHandle = 0
+            Toolbar1.bbiBarreDOutilPortefeuilleClientsModifier.Links(0).PerformClick()
+        Finally
+            m.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Configuration_AccesAjouteModifieSupprime_UnIdentifiantFauxRefuseParLeService()
         Installation.SurLeFilDeLInterface(
@@ -383,15 +395,7 @@ Public Class EllisphereTests
                                 Return True
                             End If
                             If TypeOf f IsNot Mainform Then Return False
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortClients.Links(0)
-                                DataGrid1.gvFrame2PortClients.FocusedRowHandle = 0
-                                Toolbar1.bbiBarreDOutilPortefeuilleClientsModifier.Links(0).PerformClick()
-                            Finally
-                                m.Close()
-                            End Try
+                            ModifierLePremierClient(DirectCast(f, Mainform))
                             Return True
                         End Function)
 
@@ -446,15 +450,7 @@ Public Class EllisphereTests
                                 Return True
                             End If
                             If TypeOf f IsNot Mainform Then Return False
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortClients.Links(0)
-                                DataGrid1.gvFrame2PortClients.FocusedRowHandle = 0
-                                Toolbar1.bbiBarreDOutilPortefeuilleClientsModifier.Links(0).PerformClick()
-                            Finally
-                                m.Close()
-                            End Try
+                            ModifierLePremierClient(DirectCast(f, Mainform))
                             Return True
                         End Function)
 

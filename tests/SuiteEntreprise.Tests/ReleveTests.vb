@@ -153,12 +153,7 @@ Public Class ReleveTests
             Sub()
                 Using inst As New Installation()
                     CreerCompte(inst, "COMPTE ESSAI", COMPTE)
-                    ' A statement of one bill of exchange to pay, drawn by a supplier on the test account.
-                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "REPONSES.RLC"), {
-                        EnregistrementLCR("31", 1, 11, "041126"),
-                        EnregistrementLCR("34", 2, 11, "101126", 22, "100961800000011122233", 43, "FOURNISSEUR ESSAI", 67, "101126", 131, "FACTURE 123", 155, "041126", 162, "1", 163, "REF123", 183, "011126", 229, "000000012345"),
-                        EnregistrementLCR("36", 3, 11, "101126", 17, "00000001", 25, "081126", 31, "101126", 229, "000000012345"),
-                        EnregistrementLCR("39", 4)})
+                    EcrireReponsesLCR(inst)
                     Dim lstFichiers As New List(Of String)
                     Dim lstReponses As New List(Of String)
                     ' As in a new process, no search criteria are kept from an earlier test's screens.
@@ -847,6 +842,15 @@ Public Class ReleveTests
         Return r
     End Function
 
+    ''' <summary>A file of replies to bills in the AFB folder: a statement of one bill of exchange to pay, drawn by a supplier on the test account.</summary>
+    Private Shared Sub EcrireReponsesLCR(ByVal inst As Installation)
+        File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "REPONSES.RLC"), {
+            EnregistrementLCR("31", 1, 11, "041126"),
+            EnregistrementLCR("34", 2, 11, "101126", 22, "100961800000011122233", 43, "FOURNISSEUR ESSAI", 67, "101126", 131, "FACTURE 123", 155, "041126", 162, "1", 163, "REF123", 183, "011126", 229, "000000012345"),
+            EnregistrementLCR("36", 3, 11, "101126", 17, "00000001", 25, "081126", 31, "101126", 229, "000000012345"),
+            EnregistrementLCR("39", 4)})
+    End Sub
+
     ''' <summary>
     ''' A 240-character record of a reply to bills of exchange (LCR) of the test account: code,
     ''' number, operation 60, the test account as the drawee (columns 78-98), then the given
@@ -981,12 +985,7 @@ Public Class ReleveTests
             Sub()
                 Using inst As New Installation()
                     CreerCompte(inst, "COMPTE ESSAI", COMPTE)
-                    ' A statement of one bill of exchange to pay, drawn by a supplier on the test account.
-                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "REPONSES.RLC"), {
-                        EnregistrementLCR("31", 1, 11, "041126"),
-                        EnregistrementLCR("34", 2, 11, "101126", 22, "100961800000011122233", 43, "FOURNISSEUR ESSAI", 67, "101126", 131, "FACTURE 123", 155, "041126", 162, "1", 163, "REF123", 183, "011126", 229, "000000012345"),
-                        EnregistrementLCR("36", 3, 11, "101126", 17, "00000001", 25, "081126", 31, "101126", 229, "000000012345"),
-                        EnregistrementLCR("39", 4)})
+                    EcrireReponsesLCR(inst)
                     ' The same statement of an account the Suite doesn't hold.
                     File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "AUTRE.RLC"), File.ReadAllLines(Path.Combine(inst.Racine, "AFB", "REPONSES.RLC")).Select(Function(l) l.Replace(CB & CG & COMPTE, CB & CG & COMPTE2)))
                     Dim lstFichiers As New List(Of String)
