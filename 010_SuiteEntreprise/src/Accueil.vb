@@ -461,8 +461,8 @@ Module Accueil
                             Dim strLigneRTF As String = ""
                             gfrmMainForm.rtbFrame2DemarrageMessagesBanque.Text = ""
                             ' The RTF is built by hand; \fs17 is in half-points, so 8.5 pt.
-                            ' Message text goes in as is, so backslashes and braces in it act as
-                            ' RTF control words.
+                            ' Message text goes in as is but for its letters outside ASCII, so
+                            ' backslashes and braces in it act as RTF control words.
                             strLigneRTF = "{\rtf1\ansi\fs17 "
                             For Each dr As DataRow In dtt.Rows
                                 ' The first empty MESSAGE hides the group and ends the loop, so
@@ -476,8 +476,8 @@ Module Accueil
                                     gfrmMainForm.lciFrame2DemarrageMessagesBanqueRTB.ContentVisible = True
                                 End If
 
-                                ' Line breaks become RTF paragraph marks.
-                                dr.Item("MESSAGE") = Replace(dr.Item("MESSAGE"), vbCrLf, " \par ")
+                                ' Line breaks become RTF paragraph marks, letters outside ASCII \uN? (RTF is 7-bit).
+                                dr.Item("MESSAGE") = String.Concat(Replace(dr.Item("MESSAGE"), vbCrLf, " \par ").Select(Function(c) If(AscW(c) > 127, "\u" & AscW(c) & "?", c)))
 
                                 If dr.Item("TYPE_MESSAGE").ToString = "message" Then
                                     strLigneRTF &= dr.Item("MESSAGE").ToString & " \par "

@@ -70,6 +70,46 @@ Public Class AccueilTests
     End Sub
 
     <Fact>
+    Public Sub PageDeDemarrage_MessagesDeLaBanque_GardentLeursAccents()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strDossierServeur As String = Path.Combine(inst.Racine, "ServeurTurboUpdate")
+                    Directory.CreateDirectory(strDossierServeur)
+                    Using serveur As New ServeurTurboUpdate.Serveur(0, strDossierServeur)
+                        serveur.Demarrer()
+                        Dim strAccueil As String = Path.Combine(strDossierServeur, "accueil.XML")
+                        File.WriteAllText(strAccueil, "<?xml version=""1.0"" encoding=""utf-8""?><ACCUEIL><NB_VALNOTRA>5</NB_VALNOTRA>" &
+                            "<INFORMATION><MESSAGE>Agence Bellecour fermée</MESSAGE><TYPE_MESSAGE>alerte</TYPE_MESSAGE></INFORMATION>" &
+                            "<INFORMATION><MESSAGE>Nouveau numéro de téléphone</MESSAGE><TYPE_MESSAGE>message</TYPE_MESSAGE></INFORMATION></ACCUEIL>")
+                        TurboDLL.GestionFichierXML.HashageConfigXML.GestionFichierXMLAjoutHashingXML(strAccueil, "ACCUEIL")
+                        EcrireRalreRex(inst, "[INTERNET]", "ServeurTurboUpdate=" & serveur.Adresse)
+                        Try
+                            Dim strMessages As String = Nothing
+                            inst.Demarrer(
+                                Sub(modules) modules.Virement = True,
+                                Function(f)
+                                    If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                                    If TypeOf f Is FormMessagePopup Then f.DialogResult = DialogResult.Cancel : Return True
+                                    If TypeOf f IsNot Mainform Then Return False
+                                    Dim m As Mainform = DirectCast(f, Mainform)
+                                    ' The page is filled once the server's data has come.
+                                    If m.rtbFrame2DemarrageMessagesBanque.Text = "" Then Return False
+                                    strMessages = m.rtbFrame2DemarrageMessagesBanque.Text
+                                    m.Close()
+                                    Return True
+                                End Function)
+                            Assert.Contains("Agence Bellecour fermée", strMessages)
+                            Assert.Contains("Nouveau numéro de téléphone", strMessages)
+                        Finally
+                            Nettoyer(inst)
+                        End Try
+                    End Using
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PageDeDemarrage_ServeurArrete_SOuvreSansLaListeDesMisesAJour()
         Installation.SurLeFilDeLInterface(
             Sub()
