@@ -210,6 +210,32 @@ Public Class EllisphereTests
     End Sub
 
     <Fact>
+    Public Sub SirenisationDesTires_LaQuestionEntreDeuxClientsNommeLeClientTraiteEtLeSuivant()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    AccesEtClients(inst, "DURAND MENUISERIE", "69003", "LYON", "MARTIN", "31000", "TOULOUSE")
+                    Dim r As Repondeur = Demarrer(inst,
+                        Function(f)
+                            ' The question before the second client: the user stops there.
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormChoixSocieteEasynageEllisphere Then DirectCast(f, FormChoixSocieteEasynageEllisphere).btnValider.PerformClick() : Return True
+                            If TypeOf f Is FormTraitementEasynageCofaceRating Then DirectCast(f, FormTraitementEasynageCofaceRating).btnDemarrer.PerformClick() : f.Close() : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.bbiMainMenuTurboRatingSirenisationDesTires.PerformClick(m.bbiMainMenuTurboRatingSirenisationDesTires.Links(0))
+                            Finally
+                                m.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Equal({"Le client DURAND MENUISERIE a été traité. Voulez-vous poursuivre le traitement avec le client MARTIN ?"}, r.Messages)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DemanderUnRapport_DepuisLeMenuDesClients_ArchiveLeRapportDuService()
         Installation.SurLeFilDeLInterface(
             Sub()
