@@ -1,6 +1,7 @@
 ' Stands in for the functions and operators of Access SQL that SQLite lacks or reads otherwise:
 ' the translated SQL calls ACCESS('NAME', args...) and this class does the work (date arithmetic,
-' Format, Val, CStr/CLng..., Left/Mid/InStr..., the + that joins text, the arithmetic on dates
+' Format, Val, CStr/CLng..., Left/Mid/InStr..., the + and & that join text (& writes a number as
+' Access does, in the regional settings: 5640,5 and 5640), the arithmetic on dates
 ' (a date counts as its number of days, as in Access), the \ and ^ operators).
 ' Dates come and go as the files keep them ('yyyy-MM-dd HH:mm:ss'), Yes/No as -1/0.
 Imports System.Text
@@ -39,10 +40,10 @@ Friend Class AccessFonctions
             Case "^"
                 If EstNul(a(0)) OrElse EstNul(a(1)) Then Return DBNull.Value
                 Return Math.Pow(EnDouble(a(0)), EnDouble(a(1)))
-            Case "CONCAT"
+            Case "CONCAT", "&"
                 Dim sb As New StringBuilder()
                 For Each o As Object In a
-                    If Not EstNul(o) Then sb.Append(EnTexte(o))
+                    If Not EstNul(o) Then sb.Append(If(strNom = "&" AndAlso TypeOf o Is Double, CDbl(o).ToString(CultureInfo.CurrentCulture), EnTexte(o)))
                 Next
                 Return sb.ToString()
             Case "NOW" : Return AccessMoteur.FormaterDate(DateTime.Now)

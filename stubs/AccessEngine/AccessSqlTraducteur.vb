@@ -628,7 +628,7 @@ Friend NotInheritable Class AccessSqlTraducteur
                     Case "=<" : g = g & " <= " & Expression(5)
                     Case "=>" : g = g & " >= " & Expression(5)
                     Case "!=" : g = g & " <> " & Expression(5)
-                    Case "&", "||" : g = "(ifnull(" & g & ",'') || ifnull(" & Expression(6) & ",''))"
+                    Case "&", "||" : g = "ACCESS('&', " & g & ", " & Expression(6) & ")"
                     Case "+" : g = "ACCESS('+', " & g & ", " & Expression(7) & ")"
                     Case "-" : g = "ACCESS('-', " & g & ", " & Expression(7) & ")"
                     Case "\" : g = "ACCESS('\', " & g & ", " & Expression(9) & ")"

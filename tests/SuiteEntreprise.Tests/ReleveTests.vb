@@ -8,7 +8,7 @@ Public Class ReleveTests
     Private Const IBAN As String = "FR7630004001230001234567843"
 
     ''' <summary>A 120-character CFONB record of the test account: code, date, label, amount (cents, sign in the last character).</summary>
-    Private Shared Function Enregistrement(ByVal strCode As String, ByVal strCodeOpe As String, ByVal strDate As String, ByVal strLibelle As String, ByVal lngCentimes As Long, Optional ByVal strCompte As String = COMPTE) As String
+    Friend Shared Function Enregistrement(ByVal strCode As String, ByVal strCodeOpe As String, ByVal strDate As String, ByVal strLibelle As String, ByVal lngCentimes As Long, Optional ByVal strCompte As String = COMPTE) As String
         Dim strMontant As String = Math.Abs(lngCentimes).ToString().PadLeft(14, "0"c)
         Dim intChiffre As Integer = CInt(strMontant.Substring(13))
         Dim chrSigne As Char = If(lngCentimes >= 0, If(intChiffre = 0, "{"c, ChrW(64 + intChiffre)), If(intChiffre = 0, "}"c, ChrW(73 + intChiffre)))

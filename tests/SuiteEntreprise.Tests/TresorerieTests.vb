@@ -343,6 +343,49 @@ Public Class TresorerieTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TableauDeTresorerie_ReleveCFONB120IntegreEnCentimes_SoldesDuTableauGraphiqueEtApercu()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim intCompte As Integer = CreerCompte(inst, "COMPTE COURANT", "00012345678", 5000)
+                    CreerCompte(inst, "COMPTE DEUX", "00087654321", 800)
+                    ' A forecast of today, and yesterday's statement of both accounts in cents.
+                    Executer(inst, "INSERT INTO ECRITURE (DOS_CODE, ECR_DATEOPE, ECR_DATEVAL, ECR_CODEOPE, ECR_MONTANT_TRANSMIS, ECR_LIBELLE, ECR_PREV, ECR_DEVISE_TRANSMISE) VALUES (" & intCompte & ", " & DateAccess(0) & ", " & DateAccess(0) & ", '02', 250, 'CHEQUES PREVUS', True, 'EUR')")
+                    Dim strHier As String = Date.Today.AddDays(-1).ToString("ddMMyy")
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "RELEVE.EXT"), {
+                        ReleveTests.Enregistrement("01", "", strHier, "", 500000), ReleveTests.Enregistrement("04", "05", strHier, "VIREMENT RECU", 64050), ReleveTests.Enregistrement("07", "", strHier, "", 564050),
+                        ReleveTests.Enregistrement("01", "", strHier, "", 80000, "00087654321"), ReleveTests.Enregistrement("04", "01", strHier, "CHEQUE", -1530, "00087654321"), ReleveTests.Enregistrement("07", "", strHier, "", 78470, "00087654321")})
+                    Dim lstTableau As New List(Of String)
+                    Dim lstGraphique As New List(Of String)
+                    Dim apercus As New List(Of String)
+                    Essayer(inst, apercus,
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            Ouvrir(m, m.nbi_RelTabTreso)
+                            For Each d As DataRowView In DirectCast(DataGrid1.gcFrame2ReleveTableauTreso.DataSource, DataView)
+                                lstTableau.Add(String.Join("|", d("DOS_INTITULE_IMP"), d("TYPE_SOLDE"), d("DATE6"), d("DATE7")).Replace(ChrW(160), " "))
+                            Next
+                            Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieGraphique.Links(0).PerformClick()
+                            Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieApercuAvantImpression.Links(0).PerformClick()
+                        End Sub,
+                        Function(f)
+                            If TypeOf f IsNot FormGraphique Then Return False
+                            For Each se As DevExpress.XtraCharts.Series In DirectCast(f, FormGraphique).ChartControl1.Series
+                                lstGraphique.Add(se.Name & " " & se.Points.Cast(Of DevExpress.XtraCharts.SeriesPoint).Last().Values(0))
+                            Next
+                            f.Close()
+                            Return True
+                        End Function)
+                    Assert.Equal({"COMPTE COURANT|SV|5 640,50|5 640,50", "COMPTE COURANT|SVP|5 640,50|5 890,50", "COMPTE DEUX|SV|784,70|784,70", "COMPTE DEUX|SVP|784,70|784,70"}, lstTableau.ToArray())
+                    Assert.Equal({"Solde Valeur 6425,2", "Solde Valeur Prev 6425,2", "Solde Comptable 6425,2", "Solde Comptable Prev 6425,2"}, lstGraphique.ToArray())
+                    Assert.Contains("COMPTE COURANT - PARIS(EUR) SVP Non disponible Non disponible 5 000,00 5 000,00 5 000,00 5 640,50 5 890,50", apercus.Last())
+                    Assert.Contains("COMPTE DEUX - PARIS(EUR) SVP Non disponible Non disponible 800,00 800,00 800,00 784,70 784,70", apercus.Last())
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>
     ''' An account of the test company (RIB of the test bank), open to the treasury transfers
     ''' (GTVW) and the statements (TRVW), with one statement closed yesterday at the balance given,
