@@ -111,6 +111,42 @@ Public Class ReleveTests
     End Sub
 
     <Fact>
+    Public Sub Ecritures_AutreCompteChoisiDansLePanneau_MontreSesEcritures_PuisCellesDuPremierRechoisi()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    CreerCompte(inst, "COMPTE DEUX", COMPTE2)
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "RELEVE.EXT"), {
+                        Enregistrement("01", "", "011126", "", 100000),
+                        Enregistrement("04", "01", "021126", "PRELEVEMENT ESSAI", -15000),
+                        Enregistrement("07", "", "021126", "", 85000),
+                        Enregistrement("01", "", "011126", "", 50000, COMPTE2),
+                        Enregistrement("04", "01", "021126", "CHEQUE ESSAI", -2000, COMPTE2),
+                        Enregistrement("07", "", "021126", "", 48000, COMPTE2)})
+                    Dim lstGrilles As New List(Of String)
+                    Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            Ouvrir(m, m.nbi_RelEcritures)
+                            Dim c As ComboBox = Recherche.cboselectionReleveEcrituresCompteBancaire.ComboBox
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveEcritures
+                            ' The panel's account stays from test to test: the picks end on the first account, where the other tests leave it.
+                            For Each strCompte As String In {"COMPTE ESSAI", "COMPTE DEUX", "COMPTE ESSAI"}
+                                ' The user opens the list and clicks the account in it (Mono's list box raises the events).
+                                c.DroppedDown = True
+                                Dim lb As Control = DirectCast(GetType(ComboBox).GetField("listbox_ctrl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(c), Control)
+                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lb, {New MouseEventArgs(MouseButtons.Left, 1, 5, c.ItemHeight * c.FindStringExact(strCompte) + 2, 0)})
+                                lstGrilles.Add(c.Text & ": " & String.Join(", ", Enumerable.Range(0, gv.RowCount).Select(Function(i) gv.GetDataRow(i)("LIBREF").ToString())))
+                            Next
+                        End Sub)
+                    Assert.Equal({"COMPTE ESSAI: PRELEVEMENT ESSAI / REF", "COMPTE DEUX: CHEQUE ESSAI / REF", "COMPTE ESSAI: PRELEVEMENT ESSAI / REF"}, lstGrilles.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Integrer_ReleveCamt053_ExtraitEtEcrituresEnBase_FichierArchive_PuisRefuseUneSecondeFois()
         Installation.SurLeFilDeLInterface(
             Sub()

@@ -314,16 +314,28 @@ Namespace ComponentFactory.Krypton.Toolkit
 #End Region
 
 #Region "Events of the combo box"
+        ' A pick in the open list: Windows commits it before its selection events (CBN_SELENDOK before
+        ' CBN_SELCHANGE), Mono after them, so they wait for the commit or the list's closing.
+        Private mSelectionPending As Boolean
+
         Private Sub mCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles mCombo.SelectedIndexChanged
-            RaiseEvent SelectedIndexChanged(Me, e)
+            If mCombo.DroppedDown Then mSelectionPending = True Else RaiseEvent SelectedIndexChanged(Me, e)
         End Sub
 
         Private Sub mCombo_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles mCombo.SelectedValueChanged
-            RaiseEvent SelectedValueChanged(Me, e)
+            If mCombo.DroppedDown Then mSelectionPending = True Else RaiseEvent SelectedValueChanged(Me, e)
         End Sub
 
         Private Sub mCombo_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs) Handles mCombo.SelectionChangeCommitted
             RaiseEvent SelectionChangeCommitted(Me, e)
+            RaisePendingSelection()
+        End Sub
+
+        Private Sub RaisePendingSelection()
+            If Not mSelectionPending Then Return
+            mSelectionPending = False
+            RaiseEvent SelectedValueChanged(Me, EventArgs.Empty)
+            RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
         End Sub
 
         Private Sub mCombo_DropDown(ByVal sender As Object, ByVal e As EventArgs) Handles mCombo.DropDown
@@ -331,6 +343,7 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Sub
 
         Private Sub mCombo_DropDownClosed(ByVal sender As Object, ByVal e As EventArgs) Handles mCombo.DropDownClosed
+            RaisePendingSelection()
             RaiseEvent DropDownClosed(Me, e)
         End Sub
 
