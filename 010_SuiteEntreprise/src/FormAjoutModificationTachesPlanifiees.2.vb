@@ -456,9 +456,10 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
         End If
 
         If Me._batch IsNot Nothing Then
-            ' Only during load, when the chosen direction has no operation, both direction
+            ' Only once during load, when the chosen direction has no operation, both direction
             ' check boxes are toggled to the opposite value.
             If Me._blnChargementForm AndAlso Me.clbOperations.ItemCount = 0 Then
+                Me._blnChargementForm = False
                 Me.chkOperationSensAller.Checked = Not Me.chkOperationSensAller.Checked
                 Me.chkOperationSensRetour.Checked = Not Me.chkOperationSensRetour.Checked
             End If

@@ -167,6 +167,66 @@ Public Class UtilitairesTests
     End Sub
 
     <Fact>
+    Public Sub TachesPlanifiees_SansOperationBancaire_LaSauvegardeModifieePuisSupprimee()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(blnGestionDesProfils:=True)
+                    Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(inst.Racine, "share"))
+                    Dim intFiches As Integer
+                    Dim heure As TimeSpan
+                    Try
+                        ' No bank operation in SE_ETEW: a backup task created, modified at a new time, then deleted.
+                        Dim r As Repondeur = Essayer(inst,
+                            Sub(m) m.bbiMainMenuUtilitairesCreationBatch.PerformClick(),
+                            Function(f)
+                                If Repondeur.EstMessage(f) AndAlso Repondeur.TexteMessage(f).StartsWith("Supprimer la tâche") Then f.DialogResult = DialogResult.Yes : Return True
+                                If TypeOf f Is FormGestionTachesPlanifiees Then
+                                    Dim frm As FormGestionTachesPlanifiees = DirectCast(f, FormGestionTachesPlanifiees)
+                                    frm.sbNouveau.PerformClick()
+                                    frm.GridView1.FocusedRowHandle = frm.GridView1.LocateByValue("Nom", "TurboSEv2 SAUVEGARDE")
+                                    frm.sbModifier.PerformClick()
+                                    Using ts As New Microsoft.Win32.TaskScheduler.TaskService
+                                        heure = ts.FindTask("TurboSEv2 SAUVEGARDE").Definition.Triggers(0).StartBoundary.TimeOfDay
+                                    End Using
+                                    frm.sbDelete.PerformClick()
+                                    frm.sbOK.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormAjoutModificationTachesPlanifiees Then
+                                    Dim frm As FormAjoutModificationTachesPlanifiees = DirectCast(f, FormAjoutModificationTachesPlanifiees)
+                                    intFiches += 1
+                                    If intFiches = 1 Then
+                                        frm.cboAction.SelectedIndex = 5
+                                        frm.txtIntituleTache.Text = "SAUVEGARDE"
+                                    Else
+                                        frm.teLancementTache.EditValue = New DateTime(2030, 1, 1, 22, 30, 0)
+                                    End If
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormLoginMotDePasseWindows Then
+                                    Dim frm As FormLoginMotDePasseWindows = DirectCast(f, FormLoginMotDePasseWindows)
+                                    frm.TextEdit1.Text = "comptable"
+                                    frm.TextEdit2.Text = "Windows1"
+                                    frm.sbOK.PerformClick()
+                                    Return True
+                                End If
+                                Return False
+                            End Function)
+
+                        Assert.Equal({"Tache correctement insérée", "Tache correctement mise à jour"}, r.Messages.Where(Function(m) m.StartsWith("Tache")).ToArray())
+                        Assert.Equal(New TimeSpan(22, 30, 0), heure)
+                        Using ts As New Microsoft.Win32.TaskScheduler.TaskService
+                            Assert.Equal(0, ts.RootFolder.Tasks.Count)
+                        End Using
+                    Finally
+                        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Nothing)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ReorganisationDesBases_RapportEtEcrituresOrphelinesSupprimees_DeverrouillageVideLesVerrous_BasesCompacteesALaFermeture()
         Installation.SurLeFilDeLInterface(
             Sub()
