@@ -457,11 +457,7 @@ Public Class ReleveTests
                     Dim r As Repondeur = Essayer(inst, New List(Of String),
                         Sub(m)
                             Ouvrir(m, m.nbi_RelInfoCompl)
-                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
-                            For i As Integer = 0 To gv.RowCount - 1
-                                Dim dr As DataRow = gv.GetDataRow(i)
-                                lstFichiers.Add(String.Join(" | ", dr("NOM_FICHIER"), dr("TYPE_INFO"), dr("NB_INFO"), dr("NB_ECRITURES"), dr("DEJA_INTEGRE"), dr("COMMENTAIRES")))
-                            Next
+                            lstFichiers.AddRange(LignesInfoCompl("NOM_FICHIER", "TYPE_INFO", "NB_INFO", "NB_ECRITURES", "DEJA_INTEGRE", "COMMENTAIRES"))
                             For Each drv As DataRowView In DirectCast(Details.gcFrame3ReleveInfoCompl.DataSource, DataView)
                                 lstDetail.Add(String.Join(" | ", drv("TYPE_INFO"), drv("RIB"), drv("MONTANT"), drv("NB_ECRITURES")))
                             Next
@@ -528,10 +524,7 @@ Public Class ReleveTests
                         Sub(m)
                             Ouvrir(m, m.nbi_RelInfoCompl)
                             Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
-                            For i As Integer = 0 To gv.RowCount - 1
-                                Dim dr As DataRow = gv.GetDataRow(i)
-                                lstFichiers.Add(String.Join(" | ", dr("NOM_FICHIER"), dr("TYPE_INFO"), dr("NB_ECRITURES"), dr("DEJA_INTEGRE")))
-                            Next
+                            lstFichiers.AddRange(LignesInfoCompl("NOM_FICHIER", "TYPE_INFO", "NB_ECRITURES", "DEJA_INTEGRE"))
                             For Each drv As DataRowView In DirectCast(Details.gcFrame3ReleveInfoCompl.DataSource, DataView)
                                 lstDetail.Add(String.Join(" | ", drv("TYPE_INFO"), drv("RIB"), drv("MONTANT"), drv("NB_ECRITURES")))
                             Next
@@ -603,10 +596,7 @@ Public Class ReleveTests
                     Dim r As Repondeur = Essayer(inst, New List(Of String),
                         Sub(m)
                             Ouvrir(m, m.nbi_RelInfoCompl)
-                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
-                            For i As Integer = 0 To gv.RowCount - 1
-                                lstFichiers.Add(String.Join(" | ", gv.GetDataRow(i)("NOM_FICHIER"), gv.GetDataRow(i)("TYPE_INFO"), gv.GetDataRow(i)("NB_ECRITURES"), gv.GetDataRow(i)("COMMENTAIRES")))
-                            Next
+                            lstFichiers.AddRange(LignesInfoCompl("NOM_FICHIER", "TYPE_INFO", "NB_ECRITURES", "COMMENTAIRES"))
                             Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
                         End Sub, reponseMessages:=DialogResult.Yes)
                     Dim dod As DataTable = Lire(inst, "SELECT DOD_CB, DOD_CG, DOD_COMPTE, DOD_CLERIB FROM DOMICILIATION_DESTINATAIRE ORDER BY DOD_CODE", "SE_PREW.accdb")
@@ -638,10 +628,7 @@ Public Class ReleveTests
                     Dim r As Repondeur = Essayer(inst, New List(Of String),
                         Sub(m)
                             Ouvrir(m, m.nbi_RelInfoCompl)
-                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
-                            For i As Integer = 0 To gv.RowCount - 1
-                                lstFichiers.Add(String.Join(" | ", gv.GetDataRow(i)("NOM_FICHIER"), gv.GetDataRow(i)("CODE_ENREGISTREMENT"), gv.GetDataRow(i)("NB_ECRITURES")))
-                            Next
+                            lstFichiers.AddRange(LignesInfoCompl("NOM_FICHIER", "CODE_ENREGISTREMENT", "NB_ECRITURES"))
                             Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
                         End Sub, reponseMessages:=DialogResult.Yes)
                     Assert.Equal({"CDMVIR.TXT | CDM | 2"}, lstFichiers.ToArray())
@@ -676,9 +663,7 @@ Public Class ReleveTests
                         Sub(m)
                             Ouvrir(m, m.nbi_RelInfoCompl)
                             Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
-                            For i As Integer = 0 To gv.RowCount - 1
-                                lstFichiers.Add(String.Join(" | ", gv.GetDataRow(i)("NOM_FICHIER"), gv.GetDataRow(i)("CODE_ENREGISTREMENT"), gv.GetDataRow(i)("NB_ECRITURES"), gv.GetDataRow(i)("COMMENTAIRES")))
-                            Next
+                            lstFichiers.AddRange(LignesInfoCompl("NOM_FICHIER", "CODE_ENREGISTREMENT", "NB_ECRITURES", "COMMENTAIRES"))
                             For Each strFichier As String In {"COURS.TXT", "ANCIENS.TXT"}
                                 gv.FocusedRowHandle = gv.LocateByValue("NOM_FICHIER", strFichier)
                                 blnIntegration = Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Enabled
@@ -724,10 +709,7 @@ Public Class ReleveTests
                     Dim r As Repondeur = Essayer(inst, New List(Of String),
                         Sub(m)
                             Ouvrir(m, m.nbi_RelInfoCompl)
-                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
-                            For i As Integer = 0 To gv.RowCount - 1
-                                lstFichiers.Add(String.Join(" | ", gv.GetDataRow(i)("NOM_FICHIER"), gv.GetDataRow(i)("TYPE_INFO"), gv.GetDataRow(i)("CODE_ENREGISTREMENT"), gv.GetDataRow(i)("NB_ECRITURES")))
-                            Next
+                            lstFichiers.AddRange(LignesInfoCompl("NOM_FICHIER", "TYPE_INFO", "CODE_ENREGISTREMENT", "NB_ECRITURES"))
                             Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
                         End Sub,
                         Function(f)
@@ -753,6 +735,12 @@ Public Class ReleveTests
                 End Using
             End Sub)
     End Sub
+
+    ''' <summary>The rows of Informations complémentaires' grid, the columns given joined by " | ".</summary>
+    Private Shared Function LignesInfoCompl(ByVal ParamArray strColonnes As String()) As String()
+        Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
+        Return Enumerable.Range(0, gv.RowCount).Select(Function(i) String.Join(" | ", strColonnes.Select(Function(c) gv.GetDataRow(i)(c)))).ToArray()
+    End Function
 
     ''' <summary>A 240-character CFONB record: the given zones as pairs of a column (from 1) and a text.</summary>
     Private Shared Function Enregistrement240(ByVal ParamArray zones As Object()) As String
@@ -990,10 +978,7 @@ Public Class ReleveTests
                     Dim r As Repondeur = Essayer(inst, New List(Of String),
                         Sub(m)
                             Ouvrir(m, m.nbi_RelInfoCompl)
-                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
-                            For i As Integer = 0 To gv.RowCount - 1
-                                lstFichiers.Add(String.Join(" | ", gv.GetDataRow(i)("NOM_FICHIER"), gv.GetDataRow(i)("CODE_ENREGISTREMENT"), gv.GetDataRow(i)("NB_ECRITURES")))
-                            Next
+                            lstFichiers.AddRange(LignesInfoCompl("NOM_FICHIER", "CODE_ENREGISTREMENT", "NB_ECRITURES"))
                             Toolbar1.bbiBarreDOutilReleveInformationsComplementairesIntegration.Links(0).PerformClick()
                         End Sub,
                         Function(f)
@@ -1032,9 +1017,7 @@ Public Class ReleveTests
                         Sub(m)
                             Ouvrir(m, m.nbi_RelInfoCompl)
                             Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
-                            For i As Integer = 0 To gv.RowCount - 1
-                                lstFichiers.Add(String.Join(" | ", gv.GetDataRow(i)("NOM_FICHIER"), gv.GetDataRow(i)("CODE_ENREGISTREMENT"), gv.GetDataRow(i)("NB_ECRITURES")))
-                            Next
+                            lstFichiers.AddRange(LignesInfoCompl("NOM_FICHIER", "CODE_ENREGISTREMENT", "NB_ECRITURES"))
                             ' The other account's file first, then the test account's.
                             For Each strFichier As String In {"AUTRE.RLC", "REPONSES.RLC"}
                                 gv.FocusedRowHandle = Enumerable.Range(0, gv.RowCount).First(Function(i) gv.GetDataRow(i)("NOM_FICHIER").ToString() = strFichier)

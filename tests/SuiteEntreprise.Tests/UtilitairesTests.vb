@@ -39,6 +39,16 @@ Public Class UtilitairesTests
         Return r
     End Function
 
+    ''' <summary>The Windows account that a scheduled task runs under, which its save asks (FormLoginMotDePasseWindows).</summary>
+    Private Shared Function RepondreCompteWindows(ByVal f As Form) As Boolean
+        If TypeOf f IsNot FormLoginMotDePasseWindows Then Return False
+        Dim frm As FormLoginMotDePasseWindows = DirectCast(f, FormLoginMotDePasseWindows)
+        frm.TextEdit1.Text = "comptable"
+        frm.TextEdit2.Text = "Windows1"
+        frm.sbOK.PerformClick()
+        Return True
+    End Function
+
     ''' <summary>Writes in a base of the data folder, as another program or workstation would.</summary>
     Private Shared Sub Executer(ByVal inst As Installation, ByVal strBase As String, ByVal strSql As String)
         Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, strBase))
@@ -122,14 +132,7 @@ Public Class UtilitairesTests
                                     frm.btnEnregistrer.PerformClick()
                                     Return True
                                 End If
-                                If TypeOf f Is FormLoginMotDePasseWindows Then
-                                    Dim frm As FormLoginMotDePasseWindows = DirectCast(f, FormLoginMotDePasseWindows)
-                                    frm.TextEdit1.Text = "comptable"
-                                    frm.TextEdit2.Text = "Windows1"
-                                    frm.sbOK.PerformClick()
-                                    Return True
-                                End If
-                                Return False
+                                Return RepondreCompteWindows(f)
                             End Function)
 
                         Assert.Equal(5, intFiches)
@@ -204,14 +207,7 @@ Public Class UtilitairesTests
                                     frm.btnEnregistrer.PerformClick()
                                     Return True
                                 End If
-                                If TypeOf f Is FormLoginMotDePasseWindows Then
-                                    Dim frm As FormLoginMotDePasseWindows = DirectCast(f, FormLoginMotDePasseWindows)
-                                    frm.TextEdit1.Text = "comptable"
-                                    frm.TextEdit2.Text = "Windows1"
-                                    frm.sbOK.PerformClick()
-                                    Return True
-                                End If
-                                Return False
+                                Return RepondreCompteWindows(f)
                             End Function)
 
                         Assert.Equal({"Tache correctement insérée", "Tache correctement mise à jour"}, r.Messages.Where(Function(m) m.StartsWith("Tache")).ToArray())
