@@ -417,9 +417,13 @@ namespace Zaldalix.Ebics.Security
             }
             for (i = 0; i < intptr.Length; i++)
             {
-                IntPtrToByteArray(dest[i], intptr[i], EBICSMAXCERT);
+                IntPtrToByteArrayNoFree(dest[i], intptr[i], EBICSMAXCERT);
             }
 
+            for (i = 0; i < intptr.Length; i++)
+            {
+                Marshal.FreeHGlobal(intptr[i]);
+            }
             Marshal.FreeHGlobal(src);
         }
 
@@ -837,6 +841,7 @@ namespace Zaldalix.Ebics.Security
             int lginput = input.Length;
             IntPtr ptrinput = StringToByteZ(input);
             ret = WEbicsMemCanonize(p, out lgoutput, out output, input.Length + 1, ptrinput, cf);
+            Marshal.FreeHGlobal(ptrinput);
             // An empty string here stands for failure, so it cannot be told apart from an empty
             // canonical form.
             if (ret != 0) return "";
@@ -862,6 +867,7 @@ namespace Zaldalix.Ebics.Security
             ret = EbicsMemCanonizeEx(p, out lgoutput, out output, input.Length + 1, ptrinput, ptrxpath, exclusive, ptrns, cf);
             if (ret != 0) ot = "";
             else ot = IntPtrToString(output, lgoutput);
+            if (ret == 0) EbicsFree(output);
             Marshal.FreeHGlobal(ptrinput);
             Marshal.FreeHGlobal(ptrxpath);
             return ot;
