@@ -838,7 +838,6 @@ namespace Zaldalix.Ebics.Security
             int ret=0;
             int lgoutput;
             IntPtr output=IntPtr.Zero;
-            int lginput = input.Length;
             IntPtr ptrinput = StringToByteZ(input);
             ret = WEbicsMemCanonize(p, out lgoutput, out output, input.Length + 1, ptrinput, cf);
             Marshal.FreeHGlobal(ptrinput);
@@ -860,7 +859,6 @@ namespace Zaldalix.Ebics.Security
             int ret=0;
             int lgoutput;
             IntPtr output=IntPtr.Zero;
-            int lginput = input.Length;
             IntPtr ptrinput = StringToByteZ(input);
             IntPtr ptrxpath = StringToByteZ(xpath);
             IntPtr ptrns = StringToByteZ(namespaces);
