@@ -195,7 +195,7 @@ Public Module General
         ''' The ANSI entry points convert strings to the system code page.
         ''' </summary>
         Private Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As System.Text.StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-        Private Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Long
+        Private Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
 
         Private Fichier As String
         Private MAX_ENTRY As Integer = 32768
@@ -221,7 +221,7 @@ Public Module General
 
         End Function
         Public Function EcrireINI(ByVal Entete As String, ByVal Variable As String, ByVal Valeur As String) As Long
-            WritePrivateProfileString(Entete, Variable, Valeur, Fichier)
+            Return WritePrivateProfileString(Entete, Variable, Valeur, Fichier)
         End Function
     End Class
 

@@ -1577,7 +1577,7 @@ Module General
                    (ByVal lpApplicationName As String, _
                      ByVal lpKeyName As String, _
                      ByVal lpString As String, _
-                     ByVal lpFileName As String) As Long
+                     ByVal lpFileName As String) As Integer
 
     ''' <summary>
     ''' Copies one key from the old-range INI file to the file of the same name in the new range,

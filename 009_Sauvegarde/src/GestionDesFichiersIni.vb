@@ -26,7 +26,7 @@ Module GestionDesFichiersIni
        (ByVal lpApplicationName As String, _
         ByVal lpKeyName As String, _
         ByVal lpString As String, _
-        ByVal lpFileName As String) As Long
+        ByVal lpFileName As String) As Integer
 
         Public Sub New(ByVal FichierPP As String)
             Fichier = FichierPP
@@ -49,7 +49,7 @@ Module GestionDesFichiersIni
         End Function
 
         Public Function EcrireINI(ByVal Entete As String, ByVal Variable As String, ByVal Valeur As String) As Long
-            Call WritePrivateProfileString(Entete, Variable, Valeur, Fichier)
+            Return WritePrivateProfileString(Entete, Variable, Valeur, Fichier)
         End Function
 
         ''' <summary>

@@ -626,7 +626,7 @@ ErrorHandlerGE:
 
     Private Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" _
     (ByVal lpApplicationName As String, ByVal lpkeyName As String, ByVal lplpString As String, _
-     ByVal NomFichier As String) As Long
+     ByVal NomFichier As String) As Integer
 
     Public Function LireFichierINI(ByVal strCheminFichier As String, _
                                    ByVal Entete As String, _

@@ -17,7 +17,7 @@ Partial Public Module GestionDesFichiersIni
    (ByVal lpApplicationName As String, _
     ByVal lpKeyName As String, _
     ByVal lpString As String, _
-    ByVal lpFileName As String) As Long
+    ByVal lpFileName As String) As Integer
 
     ''' <summary>
     ''' The value of a key of an INI file; strValeurDefaut when the key or the file is missing.

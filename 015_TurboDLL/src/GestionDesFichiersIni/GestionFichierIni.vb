@@ -34,7 +34,7 @@ Partial Public Module GestionDesFichiersIni
         Private Shared Function WritePrivateProfileString(ByVal lpApplicationName As String, _
         ByVal lpKeyName As String, _
         ByVal lpString As String, _
-        ByVal lpFileName As String) As Long
+        ByVal lpFileName As String) As Integer
         End Function
 
         Public Sub New(ByVal FichierPP As String)
@@ -61,7 +61,7 @@ Partial Public Module GestionDesFichiersIni
         End Function
 
         Public Function EcrireINI(ByVal Entete As String, ByVal Variable As String, ByVal Valeur As String) As Long
-            Call WritePrivateProfileString(Entete, Variable, Valeur, Fichier)
+            Return WritePrivateProfileString(Entete, Variable, Valeur, Fichier)
         End Function
 
         ''' <summary>
