@@ -64,7 +64,7 @@ Public Class CONFIG_SE2005
             Deserialize = True
 
         Catch Excp As Exception
-            DevExpress.XtraEditors.XtraMessageBox.Show(LanceurConversion.DefautLookAndFeelConversion, "Une erreur est intervenue lors de la lecture du fichier de configuration de la Suite Entreprise 2005  : " & vbCrLf & vbTab & ConfigXMLSe.FichierConfig & vbCrLf & "Détails : " & Excp.Message & vbCrLf & "Conversion impossible", "Utilitaire de conversion", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            DevExpress.XtraEditors.XtraMessageBox.Show(LanceurConversion.DefautLookAndFeelConversion, "Une erreur est intervenue lors de la lecture du fichier de configuration de la Suite Entreprise 2005  : " & vbCrLf & vbTab & strfichierXMLSource & vbCrLf & "Détails : " & Excp.Message & vbCrLf & "Conversion impossible", "Utilitaire de conversion", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Deserialize = False
 
         Finally
@@ -98,10 +98,11 @@ Public Class CONFIG_SE2005
             Dim serializer As New XmlSerializer(GetType(CONFIG_SE2005))
             ' The XML declaration takes the writer's encoding, the system ANSI code page, so the
             ' file names its own encoding.
-            Dim writer As New System.IO.StreamWriter(strfichierXMLCible, False, System.Text.Encoding.Default)
+            Using writer As New System.IO.StreamWriter(strfichierXMLCible, False, System.Text.Encoding.Default)
 
-            serializer.Serialize(writer, ConfigXMLSE2005)
-            writer.Close()
+                serializer.Serialize(writer, ConfigXMLSE2005)
+                writer.Close()
+            End Using
 
         Catch Excp As Exception
 
