@@ -85,6 +85,7 @@ Module ConvReleveGEE
         ' statement number.
         Dim objTableRecupCodeOpe As New DataTable
         objTableRecupCodeOpe = General.RecupererDonneesBase(strSQLRecupCodeOpe, "GEE_REL1")
+        If objTableRecupCodeOpe Is Nothing Then Return False
 
         'String de récupération
         Dim strSQLRecupDonnees As String = "SELECT * " & _
