@@ -67,9 +67,10 @@ Partial Public Class FormConversionGEE
 
     Private Sub btnApropos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApropos.Click
 
-        Dim frmApropos As New FormAPropos
-        ' ShowDialog blocks here until the about box is closed.
-        frmApropos.ShowDialog()
+        Using frmApropos As New FormAPropos
+            ' ShowDialog blocks here until the about box is closed.
+            frmApropos.ShowDialog()
+        End Using
     End Sub
 
     Private Sub btnAide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAide.Click

@@ -495,8 +495,9 @@ Partial Public Class FormConversionSE2005
 #Region "A propos et aide"
 
     Private Sub btnApropos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApropos.Click
-        Dim frmApropos As New FormAPropos
-        frmApropos.ShowDialog()
+        Using frmApropos As New FormAPropos
+            frmApropos.ShowDialog()
+        End Using
     End Sub
 
     Private Sub btnAide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAide.Click
