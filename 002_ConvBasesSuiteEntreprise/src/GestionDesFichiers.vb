@@ -21,7 +21,7 @@ Module GestionDesFichiers
     ''' FileMode.Open throws otherwise.
     ''' </summary>
     Public Function Checksum(ByVal StrCheminFichier As String) As String
-        Dim fs As New FileStream(StrCheminFichier, FileMode.Open, FileAccess.Read)
+        Using fs As New FileStream(StrCheminFichier, FileMode.Open, FileAccess.Read)
 
         ' Crée une instance de la classe MD5CryptoServiceProvider 
         Dim md5 As New MD5CryptoServiceProvider()
@@ -34,6 +34,7 @@ Module GestionDesFichiers
         fs.Close() 'Close the file stream. 
         'Return the byte array to the calling procedure as a hex string. 
         Return ByteArrayToString(hash)
+        End Using
 
     End Function
     ''' <summary>
@@ -203,7 +204,7 @@ Module GestionDesFichiers
                 ' order mark, which StreamReader detects.
                 Try
                     'ouvre le fichier de creation
-                    Dim oStream As New FileStream(Path.Combine(strRepertoireFichier, strFichier), FileMode.Open, FileAccess.Read)
+                    Using oStream As New FileStream(Path.Combine(strRepertoireFichier, strFichier), FileMode.Open, FileAccess.Read)
                     'on cree un lecteur de fichier
                     Dim sr As New StreamReader(oStream, Text.Encoding.Default)
                     'on lit la totalite du fichier
@@ -211,6 +212,7 @@ Module GestionDesFichiers
                     sr.Close()
                     oStream.Close()
                     Return s
+                    End Using
 
                 Catch ex As Exception
                     Return False
@@ -237,12 +239,13 @@ Module GestionDesFichiers
 
                     ' Appends one line with a line break. This method never creates the file, so
                     ' call CreerFichier first for a new one.
-                    Dim myStream As New FileStream(Path.Combine(strRepertoireFichier, strFichier), FileMode.Append, FileAccess.Write)
+                    Using myStream As New FileStream(Path.Combine(strRepertoireFichier, strFichier), FileMode.Append, FileAccess.Write)
 
                     Dim sw As New StreamWriter(myStream, System.Text.Encoding.Default)
                     sw.WriteLine(strContenu)
                     sw.Close()
                     sw = Nothing
+                    End Using
                 Catch ex As Exception
                     Return False
                 End Try

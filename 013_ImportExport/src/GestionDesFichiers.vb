@@ -173,6 +173,7 @@ Module GestionDesFichiers
 					Return strLigneComplete
 
 				Catch ex As Exception
+					If objFile IsNot Nothing Then objFile.Close()
 					' A missing file, an unreadable file and an empty file all give "".
 					Return ""
 				End Try
@@ -697,6 +698,7 @@ Module GestionDesFichiers
 
 				Return True
 			Catch ex As Exception
+				If objFile IsNot Nothing Then objFile.Close()
 
 				Return False
 

@@ -19,7 +19,7 @@ Partial Public Module GestionDesFichiers
     ''' FileMode.Open throws otherwise.
     ''' </summary>
     Public Function Checksum(ByVal StrCheminFichier As String) As String
-        Dim fs As New FileStream(StrCheminFichier, FileMode.Open, FileAccess.Read)
+        Using fs As New FileStream(StrCheminFichier, FileMode.Open, FileAccess.Read)
 
         ' Crée une instance de la classe MD5CryptoServiceProvider 
         Dim md5 As New MD5CryptoServiceProvider()
@@ -28,6 +28,7 @@ Partial Public Module GestionDesFichiers
         fs.Close() 'Close the file stream. 
         'Return the byte array to the calling procedure as a hex string. 
         Return ByteArrayToString(hash)
+        End Using
 
     End Function
 

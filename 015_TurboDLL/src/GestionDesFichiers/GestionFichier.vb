@@ -141,7 +141,7 @@ Partial Public Module GestionDesFichiers
                 ' order mark, which StreamReader detects.
                 Try
                     'ouvre le fichier de creation
-                    Dim oStream As New FileStream(Path.Combine(strRepertoireFichier, strFichier), FileMode.Open, FileAccess.Read)
+                    Using oStream As New FileStream(Path.Combine(strRepertoireFichier, strFichier), FileMode.Open, FileAccess.Read)
                     'on cree un lecteur de fichier
                     Dim sr As New StreamReader(oStream, Text.Encoding.Default)
                     'on lit la totalite du fichier
@@ -149,6 +149,7 @@ Partial Public Module GestionDesFichiers
                     sr.Close()
                     oStream.Close()
                     Return s
+                    End Using
 
                 Catch ex As Exception
                     Return False
@@ -175,12 +176,13 @@ Partial Public Module GestionDesFichiers
 
                     ' Appends one line with a line break. This method never creates the file, so
                     ' call CreerFichier first for a new one.
-                    Dim myStream As New FileStream(Path.Combine(strRepertoireFichier, strFichier), FileMode.Append, FileAccess.Write)
+                    Using myStream As New FileStream(Path.Combine(strRepertoireFichier, strFichier), FileMode.Append, FileAccess.Write)
 
                     Dim sw As New StreamWriter(myStream, System.Text.Encoding.Default)
                     sw.WriteLine(strContenu)
                     sw.Close()
                     sw = Nothing
+                    End Using
                 Catch ex As Exception
                     Return False
                 End Try
