@@ -65,7 +65,12 @@ Module Logo
     Sub LireFichierIniLogo()
 
         Dim strApplicationIni As String = Application.StartupPath + "\logo.ini"
-        gintLogoPackage = LireFichierINI(strApplicationIni, "LOGO", "Logo")
+        Dim strLogo As String = LireFichierINI(strApplicationIni, "LOGO", "Logo")
+        If strLogo = "" Then
+            gintLogoPackage = 0
+        Else
+            gintLogoPackage = CInt(strLogo)
+        End If
         gstrAdresseWeb = LireFichierINI(strApplicationIni, "LOGO", "AdresseWeb")
         ' An empty value or "-1" counts as missing and gets the default address.
         If gstrAdresseWeb = "" OrElse gstrAdresseWeb = "-1" Then

@@ -59,7 +59,9 @@ Module Main
         ' chemin du fichier logo.ini
         Dim pathFichierIni As String = Application.StartupPath & "\logo.ini"
         ' Le n° du logo de la banque à afficher dans la suite ; le logo du client se trouve dans le répertoire resources
-        gintLogoPackage = LireFichierINI(pathFichierIni, "LOGO", "Logo", 0)
+        Dim strLogo As String = LireFichierINI(pathFichierIni, "LOGO", "Logo", 0)
+        If strLogo = "" Then strLogo = "0"
+        gintLogoPackage = strLogo
         ' The "-1" sentinel tells an absent key from an empty one; an empty AdresseWeb stays
         ' empty.
         If LireFichierINI(pathFichierIni, "LOGO", "AdresseWeb", "-1") <> "-1" Then

@@ -67,7 +67,9 @@ Module Logo
 
         ' CInt throws on a non-numeric value, and gestionLogo catches it before any image is
         ' loaded.
-        gintLogoPackage = CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "Logo", "0"))
+        Dim strLogo As String = TurboDLL.GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "Logo", "0")
+        If strLogo = "" Then strLogo = "0"
+        gintLogoPackage = CInt(strLogo)
         gstrAdresseWeb = TurboDLL.GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "AdresseWeb", "http://www.suite-entreprise.example")
         gstrNomProduit = TurboDLL.GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "NomProduit", "Turbo Suite Entreprise v2")
         gstrNomProduitValnotra = TurboDLL.GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "NomProduitValnotra", "Suite Entreprise Mobile")

@@ -67,7 +67,9 @@ Module Logo
         'Lecture fichier logo.ini
         Dim strlogoini As String = IO.Path.Combine(Application.StartupPath, "logo.ini")
 
-        gintLogoPackage = LireFichierINI(strlogoini, "LOGO", "Logo", "0")
+        Dim strLogo As String = LireFichierINI(strlogoini, "LOGO", "Logo", "0")
+        If strLogo = "" Then strLogo = "0"
+        gintLogoPackage = strLogo
         gstrAdresseWeb = LireFichierINI(strlogoini, "LOGO", "AdresseWeb", "http://www.portail-client.example")
         gstrNomProduit = LireFichierINI(strlogoini, "LOGO", "NomProduit", "Turbo Suite Entreprise v2")
         gstrNomProduitValnotra = LireFichierINI(strlogoini, "LOGO", "NomProduitValnotra", "Suite Entreprise Mobile")

@@ -18,14 +18,16 @@ Partial Public Module General
 
     ''' <summary>
     ''' Reads the product from logo.ini beside the programs ([LOGO]): its logo package, web site,
-    ''' names, the logos to show and its skin; a missing key keeps the product's default. A logo
-    ''' number that is no number, or a flag that is neither true nor false, throws (gestionLogo of
-    ''' the programs catches it).
+    ''' names, the logos to show and its skin; a missing key, or an empty logo number, keeps the
+    ''' product's default. A logo number that is no number, or a flag that is neither true nor
+    ''' false, throws (gestionLogo of the programs catches it).
     ''' </summary>
     Public Sub LireFichierIniLogo()
         Dim strFichierLogo As String = Path.Combine(Application.StartupPath, "logo.ini")
 
-        gintLogoPackage = CInt(GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "Logo", "0"))
+        Dim strLogo As String = GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "Logo", "0")
+        If strLogo = "" Then strLogo = "0"
+        gintLogoPackage = CInt(strLogo)
         gstrAdresseWeb = GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "AdresseWeb", "http://www.suite-entreprise.example")
         gstrNomProduit = GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "NomProduit", "Turbo Suite Entreprise v2")
         gstrNomProduitValnotra = GestionDesFichiersIni.LireFichierINI(strFichierLogo, "LOGO", "NomProduitValnotra", "Suite Entreprise Mobile")
