@@ -231,9 +231,10 @@ Public Class CONFIG_SE
             Dim XmlConvertisseur As New System.Xml.Serialization.XmlSerializer(GetType(CONFIG_SE))
             ' Append is False, so the target is overwritten. Encoding.Default is the system ANSI
             ' code page, not UTF-8.
-            Dim FileXML As New System.IO.StreamWriter(strfichierXMLCible, False, System.Text.Encoding.Default)
+            Using FileXML As New System.IO.StreamWriter(strfichierXMLCible, False, System.Text.Encoding.Default)
             XmlConvertisseur.Serialize(FileXML, General.ConfigXMLSe)
             FileXML.Close()
+            End Using
 
 
         Catch ex As Exception
@@ -243,9 +244,8 @@ Public Class CONFIG_SE
             FM.SupprimerSauvegardeFichier()
         End Try
 
-        ' This runs after the Try block, on General.ConfigXMLSe.FichierConfig, whichever target
-        ' was written above.
-        GestionFichierXMLAjoutHashingXML(General.ConfigXMLSe.FichierConfig, "CONFIG_SE")
+        ' This runs after the Try block, on the target that was written above.
+        GestionFichierXMLAjoutHashingXML(strfichierXMLCible, "CONFIG_SE")
 
     End Sub
 
@@ -324,6 +324,7 @@ Public Class CONFIG_SE
             For Each p As PROFILS In General.ConfigXMLSe.PROFILSCollection
                 If p.NOM = strNomProfilASupprimer Then
                     General.ConfigXMLSe.PROFILSCollection.Remove(p)
+                    Exit For
                 End If
             Next
         End If
@@ -770,6 +771,7 @@ End Class
         ' An empty name counts as Nothing here, so "" with index -1 returns "".
         If intIndexProfilPP = -1 AndAlso strNomUtilisateurPP <> Nothing Then
             intIndexProfilPP = ConfigXMLSe.RecupIndexProfils(strNomUtilisateurPP)
+            If intIndexProfilPP = -1 Then Return strListeComptes
         ElseIf intIndexProfilPP = -1 AndAlso strNomUtilisateurPP = Nothing Then
             Return strListeComptes
         End If
@@ -801,6 +803,7 @@ End Class
 
         If intIndexProfilPP = -1 AndAlso strNomUtilisateurPP <> Nothing Then
             intIndexProfilPP = ConfigXMLSe.RecupIndexProfils(strNomUtilisateurPP)
+            If intIndexProfilPP = -1 Then Return strListeSocietes
         ElseIf intIndexProfilPP = -1 AndAlso strNomUtilisateurPP = Nothing Then
             Return strListeSocietes
         End If

@@ -219,9 +219,10 @@ Public Class CONFIG_SE
 
             Dim XmlConvertisseur As New System.Xml.Serialization.XmlSerializer(GetType(CONFIG_SE))
             ' Append is False, so the target is overwritten.
-            Dim FileXML As New System.IO.StreamWriter(strfichierXMLCible, False, System.Text.Encoding.Default)
+            Using FileXML As New System.IO.StreamWriter(strfichierXMLCible, False, System.Text.Encoding.Default)
             XmlConvertisseur.Serialize(FileXML, Me)
             FileXML.Close()
+            End Using
 
         Catch ex As Exception
             If File.Exists(strSauvegarde) Then File.Copy(strSauvegarde, strfichierXMLCible, True)

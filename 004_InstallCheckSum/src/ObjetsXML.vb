@@ -505,6 +505,7 @@ Public Class LISTE_SOCIETES_COMPTES
 			' In VB, = and <> on strings treat Nothing as "", so an empty name goes to the other
 			' branch and returns "".
 			intIndexProfilPP = ConfigXMLSe.RecupIndexProfils(strNomUtilisateurPP)
+			If intIndexProfilPP = -1 Then Return strListeComptes
 			
 			'Sinon, s'il ne connait pas ni l'index du profil, ni le nom de l'utilisateur
 			'impossible d'avoir sa liste, on retourne donc une chaine vide
@@ -548,6 +549,7 @@ Public Class LISTE_SOCIETES_COMPTES
 			' As in the accounts list, an empty name counts as Nothing here, so only a name with
 			' text is looked up.
 			intIndexProfilPP = ConfigXMLSe.RecupIndexProfils(strNomUtilisateurPP)
+			If intIndexProfilPP = -1 Then Return strListeSocietes
 			
 			'Sinon, s'il ne connait pas ni l'index du profil, ni le nom de l'utilisateur
 			'impossible d'avoir sa liste, on retourne donc une chaine vide
