@@ -149,8 +149,8 @@ Public Class ZipClass
 
             'Section concernant la sauvegarde des certificats
             strChemin = ""
-            ' If CreerRepertoireTempP12 failed, strChemin is Nothing and Directory.Delete in the
-            ' Finally throws. The outer Catch then returns False.
+            ' If CreerRepertoireTempP12 failed, strChemin is Nothing and the Finally skips
+            ' Directory.Delete.
             Try
                 strChemin = CreerRepertoireTempP12()
                 '=> On recherche les certificats uniquement
@@ -197,7 +197,7 @@ Public Class ZipClass
                 Return True
             Finally
                 'Dans tous les cas, on supprime le répertoire temporaire de sauvegarde des certificats
-                System.IO.Directory.Delete(strChemin, True)
+                If strChemin IsNot Nothing Then System.IO.Directory.Delete(strChemin, True)
             End Try
 
 
