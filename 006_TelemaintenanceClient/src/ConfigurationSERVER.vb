@@ -488,7 +488,7 @@ Public Class CONFIG_SE
             Return True
         Catch ex As Exception
             Show(GDefautLookAndFeel, "Une erreur est intervenue lors de la lecture du fichier de configuration de la Suite Entreprise  : " & _
-            vbCrLf & vbTab & GConfigXMLSe.FichierConfig & vbCrLf & "Détails : " & ex.Message, _
+            vbCrLf & vbTab & strfichierXMLSource & vbCrLf & "Détails : " & ex.Message, _
                   "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         Finally
