@@ -84,8 +84,9 @@ Public Class FrmAccueil
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim FrmApropos As New FormAPropos
-        FrmApropos.ShowDialog()
+        Using FrmApropos As New FormAPropos
+            FrmApropos.ShowDialog()
+        End Using
     End Sub
 #End Region 'Evènements autres
 
