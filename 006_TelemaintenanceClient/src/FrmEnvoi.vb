@@ -81,6 +81,9 @@ Public Class FrmEnvoi
                     clefPasse = (New System.Text.UTF8Encoding).GetBytes(AES_Debut_Cle & strNumIntervention)
                     bytearrayInitVector = AES_IV
                     If Not EncryptOrDecryptFile(strFichierCompactage, strFichierCrypte, clefPasse, bytearrayInitVector, CryptoAction.ActionEncrypt) Then
+                        If File.Exists(strFichierCompactage) Then
+                            File.Delete(strFichierCompactage)
+                        End If
                         strFichierCompactage = False
                     End If
                     If File.Exists(strFichierCompactage) Then
