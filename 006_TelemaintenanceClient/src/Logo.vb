@@ -72,7 +72,9 @@ Module Logo
         Dim strFichierIni As String = System.IO.Path.Combine(Application.StartupPath, "logo.ini")
 
         If System.IO.File.Exists(strFichierIni) Then
-            gintLogoPackage = LireFichierINI(strFichierIni, "LOGO", "Logo", "")
+            Dim strLogo As String = LireFichierINI(strFichierIni, "LOGO", "Logo", "")
+            If strLogo = "" Then strLogo = "-1"
+            gintLogoPackage = strLogo
             gstrAdresseWeb = LireFichierINI(strFichierIni, "LOGO", "AdresseWeb", "")
         Else
             gintLogoPackage = "-1"
