@@ -254,6 +254,8 @@ Recommencer:
             Next
             deleteDossier(strBddPathTempo)
         Catch ex As Exception
+            Dim strDossierTempo As String = IO.Path.Combine(Application.StartupPath, "Intervention\temp")
+            If Directory.Exists(strDossierTempo) Then deleteDossier(strDossierTempo)
             XtraMessageBox.Show(ex.Message)
             End
         End Try
@@ -478,13 +480,15 @@ Recommencer:
     ''' <param name="bytIV">Vecteur d'initialisation AES (tableau de byte)</param>
     ''' <param name="Direction">Crypter ou décrypter</param>
     Public Function EncryptOrDecryptFile(ByVal strInputFile As String, ByVal strOutputFile As String, ByVal bytKey() As Byte, ByVal bytIV() As Byte, ByVal Direction As CryptoAction) As Boolean
+        Dim fsInput As System.IO.FileStream = Nothing
+        Dim fsOutput As System.IO.FileStream = Nothing
         Try
             ' on efface si la base de sortie existe
             If System.IO.File.Exists(strOutputFile) Then System.IO.File.Delete(strOutputFile)
 
             ' ouvre les deux bases (entrée et sortie)
-            Dim fsInput As New System.IO.FileStream(strInputFile, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            Dim fsOutput As New System.IO.FileStream(strOutputFile, System.IO.FileMode.OpenOrCreate, System.IO.FileAccess.Write)
+            fsInput = New System.IO.FileStream(strInputFile, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+            fsOutput = New System.IO.FileStream(strOutputFile, System.IO.FileMode.OpenOrCreate, System.IO.FileAccess.Write)
             fsOutput.SetLength(0) 'make sure fsOutput is empty
             'déclare les variables pour le cryptage
             Dim bytBuffer(4096) As Byte 'holds a block of data while Writing
@@ -518,6 +522,9 @@ Recommencer:
         Catch ex As Exception
             Ecrit_Log("Erreur lors de l'encryptage/décryptage de " & strInputFile & " : " & ex.Message & ex.StackTrace)
             Return False
+        Finally
+            If fsInput IsNot Nothing Then fsInput.Close()
+            If fsOutput IsNot Nothing Then fsOutput.Close()
         End Try
     End Function
 
