@@ -49,6 +49,8 @@ Module Zip
 
             DiskFilePourZip.CopyTo(FichierZipEvents, Nothing, FichierZip, False)
 
+            Return True
+
         Catch ex As Exception
 
             Ecrit_Log_ZIP("Erreur pendant l'ajout du fichier" & FileName & ". Message d'erreur : " & ex.Message)
@@ -187,8 +189,14 @@ Module Zip
         If Not ProgressBarZip Is Nothing Then
 
             ' The total comes with each event, so the maximum is set again every time.
-            ProgressBarZip.Properties.Maximum = CInt(e.AllFilesBytes.Total)
-            ProgressBarZip.EditValue = e.AllFilesBytes.Processed
+            Dim TotalOctets As Long = e.AllFilesBytes.Total
+            Dim OctetsTraites As Long = e.AllFilesBytes.Processed
+            Do While TotalOctets > Integer.MaxValue
+                TotalOctets \= 2
+                OctetsTraites \= 2
+            Loop
+            ProgressBarZip.Properties.Maximum = CInt(TotalOctets)
+            ProgressBarZip.EditValue = OctetsTraites
             ProgressBarZip.Refresh()
 
         End If

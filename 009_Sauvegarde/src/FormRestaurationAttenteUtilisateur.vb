@@ -441,8 +441,7 @@ Public Class FormRestaurationAttenteUtilisateur
 
         ProgressBarRestauration.Properties.Minimum = 0
 
-        ' Int32.Parse throws OverflowException when either byte count exceeds Int32.MaxValue.
-        Dim dbTauxAvancement As Double = ((Int32.Parse(e.AllFilesBytes.Processed.ToString()) / Int32.Parse(e.AllFilesBytes.Total.ToString())) * 100)
+        Dim dbTauxAvancement As Double = ((Int64.Parse(e.AllFilesBytes.Processed.ToString()) / Int64.Parse(e.AllFilesBytes.Total.ToString())) * 100)
 
         clsDonneesUtilisateur.textLabelActionEnCours = e.TargetItem.FullName
         bgwRestauration.ReportProgress(CInt(dbTauxAvancement), clsDonneesUtilisateur)

@@ -464,8 +464,8 @@ Public Class FormSauvegardeAttenteUtilisateur
     Handles FichierZip.AvancementZipBytes
         ProgressBarSauvegarde.Properties.Minimum = 0
         ' Percentage of all bytes processed, for example 512 of 2048 gives 25.
-        Dim doublePourcentRestaurationFichier As Double = (Int32.Parse(e.AllFilesBytes.Processed.ToString) _
-            / Int32.Parse(e.AllFilesBytes.Total.ToString)) * 100
+        Dim doublePourcentRestaurationFichier As Double = (Int64.Parse(e.AllFilesBytes.Processed.ToString) _
+            / Int64.Parse(e.AllFilesBytes.Total.ToString)) * 100
         bgwSauvegarde.ReportProgress(CInt(doublePourcentRestaurationFichier))
 
         'Vérification que l'utilisateur veut arrêter la sauvegarde.

@@ -101,9 +101,15 @@ Public Class ZipClass
 
     Private Sub FichierZipEvents_BuildingZipByteProgression(ByVal sender As Object, ByVal e As Xceed.FileSystem.ByteProgressionEventArgs) Handles FichierZipEvents.BuildingZipByteProgression
         If ProgressBarZip IsNot Nothing Then
+            Dim TotalOctets As Long = e.AllFilesBytes.Total
+            Dim OctetsTraites As Long = e.AllFilesBytes.Processed
+            Do While TotalOctets > Integer.MaxValue
+                TotalOctets \= 2
+                OctetsTraites \= 2
+            Loop
             ' Maximum is set before Value so the new Value is within range.
-            ProgressBarZip.Maximum = e.AllFilesBytes.Total
-            ProgressBarZip.Value = e.AllFilesBytes.Processed
+            ProgressBarZip.Maximum = TotalOctets
+            ProgressBarZip.Value = OctetsTraites
             ProgressBarZip.Refresh()
         End If
     End Sub
