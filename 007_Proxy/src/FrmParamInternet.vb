@@ -170,7 +170,7 @@ Public Sub TestDetectionProxy() 'Source http://support.microsoft.com/kb/308820/f
         ' The test writes the current dialog values to a separate Internet.ini and builds the
         ' proxy from that file, so bpeuro.ini stays unchanged until OK. The save must come before
         ' InitialisationProxyINI reads the file.
-        Call EnregistreParametreProxyINI(Me, FichierIni)
+        Me.Invoke(New Action(Of String)(AddressOf EnregistreParametresTest), FichierIni)
         proxyWeb = InitialisationProxyINI(True, FichierIni)
         ' 10000 ms, so an unreachable proxy fails after about 10 seconds.
         Request.Timeout = 10000
@@ -203,6 +203,10 @@ Public Sub TestDetectionProxy() 'Source http://support.microsoft.com/kb/308820/f
         File.Delete(FichierIni)
     End If
 
+End Sub
+
+Private Sub EnregistreParametresTest(ByVal Fichier As String)
+    Call EnregistreParametreProxyINI(Me, Fichier)
 End Sub
 
 Private Sub BtnTestConnexion_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTestConnexion.Click
