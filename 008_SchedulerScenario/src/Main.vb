@@ -121,7 +121,7 @@ Module Main
             ' IconeSuiteEntreprise.
             gestionLogo()
 
-            If CmdArgs.Length <> 0 Then
+            If CmdArgs.Length >= 2 Then
                 ' lancement du scénario passé en argument dans le gestionnaire de tâches planifiées 
 
                 Nom_scenario = Mid(CmdArgs(0), 6) ' Le premier argument de la ligne de commande est /sce+"nom du scénario", donc on supprime les 5 premiers caractères
