@@ -42,6 +42,7 @@ Public Class FormRestaurationPointDeRestauration
         ' Every path from here must reach EndDataUpdate, or the grid stays frozen and shows none
         ' of the new rows.
         gvPointDeRestauration.BeginDataUpdate()             'Start to disable painting (redraw) of the grid.
+        Try
 
         'Récupération de toutes les sauvegardes .zip dans le répertoire de sauvegarde auto
         Dim listSauvegardes() As String = Directory.GetFiles(LanceurSauvegarde.gstrCheminRepertoireSauvegardeAuto)
@@ -81,7 +82,11 @@ Public Class FormRestaurationPointDeRestauration
                 End If
             End If
         Next
-        gvPointDeRestauration.EndDataUpdate()               'Enable painting and show added rows.
+        Catch ex As Exception
+            DevExpress.XtraEditors.XtraMessageBox.Show(LanceurSauvegarde.DefautLookAndFeelSauvegarde, "Impossible de lire les points de restauration : " & ex.Message, "Points de restauration", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            gvPointDeRestauration.EndDataUpdate()               'Enable painting and show added rows.
+        End Try
 
         'Si aucun point de restauration trouvé
         If DataTablePointDeRestauration Is Nothing OrElse DataTablePointDeRestauration.Rows.Count = 0 Then
