@@ -197,10 +197,14 @@ Public Class FormSauvegardeAttenteUtilisateur
 
         Dim Connexion As OleDbConnection = Connexion_Base_SEETEW(gstrCheminRepertoireDonnees & "\" & _
                                                                  strBaseDeDonnees)
-        Dim listeCertificat As Generic.List(Of String) = RecupererCertificats(Connexion)
-        ' Closed before the certificates are zipped, so the database is not held open during
-        ' zipping.
-        Connexion.Close()
+        Dim listeCertificat As Generic.List(Of String)
+        Try
+            listeCertificat = RecupererCertificats(Connexion)
+        Finally
+            ' Closed before the certificates are zipped, so the database is not held open during
+            ' zipping.
+            Connexion.Close()
+        End Try
 
         For Each NomCertificat As String In listeCertificat
             FichierZip.ZipAjouterFichier(NomCertificat)
@@ -299,7 +303,7 @@ Public Class FormSauvegardeAttenteUtilisateur
                 clsDonneesUtilisateur.CurseurDAttente = Cursors.Default
                 bgwSauvegarde.ReportProgress(100, clsDonneesUtilisateur)
                 If mblnSauvegardeAuto Then
-                    Me.DialogResult = DialogResult.Abort
+                    Me.Invoke(New MethodInvoker(AddressOf DefinirResultatAbandon))
                 End If
                 Return False
             End If
@@ -340,9 +344,9 @@ Public Class FormSauvegardeAttenteUtilisateur
 
 
         Catch ex As Exception
-            ' A DialogResult of Cancel means the user already stopped the backup, so the error is
-            ' not shown and the Closing handler restores the .bak.
-            If Me.DialogResult = Windows.Forms.DialogResult.Cancel Then
+            ' A DialogResult of Cancel or a pending cancellation means the user already stopped the
+            ' backup, so the error is not shown and the Closing handler restores the .bak.
+            If Me.DialogResult = Windows.Forms.DialogResult.Cancel OrElse bgwSauvegarde.CancellationPending Then
                 Return False
             Else
                 clsDonneesUtilisateur.textForm = "JalmeRauvegarde  -   Sauvegarde non effectuée."
@@ -350,9 +354,12 @@ Public Class FormSauvegardeAttenteUtilisateur
                 clsDonneesUtilisateur.textBouton = "Terminé"
                 clsDonneesUtilisateur.textLabelActionEnCours = _
                     "Sauvegarde non effectuée. Erreur : " & ex.Message & "."
+                clsDonneesUtilisateur.bouttonDialogResult = DialogResult.Abort
                 clsDonneesUtilisateur.CurseurDAttente = Cursors.Default
                 bgwSauvegarde.ReportProgress(100, clsDonneesUtilisateur)
-                Me.DialogResult = DialogResult.Abort
+                If mblnSauvegardeAuto Then
+                    Me.Invoke(New MethodInvoker(AddressOf DefinirResultatAbandon))
+                End If
                 Return False
             End If
         End Try
@@ -362,6 +369,10 @@ Public Class FormSauvegardeAttenteUtilisateur
         Return True
 
     End Function
+
+    Private Sub DefinirResultatAbandon()
+        Me.DialogResult = DialogResult.Abort
+    End Sub
 
     ' supprime tous les fichiers réalisés
     Private Sub SuppressionSauvegarde()
@@ -385,13 +396,18 @@ Public Class FormSauvegardeAttenteUtilisateur
 
     ''' <summary>
     ''' The result comes from the button, whose DialogResult is set by each progress report, or is
-    ''' set directly in auto mode. Cancel stops the worker and restores the .bak. Any other result
+    ''' set directly in auto mode. Cancel stops the worker and restores the .bak once the worker has
+    ''' finished. Any other result
     ''' except OK (Abort, None) also restores it. Only OK keeps the new zip, records it and drops
     ''' the .bak.
     ''' </summary>
     Private Sub FormProgress_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         If Me.DialogResult = DialogResult.Cancel Then
             bgwSauvegarde.CancelAsync()
+            If bgwSauvegarde.IsBusy Then
+                e.Cancel = True
+                Return
+            End If
             SuppressionSauvegarde()
 
         ElseIf Me.DialogResult <> DialogResult.OK Then
@@ -462,7 +478,6 @@ Public Class FormSauvegardeAttenteUtilisateur
 
     Private Sub FichierZip_AvancementZipBytes(ByVal sender As Object, ByVal e As Xceed.FileSystem.ByteProgressionEventArgs) _
     Handles FichierZip.AvancementZipBytes
-        ProgressBarSauvegarde.Properties.Minimum = 0
         ' Percentage of all bytes processed, for example 512 of 2048 gives 25.
         Dim doublePourcentRestaurationFichier As Double = (Int64.Parse(e.AllFilesBytes.Processed.ToString) _
             / Int64.Parse(e.AllFilesBytes.Total.ToString)) * 100
@@ -522,6 +537,7 @@ Public Class FormSauvegardeAttenteUtilisateur
     Private Sub bgwSauvegarde_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwSauvegarde.ProgressChanged
         ' -1 means a text-only update that leaves the bar unchanged.
         If e.ProgressPercentage <> -1 Then
+            ProgressBarSauvegarde.Properties.Minimum = 0
             ProgressBarSauvegarde.EditValue = e.ProgressPercentage
         End If
         ' e.userstate contient le label et le texte d'en tete
@@ -551,8 +567,9 @@ Public Class FormSauvegardeAttenteUtilisateur
     End Sub
 
     Private Sub bgwSauvegarde_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwSauvegarde.RunWorkerCompleted
-        ' In manual mode the form stays open until the user clicks the button.
-        If mblnSauvegardeAuto Then
+        ' In manual mode the form stays open until the user clicks the button, unless the user
+        ' already asked to cancel.
+        If mblnSauvegardeAuto OrElse bgwSauvegarde.CancellationPending Then
             Me.Close()
         End If
     End Sub
