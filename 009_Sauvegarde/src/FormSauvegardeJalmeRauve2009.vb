@@ -53,7 +53,7 @@ Public Class FormSauvegardeJalmeRauve2009
         ' These set the folder that each browse dialog opens on.
         RepertoireDonnees.SelectedPath = gstrCheminRepertoireDonnees
         RepertoireSauvegarde.SelectedPath = gstrCheminRepertoireSauvegarde
-        txtNomFichierSauvegarde.Text = gstrNomFichierSauvegarde
+        txtNomFichierSauvegarde.Text = If(gstrNomFichierSauvegarde IsNot Nothing AndAlso gstrNomFichierSauvegarde.EndsWith(".zip", StringComparison.Ordinal), gstrNomFichierSauvegarde.Substring(0, gstrNomFichierSauvegarde.Length - 4), gstrNomFichierSauvegarde)
 
     End Sub
 
