@@ -95,7 +95,7 @@ Module GestionDesFichiersIni
                         Exit Do
                     End If
                     Try
-                        Section.Add(BufferStr.Substring(IdxTmp + 1, Retour - IdxTmp))
+                        Section.Add(BufferStr.Substring(IdxTmp + 1, Retour - IdxTmp - 1))
                     Catch
 
                     End Try

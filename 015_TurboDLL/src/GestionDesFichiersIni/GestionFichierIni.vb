@@ -107,7 +107,7 @@ Partial Public Module GestionDesFichiersIni
                         Exit Do
                     End If
                     Try
-                        Section.Add(BufferStr.Substring(IdxTmp + 1, Retour - IdxTmp))
+                        Section.Add(BufferStr.Substring(IdxTmp + 1, Retour - IdxTmp - 1))
                     Catch
 
                     End Try
