@@ -77,7 +77,7 @@ Module LanceurSauvegarde
                 gstrCheminRepertoireSauvegardeAuto = GestionIni.LireINI("GENERAL", "CheminSauvegardeAuto")
 
                 ' Controle du chemin, on supprimer le "\" eventuel a la fin de celui ci
-                If Mid(strRepertoireDonnees, strRepertoireDonnees.Length, strRepertoireDonnees.Length) = "\" Then
+                If strRepertoireDonnees.EndsWith("\") Then
                     strRepertoireDonnees = strRepertoireDonnees.Substring(0, strRepertoireDonnees.Length - 1)
                 End If
                 '
@@ -377,13 +377,15 @@ lblAccueil:
 
     ''' <summary>
     ''' Returns True only if the file ends with the backup code, compared without regard to case. A
-    ''' file that cannot be opened for read/write, or is shorter than the code, raises an error and
+    ''' file that cannot be opened for reading, or is shorter than the code, raises an error and
     ''' returns False.
     ''' </summary>
     Public Function VerificationFichierSauvegarde(ByVal strFichier As String) As Boolean
+        Dim fs As IO.FileStream = Nothing
+        Dim sr As IO.StreamReader = Nothing
         Try
-            Dim fs As New IO.FileStream(strFichier, IO.FileMode.Open, IO.FileAccess.ReadWrite)
-            Dim sr As New IO.StreamReader(fs)
+            fs = New IO.FileStream(strFichier, IO.FileMode.Open, IO.FileAccess.Read)
+            sr = New IO.StreamReader(fs)
             ' Regarder si c'est un fichier de JalmeRauvegarde (> v2003) 
             Dim tabCodeSauvegarde(CODE_SAUVEGARDE_SE.Length - 1) As Char
 
@@ -407,6 +409,9 @@ lblAccueil:
             End If
         Catch tmpExp As Exception
             Return False
+        Finally
+            If sr IsNot Nothing Then sr.Close()
+            If fs IsNot Nothing Then fs.Close()
         End Try
 
 
