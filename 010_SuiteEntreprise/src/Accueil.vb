@@ -92,7 +92,7 @@ Module Accueil
                     ' The stored text is month/day/year, so element 0 is the month, 1 the day and
                     ' 2 the year, as DateSerial(year, month, day) needs.
                     dtDateSauv = DateSerial(strSauveTable(2), strSauveTable(0), strSauveTable(1))
-                    If strMesssageRetour <> -1 AndAlso IsNumeric(strMesssageRetour) Then
+                    If IsNumeric(strMesssageRetour) AndAlso strMesssageRetour <> -1 Then
                         ' A backup older than DelaiSauv days asks for a new one. With DelaiSauv
                         ' 30, a backup 31 days old gives 2; one exactly 30 days old gives 1.
                         If DateDiff(DateInterval.Day, dtDateSauv, Today) > strMesssageRetour Then
@@ -166,6 +166,11 @@ Module Accueil
             gfrmMainForm.meFrame2DemarrageIntervention.Text = ""
 
         Catch ex As Exception
+            Try
+                StatusBar.StatusBarChangerTexte(ex.Message, Brushes.Red, Nothing, False, False)
+            Catch
+
+            End Try
         End Try
     End Sub
 
