@@ -367,24 +367,24 @@ Module Aide
                                         Case Else : strLibelleAide = "MT101 en attente"
                                     End Select
                             End Select
-                        Case AccesModules.ListeModule.ModuleVIRINT.VIRINT_VIREMENTS_GROUPES
+                        Case AccesModules.ListeModule.ModuleMT101.MT101_VIREMENTS_GROUPES
                             strResultatAide = "MT101/mt101_mt101_groupés.htm" & Aide.strExtensionNomFic
                             strLibelleAide = "MT101 groupés"
-                        Case AccesModules.ListeModule.ModuleVIRINT.VIRINT_BANQUE
+                        Case AccesModules.ListeModule.ModuleMT101.MT101_BANQUE
                             strResultatAide = "MT101/mt101_Banques_internationales.htm" & Aide.strExtensionNomFic
                             Select Case Aide.strExtensionNomFic
                                 Case "#Creer" : strLibelleAide = "Créer une banque"
                                 Case "#Modifier" : strLibelleAide = "Modifier une banque"
                                 Case Else : strLibelleAide = "Banques internationales"
                             End Select
-                        Case AccesModules.ListeModule.ModuleVIRINT.VIRINT_PAYS_DEVISES
+                        Case AccesModules.ListeModule.ModuleMT101.MT101_PAYS_DEVISES
                             strResultatAide = "MT101/mt101_Pays_et_devises.htm" & Aide.strExtensionNomFic
                             Select Case Aide.strExtensionNomFic
                                 Case "#Creer" : strLibelleAide = "Créer un pays"
                                 Case "#Modifier" : strLibelleAide = "Modifier un pays"
                                 Case Else : strLibelleAide = "Devises (MT101)"
                             End Select
-                        Case AccesModules.ListeModule.ModuleVIRINT.VIRINT_BENEFICIAIRES
+                        Case AccesModules.ListeModule.ModuleMT101.MT101_BENEFICIAIRES
                             strResultatAide = "MT101/mt101_Beneficiaires_internationaux.htm" & Aide.strExtensionNomFic
                             Select Case Aide.strExtensionNomFic
                                 Case "#Creer" : strLibelleAide = "Créer un bénéficiaire international"
@@ -393,7 +393,7 @@ Module Aide
                                 Case "#Supprimer_compte" : strLibelleAide = "Supprimer un compte (Bénéficiaire international)"
                                 Case Else : strLibelleAide = "Bénéficiaires internationaux"
                             End Select
-                        Case AccesModules.ListeModule.ModuleVIRINT.VIRINT_GROUPE_BENEF
+                        Case AccesModules.ListeModule.ModuleMT101.MT101_GROUPE_BENEF
                             strResultatAide = "MT101/mt101_Groupes_de_bénéficiaires_internationaux.htm" & Aide.strExtensionNomFic
                             Select Case Aide.strExtensionNomFic
                                 Case "#Creer" : strLibelleAide = "Créer un groupe de bénéficiaires internationaux"
@@ -402,10 +402,10 @@ Module Aide
                                 Case "#MAJMontants" : strLibelleAide = "Mettre à jour les montants (Groupes de bénéficiaires internationaux)"
                                 Case Else : strLibelleAide = "Groupes de bénéficiaires internationaux"
                             End Select
-                        Case AccesModules.ListeModule.ModuleVIRINT.VIRINT_EN_COURS
+                        Case AccesModules.ListeModule.ModuleMT101.MT101_EN_COURS
                             strResultatAide = "MT101/mt101_Encours_(MT101).htm"
                             strLibelleAide = "Encours (MT101)"
-                        Case AccesModules.ListeModule.ModuleVIRINT.VIRINT_HISTORIQUE
+                        Case AccesModules.ListeModule.ModuleMT101.MT101_HISTORIQUE
                             strResultatAide = "MT101/mt101_Historique_(MT101).htm"
                             strLibelleAide = "Historique (MT101)"
 
