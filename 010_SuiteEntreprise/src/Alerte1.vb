@@ -116,14 +116,14 @@ Module Alerte1
             Dim frmFormException As FormException
             Dim strTexteErreur As String
 
-            ' The report is RTF. Backslashes in the message are doubled so they print literally
-            ' and do not start RTF control words.
+            ' The report is RTF. Backslashes in the message are doubled and its braces escaped so
+            ' they print literally and do not start RTF control words or groups.
             strTexteErreur = "{\rtf1\ansi"
             strTexteErreur += "\fs17\par" & " Version " & gstrNomProduit & " : " & Application.ProductVersion & " \par"
             strTexteErreur += "\fs3\par"
             strTexteErreur += "\fs17\par" & " Une exception du type : " & ExceptionAGerer.GetType().ToString() & " s'est produite. \par"
             strTexteErreur += "\fs3\par"
-            strTexteErreur += "\fs17 Le message que contient l'exception est : " & Replace(ExceptionAGerer.Message, "\", "\\") & "\par"
+            strTexteErreur += "\fs17 Le message que contient l'exception est : " & Replace(Replace(Replace(ExceptionAGerer.Message, "\", "\\"), "{", "\{"), "}", "\}") & "\par"
             strTexteErreur += "\fs3\par"
             strTexteErreur += "\fs17 La source de l'exception est : " & ExceptionAGerer.TargetSite.Name & "\par"
             strTexteErreur += "\par"
@@ -135,6 +135,7 @@ Module Alerte1
             ' The dialog is modal, so the two calls below run only after the user closes the
             ' report.
             frmFormException.ShowDialog()
+            frmFormException.Dispose()
             Call BloquerDebloquerClique(False)
             Call LanceurModuleMettreCurseurParDefaut()
         End Sub
@@ -250,7 +251,7 @@ Module Alerte1
         End Try
     End Sub
 
-    Private Declare Function GetAsyncKeyState Lib "user32" (ByVal uAction As Long) As Long
+    Private Declare Function GetAsyncKeyState Lib "user32" (ByVal uAction As Integer) As Short
 
 #End Region
 
