@@ -424,13 +424,18 @@ Public Class CLSFormatIntegrationEcritureComptable
 
                 ' Positions and widths are not filled for the custom format. Its settings live
                 ' only in ElementsCustom, so PositionChamp returns -1 for every field.
-                Me.datatableCustom = dt
                 Dim elements3 As IntegrationEcrituresComptablesElementsABackuperDansLeXML
                 ' The stored value is Base64-encoded XML wrapped in single quotes. The quotes are
                 ' stripped before decoding.
-                Dim strXML As String = General.FromBase64(dt.DisplayExpression.Replace("'", ""))
+                Try
+                    Dim strXML As String = General.FromBase64(dt.DisplayExpression.Replace("'", ""))
 
-                elements3 = General.DeserializeXMLToObject(strXML, GetType(IntegrationEcrituresComptablesElementsABackuperDansLeXML))
+                    elements3 = General.DeserializeXMLToObject(strXML, GetType(IntegrationEcrituresComptablesElementsABackuperDansLeXML))
+                Catch ex As Exception
+                    TurboDLL.General.AddErreurSev2ToLog("Erreur lors de la lecture du format XML : " + cheminFichier + vbNewLine + ex.Message + ex.StackTrace)
+                    Exit Sub
+                End Try
+                Me.datatableCustom = dt
                 Me.ElementsCustom = elements3
                 Return
             ' Delimited format with no header line. Positions are column numbers split on ";", and
@@ -481,7 +486,7 @@ Public Class CLSFormatIntegrationEcritureComptable
                 Me.FormatReference = "texte"
                 Me.FormatDate = "jjmmaa"
                 Me.FormatDateValeur = "jjmmaa"
-                Me.FormatMontant = New ClsFormatMontantEcrituresComptables(".", "", New Integer() {40, 50}, New Integer() {50, 52}, "C", "D", 1)
+                Me.FormatMontant = New ClsFormatMontantEcrituresComptables(".", "", New Integer() {86, 104}, New Integer() {84, 84}, "C", "D", 1)
 
                 ' Commentaire and Reference are absent in this layout.
                 Me.PositionChamp(EnumChamp.Commentaire) = -1
@@ -718,7 +723,7 @@ Public Class CLSFormatIntegrationEcritureComptable
             Case EnumSeparator.pointvirgule
                 Return ";"
             Case EnumSeparator.tabulation
-                Return "    "
+                Return vbTab
             Case EnumSeparator.virgule
                 Return ","
             Case Else
