@@ -119,7 +119,9 @@ Public Class ClsEffet
                 dtDateEcheance = CDate(frm.dtpEcheance.Text)
             End If
         End If
-        dtDateCreation = CDate(frm.dtpEcheance.Text)
+        If (frm.dtpEcheance.BackColor.Equals(couleurVerr)) Then
+            dtDateCreation = CDate(frm.dtpEcheance.Text)
+        End If
         ' A change on any of the four radio buttons re-reads the whole group, since the selection
         ' moves between them.
         If (frm.radEnAttente.BackColor.Equals(couleurVerr) Or _
