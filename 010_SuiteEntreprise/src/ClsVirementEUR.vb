@@ -303,7 +303,7 @@ Public Class ClsVirementEUR
         If intIdCompte <> -1 Then
             strQuery = strQuery & "DOB_CODE = " & intIdCompte & " AND "
         Else
-            strQuery = strQuery & "DOB_CODE = '0' AND "
+            strQuery = strQuery & "DOB_CODE = '-1' AND "
 
         End If
 
