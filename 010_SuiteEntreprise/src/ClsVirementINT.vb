@@ -124,7 +124,7 @@ Public Class ClsVirementINT
                             End If
 
                         Else
-                            strIban = strIban & Space(txtbox.Properties.MaxLength - txtbox.Text.Length)
+                            strIban = strIban & Space(txtbox.Properties.MaxLength)
                         End If
 
                     End If
@@ -210,6 +210,7 @@ Public Class ClsVirementINT
         If Equals(frm.txtMontant.getTextbox.BackColor, couleurVerr) Then
             strMontant = frm.txtMontant.getMontant
             dblMontant = frm.txtMontant.getMontantBrutDouble
+            intNbDecimales = frm.txtMontant.NbDecimales
         End If
         strDevise = "EUR"
         If Equals(frm.txtReference.BackColor, couleurVerr) Then
@@ -233,7 +234,7 @@ Public Class ClsVirementINT
         Else
             strCodeEco = gstrCodeEco
         End If
-        If Equals(frm.cboEco.BackColor, couleurVerr) Then
+        If Equals(frm.cboFrais.BackColor, couleurVerr) Then
             strCodeFrais = CType(frm.cboFrais, ComponentFactory.Krypton.Toolkit.KryptonComboBox).SelectedValue
         Else
             strCodeFrais = gstrCodeFrais
@@ -673,7 +674,7 @@ Public Class ClsVirementINT
         Dim Index As Integer = -1
 
         str_SQL = "SELECT VIR_NUM from VIREMENT Where ID_BENEF = " & intIdBenef & " AND VIR_NUM <> " & intIdVirement & " AND SOC_CODE = " & gintSocieteSelectionne _
-         & " AND DOB_CODE = " & intIdCompte & " AND VIR_MONTANT = " & strMontant & " AND REV_NUM IS NULL "
+         & " AND DOB_CODE = " & If(intIdCompte <> -1, intIdCompte, 0) & " AND VIR_MONTANT = " & strMontant & " AND REV_NUM IS NULL "
         If blnDateExecution Then
             str_SQL = str_SQL & " AND VIR_EXECUTION = " & TurboDLL.General.FormaterDate(dtDateExecution, False)
         End If

@@ -159,7 +159,7 @@ Public Class ClsVirementMT101
                                 strIban = strIban & ctlTextbox.Text
                             End If
                         Else
-                            strIban = strIban & Space(ctlTextbox.Properties.MaxLength - ctlTextbox.Text.Length)
+                            strIban = strIban & Space(ctlTextbox.Properties.MaxLength)
                         End If
 
                     End If
