@@ -215,6 +215,7 @@ Public Class ClsVirementMT101
         If frm.txtMontant.getTextbox().BackColor = couleurVerr Then
             strMontant = frm.txtMontant.getMontant
             dblMontant = frm.txtMontant.getMontantBrutDouble()
+            intNbDecimales = frm.txtMontant.NbDecimales
         End If
         strDevise = "EUR"
         If frm.txtReference.BackColor = couleurVerr Then strReferenceVirement = frm.txtReference.Text
@@ -228,7 +229,7 @@ Public Class ClsVirementMT101
         If frm.chkDateExecution.BackColor = couleurVerr Then blnDateExecution = frm.chkDateExecution.Checked
         If frm.chkDateExecution.BackColor = couleurVerr Then dtDateExecution = frm.dtpDateExecution.Text
         If frm.cboEco.BackColor = couleurVerr Then strCodeEco = frm.cboEco.SelectedValue Else strCodeEco = General.gstrCodeEco
-        If frm.cboEco.BackColor = couleurVerr Then strCodeFrais = frm.cboFrais.SelectedValue Else strCodeFrais = General.gstrCodeFrais
+        If frm.cboFrais.BackColor = couleurVerr Then strCodeFrais = frm.cboFrais.SelectedValue Else strCodeFrais = General.gstrCodeFrais
         If frm.cboModeReg.BackColor = couleurVerr Then strModeReglement = frm.cboModeReg.SelectedValue Else strModeReglement = General.gstrModeReg
         If frm.cboPaysBDF.BackColor = couleurVerr Then
             If frm.chkCodePaysBDF.Checked Then
@@ -637,7 +638,7 @@ Public Class ClsVirementMT101
     Public Function CompterDoublonsBase() As Integer
         Dim requete As String
 
-        requete = "SELECT VIR_NUM from VIREMENT Where ID_BENEF = " & intIdBenef & " AND VIR_NUM <> " & intIdVirement & " AND SOC_CODE = " & General.gintSocieteSelectionne & " AND DOB_CODE = " & intIdCompte & " AND " & "VIR_MONTANT = " & strMontant & " AND REV_NUM IS NULL "
+        requete = "SELECT VIR_NUM from VIREMENT Where ID_BENEF = " & intIdBenef & " AND VIR_NUM <> " & intIdVirement & " AND SOC_CODE = " & General.gintSocieteSelectionne & " AND DOB_CODE = " & If(intIdCompte <> -1, intIdCompte, 0) & " AND " & "VIR_MONTANT = " & strMontant & " AND REV_NUM IS NULL "
         If blnDateExecution <> True Then
         Else
             requete = requete & " AND VIR_EXECUTION = " & TurboDLL.General.FormaterDate(dtDateExecution, False)
