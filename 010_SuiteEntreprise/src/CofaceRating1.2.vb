@@ -14,7 +14,7 @@ Partial Module CofaceRating1
             'Insertion du retour XML pour le traiter
             Dim MonXML As New DataSet
             MonXML.ReadXml(ReaderXML)
-            If Not MonXML.Tables Is Nothing Then
+            If Not MonXML.Tables Is Nothing AndAlso MonXML.Tables.Count() > 0 Then
                 Select Case MonXML.Tables.Count()
                     Case 1
                         For Each TableMonXML As DataTable In MonXML.Tables()
@@ -196,7 +196,7 @@ Partial Module CofaceRating1
                 End If
             End If
         Catch ex As Exception
-            ExtractDonnee.Probleme = "0"
+            If ExtractDonnee.Probleme Is Nothing Then ExtractDonnee.Probleme = "2"
         End Try
         Return ExtractDonnee
     End Function
