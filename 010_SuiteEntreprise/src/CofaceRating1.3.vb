@@ -298,7 +298,7 @@ Partial Module CofaceRating1
                     ' Fill appends to an existing "Societes" table in MyData, so it is cleared
                     ' before the next account. Otherwise the IN list would also include companies
                     ' of earlier accounts.
-                    dtSocietesDUnPortef.Clear()
+                    If dtSocietesDUnPortef IsNot Nothing Then dtSocietesDUnPortef.Clear()
 
                     If blnSynchroOk Then
                         Dim UpdLocal As String = ""
