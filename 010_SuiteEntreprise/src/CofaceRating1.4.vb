@@ -130,10 +130,11 @@ Partial Module CofaceRating1
 
                 ' Nothing for a Date is its default value, so this tests whether a date was found.
                 ' The format gives eight digits, year first, so the text sorts like the date.
-                If dattDeltaSocCompteCoface <> Nothing Then strSQLAddSociete = Format(dattDeltaSocCompteCoface, "yyyyMMdd")
+                If dattDeltaSocCompteCoface <> Nothing Then strSQLAddSociete = Format(dattDeltaSocCompteCoface, "yyyyMMdd") Else strSQLAddSociete = ""
 
                 mblnDeltaClient = CofaceRatingRecupDeltaEtMAJ(drwSociete.Item("LOGIN"), TurboDLL.General.DeCrypter(drwSociete.Item("MDP")), strSQLAddSociete, strListeIDSocietesDeltas)
 
+                mblnDeltaHistoGammeTaux = False
                 If mblnDeltaClient Then
                     ' Dates are stamped only after the account's changes were fetched. Setting
                     ' DATE_RATING to now moves the next run's oldest date forward, so the next
@@ -148,7 +149,7 @@ Partial Module CofaceRating1
                 ' Fill appends to the "Societes" table of the shared DataSet, so it is emptied
                 ' here; otherwise the next account's IN list would also hold this account's
                 ' companies.
-                dttSocietesDeltas.Clear()
+                If dttSocietesDeltas IsNot Nothing Then dttSocietesDeltas.Clear()
             Next
         Else
             Return False
@@ -157,11 +158,12 @@ Partial Module CofaceRating1
         clsDonneesUtilisateurCofaceRating.TextStatusBar = "MAJ terminée"
         clsDonneesUtilisateurCofaceRating.FaireClignoterTextStatusBar = False
         General.gfrmMainForm.bgwCofaceRatingSychroGlobale.ReportProgress(-1, clsDonneesUtilisateurCofaceRating)
+        Return True
     End Function
 
     ''' <summary>
     ''' Returns the oldest DATE_RATING among the ratings of the clients of the given companies, or
-    ''' Nothing (Date's default value) when the client read fails or no rating is found.
+    ''' Nothing (Date's default value) when the client or rating read fails or no rating is found.
     ''' strListeIDSociete must be an " IN (...) " fragment, since it is appended right after
     ''' SOC_CODE.
     ''' </summary>
@@ -262,6 +264,8 @@ Partial Module CofaceRating1
 
                             dttListeRating = dtsSourceClientConnecte.Tables("Rating")
                         Catch ex As Exception
+                            CofaceRatingRecupDateDeltaCompteCoface = Nothing
+                            GoTo clotureRecupClientCoface
                         Finally
                             If cnSourceClientConnecte IsNot Nothing Then cnSourceClientConnecte.Close()
                         End Try
@@ -295,6 +299,8 @@ Partial Module CofaceRating1
                         dttListeRating = dtsSourceClientConnecte.Tables("Rating")
                         mblnClientExistant = False
                     Catch ex As Exception
+                        CofaceRatingRecupDateDeltaCompteCoface = Nothing
+                        GoTo clotureRecupClientCoface
                     Finally
                         If cnSourceClientConnecte IsNot Nothing Then cnSourceClientConnecte.Close()
                     End Try
