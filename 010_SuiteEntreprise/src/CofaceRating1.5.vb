@@ -441,7 +441,7 @@ Terminaison:
                 ' DateSerial gives today at midnight, so the comparison below matches only a
                 ' DATE_RATING stored without a time part.
                 dateActuelle = DateSerial(Now.Year, Now.Month, Now.Day)
-                If Trim(CType(drwSocieteBalAJour("CLI_SIREN"), String)) <> "" Then
+                If Trim(drwSocieteBalAJour("CLI_SIREN").ToString()) <> "" Then
                     ' DBNull is tested before the CType, which would otherwise throw on an empty
                     ' date.
                     If indexLigneTrouve <> -1 AndAlso dataV.Item(indexLigneTrouve).Item("DATE_RATING") IsNot System.DBNull.Value AndAlso dataV.Item(indexLigneTrouve).Item("DATE_RATING") IsNot Nothing AndAlso CType(dataV.Item(indexLigneTrouve).Item("DATE_RATING"), Date) = dateActuelle Then 'Donc si c'est a jour, pas la peine de verifier ! Du moins par les valeurs api.
