@@ -297,8 +297,8 @@ Partial Module CofaceRating1
             Else
                 If StrComp(UCase(IO.Path.GetExtension(strFichier)), ".XML", CompareMethod.Text) = 0 AndAlso InStr(strFichier, strSIREN, CompareMethod.Text) Then
                     If IsDate(DateRapportXML) Then
-                        ' DirectCast needs DateRapportXML to hold a Date value.
-                        dteDateRapportXMLOrigine = DirectCast(DateRapportXML, Date)
+                        ' CDate accepts a Date value or a date string, as IsDate does.
+                        dteDateRapportXMLOrigine = CDate(DateRapportXML)
                         dteDateRapportXMLOrigine = DateSerial(dteDateRapportXMLOrigine.Year, dteDateRapportXMLOrigine.Month, dteDateRapportXMLOrigine.Day)
                         ' The comparison uses the file's creation date, not the date written in
                         ' its name. DateSerial drops the time, so only the calendar day counts.
