@@ -786,6 +786,7 @@ Partial Module CofaceRating1
                     gfrmMainForm.bgwCofaceRatingSychroGlobale.ReportProgress(1, clsDonneesUtilisateurCofaceRating)
                 Next
             End If 'If Not dtbListeOperations Is Nothing Then
+            Return True
         Catch ex As Exception
 
             Return False
