@@ -294,6 +294,7 @@ Partial Module CofaceRating1
 
         Catch ex As Exception
             ' Rebond erreur inopiné
+            Exit Sub
 
         Finally
             ' The connection is closed here because the same variable is reopened on SE_PtfW.accdb
