@@ -103,9 +103,9 @@ Module CoursDevise1
             ' skipped.
             Dim dtCours As Date = Date.ParseExact(root.LastChild.LastChild.Attributes(0).Value.Trim(), "yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
             ' The feed gives units of currency per 1 EUR, so 1 / rate gives EUR per unit. For
-            ' example, 1.25 becomes 0.8, rounded to 10 decimals. CDec follows the current culture,
-            ' hence the comma. A rate of 0 throws and only that currency is skipped.
-            strRequete = "UPDATE DEVISE SET DEV_TAUX = " & BaseDeDonnees.FormaterMontantSQL(Math.Round(1 / CDec(rootNode.Attributes(1).Value.Replace(".", ",")), 10)) & ", DEV_DATE_MAJ = #" & dtCours.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "# " & "WHERE DEV_ISO_DEVISE = '" & rootNode.Attributes(0).Value.Replace("'", "''") & "'"
+            ' example, 1.25 becomes 0.8, rounded to 10 decimals. The rate is read with the
+            ' invariant culture. A rate of 0 throws and only that currency is skipped.
+            strRequete = "UPDATE DEVISE SET DEV_TAUX = " & BaseDeDonnees.FormaterMontantSQL(Math.Round(1 / Decimal.Parse(rootNode.Attributes(1).Value.Trim(), System.Globalization.CultureInfo.InvariantCulture), 10)) & ", DEV_DATE_MAJ = #" & dtCours.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "# " & "WHERE DEV_ISO_DEVISE = '" & rootNode.Attributes(0).Value.Replace("'", "''") & "'"
             ReDim Preserve tabTransact(tabTransact.Length)
             tabTransact(tabTransact.Length - 1) = strRequete
           Catch ex As Exception
