@@ -37,7 +37,8 @@ Partial Module CreditTransfert
                 End If
             ElseIf LigneTemps(strItem).GetType.FullName = "System.Integer" Or LigneTemps(strItem).GetType.FullName = "System.Int32" _
             Or LigneTemps(strItem).GetType.FullName = "System.Int64" Or LigneTemps(strItem).GetType.FullName = "System.Decimal" _
-            Or LigneTemps(strItem).GetType.FullName = "System.Short" Then
+            Or LigneTemps(strItem).GetType.FullName = "System.Short" Or LigneTemps(strItem).GetType.FullName = "System.Int16" _
+            Or LigneTemps(strItem).GetType.FullName = "System.Single" Then
                 If LigneTemps.Item(strItem) Is DBNull.Value Then
                     Return ""
                 Else

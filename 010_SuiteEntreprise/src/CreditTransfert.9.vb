@@ -441,7 +441,9 @@ Partial Module CreditTransfert
                 objTableTemp.Columns(strItem).DataType.FullName = "System.Int32" Or _
                 objTableTemp.Columns(strItem).DataType.FullName = "System.Int64" Or _
                 objTableTemp.Columns(strItem).DataType.FullName = "System.Decimal" Or _
-                objTableTemp.Columns(strItem).DataType.FullName = "System.Short" Then
+                objTableTemp.Columns(strItem).DataType.FullName = "System.Short" Or _
+                objTableTemp.Columns(strItem).DataType.FullName = "System.Int16" Or _
+                objTableTemp.Columns(strItem).DataType.FullName = "System.Single" Then
                 If objTableTemp.Rows(intLigne).Item(strItem) Is DBNull.Value Then
                     Return ""
                 Else
