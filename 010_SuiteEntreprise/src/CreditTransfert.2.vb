@@ -186,7 +186,7 @@ Partial Module CreditTransfert
                         ' Counts every beneficiary carrying this repère. When the one being
                         ' deleted is the only one, the group statement is queued in tabQuery. The
                         ' queue runs as one transaction after the loop, before any row is deleted.
-                        drTemp = tableEcheances.Select("BENEF_REPERE = '" & DirectCast(dtTemp(InstFicheEC)("BENEF_REPERE"), String) & "'", "BENEF_REPERE")
+                        drTemp = tableEcheances.Select("BENEF_REPERE = '" & Replace(DirectCast(dtTemp(InstFicheEC)("BENEF_REPERE"), String), "'", "''") & "'", "BENEF_REPERE")
                         'S'il y a eu une erreur de reception des données
                         If drTemp Is Nothing Then
                             Return False
@@ -507,7 +507,10 @@ Partial Module CreditTransfert
             ' block deletion. The match is on ULTCDT_RS, with quotes doubled.
             StrSql = " SELECT * FROM CREDIT_TRANSFERT  WHERE ULTCDT_RS = '" & Replace(StrUltCdtRS, "'", "''") & "' AND ID_BENEF = " & intIdBenef & " AND RECT_NUM IS NULL;"
             dtTemp = BaseDeDonnees.RecupererDonneesBase(StrSql, ListeModule.ModuleSEPACreditTransfert.BDD(), True, Nothing, -1, Nothing, Nothing)
-            If dtTemp Is Nothing OrElse dtTemp.Rows.Count = 0 Then
+            If dtTemp Is Nothing Then
+                Return False
+            End If
+            If dtTemp.Rows.Count = 0 Then
                 StrSql = " SELECT * FROM ULTIMATE_CREDITOR  WHERE ULTCDT_RS = '" & Replace(StrUltCdtRS, "'", "''") & "' AND ID_BENEF = " & intIdBenef & " ; "
                 dtTemp = Nothing
                 dtTemp = BaseDeDonnees.RecupererDonneesBase(StrSql, ListeModule.ModuleSEPACreditTransfert.BDD(), True, Nothing, -1, Nothing, Nothing)
@@ -552,7 +555,10 @@ Partial Module CreditTransfert
             ' since REMISE_CT is checked without a status filter.
             StrSql = " SELECT * FROM REMISE_CT  WHERE ULTDEB_RS = '" & Replace(StrUlDebRS, "'", "''") & "' AND SOC_CODE = " & gintSocieteSelectionne & " ; "
             dtTemp = BaseDeDonnees.RecupererDonneesBase(StrSql, ListeModule.ModuleSEPACreditTransfert.BDD(), True, Nothing, -1, Nothing, Nothing)
-            If dtTemp Is Nothing OrElse dtTemp.Rows.Count = 0 Then
+            If dtTemp Is Nothing Then
+                Return False
+            End If
+            If dtTemp.Rows.Count = 0 Then
                 StrSql = " SELECT * FROM ULTIMATE_DEBTOR  WHERE ULTDEB_RS = '" & Replace(StrUlDebRS, "'", "''") & "' AND SOC_CODE = " & gintSocieteSelectionne & " ; "
                 dtTemp = Nothing
                 dtTemp = BaseDeDonnees.RecupererDonneesBase(StrSql, ListeModule.ModuleSEPACreditTransfert.BDD(), True, Nothing, -1, Nothing, Nothing)
