@@ -375,7 +375,7 @@ Partial Module CreditTransfert
             objTableCodesPaysPortugal = Nothing
             ' The second combo gets its own copy of the table. Two combos on the same table would
             ' share one currency position and change selection together.
-            objTableCodesPaysPortugal = objTableCodesPays.Copy
+            If objTableCodesPays IsNot Nothing Then objTableCodesPaysPortugal = objTableCodesPays.Copy
             If objTableCodesPaysPortugal IsNot Nothing Then
                 cboCodePays2.DataSource = Nothing
                 cboCodePays2.DataSource = objTableCodesPaysPortugal
@@ -420,6 +420,9 @@ Partial Module CreditTransfert
                     & "FROM CREDIT_TRANSFERT WHERE SOC_CODE = " & gintSocieteSelectionne & ";"
 
         objTableVirementBis = BaseDeDonnees.RecupererDonneesBase(strRequete, AccesModules.ListeModule.ModuleSEPACreditTransfert.BDD())
+        If objTableVirementBis Is Nothing Then
+            Return False
+        End If
 
         Dim view As New DataView(objTableVirementBis)
         ' The sort columns and their order must match values(0) to values(8) exactly. Find
