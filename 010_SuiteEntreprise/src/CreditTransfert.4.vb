@@ -283,6 +283,7 @@ Partial Module CreditTransfert
                 Else
                     ' Rebuilt so the file object uses the name the conflict form supplied.
                     FichierRemise = New TurboDLL.GestionDesFichiers.GestionFichier(TurboDLL.General.gstrCheminRemises, gstrNomFichierRemise)
+                    gstrCheminFichierRemiseCreee = FichierRemise.RecupererCheminFichierRemise()
                     FichierRemise.CreerFichier()
                     blnCreationDocumentOK = SCTCreerRemise(FichierRemise, TableATraiter, objDonneesSociete, strReferenceRemise, , intBatchBooking, strCategoryPurpose, strHighPriority)
 

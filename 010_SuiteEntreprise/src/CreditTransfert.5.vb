@@ -140,6 +140,7 @@ Partial Module CreditTransfert
                 Else
                     ' This is the CREATE branch: a new file object is made for the renamed file.
                     FichierRemise = New TurboDLL.GestionDesFichiers.GestionFichier(gstrCheminRemises, gstrNomFichierRemise)
+                    Toolbar1.gstrCheminFichierRemiseCreee = FichierRemise.RecupererCheminFichierRemise
                     FichierRemise.CreerFichier()
                     blnSuccess = SCTCreerRemiseSCTv4(FichierRemise, TableATraiter, objDonneesSociete, strReferenceRemise, Nothing, intBatchBooking, strCategoryPurpose, strHighPriority, blnVirInstantane)
                     If blnSuccess Then

@@ -203,6 +203,7 @@ Partial Module DebitDirect
 
                     Case Else
                         ffFichierRemise = New GestionDesFichiers.GestionFichier(gstrCheminRemises, gstrNomFichierRemise)
+                        Toolbar1.gstrCheminFichierRemiseCreee = ffFichierRemise.RecupererCheminFichierRemise
                         ffFichierRemise.CreerFichier()
                         blnRetour = SDDCreerRemise(ffFichierRemise, TableATraiter, objDonneesSociete, strReferenceRemise, blnIsB2b, Nothing, strTypeCORESEPADebitDirect, blnIs02, Nothing)
                         If blnRetour Then
