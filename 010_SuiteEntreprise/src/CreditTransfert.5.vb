@@ -62,7 +62,7 @@ Partial Module CreditTransfert
                 Dim blnCpteTenueRecetteAutomatique As Boolean = True
                 ' This only applies to instant transfers. The flag becomes False when the existing
                 ' file cannot be read, when it holds more than 1000 PmtInf, or when any PmtInf
-                ' below that count is not INST. The flag is passed to the conflict form.
+                ' up to that count is not INST. The flag is passed to the conflict form.
                 If blnVirInstantane Then
                     Dim doc As Document = DeserialiserXMLCreditTransferSCTv4(gstrCheminRemises & "\" & gstrNomFichierRemise, Nothing)
 
@@ -75,10 +75,10 @@ Partial Module CreditTransfert
                         blnCpteTenueRecetteAutomatique = False
 
                         'Tests du nombre de PmtInfo pour evité le bug avec des COMPTE = VRTEMP (texte du bug : S'il existe des opérations instantanées, mais que tu ajoutes plusieurs fois le même compte VRTEMP tu vas avoir des opérations instantanées et des opérations non instantanées sur le même compte avec des pmtinfid différents, ce qui génère le message d'erreur). 
-                    ElseIf doc.CstmrCdtTrfInitn.PmtInfCollection.Count < 1000 Then
+                    ElseIf doc.CstmrCdtTrfInitn.PmtInfCollection.Count <= 1000 Then
 
                         For Each pmtiInfo As PaymentInstructionInformation3 In doc.CstmrCdtTrfInitn.PmtInfCollection
-                            If Not pmtiInfo.PmtTpInf.LclInstrm.Cd.ToString.Equals("INST") Then
+                            If Not "INST".Equals(pmtiInfo.PmtTpInf.LclInstrm.Cd) Then
                                 blnCpteTenueRecetteAutomatique = False
                             End If
                         Next
