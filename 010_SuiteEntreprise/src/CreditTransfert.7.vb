@@ -389,10 +389,10 @@ Partial Module CreditTransfert
                                 adtDomili_REM_BDD = RecupererDonneesBase(strSelect_BDD, AccesModules.ListeModule.ModuleSEPACreditTransfert.BDD())
                             End If
 
-                            ' The account is converted only when fewer matching destination
-                            ' accounts exist than there are source domiciliations for this
-                            ' beneficiary. Otherwise the report records it as already present.
-                            If CInt(adtDomili_REM_BDD.Rows(0)("nbComptes")) < dtDestination_BDD.Rows.Count Then
+                            ' The account is converted only when no matching destination
+                            ' account exists yet for this beneficiary. Otherwise the report
+                            ' records it as already present.
+                            If CInt(adtDomili_REM_BDD.Rows(0)("nbComptes")) = 0 Then
                                 ' Vérifier IBAN : Domiciliation BIC (existe ou pas ?)
                                 objObjetBICTrouve = Nothing
 
@@ -677,6 +677,7 @@ Partial Module CreditTransfert
                     Catch ex As Exception
                         ' Pour les remises provenant du MDB Virement
                         Dim strREM_BanqueDescription As String = ""
+                        Return False
 
                     End Try
 
@@ -798,7 +799,7 @@ Partial Module CreditTransfert
             Next
         Next
 
-        ' True is returned even when some transfers or batches were skipped.
+        ' True is returned even when some transfers, or batches already converted, were skipped.
         Return True
 
     End Function
