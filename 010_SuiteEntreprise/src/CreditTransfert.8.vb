@@ -390,10 +390,9 @@ Partial Module CreditTransfert
                                        dg3("DOB_COMPTE").ToString & _
                                        dg3("DOB_CLERIB").ToString, "FR")
                             ' The pattern skips four characters (country code and check digits)
-                            ' and then matches bank and branch codes. For example, CB 30004 and CG
-                            ' 00001 give LIKE '____3000400001%'. Any account this beneficiaire
-                            ' already has at the same bank and branch therefore counts as present.
-                            requete = " SELECT COUNT(*) AS nbComptes  FROM DOMICILIATION_BENEFICIAIRE INNER JOIN  BANQUE ON DOMICILIATION_BENEFICIAIRE.ID_BANQUE = BANQUE.ID_BANQUE  WHERE ID_BENEF = " & IdBenefEuro & " AND DOB_IBAN LIKE '____" & dg3("DOB_CB").ToString.Replace("'", "''") & dg3("DOB_CG").ToString.Replace("'", "''") & "%'"
+                            ' and then matches bank, branch, account number and RIB key. Only the
+                            ' same account of this beneficiaire therefore counts as present.
+                            requete = " SELECT COUNT(*) AS nbComptes  FROM DOMICILIATION_BENEFICIAIRE INNER JOIN  BANQUE ON DOMICILIATION_BENEFICIAIRE.ID_BANQUE = BANQUE.ID_BANQUE  WHERE ID_BENEF = " & IdBenefEuro & " AND DOB_IBAN LIKE '____" & dg3("DOB_CB").ToString.Replace("'", "''") & dg3("DOB_CG").ToString.Replace("'", "''") & dg3("DOB_COMPTE").ToString.Replace("'", "''") & dg3("DOB_CLERIB").ToString.Replace("'", "''") & "%'"
                             dtComptesEurovirement = RecupererDonneesBase(requete, _
                                                ModuleSEPACreditTransfert.BDD, _
                                                True)
@@ -433,7 +432,8 @@ Partial Module CreditTransfert
 
                                 requete = "SELECT BANQUE.*, DOMICILIATION_BENEFICIAIRE.* " & _
                                                 " FROM DOMICILIATION_BENEFICIAIRE INNER JOIN BANQUE ON DOMICILIATION_BENEFICIAIRE.ID_BANQUE = BANQUE.ID_BANQUE " & _
-                                                " WHERE DOMICILIATION_BENEFICIAIRE.ID_BENEF = " & IdBenefDome & " AND DOMICILIATION_BENEFICIAIRE.DOB_TYPE = '1' ;"
+                                                " WHERE DOMICILIATION_BENEFICIAIRE.ID_BENEF = " & IdBenefDome & " AND DOMICILIATION_BENEFICIAIRE.DOB_TYPE = '1' " & _
+                                                " AND DOMICILIATION_BENEFICIAIRE.DOB_CODE = " & dg3("DOB_CODE").ToString & " ;"
                                 ' Reassigning dt4 here does not change the rows the enclosing For
                                 ' Each walks, because the loop already holds the enumerator of the
                                 ' earlier table.
@@ -511,8 +511,8 @@ Partial Module CreditTransfert
                                     dt5.Columns.Add("IbanCountryCode", GetType(String))
                                     dt5.Columns.Add("IbanBicCode", GetType(String))
                                     dt5.Columns.Add("InstitutionName", GetType(String))
-                                    ' Bank country, BIC and name are taken from the first row of
-                                    ' the joined query above, not from dg3.
+                                    ' Bank country, BIC and name are taken from the joined query
+                                    ' above, which is restricted to the domiciliation of dg3.
                                     dt5.Rows.Add(dt4.Rows(0)("BQE_CODEPAYS"), dt4.Rows(0)("BQE_BIC"), dt4.Rows(0)("BQE_NOM"))
 
                                     DomiId = dg3("DOB_CODE")
