@@ -244,6 +244,9 @@ Partial Module CreditTransfert
             '
             ' RECUPERATION DE L'ID BANQUE OU CREATION DE LA BANQUE
             intIdBanque = SEPAConvBanque(LigneBanque, strBeneficiaireAConvertirEnEurovirement)
+            If intIdBanque <= 0 Then
+                Return intIdBanque
+            End If
 
             '====================================================================================
             '
@@ -353,7 +356,7 @@ Partial Module CreditTransfert
                         ' AJOUT DE L'EXECUTION
                         strTemp = "INSERT INTO REPERE_BENEFICIAIRE " & _
                                   "( ID_BENEF, DOB_CODE, BENEF_REPERE, BENEF_MONTANT, BENEF_DEVISE, BENEF_RI, BENEF_REF_ID "
-                        If Not objTableReperes.Columns.Contains("BENEF_ECO") Then
+                        If Not objTableReperes.Columns.Contains("BENEF_ECO") OrElse strBeneficiaireAConvertirEnEurovirement <> "Europeen" Then
                         Else
                             strTemp = strTemp + ", BENEF_ECO, BENEF_CODEPAYS_BDF "
                         End If
@@ -410,6 +413,7 @@ Partial Module CreditTransfert
             lstMessages.Add("ERREUR lors de la conversion des repères: " & ex.Message)
             strRepere = strRepere & vbLf & "ERREUR lors de l'ajout du repère "
             intReperesErrone = intReperesErrone + 1
+            Return -1
         End Try
 
         Return 1
@@ -445,13 +449,13 @@ Partial Module CreditTransfert
                 objTableTemp.Columns(strItem).DataType.FullName = "System.Int16" Or _
                 objTableTemp.Columns(strItem).DataType.FullName = "System.Single" Then
                 If objTableTemp.Rows(intLigne).Item(strItem) Is DBNull.Value Then
-                    Return ""
+                    Return "NULL"
                 Else
                     Return Replace(CStr(objTableTemp.Rows(intLigne).Item(strItem)), General.gstrSymboleSepDecimales, ".")
                 End If
             ElseIf objTableTemp.Columns(strItem).DataType.FullName = "System.Double" Then
                 If objTableTemp.Rows(intLigne).Item(strItem) Is DBNull.Value Then
-                    Return ""
+                    Return "NULL"
                 Else
                     Return Replace(CStr(objTableTemp.Rows(intLigne).Item(strItem)), General.gstrSymboleSepDecimales, ".")
                 End If
