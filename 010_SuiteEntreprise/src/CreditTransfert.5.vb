@@ -594,9 +594,9 @@ Partial Module CreditTransfert
                                 .AdrLineCollection.Add(objRow.Item("ULTDEB_AD2"))
                             End If
 
-                            ' Ctry is filled only when AD1 exists. CtryOfRes below is set from the
-                            ' same column independently.
-                            .Ctry = objRow.Item("ULTDEB_CODEPAYS")
+                            ' Ctry is filled only when AD1 exists and the country is set. CtryOfRes
+                            ' below is set from the same column independently.
+                            If IsEmpty(objRow.Item("ULTDEB_CODEPAYS"), True) = False Then .Ctry = objRow.Item("ULTDEB_CODEPAYS")
                         End If
 
                     End With

@@ -60,7 +60,7 @@ Partial Module CreditTransfert
                 If Not IsEmpty(objRow("CT_AD1")) Then
                     .PstlAdr.AdrLineCollection.Add(CStr(objRow("CT_AD1")))
                     If Not IsEmpty(objRow("CT_AD2")) Then .PstlAdr.AdrLineCollection.Add(CStr(objRow("CT_AD2")))
-                    .PstlAdr.Ctry = CStr(objRow("CT_BENEF_CODEPAYS"))
+                    If Not IsEmpty(objRow("CT_BENEF_CODEPAYS")) Then .PstlAdr.Ctry = CStr(objRow("CT_BENEF_CODEPAYS"))
                 End If
                 If Not IsEmpty(objRow("CT_CODEPAYS_BDF")) Then .CtryOfRes = CStr(objRow("CT_CODEPAYS_BDF"))
                 'SEPA - correction pour les identifiants trop longs
@@ -96,7 +96,7 @@ Partial Module CreditTransfert
                     If Not IsEmpty(objRow("ADRESSE1_OPERANT_BIS")) Then
                         .PstlAdr.AdrLineCollection.Add(CStr(objRow("ADRESSE1_OPERANT_BIS")))
                         If Not IsEmpty(objRow("ADRESSE2_OPERANT_BIS")) Then .PstlAdr.AdrLineCollection.Add(CStr(objRow("ADRESSE2_OPERANT_BIS")))
-                        .PstlAdr.Ctry = CStr(objRow("CODE_PAYS_OPERANT_BIS"))
+                        If Not IsEmpty(objRow("CODE_PAYS_OPERANT_BIS")) Then .PstlAdr.Ctry = CStr(objRow("CODE_PAYS_OPERANT_BIS"))
                     End If
                     If Not IsEmpty(objRow("CODE_PAYS_OPERANT_BIS")) Then .CtryOfRes = CStr(objRow("CODE_PAYS_OPERANT_BIS"))
                     'SEPA - correction pour les identifiants trop longs

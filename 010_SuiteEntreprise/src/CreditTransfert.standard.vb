@@ -113,7 +113,7 @@ Partial Module CreditTransfert
                     objUltPostalAddress.AdrLine = strUltDbtrAdr
 
                     ' Ctry and CtryOfRes both come from ULTDEB_CODEPAYS.
-                    objUltPostalAddress.Ctry = objRow.Item("ULTDEB_CODEPAYS")
+                    If TurboDLL.General.IsEmpty(objRow.Item("ULTDEB_CODEPAYS"), True) = False Then objUltPostalAddress.Ctry = objRow.Item("ULTDEB_CODEPAYS")
                     objDbtrUstmt.PstlAdr = objUltPostalAddress
                 End If
                 If TurboDLL.General.IsEmpty(objRow.Item("ULTDEB_CODEPAYS"), True) = False Then
@@ -175,7 +175,7 @@ Partial Module CreditTransfert
             objPostalAddress1.AdrLine = strCdtrAdr
             ' The postal country comes from CT_BENEF_CODEPAYS, while residence comes from
             ' CT_CODEPAYS_BDF.
-            objPostalAddress1.Ctry = objRow.Item("CT_BENEF_CODEPAYS")
+            If TurboDLL.General.IsEmpty(objRow.Item("CT_BENEF_CODEPAYS"), True) = False Then objPostalAddress1.Ctry = objRow.Item("CT_BENEF_CODEPAYS")
             objPartyIdentification8.PstlAdr = objPostalAddress1
         End If
 
@@ -226,7 +226,7 @@ Partial Module CreditTransfert
                     End If
                     objUltPostalAddress.AdrLine = strUltCdtrAdr
 
-                    objUltPostalAddress.Ctry = objRow.Item("CODE_PAYS_OPERANT_BIS")
+                    If TurboDLL.General.IsEmpty(objRow.Item("CODE_PAYS_OPERANT_BIS"), True) = False Then objUltPostalAddress.Ctry = objRow.Item("CODE_PAYS_OPERANT_BIS")
                     objCdtrUstmt.PstlAdr = objUltPostalAddress
                 End If
                 If TurboDLL.General.IsEmpty(objRow.Item("CODE_PAYS_OPERANT_BIS"), True) = False Then

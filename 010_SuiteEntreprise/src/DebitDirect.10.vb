@@ -209,7 +209,7 @@ Partial Module DebitDirect
                     If Not TurboDLL.General.IsEmpty(objRow("DD_AD2"), True) Then
                         .PstlAdr.AdrLineCollection.Add(CStr(objRow("DD_AD2")))
                     End If
-                    .PstlAdr.Ctry = CStr(objRow("DD_DEST_CODEPAYS"))
+                    If Not TurboDLL.General.IsEmpty(objRow("DD_DEST_CODEPAYS"), True) Then .PstlAdr.Ctry = CStr(objRow("DD_DEST_CODEPAYS"))
                 End If
                 If Not TurboDLL.General.IsEmpty(objRow("DD_DEST_REF"), True) Then
                     Dim OrgId13 As New SDD.GenericOrganisationIdentification1
