@@ -292,7 +292,7 @@ Partial Module CreditTransfert
         objTableCodesUltimateDebtorBenef = Nothing
         objTableCodesUltimateDebtorBenef = RecupererDonneesBase(strRequete, ModuleSEPACreditTransfert.BDD, True, Nothing, -1, Nothing, Nothing)
 
-        If Not blnFiltre Then
+        If Not blnFiltre AndAlso objTableCodesUltimateDebtorBenef IsNot Nothing Then
             Dim objTemp As DataRow = objTableCodesUltimateDebtorBenef.NewRow
             objTemp("ULTDEB_RS") = "- Sélectionnez un Donneur d'ordre initial -"
             ' The prompt goes at index 0 so it shows first; its text is also its selected value,
@@ -303,6 +303,8 @@ Partial Module CreditTransfert
         combo.DisplayMember = "ULTDEB_RS"
         combo.ValueMember = "ULTDEB_RS"
         combo.DataSource = objTableCodesUltimateDebtorBenef
+
+        blnActiverEventCboSelectChanged = True
 
     End Sub
 
@@ -336,7 +338,7 @@ Partial Module CreditTransfert
         objTableCodesUltimateCreditorBenef = Nothing
         objTableCodesUltimateCreditorBenef = RecupererDonneesBase(strRequete, ModuleSEPACreditTransfert.BDD, True, Nothing, -1, Nothing, Nothing)
 
-        If Not blnFiltre Then
+        If Not blnFiltre AndAlso objTableCodesUltimateCreditorBenef IsNot Nothing Then
             Dim objTemp As DataRow = objTableCodesUltimateCreditorBenef.NewRow
             objTemp("ULTCDT_RS") = "- Sélectionnez un Bénéficiaire final -"
             objTableCodesUltimateCreditorBenef.Rows.InsertAt(objTemp, 0)
