@@ -827,8 +827,8 @@ Partial Module DataGrid1
         '
         'colVirIntEnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC
         '
-        colVirIntEnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC.Caption = "colVirIntEnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC"
-        colVirIntEnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC.FieldName = "colVirIntEnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC"
+        colVirIntEnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC.Caption = "VIR_BQEINTERMEDIAIRE_BIC"
+        colVirIntEnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC.FieldName = "VIR_BQEINTERMEDIAIRE_BIC"
         colVirIntEnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC.Name = "colVirIntEnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC"
         colVirIntEnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC.OptionsColumn.AllowEdit = False
         colVirIntEnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[False]

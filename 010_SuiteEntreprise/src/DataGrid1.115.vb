@@ -977,8 +977,8 @@ Partial Module DataGrid1
         '
         'colMT101EnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC
         '
-        colMT101EnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC.Caption = "colMT101EnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC"
-        colMT101EnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC.FieldName = "colMT101EnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC"
+        colMT101EnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC.Caption = "VIR_BQEINTERMEDIAIRE_BIC"
+        colMT101EnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC.FieldName = "VIR_BQEINTERMEDIAIRE_BIC"
         colMT101EnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC.Name = "colMT101EnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC"
         colMT101EnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC.OptionsColumn.AllowEdit = False
         colMT101EnAttenteFrame2GrilleVIR_BQEINTERMEDIAIRE_BIC.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.False
