@@ -29,6 +29,7 @@ Partial Module DataGrid1
 
 #Region "Déclaration des variables"
 
+        If gcFrame2VirIntEncours IsNot Nothing Then gcFrame2VirIntEncours.Dispose()
         gcFrame2VirIntEncours = New DevExpress.XtraGrid.GridControl
         gvFrame2VirIntEncours = New DevExpress.XtraGrid.Views.Grid.GridView
         colVirIntEncoursFrame2GrilleVIR_NUM = New DevExpress.XtraGrid.Columns.GridColumn
