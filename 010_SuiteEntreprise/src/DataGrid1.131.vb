@@ -237,7 +237,7 @@ Partial Module DataGrid1
         colTransmissionOperationsFrame2GrilleTYPE.OptionsColumn.AllowEdit = False
         colTransmissionOperationsFrame2GrilleTYPE.UnboundType = DevExpress.Data.UnboundColumnType.String
         colTransmissionOperationsFrame2GrilleTYPE.Visible = True
-        colTransmissionOperationsFrame2GrilleTYPE.VisibleIndex = 2
+        colTransmissionOperationsFrame2GrilleTYPE.VisibleIndex = 6
         colTransmissionOperationsFrame2GrilleTYPE.Width = 85
         '
         'colTransmissionOperationsFrame2GrilleFLUX_SIGNE
