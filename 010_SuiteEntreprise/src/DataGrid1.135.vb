@@ -49,7 +49,7 @@ Module DataGrid1
         gcFrame2ParapheurFichiersEnAttente.MainView = gvFrame2ParapheurFichiersEnAttente
         gcFrame2ParapheurFichiersEnAttente.Margin = New System.Windows.Forms.Padding(0)
         gcFrame2ParapheurFichiersEnAttente.Name = "gcFrame2ParapheurFichiersEnAttente"
-        gcFrame2ParapheurFichiersEnAttente.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {RIICSignature, RIICBFrame2ParapheurFichiersEnAttenteFLUX_VALIDE})
+        gcFrame2ParapheurFichiersEnAttente.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {RIICSignature, RIICBFrame2ParapheurFichiersEnAttenteFLUX_VALIDE, RIICBFrame2ParapheurFichiersEnAttentePIECE_JOINTE})
         gcFrame2ParapheurFichiersEnAttente.Size = New System.Drawing.Size(1027, 258)
         gcFrame2ParapheurFichiersEnAttente.TabIndex = 5
         gcFrame2ParapheurFichiersEnAttente.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {gvFrame2ParapheurFichiersEnAttente})

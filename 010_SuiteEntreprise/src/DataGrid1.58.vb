@@ -59,9 +59,9 @@ Partial Module DataGrid1
         gcFrame2SMREnAttente.MainView = gvFrame2SMREnAttente
         gcFrame2SMREnAttente.Margin = New System.Windows.Forms.Padding(0)
         gcFrame2SMREnAttente.Name = "gcFrame2SMREnAttente"
-        ' The IMAGE editor is registered in the grid's own repository, and the IMAGE column uses
-        ' it through ColumnEdit.
-        gcFrame2SMREnAttente.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {RIICBSMREnAttenteFrame2Grille_IMAGE})
+        ' The IMAGE and attachment editors are registered in the grid's own repository, and their
+        ' columns use them through ColumnEdit.
+        gcFrame2SMREnAttente.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {RIICBSMREnAttenteFrame2Grille_IMAGE, RIICBFrame2SMREnAttentePIECE_JOINTE})
         gcFrame2SMREnAttente.Size = New System.Drawing.Size(1009, 361)
         gcFrame2SMREnAttente.TabIndex = 4
         gcFrame2SMREnAttente.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {gvFrame2SMREnAttente})
