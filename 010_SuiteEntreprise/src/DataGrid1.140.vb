@@ -693,7 +693,7 @@ Module DataGrid1
         colReleveTableauTresoFrame2GrilleTYPE_SOLDE.OptionsColumn.FixedWidth = True
         colReleveTableauTresoFrame2GrilleTYPE_SOLDE.OptionsColumn.ShowCaption = False
         colReleveTableauTresoFrame2GrilleTYPE_SOLDE.OptionsColumn.ShowInCustomizationForm = False
-        colReleveTableauTresoFrame2GrilleTYPE_SOLDE.Visible = True
+        colReleveTableauTresoFrame2GrilleTYPE_SOLDE.Visible = False
 
 
         '
