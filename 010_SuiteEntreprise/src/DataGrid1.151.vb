@@ -40,7 +40,8 @@ Partial Module DataGrid1
                 ' layout are then left exactly as they were.
                 If gstrNoeudSelectionne = TurboDLL.AccesModules.ListeModule.ModuleTransmission.TRANS_BOITE_DENVOI Then
                     ' This exit returns before the last line of the method, so
-                    ' blnGrilleEnCoursDInitialisation keeps the True value set just above.
+                    ' blnGrilleEnCoursDInitialisation is lowered here before leaving.
+                    blnGrilleEnCoursDInitialisation = False
                     Exit Sub
                 End If
             End If
@@ -619,7 +620,7 @@ Partial Module DataGrid1
             grdView.RestoreLayoutFromXml(System.IO.Path.Combine(gstrCheminFichiersXML, gstrNoeudSelectionne + strExtension))
         End If
 
-        ' Lowered only on this path. The early return above does not reach it.
+        ' Lowered here on this path. The early return above lowers it before leaving.
         blnGrilleEnCoursDInitialisation = False
     End Sub
 
