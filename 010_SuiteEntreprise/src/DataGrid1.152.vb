@@ -55,10 +55,10 @@ Partial Module DataGrid1
                     Dim str_Intitule_Groupe As String = gstrDataGridLastIntituleGroupe_SCT
 
                     If TurboDLL.General.IsEmpty(str_Intitule_Groupe, True) Then str_Intitule_Groupe = Recherche.cboselectionEuroVirEuroVirGroupesGroupe.Text
-                    ' The key joins type, company number and group name with no separator, e.g.
-                    ' "SCT" & 3 & "Rent" gives "SCT3Rent". Restore must build the same string or
+                    ' The key joins type, company number and group name, with "|" after the number, e.g.
+                    ' "SCT" & 3 & "|" & "Rent" gives "SCT3|Rent". Restore must build the same string or
                     ' nothing is put back.
-                    strKeyTableauMontant = "SCT" & General.gintSocieteSelectionne & str_Intitule_Groupe
+                    strKeyTableauMontant = "SCT" & General.gintSocieteSelectionne & "|" & str_Intitule_Groupe
                 Case AccesModules.ListeModule.ModuleSEPADebitDirect.SDD_GROUPES
                     Dim objDataView As DataView = Nothing
                     If gcFrame2SDDGroupes Is Nothing Then Exit Sub
@@ -71,7 +71,7 @@ Partial Module DataGrid1
                     ' For direct debits the ICS is part of the key, so each creditor identifier
                     ' keeps its own backup. If EditValue is Nothing, ToString throws and nothing
                     ' is saved.
-                    strKeyTableauMontant = "SDD" & General.gintSocieteSelectionne & str_Intitule_Groupe & Recherche.lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString()
+                    strKeyTableauMontant = "SDD" & General.gintSocieteSelectionne & "|" & str_Intitule_Groupe & Recherche.lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString()
                 Case AccesModules.ListeModule.ModuleSEPADebitDirectB2B.SDD_B2B_GROUPES
                     Dim objDataView As DataView = Nothing
                     If gcFrame2SDD_B2BGroupes Is Nothing Then Exit Sub
@@ -81,7 +81,7 @@ Partial Module DataGrid1
                     Dim str_Intitule_Groupe As String = gstrDataGridLastIntituleGroupe_B2B
 
                     If TurboDLL.General.IsEmpty(str_Intitule_Groupe, True) Then str_Intitule_Groupe = Recherche.cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text
-                    strKeyTableauMontant = "B2B" & General.gintSocieteSelectionne & str_Intitule_Groupe & Recherche.lueselectionEuroPrel_B2B_EuroPrel_B2B_GroupesICS.EditValue.ToString()
+                    strKeyTableauMontant = "B2B" & General.gintSocieteSelectionne & "|" & str_Intitule_Groupe & Recherche.lueselectionEuroPrel_B2B_EuroPrel_B2B_GroupesICS.EditValue.ToString()
                 Case AccesModules.ListeModule.ModuleSEPAmailRUBIS.SMR_GROUPES
                     Dim objDataView As DataView = Nothing
                     If gcFrame2SMRGroupes Is Nothing Then Exit Sub
@@ -90,7 +90,7 @@ Partial Module DataGrid1
 
                     Dim str_Intitule_Groupe As String = gstrDataGridLastIntituleGroupe_SMR
                     If TurboDLL.General.IsEmpty(str_Intitule_Groupe, True) Then str_Intitule_Groupe = Recherche.cboselectionSMRDREGroupesSelectionnezUnGroupe.Text
-                    strKeyTableauMontant = "SMR" & General.gintSocieteSelectionne & str_Intitule_Groupe
+                    strKeyTableauMontant = "SMR" & General.gintSocieteSelectionne & "|" & str_Intitule_Groupe
             End Select
 
             'S'il n'y a pas de datatable d'origine ou qu'il ne contient aucune ligne => on quitte
@@ -136,13 +136,13 @@ Partial Module DataGrid1
                 Case AccesModules.ListeModule.ModuleSEPACreditTransfert.SCT_GROUPES
                     ' Restore reads the combo directly, while backup uses the last searched group.
                     ' Backup must run before the combo shows the new group, or the keys differ.
-                    strKeyTableau = "SCT" & General.gintSocieteSelectionne & Recherche.cboselectionEuroVirEuroVirGroupesGroupe.Text
+                    strKeyTableau = "SCT" & General.gintSocieteSelectionne & "|" & Recherche.cboselectionEuroVirEuroVirGroupesGroupe.Text
                 Case AccesModules.ListeModule.ModuleSEPADebitDirect.SDD_GROUPES
-                    strKeyTableau = "SDD" & General.gintSocieteSelectionne & Recherche.cboselectionEuroPrelEuroPrelGroupesGroupe.Text & Recherche.lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString()
+                    strKeyTableau = "SDD" & General.gintSocieteSelectionne & "|" & Recherche.cboselectionEuroPrelEuroPrelGroupesGroupe.Text & Recherche.lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString()
                 Case AccesModules.ListeModule.ModuleSEPADebitDirectB2B.SDD_B2B_GROUPES
-                    strKeyTableau = "B2B" & General.gintSocieteSelectionne & Recherche.cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text & Recherche.lueselectionEuroPrel_B2B_EuroPrel_B2B_GroupesICS.EditValue.ToString()
+                    strKeyTableau = "B2B" & General.gintSocieteSelectionne & "|" & Recherche.cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text & Recherche.lueselectionEuroPrel_B2B_EuroPrel_B2B_GroupesICS.EditValue.ToString()
                 Case AccesModules.ListeModule.ModuleSEPAmailRUBIS.SMR_GROUPES
-                    strKeyTableau = "SMR" & General.gintSocieteSelectionne & Recherche.cboselectionSMRDREGroupesSelectionnezUnGroupe.Text
+                    strKeyTableau = "SMR" & General.gintSocieteSelectionne & "|" & Recherche.cboselectionSMRDREGroupesSelectionnezUnGroupe.Text
             End Select
 
             ' With no backup for this exact key, the table is left as loaded.

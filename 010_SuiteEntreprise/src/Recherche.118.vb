@@ -391,9 +391,9 @@ Partial Module Recherche
 
         ' This records the group now shown so the grid can refer back to it.
         gstrDataGridLastIntituleGroupe_SCT = cboselectionEuroVirEuroVirGroupesGroupe.Text
-        ' The cache key is "SCT", then the company number, then the group text. For example,
-        ' company 3 with group "FOURNISSEURS" gives "SCT3FOURNISSEURS".
-        Dim keyAffichageMontant As String = "SCT" & gintSocieteSelectionne & cboselectionEuroVirEuroVirGroupesGroupe.Text
+        ' The cache key is "SCT", then the company number, "|", then the group text. For example,
+        ' company 3 with group "FOURNISSEURS" gives "SCT3|FOURNISSEURS".
+        Dim keyAffichageMontant As String = "SCT" & gintSocieteSelectionne & "|" & cboselectionEuroVirEuroVirGroupesGroupe.Text
         ' The cache notice is shown only when a group name is displayed, the backup dictionary
         ' exists and it holds an entry for this key.
         If Not TurboDLL.General.IsEmpty(gstrDataGridLastIntituleGroupe_SCT, True) AndAlso Not DataGridDictionaryDatatablesMontantBackup Is Nothing AndAlso _

@@ -540,9 +540,9 @@ Partial Module Recherche
         DataGrid1.gstrDataGridLastIntituleGroupe_SMR = cboselectionSMRDREGroupesSelectionnezUnGroupe.Text
 
         ' The cache key joins "SMR", the selected company and the group text. For company 3 and
-        ' group "ABC", the key is "SMR3ABC". The message only shows when amounts are cached under
+        ' group "ABC", the key is "SMR3|ABC". The message only shows when amounts are cached under
         ' that exact key.
-        Dim strCleBackup As String = "SMR" & General.gintSocieteSelectionne & cboselectionSMRDREGroupesSelectionnezUnGroupe.Text
+        Dim strCleBackup As String = "SMR" & General.gintSocieteSelectionne & "|" & cboselectionSMRDREGroupesSelectionnezUnGroupe.Text
         ' The empty-group check and the Nothing check come before ContainsKey. AndAlso stops at
         ' the first failure, so ContainsKey is never called on a missing dictionary.
         If Not TurboDLL.General.IsEmpty(DataGrid1.gstrDataGridLastIntituleGroupe_SMR, True) _

@@ -533,11 +533,11 @@ Partial Module Recherche
         DataGrid1.gstrDataGridLastIntituleGroupe_SDD = cboselectionEuroPrelEuroPrelGroupesGroupe.Text
 
         If lueselectionEuroPrelEuroPrelGroupesICS IsNot Nothing AndAlso lueselectionEuroPrelEuroPrelGroupesICS.EditValue IsNot Nothing AndAlso cboselectionEuroPrelEuroPrelGroupesGroupe IsNot Nothing Then
-            ' The cache key is "SDD", the company code, the group text and the ICS, joined without
-            ' separators. Example: company 3, group "G1" and ICS "X" give "SDD3G1X". The notice
+            ' The cache key is "SDD", the company code, "|", the group text and the ICS. Example:
+            ' company 3, group "G1" and ICS "X" give "SDD3|G1X". The notice
             ' appears only when a group name is recorded and the grid holds a backup under this
             ' key.
-            Dim strCle As String = "SDD" & CStr(General.gintSocieteSelectionne) & cboselectionEuroPrelEuroPrelGroupesGroupe.Text & lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString
+            Dim strCle As String = "SDD" & CStr(General.gintSocieteSelectionne) & "|" & cboselectionEuroPrelEuroPrelGroupesGroupe.Text & lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString
             If Not TurboDLL.General.IsEmpty(DataGrid1.gstrDataGridLastIntituleGroupe_SDD, True) AndAlso DataGrid1.DataGridDictionaryDatatablesMontantBackup IsNot Nothing AndAlso DataGrid1.DataGridDictionaryDatatablesMontantBackup.ContainsKey(strCle) Then
                 SDD_Groupes_txtReinitialiser.Text = "Données en cache, cliquer sur ""Réinitialiser"" pour revenir aux données par défaut"
             Else
@@ -579,7 +579,7 @@ Partial Module Recherche
 
         If lueselectionEuroPrelEuroPrelGroupesICS IsNot Nothing AndAlso lueselectionEuroPrelEuroPrelGroupesICS.EditValue IsNot Nothing Then
             ' Same key and rule as in the group method, here using the ICS just reloaded.
-            Dim strCle As String = "SDD" & CStr(General.gintSocieteSelectionne) & cboselectionEuroPrelEuroPrelGroupesGroupe.Text & lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString
+            Dim strCle As String = "SDD" & CStr(General.gintSocieteSelectionne) & "|" & cboselectionEuroPrelEuroPrelGroupesGroupe.Text & lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString
             If Not TurboDLL.General.IsEmpty(DataGrid1.gstrDataGridLastIntituleGroupe_SDD, True) AndAlso DataGrid1.DataGridDictionaryDatatablesMontantBackup IsNot Nothing AndAlso DataGrid1.DataGridDictionaryDatatablesMontantBackup.ContainsKey(strCle) Then
                 SDD_Groupes_txtReinitialiser.Text = "Données en cache, cliquer sur ""Réinitialiser"" pour revenir aux données par défaut"
             Else

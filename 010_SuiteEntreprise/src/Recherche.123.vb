@@ -523,10 +523,10 @@ Partial Module Recherche
         ' The group name is stored before the key test so that the identifier method, which runs
         ' after this one, sees the same name.
         gstrDataGridLastIntituleGroupe_B2B = cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text
-        ' The key is "B2B", then the company code, then the shown group name, so company 12 and
-        ' group "G1" give "B2B12G1". The cache message appears only when a group name is set, the
+        ' The key is "B2B", then the company code, "|", then the shown group name, so company 12
+        ' and group "G1" give "B2B12|G1". The cache message appears only when a group name is set, the
         ' dictionary exists and it holds this key.
-        Dim strKeySearchB2B As String = "B2B" & CStr(gintSocieteSelectionne) & cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text
+        Dim strKeySearchB2B As String = "B2B" & CStr(gintSocieteSelectionne) & "|" & cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text
         If IsEmpty(gstrDataGridLastIntituleGroupe_B2B, True) = False AndAlso DataGridDictionaryDatatablesMontantBackup IsNot Nothing AndAlso DataGridDictionaryDatatablesMontantBackup.ContainsKey(strKeySearchB2B) Then
             Recherche.SDD_B2B_Groupes_txtReinitialiser.Text = "Données en cache, cliquer sur ""Réinitialiser"" pour revenir aux données par défaut"
         Else
@@ -577,9 +577,9 @@ Partial Module Recherche
         End If
 
         ' This cache key adds the creditor identifier to the one built in the group method. For
-        ' example, company 12, group "G1" and identifier "X" give "B2B12G1X". The label text set
+        ' example, company 12, group "G1" and identifier "X" give "B2B12|G1X". The label text set
         ' here replaces the one the group method wrote.
-        strKeySearchB2B = "B2B" & CStr(gintSocieteSelectionne) & cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text & lueselectionEuroPrel_B2B_EuroPrel_B2B_GroupesICS.EditValue.ToString
+        strKeySearchB2B = "B2B" & CStr(gintSocieteSelectionne) & "|" & cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text & lueselectionEuroPrel_B2B_EuroPrel_B2B_GroupesICS.EditValue.ToString
         If IsEmpty(gstrDataGridLastIntituleGroupe_B2B, True) = False AndAlso DataGridDictionaryDatatablesMontantBackup IsNot Nothing AndAlso DataGridDictionaryDatatablesMontantBackup.ContainsKey(strKeySearchB2B) Then
             Recherche.SDD_B2B_Groupes_txtReinitialiser.Text = "Données en cache, cliquer sur ""Réinitialiser"" pour revenir aux données par défaut"
         Else

@@ -277,10 +277,10 @@ Partial Module Recherche
             gstrDataGridLastIntituleGroupe_SCT = cboselectionEuroVirEuroVirGroupesGroupe.Text
 
 
-            ' The cache key is the "SCT" prefix, the company number and the group label joined
-            ' with no separator: company 3 with group "Loyers" gives "SCT3Loyers". It must match,
+            ' The cache key is the "SCT" prefix, the company number and the group label, with
+            ' "|" after the number: company 3 with group "Loyers" gives "SCT3|Loyers". It must match,
             ' character for character, the key the reset button builds below.
-            Dim strLookupCache As String = "SCT" & General.gintSocieteSelectionne & gstrDataGridLastIntituleGroupe_SCT
+            Dim strLookupCache As String = "SCT" & General.gintSocieteSelectionne & "|" & gstrDataGridLastIntituleGroupe_SCT
             ' The notice is shown only for a non-empty label, an existing dictionary and a present
             ' key. In every other case the label text becomes a single space.
             If IsEmpty(gstrDataGridLastIntituleGroupe_SCT, True) = False AndAlso DataGrid1.DataGridDictionaryDatatablesMontantBackup IsNot Nothing AndAlso
@@ -303,7 +303,7 @@ Partial Module Recherche
             ' Built from the combo's current text rather than gstrDataGridLastIntituleGroupe_SCT.
             ' After a committed selection both hold the same label, so this key matches the one
             ' tested when the group was chosen.
-            Dim strLookupCache As String = "SCT" & General.gintSocieteSelectionne & cboselectionEuroVirEuroVirGroupesGroupe.Text
+            Dim strLookupCache As String = "SCT" & General.gintSocieteSelectionne & "|" & cboselectionEuroVirEuroVirGroupesGroupe.Text
             If DataGrid1.DataGridDictionaryDatatablesMontantBackup IsNot Nothing AndAlso DataGrid1.DataGridDictionaryDatatablesMontantBackup.ContainsKey(strLookupCache) Then
                 ' Removed before the rerun, so the dictionary no longer holds this key when the
                 ' search runs.
@@ -653,9 +653,9 @@ Partial Module Recherche
             ' EditValue.ToString(), so an ICS must already be selected when a group is committed.
             If lueselectionEuroPrelEuroPrelGroupesICS IsNot Nothing Then
                 ' SDD keys append the ICS value after the group label: company 3, group "Loyers"
-                ' and ICS value "X" give "SDD3LoyersX". The same group therefore has a separate
+                ' and ICS value "X" give "SDD3|LoyersX". The same group therefore has a separate
                 ' cache entry for each ICS.
-                Dim strLookupCache As String = "SDD" & General.gintSocieteSelectionne & cboselectionEuroPrelEuroPrelGroupesGroupe.Text & lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString()
+                Dim strLookupCache As String = "SDD" & General.gintSocieteSelectionne & "|" & cboselectionEuroPrelEuroPrelGroupesGroupe.Text & lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString()
 
 
                 ' Even when the key exists, an empty stored label never shows the notice.
@@ -676,7 +676,7 @@ Partial Module Recherche
         If blnActiverEvenementsRecherche = True Then
             ' Built exactly like the keys in the selection and ICS handlers, so the entry removed
             ' is the one for the group and ICS currently shown.
-            Dim strLookupCache As String = "SDD" & General.gintSocieteSelectionne & cboselectionEuroPrelEuroPrelGroupesGroupe.Text & lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString()
+            Dim strLookupCache As String = "SDD" & General.gintSocieteSelectionne & "|" & cboselectionEuroPrelEuroPrelGroupesGroupe.Text & lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString()
             If DataGrid1.DataGridDictionaryDatatablesMontantBackup IsNot Nothing AndAlso DataGrid1.DataGridDictionaryDatatablesMontantBackup.ContainsKey(strLookupCache) Then
                 DataGrid1.DataGridDictionaryDatatablesMontantBackup.Remove(strLookupCache)
             End If
@@ -700,7 +700,7 @@ Partial Module Recherche
             ' already visible to ContainsKey below.
             DatagridBackuperMontantsGroupes()
             If cboselectionEuroPrelEuroPrelGroupesGroupe IsNot Nothing AndAlso lueselectionEuroPrelEuroPrelGroupesICS IsNot Nothing Then
-                Dim strLookupCache As String = "SDD" & General.gintSocieteSelectionne & cboselectionEuroPrelEuroPrelGroupesGroupe.Text & lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString()
+                Dim strLookupCache As String = "SDD" & General.gintSocieteSelectionne & "|" & cboselectionEuroPrelEuroPrelGroupesGroupe.Text & lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString()
 
 
                 If IsEmpty(gstrDataGridLastIntituleGroupe_SDD, True) = False AndAlso DataGrid1.DataGridDictionaryDatatablesMontantBackup IsNot Nothing AndAlso
@@ -1037,8 +1037,8 @@ Partial Module Recherche
             RechercheTraitementRecherche(False, False, True)
             gstrDataGridLastIntituleGroupe_SMR = cboselectionSMRDREGroupesSelectionnezUnGroupe.Text
             ' Like SCT and unlike SDD, the key has no ICS part: company 3 and group "Loyers" give
-            ' "SMR3Loyers".
-            Dim strLookupCache As String = "SMR" & General.gintSocieteSelectionne & gstrDataGridLastIntituleGroupe_SMR
+            ' "SMR3|Loyers".
+            Dim strLookupCache As String = "SMR" & General.gintSocieteSelectionne & "|" & gstrDataGridLastIntituleGroupe_SMR
             If IsEmpty(gstrDataGridLastIntituleGroupe_SMR, True) = False AndAlso DataGrid1.DataGridDictionaryDatatablesMontantBackup IsNot Nothing AndAlso
                 DataGrid1.DataGridDictionaryDatatablesMontantBackup.ContainsKey(strLookupCache) Then
                 SMR_Groupes_txtReinitialiser.Text = "Données en cache, cliquer sur ""Réinitialiser"" pour revenir aux données par défaut"

@@ -22,9 +22,9 @@ Partial Module Recherche
         If blnActiverEvenementsRecherche Then
 
             ' The saved-amount backup is keyed by module, selected company and group text. For
-            ' example, company 3 and group G1 give "SMR3G1". Removing it drops the saved amounts
+            ' example, company 3 and group G1 give "SMR3|G1". Removing it drops the saved amounts
             ' for that group only.
-            key = "SMR" & gintSocieteSelectionne & cboselectionSMRDREGroupesSelectionnezUnGroupe.Text
+            key = "SMR" & gintSocieteSelectionne & "|" & cboselectionSMRDREGroupesSelectionnezUnGroupe.Text
             ' Removal is skipped when there is no backup dictionary or no entry for this key.
             If DataGrid1.DataGridDictionaryDatatablesMontantBackup IsNot Nothing AndAlso DataGrid1.DataGridDictionaryDatatablesMontantBackup.ContainsKey(key) Then
                 DataGrid1.DataGridDictionaryDatatablesMontantBackup.Remove(key)

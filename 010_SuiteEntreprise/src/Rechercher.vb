@@ -18,8 +18,8 @@ Partial Module Recherche
 
     ''' <summary>
     ''' Committing a direct debit group clears the reference and reason filters, reruns the search,
-    ''' then records the group on DataGrid1. The cache key is "B2B", then the company number, group
-    ''' text and ICS value: company 3, group "G1" and ICS "X" give "B2B3G1X".
+    ''' then records the group on DataGrid1. The cache key is "B2B", then the company number, "|",
+    ''' group text and ICS value: company 3, group "G1" and ICS "X" give "B2B3|G1X".
     ''' </summary>
     Private Sub cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.SelectionChangeCommitted
         ' blnActiverEvenementsRecherche gates nearly every handler in this module. While it is
@@ -34,7 +34,7 @@ Partial Module Recherche
 
             ' The ICS lookup must already hold a value; ToString on a Nothing EditValue throws
             ' here.
-            Dim gstrDataGridLastIntituleCompte As String = "B2B" + CStr(gintSocieteSelectionne) + cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text + lueselectionEuroPrel_B2B_EuroPrel_B2B_GroupesICS.EditValue.ToString
+            Dim gstrDataGridLastIntituleCompte As String = "B2B" + CStr(gintSocieteSelectionne) + "|" + cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text + lueselectionEuroPrel_B2B_EuroPrel_B2B_GroupesICS.EditValue.ToString
 
 
             ' The cache notice shows only when a group has been recorded and the backup dictionary
@@ -60,7 +60,7 @@ Partial Module Recherche
         If blnActiverEvenementsRecherche Then
             RechercheTraitementRecherche(False, False, True)
 
-            Dim gstrDataGridLastIntituleCompte As String = "B2B" + CStr(gintSocieteSelectionne) + cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text + lueselectionEuroPrel_B2B_EuroPrel_B2B_GroupesICS.EditValue.ToString
+            Dim gstrDataGridLastIntituleCompte As String = "B2B" + CStr(gintSocieteSelectionne) + "|" + cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text + lueselectionEuroPrel_B2B_EuroPrel_B2B_GroupesICS.EditValue.ToString
 
 
             If TurboDLL.General.IsEmpty(DataGrid1.gstrDataGridLastIntituleGroupe_B2B, True) = False AndAlso
@@ -81,7 +81,7 @@ Partial Module Recherche
     ''' </summary>
     Private Sub SDD_B2B_Groupes_btnReinitialiser_Click(sender As Object, e As EventArgs) Handles SDD_B2B_Groupes_btnReinitialiser.Click
         If blnActiverEvenementsRecherche Then
-            Dim gstrDataGridLastIntituleCompte_B2B As String = "B2B" + CStr(gintSocieteSelectionne) + cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text + lueselectionEuroPrel_B2B_EuroPrel_B2B_GroupesICS.EditValue.ToString
+            Dim gstrDataGridLastIntituleCompte_B2B As String = "B2B" + CStr(gintSocieteSelectionne) + "|" + cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text + lueselectionEuroPrel_B2B_EuroPrel_B2B_GroupesICS.EditValue.ToString
 
             If DataGrid1.DataGridDictionaryDatatablesMontantBackup IsNot Nothing AndAlso
                    DataGrid1.DataGridDictionaryDatatablesMontantBackup.ContainsKey(gstrDataGridLastIntituleCompte_B2B) = True Then
