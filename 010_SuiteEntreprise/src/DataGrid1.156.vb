@@ -132,10 +132,9 @@ Partial Module DataGrid1
             ' they need not add up to 1.
             dtbCalculDossier = RecupererDonneesBase(strRequeteSQLDossier, ListeModule.ModulePortefeuille.BDD(), True, Nothing, -1, Nothing, Nothing)
 
-            ' Comparison binds tighter than Not in Visual Basic, so this reads as "rating table
-            ' loaded and the sum query returned a row". When that is false, dblEnCoursTotal stays
-            ' 0, and the status bar also shows 0 as the total.
-            If Not (dtbRechercheRating IsNot Nothing AndAlso dtbCalculDossier.Rows.Count > 0) = False Then
+            ' The total is read only when the sum query returned a row. Otherwise dblEnCoursTotal
+            ' stays 0, and the status bar also shows 0 as the total.
+            If dtbCalculDossier IsNot Nothing AndAlso dtbCalculDossier.Rows.Count > 0 Then
                 dblEnCoursTotal = dtbCalculDossier.Rows(0)("MontantEnCours")
             End If
 
@@ -236,9 +235,10 @@ Partial Module DataGrid1
                 ' Calcul du pourcentage
                 If gintActiverCofaceRating = BooleanToEnum.EnumVrai Then
                     ' Share of the total as a fraction. For example, 1,500 out of 60,000 gives
-                    ' 0.025. If dblEnCoursTotal is still 0, Double division yields Infinity or NaN
-                    ' instead of raising an error.
-                    drNouvelleLigne("ENCOURS") = CDbl(drNouvelleLigne("EFF_MONTANT")) / dblEnCoursTotal
+                    ' 0.025. If dblEnCoursTotal is still 0, the share is left at 0.
+                    If dblEnCoursTotal <> 0 Then
+                        drNouvelleLigne("ENCOURS") = CDbl(drNouvelleLigne("EFF_MONTANT")) / dblEnCoursTotal
+                    End If
                 End If
 
                 ' Afficher les valeurs normales
@@ -418,8 +418,10 @@ Partial Module DataGrid1
 
             ' The rating table is read only when the option is on and there are bills to show.
             tblRechercheRating = RecupererDonneesBase(strLigneStatus, ListeBDD.COFACERATING, True, Nothing, -1, Nothing, Nothing)
-            dvwRechercheRating = New DataView(tblRechercheRating)
-            dvwRechercheRating.Sort = "CLI_SIREN"
+            If Not tblRechercheRating Is Nothing Then
+                dvwRechercheRating = New DataView(tblRechercheRating)
+                dvwRechercheRating.Sort = "CLI_SIREN"
+            End If
 
 
         End If
