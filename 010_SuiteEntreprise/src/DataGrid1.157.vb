@@ -228,8 +228,8 @@ Partial Module DataGrid1
                     End If
                 Next
 
-                dtrGridRow("DOS_INTITULE") = dtDonneesDOMICILIATION_SOCIETE.Rows(intPositionDOMICILIATION_SOCIETE)("DOS_INTITULE")
-                dtrGridRow("RIB") = dtDonneesDOMICILIATION_SOCIETE.Rows(intPositionDOMICILIATION_SOCIETE)("RIB")
+                dtrGridRow("DOS_INTITULE") = drvResultatDOMICILIATION_SOCIETE(intPositionDOMICILIATION_SOCIETE)("DOS_INTITULE")
+                dtrGridRow("RIB") = drvResultatDOMICILIATION_SOCIETE(intPositionDOMICILIATION_SOCIETE)("RIB")
                 dtrGridRow("REE_REFERENCE") = dtrDonnees("REE_REFERENCE")
                 dtrGridRow("REE_DATEVAL") = dtrDonnees("REE_DATEVAL")
 
@@ -318,7 +318,7 @@ Partial Module DataGrid1
         End If
 
         If gintActiverCofaceRating = 1 Then
-            colPortHistoriqueFrame2GrilleCOTE_REMISE.Visible = True
+            colPortHistoriqueFrame2GrilleCOTE_REMISE.Visible = (gintIndicePondereCoface = 1)
         Else
             colPortHistoriqueFrame2GrilleCOTE_REMISE.Visible = False
         End If
@@ -427,13 +427,13 @@ Partial Module DataGrid1
 
         End If
 
-        ' When the grid is empty, the method exits before the PREPARER_REMISE button is touched,
-        ' so the button keeps its previous state.
+        ' When the grid is empty, the PREPARER_REMISE button is disabled and the method exits.
         If DirectCast(gcFrame2VirEnAttente.DataSource, DataView).Table.Rows.Count = 0 Then
             DataGridAfficherPanelAucunElements(True, gcFrame2VirEnAttente, "Aucun élément sélectionné.", True)
             gintIdElementSelectionne = -1
 
             StatusBarChangerTexte(Traduire("Aucun élément sélectionné."), Brushes.Red, Nothing, False, False)
+            Call ToolbarActiverBouton("PREPARER_REMISE", False)
             Exit Sub
         Else
             DataGridAfficherPanelAucunElements(False, gcFrame2VirEnAttente, "Aucun élément sélectionné.", True)
