@@ -265,7 +265,7 @@ Partial Module DataGrid1
                 vue = New DataView(DataTableGrid)
                 vue.Sort = "ID_BENEF"
                 Dim num As Integer
-                For Each DataRowLigne In vue.Table.Rows
+                For Each DataRowLigne In vue.ToTable().Rows
                     If num <> CInt(DataRowLigne.Item("ID_BENEF")) Then
                         intNombreEnregistrementBENEF = intNombreEnregistrementBENEF + 1
                     End If
@@ -356,7 +356,7 @@ Partial Module DataGrid1
 
 
         'Chargement de la grille 
-        If Not DataTableGrid Is Nothing Then
+        If Not DataTableTransfert Is Nothing Then
             'Remplissage de la grille 
             CType(gcFrame2VirVirGroupes.DataSource, DataView).Table.BeginLoadData()
             blnGrilleEnCoursDeChargement = True
