@@ -82,7 +82,7 @@ Partial Module DataGrid1
                     ' DirectCast to Integer needs the column to hold a boxed Int32. A DBNull or
                     ' any other numeric type throws InvalidCastException.
                     If DirectCast(MyRow.Item("ID_BENEF"), Integer) = intIDBenef Then
-                        If tableFiltreeUniqueVirement.Length = 0 Then
+                        If tableFiltreeUniqueVirement.Length = 0 AndAlso DirectCast(MyRow.Item("DOB_CODE"), Integer) = intIDCompte Then
                             vnewRow = CType(gcFrame2VirVirGroupes.DataSource, DataView).Table.NewRow()
                             ' VIR_NUM is the zero-based position of the row in the query result,
                             ' and rows of other beneficiaries count too. With result rows for
