@@ -377,6 +377,7 @@ Partial Friend Module DataGrid1
             DataGridAfficherPanelAucunElements(True, gcFrame2VirEuroEnAttente, "Aucun élément sélectionné.", True)
             gintIdElementSelectionne = -1
             StatusBarChangerTexte(Traduire("Aucun élément sélectionné."), Brushes.Red, Nothing, False, False)
+            Toolbar1.ToolbarActiverBouton("PREPARER_REMISE", False)
 
         Else
 
