@@ -237,7 +237,11 @@ Module DataGrid1
                     DataRowAAfficherDansGrille("VIR_MONTANT") = CDbl(TurboDLL.General.FormaterMontant(CStr(DataTableRow("BENEF_MONTANT")), 2))
                     DataRowAAfficherDansGrille("VIR_AGENCE") = DataTableRow("DOB_AGENCE")
 
-                    DataRowAAfficherDansGrille("DOB_IBAN") = General.GeneralFormaterIbanBban(CStr(DataTableRow("DOB_IBAN")), 1, "FR")
+                    If Not DataTableRow("DOB_IBAN") Is System.DBNull.Value Then
+                        DataRowAAfficherDansGrille("DOB_IBAN") = General.GeneralFormaterIbanBban(CStr(DataTableRow("DOB_IBAN")), 1, "FR")
+                    Else
+                        DataRowAAfficherDansGrille("DOB_IBAN") = ""
+                    End If
                     DataRowAAfficherDansGrille("BENEF_REF_OPE") = DataTableRow("BENEF_REF_OPE")
                     DataRowAAfficherDansGrille("ID_BENEF") = DataTableRow("ID_BENEF")
                     DataRowAAfficherDansGrille("DOB_CODE") = DataTableRow("DOB_CODE")
@@ -269,7 +273,7 @@ Module DataGrid1
                 dataviewbenef.Sort = "ID_BENEF"
 
 
-                For Each ligne_en_cours In dataviewbenef.Table.Rows
+                For Each ligne_en_cours In dataviewbenef.ToTable().Rows
                     ' This counts one beneficiary each time ID_BENEF differs from the previous
                     ' row. benef starts at 0, so the first row counts unless its ID is 0. For
                     ' example, rows 5, 5, 8 give 2.
