@@ -80,7 +80,7 @@ Partial Module DataGrid1
                 ligneDataView("VIR_MOTIF3") = RowTMP("BENEF_MOTIF3")
                 ligneDataView("VIR_MOTIF4") = RowTMP("BENEF_MOTIF4")
                 ligneDataView("VIR_BQE_AD1") = RowTMP("BQE_AD1")
-                ligneDataView("VIR_BQE_AD2") = RowTMP("BQE_AD3")
+                ligneDataView("VIR_BQE_AD2") = RowTMP("BQE_AD2")
                 ligneDataView("VIR_BQE_AD3") = RowTMP("BQE_AD3")
                 ligneDataView("VIR_BQE_BIC") = RowTMP("BQE_BIC")
                 ligneDataView("VIR_BQE_CODEPAYS") = RowTMP("BQE_CODEPAYS")
