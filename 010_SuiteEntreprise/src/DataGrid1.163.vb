@@ -247,6 +247,7 @@ Partial Module DataGrid1
                     ' This is the position in the table's rows. It is later passed to GetRowHandle
                     ' as a row index.
                     intIndexSaisie = CType(gcFrame2VirIntEnAttente.DataSource, DataView).Table.Rows.IndexOf(Newrow)
+                    blnRecupererIndexAPartirIdSelectionne = True
                 End If
 
             Next
