@@ -196,9 +196,9 @@ Partial Module DataGrid1
     End Sub
 
     ''' <summary>
-    ''' Fills the transfer lines of a beneficiary group. Without a query, the last result is emptied
-    ''' instead of being fetched again, so no row is added and the grid keeps the rows its table
-    ''' already holds. That path needs DataTableGrid to have been loaded by an earlier call. The
+    ''' Fills the transfer lines of a beneficiary group. Without a query, both the last result and
+    ''' the grid's table are emptied, so the grid shows no row. That path needs DataTableGrid to
+    ''' have been loaded by an earlier call. The
     ''' query must return the table-qualified columns BENEFICIAIRE.ID_BENEF,
     ''' DOMICILIATION_BENEFICIAIRE.DOB_CODE and Banque.ID_BANQUE.
     ''' </summary>
@@ -221,6 +221,7 @@ Partial Module DataGrid1
             'si strRequeteSQL est à vide alors on vide juste le dataview pour le rafraichir sans avoir à relancer de requete
             DataTableGrid.BeginLoadData()
             DataTableGrid.Clear()
+            TryCast(gvFrame2VirIntGroupeDeBenef.DataSource, DataView).Table.Clear()
             DataTableGrid.EndLoadData()
         End If
 
