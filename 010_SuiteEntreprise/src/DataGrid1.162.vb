@@ -34,7 +34,7 @@ Partial Module DataGrid1
             dtVirements = RecupererDonneesBase(strRequeteSQL, ModuleVIREUR.BDD(), True, Nothing, -1, Nothing, Nothing)
         End If
 
-        If DataTableGrid IsNot Nothing Then
+        If dtVirements IsNot Nothing Then
             ' BeginLoadData suspends notifications, index upkeep and constraints while rows are
             ' added. EndLoadData turns them back on and checks the constraints.
             TryCast(gcFrame2VirEuroVirGroupes.DataSource, DataView).Table.BeginLoadData()

@@ -186,7 +186,7 @@ Partial Module DataGrid1
         End If
 
         ' Si on a récupéré une DATATABLE valide
-        If DataTableGrid IsNot Nothing Then
+        If dtDemande IsNot Nothing Then
             ' Optimisation
             TryCast(gcFrame2VirIntVirGroupes.DataSource, DataView).Table.BeginLoadData()
             blnGrilleEnCoursDeChargement = True

@@ -45,9 +45,7 @@ Partial Module DataGrid1
 
         arrValeurRecherche = RechercheRecupererElementRecherche()
 
-        ' The loop reads dtbRequete but runs only when DataTableGrid is already set by another
-        ' fill.
-        If Not DataTableGrid Is Nothing Then
+        If Not dtbRequete Is Nothing Then
             'Vidage de la datagrid
             CType(gcFrame2PrelPrelGroupes.DataSource, DataView).Table.BeginLoadData()
             ' The flag stays True from here until EndLoadData below, while rows are being added.

@@ -269,9 +269,7 @@ Partial Module DataGrid1
         End If
 
         DatagridRestaurerMontantsGroupes(dtbFichierNatureSEPA)
-        ' The guard is on DataTableGrid from an earlier fill. The rows themselves come from
-        ' dtbFichierNatureSEPA.
-        If Not DataTableGrid Is Nothing Then
+        If Not dtbFichierNatureSEPA Is Nothing Then
             TryCast(gcFrame2SCTGroupes.DataSource, DataView).Table.BeginLoadData()
             blnGrilleEnCoursDeChargement = True
             For Each drwBenef In dtbFichierNatureSEPA.Rows

@@ -56,8 +56,7 @@ Partial Module DataGrid1
 
         objTab = RechercheRecupererElementRecherche()
 
-        ' The occurrences are generated only when DataTableGrid has been set.
-        If Not DataTableGrid Is Nothing Then
+        If Not dtTraite Is Nothing Then
 
             'Boucle sur tous les enregistrements de la datatable,
             'qui correspond à la requete SQL
@@ -392,7 +391,7 @@ Partial Module DataGrid1
         ' Amounts are restored in dtTableFrais before they are copied into the grid.
         DatagridRestaurerMontantsGroupes(dtTableFrais)
 
-        If Not DataTableGrid Is Nothing Then
+        If Not dtTableFrais Is Nothing Then
             TryCast(gcFrame2SMRGroupes.DataSource, DataView).Table.BeginLoadData()
             blnGrilleEnCoursDeChargement = True
 

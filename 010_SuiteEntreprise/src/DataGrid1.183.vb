@@ -63,7 +63,7 @@ Partial Module DataGrid1
 
         tablMandat = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT ID_MANDAT, DOD_CODE, MANDAT_REF, ETAT_MANDAT, MANDAT_ICS, MIGRATION, MIGRATION_EFFECTUEE, MANDAT_DATE_SIGN FROM MANDAT", TurboDLL.AccesModules.ListeModule.ModuleSEPADebitDirect.BDD, False)
 
-        If DataTableGrid IsNot Nothing Then
+        If tablTemp IsNot Nothing Then
             ' BeginLoadData suspends notifications, index upkeep and constraints until
             ' EndLoadData. The loading flag stays raised for that whole span.
             DirectCast(gcFrame2SDDGroupes.DataSource, DataView).Table.BeginLoadData()

@@ -61,9 +61,9 @@ Partial Module DataGrid1
         ' The amounts are restored from dt before its rows are copied into the grid.
         DatagridRestaurerMontantsGroupes(dt)
 
-        ' New rows are added only once DataTableGrid has been set, though they are read from dt.
-        ' When no query is given, dt is the empty table created above and nothing is added.
-        If Not DataTableGrid Is Nothing Then
+        ' New rows are read from dt. When no query is given, dt is the empty table created above
+        ' and nothing is added.
+        If Not dt Is Nothing Then
             ' BeginLoadData suspends notifications, index upkeep and constraints until
             ' EndLoadData. blnGrilleEnCoursDeChargement is shared by all three grids and marks the
             ' span of the load.

@@ -170,9 +170,7 @@ Partial Module DataGrid1
             DtEcritureFichiersNonIntegre = dsRelevesFichiers.Tables("ECRITURESCOMPTABLES")
 
         End If
-        ' Tests the shared DataTableGrid, which this method does not load. It must already be set
-        ' by another fill for any row to be added.
-        If Not DataTableGrid Is Nothing Then
+        If Not DTReleveNonIntegre Is Nothing Then
             ' Holds the name of the last file added. Only the first matching record of each file
             ' makes a grid row, so the records of one file must be consecutive. A file whose
             ' records are split by another file's records would appear twice.
