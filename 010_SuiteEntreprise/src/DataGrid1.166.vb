@@ -131,6 +131,7 @@ Partial Module DataGrid1
                                 ' batches show "-- Multiples --" with a zero amount. A
                                 ' single-currency batch shows its currency and total.
                                 If intSumRev <> 0 Then
+                                    dtrNewRow("VIR_NBDECIMALE") = rowsDevise(0)("VIR_NBDECIMALE")
                                     Select Case intSumRev
                                         Case 1
                                             dtrNewRow("VIR_DEVISE") = rowsDevise(0)("VIR_DEVISE")
@@ -146,7 +147,6 @@ Partial Module DataGrid1
                                     End Select
                                 End If
                             End If
-                            dtrNewRow("VIR_NBDECIMALE") = tblNBDecimalehistorique.Rows(0)("VIR_NBDECIMALE")
 
                             If CBool(dtrDonnees("REV_RFT")) Then
                                 dtrNewRow("TYPE_VIREMENT") = Traduire("MT101")
