@@ -110,8 +110,10 @@ Partial Module DataGrid1
         ' row is restored only if it was found in this load. If not, the focus is left where the
         ' grid put it.
         If gintIdElementSelectionne = -1 Then
-            gvFrame2PortEncoursCB.FocusedRowHandle = gvFrame2PortEncoursCB.TopRowIndex()
-            gvFrame2PortEncoursCB.SelectRow(gvFrame2PortEncoursCB.TopRowIndex())
+            Dim intHandleHaut As Integer = gvFrame2PortEncoursCB.GetVisibleRowHandle(gvFrame2PortEncoursCB.TopRowIndex)
+            If gvFrame2PortEncoursCB.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PortEncoursCB.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2PortEncoursCB.FocusedRowHandle = intHandleHaut
+            gvFrame2PortEncoursCB.SelectRow(intHandleHaut)
         Else
             If blnElementTrouve Then
                 ' IndexOf gives a position in the data source. GetRowHandle turns it into the
@@ -324,8 +326,10 @@ Partial Module DataGrid1
         End If
 
         If gintIdElementSelectionne = -1 Then
-            gvFrame2PortHistorique.FocusedRowHandle = gvFrame2PortHistorique.TopRowIndex()
-            gvFrame2PortHistorique.SelectRow(gvFrame2PortHistorique.TopRowIndex())
+            Dim intHandleHaut As Integer = gvFrame2PortHistorique.GetVisibleRowHandle(gvFrame2PortHistorique.TopRowIndex)
+            If gvFrame2PortHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PortHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2PortHistorique.FocusedRowHandle = intHandleHaut
+            gvFrame2PortHistorique.SelectRow(intHandleHaut)
         Else
             If blnElementTrouve Then
                 gvFrame2PortHistorique.FocusedRowHandle = gvFrame2PortHistorique.GetRowHandle(intPositionDansSource)
@@ -447,8 +451,10 @@ Partial Module DataGrid1
         End If
 
         If gintIdElementSelectionne = -1 Then
-            gvFrame2VirEnAttente.FocusedRowHandle = gvFrame2VirEnAttente.TopRowIndex()
-            gvFrame2VirEnAttente.SelectRow(gvFrame2VirEnAttente.TopRowIndex())
+            Dim intHandleHaut As Integer = gvFrame2VirEnAttente.GetVisibleRowHandle(gvFrame2VirEnAttente.TopRowIndex)
+            If gvFrame2VirEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2VirEnAttente.FocusedRowHandle = intHandleHaut
+            gvFrame2VirEnAttente.SelectRow(intHandleHaut)
         Else
             If blnElementTrouve Then
                 gvFrame2VirEnAttente.FocusedRowHandle = gvFrame2VirEnAttente.GetRowHandle(intPositionDansSource)

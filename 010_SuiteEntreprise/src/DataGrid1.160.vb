@@ -200,8 +200,10 @@ Partial Friend Module DataGrid1
                 If gintIdElementSelectionne = -1 Then
 
                     ' With no previous selection, the first visible row is focused.
-                    gvFrame2VirHistorique.FocusedRowHandle = gvFrame2VirHistorique.TopRowIndex
-                    gvFrame2VirHistorique.SelectRow(gvFrame2VirHistorique.TopRowIndex)
+                    Dim intHandleHaut As Integer = gvFrame2VirHistorique.GetVisibleRowHandle(gvFrame2VirHistorique.TopRowIndex)
+                    If gvFrame2VirHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                    gvFrame2VirHistorique.FocusedRowHandle = intHandleHaut
+                    gvFrame2VirHistorique.SelectRow(intHandleHaut)
 
                 ElseIf blnCorrespondanceTrouvee Then
 
@@ -392,8 +394,10 @@ Partial Friend Module DataGrid1
                 'Permet de pointer le curseur sur le premier element de la grille
                 If gintIdElementSelectionne = -1 Then
 
-                    gvFrame2VirEuroEnAttente.FocusedRowHandle = gvFrame2VirEuroEnAttente.TopRowIndex
-                    gvFrame2VirEuroEnAttente.SelectRow(gvFrame2VirEuroEnAttente.TopRowIndex)
+                    Dim intHandleHaut As Integer = gvFrame2VirEuroEnAttente.GetVisibleRowHandle(gvFrame2VirEuroEnAttente.TopRowIndex)
+                    If gvFrame2VirEuroEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirEuroEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                    gvFrame2VirEuroEnAttente.FocusedRowHandle = intHandleHaut
+                    gvFrame2VirEuroEnAttente.SelectRow(intHandleHaut)
 
                 ElseIf blnCorrespondanceTrouvee Then
 

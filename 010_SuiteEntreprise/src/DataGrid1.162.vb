@@ -123,8 +123,10 @@ Partial Module DataGrid1
             'Positionnement sur le dernier enregistrement grille sur le premier de la grille
 
             If gintIdElementSelectionne = -1 Then
-                gvFrame2VirEuroVirGroupes.FocusedRowHandle = gvFrame2VirEuroVirGroupes.TopRowIndex
-                gvFrame2VirEuroVirGroupes.SelectRow(gvFrame2VirEuroVirGroupes.TopRowIndex)
+                Dim intHandleHaut As Integer = gvFrame2VirEuroVirGroupes.GetVisibleRowHandle(gvFrame2VirEuroVirGroupes.TopRowIndex)
+                If gvFrame2VirEuroVirGroupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirEuroVirGroupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                gvFrame2VirEuroVirGroupes.FocusedRowHandle = intHandleHaut
+                gvFrame2VirEuroVirGroupes.SelectRow(intHandleHaut)
             Else
                 If blnIdElementSelectionneTrouve = True Then
                     gvFrame2VirEuroVirGroupes.FocusedRowHandle = gvFrame2VirEuroVirGroupes.GetRowHandle(longIndexDansDataGrid)
@@ -220,8 +222,10 @@ Partial Module DataGrid1
         Else
             'Positionnement sur le dernier enregistrement grille sur le premier de la grille
             If gintIdElementSelectionne = -1 Then
-                gvFrame2VirEuroEncours.FocusedRowHandle = gvFrame2VirEuroEncours.TopRowIndex
-                gvFrame2VirEuroEncours.SelectRow(gvFrame2VirEuroEncours.TopRowIndex)
+                Dim intHandleHaut As Integer = gvFrame2VirEuroEncours.GetVisibleRowHandle(gvFrame2VirEuroEncours.TopRowIndex)
+                If gvFrame2VirEuroEncours.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirEuroEncours.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                gvFrame2VirEuroEncours.FocusedRowHandle = intHandleHaut
+                gvFrame2VirEuroEncours.SelectRow(intHandleHaut)
             Else
                 If blnIdElementSelectionneTrouve = True Then
                     gvFrame2VirEuroEncours.FocusedRowHandle = gvFrame2VirEuroEncours.GetRowHandle(longIndexDansDataGrid)
@@ -349,8 +353,10 @@ Partial Module DataGrid1
             'Positionnement sur le dernier enregistrement grille sur le premier de la grille
 
             If gintIdElementSelectionne = -1 Then
-                gvFrame2VirEuroHistorique.FocusedRowHandle = gvFrame2VirEuroHistorique.TopRowIndex
-                gvFrame2VirEuroHistorique.SelectRow(gvFrame2VirEuroHistorique.TopRowIndex)
+                Dim intHandleHaut As Integer = gvFrame2VirEuroHistorique.GetVisibleRowHandle(gvFrame2VirEuroHistorique.TopRowIndex)
+                If gvFrame2VirEuroHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirEuroHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                gvFrame2VirEuroHistorique.FocusedRowHandle = intHandleHaut
+                gvFrame2VirEuroHistorique.SelectRow(intHandleHaut)
             Else
                 If blnIdElementSelectionneTrouve = True Then
                     gvFrame2VirEuroHistorique.FocusedRowHandle = gvFrame2VirEuroHistorique.GetRowHandle(longIndexDansDataGrid)

@@ -273,8 +273,10 @@ Partial Module DataGrid1
 
         'Sélectionner la 1 ere ligne de la grille
         If gintIdElementSelectionne = -1 Then
-            gvFrame2VirIntEnAttente.FocusedRowHandle = gvFrame2VirIntEnAttente.TopRowIndex
-            gvFrame2VirIntEnAttente.SelectRow(gvFrame2VirIntEnAttente.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2VirIntEnAttente.GetVisibleRowHandle(gvFrame2VirIntEnAttente.TopRowIndex)
+            If gvFrame2VirIntEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirIntEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2VirIntEnAttente.FocusedRowHandle = intHandleHaut
+            gvFrame2VirIntEnAttente.SelectRow(intHandleHaut)
         Else
             'Sélection de la ligne par rapport à l'Id
             If blnRecupererIndexAPartirIdSelectionne Then

@@ -173,8 +173,10 @@ Partial Module DataGrid1
         'On va selectionner la ligne
         If gintIdElementSelectionne = -1 Then
             ' With no previous selection, the focus goes to the top row.
-            gvFrame2VirIntBeneficiaires.FocusedRowHandle = gvFrame2VirIntBeneficiaires.TopRowIndex
-            gvFrame2VirIntBeneficiaires.SelectRow(gvFrame2VirIntBeneficiaires.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2VirIntBeneficiaires.GetVisibleRowHandle(gvFrame2VirIntBeneficiaires.TopRowIndex)
+            If gvFrame2VirIntBeneficiaires.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirIntBeneficiaires.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2VirIntBeneficiaires.FocusedRowHandle = intHandleHaut
+            gvFrame2VirIntBeneficiaires.SelectRow(intHandleHaut)
         Else
             ' If the previous ID is no longer listed, the focus is left where it is. The line
             ' below then adopts whatever row has the focus.
@@ -333,8 +335,10 @@ Partial Module DataGrid1
 
         'RETOUR EN HAUT DU DATAGRID
         If gintIdElementSelectionne = -1 Then
-            gvFrame2VirIntGroupeDeBenef.FocusedRowHandle = gvFrame2VirIntGroupeDeBenef.TopRowIndex
-            gvFrame2VirIntGroupeDeBenef.SelectRow(gvFrame2VirIntGroupeDeBenef.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2VirIntGroupeDeBenef.GetVisibleRowHandle(gvFrame2VirIntGroupeDeBenef.TopRowIndex)
+            If gvFrame2VirIntGroupeDeBenef.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirIntGroupeDeBenef.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2VirIntGroupeDeBenef.FocusedRowHandle = intHandleHaut
+            gvFrame2VirIntGroupeDeBenef.SelectRow(intHandleHaut)
         Else
             If blnIdElementSelectionneTrouve = True Then
                 gvFrame2VirIntGroupeDeBenef.FocusedRowHandle = gvFrame2VirIntGroupeDeBenef.GetRowHandle(lIndexLigneSelectionneTrouve)
@@ -452,8 +456,10 @@ Partial Module DataGrid1
 
         'On va selectionner la ligne
         If gintIdElementSelectionne = -1 Then
-            gvFrame2VirIntBanques.FocusedRowHandle = gvFrame2VirIntBanques.TopRowIndex
-            gvFrame2VirIntBanques.SelectRow(gvFrame2VirIntBanques.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2VirIntBanques.GetVisibleRowHandle(gvFrame2VirIntBanques.TopRowIndex)
+            If gvFrame2VirIntBanques.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirIntBanques.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2VirIntBanques.FocusedRowHandle = intHandleHaut
+            gvFrame2VirIntBanques.SelectRow(intHandleHaut)
         Else
             If blnIdElementSelectionneTrouve = True Then
                 gvFrame2VirIntBanques.FocusedRowHandle = gvFrame2VirIntBanques.GetRowHandle(lIndexLigneSelectionneTrouve)

@@ -182,8 +182,10 @@ Partial Module DataGrid1
 
         'Sélection de la première remise de la liste.
         If gintIdElementSelectionne = -1 Then
-            gvFrame2VirIntHistorique.FocusedRowHandle = gvFrame2VirIntHistorique.TopRowIndex
-            gvFrame2VirIntHistorique.SelectRow(gvFrame2VirIntHistorique.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2VirIntHistorique.GetVisibleRowHandle(gvFrame2VirIntHistorique.TopRowIndex)
+            If gvFrame2VirIntHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirIntHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2VirIntHistorique.FocusedRowHandle = intHandleHaut
+            gvFrame2VirIntHistorique.SelectRow(intHandleHaut)
         ElseIf blnIDGrilleExiste = True Then
             gvFrame2VirIntHistorique.FocusedRowHandle = gvFrame2VirIntHistorique.GetRowHandle(intNumLigne)
             gvFrame2VirIntHistorique.SelectRow(gvFrame2VirIntHistorique.GetRowHandle(intNumLigne))

@@ -288,8 +288,10 @@ Partial Module DataGrid1
             If gintIdElementSelectionne = -1 Then
                 ' After a cancel the stored id is -1, so focus falls back to the top visible row.
                 With gvFrame2MT101EnAttente
-                    .FocusedRowHandle = .TopRowIndex
-                    gvFrame2MT101EnAttente.SelectRow(.TopRowIndex)
+                    Dim intHandleHaut As Integer = .GetVisibleRowHandle(.TopRowIndex)
+                    If .IsGroupRow(intHandleHaut) Then intHandleHaut = .GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                    .FocusedRowHandle = intHandleHaut
+                    gvFrame2MT101EnAttente.SelectRow(intHandleHaut)
                 End With
             ElseIf blnFocusedRowHandleSet = True Then
                 With gvFrame2MT101EnAttente

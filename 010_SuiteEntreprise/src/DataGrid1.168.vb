@@ -182,10 +182,12 @@ Partial Module DataGrid1
         ' block then takes the focused row's id.
         If gintIdElementSelectionne = -1 Then
             ' Ce code rajoute le fait de toujours avoir quelque chose de sélectionné 
-            gvFrame2MT101Beneficiaires.FocusedRowHandle = gvFrame2MT101Beneficiaires.TopRowIndex
-            ' TopRowIndex is used as a row handle, so the first visible row is focused when
+            Dim intHandleHaut As Integer = gvFrame2MT101Beneficiaires.GetVisibleRowHandle(gvFrame2MT101Beneficiaires.TopRowIndex)
+            If gvFrame2MT101Beneficiaires.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2MT101Beneficiaires.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2MT101Beneficiaires.FocusedRowHandle = intHandleHaut
+            ' TopRowIndex is turned into a row handle, so the first visible row is focused when
             ' nothing was selected.
-            gvFrame2MT101Beneficiaires.SelectRow(gvFrame2MT101Beneficiaires.TopRowIndex)
+            gvFrame2MT101Beneficiaires.SelectRow(intHandleHaut)
         Else
             ' Pour la resélection d'un élément en particulier
             If bTrouve Then
@@ -358,8 +360,10 @@ Partial Module DataGrid1
         If gintIdElementSelectionne = -1 Then
             ' Ce code rajoute le fait de toujours avoir quelque chose de sélectionné 
 
-            gvFrame2MT101GroupeDeBenef.FocusedRowHandle = gvFrame2MT101GroupeDeBenef.TopRowIndex
-            gvFrame2MT101GroupeDeBenef.SelectRow(gvFrame2MT101GroupeDeBenef.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2MT101GroupeDeBenef.GetVisibleRowHandle(gvFrame2MT101GroupeDeBenef.TopRowIndex)
+            If gvFrame2MT101GroupeDeBenef.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2MT101GroupeDeBenef.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2MT101GroupeDeBenef.FocusedRowHandle = intHandleHaut
+            gvFrame2MT101GroupeDeBenef.SelectRow(intHandleHaut)
         Else
             ' Pour la resélection d'un élément en particulier
             If bTrouve Then
@@ -492,8 +496,10 @@ Partial Module DataGrid1
 
         If gintIdElementSelectionne = -1 Then
             ' Ce code rajoute le fait de toujours avoir quelque chose de sélectionné 
-            gvFrame2MT101Banques.FocusedRowHandle = gvFrame2MT101Banques.TopRowIndex
-            gvFrame2MT101Banques.SelectRow(gvFrame2MT101Banques.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2MT101Banques.GetVisibleRowHandle(gvFrame2MT101Banques.TopRowIndex)
+            If gvFrame2MT101Banques.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2MT101Banques.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2MT101Banques.FocusedRowHandle = intHandleHaut
+            gvFrame2MT101Banques.SelectRow(intHandleHaut)
         Else
             ' Pour la resélection d'un élément en particulier
             If bTrouve Then

@@ -96,8 +96,10 @@ Partial Module DataGrid1
 
             ' -1 means nothing was selected before, so the top row of the view takes the focus.
             If gintIdElementSelectionne = -1 Then
-                gvFrame2MT101PaysDevises.FocusedRowHandle = gvFrame2MT101PaysDevises.TopRowIndex
-                gvFrame2MT101PaysDevises.SelectRow(gvFrame2MT101PaysDevises.TopRowIndex)
+                Dim intHandleHaut As Integer = gvFrame2MT101PaysDevises.GetVisibleRowHandle(gvFrame2MT101PaysDevises.TopRowIndex)
+                If gvFrame2MT101PaysDevises.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2MT101PaysDevises.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                gvFrame2MT101PaysDevises.FocusedRowHandle = intHandleHaut
+                gvFrame2MT101PaysDevises.SelectRow(intHandleHaut)
             Else
                 'on selectionne la ligne pour laquelle une modif vient d'etre faite
                 If blnTrouveLigne = True Then
@@ -272,8 +274,10 @@ Partial Module DataGrid1
             DataGridAfficherPanelAucunElements(False, gcFrame2MT101MT101Groupes, "Aucun élément sélectionné.", True)
 
             If gintIdElementSelectionne = -1 Then
-                gvFrame2MT101MT101Groupes.FocusedRowHandle = gvFrame2MT101MT101Groupes.TopRowIndex
-                gvFrame2MT101MT101Groupes.SelectRow(gvFrame2MT101MT101Groupes.TopRowIndex)
+                Dim intHandleHaut As Integer = gvFrame2MT101MT101Groupes.GetVisibleRowHandle(gvFrame2MT101MT101Groupes.TopRowIndex)
+                If gvFrame2MT101MT101Groupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2MT101MT101Groupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                gvFrame2MT101MT101Groupes.FocusedRowHandle = intHandleHaut
+                gvFrame2MT101MT101Groupes.SelectRow(intHandleHaut)
             Else
                 'on selectionne la ligne pour laquelle une modif vient d'etre faite
                 If blnTrouveLigne = True Then
@@ -395,8 +399,10 @@ Partial Module DataGrid1
             DataGridAfficherPanelAucunElements(False, gcFrame2MT101Encours, "Aucun élément sélectionné.", True)
 
             If gintIdElementSelectionne = -1 Then
-                gvFrame2MT101Encours.FocusedRowHandle = gvFrame2MT101Encours.TopRowIndex
-                gvFrame2MT101Encours.SelectRow(gvFrame2MT101Encours.TopRowIndex)
+                Dim intHandleHaut As Integer = gvFrame2MT101Encours.GetVisibleRowHandle(gvFrame2MT101Encours.TopRowIndex)
+                If gvFrame2MT101Encours.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2MT101Encours.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                gvFrame2MT101Encours.FocusedRowHandle = intHandleHaut
+                gvFrame2MT101Encours.SelectRow(intHandleHaut)
             Else
                 'on selectionne la ligne pour laquelle une modif vient d'etre faite
                 If blnTrouveLigne = True Then

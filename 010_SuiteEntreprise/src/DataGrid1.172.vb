@@ -119,8 +119,10 @@ Partial Module DataGrid1
             Else
                 ' -1 means no previous selection; the first visible row is focused and selected.
                 If gintIdElementSelectionne = -1 Then
-                    gvFrame2PrelPrelGroupes.FocusedRowHandle = gvFrame2PrelPrelGroupes.TopRowIndex
-                    gvFrame2PrelPrelGroupes.SelectRow(gvFrame2PrelPrelGroupes.TopRowIndex)
+                    Dim intHandleHaut As Integer = gvFrame2PrelPrelGroupes.GetVisibleRowHandle(gvFrame2PrelPrelGroupes.TopRowIndex)
+                    If gvFrame2PrelPrelGroupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PrelPrelGroupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                    gvFrame2PrelPrelGroupes.FocusedRowHandle = intHandleHaut
+                    gvFrame2PrelPrelGroupes.SelectRow(intHandleHaut)
                 Else
                     ' If the previous id is not found, focus stays where the grid left it.
                     If blnSelectionner Then
@@ -222,8 +224,10 @@ Partial Module DataGrid1
                 StatusBarChangerTexte(TurboDLL.General.Traduire("Aucun élément sélectionné."), Brushes.Red)
             Else
                 If gintIdElementSelectionne = -1 Then
-                    gvFrame2PrelEncours.FocusedRowHandle = gvFrame2PrelEncours.TopRowIndex
-                    gvFrame2PrelEncours.SelectRow(gvFrame2PrelEncours.TopRowIndex)
+                    Dim intHandleHaut As Integer = gvFrame2PrelEncours.GetVisibleRowHandle(gvFrame2PrelEncours.TopRowIndex)
+                    If gvFrame2PrelEncours.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PrelEncours.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                    gvFrame2PrelEncours.FocusedRowHandle = intHandleHaut
+                    gvFrame2PrelEncours.SelectRow(intHandleHaut)
 
                 Else
                     If blnSelectionner Then
@@ -355,8 +359,10 @@ Partial Module DataGrid1
                 StatusBarChangerTexte(TurboDLL.General.Traduire("Aucun élément sélectionné."), Brushes.Red)
             Else
                 If gintIdElementSelectionne = -1 Then
-                    gvFrame2PrelHistorique.FocusedRowHandle = gvFrame2PrelHistorique.TopRowIndex
-                    gvFrame2PrelHistorique.SelectRow(gvFrame2PrelHistorique.TopRowIndex)
+                    Dim intHandleHaut As Integer = gvFrame2PrelHistorique.GetVisibleRowHandle(gvFrame2PrelHistorique.TopRowIndex)
+                    If gvFrame2PrelHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PrelHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                    gvFrame2PrelHistorique.FocusedRowHandle = intHandleHaut
+                    gvFrame2PrelHistorique.SelectRow(intHandleHaut)
 
                 Else
                     If blnSelectionner Then

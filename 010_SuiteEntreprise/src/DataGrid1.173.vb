@@ -144,8 +144,10 @@ Partial Module DataGrid1
         ' not found, focus is left where the grid puts it.
         If gintIdElementSelectionne = -1 Then
 
-            gvFrame2SCTEnAttente.FocusedRowHandle = gvFrame2SCTEnAttente.TopRowIndex
-            gvFrame2SCTEnAttente.SelectRow(gvFrame2SCTEnAttente.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2SCTEnAttente.GetVisibleRowHandle(gvFrame2SCTEnAttente.TopRowIndex)
+            If gvFrame2SCTEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SCTEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2SCTEnAttente.FocusedRowHandle = intHandleHaut
+            gvFrame2SCTEnAttente.SelectRow(intHandleHaut)
         Else
 
             If bln = True Then
@@ -380,8 +382,10 @@ Partial Module DataGrid1
 
         If gintIdElementSelectionne = -1 Then
 
-            gvFrame2SCTBeneficiaires.FocusedRowHandle = gvFrame2SCTBeneficiaires.TopRowIndex
-            gvFrame2SCTBeneficiaires.SelectRow(gvFrame2SCTBeneficiaires.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2SCTBeneficiaires.GetVisibleRowHandle(gvFrame2SCTBeneficiaires.TopRowIndex)
+            If gvFrame2SCTBeneficiaires.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SCTBeneficiaires.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2SCTBeneficiaires.FocusedRowHandle = intHandleHaut
+            gvFrame2SCTBeneficiaires.SelectRow(intHandleHaut)
         Else
 
             If bln = True Then

@@ -328,8 +328,10 @@ Partial Module DataGrid1
 
             ' With no previous selection the top row gets the focus.
             If gintIdElementSelectionne = -1 Then
-                gvFrame2SMRGeneAuto.FocusedRowHandle = gvFrame2SMRGeneAuto.TopRowIndex
-                gvFrame2SMRGeneAuto.SelectRow(gvFrame2SMRGeneAuto.TopRowIndex)
+                Dim intHandleHaut As Integer = gvFrame2SMRGeneAuto.GetVisibleRowHandle(gvFrame2SMRGeneAuto.TopRowIndex)
+                If gvFrame2SMRGeneAuto.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMRGeneAuto.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                gvFrame2SMRGeneAuto.FocusedRowHandle = intHandleHaut
+                gvFrame2SMRGeneAuto.SelectRow(intHandleHaut)
             Else
                 If blnLigneSelectionnee Then
                     gvFrame2SMRGeneAuto.FocusedRowHandle = gvFrame2SMRGeneAuto.GetRowHandle(lngNumLigneSelectionnee)
@@ -478,8 +480,10 @@ Partial Module DataGrid1
                 Exit Sub
             Else
                 If gintIdElementSelectionne = -1 Then
-                    gvFrame2SMRGroupes.FocusedRowHandle = gvFrame2SMRGroupes.TopRowIndex
-                    gvFrame2SMRGroupes.SelectRow(gvFrame2SMRGroupes.TopRowIndex)
+                    Dim intHandleHaut As Integer = gvFrame2SMRGroupes.GetVisibleRowHandle(gvFrame2SMRGroupes.TopRowIndex)
+                    If gvFrame2SMRGroupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMRGroupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                    gvFrame2SMRGroupes.FocusedRowHandle = intHandleHaut
+                    gvFrame2SMRGroupes.SelectRow(intHandleHaut)
                 Else
                     If blnLigneSelectionnee Then
                         gvFrame2SMRGroupes.FocusedRowHandle = gvFrame2SMRGroupes.GetRowHandle(lngNumLigneSelectionnee)

@@ -113,8 +113,10 @@ Partial Module DataGrid1
 
         '-- Sélectionner la 1er ligne du GridView par défaut
         If SuiteEntreprise.General.gintIdElementSelectionne = -1 Then
-            gvFrame2SMREncours.FocusedRowHandle = gvFrame2SMREncours.TopRowIndex
-            gvFrame2SMREncours.SelectRow(gvFrame2SMREncours.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2SMREncours.GetVisibleRowHandle(gvFrame2SMREncours.TopRowIndex)
+            If gvFrame2SMREncours.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMREncours.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2SMREncours.FocusedRowHandle = intHandleHaut
+            gvFrame2SMREncours.SelectRow(intHandleHaut)
 
         ElseIf blnTrouveElement = True Then
             '-- Sélectionné le enregistrement correspondant à l'identifiant à sélectionner s'il existe 
@@ -311,8 +313,10 @@ Partial Module DataGrid1
 
         '-- Sélectionner la 1er ligne du GridView par défaut
         If General.gintIdElementSelectionne = -1 Then
-            gvFrame2SMRHistorique.FocusedRowHandle = gvFrame2SMRHistorique.TopRowIndex
-            gvFrame2SMRHistorique.SelectRow(gvFrame2SMRHistorique.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2SMRHistorique.GetVisibleRowHandle(gvFrame2SMRHistorique.TopRowIndex)
+            If gvFrame2SMRHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMRHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2SMRHistorique.FocusedRowHandle = intHandleHaut
+            gvFrame2SMRHistorique.SelectRow(intHandleHaut)
 
         ElseIf blnTrouveElement = True Then
             '-- Sélectionné le enregistrement correspondant à l'identifiant à sélectionner s'il existe 

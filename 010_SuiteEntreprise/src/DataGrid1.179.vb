@@ -240,8 +240,10 @@ Partial Module DataGrid1
 
         'Gestion du focus sur la premiere ligne ou sur la ligne selectionnée 
         If gintIdElementSelectionne = -1 Then
-            gvFrame2SMR_SuiviFlux.FocusedRowHandle = gvFrame2SMR_SuiviFlux.TopRowIndex
-            gvFrame2SMR_SuiviFlux.SelectRow(gvFrame2SMR_SuiviFlux.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2SMR_SuiviFlux.GetVisibleRowHandle(gvFrame2SMR_SuiviFlux.TopRowIndex)
+            If gvFrame2SMR_SuiviFlux.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMR_SuiviFlux.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2SMR_SuiviFlux.FocusedRowHandle = intHandleHaut
+            gvFrame2SMR_SuiviFlux.SelectRow(intHandleHaut)
         Else
             If blnTrouve = True Then
                 ' If the remembered ID was not found, focus is left where it was and the selection
@@ -474,8 +476,10 @@ Partial Module DataGrid1
         End If
 
         If gintIdElementSelectionne = -1 Then
-            gvFrame2SMRInfoCompl.FocusedRowHandle = gvFrame2SMRInfoCompl.TopRowIndex
-            gvFrame2SMRInfoCompl.SelectRow(gvFrame2SMRInfoCompl.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2SMRInfoCompl.GetVisibleRowHandle(gvFrame2SMRInfoCompl.TopRowIndex)
+            If gvFrame2SMRInfoCompl.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMRInfoCompl.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2SMRInfoCompl.FocusedRowHandle = intHandleHaut
+            gvFrame2SMRInfoCompl.SelectRow(intHandleHaut)
         Else
             If blnTrouve = True Then
                 gvFrame2SMRInfoCompl.FocusedRowHandle = gvFrame2SMRInfoCompl.GetRowHandle(currentRow)

@@ -107,8 +107,10 @@ Partial Module DataGrid1
 
             If General.gintIdElementSelectionne = -1 Then
                 ' With no previous selection, the top row is focused.
-                gvFrame2SDDEnAttente.FocusedRowHandle = gvFrame2SDDEnAttente.TopRowIndex
-                gvFrame2SDDEnAttente.SelectRow(gvFrame2SDDEnAttente.TopRowIndex)
+                Dim intHandleHaut As Integer = gvFrame2SDDEnAttente.GetVisibleRowHandle(gvFrame2SDDEnAttente.TopRowIndex)
+                If gvFrame2SDDEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                gvFrame2SDDEnAttente.FocusedRowHandle = intHandleHaut
+                gvFrame2SDDEnAttente.SelectRow(intHandleHaut)
             Else
                 ' If the previous DD_NUM is no longer present, the focus stays where the view left
                 ' it. The next step then stores the id of that row as the selection.
@@ -343,8 +345,10 @@ Partial Module DataGrid1
             DataGridAfficherPanelAucunElements(False, gcFrame2SDDDestinataires, "Aucun élément sélectionné.")
 
             If General.gintIdElementSelectionne = -1 Then
-                gvFrame2SDDDestinataires.FocusedRowHandle = gvFrame2SDDDestinataires.TopRowIndex
-                gvFrame2SDDDestinataires.SelectRow(gvFrame2SDDDestinataires.TopRowIndex)
+                Dim intHandleHaut As Integer = gvFrame2SDDDestinataires.GetVisibleRowHandle(gvFrame2SDDDestinataires.TopRowIndex)
+                If gvFrame2SDDDestinataires.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDDestinataires.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                gvFrame2SDDDestinataires.FocusedRowHandle = intHandleHaut
+                gvFrame2SDDDestinataires.SelectRow(intHandleHaut)
             Else
                 If trouve = True Then
                     gvFrame2SDDDestinataires.FocusedRowHandle = gvFrame2SDDDestinataires.GetRowHandle(i2)

@@ -408,8 +408,10 @@ Partial Module DataGrid1
             DataGridAfficherPanelAucunElements(False, gcFrame2SDDGeneAuto, "Aucun élément sélectionné.", True)
 
             If gintIdElementSelectionne = -1 Then
-                gvFrame2SDDgeneauto.FocusedRowHandle = gvFrame2SDDgeneauto.TopRowIndex
-                gvFrame2SDDgeneauto.SelectRow(gvFrame2SDDgeneauto.TopRowIndex)
+                Dim intHandleHaut As Integer = gvFrame2SDDgeneauto.GetVisibleRowHandle(gvFrame2SDDgeneauto.TopRowIndex)
+                If gvFrame2SDDgeneauto.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDgeneauto.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                gvFrame2SDDgeneauto.FocusedRowHandle = intHandleHaut
+                gvFrame2SDDgeneauto.SelectRow(intHandleHaut)
             Else
                 If blnSelectionTrouvee Then
                     gvFrame2SDDgeneauto.FocusedRowHandle = gvFrame2SDDgeneauto.GetRowHandle(lSelectionProchainRepere)
@@ -529,8 +531,10 @@ Partial Module DataGrid1
 
         If gintIdElementSelectionne = -1 Then
             'Sélectionne la première ligne du grid. (FocusedRowhandle et SelectRow(0)
-            gvFrame2SDDBanques.FocusedRowHandle = gvFrame2SDDBanques.TopRowIndex
-            gvFrame2SDDBanques.SelectRow(gvFrame2SDDBanques.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2SDDBanques.GetVisibleRowHandle(gvFrame2SDDBanques.TopRowIndex)
+            If gvFrame2SDDBanques.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDBanques.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2SDDBanques.FocusedRowHandle = intHandleHaut
+            gvFrame2SDDBanques.SelectRow(intHandleHaut)
         Else
             'Si l'ID doit être sélectionnée, et qu'il existe dans le grid.
             If blnSelectionTrouvee Then

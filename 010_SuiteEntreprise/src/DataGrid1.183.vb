@@ -166,8 +166,10 @@ Partial Module DataGrid1
         ' found, the focus is left as the grid has it.
         If gintIdElementSelectionne = -1 Then
 
-            gvFrame2SDDGroupes.FocusedRowHandle = gvFrame2SDDGroupes.TopRowIndex
-            gvFrame2SDDGroupes.SelectRow(gvFrame2SDDGroupes.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2SDDGroupes.GetVisibleRowHandle(gvFrame2SDDGroupes.TopRowIndex)
+            If gvFrame2SDDGroupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDGroupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2SDDGroupes.FocusedRowHandle = intHandleHaut
+            gvFrame2SDDGroupes.SelectRow(intHandleHaut)
 
         ElseIf blnSelect Then
             gvFrame2SDDGroupes.FocusedRowHandle = gvFrame2SDDGroupes.GetRowHandle(intIndexLigne)
@@ -256,8 +258,10 @@ Partial Module DataGrid1
 
         If gintIdElementSelectionne = -1 Then
 
-            gvFrame2SDDEncours.FocusedRowHandle = gvFrame2SDDEncours.TopRowIndex
-            gvFrame2SDDEncours.SelectRow(gvFrame2SDDEncours.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2SDDEncours.GetVisibleRowHandle(gvFrame2SDDEncours.TopRowIndex)
+            If gvFrame2SDDEncours.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDEncours.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2SDDEncours.FocusedRowHandle = intHandleHaut
+            gvFrame2SDDEncours.SelectRow(intHandleHaut)
 
         ElseIf blnSelect Then
             gvFrame2SDDEncours.FocusedRowHandle = gvFrame2SDDEncours.GetRowHandle(intIndexLigne)
@@ -394,8 +398,10 @@ Partial Module DataGrid1
 
         If gintIdElementSelectionne = -1 Then
 
-            gvFrame2SDDHistorique.FocusedRowHandle = gvFrame2SDDHistorique.TopRowIndex
-            gvFrame2SDDHistorique.SelectRow(gvFrame2SDDHistorique.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2SDDHistorique.GetVisibleRowHandle(gvFrame2SDDHistorique.TopRowIndex)
+            If gvFrame2SDDHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2SDDHistorique.FocusedRowHandle = intHandleHaut
+            gvFrame2SDDHistorique.SelectRow(intHandleHaut)
 
         ElseIf blnSelect Then
             gvFrame2SDDHistorique.FocusedRowHandle = gvFrame2SDDHistorique.GetRowHandle(intIndexLigne)

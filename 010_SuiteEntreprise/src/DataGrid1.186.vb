@@ -422,8 +422,10 @@ Partial Module DataGrid1
 
         ''
         If gintIdElementSelectionne = -1 Then
-            gvFrame2SDD_B2BGeneAuto.FocusedRowHandle = gvFrame2SDD_B2BGeneAuto.TopRowIndex
-            gvFrame2SDD_B2BGeneAuto.SelectRow(gvFrame2SDD_B2BGeneAuto.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2SDD_B2BGeneAuto.GetVisibleRowHandle(gvFrame2SDD_B2BGeneAuto.TopRowIndex)
+            If gvFrame2SDD_B2BGeneAuto.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDD_B2BGeneAuto.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2SDD_B2BGeneAuto.FocusedRowHandle = intHandleHaut
+            gvFrame2SDD_B2BGeneAuto.SelectRow(intHandleHaut)
         Else
             If dobSelectedRow Then
                 ' GetRowHandle maps the data source index to a grid handle, so the grid's sort
@@ -552,8 +554,10 @@ Partial Module DataGrid1
 
         ''
         If gintIdElementSelectionne = -1 Then
-            gvFrame2SDD_B2BBanques.FocusedRowHandle = gvFrame2SDD_B2BBanques.TopRowIndex
-            gvFrame2SDD_B2BBanques.SelectRow(gvFrame2SDD_B2BBanques.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2SDD_B2BBanques.GetVisibleRowHandle(gvFrame2SDD_B2BBanques.TopRowIndex)
+            If gvFrame2SDD_B2BBanques.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDD_B2BBanques.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2SDD_B2BBanques.FocusedRowHandle = intHandleHaut
+            gvFrame2SDD_B2BBanques.SelectRow(intHandleHaut)
         Else
             If boolFind = True Then
                 gvFrame2SDD_B2BBanques.FocusedRowHandle = gvFrame2SDD_B2BBanques.GetRowHandle(intRowSelected)

@@ -121,8 +121,10 @@ Partial Module DataGrid1
                 ' -1 means nothing was selected, so the top row takes the focus. If the former ID
                 ' is no longer present, the focus stays where the grid left it.
                 If gintIdElementSelectionne = -1 Then
-                    gvFrame2SDD_B2BGestionDesMandats.FocusedRowHandle = gvFrame2SDD_B2BGestionDesMandats.TopRowIndex
-                    gvFrame2SDD_B2BGestionDesMandats.SelectRow(gvFrame2SDD_B2BGestionDesMandats.TopRowIndex)
+                    Dim intHandleHaut As Integer = gvFrame2SDD_B2BGestionDesMandats.GetVisibleRowHandle(gvFrame2SDD_B2BGestionDesMandats.TopRowIndex)
+                    If gvFrame2SDD_B2BGestionDesMandats.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDD_B2BGestionDesMandats.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                    gvFrame2SDD_B2BGestionDesMandats.FocusedRowHandle = intHandleHaut
+                    gvFrame2SDD_B2BGestionDesMandats.SelectRow(intHandleHaut)
                 ElseIf blnTrouve Then
                     ' GetRowHandle turns the table index into a row handle, so the former row is
                     ' found again even when the view is sorted or filtered.
@@ -303,8 +305,10 @@ Partial Module DataGrid1
             DataGridAfficherPanelAucunElements(False, gcFrame2ReleveFichiersAIntegrer, "Aucun élément sélectionné.", True)
 
             If gintIdElementSelectionne = -1 Then
-                gvFrame2ReleveFichiersAIntegrer.FocusedRowHandle = gvFrame2ReleveFichiersAIntegrer.TopRowIndex
-                gvFrame2ReleveFichiersAIntegrer.SelectRow(gvFrame2ReleveFichiersAIntegrer.TopRowIndex)
+                Dim intHandleHaut As Integer = gvFrame2ReleveFichiersAIntegrer.GetVisibleRowHandle(gvFrame2ReleveFichiersAIntegrer.TopRowIndex)
+                If gvFrame2ReleveFichiersAIntegrer.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2ReleveFichiersAIntegrer.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                gvFrame2ReleveFichiersAIntegrer.FocusedRowHandle = intHandleHaut
+                gvFrame2ReleveFichiersAIntegrer.SelectRow(intHandleHaut)
             ElseIf iTrouve Then
                 gvFrame2ReleveFichiersAIntegrer.FocusedRowHandle = gvFrame2ReleveFichiersAIntegrer.GetRowHandle(lIndex)
                 gvFrame2ReleveFichiersAIntegrer.SelectRow(gvFrame2ReleveFichiersAIntegrer.GetRowHandle(lIndex))
@@ -403,8 +407,10 @@ Partial Module DataGrid1
         Else
             DataGridAfficherPanelAucunElements(False, gcFrame2ReleveExtraits, "Aucun élément sélectionné.", True)
             If gintIdElementSelectionne = -1 Then
-                gvFrame2ReleveExtraits.FocusedRowHandle = gvFrame2ReleveExtraits.TopRowIndex
-                gvFrame2ReleveExtraits.SelectRow(gvFrame2ReleveExtraits.TopRowIndex)
+                Dim intHandleHaut As Integer = gvFrame2ReleveExtraits.GetVisibleRowHandle(gvFrame2ReleveExtraits.TopRowIndex)
+                If gvFrame2ReleveExtraits.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2ReleveExtraits.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+                gvFrame2ReleveExtraits.FocusedRowHandle = intHandleHaut
+                gvFrame2ReleveExtraits.SelectRow(intHandleHaut)
             ElseIf iTrouve Then
                 gvFrame2ReleveExtraits.FocusedRowHandle = gvFrame2ReleveExtraits.GetRowHandle(lIndex)
                 gvFrame2ReleveExtraits.SelectRow(gvFrame2ReleveExtraits.GetRowHandle(lIndex))

@@ -274,8 +274,10 @@ Partial Module DataGrid1
 
         If gintIdElementSelectionne = -1 Then
             ' With no remembered selection, the top visible row gets the focus.
-            gvFrame2ReleveInfoCompl.FocusedRowHandle = gvFrame2ReleveInfoCompl.TopRowIndex
-            gvFrame2ReleveInfoCompl.SelectRow(gvFrame2ReleveInfoCompl.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2ReleveInfoCompl.GetVisibleRowHandle(gvFrame2ReleveInfoCompl.TopRowIndex)
+            If gvFrame2ReleveInfoCompl.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2ReleveInfoCompl.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2ReleveInfoCompl.FocusedRowHandle = intHandleHaut
+            gvFrame2ReleveInfoCompl.SelectRow(intHandleHaut)
         Else
             ' If the remembered file is no longer loaded, the focus is left where the grid put
             ' it.

@@ -299,8 +299,10 @@ Partial Module DataGrid1
         '//************************************************************************
         If General.gintIdElementSelectionne = -1 Then
             ' With no stored selection, the top visible row is focused.
-            gvFrame2TransmissionBoiteEnvoi.FocusedRowHandle = gvFrame2TransmissionBoiteEnvoi.TopRowIndex
-            gvFrame2TransmissionBoiteEnvoi.SelectRow(gvFrame2TransmissionBoiteEnvoi.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2TransmissionBoiteEnvoi.GetVisibleRowHandle(gvFrame2TransmissionBoiteEnvoi.TopRowIndex)
+            If gvFrame2TransmissionBoiteEnvoi.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2TransmissionBoiteEnvoi.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2TransmissionBoiteEnvoi.FocusedRowHandle = intHandleHaut
+            gvFrame2TransmissionBoiteEnvoi.SelectRow(intHandleHaut)
         Else
             If blnTrouve Then
                 gvFrame2TransmissionBoiteEnvoi.FocusedRowHandle = gvFrame2TransmissionBoiteEnvoi.GetRowHandle(intIndiceGrille)
@@ -455,8 +457,10 @@ Partial Module DataGrid1
         '// Mise à jour du FocusedRowHandle avec l'Id_Element s'il existe
         '//************************************************************************
         If General.gintIdElementSelectionne = -1 Then
-            gvFrame2TransmissionServeurs.FocusedRowHandle = gvFrame2TransmissionServeurs.TopRowIndex
-            gvFrame2TransmissionServeurs.SelectRow(gvFrame2TransmissionServeurs.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2TransmissionServeurs.GetVisibleRowHandle(gvFrame2TransmissionServeurs.TopRowIndex)
+            If gvFrame2TransmissionServeurs.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2TransmissionServeurs.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2TransmissionServeurs.FocusedRowHandle = intHandleHaut
+            gvFrame2TransmissionServeurs.SelectRow(intHandleHaut)
         Else
             If blnTrouve Then
                 gvFrame2TransmissionServeurs.FocusedRowHandle = gvFrame2TransmissionServeurs.GetRowHandle(intIndiceGrille)

@@ -197,8 +197,10 @@ NePasAjouter:
         ' on sélectionne l'élément recherché
         If gintIdElementSelectionne = -1 Then
             ' -1 means nothing was selected before, so the top visible row is focused.
-            gvFrame2TransmissionOperations.FocusedRowHandle = gvFrame2TransmissionOperations.TopRowIndex
-            gvFrame2TransmissionOperations.SelectRow(gvFrame2TransmissionOperations.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2TransmissionOperations.GetVisibleRowHandle(gvFrame2TransmissionOperations.TopRowIndex)
+            If gvFrame2TransmissionOperations.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2TransmissionOperations.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2TransmissionOperations.FocusedRowHandle = intHandleHaut
+            gvFrame2TransmissionOperations.SelectRow(intHandleHaut)
         ElseIf blnTrouve = True Then
             ' on selectionne l'élément recherché s'il existe
             gvFrame2TransmissionOperations.FocusedRowHandle = gvFrame2TransmissionOperations.GetRowHandle(intIndex)
@@ -301,8 +303,10 @@ NePasAjouter:
 
         ' on sélectionne l'élément recherché
         If gintIdElementSelectionne = -1 Then
-            gvFrame2TransmissionScenarios.FocusedRowHandle = gvFrame2TransmissionScenarios.TopRowIndex
-            gvFrame2TransmissionScenarios.SelectRow(gvFrame2TransmissionScenarios.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2TransmissionScenarios.GetVisibleRowHandle(gvFrame2TransmissionScenarios.TopRowIndex)
+            If gvFrame2TransmissionScenarios.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2TransmissionScenarios.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2TransmissionScenarios.FocusedRowHandle = intHandleHaut
+            gvFrame2TransmissionScenarios.SelectRow(intHandleHaut)
         ElseIf blnTrouve = True Then
             gvFrame2TransmissionScenarios.FocusedRowHandle = gvFrame2TransmissionScenarios.GetRowHandle(intIndex)
             gvFrame2TransmissionScenarios.SelectRow(gvFrame2TransmissionScenarios.GetRowHandle(intIndex))

@@ -54,8 +54,10 @@ Partial Module DataGrid1
         ' Focus and selection move to the top row only when rows exist. On an empty result
         ' gintIdElementSelectionne keeps its previous value.
         If Not IsNothing(dataTable) AndAlso dataTable.Rows.Count > 0 Then
-            gvFrame2SocieteComptesPipot.FocusedRowHandle = gvFrame2SocieteComptesPipot.TopRowIndex
-            gvFrame2SocieteComptesPipot.SelectRow(gvFrame2SocieteComptesPipot.TopRowIndex)
+            Dim intHandleHaut As Integer = gvFrame2SocieteComptesPipot.GetVisibleRowHandle(gvFrame2SocieteComptesPipot.TopRowIndex)
+            If gvFrame2SocieteComptesPipot.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SocieteComptesPipot.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+            gvFrame2SocieteComptesPipot.FocusedRowHandle = intHandleHaut
+            gvFrame2SocieteComptesPipot.SelectRow(intHandleHaut)
             gintIdElementSelectionne = gvFrame2SocieteComptesPipot.GetFocusedRowCellValue("DOS_CODE")
         End If
     End Sub
