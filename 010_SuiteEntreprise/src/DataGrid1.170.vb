@@ -139,9 +139,10 @@ Partial Module DataGrid1
                                 tarrlen = arrDevise.Length
                             End If
 
-                            ' When the batch has no currency rows, VIR_DEVISE and VIR_MONTANT keep
-                            ' the defaults of the new row.
+                            ' When the batch has no currency rows, VIR_NBDECIMALE, VIR_DEVISE and
+                            ' VIR_MONTANT keep the defaults of the new row.
                             If tarrlen <> 0 Then
+                                drVirement("VIR_NBDECIMALE") = arrDevise(0)("VIR_NBDECIMALE")
 
                                 Select Case tarrlen
 
@@ -166,8 +167,6 @@ Partial Module DataGrid1
                             End If
 
                         End If
-
-                        drVirement("VIR_NBDECIMALE") = dtDateSepaPrev.Rows(0)("VIR_NBDECIMALE")
 
                         ' Any non-zero REV_RFT is labelled MT101.
                         If CBool(drDRV_DATAROW("REV_RFT")) Then
