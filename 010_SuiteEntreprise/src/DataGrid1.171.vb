@@ -50,7 +50,7 @@ Partial Module DataGrid1
 
         If DataTableGrid IsNot Nothing AndAlso DataTableGrid.Rows.Count > 0 Then
             CType(gcFrame2PreGroupesDeDest.DataSource, DataView).Table.BeginLoadData()
-            blnGrilleEnCoursDeChargement = False
+            blnGrilleEnCoursDeChargement = True
 
             For Each DataRowDetail In DataTableGrid.Rows
 
@@ -97,7 +97,7 @@ Partial Module DataGrid1
 
             Dim mydataview As DataView = New DataView(DataTableGrid)
             mydataview.Sort = "DEST_CODE"
-            For Each DataRowDetailISO In mydataview.Table.Rows
+            For Each DataRowDetailISO In mydataview.ToTable().Rows
                 Dim i_dest_in As Integer
                 ' A Dim without an initializer inside a loop keeps its value across iterations. j
                 ' therefore counts each change of ID_DEST between consecutive rows, starting from
