@@ -244,7 +244,7 @@ Partial Module DataGrid1
 
         ''*** Idem pour les repères (goupes) ***
 
-        strLibelleGroupe = "SELECT Beneficiaire.ID_BENEF As ID_BENEF, Count(REPERE_BENEFICIAIRE.BENEF_REPERE) As NBGROUPES " & "FROM BENEFICIAIRE, DOMICILIATION_BENEFICIAIRE,REPERE_BENEFICIAIRE, SOCIETE_Beneficiaire, Banque WHERE DOMICILIATION_Beneficiaire.ID_BENEF=Beneficiaire.ID_BENEF AND BENEFICIAIRE.ID_BENEF=REPERE_BENEFICIAIRE.ID_BENEF AND SOCIETE_Beneficiaire.ID_BENEF=Beneficiaire.ID_BENEF AND Banque.ID_BANQUE=DOMICILIATION_Beneficiaire.ID_BANQUE AND SOCIETE_Beneficiaire.SOC_CODE=" & gintSocieteSelectionne & " GROUP BY Beneficiaire.ID_BENEF;"
+        strLibelleGroupe = "SELECT Beneficiaire.ID_BENEF As ID_BENEF, Count(REPERE_BENEFICIAIRE.BENEF_REPERE) As NBGROUPES " & "FROM BENEFICIAIRE, DOMICILIATION_BENEFICIAIRE,REPERE_BENEFICIAIRE, SOCIETE_Beneficiaire, Banque WHERE DOMICILIATION_Beneficiaire.ID_BENEF=Beneficiaire.ID_BENEF AND BENEFICIAIRE.ID_BENEF=REPERE_BENEFICIAIRE.ID_BENEF AND DOMICILIATION_BENEFICIAIRE.DOB_CODE=REPERE_BENEFICIAIRE.DOB_CODE AND SOCIETE_Beneficiaire.ID_BENEF=Beneficiaire.ID_BENEF AND Banque.ID_BANQUE=DOMICILIATION_Beneficiaire.ID_BANQUE AND SOCIETE_Beneficiaire.SOC_CODE=" & gintSocieteSelectionne & " GROUP BY Beneficiaire.ID_BENEF;"
         tofGroupeSCTDataTable = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strLibelleGroupe, ModuleSEPACreditTransfert.BDD(), True, Nothing, -1, Nothing, Nothing)
         tofGroupeSCTDataView = New DataView(tofGroupeSCTDataTable)
         tofGroupeSCTDataView.Sort = "ID_BENEF"
