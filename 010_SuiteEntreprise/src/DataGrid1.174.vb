@@ -81,7 +81,8 @@ Partial Module DataGrid1
             Dim newDataView As DataView = New DataView(DataTableGrid)
             newDataView.Sort = "ID_BENEF"
             Dim intDOB_ID_Eff As Integer
-            For Each drwBENEF In newDataView.Table.Rows
+            For Each drvBENEF As DataRowView In newDataView
+                drwBENEF = drvBENEF.Row
                 ' A beneficiary is counted each time ID_BENEF differs from the previous row read.
                 ' Since the counter starts from 0, the first row counts unless its ID is 0. IDs 5,
                 ' 5, 7 give 2 beneficiaries.
