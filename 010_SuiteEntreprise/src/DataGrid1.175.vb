@@ -100,17 +100,10 @@ Partial Module DataGrid1
 
                 NewRow = DirectCast(gcFrame2SCTEncours.DataSource, DataView).Table.NewRow
 
-                'Incrémenter le nombre de ligne chargée
-                dblRecap(0) = dblRecap(0) + 1
-
                 'Charger le groupe de données de la ligne courante dans datasource(newRow)
                 NewRow("CT_NUM") = row.Item("CT_NUM")
                 NewRow("CT_EXECUTION") = row.Item("CT_EXECUTION")
                 NewRow("CT_MONTANT") = CDbl(TransformerMontant(CStr(row.Item("CT_MONTANT")), True, 2))
-                ' The count and total are accumulated before the SALAIRE test below, so they
-                ' include rows that are not added to the grid. The total also sums the raw
-                ' CT_MONTANT, not the rounded value stored in the row.
-                dblRecap(1) = dblRecap(1) + CDbl(row.Item("CT_MONTANT")) 'Recap Montant     
                 NewRow("CT_REPERE") = row.Item("CT_REPERE")
                 NewRow("BENEF_CODE") = row.Item("BENEF_CODE")
                 NewRow("CT_RS") = row.Item("CT_RS")
@@ -123,6 +116,11 @@ Partial Module DataGrid1
                     ' case) and the profile may not see salary payments. This is a second filter
                     ' on top of the CATEGORY_PURPOSE filter above.
                     DirectCast(gcFrame2SCTEncours.DataSource, DataView).Table.Rows.Add(NewRow)
+
+                    'Incrémenter le nombre de ligne chargée
+                    dblRecap(0) = dblRecap(0) + 1
+                    ' The total sums the raw CT_MONTANT, not the rounded value stored in the row.
+                    dblRecap(1) = dblRecap(1) + CDbl(row.Item("CT_MONTANT")) 'Recap Montant
                 End If
 
 
@@ -435,9 +433,8 @@ Partial Module DataGrid1
 
         'Reccupérer Id de l'élement sélectionner 
         gintIdElementSelectionne = gvFrame2SCTHistorique.GetFocusedRowCellValue("RECT_NUM")
-        ' This counts the rows selected in the view at this point, not the number of batches
-        ' loaded.
-        strMessage = gvFrame2SCTHistorique.SelectedRowsCount.ToString() & " " & Traduire("remise(s) historisée(s).")
+        ' This counts the batches loaded in the grid's table.
+        strMessage = DirectCast(gcFrame2SCTHistorique.DataSource, DataView).Table.Rows.Count.ToString() & " " & Traduire("remise(s) historisée(s).")
 
 
         'Changer le texte de la barre d'état 
@@ -601,6 +598,7 @@ Partial Module DataGrid1
             'Changer le texte de la barre d'état 
             StatusBarChangerTexte(strMessage, Brushes.Red)
 
+            Toolbar1.ToolbarActiverBouton("PREPARER_REMISE", False)
             Exit Sub
         Else
             DataGridAfficherPanelAucunElements(False, gcFrame2SMREnAttente, "Aucun élément sélectionné.")
@@ -611,9 +609,8 @@ Partial Module DataGrid1
         If blnTrtChargementParRequete Then
             strMessage = Traduire("Aucun élément sélectionné.")
             StatusBarChangerTexte(strMessage, Brushes.Red)
-            ' PREPARER_REMISE is disabled only on this path and enabled at 597 after a normal
-            ' fill. When the grid is empty the method exits at 559 and the button keeps its
-            ' previous state.
+            ' PREPARER_REMISE is disabled on this path and enabled at 597 after a normal
+            ' fill. When the grid is empty the method also disables it before exiting.
             Toolbar1.ToolbarActiverBouton("PREPARER_REMISE", False)
             Exit Sub
         End If
