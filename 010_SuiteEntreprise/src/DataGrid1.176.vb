@@ -72,7 +72,7 @@ Partial Module DataGrid1
         'Nb Compte
         strRequeteSQLNbCompte = "SELECT Destinataire.ID_DEST As ID_DEST, Count(DOMICILIATION_Destinataire.DOD_CODE) As NBCOMPTES FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, SOCIETE_Destinataire, Banque WHERE DOMICILIATION_Destinataire.ID_DEST=Destinataire.ID_DEST AND SOCIETE_Destinataire.ID_DEST=Destinataire.ID_DEST AND Banque.ID_BANQUE=DOMICILIATION_Destinataire.ID_BANQUE AND SOCIETE_Destinataire.SOC_CODE=" & gintSocieteSelectionne & " GROUP BY Destinataire.ID_DEST;"
         'Nb Groupe
-        strRequeteSQLNbGroupe = "SELECT Destinataire.ID_DEST As ID_DEST, Count(REPERE_DESTINATAIRE.DEST_REPERE) As NBGROUPES FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, SOCIETE_Destinataire, REPERE_DESTINATAIRE, Banque WHERE DOMICILIATION_Destinataire.ID_DEST=Destinataire.ID_DEST AND SOCIETE_Destinataire.ID_DEST=Destinataire.ID_DEST AND DESTINATAIRE.ID_DEST=REPERE_DESTINATAIRE.ID_DEST AND Banque.ID_BANQUE=DOMICILIATION_Destinataire.ID_BANQUE AND SOCIETE_Destinataire.SOC_CODE=" & gintSocieteSelectionne & " GROUP BY Destinataire.ID_DEST;"
+        strRequeteSQLNbGroupe = "SELECT Destinataire.ID_DEST As ID_DEST, Count(REPERE_DESTINATAIRE.DEST_REPERE) As NBGROUPES FROM DESTINATAIRE, SOCIETE_Destinataire, REPERE_DESTINATAIRE WHERE SOCIETE_Destinataire.ID_DEST=Destinataire.ID_DEST AND DESTINATAIRE.ID_DEST=REPERE_DESTINATAIRE.ID_DEST AND SOCIETE_Destinataire.SOC_CODE=" & gintSocieteSelectionne & " GROUP BY Destinataire.ID_DEST;"
 
 
         ' The count query uses inner joins, so a recipient with no account (or no bank) is absent
@@ -336,7 +336,7 @@ Partial Module DataGrid1
                 Dim dvGroupeDest As New DataView(DataTableGrid)
                 dvGroupeDest.Sort = "ID_DEST"
                 Dim idDest As Integer
-                For Each dr As DataRow In dvGroupeDest.Table.Rows
+                For Each dr As DataRowView In dvGroupeDest
                     ' Adds 1 each time ID_DEST differs from the previous row. idDest starts at 0,
                     ' so a first row with ID 0 is not counted. Example: IDs 5, 5, 7 give 2.
                     If idDest <> CType(dr("ID_DEST"), Integer) Then
