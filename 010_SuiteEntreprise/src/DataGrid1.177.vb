@@ -339,7 +339,7 @@ Partial Module DataGrid1
                 End If
             End If
 
-            gintIdElementSelectionne = gvFrame2SMRGeneAuto.GetFocusedRowCellValue("DD_NUM")
+            gintIdElementSelectionne = gvFrame2SMRGeneAuto.GetFocusedRowCellValue("DRE_NUM")
 
             '------------------------------------------------------------------
             'Affichage des totaux dans la status bar
