@@ -114,7 +114,7 @@ Partial Module DataGrid1
                         Else
 
                             'Si aucune date d'expiration est renseignée, on considère que ça expire au bout de 17 jours
-                            If IsEmpty(drRelevesRequete("DRE_EXPIRATION"), True) Then
+                            If IsEmpty(drRelevesRequete("DRE_EXPIRATION"), True) AndAlso Not IsEmpty(drRelevesRequete("DRE_EXECUTION"), True) Then
 
                                 ' With no expiration date, the request is flagged once now is more
                                 ' than 17 days past execution. Executed on day D, it shows status
@@ -522,6 +522,7 @@ Partial Module DataGrid1
             dlgAttente.lblTitreAttente.Text = "Intégration des SEPAmail Reports"
             dlgAttente.lblDescriptionTache.Text = "Traitement en cours ..."
             dlgAttente.ShowDialog()
+            dlgAttente.Dispose()
         End If
         ' The flag is cleared on every call, so setting it to True skips automatic integration for
         ' the next refresh only.
