@@ -224,7 +224,7 @@ Partial Module DataGrid1
                     "INNER JOIN SOCIETE_DESTINATAIRE ON DESTINATAIRE.ID_DEST = SOCIETE_DESTINATAIRE.ID_DEST) " & _
                     "LEFT JOIN MANDAT ON DOMICILIATION_DESTINATAIRE.DOD_CODE = MANDAT.DOD_CODE WHERE SOCIETE_Destinataire.SOC_CODE=" & gintSocieteSelectionne & _
                     " AND MANDAT.MANDAT_TERMINE = False " & _
-                    " AND MANDAT_DATE_SIGN <> NULL " & _
+                    " AND MANDAT_DATE_SIGN IS NOT NULL " & _
                     "GROUP BY Destinataire.ID_DEST;"
         mytable3 = RecupererDonneesBase(strTexte4, ModuleSEPADebitDirect.BDD)
         mydataview3 = New DataView(mytable3)

@@ -138,7 +138,7 @@ Public Class FormReleveDeplacerEcriture
                      "AND NO_EMETTEUR.APPL_CODE = 'TRVW' " &
                      "AND SOCIETE.SOC_CODE = " & TransformeCStr(cboNouveauSociete.SelectedValue) &
                      " AND DOMICILIATION_SOCIETE.DOS_CODE <> " & intIdAncienCompte.ToString &
-                     " AND DOMICILIATION_SOCIETE.DOS_NUM_PREM_RLV <> NULL ORDER BY DOMICILIATION_SOCIETE.DOS_INTITULE;"
+                     " AND DOMICILIATION_SOCIETE.DOS_NUM_PREM_RLV IS NOT NULL ORDER BY DOMICILIATION_SOCIETE.DOS_INTITULE;"
 
             objTableComptes = Nothing
             objTableComptes = BaseDeDonnees.RecupererDonneesBase(strSql, ListeModule.ModuleSociete.BDD)
