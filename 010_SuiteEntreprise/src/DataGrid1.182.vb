@@ -220,7 +220,7 @@ Partial Module DataGrid1
                         'Il faut que j'enlève le nombre de prélèvements réalisés si il y a'
                         i_dd_periodicite = Fix(((DateDiff(DateInterval.Month, dDateDebutExecution, dDateFinExecution)) + 1) / lPeriodiciteNbMois)
                         i_nb_rlz = Fix((DateDiff(DateInterval.Month, dDateDebutExecution, dateDernierPrelevement) + 1) / lPeriodiciteNbMois)
-                        i_nb_avp = Fix((DateDiff(DateInterval.Month, dateDernierPrelevement, dateLimiteGeneration) / lPeriodiciteNbMois) - 1)
+                        i_nb_avp = Math.Floor((DateDiff(DateInterval.Month, dateDernierPrelevement, dateLimiteGeneration) / lPeriodiciteNbMois) - 1)
                         If i_nb_rlz + i_nb_avp > i_dd_periodicite - 1 Then
                             i_nb_avp = i_dd_periodicite - i_nb_rlz - 1
                         End If
@@ -239,7 +239,7 @@ Partial Module DataGrid1
                 'Cas où il n y a aucun lancessionnement programmé'
                 If dDateFinExecution = Nothing And lNbAvp = 0 And topDatePrevue = False Then
                     If dateDernierPrelevement <> Nothing Then
-                        i_nb_avp = Fix((DateDiff(DateInterval.Month, dateDernierPrelevement, dateLimiteGeneration) / lPeriodiciteNbMois) - 1)
+                        i_nb_avp = Math.Floor((DateDiff(DateInterval.Month, dateDernierPrelevement, dateLimiteGeneration) / lPeriodiciteNbMois) - 1)
                     Else
                         i_nb_avp = Fix((DateDiff(DateInterval.Month, dDateDebutExecution, dateLimiteGeneration) / lPeriodiciteNbMois))
 
@@ -253,7 +253,7 @@ Partial Module DataGrid1
                         'lDecalage=1 ==> date de la prochaine echeance'
 
                         lDecalage = Fix((DateDiff(DateInterval.Month, dDateDebutExecution, dateDernierPrelevement) / lPeriodiciteNbMois) + 1)
-                        i_nb_avp = Fix((DateDiff(DateInterval.Month, dateDernierPrelevement, dateLimiteGeneration) / lPeriodiciteNbMois) - 1)
+                        i_nb_avp = Math.Floor((DateDiff(DateInterval.Month, dateDernierPrelevement, dateLimiteGeneration) / lPeriodiciteNbMois) - 1)
                         If i_nb_avp + lDecalage > lNbAvp - 1 Then
                             i_nb_avp = lNbAvp - 1 - lDecalage
                         End If
