@@ -119,12 +119,14 @@ Partial Module DataGrid1
                 End If
 
 
-                rowNewRow("DD_MANDAT_REF") = rowMandat(0)("MANDAT_REF")
-                rowNewRow("DD_ETAT_MANDAT") = rowMandat(0)("ETAT_MANDAT")
-                rowNewRow("DD_MANDAT_DATE_SIGN") = rowMandat(0)("MANDAT_DATE_SIGN")
-                rowNewRow("DD_MIGRATION") = rowMandat(0)("MIGRATION")
-                rowNewRow("DD_MIGRATION_EFFECTUEE") = rowMandat(0)("MIGRATION_EFFECTUEE")
-                rowNewRow("MANDAT_ICS") = rowMandat(0)("MANDAT_ICS")
+                If rowMandat.Length > 0 Then
+                    rowNewRow("DD_MANDAT_REF") = rowMandat(0)("MANDAT_REF")
+                    rowNewRow("DD_ETAT_MANDAT") = rowMandat(0)("ETAT_MANDAT")
+                    rowNewRow("DD_MANDAT_DATE_SIGN") = rowMandat(0)("MANDAT_DATE_SIGN")
+                    rowNewRow("DD_MIGRATION") = rowMandat(0)("MIGRATION")
+                    rowNewRow("DD_MIGRATION_EFFECTUEE") = rowMandat(0)("MIGRATION_EFFECTUEE")
+                    rowNewRow("MANDAT_ICS") = rowMandat(0)("MANDAT_ICS")
+                End If
 
 
                 ' TableauResultat(0) counts the debits and TableauResultat(1) sums their amounts.
