@@ -68,13 +68,14 @@ Partial Module DataGrid1
             ' the two calls.
             CType(gcFrame2SDDGestionDesMandats.DataSource, DataView).Table.BeginLoadData()
             blnGrilleEnCoursDeChargement = True
+            Try
 
             For Each rowDonneesSQL In DataTableGrid.Rows 'C'est bien DataTableGrid qu'on lit (les données sont gérées dans DatagridFilter())
                 'Vérifier si le mandat a un mode de paiement SEPA
                 Dim foundRows() As DataRowView
                 If Not (rowsDOMICILIATION_DESTINATAIRE Is Nothing) Then
                     foundRows = rowsDOMICILIATION_DESTINATAIRE.FindRows(rowDonneesSQL("DOD_CODE"))
-                    If foundRows.Length >= 0 Then
+                    If foundRows.Length > 0 Then
 
                         rowGrille = CType(gcFrame2SDDGestionDesMandats.DataSource, DataView).Table.NewRow
 
@@ -147,8 +148,10 @@ Partial Module DataGrid1
                 End If
             Next
 
+            Finally
             CType(gcFrame2SDDGestionDesMandats.DataSource, DataView).Table.EndLoadData()
             blnGrilleEnCoursDeChargement = False
+            End Try
 
         End If
 
