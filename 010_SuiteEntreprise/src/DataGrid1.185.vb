@@ -137,7 +137,7 @@ Partial Module DataGrid1
                         "LEFT JOIN MANDAT ON DOMICILIATION_DESTINATAIRE.DOD_CODE = MANDAT.DOD_CODE " & _
                         "WHERE SOCIETE_Destinataire.SOC_CODE=" & General.gintSocieteSelectionne & " " & _
                         "AND MANDAT.MANDAT_TERMINE = False  " & _
-                        "AND MANDAT_DATE_SIGN <> NULL GROUP BY Destinataire.ID_DEST;"
+                        "AND MANDAT_DATE_SIGN IS NOT NULL GROUP BY Destinataire.ID_DEST;"
 
         ' Only debtors with at least one matching mandate appear in this view. The others fall
         ' back to NBMANDAT = 0 in the loop.
@@ -438,7 +438,11 @@ Partial Module DataGrid1
                     ' formatted only once, in the status text.
                     rowDestinataire("DD_MONTANT") = CDbl(TurboDLL.General.FormaterMontant(CStr(rowWork("DEST_MONTANT")), 2))
                     rowDestinataire("DD_AGENCE") = rowWork("DOD_AGENCE")
-                    rowDestinataire("DOD_IBAN") = General.GeneralFormaterIbanBban(CStr(rowWork("DOD_IBAN")), 1, "FR")
+                    If rowWork("DOD_IBAN") IsNot System.DBNull.Value Then
+                        rowDestinataire("DOD_IBAN") = General.GeneralFormaterIbanBban(CStr(rowWork("DOD_IBAN")), 1, "FR")
+                    Else
+                        rowDestinataire("DOD_IBAN") = ""
+                    End If
                     rowDestinataire("DEST_REF_ID") = rowWork("DEST_REF_ID")
                     rowDestinataire("ID_DEST") = rowWork("ID_DEST")
                     rowDestinataire("DOD_CODE") = rowWork("DOD_CODE")
@@ -481,9 +485,10 @@ Partial Module DataGrid1
 
                 Dim rowTempo As DataRow
                 Dim strDest As Integer
-                ' A debtor is counted each time ID_DEST differs from the previous row, so rows of
-                ' one debtor must be adjacent. IDs 5,5,7 give 2 debtors, while 5,7,5 give 3.
-                For Each rowTempo In dvTable.Table.Rows
+                ' A debtor is counted each time ID_DEST differs from the previous row of the sorted
+                ' view, so rows of one debtor are adjacent. IDs 5,7,5 give 2 debtors.
+                For Each rowView As DataRowView In dvTable
+                    rowTempo = rowView.Row
                     If strDest <> CInt(rowTempo("ID_DEST")) Then
                         intCompteDestinataires += 1
                     End If
