@@ -279,11 +279,11 @@ Partial Module DataGrid1
 
                 If DateDernierAvPrelevePrev <> DateDernierAvPreleveResult And Not blnEcarter Then
                     If DateDernierAvPreleve <> DateDernierAvPreleveResult Then
-                        ' With an end date and a previous debit, ModuloAvenir counts periods
-                        ' through the end date and MaxAvenir counts periods through the last
-                        ' debit. The index cap keeps generation from passing the end date.
-                        ModuloAvenir = CInt(Fix(((DateDiff(DateInterval.Month, DateDebut, DateDernierAvPrelevePrev) + 1) / periodicite_in)))
-                        MaxAvenir = CInt(Fix(((DateDiff(DateInterval.Month, DateDebut, DateDernierAvPreleve) + 1) / periodicite_in)))
+                        ' With an end date and a previous debit, ModuloAvenir counts the debits
+                        ' due up to the end date and MaxAvenir the debits made up to the last
+                        ' one. The index cap keeps generation from passing the end date.
+                        ModuloAvenir = CInt(Fix(DateDiff(DateInterval.Month, DateDebut, DateDernierAvPrelevePrev) / periodicite_in) + 1)
+                        MaxAvenir = CInt(Fix(DateDiff(DateInterval.Month, DateDebut, DateDernierAvPreleve) / periodicite_in) + 1)
                         ' The minus 1 is needed because the loop runs from 0 to i_cpt_mois
                         ' inclusive. Periods from the last debit to the limit give that many rows.
                         i_cpt_mois = CInt(Fix(DateDiff(DateInterval.Month, DateDernierAvPreleve, dateLimiteCalcul) / periodicite_in) - 1)

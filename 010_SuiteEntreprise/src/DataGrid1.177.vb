@@ -149,8 +149,8 @@ Partial Module DataGrid1
                     'DEST_FIN_DRE n'est pas vide et importation non expirée
                     If datExecution <> New Date Then
                         'il y a une dernière topdate
-                        intPeriodesentrePremierDREtFinExecution = Fix(((DateDiff(DateInterval.Month, dtDatePremierDRE, dtDateFinExecution) + 1) / lngPeriodicite))
-                        intPremier = Fix(((DateDiff(DateInterval.Month, dtDatePremierDRE, datExecution) + 1) / lngPeriodicite))
+                        intPeriodesentrePremierDREtFinExecution = Fix(DateDiff(DateInterval.Month, dtDatePremierDRE, dtDateFinExecution) / lngPeriodicite) + 1
+                        intPremier = Fix(DateDiff(DateInterval.Month, dtDatePremierDRE, datExecution) / lngPeriodicite) + 1
 
                         ' The loop below adds lngNumTraite + 1 rows, so this yields Fix(months
                         ' from top date to cutoff / periodicity) occurrences after the top date.

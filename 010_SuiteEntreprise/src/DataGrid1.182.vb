@@ -218,8 +218,8 @@ Partial Module DataGrid1
                 If dDateFinExecution <> Nothing And topDatePrevue = False Then
                     If dateDernierPrelevement <> Nothing Then
                         'Il faut que j'enlève le nombre de prélèvements réalisés si il y a'
-                        i_dd_periodicite = Fix(((DateDiff(DateInterval.Month, dDateDebutExecution, dDateFinExecution)) + 1) / lPeriodiciteNbMois)
-                        i_nb_rlz = Fix((DateDiff(DateInterval.Month, dDateDebutExecution, dateDernierPrelevement) + 1) / lPeriodiciteNbMois)
+                        i_dd_periodicite = Fix(DateDiff(DateInterval.Month, dDateDebutExecution, dDateFinExecution) / lPeriodiciteNbMois) + 1
+                        i_nb_rlz = Fix(DateDiff(DateInterval.Month, dDateDebutExecution, dateDernierPrelevement) / lPeriodiciteNbMois) + 1
                         i_nb_avp = Math.Floor((DateDiff(DateInterval.Month, dateDernierPrelevement, dateLimiteGeneration) / lPeriodiciteNbMois) - 1)
                         If i_nb_rlz + i_nb_avp > i_dd_periodicite - 1 Then
                             i_nb_avp = i_dd_periodicite - i_nb_rlz - 1

@@ -222,8 +222,8 @@ Partial Module DataGrid1
                         ' the end date, and intCounterDataTable is the index of the last debit
                         ' made. Example: period 1, first debit January, end December, last debit
                         ' March, cutoff July gives 12, 3 and 3. The loop then adds April to July.
-                        intMoisTotal = Fix((DateDiff(DateInterval.Month, dtDateEcheanceAVP, dtDateEcheanceUsed) + 1) / intPosition)
-                        intCounterDataTable = Fix((DateDiff(DateInterval.Month, dtDateEcheanceAVP, dateDateBruteIdeale) + 1) / intPosition)
+                        intMoisTotal = Fix(DateDiff(DateInterval.Month, dtDateEcheanceAVP, dtDateEcheanceUsed) / intPosition) + 1
+                        intCounterDataTable = Fix(DateDiff(DateInterval.Month, dtDateEcheanceAVP, dateDateBruteIdeale) / intPosition) + 1
                         intCounterMois = Fix((DateDiff(DateInterval.Month, dateDateBruteIdeale, dtDateLimite)) / intPosition) - 1
 
                         ' Clamps so the last generated instalment never passes the end date. The

@@ -26,7 +26,7 @@ Partial Module Details
         DateVide = Nothing
         ' Counts use DateDiff in months, which counts calendar month boundaries and ignores the
         ' day, and Fix then drops any fraction. With no debit done yet, a first debit in March, a
-        ' last wanted debit in August and a periodicity of 2 give Fix((5 + 1) / 2) = 3. With a
+        ' last wanted debit in August and a periodicity of 2 give Fix(5 / 2) + 1 = 3. With a
         ' last debit done in January, the same end in December and a periodicity of 3, the result
         ' is Fix(11 / 3) = 3. A computed count below zero is always returned as 0. intPeriodicite
         ' must not be zero, because the Double result of the division by zero cannot be converted
@@ -56,7 +56,7 @@ Partial Module Details
                 Else
 
                     'On calcule le nombre de prélèvements restant (Attention Fix = partie entière, ABS = Valeur absolue)
-                    intRetour = Fix((DateDiff(DateInterval.Month, DatePremierPrelevementAEffectue, DateDernierPrelevement) + 1) / intPeriodicite)
+                    intRetour = Fix(DateDiff(DateInterval.Month, DatePremierPrelevementAEffectue, DateDernierPrelevement) / intPeriodicite) + 1
 
                     'Vérification du résultat
                     If intRetour <= 0 Then intRetour = 0
@@ -97,7 +97,7 @@ Partial Module Details
                     If DateDernierPrelevementEffectue <> DateVide Then
 
                         'On calcule le nombre de prélèvements en cours
-                        intRetour = intNBPrelevementsAEffectuer * intPeriodicite - Fix((DateDiff(DateInterval.Month, DatePremierPrelevementAEffectue, DateDernierPrelevementEffectue) + 1) / intPeriodicite)
+                        intRetour = intNBPrelevementsAEffectuer * intPeriodicite - (Fix(DateDiff(DateInterval.Month, DatePremierPrelevementAEffectue, DateDernierPrelevementEffectue) / intPeriodicite) + 1)
 
                         'Vérification du résultat
                         If intRetour <= 0 Then intRetour = 0

@@ -217,13 +217,13 @@ Module Prelevements
                 If datDateDebutTempo <> Nothing Then
                     Dim TabDateExec As Integer
                     Dim TabLastDate As Integer
-                    ' Periods from the first debit up to the end date, counting the end month.
-                    TabDateExec = Fix((DateDiff(DateInterval.Month, objDateExec, datLastDate) + 1) / intInterval)
-                    ' Periods from the first debit up to the snapped top date.
-                    TabLastDate = Fix((DateDiff(DateInterval.Month, objDateExec, datDateDebutTempo) + 1) / intInterval)
-                    ' Periods between the top date and the horizon. Capped below so top-date
-                    ' periods plus remaining ones stay within the end date.
-                    intNbRestantes = Fix((DateDiff(DateInterval.Month, datDateDebutTempo, datDatePrec) - 1) / intInterval)
+                    ' Debits due from the first debit up to the end date, counting the end month.
+                    TabDateExec = Fix(DateDiff(DateInterval.Month, objDateExec, datLastDate) / intInterval) + 1
+                    ' Debits made from the first debit up to the snapped top date.
+                    TabLastDate = Fix(DateDiff(DateInterval.Month, objDateExec, datDateDebutTempo) / intInterval) + 1
+                    ' Debits between the top date and the horizon, less one. Capped below so
+                    ' debits made plus remaining ones stay within the end date.
+                    intNbRestantes = Fix(DateDiff(DateInterval.Month, datDateDebutTempo, datDatePrec) / intInterval) - 1
                     If TabLastDate + intNbRestantes > TabDateExec - 1 Then
                         intNbRestantes = TabDateExec - TabLastDate - 1
                     End If
