@@ -152,7 +152,7 @@ Partial Module DataGrid1
         Dim strTexteStatusBar As String
         Dim intIndexColonne As Integer = 0
         Dim dsRelevesFichiers As DataSet = Nothing
-        Dim DTReleveNonIntegre As DataTable = Nothing
+        Dim DTReleveNonIntegre As New DataTable
         Dim DTReleveLcr_NonIntegre As New DataTable
         Dim DtEcritureFichiersNonIntegre As New DataTable
         Dim iCompteurReleveAIntegrerNom As String
