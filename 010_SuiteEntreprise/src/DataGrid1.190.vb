@@ -145,7 +145,7 @@ Partial Module DataGrid1
                         Else
                             ' This searches every row of the same file, not only the current
                             ' one, so a restriction on a later row still marks the file.
-                            If SelectionTable(dtbTabletemp, "NOM_FICHIER = '" & TurboDLL.General.TransformeCStr(row("NOM_FICHIER"), False, True) & "' AND RESTRICTION = True", "").Length > 0 Then
+                            If SelectionTable(dtbTabletemp, "NOM_FICHIER = '" & TurboDLL.General.TransformeCStr(row("NOM_FICHIER"), False, True).Replace("'", "''") & "' AND RESTRICTION = True", "").Length > 0 Then
                                 drwNew("COMMENTAIRES") = Releves.gstrTexteRestrictionAffichage
                             End If
                         End If
@@ -171,7 +171,7 @@ Partial Module DataGrid1
                     ' The file's extract types are gathered, ignoring empty values and
                     ' "Extrait Vide". For example, A, Extrait Vide, A gives A; A then B gives
                     ' "Multiple"; no usable value gives "Type inconnu".
-                    drTypeExtrait = dtbTabletemp.Select("NOM_FICHIER = '" & row("NOM_FICHIER").ToString & "'")
+                    drTypeExtrait = dtbTabletemp.Select("NOM_FICHIER = '" & row("NOM_FICHIER").ToString.Replace("'", "''") & "'")
                     For intNbRubrique = 0 To drTypeExtrait.Length - 1
                         ligneEncours = drTypeExtrait(intNbRubrique)
                         If Not TurboDLL.General.IsEmpty(ligneEncours("TYPE_EXTRAIT"), True) Then
@@ -196,8 +196,9 @@ Partial Module DataGrid1
 
                     TryCast(gcFrame2ReleveInfoCompl.DataSource, DataView).Table.Rows.Add(drwNew)
 
-                    ' intIndex is the position in the table, not in the filtered view. It is
-                    ' later turned into a view handle with GetRowHandle.
+                    ' intIndex is the position in the table, not in the filtered view. The
+                    ' position in the filtered view is looked up after filtering and turned
+                    ' into a view handle with GetRowHandle.
                     If CInt(drwNew("ID_INFO")) = gintIdElementSelectionne Then
                         intIndex = TryCast(gcFrame2ReleveInfoCompl.DataSource, DataView).Table.Rows.IndexOf(drwNew)
                         blnElementReperer = True
@@ -248,11 +249,11 @@ Partial Module DataGrid1
                 Case Else
                     ' n'importe quel type operation
                     '-----------------------------------------------------------------------------------------------------------
-                    TryCast(gcFrame2ReleveInfoCompl.DataSource, DataView).RowFilter &= "AND CODE_OPERATION='" & ListParam(0).ToString & "'"
+                    TryCast(gcFrame2ReleveInfoCompl.DataSource, DataView).RowFilter &= " AND CODE_OPERATION='" & ListParam(0).ToString & "'"
             End Select
 
         Catch Exp As Exception
-
+            MsgBox(TurboDLL.General.Traduire("Le filtre de recherche n'a pas pu être appliqué.") & " " & Exp.Message, MsgBoxStyle.Exclamation)
         End Try
         '-----------------------------------------------------------------------------------------------------------------
         'Affichage de 'aucun element selectionné'
@@ -282,8 +283,17 @@ Partial Module DataGrid1
             ' If the remembered file is no longer loaded, the focus is left where the grid put
             ' it.
             If blnElementReperer Then
-                gvFrame2ReleveInfoCompl.FocusedRowHandle = gvFrame2ReleveInfoCompl.GetRowHandle(intIndex)
-                gvFrame2ReleveInfoCompl.SelectRow(gvFrame2ReleveInfoCompl.GetRowHandle(intIndex))
+                intIndex = -1
+                For intindexLigne = 0 To TryCast(gcFrame2ReleveInfoCompl.DataSource, DataView).Count - 1
+                    If CInt(TryCast(gcFrame2ReleveInfoCompl.DataSource, DataView)(intindexLigne)("ID_INFO")) = gintIdElementSelectionne Then
+                        intIndex = intindexLigne
+                        Exit For
+                    End If
+                Next
+                If intIndex >= 0 Then
+                    gvFrame2ReleveInfoCompl.FocusedRowHandle = gvFrame2ReleveInfoCompl.GetRowHandle(intIndex)
+                    gvFrame2ReleveInfoCompl.SelectRow(gvFrame2ReleveInfoCompl.GetRowHandle(intIndex))
+                End If
             End If
         End If
         ' The focused file is remembered so the next refresh can focus it again.

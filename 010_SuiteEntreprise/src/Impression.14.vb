@@ -55,20 +55,20 @@ Partial Module Impression
         If Not gblnEditionExtraitsVides AndAlso Not isSMR Then
             Dim dv As DataView
             dv = New DataView(Releves.ReleveSupprimerExtraitsVidesFichierInfoComplementaire,
-                                          "NOM_FICHIER='" & drSelected("NOM_FICHIER").ToString() & "'", "", DataViewRowState.CurrentRows)
+                                          "NOM_FICHIER='" & drSelected("NOM_FICHIER").ToString().Replace("'", "''") & "'", "", DataViewRowState.CurrentRows)
 
             dataTableInfoComp = dv.ToTable()
         Else
             Dim dv As DataView
             dv = New DataView(Releves.ReleveRecupererTableDetailFichierInfoComplementaire(),
-                                          "NOM_FICHIER='" & drSelected("NOM_FICHIER").ToString() & "'", "", DataViewRowState.CurrentRows)
+                                          "NOM_FICHIER='" & drSelected("NOM_FICHIER").ToString().Replace("'", "''") & "'", "", DataViewRowState.CurrentRows)
 
             dataTableInfoComp = dv.ToTable()
         End If
         ' The source table already holds only this file's rows, so this Select returns all of
         ' them. An empty result leaves sCodeTypeId as Nothing, which skips the type dispatch
         ' below.
-        drFiltre = dataTableInfoComp.Select("NOM_FICHIER='" & drSelected("NOM_FICHIER").ToString() & "'")
+        drFiltre = dataTableInfoComp.Select("NOM_FICHIER='" & drSelected("NOM_FICHIER").ToString().Replace("'", "''") & "'")
 
         ' Only the first row of the file decides the type. TYPE_ID and TYPE_EXTRAIT choose the
         ' special layouts, and CODE_ENREGISTREMENT drives the fallback for every operation code.
