@@ -480,7 +480,7 @@ Partial Module DataGrid1
                                         objDataRowSoldeCompta("DOS_INTITULE") = DataViewNomGroupe.Item(lngTypeGroupeSelectionne)("GROUP_NAME")
                                         bCheckSolde = True
                                     End If
-                                    objDataRowSoldeCompta("DOS_CODE") = -1
+                                    objDataRowSoldeCompta("DOS_CODE") = objDataRow("DOS_CODE")
                                     objDataRowSoldeCompta("TYPE_SOLDE") = "SC"
                                     objDataRowSoldeCompta("DOS_INTITULE_IMP") = DataViewNomGroupe.Item(lngTypeGroupeSelectionne)("GROUP_NAME")
                                     objDataRowSoldeCompta("DOS_AGENCE") = ""
@@ -505,7 +505,7 @@ Partial Module DataGrid1
                                         objDataRowSoldeValeurprev("DOS_INTITULE") = DataViewNomGroupe.Item(lngTypeGroupeSelectionne)("GROUP_NAME")
                                         bCheckSolde = True
                                     End If
-                                    objDataRowSoldeValeurprev("DOS_CODE") = -1
+                                    objDataRowSoldeValeurprev("DOS_CODE") = objDataRow("DOS_CODE")
                                     objDataRowSoldeValeurprev("TYPE_SOLDE") = "SVP"
                                     objDataRowSoldeValeurprev("DOS_INTITULE_IMP") = DataViewNomGroupe.Item(lngTypeGroupeSelectionne)("GROUP_NAME")
                                     objDataRowSoldeValeurprev("DOS_AGENCE") = ""
@@ -529,7 +529,7 @@ Partial Module DataGrid1
                                         objDataRowSoldeComptaPrev("DOS_INTITULE") = DataViewNomGroupe.Item(lngTypeGroupeSelectionne)("GROUP_NAME")
                                         bCheckSolde = True
                                     End If
-                                    objDataRowSoldeComptaPrev("DOS_CODE") = -1
+                                    objDataRowSoldeComptaPrev("DOS_CODE") = objDataRow("DOS_CODE")
                                     objDataRowSoldeComptaPrev("TYPE_SOLDE") = "SCP"
                                     objDataRowSoldeComptaPrev("DOS_INTITULE_IMP") = DataViewNomGroupe.Item(lngTypeGroupeSelectionne)("GROUP_NAME")
                                     objDataRowSoldeComptaPrev("DOS_AGENCE") = ""
@@ -539,6 +539,12 @@ Partial Module DataGrid1
                                     objDataRowSoldeComptaPrev("COLONNE_TRIE") = "GROUPE" & Space(15) & DirectCast(DataViewNomGroupe.Item(lngTypeGroupeSelectionne)("GROUP_NAME"), String) & " " & Format(lngIDLigneGrid, "000000")
 
                                 End If
+
+                            Else
+
+                                ' An entry that is neither a domiciliation account nor a known
+                                ' group gets no rows.
+                                Continue For
 
                             End If
 
@@ -1043,7 +1049,7 @@ Partial Module DataGrid1
                             If DateDiff(DateInterval.Day, dateDerniereOperation, CDate(objKeys(0))) > 0 Then
 
                                 objDataRowSoldeComptaPrev("DATE" & lngIndexDate) = FormaterMontant(CDbl(strSolde_comptable_PREV), lngNbDecimale)
-                                objDataRowSoldeComptaPrev("DATE" & lngIndexDate & "_IMP") = CDbl(FormaterMontant(objDataRowSoldeComptaPrev("DATE" & lngIndexDate), 2))
+                                objDataRowSoldeComptaPrev("DATE" & lngIndexDate & "_IMP") = CDbl(TransformerMontant(objDataRowSoldeComptaPrev("DATE" & lngIndexDate), True, 2))
                                 objDataRowSoldeComptaPrev("DATE" & lngIndexDate & "_COMPL") = 1
                             ElseIf DateDiff(DateInterval.Day, dateDebutSolde, CDate(objKeys(0))) < 0 Then
                                 objDataRowSoldeComptaPrev("DATE" & lngIndexDate) = "Non disponible."
@@ -1055,7 +1061,7 @@ Partial Module DataGrid1
                             ' "lngIndexDate", alors afficher le solde comptable à la date plus récente
                             ' *************************************************************************
                             objDataRowSoldeComptaPrev("DATE" & lngIndexDate) = FormaterMontant(CDbl(oDataviewDataTableGrid(lngIndexFindDate)("SOLDE_COMPTABLE_PREV")), lngNbDecimale)
-                            objDataRowSoldeComptaPrev("DATE" & lngIndexDate & "_IMP") = CDbl(FormaterMontant(objDataRowSoldeComptaPrev("DATE" & lngIndexDate), 2))
+                            objDataRowSoldeComptaPrev("DATE" & lngIndexDate & "_IMP") = CDbl(TransformerMontant(objDataRowSoldeComptaPrev("DATE" & lngIndexDate), True, 2))
 
                         End If
 
