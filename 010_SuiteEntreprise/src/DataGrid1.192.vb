@@ -425,11 +425,10 @@ Partial Module DataGrid1
                                     '31/05/2012 à utiliser avec une ancienne base
                                     If SQLHelper.IsBaseSQL(AccesModules.ListeModule.ModuleReleve.BDD()) Then
                                         ' SQL Server's Str() writes a '.' decimal point.
-                                        ' Replacing it with ',' lets CDbl at 392 parse the
-                                        ' value, assuming a culture with a comma decimal
-                                        ' separator.
-                                        solde_rea = solde_rea.Replace(".", ",")
-                                        solde_prev = solde_prev.Replace(".", ",")
+                                        ' Replacing it with the current culture's decimal
+                                        ' separator lets CDbl at 392 parse the value.
+                                        solde_rea = solde_rea.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
+                                        solde_prev = solde_prev.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                                     End If
                                     If current_solde = "SOLDE_VALEUR" Then
                                         solde_utilise = solde_rea
@@ -804,6 +803,8 @@ Partial Module DataGrid1
 
                                     ' Adds up the seven period totals into MONTANT_TOTAL of
                                     ' the expense-total rows.
+                                    total_i = 0
+                                    total_i_prev = 0
                                     For k As Integer = 1 To 8
 
                                         If k <> 8 Then
@@ -1000,6 +1001,7 @@ Partial Module DataGrid1
 
             ' libellés des colonnes
             Dim current_label As String
+            Dim date_libelle As Date = date_debut
             ' Each caption is the start of period j. For example, Two weeks gives column 3 =
             ' date_debut + 28 days. The day-name abbreviation follows the current culture.
             For j = 1 To 7
@@ -1015,10 +1017,12 @@ Partial Module DataGrid1
                         current_label = Format(date_debut.AddDays((j - 1) * 14), "ddd dd/MM/yyyy")
 
                     Case "Mois", "Month", "Monat"
-                        current_label = Format(date_debut.AddMonths(j - 1), "ddd dd/MM/yyyy")
+                        current_label = Format(date_libelle, "ddd dd/MM/yyyy")
+                        date_libelle = date_libelle.AddMonths(1)
 
                     Case "Trimestre", "Quarter", "Vierteljahr"
-                        current_label = Format(date_debut.AddMonths((j - 1) * 3), "ddd dd/MM/yyyy")
+                        current_label = Format(date_libelle, "ddd dd/MM/yyyy")
+                        date_libelle = date_libelle.AddMonths(3)
 
                 End Select
                 CType(gvFrame2ReleveTableauTresoDetaille, DevExpress.XtraGrid.Views.Base.ColumnView).Columns("DATE" & j).Caption = current_label
