@@ -245,9 +245,9 @@ Partial Module DataGrid1
                             End If
                         End If
                         gintIdElementSelectionne = CType(gvFrame2TransmissionBoiteEnvoi.GetFocusedRowCellValue("ID_LIGNE"), Integer)
-                        ' If the focused cell value is Nothing, CType gives 0, which passes this <
-                        ' 0 test; the signature branch tests <= 0 instead.
-                        If gintIdElementSelectionne < 0 Then
+                        ' If the focused cell value is Nothing, CType gives 0, which passes this <=
+                        ' 0 test, as in the signature branch.
+                        If gintIdElementSelectionne <= 0 Then
                             gvFrame2TransmissionBoiteEnvoi.FocusedRowHandle = 0
                             gvFrame2TransmissionBoiteEnvoi.SelectRow(0)
 
@@ -267,6 +267,7 @@ Partial Module DataGrid1
                                 lWaitFrm.lblTitreAttente.Text = "Vérification des fichiers à découper"
                                 lWaitFrm.lblDescriptionTache.Text = "Traitement en cours ..."
                                 lWaitFrm.ShowDialog()
+                                lWaitFrm.Dispose()
                             End If
                         End If
                         ' Either a maximum number of missives or a maximum file size above 0 turns
@@ -278,6 +279,7 @@ Partial Module DataGrid1
                                 lWaitFrm.lblTitreAttente.Text = "Vérification des fichiers à découper"
                                 lWaitFrm.lblDescriptionTache.Text = "Traitement en cours ..."
                                 lWaitFrm.ShowDialog()
+                                lWaitFrm.Dispose()
                             End If
                         End If
 
@@ -339,6 +341,7 @@ Partial Module DataGrid1
                                     lWaitFrm.lblTitreAttente.Text = "Vérification des fichiers à découper"
                                     lWaitFrm.lblDescriptionTache.Text = "Traitement en cours ..."
                                     lWaitFrm.ShowDialog()
+                                    lWaitFrm.Dispose()
                                 End If
                             End If
                             If CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "SMR", "SMRNbMaxMissives", "0")) > 0 OrElse CInt(TurboDLL.GestionDesFichiersIni.LireFichierINI(My.Application.Info.DirectoryPath & "\bpeuro.ini", "SMR", "SMRTailleMaxFichier", "0")) > 0 Then
@@ -348,6 +351,7 @@ Partial Module DataGrid1
                                     lWaitFrm.lblTitreAttente.Text = "Vérification des fichiers à découper"
                                     lWaitFrm.lblDescriptionTache.Text = "Traitement en cours ..."
                                     lWaitFrm.ShowDialog()
+                                    lWaitFrm.Dispose()
                                 End If
                             End If
 
@@ -355,6 +359,7 @@ Partial Module DataGrid1
                             Dim strStatut As String = ""
                             'MOD UC1-SCT
                             If gvFrame2ParapheurFichiersEnAttente.RowCount > 0 Then
+                                Try
                                 Dim dblMontantEuro As Decimal = 0
                                 Dim dblMontantDeviseCV As Decimal = 0
                                 For i As Integer = 0 To gvFrame2ParapheurFichiersEnAttente.RowCount - 1
@@ -380,6 +385,9 @@ Partial Module DataGrid1
                                 Else
                                     strStatut = CStr(gvFrame2ParapheurFichiersEnAttente.RowCount) & " " & TurboDLL.General.Traduire("fichier(s) en attente d'être remis. ") & "Total : " & CStr(dblMontantEuro) & " €"
                                 End If
+                                Catch exTotal As Exception
+                                    strStatut = CStr(gvFrame2ParapheurFichiersEnAttente.RowCount) & " " & TurboDLL.General.Traduire("fichier(s) en attente d'être remis. ")
+                                End Try
                             Else
                                 strStatut = TurboDLL.General.Traduire("Aucun fichier en attente.")
                             End If
