@@ -37,15 +37,15 @@ Partial Module DataGrid1
     ''' </summary>
     Public Sub FinalUpdateGvframe2TransmissionBoiteEnvoi()
 
-        ' One Try covers the whole method. An exception on any file stops the loop, so later rows
-        ' stay unfilled, hidden rows are not removed and the follow-up refresh calls are skipped.
-        ' The error is swallowed.
+        ' One Try covers the whole method. An exception on one file leaves that row unfilled and
+        ' is logged; the other rows are still processed. Any other error is swallowed.
         Try
             Dim tmpBpEuro As New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             Dim ListeFichiersNonTraites As New List(Of DataRow)()
             Dim bRestreindreSocietesComptesUser As Boolean
             Dim ListeSociete As New List(Of Integer)()
             Dim ListeDossier As New List(Of Integer)()
+            Dim ListeSocietesComptes As New List(Of SOCIETE_COMPTE)()
             bRestreindreSocietesComptesUser = False
             ' Filtering applies only when profile management decrypts to "oui" and the current
             ' profile has RESTREINDRE_SOCIETES_COMPTES set. Otherwise every row is kept.
@@ -53,8 +53,9 @@ Partial Module DataGrid1
                 Dim PROFILSSe As PROFILS = ConfigXMLSe.PROFILSCollection(ConfigXMLSe.RecupIndexProfils(TurboDLL.General.gstrNomUtilisateurProfilEnCours))
                 bRestreindreSocietesComptesUser = PROFILSSe.RESTREINDRE_SOCIETES_COMPTES
                 If bRestreindreSocietesComptesUser = True Then
-                    ' The two lists are built separately and hold each code once.
+                    ' The two code lists are built separately and hold each code once.
                     For Each itemSocCompte As SOCIETE_COMPTE In PROFILSSe.LISTE_SOCIETES_COMPTES
+                        ListeSocietesComptes.Add(itemSocCompte)
                         If Not ListeSociete.Contains(itemSocCompte.SOC_CODE) Then
                             ListeSociete.Add(itemSocCompte.SOC_CODE)
                         End If
@@ -71,12 +72,12 @@ Partial Module DataGrid1
             For Each row As DataRow In DirectCast(gcFrame2TransmissionBoiteEnvoi.DataSource, DataView).Table.Rows
                 If TurboDLL.General.TransformeCStr(row("COMMENTAIRE"), False, True) = "En cours d'analyse" Then
                     Dim strFileName As String = TurboDLL.General.TransformeCStr(row("CHEMIN_COMPLET"), False, True)
+                    Try
                     Dim classPVFich As New TurboDLL.ParapheurValideur.ClassParapheurValideur(strFileName, Nothing)
                     If bRestreindreSocietesComptesUser = True Then
-                        ' Each code is tested against its own list, so a file passes when its
-                        ' dossier and its société each appear in some permitted pair, not
-                        ' necessarily the same pair.
-                        If Not (ListeDossier.Contains(classPVFich.Contenu_Fichier.Compte_Emetteur.Dos_Code) AndAlso ListeSociete.Contains(classPVFich.Contenu_Fichier.Compte_Emetteur.Soc_Code)) Then
+                        ' A file passes only when its dossier and its société belong to the same
+                        ' permitted pair.
+                        If Not ListeSocietesComptes.Exists(Function(sc) sc.DOS_CODE = classPVFich.Contenu_Fichier.Compte_Emetteur.Dos_Code AndAlso sc.SOC_CODE = classPVFich.Contenu_Fichier.Compte_Emetteur.Soc_Code) Then
                             ListeFichiersNonTraites.Add(row)
                             Continue For
                         End If
@@ -158,6 +159,9 @@ Partial Module DataGrid1
                     Else
                         row("SYNCHRO") = "En cours"
                     End If
+                    Catch exLigne As Exception
+                        AddErreurSev2ToLog(strFileName & " : " & exLigne.Message)
+                    End Try
                 End If
             Next
 
@@ -188,6 +192,7 @@ Partial Module DataGrid1
         Try
             Dim ListeSociete As New List(Of Integer)()
             Dim ListeDossier As New List(Of Integer)()
+            Dim ListeSocietesComptes As New List(Of SOCIETE_COMPTE)()
             Dim bRestreindreSocietesComptesUser As Boolean = False
             If TurboDLL.General.DeCrypter(ConfigXMLSe.GESTION_DES_PROFILS) = "oui" Then
 
@@ -195,6 +200,7 @@ Partial Module DataGrid1
                 bRestreindreSocietesComptesUser = PROFILSSe.RESTREINDRE_SOCIETES_COMPTES
                 If bRestreindreSocietesComptesUser = True Then
                     For Each itemSocCompte As SOCIETE_COMPTE In PROFILSSe.LISTE_SOCIETES_COMPTES
+                        ListeSocietesComptes.Add(itemSocCompte)
                         If Not ListeSociete.Contains(itemSocCompte.SOC_CODE) Then
                             ListeSociete.Add(itemSocCompte.SOC_CODE)
                         End If
@@ -213,7 +219,7 @@ Partial Module DataGrid1
                     If bRestreindreSocietesComptesUser = True Then
                         ' A hidden row is marked for removal without being filled. Removal waits
                         ' until after the loop.
-                        If Not (ListeDossier.Contains(classPVFich.Contenu_Fichier.Compte_Emetteur.Dos_Code) AndAlso ListeSociete.Contains(classPVFich.Contenu_Fichier.Compte_Emetteur.Soc_Code)) Then
+                        If Not ListeSocietesComptes.Exists(Function(sc) sc.DOS_CODE = classPVFich.Contenu_Fichier.Compte_Emetteur.Dos_Code AndAlso sc.SOC_CODE = classPVFich.Contenu_Fichier.Compte_Emetteur.Soc_Code) Then
                             rowFichriersNonTraite = rowFichier
                             Exit For
                         End If

@@ -145,6 +145,7 @@ Partial Module DataGrid1
             '*** fin Parapheur
             Dim SocCodeRestriction As New List(Of Integer)
             Dim DosCodeRestriction As New List(Of Integer)
+            Dim SocComptesRestriction As New List(Of SOCIETE_COMPTE)
             Dim IsRestrainSocComptes As Boolean = False
 
             ' Restrictions apply only when profile management is switched on ("oui"), and they are
@@ -154,6 +155,7 @@ Partial Module DataGrid1
                 IsRestrainSocComptes = unProfils.RESTREINDRE_SOCIETES_COMPTES
                 If IsRestrainSocComptes Then
                     For Each itmUnSocCompte As SOCIETE_COMPTE In unProfils.LISTE_SOCIETES_COMPTES
+                        SocComptesRestriction.Add(itmUnSocCompte)
                         If Not SocCodeRestriction.Contains(itmUnSocCompte.SOC_CODE) Then
                             SocCodeRestriction.Add(itmUnSocCompte.SOC_CODE)
                         End If
@@ -168,10 +170,9 @@ Partial Module DataGrid1
                 Dim objParapheurValideur As ClassParapheurValideur = TurboDLL.ContenuFichier.GetAvailableObjParapheurValideur(unFichier)
                 Dim CategoryPurpose As String = If(TurboDLL.General.IsEmpty(objParapheurValideur.Contenu_Fichier.Category_Purpose, True), "", objParapheurValideur.Contenu_Fichier.Category_Purpose.ToString)
 
-                ' The society and folder codes are checked in two separate lists, so a file passes
-                ' when its DOS code matches any allowed entry and its SOC code matches any allowed
-                ' entry, even if these come from different profile entries.
-                If Not IsRestrainSocComptes OrElse (DosCodeRestriction.Contains(objParapheurValideur.Contenu_Fichier.Compte_Emetteur.Dos_Code) AndAlso SocCodeRestriction.Contains(objParapheurValideur.Contenu_Fichier.Compte_Emetteur.Soc_Code)) Then
+                ' A file passes only when its DOS code and its SOC code belong to the same allowed
+                ' profile entry.
+                If Not IsRestrainSocComptes OrElse SocComptesRestriction.Exists(Function(sc) CInt(sc.DOS_CODE) = objParapheurValideur.Contenu_Fichier.Compte_Emetteur.Dos_Code AndAlso CInt(sc.SOC_CODE) = objParapheurValideur.Contenu_Fichier.Compte_Emetteur.Soc_Code) Then
                     LigneEnCours = TryCast(gcFrame2TransmissionBoiteEnvoi.DataSource, DataView).Table.NewRow
 
                     ' ID_LIGNE counts only the rows actually added, so the shown files get the ids

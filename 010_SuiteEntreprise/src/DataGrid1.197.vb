@@ -73,6 +73,7 @@ Partial Module DataGrid1
 
         Dim listeSocieteComptesProfils As New List(Of Integer)
         Dim listeDossiersProfils As New List(Of Integer)
+        Dim listeSocietesComptesProfils As New List(Of SOCIETE_COMPTE)
         Dim cSoc As SOCIETE_COMPTE
         Dim profilCourant As PROFILS
         Dim blnProfilRestreint As Boolean = False
@@ -87,6 +88,7 @@ Partial Module DataGrid1
             If blnProfilRestreint Then
                 ' Codes already present are skipped, so each list holds every code only once.
                 For Each cSoc In profilCourant.LISTE_SOCIETES_COMPTES
+                    listeSocietesComptesProfils.Add(cSoc)
                     'On récupère la liste des soc_code autorisés pour chaque profils
                     If Not listeSocieteComptesProfils.Contains(CInt(cSoc.SOC_CODE)) Then listeSocieteComptesProfils.Add(CInt(cSoc.SOC_CODE))
                     If Not listeDossiersProfils.Contains(CInt(cSoc.DOS_CODE)) Then listeDossiersProfils.Add(CInt(cSoc.DOS_CODE))
@@ -99,10 +101,9 @@ Partial Module DataGrid1
 
             'S'il s'agit d'un profil restreint, on teste la compatibilité du compte
             If blnProfilRestreint Then
-                ' A restricted profile keeps a file only if the issuing account's folder code is
-                ' in one list and its company code is in the other. The two lists are checked
-                ' separately, not as pairs.
-                If Not (listeDossiersProfils.Contains(ContenuFichier.Contenu_Fichier.Compte_Emetteur.Dos_Code) AndAlso listeSocieteComptesProfils.Contains(ContenuFichier.Contenu_Fichier.Compte_Emetteur.Soc_Code)) Then
+                ' A restricted profile keeps a file only when the issuing account's folder code
+                ' and its company code belong to the same permitted pair.
+                If Not listeSocietesComptesProfils.Exists(Function(sc) CInt(sc.DOS_CODE) = ContenuFichier.Contenu_Fichier.Compte_Emetteur.Dos_Code AndAlso CInt(sc.SOC_CODE) = ContenuFichier.Contenu_Fichier.Compte_Emetteur.Soc_Code) Then
                     Continue For
                 End If
             End If
