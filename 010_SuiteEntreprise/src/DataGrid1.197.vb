@@ -160,6 +160,11 @@ Partial Module DataGrid1
             ' remittance gets Date.MinValue.
             rowGrid.Item("DATE_REMISE") = If(ContenuFichier.Contenu_Fichier.RemiseCollection.Count = 0, Date.MinValue, ContenuFichier.Contenu_Fichier.RemiseCollection(0).DateExecution)
             DirectCast(gcFrame2ParapheurFichiersEnAttente.DataSource, DataView).Table.Rows.Add(rowGrid)
+            i = i + 1
+            If CInt(rowGrid.Item("ID_LIGNE")) = General.gintIdElementSelectionne Then
+                intGridIndiceLigneAAfficher = DirectCast(gcFrame2ParapheurFichiersEnAttente.DataSource, DataView).Table.Rows.IndexOf(rowGrid)
+                blnATrouve = True
+            End If
 
         Next
 
@@ -199,7 +204,7 @@ Partial Module DataGrid1
             General.gintIdElementSelectionne = CInt(gvFrame2ParapheurFichiersEnAttente.GetFocusedRowCellValue("ID_LIGNE"))
             Dim strTexteStatusBar As String
 
-            If Not DataTableGrid Is Nothing AndAlso DataTableGrid.Rows.Count > 0 Then
+            If DirectCast(gcFrame2ParapheurFichiersEnAttente.DataSource, DataView).Table.Rows.Count > 0 Then
                 strTexteStatusBar = CStr(i) & " " & TurboDLL.General.Traduire("fichier(s) en attente d'être remis. ")
             Else
                 strTexteStatusBar = TurboDLL.General.Traduire("Aucun fichier en attente.")
@@ -231,6 +236,7 @@ Partial Module DataGrid1
             FormDecoupe.lblTitreAttente.Text = "Vérification des fichiers à découper"
             FormDecoupe.lblDescriptionTache.Text = "Traitement en cours ..."
             FormDecoupe.ShowDialog()
+            FormDecoupe.Dispose()
         End If
 
         ' SMR splitting is checked when either the maximum number of missives or the maximum file
@@ -241,6 +247,7 @@ Partial Module DataGrid1
                 FormSMR.lblTitreAttente.Text = "Vérification des fichiers à découper"
                 FormSMR.lblDescriptionTache.Text = "Traitement en cours ..."
                 FormSMR.ShowDialog()
+                FormSMR.Dispose()
             End If
         End If
 
