@@ -32,6 +32,8 @@ Partial Module DataGrid1
                 " AND DOMICILIATION_SOCIETE.DOS_CODEPAYS='FR'" & _
                 " AND DOS_TYPE <> '3'" & _
                 " ORDER BY DOMICILIATION_SOCIETE.DOS_INTITULE;"
+        Else
+            strSQL = strRequeteSQL
         End If
 
         DataTableGrid = BaseDeDonnees.RecupererDonneesBase(strSQL, AccesModules.ListeModule.ModuleSociete.BDD(), True, Nothing, -1, Nothing, Nothing)
@@ -302,6 +304,8 @@ Partial Module DataGrid1
                 "DOMICILIATION_SOCIETE.DOS_CODEPAYS, " & _
                 "NO_EMETTEUR.APPL_CODE FROM DOMICILIATION_SOCIETE LEFT JOIN NO_EMETTEUR ON DOMICILIATION_SOCIETE.DOS_CODE=NO_EMETTEUR.DOS_CODE" & _
                 " WHERE DOMICILIATION_SOCIETE.SOC_CODE = " & gintSocieteSelectionne & " AND DOMICILIATION_SOCIETE.DOS_DEVISE IS NOT NULL AND DOMICILIATION_SOCIETE.DOS_DEVISE<>'' AND (DOMICILIATION_SOCIETE.DOS_DEVISE<>'EUR' OR DOMICILIATION_SOCIETE.DOS_CODEPAYS<>'FR') ORDER BY DOMICILIATION_SOCIETE.DOS_INTITULE;"
+        Else
+            strSQL = strRequeteSQL
         End If
 
         DataTableGrid = BaseDeDonnees.RecupererDonneesBase(strSQL, AccesModules.ListeModule.ModuleSociete.BDD(), True, Nothing, -1, Nothing, Nothing)
