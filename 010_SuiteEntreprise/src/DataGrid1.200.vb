@@ -136,6 +136,7 @@ Partial Module DataGrid1
                         strColMontant = "VIR_MONTANT"
                 End Select
 
+                If DataViewGrid.Table IsNot Nothing Then
                 For Each row As System.Data.DataRow In DataViewGrid.Table.Rows
                     ' Detached and Deleted rows are skipped. Reading the current value of a
                     ' Deleted row throws DeletedRowInaccessibleException.
@@ -148,6 +149,7 @@ Partial Module DataGrid1
                         decMontantTotal += CDbl(row.Item(strColMontant))
                     End If
                 Next
+                End If
                 ' The button also stays off when the amounts cancel out. For example, 150 and -150
                 ' total 0. The total is a Double, so it is a floating-point sum.
                 If DataViewGrid.Table Is Nothing OrElse (DataViewGrid.Table IsNot Nothing AndAlso DataViewGrid.Table.Rows.Count = 0) OrElse decMontantTotal = 0 Then
@@ -451,10 +453,12 @@ EtApresTest:
                         ToolbarActiverBouton(Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiValider, objFicEnvoi.IsProfilAutoriseValidation(gstrNomUtilisateurProfilEnCours))
                         ToolbarActiverBouton(Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiRefuser, objFicEnvoi.IsProfilAutoriseValidation(gstrNomUtilisateurProfilEnCours))
                     Else
+                        ToolbarActiverBouton(Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiValiderRefuser, False)
                         ToolbarActiverBouton(Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiValider, False)
                         ToolbarActiverBouton(Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiRefuser, False)
                     End If
                 Else
+                    ToolbarActiverBouton(Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiValiderRefuser, False)
                     ToolbarActiverBouton(Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiValider, False)
                     ToolbarActiverBouton(Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiRefuser, False)
                 End If
@@ -551,16 +555,16 @@ EtApresTest:
                 End If
                 ' The mandate update letter is offered once either the old creditor ICS or the old
                 ' creditor name holds non-blank text.
-                If Trim(gvFrame2SDDGestionDesMandats.GetFocusedRowCellValue("OLD_CREDITOR_ICS").ToString) <> "" OrElse
-                    Trim(gvFrame2SDDGestionDesMandats.GetFocusedRowCellValue("OLD_CREDITOR_NAME").ToString) <> "" Then
+                If gvFrame2SDDGestionDesMandats IsNot Nothing AndAlso (Trim(Convert.ToString(gvFrame2SDDGestionDesMandats.GetFocusedRowCellValue("OLD_CREDITOR_ICS"))) <> "" OrElse
+                    Trim(Convert.ToString(gvFrame2SDDGestionDesMandats.GetFocusedRowCellValue("OLD_CREDITOR_NAME"))) <> "") Then
                     ToolbarActiverBouton(Toolbar1.bsiBarreDOutilEuroprelevementGestionDesMandatsApercuAvantImpressionLettreMAJMandat, True)
                 Else
                     ToolbarActiverBouton(Toolbar1.bsiBarreDOutilEuroprelevementGestionDesMandatsApercuAvantImpressionLettreMAJMandat, False)
                 End If
             Case ModuleSEPADebitDirectB2B.SDD_B2B_GESTION_DES_MANDATS
                 ' B2B mandates drive the same update-letter button as SDD mandates.
-                If Trim(gvFrame2SDD_B2BGestionDesMandats.GetFocusedRowCellValue("OLD_CREDITOR_ICS").ToString) <> "" OrElse
-                    Trim(gvFrame2SDD_B2BGestionDesMandats.GetFocusedRowCellValue("OLD_CREDITOR_NAME").ToString) <> "" Then
+                If Trim(Convert.ToString(gvFrame2SDD_B2BGestionDesMandats.GetFocusedRowCellValue("OLD_CREDITOR_ICS"))) <> "" OrElse
+                    Trim(Convert.ToString(gvFrame2SDD_B2BGestionDesMandats.GetFocusedRowCellValue("OLD_CREDITOR_NAME"))) <> "" Then
                     ToolbarActiverBouton(Toolbar1.bsiBarreDOutilEuroprelevementGestionDesMandatsApercuAvantImpressionLettreMAJMandat, True)
                 Else
                     ToolbarActiverBouton(Toolbar1.bsiBarreDOutilEuroprelevementGestionDesMandatsApercuAvantImpressionLettreMAJMandat, False)
