@@ -86,7 +86,7 @@ Partial Module DataGrid1
                 ' Slots 1 and 2 start as Nothing, which CInt and CDbl read as 0, so the first row
                 ' starts the count and total from zero. For example, rows of 100.50 and 49.50 give
                 ' a count of 2 and a total of 150.00.
-                monTextBox(2) = CDbl(monTextBox(2)) + CDbl(If(fieldMontant = vbNullString, 0, rowItem.Item(fieldMontant)))
+                monTextBox(2) = CDbl(monTextBox(2)) + CDbl(If(fieldMontant = vbNullString OrElse IsDBNull(rowItem.Item(fieldMontant)), 0, rowItem.Item(fieldMontant)))
 
             Next
 
@@ -193,7 +193,7 @@ Partial Module DataGrid1
         intCodeDossierSelectionneparUsr = gvFrame2ReleveTableauTreso.GetRowCellDisplayText(intLigneSelectionneeParUtilisateur, "DOS_CODE")
         blnDeselectionner = False
 
-        gvFrame2ReleveTableauTreso.OptionsSelection.MultiSelect = False
+        gvFrame2ReleveTableauTreso.OptionsSelection.MultiSelect = True
 
         For Each intLigneSelectionnee In gvFrame2ReleveTableauTreso.GetSelectedRows()
 
