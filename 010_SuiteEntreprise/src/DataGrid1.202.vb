@@ -356,8 +356,9 @@ Partial Module DataGrid1
             ModuleMT101.MT101_VIREMENT_EN_ATTENTE, ModuleSEPAmailRUBIS.SMR_EN_ATTENTE
                 dataview.Table.BeginLoadData()
                 dataview.Table.Clear()
-                ' For pending-payment nodes, only the selected rows are exported, with the sort
-                ' set on the sixth column, descending.
+                ' For pending-payment nodes, only the selected rows are exported. The sort set on
+                ' the sixth column, descending, orders the view only: the table returned keeps the
+                ' rows in the order they are selected, which is the order of the remittance file.
                 dataview.Sort = DirectCast(datView.DataSource, DataView).Table.Columns.Item(5).ColumnName & " DESC"
                 If datView.RowCount > 0 Then
                     For Each intRowHandle In datView.GetSelectedRows
@@ -489,6 +490,7 @@ Partial Module DataGrid1
 
         If ctlControle IsNot Nothing Then
             gcFrame2ATraiter.Controls.Remove(ctlControle)
+            ctlControle.Dispose()
         End If
 
         If blnAfficherAucunElements Then  '#1 - FB 11829
