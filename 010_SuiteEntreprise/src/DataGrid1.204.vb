@@ -1347,7 +1347,7 @@ Partial Module DataGrid1
                                     If gvFrame2ReleveFichiersAIntegrer.GetFocusedRowCellValue("COMMENTAIRE").ToString <> "" Then
                                         gfrmMainForm.tsmiGCFrame2IntegrerReleve.Enabled = False
                                     Else
-                                        gfrmMainForm.tsmiGCFrame2IntegrerReleve.Enabled = True
+                                        gfrmMainForm.tsmiGCFrame2IntegrerReleve.Enabled = Not (File.Exists(strCheminComplet) AndAlso UCase(New FileInfo(strCheminComplet).Extension) = ".EXS")
                                     End If
                                 End If
                             End If
@@ -1391,7 +1391,7 @@ Partial Module DataGrid1
                                     ' ECR_CODEOPE containing "Virement". InStr is 1-based, so 0
                                     ' means the text is absent. The DBNull and Nothing tests come
                                     ' first because AndAlso stops at the first False.
-                                    If gvFrame2ReleveEcritures.GetFocusedRowCellValue("ECR_CODEOPE") IsNot DBNull.Value AndAlso gvFrame2ReleveEcritures.GetFocusedRowCellValue("ECR_MONTANT_TRANSMIS") IsNot Nothing AndAlso CDec(gvFrame2ReleveEcritures.GetFocusedRowCellValue("ECR_MONTANT_TRANSMIS")) < 0 AndAlso InStr(gvFrame2ReleveEcritures.GetFocusedRowCellValue("ECR_CODEOPE"), "Virement") > 0 Then
+                                    If gvFrame2ReleveEcritures.GetFocusedRowCellValue("ECR_CODEOPE") IsNot DBNull.Value AndAlso gvFrame2ReleveEcritures.GetFocusedRowCellValue("ECR_MONTANT_TRANSMIS") IsNot Nothing AndAlso gvFrame2ReleveEcritures.GetFocusedRowCellValue("ECR_MONTANT_TRANSMIS") IsNot DBNull.Value AndAlso CDec(gvFrame2ReleveEcritures.GetFocusedRowCellValue("ECR_MONTANT_TRANSMIS")) < 0 AndAlso InStr(gvFrame2ReleveEcritures.GetFocusedRowCellValue("ECR_CODEOPE"), "Virement") > 0 Then
                                         gfrmMainForm.tsmiGCFrame2AjouterVirementDepuisEcriture.Visible = True
                                         gfrmMainForm.tsmiGCFrame2AjouterVirementDepuisEcriture.Enabled = True
                                     End If
