@@ -86,7 +86,7 @@ Partial Module DataGrid1
                     intNbLignes = BaseDeDonnees.ExecuterTransaction(lstRequetesUpdate.ToArray, AccesModules.ListeModule.ModuleSEPADebitDirect.BDD)
 
                     'Comfirmer un succes de l'opération par un message.
-                    If intNbLignes > 1 Then
+                    If intNbLignes > 0 Then
                         DevExpress.XtraEditors.XtraMessageBox.Show(intNbLignes & " " & Traduire("prélèvement(s) correctement supprimé(s) de la génération automatique. Ce(s) prélèvement(s) ainsi que les prélèvements antérieurs ne seront plus représentés."), Traduire("Prélèvements correctement supprimés"), Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
                     End If
 
@@ -209,19 +209,23 @@ Partial Module DataGrid1
         toUTF8 = New UTF8Encoding
         plainTextBytes = toUTF8.GetBytes(plainText)
         tripleDes = New TripleDESCryptoServiceProvider
-        encryptor = tripleDes.CreateEncryptor(byteCipherKey, byteInitVector)
-        objMemoryStream = New MemoryStream
-        objCryptoStream = New CryptoStream(objMemoryStream, encryptor, CryptoStreamMode.Write)
-        objCryptoStream.Write(plainTextBytes, 0, plainTextBytes.Length)
-        objCryptoStream.FlushFinalBlock()
+        Try
+            encryptor = tripleDes.CreateEncryptor(byteCipherKey, byteInitVector)
+            objMemoryStream = New MemoryStream
+            objCryptoStream = New CryptoStream(objMemoryStream, encryptor, CryptoStreamMode.Write)
+            objCryptoStream.Write(plainTextBytes, 0, plainTextBytes.Length)
+            objCryptoStream.FlushFinalBlock()
 
-        objMemoryStream.Position = 0
-        Dim cipherTextBytes(objMemoryStream.Length - 1) As Byte
-        objMemoryStream.Read(cipherTextBytes, 0, objMemoryStream.Length)
+            objMemoryStream.Position = 0
+            Dim cipherTextBytes(objMemoryStream.Length - 1) As Byte
+            objMemoryStream.Read(cipherTextBytes, 0, objMemoryStream.Length)
 
-        objCryptoStream.Close()
-
-        Return cipherTextBytes
+            Return cipherTextBytes
+        Finally
+            If objCryptoStream IsNot Nothing Then objCryptoStream.Close()
+            If encryptor IsNot Nothing Then encryptor.Dispose()
+            tripleDes.Clear()
+        End Try
 
     End Function
 
