@@ -173,9 +173,9 @@ Partial Module DataGrid1
         gvFrame2ReleveInfoCompl.CustomColumnSort, _
         gvFrame2ReleveReponsesAuxLcrEnAttente.CustomColumnSort
 
-        ' Tells the grid the comparison is done, so its own comparison is skipped. e.Result is
-        ' never set here, so each pair keeps the default result of 0 and compares as equal.
-        e.Handled = True
+        ' Leaves the comparison to the grid, so its own comparison orders each pair. e.Result is
+        ' never set here.
+        e.Handled = False
 
     End Sub
 
