@@ -119,7 +119,7 @@ Partial Module DataGrid1
 #Region "Evènements couleurs Relevé"
 
     Private Sub EvenementgvFrame2_RowStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs) _
-        Handles gvFrame2TransmissionJournalAction.RowStyle, gvFrame2ReleveEcritures.RowStyle, gvFrame2TresoRapprochementEcrRel.RowStyle, gvFrame2TresoRapprochementEcrPrev.RowStyle, gvFrame2TresorerieVirementsEquilibrage.RowStyle
+        Handles gvFrame2TransmissionJournalAction.RowStyle, gvFrame2ReleveEcritures.RowStyle, gvFrame2TresoRapprochementEcrRel.RowStyle, gvFrame2TresoRapprochementEcrPrev.RowStyle, gvFrame2TresorerieVirementsEquilibrage.RowStyle, gvFrame2TresorerieHistoriqueVirementEquilibrage.RowStyle
         If sender Is Nothing Then
             Exit Sub
         End If
@@ -278,8 +278,8 @@ Partial Module DataGrid1
                                     ' transfer.
                                     If drLigne.Item("OPE_AUTORISE").ToString.Contains("SCT") Then
                                         .Items.Add("Virement SEPA")
-                                        .Items.Add("V.S.O.T. (Vir. Trésorerie)")
-                                    ElseIf drLigne.Item("OPE_AUTORISE").ToString.Contains("GTVW") Then
+                                    End If
+                                    If drLigne.Item("OPE_AUTORISE").ToString.Contains("GTVW") Then
                                         .Items.Add("V.S.O.T. (Vir. Trésorerie)")
                                     End If
 

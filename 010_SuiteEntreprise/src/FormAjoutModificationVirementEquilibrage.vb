@@ -112,18 +112,14 @@ Public Class FormAjoutModificationVirementEquilibrage
                 Me.DataTableTypeOpe.Rows.Add(newDr)
             Else
                 Me.DataTableTypeOpe.Rows.Clear()
-                ' SCT takes precedence over GTVW and offers both types. GTVW alone offers only
-                ' V.S.O.T. "Virement normal" exists only in the initial list and is never re-added
-                ' here.
+                ' SCT offers the SEPA transfer and GTVW the V.S.O.T. "Virement normal" exists only
+                ' in the initial list and is never re-added here.
                 If dr("OPE_AUTORISE").ToString.Contains("SCT") = True Then
                     Dim newDr As DataRow = Me.DataTableTypeOpe.NewRow
                     newDr(0) = "Virement SEPA"
                     Me.DataTableTypeOpe.Rows.Add(newDr)
-
-                    newDr = Me.DataTableTypeOpe.NewRow
-                    newDr(0) = "V.S.O.T. (Vir. Trésorerie)"
-                    Me.DataTableTypeOpe.Rows.Add(newDr)
-                ElseIf dr("OPE_AUTORISE").ToString.Contains("GTVW") = True Then
+                End If
+                If dr("OPE_AUTORISE").ToString.Contains("GTVW") = True Then
                     Dim newDr As DataRow = Me.DataTableTypeOpe.NewRow
                     newDr(0) = "V.S.O.T. (Vir. Trésorerie)"
                     Me.DataTableTypeOpe.Rows.Add(newDr)
