@@ -27,6 +27,15 @@ Imports TurboDLL.AccesModules
 Imports DevExpress.Utils.Drawing
 Partial Module DataGrid1
     Friend WithEvents gvFrame2TresoreriePlacementExcedent As DevExpress.XtraGrid.Views.Grid.GridView
+    Private ReadOnly mdicFontsGroupeGras As New System.Collections.Generic.Dictionary(Of Font, Font)
+    Private Function RecupererFontGroupeGras(ByVal fntBase As Font) As Font
+        Dim fntGras As Font = Nothing
+        If Not mdicFontsGroupeGras.TryGetValue(fntBase, fntGras) Then
+            fntGras = New Font(fntBase, FontStyle.Bold)
+            mdicFontsGroupeGras.Add(fntBase, fntGras)
+        End If
+        Return fntGras
+    End Function
     Public Sub EvenementgvFrame2_CustomDrawGroupRow(ByVal sender As Object, ByVal e As RowObjectCustomDrawEventArgs) Handles gvFrame2TresoRapprochementEcrRel.CustomDrawGroupRow, gvFrame2TresoRapprochementEcrPrev.CustomDrawGroupRow, gvFrame2TresorerieVirementsEquilibrage.CustomDrawGroupRow, gvFrame2TresoreriePlacementExcedent.CustomDrawGroupRow
         ' Custom group text is drawn only while the selected module equals ModuleReleve's value.
         ' Under any other module the grids keep their default group text.
@@ -97,7 +106,7 @@ Partial Module DataGrid1
                                     groupInfo.GroupText = strText
                                     ' Only account groups are drawn bold. Operation groups keep
                                     ' the default font.
-                                    groupInfo.Appearance.Font = New Font(groupInfo.Appearance.Font, FontStyle.Bold)
+                                    groupInfo.Appearance.Font = RecupererFontGroupeGras(groupInfo.Appearance.Font)
                                 ElseIf groupInfo.Column.FieldName = "GROUPE_OPE" Then
                                     Dim intNbRowDetail As Integer
                                     Dim dblMontant As Decimal
@@ -170,7 +179,7 @@ Partial Module DataGrid1
                                     End If
 
                                     groupInfo.GroupText = strText
-                                    groupInfo.Appearance.Font = New Font(groupInfo.Appearance.Font, FontStyle.Bold)
+                                    groupInfo.Appearance.Font = RecupererFontGroupeGras(groupInfo.Appearance.Font)
                                 ElseIf groupInfo.Column.FieldName = "GROUPE_OPE" Then
                                     Dim intNbRowDetail As Integer
                                     Dim dblMontant As Decimal
@@ -214,15 +223,14 @@ Partial Module DataGrid1
                         ' read from it.
                         Dim level As Integer = gvFrame2TresorerieVirementsEquilibrage.GetDataRowHandleByGroupRowHandle(e.RowHandle)
                         If groupInfo.Column.FieldName = "ID_GROUPE" Then
-                            Dim strText As String = "Groupe :"
+                            Dim strText As String = ""
                             ' A null cell or a non-numeric ID throws here. The Catch leaves the
-                            ' "Groupe :" fallback in place.
+                            ' empty title in place.
                             Try
                                 strText = Trésorerie.GetIntituleGroupeDeCompte(CInt(gvFrame2TresorerieVirementsEquilibrage.GetRowCellValue(level, "ID_GROUPE").ToString()))
                             Catch ex As Exception
                             End Try
-                            ' The prefix is added again here, so the fallback text reads "Groupe :
-                            ' Groupe :".
+                            ' The prefix is added here, so the fallback text reads "Groupe :".
                             groupInfo.GroupText = "Groupe : " & strText.Trim
                         End If
                     ' This follows the same pattern as the equilibrage branch, reading from
@@ -231,7 +239,7 @@ Partial Module DataGrid1
                         Dim groupInfo As GridGroupRowInfo = CType(e.Info, GridGroupRowInfo)
                         Dim level As Integer = gvFrame2TresoreriePlacementExcedent.GetDataRowHandleByGroupRowHandle(e.RowHandle)
                         If groupInfo.Column.FieldName = "ID_GROUPE" Then
-                            Dim strText As String = "Groupe :"
+                            Dim strText As String = ""
                             Try
                                 strText = Trésorerie.GetIntituleGroupeDeCompte(CInt(gvFrame2TresoreriePlacementExcedent.GetRowCellValue(level, "ID_GROUPE").ToString()))
                             Catch ex As Exception
@@ -300,10 +308,8 @@ Partial Module DataGrid1
                             ' rows are summed.
                             If intIndex >= 0 Then
                                 drRowSelected = gvFrame2TresoRapprochementEcrPrev.GetDataRow(intIndex)
-                                ' A DBNull amount makes this cast throw. The Catch then abandons
-                                ' the rest of this block, so the two labels below keep their
-                                ' earlier text.
-                                dblSommeMontant = dblSommeMontant + CType(drRowSelected.Item("ECR_MONTANT_TRANSMIS"), System.Decimal)
+                                ' A null or unconvertible amount counts as 0.
+                                dblSommeMontant = dblSommeMontant + TransformeCDec(drRowSelected.Item("ECR_MONTANT_TRANSMIS"), 0)
                             End If
                         Next intIndex
                         Details.lbl_Tresorerie_Rapprochement_LibellePrev_Value.Text = "Sélection Multiple"
@@ -324,7 +330,7 @@ Partial Module DataGrid1
                         For Each intIndex In gvFrame2TresoRapprochementEcrRel.GetSelectedRows
                             If intIndex >= 0 Then
                                 drRowSelected = gvFrame2TresoRapprochementEcrRel.GetDataRow(intIndex)
-                                dblSommeMontant = dblSommeMontant + CType(drRowSelected.Item("ECR_MONTANT_TRANSMIS"), System.Decimal)
+                                dblSommeMontant = dblSommeMontant + TransformeCDec(drRowSelected.Item("ECR_MONTANT_TRANSMIS"), 0)
                             End If
                         Next intIndex
                         Details.lbl_Tresorerie_Rapprochement_LibelleRel_Value.Text = "Sélection Multiple"
