@@ -154,10 +154,10 @@ Partial Module DataGrid1
         'OUTPUT : Aucune
         Dim GrilleViewEnCours As GridView = TryCast(sender, GridView)
         DataGridModifierElementToucheEntrerEtDoubleClic(GrilleViewEnCours)
-        ' Runs after the guard in DataGridModifierElementToucheEntrerEtDoubleClic and does not
-        ' depend on it. A double-click on this node reaches the detail search even on an empty
-        ' grid or with no element selected.
-        If gstrNoeudSelectionne = ListeModule.ModuleReleve.REL_TABLEAU_DE_TRESORERIE Then
+        ' Runs only when the guard in DataGridModifierElementToucheEntrerEtDoubleClic was not met,
+        ' since that routine already runs the detail search otherwise. A double-click on this node
+        ' reaches the detail search even on an empty grid or with no element selected.
+        If gstrNoeudSelectionne = ListeModule.ModuleReleve.REL_TABLEAU_DE_TRESORERIE AndAlso Not (gintIdElementSelectionne <> -1 AndAlso Not IsNothing(GrilleViewEnCours) AndAlso GrilleViewEnCours.RowCount > 0) Then
             RechercheDetailREL_TABLEAU_DE_TRESORERIE()
         End If
         ' Only a double-click adds an attachment on the outbox; Enter does not. The button handler
