@@ -173,7 +173,7 @@ Partial Module DataGrid1
                 objMainGridSource = gvFrame2ReleveEcritures.DataSource
                 ' GetDataSourceRowIndex maps the view's row handle, after sorting and filtering,
                 ' to the index in the underlying DataView; -1 means no data row.
-                intSelectedRowMainGrid = gvFrame2ReleveEcritures.GetDataSourceRowIndex(gvFrame2ReleveEcritures.GetSelectedRows()(0))
+                intSelectedRowMainGrid = If(gvFrame2ReleveEcritures.GetSelectedRows().Length > 0, gvFrame2ReleveEcritures.GetDataSourceRowIndex(gvFrame2ReleveEcritures.GetSelectedRows()(0)), -1)
 
                 If intSelectedRowMainGrid > -1 Then
                     infEcr = objMainGridSource.Item(intSelectedRowMainGrid)
@@ -246,7 +246,7 @@ Partial Module DataGrid1
 
 
                     objMainGridSource = gvFrame3ReleveTableauTresoDetaille.DataSource
-                    intSelectedRowMainGrid = gvFrame3ReleveTableauTresoDetaille.GetDataSourceRowIndex(gvFrame3ReleveTableauTresoDetaille.GetSelectedRows()(0))
+                    intSelectedRowMainGrid = If(gvFrame3ReleveTableauTresoDetaille.GetSelectedRows().Length > 0, gvFrame3ReleveTableauTresoDetaille.GetDataSourceRowIndex(gvFrame3ReleveTableauTresoDetaille.GetSelectedRows()(0)), -1)
 
                     If intSelectedRowMainGrid > -1 Then
                         infEcr = objMainGridSource.Item(intSelectedRowMainGrid)
@@ -308,13 +308,17 @@ Partial Module DataGrid1
         If gstrNoeudSelectionne = ModuleReleve.REL_ECRITURES Then ' dans le noeud Relevés, l'action est lancée depuis la première grille
 
             Dim dtv As DataView = gvFrame2ReleveEcritures.DataSource
-            ' An empty grid shows a message instead of building a transfer.
-            If gvFrame2ReleveEcritures.RowCount = 0 Then
+            ' An empty grid or no selection shows a message instead of building a transfer.
+            If gvFrame2ReleveEcritures.RowCount = 0 OrElse gvFrame2ReleveEcritures.GetSelectedRows().Length = 0 Then
                 MsgBox("Pas d'écriture sélectionnée")
                 Return
             End If
 
             Dim intRowHandle As Integer = gvFrame2ReleveEcritures.GetDataSourceRowIndex(gvFrame2ReleveEcritures.GetSelectedRows()(0))
+            If intRowHandle < 0 Then
+                MsgBox("Pas d'écriture sélectionnée")
+                Return
+            End If
             Dim dst As DataRowView
             dst = dtv.Item(intRowHandle)
 
@@ -338,12 +342,16 @@ Partial Module DataGrid1
             If Trésorerie.FenetreRapprochementFocus = Trésorerie.FenetreRapprochement.EcriturePrevisionelle Then
 
                 dtv = gvFrame2TresoRapprochementEcrPrev.DataSource
-                If gvFrame2TresoRapprochementEcrPrev.RowCount = 0 Then
+                If gvFrame2TresoRapprochementEcrPrev.RowCount = 0 OrElse gvFrame2TresoRapprochementEcrPrev.GetSelectedRows().Length = 0 Then
                     MsgBox("Pas d'écriture sélectionnée")
                     Return
                 End If
 
                 Dim intRowHandle As Integer = gvFrame2TresoRapprochementEcrPrev.GetDataSourceRowIndex(gvFrame2TresoRapprochementEcrPrev.GetSelectedRows()(0))
+                If intRowHandle < 0 Then
+                    MsgBox("Pas d'écriture sélectionnée")
+                    Return
+                End If
                 Dim dst As System.Data.DataRowView
                 dst = dtv.Item(intRowHandle)
 
