@@ -23,7 +23,8 @@ Partial Module DataGrid1
             ' Si oui: Récupération de la ligne sous forme de dataset
             '---------------------------------------------------------------------------------
             Dim dv As DataView = gvFrame2ReleveEcritures.DataSource
-            Dim RowHande As Integer = gvFrame2ReleveEcritures.GetDataSourceRowIndex(gvFrame2ReleveEcritures.GetSelectedRows()(0))
+            Dim RowHande As Integer = -1
+            If gvFrame2ReleveEcritures.GetSelectedRows().Length > 0 Then RowHande = gvFrame2ReleveEcritures.GetDataSourceRowIndex(gvFrame2ReleveEcritures.GetSelectedRows()(0))
 
             ' Only a resolved data-source row is copied here, and that path returns. Otherwise
             ' execution falls through to the second REL_ECRITURES block further down.
@@ -93,7 +94,8 @@ Partial Module DataGrid1
             ' forecast is built from the focused cell of the table.
             If Details.gvFrame3ReleveTableauTresoDetaille.IsFocusedView Then
                 Dim dv As DataView = Details.gvFrame3ReleveTableauTresoDetaille.DataSource
-                Dim RowHande As Integer = Details.gvFrame3ReleveTableauTresoDetaille.GetDataSourceRowIndex(Details.gvFrame3ReleveTableauTresoDetaille.GetSelectedRows()(0))
+                Dim RowHande As Integer = -1
+                If Details.gvFrame3ReleveTableauTresoDetaille.GetSelectedRows().Length > 0 Then RowHande = Details.gvFrame3ReleveTableauTresoDetaille.GetDataSourceRowIndex(Details.gvFrame3ReleveTableauTresoDetaille.GetSelectedRows()(0))
 
                 If RowHande > -1 Then
                     Dim drv As DataRowView = dv.Item(RowHande)
@@ -198,9 +200,9 @@ Partial Module DataGrid1
         ' For REL_ECRITURES, this is reached only when the first block did not return.
         If gstrNoeudSelectionne = ModuleReleve.REL_ECRITURES Then
             Dim dv As DataView = gvFrame2ReleveEcritures.DataSource
-            If gvFrame2ReleveEcritures.RowCount() = 0 Then
+            If gvFrame2ReleveEcritures.RowCount() = 0 OrElse gvFrame2ReleveEcritures.GetSelectedRows().Length = 0 OrElse gvFrame2ReleveEcritures.GetDataSourceRowIndex(gvFrame2ReleveEcritures.GetSelectedRows()(0)) < 0 Then
                 Dim NewClsCreationEcriture As New ClsCreationEcriture("-1", "-1", Now, Now, "", ClsCreationEcriture.EnumTypeEcriture.Previsionnelle, 0, "", "", "", "", "")
-                ' An empty grid opens a blank dialog with no source row and no prefilled entry.
+                ' An empty grid, or one without a resolved selected row, opens a blank dialog with no source row and no prefilled entry.
                 Using FormCreerEcriture As New FormReleveCreerEcriture(False, Nothing, Nothing, False, Nothing, False, False, Nothing)
                     FormCreerEcriture.ShowDialog()
 
@@ -212,8 +214,9 @@ Partial Module DataGrid1
                 ' and transmitted amount. The source row itself is also handed to the dialog.
                 Dim NewClsCreationEcriture As New ClsCreationEcriture("-1", "-1", CDate(drv("ECR_DATEOPE")), CDate(drv("ECR_DATEVAL")), drv("ECR_CODEOPE").ToString, ClsCreationEcriture.EnumTypeEcriture.Previsionnelle, CDec(drv("ECR_MONTANT_TRANSMIS")), "", "", "", "", "")
                 Dim DuplicationEcriture = True
-                Dim FormCreerEcriture As New FormReleveCreerEcriture(False, drv.Row, Nothing, DuplicationEcriture, NewClsCreationEcriture, True, False, Nothing)
-                FormCreerEcriture.ShowDialog()
+                Using FormCreerEcriture As New FormReleveCreerEcriture(False, drv.Row, Nothing, DuplicationEcriture, NewClsCreationEcriture, True, False, Nothing)
+                    FormCreerEcriture.ShowDialog()
+                End Using
 
             End If
         ElseIf gstrNoeudSelectionne = ModuleTresorerie.TRESO_RAPPROCHEMENT Then
@@ -222,7 +225,7 @@ Partial Module DataGrid1
             If FenetreRapprochementFocus = FenetreRapprochement.EcriturePrevisionelle Then
                 dv = gvFrame2TresoRapprochementEcrPrev.DataSource
 
-                If gvFrame2TresoRapprochementEcrPrev.RowCount() = 0 Then
+                If gvFrame2TresoRapprochementEcrPrev.RowCount() = 0 OrElse gvFrame2TresoRapprochementEcrPrev.GetSelectedRows().Length = 0 OrElse gvFrame2TresoRapprochementEcrPrev.GetDataSourceRowIndex(gvFrame2TresoRapprochementEcrPrev.GetSelectedRows()(0)) < 0 Then
                     Dim NewClsCreationEcriture As New ClsCreationEcriture("-1", "-1", Now, Now, "", ClsCreationEcriture.EnumTypeEcriture.Previsionnelle, 0, "", "", "", "", "")
                     Using FormCreerEcriture As New FormReleveCreerEcriture(False, Nothing, Nothing, False, Nothing, False, False, Nothing)
                         FormCreerEcriture.ShowDialog()
@@ -233,14 +236,15 @@ Partial Module DataGrid1
                     Dim drv As DataRowView = dv.Item(RowHande)
                     Dim NewClsCreationEcriture As New ClsCreationEcriture("-1", "-1", CDate(drv("ECR_DATEOPE")), CDate(drv("ECR_DATEVAL")), drv("ECR_CODEOPE").ToString, ClsCreationEcriture.EnumTypeEcriture.Previsionnelle, CDec(drv("ECR_MONTANT_TRANSMIS")), "", "", "", "", "")
                     Dim DuplicationEcriture = True
-                    Dim FormCreerEcriture As New FormReleveCreerEcriture(False, drv.Row, Nothing, DuplicationEcriture, NewClsCreationEcriture, True, False, Nothing)
-                    FormCreerEcriture.ShowDialog()
+                    Using FormCreerEcriture As New FormReleveCreerEcriture(False, drv.Row, Nothing, DuplicationEcriture, NewClsCreationEcriture, True, False, Nothing)
+                        FormCreerEcriture.ShowDialog()
+                    End Using
                 End If
             Else
 
                 dv = gvFrame2TresoRapprochementEcrRel.DataSource
 
-                If gvFrame2TresoRapprochementEcrRel.RowCount() = 0 Then
+                If gvFrame2TresoRapprochementEcrRel.RowCount() = 0 OrElse gvFrame2TresoRapprochementEcrRel.GetSelectedRows().Length = 0 OrElse gvFrame2TresoRapprochementEcrRel.GetDataSourceRowIndex(gvFrame2TresoRapprochementEcrRel.GetSelectedRows()(0)) < 0 Then
                     Dim NewClsCreationEcriture As New ClsCreationEcriture("-1", "-1", Now, Now, "", ClsCreationEcriture.EnumTypeEcriture.Previsionnelle, 0, "", "", "", "", "")
                     Using FormCreerEcriture As New FormReleveCreerEcriture(False, Nothing, Nothing, False, Nothing, False, False, Nothing)
                         FormCreerEcriture.ShowDialog()
@@ -254,8 +258,9 @@ Partial Module DataGrid1
                     Dim DetailsEcr As String = GetCommentaireFromEcriture(CInt(drv("ECR_NUM")))
                     Dim NewClsCreationEcriture As New ClsCreationEcriture("-1", "-1", CDate(drv("ECR_DATEOPE")), CDate(drv("ECR_DATEVAL")), drv("ECR_CODEOPE").ToString, ClsCreationEcriture.EnumTypeEcriture.Previsionnelle, CDec(drv("ECR_MONTANT_TRANSMIS")), TurboDLL.General.TransformeCStr(drv("ECR_LIBELLE"), False, True), "", TurboDLL.General.TransformeCStr(drv("ECR_REF"), False, True), TurboDLL.General.TransformeCStr(drv("ECR_NUMPIECE"), False, True), DetailsEcr)
                     Dim DuplicationEcriture = True
-                    Dim FormCreerEcriture As New FormReleveCreerEcriture(False, drv.Row, Nothing, DuplicationEcriture, NewClsCreationEcriture, True, False, Nothing)
-                    FormCreerEcriture.ShowDialog()
+                    Using FormCreerEcriture As New FormReleveCreerEcriture(False, drv.Row, Nothing, DuplicationEcriture, NewClsCreationEcriture, True, False, Nothing)
+                        FormCreerEcriture.ShowDialog()
+                    End Using
                 End If
 
 
