@@ -192,7 +192,7 @@ Partial Module DataGrid1
         colSCTGroupeDeBenefFrame2GrilleBQE_NOM.OptionsColumn.ReadOnly = True
         colSCTGroupeDeBenefFrame2GrilleBQE_NOM.UnboundType = DevExpress.Data.UnboundColumnType.[String]
         colSCTGroupeDeBenefFrame2GrilleBQE_NOM.Visible = False
-        colSCTGroupeDeBenefFrame2GrilleBQE_NOM.VisibleIndex = 3
+        colSCTGroupeDeBenefFrame2GrilleBQE_NOM.VisibleIndex = -1
         colSCTGroupeDeBenefFrame2GrilleBQE_NOM.Width = 123
         '
         'colSCTGroupeDeBenefFrame2GrilleCT_MONTANT
