@@ -425,7 +425,7 @@ Partial Module DataGrid1
         colSCTGroupesFrame2GrilleCT_BQE_NOM.OptionsColumn.AllowEdit = False
         colSCTGroupesFrame2GrilleCT_BQE_NOM.UnboundType = DevExpress.Data.UnboundColumnType.String
         colSCTGroupesFrame2GrilleCT_BQE_NOM.Visible = False
-        colSCTGroupesFrame2GrilleCT_BQE_NOM.VisibleIndex = 3
+        colSCTGroupesFrame2GrilleCT_BQE_NOM.VisibleIndex = -1
         colSCTGroupesFrame2GrilleCT_BQE_NOM.Width = 93
 
         colSCTGroupesFrame2GrilleCT_BQE_BIC.Caption = "CT_BQE_BIC"
