@@ -219,7 +219,7 @@ Partial Module DataGrid1
         colSCTEncoursFrame2GrilleCT_RI.OptionsColumn.AllowEdit = False
         colSCTEncoursFrame2GrilleCT_RI.UnboundType = DevExpress.Data.UnboundColumnType.[String]
         colSCTEncoursFrame2GrilleCT_RI.Visible = True
-        colSCTEncoursFrame2GrilleCT_RI.VisibleIndex = 5
+        colSCTEncoursFrame2GrilleCT_RI.VisibleIndex = 6
         colSCTEncoursFrame2GrilleCT_RI.Width = 129
 
         '
