@@ -214,7 +214,7 @@ Partial Module DataGrid1
         colSCTHistoriqueFrame2GrilleRECT_BANQUE.OptionsColumn.ShowInCustomizationForm = False
         colSCTHistoriqueFrame2GrilleRECT_BANQUE.UnboundType = DevExpress.Data.UnboundColumnType.String
         colSCTHistoriqueFrame2GrilleRECT_BANQUE.Visible = False
-        colSCTHistoriqueFrame2GrilleRECT_BANQUE.VisibleIndex = 5
+        colSCTHistoriqueFrame2GrilleRECT_BANQUE.VisibleIndex = -1
         colSCTHistoriqueFrame2GrilleRECT_BANQUE.Width = 124
         '
         'colSCTHistoriqueFrame2GrilleDOS_INTITULE
