@@ -72,7 +72,7 @@ Partial Module DataGrid1
         gvFrame2SMREnAttente.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         ' Only columns in this list belong to the view. Their order here does not set display
         ' order; VisibleIndex does.
-        gvFrame2SMREnAttente.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {colSMREnAttenteFrame2GrilleDRE_NUM, colSMREnAttenteFrame2GrilleIMAGE, colSMREnAttenteFrame2GrilleDEST_CODE, colSMREnAttenteFrame2GrilleDRE_RS, colSMREnAttenteFrame2GrilleDRE_MONTANT, colSMREnAttenteFrame2GrillePIECE_JOINTE, colSMREnAttenteFrame2GrilleDRE_EXECUTION, colSMREnAttenteFrame2GrilleDRE_REF_ID, colSMREnAttenteFrame2GrilleDRE_QXBAN, colSMREnAttenteFrame2GrilleDRE_BQE_BIC, colSMREnAttenteFrame2GrilleDRE_REPERE, colSMREnAttenteFrame2GrilleDRE_RI, colSMREnAttenteFrame2GrilleDRE_DEST_REF, colSMREnAttenteFrame2GrilleDRE_LIBELLE, colSMREnAttenteFrame2GrilleID_PIECE_JOINTE, colSMREnAttenteFrame2GrilleDRE_EXPIRATION})
+        gvFrame2SMREnAttente.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {colSMREnAttenteFrame2GrilleDRE_NUM, colSMREnAttenteFrame2GrilleIMAGE, colSMREnAttenteFrame2GrilleDEST_CODE, colSMREnAttenteFrame2GrilleDRE_RS, colSMREnAttenteFrame2GrilleDRE_MONTANT, colSMREnAttenteFrame2GrillePIECE_JOINTE, colSMREnAttenteFrame2GrilleDRE_EXECUTION, colSMREnAttenteFrame2GrilleDRE_REF_ID, colSMREnAttenteFrame2GrilleDRE_AGENCE, colSMREnAttenteFrame2GrilleDRE_BQE_BIC, colSMREnAttenteFrame2GrilleDRE_QXBAN_FORMAT, colSMREnAttenteFrame2GrilleDRE_REPERE, colSMREnAttenteFrame2GrilleDRE_RI, colSMREnAttenteFrame2GrilleDRE_DEST_REF, colSMREnAttenteFrame2GrilleDRE_LIBELLE, colSMREnAttenteFrame2GrilleID_PIECE_JOINTE, colSMREnAttenteFrame2GrilleDRE_EXPIRATION})
         gvFrame2SMREnAttente.FocusRectStyle = DevExpress.XtraGrid.Views.Grid.DrawFocusRectStyle.RowFocus
         gvFrame2SMREnAttente.GridControl = gcFrame2SMREnAttente
         ' Column header ImageIndex values, such as 3 on the IMAGE column, index into this list.
@@ -365,7 +365,7 @@ Partial Module DataGrid1
         colSMREnAttenteFrame2GrilleDRE_EXPIRATION.OptionsColumn.AllowEdit = False
         colSMREnAttenteFrame2GrilleDRE_EXPIRATION.UnboundType = DevExpress.Data.UnboundColumnType.DateTime
         colSMREnAttenteFrame2GrilleDRE_EXPIRATION.Visible = True
-        colSMREnAttenteFrame2GrilleDRE_EXPIRATION.VisibleIndex = 8
+        colSMREnAttenteFrame2GrilleDRE_EXPIRATION.VisibleIndex = 13
         '	Ajout de toutes les grilles à leur tabPage
         gfrmMainForm.kpFrame2_SMR1.Controls.Add(gcFrame2SMREnAttente)
         CType(gcFrame2SMREnAttente, System.ComponentModel.ISupportInitialize).EndInit()
