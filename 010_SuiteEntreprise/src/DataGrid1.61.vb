@@ -388,7 +388,7 @@ Partial Module DataGrid1
         colSMRGeneAutoFrame2GrilleDRE_QXBAN.OptionsColumn.AllowEdit = False
         colSMRGeneAutoFrame2GrilleDRE_QXBAN.UnboundType = DevExpress.Data.UnboundColumnType.String
         colSMRGeneAutoFrame2GrilleDRE_QXBAN.Visible = True
-        colSMRGeneAutoFrame2GrilleDRE_QXBAN.VisibleIndex = 7
+        colSMRGeneAutoFrame2GrilleDRE_QXBAN.VisibleIndex = 6
         colSMRGeneAutoFrame2GrilleDRE_QXBAN.Width = 151
         '
         'colSMRGeneAutoFrame2GrilleID_DEST
