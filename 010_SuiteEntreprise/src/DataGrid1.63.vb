@@ -463,8 +463,8 @@ Partial Module DataGrid1
         colSMRGroupesFrame2GrilleDRE_BQE_NOM.UnboundType = DevExpress.Data.UnboundColumnType.String
         ' Starts hidden. Unlike the technical columns, it is not excluded from the
         ' customization form.
-        colSMRGroupesFrame2GrilleDRE_BQE_NOM.Visible = False
         colSMRGroupesFrame2GrilleDRE_BQE_NOM.VisibleIndex = 3
+        colSMRGroupesFrame2GrilleDRE_BQE_NOM.Visible = False
         colSMRGroupesFrame2GrilleDRE_BQE_NOM.Width = 93
         '
         'colSMRGroupesFrame2GrilleDRE_BQE_BIC
