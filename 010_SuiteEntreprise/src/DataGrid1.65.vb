@@ -187,7 +187,7 @@ Partial Module DataGrid1
         colSMREncoursFrame2GrilleDRE_RI.OptionsColumn.AllowEdit = False
         colSMREncoursFrame2GrilleDRE_RI.UnboundType = DevExpress.Data.UnboundColumnType.[String]
         colSMREncoursFrame2GrilleDRE_RI.Visible = True
-        colSMREncoursFrame2GrilleDRE_RI.VisibleIndex = 5
+        colSMREncoursFrame2GrilleDRE_RI.VisibleIndex = 6
         colSMREncoursFrame2GrilleDRE_RI.Width = 129
 
         ' The grid is added only after it is fully configured, and still inside SuspendLayout.
