@@ -246,7 +246,7 @@ Partial Module DataGrid1
         colSMRHistoriqueFrame2GrilleREDRE_ICQX.OptionsColumn.ShowInCustomizationForm = False
         colSMRHistoriqueFrame2GrilleREDRE_ICQX.UnboundType = DevExpress.Data.UnboundColumnType.String
         colSMRHistoriqueFrame2GrilleREDRE_ICQX.Visible = True
-        colSMRHistoriqueFrame2GrilleREDRE_ICQX.VisibleIndex = 8
+        colSMRHistoriqueFrame2GrilleREDRE_ICQX.VisibleIndex = 9
         colSMRHistoriqueFrame2GrilleREDRE_ICQX.Width = 170
 
         '-- Ajout du gridcontrol dans le tabmanager --'
