@@ -292,7 +292,7 @@ Partial Module DataGrid1
         colSDDEnAttenteFrame2GrilleDD_BQE_NOM.OptionsColumn.AllowEdit = False
         colSDDEnAttenteFrame2GrilleDD_BQE_NOM.UnboundType = DevExpress.Data.UnboundColumnType.[String]
         colSDDEnAttenteFrame2GrilleDD_BQE_NOM.Visible = False
-        colSDDEnAttenteFrame2GrilleDD_BQE_NOM.VisibleIndex = 5
+        colSDDEnAttenteFrame2GrilleDD_BQE_NOM.VisibleIndex = -1
         colSDDEnAttenteFrame2GrilleDD_BQE_NOM.Width = 98
         '
         'colDD_REF_ID

@@ -228,7 +228,7 @@ Partial Module DataGrid1
         colSDD_B2B_DestinatairesFrame2GrilleBQE_NOM.OptionsColumn.ReadOnly = True
         colSDD_B2B_DestinatairesFrame2GrilleBQE_NOM.UnboundType = DevExpress.Data.UnboundColumnType.String
         colSDD_B2B_DestinatairesFrame2GrilleBQE_NOM.Visible = False
-        colSDD_B2B_DestinatairesFrame2GrilleBQE_NOM.VisibleIndex = 5
+        colSDD_B2B_DestinatairesFrame2GrilleBQE_NOM.VisibleIndex = -1
         colSDD_B2B_DestinatairesFrame2GrilleBQE_NOM.Width = 144
         ' colSDD_B2B_DestinatairesFrame2GrilleDOB_AGENCE
         colSDD_B2B_DestinatairesFrame2GrilleDOB_AGENCE.Caption = "Libellé compte bancaire"
