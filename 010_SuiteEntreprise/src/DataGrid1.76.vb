@@ -358,8 +358,8 @@ Partial Module DataGrid1
         colSDDGroupeDeDestFrame2GrilleBQE_NOM.Name = "colSDDGroupeDeDestFrame2GrilleBQE_NOM"
         colSDDGroupeDeDestFrame2GrilleBQE_NOM.OptionsColumn.AllowEdit = False
         colSDDGroupeDeDestFrame2GrilleBQE_NOM.UnboundType = DevExpress.Data.UnboundColumnType.[String]
-        colSDDGroupeDeDestFrame2GrilleBQE_NOM.Visible = False
         colSDDGroupeDeDestFrame2GrilleBQE_NOM.VisibleIndex = 2
+        colSDDGroupeDeDestFrame2GrilleBQE_NOM.Visible = False
         colSDDGroupeDeDestFrame2GrilleBQE_NOM.Width = 93
         '
         'colSDDGroupeDeDestFrame2GrilleID_BANQUE
