@@ -440,7 +440,7 @@ Partial Module DataGrid1
         colSDDGeneAutoFrame2GrilleDD_BQE_NOM.OptionsColumn.AllowEdit = False
         colSDDGeneAutoFrame2GrilleDD_BQE_NOM.UnboundType = DevExpress.Data.UnboundColumnType.String
         colSDDGeneAutoFrame2GrilleDD_BQE_NOM.Visible = False
-        colSDDGeneAutoFrame2GrilleDD_BQE_NOM.VisibleIndex = 6
+        colSDDGeneAutoFrame2GrilleDD_BQE_NOM.VisibleIndex = -1
         colSDDGeneAutoFrame2GrilleDD_BQE_NOM.Width = 65
 
         colSDDGeneAutoFrame2GrilleDD_DEST_CODEPAYS.Caption = "DD_DEST_CODEPAYS"
