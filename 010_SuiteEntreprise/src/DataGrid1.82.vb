@@ -144,8 +144,8 @@ Partial Module DataGrid1
         colSDDHistoriqueFrame2GrilleREDD_CREATION.OptionsColumn.AllowEdit = False
         colSDDHistoriqueFrame2GrilleREDD_CREATION.UnboundType = DevExpress.Data.UnboundColumnType.DateTime
         colSDDHistoriqueFrame2GrilleREDD_CREATION.Visible = True
-        ' The visible indexes run 0 to 8 across all columns. Keep them unique and gap-free
-        ' when adding or moving columns.
+        ' The shown columns use visible indexes 0 to 8, and hidden columns use -1. Keep the
+        ' indexes unique when adding or moving columns.
         colSDDHistoriqueFrame2GrilleREDD_CREATION.VisibleIndex = 0
         colSDDHistoriqueFrame2GrilleREDD_CREATION.Width = 105
 
@@ -218,7 +218,7 @@ Partial Module DataGrid1
         colSDDHistoriqueFrame2GrilleREDD_BANQUE.OptionsColumn.ShowInCustomizationForm = False
         colSDDHistoriqueFrame2GrilleREDD_BANQUE.UnboundType = DevExpress.Data.UnboundColumnType.String
         colSDDHistoriqueFrame2GrilleREDD_BANQUE.Visible = False
-        colSDDHistoriqueFrame2GrilleREDD_BANQUE.VisibleIndex = 5
+        colSDDHistoriqueFrame2GrilleREDD_BANQUE.VisibleIndex = -1
         colSDDHistoriqueFrame2GrilleREDD_BANQUE.Width = 113
 
         colSDDHistoriqueFrame2GrilleDOS_INTITULE.Caption = "Compte bancaire"
