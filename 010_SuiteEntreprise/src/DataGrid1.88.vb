@@ -335,6 +335,7 @@ Partial Module DataGrid1
         CType(RIICBSDD_B2B_DestinatairesFrame2Grille_IMAGE, System.ComponentModel.ISupportInitialize).EndInit()
         CType(RIICBFrame2SDD_B2B_DestinatairesTendance, System.ComponentModel.ISupportInitialize).EndInit()
         CType(RIICBFrame2SDD_B2B_Destinataires_RAPPORT, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(RIICBSDD_B2BDestinatairesFrame2Grille_ETAT_MANDAT, System.ComponentModel.ISupportInitialize).EndInit()
         ' Passing True performs the pending layout at once, so the docked grid fills the panel
         ' straight away.
         gfrmMainForm.kpFrame2_B2B2.ResumeLayout(True)
