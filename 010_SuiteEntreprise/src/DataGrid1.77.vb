@@ -470,7 +470,7 @@ Partial Module DataGrid1
         colSDDGeneAutoFrame2GrilleDD_RI.OptionsColumn.ReadOnly = True
         colSDDGeneAutoFrame2GrilleDD_RI.UnboundType = DevExpress.Data.UnboundColumnType.String
         colSDDGeneAutoFrame2GrilleDD_RI.Visible = True
-        colSDDGeneAutoFrame2GrilleDD_RI.VisibleIndex = 8
+        colSDDGeneAutoFrame2GrilleDD_RI.VisibleIndex = 6
         colSDDGeneAutoFrame2GrilleDD_RI.Width = 117
 
         colSDDGeneAutoFrame2GrilleDD_BQE_BIC.Caption = "DD_BQE_BIC"

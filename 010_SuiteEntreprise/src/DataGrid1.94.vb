@@ -530,7 +530,7 @@ Partial Module DataGrid1
         colSDD_B2BGeneAutoFrame2GrilleDD_RI.UnboundType = DevExpress.Data.UnboundColumnType.String
 
         colSDD_B2BGeneAutoFrame2GrilleDD_RI.Visible = True
-        colSDD_B2BGeneAutoFrame2GrilleDD_RI.VisibleIndex = 8
+        colSDD_B2BGeneAutoFrame2GrilleDD_RI.VisibleIndex = 6
         colSDD_B2BGeneAutoFrame2GrilleDD_RI.Width = 117
         '
         'colSDD_B2BGeneAutoFrame2GrilleDD_BQE_BIC
