@@ -470,7 +470,7 @@ Module DataGrid1
         colSDDGroupesFrame2GrilleDD_BQE_NOM.OptionsColumn.AllowEdit = False
         colSDDGroupesFrame2GrilleDD_BQE_NOM.UnboundType = DevExpress.Data.UnboundColumnType.[String]
         colSDDGroupesFrame2GrilleDD_BQE_NOM.Visible = False
-        colSDDGroupesFrame2GrilleDD_BQE_NOM.VisibleIndex = 3
+        colSDDGroupesFrame2GrilleDD_BQE_NOM.VisibleIndex = -1
         colSDDGroupesFrame2GrilleDD_BQE_NOM.Width = 65
         '
         'colSDDGroupesFrame2GrilleDD_BQE_BIC

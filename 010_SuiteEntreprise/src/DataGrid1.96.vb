@@ -494,7 +494,7 @@ Module DataGrid1
         colSDD_B2BGroupesFrame2GrilleDD_BQE_NOM.OptionsColumn.AllowEdit = False
         colSDD_B2BGroupesFrame2GrilleDD_BQE_NOM.UnboundType = DevExpress.Data.UnboundColumnType.[String]
         colSDD_B2BGroupesFrame2GrilleDD_BQE_NOM.Visible = False
-        colSDD_B2BGroupesFrame2GrilleDD_BQE_NOM.VisibleIndex = 3
+        colSDD_B2BGroupesFrame2GrilleDD_BQE_NOM.VisibleIndex = -1
         colSDD_B2BGroupesFrame2GrilleDD_BQE_NOM.Width = 65
         '
         'colSDD_B2BGroupesFrame2GrilleDD_BQE_BIC
