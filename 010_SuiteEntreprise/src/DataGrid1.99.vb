@@ -182,7 +182,7 @@ Partial Module DataGrid1
         colSDD_B2BHistoriqueFrame2GrilleREDD_BANQUE.OptionsColumn.ShowInCustomizationForm = False
         colSDD_B2BHistoriqueFrame2GrilleREDD_BANQUE.UnboundType = DevExpress.Data.UnboundColumnType.[String]
         colSDD_B2BHistoriqueFrame2GrilleREDD_BANQUE.Visible = False
-        colSDD_B2BHistoriqueFrame2GrilleREDD_BANQUE.VisibleIndex = 5
+        colSDD_B2BHistoriqueFrame2GrilleREDD_BANQUE.VisibleIndex = -1
         colSDD_B2BHistoriqueFrame2GrilleREDD_BANQUE.Width = 113
         'colSDD_B2BHistoriqueFrame2GrilleDOS_INTITULE
         colSDD_B2BHistoriqueFrame2GrilleDOS_INTITULE.Caption = "Compte bancaire"
