@@ -25,6 +25,13 @@ Partial Module DebitDirect
             .PmtId.InstrId = Now.ToFileTimeUtc & "-" & intCompteurSDD.ToString
             .PmtId.EndToEndId = CStr(objRow("DD_REF_ID"))
 
+            If objRow("DD_MANDAT_DATE_SIGN") Is DBNull.Value Then
+                Throw New Exception("Le mandat '" & TurboDLL.General.TransformeCStr(objRow("DD_MANDAT_REF"), False, True) & "' n'a pas de date de signature.")
+            End If
+            If CBool(objRow("DD_MIGRATION")) AndAlso Not IsNothing(strMsgAnnulerSiMigration) Then
+                Throw New Exception(strMsgAnnulerSiMigration)
+            End If
+
             ' Any state other than 0 to 3 skips this block, so MANDAT_FIRST and
             ' MANDAT_LAST_DATE_USE are left unchanged.
             Select Case intEtatDuMandat
@@ -62,8 +69,8 @@ Partial Module DebitDirect
             End Select
 
             With .DrctDbtTx.MndtRltdInf
-                ' This throws only after the mandate status update and history rows above have
-                ' already been written for this row.
+                ' This is already checked before the mandate status update and history rows
+                ' above are written for this row.
                 If objRow("DD_MANDAT_DATE_SIGN") Is DBNull.Value Then
                     Throw New Exception("Le mandat '" & TurboDLL.General.TransformeCStr(objRow("DD_MANDAT_REF"), False, True) & "' n'a pas de date de signature.")
                 Else
