@@ -82,9 +82,9 @@ Partial Module DebitDirect
     Dim strDateFinTPIni As String
     strDateFinTPIni = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(TurboDLL.GestionDesFichiersIni.gstrPathBPEuroIni).LireINI("GENERAL", "DateFinMigration", "01/02/2017")
 
-    ' Letters are offered only before the deadline read from the INI file, parsed with CDate in
-    ' the current culture.
-    If System.DateTime.Now < CDate(strDateFinTPIni) Then
+    ' Letters are offered only before the deadline read from the INI file, parsed as a day-first
+    ' date whatever the current culture.
+    If System.DateTime.Now < Date.Parse(strDateFinTPIni, System.Globalization.CultureInfo.GetCultureInfo("fr-FR")) Then
 
       Dim oDataRow As DataRow = BaseDeDonnees.RecupererDonneesDataRow(String.Concat("SELECT TOP 1 ID_MANDAT FROM MANDAT WHERE MIGRATION = True AND DATE_CREATION > ", TurboDLL.General.FormaterDate(gdtDebutConversion, True)), ListeModule.ModuleSEPADebitDirect.BDD(), Nothing, True, -1, Nothing, Nothing)
 

@@ -28,10 +28,10 @@ Partial Module DebitDirect
         Dim intIdNouvMandat As Integer = -1
         Dim bEcrasementLimiteDeMandat = False
         Dim intNbMandat = 0
-        ' CDate reads this text with the current culture, so the INI value and its default must
-        ' use the day/month order of the machine's regional settings.
+        ' The INI value and its default are read as a day-first date whatever the current
+        ' culture.
         Dim dateSignature As Date =
-            CDate(General.GBPEuroIni.LireINI("General", "DateFinMigration", "01/02/2017"))
+            Date.Parse(General.GBPEuroIni.LireINI("General", "DateFinMigration", "01/02/2017"), System.Globalization.CultureInfo.GetCultureInfo("fr-FR"))
 
         ' Dans cette liste on aura le nom des différents groupes associés (pour la migration avec groupe uniquement)
         Dim lstLibelleGroupe As New List(Of String)

@@ -54,7 +54,7 @@ Public Module ModuleMain
             GblnNewMethodeAmendement = GBPEuroIni.LireINI("GENERAL", "NEWAMENDEMENT", "FALSE")
 
             gblnDebug = gFichierIni.LireINI("Convertisseur", "Debug", "False")
-            gDateFinMigration = gFichierIni.LireINI("General", "DateFinMigration", "01/02/2017")
+            gDateFinMigration = Date.Parse(gFichierIni.LireINI("General", "DateFinMigration", "01/02/2017"), System.Globalization.CultureInfo.GetCultureInfo("fr-FR"))
             gblnBloquerCreationMandats = gFichierIni.LireINI("GENERAL", "BloquerCreationMandats", "False")
             gblnSupprimerExtensionFichierCree = gFichierIni.LireINI("GENERAL", "SupprimerExtensionFichierCree", "False")
             gblnRapprocherRUMUniquementAvecCompteBancaire = gFichierIni.LireINI("GENERAL", "RapprocherRUMAvecComptesBancaire", "False")
