@@ -227,8 +227,8 @@ Partial Module DebitDirect
 
             ' A single transaction covers the whole recipient loop; the SOCIETE_DESTINATAIRE
             ' inserts are only queued with AddRequeteTransaction and reach the base at
-            ' CommitTransaction, and every Exit Function inside the loop returns before that
-            ' commit.
+            ' CommitTransaction, which a failed recipient or domiciliation conversion also runs
+            ' before it leaves the function.
             BaseDeDonnees.OuvrirTransaction(TurboDLL.AccesModules.ListeModule.ModuleSEPADebitDirect.BDD())
 
 
@@ -270,6 +270,8 @@ Partial Module DebitDirect
                     AlerteAfficherMessage(51161, intDestinataire_NOUVEAU_NumeroDuDestinataire.ToString)
                     intDESTINATAIREsErrone = intDESTINATAIREsErrone + 1
                     ConvertirSEPADESTINATAIREs = False
+                    BaseDeDonnees.ConnexionLiberrerElements(TurboDLL.General.gintIdUtilisateur, True)
+                    BaseDeDonnees.CommitTransaction(TurboDLL.AccesModules.ListeModule.ModuleSEPADebitDirect.BDD())
                     Exit Function
                 End If
 
@@ -512,6 +514,8 @@ Partial Module DebitDirect
                                                 ' Conversion des domiciliations 
                                                 If intNewCodeDomiciliationCourante = -1 Then
                                                     ConvertirSEPADESTINATAIREs = False
+                                                    BaseDeDonnees.ConnexionLiberrerElements(TurboDLL.General.gintIdUtilisateur, True)
+                                                    BaseDeDonnees.CommitTransaction(TurboDLL.AccesModules.ListeModule.ModuleSEPADebitDirect.BDD())
                                                     Exit Function
                                                 End If
 
