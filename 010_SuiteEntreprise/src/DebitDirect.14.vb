@@ -79,10 +79,6 @@ Partial Module DebitDirect
             '***CHAINE-FF-550 : si la requete ne porte pas sue une association déjà en base, elle est généree sinon rien n'est fait****************
             If gListeAssociationsDomiciliationDestinataire.Contains(strAssociationDestinataireCompte) = False Then
 
-                ' The key is recorded before the INSERT is queued. If queuing then fails, later
-                ' rows with the same link still skip the INSERT.
-                gListeAssociationsDomiciliationDestinataire.Add(strAssociationDestinataireCompte)
-
                 'CHAINE-FF-430 : verification de la reussite de l'ajout
                 If Not BaseDeDonnees.AddRequeteTransaction(strSql, AccesModules.ListeModule.ModuleSEPADebitDirect.BDD(), True, "", Nothing, Nothing) Then
                     '   Si l'enregistrement n'a pas fonctionné, afficher un message dans le compte rendu et passer à l'enregistrement suivant
@@ -93,6 +89,10 @@ Partial Module DebitDirect
                     ' with the same key is not found by FindRows.
                     Return (0)
                 End If
+
+                ' The key is recorded once the INSERT is queued, so later rows with the same link
+                ' skip the INSERT.
+                gListeAssociationsDomiciliationDestinataire.Add(strAssociationDestinataireCompte)
 
             End If
             '****************************************************************************************************************************************
@@ -187,7 +187,7 @@ Partial Module DebitDirect
                             "DEST_FIN_AVP, DEST_TOP_DATE, ID_MANDAT) " & _
                             "VALUES ( " & intIdDEST & ", " & intIdCompte & ", " & _
                              SEPARecupererDonneesLigne(objReperes, intI, "DEST_REPERE").ToString & _
-                            ", " & SEPARecupererDonneesLigne(objReperes, intI, "DEST_MONTANT").ToString & _
+                            ", " & If(SEPARecupererDonneesLigne(objReperes, intI, "DEST_MONTANT").ToString = "", "NULL", SEPARecupererDonneesLigne(objReperes, intI, "DEST_MONTANT").ToString) & _
                             ", 'EUR', "
 
                     '   Le libellé du repère peut être null
@@ -305,11 +305,12 @@ Partial Module DebitDirect
                 Else
                     strRetour = FormaterDate(CDate(objRowTemp(intLigne).Item(strItem).ToString), False)
                 End If
-            ElseIf objRowTemp(intLigne).Row.Table.Columns(strItem).DataType.FullName = "System.Integer" Or _
+            ElseIf objRowTemp(intLigne).Row.Table.Columns(strItem).DataType.FullName = "System.Int16" Or _
                     objRowTemp(intLigne).Row.Table.Columns(strItem).DataType.FullName = "System.Int32" Or _
                     objRowTemp(intLigne).Row.Table.Columns(strItem).DataType.FullName = "System.Int64" Or _
                     objRowTemp(intLigne).Row.Table.Columns(strItem).DataType.FullName = "System.Decimal" Or _
-                    objRowTemp(intLigne).Row.Table.Columns(strItem).DataType.FullName = "System.Short" Then
+                    objRowTemp(intLigne).Row.Table.Columns(strItem).DataType.FullName = "System.Byte" Or _
+                    objRowTemp(intLigne).Row.Table.Columns(strItem).DataType.FullName = "System.Single" Then
 
                 If objRowTemp(intLigne).Item(strItem) Is DBNull.Value Then
                     Return ""
@@ -375,11 +376,12 @@ Partial Module DebitDirect
                 Else
                     strRetour = FormaterDate(CDate(objRowTemp(intLigne).Item(strItem).ToString), False)
                 End If
-            ElseIf objRowTemp(intLigne).Table.Columns(strItem).DataType.FullName = "System.Integer" Or _
+            ElseIf objRowTemp(intLigne).Table.Columns(strItem).DataType.FullName = "System.Int16" Or _
                     objRowTemp(intLigne).Table.Columns(strItem).DataType.FullName = "System.Int32" Or _
                     objRowTemp(intLigne).Table.Columns(strItem).DataType.FullName = "System.Int64" Or _
                     objRowTemp(intLigne).Table.Columns(strItem).DataType.FullName = "System.Decimal" Or _
-                    objRowTemp(intLigne).Table.Columns(strItem).DataType.FullName = "System.Short" Then
+                    objRowTemp(intLigne).Table.Columns(strItem).DataType.FullName = "System.Byte" Or _
+                    objRowTemp(intLigne).Table.Columns(strItem).DataType.FullName = "System.Single" Then
 
                 If objRowTemp(intLigne).Item(strItem) Is DBNull.Value Then
                     Return ""
@@ -437,11 +439,12 @@ Partial Module DebitDirect
                 Else
                     strRetour = FormaterDate(CDate(objTableTemp.Rows(intLigne).Item(strItem).ToString), False)
                 End If
-            ElseIf objTableTemp.Columns(strItem).DataType.FullName = "System.Integer" Or _
+            ElseIf objTableTemp.Columns(strItem).DataType.FullName = "System.Int16" Or _
                     objTableTemp.Columns(strItem).DataType.FullName = "System.Int32" Or _
                     objTableTemp.Columns(strItem).DataType.FullName = "System.Int64" Or _
                     objTableTemp.Columns(strItem).DataType.FullName = "System.Decimal" Or _
-                    objTableTemp.Columns(strItem).DataType.FullName = "System.Short" Then
+                    objTableTemp.Columns(strItem).DataType.FullName = "System.Byte" Or _
+                    objTableTemp.Columns(strItem).DataType.FullName = "System.Single" Then
                 If objTableTemp.Rows(intLigne).Item(strItem) Is DBNull.Value Then
                     Return ""
                 Else
@@ -499,11 +502,12 @@ Partial Module DebitDirect
                 Else
                     strRetour = FormaterDate(CDate(LigneTemps(strItem).ToString), False)
                 End If
-            ElseIf LigneTemps(strItem).GetType.FullName = "System.Integer" Or _
+            ElseIf LigneTemps(strItem).GetType.FullName = "System.Int16" Or _
                     LigneTemps(strItem).GetType.FullName = "System.Int32" Or _
                     LigneTemps(strItem).GetType.FullName = "System.Int64" Or _
                     LigneTemps(strItem).GetType.FullName = "System.Decimal" Or _
-                    LigneTemps(strItem).GetType.FullName = "System.Short" Then
+                    LigneTemps(strItem).GetType.FullName = "System.Byte" Or _
+                    LigneTemps(strItem).GetType.FullName = "System.Single" Then
 
                 If LigneTemps(strItem) Is DBNull.Value Then
                     Return ""

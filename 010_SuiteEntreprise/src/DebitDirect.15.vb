@@ -53,7 +53,7 @@ Partial Module DebitDirect
                 End If
 
 
-            ElseIf LigneTemps.Item(strItem).GetType().FullName = "System.Integer" Or LigneTemps.Item(strItem).GetType().FullName = "System.Int32" Or LigneTemps.Item(strItem).GetType().FullName = "System.Int64" Or LigneTemps.Item(strItem).GetType().FullName = "System.Decimal" Or LigneTemps.Item(strItem).GetType().FullName = "System.Short" Then   'Entier / Long / évalué / boolean
+            ElseIf LigneTemps.Item(strItem).GetType().FullName = "System.Int16" Or LigneTemps.Item(strItem).GetType().FullName = "System.Int32" Or LigneTemps.Item(strItem).GetType().FullName = "System.Int64" Or LigneTemps.Item(strItem).GetType().FullName = "System.Decimal" Or LigneTemps.Item(strItem).GetType().FullName = "System.Byte" Or LigneTemps.Item(strItem).GetType().FullName = "System.Single" Then   'Entier / Long / évalué / boolean
                 If LigneTemps.Item(strItem) Is System.DBNull.Value Then
                     Return ""
                 Else
