@@ -100,6 +100,8 @@ Partial Module DebitDirect
 
                 If (Not Integer.TryParse(strLastIncrementConversionInterne, gIntDernierIncrementMandatConversionAuto)) Then
                     gIntIncrementMandatConversionInterne = 0
+                Else
+                    gIntIncrementMandatConversionInterne = gIntDernierIncrementMandatConversionAuto
                 End If
             Else
                 ' On first use the INCREMENT_CONVERSION_AUTO row is created with '1'.
@@ -181,6 +183,7 @@ Partial Module DebitDirect
         SDDRecupererParametrageConversionInterne(False)
         ' CBool accepts the cached "True"/"False" text.
         If CBool(gstrReferenceMandatPersonnalisee) AndAlso _
+            gParametresGenerationRUMConversionInterne IsNot Nothing AndAlso _
             gParametresGenerationRUMConversionInterne.ReglesCreationCI.Count > 0 Then
 
             For Each objRegleCI As RegleCreationCI In gParametresGenerationRUMConversionInterne.ReglesCreationCI
