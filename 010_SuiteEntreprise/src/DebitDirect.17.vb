@@ -110,35 +110,35 @@ Partial Module DebitDirect
         If Not TurboDLL.General.IsEmpty(Recherche.teselectionEuroPrel_B2BGestionDesMandatsReferenceMandatMin.EditValue, True) Then
             If Not strStringFiltre Is Nothing Then strStringFiltre += " AND "
 
-            strStringFiltre += "MANDAT_REF >= '" + Recherche.teselectionEuroPrel_B2BGestionDesMandatsReferenceMandatMin.EditValue.ToString + "'"
+            strStringFiltre += "MANDAT_REF >= '" + Recherche.teselectionEuroPrel_B2BGestionDesMandatsReferenceMandatMin.EditValue.ToString.Replace("'", "''") + "'"
         End If
         If Not TurboDLL.General.IsEmpty(Recherche.teselectionEuroPrel_B2BGestionDesMandatsReferenceMandatMax.EditValue, True) Then
             If Not strStringFiltre Is Nothing Then strStringFiltre += " AND "
 
-            strStringFiltre += "MANDAT_REF <= '" + Recherche.teselectionEuroPrel_B2BGestionDesMandatsReferenceMandatMax.EditValue.ToString + "'"
+            strStringFiltre += "MANDAT_REF <= '" + Recherche.teselectionEuroPrel_B2BGestionDesMandatsReferenceMandatMax.EditValue.ToString.Replace("'", "''") + "'"
         End If
 
         If Not TurboDLL.General.IsEmpty(Recherche.teselectionEuroPrel_B2BGestionDesMandatsCodeDestMin.EditValue, True) Then
             If Not strStringFiltre Is Nothing Then strStringFiltre += " AND "
 
-            strStringFiltre += "DEST_CODE >= '" + Recherche.teselectionEuroPrel_B2BGestionDesMandatsCodeDestMin.EditValue.ToString + "'"
+            strStringFiltre += "DEST_CODE >= '" + Recherche.teselectionEuroPrel_B2BGestionDesMandatsCodeDestMin.EditValue.ToString.Replace("'", "''") + "'"
         End If
         If Not TurboDLL.General.IsEmpty(Recherche.teselectionEuroPrel_B2BGestionDesMandatsCodeDestMax.EditValue, True) Then
             If Not strStringFiltre Is Nothing Then strStringFiltre += " AND "
 
-            strStringFiltre += "DEST_CODE <= '" + Recherche.teselectionEuroPrel_B2BGestionDesMandatsCodeDestMax.EditValue.ToString + "'"
+            strStringFiltre += "DEST_CODE <= '" + Recherche.teselectionEuroPrel_B2BGestionDesMandatsCodeDestMax.EditValue.ToString.Replace("'", "''") + "'"
         End If
 
         If Not TurboDLL.General.IsEmpty(Recherche.teselectionEuroPrel_B2BGestionDesMandatsNomDestMin.EditValue, True) Then
             If Not strStringFiltre Is Nothing Then strStringFiltre += " AND "
 
-            strStringFiltre += "DEST_RS >= '" + Recherche.teselectionEuroPrel_B2BGestionDesMandatsNomDestMin.EditValue.ToString + "'"
+            strStringFiltre += "DEST_RS >= '" + Recherche.teselectionEuroPrel_B2BGestionDesMandatsNomDestMin.EditValue.ToString.Replace("'", "''") + "'"
         End If
 
         If Not TurboDLL.General.IsEmpty(Recherche.teselectionEuroPrel_B2BGestionDesMandatsNomDestMax.EditValue, True) Then
             If Not strStringFiltre Is Nothing Then strStringFiltre += " AND "
 
-            strStringFiltre += "DEST_RS <= '" + Recherche.teselectionEuroPrel_B2BGestionDesMandatsNomDestMax.EditValue.ToString + "'"
+            strStringFiltre += "DEST_RS <= '" + Recherche.teselectionEuroPrel_B2BGestionDesMandatsNomDestMax.EditValue.ToString.Replace("'", "''") + "'"
         End If
 
         blnFiltreActif = False
