@@ -241,6 +241,7 @@ Partial Module DebitDirect
                     ' On peut quitter la boucle Do
                 End Using
             Catch ex As Exception
+                blnBoucleJusquaCheminCorrect = False
                 ' Afficher boîte de dialogue pour savevoir le chemin où sauvegarder le RTF résultant.
                 With New SaveFileDialog
                     .Filter = "Fichiers RTF|*.RTF"
@@ -252,6 +253,8 @@ Partial Module DebitDirect
                     .OverwritePrompt = True
                     If .ShowDialog() = DialogResult.OK Then
                         strCheminRTFAEcrire = .FileName
+                    Else
+                        Exit Sub
                     End If
                 End With
             End Try
