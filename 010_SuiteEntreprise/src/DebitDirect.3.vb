@@ -154,7 +154,7 @@ Partial Module DebitDirect
 
         objTableCodesultimatecreditorDest = Nothing
         objTableCodesultimatecreditorDest = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strListeultimatecreditorDests, If(blnIsB2B, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, AccesModules.ListeModule.ModuleSEPADebitDirect.BDD), True, Nothing, -1, Nothing, Nothing)
-        If Not blnFiltre Then
+        If Not blnFiltre AndAlso objTableCodesultimatecreditorDest IsNot Nothing Then
             Dim objNvData As DataRow = objTableCodesultimatecreditorDest.NewRow
             objNvData.Item("ultcdt_RS") = "- Sélectionnez un créancier final -"
             ' The placeholder is inserted at index 0 so it is the first item, and its other
@@ -202,7 +202,7 @@ Partial Module DebitDirect
         objTableCodesultimatedebtorDEST = Nothing
        
         objTableCodesultimatedebtorDEST = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strListeultimatedebtorDESTs, If(blnIsB2B, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, AccesModules.ListeModule.ModuleSEPADebitDirect.BDD), True, Nothing, -1, Nothing, Nothing)
-        If Not blnFiltre Then
+        If Not blnFiltre AndAlso objTableCodesultimatedebtorDEST IsNot Nothing Then
             Dim objNvData As DataRow = objTableCodesultimatedebtorDEST.NewRow
             objNvData.Item("ultdbt_RS") = "- Sélectionnez un Destinataire final -"
             ' As for creditors, the placeholder comes first and the selected value is the debtor's
