@@ -307,7 +307,7 @@ Partial Module DebitDirect
         rsMandat = BaseDeDonnees.RecupererDonneesBase("SELECT ID_MANDAT,MANDAT.DOD_CODE,MANDAT_REF,MANDAT_LAST_DATE_USE FROM MANDAT " & _
                                                            "INNER JOIN DOMICILIATION_DESTINATAIRE ON MANDAT.DOD_CODE = DOMICILIATION_DESTINATAIRE.DOD_CODE " & _
                                                            "WHERE MANDAT_TERMINE = False AND DATEDIFF('d', DATEADD('yyyy',-3,NOW()),MANDAT_LAST_DATE_USE) < " & gintDelaiRappelExpMandat, If(blnIsB2B, ModuleSEPADebitDirectB2B.BDD, ModuleSEPADebitDirect.BDD), True, Nothing, -1, Nothing, Nothing)
-        If rsMandat.Rows.Count > 0 Then
+        If rsMandat IsNot Nothing AndAlso rsMandat.Rows.Count > 0 Then
             If AlerteAfficherMessage(69000, CStr(rsMandat.Rows.Count), "", "") = DialogResult.Yes Then
                 Using Frm As New FormListeMandatPerime(rsMandat, True, blnIsB2B)
                     Frm.ShowDialog()
