@@ -301,8 +301,9 @@ Partial Module DebitDirect
             KList.Remove(idxRetrait)
         Next
 
-        ' Set back to 0 so the remaining mandates still go through the confirmation prompts below.
-        If ActionCourante = 1 Then ActionCourante = 0
+        ' Set back to 0 so the remaining mandates still go through the confirmation prompts below,
+        ' or to 2 when no mandate remains.
+        If ActionCourante = 1 Then ActionCourante = If(KList.Count = 0, 2, 0)
 
 
         'On verifie si le mandat sélectionné a des repères associés (seulement s'il reste un seul mandat à supprimer)
@@ -310,7 +311,7 @@ Partial Module DebitDirect
 
             ' --- Vérification que le Mandat n'est pas utilisé dans un Repère
 
-            strSqlActionMandat = "SELECT * FROM REPERE_DESTINATAIRE WHERE ID_MANDAT=" & drGridDrow.Item("ID_MANDAT").ToString & ";"
+            strSqlActionMandat = "SELECT * FROM REPERE_DESTINATAIRE WHERE ID_MANDAT=" & CType(dataView2.GetRow(KList(0)), DataRowView)("ID_MANDAT").ToString & ";"
             rsActionMandat = BaseDeDonnees.RecupererDonneesBase(strSqlActionMandat, If(blnIsB2B, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD(), AccesModules.ListeModule.ModuleSEPADebitDirect.BDD()), True, Nothing, -1, Nothing, Nothing)
 
             'Verification de la PRESENCE d'un repère sur le Mandat.
