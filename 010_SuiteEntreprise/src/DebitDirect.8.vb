@@ -52,14 +52,14 @@ Partial Module DebitDirect
             End If
 
             ''Vérifie que l'ICS de la DataTable correspond à celui de l'association Mandat/Compte
-            If Not IsNothing(strICSUtilisePP) AndAlso Not IsNothing(drwMandat(0)("MANDAT_ICS").ToString) _
+            If Not IsNothing(strICSUtilisePP) AndAlso Not String.IsNullOrEmpty(drwMandat(0)("MANDAT_ICS").ToString().Trim()) _
                     AndAlso (drwMandat(0)("MANDAT_ICS").ToString.Trim <> strICSUtilisePP.Trim()) Then
                 AlerteAfficherMessage(8429, "", "", "")
                 Return False
             End If
 
             ''Pré-remplissage de l'ICS si non renseigné 
-            If Not IsNothing(drwMandat(0)("MANDAT_ICS").ToString()) Then
+            If Not String.IsNullOrEmpty(drwMandat(0)("MANDAT_ICS").ToString().Trim()) Then
                 ' strICSUtilisePP is ByRef, so after the first row it holds that mandate's ICS.
                 ' Every later row must then carry the same ICS, and the caller gets it back. The
                 ' comparison above runs before this overwrite, so a value passed in is checked
