@@ -216,8 +216,10 @@ Partial Module DebitDirect
 
             dsNNEmetteurDossier = RecupererDonneesBase(strSql, ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
 
-            drNNEmetteurDossier = dsNNEmetteurDossier.Select("APPL_CODE='" & "GTAW" & "'")
-            drNNEmetteurDossiersDomestiques = dsNNEmetteurDossier.Select("APPL_CODE='" & If(blnIsB2b, "B2B", "SDD") & "'")
+            If Not IsNothing(dsNNEmetteurDossier) Then
+                drNNEmetteurDossier = dsNNEmetteurDossier.Select("APPL_CODE='" & "GTAW" & "'")
+                drNNEmetteurDossiersDomestiques = dsNNEmetteurDossier.Select("APPL_CODE='" & If(blnIsB2b, "B2B", "SDD") & "'")
+            End If
 
             'Message d'erreur sur les NNE 
             Dim strMessageErreur_NNE As String = Nothing
