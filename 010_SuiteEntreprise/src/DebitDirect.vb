@@ -150,8 +150,8 @@ Partial Module DebitDirect
                     End If
                     objRowTemp("DATE_CREATION") = Date.Now.Date
                     objRowTemp("MONTANT") = objRowSDD("DD_MONTANT")
-                    objRowTemp("REFERENCE") = objRowSDD("DD_RI")
-                    objRowTemp("LIBELLE") = objRowSDD("DD_REF_ID")
+                    objRowTemp("REFERENCE") = objRowSDD("DD_REF_ID")
+                    objRowTemp("LIBELLE") = objRowSDD("DD_RI")
 
                     'Pas de lettre de notification pour les montants non renseigné ou à 0
                     If IsEmpty(objRowSDD("DD_MONTANT"), True) OrElse (objRowSDD("DD_MONTANT").ToString = "0") Then
@@ -181,8 +181,8 @@ Partial Module DebitDirect
                     End If
                     objRowTemp("DATE_CREATION") = Date.Now.Date
                     objRowTemp("MONTANT") = objRowSDD("DD_MONTANT")
-                    objRowTemp("REFERENCE") = objRowSDD("DD_RI")
-                    objRowTemp("LIBELLE") = objRowSDD("DD_REF_ID")
+                    objRowTemp("REFERENCE") = objRowSDD("DD_REF_ID")
+                    objRowTemp("LIBELLE") = objRowSDD("DD_RI")
 
                     'Pas de lettre de notification pour les montants non renseigné ou à 0
                     If IsEmpty(objRowSDD("DD_MONTANT"), True) OrElse (objRowSDD("DD_MONTANT").ToString = "0") Then
@@ -377,7 +377,7 @@ Partial Module DebitDirect
                     objRowTemp("REFERENCE") = objTransaction.PmtId.EndToEndId
                     ' Only the first unstructured remittance line is kept. It is empty when there
                     ' is none.
-                    objRowTemp("LIBELLE") = If(objTransaction.RmtInf.UstrdCollection.Count > 0, objTransaction.RmtInf.UstrdCollection(0), "")
+                    objRowTemp("LIBELLE") = If(objTransaction.RmtInf IsNot Nothing AndAlso objTransaction.RmtInf.UstrdCollection.Count > 0, objTransaction.RmtInf.UstrdCollection(0), "")
 
 
                     'Pas de lettre de notification pour les montants non renseigné ou à 0
