@@ -122,9 +122,10 @@ Public Class Definition
     Public Function SerializeToFile(ByVal strCheminFichierPP As String) As Boolean
         Try
             Dim serializer As New System.Xml.Serialization.XmlSerializer(Me.GetType())
-            Dim writer As System.IO.TextWriter = New System.IO.StreamWriter(strCheminFichierPP)
-            serializer.Serialize(writer, Me)
-            writer.Close()
+            Using writer As System.IO.TextWriter = New System.IO.StreamWriter(strCheminFichierPP)
+                serializer.Serialize(writer, Me)
+                writer.Close()
+            End Using
 
             ' True only when serialization and closing both succeeded. On any exception the error
             ' is reported and False is returned.
