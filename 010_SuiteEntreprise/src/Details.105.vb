@@ -147,7 +147,7 @@ Partial Module Details
         ' finishes with the control already in place.
         DirectCast(gcFrame3ReleveFichiersAIntegrerEcrituresComptables, System.ComponentModel.ISupportInitialize).EndInit()
         DirectCast(gvFrame3ReleveFichiersAIntegrerEcrituresComptables, System.ComponentModel.ISupportInitialize).EndInit()
-        gfrmMainForm.kpFrame3_51.ResumeLayout(True)
+        gcFrame3ReleveFichiersAIntegrerEcrituresComptables.ResumeLayout(True)
     End Sub
 
     Friend WithEvents colReleveFichiersAIntegrerEcrituresComptablesFrame3GrilleNB_ECRITURE As GridColumn
