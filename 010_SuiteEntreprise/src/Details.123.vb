@@ -370,7 +370,7 @@ Partial Module Details
 
                         ' Affichage couleurs risques
                         Select Case drwLigne("CLI_RATING").ToString
-                            Case "1", "2", "3" ' ROUGE
+                            Case "0", "1", "2", "3" ' ROUGE
                                 pbFrame3PortClientsRisque.Image = My.Resources.Resources.risque_fort
                             Case "4", "5", "6" ' JAUNE
                                 pbFrame3PortClientsRisque.Image = My.Resources.Resources.risque_moyen
