@@ -101,7 +101,7 @@ Partial Module Details
         If IsNumeric(strCLI_RATING) = True Then
             ' The date is shown as CStr returns it, unformatted, unlike the dd/MM/yyyy form used
             ' on the bill panel.
-            lcFrame3PortGestionRisqueClientTurboRatingDateScore.Text = "Score au " & CStr(pRow("DATE_RATING")) & " : "
+            lcFrame3PortGestionRisqueClientTurboRatingDateScore.Text = "Score au " & If(pRow("DATE_RATING") IsNot DBNull.Value, CStr(pRow("DATE_RATING")), "") & " : "
 
             lbcFrame3PortGestionRisqueClientTurboRatingScore.Text = strCLI_RATING
         Else
@@ -224,7 +224,7 @@ Partial Module Details
             If IsNumeric(strCLI_RATING) = True Then
                 ' A numeric rating is formatted dd/MM/yyyy here, unlike the unformatted date on
                 ' the risk panel.
-                lcFrame3PortEncoursTurboRatingDateScore.Text = "Score au " & Format(CDate(pRowEffet("DATE_RATING")), "dd/MM/yyyy") & " : "
+                lcFrame3PortEncoursTurboRatingDateScore.Text = "Score au " & If(pRowEffet("DATE_RATING") IsNot DBNull.Value, Format(CDate(pRowEffet("DATE_RATING")), "dd/MM/yyyy"), "") & " : "
 
                 lbcFrame3PortEncoursTurboRatingScore.Text = strCLI_RATING
             Else
@@ -274,6 +274,8 @@ Partial Module Details
             lcFrame3PortEncoursMail.Text = " "
 
             If General.gintActiverCofaceRating = 1 Then
+                lciFrame3PortEncoursLeScoreDuclient.ContentVisible = False
+                lblFrame3PortEncoursLeScoreDuclient.Text = ""
                 If pdtbResultat.Rows(0)("CLI_RATING") IsNot DBNull.Value Then
                     If CStr(pdtbResultat.Rows(0)("CLI_RATING")) <> "" Then
                         If strCLI_RATING <> CStr(pdtbResultat.Rows(0)("CLI_RATING")) Then
@@ -301,7 +303,7 @@ Partial Module Details
                 lciFrame3PortEncoursEquivalent.ContentVisible = True
                 ' The equivalent is the amount multiplied by General.ValeurEuro and labelled FRF,
                 ' shown only when gblnAfficherEquivalent is True.
-                lblFrame3PortEncoursEquivalent.Text = "Equivalent à " & (IIf(pdtbResultat.Rows(0)("EFF_MONTANT") IsNot DBNull.Value, TurboDLL.General.FormaterMontant(CDbl(pdtbResultat.Rows(0)("EFF_MONTANT")) * General.ValeurEuro, 2) & " FRF", "")).ToString
+                lblFrame3PortEncoursEquivalent.Text = "Equivalent à " & (If(pdtbResultat.Rows(0)("EFF_MONTANT") IsNot DBNull.Value, TurboDLL.General.FormaterMontant(CDbl(pdtbResultat.Rows(0)("EFF_MONTANT")) * General.ValeurEuro, 2) & " FRF", "")).ToString
             Else
                 lciFrame3PortEncoursEquivalent.ContentVisible = False
             End If
@@ -313,7 +315,7 @@ Partial Module Details
                 ' after them, such as a time, is not shown.
                 lciFrame3PortEncoursEcheance.Text = Left(pdtbResultat.Rows(0)("EFF_ECHEANCE"), 10)
             End If
-            lcFrame3PortEncoursCreation.Text = IIf(pdtbResultat.Rows(0)("EFF_CREATION") IsNot DBNull.Value, Left(pdtbResultat.Rows(0)("EFF_CREATION"), 10), "").ToString
+            lcFrame3PortEncoursCreation.Text = If(pdtbResultat.Rows(0)("EFF_CREATION") IsNot DBNull.Value, Left(pdtbResultat.Rows(0)("EFF_CREATION"), 10), "").ToString
             If pdtbResultat.Rows(0)("EFF_ACCEPT") IsNot DBNull.Value Then
                 ' Only codes "0" to "3" are mapped; any other code leaves the blank set earlier.
                 Select Case CStr(pdtbResultat.Rows(0)("EFF_ACCEPT"))
