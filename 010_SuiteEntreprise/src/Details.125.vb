@@ -79,13 +79,13 @@ Module Details
                 lblFrame3VirGroupeDeBenefEMail.Text = IIf(dtrMAJ("BENEF_MAIL") IsNot DBNull.Value, dtrMAJ("BENEF_MAIL"), "").ToString
                 lblFrame3VirGroupeDeBenefCompteBancaire.Text = IIf(rsMAJ.Rows(intCompteur).Item("DOB_AGENCE") IsNot DBNull.Value, rsMAJ.Rows(intCompteur).Item("DOB_AGENCE"), "").ToString
                 lblFrame3VirGroupeDeBenefRIB.Text = IIf(rsMAJ.Rows(intCompteur).Item("RIB") IsNot DBNull.Value, rsMAJ.Rows(intCompteur).Item("RIB"), "").ToString
-                lciFrame3VirGroupeDeBenefMontant.Text = If(rsMAJ.Rows(0).Item("BENEF_MONTANT") IsNot DBNull.Value, TurboDLL.General.FormaterMontant(CStr(rsMAJ.Rows(0).Item("BENEF_MONTANT")), 2) & " EUR", "").ToString
+                lciFrame3VirGroupeDeBenefMontant.Text = If(rsMAJ.Rows(intCompteur).Item("BENEF_MONTANT") IsNot DBNull.Value, TurboDLL.General.FormaterMontant(CStr(rsMAJ.Rows(intCompteur).Item("BENEF_MONTANT")), 2) & " EUR", "").ToString
 
                 If General.gblnAfficherEquivalent = True Then
                     ' The amount times General.ValeurEuro is shown as FRF. For example, 100
                     ' becomes 100 × ValeurEuro, formatted with 2 decimals. When the flag is off,
                     ' the label keeps its previous text.
-                    lblFrame3VirGroupeDeBenefEquivalent.Text = If(rsMAJ.Rows(0).Item("BENEF_MONTANT") IsNot DBNull.Value, TurboDLL.General.FormaterMontant(CStr(CDbl(rsMAJ.Rows(0).Item("BENEF_MONTANT")) * General.ValeurEuro), 2) & " FRF", "").ToString
+                    lblFrame3VirGroupeDeBenefEquivalent.Text = If(rsMAJ.Rows(intCompteur).Item("BENEF_MONTANT") IsNot DBNull.Value, TurboDLL.General.FormaterMontant(CStr(CDbl(rsMAJ.Rows(intCompteur).Item("BENEF_MONTANT")) * General.ValeurEuro), 2) & " FRF", "").ToString
                 End If
 
 
@@ -121,8 +121,8 @@ Module Details
         rsMAJ = BaseDeDonnees.RecupererDonneesBase(strSQL, AccesModules.ListeModule.ModuleVirement.BDD, True, Nothing, -1, Nothing, Nothing)
 
         lciFrame3VirEncoursComplement.Text = " "
-        ' Only Nothing is checked. Rows(0) below expects the query to return at least one row.
-        If Not rsMAJ Is Nothing Then
+        ' Rows(0) below is read only when the query returns at least one row.
+        If Not rsMAJ Is Nothing AndAlso rsMAJ.Rows.Count > 0 Then
             lblFrame3VirEncoursCodeBenef.Text = IIf(rsMAJ.Rows(0).Item("BENEF_CODE") IsNot DBNull.Value, rsMAJ.Rows(0).Item("BENEF_CODE"), "").ToString
             lblFrame3VirEncoursNom.Text = IIf(rsMAJ.Rows(0).Item("VIR_RS") IsNot DBNull.Value, rsMAJ.Rows(0).Item("VIR_RS"), "").ToString
             lblFrame3VirEncoursCompteBancaire.Text = IIf(rsMAJ.Rows(0).Item("VIR_AGENCE") IsNot DBNull.Value, rsMAJ.Rows(0).Item("VIR_AGENCE"), "").ToString
