@@ -69,7 +69,7 @@ Partial Module Details
             lblFrame3VirEuroEncoursDetailBenefNomBenef.Text = IIf(DataTable.Rows(0).Item("VIR_RS") Is System.DBNull.Value = False, DataTable.Rows(0).Item("VIR_RS"), "").ToString
             lblFrame3VirEuroEncoursDetailBenefCompteBancaire.Text = IIf(DataTable.Rows(0).Item("VIR_AGENCE") Is System.DBNull.Value = False, DataTable.Rows(0).Item("VIR_AGENCE"), "").ToString
 
-            strIBAN = GeneralFormaterIbanBban(CStr(DataTable.Rows(0).Item("VIR_IBAN")), 1, "FR")
+            strIBAN = If(DataTable.Rows(0).Item("VIR_IBAN") Is System.DBNull.Value, "", GeneralFormaterIbanBban(CStr(DataTable.Rows(0).Item("VIR_IBAN")), 1, "FR"))
 
             lblFrame3VirEuroEncoursDetailBenefIbanBban.Text = IIf(Not strIBAN Is System.DBNull.Value, strIBAN, "").ToString
 
@@ -88,12 +88,12 @@ Partial Module Details
             lblFrame3VirEuroEncoursDetailBenefCodePays.Text = IIf(DataTable.Rows(0).Item("VIR_BQE_CODEPAYS") Is System.DBNull.Value = False, DataTable.Rows(0).Item("VIR_BQE_CODEPAYS"), "").ToString
 
             ' A null amount leaves the label empty instead of showing " EUR" on its own.
-            lblFrame3VirEuroEncoursDetailVirementMontant.Text = IIf(DataTable.Rows(0).Item("VIR_MONTANT") Is System.DBNull.Value = False, FormaterMontant(CStr(DataTable.Rows(0).Item("VIR_MONTANT")), 2) & " EUR", "").ToString
+            lblFrame3VirEuroEncoursDetailVirementMontant.Text = If(DataTable.Rows(0).Item("VIR_MONTANT") Is System.DBNull.Value = False, FormaterMontant(CStr(DataTable.Rows(0).Item("VIR_MONTANT")), 2) & " EUR", "").ToString
             ' The franc equivalent is written only when the global flag is set. Otherwise the
             ' label stays blank from the clearing above. It is the euro amount times ValeurEuro,
             ' formatted with the same second argument 2 as the euro amount.
             If gblnAfficherEquivalent Then
-                lblFrame3VirEuroEncoursDetailVirementEquivalent.Text = IIf(DataTable.Rows(0).Item("VIR_MONTANT") Is System.DBNull.Value = False, FormaterMontant(CStr(CDbl(DataTable.Rows(0).Item("VIR_MONTANT")) * ValeurEuro), 2) & " FRF", "").ToString
+                lblFrame3VirEuroEncoursDetailVirementEquivalent.Text = If(DataTable.Rows(0).Item("VIR_MONTANT") Is System.DBNull.Value = False, FormaterMontant(CStr(CDbl(DataTable.Rows(0).Item("VIR_MONTANT")) * ValeurEuro), 2) & " FRF", "").ToString
             End If
             ' A null execution date shows the translated "Non définie" text. Otherwise only the
             ' first 10 characters of the value's string form are kept, which is the dd/MM/yyyy
@@ -110,7 +110,7 @@ Partial Module Details
             ' The code lookups run against the BPEURO database, not the VIREUR module database
             ' used for the transfer itself. Single quotes are doubled to keep the code inside the
             ' SQL literal, so O'X is sent as 'O''X'.
-            strSQL = "SELECT * FROM CODE_ECONOMIQUE WHERE Code='" & Replace(DirectCast(DataTable.Rows(0).Item("VIR_ECO"), String), "'", "''") & "';"
+            strSQL = "SELECT * FROM CODE_ECONOMIQUE WHERE Code='" & Replace(DataTable.Rows(0).Item("VIR_ECO").ToString, "'", "''") & "';"
             DT_Local = BaseDeDonnees.RecupererDonneesBase(strSQL, BaseDeDonnees.ListeBDD.BPEURO)
 
             ' A missing economic code shows "Non renseigné". The fee and settlement-mode lookups
@@ -120,13 +120,13 @@ Partial Module Details
             Else
                 lblFrame3VirEuroEncoursDetailVirementCodeEco.Text = Traduire("Non renseigné")
             End If
-            strSQL = "SELECT * FROM CODE_FRAIS WHERE Code='" & Replace(DirectCast(DataTable.Rows(0).Item("VIR_FRAIS"), String), "'", "''") & "';"
+            strSQL = "SELECT * FROM CODE_FRAIS WHERE Code='" & Replace(DataTable.Rows(0).Item("VIR_FRAIS").ToString, "'", "''") & "';"
             DT_Local = BaseDeDonnees.RecupererDonneesBase(strSQL, BaseDeDonnees.ListeBDD.BPEURO)
 
             If Not DT_Local Is Nothing AndAlso DT_Local.Rows.Count > 0 Then
                 lblFrame3VirEuroEncoursDetailVirementFrais.Text = IIf(DT_Local.Rows(0).Item("Libelle") Is System.DBNull.Value = False, DT_Local.Rows(0).Item("Libelle"), "").ToString
             End If
-            strSQL = "SELECT * FROM CODE_REGLEMENT WHERE Code='" & Replace(DirectCast(DataTable.Rows(0).Item("VIR_MODE_REG"), String), "'", "''") & "';"
+            strSQL = "SELECT * FROM CODE_REGLEMENT WHERE Code='" & Replace(DataTable.Rows(0).Item("VIR_MODE_REG").ToString, "'", "''") & "';"
             DT_Local = BaseDeDonnees.RecupererDonneesBase(strSQL, BaseDeDonnees.ListeBDD.BPEURO)
 
             If Not DT_Local Is Nothing AndAlso DT_Local.Rows.Count > 0 Then
@@ -136,9 +136,9 @@ Partial Module Details
             ' Each later motif line is appended after a CRLF, so the memo always holds four lines,
             ' some of which may be empty.
             meFrame3VirEuroEncoursDetailVirementMotif.Text = IIf(DataTable.Rows(0).Item("VIR_MOTIF1") Is System.DBNull.Value = False, DataTable.Rows(0).Item("VIR_MOTIF1"), "").ToString
-            meFrame3VirEuroEncoursDetailVirementMotif.Text &= vbCrLf & IIf(DataTable.Rows(0).Item("VIR_MOTIF1") Is System.DBNull.Value = False, DataTable.Rows(0).Item("VIR_MOTIF2"), "").ToString
-            meFrame3VirEuroEncoursDetailVirementMotif.Text &= vbCrLf & IIf(DataTable.Rows(0).Item("VIR_MOTIF1") Is System.DBNull.Value = False, DataTable.Rows(0).Item("VIR_MOTIF3"), "").ToString
-            meFrame3VirEuroEncoursDetailVirementMotif.Text &= vbCrLf & IIf(DataTable.Rows(0).Item("VIR_MOTIF1") Is System.DBNull.Value = False, DataTable.Rows(0).Item("VIR_MOTIF4"), "").ToString
+            meFrame3VirEuroEncoursDetailVirementMotif.Text &= vbCrLf & IIf(DataTable.Rows(0).Item("VIR_MOTIF2") Is System.DBNull.Value = False, DataTable.Rows(0).Item("VIR_MOTIF2"), "").ToString
+            meFrame3VirEuroEncoursDetailVirementMotif.Text &= vbCrLf & IIf(DataTable.Rows(0).Item("VIR_MOTIF3") Is System.DBNull.Value = False, DataTable.Rows(0).Item("VIR_MOTIF3"), "").ToString
+            meFrame3VirEuroEncoursDetailVirementMotif.Text &= vbCrLf & IIf(DataTable.Rows(0).Item("VIR_MOTIF4") Is System.DBNull.Value = False, DataTable.Rows(0).Item("VIR_MOTIF4"), "").ToString
         End If
 
 

@@ -68,7 +68,7 @@ Partial Module Details
             lblFrame3VirEuroEnAttenteDetailBenefCodeBenef.Text = IIf(Not dt3.Rows(0)("BENEF_CODE") Is DBNull.Value, dt3.Rows(0)("BENEF_CODE"), "").ToString
             lblFrame3VirEuroEnAttenteDetailBenefNomBenef.Text = IIf(Not dt3.Rows(0)("VIR_RS") Is DBNull.Value, dt3.Rows(0)("VIR_RS"), "").ToString
             lblFrame3VirEuroEnAttenteDetailBenefCompteBancaire.Text = IIf(Not dt3.Rows(0)("VIR_AGENCE") Is DBNull.Value, dt3.Rows(0)("VIR_AGENCE"), "").ToString
-            strIban = GeneralFormaterIbanBban(dt3.Rows(0)("VIR_IBAN"), 1)
+            strIban = If(dt3.Rows(0)("VIR_IBAN") Is DBNull.Value, "", GeneralFormaterIbanBban(dt3.Rows(0)("VIR_IBAN"), 1))
             lblFrame3VirEuroEnAttenteDetailBenefIBAN.Text = IIf(Not strIban Is DBNull.Value, strIban, "").ToString
             lblFrame3VirEuroEnAttenteDetailBenefAdresseBenef1.Text = IIf(Not dt3.Rows(0)("VIR_AD1") Is DBNull.Value, dt3.Rows(0)("VIR_AD1"), "").ToString
             lblFrame3VirEuroEnAttenteDetailBenefAdresseBenef2.Text = IIf(Not dt3.Rows(0)("VIR_AD2") Is DBNull.Value, dt3.Rows(0)("VIR_AD2"), "").ToString
@@ -83,13 +83,13 @@ Partial Module Details
             lblFrame3VirEuroEnAttenteDetailBenefBIC.Text = IIf(Not dt3.Rows(0)("VIR_BQE_BIC") Is DBNull.Value, dt3.Rows(0)("VIR_BQE_BIC"), "").ToString
             lblFrame3VirEuroEnAttenteDetailBenefCodePays.Text = IIf(Not dt3.Rows(0)("VIR_BQE_CODEPAYS") Is DBNull.Value, dt3.Rows(0)("VIR_BQE_CODEPAYS"), "").ToString
             ' The amount is formatted and suffixed with EUR; a null amount leaves the label empty.
-            lblFrame3VirEuroEnAttenteDetailVirementMontant.Text = (IIf(Not dt3.Rows(0)("VIR_MONTANT") Is DBNull.Value, FormaterMontant(dt3.Rows(0)("VIR_MONTANT")) & " EUR", "")).ToString
+            lblFrame3VirEuroEnAttenteDetailVirementMontant.Text = (If(Not dt3.Rows(0)("VIR_MONTANT") Is DBNull.Value, FormaterMontant(dt3.Rows(0)("VIR_MONTANT")) & " EUR", "")).ToString
             If gblnAfficherEquivalent = True Then
                 ' The franc equivalent is the euro amount multiplied by ValeurEuro before
                 ' formatting, so 100 EUR shows as FormaterMontant(100 × ValeurEuro) followed by
                 ' FRF. When gblnAfficherEquivalent is off, the label keeps the blank set at the
                 ' top.
-                lblFrame3VirEuroEnAttenteDetailVirementEquivalent.Text = (IIf(Not dt3.Rows(0)("VIR_MONTANT") Is DBNull.Value, FormaterMontant((CDbl(dt3.Rows(0)("VIR_MONTANT")) * ValeurEuro)) & " FRF", "")).ToString
+                lblFrame3VirEuroEnAttenteDetailVirementEquivalent.Text = (If(Not dt3.Rows(0)("VIR_MONTANT") Is DBNull.Value, FormaterMontant((CDbl(dt3.Rows(0)("VIR_MONTANT")) * ValeurEuro)) & " FRF", "")).ToString
             End If
 
 
@@ -107,7 +107,7 @@ Partial Module Details
             lblFrame3VirEuroEnAttenteDetailVirementCodePays.Text = IIf(Not dt3.Rows(0)("VIR_CODEPAYS_BDF") Is DBNull.Value, dt3.Rows(0)("VIR_CODEPAYS_BDF"), "").ToString
 
             'Lecture du libellé du code économique
-            strSQL = "SELECT * FROM CODE_ECONOMIQUE" & " WHERE Code='" & Replace(DirectCast(dt3.Rows(0)("VIR_ECO"), String), "'", "''") & "';"
+            strSQL = "SELECT * FROM CODE_ECONOMIQUE" & " WHERE Code='" & Replace(dt3.Rows(0)("VIR_ECO").ToString, "'", "''") & "';"
             ' The code labels are read from the BPEURO database, not from the module database that
             ' holds the transfer.
             dt4 = RecupererDonneesBase(strSQL, ListeBDD.BPEURO)
@@ -121,7 +121,7 @@ Partial Module Details
 
 
             'Lecture du libellé du mode de frais
-            strSQL = "SELECT * FROM CODE_FRAIS" & " WHERE Code='" & Replace(DirectCast(dt3.Rows(0)("VIR_FRAIS"), String), "'", "''") & "';"
+            strSQL = "SELECT * FROM CODE_FRAIS" & " WHERE Code='" & Replace(dt3.Rows(0)("VIR_FRAIS").ToString, "'", "''") & "';"
             dt4 = RecupererDonneesBase(strSQL, ListeBDD.BPEURO)
             ' When no fee code matches, the fee label stays blank; the economic code shows "Non
             ' renseigné" instead.
@@ -131,7 +131,7 @@ Partial Module Details
             End If
 
             'Lecture du libellé du mode de réglement
-            strSQL = "SELECT * FROM CODE_REGLEMENT" & " WHERE Code='" & Replace(DirectCast(dt3.Rows(0)("VIR_MODE_REG"), String), "'", "''") & "';"
+            strSQL = "SELECT * FROM CODE_REGLEMENT" & " WHERE Code='" & Replace(dt3.Rows(0)("VIR_MODE_REG").ToString, "'", "''") & "';"
             dt4 = RecupererDonneesBase(strSQL, ListeBDD.BPEURO)
             If dt4 Is Nothing = False AndAlso dt4.Rows.Count > 0 Then
                 ' The payment mode is shown as the caption of a layout item, not in a label, so it
@@ -142,9 +142,9 @@ Partial Module Details
             ' The purpose is the four motif fields appended in order with no separator between
             ' them.
             meFrame3VirEuroEnAttenteDetailVirementMotif.Text = IIf(Not dt3.Rows(0)("VIR_MOTIF1") Is DBNull.Value, dt3.Rows(0)("VIR_MOTIF1"), "").ToString
-            meFrame3VirEuroEnAttenteDetailVirementMotif.Text = meFrame3VirEuroEnAttenteDetailVirementMotif.Text & IIf(Not dt3.Rows(0)("VIR_MOTIF1") Is DBNull.Value, dt3.Rows(0)("VIR_MOTIF2"), "").ToString
-            meFrame3VirEuroEnAttenteDetailVirementMotif.Text = meFrame3VirEuroEnAttenteDetailVirementMotif.Text & IIf(Not dt3.Rows(0)("VIR_MOTIF1") Is DBNull.Value, dt3.Rows(0)("VIR_MOTIF3"), "").ToString
-            meFrame3VirEuroEnAttenteDetailVirementMotif.Text = meFrame3VirEuroEnAttenteDetailVirementMotif.Text & IIf(Not dt3.Rows(0)("VIR_MOTIF1") Is DBNull.Value, dt3.Rows(0)("VIR_MOTIF4"), "").ToString
+            meFrame3VirEuroEnAttenteDetailVirementMotif.Text = meFrame3VirEuroEnAttenteDetailVirementMotif.Text & IIf(Not dt3.Rows(0)("VIR_MOTIF2") Is DBNull.Value, dt3.Rows(0)("VIR_MOTIF2"), "").ToString
+            meFrame3VirEuroEnAttenteDetailVirementMotif.Text = meFrame3VirEuroEnAttenteDetailVirementMotif.Text & IIf(Not dt3.Rows(0)("VIR_MOTIF3") Is DBNull.Value, dt3.Rows(0)("VIR_MOTIF3"), "").ToString
+            meFrame3VirEuroEnAttenteDetailVirementMotif.Text = meFrame3VirEuroEnAttenteDetailVirementMotif.Text & IIf(Not dt3.Rows(0)("VIR_MOTIF4") Is DBNull.Value, dt3.Rows(0)("VIR_MOTIF4"), "").ToString
 
         End If
 
