@@ -145,6 +145,35 @@ Public Class AccueilTests
     End Sub
 
     <Fact>
+    Public Sub PageDeDemarrage_DelaiDeSauvegardeEnTexte_MontreLaDerniereSauvegarde()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Nettoyer(inst)
+                    ' The backup reminder's delay written in words; the update server does not answer.
+                    EcrireRalreRex(inst, "[GENERAL]", "DelaiSauv=30 jours", "[SAUVEGARDE]", "DernSauvegarde=12/01/2026", "[INTERNET]", "ServeurTurboUpdate=http://127.0.0.1:9/")
+                    Try
+                        Dim strSauvegarde As String = Nothing
+                        inst.Demarrer(
+                            Sub(modules) modules.Virement = True,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f IsNot Mainform Then Return False
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                If m.bsiStatusBarInformations.Caption <> "La récupération des informations de mise à jour a échoué" Then Return False
+                                strSauvegarde = m.meFrame2DemarrageSauvegarde.Text
+                                m.Close()
+                                Return True
+                            End Function)
+                        Assert.Equal("Dernière sauvegarde effectuée le : 01/12/2026", strSauvegarde)
+                    Finally
+                        Nettoyer(inst)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MenuAide_ListeDesMisesAJourDuServeur_AProposEtAide()
         Installation.SurLeFilDeLInterface(
             Sub()

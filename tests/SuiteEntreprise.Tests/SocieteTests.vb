@@ -472,6 +472,81 @@ Public Class SocieteTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The ECB file read where the decimal separator is the point (an English Windows): the
+    ''' rates kept are those of the file.
+    ''' </summary>
+    <Fact>
+    Public Sub CoursDeDevises_LusDuFichierBCE_SousUneCultureAuPointDecimal()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Executer(inst, "SE_PaysDevise.accdb", "DELETE FROM DEVISE",
+                        "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('DOLLAR US', 'USD', 4, 1)",
+                        "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('LIVRE STERLING', 'GBP', 4, 1)")
+                    Dim libre As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+                    libre.Start()
+                    Dim intPort As Integer = CType(libre.LocalEndpoint, Net.IPEndPoint).Port
+                    libre.Stop()
+                    Dim site As New Net.HttpListener()
+                    site.Prefixes.Add("http://127.0.0.1:" & intPort & "/")
+                    site.Start()
+                    Dim filSite As New Threading.Thread(
+                        Sub()
+                            Try
+                                While True
+                                    Dim ctx As Net.HttpListenerContext = site.GetContext()
+                                    Dim b As Byte() = Text.Encoding.UTF8.GetBytes(FICHIER_BCE)
+                                    ctx.Response.OutputStream.Write(b, 0, b.Length)
+                                    ctx.Response.Close()
+                                End While
+                            Catch ex As Exception
+                                ' The site closed.
+                            End Try
+                        End Sub) With {.IsBackground = True}
+                    filSite.Start()
+                    Dim strIni As String = Path.Combine(inst.Programme, "RalreRex.ini")
+                    Dim strIniAvant As String = File.ReadAllText(strIni)
+                    Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(strIni)
+                    ini.EcrireINI("GENERAL", "MajCoursDevise", "True")
+                    ini.EcrireINI("INTERNET", "CoursDevise", "http://127.0.0.1:" & intPort & "/stats/eurofxref/eurofxref-daily.xml")
+                    Dim r As Repondeur
+                    Try
+                        r = inst.Demarrer(
+                            Sub(modules)
+                            End Sub,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormModifCoursDevises Then
+                                    ' The rates refreshed on a machine whose culture writes 1.25.
+                                    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                                    Try
+                                        DirectCast(f, FormModifCoursDevises).SimpleButtonMajCours.PerformClick()
+                                    Finally
+                                        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
+                                    End Try
+                                    f.Close()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Try
+                                    DirectCast(f, Mainform).bbiMainMenuParametragesCoursDeDevises.PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                    Finally
+                        site.Close()
+                        File.WriteAllText(strIni, strIniAvant)
+                    End Try
+                    Assert.Equal({"Les cours des devises ont été mis à jour."}, r.Messages.ToArray())
+                    Dim devises As DataTable = Lire(inst, "SE_PaysDevise.accdb", "SELECT DEV_ISO_DEVISE, DEV_TAUX FROM DEVISE ORDER BY DEV_ISO_DEVISE")
+                    Assert.Equal({1.25, 0.8}, devises.Rows.Cast(Of DataRow)().Select(Function(l) CDbl(l("DEV_TAUX"))).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub ApercuDesSocietesEtComptes_EtDuRIBEmetteur()
         Installation.SurLeFilDeLInterface(
