@@ -264,6 +264,45 @@ Public Class VirementEuropeenTests
     End Sub
 
     <Fact>
+    Public Sub GroupesDeBeneficiaires_CompteSansIban_LigneAfficheeIbanVide()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteVirementEuropeen(inst)
+                    BeneficiaireAllemand(inst)
+                    ' An account kept without its IBAN (empty column), in a group.
+                    Executer(inst, "SE_VIRINTW", "UPDATE DOMICILIATION_BENEFICIAIRE SET DOB_IBAN = NULL",
+                             "INSERT INTO REPERE_BENEFICIAIRE (ID_BENEF, DOB_CODE, BENEF_REPERE, BENEF_MONTANT, BENEF_DEVISE, BENEF_NBDECIMALE, BENEF_REF_OPE, BENEF_MOTIF1, BENEF_AUTO) " &
+                             "VALUES (1, 1, 'LOYERS', 300, 'EUR', 2, 'LOYER', 'LOYER MARS', False)")
+                    Dim strErreur As String = Nothing
+                    Dim intLignes As Integer = -1
+                    Dim drLigne As DataRow = Nothing
+                    inst.Demarrer(
+                        Sub(modules) modules.VirementEuropeen = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurGroupesBenef.Links(0)
+                                intLignes = DataGrid1.gvFrame2VirEuroGroupeDeBenef.RowCount
+                                If intLignes = 1 Then drLigne = Copie(DataGrid1.gvFrame2VirEuroGroupeDeBenef.GetDataRow(0))
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(1, intLignes)
+                    Assert.Equal("", CStr(drLigne("DOB_IBAN")))
+                    Assert.Equal(300D, CDec(drLigne("VIR_MONTANT")))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PreparerRemise_ReferenceVideRefusee_PuisFichierDansRemisesEtBoiteDEnvoi_VirementsEnEncoursEtHistorique()
         Installation.SurLeFilDeLInterface(
             Sub()
