@@ -698,6 +698,45 @@ Public Class PrelevementSEPATests
     End Sub
 
     <Fact>
+    Public Sub GenerationAutomatique_TrimestrielDebiteLeMoisDernier_AucunPrelevementAvantLeMoisProchainNiApresLaFin()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA", "TRIMESTRE")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL", "TRIMESTRE")
+                    ' Both debited every three months: DUPONT from last month on (debited then), MARTIN from
+                    ' a year ago to last month (debited three months ago, its last one).
+                    Dim strMoisDernier As String = TurboDLL.General.FormaterDate(Today.AddMonths(-1))
+                    Executer(inst, "SE_SEPA_DD", "UPDATE REPERE_DESTINATAIRE SET DEST_AUTO = True, DEST_PERIODICITE = '3', DEST_PREMIER_AVP = " & strMoisDernier & ", DEST_TOP_DATE = " & strMoisDernier & ", DEST_NB_AVP = 0 WHERE DEST_REF_ID = 'ABO-DUPONT'",
+                             "UPDATE REPERE_DESTINATAIRE SET DEST_AUTO = True, DEST_PERIODICITE = '3', DEST_PREMIER_AVP = " & TurboDLL.General.FormaterDate(Today.AddMonths(-12)) & ", DEST_FIN_AVP = " & strMoisDernier & ", DEST_TOP_DATE = " & TurboDLL.General.FormaterDate(Today.AddMonths(-3)) & ", DEST_NB_AVP = 0 WHERE DEST_REF_ID = 'ABO-MARTIN'")
+                    Dim strErreur As String = Nothing
+                    Dim intLignes As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then f.Close() : Return True
+                            ' The user opens the automatic generation up to next month.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddGeneAuto.Links(0)
+                                intLignes = DataGrid1.gvFrame2SDDgeneauto.RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' DUPONT's next debit falls in two months, after the limit; MARTIN's would fall after its end.
+                    Assert.Equal(0, intLignes)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub B2B_GroupesEtPrelevementsGroupes_NouveauPrelevementEnAttente_PreparerRemisePain008B2B_EncoursHistorique()
         Installation.SurLeFilDeLInterface(
             Sub()
