@@ -471,6 +471,25 @@ Public Class ReleveTests
     End Sub
 
     <Fact>
+    Public Sub InformationsComplementaires_FichierDontLeNomPorteUneApostrophe_ListeDansLaGrille()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "CARTES D'AVRIL.TXT"), ReleveCarte())
+                    Dim lstFichiers As New List(Of String)
+                    Recherche.RecherchePurgerElementRecherche()
+                    Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            lstFichiers.AddRange(LignesInfoCompl("NOM_FICHIER", "TYPE_INFO", "NB_INFO", "NB_ECRITURES", "DEJA_INTEGRE"))
+                        End Sub)
+
+                    Assert.Equal({"CARTES D'AVRIL.TXT | Relevé Débits Carte Bancaire | 1 | 2 | non"}, lstFichiers.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub InformationsComplementaires_ExportExcel_EcritLeFichierCSVDesDebitsCarteBancaire()
         Installation.SurLeFilDeLInterface(
             Sub()
