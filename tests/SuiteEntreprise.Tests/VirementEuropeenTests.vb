@@ -398,6 +398,43 @@ Public Class VirementEuropeenTests
     End Sub
 
     <Fact>
+    Public Sub VirementsEnCours_DetailDUnVirementSansCodeEconomique_NonRenseigne()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteVirementEuropeen(inst)
+                    BeneficiaireAllemand(inst)
+                    VirementEnAttente(inst, "1250.5", "FACT 17")
+                    ' A transfer stored without economic, fee or settlement code.
+                    Executer(inst, "SE_VIRINTW", "UPDATE VIREMENT SET VIR_ECO = NULL, VIR_FRAIS = NULL, VIR_MODE_REG = NULL")
+                    Dim strErreur As String = Nothing
+                    Dim strCodeEco As String = Nothing, strReference As String = Nothing
+                    inst.Demarrer(
+                        Sub(modules) modules.VirementEuropeen = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                ' Encours lists the waiting transfers too; the detail panel shows the first one.
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurEnCours.Links(0)
+                                strCodeEco = Details.lblFrame3VirEuroEncoursDetailVirementCodeEco.Text
+                                strReference = Details.lblFrame3VirEuroEncoursDetailVirementReference.Text
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("FACT 17", strReference)
+                    Assert.Equal("Non renseigné", strCodeEco)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ApercusAvantImpression_RapportsDesNoeudsDuModule()
         Installation.SurLeFilDeLInterface(
             Sub()
