@@ -587,6 +587,51 @@ Public Class VirementSEPATests
     End Sub
 
     <Fact>
+    Public Sub ConversionDesBeneficiairesEnSEPA_ReperesDuBeneficiaireDomestique_AvecEtSansMontant()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT", "TRVW")
+                    Executer(inst, "SE_VIRW",
+                             "INSERT INTO BENEFICIAIRE (BENEF_CODE, BENEF_RS, BENEF_AD1) VALUES ('DURAND', 'DURAND SARL', '3 RUE HAUTE')",
+                             "INSERT INTO DOMICILIATION_BENEFICIAIRE (ID_BENEF, DOB_AGENCE, DOB_CB, DOB_CG, DOB_COMPTE, DOB_CLERIB) VALUES (1, 'LYON', '30002', '00550', '0000157841Z', '" & TurboDLL.General.GeneralControlerRib("30002" & "00550" & "0000157841Z" & "00") & "')",
+                             "INSERT INTO SOCIETE_BENEFICIAIRE (ID_BENEF, SOC_CODE) VALUES (1, 1)",
+                             "INSERT INTO REPERE_BENEFICIAIRE (ID_BENEF, DOB_CODE, BENEF_REPERE, BENEF_MONTANT, BENEF_LIBELLE, BENEF_REF) VALUES (1, 1, 'LOYER', 150.5, 'LOYER MARS', 'L03')",
+                             "INSERT INTO REPERE_BENEFICIAIRE (ID_BENEF, DOB_CODE, BENEF_REPERE, BENEF_LIBELLE, BENEF_REF) VALUES (1, 1, 'CHARGES', 'CHARGES', 'C03')")
+                    AnnuaireSwift(inst, True)
+                    Dim strErreur As String = Nothing
+                    inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPACreditTransfert = True
+                            modules.Virement = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then
+                                f.DialogResult = If(Repondeur.TexteMessage(f).Contains("base des virements"), DialogResult.Yes, DialogResult.No)
+                                Return True
+                            End If
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormRapportMigration Then f.Close() : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Try
+                                DirectCast(f, Mainform).bbiMainMenuUtilitairesConversionDesBeneficiairesEnEurovirementSepa.PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    AnnuaireSwift(inst, False)
+                    Assert.Null(strErreur)
+                    ' Both of DURAND's repères come over to its converted account, the one without an amount too.
+                    Dim dtReperes As DataTable = Lignes(inst, "SE_SEPA_CT", "SELECT BENEF_REPERE, BENEF_MONTANT, BENEF_DEVISE, BENEF_RI, BENEF_REF_ID FROM REPERE_BENEFICIAIRE, DOMICILIATION_BENEFICIAIRE " &
+                        "WHERE REPERE_BENEFICIAIRE.DOB_CODE = DOMICILIATION_BENEFICIAIRE.DOB_CODE AND DOB_IBAN = 'FR3330002005500000157841Z25' ORDER BY BENEF_REPERE")
+                    Assert.Equal({"CHARGES  EUR CHARGES C03", "LOYER 150.5 EUR LOYER MARS L03"},
+                                 dtReperes.Rows.Cast(Of DataRow).Select(Function(dr) String.Join(" ", dr.ItemArray.Select(Function(o) Convert.ToString(o, Globalization.CultureInfo.InvariantCulture)))).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ControleCoherenceBicIban_BeneficiaireIncoherentListePuisCorrige()
         Installation.SurLeFilDeLInterface(
             Sub()
