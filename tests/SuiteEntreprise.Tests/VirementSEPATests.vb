@@ -461,6 +461,51 @@ Public Class VirementSEPATests
     End Sub
 
     <Fact>
+    Public Sub PreparerRemise_BeneficiaireAvecAdresseSansCodePays_FichierPain001Cree()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT")
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'SCT01'")
+                    AjouterBeneficiaire(inst)
+                    AjouterVirement(inst, "300", "FACT 19")
+                    Executer(inst, "SE_SEPA_CT", "UPDATE CREDIT_TRANSFERT SET CT_BENEF_CODEPAYS = NULL")
+                    Dim strErreur As String = Nothing
+                    inst.Demarrer(
+                        Sub(modules) modules.SEPACreditTransfert = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepRemiseCreditTransfert Then
+                                DirectCast(f, FormPrepRemiseCreditTransfert).txtRefRemise.Text = "REMISE 2"
+                                DirectCast(f, FormPrepRemiseCreditTransfert).btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctEnAttente.Links(0)
+                                DataGrid1.gvFrame2SCTEnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilEurovirementEurovirementsEnAttentePreparerRemise.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' The creditor's address goes out without a country; the transfer is in the file.
+                    Dim doc As XDocument = XDocument.Load(Path.Combine(inst.Racine, "Remises", "SCT01.SCT"))
+                    Dim ns As XNamespace = "urn:iso:std:iso:20022:tech:xsd:pain.001.001.02"
+                    Dim cdtr As XElement = doc.Descendants(ns + "Cdtr").Single()
+                    Assert.Equal("HAUPTSTRASSE 5", cdtr.Descendants(ns + "AdrLine").Single().Value)
+                    Assert.Empty(cdtr.Descendants(ns + "Ctry"))
+                    Assert.Equal("300", doc.Descendants(ns + "InstdAmt").Single().Value)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ApercusAvantImpression_RapportsDesNoeudsDuModule()
         Installation.SurLeFilDeLInterface(
             Sub()
