@@ -106,4 +106,23 @@ Public Class SauvegardeTests
         Assert.Equal("Sauvegarde Suite Entreprise " & Installation.Aujourdhui & ".zip", LanceurSauvegarde.gstrNomFichierSauvegarde)
         Assert.Empty(Directory.GetFiles(inst.Sauvegardes))
     End Sub
+
+    <Fact>
+    Public Sub Arguments_1_0_profil_sans_dossier_des_donnees_ouvrent_le_formulaire_sur_le_dossier_du_programme()
+        Dim configuration As CONFIG_SE = CONFIG_SE.getInstance()
+        configuration.PROFILSCollection(0).CHEMINDONNEES = ""
+        configuration.Serialize(inst.Config, False)
+        Dim strDonnees As String = Nothing
+        Dim r As Repondeur = inst.Lancer(Function(f)
+                                             If Repondeur.EstMessage(f) Then
+                                                 f.DialogResult = DialogResult.OK
+                                             Else
+                                                 strDonnees = CType(f, FormSauvegardeJalmeRauve2009).txtRepertoireDonnees.Text
+                                                 f.DialogResult = DialogResult.Cancel
+                                             End If
+                                             Return True
+                                         End Function, "1", "0")
+        Assert.Empty(r.Messages)
+        Assert.Equal(inst.Programme, strDonnees)
+    End Sub
 End Class
