@@ -448,6 +448,53 @@ Public Class PrelevementSEPATests
     End Sub
 
     <Fact>
+    Public Sub PreparerRemise_MandatMigreSansNumeroEmetteurDOrigineRefuse_LeMandatResteAuPremierPrelevementSansHistorique()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(), banque As IDisposable = BanqueJoignable()
+                    ' The account has no issuer number of the domestic direct debits (GTAW), which a migrated mandate needs.
+                    inst.AjouterCompte("SDD")
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'SDD01'")
+                    Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
+                    ' A mandate migrated from the domestic direct debits, not used yet (FRST).
+                    Executer(inst, "SE_SEPA_DD", "UPDATE MANDAT SET MIGRATION = True")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 150.25, "F12")
+                    Dim strErreur As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then f.Close() : Return False
+                            If TypeOf f Is FormPrepRemiseDebitDirect Then
+                                Dim frm As FormPrepRemiseDebitDirect = DirectCast(f, FormPrepRemiseDebitDirect)
+                                frm.txtRefRemise.Text = "REMISE 1"
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user selects the waiting debit and prepares its remittance.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnAttente.Links(0)
+                                DataGrid1.DatagridRecupererView().SelectAll()
+                                Toolbar1.bbiBarreDOutilEuroprelevementEuroprelevementsEnAttentePreparerRemise.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' The remittance refused for the missing issuer number; the mandate still waits for its first debit, with no history.
+                    Assert.True(r.Messages.Any(Function(s) s.Contains("numéro national émetteur d'origine")), String.Join(vbLf, r.Messages))
+                    Assert.Equal("FRST", CStr(Lignes(inst, "SE_SEPA_DD", "SELECT ETAT_MANDAT FROM MANDAT").Rows(0)(0)))
+                    Assert.Equal(0, Lignes(inst, "SE_SEPA_DD", "SELECT * FROM HISTO_MANDAT").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LettresDeNotification_UneParDebiteurALaPreparationDeLaRemiseEtDepuisLHistorique_AucunePourUnPrelevementSansMontant()
         Installation.SurLeFilDeLInterface(
             Sub()
