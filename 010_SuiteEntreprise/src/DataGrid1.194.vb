@@ -43,8 +43,6 @@ Partial Module DataGrid1
             Dim tmpBpEuro As New GestionFichierIni(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "bpeuro.ini"))
             Dim ListeFichiersNonTraites As New List(Of DataRow)()
             Dim bRestreindreSocietesComptesUser As Boolean
-            Dim ListeSociete As New List(Of Integer)()
-            Dim ListeDossier As New List(Of Integer)()
             Dim ListeSocietesComptes As New List(Of SOCIETE_COMPTE)()
             bRestreindreSocietesComptesUser = False
             ' Filtering applies only when profile management decrypts to "oui" and the current
@@ -53,15 +51,8 @@ Partial Module DataGrid1
                 Dim PROFILSSe As PROFILS = ConfigXMLSe.PROFILSCollection(ConfigXMLSe.RecupIndexProfils(TurboDLL.General.gstrNomUtilisateurProfilEnCours))
                 bRestreindreSocietesComptesUser = PROFILSSe.RESTREINDRE_SOCIETES_COMPTES
                 If bRestreindreSocietesComptesUser = True Then
-                    ' The two code lists are built separately and hold each code once.
                     For Each itemSocCompte As SOCIETE_COMPTE In PROFILSSe.LISTE_SOCIETES_COMPTES
                         ListeSocietesComptes.Add(itemSocCompte)
-                        If Not ListeSociete.Contains(itemSocCompte.SOC_CODE) Then
-                            ListeSociete.Add(itemSocCompte.SOC_CODE)
-                        End If
-                        If Not ListeDossier.Contains(itemSocCompte.DOS_CODE) Then
-                            ListeDossier.Add(itemSocCompte.DOS_CODE)
-                        End If
                     Next
                 End If
             End If
@@ -190,8 +181,6 @@ Partial Module DataGrid1
     ''' </summary>
     Public Sub UpdateGvframe2TransmissionBoiteEnvoi(ByVal strFileName As String)
         Try
-            Dim ListeSociete As New List(Of Integer)()
-            Dim ListeDossier As New List(Of Integer)()
             Dim ListeSocietesComptes As New List(Of SOCIETE_COMPTE)()
             Dim bRestreindreSocietesComptesUser As Boolean = False
             If TurboDLL.General.DeCrypter(ConfigXMLSe.GESTION_DES_PROFILS) = "oui" Then
@@ -201,12 +190,6 @@ Partial Module DataGrid1
                 If bRestreindreSocietesComptesUser = True Then
                     For Each itemSocCompte As SOCIETE_COMPTE In PROFILSSe.LISTE_SOCIETES_COMPTES
                         ListeSocietesComptes.Add(itemSocCompte)
-                        If Not ListeSociete.Contains(itemSocCompte.SOC_CODE) Then
-                            ListeSociete.Add(itemSocCompte.SOC_CODE)
-                        End If
-                        If Not ListeDossier.Contains(itemSocCompte.DOS_CODE) Then
-                            ListeDossier.Add(itemSocCompte.DOS_CODE)
-                        End If
                     Next
                 End If
             End If

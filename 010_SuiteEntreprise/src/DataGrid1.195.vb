@@ -143,8 +143,6 @@ Partial Module DataGrid1
             End If
 
             '*** fin Parapheur
-            Dim SocCodeRestriction As New List(Of Integer)
-            Dim DosCodeRestriction As New List(Of Integer)
             Dim SocComptesRestriction As New List(Of SOCIETE_COMPTE)
             Dim IsRestrainSocComptes As Boolean = False
 
@@ -156,12 +154,6 @@ Partial Module DataGrid1
                 If IsRestrainSocComptes Then
                     For Each itmUnSocCompte As SOCIETE_COMPTE In unProfils.LISTE_SOCIETES_COMPTES
                         SocComptesRestriction.Add(itmUnSocCompte)
-                        If Not SocCodeRestriction.Contains(itmUnSocCompte.SOC_CODE) Then
-                            SocCodeRestriction.Add(itmUnSocCompte.SOC_CODE)
-                        End If
-                        If Not DosCodeRestriction.Contains(itmUnSocCompte.DOS_CODE) Then
-                            DosCodeRestriction.Add(itmUnSocCompte.DOS_CODE)
-                        End If
                     Next
                 End If
             End If

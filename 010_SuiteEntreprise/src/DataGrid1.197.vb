@@ -71,8 +71,6 @@ Partial Module DataGrid1
         End If
 
 
-        Dim listeSocieteComptesProfils As New List(Of Integer)
-        Dim listeDossiersProfils As New List(Of Integer)
         Dim listeSocietesComptesProfils As New List(Of SOCIETE_COMPTE)
         Dim cSoc As SOCIETE_COMPTE
         Dim profilCourant As PROFILS
@@ -86,12 +84,8 @@ Partial Module DataGrid1
 
             'Dans le cas d'un profil restreint
             If blnProfilRestreint Then
-                ' Codes already present are skipped, so each list holds every code only once.
                 For Each cSoc In profilCourant.LISTE_SOCIETES_COMPTES
                     listeSocietesComptesProfils.Add(cSoc)
-                    'On récupère la liste des soc_code autorisés pour chaque profils
-                    If Not listeSocieteComptesProfils.Contains(CInt(cSoc.SOC_CODE)) Then listeSocieteComptesProfils.Add(CInt(cSoc.SOC_CODE))
-                    If Not listeDossiersProfils.Contains(CInt(cSoc.DOS_CODE)) Then listeDossiersProfils.Add(CInt(cSoc.DOS_CODE))
                 Next
             End If
         End If
