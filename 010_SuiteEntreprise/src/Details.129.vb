@@ -50,6 +50,9 @@ Partial Module Details
                     gintIdElementSelectionne.ToString & " AND VIR_MODULE=" & intModule & " ORDER BY Virement.BENEF_CODE;"
         ' Transfer rows come from the database of the international transfer module.
         TableVIR = TurboDLL.BaseDeDonnees.RecupererDonneesBase(Requete, TurboDLL.AccesModules.ListeModule.ModuleVIRINT.BDD)
+        If TableVIR Is Nothing OrElse TableVIR.Rows.Count = 0 Then
+            Exit Sub
+        End If
         ' Récupération du taux de la devise
 
         Requete = "SELECT * FROM DEVISE WHERE DEV_ISO_DEVISE='" & Replace(DirectCast(TableVIR.Rows(0).Item("VIR_DEVISE"), String), "'", "''") & "';"
@@ -116,7 +119,9 @@ Partial Module Details
 
             ' OPERATION
             ' Montant
-            If TableVIR.Rows(0).Item("VIR_NBDECIMALE") IsNot DBNull.Value AndAlso TableVIR.Rows(0).Item("VIR_NBDECIMALE") IsNot Nothing _
+            If TableVIR.Rows(0).Item("VIR_MONTANT") Is DBNull.Value Then
+                strMontant = ""
+            ElseIf TableVIR.Rows(0).Item("VIR_NBDECIMALE") IsNot DBNull.Value AndAlso TableVIR.Rows(0).Item("VIR_NBDECIMALE") IsNot Nothing _
                 AndAlso IsNumeric(TableVIR.Rows(0).Item("VIR_NBDECIMALE")) Then
 
                 ' VIR_NBDECIMALE gives the number of decimals when it is numeric. Otherwise the
@@ -134,7 +139,9 @@ Partial Module Details
                 ' The euro equivalent is the amount times DEV_TAUX, always with two decimals: 1000
                 ' at a rate of 0.9 gives 900 EUR. It is only written for a non-EUR currency with a
                 ' positive rate, so a missing rate (0) shows no equivalent.
-                lblFrame3VirIntEnAttenteDetailVirementEquivalent.Text = IIf(TableVIR.Rows(0).Item("VIR_MONTANT") IsNot DBNull.Value, TurboDLL.General.FormaterMontant(CStr(CDbl(TableVIR.Rows(0).Item("VIR_MONTANT")) * dblTauxEquivalent), 2) & " EUR", "").ToString
+                lblFrame3VirIntEnAttenteDetailVirementEquivalent.Text = If(TableVIR.Rows(0).Item("VIR_MONTANT") IsNot DBNull.Value, TurboDLL.General.FormaterMontant(CStr(CDbl(TableVIR.Rows(0).Item("VIR_MONTANT")) * dblTauxEquivalent), 2) & " EUR", "").ToString
+            Else
+                lblFrame3VirIntEnAttenteDetailVirementEquivalent.Text = ""
             End If
 
             ' Date d'exécution
@@ -154,9 +161,9 @@ Partial Module Details
             ' beneficiary's VIR_BENEF_CODEPAYS.
             lblFrame3VirIntEnAttenteDetailVirementCodePays.Text = IIf(TableVIR.Rows(0).Item("VIR_CODEPAYS_BDF") IsNot DBNull.Value, TableVIR.Rows(0).Item("VIR_CODEPAYS_BDF"), "").ToString
 
-            ' Single quotes in the code are doubled to keep the SQL literal intact. VIR_ECO must
-            ' not be DBNull, since DirectCast to String throws on it.
-            Requete = "SELECT * FROM CODE_ECONOMIQUE WHERE Code='" & Replace(DirectCast(TableVIR.Rows(0).Item("VIR_ECO"), String), "'", "''") & "';"
+            ' Single quotes in the code are doubled to keep the SQL literal intact. A DBNull
+            ' VIR_ECO gives an empty code.
+            Requete = "SELECT * FROM CODE_ECONOMIQUE WHERE Code='" & Replace(TableVIR.Rows(0).Item("VIR_ECO").ToString, "'", "''") & "';"
             ' Code labels are read from the BPEURO database; the first matching row supplies
             ' Libelle.
             TableEco = TurboDLL.BaseDeDonnees.RecupererDonneesBase(Requete, TurboDLL.BaseDeDonnees.ListeBDD.BPEURO)
@@ -168,25 +175,29 @@ Partial Module Details
                 lblFrame3VirIntEnAttenteDetailVirementCodeEco.Text = TurboDLL.General.Traduire("Non renseigné")
             End If
 
-            Requete = "SELECT * FROM CODE_FRAIS WHERE Code='" & Replace(DirectCast(TableVIR.Rows(0).Item("VIR_FRAIS"), String), "'", "''") & "';"
+            Requete = "SELECT * FROM CODE_FRAIS WHERE Code='" & Replace(TableVIR.Rows(0).Item("VIR_FRAIS").ToString, "'", "''") & "';"
             ' TableEco is reused for the fee code lookup. Its previous content is replaced by this
             ' query's result.
             TableEco = TurboDLL.BaseDeDonnees.RecupererDonneesBase(Requete, TurboDLL.BaseDeDonnees.ListeBDD.BPEURO)
             If Not TableEco Is Nothing AndAlso TableEco.Rows.Count > 0 Then
-                ' Only a matching code writes the label; there is no fallback text here.
+                ' A code that is not found clears the label; there is no fallback text here.
                 lblFrame3VirIntEnAttenteDetailVirementFrais.Text = DirectCast(TableEco.Rows(0).Item("Libelle"), String)
+            Else
+                lblFrame3VirIntEnAttenteDetailVirementFrais.Text = ""
             End If
 
-            Requete = "SELECT * FROM CODE_REGLEMENT WHERE Code='" & Replace(DirectCast(TableVIR.Rows(0).Item("VIR_MODE_REG"), String), "'", "''") & "';"
+            Requete = "SELECT * FROM CODE_REGLEMENT WHERE Code='" & Replace(TableVIR.Rows(0).Item("VIR_MODE_REG").ToString, "'", "''") & "';"
             TableEco = TurboDLL.BaseDeDonnees.RecupererDonneesBase(Requete, TurboDLL.BaseDeDonnees.ListeBDD.BPEURO)
             If Not TableEco Is Nothing AndAlso TableEco.Rows.Count > 0 Then
-                ' Same rule as the fee code: the label is written only when the code is found.
+                ' Same rule as the fee code: the label is cleared when the code is not found.
                 lblFrame3VirIntEnAttenteDetailVirementModeReglement.Text = DirectCast(TableEco.Rows(0).Item("Libelle"), String)
+            Else
+                lblFrame3VirIntEnAttenteDetailVirementModeReglement.Text = ""
             End If
 
             'Motif du virement
-            meFrame3VirIntEnAttenteDetailVirementMotif.Text = IIf(TableVIR.Rows(0).Item("VIR_MOTIF1") IsNot DBNull.Value, TableVIR.Rows(0).Item("VIR_MOTIF1"), "").ToString & " " & IIf(TableVIR.Rows(0).Item("VIR_MOTIF1") IsNot DBNull.Value, TableVIR.Rows(0).Item("VIR_MOTIF2"), "").ToString & " " & _
-                                                              IIf(TableVIR.Rows(0).Item("VIR_MOTIF1") IsNot DBNull.Value, TableVIR.Rows(0).Item("VIR_MOTIF3"), "").ToString & " " & IIf(TableVIR.Rows(0).Item("VIR_MOTIF1") IsNot DBNull.Value, TableVIR.Rows(0).Item("VIR_MOTIF4"), "").ToString
+            meFrame3VirIntEnAttenteDetailVirementMotif.Text = IIf(TableVIR.Rows(0).Item("VIR_MOTIF1") IsNot DBNull.Value, TableVIR.Rows(0).Item("VIR_MOTIF1"), "").ToString & " " & IIf(TableVIR.Rows(0).Item("VIR_MOTIF2") IsNot DBNull.Value, TableVIR.Rows(0).Item("VIR_MOTIF2"), "").ToString & " " & _
+                                                              IIf(TableVIR.Rows(0).Item("VIR_MOTIF3") IsNot DBNull.Value, TableVIR.Rows(0).Item("VIR_MOTIF3"), "").ToString & " " & IIf(TableVIR.Rows(0).Item("VIR_MOTIF4") IsNot DBNull.Value, TableVIR.Rows(0).Item("VIR_MOTIF4"), "").ToString
 
             ' Achat de devise
             If Not IsDBNull(TableVIR.Rows(0).Item("VIR_DATE_ACHAT")) Then
