@@ -79,9 +79,9 @@ Partial Module Details
                             leDr.Item("DOB_AGENCE") = (IIf(DT.Rows(indice).Item("DOB_AGENCE") IsNot System.DBNull.Value, DT.Rows(indice).Item("DOB_AGENCE"), "")).ToString()
                             leDr.Item("IBAN") = (IIf(pseIBANBIC IsNot System.DBNull.Value, pseIBANBIC, "")).ToString()
                             leDr.Item("BQE_NOM") = (IIf(DT.Rows(indice).Item("BQE_NOM") IsNot System.DBNull.Value, DT.Rows(indice).Item("BQE_NOM"), "")).ToString()
-                            ' This column has no DBNull guard, so an account whose ID_BANQUE has
-                            ' no match in Banque throws InvalidCastException here.
-                            leDr.Item("BQE_CODEPAYS") = DirectCast(DT.Rows(indice).Item("BQE_CODEPAYS"), String)
+                            ' An account whose ID_BANQUE has no match in Banque shows an empty
+                            ' country code.
+                            leDr.Item("BQE_CODEPAYS") = (IIf(DT.Rows(indice).Item("BQE_CODEPAYS") IsNot System.DBNull.Value, DT.Rows(indice).Item("BQE_CODEPAYS"), "")).ToString()
                             leDr.Item("BQE_BIC") = (IIf(DT.Rows(indice).Item("BQE_BIC") IsNot System.DBNull.Value, DT.Rows(indice).Item("BQE_BIC"), "")).ToString()
                             If DR.Item("DOB_CODE") IsNot System.DBNull.Value Then
                                 ' DOB_CODE must be a boxed Integer for DirectCast to succeed.
