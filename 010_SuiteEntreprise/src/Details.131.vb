@@ -50,14 +50,16 @@ Partial Module Details
 
         ' Rates come from the separate PAYSDEVISE database and are keyed by the beneficiary's ISO
         ' currency code. Quotes are doubled as in the query above.
-        sSQL = "SELECT * FROM DEVISE WHERE DEV_ISO_DEVISE='" & Replace(DirectCast(tmpDATATABLEBenef.Rows(0)("BENEF_DEVISE"), String), "'", "''") & "';"
-        tmpDATATABLEDevise = RecupererDonneesBase(sSQL, ListeBDD.PAYSDEVISE, True)
+        If Not tmpDATATABLEBenef Is Nothing AndAlso tmpDATATABLEBenef.Rows.Count > 0 Then
+            sSQL = "SELECT * FROM DEVISE WHERE DEV_ISO_DEVISE='" & Replace(DirectCast(tmpDATATABLEBenef.Rows(0)("BENEF_DEVISE"), String), "'", "''") & "';"
+            tmpDATATABLEDevise = RecupererDonneesBase(sSQL, ListeBDD.PAYSDEVISE, True)
 
-        If Not tmpDATATABLEDevise Is Nothing Then
-            If tmpDATATABLEDevise.Rows.Count > 0 Then
-                i = CType(tmpDATATABLEDevise.Rows(0)("DEV_TAUX"), Double)
-            Else
-                i = 0
+            If Not tmpDATATABLEDevise Is Nothing Then
+                If tmpDATATABLEDevise.Rows.Count > 0 Then
+                    i = CType(tmpDATATABLEDevise.Rows(0)("DEV_TAUX"), Double)
+                Else
+                    i = 0
+                End If
             End If
         End If
 
@@ -71,7 +73,7 @@ Partial Module Details
         lciFrame3VirIntGroupeDeBenefDetailBenefAdresseBenef2.Text = " "
         lciFrame3VirIntGroupeDeBenefDetailBenefAdresseBenef3.Text = " "
 
-        If Not tmpDATATABLEBenef Is Nothing Then
+        If Not tmpDATATABLEBenef Is Nothing AndAlso tmpDATATABLEBenef.Rows.Count > 0 Then
 
             fMontant = Nothing
             fIBAN = Nothing
@@ -113,9 +115,9 @@ Partial Module Details
             If tmpDATATABLEBenef.Rows(0).Item("BENEF_MONTANT") IsNot System.DBNull.Value AndAlso _
                tmpDATATABLEBenef.Rows(0).Item("BENEF_MONTANT") Is Nothing = False AndAlso _
                IsNumeric(tmpDATATABLEBenef.Rows(0).Item("BENEF_MONTANT")) Then
-                fMontant = CDbl(TurboDLL.General.FormaterMontant(CType(tmpDATATABLEBenef.Rows(0).Item("BENEF_MONTANT"), String), CType(tmpDATATABLEBenef.Rows(0).Item("BENEF_NBDECIMALE"), Integer)))
-            Else
-                fMontant = CDbl(TurboDLL.General.FormaterMontant(CType(tmpDATATABLEBenef.Rows(0).Item("BENEF_MONTANT"), String), 2))
+                fMontant = TurboDLL.General.FormaterMontant(CType(tmpDATATABLEBenef.Rows(0).Item("BENEF_MONTANT"), String), CType(tmpDATATABLEBenef.Rows(0).Item("BENEF_NBDECIMALE"), Integer))
+            ElseIf tmpDATATABLEBenef.Rows(0).Item("BENEF_MONTANT") IsNot System.DBNull.Value Then
+                fMontant = TurboDLL.General.FormaterMontant(CType(tmpDATATABLEBenef.Rows(0).Item("BENEF_MONTANT"), String), 2)
             End If
 
             ' The amount is followed by the currency code, for example "1500 USD".
@@ -125,7 +127,7 @@ Partial Module Details
                 ' It is amount times rate with 2 decimals, for example 250 at rate 0.9 gives
                 ' 225.00 EUR.
                 If DirectCast(tmpDATATABLEBenef.Rows(0).Item("BENEF_DEVISE"), String) <> "EUR" AndAlso i > 0 Then
-                    lblFrame3VirIntGroupeDeBenefDetailVirementEquivalent.Text = IIf(tmpDATATABLEBenef.Rows(0).Item("BENEF_MONTANT") IsNot System.DBNull.Value, TurboDLL.General.FormaterMontant(CType(CType(tmpDATATABLEBenef.Rows(0).Item("BENEF_MONTANT"), Double) * CType(i, Double), String), 2) & " EUR", "").ToString
+                    lblFrame3VirIntGroupeDeBenefDetailVirementEquivalent.Text = If(tmpDATATABLEBenef.Rows(0).Item("BENEF_MONTANT") IsNot System.DBNull.Value, TurboDLL.General.FormaterMontant(CType(CType(tmpDATATABLEBenef.Rows(0).Item("BENEF_MONTANT"), Double) * CType(i, Double), String), 2) & " EUR", "").ToString
                 End If
             End If
 
@@ -143,6 +145,7 @@ Partial Module Details
 
             ' Each row overwrites the same labels, so when several rows match, the last row
             ' returned is the one displayed. With no rows, these labels keep their previous text.
+            If Not tmpDATATABLERepere Is Nothing Then
             For Each RowRepere In tmpDATATABLERepere.Rows
 
                 lblFrame3VirIntGroupeDeBenefDetailVirementCodePays.Text = IIf(RowRepere.Item("BENEF_CODEPAYS_BDF") IsNot System.DBNull.Value, RowRepere.Item("BENEF_CODEPAYS_BDF"), "").ToString
@@ -155,6 +158,7 @@ Partial Module Details
                 lblFrame3VirIntGroupeDeBenefDetailVirementReference.Text = IIf(RowRepere.Item("BENEF_REF_OPE") IsNot System.DBNull.Value, RowRepere.Item("BENEF_REF_OPE"), "").ToString
 
             Next RowRepere
+            End If
         End If
 
     End Sub
