@@ -34,15 +34,17 @@ Partial Module Details
 
         sSQL = "SELECT * FROM VIREMENT, BENEFICIAIRE WHERE Virement.VIR_NUM=" & gintIdElementSelectionne.ToString _
         & " AND VIREMENT.ID_BENEF=BENEFICIAIRE.ID_BENEF AND  VIR_MODULE=" & nMODULE & " ORDER BY Virement.BENEF_CODE;"
-        ' The currency lookup that follows reads row 0 and casts VIR_DEVISE to String. The
-        ' selected transfer must therefore exist and carry a currency code before that step runs.
+        ' The currency lookup that follows reads row 0 and casts VIR_DEVISE to String, so it
+        ' runs only when the selected transfer exists and carries a currency code.
         dtDetail = BaseDeDonnees.RecupererDonneesBase(sSQL, AccesModules.ListeModule.ModuleVIRINT.BDD())
         'on charge les pays dans la table déviseGrid contenant obligatoirement
         'le code deviseISO pour filtrer
-        sSQL = "SELECT * FROM DEVISE WHERE DEV_ISO_DEVISE='" & Replace(DirectCast(dtDetail.Rows(0)("VIR_DEVISE"), String), "'", "''") & "';"
-        ' The currency table comes from the PAYSDEVISE database, while the transfer itself comes
-        ' from the module's own database.
-        dtPaysDeviseGrid = BaseDeDonnees.RecupererDonneesBase(sSQL, BaseDeDonnees.ListeBDD.PAYSDEVISE)
+        If Not dtDetail Is Nothing AndAlso dtDetail.Rows.Count > 0 AndAlso Not dtDetail.Rows(0)("VIR_DEVISE") Is DBNull.Value Then
+            sSQL = "SELECT * FROM DEVISE WHERE DEV_ISO_DEVISE='" & Replace(DirectCast(dtDetail.Rows(0)("VIR_DEVISE"), String), "'", "''") & "';"
+            ' The currency table comes from the PAYSDEVISE database, while the transfer itself comes
+            ' from the module's own database.
+            dtPaysDeviseGrid = BaseDeDonnees.RecupererDonneesBase(sSQL, BaseDeDonnees.ListeBDD.PAYSDEVISE)
+        End If
 
         'permet de calculer le montant en euro du virement
         If Not dtPaysDeviseGrid Is Nothing AndAlso dtPaysDeviseGrid.Rows.Count > 0 Then
@@ -69,7 +71,7 @@ Partial Module Details
         lciFrame3VirIntEncoursDetailBenefAdresseBenef2.Text = " "
         lciFrame3VirIntEncoursDetailBenefAdresseBenef3.Text = " "
 
-        If Not dtDetail Is Nothing Then
+        If Not dtDetail Is Nothing AndAlso dtDetail.Rows.Count > 0 Then
 
             sMontant = Nothing
             sIban = Nothing
@@ -127,7 +129,7 @@ Partial Module Details
 
             ' The label shows the formatted amount, a space, then the currency code. A null amount
             ' gives an empty label.
-            lblFrame3VirIntEncoursDetailVirementMontant.Text = IIf(dtDetail.Rows(0).Item("VIR_MONTANT") Is DBNull.Value, "", sMontant & " " & DirectCast(dtDetail.Rows(0).Item("VIR_DEVISE"), String)).ToString
+            lblFrame3VirIntEncoursDetailVirementMontant.Text = IIf(dtDetail.Rows(0).Item("VIR_MONTANT") Is DBNull.Value, "", sMontant & " " & dtDetail.Rows(0).Item("VIR_DEVISE").ToString).ToString
 
             ' compléter le montant affiché avec l'équivalent en euro, si nécessaire....
 
@@ -139,7 +141,7 @@ Partial Module Details
             ElseIf dTauxDeviseVirementInt > 0 Then
                 ' la devise de référence est différente de l'euro et vaut dTauxDeviseVirementInt par rapport à l'euro
 
-                lblFrame3VirIntEncoursDetailVirementEquivalent.Text = IIf(dtDetail.Rows(0).Item("VIR_MONTANT") Is DBNull.Value, "", TurboDLL.General.FormaterMontant(CDbl(dtDetail.Rows(0).Item("VIR_MONTANT")) * dTauxDeviseVirementInt, 2) & " EUR").ToString
+                lblFrame3VirIntEncoursDetailVirementEquivalent.Text = If(dtDetail.Rows(0).Item("VIR_MONTANT") Is DBNull.Value, "", TurboDLL.General.FormaterMontant(CDbl(dtDetail.Rows(0).Item("VIR_MONTANT")) * dTauxDeviseVirementInt, 2) & " EUR").ToString
             Else
                 ' on a pas le taux de change devise de référence/euro
             End If
@@ -162,7 +164,7 @@ Partial Module Details
             lblFrame3VirIntEncoursDetailVirementCodePays.Text = IIf(dtDetail.Rows(0).Item("VIR_CODEPAYS_BDF") Is DBNull.Value, "", dtDetail.Rows(0).Item("VIR_CODEPAYS_BDF")).ToString
 
             'on charge la table des codes Economique pour remplir les libelles codes Economique et codeReglement et frais
-            sSQL = "SELECT * FROM CODE_ECONOMIQUE WHERE Code='" & Replace(DirectCast(dtDetail.Rows(0).Item("VIR_ECO"), String), "'", "''") & "';"
+            sSQL = "SELECT * FROM CODE_ECONOMIQUE WHERE Code='" & Replace(dtDetail.Rows(0).Item("VIR_ECO").ToString, "'", "''") & "';"
             ' The labels for the economic, fee and settlement codes are all looked up in the
             ' BPEURO database. Each stored code is matched on the Code column.
             dtCodeGrid = BaseDeDonnees.RecupererDonneesBase(sSQL, BaseDeDonnees.ListeBDD.BPEURO)
@@ -173,14 +175,14 @@ Partial Module Details
                 lblFrame3VirIntEncoursDetailVirementCodeEco.Text = TurboDLL.General.Traduire("Non renseigné")
             End If
 
-            sSQL = "SELECT * FROM CODE_FRAIS WHERE Code='" & Replace(DirectCast(dtDetail.Rows(0).Item("VIR_FRAIS"), String), "'", "''") & "';"
+            sSQL = "SELECT * FROM CODE_FRAIS WHERE Code='" & Replace(dtDetail.Rows(0).Item("VIR_FRAIS").ToString, "'", "''") & "';"
             dtCodeGrid = BaseDeDonnees.RecupererDonneesBase(sSQL, BaseDeDonnees.ListeBDD.BPEURO)
             ' When no fee code matches, this label keeps the text it already had.
             If Not dtCodeGrid Is Nothing AndAlso dtCodeGrid.Rows.Count > 0 Then
                 lblFrame3VirIntEncoursDetailVirementFrais.Text = IIf(dtCodeGrid.Rows(0).Item("Libelle") Is DBNull.Value, "", dtCodeGrid.Rows(0).Item("Libelle")).ToString
             End If
 
-            sSQL = "SELECT * FROM CODE_REGLEMENT WHERE Code='" & Replace(DirectCast(dtDetail.Rows(0).Item("VIR_MODE_REG"), String), "'", "''") & "';"
+            sSQL = "SELECT * FROM CODE_REGLEMENT WHERE Code='" & Replace(dtDetail.Rows(0).Item("VIR_MODE_REG").ToString, "'", "''") & "';"
             dtCodeGrid = BaseDeDonnees.RecupererDonneesBase(sSQL, BaseDeDonnees.ListeBDD.BPEURO)
             ' When no settlement code matches, this label keeps the text it already had.
             If Not dtCodeGrid Is Nothing AndAlso dtCodeGrid.Rows.Count > 0 Then
@@ -189,9 +191,9 @@ Partial Module Details
 
             'Ajoute motif and smotif2 , 3 et 4
             meFrame3VirIntEncoursDetailVirementMotif.Text = IIf(dtDetail.Rows(0).Item("VIR_MOTIF1") Is DBNull.Value, "", dtDetail.Rows(0).Item("VIR_MOTIF1")).ToString _
-            & IIf(dtDetail.Rows(0).Item("VIR_MOTIF1") Is DBNull.Value, "", dtDetail.Rows(0).Item("VIR_MOTIF2")).ToString _
-            & IIf(dtDetail.Rows(0).Item("VIR_MOTIF1") Is DBNull.Value, "", dtDetail.Rows(0).Item("VIR_MOTIF3")).ToString _
-            & IIf(dtDetail.Rows(0).Item("VIR_MOTIF1") Is DBNull.Value, "", dtDetail.Rows(0).Item("VIR_MOTIF4")).ToString
+            & IIf(dtDetail.Rows(0).Item("VIR_MOTIF2") Is DBNull.Value, "", dtDetail.Rows(0).Item("VIR_MOTIF2")).ToString _
+            & IIf(dtDetail.Rows(0).Item("VIR_MOTIF3") Is DBNull.Value, "", dtDetail.Rows(0).Item("VIR_MOTIF3")).ToString _
+            & IIf(dtDetail.Rows(0).Item("VIR_MOTIF4") Is DBNull.Value, "", dtDetail.Rows(0).Item("VIR_MOTIF4")).ToString
 
         End If
     End Sub
