@@ -36,6 +36,7 @@ Partial Module Details
                   "ORDER BY Virement.BENEF_CODE;"
 
         DTVirement = BaseDeDonnees.RecupererDonneesBase(requete, AccesModules.ListeModule.ModuleMT101.BDD, True)
+        If DTVirement Is Nothing OrElse DTVirement.Rows.Count = 0 Then Exit Sub
 
         ' Single quotes in the currency code are doubled so the value stays inside the SQL
         ' literal. The rate is read from the PAYSDEVISE database, not from the MT101 one.
@@ -105,7 +106,9 @@ Partial Module Details
 
             'Compléter les informations du virement
 
-            If DTVirement.Rows(0).Item("VIR_NBDECIMALE") IsNot DBNull.Value _
+            If DTVirement.Rows(0).Item("VIR_MONTANT") Is DBNull.Value Then
+                montant = ""
+            ElseIf DTVirement.Rows(0).Item("VIR_NBDECIMALE") IsNot DBNull.Value _
             AndAlso DTVirement.Rows(0).Item("VIR_NBDECIMALE") IsNot Nothing _
             AndAlso IsNumeric(DTVirement.Rows(0).Item("VIR_NBDECIMALE")) Then
                 ' The number of decimals comes from VIR_NBDECIMALE when it is numeric. Otherwise 2
@@ -122,11 +125,14 @@ Partial Module Details
             ' rate.
             If DTVirement.Rows(0)("VIR_DEVISE") IsNot DBNull.Value _
             AndAlso CStr(DTVirement.Rows(0)("VIR_DEVISE")) <> "EUR" _
+            AndAlso DTVirement.Rows(0)("VIR_MONTANT") IsNot DBNull.Value _
             AndAlso tauxDevise > 0 Then
                 ' The amount is multiplied by the rate, so DEV_TAUX is taken as euros per unit of
                 ' the transfer currency. For example, 1000 with a rate of 0.92 gives 920,
                 ' formatted with 2 decimals and followed by " EUR".
                 lblFrame3MT101EnAttenteDetailVirementEquivalent.Text = IIf(Not DTVirement.Rows(0)("VIR_MONTANT") Is DBNull.Value, TurboDLL.General.FormaterMontant(CStr(CDbl(DTVirement.Rows(0)("VIR_MONTANT")) * tauxDevise), 2) & " EUR", "").ToString
+            Else
+                lblFrame3MT101EnAttenteDetailVirementEquivalent.Text = ""
             End If
 
 
@@ -145,7 +151,7 @@ Partial Module Details
 
             ' The economic code label is looked up in the BPEURO database. When no row matches,
             ' the translated "Non renseigné" text is shown.
-            requete = "SELECT * FROM CODE_ECONOMIQUE WHERE Code='" & Replace(CStr(DTVirement.Rows(0)("VIR_ECO")), "'", "''") & "';"
+            requete = "SELECT * FROM CODE_ECONOMIQUE WHERE Code='" & Replace(DTVirement.Rows(0)("VIR_ECO").ToString, "'", "''") & "';"
             DT = BaseDeDonnees.RecupererDonneesBase(requete, BaseDeDonnees.ListeBDD.BPEURO, True)
             If Not DT Is Nothing AndAlso DT.Rows.Count > 0 Then
                 lblFrame3MT101EnAttenteDetailVirementCodeEco.Text = CStr(DT.Rows(0).Item("Libelle"))
@@ -154,23 +160,25 @@ Partial Module Details
             End If
 
             ' The fee code label is looked up in the same BPEURO database as the economic code.
-            requete = "SELECT * FROM CODE_FRAIS WHERE Code='" & Replace(CStr(DTVirement.Rows(0)("VIR_FRAIS")), "'", "''") & "';"
+            requete = "SELECT * FROM CODE_FRAIS WHERE Code='" & Replace(DTVirement.Rows(0)("VIR_FRAIS").ToString, "'", "''") & "';"
             DT = BaseDeDonnees.RecupererDonneesBase(requete, BaseDeDonnees.ListeBDD.BPEURO, True)
             If Not DT Is Nothing AndAlso DT.Rows.Count > 0 Then
                 lblFrame3MT101EnAttenteDetailVirementFrais.Text = CStr(DT.Rows(0).Item("Libelle"))
+            Else
+                lblFrame3MT101EnAttenteDetailVirementFrais.Text = TurboDLL.General.Traduire("Non renseigné")
             End If
 
             ' The settlement mode label is also looked up in the BPEURO database.
-            requete = "SELECT * FROM CODE_REGLEMENT WHERE Code='" & Replace(CStr(DTVirement.Rows(0)("VIR_MODE_REG")), "'", "''") & "';"
+            requete = "SELECT * FROM CODE_REGLEMENT WHERE Code='" & Replace(DTVirement.Rows(0)("VIR_MODE_REG").ToString, "'", "''") & "';"
             DT = BaseDeDonnees.RecupererDonneesBase(requete, BaseDeDonnees.ListeBDD.BPEURO, True)
-            If Not DT Is Nothing AndAlso DT.Rows.Count > 0 Then lblFrame3MT101EnAttenteDetailVirementModeReglement.Text = CStr(DT.Rows(0).Item("Libelle"))
+            If Not DT Is Nothing AndAlso DT.Rows.Count > 0 Then lblFrame3MT101EnAttenteDetailVirementModeReglement.Text = CStr(DT.Rows(0).Item("Libelle")) Else lblFrame3MT101EnAttenteDetailVirementModeReglement.Text = TurboDLL.General.Traduire("Non renseigné")
 
             ' The four purpose parts are joined with single spaces.
             meFrame3MT101EnAttenteDetailVirementMotif.Text = _
                    IIf(Not DTVirement.Rows(0)("VIR_MOTIF1") Is DBNull.Value, DTVirement.Rows(0)("VIR_MOTIF1"), "").ToString & " " & _
-                   IIf(Not DTVirement.Rows(0)("VIR_MOTIF1") Is DBNull.Value, DTVirement.Rows(0)("VIR_MOTIF2"), "").ToString & " " & _
-                   IIf(Not DTVirement.Rows(0)("VIR_MOTIF1") Is DBNull.Value, DTVirement.Rows(0)("VIR_MOTIF3"), "").ToString & " " & _
-                   IIf(Not DTVirement.Rows(0)("VIR_MOTIF1") Is DBNull.Value, DTVirement.Rows(0)("VIR_MOTIF4"), "").ToString
+                   IIf(Not DTVirement.Rows(0)("VIR_MOTIF2") Is DBNull.Value, DTVirement.Rows(0)("VIR_MOTIF2"), "").ToString & " " & _
+                   IIf(Not DTVirement.Rows(0)("VIR_MOTIF3") Is DBNull.Value, DTVirement.Rows(0)("VIR_MOTIF3"), "").ToString & " " & _
+                   IIf(Not DTVirement.Rows(0)("VIR_MOTIF4") Is DBNull.Value, DTVirement.Rows(0)("VIR_MOTIF4"), "").ToString
 
             If IsDBNull(DTVirement.Rows(0)("VIR_DATE_ACHAT")) = False Then
                 ' The purchase date is shown as dd/MM/yyyy. With no date, the line starts empty,
