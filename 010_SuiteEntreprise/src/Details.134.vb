@@ -51,12 +51,22 @@ Partial Module Details
 
         'Infos du bénéficaire
         lciFrame3MT101BeneficiairesCpVille.Text = " "
-        ' Only these two layout captions are blanked. When the query returns no rows, the method
-        ' exits here and the labels and grid keep the previous beneficiary's content.
+        ' Only these two layout captions are blanked. When the query returns no rows, the labels
+        ' and grid are emptied before the method exits.
         lciFrame3MT101BeneficiairesComplement.Text = " "
 
 
         If ldtDonneesBenef.Rows.Count = 0 Then
+            lblFrame3MT101BeneficiairesCodeBenef.Text = ""
+            lblFrame3MT101BeneficiairesNom.Text = ""
+            lblFrame3MT101BeneficiairesAdresse.Text = ""
+            lblFrame3MT101BeneficiairesComplement.Text = ""
+            lblFrame3MT101BeneficiairesCpVille.Text = ""
+            lblFrame3MT101BeneficiairesTelephone.Text = ""
+            lblFrame3MT101BeneficiairesEMail.Text = ""
+            lblFrame3MT101BeneficiairesidentifiantNational.Text = ""
+            lblFrame3MT101BeneficiairesCodePays.Text = ""
+            gfrmFormDonnees.DataSetGrilleFrame3.Tables("DataTableFrame3VIREUR_BENFICIAIRES").Clear()
             Exit Sub
         End If
 
@@ -176,7 +186,7 @@ Partial Module Details
                                                                " EUR" + Space(10) +
                                                                IIf(Not ldrAtraiter.Item("BENEF_REF_OPE") Is DBNull.Value, ldrAtraiter.Item("BENEF_REF_OPE"), "").ToString()
                                     End If
-                                    If intJ <> ldtRepere.Rows.Count Then
+                                    If intJ <> ldtRepere.Rows.Count - 1 Then
                                         ldrLigneNouvelle("REPERE") = ldrLigneNouvelle("REPERE").ToString() + vbCrLf
                                     End If
                                     intJ = intJ + 1
