@@ -33,8 +33,10 @@ Partial Module Details
         dtBenef = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strRequete, ListeModule.ModuleMT101.BDD)
         ' The currency table is read from the separate PAYSDEVISE database, keyed on the
         ' beneficiary's currency code.
-        strRequete = "SELECT * FROM DEVISE WHERE DEV_ISO_DEVISE='" & DirectCast(dtBenef.Rows(0).Item("BENEF_DEVISE"), String).Replace("'", "''") & "';"
-        dtDevise = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strRequete, ListeBDD.PAYSDEVISE)
+        If Not dtBenef Is Nothing AndAlso dtBenef.Rows.Count > 0 Then
+            strRequete = "SELECT * FROM DEVISE WHERE DEV_ISO_DEVISE='" & DirectCast(dtBenef.Rows(0).Item("BENEF_DEVISE"), String).Replace("'", "''") & "';"
+            dtDevise = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strRequete, ListeBDD.PAYSDEVISE)
+        End If
         ' An unknown currency leaves the rate at 0, and a rate of 0 keeps the euro equivalent from
         ' being shown.
         If Not dtDevise Is Nothing AndAlso dtDevise.Rows.Count > 0 Then
@@ -50,7 +52,7 @@ Partial Module Details
         lciFrame3MT101GroupeDeBenefDetailBenefAdresseBanque2.Text = " "
         lciFrame3MT101GroupeDeBenefDetailBenefAdresseBanque3.Text = " "
 
-        If Not dtBenef Is Nothing Then
+        If Not dtBenef Is Nothing AndAlso dtBenef.Rows.Count > 0 Then
             strMontant = Nothing
             strString = Nothing
 
@@ -87,7 +89,8 @@ Partial Module Details
             ' other value falls back to 2 decimals.
             If dtBenef.Rows(0).Item("BENEF_MONTANT") IsNot DBNull.Value AndAlso dtBenef.Rows(0).Item("BENEF_MONTANT") IsNot Nothing AndAlso (IsNumeric(dtBenef.Rows(0).Item("BENEF_MONTANT"))) Then
                 strMontant = TurboDLL.General.FormaterMontant(CStr(dtBenef.Rows(0).Item("BENEF_MONTANT")), dtBenef.Rows(0).Item("BENEF_NBDECIMALE"))
-            Else : strMontant = TurboDLL.General.FormaterMontant(CStr(dtBenef.Rows(0).Item("BENEF_MONTANT")), 2)
+            ElseIf dtBenef.Rows(0).Item("BENEF_MONTANT") IsNot DBNull.Value Then
+                strMontant = TurboDLL.General.FormaterMontant(CStr(dtBenef.Rows(0).Item("BENEF_MONTANT")), 2)
             End If
             ' The amount is followed by a space and the currency code. For example, 1250 in USD
             ' with 2 decimals shows the formatted 1250.00 followed by " USD".
@@ -95,7 +98,7 @@ Partial Module Details
             ' The euro equivalent appears only for a non-EUR currency with a positive rate. It is
             ' the amount multiplied by DEV_TAUX and always shown with 2 decimals. For example,
             ' 1000 at a rate of 0.92 gives 920.00 EUR.
-            If dtBenef.Rows(0).Item("BENEF_DEVISE") IsNot DBNull.Value AndAlso DirectCast(dtBenef.Rows(0).Item("BENEF_DEVISE"), String) <> "EUR" AndAlso dblTaux > 0 Then lblFrame3MT101GroupeDeBenefDetailVirementEquivalent.Text = IIf(dtBenef.Rows(0).Item("BENEF_MONTANT") IsNot DBNull.Value, TurboDLL.General.FormaterMontant(CDbl(dtBenef.Rows(0).Item("BENEF_MONTANT")) * dblTaux, 2) & " EUR", "").ToString
+            If dtBenef.Rows(0).Item("BENEF_DEVISE") IsNot DBNull.Value AndAlso DirectCast(dtBenef.Rows(0).Item("BENEF_DEVISE"), String) <> "EUR" AndAlso dblTaux > 0 Then lblFrame3MT101GroupeDeBenefDetailVirementEquivalent.Text = If(dtBenef.Rows(0).Item("BENEF_MONTANT") IsNot DBNull.Value, TurboDLL.General.FormaterMontant(CDbl(dtBenef.Rows(0).Item("BENEF_MONTANT")) * dblTaux, 2) & " EUR", "").ToString
 
             ' Re-reads the reference row on the same three keys, to get the country code, the
             ' payment reason and the operation reference.
@@ -127,7 +130,7 @@ Partial Module Details
         ' caption of their own.
         lvlFrame3MT101BanquesAdresse1.Text = " "
         lciFrame3MT101BanquesAdresse3.Text = " "
-        If Not dtBanque Is Nothing Then
+        If Not dtBanque Is Nothing AndAlso dtBanque.Rows.Count > 0 Then
             ' A missing value is shown as ten spaces rather than an empty string. The name and
             ' country code count only DBNull as missing.
             lblFrame3MT101BanquesNom.Text = IIf(dtBanque.Rows(0).Item("BQE_NOM") IsNot DBNull.Value, dtBanque.Rows(0).Item("BQE_NOM"), "          ").ToString
