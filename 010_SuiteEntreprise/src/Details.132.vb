@@ -171,22 +171,26 @@ Partial Module Details
             If Not dtCodeGrid Is Nothing AndAlso dtCodeGrid.Rows.Count > 0 Then
                 lblFrame3VirIntEncoursDetailVirementCodeEco.Text = IIf(dtCodeGrid.Rows(0).Item("Libelle") Is DBNull.Value, "", dtCodeGrid.Rows(0).Item("Libelle")).ToString
             Else
-                ' Only the economic code gets a fallback text when no matching code is found.
+                ' A code that is not found shows "Non renseigné", as do the fee and settlement codes.
                 lblFrame3VirIntEncoursDetailVirementCodeEco.Text = TurboDLL.General.Traduire("Non renseigné")
             End If
 
             sSQL = "SELECT * FROM CODE_FRAIS WHERE Code='" & Replace(dtDetail.Rows(0).Item("VIR_FRAIS").ToString, "'", "''") & "';"
             dtCodeGrid = BaseDeDonnees.RecupererDonneesBase(sSQL, BaseDeDonnees.ListeBDD.BPEURO)
-            ' When no fee code matches, this label keeps the text it already had.
+            ' When no fee code matches, this label shows "Non renseigné".
             If Not dtCodeGrid Is Nothing AndAlso dtCodeGrid.Rows.Count > 0 Then
                 lblFrame3VirIntEncoursDetailVirementFrais.Text = IIf(dtCodeGrid.Rows(0).Item("Libelle") Is DBNull.Value, "", dtCodeGrid.Rows(0).Item("Libelle")).ToString
+            Else
+                lblFrame3VirIntEncoursDetailVirementFrais.Text = TurboDLL.General.Traduire("Non renseigné")
             End If
 
             sSQL = "SELECT * FROM CODE_REGLEMENT WHERE Code='" & Replace(dtDetail.Rows(0).Item("VIR_MODE_REG").ToString, "'", "''") & "';"
             dtCodeGrid = BaseDeDonnees.RecupererDonneesBase(sSQL, BaseDeDonnees.ListeBDD.BPEURO)
-            ' When no settlement code matches, this label keeps the text it already had.
+            ' When no settlement code matches, this label shows "Non renseigné".
             If Not dtCodeGrid Is Nothing AndAlso dtCodeGrid.Rows.Count > 0 Then
                 lblFrame3VirIntEncoursDetailVirementModeReglement.Text = IIf(dtCodeGrid.Rows(0).Item("Libelle") Is DBNull.Value, "", dtCodeGrid.Rows(0).Item("Libelle")).ToString
+            Else
+                lblFrame3VirIntEncoursDetailVirementModeReglement.Text = TurboDLL.General.Traduire("Non renseigné")
             End If
 
             'Ajoute motif and smotif2 , 3 et 4

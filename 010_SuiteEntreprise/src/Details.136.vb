@@ -121,9 +121,9 @@ Partial Module Details
                 ' rate. In every other case the label is not written.
                 If TauxDev > 0 Then
                     ' The euro equivalent is the amount times DEV_TAUX, formatted to 2 decimals;
-                    ' for example 1000 with a rate of 0.9 shows 900 EUR. Because IIf evaluates
-                    ' both branches, VIR_MONTANT must convert to Double here.
-                    lblFrame3MT101EncoursDetailVirementEquivalent.Text = IIf(dtsDonnees.Rows(0)("VIR_MONTANT") IsNot DBNull.Value, TurboDLL.General.FormaterMontant(CType(dtsDonnees.Rows(0)("VIR_MONTANT"), Double) * TauxDev, 2) & " " & "EUR", "").ToString
+                    ' for example 1000 with a rate of 0.9 shows 900 EUR. VIR_MONTANT is
+                    ' converted to Double only when it is not null.
+                    lblFrame3MT101EncoursDetailVirementEquivalent.Text = If(dtsDonnees.Rows(0)("VIR_MONTANT") IsNot DBNull.Value, TurboDLL.General.FormaterMontant(CType(dtsDonnees.Rows(0)("VIR_MONTANT"), Double) * TauxDev, 2) & " " & "EUR", "").ToString
                 End If
             End If
             If dtsDonnees.Rows(0)("VIR_EXECUTION") Is DBNull.Value Then
@@ -139,7 +139,7 @@ Partial Module Details
 
             ' The economic code is shown by its Libelle. When the code is not found, the
             ' translated text "Non renseigné" is shown instead.
-            strSQL = "SELECT * FROM CODE_ECONOMIQUE WHERE Code='" & Replace(DirectCast(dtsDonnees.Rows(0)("VIR_ECO"), String), "'", "''") & "';"
+            strSQL = "SELECT * FROM CODE_ECONOMIQUE WHERE Code='" & Replace(dtsDonnees.Rows(0)("VIR_ECO").ToString, "'", "''") & "';"
             existeCodeEco = BaseDeDonnees.RecupererDonneesBase(strSQL, BaseDeDonnees.ListeBDD.BPEURO)
 
             If (Not existeCodeEco Is Nothing) AndAlso existeCodeEco.Rows.Count > 0 Then
@@ -148,26 +148,30 @@ Partial Module Details
                 lblFrame3MT101EncoursDetailVirementCodeEco.Text = TurboDLL.General.Traduire("Non renseigné")
             End If
 
-            ' The fee label is written only when a matching code exists. When there is no match it
-            ' keeps its previous text.
-            strSQL = "SELECT * FROM CODE_FRAIS WHERE Code='" & Replace(DirectCast(dtsDonnees.Rows(0)("VIR_FRAIS"), String), "'", "''") & "';"
+            ' The fee label is written from a matching code. When there is no match it shows the
+            ' translated text "Non renseigné".
+            strSQL = "SELECT * FROM CODE_FRAIS WHERE Code='" & Replace(dtsDonnees.Rows(0)("VIR_FRAIS").ToString, "'", "''") & "';"
             existeCodeEco = BaseDeDonnees.RecupererDonneesBase(strSQL, BaseDeDonnees.ListeBDD.BPEURO)
             If Not existeCodeEco Is Nothing AndAlso existeCodeEco.Rows.Count > 0 Then
                 lblFrame3MT101EncoursDetailVirementFrais.Text = IIf(existeCodeEco.Rows(0)("Libelle") IsNot DBNull.Value, existeCodeEco.Rows(0)("Libelle"), "").ToString
+            Else
+                lblFrame3MT101EncoursDetailVirementFrais.Text = TurboDLL.General.Traduire("Non renseigné")
             End If
 
-            ' The payment mode label follows the same rule: with no match it is left unchanged.
-            strSQL = "SELECT * FROM CODE_REGLEMENT WHERE Code='" & Replace(DirectCast(dtsDonnees.Rows(0)("VIR_MODE_REG"), String), "'", "''") & "';"
+            ' The payment mode label follows the same rule: with no match it shows "Non renseigné".
+            strSQL = "SELECT * FROM CODE_REGLEMENT WHERE Code='" & Replace(dtsDonnees.Rows(0)("VIR_MODE_REG").ToString, "'", "''") & "';"
             existeCodeEco = BaseDeDonnees.RecupererDonneesBase(strSQL, BaseDeDonnees.ListeBDD.BPEURO)
             If Not existeCodeEco Is Nothing AndAlso existeCodeEco.Rows.Count > 0 Then
                 lblFrame3MT101EncoursDetailVirementModeReglement.Text = IIf(existeCodeEco.Rows(0)("Libelle") IsNot DBNull.Value, existeCodeEco.Rows(0)("Libelle"), "").ToString
+            Else
+                lblFrame3MT101EncoursDetailVirementModeReglement.Text = TurboDLL.General.Traduire("Non renseigné")
             End If
 
             ' The four reason lines are joined with no separator between them.
             meFrame3MT101EncoursDetailVirementMotif.Text = IIf(dtsDonnees.Rows(0)("VIR_MOTIF1") IsNot DBNull.Value, dtsDonnees.Rows(0)("VIR_MOTIF1"), "").ToString & _
-            IIf(dtsDonnees.Rows(0)("VIR_MOTIF1") IsNot DBNull.Value, dtsDonnees.Rows(0)("VIR_MOTIF2"), "").ToString & _
-            IIf(dtsDonnees.Rows(0)("VIR_MOTIF1") IsNot DBNull.Value, dtsDonnees.Rows(0)("VIR_MOTIF3"), "").ToString & _
-            IIf(dtsDonnees.Rows(0)("VIR_MOTIF1") IsNot DBNull.Value, dtsDonnees.Rows(0)("VIR_MOTIF4"), "").ToString
+            IIf(dtsDonnees.Rows(0)("VIR_MOTIF2") IsNot DBNull.Value, dtsDonnees.Rows(0)("VIR_MOTIF2"), "").ToString & _
+            IIf(dtsDonnees.Rows(0)("VIR_MOTIF3") IsNot DBNull.Value, dtsDonnees.Rows(0)("VIR_MOTIF3"), "").ToString & _
+            IIf(dtsDonnees.Rows(0)("VIR_MOTIF4") IsNot DBNull.Value, dtsDonnees.Rows(0)("VIR_MOTIF4"), "").ToString
         End If
     End Sub
 #End Region
@@ -247,7 +251,7 @@ Partial Module Details
             If gblnAfficherEquivalent = True Then
                 ' DirectCast requires PRE_MONTANT to be a non-null Double whenever the equivalent
                 ' is enabled. The amount is multiplied by ValeurEuro and labelled FRF.
-                lblFrame3PrelEnAttenteEquivalent.Text = CType(TurboDLL.General.FormaterMontant(DirectCast(dtsDonnees.Rows(0)("PRE_MONTANT"), Double) * ValeurEuro, 2), Double) & " " & "FRF"
+                lblFrame3PrelEnAttenteEquivalent.Text = TurboDLL.General.FormaterMontant(DirectCast(dtsDonnees.Rows(0)("PRE_MONTANT"), Double) * ValeurEuro, 2) & " " & "FRF"
             End If
 
             If dtsDonnees.Rows(0)("PRE_EXECUTION") Is DBNull.Value Then
