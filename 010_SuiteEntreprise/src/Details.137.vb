@@ -86,7 +86,7 @@ Partial Module Details
                         "ORDER BY REPERE_DESTINATAIRE.DEST_REPERE;"
 
                         dtCompteBancaire = BaseDeDonnees.RecupererDonneesBase(rqSQLFrame3, ModulePrelevement.BDD, True, Nothing, -1, Nothing, Nothing)
-                        If Not dtDestinataire Is Nothing Then
+                        If Not dtCompteBancaire Is Nothing Then
                             ' An account with no linked group gets a message instead of an empty
                             ' list.
                             If dtCompteBancaire.Rows.Count = 0 Then
@@ -104,7 +104,7 @@ Partial Module Details
                                         ' are appended to the same text, separated by a tab.
                                         drwRecord("GROUPES") = ComblerString(IIf(drwCompteBancaire("DEST_REPERE") IsNot DBNull.Value, drwCompteBancaire("DEST_REPERE"), ""), False, " ", 10) & ControlChars.Tab & IIf(CBool(IIf(drwCompteBancaire("DEST_AUTO") IsNot DBNull.Value, drwCompteBancaire("DEST_AUTO"), False)) = True, "AUTO", "    ").ToString & ControlChars.Tab & IIf(drwCompteBancaire("DEST_MONTANT") IsNot DBNull.Value, FormaterMontant(drwCompteBancaire("DEST_MONTANT").ToString, 2) & " EUR", "").ToString
                                     Else
-                                        drwRecord("GROUPES") = drwRecord("GROUPES").ToString & ControlChars.Tab & ComblerString(drwCompteBancaire("DEST_REPERE"), False, " ", 10) & ControlChars.Tab & IIf(CBool(drwCompteBancaire("DEST_AUTO")) = True, "AUTO", "    ").ToString & ControlChars.Tab & IIf(drwCompteBancaire("DEST_MONTANT") IsNot DBNull.Value, FormaterMontant(drwCompteBancaire("DEST_MONTANT").ToString, 2) & " EUR", "").ToString
+                                        drwRecord("GROUPES") = drwRecord("GROUPES").ToString & ControlChars.Tab & ComblerString(drwCompteBancaire("DEST_REPERE"), False, " ", 10) & ControlChars.Tab & IIf(CBool(IIf(drwCompteBancaire("DEST_AUTO") IsNot DBNull.Value, drwCompteBancaire("DEST_AUTO"), False)) = True, "AUTO", "    ").ToString & ControlChars.Tab & IIf(drwCompteBancaire("DEST_MONTANT") IsNot DBNull.Value, FormaterMontant(drwCompteBancaire("DEST_MONTANT").ToString, 2) & " EUR", "").ToString
                                     End If
                                     intIndexGroupes += 1
                                 Next
@@ -115,6 +115,8 @@ Partial Module Details
                     intIndex += 1
                     lvFrame3PrelDestinataires.RefreshData()
                 Next
+                .Table.EndLoadData()
+                lvFrame3PrelDestinataires.RefreshData()
             End With
         End If
     End Sub
