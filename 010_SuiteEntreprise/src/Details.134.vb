@@ -178,7 +178,7 @@ Partial Module Details
                                                                " " +
                                                                IIf(Not ldrAtraiter.Item("BENEF_MOTIF4") Is DBNull.Value, ldrAtraiter.Item("BENEF_MOTIF4"), "").ToString()
                                     Else
-                                        ldrLigneNouvelle("REPERE") = IIf(Not ldrAtraiter.Item("BENEF_REPERE") Is DBNull.Value, ldrAtraiter.Item("BENEF_REPERE"), "").ToString() +
+                                        ldrLigneNouvelle("REPERE") = ldrLigneNouvelle("REPERE").ToString() + IIf(Not ldrAtraiter.Item("BENEF_REPERE") Is DBNull.Value, ldrAtraiter.Item("BENEF_REPERE"), "").ToString() +
                                                                Space(10) +
                                                                IIf(DirectCast(IIf(Not ldrAtraiter.Item("BENEF_AUTO") Is DBNull.Value, ldrAtraiter.Item("BENEF_AUTO"), False), Boolean), "AUTO", "").ToString() +
                                                                Space(10) +

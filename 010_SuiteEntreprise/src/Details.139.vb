@@ -33,7 +33,7 @@ Partial Module Details
         lciFrame3SCTBeneficiairesComplement.Text = " "
 
         ' A beneficiary with no bank account returns no row from this inner join, so the labels
-        ' and grid keep their previous content.
+        ' and grid are emptied in the Else branch below.
         If adorstDetail.Rows.Count <> 0 Then
 
             '------ Affichage du detail -----
@@ -116,7 +116,7 @@ Partial Module Details
                                 'BENEF_MONTANT
 
                                 'OR (Secteur Public)
-                                If CStr(objRow(0).ToString()).StartsWith("SALAIRE") AndAlso Not isProfilAutoriseVisuVirementsSalaire() Then
+                                If CStr(EnTeteRepere("BENEF_REPERE").ToString()).StartsWith("SALAIRE") AndAlso Not isProfilAutoriseVisuVirementsSalaire() Then
 
                                 Else
                                     ' The first group gives name, 10 spaces, amount, " EUR", 10
@@ -132,7 +132,7 @@ Partial Module Details
 
                                     Else
                                         'si c'est le 2eme ..., on rajoute uniquement le groupe
-                                        MyRow("REPERE") = (IIf((EnTeteRepere("BENEF_REPERE") IsNot DBNull.Value), EnTeteRepere("BENEF_REPERE"), "").ToString() + Space(10) _
+                                        MyRow("REPERE") = MyRow("REPERE").ToString() + (IIf((EnTeteRepere("BENEF_REPERE") IsNot DBNull.Value), EnTeteRepere("BENEF_REPERE"), "").ToString() + Space(10) _
                                         + IIf((EnTeteRepere("BENEF_MONTANT") IsNot DBNull.Value), EnTeteRepere("BENEF_MONTANT"), "").ToString() + " EUR" + Space(10) + IIf((EnTeteRepere("BENEF_REF_ID") IsNot DBNull.Value), EnTeteRepere("BENEF_REF_ID"), "").ToString())
                                     End If
 
@@ -144,7 +144,7 @@ Partial Module Details
                                     End If
 
 
-                                    If intNbRepereTraite <> adorstDetailGroupe.Rows.Count Then
+                                    If intNbRepereTraite < adorstDetailGroupe.Rows.Count - 1 Then
                                         MyRow("REPERE") = MyRow("REPERE").ToString() + vbNewLine
                                     End If
 
@@ -167,6 +167,14 @@ Partial Module Details
             End If
 
             MyView.Table.EndLoadData()
+        Else
+            lblFrame3SCTBeneficiairesCodeBenef.Text = ""
+            lblFrame3SCTBeneficiairesNom.Text = ""
+            lblFrame3SCTBeneficiairesAdresse.Text = ""
+            lblFrame3SCTBeneficiairesComplement.Text = ""
+            lblFrame3SCTBeneficiairesEMail.Text = ""
+            lblFrame3SCTBeneficiairesCodePays.Text = ""
+            gfrmFormDonnees.DataSetGrilleFrame3.Tables("DataTableFrame3SCT_BENFICIAIRES").Clear()
         End If
 
 
