@@ -28,14 +28,16 @@ Partial Module Details
         lciFrame3SDDEnAttenteDetailEuroPrelEquivalent.Text = " "
         lciFrame3SDDEnAttenteDetailDestAdresseBenef2.Text = " "
 
-        If Not tmpDataTable Is Nothing Then
+        If Not tmpDataTable Is Nothing AndAlso tmpDataTable.Rows.Count > 0 Then
             ' Cotés destinataire.
             lblFrame3SDDEnAttenteDetailDestCodeDest.Text = IIf(Not tmpDataTable.Rows(0)(CStr("DEST_CODE")) Is DBNull.Value, tmpDataTable.Rows(0)(CStr("DEST_CODE")), "").ToString
             lblFrame3SDDEnAttenteDetailDestNomdEST.Text = IIf(Not tmpDataTable.Rows(0)(CStr("DD_RS")) Is DBNull.Value, tmpDataTable.Rows(0)(CStr("DD_RS")), "").ToString
             lblFrame3SDDEnAttenteDetailDestCompteBancaire.Text = IIf(Not tmpDataTable.Rows(0)(CStr("DD_AGENCE")) Is DBNull.Value, tmpDataTable.Rows(0)(CStr("DD_AGENCE")), "").ToString
             ' The stored IBAN is reformatted for display by GeneralFormaterIbanBban, with mode 1
             ' and country "FR".
-            strIBAN = General.GeneralFormaterIbanBban(CStr(tmpDataTable.Rows(0)("DD_IBAN")), 1, "FR")
+            If tmpDataTable.Rows(0)("DD_IBAN") IsNot DBNull.Value Then
+                strIBAN = General.GeneralFormaterIbanBban(CStr(tmpDataTable.Rows(0)("DD_IBAN")), 1, "FR")
+            End If
 
             lblFrame3SDDEnAttenteDetailDestIBAN.Text = IIf(Not strIBAN Is DBNull.Value, strIBAN, "").ToString
 
@@ -50,12 +52,12 @@ Partial Module Details
             lblFrame3SDDEnAttenteDetailDestCodePays.Text = IIf(Not tmpDataTable.Rows(0)(CStr("DD_BQE_CODEPAYS")) Is DBNull.Value, tmpDataTable.Rows(0)(CStr("DD_BQE_CODEPAYS")), "").ToString
 
             ' Coté détail de l'euro prélevement.
-            lblFrame3SDDEnAttenteDetailEuroPrelMontant.Text = IIf(Not tmpDataTable.Rows(0)(CStr("DD_MONTANT")) Is DBNull.Value, TurboDLL.General.FormaterMontant(CStr(tmpDataTable.Rows(0)(CStr("DD_MONTANT"))), 2) + " EUR", "").ToString
+            lblFrame3SDDEnAttenteDetailEuroPrelMontant.Text = If(Not tmpDataTable.Rows(0)(CStr("DD_MONTANT")) Is DBNull.Value, TurboDLL.General.FormaterMontant(CStr(tmpDataTable.Rows(0)(CStr("DD_MONTANT"))), 2) + " EUR", "").ToString
 
             ' The franc equivalent is DD_MONTANT multiplied by General.ValeurEuro, so with a
             ' factor of 2 an amount of 100 becomes 200 before formatting to 2 decimals.
             If gblnAfficherEquivalent Then
-                lblFrame3SDDEnAttenteDetailEuroPrelEquivalent.Text = IIf(Not tmpDataTable.Rows(0)(CStr("DD_MONTANT")) Is DBNull.Value, TurboDLL.General.FormaterMontant(CStr(CDbl(tmpDataTable.Rows(0)(CStr("DD_MONTANT"))) * CDbl(General.ValeurEuro)), 2) + " FRF", "").ToString
+                lblFrame3SDDEnAttenteDetailEuroPrelEquivalent.Text = If(Not tmpDataTable.Rows(0)(CStr("DD_MONTANT")) Is DBNull.Value, TurboDLL.General.FormaterMontant(CStr(CDbl(tmpDataTable.Rows(0)(CStr("DD_MONTANT"))) * CDbl(General.ValeurEuro)), 2) + " FRF", "").ToString
             End If
 
             ' A null execution date shows the translated "Non définie". Otherwise only the first
@@ -111,8 +113,8 @@ Partial Module Details
         Dim TmpRequete As String
 
         ' The three tables are joined in the WHERE clause, so a debtor with no account, or an
-        ' account whose bank is missing, returns no rows. Only the complement captions are then
-        ' reset.
+        ' account whose bank is missing, returns no rows. The grid and header labels are then
+        ' cleared.
         TmpRequete = "SELECT * FROM DOMICILIATION_DESTINATAIRE, DESTINATAIRE, BANQUE WHERE DOMICILIATION_DESTINATAIRE.ID_Dest=DESTINATAIRE.ID_Dest AND DESTINATAIRE.ID_Dest=" + _
                          gintIdElementSelectionne.ToString + " AND DOMICILIATION_DESTINATAIRE.ID_BANQUE=BANQUE.ID_BANQUE ORDER BY DESTINATAIRE.Dest_CODE;"
 
@@ -187,7 +189,7 @@ Partial Module Details
 
                         ' An account with no linked reference shows the translated "Aucun groupe
                         ' rattaché à ce compte." in place of a list.
-                        If tmpDataTable2.Rows.Count = 0 Then
+                        If tmpDataTable2 Is Nothing OrElse tmpDataTable2.Rows.Count = 0 Then
                             tmpDataRow2("REPERE") = TurboDLL.General.Traduire("Aucun groupe rattaché à ce compte.")
                         Else
                             Dim Result As New List(Of String)
@@ -227,6 +229,13 @@ Partial Module Details
 
             tmpDataView.Table.EndLoadData()
 
+        Else
+            gfrmFormDonnees.DataSetGrilleFrame3.Tables("DataTableFrame3SDD_DESTINATAIRES").Clear()
+            lblFrame3SDDDestinatairesCodeDest.Text = " "
+            lblFrame3SDDDestinatairesNom.Text = " "
+            lblFrame3SDDDestinatairesAdresse.Text = " "
+            lblFrame3SDDDestinatairesEMail.Text = " "
+            lblFrame3SDDDestinatairesCodePays.Text = " "
         End If
 
     End Sub
