@@ -106,7 +106,11 @@ Partial Module Details
                     End If
                     ' DEST_PREMIER_AVP is the starting point from which the periods are counted
                     ' for the end date and for the remaining count.
-                    datDateDerniereExecution = CDate(laDataRowDest.Item("DEST_PREMIER_AVP"))
+                    If laDataRowDest.Item("DEST_PREMIER_AVP") IsNot DBNull.Value Then
+                        datDateDerniereExecution = CDate(laDataRowDest.Item("DEST_PREMIER_AVP"))
+                    Else
+                        datDateDerniereExecution = New Date
+                    End If
 
                     'Petit calcul de la date de fin réelle en fonction des différentes périodicités
                     intPeriodicite = CInt(laDataRowDest.Item("DEST_PERIODICITE"))
@@ -230,7 +234,11 @@ Partial Module Details
             lblFrame3SDDEncoursDetailDestCompteBancaire.Text = IIf(myTableEuroPrelEncours.Rows(0).Item("DD_AGENCE") IsNot DBNull.Value, myTableEuroPrelEncours.Rows(0).Item("DD_AGENCE"), "").ToString
             Dim strFormatIban As String = Nothing
 
-            strFormatIban = General.GeneralFormaterIbanBban(CStr(myTableEuroPrelEncours.Rows(0).Item("DD_IBAN")), 1, "FR")
+            If myTableEuroPrelEncours.Rows(0).Item("DD_IBAN") IsNot DBNull.Value Then
+                strFormatIban = General.GeneralFormaterIbanBban(CStr(myTableEuroPrelEncours.Rows(0).Item("DD_IBAN")), 1, "FR")
+            Else
+                strFormatIban = ""
+            End If
 
             lblFrame3SDDEncoursDetailDestIbanBban.Text = IIf(strFormatIban IsNot DBNull.Value, strFormatIban, "").ToString
             lblFrame3SDDEncoursDetailDestAdresseDest1.Text = IIf(myTableEuroPrelEncours.Rows(0).Item("DD_AD1") IsNot DBNull.Value, myTableEuroPrelEncours.Rows(0).Item("DD_AD1"), "").ToString
