@@ -74,9 +74,8 @@ Partial Module Details
         TableDemandeRegalement = BaseDeDonnees.RecupererDonneesBase(strSelect, ListeModule.ModuleSEPAmailRUBIS.BDD, True, Nothing, -1, Nothing, Nothing)
 
         lciFrame3SMREnAttenteDetailDestAdresseDest2.Text = " "
-        If TableDemandeRegalement IsNot Nothing Then
-            ' Rows(0) is read without a row count check, so the table must hold at least one row
-            ' here.
+        If TableDemandeRegalement IsNot Nothing AndAlso TableDemandeRegalement.Rows.Count > 0 Then
+            ' Rows(0) is read only when the table holds at least one row.
             lblFrame3SMREnAttenteDetailDestCodeDest.Text = IIf(TableDemandeRegalement.Rows(0)("DEST_CODE") IsNot DBNull.Value, TableDemandeRegalement.Rows(0)("DEST_CODE"), "").ToString
             lblFrame3SMREnAttenteDetailDestNomDest.Text = IIf(TableDemandeRegalement.Rows(0)("DRE_RS") IsNot DBNull.Value, TableDemandeRegalement.Rows(0)("DRE_RS"), "").ToString
             lblFrame3SMREnAttenteDetailDestCompteBancaire.Text = IIf(TableDemandeRegalement.Rows(0)("DRE_AGENCE") IsNot DBNull.Value, TableDemandeRegalement.Rows(0)("DRE_AGENCE"), "").ToString
@@ -163,9 +162,18 @@ Partial Module Details
         '================================================
         '=== destinataires de l'étape 3
         lciFrame3SMRDestinatairesComplement.Text = " "
-        ' With no bank account rows, the method returns before the grid is cleared or the labels
-        ' are set. They keep whatever they showed before.
-        If TableDestinataires.Rows.Count = 0 Then Exit Sub
+        ' With no bank account rows, the grid and the payee labels are emptied and the method
+        ' returns.
+        If TableDestinataires.Rows.Count = 0 Then
+            gfrmFormDonnees.DataSetGrilleFrame3.Tables("DataTableFrame3SMR_DESTINATAIRES").Clear()
+            lblFrame3SMRDestinatairesCodeDest.Text = ""
+            lblFrame3SMRDestinatairesNom.Text = ""
+            lblFrame3SMRDestinatairesAdresse.Text = ""
+            lblFrame3SMRDestinatairesComplement.Text = ""
+            lblFrame3SMRDestinatairesEMail.Text = ""
+            lblFrame3SMRDestinatairesCodePays.Text = ""
+            Exit Sub
+        End If
         Dim i As Integer = 0
         Dim row As DataRow
 
