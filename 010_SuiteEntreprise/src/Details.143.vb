@@ -33,7 +33,7 @@ Partial Module Details
         Dim vue As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.DatagridRecupererView()
         ligneSelectionnee = DataGrid1.DataGridRecupererLigneSelectionnee(vue)
         ' If the selected row lacks a column or holds another type, requete stays empty. The
-        ' exception is kept in erreur and not rethrown, and the query below still runs.
+        ' exception is kept in erreur and rethrown, so the query below does not run.
         Try
             repere = DirectCast(ligneSelectionnee("DRE_REPERE"), String)
             codeDomiciliation = CStr(DirectCast(ligneSelectionnee("DOD_CODE"), Integer))
@@ -45,6 +45,7 @@ Partial Module Details
         Catch ex As Exception
             erreur = ex
             message = ""
+            Throw
         End Try
         dtDestinataire = TurboDLL.BaseDeDonnees.RecupererDonneesBase(requete, TurboDLL.AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD(), True, Nothing, -1, Nothing, Nothing)
         ' The caption of the second address line is set to one space on every call, so that line
@@ -81,13 +82,16 @@ Partial Module Details
             End If
             lblFrame3SMRGroupeDeDestDetailSMRQXBAN.Text = IIf(Not qxban Is DBNull.Value, qxban, "").ToString()
             lblFrame3SMRGroupeDeDestDetailSMRMontant.Text = If(Not dtDestinataire.Rows(0)("DEST_MONTANT") Is DBNull.Value, TurboDLL.General.FormaterMontant(CStr(dtDestinataire.Rows(0)("DEST_MONTANT")), 2) & " EUR", "").ToString()
-            ' When DEST_RI is empty, the memo keeps whatever text it held before this call. The
-            ' same holds for the reference below.
+            ' When DEST_RI is empty, the memo is cleared. The same holds for the reference below.
             If Not TurboDLL.General.IsEmpty(dtDestinataire.Rows(0)("DEST_RI"), True) Then
                 meFrame3SMRGroupeDeDestDetailSMRMotif.Text = dtDestinataire.Rows(0)("DEST_RI").ToString()
+            Else
+                meFrame3SMRGroupeDeDestDetailSMRMotif.Text = ""
             End If
             If Not TurboDLL.General.IsEmpty(dtDestinataire.Rows(0)("DEST_REF_ID"), True) Then
                 lblFrame3SMRGroupeDeDestDetailSMRReference.Text = dtDestinataire.Rows(0)("DEST_REF_ID").ToString()
+            Else
+                lblFrame3SMRGroupeDeDestDetailSMRReference.Text = ""
             End If
             ' Filters on the same three keys as the first query. Here the ids are taken with
             ' ToString rather than cast to Integer.
