@@ -150,11 +150,11 @@ Partial Module Details
 
                 'Mise à jour Méthode de paiement par défaut (Virement pendant l'accpetation ...)
                 If hshParamsDiverses.ContainsKey("PAIEMENT_IMMEDIAT_ACCEPTE") AndAlso TurboDLL.General.TransformeCStr(hshParamsDiverses("PAIEMENT_IMMEDIAT_ACCEPTE"), False, True) = "True" Then
-                    ' This runs after the TRF_NATURE check, so the label finally shows "oui" only
-                    ' when PAIEMENT_IMMEDIAT_ACCEPTE is the exact text "True". Otherwise it shows
-                    ' "-", whatever TRF_NATURE held.
+                    ' This runs after the TRF_NATURE check, so the label shows "oui" when
+                    ' PAIEMENT_IMMEDIAT_ACCEPTE is the exact text "True". Otherwise it keeps the
+                    ' value derived from TRF_NATURE, or "-" when that key is absent.
                     Frame3SMR_SuiviFlux_PaiementImmediat.Text = "oui"
-                Else
+                ElseIf Not hshParamsDiverses.ContainsKey("TRF_NATURE") Then
                     Frame3SMR_SuiviFlux_PaiementImmediat.Text = "-"
                 End If
 
@@ -255,8 +255,8 @@ Partial Module Details
         ' The caption is blanked on each call before the details are filled.
         lciFrame3SDD_B2BEnAttenteDetailEuroPrel_B2BEquivalent.Text = " "
 
-        If dtDonneesSdd IsNot Nothing Then
-            ' Rows(0) is read without a count check, so the query must return at least one row.
+        If dtDonneesSdd IsNot Nothing AndAlso dtDonneesSdd.Rows.Count > 0 Then
+            ' Only the first row is read.
             lblFrame3SDD_B2BEnAttenteDetailDestCodeDest.Text = IIf(dtDonneesSdd.Rows(0).Item("DEST_CODE") IsNot DBNull.Value, dtDonneesSdd.Rows(0).Item("DEST_CODE"), "").ToString
             lblFrame3SDD_B2BEnAttenteDetailDestNomdEST.Text = IIf(dtDonneesSdd.Rows(0).Item("DD_RS") IsNot DBNull.Value, dtDonneesSdd.Rows(0).Item("DD_RS"), "").ToString
             lblFrame3SDD_B2BEnAttenteDetailDestCompteBancaire.Text = IIf(dtDonneesSdd.Rows(0).Item("DD_AGENCE") IsNot DBNull.Value, dtDonneesSdd.Rows(0).Item("DD_AGENCE"), "").ToString
