@@ -33,8 +33,8 @@ Partial Module Details
 
         tblADORecherche = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strSQL, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD(), True, Nothing, -1, Nothing, Nothing)
 
-        ' When the query returns no row, only these two captions change. The grid and the other
-        ' labels keep what they showed before.
+        ' When the query returns no row, these two captions change here and the grid and the other
+        ' labels are emptied in the Else branch below.
         lciFrame3SDD_B2BDestinatairesComplement.Text = " "
         lciFrame3SDD_B2BDestinatairesCpVille.Text = " "
 
@@ -123,9 +123,8 @@ Partial Module Details
                         dv_Ligne.Item("IBAN") = IIf(IBAN IsNot System.DBNull.Value, IBAN, "").ToString
 
                         dv_Ligne.Item("BQE_NOM") = IIf(tblADORecherche.Rows(intCompteDestinataire).Item("BQE_NOM") IsNot System.DBNull.Value, tblADORecherche.Rows(intCompteDestinataire).Item("BQE_NOM"), "").ToString
-                        ' BQE_CODEPAYS goes through CStr without the DBNull test used on the other
-                        ' columns, so a null value raises InvalidCastException.
-                        dv_Ligne.Item("BQE_CODEPAYS") = CStr(tblADORecherche.Rows(intCompteDestinataire).Item("BQE_CODEPAYS"))
+                        ' BQE_CODEPAYS uses the same DBNull test as the other columns.
+                        dv_Ligne.Item("BQE_CODEPAYS") = IIf(tblADORecherche.Rows(intCompteDestinataire).Item("BQE_CODEPAYS") IsNot System.DBNull.Value, tblADORecherche.Rows(intCompteDestinataire).Item("BQE_CODEPAYS"), "").ToString
                         dv_Ligne.Item("BQE_BIC") = IIf(tblADORecherche.Rows(intCompteDestinataire).Item("BQE_BIC") IsNot System.DBNull.Value, tblADORecherche.Rows(intCompteDestinataire).Item("BQE_BIC"), "").ToString
 
 
@@ -168,9 +167,10 @@ Partial Module Details
                         End If
 
                         ' References are joined with " , ", for example "R1 ... , R2 ...". An
-                        ' account with no reference gives an empty list and so an empty string
-                        ' here.
-                        dv_Ligne.Item("REPERE") = String.Join(" , ", lstRepere.ToArray())
+                        ' account with no reference keeps the message set above.
+                        If lstRepere.Count > 0 Then
+                            dv_Ligne.Item("REPERE") = String.Join(" , ", lstRepere.ToArray())
+                        End If
 
                         dv.Table.Rows.Add(dv_Ligne)
 
@@ -186,6 +186,18 @@ Partial Module Details
             ' constraint of the shared table raises an exception here.
             dv.Table.EndLoadData()
 
+        Else
+            gfrmFormDonnees.DataSetGrilleFrame3.Tables("DataTableFrame3SDD_B2B_DESTINATAIRES").Clear()
+            lblFrame3SDD_B2BDestinatairesCodeDest.Text = " "
+            lblFrame3SDD_B2BDestinatairesNom.Text = " "
+            lblFrame3SDD_B2BDestinatairesAdresse.Text = " "
+            lblFrame3SDD_B2BDestinatairesComplement.Text = " "
+            lblFrame3SDD_B2BDestinatairesCpVille.Text = " "
+            lblFrame3SDD_B2BDestinatairesEMail.Text = " "
+            lblFrame3SDD_B2BDestinatairesCodePays.Text = " "
+            lblFrame3SDD_B2BDestinatairesSIREN.Text = " "
+            lblFrame3SDD_B2BDestinatairesTelephone.Text = " "
+            lciFrame3SDD_B2BDestinatairesCoface.Visibility = LayoutVisibility.Never
         End If
         'FIN LECTURE CLIENT
     End Sub
