@@ -71,7 +71,7 @@ Partial Module Details
             ' Flagged rows show the translated "N.C" as value date, since they carry no value date
             ' of their own.
             If (TransformeCBool(RowSelectionne.Item("ECR_05")) = False) AndAlso (TransformeCBool(RowSelectionne.Item("ECR_COMMENTAIRE")) = False) Then
-                lblFrame3ReleveEcrituresDetailDateValeur.Text = IIf(RowSelectionne.Item("ECR_DATEVAL") IsNot DBNull.Value, Format(RowSelectionne.Item("ECR_DATEVAL"), "dd/MM/yyyy"), "\tab").ToString
+                lblFrame3ReleveEcrituresDetailDateValeur.Text = IIf(RowSelectionne.Item("ECR_DATEVAL") IsNot DBNull.Value, Format(RowSelectionne.Item("ECR_DATEVAL"), "dd/MM/yyyy"), "          ").ToString
             Else
                 lblFrame3ReleveEcrituresDetailDateValeur.Text = Traduire("N.C")
             End If
@@ -155,6 +155,13 @@ Partial Module Details
         RowSelectionne = DataGrid1.DataGridRecupererLigneSelectionnee(DataGrid1.gvFrame2ReleveReponsesAuxLcrEnAttente)
 
         DetailRemplirRafraichirDatagrid()
+
+        If RowSelectionne Is Nothing Then
+            lblFrame3ReleveReponsesAuxLcrRemiseCreeeLe.Text = ""
+            lblFrame3ReleveReponsesAuxLcrNombreEffetRefuse.Text = ""
+            lblFrame3ReleveReponsesAuxLcrNombreEffetAccepte.Text = ""
+            Exit Sub
+        End If
 
         ' Accepted bills are those in LCR_A_PAYER with a refused amount of exactly 0 for the
         ' selected statement id. The count lands in the shared DataTableGrid, replacing whatever
