@@ -97,7 +97,7 @@ Partial Module Details
             If General.isLectureRepertoireAuthorisee(System.IO.Path.GetDirectoryName(dr.Item("NOM_FICHIER"))) AndAlso
                General.isLectureFichierAuthorisee(dr.Item("NOM_FICHIER")) AndAlso
                System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(dr.Item("NOM_FICHIER"))) AndAlso
-               System.IO.Directory.GetFiles(System.IO.Path.GetDirectoryName(dr.Item("NOM_FICHIER")), System.IO.Path.GetFileName(dr.Item("NOM_FICHIER"))).Length > 0 Then
+               System.IO.Directory.GetFiles(System.IO.Path.GetDirectoryName(dr.Item("NOM_FICHIER")), System.IO.Path.GetFileName(dr.Item("NOM_FICHIER"))).Length > 1 Then
                 lblFrame3TransmissionOperationsEtatDuFlux1.Text &= " Cette information porte uniquement sur le premier fichier."
             End If
 
@@ -108,7 +108,6 @@ Partial Module Details
             'Signataire debout et Valideurs (gestion de l'affichage ensembliste)
             '--------------------------------------------------------------------- 
             lbcFrame3TransmissionOperationsSignatairePossible.Items.Clear()
-            lblFrame3TransmissionOperationsEtatDuFlux1.Text = ParapheurValideur.LibelleRetourSignature
             ' With no file content or no profile list, the whole signatory item is hidden. An
             ' empty list instead shows "Aucun".
             If ParapheurValideur.Contenu_Fichier Is Nothing OrElse ParapheurValideur.ProfilsSignatairesPossibles Is Nothing Then
@@ -258,7 +257,7 @@ Partial Module Details
                         If UCase(dt.Rows(0).Item("PLAGE_HORAIRE").ToString()) = "OUI" Then
                             ' Unlike the ETEBAC tab, the times are shown with their default text
                             ' and not as HH:mm.
-                            lblFrame3TransmissionOperationsEBICSPlageHoraire.Text = IIf(dt.Rows(0).Item("HEURE_DEBUT") IsNot DBNull.Value, dt.Rows(0).Item("HEURE_DEBUT"), "").ToString() & " à " & IIf(dt.Rows(0).Item("HEURE_FIN") IsNot DBNull.Value, dt.Rows(0).Item("HEURE_FIN"), "").ToString() & " \par"
+                            lblFrame3TransmissionOperationsEBICSPlageHoraire.Text = IIf(dt.Rows(0).Item("HEURE_DEBUT") IsNot DBNull.Value, dt.Rows(0).Item("HEURE_DEBUT"), "").ToString() & " à " & IIf(dt.Rows(0).Item("HEURE_FIN") IsNot DBNull.Value, dt.Rows(0).Item("HEURE_FIN"), "").ToString()
                         Else
                             lblFrame3TransmissionOperationsEBICSPlageHoraire.Text = TurboDLL.General.Traduire("Non renseigné.")
                         End If
