@@ -34,7 +34,7 @@ Partial Module Details
 
         If odr IsNot Nothing Then
 
-            lblFrame3TransmissionJournalTeletransmissionType.Text = IIf(odr("CODE_ACTION") IsNot DBNull.Value, GestionLogs.GetLibelleAction(CInt(odr("CODE_ACTION")), True), "").ToString
+            lblFrame3TransmissionJournalTeletransmissionType.Text = If(odr("CODE_ACTION") IsNot DBNull.Value, GestionLogs.GetLibelleAction(CInt(odr("CODE_ACTION")), True), "").ToString
             strModuleImpacte = TransformeCStr(odr("MODULE_ACTION"), False, True)
 
             ' A module value of 6 is shown as "Télétransmission". Any other value is shown as
@@ -135,9 +135,11 @@ Partial Module Details
                             ' "Numéro de compte :" belong to the nth remittance. The text must
                             ' list one account per remittance, in remittance order.
                             indexAgence = strResultatBrut.IndexOf(strNumCompteEbics, indSepaAccount) + strNumCompteEbics.Length
-                            If strResultatBrut.Contains("Devise") Then
-                                ' "Devise" is tested on the whole text, not per remittance. If any
-                                ' remittance has it, every account field is cut at "Devise".
+                            Dim indDevise As Integer = strResultatBrut.IndexOf("Devise", indexAgence)
+                            Dim indRemiseSuivante As Integer = strResultatBrut.IndexOf(strIkLOGPart3, indexAgence)
+                            If indDevise <> -1 AndAlso (indRemiseSuivante = -1 OrElse indDevise < indRemiseSuivante) Then
+                                ' "Devise" is tested within the current remittance only. If it has
+                                ' it, its account field is cut at "Devise".
                                 indSepaAccount = strResultatBrut.IndexOf("Devise", indexAgence) - 1
                             Else
                                 indSepaAccount = strResultatBrut.IndexOf("Référence", indexAgence) - 1
@@ -227,7 +229,7 @@ Partial Module Details
         odt = BaseDeDonnees.RecupererDonneesBase(strRequete, BaseDeDonnees.ListeBDD.LOG, True, Nothing, -1, Nothing, Nothing)
 
         If odt IsNot Nothing Then
-            lblFrame3ParapheurHistoriqueType.Text = IIf(odt.Rows(0).Item("CODE_ACTION") IsNot DBNull.Value, GestionLogs.GetLibelleAction(CInt(odt.Rows(0).Item("CODE_ACTION")), True), "").ToString
+            lblFrame3ParapheurHistoriqueType.Text = If(odt.Rows(0).Item("CODE_ACTION") IsNot DBNull.Value, GestionLogs.GetLibelleAction(CInt(odt.Rows(0).Item("CODE_ACTION")), True), "").ToString
             lblFrame3ParapheurHistoriqueModuleImpacte.Text = TransformeCStr(odt.Rows(0).Item("MODULE_ACTION"), False, True)
             ' Null columns are shown as an empty string.
             lblFrame3ParapheurHistoriquePosteUtilise.Text = IIf(odt.Rows(0).Item("NOM_MACHINE") IsNot DBNull.Value, odt.Rows(0).Item("NOM_MACHINE"), "").ToString
