@@ -282,7 +282,7 @@ Partial Module Details
                 ceFrame3SocieteComptesBancairesAPPLEuroPrel.Checked = True
                 ' lgnCompteBancaire is the same row as tdt.Rows(0) here, since only one row was
                 ' built.
-                lblFrame3SocieteComptesBancairesICS.Text = DirectCast(lgnCompteBancaire.Item("ICS"), String)
+                lblFrame3SocieteComptesBancairesICS.Text = IIf(Not (lgnCompteBancaire.Item("ICS") Is DBNull.Value), lgnCompteBancaire.Item("ICS"), "").ToString()
                 lciFrame3SocieteComptesBancairesICS.TextVisible = True
             End If
         Else
