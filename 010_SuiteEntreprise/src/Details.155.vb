@@ -419,7 +419,7 @@ Partial Module Details
 
                         End If
 
-                        If dR.Item("RAPPORT_CONFORMITE_EXTRAIT") IsNot "" Then
+                        If dR.Item("RAPPORT_CONFORMITE_EXTRAIT").ToString <> "" Then
                             supprimerLabel = True
                             Exit For
                         Else
@@ -528,7 +528,7 @@ Partial Module Details
                             ligneData.Item("NB_ECRITURES") = dR.Item("NB_ECRITURES_RELEVE")
                             ligneData.Item("MONTANT") = dR.Item("MONTANT_TOTAL")
 
-                            If dR.Item("RAPPORT_CONFORMITE") IsNot "" Then
+                            If dR.Item("RAPPORT_CONFORMITE").ToString <> "" Then
                                 supprimerLabel = True
                                 Exit For
                             Else
