@@ -138,7 +138,7 @@ Partial Module Details
                         drElement1 = TryCast(gcFrame3ReleveExtraits.DataSource, DataView).Table.NewRow
 
                         ' Balance lines are shown without an operation date.
-                        If CBool(lig("ECR_05")) = False Then
+                        If BooleanECR_05 = False Then
                             drElement1("ECR_DATEOPE") = lig("ECR_DATEOPE")
                         Else
                             drElement1("ECR_DATEOPE") = DBNull.Value
@@ -155,7 +155,7 @@ Partial Module Details
                         If BooleanECR_05 = True OrElse (BooleanECR_COMMENTAIRE = True AndAlso (lig("ECR_COMPL") IsNot DBNull.Value)) Then
                             drElement1("LIBREF") = RelevesMiseEnFormeLibelleComplementaire(lig("ECR_COMPL"), lig("ECR_05_CODE"))
                         Else
-                            drElement1("LIBREF") = CStr(lig("ECR_LIBELLE")) & " / " & CStr(lig("ECR_REF"))
+                            drElement1("LIBREF") = lig("ECR_LIBELLE").ToString() & " / " & lig("ECR_REF").ToString()
                         End If
 
                         ' Only ordinary entries carry a piece number, value date and amount.
