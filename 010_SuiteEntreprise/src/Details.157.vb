@@ -173,16 +173,16 @@ Partial Module Details
                 strWhere = strWhere & " AND ECRITURE.ECR_MONTANT_TRANSMIS > 0"
             Case "Total mouvements"
             Case "Divers débit"
-                strWhere = strWhere & " AND ECRITURE.ECR_MONTANT_TRANSMIS < 0 AND ECR_CODEOPE Not In (" & strListeCodeOpe & ") "
+                strWhere = strWhere & " AND ECRITURE.ECR_MONTANT_TRANSMIS < 0 " & If(strListeCodeOpe = "", "", " AND ECR_CODEOPE Not In (" & strListeCodeOpe & ") ")
             Case "Divers crédit"
-                strWhere = strWhere & " AND ECRITURE.ECR_MONTANT_TRANSMIS > 0 AND ECR_CODEOPE Not In (" & strListeCodeOpe & ") "
+                strWhere = strWhere & " AND ECRITURE.ECR_MONTANT_TRANSMIS > 0 " & If(strListeCodeOpe = "", "", " AND ECR_CODEOPE Not In (" & strListeCodeOpe & ") ")
             Case Else
                 ' Only line types 1 to 4 add a sign and code filter for a named group. Other types
                 ' keep only the company, date, status and flag filters.
                 If nType = 1 Or nType = 2 Then
-                    strWhere = strWhere & " AND ECRITURE.ECR_MONTANT_TRANSMIS < 0 and ECR_CODEOPE In (" & strListeCodeOpe & ") "
+                    strWhere = strWhere & " AND ECRITURE.ECR_MONTANT_TRANSMIS < 0 and ECR_CODEOPE In (" & If(strListeCodeOpe = "", "NULL", strListeCodeOpe) & ") "
                 ElseIf nType = 3 Or nType = 4 Then
-                    strWhere = strWhere & " AND ECRITURE.ECR_MONTANT_TRANSMIS > 0 and ECR_CODEOPE In (" & strListeCodeOpe & ") "
+                    strWhere = strWhere & " AND ECRITURE.ECR_MONTANT_TRANSMIS > 0 and ECR_CODEOPE In (" & If(strListeCodeOpe = "", "NULL", strListeCodeOpe) & ") "
                 End If
         End Select
 
@@ -197,6 +197,7 @@ Partial Module Details
             For creux = 0 To dtEcr_Mvt.Rows.Count - 1
                 ' Replaces each code with "code - label" for display. A code missing from
                 ' OPERATION is left as it is.
+                If dtEcr_Mvt.Rows(creux)("ECR_CODEOPE") Is DBNull.Value Then Continue For
                 strFiltre = "ECR_CODEOPE = '" & DirectCast(dtEcr_Mvt.Rows(creux)("ECR_CODEOPE"), String) & "'"
                 strSort = "ECR_CODEOPE"
                 rowseSelect = dtOperation.Select(strFiltre, strSort, DataViewRowState.CurrentRows)
@@ -272,16 +273,15 @@ Partial Module Details
                                         TryCast(gcFrame3ReleveTableauTresoDetaille.DataSource, DataView).Table.Rows.Add(nouvelleRow)
                                         reGen = True
                                         ' Continue For skips the term-deposit closing check. A
-                                        ' closing row is only considered for placements in the
-                                        ' period whose own row was not added, that is, those whose
-                                        ' amount sign does not match the criterion.
+                                        ' closing row is only considered for placements made
+                                        ' before the period.
                                         Continue For
                                     End If
                                 End If
                             End If
 
                             'si on a une date de placement avant la date de debut on se base sur la date de cloture
-                            If TransformeCDateTime(drv("DATE_PLACEMENT")).Date >= dateDebut.Date Then
+                            If TransformeCDateTime(drv("DATE_PLACEMENT")).Date < dateDebut.Date Then
                                 dateTmp = CDate(TransformeCDateTime(drv("DATE_PLACEMENT")))
                                 If dateTmp.Date <= dateFin.Date Then
                                     If TransformeCStr(drv("TYPE_PLACEMENT"), False, True) = "Dépôt à terme" Then
@@ -347,6 +347,7 @@ Partial Module Details
 
 
                         ligneInsertion = -1
+                        devaux = 1.0
                         ligneInsertion = dvDos.Find(row("DOS_CODE"))
                         If Not ligneInsertion = -1 Then
                             nouvelleRow("DOS_INTITULE") = dvDos.Item(ligneInsertion).Item("DOS_INTITULE")
@@ -412,6 +413,7 @@ AfficherResultat:
                 lblAucunElementsREL_TABLEAU_DE_TRESORERIE_DETAILLE.Text = Traduire("La cellule sélectionnée ne contient pas d'écritures")
                 lblFrame3ReleveTableauTresoDetailleInfoCelluleSelectionnee.Text = Traduire("La cellule sélectionnée ne contient pas d'écritures")
             Else
+                lblFrame3ReleveTableauTresoDetailleInfoCelluleSelectionnee.Text = strInfoCelluleSelectionnee
                 lblAucunElementsREL_TABLEAU_DE_TRESORERIE_DETAILLE.Hide()
             End If
         End If
