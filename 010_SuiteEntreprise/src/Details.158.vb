@@ -75,7 +75,7 @@ Partial Module Details
                         ligneAAjouter("DATE_RELEVE") = infoCompl("ECR_DATE1")
                         ligneAAjouter("EMETEUR") = infoCompl("ECR_LIBELLE1")
 
-                    ElseIf CodeOperation = "NF" Then   'Added 25/08/2016 bug-8068 Affficher la date de valeur
+                    ElseIf CodeEnregistrement = "NF" Then   'Added 25/08/2016 bug-8068 Affficher la date de valeur
                         ligneAAjouter("DATE_RELEVE") = infoCompl("DATE_REGLEMENT")
                         ' The check trims the text first, but the cut uses the untrimmed text. For
                         ' example, "DUPONT SA-" becomes "DUPONT SA", and "DUPONT - " becomes
@@ -103,7 +103,7 @@ Partial Module Details
                                         TransformeCStr(infoCompl("DOS_COMPTE"), False, True) & " " & _
                                         TransformeCStr(infoCompl("DOS_CLERIB"), False, True)
 
-                    If infoCompl("RAPPORT_CONFORMITE") IsNot "" Then
+                    If infoCompl("RAPPORT_CONFORMITE").ToString() <> "" Then
                         RapportConformite = True
                         ' Leaving here skips the Add below, so the row being built is never added
                         ' to the grid.
@@ -256,6 +256,7 @@ Partial Module Details
                 lblAucunElementsREL_REPONSE_AUX_LCR.Show()
             End If
         End If
+        DataTableGrid.EndLoadData()
     End Sub
 
 End Module
