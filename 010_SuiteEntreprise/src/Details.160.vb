@@ -223,6 +223,8 @@ Public Sub DetailRemplirRafraichirDatagridPARAPH_FICHIERS_EN_ATTENTE()
 
         DataTableGrid.EndLoadData()
     Catch ex As Exception
+        DataTableGrid.EndLoadData()
+        XtraMessageBox.Show(ex.Message)
     End Try
 End Sub
 
@@ -388,6 +390,9 @@ Private Sub DetailGestionClickDroit()
                         If DirectCast(RowSelectionneeFrame3("ECR_PREV"), Boolean) Then
                             gfrmMainForm.tsmiGCFrame3ModifierCetteEcriture.Enabled = True
                             gfrmMainForm.tsmiGCFrame3SupprimerCetteEcriture.Enabled = True
+                        Else
+                            gfrmMainForm.tsmiGCFrame3ModifierCetteEcriture.Enabled = False
+                            gfrmMainForm.tsmiGCFrame3SupprimerCetteEcriture.Enabled = False
                         End If
                     Else
                         gfrmMainForm.tsmiGCFrame3AjouterEcriturePrevDepuisEcriture.Enabled = False
