@@ -54,7 +54,7 @@ Partial Module Details
                 Directory.CreateDirectory(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\temp")
             End If
 
-            Using stream As New FileStream(strPJ, FileMode.OpenOrCreate)
+            Using stream As New FileStream(strPJ, FileMode.Create)
                 stream.Write(objParapheurValideur.Data_Piece_Jointe, 0, objParapheurValideur.Data_Piece_Jointe.Length)
             End Using
 
