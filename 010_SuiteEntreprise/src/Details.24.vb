@@ -210,6 +210,7 @@ Partial Module Details
         'colPrelDestinatairesFrame3DetailGroupesRattaches
         '
         colPrelDestinatairesFrame3DetailGroupesRattaches.Caption = " "
+        colPrelDestinatairesFrame3DetailGroupesRattaches.ColumnEdit = RIIMEPrelDestinatairesFrame3DetailGroupesRattaches
         colPrelDestinatairesFrame3DetailGroupesRattaches.FieldName = "GROUPES"
         colPrelDestinatairesFrame3DetailGroupesRattaches.LayoutViewField = lvfFrame3PrelDestinatairesGROUPES
         colPrelDestinatairesFrame3DetailGroupesRattaches.Name = "colPrelDestinatairesFrame3DetailGroupesRattaches"
