@@ -128,7 +128,7 @@ Partial Module Details
         colPrelHistoriqueFrame3GrillePRE_LIBELLE.MinWidth = 70
         colPrelHistoriqueFrame3GrillePRE_LIBELLE.Name = "colPrelHistoriqueFrame3GrillePRE_LIBELLE"
         colPrelHistoriqueFrame3GrillePRE_LIBELLE.OptionsColumn.AllowEdit = False
-        colPrelHistoriqueFrame3GrillePRE_LIBELLE.UnboundType = DevExpress.Data.UnboundColumnType.[Integer]
+        colPrelHistoriqueFrame3GrillePRE_LIBELLE.UnboundType = DevExpress.Data.UnboundColumnType.[String]
         colPrelHistoriqueFrame3GrillePRE_LIBELLE.Visible = True
         colPrelHistoriqueFrame3GrillePRE_LIBELLE.VisibleIndex = 2
         colPrelHistoriqueFrame3GrillePRE_LIBELLE.Width = 283
