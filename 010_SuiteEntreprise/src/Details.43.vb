@@ -624,6 +624,7 @@ Partial Module Details
         ' the panel is arranged once, with every item already in place.
         CType(lcFrame3SCTGroupeDeBenefDetailBenef, System.ComponentModel.ISupportInitialize).EndInit()
         lcFrame3SCTGroupeDeBenefDetailBenef.ResumeLayout(False)
+        CType(meFrame3SCTGroupeDeBenefDetailEurovirMotif.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(lcgFrame3SCTGroupeDeBenefDetailBenef, System.ComponentModel.ISupportInitialize).EndInit()
         CType(esiFrame3SCTGroupeDeBenefDetailBenef4, System.ComponentModel.ISupportInitialize).EndInit()
         CType(siFrame3SCTGroupeDeBenef1, System.ComponentModel.ISupportInitialize).EndInit()
