@@ -185,6 +185,7 @@ Partial Module Details
         ceFrame3SocieteComptesEnDevisesAPPLSDD.Location = New System.Drawing.Point(565, 84)
         ceFrame3SocieteComptesEnDevisesAPPLSDD.Name = "ceFrame3SocieteComptesEnDevisesAPPLSDD"
         ceFrame3SocieteComptesEnDevisesAPPLSDD.Properties.Caption = "Prélèvement SEPA (SDD)"
+        ceFrame3SocieteComptesEnDevisesAPPLSDD.Properties.ReadOnly = True
         ceFrame3SocieteComptesEnDevisesAPPLSDD.Size = New System.Drawing.Size(151, 19)
         ceFrame3SocieteComptesEnDevisesAPPLSDD.StyleController = lcFrame3SocieteComptesEnDevises
         ceFrame3SocieteComptesEnDevisesAPPLSDD.TabIndex = 27
@@ -194,6 +195,7 @@ Partial Module Details
         ceFrame3SocieteComptesEnDevisesAPPLSCT.Location = New System.Drawing.Point(565, 55)
         ceFrame3SocieteComptesEnDevisesAPPLSCT.Name = "ceFrame3SocieteComptesEnDevisesAPPLSCT"
         ceFrame3SocieteComptesEnDevisesAPPLSCT.Properties.Caption = "Virement SEPA (SCT)"
+        ceFrame3SocieteComptesEnDevisesAPPLSCT.Properties.ReadOnly = True
         ceFrame3SocieteComptesEnDevisesAPPLSCT.Size = New System.Drawing.Size(399, 19)
         ceFrame3SocieteComptesEnDevisesAPPLSCT.StyleController = lcFrame3SocieteComptesEnDevises
         ceFrame3SocieteComptesEnDevisesAPPLSCT.TabIndex = 26
