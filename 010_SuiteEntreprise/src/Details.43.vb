@@ -136,8 +136,8 @@ Partial Module Details
         ' A read-only memo with no border is used instead of a label, so a long purpose can scroll
         ' while it still looks like the value labels around it.
         meFrame3SCTGroupeDeBenefDetailEurovirMotif.Properties.ReadOnly = True
-        ' Only a horizontal scroll bar is set. The memo is 50 pixels high, its item's 54 less 4.
-        meFrame3SCTGroupeDeBenefDetailEurovirMotif.Properties.ScrollBars = System.Windows.Forms.ScrollBars.Horizontal
+        ' A vertical scroll bar is set. The memo is 50 pixels high, its item's 54 less 4.
+        meFrame3SCTGroupeDeBenefDetailEurovirMotif.Properties.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         meFrame3SCTGroupeDeBenefDetailEurovirMotif.Size = New System.Drawing.Size(284, 50)
         ' StyleController ties this editor's appearance to the layout control. Look-and-feel
         ' settings made there reach every value control in the panel.

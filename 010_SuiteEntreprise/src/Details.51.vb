@@ -550,9 +550,9 @@ Partial Module Details
         ' show their values, without accepting input.
         meFrame3SMRGroupeDeDestDetailSMRMotif.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         meFrame3SMRGroupeDeDestDetailSMRMotif.Properties.ReadOnly = True
-        ' Only a horizontal scroll bar is offered. Because the row height is pinned, no vertical
-        ' scroll bar appears for a long reason.
-        meFrame3SMRGroupeDeDestDetailSMRMotif.Properties.ScrollBars = System.Windows.Forms.ScrollBars.Horizontal
+        ' A vertical scroll bar is offered. Because the row height is pinned, a long reason is
+        ' scrolled within the memo.
+        meFrame3SMRGroupeDeDestDetailSMRMotif.Properties.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         ' The memo is 50 px tall inside a row whose MinSize and MaxSize heights are both 54. The
         ' row cannot be made taller by resizing the panel.
         meFrame3SMRGroupeDeDestDetailSMRMotif.Size = New System.Drawing.Size(117, 50)

@@ -570,9 +570,8 @@ Partial Module Details
         ' The reason is shown in a memo instead of a label so that long text can scroll. ReadOnly
         ' keeps it display-only, like the labels around it.
         meFrame3SDDGroupeDeDestDetailEuroprelMotif.Properties.ReadOnly = True
-        ' Only a horizontal scroll bar is offered, so reaching text beyond the 50-pixel height
-        ' depends on the memo's own scrolling, not a vertical bar.
-        meFrame3SDDGroupeDeDestDetailEuroprelMotif.Properties.ScrollBars = System.Windows.Forms.ScrollBars.Horizontal
+        ' A vertical scroll bar is offered, so text beyond the 50-pixel height can be reached.
+        meFrame3SDDGroupeDeDestDetailEuroprelMotif.Properties.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         meFrame3SDDGroupeDeDestDetailEuroprelMotif.Size = New System.Drawing.Size(234, 50)
         meFrame3SDDGroupeDeDestDetailEuroprelMotif.StyleController = lcFrame3SDDGroupeDeDestDestinataire
         meFrame3SDDGroupeDeDestDetailEuroprelMotif.TabIndex = 26

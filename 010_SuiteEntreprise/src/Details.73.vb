@@ -579,9 +579,9 @@ Partial Module Details
         ' and cannot be edited from this panel.
         meFrame3SDD_B2BGroupeDeDestDetailEuroPrel_B2BMotif.Properties.BorderStyle = BorderStyles.NoBorder
         meFrame3SDD_B2BGroupeDeDestDetailEuroPrel_B2BMotif.Properties.ReadOnly = True
-        ' Only a horizontal scroll bar is offered, so the reason text uses no vertical scrolling
-        ' within the fixed 50-pixel height.
-        meFrame3SDD_B2BGroupeDeDestDetailEuroPrel_B2BMotif.Properties.ScrollBars = ScrollBars.Horizontal
+        ' A vertical scroll bar is offered, so the reason text scrolls within the fixed 50-pixel
+        ' height.
+        meFrame3SDD_B2BGroupeDeDestDetailEuroPrel_B2BMotif.Properties.ScrollBars = ScrollBars.Vertical
         ' The memo is 50 high inside a 54-pixel layout row, the only multi-line value on either
         ' tab.
         meFrame3SDD_B2BGroupeDeDestDetailEuroPrel_B2BMotif.Size = New Size(234, 50)
