@@ -268,6 +268,7 @@ Partial Module Details
         'colSMRDesticiairesFrame3DetailGroupesRattaches
         '
         colSMRDesticiairesFrame3DetailGroupesRattaches.Caption = " "
+        colSMRDesticiairesFrame3DetailGroupesRattaches.ColumnEdit = RIIMESMRDesticiairesFrame3DetailGroupesRattaches
         ' The attached-groups text comes from the REPERE field and has a blank caption. Its label
         ' is the enclosing group's "Groupe(s) rattaché(s)" title.
         colSMRDesticiairesFrame3DetailGroupesRattaches.FieldName = "REPERE"
@@ -338,9 +339,6 @@ Partial Module Details
         'colSMRDesticiairesFrame3DetailBIC
         '
         colSMRDesticiairesFrame3DetailBIC.Caption = "BIC"
-        ' The BIC field is displayed through the read-only memo editor registered on the grid, not
-        ' through the default text editor.
-        colSMRDesticiairesFrame3DetailBIC.ColumnEdit = RIIMESMRDesticiairesFrame3DetailGroupesRattaches
         colSMRDesticiairesFrame3DetailBIC.CustomizationCaption = "BIC"
         colSMRDesticiairesFrame3DetailBIC.FieldName = "BQE_BIC"
         colSMRDesticiairesFrame3DetailBIC.LayoutViewField = lvfSMRDesticiairesFrame3BQE_BIC

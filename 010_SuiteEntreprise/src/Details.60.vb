@@ -255,6 +255,7 @@ Partial Module Details
         'colSDDDestinatairesFrame3DetailGroupesRattaches
 
         colSDDDestinatairesFrame3DetailGroupesRattaches.Caption = " "
+        colSDDDestinatairesFrame3DetailGroupesRattaches.ColumnEdit = RIIMESDDDestinatairesFrame3DetailGroupesRattaches
         colSDDDestinatairesFrame3DetailGroupesRattaches.FieldName = "REPERE"
         colSDDDestinatairesFrame3DetailGroupesRattaches.LayoutViewField = lvfFrame3SDDDestinatairesREPERE
         colSDDDestinatairesFrame3DetailGroupesRattaches.Name = "colSDDDestinatairesFrame3DetailGroupesRattaches"
@@ -315,9 +316,6 @@ Partial Module Details
         'colSDDDestinatairesFrame3DetailBIC
 
         colSDDDestinatairesFrame3DetailBIC.Caption = "BIC"
-        ' The BIC is displayed through the read-only memo editor registered in RepositoryItems
-        ' above.
-        colSDDDestinatairesFrame3DetailBIC.ColumnEdit = RIIMESDDDestinatairesFrame3DetailGroupesRattaches
         colSDDDestinatairesFrame3DetailBIC.CustomizationCaption = "BIC"
         colSDDDestinatairesFrame3DetailBIC.FieldName = "BQE_BIC"
         colSDDDestinatairesFrame3DetailBIC.LayoutViewField = lvfFrame3SDDDestinatairesBQE_BIC

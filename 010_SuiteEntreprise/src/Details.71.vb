@@ -477,6 +477,7 @@ Partial Module Details
         ' rattaché(s)" group. The group header acts as its label, and the field's own text is
         ' hidden below.
         colSDD_B2BDestinatairesFrame3DetailGroupesRattaches.Caption = " "
+        colSDD_B2BDestinatairesFrame3DetailGroupesRattaches.ColumnEdit = RIIMESDD_B2BDestinatairesFrame3DetailGroupesRattaches
         colSDD_B2BDestinatairesFrame3DetailGroupesRattaches.FieldName = "REPERE"
         colSDD_B2BDestinatairesFrame3DetailGroupesRattaches.LayoutViewField = lvfFrame3SDD_B2BDestinatairesREPERE
         colSDD_B2BDestinatairesFrame3DetailGroupesRattaches.Name = "colSDD_B2BDestinatairesFrame3DetailGroupesRattaches"
@@ -528,7 +529,6 @@ Partial Module Details
         lvfFrame3SDD_B2BDestinatairesBQE_CODEPAYS.TextToControlDistance = 5
 
         colSDD_B2BDestinatairesFrame3DetailBIC.Caption = "BIC"
-        colSDD_B2BDestinatairesFrame3DetailBIC.ColumnEdit = RIIMESDD_B2BDestinatairesFrame3DetailGroupesRattaches
         colSDD_B2BDestinatairesFrame3DetailBIC.CustomizationCaption = "BIC"
         colSDD_B2BDestinatairesFrame3DetailBIC.FieldName = "BQE_BIC"
         colSDD_B2BDestinatairesFrame3DetailBIC.LayoutViewField = lvfFrame3SDD_B2BDestinatairesBQE_BIC

@@ -337,6 +337,7 @@ Module Details
         'colMT101BeneficiairesFrame3DetailGroupesRattaches
         '
         colMT101BeneficiairesFrame3DetailGroupesRattaches.Caption = " "
+        colMT101BeneficiairesFrame3DetailGroupesRattaches.ColumnEdit = RIIMEMT101BeneficiairesFrame3DetailGroupesRattaches
         colMT101BeneficiairesFrame3DetailGroupesRattaches.CustomizationCaption = " "
         colMT101BeneficiairesFrame3DetailGroupesRattaches.FieldName = "REPERE"
         ' This column has no field on the card template. LayoutViewField is Nothing, and
@@ -373,9 +374,6 @@ Module Details
         'colMT101BeneficiairesFrame3DetailCodePays
         '
         colMT101BeneficiairesFrame3DetailCodePays.Caption = "Code pays"
-        ' Code pays and BIC both use the read-only memo editor. Its ReadOnly flag and the
-        ' column's AllowEdit False each prevent the value from being changed.
-        colMT101BeneficiairesFrame3DetailCodePays.ColumnEdit = RIIMEMT101BeneficiairesFrame3DetailGroupesRattaches
         colMT101BeneficiairesFrame3DetailCodePays.CustomizationCaption = "Code pays"
         colMT101BeneficiairesFrame3DetailCodePays.FieldName = "BQE_CODEPAYS"
         colMT101BeneficiairesFrame3DetailCodePays.LayoutViewField = lvfFrame3MT101BeneficiairesBQE_CODEPAYS
@@ -409,7 +407,6 @@ Module Details
         'colMT101BeneficiairesFrame3DetailBIC
         '
         colMT101BeneficiairesFrame3DetailBIC.Caption = "BIC"
-        colMT101BeneficiairesFrame3DetailBIC.ColumnEdit = RIIMEMT101BeneficiairesFrame3DetailGroupesRattaches
         colMT101BeneficiairesFrame3DetailBIC.CustomizationCaption = "BIC"
         colMT101BeneficiairesFrame3DetailBIC.FieldName = "BQE_BIC"
         colMT101BeneficiairesFrame3DetailBIC.LayoutViewField = lvfFrame3MT101BeneficiairesBQE_BIC

@@ -309,6 +309,7 @@ Partial Module Details
         'colVirIntBeneficiairesFrame3DetailGroupesRattaches
         '
         colVirIntBeneficiairesFrame3DetailGroupesRattaches.Caption = " "
+        colVirIntBeneficiairesFrame3DetailGroupesRattaches.ColumnEdit = RIIMEVirIntBeneficiairesFrame3DetailGroupesRattaches
         ' The caption is blank and the field hides its text, so the surrounding "Groupe(s)
         ' rattaché(s)" group title serves as its label.
         colVirIntBeneficiairesFrame3DetailGroupesRattaches.FieldName = "REPERE"
@@ -371,8 +372,6 @@ Partial Module Details
         'colVirIntBeneficiairesFrame3DetailBIC
         '
         colVirIntBeneficiairesFrame3DetailBIC.Caption = "BIC"
-        ' Shows the BIC through the read-only memo editor registered with the grid.
-        colVirIntBeneficiairesFrame3DetailBIC.ColumnEdit = RIIMEVirIntBeneficiairesFrame3DetailGroupesRattaches
         colVirIntBeneficiairesFrame3DetailBIC.CustomizationCaption = "BIC"
         colVirIntBeneficiairesFrame3DetailBIC.FieldName = "BQE_BIC"
         colVirIntBeneficiairesFrame3DetailBIC.LayoutViewField = lvfFrame3VirIntBeneficiairesBQE_BIC
