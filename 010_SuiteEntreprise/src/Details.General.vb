@@ -193,8 +193,8 @@ Partial Module Details
 
         lciFrame3VirEnAttenteComplement.Text = " "
 
-        ' Only a Nothing result is checked here, and every label below reads row 0.
-        If dt IsNot Nothing Then
+        ' A Nothing or empty result is skipped here, since every label below reads row 0.
+        If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
 
             lblFrame3VirEnAttenteCodeBenef.Text = IIf(dt.Rows(0)("BENEF_CODE") IsNot System.DBNull.Value, dt.Rows(0)("BENEF_CODE"), "").ToString
             lblFrame3VirEnAttenteNom.Text = IIf(dt.Rows(0)("VIR_RS") IsNot System.DBNull.Value, dt.Rows(0)("VIR_RS"), "").ToString
@@ -212,7 +212,7 @@ Partial Module Details
             ' When gblnAfficherEquivalent is False, this label is not touched and keeps its
             ' previous text.
             If gblnAfficherEquivalent Then
-                lblFrame3VirEnAttenteEquivalent.Text = IIf(dt.Rows(0)("VIR_MONTANT") IsNot System.DBNull.Value, FormaterMontant(CDbl(dt.Rows(0)("VIR_MONTANT")) * ValeurEuro) & " FRF", "").ToString
+                lblFrame3VirEnAttenteEquivalent.Text = If(dt.Rows(0)("VIR_MONTANT") IsNot System.DBNull.Value, FormaterMontant(CDbl(dt.Rows(0)("VIR_MONTANT")) * ValeurEuro) & " FRF", "").ToString
             End If
             ' A null execution date reads "Non définie". Otherwise the first 10 characters of its
             ' text form are kept, which drops a trailing time when the date comes first.
@@ -324,13 +324,14 @@ Partial Module Details
 
                     dtTemp = RecupererDonneesBase(strSQL, ModuleVirement.BDD)
 
-                    If dt IsNot Nothing Then
+                    If dtTemp IsNot Nothing Then
                         ' An account with no group gets translated placeholder text instead of an
                         ' empty cell.
                         If dtTemp.Rows.Count = 0 Then
                             dr("GROUPES") = Traduire("Aucun groupe rattaché à ce compte.")
                         Else
                             dr("GROUPES") = ""
+                            ligneGroupe = 0
                             For Each row As DataRow In dtTemp.Rows
 
                                 ' Both branches build the same line: group, tab, "AUTO" or four
@@ -347,7 +348,7 @@ Partial Module Details
                                         vbTab & IIf(row("BENEF_MONTANT") IsNot System.DBNull.Value, FormaterMontant(row("BENEF_MONTANT")) & " EUR", "").ToString
                                 End If
 
-                                If ligneGroupe <> dtTemp.Rows.Count Then
+                                If ligneGroupe <> dtTemp.Rows.Count - 1 Then
                                     dr("GROUPES") = DirectCast(dr("GROUPES"), String) & vbCrLf
                                 End If
 
