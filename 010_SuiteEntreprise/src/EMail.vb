@@ -119,16 +119,16 @@ Public Class EMail
 
             ' strBody itself is rewritten, so BodyTexte returns the encoded text after this
             ' call.
-            strBody = strBody.Replace(" ", "%20")
-            strBody = strBody.Replace(vbLf, "%0D%0A")
-            strBody = strBody.Replace(vbTab, "%20%20%20")
+            strBody = If(strBody, "").Replace(vbCrLf, vbLf)
+            strBody = strBody.Replace(vbTab, "   ")
+            strBody = Uri.EscapeDataString(strBody).Replace("%0A", "%0D%0A")
 
             If LCase(Left(aLink, 7)) <> "mailto:" Then
                 aLink = "mailto:" & strDest
             End If
 
             If strSujet <> "" Then
-                aLink = aLink & "?subject=" & strSujet
+                aLink = aLink & "?subject=" & Uri.EscapeDataString(strSujet)
             End If
             If strBody <> "" Then
                 aLink = aLink & IIf(strSujet = "", "?", "&").ToString
