@@ -311,7 +311,10 @@ Module ExportIntegre
                                                     ' COMPTE_EMETTEUR holds a DOS_CODE; it is written as
                                                     ' that account's DOS_INTITULE, looked up among the
                                                     ' selected company's accounts.
-                                                    strChaineValeur = strChaineValeur & dtComptesEmetteurs.Rows(dvDomiciliation.Find(rowEnregistrement(strTemp)))("DOS_INTITULE").ToString
+                                                    Dim intIndexCompte As Integer = dvDomiciliation.Find(rowEnregistrement(strTemp))
+                                                    If intIndexCompte >= 0 Then
+                                                        strChaineValeur = strChaineValeur & dvDomiciliation(intIndexCompte)("DOS_INTITULE").ToString
+                                                    End If
                                                 Case Else
                                                     strChaineValeur = strChaineValeur & TransformeCStr(rowEnregistrement(strTemp), False, True)
                                             End Select
