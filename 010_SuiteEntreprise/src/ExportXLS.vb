@@ -14,7 +14,7 @@ Module ExportXLS
     ''' <summary>
     ''' Replaces dt with a table that holds only the columns of the chosen format, with one row per
     ''' detail record. Each row also carries the values of the last header record. blnAllOK is only
-    ''' ever set to False, and only when the format is unknown.
+    ''' ever set to False, when the format is unknown or the transformation fails.
     ''' </summary>
     Public Sub ReformaterColonnes(ByRef dt As DataTable, ByVal typeExport As EnumTypeExportXLS, ByRef blnAllOK As Boolean, ByRef strTypeExport As String)
 
@@ -56,7 +56,7 @@ Module ExportXLS
                 ' Only record codes mapped in LignesExport are kept. Integer keys there were
                 ' stored as strings, so 31 matches "31", while "01" must match with its leading
                 ' zero.
-                If Not dicLignes.ContainsKey(typeEnregistrement) AndAlso Not typeEnregistrement.Equals("NF") Then
+                If Not dicLignes.ContainsKey(typeEnregistrement) Then
                     Continue For
                 End If
 
@@ -195,7 +195,7 @@ Module ExportXLS
                 End If
 
 
-                ' rib is filled only when the key is computed on this row. Otherwise the bank name
+                ' rib is filled when the row has a key, given or computed. Otherwise the bank name
                 ' lookup below receives "FR76" alone.
                 Dim rib As String = String.Empty
 
@@ -215,6 +215,8 @@ Module ExportXLS
                             rib = rib & dosClerib
 
                         End If
+                    Else
+                        rib = String.Concat(dtExport.Rows(r)(Header & "DOS_CB"), dtExport.Rows(r)(Header & "DOS_CG"), dtExport.Rows(r)(Header & "DOS_COMPTE"), dosClerib)
                     End If
 
                 End If
@@ -270,12 +272,13 @@ Module ExportXLS
             Next
 
             ' dt is replaced only here. An exception anywhere above leaves dt as it was passed in
-            ' and blnAllOK unchanged.
+            ' and sets blnAllOK to False.
             dt = dtExport.Copy()
 
 
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, "Erreur d'exportation", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            blnAllOK = False
         End Try
 
     End Sub
