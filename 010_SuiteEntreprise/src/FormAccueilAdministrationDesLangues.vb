@@ -75,7 +75,7 @@ Public Class FormAccueilAdministrationDesLangues
         If Not System.IO.Directory.Exists(General.GBPEuroIni.LireINI("ADMINLANGUES", "ProjetSEV2", "-1")) Then
             fb.RootFolder = System.Environment.SpecialFolder.MyComputer
         Else
-            fb.RootFolder = CInt(General.GBPEuroIni.LireINI("ADMINLANGUES", "ProjetSEV2", "-1"))
+            fb.SelectedPath = General.GBPEuroIni.LireINI("ADMINLANGUES", "ProjetSEV2", "-1")
         End If
         fb.Description = "Sélectionnez le répertoire du projet Visual Studio SEv2."
         fb.ShowNewFolderButton = False
@@ -89,10 +89,9 @@ Public Class FormAccueilAdministrationDesLangues
             fb.SelectedPath = My.Application.Info.DirectoryPath
         End If
 
-        fb.ShowDialog()
-        ' SelectedPath was preset above, so it is still non-empty after the dialog is dismissed.
-        ' The preset path is then written into the box.
-        If fb.SelectedPath <> "" Then Me.txtRepProjetSEv2.Text = fb.SelectedPath
+        ' SelectedPath was preset above, so it is written into the box only when the dialog is
+        ' confirmed.
+        If fb.ShowDialog() = Windows.Forms.DialogResult.OK Then Me.txtRepProjetSEv2.Text = fb.SelectedPath
     End Sub
 
     ''' <summary>
@@ -104,7 +103,7 @@ Public Class FormAccueilAdministrationDesLangues
         If General.GBPEuroIni.LireINI("ADMINLANGUES", "ProjetTurboDLL", "-1") = "-1)" OrElse Not System.IO.Directory.Exists(General.GBPEuroIni.LireINI("ADMINLANGUES", "ProjetTurboDLL", "-1")) Then
             fb.RootFolder = System.Environment.SpecialFolder.MyComputer
         Else
-            fb.RootFolder = CInt(General.GBPEuroIni.LireINI("ADMINLANGUES", "ProjetTurboDLL", "-1"))
+            fb.SelectedPath = General.GBPEuroIni.LireINI("ADMINLANGUES", "ProjetTurboDLL", "-1")
         End If
         fb.Description = "Sélectionnez le répertoire du projet Visual Studio TurboDLL."
         fb.ShowNewFolderButton = False
@@ -116,8 +115,7 @@ Public Class FormAccueilAdministrationDesLangues
             fb.SelectedPath = My.Application.Info.DirectoryPath
         End If
 
-        fb.ShowDialog()
-        If fb.SelectedPath <> "" Then Me.txtRepProjetTurboDLL.Text = fb.SelectedPath
+        If fb.ShowDialog() = Windows.Forms.DialogResult.OK Then Me.txtRepProjetTurboDLL.Text = fb.SelectedPath
     End Sub
 
     ''' <summary>
@@ -129,7 +127,7 @@ Public Class FormAccueilAdministrationDesLangues
         If General.GBPEuroIni.LireINI("ADMINLANGUES", "ProjetBPEtew", "-1") = "-1)" OrElse Not System.IO.Directory.Exists(General.GBPEuroIni.LireINI("ADMINLANGUES", "ProjetBPEtew", "-1")) Then
             fb.RootFolder = System.Environment.SpecialFolder.MyComputer
         Else
-            fb.RootFolder = CInt(General.GBPEuroIni.LireINI("ADMINLANGUES", "ProjetBPEtew", "-1"))
+            fb.SelectedPath = General.GBPEuroIni.LireINI("ADMINLANGUES", "ProjetBPEtew", "-1")
         End If
         fb.Description = "Sélectionnez le répertoire du projet Visual Studio BPEtew."
         fb.ShowNewFolderButton = False
@@ -141,8 +139,7 @@ Public Class FormAccueilAdministrationDesLangues
             fb.SelectedPath = My.Application.Info.DirectoryPath
         End If
 
-        fb.ShowDialog()
-        If fb.SelectedPath <> "" Then Me.txtRepProjetBPEtew.Text = fb.SelectedPath
+        If fb.ShowDialog() = Windows.Forms.DialogResult.OK Then Me.txtRepProjetBPEtew.Text = fb.SelectedPath
     End Sub
 
 
@@ -166,6 +163,9 @@ Public Class FormAccueilAdministrationDesLangues
             Using reader As System.Xml.XmlReader = System.Xml.XmlReader.Create(Me.txtFichierDico.Text, settings)
                 lds.ReadXml(reader)
             End Using
+            Langues.gintNBEntrees = 0
+            Langues.gstrLangueDico = ""
+            Langues.gstrCodeIsoDico = ""
 
             If lds.Tables.Count > 0 Then
                 For Each dtt In lds.Tables
@@ -176,9 +176,8 @@ Public Class FormAccueilAdministrationDesLangues
                             For Each drw In dtt.Rows
                                 intNBEntrees += 1
                             Next
-                            ' The Langues values are global and only overwritten by tables present
-                            ' in this file. A dictionary without a DICO or INFODICO table shows
-                            ' the count or language left by an earlier one.
+                            ' The Langues values are global. They are cleared once the file is
+                            ' read, then set only from the tables present in this file.
                             Langues.gintNBEntrees = intNBEntrees
                         Case "INFODICO"
                             For Each drw In dtt.Rows
