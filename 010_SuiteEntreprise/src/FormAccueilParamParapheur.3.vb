@@ -568,9 +568,9 @@ Partial Public Class FormAccueilParamParapheur
 
         ' Clone copies the schema without rows; PLAFOND becomes text so it can hold either a
         ' formatted amount or the no-limit label.
-        Dim dtTemporaire As DataTable = DTResult.Clone
+        Dim dtTemporaire As DataTable = If(DTResult Is Nothing, Nothing, DTResult.Clone)
 
-        dtTemporaire.Columns("PLAFOND").DataType = GetType(String)
+        If dtTemporaire IsNot Nothing Then dtTemporaire.Columns("PLAFOND").DataType = GetType(String)
         Dim drModif As DataRow = Nothing
         Dim drOrigine As DataRow
 
@@ -609,9 +609,9 @@ Partial Public Class FormAccueilParamParapheur
 
         DTResult = BaseDeDonnees.RecupererDonneesBase(strRequeteSQL, , , gConnexionETEW)
 
-        Dim dtTemporaire As DataTable = DTResult.Clone
+        Dim dtTemporaire As DataTable = If(DTResult Is Nothing, Nothing, DTResult.Clone)
 
-        dtTemporaire.Columns("PLAFOND").DataType = GetType(String)
+        If dtTemporaire IsNot Nothing Then dtTemporaire.Columns("PLAFOND").DataType = GetType(String)
         Dim drModif As DataRow = Nothing
         Dim drOrigine As DataRow
 

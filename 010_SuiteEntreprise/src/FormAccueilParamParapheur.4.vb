@@ -91,8 +91,8 @@ Partial Public Class FormAccueilParamParapheur
         ' ModuleTransmission.BDD.
         DTResult = BaseDeDonnees.RecupererDonneesBase(strRequeteSQL, , , gConnexionETEW)
 
-        Dim DTB As DataTable = DTResult.Clone
-        DTB.Columns("PLAFOND").DataType = GetType(String)
+        Dim DTB As DataTable = If(DTResult Is Nothing, Nothing, DTResult.Clone)
+        If DTB IsNot Nothing Then DTB.Columns("PLAFOND").DataType = GetType(String)
 
         If Not DTResult Is Nothing AndAlso DTResult.Rows.Count > 0 Then
             For Each dR As DataRow In DTResult.Rows
