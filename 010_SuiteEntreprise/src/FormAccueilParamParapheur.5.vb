@@ -89,6 +89,7 @@ Partial Public Class FormAccueilParamParapheur
             ' field is replaced and the other keeps its previous value.
             objConn = RecupererObjConnBases(ListeModule.ModuleTransmission.BDD, True, -1)
             If objConn.GetType Is GetType(OleDbConnection) Then
+                If gConnexionETEW IsNot Nothing AndAlso gConnexionETEW IsNot objConn Then gConnexionETEW.Close()
                 gConnexionETEW = objConn
             ElseIf objConn.GetType Is GetType(SqlClient.SqlConnection) Then
                 gConnexionETEW_SQL = objConn
@@ -96,6 +97,7 @@ Partial Public Class FormAccueilParamParapheur
 
             objConn = RecupererObjConnBases(ListeModule.ModuleSociete.BDD, True, -1)
             If objConn.GetType Is GetType(OleDbConnection) Then
+                If gConnexionSOCW IsNot Nothing AndAlso gConnexionSOCW IsNot objConn Then gConnexionSOCW.Close()
                 gConnexionSOCW = objConn
             ElseIf objConn.GetType Is GetType(SqlClient.SqlConnection) Then
                 gConnexionSOCW_SQL = objConn
@@ -103,6 +105,7 @@ Partial Public Class FormAccueilParamParapheur
 
             objConn = RecupererObjConnBases(ListeBDD.LOG, True, -1)
             If objConn.GetType Is GetType(OleDbConnection) Then
+                If gConnexionLOGW IsNot Nothing AndAlso gConnexionLOGW IsNot objConn Then gConnexionLOGW.Close()
                 gConnexionLOGW = objConn
             ElseIf objConn.GetType Is GetType(SqlClient.SqlConnection) Then
                 gConnexionLOGW_SQL = objConn
@@ -440,6 +443,7 @@ Partial Public Class FormAccueilParamParapheur
         Dim strFichierMail As String = Path.Combine(gstrCheminDonnees, "Mail_Signataires_Valideurs.rtf")
         Dim frm As New FormLettreDeFusion(strFichierMail, False, ListeModule.ModuleParapheur.BDD(), True)
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 #End Region
