@@ -348,11 +348,10 @@ Partial Public Class FormAjoutModifAccesCoface
                 ' Determine la couleur
                 Dim dblCote As Double = dblIndPondereEncoursActuelV * 100
                 ' Bands use the rating times 100 and have integer edges. Example: a 5.5 average
-                ' gives 550, the middle band. A value such as 399.5, or one below 0 or above 1000,
-                ' falls to black.
-                If dblCote >= 0 AndAlso dblCote <= 399 Then
+                ' gives 550, the middle band. A value below 0 or above 1000 falls to black.
+                If dblCote >= 0 AndAlso dblCote < 400 Then
                     Label26.ForeColor = ColorTranslator.FromHtml("#D61818")
-                ElseIf dblCote >= 400 AndAlso dblCote <= 699 Then
+                ElseIf dblCote >= 400 AndAlso dblCote < 700 Then
                     Label26.ForeColor = ColorTranslator.FromHtml("#94422A")
                 ElseIf dblCote >= 700 AndAlso dblCote <= 1000 Then
                     Label26.ForeColor = ColorTranslator.FromHtml("#108C4D")
@@ -453,7 +452,7 @@ Partial Public Class FormAjoutModifAccesCoface
     ''' </summary>
     Private Function RecupererLoginsIdentiques() As Boolean
         Dim strLogin As String = Replace(cbosLogin.Text, "'", "''")
-        Dim strRequete As String = "SELECT ID_COFACE from COMPTE_COFACE  WHERE ELLI_LOGIN = '" & strLogin & "' AND  ELLI_NumContrat = '" & strLogin & "' AND  ELLI_NumClient = '" & strLogin & "';"
+        Dim strRequete As String = "SELECT ID_COFACE, ELLI_MDP from COMPTE_COFACE  WHERE ELLI_LOGIN = '" & strLogin & "';"
         objTableTemp = Nothing
         objTableTemp = RecupererDonneesBase(strRequete, ModuleSociete.BDD(), True, Nothing, -1, Nothing, Nothing)
         If objTableTemp Is Nothing Then
@@ -529,7 +528,7 @@ Partial Public Class FormAjoutModifAccesCoface
                 intIdCoface = CInt(objTableTemp.Rows(0)("ID_COFACE"))
                 ' The password is checked against the stored row of the account found by login. A
                 ' mismatch needs the user's consent before the shared account is changed.
-                If strMdp <> DeCrypter(CStr(objTableTemp.Rows(0)("ELLI_MDP"))) Then
+                If txtMDPCoface.Text <> DeCrypter(CStr(objTableTemp.Rows(0)("ELLI_MDP"))) Then
                     If AlerteAfficherMessage(6565, "", "", "") = MsgBoxResult.Yes Then
                         ' Modifier le numéro de compte coface
                         ModifierCompteCoface()
