@@ -361,6 +361,15 @@ Partial Public Class FormAjoutModifAccesCoface
 			Label12.BackColor = Color.White
 			Label17.BackColor = Color.White
 
+			Label8.Enabled = True
+			Label14.Enabled = True
+			Label9.Enabled = True
+			Label15.Enabled = True
+			Label10.Enabled = True
+			Label16.Enabled = True
+			Label12.Enabled = True
+			Label17.Enabled = True
+
 			Label27.Enabled = True
 			Label28.Enabled = True
 			Label29.Enabled = True
@@ -395,7 +404,7 @@ Partial Public Class FormAjoutModifAccesCoface
 				' "-" means no score is available. Otherwise the text is multiplied by 100 to use
 				' TrackBar5's bands.
 				If Not Label26.Text = "-" Then
-					Select Case CInt(Label26.Text) * 100
+					Select Case CInt(CDbl(Label26.Text) * 100)
 						Case 0 To 399
 							Label26.ForeColor = System.Drawing.ColorTranslator.FromHtml("#D61818")
 
