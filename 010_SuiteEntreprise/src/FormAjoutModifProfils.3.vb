@@ -160,8 +160,10 @@ Partial Public Class FormAjoutModifProfils
                 ' False is returned only for a null or empty result. A missing file or a caught
                 ' error still falls through to True.
                 If DataTableGrid Is Nothing Then
+                    objConn.Close()
                     Return False
                 ElseIf DataTableGrid.Rows.Count = 0 Then
+                    objConn.Close()
                     Return False
                 End If
 
