@@ -272,9 +272,13 @@ Partial Public Class FormAjoutModifProfils
                     End If
 
                 Catch ex As Exception
-                    ' Any failure in this block is only logged. Saving continues with whatever SQL
-                    ' values were set before the failure.
+                    ' Any failure in this block is logged and shown, and the close is cancelled
+                    ' so the SQL settings can be corrected.
                     TurboDLL.General.AddErreurSev2ToLog("Erreur lors de l'enregistrement de la configuration SQL Server dans le config XML : " & ex.Message & ex.StackTrace)
+                    DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message)
+                    SQLServer_txtConnectionstring.Focus()
+                    e.Cancel = True
+                    Exit Sub
                 End Try
 
                 Try
