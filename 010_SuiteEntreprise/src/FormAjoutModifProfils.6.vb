@@ -207,7 +207,7 @@ Partial Public Class FormAjoutModifProfils
                 Dim intRow As Integer
 
                 For Each intRowHandle In gvProfilListeSocCompte.GetSelectedRows()
-                    If Not gvProfilListeSocCompte.GetRowCellDisplayText(gvProfilListeSocCompte.GetRowHandle(intRowHandle), "TYPE") = "Société" Then
+                    If Not gvProfilListeSocCompte.GetRowCellDisplayText(intRowHandle, "TYPE") = "Société" Then
                         If DirectCast(gvProfilListeSocCompte.GetRowCellValue(gvProfilListeSocCompte.CalcHitInfo(e.Location).RowHandle, "SOC_CODE"), Integer) = DirectCast(gvProfilListeSocCompte.GetRowCellValue(intRowHandle, "SOC_CODE"), Integer) Then
                             existe = True
                             Exit For
@@ -248,7 +248,7 @@ Partial Public Class FormAjoutModifProfils
                 Dim intRow As Integer
 
                 For Each intRowHandle In gvProfilListeSocCompte.GetSelectedRows()
-                    If Not gvProfilListeSocCompte.GetRowCellDisplayText(gvProfilListeSocCompte.GetRowHandle(intRowHandle), "TYPE") = "Société" Then
+                    If Not gvProfilListeSocCompte.GetRowCellDisplayText(intRowHandle, "TYPE") = "Société" Then
                         If DirectCast(gvProfilListeSocCompte.GetRowCellValue(gvProfilListeSocCompte.CalcHitInfo(e.Location).RowHandle, "SOC_CODE"), Integer) = DirectCast(gvProfilListeSocCompte.GetRowCellValue(intRowHandle, "SOC_CODE"), Integer) Then
                             existe = True
                             Exit For
@@ -304,6 +304,7 @@ Partial Public Class FormAjoutModifProfils
 
             Dim args As New clsArgs()
             args.typeBgw = EnumTypeBgw.TestConnectionString
+            args.bddSQLServer = Me.SQLServer_txtConnectionstring.Text
             BackgroundWorker1.RunWorkerAsync(args)
         End If
     End Sub
@@ -329,6 +330,8 @@ Partial Public Class FormAjoutModifProfils
         Public chkBddConnexion As Boolean = False
         Public chkBddTss As Boolean = False
         Public chkBddRel As Boolean = False
+        Public bddAccess As String = ""
+        Public bddSQLServer As String = ""
     End Class
 
     Private Enum EnumTypeBgw
@@ -348,11 +351,11 @@ Partial Public Class FormAjoutModifProfils
                 If args.chkBddRel Then lstBDD.Add("SE_RELW")
                 If args.chkBddTss Then lstBDD.Add("SE_TSS")
 
-                Dim bddAccess As String = Me.txtBasesDeDonnees.Text
+                Dim bddAccess As String = args.bddAccess
                 ' The names are joined in a fixed order whatever the order of the boxes. Example:
                 ' connexion and relevés ticked give "SE_CONNEXION,SE_RELW".
                 Dim bddToMigrate As String = String.Join(",", lstBDD.ToArray())
-                Dim bddSQLServer As String = Me.SQLServer_txtConnectionstring.Text
+                Dim bddSQLServer As String = args.bddSQLServer
 
                 ' Input problems are reported through ReportProgress and end the work without
                 ' migrating. ReportProgress requires WorkerReportsProgress to be enabled on the
@@ -378,7 +381,7 @@ Partial Public Class FormAjoutModifProfils
 
             Case EnumTypeBgw.TestConnectionString
                 Try
-                    Dim connectionString As String = Me.SQLServer_txtConnectionstring.Text
+                    Dim connectionString As String = args.bddSQLServer
 
                     If String.IsNullOrEmpty(connectionString) Then
                         BackgroundWorker1.ReportProgress(1, "Veuillez renseigner la chaine de connexion")
@@ -424,6 +427,9 @@ Partial Public Class FormAjoutModifProfils
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Me.ProgressBar1.Visible = False
+        If e.Error IsNot Nothing Then
+            SQLServer_rtbResult.AppendText(Date.Now.ToString("dd/MM/yyyy HH:mm:ss") & " => Erreur : " & e.Error.Message & vbCrLf)
+        End If
         SQLServer_rtbResult.AppendText(Date.Now.ToString("dd/MM/yyyy HH:mm:ss") & " => ------------------------------- " & vbCrLf)
     End Sub
 
@@ -441,6 +447,8 @@ Partial Public Class FormAjoutModifProfils
             If Me.SQLServer_chkBddLog.Checked Then args.chkBddLog = True
             If Me.SQLServer_chkBddReleves.Checked Then args.chkBddRel = True
             If Me.SQLServer_chkBddTSS.Checked Then args.chkBddTss = True
+            args.bddAccess = Me.txtBasesDeDonnees.Text
+            args.bddSQLServer = Me.SQLServer_txtConnectionstring.Text
 
             BackgroundWorker1.RunWorkerAsync(args)
         End If
