@@ -241,7 +241,7 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
                 blnActiverEvenement = True
                 intIncrementFichierExistant += 1
             Loop Until File.Exists(me.beCheminBatch.Text) = False
-        Else
+        ElseIf Me._batch IsNot Nothing Then
             blnActiverEvenement = False
             ' In edit mode _batch must already be loaded, because its saved path is used as
             ' is.
@@ -439,7 +439,7 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
             ' The direction of the first saved operation decides which list is shown. "R"
             ' selects the return operations. Single quotes are doubled before being put in the
             ' SQL.
-            drOperationDefinition = BaseDeDonnees.RecupererDonneesBase("SELECT SENS_TRANSFERT FROM OPERATION WHERE NOM_OPERATION = '" & Replace(laPremiereOperation, "'", "''") & "'", ModuleTransmission.BDD, False, gConnexionETEW, -1, Nothing, Nothing)
+            drOperationDefinition = BaseDeDonnees.RecupererDonneesBase("SELECT SENS_TRANSFERT FROM OPERATION WHERE LCASE(NOM_FICHIER) = '" & Replace(laPremiereOperation.ToLower, "'", "''") & "'", ModuleTransmission.BDD, False, gConnexionETEW, -1, Nothing, Nothing)
             If drOperationDefinition IsNot Nothing AndAlso drOperationDefinition.Rows.Count > 0 Then
                 If drOperationDefinition.Rows(0).Item("SENS_TRANSFERT").ToString = "R" Then
                     Me.chkOperationSensAller.Checked = False
