@@ -46,7 +46,7 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
                 ' Most batches put their options after "/" switches. Conversion batches start with
                 ' "@echo off" and use "set x=y" lines, so they switch the separator to "=".
                 Dim strSeparateur As String = "/", indexBoucle As Integer = -1, isFichierTypeConversion As Boolean = False, isSauvegardeSE2 As Boolean = False
-                Do
+                Do While Not sr.EndOfStream
                     ' The line is lowercased once here, so every keyword test below must be
                     ' written in lowercase. Folder values are put back in upper case, which means
                     ' the original case is lost.
@@ -185,7 +185,7 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
                             End If
                         Next
                     End With
-                Loop While Not sr.EndOfStream
+                Loop
             End Using
             ' Reached at end of file or at a "for %%f" line.
             Return "OK"
@@ -307,6 +307,7 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
     ''' </summary>
     Private Sub sbConversionFileFrom_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sbConversionFileFrom.EditValueChanged
         Dim strFileFrom As String = sbConversionFileFrom.Text, strExt As String
+        If String.IsNullOrWhiteSpace(strFileFrom) Then Return
         strExt = Path.GetExtension(strFileFrom)
         If strExt.ToLower = ".vir" Then
             'action
@@ -320,9 +321,9 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
             End If
         End If
         'erreur
-        sbConversionFileErr.Text = Path.Combine(Path.GetDirectoryName(strFileFrom), Path.GetFileNameWithoutExtension(strFileFrom) + ".ERR")
+        sbConversionFileErr.Text = Path.Combine(If(Path.GetDirectoryName(strFileFrom), String.Empty), Path.GetFileNameWithoutExtension(strFileFrom) + ".ERR")
         'backup
-        sbConversionFileBak.Text = Path.Combine(Path.GetDirectoryName(strFileFrom), Path.GetFileNameWithoutExtension(strFileFrom) + ".BAK")
+        sbConversionFileBak.Text = Path.Combine(If(Path.GetDirectoryName(strFileFrom), String.Empty), Path.GetFileNameWithoutExtension(strFileFrom) + ".BAK")
     End Sub
 
     Private Sub sbOuvrirPlanificateurTaches_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sbOuvrirPlanificateurTaches.Click

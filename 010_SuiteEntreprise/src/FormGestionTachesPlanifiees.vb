@@ -456,10 +456,9 @@ Public Class FormGestionTachesPlanifiees
                 Dim intNumLigne As Integer = -1
                 Dim blnTypeIsConversionFichier As Boolean = False
                 Dim blnTypeIsImportExport As Boolean = False
-                ' The body runs once before EndOfStream is checked. For an empty file ReadLine
-                ' returns Nothing, ToLower throws, and the function returns the error message
-                ' instead of "OK".
-                Do
+                ' EndOfStream is checked before each read, so an empty file reads no line and
+                ' the function returns "OK".
+                Do While Not lecteur.EndOfStream
                     ' Every line is lower-cased before it is tested. All the literals compared
                     ' below, and the EnumTypeExport member names, must therefore be written in
                     ' lower case to match.
@@ -607,7 +606,7 @@ Public Class FormGestionTachesPlanifiees
                         Next
                     End With
 
-                Loop Until lecteur.EndOfStream = True
+                Loop
 
             End Using
             Return "OK"
