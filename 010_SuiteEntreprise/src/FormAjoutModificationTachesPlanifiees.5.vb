@@ -377,7 +377,7 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
                     sw.Write(strCommandes)
                 End Using
             Catch ex As Exception
-                Return "Erreur lors de l'écriture du fichier bat : " & strFichierBatch & " : " & ex.Message & vbNewLine & ex.StackTrace
+                Return "Erreur lors de l'écriture du fichier bat : " & beCheminBatch.Text & " : " & ex.Message & vbNewLine & ex.StackTrace
             End Try
 
 
@@ -433,9 +433,12 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
     End Sub
 
     Private Sub beCheminBatch_ButtonClick(sender As Object, e As EventArgs) Handles beCheminBatch.ButtonClick
+        Dim strAncienDossier As String = SaveFileDialog1.InitialDirectory
+        Dim strAncienNom As String = SaveFileDialog1.FileName
+        Dim strAncienFiltre As String = SaveFileDialog1.Filter
         If beCheminBatch.Text <> String.Empty Then
             ' SaveFileDialog1 is shared with the import, export and report buttons, so the folder,
-            ' name and filter set here stay in effect for those dialogs too. On an empty path
+            ' name and filter set here are put back once this dialog closes. On an empty path
             ' nothing is preset, not even the filter.
             SaveFileDialog1.InitialDirectory = Path.GetDirectoryName(beCheminBatch.Text)
             SaveFileDialog1.FileName = Path.GetFileName(beCheminBatch.Text)
@@ -445,6 +448,9 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             beCheminBatch.EditValue = SaveFileDialog1.FileName
         End If
+        SaveFileDialog1.InitialDirectory = strAncienDossier
+        SaveFileDialog1.FileName = strAncienNom
+        SaveFileDialog1.Filter = strAncienFiltre
     End Sub
 
     Private Sub beConversionDossierTo_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles beConversionDossierTo.ButtonClick
@@ -479,7 +485,7 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
     Private Sub beConversionDossierBak_EditValueChanged(sender As Object, e As EventArgs) Handles beConversionDossierBak.EditValueChanged
         ' Runs both when the user types and when the folder dialog sets EditValue. The check only
         ' happens once the text names an existing folder, so partial typing raises no warning.
-        If IO.Directory.Exists(beConversionDossierBak.Text) Then
+        If IO.Directory.Exists(beConversionDossierBak.Text) AndAlso Not beConversionDossierBak.Text.StartsWith("\") Then
             Dim ldi As New DriveInfo(TurboDLL.General.CutString(beConversionDossierBak.Text, 1))
             If ldi.DriveType = DriveType.Network Then
                 'Cas du connecteur réseau, peut ne pas fonctionner en mode Service
@@ -493,7 +499,7 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
     End Sub
 
     Private Sub beConversionDossierErr_EditValueChanged(sender As Object, e As EventArgs) Handles beConversionDossierErr.EditValueChanged
-        If IO.Directory.Exists(beConversionDossierErr.Text) Then
+        If IO.Directory.Exists(beConversionDossierErr.Text) AndAlso Not beConversionDossierErr.Text.StartsWith("\") Then
             Dim ldi As New DriveInfo(TurboDLL.General.CutString(beConversionDossierErr.Text, 1))
             If ldi.DriveType = DriveType.Network Then
                 'Cas du connecteur réseau, peut ne pas fonctionner en mode Service
@@ -507,7 +513,7 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
     End Sub
 
     Private Sub beConversionDossierFrom_EditValueChanged(sender As Object, e As EventArgs) Handles beConversionDossierFrom.EditValueChanged
-        If IO.Directory.Exists(beConversionDossierFrom.Text) Then
+        If IO.Directory.Exists(beConversionDossierFrom.Text) AndAlso Not beConversionDossierFrom.Text.StartsWith("\") Then
             Dim ldi As New DriveInfo(TurboDLL.General.CutString(beConversionDossierFrom.Text, 1))
             If ldi.DriveType = DriveType.Network Then
                 'Cas du connecteur réseau, peut ne pas fonctionner en mode Service
@@ -521,7 +527,7 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
     End Sub
 
     Private Sub beConversionDossierTo_EditValueChanged(sender As Object, e As EventArgs) Handles beConversionDossierTo.EditValueChanged
-        If IO.Directory.Exists(beConversionDossierTo.Text) Then
+        If IO.Directory.Exists(beConversionDossierTo.Text) AndAlso Not beConversionDossierTo.Text.StartsWith("\") Then
             Dim ldi As New DriveInfo(TurboDLL.General.CutString(beConversionDossierTo.Text, 1))
             If ldi.DriveType = DriveType.Network Then
                 'Cas du connecteur réseau, peut ne pas fonctionner en mode Service
