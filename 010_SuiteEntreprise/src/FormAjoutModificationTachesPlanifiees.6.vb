@@ -124,8 +124,12 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
         ' When the profile points to the application's current data folder, the module
         ' connections are reused instead of opening a second connection on the same files.
         If String.Compare(BaseDeDonnees.gstrCheminDonnees, _strCheminDonneesEnCours, True) = 0 Then
-            gConnexionETEW = CType(BaseDeDonnees.RecupererObjConnBases(AccesModules.ListeModule.ModuleTransmission.BDD(), True, -1), OleDbConnection)
-            gConnexionSOCW = CType(BaseDeDonnees.RecupererObjConnBases(AccesModules.ListeModule.ModuleSociete.BDD(), True, -1), OleDbConnection)
+            Dim logicielConnexionETEW = BaseDeDonnees.RecupererObjConnBases(AccesModules.ListeModule.ModuleTransmission.BDD(), True, -1)
+            If gConnexionETEW IsNot Nothing AndAlso gConnexionETEW IsNot logicielConnexionETEW AndAlso gConnexionETEW.State = ConnectionState.Open Then gConnexionETEW.Close()
+            gConnexionETEW = CType(logicielConnexionETEW, OleDbConnection)
+            Dim logicielConnexionSOCW = BaseDeDonnees.RecupererObjConnBases(AccesModules.ListeModule.ModuleSociete.BDD(), True, -1)
+            If gConnexionSOCW IsNot Nothing AndAlso gConnexionSOCW IsNot logicielConnexionSOCW AndAlso gConnexionSOCW.State = ConnectionState.Open Then gConnexionSOCW.Close()
+            gConnexionSOCW = CType(logicielConnexionSOCW, OleDbConnection)
         Else
             Dim bddFileName As String = "SE_etew.accdb"
             Dim connectionString As String = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass() & ";Data Source=" & Path.Combine(_strCheminDonneesEnCours, bddFileName) & ";Mode=" & AccessMode & ";Persist Security Info=False"
