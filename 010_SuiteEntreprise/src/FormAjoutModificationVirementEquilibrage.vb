@@ -286,7 +286,7 @@ Public Class FormAjoutModificationVirementEquilibrage
                 ' Server syntax is used when the base is SQL.
                 strConditionSoldeDateComptable = "DateAdd('d',1,DATE())"
                 If TurboDLL.SQLHelper.IsBaseSQL(TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD()) = True Then
-                    strConditionSoldeDateComptable = "DATEADD(day ,1,CURRENT_TIMESTAMP)"
+                    strConditionSoldeDateComptable = "DATEADD(day, DATEDIFF(day, 0, CURRENT_TIMESTAMP) + 1, 0)"
                 End If
 
                 strSolde = TurboDLL.BaseDeDonnees.RecupererDonneeChamp(TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD(), "TRESO_GENERALE", "SOLDE_VALEUR_PREV", "DOS_CODE = " & drCompte("DOS_CODE").ToString & " AND DATE_COMPTABLE = " & strConditionSoldeDateComptable, "", Nothing)
@@ -348,7 +348,7 @@ Public Class FormAjoutModificationVirementEquilibrage
         End If
         drCpt = General.SelectionTable(Trésorerie.DataViewVirementsEquilibrage.Table, "DOS_CODE_DEST = " & Me.LookUpEditCompteEmetteur.EditValue.ToString, "")
         If Me.lblInfoCompteEmetteur.Visible = False AndAlso Not drCpt Is Nothing AndAlso drCpt.Length > 0 Then
-            Me.lblInfoCompteEmetteur.Visible = Not (Not drOpeInit Is Nothing AndAlso drOpeInit("DOS_CODE_EMETTEUR").ToString = Me.LookUpEditCompteEmetteur.EditValue.ToString)
+            Me.lblInfoCompteEmetteur.Visible = Not (Not drOpeInit Is Nothing AndAlso drOpeInit("DOS_CODE_DEST").ToString = Me.LookUpEditCompteEmetteur.EditValue.ToString)
         End If
 
         'Vérification si le compte destinataire a été déjà utilisé pour une autre opération, si oui affichage de l'info
@@ -357,7 +357,7 @@ Public Class FormAjoutModificationVirementEquilibrage
         ' receiver.
         drCpt = General.SelectionTable(Trésorerie.DataViewVirementsEquilibrage.Table, "DOS_CODE_EMETTEUR = " & Me.LookUpEditCompteDest.EditValue.ToString, "")
         If Not drCpt Is Nothing AndAlso drCpt.Length > 0 Then
-            Me.lblInfoCompteDestinataire.Visible = Not (Not drOpeInit Is Nothing AndAlso drOpeInit("DOS_CODE_DEST").ToString = Me.LookUpEditCompteDest.EditValue.ToString)
+            Me.lblInfoCompteDestinataire.Visible = Not (Not drOpeInit Is Nothing AndAlso drOpeInit("DOS_CODE_EMETTEUR").ToString = Me.LookUpEditCompteDest.EditValue.ToString)
         End If
         drCpt = General.SelectionTable(Trésorerie.DataViewVirementsEquilibrage.Table, "DOS_CODE_DEST = " & Me.LookUpEditCompteDest.EditValue.ToString, "")
         If Me.lblInfoCompteDestinataire.Visible = False AndAlso Not drCpt Is Nothing AndAlso drCpt.Length > 0 Then
@@ -458,7 +458,7 @@ Public Class FormAjoutModificationVirementEquilibrage
         AllowClose = True
 
         ' The amount must be strictly positive.
-        If CDec(Me.TextboxMontantOpe.Text) <= 0 Then
+        If TurboDLL.General.TransformeCDec(Me.TextboxMontantOpe.Text, 0) <= 0 Then
             AllowClose = False
             Exit Function
         End If
