@@ -79,7 +79,7 @@ Public Class FormAjoutOperationDAT
                 ' An OPCVM row whose comment contains "Rachat" is made negative, so in the
                 ' sufficiency test it adds to the available balance instead of reducing it.
                 If drvRow("TYPE_PLACEMENT").ToString = "OPCVM" AndAlso drvRow("COMMENTAIRE").ToString.Contains("Rachat") Then decMontantPlacement = decMontantPlacement * -1
-                Me.decMontantOpe = decMontantPlacement
+                Me.decMontantOpe += decMontantPlacement
             End If
         Next
         ' Account data and the analysis are loaded only when the selected group has a placement
@@ -142,7 +142,7 @@ Public Class FormAjoutOperationDAT
         ' On a group change the balance comes from the pivot list rather than the database.
         ' (0) throws if the list has no row for the account.
         Me.decLastSolde = CType(Trésorerie.ListeComptePivot.FindRows(CInt(Me.LookUpEditGroupe.GetColumnValue("DOS_CPT_PLACEMENT")))(0)("SOLDE_APRES_PLACEMENT"), Decimal)
-        Me.dtDateDernierReleve = TurboDLL.General.TransformeCDateTime(TurboDLL.BaseDeDonnees.RecupererDonneeChamp(TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD(), "TRESO_GENERALE", "DATE_COMPTABLE", "DOS_CODE = " & Me.LookUpEditGroupe.GetColumnValue("DOS_CPT_PLACEMENT").ToString() & " AND DATE_COMPTABLE = (SELECT MAX(DATE_COMPTABLE) FROM TRESO_GENERALE WHERE DOS_CODE = " & Me.LookUpEditGroupe.GetColumnValue("DOS_CPT_PLACEMENT").ToString() & ")", "", Nothing))
+        Me.dtDateDernierReleve = TurboDLL.General.TransformeCDateTime(TurboDLL.BaseDeDonnees.RecupererDonneeChamp(TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD(), "TRESO_GENERALE", "DATE_COMPTABLE", "DOS_CODE = " & Me.LookUpEditGroupe.GetColumnValue("DOS_CPT_PLACEMENT").ToString() & " AND DATE_COMPTABLE = (SELECT MAX(DATE_COMPTABLE) FROM TRESO_GENERALE WHERE DATE_COMPTABLE <= " & TurboDLL.General.FormaterDate(DateAndTime.Now, False) & " AND DOS_CODE = " & Me.LookUpEditGroupe.GetColumnValue("DOS_CPT_PLACEMENT").ToString() & ")", "", Nothing))
         Me.dtEcritures = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT * FROM ECRITURE WHERE DOS_CODE = " & Me.LookUpEditGroupe.GetColumnValue("DOS_CPT_PLACEMENT").ToString() & " AND ECR_05 = 0 AND ECR_COMMENTAIRE = 0 AND ECR_DATEVAL > " & TurboDLL.General.FormaterDate(Me.dtDateDernierReleve, False) & " ORDER BY ECR_DATEVAL ASC", TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD(), True, Nothing, -1, Nothing, Nothing)
         Me.AnalysePrevisionnel()
     End Sub
