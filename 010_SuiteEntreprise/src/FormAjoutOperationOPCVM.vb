@@ -37,6 +37,9 @@ Partial Public Class FormAjoutOperationOPCVM
             ' Quantity and type come after the fund, because changing the fund resets them to 0
             ' and "Souscription".
             SpinEditQuantite.Value = operationInitiale.NbAchat
+            ' The pending quantity found for this fund is the operation being edited, so it does
+            ' not reduce the redemption cap.
+            intNbOpe = 0
             ComboBoxEditTypeOpe.SelectedItem = operationInitiale.SensOperation
             ' Cleared because the pending operation found for this fund is the one being edited.
             lblOperationEnCours_Value.Text = ""
@@ -53,7 +56,7 @@ Partial Public Class FormAjoutOperationOPCVM
     End Property
 
     Private Sub FormAjoutOperationOPCVM_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        If Me.DialogResult = DialogResult.OK Then
+        If Me.DialogResult = DialogResult.OK AndAlso solutionCourante IsNot Nothing Then
             ' solutionCourante is the fund last loaded by UpdateDetailsSicav.
             Dim objOpe As New OperationExcedent(solutionCourante.Id, SpinEditQuantite.Value, solutionCourante.Prix, ComboBoxEditTypeOpe.SelectedItem, intIdGroupe)
             If operationInitiale Is Nothing Then
@@ -72,7 +75,7 @@ Partial Public Class FormAjoutOperationOPCVM
             DataGrid1.gvFrame2TresoreriePlacementExcedent.RefreshData()
             DataGrid1.gvFrame2TresoreriePlacementExcedent.ExpandAllGroups()
         Else
-            ' On cancel, IdGroupe reads -1.
+            ' On cancel, or when no fund is loaded, IdGroupe reads -1.
             intIdGroupe = -1
         End If
     End Sub
