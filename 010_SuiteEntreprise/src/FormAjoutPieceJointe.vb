@@ -69,7 +69,7 @@ Public Class FormAjoutPieceJointe
             If Not objValideur.Data_Piece_Jointe Is Nothing AndAlso objValideur.Data_Piece_Jointe.Length > 0 Then
                 If objValideur.Data_Piece_Jointe.Length < 1000 Then
                     Me.lblTaille_Value.Text = objValideur.Data_Piece_Jointe.Length & " bytes"
-                ElseIf objValideur.Data_Piece_Jointe.Length > 1000 AndAlso objValideur.Data_Piece_Jointe.Length < 1000000 Then
+                ElseIf objValideur.Data_Piece_Jointe.Length >= 1000 AndAlso objValideur.Data_Piece_Jointe.Length < 1000000 Then
                     Me.lblTaille_Value.Text = Math.Round(objValideur.Data_Piece_Jointe.Length / 1000, 2) & " Ko"
                 Else
                     Me.lblTaille_Value.Text = Math.Round(objValideur.Data_Piece_Jointe.Length / 1000000, 2) & " Mo"
@@ -107,7 +107,7 @@ Public Class FormAjoutPieceJointe
                 Me.lblType_Value.Text = IO.Path.GetExtension(f.SelectedFile).Replace(".", "")
                 If objFileByte.Length < 1000 Then
                     Me.lblTaille_Value.Text = objFileByte.Length & " bytes"
-                ElseIf objFileByte.Length > 1000 AndAlso objFileByte.Length < 1000000 Then
+                ElseIf objFileByte.Length >= 1000 AndAlso objFileByte.Length < 1000000 Then
                     Me.lblTaille_Value.Text = Math.Round(objFileByte.Length / 1000, 2) & " Ko"
                 Else
                     Me.lblTaille_Value.Text = Math.Round(objFileByte.Length / 1000000, 2) & " Mo"
