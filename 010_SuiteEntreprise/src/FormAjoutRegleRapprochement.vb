@@ -179,6 +179,10 @@ Public Class FormAjoutRegleRapprochement
 
     End Sub
 
+    Private Function fctBddReleveSql() As Boolean
+        Return glstBddSql IsNot Nothing AndAlso glstBddSql.Contains(TurboDLL.BaseDeDonnees.SQLGetDbNameFromModule(TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD))
+    End Function
+
     Private Sub RemplirCBEGroupes()
         Try
             Me.cbeGroupe.Properties.Items.Clear()
@@ -296,9 +300,9 @@ Public Class FormAjoutRegleRapprochement
                     strRequeteSQL = "SELECT ECR_CODEOPE FROM GROUPE_OPERATION "
 
                     If LIB_GROUPEOPE = "Divers débit" Then
-                        strRequeteSQL = strRequeteSQL & "WHERE DEBIT_CREDIT = True "
+                        strRequeteSQL = strRequeteSQL & "WHERE DEBIT_CREDIT = " & If(fctBddReleveSql(), "1", "True") & " "
                     Else
-                        strRequeteSQL = strRequeteSQL & "WHERE DEBIT_CREDIT = False "
+                        strRequeteSQL = strRequeteSQL & "WHERE DEBIT_CREDIT = " & If(fctBddReleveSql(), "0", "False") & " "
                     End If
                     strRequeteSQL = strRequeteSQL & "AND ECR_CODEOPE IS NOT NULL"
 
@@ -810,7 +814,7 @@ Public Class FormAjoutRegleRapprochement
 
             Dim DT_GROUPE As DataTable
             ' String.Format renders the Boolean as "True" or "False".
-            Dim strREQUETE_GROUPE As String = String.Format("SELECT * FROM GROUPE_OPERATION WHERE ECR_CODE = {0} AND DEBIT_CREDIT = {1}", RegleInput.CodesDOperation, debit_credit)
+            Dim strREQUETE_GROUPE As String = String.Format("SELECT * FROM GROUPE_OPERATION WHERE ECR_CODEOPE = '{0}' AND DEBIT_CREDIT = {1}", RegleInput.CodesDOperation.Replace("'", "''"), debit_credit)
             DT_GROUPE = RecupererDonneesBase(strREQUETE_GROUPE, TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD, True, Nothing, -1, Nothing, Nothing)
 
             If DT_GROUPE.Rows.Count > 0 Then
@@ -835,7 +839,9 @@ Public Class FormAjoutRegleRapprochement
         If strLibelleOperation = "Remises de chèques" AndAlso strLettrageOperation = "RMCH" Then Return True
         If strLibelleOperation = "LCR \ BOR" AndAlso strLettrageOperation = "LCBO" Then Return True
         If strLibelleOperation = "Prélèvements crédit" AndAlso strLettrageOperation = "PVCD" Then Return True
-        If strLibelleOperation = "Virements reçus" Then Return True
+        If strLibelleOperation = "Virements reçus" AndAlso strLettrageOperation = "VRRC" Then Return True
+        If strLibelleOperation = "Divers crédit" AndAlso strLettrageOperation = "DVCD" Then Return True
+        If strLibelleOperation = "Divers débit" AndAlso strLettrageOperation = "DVDB" Then Return True
         Return False
     End Function
 
@@ -887,9 +893,9 @@ Public Class FormAjoutRegleRapprochement
 
             Select Case RegleInstanciee.DebitCredit
                 Case "D"
-                    blnDebitCredit = "True"
+                    blnDebitCredit = If(fctBddReleveSql(), "1", "True")
                 Case "C"
-                    blnDebitCredit = "False"
+                    blnDebitCredit = If(fctBddReleveSql(), "0", "False")
             End Select
 
             Dim DT_GROUPE As DataTable
@@ -1267,7 +1273,11 @@ Public Class FormAjoutRegleRapprochement
         If Not IsNothing(RegleInstanciee) Then
             ' CDec parses with the current culture, the same culture the mask display uses. For
             ' example, "12,50" gives 12.5 under fr-FR.
-            RegleInstanciee.EcartAuMontant = CDec(Me.txtECART_MONTANT.Text)
+            If Me.txtECART_MONTANT.Text.Length = 0 Then
+                RegleInstanciee.EcartAuMontant = 0D
+            Else
+                RegleInstanciee.EcartAuMontant = CDec(Me.txtECART_MONTANT.Text)
+            End If
         End If
     End Sub
     '--------------------
@@ -1294,12 +1304,20 @@ Public Class FormAjoutRegleRapprochement
         If Not IsNothing(RegleInstanciee) Then
             ' The text may carry the "-" added for debit rules, so MontantMin is negative for
             ' them.
-            RegleInstanciee.MontantMin = CDec(Me.txtMontantMinimum.Text)
+            If Me.txtMontantMinimum.Text.Replace("-", "").Length = 0 Then
+                RegleInstanciee.MontantMin = 0D
+            Else
+                RegleInstanciee.MontantMin = CDec(Me.txtMontantMinimum.Text)
+            End If
         End If
     End Sub
     Private Sub txtMontantMaximum_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMontantMaximum.EditValueChanged
         If Not IsNothing(RegleInstanciee) Then
-            RegleInstanciee.MontantMax = CDec(Me.txtMontantMaximum.Text)
+            If Me.txtMontantMaximum.Text.Replace("-", "").Length = 0 Then
+                RegleInstanciee.MontantMax = 0D
+            Else
+                RegleInstanciee.MontantMax = CDec(Me.txtMontantMaximum.Text)
+            End If
         End If
     End Sub
 
