@@ -100,9 +100,9 @@ Public Class FormApercuIntegration
             'Integration automatique
             _blnIntegrationAuto = True
             FinaliserIntegration()
-            ' This is set after FinaliserIntegration, so in automatic mode the caller always
-            ' receives OK.
-            Me.DialogResult = Windows.Forms.DialogResult.OK
+            ' This is set after FinaliserIntegration, so in automatic mode the caller receives OK
+            ' unless the integration reported Cancel.
+            If Me.DialogResult <> Windows.Forms.DialogResult.Cancel Then Me.DialogResult = Windows.Forms.DialogResult.OK
         End If
 
     End Sub
@@ -170,8 +170,7 @@ Public Class FormApercuIntegration
                         ' deleted from this in-memory copy, so a second identical row in the files
                         ' is still offered for integration.
                         DVEcrituresPP.Item(0).Delete()
-                    End If
-                    If dvEcrituresPrevBDDDejaIntegrees.Count > 0 Then
+                    ElseIf dvEcrituresPrevBDDDejaIntegrees.Count > 0 Then
                         dvEcrituresPrevBDDDejaIntegrees.Item(0).Delete()
                     End If
                     ' A non-empty COMMENTAIRE marks a row as already integrated or reconciled. The
@@ -563,11 +562,12 @@ Public Class FormApercuIntegration
 
     Private Sub SimpleButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
         Try
-            ' Resetting replaces the DataTableEcritures reference and builds a new view. That view
-            ' has no RowFilter until a checkbox calls GererCoches again.
+            ' Resetting replaces the DataTableEcritures reference and builds a new view. The
+            ' current checkbox filters are then applied to that view.
             DataTableEcritures = _datatableBackup.Copy
 
             DataViewEcritures = New DataView(DataTableEcritures)
+            GererRowFilter()
             GridControl1.DataSource = Me.DataViewEcritures
             ' CheckedChanged fires only if the box was checked. Otherwise the grid's
             ' ActiveFilterString is left as it was.
@@ -590,7 +590,7 @@ Public Class FormApercuIntegration
             ' Items read "code - label". The combo handlers recover the code as the text before
             ' the first space, so an operation code must not contain a space.
             [lib] = DR("ECR_CODEOPE") & " - " & DR("ECR_LIBOPE")
-            tscbDebit.Items.Add([lib])
+            If Not tscbDebit.Items.Contains([lib]) Then tscbDebit.Items.Add([lib])
         Next
 
     End Sub
@@ -605,7 +605,7 @@ Public Class FormApercuIntegration
         Dim [lib] As String = String.Empty
         For Each DR As DataRow In dt.Rows
             [lib] = DR("ECR_CODEOPE") & " - " & DR("ECR_LIBOPE")
-            tscbCredit.Items.Add([lib])
+            If Not tscbCredit.Items.Contains([lib]) Then tscbCredit.Items.Add([lib])
         Next
     End Sub
 
@@ -739,7 +739,7 @@ Public Class FormApercuIntegration
         ' cancels the whole change, and a zero amount passes both this check and the credit check.
         For Each Ligne As Integer In GridView1.GetSelectedRows
             Dim DR As DataRow = Me.GridView1.GetDataRow(Ligne)
-            Dim montant As Double = Double.Parse(DR.Item("MONTANT_OPERATION"))
+            Dim montant As Double = Double.Parse(DR.Item("MONTANT_OPERATION").ToString().Split(" ")(0))
             If montant > 0 Then
                 Dim objModalMsgBox As New ClsModalMsgBox(TurboDLL.General.Traduire("Impossible de mettre à jour les codes d'opérations, au moins une écriture sélectionnée est en crédit"), TurboDLL.General.Traduire("Impossible de modifier le code d'opération"), MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 gfrmMainForm.ShowModalMsgBoxDialog(objModalMsgBox)
@@ -763,7 +763,7 @@ Public Class FormApercuIntegration
         ' rows.
         For Each Ligne As Integer In GridView1.GetSelectedRows
             Dim DR As DataRow = GridView1.GetDataRow(Ligne)
-            Dim montant As Double = Double.Parse(DR.Item("MONTANT_OPERATION"))
+            Dim montant As Double = Double.Parse(DR.Item("MONTANT_OPERATION").ToString().Split(" ")(0))
 
             If montant < 0 Then
                 Dim objModalMsgBox As New ClsModalMsgBox(TurboDLL.General.Traduire("Impossible de mettre à jour les codes d'opérations, au moins une écriture sélectionnée est en débit"), TurboDLL.General.Traduire("Impossible de modifier le code d'opération"), MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -864,9 +864,9 @@ Public Class FormApercuIntegration
             Dim MontantSQL As String = TurboDLL.BaseDeDonnees.FormaterMontantSQL(TurboDLL.General.TransformeCStr(DR("MONTANT"), False, True).Replace("EUR", "").Replace(" ", "").Trim())
             Dim sDateEcheance As String = TurboDLL.General.FormaterDate(TurboDLL.General.TransformeCDateTime(DR("DATE_ECHEANCE")), False)
             Dim sDateValeur As String = TurboDLL.General.FormaterDate(TurboDLL.General.TransformeCDateTime(DR("DATE_VALEUR")), False)
-            Dim sRef As String = TurboDLL.General.CleanSqlArgument(TurboDLL.General.TransformeCStr(DR("REF_OPERATION"), False, True), False)
-            Dim sLibelle As String = TurboDLL.General.CleanSqlArgument(TurboDLL.General.TransformeCStr(DR("LIBELLE_OPERATION"), False, True), False)
-            Dim sNumPiece As String = TurboDLL.General.CleanSqlArgument(TurboDLL.General.TransformeCStr(DR("NUM_PIECE"), False, True), False)
+            Dim sRef As String = TurboDLL.General.TransformeCStr(DR("REF_OPERATION"), False, True)
+            Dim sLibelle As String = TurboDLL.General.TransformeCStr(DR("LIBELLE_OPERATION"), False, True)
+            Dim sNumPiece As String = TurboDLL.General.TransformeCStr(DR("NUM_PIECE"), False, True)
             Dim sDosCode As String = TurboDLL.General.TransformeCStr(DR("DOS_CODE"), False, True)
             Dim sEcrCodeOpe As String = TurboDLL.General.TransformeCStr(DR("CODE_OPERATION"), False, True)
 
@@ -998,6 +998,7 @@ Public Class FormApercuIntegration
             ' Each row is inserted separately, and a failure skips only that row's follow-up
             ' updates.
             For Each DRW As DataRowView In DV
+                Try
 
                 Dim strInfoBulle = String.Empty
 
@@ -1015,10 +1016,6 @@ Public Class FormApercuIntegration
                 Req.addMontant("ECR_MONTANT_TRANSMIS", TurboDLL.General.TransformeCStr(DRW("MONTANT"), False, True))
                 Req.addInteger("ECR_COMMENTAIRE", "0")
 
-                ' This counts attempted inserts, failures included, because it is incremented
-                ' before the insert runs. The success message at 1794 depends on this counter.
-                _intNbEnregistrementsAjoutes += 1
-
                 Dim res = String.Empty
                 If Not TurboDLL.BaseDeDonnees.AddRequeteTransaction(Req.ToRequeteString(False, False), TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD(), True, res, Nothing, Nothing) Then
 
@@ -1026,6 +1023,10 @@ Public Class FormApercuIntegration
 
                     Continue For
                 End If
+
+                ' This counts successful inserts only, because it is incremented after the insert
+                ' succeeds. The success message at 1794 depends on this counter.
+                _intNbEnregistrementsAjoutes += 1
 
                 ' The new entry's ECR_NUM_04 is set to its own ECR_NUM. isEcriturePresenteDansBDD
                 ' later queries "ECR_NUM_04 = id" to find the entries tied to a reconciled
@@ -1065,11 +1066,14 @@ Public Class FormApercuIntegration
                     End If
                 End If
 
+                Catch ex As Exception
+                    _lstErreurs.Add(ex.Message)
+                End Try
             Next
 
         Catch ex As Exception
-            ' Errors stop the loop silently. The summary and the balance recalculation below still
-            ' run.
+            ' Errors outside the row loop are ignored. The summary and the balance recalculation
+            ' below still run.
             Dim str = ""
         End Try
 
