@@ -28,10 +28,11 @@ Public Class FormAssociationDatTauxGroupe
             For Each drv As DataRowView In lstDataRowViewSelected
                 If drv.Item("DATE_CLOS") Is DBNull.Value Then
                     ' Dividing by 100 gives the fraction that the "%" format displays. For
-                    ' example, 3.5 becomes 0.035 and shows as 3.5000 %. The value is also written
-                    ' on the source row before ImportRow copies it.
-                    drv.Item("TAUX") = TransformeCDec(drv.Item("TAUX")) / 100
+                    ' example, 3.5 becomes 0.035 and shows as 3.5000 %. The value is written
+                    ' on the imported copy only.
                     dtFiltre.ImportRow(drv.Row)
+                    Dim drImporte As DataRow = dtFiltre.Rows(dtFiltre.Rows.Count - 1)
+                    drImporte.Item("TAUX") = TransformeCDec(drImporte.Item("TAUX")) / 100
                 End If
             Next
             dtvFiltre = New DataView(dtFiltre)
@@ -39,9 +40,9 @@ Public Class FormAssociationDatTauxGroupe
             Me.GridColumnID_GROUPE.OptionsColumn.AllowEdit = False
             Me.Text = "Modification des taux"
         ElseIf blnAssoGroupe Then
-            ' This view is over the shared table, so the rate division and the row removal below
-            ' change that table, not a copy.
-            dtvFiltre = New DataView(Trésorerie.DataViewHistoriqueDAT.Table, "DATE_CLOS IS NULL", "", DataViewRowState.CurrentRows)
+            ' This view is over a copy, so the rate division and the row removal below
+            ' leave the shared table untouched.
+            dtvFiltre = New DataView(New DataView(Trésorerie.DataViewHistoriqueDAT.Table, "DATE_CLOS IS NULL", "", DataViewRowState.CurrentRows).ToTable)
             For Each drvDAT As DataRowView In dtvFiltre
                 drvDAT.Item("TAUX") = TransformeCDec(drvDAT.Item("TAUX")) / 100
             Next
