@@ -387,8 +387,7 @@ Public Class FormAttenteUtilisateur
         End Try
 
         dtDebut = Now
-        TimerUser.Enabled = True
-        TimerUser.Start()
+        Me.Invoke(New MethodInvoker(AddressOf TimerUser.Start))
 
         ' strAttente selects the task. Codes not listed here run nothing, and the worker completes
         ' straight away.
