@@ -744,6 +744,7 @@ FinSelection:
             GeneralTestCodeBic(strDomaineApplication, txtCodeBic, ErrorProvider1)
             strLibelleBanqueInitial = Nothing
         End If
+        frmBanque.Dispose()
         cbosBanque.Select()
 
     End Sub
