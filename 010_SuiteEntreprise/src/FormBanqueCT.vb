@@ -494,9 +494,10 @@ SortieBoutonEnregistrerClick:
                 intI = intI + 1
                 'Le champ BQE_NOM est nvarchar(80) donc le libellé doit faire au maximum 80 caractères
                 If strNom.Length + intI.ToString.Length > 70 Then
-                    strAgence = strNom.Substring(0, strNom.Length - (intI.ToString.Length) - 1)
+                    strAgence = strNom.Substring(0, 70 - intI.ToString.Length) & intI
+                Else
+                    strAgence = strNom & intI
                 End If
-                strAgence = strNom & intI
                 dr = RecupererDonneesDataRow("SELECT * FROM BANQUE WHERE BQE_NOM = '" & Replace(strAgence, "'", "''") & "'", _
                                              AccesModules.ListeModule.ModuleSEPACreditTransfert.BDD(), Nothing, True, -1, Nothing, Nothing)
             Loop While Not dr Is Nothing
@@ -558,6 +559,7 @@ SortieBoutonEnregistrerClick:
             General.GeneralTestCodeBic(strDomaineApplication, txtCodeBic, ErrorProvider1)
             strLibelleBanqueInitial = Nothing
         End If
+        FrmChoixBanque.Dispose()
 
     End Sub
 
