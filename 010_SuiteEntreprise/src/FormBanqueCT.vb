@@ -484,8 +484,8 @@ SortieBoutonEnregistrerClick:
             End If
         End If
         'Recherche si une banque porte déjà ce libellé
-        Dim dr As Data.DataRow = RecupererDonneesDataRow("SELECT * FROM BANQUE WHERE BQE_NOM = '" & Replace(strAgence, "'", "''") & "'", _
-                                                         AccesModules.ListeModule.ModuleSEPACreditTransfert.BDD(), Nothing, True, -1, Nothing, Nothing)
+        Dim dr As Data.DataRow = RecupererDonneesDataRow("SELECT * FROM BANQUE WHERE BQE_NOM = '" & Replace(strAgence, "'", "''") & "' AND ID_BANQUE <> @ID_BANQUE", _
+                                                         AccesModules.ListeModule.ModuleSEPACreditTransfert.BDD(), Nothing, True, -1, Nothing, New List(Of SqlClient.SqlParameter) From {New SqlClient.SqlParameter("@ID_BANQUE", intIdBanque)})
         'Si le libellé de la banque existe déjà, ajoute un indice pour le rendre unique
         If Not dr Is Nothing Then
             Dim intI As Integer = 0
@@ -498,8 +498,8 @@ SortieBoutonEnregistrerClick:
                 Else
                     strAgence = strNom & intI
                 End If
-                dr = RecupererDonneesDataRow("SELECT * FROM BANQUE WHERE BQE_NOM = '" & Replace(strAgence, "'", "''") & "'", _
-                                             AccesModules.ListeModule.ModuleSEPACreditTransfert.BDD(), Nothing, True, -1, Nothing, Nothing)
+                dr = RecupererDonneesDataRow("SELECT * FROM BANQUE WHERE BQE_NOM = '" & Replace(strAgence, "'", "''") & "' AND ID_BANQUE <> @ID_BANQUE", _
+                                             AccesModules.ListeModule.ModuleSEPACreditTransfert.BDD(), Nothing, True, -1, Nothing, New List(Of SqlClient.SqlParameter) From {New SqlClient.SqlParameter("@ID_BANQUE", intIdBanque)})
             Loop While Not dr Is Nothing
         End If
 

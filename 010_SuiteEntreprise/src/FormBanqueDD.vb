@@ -622,7 +622,7 @@ Partial Public Class FormBanqueDD
         End If
 
         ' Récupère les informations
-        objLigneBanque = RecupererDonneesDataRow("SELECT * FROM BANQUE WHERE BQE_NOM = '" & Replace(nomBanqueTemp, "'", "''") & "'", If(blnIsB2b, ModuleSEPADebitDirectB2B.BDD(), ModuleSEPADebitDirect.BDD()), Nothing, True, -1, Nothing, Nothing)
+        objLigneBanque = RecupererDonneesDataRow("SELECT * FROM BANQUE WHERE BQE_NOM = '" & Replace(nomBanqueTemp, "'", "''") & "' AND ID_BANQUE <> @ID_BANQUE", If(blnIsB2b, ModuleSEPADebitDirectB2B.BDD(), ModuleSEPADebitDirect.BDD()), Nothing, True, -1, Nothing, New List(Of SqlClient.SqlParameter) From {New SqlClient.SqlParameter("@ID_BANQUE", intIdBanque)})
 
         If Not objLigneBanque Is Nothing Then
             ' Cherche une banque avec le même code BIC que celui fourni
@@ -634,12 +634,14 @@ Partial Public Class FormBanqueDD
                 ' Si la longueur du code BIC + la valeur du compteur est supérieure à 70, on réduit la longueur du code BIC de 20 
                 If nomBanqueBase.Length + nbreBanque.ToString.Length > 70 Then
                     ' Réduction du nom de la banque
-                    nomBanqueTemp = nomBanqueBase.Substring(0, nomBanqueBase.Length - nbreBanque.ToString.Length - 1)
+                    nomBanqueTemp = nomBanqueBase.Substring(0, 70 - nbreBanque.ToString.Length)
+                Else
+                    nomBanqueTemp = nomBanqueBase
                 End If
                 ' Ajoute la valeur du compteur à la fin du code BIC
-                nomBanqueTemp = nomBanqueBase & CStr(nbreBanque)
+                nomBanqueTemp = nomBanqueTemp & CStr(nbreBanque)
                 ' Lancement de la requête
-                objLigneBanque = RecupererDonneesDataRow("SELECT * FROM BANQUE WHERE BQE_NOM = '" & Replace(nomBanqueTemp, "'", "''") & "'", If(blnIsB2b, ModuleSEPADebitDirectB2B.BDD(), ModuleSEPADebitDirect.BDD()), Nothing, True, -1, Nothing, Nothing)
+                objLigneBanque = RecupererDonneesDataRow("SELECT * FROM BANQUE WHERE BQE_NOM = '" & Replace(nomBanqueTemp, "'", "''") & "' AND ID_BANQUE <> @ID_BANQUE", If(blnIsB2b, ModuleSEPADebitDirectB2B.BDD(), ModuleSEPADebitDirect.BDD()), Nothing, True, -1, Nothing, New List(Of SqlClient.SqlParameter) From {New SqlClient.SqlParameter("@ID_BANQUE", intIdBanque)})
             Loop Until objLigneBanque Is Nothing
         End If
 
@@ -695,6 +697,7 @@ Partial Public Class FormBanqueDD
             ' The initial label is cleared once the chosen bank has been applied.
             strLibelleBanqueInitial = Nothing
         End If
+        frmListeBics.Dispose()
 
     End Sub
 
