@@ -568,12 +568,15 @@ Partial Public Class FormBeneficiaire
 
         objTableGroupesCompteSelectionne = Nothing
         objTableGroupesCompteSelectionne = BaseDeDonnees.RecupererDonneesBase(strRequete, ListeModule.ModuleVirement.BDD(), True, Nothing, -1, Nothing, Nothing)
-        ' Exiting here or on zero rows skips SelectionnerLigneOuCellule, so the empty label and
-        ' btnDissocier stay as they were.
-        If objTableGroupesCompteSelectionne Is Nothing Then Exit Sub
+        ' Exiting here or on zero rows shows the empty label and disables btnDissocier.
+        If objTableGroupesCompteSelectionne Is Nothing Then
+            AfficherPanelGroupeVide()
+            Exit Sub
+        End If
 
         'S'il n'y a aucune ligne qui correspond à cette requete, rien à faire
         If objTableGroupesCompteSelectionne.Rows.Count = 0 Then
+            AfficherPanelGroupeVide()
             Exit Sub
         End If
 
@@ -697,7 +700,7 @@ Partial Public Class FormBeneficiaire
         objTableTemp = BaseDeDonnees.RecupererDonneesBase(strRequete, ListeModule.ModuleVirement.BDD(), True, Nothing, -1, Nothing, Nothing)
 
         'Remplir la liste
-        If objTableTemp.Rows.Count > 0 Then
+        If objTableTemp IsNot Nothing AndAlso objTableTemp.Rows.Count > 0 Then
             'On la remplit
             With RepositoryItemComboBoxRepere
                 .BeginUpdate()
