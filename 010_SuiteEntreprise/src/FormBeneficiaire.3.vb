@@ -487,7 +487,7 @@ Partial Public Class FormBeneficiaire
 
                         objTableAffaireSelectionne = BaseDeDonnees.RecupererDonneesBase(strRequeteTemp, ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
 
-                        If Not objTableAffaireSelectionne Is Nothing And Not objTableAffaireSelectionne.Rows.Count = 0 Then
+                        If Not objTableAffaireSelectionne Is Nothing AndAlso Not objTableAffaireSelectionne.Rows.Count = 0 Then
                             strSoc_Nom = CStr(objTableAffaireSelectionne.Rows(0)("SOC_NOM"))
                         End If
                     End If
@@ -589,7 +589,7 @@ Partial Public Class FormBeneficiaire
                     End If
                     'MODIF VIREMENTS PLUSIEURS SOCIETES------------------------------------------------------
 
-                    strFiltre = "DOB_AGENCE = '" & cbosCompte.Text & "'"
+                    strFiltre = "DOB_AGENCE = '" & EchapperApostrophes(cbosCompte.Text) & "'"
                     strPri = "DOB_AGENCE"
                     objResultats = objTableTemp.Select(strFiltre, strPri, DataViewRowState.CurrentRows)
 
@@ -765,7 +765,7 @@ Partial Public Class FormBeneficiaire
         blnActiverEventCboSelectChanged = True
         blnActiverEventCboLeave = False
 
-        If GridViewGroupe.RowCount < 0 Then
+        If GridViewGroupe.RowCount = 0 Then
             AfficherPanelGroupeVide()
         End If
 

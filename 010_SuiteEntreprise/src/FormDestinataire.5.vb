@@ -373,7 +373,7 @@ Partial Public Class FormDestinataire
         blnActiverEventCboSelectChanged = True
         blnActiverEventCboLeave = False
 
-        If GridViewDest.RowCount < 0 Then
+        If GridViewDest.RowCount = 0 Then
             Call AfficherPanelGroupeVide()
         End If
         GeneralAfficherForm(Me)

@@ -145,7 +145,7 @@ Partial Public Class FormDestinataireSMR
             btnMontrerUltimate.Visible = True
         End If
 
-        If Me.GridViewGroupe.RowCount < 0 Then
+        If Me.GridViewGroupe.RowCount = 0 Then
             AfficherPanelGroupeVide()
         End If
 
