@@ -252,9 +252,9 @@ FinSelection:
             blnActiverEventCboLeave = False
 
             If cbosCompte.Text = "" Or cbosCompte.Text = "Nouveau....." Then 'il a cliqué sur nouveau compte ou il n'y a pas encore de compte
-                ' Empty text with no RIB change returns here, which also skips the update of
-                ' btnAssocier below.
-                If cbosCompte.Text = "" AndAlso Not blnMajRIB Then Exit Sub
+                ' Empty text with no RIB change skips the clearing and goes straight to the update
+                ' of btnAssocier below.
+                If cbosCompte.Text = "" AndAlso Not blnMajRIB Then GoTo MajBoutonAssocier
                 'il y a eu une modif ds le compte
                 ViderChampsCompte(True)
                 SauvegarderDonnees(True)
@@ -274,6 +274,7 @@ FinSelection:
         End If
 
 
+MajBoutonAssocier:
         ' Associating to a group needs a non-blank account text.
         If cbosCompte.Text IsNot Nothing AndAlso cbosCompte.Text.Trim <> "" Then
             btnAssocier.Enabled = True
@@ -325,19 +326,20 @@ FinSelection:
 
         tableSociete = Nothing
         tableSociete = RecupererDonneesBase(strSql, ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
-        If tableSociete Is Nothing Then Exit Sub
+        If tableSociete Is Nothing OrElse tableSociete.Rows.Count = 0 Then Exit Sub
 
         ' When the company has several issuer numbers, the user picks one, returned in the Tag of
         ' FormChoixCompteSociete. Cancelling abandons the print.
         If tableSociete.Rows.Count > 1 Then
-            Dim FormChoixCompte As New FormChoixCompteSociete
-            Select Case FormChoixCompte.ShowDialog()
-                Case Windows.Forms.DialogResult.OK
-                    strAdresseSelec = CStr(FormChoixCompte.Tag)
-                Case Else
-                    'quitter
-                    Exit Sub
-            End Select
+            Using FormChoixCompte As New FormChoixCompteSociete
+                Select Case FormChoixCompte.ShowDialog()
+                    Case Windows.Forms.DialogResult.OK
+                        strAdresseSelec = CStr(FormChoixCompte.Tag)
+                    Case Else
+                        'quitter
+                        Exit Sub
+                End Select
+            End Using
         Else
             strAdresseSelec = CStr(tableSociete.Rows(0).Item("DOS_EMETTEUR"))
         End If
