@@ -475,12 +475,12 @@ Partial Public Class FormBeneficiaireCT
         End If
         If gintUltimate = 1 And gbxUltimateCreditor.Visible = True Then
             If cbosCodeUltimateCreditorBenef.Text <> "" AndAlso cbosCodeUltimateCreditorBenef.Text <> "- Sélectionnez un Bénéficiaire final -" AndAlso cbosCodeUltimateCreditorBenef.Text <> Nothing Then
-                If Me.txtUltimateCreditorAdresse1.Text <> "" OrElse Me.txtUltimateCreditorAdresse2.Text <> "" OrElse cboUltimateCreditorCodePays.SelectedValue IsNot "" Then
+                If Me.txtUltimateCreditorAdresse1.Text <> "" OrElse Me.txtUltimateCreditorAdresse2.Text <> "" OrElse Convert.ToString(cboUltimateCreditorCodePays.SelectedValue) <> "" Then
                     If cbosCodeUltimateCreditorBenef.Text = "" OrElse cbosCodeUltimateCreditorBenef.Text = "- Sélectionnez un Bénéficiaire final -" OrElse cbosCodeUltimateCreditorBenef.Text = Nothing Then
                         cbosCodeUltimateCreditorBenef.Focus()
                         Return 5354
                     End If
-                    If cboUltimateCreditorCodePays.SelectedValue Is "" Then
+                    If Convert.ToString(cboUltimateCreditorCodePays.SelectedValue) = "" Then
                         cboUltimateCreditorCodePays.Focus()
                         Return 5355
                     End If
