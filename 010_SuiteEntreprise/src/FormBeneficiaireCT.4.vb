@@ -254,10 +254,10 @@ Partial Public Class FormBeneficiaireCT
                     intCompteur += 1
 
                     If (strNomBanqueTemp.Length + intCompteur.ToString.Length) > 70 Then
-                        strNomBanqueAInserer = strNomBanqueTemp.Substring(0, (strNomBanqueTemp.Length - intCompteur.ToString.Length - 1))
+                        strNomBanqueAInserer = strNomBanqueTemp.Substring(0, (70 - intCompteur.ToString.Length)) & intCompteur
+                    Else
+                        strNomBanqueAInserer = strNomBanqueTemp & intCompteur
                     End If
-
-                    strNomBanqueAInserer = strNomBanqueTemp & intCompteur
 
                     objTableTemplocal = BaseDeDonnees.RecupererDonneesDataRow("SELECT * FROM BANQUE WHERE BQE_NOM = '" & Replace(strNomBanqueAInserer, "'", "''") & "'", AccesModules.ListeModule.ModuleSEPACreditTransfert.BDD)
 
@@ -346,7 +346,7 @@ Partial Public Class FormBeneficiaireCT
             " UPDATE ULTIMATE_CREDITOR SET " & _
                 " ULTCDT_AD1 = '" & TurboDLL.General.TransformeCStr(Me.txtUltimateCreditorAdresse1.strDoubleApostrophe, False, True) & "', " & _
                 " ULTCDT_AD2 = '" & TurboDLL.General.TransformeCStr(Me.txtUltimateCreditorAdresse2.strDoubleApostrophe, False, True) & "', " & _
-                " ULTCDT_CODEPAYS = '" & TurboDLL.General.TransformeCStr(Me.cboUltimateCreditorCodePays.SelectedValue.ToString, False, True) & "', " & _
+                " ULTCDT_CODEPAYS = '" & TurboDLL.General.TransformeCStr(Convert.ToString(Me.cboUltimateCreditorCodePays.SelectedValue), False, True) & "', " & _
                 " ULTCDT_IDENT = '" & TurboDLL.General.TransformeCStr(Me.txtUltimateCreditorIdentification.strDoubleApostrophe, False, True) & "'" & _
             " WHERE" & _
                 " ULTCDT_RS = '" & TurboDLL.General.TransformeCStr(Replace(Me.cbosCodeUltimateCreditorBenef.Text, "'", "''"), False, True) & "' AND " & _
@@ -440,6 +440,7 @@ Partial Public Class FormBeneficiaireCT
         blnActiverEventCboSelectChanged = False
         blnUpdateDomiciliation = TestMajDomiciliation()
         If blnUpdateDomiciliation = False Then
+            blnActiverEventCboSelectChanged = True
             Return False
         End If
 
@@ -486,6 +487,14 @@ Partial Public Class FormBeneficiaireCT
                 Return False
             End If
         End If
+
+        Dim strRaisonSocialeSaisie As String = txtRaisonSociale.Text
+        Dim strAdresse1Saisie As String = txtAdresse1.Text
+        Dim strAdresse2Saisie As String = txtAdresse2.Text
+        Dim strIdentificationSaisie As String = txtIdentification.Text
+        Dim strMotif1Saisie As String = txtMotif1.Text
+
+        Try
 
         txtRaisonSociale.Text = txtRaisonSociale.strDoubleApostrophe
         txtAdresse1.Text = txtAdresse1.strDoubleApostrophe
@@ -565,6 +574,14 @@ Partial Public Class FormBeneficiaireCT
             Return False
         End If
         Return blnValid
+
+        Finally
+            txtRaisonSociale.Text = strRaisonSocialeSaisie
+            txtAdresse1.Text = strAdresse1Saisie
+            txtAdresse2.Text = strAdresse2Saisie
+            txtIdentification.Text = strIdentificationSaisie
+            txtMotif1.Text = strMotif1Saisie
+        End Try
 
     End Function
 
