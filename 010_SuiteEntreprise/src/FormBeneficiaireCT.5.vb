@@ -448,9 +448,9 @@ Partial Public Class FormBeneficiaireCT
 
         Dim objDataRow As DataRow
         If DataTableGroupe.Rows.Count > 0 Then
-            ' The focused row handle is converted to a data source index because the grid view may
-            ' be sorted or filtered.
-            objDataRow = GridViewGroupe.GetDataRow(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle))
+            ' The focused row handle is passed as is, so the right row is found even when the grid
+            ' view is sorted or filtered.
+            objDataRow = GridViewGroupe.GetDataRow(GridViewGroupe.FocusedRowHandle)
             objDataRow.BeginEdit()
             ' The edit box's text is written back into BENEF_RI of the focused group row.
             objDataRow.Item("BENEF_RI") = txtMotif1.Text
@@ -593,7 +593,7 @@ Partial Public Class FormBeneficiaireCT
         If gintUltimate = 1 Then
             btnMontrerUltimate.Visible = True
         End If
-        If GridViewGroupe.RowCount < 0 Then
+        If GridViewGroupe.RowCount = 0 Then
             AfficherPanelGroupeVide()
         End If
         If DataTableGroupe.Rows.Count > 0 Then
