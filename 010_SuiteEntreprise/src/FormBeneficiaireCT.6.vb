@@ -304,6 +304,7 @@ Fin:
 
     Private Sub calculerDomiciliation(ByVal strNomBanque As String)
         Dim i As Integer = 1
+        Dim strNomBase As String = strNomBanque
         ' Names are proposed only when creating, and only until the account name has been
         ' edited by hand. An account text already present is never overwritten.
         If Not blnIsModif Then
@@ -311,7 +312,7 @@ Fin:
                 While listeDomiciliations.Contains(strNomBanque)
                     ' Repeats until the name is not in listeDomiciliations, e.g. "BANQUE"
                     ' already present becomes "BANQUE001".
-                    strNomBanque = CutString(strNomBanque, 65) & i.ToString.PadLeft(3, "0"c)
+                    strNomBanque = CutString(strNomBase, 65) & i.ToString.PadLeft(3, "0"c)
                     i = i + 1
                 End While
                 If cbosCompte.Text = "" Then
@@ -363,6 +364,7 @@ Fin:
             General.GeneralControlerBicIban(lblIban1, txtCodeBic.Text, RecupererIban(), ErrorProvider1)
             strLibelleBanqueInitial = Nothing
         End If
+        frmChoixBanque.Dispose()
     End Sub
     Private Sub pnlIban_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles pnlIban.Leave
         ' A BIC already typed by the user is never replaced by the one derived from the IBAN.

@@ -387,11 +387,12 @@ FinSelectionBenef:
         If blnEditionManuelleDom Then Exit Sub
 
         Dim i As Integer = 1
+        Dim strNomBase As String = strNomBanque
 
         ' Makes the domiciliation unique. For example, if "BANQUE A" exists, the name becomes
-        ' CutString("BANQUE A", 65) & "001", and each further clash appends the next counter.
+        ' CutString("BANQUE A", 65) & "001", and each further clash tries the next counter.
         While listeDomiciliations.Contains(strNomBanque)
-            strNomBanque = TurboDLL.General.CutString(strNomBanque, 65) & i.ToString.PadLeft(3, "0"c)
+            strNomBanque = TurboDLL.General.CutString(strNomBase, 65) & i.ToString.PadLeft(3, "0"c)
             i += 1
         End While
 

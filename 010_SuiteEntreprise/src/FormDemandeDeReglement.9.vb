@@ -170,13 +170,14 @@ Partial Public Class FormDemandeDeReglement
         If Not blnIsModif Then
             If Not blnEditionManuelleDom Then
                 Dim i As Integer = 1
+                Dim strNomBase As String = strNomBanque
                 If Not IsNothing(listeDomiciliations) Then
                     ' The name is made unique against the payee's existing domiciliations. Each
-                    ' pass appends a zero-padded counter to the current value, so "BANQUE X"
-                    ' becomes "BANQUE X001" and then "BANQUE X001002". The loop only ends once the
+                    ' pass appends the next zero-padded counter to the original name, so "BANQUE X"
+                    ' becomes "BANQUE X001" and then "BANQUE X002". The loop only ends once the
                     ' value is absent from the list.
                     While (listeDomiciliations.Contains(strNomBanque))
-                        strNomBanque = TurboDLL.General.CutString(strNomBanque, 65) & i.ToString.PadLeft(3, "0"c)
+                        strNomBanque = TurboDLL.General.CutString(strNomBase, 65) & i.ToString.PadLeft(3, "0"c)
                         i += 1
                     End While
                 End If

@@ -387,11 +387,12 @@ FinSelection:
                 ' Si la domiciliation existe, on y ajoute un numéro
                 Dim intNumeroBanque As Integer
                 intNumeroBanque = 1
+                Dim strNomBase As String = strNomBanque
                 ' An existing account name gets a three-digit counter after being cut to 65
                 ' characters. For example, "Banque X" already in the list gives "Banque X001". The
                 ' name stays at most 68 characters while the counter is below 1000.
                 While listeDomiciliations.Contains(strNomBanque)
-                    strNomBanque = TurboDLL.General.CutString(strNomBanque, 65) & intNumeroBanque.ToString.PadLeft(3, "0"c)
+                    strNomBanque = TurboDLL.General.CutString(strNomBase, 65) & intNumeroBanque.ToString.PadLeft(3, "0"c)
                     intNumeroBanque = intNumeroBanque + 1
                 End While
                 ' Enregistrement du nom de la domiciliation :

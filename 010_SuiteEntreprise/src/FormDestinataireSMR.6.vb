@@ -371,14 +371,15 @@ FinSelection:
 
             Dim intIncrement As Integer
             intIncrement = 1
+            Dim strNomBase As String = strNomBanque
 
             If listeDomiciliations IsNot Nothing Then
                 ' Keeps the account name unique within listeDomiciliations. "BANQUE" already
-                ' present becomes "BANQUE001". Each further clash passes the current name through
+                ' present becomes "BANQUE001". Each further clash passes the original name through
                 ' CutString(…, 65) and appends the next counter. From 1000 on the counter has four
                 ' digits, since PadLeft never shortens. When the list is Nothing no check is made.
                 While listeDomiciliations.Contains(strNomBanque)
-                    strNomBanque = TurboDLL.General.CutString(strNomBanque, 65) & intIncrement.ToString.PadLeft(3, "0"c)
+                    strNomBanque = TurboDLL.General.CutString(strNomBase, 65) & intIncrement.ToString.PadLeft(3, "0"c)
                     intIncrement += 1
                 End While
             End If
