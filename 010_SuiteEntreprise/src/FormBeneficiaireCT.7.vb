@@ -104,7 +104,7 @@ Partial Public Class FormBeneficiaireCT
     Handles btnSupprimerBenef.Click
 
         ' EVALG-1048
-        If CreditTransfert.SCTSupprimerBeneficiaire(-1) Then
+        If CreditTransfert.SCTSupprimerBeneficiaire(intIdBenef) Then
 
             ' Vider les champs
             Call CreditTransfert.SCTRemplirComboBenef(objTableCodesBenef, cbosCodeBenef, blnActiverEventCboSelectChanged, False, "")
@@ -305,7 +305,7 @@ Partial Public Class FormBeneficiaireCT
                 If cbosCodeUltimateCreditorBenef.Text <> "" AndAlso cbosCodeUltimateCreditorBenef.Text <> "- Sélectionnez un Bénéficiaire final -" AndAlso cbosCodeUltimateCreditorBenef.Text <> Nothing Then
                     If txtUltimateCreditorAdresse1.Text = "" Then
                         If txtUltimateCreditorAdresse2.Text = "" Then
-                            If cboUltimateCreditorCodePays.SelectedValue Is "" Then
+                            If Convert.ToString(cboUltimateCreditorCodePays.SelectedValue) = "" Then
                                 Exit Sub
                             End If
                         End If
@@ -401,7 +401,7 @@ Partial Public Class FormBeneficiaireCT
             If cbosCodeUltimateCreditorBenef.Text <> "" AndAlso cbosCodeUltimateCreditorBenef.Text <> "- Sélectionnez un Bénéficiaire final -" AndAlso cbosCodeUltimateCreditorBenef.Text <> Nothing Then
                 If txtUltimateCreditorAdresse1.Text = "" Then
                     If txtUltimateCreditorAdresse2.Text = "" Then
-                        If cboUltimateCreditorCodePays.SelectedValue Is "" Then
+                        If Convert.ToString(cboUltimateCreditorCodePays.SelectedValue) = "" Then
                             Exit Sub
                         End If
                     End If
@@ -419,9 +419,9 @@ Partial Public Class FormBeneficiaireCT
             lblUltimateCreditorPays.Text = "Pays"
             lblUltimateCreditorIdentification.Text = "Identifiant"
             If cbosCodeUltimateCreditorBenef.Text <> "" AndAlso cbosCodeUltimateCreditorBenef.Text <> "- Sélectionnez un Bénéficiaire final -" AndAlso cbosCodeUltimateCreditorBenef.Text <> Nothing Then
-                If txtUltimateCreditorAdresse1.Text Is "" Then
-                    If txtUltimateCreditorAdresse2.Text Is "" Then
-                        If cboUltimateCreditorCodePays.SelectedValue Is "" Then
+                If txtUltimateCreditorAdresse1.Text = "" Then
+                    If txtUltimateCreditorAdresse2.Text = "" Then
+                        If Convert.ToString(cboUltimateCreditorCodePays.SelectedValue) = "" Then
                             Exit Sub
                         End If
                     End If
@@ -441,7 +441,7 @@ Partial Public Class FormBeneficiaireCT
             If cbosCodeUltimateCreditorBenef.Text <> "" AndAlso cbosCodeUltimateCreditorBenef.Text <> "- Sélectionnez un Bénéficiaire final -" AndAlso cbosCodeUltimateCreditorBenef.Text <> Nothing Then
                 If txtUltimateCreditorAdresse1.Text = "" Then
                     If txtUltimateCreditorAdresse2.Text = "" Then
-                        If cboUltimateCreditorCodePays.SelectedValue Is "" Then
+                        If Convert.ToString(cboUltimateCreditorCodePays.SelectedValue) = "" Then
                             Exit Sub
                         End If
                     End If
@@ -463,9 +463,9 @@ Partial Public Class FormBeneficiaireCT
             lblUltimateCreditorPays.Text = "Pays"
             lblUltimateCreditorIdentification.Text = "Identifiant"
             If cbosCodeUltimateCreditorBenef.Text <> "" AndAlso cbosCodeUltimateCreditorBenef.Text <> "- Sélectionnez un Bénéficiaire final -" AndAlso cbosCodeUltimateCreditorBenef.Text <> Nothing Then
-                If txtUltimateCreditorAdresse1.Text Is "" Then
-                    If txtUltimateCreditorAdresse2.Text Is "" Then
-                        If cboUltimateCreditorCodePays.SelectedValue Is "" Then
+                If txtUltimateCreditorAdresse1.Text = "" Then
+                    If txtUltimateCreditorAdresse2.Text = "" Then
+                        If Convert.ToString(cboUltimateCreditorCodePays.SelectedValue) = "" Then
                             Exit Sub
                         End If
                     End If
