@@ -539,7 +539,7 @@ MajBoutonAssocier:
         CB = CType(sender, DevExpress.XtraEditors.ComboBoxEdit)
 
         If TransformeCStr(CB.SelectedItem, False, True) <> "" Then
-            GridViewGroupe.SetRowCellValue(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle), "BENEF_REPERE", CB.SelectedItem.ToString())
+            GridViewGroupe.SetRowCellValue(GridViewGroupe.FocusedRowHandle, "BENEF_REPERE", CB.SelectedItem.ToString())
             colBENEF_REPERE.OptionsColumn.AllowEdit = True
         End If
     End Sub
@@ -560,15 +560,15 @@ MajBoutonAssocier:
             colBENEF_REPERE.OptionsColumn.AllowEdit = True
 
         Else
-            ' Single quotes are doubled to fit DataTable.Select filter syntax. A marker already
-            ' present in DataTableGroupe is refused with message 5800 and blanked.
+            ' Single quotes are doubled to fit DataTable.Select filter syntax. A marker also held
+            ' by another row of DataTableGroupe is refused with message 5800 and blanked.
             rowHandles = DataTableGroupe.Select("BENEF_REPERE = '" & TransformeCStr(CB.SelectedItem, False, True).Replace("'", "''") & "'", "BENEF_REPERE")
 
-            If rowHandles.Length > 0 Then
+            If rowHandles.Length > 1 Then
 
                 AlerteAfficherMessage(5800, "", "", "")
                 'Effacement de la valeur saisie si repère existe déjà dans la grille
-                GridViewGroupe.SetRowCellValue(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle), "BENEF_REPERE", "")
+                GridViewGroupe.SetRowCellValue(GridViewGroupe.FocusedRowHandle, "BENEF_REPERE", "")
                 colBENEF_REPERE.OptionsColumn.AllowEdit = True
                 FocuserLaGrille("BENEF_REPERE")
             Else

@@ -54,7 +54,7 @@ Partial Public Class FormBeneficiaireCT
         Dim edit As DevExpress.XtraEditors.ComboBoxEdit = DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit)
 
         If TransformeCStr(edit.SelectedItem, False, True) <> "" Then
-            GridViewGroupe.SetRowCellValue(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle), "BENEF_REPERE", edit.SelectedItem.ToString)
+            GridViewGroupe.SetRowCellValue(GridViewGroupe.FocusedRowHandle, "BENEF_REPERE", edit.SelectedItem.ToString)
             colBENEF_REPERE.OptionsColumn.AllowEdit = True
         End If
     End Sub
@@ -72,10 +72,10 @@ Partial Public Class FormBeneficiaireCT
             ' Single quotes are doubled so a marker with an apostrophe stays a valid Select
             ' literal, e.g. O'B becomes 'O''B'.
             Drs = DataTableGroupe.Select("BENEF_REPERE = '" & Replace(TransformeCStr(edit.SelectedItem, False, True), "'", "''") & "'", "BENEF_REPERE")
-            If Drs.Length > 0 Then
+            If Drs.Length > 1 Then
                 Alerte1.AlerteAfficherMessage(5800, "", "", "")
                 ' A clash clears the cell and reopens the editor so another marker can be picked.
-                GridViewGroupe.SetRowCellValue(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle), "BENEF_REPERE", "")
+                GridViewGroupe.SetRowCellValue(GridViewGroupe.FocusedRowHandle, "BENEF_REPERE", "")
                 colBENEF_REPERE.OptionsColumn.AllowEdit = True
 
                 focuserLaGrille("BENEF_REPERE")
