@@ -232,7 +232,7 @@ Partial Public Class FormBeneficiaireCTGroupe
         cboCodePaysBanque.SelectedIndex() = -1
         blnActiverEventCboSelectChanged = True
         cboCodePaysBanque.ResetText()
-        txtCodeBic.ResetText()
+        If blnViderCombo Then txtCodeBic.ResetText()
         ' The BIC and IBAN formatting is applied again after the bank fields are emptied.
         GeneraltextCodeBicSepable("SCT", txtCodeBic, ErrorProvider1)
         cboCodePaysBanque.Enabled = True
