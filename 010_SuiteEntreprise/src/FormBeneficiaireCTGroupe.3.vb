@@ -434,6 +434,7 @@ Partial Public Class FormBeneficiaireCTGroupe
         _blnMajDomiciliation = TestMajDomiciliation()
 
         If _blnMajDomiciliation = False Then
+            blnActiverEventCboSelectChanged = True
             Return False
         End If
 
@@ -463,6 +464,14 @@ Partial Public Class FormBeneficiaireCTGroupe
         End If
 
 
+        Dim strRaisonSociale_Tempo As String = txtRaisonSociale.Text
+        Dim strAdresse1_Tempo As String = txtAdresse1.Text
+        Dim strAdresse2_Tempo As String = txtAdresse2.Text
+        Dim strIdentification_Tempo As String = txtIdentification.Text
+        Dim strReferenceGroupe_Tempo As String = txtReferenceGroupe.Text
+        Dim strMotif1_Tempo As String = txtMotif1.Text
+
+        Try
         'On formate les apostrophes
         txtRaisonSociale.Text = txtRaisonSociale.strDoubleApostrophe
         txtAdresse1.Text = txtAdresse1.strDoubleApostrophe
@@ -525,6 +534,14 @@ Partial Public Class FormBeneficiaireCTGroupe
         End If
 
         Return blnOK
+        Finally
+            txtRaisonSociale.Text = strRaisonSociale_Tempo
+            txtAdresse1.Text = strAdresse1_Tempo
+            txtAdresse2.Text = strAdresse2_Tempo
+            txtIdentification.Text = strIdentification_Tempo
+            txtReferenceGroupe.Text = strReferenceGroupe_Tempo
+            txtMotif1.Text = strMotif1_Tempo
+        End Try
     End Function
 
 
