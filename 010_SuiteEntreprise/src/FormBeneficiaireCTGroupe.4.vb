@@ -156,7 +156,7 @@ Partial Public Class FormBeneficiaireCTGroupe
                             dtbTamponEdition = Nothing
                             dtbTamponEdition = RecupererDonneesBase(strRequeteEdition, AccesModules.ListeModule.ModuleSociete.BDD(), True, Nothing, -1, Nothing, Nothing)
 
-                            If Not dtbTamponEdition Is Nothing And dtbTamponEdition.Rows.Count <> 0 Then
+                            If Not dtbTamponEdition Is Nothing AndAlso dtbTamponEdition.Rows.Count <> 0 Then
                                 strNomEditionner = CType(dtbTamponEdition.Rows(0).Item("SOC_NOM"), String)
                             End If
 
@@ -207,7 +207,7 @@ Partial Public Class FormBeneficiaireCTGroupe
     Private Function TestMajDomiciliation() As Boolean
         Try
             ' This stops the combo's SelectedIndexChanged handler from reacting while the
-            ' account text and tables are updated. It is set back to True at 291.
+            ' account text and tables are updated. It is set back to True before the function returns.
             blnActiverEventCboSelectChanged = False
 
             ' There is nothing to update when no account text is entered or no domiciliation
@@ -267,6 +267,9 @@ Partial Public Class FormBeneficiaireCTGroupe
         Catch ex As Exception
             TurboDLL.General.AddErreurSev2ToLog("Erreur lors de la mise à jour de la domiciliation dans la fenêtre de bénéficiaire SCT : " & ex.Message & ex.StackTrace)
             Return False
+
+        Finally
+            blnActiverEventCboSelectChanged = True
 
         End Try
 
@@ -458,6 +461,7 @@ Handles Me.KeyDown
         rsmImages = System.Resources.ResourceManager.CreateFileBasedResourceManager("images", My.Application.Info.DirectoryPath, Nothing)
 
         GeneralAjouterImage("toolbar_rechercher", rsmImages, imlButtons)
+        rsmImages.ReleaseAllResources()
 
         btnListeBanques.ImageList = imlButtons
         btnListeBanques.ImageIndex = 0
