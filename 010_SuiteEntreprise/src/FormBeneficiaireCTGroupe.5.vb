@@ -187,14 +187,15 @@ Partial Public Class FormBeneficiaireCTGroupe
             Exit Sub
         End If
         Dim Increment As Integer = 1
+        Dim strCandidat As String = strNomBanque
 
         ' The loop ends at the first name that is not already used. For example, "BANQUE X"
         ' already used becomes "BANQUE X001", since the counter is zero-padded to three digits.
-        While listeDomiciliations.Contains(strNomBanque)
-            strNomBanque = TurboDLL.General.CutString(strNomBanque, 65) & Increment.ToString.PadLeft(3, "0"c)
+        While listeDomiciliations.Contains(strCandidat)
+            strCandidat = TurboDLL.General.CutString(strNomBanque, 65) & Increment.ToString.PadLeft(3, "0"c)
             Increment = Increment + 1
         End While
-        cbosCompte.Text = strNomBanque
+        cbosCompte.Text = strCandidat
     End Sub
 
     ''' <summary>
