@@ -281,6 +281,10 @@ Partial Public Class FormBeneficiaireEuropeen
                 AndAlso cbosBanque.Text = "" AndAlso txtAdresseBanque1.Text = "" AndAlso txtAdresseBanque2.Text = "" AndAlso txtAdresseBanque3.Text = "" AndAlso txtCodeBic.Text = "" AndAlso cboCodePaysBanque.Text = "" _
                 AndAlso Not objTableBeneficiaire Is Nothing AndAlso (objTableBeneficiaire.Rows.Count <> 0 And Not objTableBeneficiaire.Rows(0)("DOB_CODE") Is DBNull.Value) Then
                 'aucun compte saisi: pas d'erreur
+                If Not GeneralControlerEMail(txtMail.Text) Then
+                    txtMail.Focus()
+                    Return 5612
+                End If
                 Return 0
             End If
         End If
