@@ -203,6 +203,7 @@ Partial Public Class FormBeneficiaireEuropeen
         ' On a failed query the grid has already been cleared. With zero rows the grid also stays
         ' cleared, and SelectionnerLigneOuCellule is not called from here.
         If objTableGroupesCompteSelectionne Is Nothing Then
+            AfficherPanelGroupeVide()
             Exit Sub
         End If
 
@@ -288,6 +289,8 @@ Partial Public Class FormBeneficiaireEuropeen
             SelectionnerLigneOuCellule(0)
 
 
+        Else
+            AfficherPanelGroupeVide()
         End If
 
     End Sub
@@ -387,7 +390,7 @@ Partial Public Class FormBeneficiaireEuropeen
         objTableTemp = Nothing
         objTableTemp = RecupererDonneesBase(strRequeteGRPTous, ListeModule.ModuleVIREUR.BDD)
 
-        If objTableTemp.Rows.Count > 0 Then
+        If objTableTemp IsNot Nothing AndAlso objTableTemp.Rows.Count > 0 Then
             RepositoryItemComboBoxRepere.BeginUpdate()
             ' The combo list is rebuilt from scratch each time. When every group is already on
             ' this account, the list ends up empty.
