@@ -204,6 +204,7 @@ Partial Public Class FormBeneficiaireEuropeen
         If intTestGroupes = 3 Then
             intIdCompte = intIdCompteTemp
             intIdBenef = intIdBenefTemp
+            intIdBanque = intIdBanqueTemp
             Return False
         End If
 
