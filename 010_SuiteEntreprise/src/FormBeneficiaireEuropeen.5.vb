@@ -36,9 +36,9 @@ Partial Public Class FormBeneficiaireEuropeen
 
             Dim activeRow As DataRow
 
-            ' The focused handle is turned into a data source index first, because a sorted grid
-            ' shows rows in a different order from DataTableGroupe.
-            activeRow = GridViewGroupe.GetDataRow(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle))
+            ' The focused handle is passed as is, because GetDataRow resolves a row handle even
+            ' when a sorted grid shows rows in a different order from DataTableGroupe.
+            activeRow = GridViewGroupe.GetDataRow(GridViewGroupe.FocusedRowHandle)
 
             ' CStr throws on DBNull, so the four motif columns must always hold a value.
             txtMotif1.Text = CStr(activeRow("BENEF_MOTIF1"))
@@ -178,7 +178,7 @@ Partial Public Class FormBeneficiaireEuropeen
         blnActiverEventCboSelectChanged = True
         blnActiverEventCboLeave = False
 
-        If GridViewGroupe.RowCount < 0 Then
+        If GridViewGroupe.RowCount = 0 Then
             AfficherPanelGroupeVide()
         End If
 
@@ -714,6 +714,8 @@ PositionnerCurseur:
             strLibelleBanqueInitial = Nothing
 
         End If
+
+        objFormChoixBanque.Dispose()
 
         cbosBanque.Select()
     End Sub
