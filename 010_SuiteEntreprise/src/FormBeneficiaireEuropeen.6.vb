@@ -197,7 +197,7 @@ Partial Public Class FormBeneficiaireEuropeen
         Dim objCombo As DevExpress.XtraEditors.ComboBoxEdit
         objCombo = CType(sender, DevExpress.XtraEditors.ComboBoxEdit)
         If TransformeCStr(objCombo.SelectedItem, False, True) = "" Then Exit Sub
-        GridViewGroupe.SetRowCellValue(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle), "BENEF_REPERE", objCombo.SelectedItem.ToString)
+        GridViewGroupe.SetRowCellValue(GridViewGroupe.FocusedRowHandle, "BENEF_REPERE", objCombo.SelectedItem.ToString)
         colBENEF_REPERE.OptionsColumn.AllowEdit = True
     End Sub
 
@@ -214,12 +214,12 @@ Partial Public Class FormBeneficiaireEuropeen
             ' Single quotes are doubled so a code containing an apostrophe does not break the
             ' DataTable.Select filter.
             Dim arrLigne As DataRow() = DataTableGroupe.Select("BENEF_REPERE" & " = '" & TransformeCStr(objCombo.SelectedItem, False, True).Replace("'", "''") & "'", "BENEF_REPERE")
-            ' A matching code in DataTableGroupe raises message 5800 and clears the cell. The
+            ' A code also held by another row of DataTableGroupe raises message 5800 and clears the cell. The
             ' column stays editable and the grid is refocused until a code with no match is
             ' chosen.
-            If arrLigne.Length > 0 Then
+            If arrLigne.Length > 1 Then
                 AlerteAfficherMessage(5800, "", "", "")
-                GridViewGroupe.SetRowCellValue(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle), "BENEF_REPERE", "")
+                GridViewGroupe.SetRowCellValue(GridViewGroupe.FocusedRowHandle, "BENEF_REPERE", "")
                 colBENEF_REPERE.OptionsColumn.AllowEdit = True
                 FocuserLaGrille("BENEF_REPERE")
             Else

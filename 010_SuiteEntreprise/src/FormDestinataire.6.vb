@@ -423,7 +423,7 @@ Partial Public Class FormDestinataire
         Dim itemComboBoxRepere As DevExpress.XtraEditors.ComboBoxEdit
         itemComboBoxRepere = CType(sender, DevExpress.XtraEditors.ComboBoxEdit)
         If TurboDLL.General.TransformeCStr(itemComboBoxRepere.SelectedItem, False, True) <> "" Then
-            GridViewDest.SetRowCellValue(GridViewDest.GetDataSourceRowIndex(GridViewDest.FocusedRowHandle), "DEST_REPERE", itemComboBoxRepere.SelectedItem.ToString)
+            GridViewDest.SetRowCellValue(GridViewDest.FocusedRowHandle, "DEST_REPERE", itemComboBoxRepere.SelectedItem.ToString)
             ' The column stays editable after a choice, so the group box is not refreshed on the
             ' first focus of a row that already has a repère.
             colDEST_REPERE.OptionsColumn.AllowEdit = True 'ce test évite qu'à l'affichage 
@@ -452,15 +452,15 @@ Partial Public Class FormDestinataire
             'si une valeur dans combo dest_repere on vérifie si cette valeur existe déja dans le datatable
 
             strRepere = TurboDLL.General.TransformeCStr(itemComboBoxRepere.SelectedItem, False, True)
-            ' Any row already holding this repère raises alert 5800 and empties the cell, so each
+            ' Another row also holding this repère raises alert 5800 and empties the cell, so each
             ' repère stays unique in the table.
             dataRows = DataTableDest.Select("DEST_REPERE" & " = '" & strRepere & "'", "DEST_REPERE")
             'il existe une ligne dans le datatabl destinataire 
-            If dataRows.Length > 0 Then
+            If dataRows.Length > 1 Then
                 'alors cette ligne est différente de celle affichée
                 'afficher une alert et redonne le focus á la combo et met à null
                 Alerte1.AlerteAfficherMessage(5800, "", "", "")
-                GridViewDest.SetRowCellValue(GridViewDest.GetDataSourceRowIndex(GridViewDest.FocusedRowHandle), "DEST_REPERE", "")
+                GridViewDest.SetRowCellValue(GridViewDest.FocusedRowHandle, "DEST_REPERE", "")
                 colDEST_REPERE.OptionsColumn.AllowEdit = True
                 FocuserLaGrille("DEST_REPERE")
             Else

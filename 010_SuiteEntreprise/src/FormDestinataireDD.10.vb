@@ -256,7 +256,7 @@ Partial Public Class FormDestinataireDD
         If TransformeCStr(ComboRepere.SelectedItem, False, True) <> "" Then
 
 
-            GridViewGroupe.SetRowCellValue(Me.GridViewGroupe.GetDataSourceRowIndex(Me.GridViewGroupe.FocusedRowHandle), "DEST_REPERE", ComboRepere.SelectedItem.ToString)
+            GridViewGroupe.SetRowCellValue(Me.GridViewGroupe.FocusedRowHandle, "DEST_REPERE", ComboRepere.SelectedItem.ToString)
             colGridViewGroupeDEST_REPERE.OptionsColumn.AllowEdit = True
         End If
 
@@ -276,14 +276,14 @@ Partial Public Class FormDestinataireDD
             'Implémentation de l'erreur N° 5 dans une procédure
             'Si autre repère : vérifie que l'alias n'existe pas.
             Dim drGrid() As DataRow = DataTableGroupe.Select("DEST_REPERE = '" & TransformeCStr(ComboRepere.SelectedItem, False, True).Replace("'", "''") & "'", "DEST_REPERE")
-            ' A reference already present in DataTableGroupe shows message 5800. The cell is then
+            ' A reference also held by another row of DataTableGroupe shows message 5800. The cell is then
             ' cleared and refocused so another reference must be chosen. A unique reference locks
             ' the column.
-            If drGrid.Length > 0 Then
+            If drGrid.Length > 1 Then
 
                 Alerte1.AlerteAfficherMessage(5800, "", "", "")
 
-                GridViewGroupe.SetRowCellValue(Me.GridViewGroupe.GetDataSourceRowIndex(Me.GridViewGroupe.FocusedRowHandle), "DEST_REPERE", "")
+                GridViewGroupe.SetRowCellValue(Me.GridViewGroupe.FocusedRowHandle, "DEST_REPERE", "")
                 colGridViewGroupeDEST_REPERE.OptionsColumn.AllowEdit = True
                 FocuserLaGrilleGroupe("DEST_REPERE")
             Else

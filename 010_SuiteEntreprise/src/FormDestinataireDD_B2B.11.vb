@@ -222,7 +222,7 @@ Partial Public Class FormDestinataireDD_B2B
 
         ' An empty selection leaves the cell unchanged. The Leave handler deals with that case.
         If TransformeCStr(cboTemp.SelectedItem, False, True) <> "" Then
-            GridViewGroupe.SetRowCellValue(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle), "DEST_REPERE", cboTemp.SelectedItem.ToString)
+            GridViewGroupe.SetRowCellValue(GridViewGroupe.FocusedRowHandle, "DEST_REPERE", cboTemp.SelectedItem.ToString)
             colGridViewGroupeDEST_REPERE.OptionsColumn.AllowEdit = True
         End If
 
@@ -243,12 +243,12 @@ Partial Public Class FormDestinataireDD_B2B
         Else
             ' Doubling quotes keeps DataTable.Select from breaking on a marker that contains an
             ' apostrophe. For example, A'B becomes the filter DEST_REPERE = 'A''B'.
-            If DataTableGroupe.Select("DEST_REPERE = '" & Replace(TransformeCStr(cboTemp.SelectedItem, False, True), "'", "''") & "'", "DEST_REPERE").Length > 0 Then
+            If DataTableGroupe.Select("DEST_REPERE = '" & Replace(TransformeCStr(cboTemp.SelectedItem, False, True), "'", "''") & "'", "DEST_REPERE").Length > 1 Then
 
                 ' For a duplicate marker, message 5800 is shown, the cell is cleared and focus
                 ' returns to DEST_REPERE, so the row stays in edit until it gets a unique value.
                 Alerte1.AlerteAfficherMessage(5800, "", "", "")
-                GridViewGroupe.SetRowCellValue(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle), "DEST_REPERE", "")
+                GridViewGroupe.SetRowCellValue(GridViewGroupe.FocusedRowHandle, "DEST_REPERE", "")
                 colGridViewGroupeDEST_REPERE.OptionsColumn.AllowEdit = True
                 FocuserLaGrilleGroupe("DEST_REPERE")
 

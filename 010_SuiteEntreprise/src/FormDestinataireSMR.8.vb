@@ -50,7 +50,7 @@ Partial Public Class FormDestinataireSMR
 
         Dim comboEdit As DevExpress.XtraEditors.ComboBoxEdit = sender
         If TurboDLL.General.TransformeCStr(comboEdit.SelectedItem) <> "" Then
-            Me.GridViewGroupe.SetRowCellValue(Me.GridViewGroupe.GetDataSourceRowIndex(Me.GridViewGroupe.FocusedRowHandle), "DEST_REPERE", comboEdit.SelectedItem.ToString)
+            Me.GridViewGroupe.SetRowCellValue(Me.GridViewGroupe.FocusedRowHandle, "DEST_REPERE", comboEdit.SelectedItem.ToString)
             Me.colDEST_REPERE.OptionsColumn.AllowEdit = True
         End If
 
@@ -71,11 +71,11 @@ Partial Public Class FormDestinataireSMR
             ' filter expression.
             rowfound = DataTableGroupe.Select("DEST_REPERE = '" & TurboDLL.General.TransformeCStr(comboEdit.SelectedItem).Replace("'", "''") & "'", "DEST_REPERE")
 
-            If rowfound.Length > 0 Then
+            If rowfound.Length > 1 Then
                 ' After the message for an already used marker, the value is cleared and the
                 ' editor reopened.
                 Alerte1.AlerteAfficherMessage(5800, "", "", "")
-                Me.GridViewGroupe.SetRowCellValue(Me.GridViewGroupe.GetDataSourceRowIndex(Me.GridViewGroupe.FocusedRowHandle), "DEST_REPERE", "")
+                Me.GridViewGroupe.SetRowCellValue(Me.GridViewGroupe.FocusedRowHandle, "DEST_REPERE", "")
                 Me.colDEST_REPERE.OptionsColumn.AllowEdit = True
                 focuserLaGrille("DEST_REPERE")
             Else
