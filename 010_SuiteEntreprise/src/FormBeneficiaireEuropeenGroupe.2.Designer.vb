@@ -1179,7 +1179,7 @@ Partial Class FormBeneficiaireEuropeenGroupe
         Me.LabelControl2.Name = "LabelControl2"
         Me.LabelControl2.Size = New System.Drawing.Size(588, 21)
         Me.LabelControl2.TabIndex = 999
-        Me.LabelControl2.Text = "Comptes bancaires associés"
+        Me.LabelControl2.Text = "Groupes associés"
         '
         'pnlGroupe
         '
