@@ -260,7 +260,7 @@ Partial Public Class FormBeneficiaireEuropeenGroupe
                         Case 1
                             strValGroupe = CDbl(TurboDLL.General.FormaterMontant(CStr(DataTableGroupe.Rows(0)(intIndex)), 30)).ToString
                         Case Else
-                            strValGroupe = CDbl(TurboDLL.General.FormaterMontant(CStr(DataTableGroupe.Rows(0)(intIndex)), 30)).ToString
+                            strValGroupe = CStr(DataTableGroupe.Rows(0)(intIndex))
                     End Select
                 End If
 
