@@ -238,6 +238,7 @@ Partial Public Class FormBeneficiaireEuropeenGroupe
         If intresultatgroupe = 3 Then
             intIdCompte = intIdCompteTemp
             intIdBenef = intIdBenefTemp
+            intIdBanque = intIdBanqueTemp
             Return False
         End If
 
@@ -512,7 +513,7 @@ Partial Public Class FormBeneficiaireEuropeenGroupe
                     strRequete = "SELECT SOC_NOM from SOCIETE WHERE SOC_CODE = " & objRowTemp.Item("SOC_CODE").ToString & ";"
                     objTableTemp2 = Nothing
                     objTableTemp2 = BaseDeDonnees.RecupererDonneesBase(strRequete, ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
-                    If Not objTableTemp2 Is Nothing And Not objTableTemp2.Rows.Count = 0 Then
+                    If Not objTableTemp2 Is Nothing AndAlso Not objTableTemp2.Rows.Count = 0 Then
                         strNomSociete = CStr(objTableTemp2.Rows(0).Item("SOC_NOM"))
                     End If
                 End If
