@@ -36,6 +36,7 @@ Partial Public Class FormBeneficiaireEuropeenGroupe
         ' Icons are read from the "images" resource file in the application folder.
         Dim res As Resources.ResourceManager = Resources.ResourceManager.CreateFileBasedResourceManager("images", My.Application.Info.DirectoryPath, Nothing)
         GeneralAjouterImage("toolbar_rechercher", res, objImages)
+        res.ReleaseAllResources()
         btnListeBanques.ImageList = objImages
         btnListeBanques.ImageIndex = 0
 
@@ -188,7 +189,7 @@ REPRISE:
             If intNumMessage <> 0 Then
                 AlerteAfficherMessage(intNumMessage, "", "", "")
                 e.Cancel = True
-                Exit Sub
+                GoTo TerminerProcess
             End If
 
 
@@ -542,6 +543,7 @@ FinSelectIndexChanged:
             GeneralTestCodeBic("EUR", txtCodeBic, ErrorProvider1)
             strLibelleBanqueInitial = Nothing
         End If
+        frmListeBanques.Dispose()
 
         cbosBanque.Select()
     End Sub
