@@ -450,7 +450,7 @@ Partial Public Class FormBeneficiaireGroupe
         If RecupererReperesCompteSelectionne() Then
             ' If the account already has a row for the current group, the form switches to
             ' modification mode and loads that row's values. Otherwise a default row is loaded.
-            Dim reqFiltre As String = "BENEF_REPERE='" & strGroupe & "'"
+            Dim reqFiltre As String = "BENEF_REPERE='" & Replace(strGroupe, "'", "''") & "'"
             Dim rowsFind() As DataRow = objTableGroupesCompteSelectionne.Select(reqFiltre)
             If rowsFind.Length <> 0 Then
                 If blnAfficherMessage Then
@@ -585,6 +585,8 @@ Partial Public Class FormBeneficiaireGroupe
             Next
 
             DataTableAutreGroupe.EndLoadData()
+        Else
+            DataTableAutreGroupe.Clear()
         End If
 
         ' When other groups exist, the panel starts collapsed. Only the row count shows in the
