@@ -175,18 +175,19 @@ PositionnerCurseur:
         objTableEmetteur = Nothing
         objTableEmetteur = BaseDeDonnees.RecupererDonneesBase(strChaineSQL, AccesModules.ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
         ' A failed query returns silently without printing.
-        If objTableEmetteur Is Nothing Then
+        If objTableEmetteur Is Nothing OrElse objTableEmetteur.Rows.Count = 0 Then
             Exit Sub
         ElseIf objTableEmetteur.Rows.Count > 1 Then
 
             ' Several issuer numbers: the user picks one, and the dialog returns it in Tag;
             ' cancelling prints nothing.
-            Dim ChoixCompteSociete = New FormChoixCompteSociete()
-            strRetour = ChoixCompteSociete.ShowDialog()
+            Using ChoixCompteSociete = New FormChoixCompteSociete()
+                strRetour = ChoixCompteSociete.ShowDialog()
 
-            If strRetour <> DialogResult.OK Then Exit Sub
+                If strRetour <> DialogResult.OK Then Exit Sub
 
-            strNumEmetteur = CStr(ChoixCompteSociete.Tag)
+                strNumEmetteur = CStr(ChoixCompteSociete.Tag)
+            End Using
         Else
             strNumEmetteur = CStr(objTableEmetteur.Rows(0)("DOS_EMETTEUR"))
         End If
