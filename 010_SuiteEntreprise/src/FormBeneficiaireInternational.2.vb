@@ -318,8 +318,8 @@ Partial Public Class FormBeneficiaireInternational
         objTableGroupesCompteSelectionne = Nothing
         objTableGroupesCompteSelectionne = BaseDeDonnees.RecupererDonneesBase(strSQL, AccesModules.ListeModule.ModuleVIRINT.BDD(), True, Nothing, -1, Nothing, Nothing)
 
-        ' When the query fails, or returns no rows, SelectionnerLigneOuCellule is not called. The
-        ' grid stays empty and the empty-group label is not shown from here.
+        ' When the query fails, SelectionnerLigneOuCellule is not called. The grid stays empty and
+        ' the empty-group label is not shown from here.
         If objTableGroupesCompteSelectionne Is Nothing Then
             Exit Sub
         End If
@@ -377,6 +377,8 @@ Partial Public Class FormBeneficiaireInternational
                 DataTableGroupe.Rows.Add(NewRow)
             Next
             DataTableGroupe.EndLoadData()
+            SelectionnerLigneOuCellule(0, "")
+        Else
             SelectionnerLigneOuCellule(0, "")
         End If
     End Sub
@@ -469,7 +471,7 @@ Partial Public Class FormBeneficiaireInternational
         objTableTemp = Nothing
         objTableTemp = BaseDeDonnees.RecupererDonneesBase(strsql, AccesModules.ListeModule.ModuleVIRINT.BDD(), True, Nothing, -1, Nothing, Nothing)
 
-        If objTableTemp.Rows.Count > 0 Then
+        If objTableTemp IsNot Nothing AndAlso objTableTemp.Rows.Count > 0 Then
             ' The dropdown is rebuilt from the remaining group names, and emptied when there are
             ' none.
             Me.RepositoryItemComboBoxRepere.BeginUpdate()
