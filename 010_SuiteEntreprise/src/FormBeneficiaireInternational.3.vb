@@ -534,6 +534,7 @@ nav1:
         If intEnregistrerGroupes = 3 Then
             intIdCompte = intIdCompteTemp
             intIdBenef = intIdBenefTemp
+            intIdBanque = intIdBanqueTemp
             Return False
         End If
         
