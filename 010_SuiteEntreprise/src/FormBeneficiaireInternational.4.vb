@@ -327,7 +327,7 @@ Partial Public Class FormBeneficiaireInternational
         ' With no group rows there is no focused row to write the reasons into.
         If DataTableGroupe.Rows.Count > 0 Then
             Dim objRow As DataRow
-            objRow = GridViewGroupe.GetDataRow(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle))
+            objRow = GridViewGroupe.GetDataRow(GridViewGroupe.FocusedRowHandle)
             ' BeginEdit and EndEdit commit the four reasons as a single edit of the row.
             objRow.BeginEdit()
             objRow("BENEF_MOTIF1") = txtMotif1.Text
@@ -344,7 +344,7 @@ Partial Public Class FormBeneficiaireInternational
     Private Sub MajCaractGroupeDansGroupbox()
         Dim objRow As DataRow
         If GridViewGroupe.RowCount > 0 Then
-            objRow = GridViewGroupe.GetDataRow(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle))
+            objRow = GridViewGroupe.GetDataRow(GridViewGroupe.FocusedRowHandle)
             txtMotif1.Text = objRow("BENEF_MOTIF1")
             txtMotif2.Text = objRow("BENEF_MOTIF2")
             txtMotif3.Text = objRow("BENEF_MOTIF3")
