@@ -34,7 +34,7 @@ Label1:
                             If intCodeAlerteTmp <> 0 Then
                                 Alerte1.AlerteAfficherMessage(intCodeAlerteTmp)
                                 e.Cancel = True
-                                Exit Sub
+                                Exit Do
                             End If
                         Next
                     End If
@@ -351,6 +351,7 @@ Label1:
             Call General.GeneralTestCodeBic("INT", txtCodeBic, ErrorProvider1)
             strLibelleBanqueInitial = Nothing
         End If
+        f.Dispose()
         cbosBanque.Select()
     End Sub
 
@@ -397,8 +398,8 @@ Label1:
 
 
     Private Sub IbanBban_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
-        Handles txtBban4.KeyDown, txtBban3.KeyUp, txtBban2.KeyUp, txtBban1.KeyUp, txtIban10.KeyDown, txtIban9.KeyDown,
-                txtIban8.KeyDown, txtIban7.KeyUp, txtIban6.KeyUp, txtIban5.KeyUp, txtIban4.KeyUp, txtIban3.KeyUp, txtIban2.KeyUp
+        Handles txtBban4.KeyUp, txtBban3.KeyUp, txtBban2.KeyUp, txtBban1.KeyUp, txtIban10.KeyUp, txtIban9.KeyUp,
+                txtIban8.KeyUp, txtIban7.KeyUp, txtIban6.KeyUp, txtIban5.KeyUp, txtIban4.KeyUp, txtIban3.KeyUp, txtIban2.KeyUp
 
         Call General.GeneralRIBSelectionChampSuivant(sender, e)
 

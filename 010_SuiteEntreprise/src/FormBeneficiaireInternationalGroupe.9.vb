@@ -15,9 +15,8 @@ Partial Public Class FormBeneficiaireInternationalGroupe
     Private Sub IbanBban_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles _
     txtIban2.KeyUp, txtIban3.KeyUp, txtIban4.KeyUp, txtIban5.KeyUp, txtIban6.KeyUp, txtIban7.KeyUp, _
     txtBban1.KeyUp, txtBban2.KeyUp, txtBban3.KeyUp, _
-    txtIban8.KeyDown, txtIban9.KeyDown, txtIban10.KeyDown, txtBban4.KeyDown
+    txtIban8.KeyUp, txtIban9.KeyUp, txtIban10.KeyUp, txtBban4.KeyUp
 
-		' The last box of each group is hooked on KeyDown, the others on KeyUp.
 		General.GeneralRIBSelectionChampSuivant(sender, e)
 
 	End Sub

@@ -230,7 +230,7 @@ Partial Public Class FormCompte
     End Sub
 
 
-    Private Sub Rib_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtRib3.KeyUp, txtnumRib1.KeyUp, txtnumRib2.KeyUp, txtIban2.KeyUp, txtIban3.KeyUp, txtIban4.KeyUp, txtIban5.KeyUp, txtIban6.KeyUp, txtIban7.KeyUp, txtIbanFrais7.KeyUp, txtIbanFrais6.KeyUp, txtIbanFrais5.KeyUp, txtIbanFrais4.KeyUp, txtIbanFrais3.KeyUp, txtIbanFrais2.KeyUp, txtIbanDebiter9.KeyUp, txtIbanDebiter8.KeyDown, txtIbanDebiter7.KeyUp, txtBbanDebiter1.KeyUp, txtBbanDebiter3.KeyUp, txtIbanDebiter10.KeyUp, txtBbanDebiter2.KeyUp, txtIbanDebiter6.KeyUp, txtIbanDebiter5.KeyUp, txtIbanDebiter4.KeyUp, txtBbanDebiter4.KeyDown, txtIbanDebiter3.KeyUp, txtIbanDebiter2.KeyUp, txtQXBANCle.KeyUp, txtQXBANBIC.KeyUp
+    Private Sub Rib_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtRib3.KeyUp, txtnumRib1.KeyUp, txtnumRib2.KeyUp, txtIban2.KeyUp, txtIban3.KeyUp, txtIban4.KeyUp, txtIban5.KeyUp, txtIban6.KeyUp, txtIban7.KeyUp, txtIbanFrais7.KeyUp, txtIbanFrais6.KeyUp, txtIbanFrais5.KeyUp, txtIbanFrais4.KeyUp, txtIbanFrais3.KeyUp, txtIbanFrais2.KeyUp, txtIbanDebiter9.KeyUp, txtIbanDebiter8.KeyUp, txtIbanDebiter7.KeyUp, txtBbanDebiter1.KeyUp, txtBbanDebiter3.KeyUp, txtIbanDebiter10.KeyUp, txtBbanDebiter2.KeyUp, txtIbanDebiter6.KeyUp, txtIbanDebiter5.KeyUp, txtIbanDebiter4.KeyUp, txtBbanDebiter4.KeyUp, txtIbanDebiter3.KeyUp, txtIbanDebiter2.KeyUp, txtQXBANCle.KeyUp, txtQXBANBIC.KeyUp
         General.GeneralRIBSelectionChampSuivant(sender, e)
     End Sub
 

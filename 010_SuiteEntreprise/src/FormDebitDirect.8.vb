@@ -56,7 +56,7 @@ Partial Public Class FormDebitDirect
         Call GeneralRIBSelectionChampPrecedent(sender, e)
     End Sub
 
-    Private Sub IbanBban_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtIban2.KeyUp, txtIban3.KeyUp, txtIban4.KeyUp, txtIban5.KeyUp, txtIban6.KeyUp, txtIban7.KeyUp, txtIban8.KeyDown, txtIban9.KeyDown, txtIban10.KeyDown
+    Private Sub IbanBban_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtIban2.KeyUp, txtIban3.KeyUp, txtIban4.KeyUp, txtIban5.KeyUp, txtIban6.KeyUp, txtIban7.KeyUp, txtIban8.KeyUp, txtIban9.KeyUp, txtIban10.KeyUp
         Call GeneralRIBSelectionChampSuivant(sender, e)
     End Sub
 

@@ -335,7 +335,7 @@ Partial Public Class FormDemandeDeReglement
         General.GeneralRIBSelectionChampPrecedent(sender, e)
     End Sub
 
-    Private Sub IbanBban_KeyUp(sender As Object, e As KeyEventArgs) Handles txtIban10.KeyDown, txtIban9.KeyDown, txtIban8.KeyDown, txtIban7.KeyUp, txtIban6.KeyUp, txtIban5.KeyUp, txtIban4.KeyUp, txtIban3.KeyUp, txtIban2.KeyUp, txtQXBANBIC.KeyUp, txtQXBANCle.KeyUp
+    Private Sub IbanBban_KeyUp(sender As Object, e As KeyEventArgs) Handles txtIban10.KeyUp, txtIban9.KeyUp, txtIban8.KeyUp, txtIban7.KeyUp, txtIban6.KeyUp, txtIban5.KeyUp, txtIban4.KeyUp, txtIban3.KeyUp, txtIban2.KeyUp, txtQXBANBIC.KeyUp, txtQXBANCle.KeyUp
         General.GeneralRIBSelectionChampSuivant(sender, e)
     End Sub
 

@@ -65,7 +65,7 @@ Partial Public Class FormVirementEuropeen
 
     Private Sub IbanBban_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
              Handles txtIban3.KeyUp, txtIban4.KeyUp, txtIban5.KeyUp, txtIban6.KeyUp,
-                        txtIban7.KeyUp, txtIban8.KeyDown, txtIban9.KeyDown, txtIban2.KeyUp
+                        txtIban7.KeyUp, txtIban8.KeyUp, txtIban9.KeyUp, txtIban2.KeyUp
 
         GeneralRIBSelectionChampSuivant(sender, e)
 

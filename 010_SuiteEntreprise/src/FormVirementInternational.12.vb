@@ -563,7 +563,7 @@ Sortie:
     ''' <summary>
     ''' Gestion de la touche du clavier appuyée lors de la saisie des champs de saisie de RIB
     ''' </summary>
-    Private Sub IbanBban_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBban4.KeyDown, txtBban3.KeyUp, txtBban2.KeyUp, txtBban1.KeyUp, txtIban10.KeyDown, txtIban9.KeyDown, txtIban8.KeyDown, txtIban7.KeyUp, txtIban6.KeyUp, txtIban5.KeyUp, txtIban4.KeyUp, txtIban3.KeyUp, txtIban2.KeyUp
+    Private Sub IbanBban_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBban4.KeyUp, txtBban3.KeyUp, txtBban2.KeyUp, txtBban1.KeyUp, txtIban10.KeyUp, txtIban9.KeyUp, txtIban8.KeyUp, txtIban7.KeyUp, txtIban6.KeyUp, txtIban5.KeyUp, txtIban4.KeyUp, txtIban3.KeyUp, txtIban2.KeyUp
         General.GeneralRIBSelectionChampSuivant(sender, e)
     End Sub
 
