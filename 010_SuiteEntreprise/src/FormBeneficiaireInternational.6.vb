@@ -281,7 +281,7 @@ Partial Public Class FormBeneficiaireInternational
         'Si la valeur sélectionnée est différente de vide 
         If TurboDLL.General.TransformeCStr(comboBox.SelectedItem, False, True) <> "" Then
 
-            GridViewGroupe.SetRowCellValue(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle), "BENEF_REPERE", comboBox.SelectedItem.ToString())
+            GridViewGroupe.SetRowCellValue(GridViewGroupe.FocusedRowHandle, "BENEF_REPERE", comboBox.SelectedItem.ToString())
             colBENEF_REPERE.OptionsColumn.AllowEdit = True
 
         End If
@@ -309,15 +309,15 @@ Partial Public Class FormBeneficiaireInternational
         End If
 
         ' Single quotes are doubled so the value stays a valid string literal in the
-        ' DataTable.Select filter. A reference already in DataTableGroupe raises message 5800, the
+        ' DataTable.Select filter. A reference also held by another row raises message 5800, the
         ' cell is cleared and the grid gets focus back. This keeps each reference unique within
         ' the beneficiary's groups.
         With Me.DataTableGroupe.Select("BENEF_REPERE = '" & TurboDLL.General.TransformeCStr(comboBox.SelectedItem, False, True).Replace("'", "''") & "'", "BENEF_REPERE")
-            If .Length > 0 Then
+            If .Length > 1 Then
 
                 Alerte1.AlerteAfficherMessage(5800, "", "", "")
 
-                GridViewGroupe.SetRowCellValue(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle), "BENEF_REPERE", "")
+                GridViewGroupe.SetRowCellValue(GridViewGroupe.FocusedRowHandle, "BENEF_REPERE", "")
 
                 colBENEF_REPERE.OptionsColumn.AllowEdit = True
 
