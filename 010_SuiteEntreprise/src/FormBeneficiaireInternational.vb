@@ -397,10 +397,10 @@ Partial Public Class FormBeneficiaireInternational
 
                     'Test la longueur d'un Iban
                     'on cherche dans le dataview , dataset la position de la valeur (ici uniquement le code pays )
-                    Dim intIndex As Integer
+                    Dim intIndex As Integer = -1
                     ' Find searches on the sort key, so it only works because the view is
                     ' sorted on CBF_PAYS.
-                    intIndex = dv.Find(cboCodePaysBanque.SelectedValue)
+                    If dv IsNot Nothing Then intIndex = dv.Find(cboCodePaysBanque.SelectedValue)
                     If (intIndex >= 0) Then
                         intLonIban = Convert.ToInt32(dv(intIndex)("IBAN").ToString)
 
@@ -414,9 +414,10 @@ Partial Public Class FormBeneficiaireInternational
                     If Not txtIban7.Enabled Then txtIban7.Text = ""
                     If Not txtIban8.Enabled Then txtIban8.Text = ""
                     If Not txtIban9.Enabled Then txtIban9.Text = ""
+                    If Not txtIban10.Enabled Then txtIban10.Text = ""
 
 
-                    Dim strIbanSaisi As String = txtIban1.Text + txtIban2.Text + txtIban3.Text + txtIban4.Text + txtIban5.Text + txtIban6.Text + txtIban7.Text + txtIban8.Text + txtIban9.Text
+                    Dim strIbanSaisi As String = txtIban1.Text + txtIban2.Text + txtIban3.Text + txtIban4.Text + txtIban5.Text + txtIban6.Text + txtIban7.Text + txtIban8.Text + txtIban9.Text + txtIban10.Text
 
 
 
