@@ -296,8 +296,8 @@ Partial Public Class FormBeneficiaireInternationalGroupe
 
             ''''''''' report global du resize du benef (modif locale seullement)'''''''''''''''''
             Select Case intEtatAffichageBenef
-                ' The form height changes only when the visibility of pnlBenef flips, while
-                ' gbxBenef is resized in every case.
+                ' The reduced case always takes the benef panel off the form height set above,
+                ' while gbxBenef is resized in every case.
                 Case BENEF_DETAILLE
                     ' augmenter taille form
                     If pnlBenef.Visible = False Then
@@ -307,9 +307,7 @@ Partial Public Class FormBeneficiaireInternationalGroupe
                     pnlBenef.Visible = True
                 Case BENEF_REDUIT
                     'reduire taiiille
-                    If pnlBenef.Visible = True Then
-                        Me.Height = Me.Height - (intHauteurPnlBenefLocale * FacteurLocal)
-                    End If
+                    Me.Height = Me.Height - (intHauteurPnlBenefLocale * FacteurLocal)
                     gbxBenef.Height = ((intHauteurGbxReference * FacteurLocal)) - (intHauteurPnlBenefLocale * FacteurLocal)
                     pnlBenef.Visible = False
             End Select
@@ -533,7 +531,7 @@ Partial Public Class FormBeneficiaireInternationalGroupe
             objTableFormats = New DataTable
             objTableFormats = RecupererDonneesBase(StrSQL, ListeBDD.BPEURO, True, Nothing, -1, Nothing, Nothing)
 
-            Dim blnTrouve As Integer
+            Dim blnTrouve As Integer = -1
             Dim objDatav As DataView
             objDatav = Nothing
             If Not objTableFormats Is Nothing Then
@@ -541,9 +539,9 @@ Partial Public Class FormBeneficiaireInternationalGroupe
                 ' Find searches on the Sort column, so the sort must stay on CBF_PAYS for the
                 ' lookup by bank country to work.
                 objDatav.Sort = "CBF_PAYS"
+                blnTrouve = objDatav.Find(cboCodePaysBanque.SelectedValue)
             End If
 
-            blnTrouve = objDatav.Find(cboCodePaysBanque.SelectedValue)
             ' Find returns -1 for a country missing from COMPTEB_FORMAT. The length then stays 0,
             ' and both the length check and the key check below are skipped.
             If blnTrouve >= 0 Then
@@ -551,8 +549,7 @@ Partial Public Class FormBeneficiaireInternationalGroupe
             End If
 
             ' Disabled boxes are emptied so leftover text does not count in the length below.
-            ' IbanBbanAControler was read before this point, so it still holds whatever these
-            ' boxes contained.
+            ' IbanBbanAControler is read again afterwards, so it matches the emptied boxes.
             If txtIban3.Enabled = False Then
                 txtIban3.Text = ""
             End If
@@ -574,11 +571,15 @@ Partial Public Class FormBeneficiaireInternationalGroupe
             If txtIban9.Enabled = False Then
                 txtIban9.Text = ""
             End If
+            If txtIban10.Enabled = False Then
+                txtIban10.Text = ""
+            End If
+            IbanBbanAControler = RecupererIbanBban().Trim
 
 
             Dim strIbanTotal As String
-            ' This total leaves out txtIban10 and the padding, unlike the string passed to the key
-            ' and bank-code checks.
+            ' This total leaves out the padding, unlike the string passed to the key and
+            ' bank-code checks.
             strIbanTotal = txtIban1.Text _
                 & txtIban2.Text _
                 & txtIban3.Text _
@@ -587,7 +588,8 @@ Partial Public Class FormBeneficiaireInternationalGroupe
                         & txtIban6.Text _
                         & txtIban7.Text _
                         & txtIban8.Text _
-                        & txtIban9.Text
+                        & txtIban9.Text _
+                        & txtIban10.Text
 
             'si format Pays trouvé dans fichier comptebF, on le contrôle
             If intLongueurIban <> 0 Then
