@@ -24,12 +24,13 @@ Partial Public Class FormBeneficiaireInternationalGroupe
     Private Sub PreremplirDataGridGroupe(Optional ByVal Ligne As DataRow = Nothing)
         Dim intAttente As Integer = 0
         Dim CopyDataTable As DataTable = New DataTable
-        ' The grid always edits a single row, row 0. drW is added only when the table is empty, so
-        ' it becomes that row only in that case.
+        ' The grid always edits a single row, row 0. A new row is added only when the table is
+        ' empty, and drW then refers to row 0 in every case.
         Dim drW As DataRow = DataTableGroupe.NewRow()
         If DataTableGroupe.Rows.Count = 0 Then
             DataTableGroupe.Rows.Add(drW)
         End If
+        drW = DataTableGroupe.Rows(0)
 
         If Ligne Is Nothing = False Then
             DataTableGroupe.Rows(0).Item("BENEF_REPERE") = TransformeCStr(Ligne.Item("BENEF_REPERE"))
