@@ -149,6 +149,7 @@ Partial Public Class FormBeneficiaireInternationalGroupe
             'On remet l'ancien Id si sortie "annulée" 
             intIdCompte = intResultatIdSelectionneCompte
             intIdBenef = intResultatIdSelectionneBenef
+            intIdBanque = intResultatIdSelectionneBanque
             Exit Function
         End If
 
@@ -458,7 +459,7 @@ Partial Public Class FormBeneficiaireInternationalGroupe
                             Dim dt As DataTable = Nothing
                             dt = BaseDeDonnees.RecupererDonneesBase(strRequete, ModuleSociete.BDD(), True, Nothing, -1, Nothing, Nothing)
 
-                            If dt IsNot Nothing And dt.Rows.Count <> 0 Then
+                            If dt IsNot Nothing AndAlso dt.Rows.Count <> 0 Then
                                 str = CStr(dt.Rows(0).Item("SOC_NOM"))
                             End If
                         End If
