@@ -464,6 +464,7 @@ POSITIONNER_CURSEUR:
             ' Cleared only after both calls that take it have run.
             strLibelleBanqueInitial = Nothing
         End If
+        FenetreChoixBanque.Dispose()
         'Replacer le curseur sur le combo des banques
         cbosBanque.Select()
     End Sub
