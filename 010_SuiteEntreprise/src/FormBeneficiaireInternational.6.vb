@@ -169,9 +169,9 @@ Partial Public Class FormBeneficiaireInternational
 #Region "Action groupe"
 
     Private Sub txtCodeBic_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodeBic.TextChanged
-        ' lblCodeBic is always overwritten by the block below. Only the IBAN label keeps the text
-        ' set here: it is starred when IBAN entry is mandatory and either the BIC is empty or IBAN
-        ' is unchecked.
+        ' lblCodeBic is overwritten by the block below, except that an empty BIC keeps the star
+        ' set here. The IBAN label keeps the text set here: it is starred when IBAN entry is
+        ' mandatory and either the BIC is empty or IBAN is unchecked.
         If General.gblnSaisieIBANObligatoire = True AndAlso (txtCodeBic.Text.Length = 0 Or radIBAN.Checked = False) Then
             lblCodeBic.Text = "Code BIC *"
             radIBAN.Text = "IBAN *"
@@ -187,7 +187,7 @@ Partial Public Class FormBeneficiaireInternational
             lblAdresseBanque.Text = "Adresse"
         Else
             lblAdresseBanque.Text = "Adresse *"
-            lblCodeBic.Text = "Code BIC"
+            If Not General.gblnSaisieIBANObligatoire Then lblCodeBic.Text = "Code BIC"
         End If
     End Sub
 
@@ -199,7 +199,7 @@ Partial Public Class FormBeneficiaireInternational
             lblAdresseBanque.Text = "Adresse"
         Else
             lblAdresseBanque.Text = "Adresse *"
-            lblCodeBic.Text = "Code BIC"
+            If Not General.gblnSaisieIBANObligatoire Then lblCodeBic.Text = "Code BIC"
         End If
     End Sub
 

@@ -150,14 +150,14 @@ Partial Public Class FormBeneficiaireInternationalGroupe
 
         'Gestion du * sur adresse
         If txtCodeBic.Text.Length > 0 Then
-            ' This overwrites the BIC label set above, so its star follows only the BIC text. A
-            ' typed BIC is starred and the address becomes optional, while an empty BIC makes the
-            ' address required.
+            ' This overwrites the BIC label set above when a BIC is typed. A typed BIC is starred
+            ' and the address becomes optional, while an empty BIC makes the address required and
+            ' keeps the star when IBAN entry is compulsory.
             lblCodeBic.Text = "Code BIC *"
             lblAdresseBanque.Text = "Adresse"
         Else
             lblAdresseBanque.Text = "Adresse *"
-            lblCodeBic.Text = "Code BIC"
+            If Not gblnSaisieIBANObligatoire Then lblCodeBic.Text = "Code BIC"
 
         End If
 
@@ -173,7 +173,7 @@ Partial Public Class FormBeneficiaireInternationalGroupe
             lblAdresseBanque.Text = "Adresse"
         Else
             lblAdresseBanque.Text = "Adresse *"
-            lblCodeBic.Text = "Code BIC"
+            If Not gblnSaisieIBANObligatoire Then lblCodeBic.Text = "Code BIC"
 
         End If
 
