@@ -108,9 +108,9 @@ Public Class FormCOFACEChoixSociete
             If GridViewSociete.IsEmpty Then
                 ' Details are read from the source table, which holds columns the grid table
                 ' lacks. When the grid shows nothing, the first source row is used.
-                Ligne = TableSocieteTrouvee.Select("CS_NSCRL=" & DirectCast(TableSocieteTrouvee.Rows(0)("CS_NSCRL"), String))
+                Ligne = TableSocieteTrouvee.Select("CS_NSCRL='" & DirectCast(TableSocieteTrouvee.Rows(0)("CS_NSCRL"), String).Replace("'", "''") & "'")
             Else
-                Ligne = TableSocieteTrouvee.Select("CS_NSCRL=" & DirectCast(GridViewSociete.GetFocusedDataRow.Item("CS_NSCRL"), String))
+                Ligne = TableSocieteTrouvee.Select("CS_NSCRL='" & DirectCast(GridViewSociete.GetFocusedDataRow.Item("CS_NSCRL"), String).Replace("'", "''") & "'")
             End If
 
             ' Uses the same filter as the grid. If the row is filtered out, the labels keep their
@@ -118,17 +118,17 @@ Public Class FormCOFACEChoixSociete
             If strRaisonSociale <> "" AndAlso chxRechercheEtendu.Checked = False AndAlso strRaisonSociale <> "" AndAlso chxRechercheEtendu.Checked = False AndAlso InStr(CStr(Ligne(0)("CS_RAISOC")), strRaisonSociale, CompareMethod.Text) = 0 Then Exit Sub
 
             lblRSContenu.Text = CStr(Ligne(0)("CS_RAISOC"))
-            lbCPVilleContenu.Text = DirectCast(Ligne(0)("CS_CPOS"), String) & " - " & Ligne(0)("CS_VILLE").ToString
-            lblActiviteContenu.Text = CStr(Ligne(0)("CS_LACT"))
-            lblAdresseContenu.Text = CStr(Ligne(0)("CS_ADR"))
-            lblCodeISINContenu.Text = CStr(Ligne(0)("CS_ISIN"))
-            lblCodeNAFContenu.Text = CStr(Ligne(0)("CS_CNAF"))
-            lblCodePaysContenu.Text = CStr(Ligne(0)("CS_PAYS"))
-            lblEmailContenu.Text = CStr(Ligne(0)("CS_EMAIL"))
-            lblFaxContenu.Text = CStr(Ligne(0)("CS_FAX"))
-            lblSigleContenu.Text = CStr(Ligne(0)("CS_SIGLE"))
-            lblTelephoneContenu.Text = CStr(Ligne(0)("CS_TEL"))
-            lblURLContenu.Text = CStr(Ligne(0)("CS_URL"))
+            lbCPVilleContenu.Text = Ligne(0)("CS_CPOS").ToString & " - " & Ligne(0)("CS_VILLE").ToString
+            lblActiviteContenu.Text = Ligne(0)("CS_LACT").ToString
+            lblAdresseContenu.Text = Ligne(0)("CS_ADR").ToString
+            lblCodeISINContenu.Text = Ligne(0)("CS_ISIN").ToString
+            lblCodeNAFContenu.Text = Ligne(0)("CS_CNAF").ToString
+            lblCodePaysContenu.Text = Ligne(0)("CS_PAYS").ToString
+            lblEmailContenu.Text = Ligne(0)("CS_EMAIL").ToString
+            lblFaxContenu.Text = Ligne(0)("CS_FAX").ToString
+            lblSigleContenu.Text = Ligne(0)("CS_SIGLE").ToString
+            lblTelephoneContenu.Text = Ligne(0)("CS_TEL").ToString
+            lblURLContenu.Text = Ligne(0)("CS_URL").ToString
 
         Else
             lblRSContenu.Text = ""
@@ -184,6 +184,10 @@ Public Class FormCOFACEChoixSociete
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then
             ' Set while a fetch is running, so a second close request during that time is refused.
             If blnRecupEncours = True Then
+                e.Cancel = True
+                Exit Sub
+            End If
+            If GridViewSociete.GetFocusedDataRow Is Nothing Then
                 e.Cancel = True
                 Exit Sub
             End If

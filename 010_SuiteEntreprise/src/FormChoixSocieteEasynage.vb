@@ -127,9 +127,9 @@ Public Class FormChoixSocieteEasynage
             ' With no row in the view, the first row of the local table stands in for the focused
             ' one.
             If GridViewSiren.IsEmpty Then
-                drSocieteCoface = clsCofaceRatingInfosTireCoface.TableSocietes.Select("CS_NSCRL=" & DirectCast(DataTableSociete.Rows(0).Item("CS_NSCRL"), String))
+                drSocieteCoface = clsCofaceRatingInfosTireCoface.TableSocietes.Select("CS_NSCRL='" & DirectCast(DataTableSociete.Rows(0).Item("CS_NSCRL"), String).Replace("'", "''") & "'")
             Else
-                drSocieteCoface = clsCofaceRatingInfosTireCoface.TableSocietes.Select("CS_NSCRL=" & DirectCast(GridViewSiren.GetFocusedDataRow.Item("CS_NSCRL"), String))
+                drSocieteCoface = clsCofaceRatingInfosTireCoface.TableSocietes.Select("CS_NSCRL='" & DirectCast(GridViewSiren.GetFocusedDataRow.Item("CS_NSCRL"), String).Replace("'", "''") & "'")
             End If
 
 
@@ -138,14 +138,14 @@ Public Class FormChoixSocieteEasynage
 
             Else
                 lblRSCofaceContenu.Text = drSocieteCoface(0).Item("CS_RAISOC")
-                lblCPVilleCofaceContenu.Text = DirectCast(drSocieteCoface(0).Item("CS_CPOS"), String) & " - " & drSocieteCoface(0).Item("CS_VILLE").ToString
-                lblActiviteCofaceContenu.Text = drSocieteCoface(0).Item("CS_LACT")
+                lblCPVilleCofaceContenu.Text = drSocieteCoface(0).Item("CS_CPOS").ToString & " - " & drSocieteCoface(0).Item("CS_VILLE").ToString
+                lblActiviteCofaceContenu.Text = drSocieteCoface(0).Item("CS_LACT").ToString
                 ' CS_ADR, CS_CNAF, CS_SIGLE and CS_TEL are not copied into the grid table. That is
                 ' why the full row is looked up again in the source by CS_NSCRL.
-                lblAdresseCofaceContenu.Text = drSocieteCoface(0).Item("CS_ADR")
-                lblCodeNAFCofaceContenu.Text = drSocieteCoface(0).Item("CS_CNAF")
-                lblSigleCofaceContenu.Text = drSocieteCoface(0).Item("CS_SIGLE")
-                lblTELCofaceContenu.Text = drSocieteCoface(0).Item("CS_TEL")
+                lblAdresseCofaceContenu.Text = drSocieteCoface(0).Item("CS_ADR").ToString
+                lblCodeNAFCofaceContenu.Text = drSocieteCoface(0).Item("CS_CNAF").ToString
+                lblSigleCofaceContenu.Text = drSocieteCoface(0).Item("CS_SIGLE").ToString
+                lblTELCofaceContenu.Text = drSocieteCoface(0).Item("CS_TEL").ToString
 
                 lblRSContenu.Text = clsCofaceRatingInfosTireSE2005.RS
                 lblCPVilleContenu.Text = clsCofaceRatingInfosTireSE2005.CP & " - " & clsCofaceRatingInfosTireSE2005.Ville
