@@ -96,11 +96,15 @@ Partial Public Class FormChoixBIC
 
         blnActiverEventCboSelectChanged = False
 
-        RemplirComboBIC()
+        If objTableBIC.Rows.Count > 0 Then
+            RemplirComboBIC()
+        End If
 
         blnActiverEventCboSelectChanged = True
-        ' The table needs at least one BIC row, since index 0 does not exist on an empty list.
-        cboBic.SelectedIndex = 0
+        ' Index 0 exists only when the table holds at least one BIC row.
+        If cboBic.Items.Count > 0 Then
+            cboBic.SelectedIndex = 0
+        End If
 
         GeneralAfficherForm(Me)
 
