@@ -100,7 +100,7 @@ Public Class FormChoixBanque
 
         End Select
 
-        dtb.EndLoadData()
+        If Not dtb Is Nothing Then dtb.EndLoadData()
 
         ' No country is selected at first, so the grid stays empty until one is chosen.
         Me.cboPays.SelectedIndex = -1
@@ -174,7 +174,7 @@ Public Class FormChoixBanque
     Private Sub GridViewBanque_FocusedRowChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles GridViewBanque.FocusedRowChanged
         RemplirDetail()
         ' OK starts disabled and is enabled only once a row has focus.
-        btnOK.Enabled = True
+        btnOK.Enabled = Me.GridViewBanque.IsDataRow(e.FocusedRowHandle)
     End Sub
 
 #End Region
@@ -252,12 +252,13 @@ Public Class FormChoixBanque
         'Vidage du DTB pour remplissage avec la nouvelle sélection
         Me.DataTableBanque.Rows.Clear()
 
-        ' The field now points to the table returned by the query, not the one built in the
+        ' When the query returns a table, the field then points to it, not the one built in the
         ' designer. The grid must therefore be rebound afterwards, which RemplirDataGridSelect
         ' does at the end.
-        Me.DataTableBanque = RecupererDonneesBase(strQuery, ListeBDD.BPBQUEINT, True, Nothing, -1, Nothing, Nothing)
+        Dim dtbResultat As DataTable = RecupererDonneesBase(strQuery, ListeBDD.BPBQUEINT, True, Nothing, -1, Nothing, Nothing)
 
-        If Me.DataTableBanque Is Nothing Then Exit Sub
+        If dtbResultat Is Nothing Then GoTo sortie
+        Me.DataTableBanque = dtbResultat
 
         'Décryptage des champs retournés par la requête SQL et alimentation du tableau BANQUE
         If Me.DataTableBanque.Rows.Count = 0 Then GoTo sortie
