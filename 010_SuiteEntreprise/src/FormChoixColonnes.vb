@@ -28,7 +28,7 @@ Public Class FormChoixColonnes
     Private Sub FormChoixColonnes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim col As GridColumn
         For Each col In gvCourant.Columns
-            If Not lstColumnsNonSelectionnables.Contains(col) Then
+            If lstColumnsNonSelectionnables Is Nothing OrElse Not lstColumnsNonSelectionnables.Contains(col) Then
                 ' Each box starts checked only if the column is currently visible.
                 CheckedListBoxControlColonnes.Items.Add(New ColonneASelectionner(col), _
                                                         If(col.Visible, CheckState.Checked, CheckState.Unchecked))
@@ -41,15 +41,17 @@ Public Class FormChoixColonnes
         ' leaves every column's visibility as it was.
         If Me.DialogResult = DialogResult.OK Then
             For Each col As GridColumn In gvCourant.Columns
-                ' Every column is hidden first, then shown only when a checked item carries the
+                If lstColumnsNonSelectionnables IsNot Nothing AndAlso lstColumnsNonSelectionnables.Contains(col) Then Continue For
+                ' A listed column is shown only when a checked item carries the
                 ' same Name.
-                col.Visible = False
+                Dim blnVisible As Boolean = False
                 For Each item As CheckedListBoxItem In CheckedListBoxControlColonnes.CheckedItems
                     If col.Name = CType(item.Value, ColonneASelectionner).NomObjet Then
-                        col.Visible = True
+                        blnVisible = True
                         Exit For
                     End If
                 Next
+                col.Visible = blnVisible
             Next
         End If
     End Sub
