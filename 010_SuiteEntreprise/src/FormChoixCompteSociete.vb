@@ -86,9 +86,10 @@ Public Class FormChoixCompteSociete
         ' unsorted and in table order.
         Dim objDataRow As DataRow = objTableComptesSocietes.Rows(intIndex)
 
+        ViderChampsCompte()
+
         Try
-            ' If this read fails, the method returns early, so none of the fields below are
-            ' updated.
+            ' If this read fails, the method returns early, so the fields below stay empty.
             strNumEmetteur = objDataRow("DOS_EMETTEUR")
         Catch oExcept As Exception
             'si l'émetteur n'est pas retrouvé, ca veut dire que l'utilisateur n'a pas les droits pour lire
@@ -97,7 +98,7 @@ Public Class FormChoixCompteSociete
             Exit Sub
         End Try
 
-        ' A NULL column leaves the box's earlier text in place rather than clearing it.
+        ' A NULL column leaves the box empty, as cleared above.
         If objDataRow("DOS_CB") IsNot System.DBNull.Value Then _
         Me.txtnumRib1.Text = objDataRow("DOS_CB")
 
@@ -151,8 +152,10 @@ Public Class FormChoixCompteSociete
         blnActiverEventCboSelectChanged = True
         ' After binding, the index is usually already 0, so this assignment raises no event. The
         ' explicit call below fills the fields anyway.
-        cboCompte.SelectedIndex = 0
-        RemplirChampsCompte(cboCompte.SelectedIndex)
+        If cboCompte.Items.Count > 0 Then
+            cboCompte.SelectedIndex = 0
+            RemplirChampsCompte(cboCompte.SelectedIndex)
+        End If
         GeneralAfficherForm(Me)
     End Sub
 
