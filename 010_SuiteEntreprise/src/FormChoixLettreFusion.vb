@@ -465,7 +465,8 @@ Public Class FormChoixLettreFusion
                         "MONNAIE", "LIBELLE", "REFERENCE", "EXECUTION", "JOUR", "RIB", "BANQUE", "SOCIETE"}
 
                 Case TurboDLL.AccesModules.ListeModule.ModuleVIRINT.VIRINT_HISTORIQUE, TurboDLL.AccesModules.ListeModule.ModuleSEPACreditTransfert.SCT_HISTORIQUE, _
-                    TurboDLL.AccesModules.ListeModule.ModuleMT101.MT101_HISTORIQUE, TurboDLL.AccesModules.ListeModule.ModuleSEPAmailRUBIS.SMR_HISTORIQUE
+                    TurboDLL.AccesModules.ListeModule.ModuleMT101.MT101_HISTORIQUE, TurboDLL.AccesModules.ListeModule.ModuleSEPAmailRUBIS.SMR_HISTORIQUE, _
+                    TurboDLL.AccesModules.ListeModule.ModuleSEPADebitDirectB2B.SDD_B2B_HISTORIQUE
                     'Ajout de DESTINATAIRE SEPA, ADRESSE 1, ADRESSE 2, CP VILLE
                     objTableColonnesLettreType = New String() {"NOM OU RAISON SOCIALE", "ADRESSE 1", "ADRESSE 2", "ADRESSE 3", _
                                                                "TELEPHONE", "MONTANT", "MONNAIE", "MOTIF 1", "REF OPERATION", _
@@ -584,6 +585,7 @@ Public Class FormChoixLettreFusion
                 ' Encoding.Default is the system ANSI code page, the same 8-bit text the template
                 ' was read as.
                 Dim objWrite As New StreamWriter(objFile, System.Text.Encoding.Default)
+                Try
 
                 ' Large output is written in 4,000,000-character slices. For example, 9,500,000
                 ' characters are written as 4,000,000 + 4,000,000 + 1,500,000.
@@ -600,7 +602,9 @@ Public Class FormChoixLettreFusion
 
 
                 'Fermeture du fichier
-                objWrite.Close()
+                Finally
+                    objWrite.Close()
+                End Try
                 If radFichier.Checked Then
                     strFichier = gstrNomFichier
                 Else
@@ -618,10 +622,13 @@ Public Class FormChoixLettreFusion
 
             Return True
         Catch ex As System.Exception
-            ' Only an OutOfMemoryException shows a message. Any other failure just returns False,
-            ' which keeps the dialog open.
+            ' An OutOfMemoryException shows a specific message. Any other failure is logged and
+            ' shown, then returns False, which keeps the dialog open.
             If ex.GetType Is GetType(OutOfMemoryException) Then
                 AlerteAfficherMessage(8999, "Le texte est trop long pour être inséré dans un mail.")
+            Else
+                TurboDLL.General.AddErreurSev2ToLog("Erreur lors de la fusion de la lettre : " & ex.Message & ex.StackTrace)
+                AlerteAfficherMessage(8999, ex.Message)
             End If
             Return False
         End Try
