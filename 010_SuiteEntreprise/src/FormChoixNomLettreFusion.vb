@@ -62,6 +62,8 @@ Public Class FormChoixNomLettreFusion
                         Using writer As New System.IO.StreamWriter(IO.Path.Combine(BaseDeDonnees.gstrCheminDonnees, TextEditFile.Text.Trim))
                         End Using
                     Catch ex As Exception
+                        System.Windows.Forms.MessageBox.Show(ex.Message)
+                        e.Cancel = True
                     End Try
                 End If
 
