@@ -59,8 +59,9 @@ Public Class FormChoixPlageDateExport
 
     Private Sub ButtonBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButtonBrowse.Click
         Using dialog As SaveFileDialog = New SaveFileDialog()
-            dialog.ShowDialog()
-            Me.TextEditPath.Text = dialog.FileName
+            If dialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                Me.TextEditPath.Text = dialog.FileName
+            End If
         End Using
     End Sub
 
@@ -80,13 +81,17 @@ Public Class FormChoixPlageDateExport
                 End If
             Catch ex As Exception
                 'Si le path n'est pas saisi par l'utilisateur
+                Alerte1.AlerteAfficherMessage(8976, "", "", "")
+                e.Cancel = True
             End Try
 
             Dim dirFical As String = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "RalreRex.ini")
             Dim gestionIniToFile As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(dirFical)
             ' Stored under the same IMPEXP/CheminExportIntegre key that Load reads, so the next
             ' opening shows this path.
-            gestionIniToFile.EcrireINI("IMPEXP", "CheminExportIntegre", Me.TextEditPath.Text.Trim)
+            If Not e.Cancel Then
+                gestionIniToFile.EcrireINI("IMPEXP", "CheminExportIntegre", Me.TextEditPath.Text.Trim)
+            End If
         End If
     End Sub
 
