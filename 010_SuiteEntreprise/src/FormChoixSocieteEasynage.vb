@@ -88,7 +88,7 @@ Public Class FormChoixSocieteEasynage
             Next
 
             DataTableSociete.EndLoadData()
-            btnValider.Enabled = True
+            btnValider.Enabled = (DataTableSociete.Rows.Count > 0)
             AfficherGrilleVide(False)
             ' The count covers only the rows kept by the filter, not the whole source table.
             lblNBReponses.Text = "Nombre de réponses : " & CType(DataTableSociete.Rows.Count, String)
