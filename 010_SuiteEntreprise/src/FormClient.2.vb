@@ -513,7 +513,7 @@ Partial Public Class FormClient
                 End If
                 ' strRisque keeps the raw rating text. Once it is non-empty, TestValidationChamps
                 ' accepts the client without a RIB.
-                strRisque = CStr(objTableRisqueClient.Rows(0)("CLI_RATING"))
+                strRisque = objTableRisqueClient.Rows(0)("CLI_RATING").ToString
                 ' The border takes the label colour even when the label was hidden, so it keeps
                 ' the colour last set.
                 Me.pnlCoface.Appearance.BorderColor = Me.lblRisqueCouleur.BackColor
@@ -532,8 +532,12 @@ Partial Public Class FormClient
                     Me.pctTendance.Image = Nothing
                 End If
 
-                datDateRating = objTableRisqueClient.Rows(0)("DATE_RATING")
-                Me.lblDateInfo.Text = datDateRating.ToShortDateString()
+                If objTableRisqueClient.Rows(0)("DATE_RATING") Is DBNull.Value = False Then
+                    datDateRating = objTableRisqueClient.Rows(0)("DATE_RATING")
+                    Me.lblDateInfo.Text = datDateRating.ToShortDateString()
+                Else
+                    Me.lblDateInfo.Text = ""
+                End If
 
                 ' The SIREN is locked once a rating is shown; ViderChamps unlocks it.
                 Me.txtnumSiren.ReadOnlyTexte = True
