@@ -349,7 +349,7 @@ Partial Public Class FormClient
                     strReq = "SELECT SOC_NOM from SOCIETE WHERE SOC_CODE = " & objRow.Item("SOC_CODE").ToString & ";"
                     objTableTemp2 = Nothing
                     objTableTemp2 = BaseDeDonnees.RecupererDonneesBase(strReq, AccesModules.ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
-                    If objTableTemp2 Is Nothing = False And objTableTemp2.Rows.Count <> 0 Then
+                    If objTableTemp2 Is Nothing = False AndAlso objTableTemp2.Rows.Count <> 0 Then
                         strClientModifie = objTableTemp2.Rows(0)("SOC_NOM")
                     End If
                 End If
