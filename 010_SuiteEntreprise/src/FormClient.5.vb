@@ -176,6 +176,9 @@ Partial Public Class FormClient
                     btnCoface2.Visible = False
                     Me.Refresh()
                 End If
+            Else
+                btnCoface2.Visible = False
+                Me.Refresh()
             End If
 
 
@@ -333,6 +336,9 @@ Partial Public Class FormClient
                     btnCoface2.Visible = False
                     Me.Refresh()
                 End If
+            Else
+                btnCoface2.Visible = False
+                Me.Refresh()
             End If
         End If
 
