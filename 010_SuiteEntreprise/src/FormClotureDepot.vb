@@ -44,7 +44,7 @@ Public Class FormClotureDepot
         Dim jr As Integer = DateDiff(DateInterval.Day, Now, TurboDLL.General.TransformeCDateTime(drvDatCourant("DATE_CLOTURE")))
         lblDateCloturePrevue.Text = TurboDLL.General.TransformeCDateTime(drvDatCourant("DATE_CLOTURE")).ToShortDateString & " (" & TurboDLL.General.Traduire("dans") & " " & jr & " " & TurboDLL.General.Traduire("jour(s)") & ")"
         lblCapital.Text = TurboDLL.General.FormaterMontant(drvDatCourant("CAPITAL")) & " EUR"
-        lblTaux.Text = TurboDLL.General.FormaterMontant(drvDatCourant("TAUX")) & " €"
+        lblTaux.Text = TurboDLL.General.FormaterMontant(drvDatCourant("TAUX")) & " %"
         lblInteret.Text = TurboDLL.General.FormaterMontant(PlacementExcedent.CalculInteretDat(TurboDLL.General.TransformeCDec(drvDatCourant("TAUX")), TurboDLL.General.TransformeCDec(drvDatCourant("CAPITAL")), drvDatCourant("DATE_OUVERTURE"), Now)) & " EUR"
 
 
