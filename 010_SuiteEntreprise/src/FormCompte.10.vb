@@ -52,13 +52,13 @@ Partial Public Class FormCompte
                         ' the country code into the first IBAN field.
                         txtIbanDebiter1.Text = cboCodePaysDebiter.SelectedValue
                     ElseIf rowBanque.Item("DOS_TYPE_RFT").ToString = "0" Then
-
+                        radLibreDebiter.Checked = True
                     Else
                         radBBANDebiter.Checked = True
                     End If
 
-                    ' For type "0" no radio button is changed here, so the branch taken depends on
-                    ' whichever button was already checked.
+                    ' For type "0" the free-format button is checked above, so the BBAN/free
+                    ' branch below is taken.
                     If radIBANDebiter.Checked Then
                         General.GeneralFormaterChampsIbanBban(pnlCompteDebiter, cboCodePaysDebiter.SelectedValue, "Debiter")
                         General.GeneralMontrerChampsIbanBban(pnlCompteDebiter, cboCodePaysDebiter.SelectedValue, rowBanque.Item("DOS_TYPE_RFT"), "Debiter")
@@ -396,7 +396,7 @@ Partial Public Class FormCompte
             strRequete &= ");"
             ' The delete above has already run, so a failed insert leaves this company with no
             ' COMPTE_RFT row.
-            If BaseDeDonnees.ExecuterRequete(strRequete, TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD(), True) = 0 Then Return False
+            If BaseDeDonnees.ExecuterRequete(strRequete, TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD(), True) <= 0 Then Return False
 
         End If
 
