@@ -378,6 +378,9 @@ Partial Public Class FormCompte
             "DOMICILIATION_SOCIETE.SOC_CODE =" & gintSocieteSelectionne & " AND NO_EMETTEUR.DOS_EMETTEUR ='" & ProtegerChaineSql(donnees(39)) & "';"
 
             objDtTemp = BaseDeDonnees.RecupererDonneesBase(strRequete, ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
+            If objDtTemp Is Nothing Then
+                Return False
+            End If
             ' Several accounts using the old number trigger alert 6563, exactly one triggers 6564,
             ' and none means no prompt. Answering No returns before anything is written.
             If objDtTemp.Rows.Count > 1 Then
@@ -422,6 +425,9 @@ Partial Public Class FormCompte
             "NO_EMETTEUR.DOS_EMETTEUR='" & ProtegerChaineSql(donnees(42)) & "';"
 
             objDtTemp = BaseDeDonnees.RecupererDonneesBase(strRequete, ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
+            If objDtTemp Is Nothing Then
+                Return False
+            End If
 
             If objDtTemp.Rows.Count > 1 Then
                 rep = Alerte1.AlerteAfficherMessage(6563, "", "", "")
