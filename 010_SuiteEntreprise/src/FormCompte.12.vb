@@ -641,7 +641,7 @@ whileenregistrer:
 
                 'Enregistrer dans la base
 
-                If Enregistrer() Then
+                If Not e.Cancel AndAlso Enregistrer() Then
 
                     'Mise à jour des Accès Modules pour la gestion des droits
                     LanceurModules.LanceurModulesMAJSocieteSelectionneeAccesModule()
