@@ -97,7 +97,7 @@ Partial Module Details
                     If DateDernierPrelevementEffectue <> DateVide Then
 
                         'On calcule le nombre de prélèvements en cours
-                        intRetour = intNBPrelevementsAEffectuer * intPeriodicite - (Fix(DateDiff(DateInterval.Month, DatePremierPrelevementAEffectue, DateDernierPrelevementEffectue) / intPeriodicite) + 1)
+                        intRetour = intNBPrelevementsAEffectuer * intPeriodicite - (Fix(DateDiff(DateInterval.Month, DatePremierPrelevementAEffectue, DateDernierPrelevementEffectue) / intPeriodicite) + 1) * intPeriodicite
 
                         'Vérification du résultat
                         If intRetour <= 0 Then intRetour = 0
@@ -186,7 +186,7 @@ Partial Module Details
 
             ' Only the code "E" is turned into "EUR". Any other PRE_MONNAIE value is appended
             ' exactly as stored.
-            If DirectCast(tblDonnees.Rows(0)!PRE_MONNAIE, String) = "E" Then
+            If Not tblDonnees.Rows(0)!PRE_MONNAIE Is DBNull.Value AndAlso DirectCast(tblDonnees.Rows(0)!PRE_MONNAIE, String) = "E" Then
                 lblFrame3PrelEncoursMontant.Text += "EUR"
             Else
                 lblFrame3PrelEncoursMontant.Text += IIf(tblDonnees.Rows(0)!PRE_MONNAIE Is DBNull.Value, "", tblDonnees.Rows(0)!PRE_MONNAIE).ToString
@@ -198,7 +198,7 @@ Partial Module Details
             ' formatted with 2 decimals.
             If gblnAfficherEquivalent Then
                 lblFrame3PrelEncoursEquivalent.Text = _
-                                IIf(tblDonnees.Rows(0)!PRE_MONTANT Is DBNull.Value, "", TurboDLL.General.FormaterMontant(CDbl(tblDonnees.Rows(0)!PRE_MONTANT) * ValeurEuro, 2) & " FRF").ToString
+                                If(tblDonnees.Rows(0)!PRE_MONTANT Is DBNull.Value, "", TurboDLL.General.FormaterMontant(CDbl(tblDonnees.Rows(0)!PRE_MONTANT) * ValeurEuro, 2) & " FRF").ToString
             End If
 
             ' When PRE_EXECUTION is DBNull this label is not assigned, so it keeps the text left
@@ -288,7 +288,7 @@ Partial Module Details
 
             If gblnAfficherEquivalent Then
                 lblFrame3SCTEnAttenteDetailVirementEquivalent.Text = _
-                IIf(tblDonnees.Rows(0)!CT_MONTANT Is DBNull.Value, "", (TurboDLL.General.FormaterMontant(CDbl(tblDonnees.Rows(0)!CT_MONTANT) * ValeurEuro, 2) & " FRF")).ToString
+                If(tblDonnees.Rows(0)!CT_MONTANT Is DBNull.Value, "", (TurboDLL.General.FormaterMontant(CDbl(tblDonnees.Rows(0)!CT_MONTANT) * ValeurEuro, 2) & " FRF")).ToString
             End If
             If tblDonnees.Rows(0)!CT_EXECUTION Is DBNull.Value Then
                 lblFrame3SCTEnAttenteDetailVirementEquivalent.Text = TurboDLL.General.Traduire("Non définie")
