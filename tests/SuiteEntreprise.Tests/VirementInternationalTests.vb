@@ -321,6 +321,43 @@ Public Class VirementInternationalTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub VirementsEnAttente_DetailDUnVirementSansCodeEconomique_NonRenseigne()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("VIRINT")
+                    BeneficiaireJaponais(inst)
+                    VirementEnAttente(inst, "250000", "FACT 17")
+                    ' A transfer stored without economic, fee or settlement code.
+                    Executer(inst, "SE_VIRINTW", "UPDATE VIREMENT SET VIR_ECO = NULL, VIR_FRAIS = NULL, VIR_MODE_REG = NULL")
+                    Dim strErreur As String = Nothing
+                    Dim strCodeEco As String = Nothing, strReference As String = Nothing
+                    inst.Demarrer(
+                        Sub(modules) modules.VirementInternational = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                ' The detail panel shows the first waiting transfer.
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIRINT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirIntEnAttente.Links(0)
+                                strCodeEco = Details.lblFrame3VirIntEnAttenteDetailVirementCodeEco.Text
+                                strReference = Details.lblFrame3VirIntEnAttenteDetailVirementReference.Text
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("FACT 17", strReference)
+                    Assert.Equal("Non renseigné", strCodeEco)
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>A waiting transfer in yen to the Japanese beneficiary, as the transfer form writes it (VIR_MODULE 0, the international transfers; 2, MT101).</summary>
     Private Shared Sub VirementEnAttente(ByVal inst As Installation, ByVal strMontant As String, ByVal strReference As String, Optional ByVal intModule As Integer = 0)
         Executer(inst, "SE_VIRINTW",
