@@ -213,6 +213,42 @@ Public Class VirementSEPATests
     End Sub
 
     <Fact>
+    Public Sub Beneficiaires_DetailDUnCompteDansDeuxGroupes_LesDeuxGroupesListes()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT")
+                    AjouterBeneficiaire(inst)
+                    ' The beneficiary's account belongs to two groups.
+                    Executer(inst, "SE_SEPA_CT",
+                             "INSERT INTO REPERE_BENEFICIAIRE (BENEF_REPERE, ID_BENEF, DOB_CODE, BENEF_MONTANT, BENEF_REF_ID) VALUES ('FOURNIS', 1, 1, 300, 'FACT')",
+                             "INSERT INTO REPERE_BENEFICIAIRE (BENEF_REPERE, ID_BENEF, DOB_CODE, BENEF_MONTANT, BENEF_REF_ID) VALUES ('LOYERS', 1, 1, 800, 'LOYER')")
+                    Dim strErreur As String = Nothing
+                    Dim strGroupes As String = Nothing
+                    inst.Demarrer(
+                        Sub(modules) modules.SEPACreditTransfert = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                ' The detail panel of the beneficiary lists its account with its groups.
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctBenef.Links(0)
+                                strGroupes = String.Join(" | ", DirectCast(Details.gcFrame3SCTBeneficiaires.DataSource, DataView).Cast(Of DataRowView).Select(Function(l) l("REPERE").ToString()))
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("FOURNIS" & Space(10) & "300 EUR" & Space(10) & "FACT" & vbNewLine & "LOYERS" & Space(10) & "800 EUR" & Space(10) & "LOYER", strGroupes)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Banques_BicVideRefuse_PuisBanqueUtiliseeParUnBeneficiaire_GroupeEtVirementsGroupes()
         Installation.SurLeFilDeLInterface(
             Sub()
