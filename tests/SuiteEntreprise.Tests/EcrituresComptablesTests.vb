@@ -153,6 +153,57 @@ Public Class EcrituresComptablesTests
     End Sub
 
     ''' <summary>
+    ''' The same entry (its label with an apostrophe) in a second file: the preview counts it as
+    ''' already integrated, and it is not written twice.
+    ''' </summary>
+    <Fact>
+    Public Sub IntegrationEcrituresComptables_EcritureDejaIntegreeAvecApostrophe_NonIntegreeDeNouveau()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim intCompte As Integer = inst.AjouterCompte("TRVW")
+                    Dim strDossier As String = Path.Combine(inst.Racine, "Compta")
+                    Directory.CreateDirectory(strDossier)
+                    File.WriteAllLines(Path.Combine(strDossier, "ECRITURES.CSV"), {"512000;VIR;C;250,00;VIREMENT D'ORDRE;03112026"})
+                    File.WriteAllLines(Path.Combine(strDossier, "NOVEMBRE.CSV"), {"512000;VIR;C;250,00;VIREMENT D'ORDRE;03112026"})
+                    File.WriteAllLines(Path.Combine(inst.Programme, "bpeuro.ini"), {"[IntegrationEcrituresComptables]", "Chemin=" & Path.Combine(strDossier, "*.CSV"), "Format=Spécifique"})
+                    Dim lstDejaIntegrees As New List(Of String)
+                    Essayer(inst,
+                        Sub(m)
+                            m.nbcModulesFrame1.ActiveGroup = m.nbgREL
+                            m.nbcModulesFrame1.SelectedLink = m.nbgREL.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)().First(Function(l) l.Item Is m.nbi_RelFichiersAIntegrer)
+                            Selectionner(DataGrid1.gvFrame2ReleveFichiersAIntegrer, "ECRITURES.CSV")
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            Selectionner(DataGrid1.gvFrame2ReleveFichiersAIntegrer, "NOVEMBRE.CSV")
+                            m.tsmiGCFrame2IntegrerFichierEcrituresComptables.PerformClick()
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormSelection Then DirectCast(f, FormSelection).SimpleButton1.PerformClick() : Return True
+                            If TypeOf f Is FormApercuIntegration Then
+                                Dim frm = DirectCast(f, FormApercuIntegration)
+                                lstDejaIntegrees.Add(frm.lblNbEcrituresDejaIntegrees.Text)
+                                frm.btnEnregistrer.PerformClick()
+                                If Not frm.IsDisposed AndAlso frm.Visible Then frm.DialogResult = DialogResult.Cancel
+                                Return True
+                            End If
+                            Return False
+                        End Function)
+                    Assert.Equal({"0 écriture(s) déjà intégrée(s)", "1 écriture(s) déjà intégrée(s)"}, lstDejaIntegrees)
+
+                    Dim dt As New DataTable
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_RELW.accdb"))
+                        cnx.Open()
+                        Using da As New OleDbDataAdapter("SELECT ECR_LIBELLE FROM ECRITURE", cnx)
+                            da.Fill(dt)
+                        End Using
+                    End Using
+                    Assert.Equal({"VIREMENT D'ORDRE"}, dt.Rows.Cast(Of DataRow).Select(Function(d) d(0).ToString()))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Virement SEPA > Historique > Export: the remittances' transfers of the dates chosen written
     ''' to the file chosen (a path in no folder refused), one line a transfer with the
     ''' beneficiary's account (IBAN, BIC) and its amount, under the columns' line.
