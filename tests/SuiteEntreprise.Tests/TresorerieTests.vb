@@ -133,6 +133,49 @@ Public Class TresorerieTests
     End Sub
 
     <Fact>
+    Public Sub VirementDEquilibrageNouveau_MontantEfface_EnregistrementDesactiveSansErreur()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE PIVOT", "00011111111", 1000)
+                    CreerCompte(inst, "COMPTE FILIALE", "00022222222", 300)
+                    Dim lstEnregistrable As New List(Of Boolean)
+                    Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_TresoGroupeDeCompte)
+                            Toolbar1.bbiBarreDOutilTresorerieGroupeDeCompteNouveau.Links(0).PerformClick()
+                            Ouvrir(m, m.nbi_TresoVirementsEquilibrage)
+                            Toolbar1.bbiBarreDOutilTresorerieVirementsEquilibrageNouveau.Links(0).PerformClick()
+                        End Sub,
+                        Function(f)
+                            If TypeOf f Is FormSelectionCompteGroupe Then
+                                Dim frm As FormSelectionCompteGroupe = DirectCast(f, FormSelectionCompteGroupe)
+                                For i As Integer = 0 To frm.clbComptes.Items.Count - 1
+                                    frm.clbComptes.SetItemChecked(i, True)
+                                Next
+                                frm.cboPivot.SelectedIndex = frm.cboPivot.FindStringExact("COMPTE PIVOT")
+                                frm.txtNom.Text = "GROUPE ESSAI"
+                                frm.sbOK.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot FormAjoutModificationVirementEquilibrage Then Return False
+                            ' The user types an amount, then clears it: saving is refused, with no error.
+                            Dim frmVir As FormAjoutModificationVirementEquilibrage = DirectCast(f, FormAjoutModificationVirementEquilibrage)
+                            Try
+                                frmVir.TextboxMontantOpe.Text = "150"
+                                frmVir.TextboxMontantOpe.Text = ""
+                                lstEnregistrable.Add(frmVir.btnEnregistrer.Enabled)
+                            Finally
+                                frmVir.DialogResult = DialogResult.Cancel
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Equal({False}, lstEnregistrable)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PlacementDExcedent_ParametrageSicavDatCompte_PropositionDesSoldes_ValidationHistoriqueEtLettre()
         Installation.SurLeFilDeLInterface(
             Sub()
