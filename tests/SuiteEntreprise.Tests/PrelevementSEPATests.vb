@@ -137,6 +137,44 @@ Public Class PrelevementSEPATests
     End Function
 
     <Fact>
+    Public Sub Banques_ModifieeSansChangerSonNom_GardeSonNom()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    Executer(inst, "SE_SEPA_DD", "INSERT INTO BANQUE (BQE_CODEPAYS, BQE_NOM, BQE_BIC) VALUES ('FR', 'LCL LYON', 'CRLYFRPPXXX')")
+                    Dim strErreur As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormBanqueDD Then
+                                ' The user goes through the bank's name without changing it, then saves.
+                                Dim frm As FormBanqueDD = DirectCast(f, FormBanqueDD)
+                                Quitter(frm.txtNomBanque)
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddBanques.Links(0)
+                                Bouton("Europrelevement", "BanquesModifier").PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Contains("FormBanqueDD", r.Fenetres)
+                    Assert.Equal("LCL LYON", CStr(Lignes(inst, "SE_SEPA_DD", "SELECT BQE_NOM FROM BANQUE").Rows.Cast(Of DataRow).Single()(0)))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Destinataires_IbanFauxRefuse_PuisNouveauAvecMandatModifieSupprime_CoreEtB2B()
         Installation.SurLeFilDeLInterface(
             Sub()
