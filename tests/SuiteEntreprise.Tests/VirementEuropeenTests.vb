@@ -160,6 +160,58 @@ Public Class VirementEuropeenTests
     End Sub
 
     <Fact>
+    Public Sub Beneficiaires_GroupeChoisiPourLeCompte_LigneEnregistree()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteVirementEuropeen(inst)
+                    BeneficiaireAllemand(inst)
+                    ' A group of another account, offered in the list of the new line.
+                    Executer(inst, "SE_VIRINTW", "INSERT INTO REPERE_BENEFICIAIRE (ID_BENEF, DOB_CODE, BENEF_REPERE, BENEF_MONTANT, BENEF_DEVISE, BENEF_NBDECIMALE, BENEF_REF_OPE, BENEF_MOTIF1, BENEF_AUTO) " &
+                                                 "VALUES (-100, -100, 'LOYERS', 0, 'EUR', 2, '', '', False)")
+                    Dim strErreur As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.VirementEuropeen = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormBeneficiaireEuropeen Then
+                                ' Associer adds a line; its group is picked in the list of the cell, then its amount, reference and motive.
+                                Dim frm As FormBeneficiaireEuropeen = DirectCast(f, FormBeneficiaireEuropeen)
+                                frm.btnAssocier.PerformClick()
+                                Application.DoEvents()
+                                frm.GridViewGroupe.ShowEditor()
+                                DirectCast(frm.GridViewGroupe.ActiveEditor, DevExpress.XtraEditors.ComboBoxEdit).SelectedItem = "LOYERS"
+                                frm.GridViewGroupe.CloseEditor()
+                                frm.GridViewGroupe.SetRowCellValue(frm.GridViewGroupe.FocusedRowHandle, "BENEF_MONTANT", 300)
+                                frm.GridViewGroupe.SetRowCellValue(frm.GridViewGroupe.FocusedRowHandle, "BENEF_REF_OPE", "LOYER")
+                                frm.txtMotif1.Text = "LOYER MARS"
+                                frm.txtMotif1.Focus()
+                                frm.btnEnregistrer.Focus()
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurBenef.Links(0)
+                                DataGrid1.gvFrame2VirEuroBeneficiaires.FocusedRowHandle = 0
+                                Toolbar1.bbiBarreDOutilVirementEuropeenBeneficiairesModifier.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.DoesNotContain("Ce repère est déjà présent dans la liste.", r.Messages)
+                    Dim dtGroupe As DataTable = Lignes(inst, "SE_VIRINTW", "SELECT BENEF_REPERE, ID_BENEF, DOB_CODE, BENEF_MONTANT, BENEF_REF_OPE, BENEF_MOTIF1 FROM REPERE_BENEFICIAIRE WHERE ID_BENEF = 1")
+                    Assert.Equal({"LOYERS", "1", "1", "300", "LOYER", "LOYER MARS"}, dtGroupe.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) o.ToString()).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub VirementsEnAttente_MontantVideRefuse_PuisNouveauModifieSupprime_GroupeEtVirementsGroupes()
         Installation.SurLeFilDeLInterface(
             Sub()
