@@ -502,6 +502,42 @@ Public Class TransmissionTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub BoiteDEnvoi_ChoixDesColonnesValideSansChangement_GardeLOrdreDesColonnes()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strErreur As String = Nothing
+                    Dim strAvant As String() = Nothing, strApres As String() = Nothing
+                    Dim intChoix As Integer = 0
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Transmission = True,
+                        Function(f)
+                            If ReponseCommune(f, strErreur) Then Return True
+                            If TypeOf f Is FormChoixColonnes Then intChoix += 1 : DirectCast(f, FormChoixColonnes).btnEnregistrer.PerformClick() : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user moves the last column first, then opens the choice of columns and validates it as it is.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                DataGrid1.gvFrame2TransmissionBoiteEnvoi.VisibleColumns.Last().VisibleIndex = 0
+                                strAvant = DataGrid1.gvFrame2TransmissionBoiteEnvoi.VisibleColumns.Select(Function(c) c.Name).ToArray()
+                                Recherche.sbSelectionTransmissionBoiteEnvoiChoixColonnes.PerformClick()
+                                strApres = DataGrid1.gvFrame2TransmissionBoiteEnvoi.VisibleColumns.Select(Function(c) c.Name).ToArray()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(1, intChoix)
+                    Assert.True(strAvant.Length > 1)
+                    Assert.Equal(strAvant, strApres)
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>The text of a preview's pages.</summary>
     <Fact>
     Public Sub JournalDesActionsEtJournalDeTeletransmission_ListentCeQuiAEteFait_EtLeursEtatsSApercoivent()
