@@ -359,10 +359,7 @@ Partial Module DataGrid1
         If gintIdElementSelectionne = -1 Then
             ' With no previous selection, the first visible row is chosen and its EFF_NUM becomes
             ' the selected id.
-            Dim intHandleHaut As Integer = gvFrame2PortEnAttente.GetVisibleRowHandle(gvFrame2PortEnAttente.TopRowIndex)
-            If gvFrame2PortEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PortEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2PortEnAttente.FocusedRowHandle = intHandleHaut
-            gvFrame2PortEnAttente.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2PortEnAttente)
 
             ''-- Mettre à jour gintIdElementSelectionne.
             gintIdElementSelectionne = gvFrame2PortEnAttente.GetFocusedRowCellValue("EFF_NUM")

@@ -592,10 +592,7 @@ Partial Module DataGrid1
             ' ID. When an ID is set but was not found during the load, neither branch runs, and
             ' both the focus and gintIdElementSelectionne stay as they were.
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2PortClients.GetVisibleRowHandle(gvFrame2PortClients.TopRowIndex)
-                If gvFrame2PortClients.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PortClients.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2PortClients.FocusedRowHandle = intHandleHaut
-                gvFrame2PortClients.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2PortClients)
 
                 ' The returned Object is converted implicitly to the Integer ID.
                 gintIdElementSelectionne = gvFrame2PortClients.GetFocusedRowCellValue(gvFrame2PortClients.Columns("ID_CLIENT"))

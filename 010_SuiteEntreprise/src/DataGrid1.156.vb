@@ -319,10 +319,7 @@ Partial Module DataGrid1
             If gintIdElementSelectionne = -1 Then
                 ' With no remembered client, the top row gets focus and selection, and its ID
                 ' becomes the remembered one.
-                Dim intHandleHaut As Integer = gvFrame2PortGestionRisqueClient.GetVisibleRowHandle(gvFrame2PortGestionRisqueClient.TopRowIndex)
-                If gvFrame2PortGestionRisqueClient.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PortGestionRisqueClient.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2PortGestionRisqueClient.FocusedRowHandle = intHandleHaut
-                gvFrame2PortGestionRisqueClient.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2PortGestionRisqueClient)
                 ' GetFocusedRowCellValue returns an Object, which is converted implicitly to the
                 ' Integer global.
                 gintIdElementSelectionne = gvFrame2PortGestionRisqueClient.GetFocusedRowCellValue(gvFrame2PortGestionRisqueClient.Columns("ID_CLIENT"))
@@ -596,10 +593,7 @@ Partial Module DataGrid1
             'resélectionner l'enregistrement  que l'on avai previamment sélectionné et afficher le nombre d'enregistrements sélectionnés
             'Si l'identifiant de l'effet est à sa valeur par défaut
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2PortEncoursCC.GetVisibleRowHandle(gvFrame2PortEncoursCC.TopRowIndex)
-                If gvFrame2PortEncoursCC.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PortEncoursCC.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2PortEncoursCC.FocusedRowHandle = intHandleHaut
-                gvFrame2PortEncoursCC.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2PortEncoursCC)
             Else
                 If boolElementTrouveDansGrille = True Then
                     gvFrame2PortEncoursCC.FocusedRowHandle = gvFrame2PortEncoursCC.GetRowHandle(intLigneAColoriser)

@@ -110,10 +110,7 @@ Partial Module DataGrid1
         ' row is restored only if it was found in this load. If not, the focus is left where the
         ' grid put it.
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2PortEncoursCB.GetVisibleRowHandle(gvFrame2PortEncoursCB.TopRowIndex)
-            If gvFrame2PortEncoursCB.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PortEncoursCB.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2PortEncoursCB.FocusedRowHandle = intHandleHaut
-            gvFrame2PortEncoursCB.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2PortEncoursCB)
         Else
             If blnElementTrouve Then
                 ' IndexOf gives a position in the data source. GetRowHandle turns it into the
@@ -326,10 +323,7 @@ Partial Module DataGrid1
         End If
 
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2PortHistorique.GetVisibleRowHandle(gvFrame2PortHistorique.TopRowIndex)
-            If gvFrame2PortHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PortHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2PortHistorique.FocusedRowHandle = intHandleHaut
-            gvFrame2PortHistorique.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2PortHistorique)
         Else
             If blnElementTrouve Then
                 gvFrame2PortHistorique.FocusedRowHandle = gvFrame2PortHistorique.GetRowHandle(intPositionDansSource)
@@ -451,10 +445,7 @@ Partial Module DataGrid1
         End If
 
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2VirEnAttente.GetVisibleRowHandle(gvFrame2VirEnAttente.TopRowIndex)
-            If gvFrame2VirEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2VirEnAttente.FocusedRowHandle = intHandleHaut
-            gvFrame2VirEnAttente.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2VirEnAttente)
         Else
             If blnElementTrouve Then
                 gvFrame2VirEnAttente.FocusedRowHandle = gvFrame2VirEnAttente.GetRowHandle(intPositionDansSource)

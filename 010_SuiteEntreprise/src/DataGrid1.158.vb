@@ -157,10 +157,7 @@ Partial Module DataGrid1
         Else
             If gintIdElementSelectionne = -1 Then
                 ' With no earlier selection, the first visible row is focused and selected.
-                Dim intHandleHaut As Integer = gvFrame2VirBeneficiaires.GetVisibleRowHandle(gvFrame2VirBeneficiaires.TopRowIndex)
-                If gvFrame2VirBeneficiaires.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirBeneficiaires.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2VirBeneficiaires.FocusedRowHandle = intHandleHaut
-                gvFrame2VirBeneficiaires.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2VirBeneficiaires)
             Else
                 If blnIdentifiantTrouve = True Then
                     ' Used only when the earlier ID was found in this load. Otherwise focus
@@ -294,10 +291,7 @@ Partial Module DataGrid1
             Exit Sub
         Else
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2VirGroupesDeBenef.GetVisibleRowHandle(gvFrame2VirGroupesDeBenef.TopRowIndex)
-                If gvFrame2VirGroupesDeBenef.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirGroupesDeBenef.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2VirGroupesDeBenef.FocusedRowHandle = intHandleHaut
-                gvFrame2VirGroupesDeBenef.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2VirGroupesDeBenef)
             Else
                 If blnIdentifiantTrouve = True Then
                     gvFrame2VirGroupesDeBenef.FocusedRowHandle = gvFrame2VirGroupesDeBenef.GetRowHandle(intIndiceIdentifiantTemporaire)
@@ -431,10 +425,7 @@ Partial Module DataGrid1
             Exit Sub
         Else
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2VirVirGroupes.GetVisibleRowHandle(gvFrame2VirVirGroupes.TopRowIndex)
-                If gvFrame2VirVirGroupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirVirGroupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2VirVirGroupes.FocusedRowHandle = intHandleHaut
-                gvFrame2VirVirGroupes.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2VirVirGroupes)
             Else
                 If blnIdentifiantTrouve = True Then
                     gvFrame2VirVirGroupes.FocusedRowHandle = gvFrame2VirVirGroupes.GetRowHandle(intIndiceIdentifiantTemporaire)

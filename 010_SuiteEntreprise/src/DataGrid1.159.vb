@@ -222,10 +222,7 @@ Partial Module DataGrid1
             StatusBarChangerTexte(TurboDLL.General.Traduire("Aucun élément sélectionné."), Brushes.Red)
             Exit Sub
         ElseIf gintIdElementSelectionne = -1 Then 'Incident de sélection
-            Dim intHandleHaut As Integer = gvFrame2VirVirGroupes.GetVisibleRowHandle(gvFrame2VirVirGroupes.TopRowIndex)
-            If gvFrame2VirVirGroupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirVirGroupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2VirVirGroupes.FocusedRowHandle = intHandleHaut
-            gvFrame2VirVirGroupes.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2VirVirGroupes)
         ElseIf blnVirementExistant = True Then 'Sélection du bénéficiaire
             ' Every previously selected row is unselected first, so only the added or updated row
             ' stays selected in a multi-select view.
@@ -327,10 +324,7 @@ Partial Module DataGrid1
             Toolbar1.ToolbarActiverBouton("PREPARER_REMISE", False)
             Exit Sub
         ElseIf gintIdElementSelectionne = -1 Then 'Incident de sélection
-            Dim intHandleHaut As Integer = gvFrame2VirEncours.GetVisibleRowHandle(gvFrame2VirEncours.TopRowIndex)
-            If gvFrame2VirEncours.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirEncours.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2VirEncours.FocusedRowHandle = intHandleHaut
-            gvFrame2VirEncours.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2VirEncours)
         ElseIf blnExiste = True Then 'Sélection de la ligne décochée précédemment
             gvFrame2VirEncours.FocusedRowHandle = gvFrame2VirEncours.GetRowHandle(intLigneDecochee)
             gvFrame2VirEncours.SelectRow(gvFrame2VirEncours.GetRowHandle(intLigneDecochee))

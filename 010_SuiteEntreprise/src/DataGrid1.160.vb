@@ -200,10 +200,7 @@ Partial Friend Module DataGrid1
                 If gintIdElementSelectionne = -1 Then
 
                     ' With no previous selection, the first visible row is focused.
-                    Dim intHandleHaut As Integer = gvFrame2VirHistorique.GetVisibleRowHandle(gvFrame2VirHistorique.TopRowIndex)
-                    If gvFrame2VirHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    gvFrame2VirHistorique.FocusedRowHandle = intHandleHaut
-                    gvFrame2VirHistorique.SelectRow(intHandleHaut)
+                    DataGridSelectionnerPremiereLigneVisible(gvFrame2VirHistorique)
 
                 ElseIf blnCorrespondanceTrouvee Then
 
@@ -394,10 +391,7 @@ Partial Friend Module DataGrid1
                 'Permet de pointer le curseur sur le premier element de la grille
                 If gintIdElementSelectionne = -1 Then
 
-                    Dim intHandleHaut As Integer = gvFrame2VirEuroEnAttente.GetVisibleRowHandle(gvFrame2VirEuroEnAttente.TopRowIndex)
-                    If gvFrame2VirEuroEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirEuroEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    gvFrame2VirEuroEnAttente.FocusedRowHandle = intHandleHaut
-                    gvFrame2VirEuroEnAttente.SelectRow(intHandleHaut)
+                    DataGridSelectionnerPremiereLigneVisible(gvFrame2VirEuroEnAttente)
 
                 ElseIf blnCorrespondanceTrouvee Then
 

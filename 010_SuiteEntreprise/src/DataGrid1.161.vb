@@ -159,10 +159,7 @@ Module DataGrid1
 
         ' -1 means nothing was selected before, so the top row gets the focus.
         If (General.gintIdElementSelectionne = -1) Then
-            Dim intHandleHaut As Integer = gvFrame2VirEuroBeneficiaires.GetVisibleRowHandle(gvFrame2VirEuroBeneficiaires.TopRowIndex)
-            If gvFrame2VirEuroBeneficiaires.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirEuroBeneficiaires.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2VirEuroBeneficiaires.FocusedRowHandle = intHandleHaut
-            gvFrame2VirEuroBeneficiaires.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2VirEuroBeneficiaires)
         Else
             ' If the previous ID is no longer in the grid, the focus is left where the grid put
             ' it.
@@ -308,10 +305,7 @@ Module DataGrid1
 
 
         If General.gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2VirEuroGroupeDeBenef.GetVisibleRowHandle(gvFrame2VirEuroGroupeDeBenef.TopRowIndex)
-            If gvFrame2VirEuroGroupeDeBenef.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirEuroGroupeDeBenef.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2VirEuroGroupeDeBenef.FocusedRowHandle = intHandleHaut
-            gvFrame2VirEuroGroupeDeBenef.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2VirEuroGroupeDeBenef)
         Else
             If blnChargementGridReussi Then
                 gvFrame2VirEuroGroupeDeBenef.FocusedRowHandle = gvFrame2VirEuroGroupeDeBenef.GetRowHandle(intCptLignesGrilleModifiee)
@@ -432,10 +426,7 @@ Module DataGrid1
             End If
 
             If General.gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2VirEuroBanques.GetVisibleRowHandle(gvFrame2VirEuroBanques.TopRowIndex)
-                If gvFrame2VirEuroBanques.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirEuroBanques.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2VirEuroBanques.FocusedRowHandle = intHandleHaut
-                gvFrame2VirEuroBanques.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2VirEuroBanques)
             Else
                 If blnChargementGridReussi Then
                     gvFrame2VirEuroBanques.FocusedRowHandle = gvFrame2VirEuroBanques.GetRowHandle(intCptLignesGrilleModifiee)

@@ -123,10 +123,7 @@ Partial Module DataGrid1
             'Positionnement sur le dernier enregistrement grille sur le premier de la grille
 
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2VirEuroVirGroupes.GetVisibleRowHandle(gvFrame2VirEuroVirGroupes.TopRowIndex)
-                If gvFrame2VirEuroVirGroupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirEuroVirGroupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2VirEuroVirGroupes.FocusedRowHandle = intHandleHaut
-                gvFrame2VirEuroVirGroupes.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2VirEuroVirGroupes)
             Else
                 If blnIdElementSelectionneTrouve = True Then
                     gvFrame2VirEuroVirGroupes.FocusedRowHandle = gvFrame2VirEuroVirGroupes.GetRowHandle(longIndexDansDataGrid)
@@ -222,10 +219,7 @@ Partial Module DataGrid1
         Else
             'Positionnement sur le dernier enregistrement grille sur le premier de la grille
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2VirEuroEncours.GetVisibleRowHandle(gvFrame2VirEuroEncours.TopRowIndex)
-                If gvFrame2VirEuroEncours.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirEuroEncours.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2VirEuroEncours.FocusedRowHandle = intHandleHaut
-                gvFrame2VirEuroEncours.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2VirEuroEncours)
             Else
                 If blnIdElementSelectionneTrouve = True Then
                     gvFrame2VirEuroEncours.FocusedRowHandle = gvFrame2VirEuroEncours.GetRowHandle(longIndexDansDataGrid)
@@ -353,10 +347,7 @@ Partial Module DataGrid1
             'Positionnement sur le dernier enregistrement grille sur le premier de la grille
 
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2VirEuroHistorique.GetVisibleRowHandle(gvFrame2VirEuroHistorique.TopRowIndex)
-                If gvFrame2VirEuroHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirEuroHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2VirEuroHistorique.FocusedRowHandle = intHandleHaut
-                gvFrame2VirEuroHistorique.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2VirEuroHistorique)
             Else
                 If blnIdElementSelectionneTrouve = True Then
                     gvFrame2VirEuroHistorique.FocusedRowHandle = gvFrame2VirEuroHistorique.GetRowHandle(longIndexDansDataGrid)

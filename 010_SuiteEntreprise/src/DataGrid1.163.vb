@@ -273,10 +273,7 @@ Partial Module DataGrid1
 
         'Sélectionner la 1 ere ligne de la grille
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2VirIntEnAttente.GetVisibleRowHandle(gvFrame2VirIntEnAttente.TopRowIndex)
-            If gvFrame2VirIntEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirIntEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2VirIntEnAttente.FocusedRowHandle = intHandleHaut
-            gvFrame2VirIntEnAttente.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2VirIntEnAttente)
         Else
             'Sélection de la ligne par rapport à l'Id
             If blnRecupererIndexAPartirIdSelectionne Then

@@ -173,10 +173,7 @@ Partial Module DataGrid1
         'On va selectionner la ligne
         If gintIdElementSelectionne = -1 Then
             ' With no previous selection, the focus goes to the top row.
-            Dim intHandleHaut As Integer = gvFrame2VirIntBeneficiaires.GetVisibleRowHandle(gvFrame2VirIntBeneficiaires.TopRowIndex)
-            If gvFrame2VirIntBeneficiaires.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirIntBeneficiaires.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2VirIntBeneficiaires.FocusedRowHandle = intHandleHaut
-            gvFrame2VirIntBeneficiaires.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2VirIntBeneficiaires)
         Else
             ' If the previous ID is no longer listed, the focus is left where it is. The line
             ' below then adopts whatever row has the focus.
@@ -335,10 +332,7 @@ Partial Module DataGrid1
 
         'RETOUR EN HAUT DU DATAGRID
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2VirIntGroupeDeBenef.GetVisibleRowHandle(gvFrame2VirIntGroupeDeBenef.TopRowIndex)
-            If gvFrame2VirIntGroupeDeBenef.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirIntGroupeDeBenef.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2VirIntGroupeDeBenef.FocusedRowHandle = intHandleHaut
-            gvFrame2VirIntGroupeDeBenef.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2VirIntGroupeDeBenef)
         Else
             If blnIdElementSelectionneTrouve = True Then
                 gvFrame2VirIntGroupeDeBenef.FocusedRowHandle = gvFrame2VirIntGroupeDeBenef.GetRowHandle(lIndexLigneSelectionneTrouve)
@@ -456,10 +450,7 @@ Partial Module DataGrid1
 
         'On va selectionner la ligne
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2VirIntBanques.GetVisibleRowHandle(gvFrame2VirIntBanques.TopRowIndex)
-            If gvFrame2VirIntBanques.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirIntBanques.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2VirIntBanques.FocusedRowHandle = intHandleHaut
-            gvFrame2VirIntBanques.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2VirIntBanques)
         Else
             If blnIdElementSelectionneTrouve = True Then
                 gvFrame2VirIntBanques.FocusedRowHandle = gvFrame2VirIntBanques.GetRowHandle(lIndexLigneSelectionneTrouve)

@@ -127,12 +127,8 @@ Partial Module DataGrid1
             ' Le focus ne peut se faire que s'il y a un enregistrement au moins.
             If gintIdElementSelectionne = -1 Then
                 ' On cible le premier enregistrement
-                Dim intHandleHaut As Integer = gvFrame2VirIntPaysDevises.GetVisibleRowHandle(gvFrame2VirIntPaysDevises.TopRowIndex)
-                If gvFrame2VirIntPaysDevises.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirIntPaysDevises.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2VirIntPaysDevises.FocusedRowHandle = intHandleHaut
-
                 ' On sélectionne ligne par ligne chaque ligne
-                gvFrame2VirIntPaysDevises.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2VirIntPaysDevises)
             ElseIf blnIdDemandeTrouve Then
                 ' On cible la ligne
                 gvFrame2VirIntPaysDevises.FocusedRowHandle = gvFrame2VirIntPaysDevises.GetRowHandle(intIndexLignePaysDevise)
@@ -406,11 +402,8 @@ Partial Module DataGrid1
             ' Le focus ne peut se faire que s'il y a un enregistrement au moins.
             If gintIdElementSelectionne = -1 Then
                 ' On cible le premier enregistrement
-                Dim intHandleHaut As Integer = gvFrame2VirIntVirGroupes.GetVisibleRowHandle(gvFrame2VirIntVirGroupes.TopRowIndex)
-                If gvFrame2VirIntVirGroupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirIntVirGroupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2VirIntVirGroupes.FocusedRowHandle = intHandleHaut
                 ' On sélectionne ligne par ligne chaque ligne
-                gvFrame2VirIntVirGroupes.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2VirIntVirGroupes)
             ElseIf blnIdDemandeTrouve Then
                 ' On cible la ligne
                 gvFrame2VirIntVirGroupes.FocusedRowHandle = gvFrame2VirIntVirGroupes.GetRowHandle(intIndexLigneSelectionne)
@@ -578,11 +571,8 @@ Partial Module DataGrid1
             ' Le focus ne peut se faire que s'il y a un enregistrement au moins.
             If gintIdElementSelectionne = -1 Then
                 ' On cible le premier enregistrement
-                Dim intHandleHaut As Integer = gvFrame2VirIntEncours.GetVisibleRowHandle(gvFrame2VirIntEncours.TopRowIndex)
-                If gvFrame2VirIntEncours.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirIntEncours.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2VirIntEncours.FocusedRowHandle = intHandleHaut
                 ' On sélectionne ligne par ligne chaque ligne
-                gvFrame2VirIntEncours.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2VirIntEncours)
             ElseIf blnIdDemandeTrouve Then
                 ' On cible la ligne
                 gvFrame2VirIntEncours.FocusedRowHandle = gvFrame2VirIntEncours.GetRowHandle(intIndexLigneSelectionne)

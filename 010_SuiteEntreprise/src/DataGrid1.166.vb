@@ -182,10 +182,7 @@ Partial Module DataGrid1
 
         'Sélection de la première remise de la liste.
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2VirIntHistorique.GetVisibleRowHandle(gvFrame2VirIntHistorique.TopRowIndex)
-            If gvFrame2VirIntHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2VirIntHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2VirIntHistorique.FocusedRowHandle = intHandleHaut
-            gvFrame2VirIntHistorique.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2VirIntHistorique)
         ElseIf blnIDGrilleExiste = True Then
             gvFrame2VirIntHistorique.FocusedRowHandle = gvFrame2VirIntHistorique.GetRowHandle(intNumLigne)
             gvFrame2VirIntHistorique.SelectRow(gvFrame2VirIntHistorique.GetRowHandle(intNumLigne))

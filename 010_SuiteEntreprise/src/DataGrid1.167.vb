@@ -287,12 +287,7 @@ Partial Module DataGrid1
             ' On fait cette vérification parce que lorsqu'un annule, gintIdElementSelectioné est passé à -1
             If gintIdElementSelectionne = -1 Then
                 ' After a cancel the stored id is -1, so focus falls back to the top visible row.
-                With gvFrame2MT101EnAttente
-                    Dim intHandleHaut As Integer = .GetVisibleRowHandle(.TopRowIndex)
-                    If .IsGroupRow(intHandleHaut) Then intHandleHaut = .GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    .FocusedRowHandle = intHandleHaut
-                    gvFrame2MT101EnAttente.SelectRow(intHandleHaut)
-                End With
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2MT101EnAttente)
             ElseIf blnFocusedRowHandleSet = True Then
                 With gvFrame2MT101EnAttente
                     .FocusedRowHandle = .GetRowHandle(intNumeroLigneAffichee)

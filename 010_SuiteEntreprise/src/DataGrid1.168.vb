@@ -182,12 +182,9 @@ Partial Module DataGrid1
         ' block then takes the focused row's id.
         If gintIdElementSelectionne = -1 Then
             ' Ce code rajoute le fait de toujours avoir quelque chose de sélectionné 
-            Dim intHandleHaut As Integer = gvFrame2MT101Beneficiaires.GetVisibleRowHandle(gvFrame2MT101Beneficiaires.TopRowIndex)
-            If gvFrame2MT101Beneficiaires.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2MT101Beneficiaires.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2MT101Beneficiaires.FocusedRowHandle = intHandleHaut
             ' TopRowIndex is turned into a row handle, so the first visible row is focused when
             ' nothing was selected.
-            gvFrame2MT101Beneficiaires.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2MT101Beneficiaires)
         Else
             ' Pour la resélection d'un élément en particulier
             If bTrouve Then
@@ -360,10 +357,7 @@ Partial Module DataGrid1
         If gintIdElementSelectionne = -1 Then
             ' Ce code rajoute le fait de toujours avoir quelque chose de sélectionné 
 
-            Dim intHandleHaut As Integer = gvFrame2MT101GroupeDeBenef.GetVisibleRowHandle(gvFrame2MT101GroupeDeBenef.TopRowIndex)
-            If gvFrame2MT101GroupeDeBenef.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2MT101GroupeDeBenef.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2MT101GroupeDeBenef.FocusedRowHandle = intHandleHaut
-            gvFrame2MT101GroupeDeBenef.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2MT101GroupeDeBenef)
         Else
             ' Pour la resélection d'un élément en particulier
             If bTrouve Then
@@ -496,10 +490,7 @@ Partial Module DataGrid1
 
         If gintIdElementSelectionne = -1 Then
             ' Ce code rajoute le fait de toujours avoir quelque chose de sélectionné 
-            Dim intHandleHaut As Integer = gvFrame2MT101Banques.GetVisibleRowHandle(gvFrame2MT101Banques.TopRowIndex)
-            If gvFrame2MT101Banques.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2MT101Banques.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2MT101Banques.FocusedRowHandle = intHandleHaut
-            gvFrame2MT101Banques.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2MT101Banques)
         Else
             ' Pour la resélection d'un élément en particulier
             If bTrouve Then

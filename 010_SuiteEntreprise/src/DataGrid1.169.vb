@@ -96,10 +96,7 @@ Partial Module DataGrid1
 
             ' -1 means nothing was selected before, so the top row of the view takes the focus.
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2MT101PaysDevises.GetVisibleRowHandle(gvFrame2MT101PaysDevises.TopRowIndex)
-                If gvFrame2MT101PaysDevises.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2MT101PaysDevises.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2MT101PaysDevises.FocusedRowHandle = intHandleHaut
-                gvFrame2MT101PaysDevises.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2MT101PaysDevises)
             Else
                 'on selectionne la ligne pour laquelle une modif vient d'etre faite
                 If blnTrouveLigne = True Then
@@ -274,10 +271,7 @@ Partial Module DataGrid1
             DataGridAfficherPanelAucunElements(False, gcFrame2MT101MT101Groupes, "Aucun élément sélectionné.", True)
 
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2MT101MT101Groupes.GetVisibleRowHandle(gvFrame2MT101MT101Groupes.TopRowIndex)
-                If gvFrame2MT101MT101Groupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2MT101MT101Groupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2MT101MT101Groupes.FocusedRowHandle = intHandleHaut
-                gvFrame2MT101MT101Groupes.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2MT101MT101Groupes)
             Else
                 'on selectionne la ligne pour laquelle une modif vient d'etre faite
                 If blnTrouveLigne = True Then
@@ -399,10 +393,7 @@ Partial Module DataGrid1
             DataGridAfficherPanelAucunElements(False, gcFrame2MT101Encours, "Aucun élément sélectionné.", True)
 
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2MT101Encours.GetVisibleRowHandle(gvFrame2MT101Encours.TopRowIndex)
-                If gvFrame2MT101Encours.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2MT101Encours.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2MT101Encours.FocusedRowHandle = intHandleHaut
-                gvFrame2MT101Encours.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2MT101Encours)
             Else
                 'on selectionne la ligne pour laquelle une modif vient d'etre faite
                 If blnTrouveLigne = True Then

@@ -204,10 +204,7 @@ Partial Module DataGrid1
             DataGridAfficherPanelAucunElements(False, gcFrame2MT101Historique, "Aucun élément sélectionné.", True)
 
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2MT101Historique.GetVisibleRowHandle(gvFrame2MT101Historique.TopRowIndex)
-                If gvFrame2MT101Historique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2MT101Historique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2MT101Historique.FocusedRowHandle = intHandleHaut
-                gvFrame2MT101Historique.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2MT101Historique)
             Else
                 gvFrame2MT101Historique.FocusedRowHandle = gvFrame2MT101Historique.GetRowHandle(DernierRowIndex)
                 gvFrame2MT101Historique.SelectRow(gvFrame2MT101Historique.GetRowHandle(DernierRowIndex))
@@ -320,10 +317,7 @@ Partial Module DataGrid1
                 Toolbar1.ToolbarActiverBouton("PREPARER_REMISE", False)
             Else
                 If gintIdElementSelectionne = -1 Then
-                    Dim intHandleHaut As Integer = gvFrame2PrelEnAttente.GetVisibleRowHandle(gvFrame2PrelEnAttente.TopRowIndex)
-                    If gvFrame2PrelEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PrelEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    gvFrame2PrelEnAttente.FocusedRowHandle = intHandleHaut
-                    gvFrame2PrelEnAttente.SelectRow(intHandleHaut)
+                    DataGridSelectionnerPremiereLigneVisible(gvFrame2PrelEnAttente)
                 Else
                     ' If the remembered debit is no longer pending, focus is left where the grid
                     ' puts it, and the next line takes that row's PRE_NUM.
@@ -481,10 +475,7 @@ Partial Module DataGrid1
                 StatusBar.StatusBarChangerTexte(TurboDLL.General.Traduire("Aucun élément sélectionné."), Brushes.Red, Nothing, False, False)
             Else
                 If gintIdElementSelectionne = -1 Then
-                    Dim intHandleHaut As Integer = gvFrame2PrelDestinataires.GetVisibleRowHandle(gvFrame2PrelDestinataires.TopRowIndex)
-                    If gvFrame2PrelDestinataires.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PrelDestinataires.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    gvFrame2PrelDestinataires.FocusedRowHandle = intHandleHaut
-                    gvFrame2PrelDestinataires.SelectRow(intHandleHaut)
+                    DataGridSelectionnerPremiereLigneVisible(gvFrame2PrelDestinataires)
                 Else
                     If booFound = True Then
                         gvFrame2PrelDestinataires.FocusedRowHandle = gvFrame2PrelDestinataires.GetRowHandle(DernierRowIndex)

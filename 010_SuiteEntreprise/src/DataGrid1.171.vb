@@ -130,10 +130,7 @@ Partial Module DataGrid1
 
         ' -1 means nothing was selected before, so the top row gets the focus.
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2PreGroupesDeDest.GetVisibleRowHandle(gvFrame2PreGroupesDeDest.TopRowIndex)
-            If gvFrame2PreGroupesDeDest.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PreGroupesDeDest.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2PreGroupesDeDest.FocusedRowHandle = intHandleHaut
-            gvFrame2PreGroupesDeDest.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2PreGroupesDeDest)
         ElseIf SelectionArepositionner Then
             ' GetRowHandle maps the data source index to the view's row handle.
             gvFrame2PreGroupesDeDest.FocusedRowHandle = gvFrame2PreGroupesDeDest.GetRowHandle(r)
@@ -445,10 +442,7 @@ Partial Module DataGrid1
         End If
 
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2PrelGenerationAuto.GetVisibleRowHandle(gvFrame2PrelGenerationAuto.TopRowIndex)
-            If gvFrame2PrelGenerationAuto.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PrelGenerationAuto.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2PrelGenerationAuto.FocusedRowHandle = intHandleHaut
-            gvFrame2PrelGenerationAuto.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2PrelGenerationAuto)
         ElseIf SelectionArepositionner Then
             gvFrame2PrelGenerationAuto.FocusedRowHandle = gvFrame2PrelGenerationAuto.GetRowHandle(j)
             gvFrame2PrelGenerationAuto.SelectRow(gvFrame2PrelGenerationAuto.GetRowHandle(j))

@@ -119,10 +119,7 @@ Partial Module DataGrid1
             Else
                 ' -1 means no previous selection; the first visible row is focused and selected.
                 If gintIdElementSelectionne = -1 Then
-                    Dim intHandleHaut As Integer = gvFrame2PrelPrelGroupes.GetVisibleRowHandle(gvFrame2PrelPrelGroupes.TopRowIndex)
-                    If gvFrame2PrelPrelGroupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PrelPrelGroupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    gvFrame2PrelPrelGroupes.FocusedRowHandle = intHandleHaut
-                    gvFrame2PrelPrelGroupes.SelectRow(intHandleHaut)
+                    DataGridSelectionnerPremiereLigneVisible(gvFrame2PrelPrelGroupes)
                 Else
                     ' If the previous id is not found, focus stays where the grid left it.
                     If blnSelectionner Then
@@ -224,10 +221,7 @@ Partial Module DataGrid1
                 StatusBarChangerTexte(TurboDLL.General.Traduire("Aucun élément sélectionné."), Brushes.Red)
             Else
                 If gintIdElementSelectionne = -1 Then
-                    Dim intHandleHaut As Integer = gvFrame2PrelEncours.GetVisibleRowHandle(gvFrame2PrelEncours.TopRowIndex)
-                    If gvFrame2PrelEncours.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PrelEncours.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    gvFrame2PrelEncours.FocusedRowHandle = intHandleHaut
-                    gvFrame2PrelEncours.SelectRow(intHandleHaut)
+                    DataGridSelectionnerPremiereLigneVisible(gvFrame2PrelEncours)
 
                 Else
                     If blnSelectionner Then
@@ -359,10 +353,7 @@ Partial Module DataGrid1
                 StatusBarChangerTexte(TurboDLL.General.Traduire("Aucun élément sélectionné."), Brushes.Red)
             Else
                 If gintIdElementSelectionne = -1 Then
-                    Dim intHandleHaut As Integer = gvFrame2PrelHistorique.GetVisibleRowHandle(gvFrame2PrelHistorique.TopRowIndex)
-                    If gvFrame2PrelHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2PrelHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    gvFrame2PrelHistorique.FocusedRowHandle = intHandleHaut
-                    gvFrame2PrelHistorique.SelectRow(intHandleHaut)
+                    DataGridSelectionnerPremiereLigneVisible(gvFrame2PrelHistorique)
 
                 Else
                     If blnSelectionner Then

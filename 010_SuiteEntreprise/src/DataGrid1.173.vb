@@ -144,10 +144,7 @@ Partial Module DataGrid1
         ' not found, focus is left where the grid puts it.
         If gintIdElementSelectionne = -1 Then
 
-            Dim intHandleHaut As Integer = gvFrame2SCTEnAttente.GetVisibleRowHandle(gvFrame2SCTEnAttente.TopRowIndex)
-            If gvFrame2SCTEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SCTEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SCTEnAttente.FocusedRowHandle = intHandleHaut
-            gvFrame2SCTEnAttente.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SCTEnAttente)
         Else
 
             If bln = True Then
@@ -382,10 +379,7 @@ Partial Module DataGrid1
 
         If gintIdElementSelectionne = -1 Then
 
-            Dim intHandleHaut As Integer = gvFrame2SCTBeneficiaires.GetVisibleRowHandle(gvFrame2SCTBeneficiaires.TopRowIndex)
-            If gvFrame2SCTBeneficiaires.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SCTBeneficiaires.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SCTBeneficiaires.FocusedRowHandle = intHandleHaut
-            gvFrame2SCTBeneficiaires.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SCTBeneficiaires)
         Else
 
             If bln = True Then

@@ -111,10 +111,7 @@ Partial Module DataGrid1
                 ' -1 means nothing was selected, so focus goes to the top row. A previous ID that
                 ' is no longer present leaves focus wherever the grid puts it.
                 If gintIdElementSelectionne = -1 Then
-                    Dim intHandleHaut As Integer = gvFrame2SCTGroupeDeBenef.GetVisibleRowHandle(gvFrame2SCTGroupeDeBenef.TopRowIndex)
-                    If gvFrame2SCTGroupeDeBenef.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SCTGroupeDeBenef.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    gvFrame2SCTGroupeDeBenef.FocusedRowHandle = intHandleHaut
-                    gvFrame2SCTGroupeDeBenef.SelectRow(intHandleHaut)
+                    DataGridSelectionnerPremiereLigneVisible(gvFrame2SCTGroupeDeBenef)
                 Else
                     If blnElementTrouve Then
                         gvFrame2SCTGroupeDeBenef.FocusedRowHandle = gvFrame2SCTGroupeDeBenef.GetRowHandle(indexLigneSelectionnee)
@@ -221,10 +218,7 @@ Partial Module DataGrid1
                 Exit Sub
             Else
                 If gintIdElementSelectionne = -1 Then
-                    Dim intHandleHaut As Integer = gvFrame2SCTBanques.GetVisibleRowHandle(gvFrame2SCTBanques.TopRowIndex)
-                    If gvFrame2SCTBanques.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SCTBanques.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    gvFrame2SCTBanques.FocusedRowHandle = intHandleHaut
-                    gvFrame2SCTBanques.SelectRow(intHandleHaut)
+                    DataGridSelectionnerPremiereLigneVisible(gvFrame2SCTBanques)
                 Else
                     If blnElementTrouve Then
                         gvFrame2SCTBanques.FocusedRowHandle = gvFrame2SCTBanques.GetRowHandle(indexLigneSelectionnee)
@@ -358,10 +352,7 @@ Partial Module DataGrid1
                 Exit Sub
             Else
                 If gintIdElementSelectionne = -1 Then
-                    Dim intHandleHaut As Integer = gvFrame2SCTGroupes.GetVisibleRowHandle(gvFrame2SCTGroupes.TopRowIndex)
-                    If gvFrame2SCTGroupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SCTGroupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    gvFrame2SCTGroupes.FocusedRowHandle = intHandleHaut
-                    gvFrame2SCTGroupes.SelectRow(intHandleHaut)
+                    DataGridSelectionnerPremiereLigneVisible(gvFrame2SCTGroupes)
                 Else
                     If blnElementTrouve Then
                         gvFrame2SCTGroupes.FocusedRowHandle = gvFrame2SCTGroupes.GetRowHandle(indexLigneSelectionnee)

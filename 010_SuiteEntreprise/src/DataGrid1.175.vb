@@ -175,10 +175,7 @@ Partial Module DataGrid1
         If gintIdElementSelectionne = -1 Then
 
             'Charger la grille avec la premiere ligne sélectionner
-            Dim intHandleHaut As Integer = gvFrame2SCTEncours.GetVisibleRowHandle(gvFrame2SCTEncours.TopRowIndex)
-            If gvFrame2SCTEncours.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SCTEncours.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SCTEncours.FocusedRowHandle = intHandleHaut
-            gvFrame2SCTEncours.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SCTEncours)
 
         ElseIf blnPositionFocusOK Then
 
@@ -417,10 +414,7 @@ Partial Module DataGrid1
             'sélectionner la ligne 
 
             'Charger la grille avec la premiere ligne sélectionner
-            Dim intHandleHaut As Integer = gvFrame2SCTHistorique.GetVisibleRowHandle(gvFrame2SCTHistorique.TopRowIndex)
-            If gvFrame2SCTHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SCTHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SCTHistorique.FocusedRowHandle = intHandleHaut
-            gvFrame2SCTHistorique.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SCTHistorique)
 
         ElseIf blnPositionFocusOK Then
 
@@ -619,10 +613,7 @@ Partial Module DataGrid1
         'sélectionner la ligne 
         If gintIdElementSelectionne = -1 Then    'pas de sélection
             'Charger la grille avec la premiere ligne sélectionner
-            Dim intHandleHaut As Integer = gvFrame2SMREnAttente.GetVisibleRowHandle(gvFrame2SMREnAttente.TopRowIndex)
-            If gvFrame2SMREnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMREnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SMREnAttente.FocusedRowHandle = intHandleHaut
-            gvFrame2SMREnAttente.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SMREnAttente)
         ElseIf blnPositionFocusOK Then
             'Charger la grille avec l'élément précédemment sélectionner
             gvFrame2SMREnAttente.FocusedRowHandle = gvFrame2SMREnAttente.GetRowHandle(intPositionFocus)

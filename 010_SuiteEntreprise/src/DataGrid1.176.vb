@@ -215,10 +215,7 @@ Partial Module DataGrid1
                 Exit Sub
             ElseIf gintIdElementSelectionne = -1 Then
                 ' With no previous selection, the top row is focused.
-                Dim intHandleHaut As Integer = gvFrame2SMRDestinataires.GetVisibleRowHandle(gvFrame2SMRDestinataires.TopRowIndex)
-                If gvFrame2SMRDestinataires.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMRDestinataires.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2SMRDestinataires.FocusedRowHandle = intHandleHaut
-                gvFrame2SMRDestinataires.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2SMRDestinataires)
             ElseIf blnGrcCalculerLeSelectionnerLaLigne = True Then
                 'Selectionner le curseur sur la ligne demandée
                 gvFrame2SMRDestinataires.FocusedRowHandle = gvFrame2SMRDestinataires.GetRowHandle(intIndexLigneCurseur)
@@ -361,10 +358,7 @@ Partial Module DataGrid1
                 StatusBar.StatusBarChangerTexte(Traduire("Aucun élément sélectionné."), Brushes.Red, Nothing, False, False)
                 Exit Sub
             ElseIf gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2SMRGroupeDeDest.GetVisibleRowHandle(gvFrame2SMRGroupeDeDest.TopRowIndex)
-                If gvFrame2SMRGroupeDeDest.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMRGroupeDeDest.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2SMRGroupeDeDest.FocusedRowHandle = intHandleHaut
-                gvFrame2SMRGroupeDeDest.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2SMRGroupeDeDest)
             ElseIf blnGrcCalculerLeSelectionnerLaLigne = True Then
                 'Selectionner le curseur sur la ligne demandée
                 gvFrame2SMRGroupeDeDest.FocusedRowHandle = gvFrame2SMRGroupeDeDest.GetRowHandle(intIndexLigneCurseur)

@@ -328,10 +328,7 @@ Partial Module DataGrid1
 
             ' With no previous selection the top row gets the focus.
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2SMRGeneAuto.GetVisibleRowHandle(gvFrame2SMRGeneAuto.TopRowIndex)
-                If gvFrame2SMRGeneAuto.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMRGeneAuto.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2SMRGeneAuto.FocusedRowHandle = intHandleHaut
-                gvFrame2SMRGeneAuto.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2SMRGeneAuto)
             Else
                 If blnLigneSelectionnee Then
                     gvFrame2SMRGeneAuto.FocusedRowHandle = gvFrame2SMRGeneAuto.GetRowHandle(lngNumLigneSelectionnee)
@@ -480,10 +477,7 @@ Partial Module DataGrid1
                 Exit Sub
             Else
                 If gintIdElementSelectionne = -1 Then
-                    Dim intHandleHaut As Integer = gvFrame2SMRGroupes.GetVisibleRowHandle(gvFrame2SMRGroupes.TopRowIndex)
-                    If gvFrame2SMRGroupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMRGroupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    gvFrame2SMRGroupes.FocusedRowHandle = intHandleHaut
-                    gvFrame2SMRGroupes.SelectRow(intHandleHaut)
+                    DataGridSelectionnerPremiereLigneVisible(gvFrame2SMRGroupes)
                 Else
                     If blnLigneSelectionnee Then
                         gvFrame2SMRGroupes.FocusedRowHandle = gvFrame2SMRGroupes.GetRowHandle(lngNumLigneSelectionnee)

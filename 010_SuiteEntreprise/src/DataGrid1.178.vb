@@ -113,10 +113,7 @@ Partial Module DataGrid1
 
         '-- Sélectionner la 1er ligne du GridView par défaut
         If SuiteEntreprise.General.gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2SMREncours.GetVisibleRowHandle(gvFrame2SMREncours.TopRowIndex)
-            If gvFrame2SMREncours.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMREncours.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SMREncours.FocusedRowHandle = intHandleHaut
-            gvFrame2SMREncours.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SMREncours)
 
         ElseIf blnTrouveElement = True Then
             '-- Sélectionné le enregistrement correspondant à l'identifiant à sélectionner s'il existe 
@@ -313,10 +310,7 @@ Partial Module DataGrid1
 
         '-- Sélectionner la 1er ligne du GridView par défaut
         If General.gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2SMRHistorique.GetVisibleRowHandle(gvFrame2SMRHistorique.TopRowIndex)
-            If gvFrame2SMRHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMRHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SMRHistorique.FocusedRowHandle = intHandleHaut
-            gvFrame2SMRHistorique.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SMRHistorique)
 
         ElseIf blnTrouveElement = True Then
             '-- Sélectionné le enregistrement correspondant à l'identifiant à sélectionner s'il existe 

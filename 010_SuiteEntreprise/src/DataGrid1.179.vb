@@ -240,10 +240,7 @@ Partial Module DataGrid1
 
         'Gestion du focus sur la premiere ligne ou sur la ligne selectionnée 
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2SMR_SuiviFlux.GetVisibleRowHandle(gvFrame2SMR_SuiviFlux.TopRowIndex)
-            If gvFrame2SMR_SuiviFlux.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMR_SuiviFlux.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SMR_SuiviFlux.FocusedRowHandle = intHandleHaut
-            gvFrame2SMR_SuiviFlux.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SMR_SuiviFlux)
         Else
             If blnTrouve = True Then
                 ' If the remembered ID was not found, focus is left where it was and the selection
@@ -476,10 +473,7 @@ Partial Module DataGrid1
         End If
 
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2SMRInfoCompl.GetVisibleRowHandle(gvFrame2SMRInfoCompl.TopRowIndex)
-            If gvFrame2SMRInfoCompl.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SMRInfoCompl.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SMRInfoCompl.FocusedRowHandle = intHandleHaut
-            gvFrame2SMRInfoCompl.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SMRInfoCompl)
         Else
             If blnTrouve = True Then
                 gvFrame2SMRInfoCompl.FocusedRowHandle = gvFrame2SMRInfoCompl.GetRowHandle(currentRow)

@@ -107,10 +107,7 @@ Partial Module DataGrid1
 
             If General.gintIdElementSelectionne = -1 Then
                 ' With no previous selection, the top row is focused.
-                Dim intHandleHaut As Integer = gvFrame2SDDEnAttente.GetVisibleRowHandle(gvFrame2SDDEnAttente.TopRowIndex)
-                If gvFrame2SDDEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2SDDEnAttente.FocusedRowHandle = intHandleHaut
-                gvFrame2SDDEnAttente.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2SDDEnAttente)
             Else
                 ' If the previous DD_NUM is no longer present, the focus stays where the view left
                 ' it. The next step then stores the id of that row as the selection.
@@ -345,10 +342,7 @@ Partial Module DataGrid1
             DataGridAfficherPanelAucunElements(False, gcFrame2SDDDestinataires, "Aucun élément sélectionné.")
 
             If General.gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2SDDDestinataires.GetVisibleRowHandle(gvFrame2SDDDestinataires.TopRowIndex)
-                If gvFrame2SDDDestinataires.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDDestinataires.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2SDDDestinataires.FocusedRowHandle = intHandleHaut
-                gvFrame2SDDDestinataires.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2SDDDestinataires)
             Else
                 If trouve = True Then
                     gvFrame2SDDDestinataires.FocusedRowHandle = gvFrame2SDDDestinataires.GetRowHandle(i2)

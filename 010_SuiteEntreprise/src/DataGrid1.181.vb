@@ -146,10 +146,7 @@ Partial Module DataGrid1
         'Si aucun element à été sélectionné.
         If gintIdElementSelectionne = -1 Then
 
-            Dim intHandleHaut As Integer = gvFrame2SDDGroupeDeDest.GetVisibleRowHandle(gvFrame2SDDGroupeDeDest.TopRowIndex)
-            If gvFrame2SDDGroupeDeDest.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDGroupeDeDest.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SDDGroupeDeDest.FocusedRowHandle = intHandleHaut
-            gvFrame2SDDGroupeDeDest.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SDDGroupeDeDest)
 
             'Sinon, un élément à été selectionné au préalable, on essai de le retrouver pour le resélectionner.
         Else

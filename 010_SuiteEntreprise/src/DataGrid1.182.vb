@@ -408,10 +408,7 @@ Partial Module DataGrid1
             DataGridAfficherPanelAucunElements(False, gcFrame2SDDGeneAuto, "Aucun élément sélectionné.", True)
 
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2SDDgeneauto.GetVisibleRowHandle(gvFrame2SDDgeneauto.TopRowIndex)
-                If gvFrame2SDDgeneauto.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDgeneauto.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2SDDgeneauto.FocusedRowHandle = intHandleHaut
-                gvFrame2SDDgeneauto.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2SDDgeneauto)
             Else
                 If blnSelectionTrouvee Then
                     gvFrame2SDDgeneauto.FocusedRowHandle = gvFrame2SDDgeneauto.GetRowHandle(lSelectionProchainRepere)
@@ -531,10 +528,7 @@ Partial Module DataGrid1
 
         If gintIdElementSelectionne = -1 Then
             'Sélectionne la première ligne du grid. (FocusedRowhandle et SelectRow(0)
-            Dim intHandleHaut As Integer = gvFrame2SDDBanques.GetVisibleRowHandle(gvFrame2SDDBanques.TopRowIndex)
-            If gvFrame2SDDBanques.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDBanques.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SDDBanques.FocusedRowHandle = intHandleHaut
-            gvFrame2SDDBanques.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SDDBanques)
         Else
             'Si l'ID doit être sélectionnée, et qu'il existe dans le grid.
             If blnSelectionTrouvee Then

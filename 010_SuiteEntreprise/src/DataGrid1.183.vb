@@ -168,10 +168,7 @@ Partial Module DataGrid1
         ' found, the focus is left as the grid has it.
         If gintIdElementSelectionne = -1 Then
 
-            Dim intHandleHaut As Integer = gvFrame2SDDGroupes.GetVisibleRowHandle(gvFrame2SDDGroupes.TopRowIndex)
-            If gvFrame2SDDGroupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDGroupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SDDGroupes.FocusedRowHandle = intHandleHaut
-            gvFrame2SDDGroupes.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SDDGroupes)
 
         ElseIf blnSelect Then
             gvFrame2SDDGroupes.FocusedRowHandle = gvFrame2SDDGroupes.GetRowHandle(intIndexLigne)
@@ -260,10 +257,7 @@ Partial Module DataGrid1
 
         If gintIdElementSelectionne = -1 Then
 
-            Dim intHandleHaut As Integer = gvFrame2SDDEncours.GetVisibleRowHandle(gvFrame2SDDEncours.TopRowIndex)
-            If gvFrame2SDDEncours.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDEncours.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SDDEncours.FocusedRowHandle = intHandleHaut
-            gvFrame2SDDEncours.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SDDEncours)
 
         ElseIf blnSelect Then
             gvFrame2SDDEncours.FocusedRowHandle = gvFrame2SDDEncours.GetRowHandle(intIndexLigne)
@@ -400,10 +394,7 @@ Partial Module DataGrid1
 
         If gintIdElementSelectionne = -1 Then
 
-            Dim intHandleHaut As Integer = gvFrame2SDDHistorique.GetVisibleRowHandle(gvFrame2SDDHistorique.TopRowIndex)
-            If gvFrame2SDDHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SDDHistorique.FocusedRowHandle = intHandleHaut
-            gvFrame2SDDHistorique.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SDDHistorique)
 
         ElseIf blnSelect Then
             gvFrame2SDDHistorique.FocusedRowHandle = gvFrame2SDDHistorique.GetRowHandle(intIndexLigne)

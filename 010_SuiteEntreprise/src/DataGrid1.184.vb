@@ -179,10 +179,8 @@ Partial Module DataGrid1
                 ' -1 means nothing was selected before, so the top visible row is taken. If the
                 ' earlier id is no longer present, the focus stays where the grid left it.
                 If gintIdElementSelectionne = -1 Then
-                    Dim intHandleHaut As Integer = gvFrame2SDDGestionDesMandats.GetVisibleRowHandle(gvFrame2SDDGestionDesMandats.TopRowIndex)
-                    If gvFrame2SDDGestionDesMandats.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDDGestionDesMandats.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    gvFrame2SDDGestionDesMandats.FocusedRowHandle = intHandleHaut ' Positionner l'element sélectionné dans la gestion de ligne courante
-                    gvFrame2SDDGestionDesMandats.SelectRow(intHandleHaut) 'Sélectionner une ligne pour afficher ses détails
+                    DataGridSelectionnerPremiereLigneVisible(gvFrame2SDDGestionDesMandats) ' Positionner l'element sélectionné dans la gestion de ligne courante
+                    'Sélectionner une ligne pour afficher ses détails
                 ElseIf blnElementTrouve Then
                     gvFrame2SDDGestionDesMandats.FocusedRowHandle = gvFrame2SDDGestionDesMandats.GetRowHandle(lngIndiceLigneSelectionnee)  ' Positionner l'element sélectionné dans la gestion de ligne courante
                     gvFrame2SDDGestionDesMandats.SelectRow(gvFrame2SDDGestionDesMandats.GetRowHandle(lngIndiceLigneSelectionnee)) 'Sélectionner une ligne pour afficher ses détails
@@ -301,10 +299,8 @@ Partial Module DataGrid1
             Call DataGridAfficherPanelAucunElements(False, gcFrame2SDD_B2BEnAttente, "Aucun élément sélectionné.", True)
 
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2SDD_B2BEnAttente.GetVisibleRowHandle(gvFrame2SDD_B2BEnAttente.TopRowIndex)
-                If gvFrame2SDD_B2BEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDD_B2BEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2SDD_B2BEnAttente.FocusedRowHandle = intHandleHaut ' Positionner l'element sélectionné dans la gestion de ligne courante
-                gvFrame2SDD_B2BEnAttente.SelectRow(intHandleHaut) 'Sélectionner une ligne pour afficher ses détails
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2SDD_B2BEnAttente) ' Positionner l'element sélectionné dans la gestion de ligne courante
+                'Sélectionner une ligne pour afficher ses détails
             ElseIf blnElementTrouve Then
                 gvFrame2SDD_B2BEnAttente.FocusedRowHandle = gvFrame2SDD_B2BEnAttente.GetRowHandle(lngIndiceLigneSelectionnee)  ' Positionner l'element sélectionné dans la gestion de ligne courante
                 gvFrame2SDD_B2BEnAttente.SelectRow(gvFrame2SDD_B2BEnAttente.GetRowHandle(lngIndiceLigneSelectionnee)) 'Sélectionner une ligne pour afficher ses détails

@@ -335,10 +335,7 @@ Partial Module DataGrid1
             Call DataGridAfficherPanelAucunElements(False, gcFrame2SDD_B2BDestinataires, "Aucun élément sélectionné.", True)
             'Affichage de l'élément en cours
             If General.gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2SDD_B2BDestinataires.GetVisibleRowHandle(gvFrame2SDD_B2BDestinataires.TopRowIndex)
-                If gvFrame2SDD_B2BDestinataires.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDD_B2BDestinataires.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2SDD_B2BDestinataires.FocusedRowHandle = intHandleHaut
-                gvFrame2SDD_B2BDestinataires.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2SDD_B2BDestinataires)
             ElseIf blnElementSelectionneTrouve Then
                 ' GetRowHandle turns the data-source index taken from IndexOf into a view handle
                 ' before focusing.
@@ -513,10 +510,7 @@ Partial Module DataGrid1
             ' A -1 selection focuses the top row. Otherwise the remembered row is refocused only
             ' if it was found during the fill.
             If General.gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2SDD_B2BGroupeDeDest.GetVisibleRowHandle(gvFrame2SDD_B2BGroupeDeDest.TopRowIndex)
-                If gvFrame2SDD_B2BGroupeDeDest.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDD_B2BGroupeDeDest.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2SDD_B2BGroupeDeDest.FocusedRowHandle = intHandleHaut
-                gvFrame2SDD_B2BGroupeDeDest.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2SDD_B2BGroupeDeDest)
             ElseIf blnElementSelectionneTrouve Then
                 gvFrame2SDD_B2BGroupeDeDest.FocusedRowHandle = gvFrame2SDD_B2BGroupeDeDest.GetRowHandle(intIndexSelectionne)
                 gvFrame2SDD_B2BGroupeDeDest.SelectRow(gvFrame2SDD_B2BGroupeDeDest.GetRowHandle(intIndexSelectionne))

@@ -422,10 +422,7 @@ Partial Module DataGrid1
 
         ''
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2SDD_B2BGeneAuto.GetVisibleRowHandle(gvFrame2SDD_B2BGeneAuto.TopRowIndex)
-            If gvFrame2SDD_B2BGeneAuto.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDD_B2BGeneAuto.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SDD_B2BGeneAuto.FocusedRowHandle = intHandleHaut
-            gvFrame2SDD_B2BGeneAuto.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SDD_B2BGeneAuto)
         Else
             If dobSelectedRow Then
                 ' GetRowHandle maps the data source index to a grid handle, so the grid's sort
@@ -554,10 +551,7 @@ Partial Module DataGrid1
 
         ''
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2SDD_B2BBanques.GetVisibleRowHandle(gvFrame2SDD_B2BBanques.TopRowIndex)
-            If gvFrame2SDD_B2BBanques.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDD_B2BBanques.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SDD_B2BBanques.FocusedRowHandle = intHandleHaut
-            gvFrame2SDD_B2BBanques.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SDD_B2BBanques)
         Else
             If boolFind = True Then
                 gvFrame2SDD_B2BBanques.FocusedRowHandle = gvFrame2SDD_B2BBanques.GetRowHandle(intRowSelected)

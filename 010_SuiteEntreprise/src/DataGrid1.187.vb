@@ -142,10 +142,7 @@ Partial Module DataGrid1
         Else
             DataGridAfficherPanelAucunElements(False, gcFrame2SDD_B2BGroupes, "Aucun élément sélectionné.", True)
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2SDD_B2BGroupes.GetVisibleRowHandle(gvFrame2SDD_B2BGroupes.TopRowIndex)
-                If gvFrame2SDD_B2BGroupes.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDD_B2BGroupes.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2SDD_B2BGroupes.FocusedRowHandle = intHandleHaut
-                gvFrame2SDD_B2BGroupes.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2SDD_B2BGroupes)
             Else
                 ' If the remembered row is no longer present, focus stays wherever the grid has
                 ' it. The next line then stores that row's number as the selection.
@@ -242,10 +239,7 @@ Partial Module DataGrid1
             DataGridAfficherPanelAucunElements(False, gcFrame2SDD_B2BEncours, "Aucun élément sélectionné.", True)
 
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2SDD_B2BEncours.GetVisibleRowHandle(gvFrame2SDD_B2BEncours.TopRowIndex)
-                If gvFrame2SDD_B2BEncours.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDD_B2BEncours.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2SDD_B2BEncours.FocusedRowHandle = intHandleHaut
-                gvFrame2SDD_B2BEncours.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2SDD_B2BEncours)
             Else
                 If blnEnregSelectionnePresent Then
                     gvFrame2SDD_B2BEncours.FocusedRowHandle = gvFrame2SDD_B2BEncours.GetRowHandle(lngIndexGridSelectionne)
@@ -371,10 +365,7 @@ Partial Module DataGrid1
                 StatusBarChangerTexte(Traduire("Aucun élément sélectionné."), Brushes.Red, Nothing, False, False)
             Else
                 If gintIdElementSelectionne = -1 Then
-                    Dim intHandleHaut As Integer = gvFrame2SDD_B2BHistorique.GetVisibleRowHandle(gvFrame2SDD_B2BHistorique.TopRowIndex)
-                    If gvFrame2SDD_B2BHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDD_B2BHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    gvFrame2SDD_B2BHistorique.FocusedRowHandle = intHandleHaut
-                    gvFrame2SDD_B2BHistorique.SelectRow(intHandleHaut)
+                    DataGridSelectionnerPremiereLigneVisible(gvFrame2SDD_B2BHistorique)
                 Else
                     If blnEnregSelectionnePresent Then
                         gvFrame2SDD_B2BHistorique.FocusedRowHandle = gvFrame2SDD_B2BHistorique.GetRowHandle(lngIndexGridSelectionne)

@@ -121,10 +121,7 @@ Partial Module DataGrid1
                 ' -1 means nothing was selected, so the top row takes the focus. If the former ID
                 ' is no longer present, the focus stays where the grid left it.
                 If gintIdElementSelectionne = -1 Then
-                    Dim intHandleHaut As Integer = gvFrame2SDD_B2BGestionDesMandats.GetVisibleRowHandle(gvFrame2SDD_B2BGestionDesMandats.TopRowIndex)
-                    If gvFrame2SDD_B2BGestionDesMandats.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SDD_B2BGestionDesMandats.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                    gvFrame2SDD_B2BGestionDesMandats.FocusedRowHandle = intHandleHaut
-                    gvFrame2SDD_B2BGestionDesMandats.SelectRow(intHandleHaut)
+                    DataGridSelectionnerPremiereLigneVisible(gvFrame2SDD_B2BGestionDesMandats)
                 ElseIf blnTrouve Then
                     ' GetRowHandle turns the table index into a row handle, so the former row is
                     ' found again even when the view is sorted or filtered.
@@ -305,10 +302,7 @@ Partial Module DataGrid1
             DataGridAfficherPanelAucunElements(False, gcFrame2ReleveFichiersAIntegrer, "Aucun élément sélectionné.", True)
 
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2ReleveFichiersAIntegrer.GetVisibleRowHandle(gvFrame2ReleveFichiersAIntegrer.TopRowIndex)
-                If gvFrame2ReleveFichiersAIntegrer.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2ReleveFichiersAIntegrer.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2ReleveFichiersAIntegrer.FocusedRowHandle = intHandleHaut
-                gvFrame2ReleveFichiersAIntegrer.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2ReleveFichiersAIntegrer)
             ElseIf iTrouve Then
                 gvFrame2ReleveFichiersAIntegrer.FocusedRowHandle = gvFrame2ReleveFichiersAIntegrer.GetRowHandle(lIndex)
                 gvFrame2ReleveFichiersAIntegrer.SelectRow(gvFrame2ReleveFichiersAIntegrer.GetRowHandle(lIndex))
@@ -407,10 +401,7 @@ Partial Module DataGrid1
         Else
             DataGridAfficherPanelAucunElements(False, gcFrame2ReleveExtraits, "Aucun élément sélectionné.", True)
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2ReleveExtraits.GetVisibleRowHandle(gvFrame2ReleveExtraits.TopRowIndex)
-                If gvFrame2ReleveExtraits.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2ReleveExtraits.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2ReleveExtraits.FocusedRowHandle = intHandleHaut
-                gvFrame2ReleveExtraits.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2ReleveExtraits)
             ElseIf iTrouve Then
                 gvFrame2ReleveExtraits.FocusedRowHandle = gvFrame2ReleveExtraits.GetRowHandle(lIndex)
                 gvFrame2ReleveExtraits.SelectRow(gvFrame2ReleveExtraits.GetRowHandle(lIndex))

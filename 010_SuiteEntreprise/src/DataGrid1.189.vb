@@ -311,10 +311,7 @@ Module DataGrid1
 
         '// On conserve toujours la même ligne sélectionnée...
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2ReleveEcritures.GetVisibleRowHandle(gvFrame2ReleveEcritures.TopRowIndex)
-            If gvFrame2ReleveEcritures.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2ReleveEcritures.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2ReleveEcritures.FocusedRowHandle = intHandleHaut
-            gvFrame2ReleveEcritures.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2ReleveEcritures)
         Else
             If blnExiste = True Then
                 gvFrame2ReleveEcritures.FocusedRowHandle = gvFrame2ReleveEcritures.GetRowHandle(lngIndexLigneSelectionnee)

@@ -275,10 +275,7 @@ Partial Module DataGrid1
 
         If gintIdElementSelectionne = -1 Then
             ' With no remembered selection, the top visible row gets the focus.
-            Dim intHandleHaut As Integer = gvFrame2ReleveInfoCompl.GetVisibleRowHandle(gvFrame2ReleveInfoCompl.TopRowIndex)
-            If gvFrame2ReleveInfoCompl.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2ReleveInfoCompl.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2ReleveInfoCompl.FocusedRowHandle = intHandleHaut
-            gvFrame2ReleveInfoCompl.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2ReleveInfoCompl)
         Else
             ' If the remembered file is no longer loaded, the focus is left where the grid put
             ' it.

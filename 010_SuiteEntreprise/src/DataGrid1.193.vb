@@ -158,10 +158,7 @@ Partial Module DataGrid1
         ' A -1 means nothing was selected before, so the top row gets the focus. If the previous
         ' ID is not among the new rows, the focus is left as it is.
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2ReleveReponsesAuxLcrEnAttente.GetVisibleRowHandle(gvFrame2ReleveReponsesAuxLcrEnAttente.TopRowIndex)
-            If gvFrame2ReleveReponsesAuxLcrEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2ReleveReponsesAuxLcrEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2ReleveReponsesAuxLcrEnAttente.FocusedRowHandle = intHandleHaut
-            gvFrame2ReleveReponsesAuxLcrEnAttente.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2ReleveReponsesAuxLcrEnAttente)
         ElseIf blnSelectionFaite = True Then
             gvFrame2ReleveReponsesAuxLcrEnAttente.FocusedRowHandle = gvFrame2ReleveReponsesAuxLcrEnAttente.GetRowHandle(intPositionLigneSelectionnee)
             gvFrame2ReleveReponsesAuxLcrEnAttente.SelectRow(gvFrame2ReleveReponsesAuxLcrEnAttente.GetRowHandle(intPositionLigneSelectionnee))

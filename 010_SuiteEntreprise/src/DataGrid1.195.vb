@@ -292,10 +292,7 @@ Partial Module DataGrid1
         '//************************************************************************
         If General.gintIdElementSelectionne = -1 Then
             ' With no stored selection, the top visible row is focused.
-            Dim intHandleHaut As Integer = gvFrame2TransmissionBoiteEnvoi.GetVisibleRowHandle(gvFrame2TransmissionBoiteEnvoi.TopRowIndex)
-            If gvFrame2TransmissionBoiteEnvoi.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2TransmissionBoiteEnvoi.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2TransmissionBoiteEnvoi.FocusedRowHandle = intHandleHaut
-            gvFrame2TransmissionBoiteEnvoi.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2TransmissionBoiteEnvoi)
         Else
             If blnTrouve Then
                 gvFrame2TransmissionBoiteEnvoi.FocusedRowHandle = gvFrame2TransmissionBoiteEnvoi.GetRowHandle(intIndiceGrille)
@@ -450,10 +447,7 @@ Partial Module DataGrid1
         '// Mise à jour du FocusedRowHandle avec l'Id_Element s'il existe
         '//************************************************************************
         If General.gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2TransmissionServeurs.GetVisibleRowHandle(gvFrame2TransmissionServeurs.TopRowIndex)
-            If gvFrame2TransmissionServeurs.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2TransmissionServeurs.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2TransmissionServeurs.FocusedRowHandle = intHandleHaut
-            gvFrame2TransmissionServeurs.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2TransmissionServeurs)
         Else
             If blnTrouve Then
                 gvFrame2TransmissionServeurs.FocusedRowHandle = gvFrame2TransmissionServeurs.GetRowHandle(intIndiceGrille)

@@ -197,10 +197,7 @@ NePasAjouter:
         ' on sélectionne l'élément recherché
         If gintIdElementSelectionne = -1 Then
             ' -1 means nothing was selected before, so the top visible row is focused.
-            Dim intHandleHaut As Integer = gvFrame2TransmissionOperations.GetVisibleRowHandle(gvFrame2TransmissionOperations.TopRowIndex)
-            If gvFrame2TransmissionOperations.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2TransmissionOperations.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2TransmissionOperations.FocusedRowHandle = intHandleHaut
-            gvFrame2TransmissionOperations.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2TransmissionOperations)
         ElseIf blnTrouve = True Then
             ' on selectionne l'élément recherché s'il existe
             gvFrame2TransmissionOperations.FocusedRowHandle = gvFrame2TransmissionOperations.GetRowHandle(intIndex)
@@ -303,10 +300,7 @@ NePasAjouter:
 
         ' on sélectionne l'élément recherché
         If gintIdElementSelectionne = -1 Then
-            Dim intHandleHaut As Integer = gvFrame2TransmissionScenarios.GetVisibleRowHandle(gvFrame2TransmissionScenarios.TopRowIndex)
-            If gvFrame2TransmissionScenarios.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2TransmissionScenarios.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2TransmissionScenarios.FocusedRowHandle = intHandleHaut
-            gvFrame2TransmissionScenarios.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2TransmissionScenarios)
         ElseIf blnTrouve = True Then
             gvFrame2TransmissionScenarios.FocusedRowHandle = gvFrame2TransmissionScenarios.GetRowHandle(intIndex)
             gvFrame2TransmissionScenarios.SelectRow(gvFrame2TransmissionScenarios.GetRowHandle(intIndex))

@@ -185,10 +185,7 @@ Partial Module DataGrid1
             If General.gintIdElementSelectionne = -1 Then
                 ' Aucun élément n'a été sélectionné jusque là (par exemple, premier chargement)
                 ' On sélectionne le premier élément de la liste (si elle existe)
-                Dim intHandleHaut As Integer = gvFrame2ParapheurFichiersEnAttente.GetVisibleRowHandle(gvFrame2ParapheurFichiersEnAttente.TopRowIndex)
-                If gvFrame2ParapheurFichiersEnAttente.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2ParapheurFichiersEnAttente.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2ParapheurFichiersEnAttente.FocusedRowHandle = intHandleHaut
-                gvFrame2ParapheurFichiersEnAttente.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2ParapheurFichiersEnAttente)
             ElseIf blnATrouve = True Then
                 gvFrame2ParapheurFichiersEnAttente.FocusedRowHandle = gvFrame2ParapheurFichiersEnAttente.GetRowHandle(intGridIndiceLigneAAfficher)
                 gvFrame2ParapheurFichiersEnAttente.SelectRow(gvFrame2ParapheurFichiersEnAttente.GetRowHandle(intGridIndiceLigneAAfficher))
@@ -340,10 +337,7 @@ Partial Module DataGrid1
             If General.gintIdElementSelectionne = -1 Then
                 ' Aucun élément n'a été sélectionné jusque là (par exemple, premier chargement)
                 ' On sélectionne le premier élément de la liste (si elle existe)
-                Dim intHandleHaut As Integer = gvFrame2ParapheurHistorique.GetVisibleRowHandle(gvFrame2ParapheurHistorique.TopRowIndex)
-                If gvFrame2ParapheurHistorique.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2ParapheurHistorique.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2ParapheurHistorique.FocusedRowHandle = intHandleHaut
-                gvFrame2ParapheurHistorique.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2ParapheurHistorique)
             ElseIf blnATrouve = True Then
                 ' Un élément avait déjà été sélectionné, et sa ligne existe toujours
                 gvFrame2ParapheurHistorique.FocusedRowHandle = gvFrame2ParapheurHistorique.GetRowHandle(intGridIndiceLigneAAfficher)

@@ -247,10 +247,7 @@ Partial Module DataGrid1
             ' When no account was selected before, the top row gets focus. When the previous
             ' account is missing from the new data, focus is left where the view put it.
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2SocieteComptesBancaires.GetVisibleRowHandle(gvFrame2SocieteComptesBancaires.TopRowIndex)
-                If gvFrame2SocieteComptesBancaires.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SocieteComptesBancaires.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2SocieteComptesBancaires.FocusedRowHandle = intHandleHaut
-                gvFrame2SocieteComptesBancaires.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2SocieteComptesBancaires)
             Else
                 If bolRowSelected Then
 
@@ -468,10 +465,7 @@ Partial Module DataGrid1
             Exit Sub
         Else
             If gintIdElementSelectionne = -1 Then
-                Dim intHandleHaut As Integer = gvFrame2SocieteComptesEnDevises.GetVisibleRowHandle(gvFrame2SocieteComptesEnDevises.TopRowIndex)
-                If gvFrame2SocieteComptesEnDevises.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SocieteComptesEnDevises.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-                gvFrame2SocieteComptesEnDevises.FocusedRowHandle = intHandleHaut
-                gvFrame2SocieteComptesEnDevises.SelectRow(intHandleHaut)
+                DataGridSelectionnerPremiereLigneVisible(gvFrame2SocieteComptesEnDevises)
             Else
                 If bolRowSelected Then
                     gvFrame2SocieteComptesEnDevises.FocusedRowHandle = gvFrame2SocieteComptesEnDevises.GetRowHandle(intIndex)

@@ -54,10 +54,7 @@ Partial Module DataGrid1
         ' Focus and selection move to the top row only when rows exist. On an empty result
         ' gintIdElementSelectionne keeps its previous value.
         If Not IsNothing(dataTable) AndAlso dataTable.Rows.Count > 0 Then
-            Dim intHandleHaut As Integer = gvFrame2SocieteComptesPipot.GetVisibleRowHandle(gvFrame2SocieteComptesPipot.TopRowIndex)
-            If gvFrame2SocieteComptesPipot.IsGroupRow(intHandleHaut) Then intHandleHaut = gvFrame2SocieteComptesPipot.GetDataRowHandleByGroupRowHandle(intHandleHaut)
-            gvFrame2SocieteComptesPipot.FocusedRowHandle = intHandleHaut
-            gvFrame2SocieteComptesPipot.SelectRow(intHandleHaut)
+            DataGridSelectionnerPremiereLigneVisible(gvFrame2SocieteComptesPipot)
             gintIdElementSelectionne = gvFrame2SocieteComptesPipot.GetFocusedRowCellValue("DOS_CODE")
         End If
     End Sub

@@ -470,6 +470,17 @@ Partial Module DataGrid1
     End Sub
 
     ''' <summary>
+    ''' Focuses and selects the grid's first visible row, as a row handle; a group row at the top
+    ''' gives its first data row.
+    ''' </summary>
+    Public Sub DataGridSelectionnerPremiereLigneVisible(ByVal gvGrille As GridView)
+        Dim intHandleHaut As Integer = gvGrille.GetVisibleRowHandle(gvGrille.TopRowIndex)
+        If gvGrille.IsGroupRow(intHandleHaut) Then intHandleHaut = gvGrille.GetDataRowHandleByGroupRowHandle(intHandleHaut)
+        gvGrille.FocusedRowHandle = intHandleHaut
+        gvGrille.SelectRow(intHandleHaut)
+    End Sub
+
+    ''' <summary>
     ''' Returns at once when no grid is given. Otherwise it replaces the "nothing selected" label of
     ''' the grid, or only removes it when blnAfficherAucunElements is False.
     ''' </summary>
