@@ -439,7 +439,7 @@ Partial Public Class FormCompte
 
         ' Any SEPA, international or Swift service switches the account label to IBAN and makes
         ' the BIC required. Without them a RIB is expected and the BIC is optional.
-        If Me.chkVirEur.Checked Or Me.chkVirInt.Checked Or Me.chkSwift.Checked Or Me.chkSCT.Checked Or Me.chkSDD.Checked Or Me.chkSDD_B2B.Checked Then
+        If Me.chkVirEur.Checked Or Me.chkVirInt.Checked Or Me.chkSwift.Checked Or Me.chkSCT.Checked Or Me.chkSDD.Checked Or Me.chkSDD_B2B.Checked Or Me.chkSMR.Checked Then
             Me.lblRib.Text = "IBAN (EUR) *"
             Me.Label2.Text = "Code BIC *"
         Else

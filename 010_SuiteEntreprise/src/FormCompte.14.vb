@@ -87,7 +87,7 @@ Partial Public Class FormCompte
 
         ' Any SEPA, international or SWIFT service requires an IBAN and a BIC. Otherwise the
         ' account is a RIB and the BIC is optional.
-        If chkVirEur.Checked = True Or chkVirInt.Checked = True Or chkSwift.Checked = True Or chkSCT.Checked = True Or chkSDD.Checked = True Or chkSDD_B2B.Checked = True Then
+        If chkVirEur.Checked = True Or chkVirInt.Checked = True Or chkSwift.Checked = True Or chkSCT.Checked = True Or chkSDD.Checked = True Or chkSDD_B2B.Checked = True Or chkSMR.Checked = True Then
             lblRib.Text = "IBAN (EUR) *"
             Label2.Text = "Code BIC *"
         Else
@@ -162,7 +162,7 @@ Partial Public Class FormCompte
             lblBanque.Text = "Banque"
         End If
 
-        If chkVirEur.Checked = True Or chkVirInt.Checked = True Or chkSwift.Checked = True Or chkSCT.Checked = True Or chkSDD.Checked = True Or chkSDD_B2B.Checked = True Then
+        If chkVirEur.Checked = True Or chkVirInt.Checked = True Or chkSwift.Checked = True Or chkSCT.Checked = True Or chkSDD.Checked = True Or chkSDD_B2B.Checked = True Or chkSMR.Checked = True Then
             lblRib.Text = "IBAN (EUR) *"
             Label2.Text = "Code BIC *"
         Else
@@ -220,7 +220,7 @@ Partial Public Class FormCompte
             lblNomFichier.Text = "Nom de fichier"
         End If
 
-        If chkVirEur.Checked = True Or chkVirInt.Checked = True Or chkSwift.Checked = True Or chkSCT.Checked = True Or chkSDD.Checked = True Or chkSDD_B2B.Checked = True Then
+        If chkVirEur.Checked = True Or chkVirInt.Checked = True Or chkSwift.Checked = True Or chkSCT.Checked = True Or chkSDD.Checked = True Or chkSDD_B2B.Checked = True Or chkSMR.Checked = True Then
             lblRib.Text = "IBAN (EUR) *"
             Label2.Text = "Code BIC *"
         Else
@@ -254,7 +254,7 @@ Partial Public Class FormCompte
             lblNomFichier.Text = "Nom de fichier"
         End If
 
-        If chkVirEur.Checked = True Or chkVirInt.Checked = True Or chkSwift.Checked = True Or chkSCT.Checked = True Or chkSDD.Checked = True Or chkSDD_B2B.Checked = True Then
+        If chkVirEur.Checked = True Or chkVirInt.Checked = True Or chkSwift.Checked = True Or chkSCT.Checked = True Or chkSDD.Checked = True Or chkSDD_B2B.Checked = True Or chkSMR.Checked = True Then
             lblRib.Text = "IBAN (EUR) *"
             Label2.Text = "Code BIC *"
         Else
@@ -283,7 +283,7 @@ Partial Public Class FormCompte
             lblNomFichier.Text = "Nom de fichier"
         End If
 
-        If chkVirEur.Checked = True Or chkVirInt.Checked = True Or chkSwift.Checked = True Or chkSCT.Checked = True Or chkSDD.Checked = True Or chkSDD_B2B.Checked = True Then
+        If chkVirEur.Checked = True Or chkVirInt.Checked = True Or chkSwift.Checked = True Or chkSCT.Checked = True Or chkSDD.Checked = True Or chkSDD_B2B.Checked = True Or chkSMR.Checked = True Then
             lblRib.Text = "IBAN (EUR) *"
             Label2.Text = "Code BIC *"
         Else
@@ -531,6 +531,7 @@ Partial Public Class FormCompte
         If newFormSociete.DialogResult = Windows.Forms.DialogResult.OK Then
             LoadListeSociete(True)
         End If
+        newFormSociete.Dispose()
     End Sub
 
     ''' <summary>
