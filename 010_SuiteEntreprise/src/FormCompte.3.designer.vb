@@ -575,7 +575,7 @@ Partial Public Class FormCompte
         '
         'BoutonTooltip2
         '
-        Me.BoutonTooltip2.ControlSuivant = (Me.txtCodeBIC)
+        Me.BoutonTooltip2.ControlSuivant = (Me.txtCodeBicDebiter)
         Me.BoutonTooltip2.Image = (CType(resources.GetObject("BoutonTooltip2.Image"), System.Drawing.Image))
         Me.BoutonTooltip2.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
         Me.BoutonTooltip2.Location = New System.Drawing.Point(118, 0)

@@ -512,7 +512,7 @@ Partial Public Class FormCompteDevise
         '
         'BoutonTooltip2
         '
-        Me.BoutonTooltip2.ControlSuivant = Me.txtBIC
+        Me.BoutonTooltip2.ControlSuivant = Me.txtBICDebiter
         Me.BoutonTooltip2.Image = CType(resources.GetObject("BoutonTooltip2.Image"), System.Drawing.Image)
         Me.BoutonTooltip2.ImageLocation = CType(2, DevExpress.XtraEditors.ImageLocation)
         Me.BoutonTooltip2.Location = New System.Drawing.Point(97, 1)
