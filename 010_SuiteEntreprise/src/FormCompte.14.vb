@@ -389,10 +389,10 @@ Partial Public Class FormCompte
                 If strDonneesVirInt(1) IsNot Nothing Then
                     cbosCompteFrais.SelectedValue = strDonneesVirInt(1)
                     ' The stored fee IBAN is cut into the seven boxes after its first two
-                    ' characters, in groups of 2, 4, 4, 4, 4, 4 and 3, so it must hold at least 27
-                    ' characters or Substring throws. The first box keeps the country prefix
+                    ' characters, in groups of 2, 4, 4, 4, 4, 4 and 3; a shorter one fills none of
+                    ' them. The first box keeps the country prefix
                     ' already in txtIbanFrais1.
-                    If strDonneesVirInt(2) IsNot Nothing Then
+                    If strDonneesVirInt(2) IsNot Nothing AndAlso strDonneesVirInt(2).Length >= 27 Then
                         txtIbanFrais2.Text = strDonneesVirInt(2).Substring(2, 2)
                         txtIbanFrais3.Text = strDonneesVirInt(2).Substring(4, 4)
                         txtIbanFrais4.Text = strDonneesVirInt(2).Substring(8, 4)

@@ -339,7 +339,7 @@ Partial Public Class FormCompte
                             cbosCompteFrais.SelectedValue = strDonneesVirInt(1)
                             blnActiverEventCboSelectChanged = True
 
-                            If strDonneesVirInt(2) IsNot Nothing Then
+                            If strDonneesVirInt(2) IsNot Nothing AndAlso strDonneesVirInt(2).Length >= 27 Then
                                 ' The fee IBAN is split into 2+4+4+4+4+4+3 characters, taken from
                                 ' offsets 2-3, 4-7, 8-11, 12-15, 16-19, 20-23 and 24-26. This is
                                 ' the 27-character layout that RemplirChampsCompteFrais also
