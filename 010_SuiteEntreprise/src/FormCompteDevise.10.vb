@@ -286,7 +286,7 @@ Partial Public Class FormCompteDevise
             End If
 
             ' First-use (FRST) mandates are moved without recording the previous identifier.
-            strRequete = "UPDATE MANDAT SET MANDAT_ICS='" + EchapperSql(RecupererNumEmetteur(strModule, blnRFT)) + "' WHERE MANDAT_ICS='" + EchapperSql(donnees(39)) + "' AND ETAT_MANDAT='FRST';"
+            strRequete = "UPDATE MANDAT SET MANDAT_ICS='" + EchapperSql(RecupererNumEmetteur(strModule, blnRFT)) + "' WHERE MANDAT_ICS='" + EchapperSql(donnees(34)) + "' AND ETAT_MANDAT='FRST';"
             If BaseDeDonnees.ExecuterRequete(strRequete, ModuleSEPADebitDirectB2B.BDD, True, Nothing, True, -1, Nothing) = -1 Then
                 Return False
             End If
