@@ -221,7 +221,7 @@ TestValidation:
 
                     ' After a successful save, the search panel is refreshed unless the account
                     ' was created from an IBAN parameter. A failed save keeps the form open.
-                    If Enregistrer() Then
+                    If Not e.Cancel AndAlso Enregistrer() Then
                         LanceurModulesMAJSocieteSelectionneeAccesModule()
 
                         ' inutile car la banque associée intervient rarement pour une facture à venir -- donc non impact sur le panel recherche
@@ -351,6 +351,7 @@ TestValidation:
             ' The initial label is dropped after a pick from the list.
             strLibelleBanqueInitial = Nothing
         End If
+        frmBanque.Dispose()
         cbosBanque.Select()
 
     End Sub
@@ -446,6 +447,7 @@ TestValidation:
 
             strLibelleBanqueDebiterInitial = Nothing
         End If
+        frmBanque.Dispose()
         cbosBanqueDebiter.Select()
     End Sub
     Private Sub cboCodePaysBanque_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboCodePaysBanque.SelectedIndexChanged
