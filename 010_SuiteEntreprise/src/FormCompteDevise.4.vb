@@ -74,8 +74,8 @@ Partial Public Class FormCompteDevise
 
         If Me.radIBAN.Checked = True Then
 
-            ' Find returns -1 when the selected country is absent.
-            intIndexPaysIban = vue.Find(Me.cboCodePaysBanque.SelectedValue)
+            ' Find returns -1 when the selected country is absent, as does a failed query.
+            intIndexPaysIban = If(vue Is Nothing, -1, vue.Find(Me.cboCodePaysBanque.SelectedValue))
             intLgIban = 0
 
             If intIndexPaysIban >= 0 Then
@@ -263,7 +263,7 @@ Partial Public Class FormCompteDevise
 
                     'TEST IBAN FRAIS
 
-                    intIndexPaysIbanFrais = vue.Find(Me.cboCodesPaysFrais.SelectedValue)
+                    intIndexPaysIbanFrais = If(vue Is Nothing, -1, vue.Find(Me.cboCodesPaysFrais.SelectedValue))
                     intLgIbanFrais = 0
 
                     If intIndexPaysIbanFrais >= 0 Then
@@ -398,7 +398,7 @@ Partial Public Class FormCompteDevise
 
             If Me.radIBANDebiter.Checked = True Then
                 ' The debited account uses the same country length table as the main account.
-                intIndexPaysIbanDebiter = vue.Find(Me.cboCodePaysDebiter.SelectedValue)
+                intIndexPaysIbanDebiter = If(vue Is Nothing, -1, vue.Find(Me.cboCodePaysDebiter.SelectedValue))
                 intLgIbanDebiter = 0
 
                 If intIndexPaysIbanDebiter >= 0 Then
