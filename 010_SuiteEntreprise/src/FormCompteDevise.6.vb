@@ -7,8 +7,8 @@ Partial Public Class FormCompteDevise
 
 #Region " Remplir Comboboxs "
     ''' <summary>
-    ''' Must run before RemplirComboDeviseSwift, which copies objTableDevises and throws if it is
-    ''' still Nothing.
+    ''' Must run before RemplirComboDeviseSwift, which copies objTableDevises and leaves its combo
+    ''' unfilled if it is still Nothing.
     ''' </summary>
     Private Sub RemplirComboDevise()
         Me.blnActiverEventCboSelectChanged = False
@@ -47,7 +47,7 @@ Partial Public Class FormCompteDevise
 
         ' objTableTemp only keeps the latest copy, and each combo still holds its own table.
         objTableTemp = Nothing
-        objTableTemp = objTableDevises.Copy
+        If objTableDevises IsNot Nothing Then objTableTemp = objTableDevises.Copy
         If objTableTemp IsNot Nothing Then
             Me.cboDeviseDebiter.DataSource = Nothing
             Me.cboDeviseDebiter.DataSource = objTableTemp
