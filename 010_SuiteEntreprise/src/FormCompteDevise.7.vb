@@ -313,8 +313,8 @@ Partial Public Class FormCompteDevise
                             blnActiverEventCboSelectChanged = False
                             cbosCompteFrais.SelectedValue = strFraisToutNormal(1)
                             blnActiverEventCboSelectChanged = True
-                            If Not strFraisToutNormal(3) Is DBNull.Value Then
-                                If Not strFraisToutNormal(2) Is DBNull.Value Then
+                            If Not strFraisToutNormal(3) Is Nothing Then
+                                If Not strFraisToutNormal(2) Is Nothing Then
                                     If (strFraisToutNormal(2) = "1") Then
                                         txtIbanFrais1.Text = cboCodePaysBanque.SelectedValue
                                     Else
