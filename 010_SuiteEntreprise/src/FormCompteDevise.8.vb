@@ -386,7 +386,7 @@ Partial Public Class FormCompteDevise
 
         blnActiverEventCboSelectChanged = False
         cboCodePaysDebiter.SelectedIndex = -1
-        blnActiverEventCboSelectChanged = True
+        blnActiverEventCboSelectChanged = False
         cboCodePaysDebiter.SelectedIndex = -1
         blnActiverEventCboSelectChanged = True
         cboCodePaysDebiter.ResetText()
@@ -512,8 +512,8 @@ Partial Public Class FormCompteDevise
             strRequete = strRequete & ");"
 
             lngResultat = ExecuterRequete(strRequete, ModuleSociete.BDD, True, Nothing, True, -1, Nothing)
-            ' The insert counts as failed only when it affects no row.
-            If lngResultat = 0 Then
+            ' The insert counts as failed when it returns -1 or affects no row.
+            If lngResultat = -1 OrElse lngResultat = 0 Then
                 Return False
             End If
 
