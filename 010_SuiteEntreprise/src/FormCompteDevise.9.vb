@@ -34,8 +34,8 @@ Partial Public Class FormCompteDevise
         strSql = "INSERT INTO DOMICILIATION_SOCIETE ( SOC_CODE, DOS_BANQUE, DOS_BIC, DOS_AD1, DOS_AD2, DOS_AD3, DOS_NUMFAX, " & _
             "DOS_CODEPAYS, DOS_INTITULE, DOS_AGENCE, DOS_SIEGE, DOS_DEVISE, DOS_NBDECIMALE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_IBAN, "
 
-        ' DOS_QXBAN is listed only under this flag. Its value is appended at 157 under the same
-        ' flag.
+        ' DOS_QXBAN is listed only under this flag. Its value is appended below under the same
+        ' flag, in both the FR/EUR BBAN branch and the other one.
         If TurboDLL.AccesModules.AccesModule.NumeroSerie.SEPAmailRUBIS Then
             strSql &= "DOS_QXBAN, "
         End If
@@ -92,6 +92,9 @@ Partial Public Class FormCompteDevise
             ' The value from GeneralControlerIban is placed between "FR" and the BBAN to form the
             ' stored IBAN, and DOS_TYPE is forced to 1.
             strSql &= "'" & Replace("FR" & strTest & strIBAN, "'", "''") & "', "
+            If TurboDLL.AccesModules.AccesModule.NumeroSerie.SEPAmailRUBIS Then
+                strSql &= "'" & Replace(strQXBAN, "'", "''") & "', "
+            End If
             strSql &= "'1', "
         Else
             ' The entered text is stored as is when IBAN is chosen, or when BBAN is chosen with
