@@ -107,12 +107,24 @@ Public Class FormComptePipot
                     BaseDeDonnees.ExecuterRequete("DELETE FROM RELEVE WHERE DOS_CODE = " & intIdCompte, ListeModule.ModuleReleve.BDD)
 
                     'Ajout du relevé
-                    BaseDeDonnees.ExecuterRequete("INSERT INTO RELEVE (DOS_CODE, REL_DATE_DEBUT, REL_SOLDE_DEBUT, REL_DATE_FIN, REL_SOLDE_FIN, REL_TYPE_RELEVE, REL_DEVISE) VALUES (" & intIdCompte & " , " & _
+                    If BaseDeDonnees.ExecuterRequete("INSERT INTO RELEVE (DOS_CODE, REL_DATE_DEBUT, REL_SOLDE_DEBUT, REL_DATE_FIN, REL_SOLDE_FIN, REL_TYPE_RELEVE, REL_DEVISE) VALUES (" & intIdCompte & " , " & _
                               FormaterDate(dtmTemp.AddDays(-1)) & ", " & _
                               BaseDeDonnees.FormaterMontantSQL(IIf(Not Me.DateEditReleve.Enabled, 0, Me.SpinEditSolde.EditValue)) & ", " & _
                               FormaterDate(dtmTemp) & ", " & _
                               BaseDeDonnees.FormaterMontantSQL(IIf(Not Me.DateEditReleve.Enabled, 0, Me.SpinEditSolde.EditValue)) & "," & _
-                              -1 & ", ' ')", ListeModule.ModuleReleve.BDD)
+                              -1 & ",'" & TransformeCStr(Me.LookUpEditDevise.EditValue) & "')", ListeModule.ModuleReleve.BDD) <= 0 Then
+                        AlerteAfficherMessage(8124)
+                        e.Cancel = True
+                        Exit Sub
+                    End If
+
+                    'Remplissage du DOS_NUM_PREM_RLV
+                    Dim strNumReleve As String = BaseDeDonnees.RecupererDonneeChamp(ListeModule.ModuleReleve.BDD, "RELEVE", "REL_NUM", "DOS_CODE = " & intIdCompte)
+                    If strNumReleve Is Nothing OrElse BaseDeDonnees.ExecuterRequete("UPDATE DOMICILIATION_SOCIETE SET DOS_NUM_PREM_RLV = " & strNumReleve & " WHERE DOS_CODE = " & intIdCompte, ListeModule.ModuleSociete.BDD) <= 0 Then
+                        AlerteAfficherMessage(8124)
+                        e.Cancel = True
+                        Exit Sub
+                    End If
 
                     'Appel de la procédure stockée qui recalcule les soldes
                     ReleveActiverCalculSoldes(intIdCompte)
@@ -288,9 +300,13 @@ Public Class FormComptePipot
         Dim intIdCompte As Integer
         Dim strRequete As String
 
-        ' The account number is built from the count of existing type '3' accounts, read before
-        ' the insert, so it is based only on the accounts that existed beforehand.
-        Dim strRIB As String = GeneralControlerRib(strNumComptePipot & ComblerString(drtemp(0), True, "0", 11) & "00")
+        ' The account number starts from the count of existing type '3' accounts, read before
+        ' the insert, and moves up until no type '3' account already uses it.
+        Dim lngNumCompte As Long = CLng(drtemp(0))
+        While BaseDeDonnees.RecupererDonneeChamp(ListeModule.ModuleSociete.BDD, "DOMICILIATION_SOCIETE", "DOS_CODE", "DOS_TYPE = '3' AND DOS_COMPTE = '" & ComblerString(lngNumCompte, True, "0", 11) & "'") IsNot Nothing
+            lngNumCompte += 1
+        End While
+        Dim strRIB As String = GeneralControlerRib(strNumComptePipot & ComblerString(lngNumCompte, True, "0", 11) & "00")
 
         'Requete SQL
         strRequete = "INSERT INTO DOMICILIATION_SOCIETE " + _
@@ -326,7 +342,7 @@ Public Class FormComptePipot
             CStr(False) + _
             ", " + _
            BaseDeDonnees.FormaterMontantSQL(Me.SpinEditSolde.EditValue) & _
-            ", 3, '" + TransformeCStr(Me.LookUpEditDevise.EditValue) & "','FR','00000','00000','" + ComblerString(drtemp(0), True, "0", 11) + "','" + strRIB + "');"
+            ", 3, '" + TransformeCStr(Me.LookUpEditDevise.EditValue) & "','FR','00000','00000','" + ComblerString(lngNumCompte, True, "0", 11) + "','" + strRIB + "');"
 
         'Execution de la requete
         blnResultat = BaseDeDonnees.ExecuterRequete(strRequete, ListeModule.ModuleSociete.BDD) > 0
@@ -361,8 +377,13 @@ Public Class FormComptePipot
                     blnResultat = False
                 Else
                     'Ajout du numéro de relevé
-                    blnResultat = BaseDeDonnees.ExecuterRequete("UPDATE DOMICILIATION_SOCIETE SET DOS_NUM_PREM_RLV = " & strResultat & " WHERE DOS_CODE = " & intIdCompte, ListeModule.ModuleSociete.BDD) <> 0
+                    blnResultat = BaseDeDonnees.ExecuterRequete("UPDATE DOMICILIATION_SOCIETE SET DOS_NUM_PREM_RLV = " & strResultat & " WHERE DOS_CODE = " & intIdCompte, ListeModule.ModuleSociete.BDD) > 0
                 End If
+            End If
+
+            If Not blnResultat Then
+                AnnulerAjoutCompte(intIdCompte)
+                Return False
             End If
 
 
@@ -370,11 +391,18 @@ Public Class FormComptePipot
             ReleveActiverCalculSoldes(intIdCompte)
 
             'Retour du résultat
-            Return BaseDeDonnees.ExecuterRequete("INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE) VALUES (" & intIdCompte & ", 'TRVW')", ListeModule.ModuleSociete.BDD) > 0
+            blnResultat = BaseDeDonnees.ExecuterRequete("INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE) VALUES (" & intIdCompte & ", 'TRVW')", ListeModule.ModuleSociete.BDD) > 0
+            If Not blnResultat Then AnnulerAjoutCompte(intIdCompte)
+            Return blnResultat
 
         End If
 
     End Function
+
+    Private Sub AnnulerAjoutCompte(ByVal intIdCompteAjoute As Integer)
+        BaseDeDonnees.ExecuterRequete("DELETE FROM RELEVE WHERE DOS_CODE = " & intIdCompteAjoute, ListeModule.ModuleReleve.BDD)
+        BaseDeDonnees.ExecuterRequete("DELETE FROM DOMICILIATION_SOCIETE WHERE DOS_CODE = " & intIdCompteAjoute, ListeModule.ModuleSociete.BDD)
+    End Sub
 
     Private Function ModifierCompte() As Boolean
 
@@ -415,6 +443,7 @@ Public Class FormComptePipot
 
         'Suppression de l'ancien relevé
         BaseDeDonnees.ExecuterRequete("DELETE FROM RELEVE WHERE DOS_CODE = " & intIdCompte, ListeModule.ModuleReleve.BDD)
+        drReleve = Nothing
 
         'Modifier ou créer le relevé initial
         Dim decSolde As Decimal = Me.SpinEditSolde.EditValue
@@ -425,14 +454,13 @@ Public Class FormComptePipot
         ' As when adding, the start date is the day before the chosen date, and the start and end
         ' balances are the same.
         strRequete = String.Format(strRequete, intIdCompte, FormaterDate(CDate(Me.DateEditReleve.EditValue).AddDays(-1)), FormaterDate(CDate(Me.DateEditReleve.EditValue)), BaseDeDonnees.FormaterMontantSQL(decSolde), BaseDeDonnees.FormaterMontantSQL(decSolde), Me.LookUpEditDevise.EditValue)
-        BaseDeDonnees.ExecuterRequete(strRequete, ListeModule.ModuleReleve.BDD)
+        If BaseDeDonnees.ExecuterRequete(strRequete, ListeModule.ModuleReleve.BDD) <= 0 Then Return False
 
         'Remplissage du DOS_NUM_PREM_RLV
         strNumReleve = BaseDeDonnees.RecupererDonneeChamp(ListeModule.ModuleReleve.BDD, "RELEVE", "REL_NUM", "DOS_CODE = " & intIdCompte)
-        If Not strNumReleve Is Nothing Then
-            strRequete1 = "UPDATE DOMICILIATION_SOCIETE SET DOS_NUM_PREM_RLV = " & strNumReleve & " WHERE DOS_CODE = " & intIdCompte
-            BaseDeDonnees.ExecuterRequete(strRequete1, ListeModule.ModuleSociete.BDD)
-        End If
+        If strNumReleve Is Nothing Then Return False
+        strRequete1 = "UPDATE DOMICILIATION_SOCIETE SET DOS_NUM_PREM_RLV = " & strNumReleve & " WHERE DOS_CODE = " & intIdCompte
+        If BaseDeDonnees.ExecuterRequete(strRequete1, ListeModule.ModuleSociete.BDD) <= 0 Then Return False
 
 
         'Issue 93 : Erreur de solde du relevé Pipot
