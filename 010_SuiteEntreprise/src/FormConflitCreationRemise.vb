@@ -203,8 +203,8 @@ Public Class FormConflitCreationRemise
 
     ''' <summary>
     ''' Reads SiConflitRemise from Ralrerex.ini: 1 = ADD, 2 = CREATE, 3 = DELETE, and 0 or missing
-    ''' returns False so the dialog is shown. Any other value returns True with ChoixRemise left
-    ''' Nothing.
+    ''' (or 1 when adding is not permitted) returns False so the dialog is shown. Any other value
+    ''' returns True with ChoixRemise left Nothing.
     ''' </summary>
     Public Function IsAuto() As Boolean
         Dim gini As New GestionFichierIni(My.Application.Info.DirectoryPath & "\RalreRex.ini")
@@ -218,6 +218,7 @@ Public Class FormConflitCreationRemise
 
         Select Case intRemisePacs
             Case 1 'Si val = 1 on fait un ajout
+                If Not blnAjoutPermi Then Return False
                 strChoixRemise = "ADD"
             Case 2
                 ' Unlike Load, this stops at 9999 and keeps the last number tried even when that
