@@ -86,7 +86,10 @@ Public Class FormConsultationReglesRapprochement
 
             Dim strListe As String = DTResult.Rows.Item(0).Item("ECR_CODEOPE").ToString
             ' La liste doit être une suite de codes entre quotes séparés par des virgules
-            If Not Regex.IsMatch(strListe, "^\s*'[^']*'(\s*,\s*'[^']*')*\s*$") Then Exit Sub
+            If Not Regex.IsMatch(strListe, "^\s*'[^']*'(\s*,\s*'[^']*')*\s*$") Then
+                DataTableOperations.Clear()
+                Exit Sub
+            End If
             strReqSQL = "SELECT ECR_CODEOPE, ECR_LIBOPE FROM OPERATION WHERE ECR_CODEOPE IN (" & strListe & ") ORDER BY ECR_CODEOPE"
             DTResult = BaseDeDonnees.RecupererDonneesBase(strReqSQL, BaseDeDonnees.ListeBDD.BPEURO, True, Nothing, -1, Nothing, Nothing)
 
@@ -135,7 +138,8 @@ Public Class FormConsultationReglesRapprochement
             DataTableOperations.EndLoadData()
 
         Catch ex As Exception
-
+            DataTableOperations.Clear()
+            AlerteAfficherMessage(8999, ex.Message, "", "")
         End Try
 
     End Sub
@@ -269,10 +273,10 @@ Public Class FormConsultationReglesRapprochement
 
                 RemplirGrille()
 
-            End If
+                GridViewRegles.FocusedRowHandle = intGridViewRow - 1
+                blnChangementDansLesRegles = True
 
-            GridViewRegles.FocusedRowHandle = intGridViewRow - 1
-            blnChangementDansLesRegles = True
+            End If
 
         Catch ex As Exception
 
@@ -543,6 +547,7 @@ Public Class FormConsultationReglesRapprochement
         requetes(requetes.Length - 1) = requete
 
         BaseDeDonnees.ExecuterTransaction(requetes, AccesModules.ListeModule.ModuleReleve.BDD)
+        blnChangementDansLesRegles = True
         RemplirGrille()
     End Sub
 
