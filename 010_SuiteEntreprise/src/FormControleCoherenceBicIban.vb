@@ -120,6 +120,11 @@ Public Class FormControleCoherenceBicIban
             dtDestSDD = dtDestSDDPP
             dtDomSoc = dtDomSocPP
         End Sub
+        Private Sub AjouterErreur(ByVal erreur As ErreurCoherence)
+            SyncLock lstErreur
+                lstErreur.Add(erreur)
+            End SyncLock
+        End Sub
         Public Sub ThreadLoop()
             ' Global flags held up for the whole scan and cleared after the last table.
             gblnModeSansAcces = True
@@ -157,7 +162,7 @@ Public Class FormControleCoherenceBicIban
                             ' second row for it.
                             Dim strControle As String = GeneralControlerValiditeIBAN(strIban)
                             If Not strControle = "" Then
-                                lstErreur.Add(New ErreurCoherence(intIdReference, TransformeCStr(dr("BENEF_RS"), , True), TransformeCStr(dr("BENEFICIAIRE.ID_BENEF"), , True), TransformeCStr(dr("BANQUE.ID_BANQUE"), , True), TransformeCStr(dr("DOB_CODE"), , True), "SCT", TransformeCStr(dr("DOB_IBAN"), , True), TransformeCStr(dr("BQE_BIC"), , True), "Code banque Obsolète", TransformeCStr(dr("BQE_NOM"), , True), intTailleCodeBanque))
+                                AjouterErreur(New ErreurCoherence(intIdReference, TransformeCStr(dr("BENEF_RS"), , True), TransformeCStr(dr("BENEFICIAIRE.ID_BENEF"), , True), TransformeCStr(dr("BANQUE.ID_BANQUE"), , True), TransformeCStr(dr("DOB_CODE"), , True), "SCT", TransformeCStr(dr("DOB_IBAN"), , True), TransformeCStr(dr("BQE_BIC"), , True), "Code banque Obsolète", TransformeCStr(dr("BQE_NOM"), , True), intTailleCodeBanque))
                                 intIdReference += 1
                                 blnDejaInseree = True
                             End If
@@ -172,7 +177,7 @@ Public Class FormControleCoherenceBicIban
                         ' 8-character result match a stored 11-character BIC ending in XXX. The
                         ' proposed correction is always strBicBanque.
                         If strBicBanque <> TransformeCStr(dr("BQE_BIC"), , True) AndAlso strBicBanqueObfusque <> TransformeCStr(dr("BQE_BIC"), , True) AndAlso strBicBanqueObfusque & "XXX" <> TransformeCStr(dr("BQE_BIC"), , True) AndAlso Not blnDejaInseree Then
-                            lstErreur.Add(New ErreurCoherence(intIdReference, TransformeCStr(dr("BENEF_RS"), , True), TransformeCStr(dr("BENEFICIAIRE.ID_BENEF"), , True), TransformeCStr(dr("BANQUE.ID_BANQUE"), , True), TransformeCStr(dr("DOB_CODE"), , True), "SCT", TransformeCStr(dr("DOB_IBAN"), , True), TransformeCStr(dr("BQE_BIC"), , True), strBicBanque, TransformeCStr(dr("BQE_NOM"), , True), intTailleCodeBanque))
+                            AjouterErreur(New ErreurCoherence(intIdReference, TransformeCStr(dr("BENEF_RS"), , True), TransformeCStr(dr("BENEFICIAIRE.ID_BENEF"), , True), TransformeCStr(dr("BANQUE.ID_BANQUE"), , True), TransformeCStr(dr("DOB_CODE"), , True), "SCT", TransformeCStr(dr("DOB_IBAN"), , True), TransformeCStr(dr("BQE_BIC"), , True), strBicBanque, TransformeCStr(dr("BQE_NOM"), , True), intTailleCodeBanque))
                             ' Collects every other beneficiary domiciliation that points at the
                             ' same BANQUE row; CorrectionSCT uses this list to avoid changing a
                             ' BIC they still depend on. The whole table is scanned once per
@@ -214,7 +219,7 @@ Public Class FormControleCoherenceBicIban
                     Dim strIban As String = dr("DOD_IBAN").ToString()
                     ' Unlike the credit-transfer loop, the bank code is always read from position
                     ' 4, and the France test is case-sensitive.
-                    Dim intTailleCodeBanque As String = GetTailleCodeBanque(strIban.Substring(0, 2), 5)
+                    Dim intTailleCodeBanque As String = If(strIban.Trim.Length > 2, GetTailleCodeBanque(strIban.Substring(0, 2), 5), 0)
                     Dim strCodeComplet As String
                     Dim blnDejaInserree As Boolean = False
                     If strIban.Trim.Length > intTailleCodeBanque Then
@@ -222,7 +227,7 @@ Public Class FormControleCoherenceBicIban
                         If strIban.Substring(0, 2).Equals("FR") Then
                             Dim strControle As String = GeneralControlerValiditeIBAN(strIban)
                             If Not strControle = "" Then
-                                lstErreur.Add(New ErreurCoherence(intIdReference, TransformeCStr(dr("DEST_RS"), , True), TransformeCStr(dr("DESTINATAIRE.ID_DEST"), , True), TransformeCStr(dr("BANQUE.ID_BANQUE"), , True), TransformeCStr(dr("DOD_CODE"), , True), "SDD", TransformeCStr(dr("DOD_IBAN"), , True), TransformeCStr(dr("BQE_BIC"), , True), "Code banque Obsolète", TransformeCStr(dr("BQE_NOM"), , True), intTailleCodeBanque))
+                                AjouterErreur(New ErreurCoherence(intIdReference, TransformeCStr(dr("DEST_RS"), , True), TransformeCStr(dr("DESTINATAIRE.ID_DEST"), , True), TransformeCStr(dr("BANQUE.ID_BANQUE"), , True), TransformeCStr(dr("DOD_CODE"), , True), "SDD", TransformeCStr(dr("DOD_IBAN"), , True), TransformeCStr(dr("BQE_BIC"), , True), "Code banque Obsolète", TransformeCStr(dr("BQE_NOM"), , True), intTailleCodeBanque))
                                 intIdReference += 1
                                 blnDejaInserree = True
                             End If
@@ -234,7 +239,7 @@ Public Class FormControleCoherenceBicIban
                         Dim strBicBanqueObfusque As String = DeCrypter(strBicIban)
                         ' Same three-way BIC match as for beneficiaries.
                         If strBicBanque <> TransformeCStr(dr("BQE_BIC"), , True) AndAlso strBicBanqueObfusque <> TransformeCStr(dr("BQE_BIC"), , True) AndAlso strBicBanqueObfusque & "XXX" <> TransformeCStr(dr("BQE_BIC"), , True) AndAlso Not blnDejaInserree Then
-                            lstErreur.Add(New ErreurCoherence(intIdReference, TransformeCStr(dr("DEST_RS"), , True), TransformeCStr(dr("DESTINATAIRE.ID_DEST"), , True), TransformeCStr(dr("BANQUE.ID_BANQUE"), , True), TransformeCStr(dr("DOD_CODE"), , True), "SDD", TransformeCStr(dr("DOD_IBAN"), , True), TransformeCStr(dr("BQE_BIC"), , True), strBicBanque, TransformeCStr(dr("BQE_NOM"), , True), intTailleCodeBanque))
+                            AjouterErreur(New ErreurCoherence(intIdReference, TransformeCStr(dr("DEST_RS"), , True), TransformeCStr(dr("DESTINATAIRE.ID_DEST"), , True), TransformeCStr(dr("BANQUE.ID_BANQUE"), , True), TransformeCStr(dr("DOD_CODE"), , True), "SDD", TransformeCStr(dr("DOD_IBAN"), , True), TransformeCStr(dr("BQE_BIC"), , True), strBicBanque, TransformeCStr(dr("BQE_NOM"), , True), intTailleCodeBanque))
                             Dim lstBuddyBrock As New List(Of BuddyBrock)
                             For Each drBenef2 As DataRow In dtDestSDD.Rows
                                 Dim strIban2 As String = drBenef2("DOD_IBAN").ToString()
@@ -275,11 +280,11 @@ Public Class FormControleCoherenceBicIban
                                 ' and the correction slot stays empty, so the row gets the
                                 ' no-correction button.
                                 If strControle.ToString.StartsWith("Le code banque") Then
-                                    lstErreur.Add(New ErreurCoherence(intIdReference, TransformeCStr(dr("SOC_NOM"), , True) & " : " & TransformeCStr(dr("DOS_INTITULE"), , True), TransformeCStr(dr("SOCIETE.SOC_CODE"), , True), TransformeCStr(dr("DOS_CODE"), , True), Nothing, "SOC", TransformeCStr(dr("DOS_IBAN"), , True), "Code banque Obsolète", "", "", intTailleCodeBanque))
+                                    AjouterErreur(New ErreurCoherence(intIdReference, TransformeCStr(dr("SOC_NOM"), , True) & " : " & TransformeCStr(dr("DOS_INTITULE"), , True), TransformeCStr(dr("SOCIETE.SOC_CODE"), , True), TransformeCStr(dr("DOS_CODE"), , True), Nothing, "SOC", TransformeCStr(dr("DOS_IBAN"), , True), "Code banque Obsolète", "", "", intTailleCodeBanque))
                                     intIdReference += 1
                                     blnDejaInserree = True
                                 ElseIf strControle.ToString.StartsWith("Attention") Then
-                                    lstErreur.Add(New ErreurCoherence(intIdReference, TransformeCStr(dr("SOC_NOM"), , True) & " : " & TransformeCStr(dr("DOS_INTITULE"), , True), TransformeCStr(dr("SOCIETE.SOC_CODE"), , True), TransformeCStr(dr("DOS_CODE"), , True), Nothing, "SOC", TransformeCStr(dr("DOS_IBAN"), , True), "Code banque bientôt Obsolète", "", "", intTailleCodeBanque))
+                                    AjouterErreur(New ErreurCoherence(intIdReference, TransformeCStr(dr("SOC_NOM"), , True) & " : " & TransformeCStr(dr("DOS_INTITULE"), , True), TransformeCStr(dr("SOCIETE.SOC_CODE"), , True), TransformeCStr(dr("DOS_CODE"), , True), Nothing, "SOC", TransformeCStr(dr("DOS_IBAN"), , True), "Code banque bientôt Obsolète", "", "", intTailleCodeBanque))
                                     intIdReference += 1
                                     blnDejaInserree = True
                                 End If
@@ -294,7 +299,7 @@ Public Class FormControleCoherenceBicIban
                         If strBicCodeBanque <> TransformeCStr(dr("DOS_BIC"), , True) AndAlso Not blnDejaInserree Then
                             ' For company rows ID1 holds SOC_CODE, BQ_ID holds DOS_CODE, and DOX
                             ' is Nothing.
-                            lstErreur.Add(New ErreurCoherence(intIdReference, TransformeCStr(dr("SOC_NOM"), , True) & " : " & TransformeCStr(dr("DOS_INTITULE"), , True), TransformeCStr(dr("SOCIETE.SOC_CODE"), , True), TransformeCStr(dr("DOS_CODE"), , True), Nothing, "SOC", TransformeCStr(dr("DOS_IBAN"), , True), TransformeCStr(dr("DOS_BIC"), , True), strBicCodeBanque, "", intTailleCodeBanque))
+                            AjouterErreur(New ErreurCoherence(intIdReference, TransformeCStr(dr("SOC_NOM"), , True) & " : " & TransformeCStr(dr("DOS_INTITULE"), , True), TransformeCStr(dr("SOCIETE.SOC_CODE"), , True), TransformeCStr(dr("DOS_CODE"), , True), Nothing, "SOC", TransformeCStr(dr("DOS_IBAN"), , True), TransformeCStr(dr("DOS_BIC"), , True), strBicCodeBanque, "", intTailleCodeBanque))
                             intIdReference += 1
                         End If
                     End If
@@ -342,6 +347,7 @@ Public Class FormControleCoherenceBicIban
             ' UI thread. Any exception drops this tick's update, and the next tick resumes from
             ' the row count.
             Try
+                SyncLock threadControlcls.lstErreur
                 ProgressBarControl.Value = threadControlcls.intNbDone
                 lblAvertissement.Visible = (threadControlcls.intNbDone = 0)
                 lblInfoErreur.Text = threadControlcls.lstErreur.Count & If(threadControlcls.lstErreur.Count > 1, " incohérences", " incohérence")
@@ -376,6 +382,7 @@ Public Class FormControleCoherenceBicIban
 
                 lblInfoErreur.Text &= " dont " & intNbCorrectible & If(intNbCorrectible > 1, " correctibles", " correctible")
                 GridViewResultats.RefreshData()
+                End SyncLock
             Catch ex As Exception
             End Try
         Else
@@ -756,9 +763,9 @@ Public Class FormControleCoherenceBicIban
 
                     Ligne = dr("INTITULE").ToString() & ";" & dr("IBAN").ToString() & ";" & dr("BIC").ToString() & ";" & dr("MODULE").ToString()
 
-                    ' Only rows whose proposal is exactly "Code banque Obsolète" are exported, one
-                    ' line each under the header.
-                    If dr("BIC_CORRECTIF").ToString.Equals("Code banque Obsolète") Then
+                    ' Only rows flagged exactly "Code banque Obsolète" (in the proposal, or in the
+                    ' BIC column for company accounts) are exported, one line each under the header.
+                    If dr("BIC_CORRECTIF").ToString.Equals("Code banque Obsolète") OrElse dr("BIC").ToString.Equals("Code banque Obsolète") Then
                         Contenu.Append(Ligne)
                         Contenu.AppendLine()
                     End If
