@@ -49,14 +49,14 @@ Public Class FormConvCheminCertificats
             sign = UCase(row("CERT_SIGN_CONFIG").ToString)
             'On récupère le chemin d'accès des fichiers
             strChemins = auth.Split(";"c)
-            strListe = strChemins(1)
+            strListe = If(strChemins.Length > 1, strChemins(1), "")
 
 
             strChemins = encr.Split(";"c)
-            strListe = strChemins(1)
+            strListe = If(strChemins.Length > 1, strChemins(1), "")
 
             strChemins = sign.Split(";"c)
-            strListe = strChemins(1)
+            strListe = If(strChemins.Length > 1, strChemins(1), "")
             nouvellesAuth = Replace(auth, strAncienChemin, strCheminActuel)
             nouvellesEncr = Replace(encr, strAncienChemin, strCheminActuel)
 
@@ -137,9 +137,11 @@ Public Class FormConvCheminCertificats
                         strChemin = row(i).ToString
                         ' Takes the text between "PKCS12" plus one separator character and the
                         ' next ";". For example, "PKCS12;C:\CERTS;X" gives start 0+6+1 = 7 and
-                        ' length 15-0-6-1 = 8, so "C:\CERTS". If no ";" follows, the length is
-                        ' negative and Substring throws.
-                        strChemin = strChemin.Substring(strChemin.IndexOf("PKCS12") + "PKCS12".Length + 1, strChemin.IndexOf(";", strChemin.IndexOf("PKCS12") + "PKCS12".Length + 1) - CDbl(strChemin.IndexOf("PKCS12").ToString) - "PKCS12".Length - 1)
+                        ' length 15-0-6-1 = 8, so "C:\CERTS". If no ";" follows, the path runs
+                        ' to the end of the value.
+                        Dim intFin As Integer = strChemin.IndexOf(";", strChemin.IndexOf("PKCS12") + "PKCS12".Length + 1)
+                        If intFin = -1 Then intFin = strChemin.Length
+                        strChemin = strChemin.Substring(strChemin.IndexOf("PKCS12") + "PKCS12".Length + 1, intFin - CDbl(strChemin.IndexOf("PKCS12").ToString) - "PKCS12".Length - 1)
                         ' List.Contains is case-sensitive, so paths differing only in case are
                         ' listed twice.
                         If strChemins.Contains(strChemin) = False Then
