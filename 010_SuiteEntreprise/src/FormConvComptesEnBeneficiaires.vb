@@ -406,10 +406,10 @@ Public Class FormConvComptesEnBeneficiaires
                 strIban = TurboDLL.General.TransformeCStr(objDrComptes.Item("DOS_IBAN"), False, True)
 
                 If Not AjouterCompte(General.GeneralSubstring(CStr(objDrComptes.Item("DOS_INTITULE")), 0, 24), _
-                                               CStr(objDrComptes.Item("DOS_CB")), _
-                                               CStr(objDrComptes.Item("DOS_CG")), _
-                                               CStr(objDrComptes.Item("DOS_COMPTE")), _
-                                               CStr(objDrComptes.Item("DOS_CLERIB")), strIban, blnBenefSepa) Then
+                                               TurboDLL.General.TransformeCStr(objDrComptes.Item("DOS_CB"), False, False), _
+                                               TurboDLL.General.TransformeCStr(objDrComptes.Item("DOS_CG"), False, False), _
+                                               TurboDLL.General.TransformeCStr(objDrComptes.Item("DOS_COMPTE"), False, False), _
+                                               TurboDLL.General.TransformeCStr(objDrComptes.Item("DOS_CLERIB"), False, False), strIban, blnBenefSepa) Then
 
                     ' AjouterCompte signals a non-SEPA-eligible BIC by returning False with
                     ' strIban set to "NON SEPABLE". That account is skipped and the loop goes on.
