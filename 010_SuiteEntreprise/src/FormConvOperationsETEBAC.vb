@@ -106,6 +106,7 @@ Public Class FormConvOperationsETEBAC
                     FrmOperasAvecErr += 1
                 End If
                 FrmOperation.Close()
+                FrmOperation.Dispose()
             Next
             ' For example, 3 OK results out of 5 operations give "3 conversions sur 5 ont été
             ' effectuées avec succès."
