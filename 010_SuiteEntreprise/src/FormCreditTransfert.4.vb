@@ -128,9 +128,9 @@ Partial Public Class FormCreditTransfert
         " AND CT_NUM <> " & intIdVir.ToString & " AND SOC_CODE = " & gintSocieteSelectionne & " AND "
 
         If intIdCompte <> -1 Then
-            strRequete &= "DOB_CODE = " & intIdCompte & " AND "
+            strRequeteTest &= "DOB_CODE = " & intIdCompte & " AND "
         Else
-            strRequete &= "DOB_CODE = '0' AND "
+            strRequeteTest &= "DOB_CODE = '0' AND "
         End If
 
         If chkDateExecution.Checked = True Then
@@ -329,6 +329,9 @@ Partial Public Class FormCreditTransfert
             Return False
         End If
 
+        Dim strSaisie() As String = New String() {txtRaisonSociale.Text, txtAdresse1.Text, txtAdresse2.Text, _
+            txtReferenceBenef.Text, txtReferencePaiement.Text, txtMotif1.Text}
+
         ' correction des ' par ''
         txtRaisonSociale.Text = txtRaisonSociale.strDoubleApostrophe
         txtAdresse1.Text = txtAdresse1.strDoubleApostrophe
@@ -342,6 +345,7 @@ Partial Public Class FormCreditTransfert
 
         If blnContinuer = False Then
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
+            RestaurerSaisie(strSaisie)
             Return False
         End If
 
@@ -357,6 +361,7 @@ Partial Public Class FormCreditTransfert
 
         If Not blnContinuer Then
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
+            RestaurerSaisie(strSaisie)
             Return False
         End If
 
@@ -370,6 +375,7 @@ Partial Public Class FormCreditTransfert
 
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
 
+            RestaurerSaisie(strSaisie)
             Return False
         End If
 
@@ -386,6 +392,7 @@ Partial Public Class FormCreditTransfert
 
         If blnContinuer = False Then
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
+            RestaurerSaisie(strSaisie)
             Return False
         End If
 
@@ -399,7 +406,7 @@ Partial Public Class FormCreditTransfert
 
         End If
 
-        If intResultatTestUltCRE = 1 Then
+        If intResultatTestUltCRE = 1 AndAlso blnContinuer Then
 
             blnContinuer = ModifierUltimateCreditor()
 
@@ -407,12 +414,23 @@ Partial Public Class FormCreditTransfert
 
         If blnContinuer = False Then
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
+            RestaurerSaisie(strSaisie)
             Return False
         End If
 
+        RestaurerSaisie(strSaisie)
         Return blnContinuer
 
     End Function
+
+    Private Sub RestaurerSaisie(ByVal strSaisie() As String)
+        txtRaisonSociale.Text = strSaisie(0)
+        txtAdresse1.Text = strSaisie(1)
+        txtAdresse2.Text = strSaisie(2)
+        txtReferenceBenef.Text = strSaisie(3)
+        txtReferencePaiement.Text = strSaisie(4)
+        txtMotif1.Text = strSaisie(5)
+    End Sub
 
     Private Function TestEnregistrerBeneficiaire() As Integer
 

@@ -336,6 +336,8 @@ Partial Public Class FormDemandeDeReglement
         End If
 
 
+        Dim strSaisie() As String = {txtRaisonSociale.Text, txtAdresse1.Text, txtAdresse2.Text, txtReferenceDest.Text, txtReferencePaiement.Text, txtMotif1.Text}
+        Try
         ' Double les apostrophe devant être
         txtRaisonSociale.Text = txtRaisonSociale.strDoubleApostrophe
         txtAdresse1.Text = txtAdresse1.strDoubleApostrophe
@@ -409,6 +411,14 @@ Partial Public Class FormDemandeDeReglement
         End If
 
         Return bln
+        Finally
+            txtRaisonSociale.Text = strSaisie(0)
+            txtAdresse1.Text = strSaisie(1)
+            txtAdresse2.Text = strSaisie(2)
+            txtReferenceDest.Text = strSaisie(3)
+            txtReferencePaiement.Text = strSaisie(4)
+            txtMotif1.Text = strSaisie(5)
+        End Try
     End Function
 
     Private Function TestEnregistrerdestinataire() As Integer
