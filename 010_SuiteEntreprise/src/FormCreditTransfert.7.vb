@@ -112,10 +112,13 @@ Partial Public Class FormCreditTransfert
             ' strListePaysUE, so how that list is written decides which codes count as EU.
             If InStr(strListePaysUE, CStr(cboCodePaysBanque.SelectedValue)) > 0 Then 'pays de l'UE
                 ' The test is strictly greater: 50,000.00 stays optional and 50,000.01 makes
-                ' country and code mandatory. Otherwise the labels are left as they are.
+                ' country and code mandatory. Otherwise the asterisks are removed.
                 If txtMontant.getMontantBrutDouble > 50000 Then 'Cerfa obligatoire pour les montants >50000€
                     lblPaysBDF.Text = "Pays *"
                     lblCodeEco.Text = "Code économique *"
+                Else
+                    lblPaysBDF.Text = "Pays"
+                    lblCodeEco.Text = "Code économique"
                 End If
             Else
                 ' Outside the EU the bar is lower: 12,500.00 stays optional and 12,500.01 adds the
@@ -149,6 +152,9 @@ Partial Public Class FormCreditTransfert
                 If txtMontant.getMontantBrutDouble > 50000 Then 'Cerfa obligatoire pour les montants >50000€
                     lblPaysBDF.Text = "Pays *"
                     lblCodeEco.Text = "Code économique *"
+                Else
+                    lblPaysBDF.Text = "Pays"
+                    lblCodeEco.Text = "Code économique"
                 End If
             Else
                 If txtMontant.getMontantBrutDouble > 12500 Then 'Cerfa obligatoire pour les montants >12500€
