@@ -107,6 +107,10 @@ Partial Public Class FormCreditTransfert
         Dim cp As String
         Dim IbanBban As String
         IbanBban = RecupererIban().Trim()
+        If IbanBban.Length < 2 Then
+            txtIban2.Focus()
+            Return 5306
+        End If
 
         ' The first two characters of the IBAN act as the country code; outside the EEA both
         ' address lines are required.
