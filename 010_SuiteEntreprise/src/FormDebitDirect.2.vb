@@ -526,9 +526,12 @@ Partial Public Class FormDebitDirect
                 ' Single quotes are doubled so that each identifier stays one SQL string literal.
                 strWhereConcatICS = strWhereConcatICS & "'" & objRow("MANDAT_ICS").ToString.Replace("'", "''") & "',"
             Next
+            ' This drops the trailing comma; for example, "'A','B'," becomes "'A','B'".
+            strWhereConcatICS = strWhereConcatICS.Substring(0, strWhereConcatICS.Length - 1)
+        Else
+            ' No identifier: IN (NULL) matches no mandate, so the placeholder row is shown.
+            strWhereConcatICS = "NULL"
         End If
-        ' This drops the trailing comma; for example, "'A','B'," becomes "'A','B'".
-        strWhereConcatICS = strWhereConcatICS.Substring(0, strWhereConcatICS.Length - 1)
 
         strMandat = "SELECT MANDAT_REF, MANDAT_TYPE, ID_MANDAT, MANDAT_DATE_SIGN, ETAT_MANDAT, MIGRATION, MIGRATION_EFFECTUEE, MANDAT_TERMINE, MANDAT_ICS  FROM MANDAT, DOMICILIATION_DESTINATAIRE " & _
                              " WHERE MANDAT.DOD_CODE = " & intIdCompte & " AND DOMICILIATION_DESTINATAIRE.DOD_CODE = MANDAT.DOD_CODE " & _
