@@ -118,9 +118,9 @@ Partial Public Class FormDebitDirect
         '//Préparation de la requête
         strRQTRecherche = "SELECT DD_NUM, DD_EXECUTION from DEBIT_DIRECT Where ID_DEST = " & intIdDest.ToString() & " AND DD_NUM <> " & intIdVir.ToString() & " AND SOC_CODE = " & gintSocieteSelectionne & " AND "
         If intIdCompte <> -1 Then
-            strRQT &= "DOD_CODE = " & intIdCompte & " AND "
+            strRQTRecherche &= "DOD_CODE = " & intIdCompte & " AND "
         Else
-            strRQT &= "DOD_CODE = '0' AND "
+            strRQTRecherche &= "DOD_CODE = '0' AND "
         End If
 
         '//ajout de criteres pour garantir l'uniquicité
@@ -308,6 +308,8 @@ Partial Public Class FormDebitDirect
             Return False
         End If
 
+        Dim strTextesSaisis() As String = {txtRaisonSociale.Text, txtAdresse1.Text, txtAdresse2.Text, txtReferenceDest.Text, txtReferencePaiement.Text, txtMotif1.Text}
+
         '//double les apostrophes avant de les ajouter à la base
         txtRaisonSociale.Text = txtRaisonSociale.strDoubleApostrophe
         txtAdresse1.Text = txtAdresse1.strDoubleApostrophe
@@ -319,6 +321,7 @@ Partial Public Class FormDebitDirect
         '//Ajoute la nouvelle banque si besoin (seulement si le compte est associé à une nouvelle banque)
         blnResultat = AjouterCreationBanque()
         If blnResultat = False Then
+            RestaurerTextes(strTextesSaisis)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -330,6 +333,7 @@ Partial Public Class FormDebitDirect
             blnResultat = AjouterDESTINATAIRE()
         End If
         If blnResultat = False Then
+            RestaurerTextes(strTextesSaisis)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -340,6 +344,7 @@ Partial Public Class FormDebitDirect
         End If
 
         If blnResultat = False Then
+            RestaurerTextes(strTextesSaisis)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -351,6 +356,7 @@ Partial Public Class FormDebitDirect
             blnResultat = AjouterCompte()
         End If
         If blnResultat = False Then
+            RestaurerTextes(strTextesSaisis)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -363,9 +369,11 @@ Partial Public Class FormDebitDirect
         End If
 
         '//Modif de I'Ultimate Debtor Debit Direct si besoin
-        If intTestEnregistrerUltimateDebtor = 1 Then
+        If intTestEnregistrerUltimateDebtor = 1 AndAlso blnResultat Then
             blnResultat = ModifierUltimateDebtor()
         End If
+
+        RestaurerTextes(strTextesSaisis)
 
         If blnResultat = False Then
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
@@ -375,6 +383,15 @@ Partial Public Class FormDebitDirect
         Return blnResultat
 
     End Function
+
+    Private Sub RestaurerTextes(ByVal strTextes() As String)
+        txtRaisonSociale.Text = strTextes(0)
+        txtAdresse1.Text = strTextes(1)
+        txtAdresse2.Text = strTextes(2)
+        txtReferenceDest.Text = strTextes(3)
+        txtReferencePaiement.Text = strTextes(4)
+        txtMotif1.Text = strTextes(5)
+    End Sub
 #End Region
 
 #End Region
