@@ -205,7 +205,7 @@ Partial Public Class FormDebitDirect
 
                             Dim objTableSociete As DataTable = Nothing
                             objTableSociete = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strSQL, TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
-                            If Not objTableSociete Is Nothing And objTableSociete.Rows.Count <> 0 Then
+                            If Not objTableSociete Is Nothing AndAlso objTableSociete.Rows.Count <> 0 Then
                                 nomsociete = objTableSociete.Rows(0).Item("SOC_NOM")
                             End If
 

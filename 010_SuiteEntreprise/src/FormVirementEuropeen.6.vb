@@ -125,7 +125,7 @@ Partial Public Class FormVirementEuropeen
 
                         dtSociete = BaseDeDonnees.RecupererDonneesBase(requete, AccesModules.ListeModule.ModuleSociete.BDD)
 
-                        If Not dtSociete Is Nothing And Not dtSociete.Rows.Count = 0 Then raisonSocialeBenef = dtSociete.Rows(0).Item("SOC_NOM")
+                        If Not dtSociete Is Nothing AndAlso Not dtSociete.Rows.Count = 0 Then raisonSocialeBenef = dtSociete.Rows(0).Item("SOC_NOM")
                     End If
 
                     Dim reponse As DialogResult = Windows.Forms.DialogResult.Yes
