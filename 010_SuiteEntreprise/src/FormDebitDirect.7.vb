@@ -447,7 +447,7 @@ ChargementMandats:
         If blnActiverEventCboSelectChanged = True Then
 
             blnActiverEventCboLeave = False
-            If cbosCompte.SelectedIndex = -1 OrElse (chkFiltre.Checked = False AndAlso (cbosCompte.Items.Count >= 2 And cbosCompte.SelectedIndex = cbosCompte.Items.Count)) Then
+            If cbosCompte.SelectedIndex = -1 OrElse (chkFiltre.Checked = False AndAlso (cbosCompte.Items.Count >= 2 And cbosCompte.SelectedIndex = cbosCompte.Items.Count - 1) AndAlso objTableDESTINATAIRE.Rows(cbosCompte.SelectedIndex)("DOD_CODE").ToString = "0") Then
                 'Si la valeur sélectionnée est "" ou "Nouveau....", alors vider tous les champs.
                 Call ViderChampsCompte(True, True)
                 Call SauvegarderDonnees(True, False)
