@@ -90,10 +90,10 @@ Public Class FormDemandeCheminBases
         If System.IO.Directory.Exists(txtChemin.Text) Then
             FolderBrowserDialog1.SelectedPath = txtChemin.Text
         End If
-        FolderBrowserDialog1.ShowDialog()
-        ' The dialog result is not checked; on Cancel, SelectedPath keeps its previous value and
-        ' that value is written back to the box.
-        txtChemin.Text = FolderBrowserDialog1.SelectedPath
+        If FolderBrowserDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            ' Only a confirmed selection is written back to the box.
+            txtChemin.Text = FolderBrowserDialog1.SelectedPath
+        End If
     End Sub
 
     Private Sub FormDemandeCheminBases_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
