@@ -39,8 +39,9 @@ Partial Public Class FormDemandeDeReglement
         If blnBanque Then
             donnees(8) = strIban
             donnees(9) = txtNomBanque.Text
-            donnees(10) = cboCodePaysBanque.SelectedValue
-            donnees(11) = txtCodeBic.Text
+            donnees(10) = strQXBAN
+            donnees(11) = cboCodePaysBanque.SelectedValue
+            donnees(12) = txtCodeBic.Text
 
         Else
             donnees = {cbosCodeDest.Text, txtRaisonSociale.Text, txtAdresse1.Text, txtAdresse2.Text, cboCodePays.SelectedValue, txtMail.Text, txtReferenceDest.Text, cbosCompte.Text, _
