@@ -366,7 +366,7 @@ Partial Public Class FormDemandeDeReglement
             chkDateExecution.Checked = True
         End If
 
-        If demandeReglementSMR.blnDateExecution Then
+        If demandeReglementSMR.blnDateExpiration Then
             dtpDateExpiration.DateTime = demandeReglementSMR.dtDateExpiration
             chkDateExpiration.Checked = True
         End If
