@@ -25,7 +25,7 @@ Partial Public Class FormDemandeDeReglement
             "DRE_CODEPAYS_BDF, DRE_EXECUTION, DRE_EXPIRATION, MODIF_MONTANT_ACCEPTEE, PAIEMENT_IMMEDIAT "
         If gintUltimate = 1 Then
             If Not IsEmpty(cbosUltimateCreditor.Text, True) Then
-                If cbosUltimateCreditor.Text <> "- Sélectionnez un destinataire final -" Then
+                If Not String.Equals(cbosUltimateCreditor.Text, "- Sélectionnez un destinataire final -", StringComparison.OrdinalIgnoreCase) Then
                     requete = requete & ", ULTDBT_RS"
                 End If
             End If
@@ -119,7 +119,7 @@ Partial Public Class FormDemandeDeReglement
         End If
         If gintUltimate = 1 Then
             If Not IsEmpty(cbosUltimateCreditor.Text, True) Then
-                If cbosUltimateCreditor.Text <> "- Sélectionnez un destinataire final -" Then
+                If Not String.Equals(cbosUltimateCreditor.Text, "- Sélectionnez un destinataire final -", StringComparison.OrdinalIgnoreCase) Then
                     requete = requete & ", '" & DoublerApostrophes(cbosUltimateCreditor.Text) & "'"
                 End If
             End If
@@ -133,9 +133,9 @@ Partial Public Class FormDemandeDeReglement
             requeteTest = "SELECT DRE_NUM, DRE_EXECUTION from DEMANDE_REGLEMENT Where ID_DEST = " & intIdDest.ToString & " AND DRE_NUM <> " & intIdVir.ToString & " AND SOC_CODE = " & gintSocieteSelectionne & " AND "
 
             If intIdCompte <> -1 Then
-                requete = requete & "DOD_CODE = " & intIdCompte & " AND "
+                requeteTest = requeteTest & "DOD_CODE = " & intIdCompte & " AND "
             Else
-                requete = requete & "DOD_CODE = '0' AND "
+                requeteTest = requeteTest & "DOD_CODE = '0' AND "
             End If
 
             If Not chkDateExecution.Checked Then
@@ -257,7 +257,7 @@ Partial Public Class FormDemandeDeReglement
     Private Function ModifierUltimateDebtor() As Boolean
         Dim blnUltimateActif As Boolean = (gintUltimate = 1)
         Dim blnUltimateCreditorActif As Boolean
-        If (cbosUltimateCreditor.Text = Nothing) OrElse (cbosUltimateCreditor.Text = "") OrElse (cbosUltimateCreditor.Text = "- Sélectionnez un Destinataire final -") Then
+        If (cbosUltimateCreditor.Text = Nothing) OrElse (cbosUltimateCreditor.Text = "") OrElse String.Equals(cbosUltimateCreditor.Text, "- Sélectionnez un destinataire final -", StringComparison.OrdinalIgnoreCase) Then
             blnUltimateCreditorActif = False
         Else
             blnUltimateCreditorActif = True
@@ -391,7 +391,7 @@ Partial Public Class FormDemandeDeReglement
         End If
 
         'Modif le 31/08/2017
-        If x = 1 Then
+        If x = 1 AndAlso bln Then
             bln = ModifierUltimateDebtor()
         End If
 
