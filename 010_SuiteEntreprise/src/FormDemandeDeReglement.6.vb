@@ -211,9 +211,8 @@ Partial Public Class FormDemandeDeReglement
                     If Not SMREnregistrerSiDoublonIban(iban, intIdCompte) Then
                         Return 3
                     End If
-                    ' When the IBAN check runs and passes, the function returns here and the QXBAN
-                    ' check below is not reached.
-                    Return 2
+                    ' When the IBAN check runs and passes, the QXBAN check below is still
+                    ' reached.
                 End If
                 If QXBAN <> "QX" & txtQXBANCle.Text & txtQXBANBIC.Text & txtQXBANIdentifiantInterneBIC.Text Then
                     'vérfification de doublon
@@ -310,9 +309,9 @@ Partial Public Class FormDemandeDeReglement
             donneesForm(22) = cbosUltimateCreditor.Text
 
             Dim i As Integer = 0
-            ' Only slot 19 is compared, so donnees must hold at least 20 entries. A difference
+            ' Only slot 22 is compared, so donnees must hold at least 23 entries. A difference
             ' gives 1, otherwise 0.
-            For i = 19 To 19
+            For i = 22 To 22
                 If donnees(i) <> donneesForm(i) Then
                     Return 1
                 End If
