@@ -332,10 +332,12 @@ Partial Public Class FormDemandeDeReglement
             ' On cherche un répertoire qui existe à partir du répertoire enregistré
             Do
                 ' Climbs one level per pass toward an existing ancestor. At a root, GetParent
-                ' returns Nothing and the path is left as it is.
+                ' returns Nothing, the path is left as it is and the search stops.
                 objParentDirectory = System.IO.Directory.GetParent(strCurrentPath)
                 If Not objParentDirectory Is Nothing Then
                     strCurrentPath = objParentDirectory.FullName
+                Else
+                    Exit Do
                 End If
             Loop While strCurrentPath.Length > 2 AndAlso Not System.IO.Directory.Exists(strCurrentPath)
 
@@ -403,7 +405,9 @@ Partial Public Class FormDemandeDeReglement
             ' root. "C:\" & "\" & "Temp" gives "C:\\Temp", which the next line reduces to
             ' "C:\Temp".
             strFullSelectedPath = strCurrentPath & "\" & lvBrowse.SelectedItems(0).Text
-            strFullSelectedPath = strFullSelectedPath.Replace("\\", "\")
+            ' The first character is kept out of the replacement so a network path keeps its
+            ' leading double backslash.
+            strFullSelectedPath = strFullSelectedPath.Substring(0, 1) & strFullSelectedPath.Substring(1).Replace("\\", "\")
 
             If System.IO.File.Exists(strFullSelectedPath) Then
                 'Si c'est un fichier
@@ -456,6 +460,7 @@ Partial Public Class FormDemandeDeReglement
 
             Catch ex As Exception
                 Dim resultTest As String = ""
+                Throw
             Finally
                 ' The stream is closed whether or not the read succeeds.
                 strReader.Close()
@@ -496,6 +501,7 @@ Partial Public Class FormDemandeDeReglement
             lblMsg.Visible = True
             peImagePJ.Visible = True
             sbVisualiser.Visible = False
+            Exit Sub
         End Try
 
         sbVisualiser.Visible = True
