@@ -34,11 +34,14 @@ Partial Public Class FormDemandeDeReglement
         'check if the path exists
         If Not IO.Directory.Exists(strCurrentPath) OrElse blnWritePermission = False Then
             Alerte1.AlerteAfficherMessage(89750, "", "", "")
-            ' Climb to the nearest existing parent, stopping at a three-character root. Example:
+            ' Climb to the nearest existing parent, stopping at a three-character root or at a
+            ' path that has no parent. Example:
             ' if "D:\A\B" is missing this gives "D:\A", then "D:\" if that is missing too.
             Do
+                If String.IsNullOrWhiteSpace(strCurrentPath) Then Exit Do
                 Dim dirParent As IO.DirectoryInfo = IO.Directory.GetParent(strCurrentPath)
-                If dirParent IsNot Nothing Then strCurrentPath = dirParent.FullName
+                If dirParent Is Nothing Then Exit Do
+                strCurrentPath = dirParent.FullName
             Loop While strCurrentPath.Length > 3 AndAlso Not IO.Directory.Exists(strCurrentPath)
             ' Even the root may be missing, for instance on an unplugged drive, so fall back to
             ' the application folder.
@@ -114,7 +117,7 @@ Partial Public Class FormDemandeDeReglement
                 ' "2.5 Mo".
                 If strInfos.Length < 1000 Then
                     ItemFile.SubItems.Add(strInfos.Length & " bytes")
-                ElseIf strInfos.Length > 1000 AndAlso strInfos.Length < 1000000 Then
+                ElseIf strInfos.Length >= 1000 AndAlso strInfos.Length < 1000000 Then
                     ItemFile.SubItems.Add(Math.Round(strInfos.Length / 1000, 2) & " Ko")
                 Else
                     ItemFile.SubItems.Add(Math.Round(strInfos.Length / 1000000, 2) & " Mo")
@@ -155,6 +158,7 @@ Partial Public Class FormDemandeDeReglement
             ' even when it matches no term.
             If lstFile.Count < 2 Then Return
             Dim lstFileMark As New List(Of FileMark)
+            Dim lstScore As New List(Of Integer)
             For Each strF As String In lstFile
                 Dim intNumber As Integer = 0
                 Dim bPointCommun As Boolean = False
@@ -162,13 +166,24 @@ Partial Public Class FormDemandeDeReglement
                     intNumber += Ressemblance(strP, IO.Path.GetFileNameWithoutExtension(strF), bPointCommun)
                 Next
                 ' One matching term is enough to keep a file; files with no common point are
-                ' dropped. Kept files stay in their GetFiles order, with their score stored in
-                ' FileMark.
-                If bPointCommun Then lstFileMark.Add(New FileMark(strF, intNumber))
+                ' dropped. Kept files are ordered by score, closest first, ties keeping their
+                ' GetFiles order, with their score stored in FileMark.
+                If bPointCommun Then
+                    lstFileMark.Add(New FileMark(strF, intNumber))
+                    lstScore.Add(intNumber)
+                End If
             Next
             lstFile.Clear()
+            Dim lstScoreTrie As New List(Of Integer)
+            Dim intIndex As Integer = 0
             For Each F As FileMark In lstFileMark
-                lstFile.Add(F.FileName)
+                Dim intPos As Integer = lstScoreTrie.Count
+                While intPos > 0 AndAlso lstScoreTrie(intPos - 1) > lstScore(intIndex)
+                    intPos -= 1
+                End While
+                lstScoreTrie.Insert(intPos, lstScore(intIndex))
+                lstFile.Insert(intPos, F.FileName)
+                intIndex += 1
             Next
         End If
     End Sub
