@@ -137,6 +137,8 @@ Public Class FormDemandeMdp
             Dim objMdpProfil As Object = cboUtilisateurs.GetColumnValue("MDP")
             If Not IsNothing(objMdpProfil) AndAlso Not IsDBNull(objMdpProfil) Then
                 objMdpProfil = TurboDLL.General.DeCrypter(CStr(objMdpProfil))
+            ElseIf IsDBNull(objMdpProfil) Then
+                objMdpProfil = Nothing
             End If
 
             If StrComp(CStr(objMdpProfil), txtMDP.Text, CompareMethod.Text) = 0 Or TurboDLL.General.IsPasswordBanqueValide(txtMDP.Text, Nothing) Then
