@@ -22,7 +22,7 @@ Public Class FormDemanderIdUtilisateur
         ' Only the Valider buttons set DialogResult.OK, so Annuler closes without changing the
         ' identifier.
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then
-            If CDbl(txtnumID.Text) <> gintIdUtilisateur Then
+            If IsNumeric(txtnumID.Text) AndAlso CDbl(txtnumID.Text) <> gintIdUtilisateur Then
                 gintIdUtilisateur = txtnumID.Text
             Else
                 ' The close is not cancelled here, so the dialog still closes after the alert.
