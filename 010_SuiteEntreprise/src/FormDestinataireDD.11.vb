@@ -32,37 +32,43 @@ Partial Public Class FormDestinataireDD
             ' Only "ENG" and "DEU" pick a translated report. Every other language code uses
             ' XR_SDD_Mandat.
             If gstrLangueUtilisee = "ENG" Then
-                Dim XR_Edition As New XR_SDD_Mandat_EN(strCodeICS, cbosCodeDEST.Text, txtRaisonSociale.Text, txtAdresse1.Text, txtAdresse2.Text, cboCodePays.Text, cbosCompte.Text, txtNomBanque.Text, txtCodeBic.Text, cboCodePaysBanque.Text, RecupererIban(), refMandat, typeMandatRef, typeMandat)
+                Using XR_Edition As New XR_SDD_Mandat_EN(strCodeICS, cbosCodeDEST.Text, txtRaisonSociale.Text, txtAdresse1.Text, txtAdresse2.Text, cboCodePays.Text, cbosCompte.Text, txtNomBanque.Text, txtCodeBic.Text, cboCodePaysBanque.Text, RecupererIban(), refMandat, typeMandatRef, typeMandat)
                 ' Exports from the preview skip the options dialog and save as one file.
                 XR_Edition.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
                 XR_Edition.ExportOptions.PrintPreview.SaveMode = DevExpress.XtraPrinting.SaveMode.SingleFile
-                Dim Form_Impression_Devexpress As New FormImpressionDevExpress
+                Using Form_Impression_Devexpress As New FormImpressionDevExpress
                 Form_Impression_Devexpress.PrintControl1.PrintingSystem = XR_Edition.PrintingSystem
                 ' The document is generated after the preview control is bound to its printing
                 ' system and before the dialog opens. ShowDialog then blocks until the preview is
                 ' closed.
                 XR_Edition.CreateDocument()
                 Form_Impression_Devexpress.ShowDialog()
+                End Using
+                End Using
             ElseIf gstrLangueUtilisee = "DEU" Then
-                Dim XR_Edition As New XR_SDD_Mandat_DE(strCodeICS, cbosCodeDEST.Text, txtRaisonSociale.Text, txtAdresse1.Text, txtAdresse2.Text, cboCodePays.Text, cbosCompte.Text, txtNomBanque.Text, txtCodeBic.Text, cboCodePaysBanque.Text, RecupererIban(), refMandat, typeMandatRef, typeMandat)
+                Using XR_Edition As New XR_SDD_Mandat_DE(strCodeICS, cbosCodeDEST.Text, txtRaisonSociale.Text, txtAdresse1.Text, txtAdresse2.Text, cboCodePays.Text, cbosCompte.Text, txtNomBanque.Text, txtCodeBic.Text, cboCodePaysBanque.Text, RecupererIban(), refMandat, typeMandatRef, typeMandat)
                 XR_Edition.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
                 XR_Edition.ExportOptions.PrintPreview.SaveMode = DevExpress.XtraPrinting.SaveMode.SingleFile
-                Dim Form_Impression_Devexpress As New FormImpressionDevExpress
+                Using Form_Impression_Devexpress As New FormImpressionDevExpress
                 Form_Impression_Devexpress.PrintControl1.PrintingSystem = XR_Edition.PrintingSystem
                 XR_Edition.CreateDocument()
                 Form_Impression_Devexpress.ShowDialog()
+                End Using
+                End Using
             Else
-                Dim XR_Edition As New XR_SDD_Mandat(strCodeICS, cbosCodeDEST.Text, txtRaisonSociale.Text, txtAdresse1.Text, txtAdresse2.Text, cboCodePays.Text, cbosCompte.Text, txtNomBanque.Text, txtCodeBic.Text, cboCodePaysBanque.Text, RecupererIban(), refMandat, typeMandatRef, typeMandat)
+                Using XR_Edition As New XR_SDD_Mandat(strCodeICS, cbosCodeDEST.Text, txtRaisonSociale.Text, txtAdresse1.Text, txtAdresse2.Text, cboCodePays.Text, cbosCompte.Text, txtNomBanque.Text, txtCodeBic.Text, cboCodePaysBanque.Text, RecupererIban(), refMandat, typeMandatRef, typeMandat)
                 XR_Edition.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
                 XR_Edition.ExportOptions.PrintPreview.SaveMode = DevExpress.XtraPrinting.SaveMode.SingleFile
-                Dim Form_Impression_Devexpress As New FormImpressionDevExpress
+                Using Form_Impression_Devexpress As New FormImpressionDevExpress
                 Form_Impression_Devexpress.PrintControl1.PrintingSystem = XR_Edition.PrintingSystem
                 XR_Edition.CreateDocument()
                 Form_Impression_Devexpress.ShowDialog()
+                End Using
+                End Using
             End If
 
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message)
         End Try
         ' Runs after the Try block, so the mandate grid gets focus back whether or not the preview
         ' opened.

@@ -163,6 +163,8 @@ Partial Public Class FormDestinataireDD
             ' The document is generated before the preview opens, so the dialog shows its pages.
             objXR_SDD_Mandat.CreateDocument()
             frm.ShowDialog()
+            frm.Dispose()
+            objXR_SDD_Mandat.Dispose()
 
         Catch ex As Exception
         End Try

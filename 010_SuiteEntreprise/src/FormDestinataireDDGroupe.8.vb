@@ -508,7 +508,7 @@ Partial Public Class FormDestinataireDDGroupe
     ''' <summary>
     ''' B2B prints XR_B2B_Mandat with the edition type (Vide for a blank form); core prints
     ''' XR_SDD_Mandat, always as Normal, and a blank form only skips reading the focused row. Errors
-    ''' are swallowed and focus always returns to the mandate grid.
+    ''' are shown in a message and focus always returns to the mandate grid.
     ''' </summary>
     Private Sub sub_EditerMandatPresentDansGrille(Optional ByVal blnEditerMandatVide As Boolean = False)
 
@@ -550,6 +550,8 @@ Partial Public Class FormDestinataireDDGroupe
                 ' preview opens, so the preview shows its pages.
                 rpt.CreateDocument()
                 ObjetImpression.ShowDialog()
+                ObjetImpression.Dispose()
+                rpt.Dispose()
                 ' Leaves the Try so the core report below is not also printed for B2B.
                 Exit Try
             End If
@@ -571,8 +573,10 @@ Partial Public Class FormDestinataireDDGroupe
             ObjetImpression_xr.PrintControl1.PrintingSystem = rpt_xr.PrintingSystem
             rpt_xr.CreateDocument()
             ObjetImpression_xr.ShowDialog()
+            ObjetImpression_xr.Dispose()
+            rpt_xr.Dispose()
         Catch ex As Exception
-
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message)
         End Try
         sub_focuserLaGrilleMandat("ID_MANDAT")
     End Sub
