@@ -390,7 +390,7 @@ Partial Class FormMandatDD
         Me.BarButtonEditerMandatAvecCoordonneesCreancier.Caption = "Avec Coordonnées du Créancier"
         Me.BarButtonEditerMandatAvecCoordonneesCreancier.Glyph = My.Resources.Resources.document_edit
         Me.BarButtonEditerMandatAvecCoordonneesCreancier.GlyphDisabled = My.Resources.Resources.document_edit
-        Me.BarButtonEditerMandatAvecCoordonneesCreancier.Id = 6
+        Me.BarButtonEditerMandatAvecCoordonneesCreancier.Id = 5
         Me.BarButtonEditerMandatAvecCoordonneesCreancier.LargeGlyph = My.Resources.Resources.document_edit
         Me.BarButtonEditerMandatAvecCoordonneesCreancier.LargeGlyphDisabled = My.Resources.Resources.document_edit
         Me.BarButtonEditerMandatAvecCoordonneesCreancier.Name = "BarButtonEditerMandatAvecCoordonneesCreancier"
