@@ -336,12 +336,12 @@ Partial Public Class FormDestinataireDD
             If cbosCodeUltimateDebtorDEST.Text <> "" AndAlso cbosCodeUltimateDebtorDEST.Text <> "- Sélectionnez un Destinataire final -" AndAlso cbosCodeUltimateDebtorDEST.Text <> Nothing Then
                 ' With both address lines and the country blank, a selected final debtor needs
                 ' nothing else.
-                If txtUltimateDebtorAdresse1.Text = "" AndAlso txtUltimateDebtorAdresse2.Text = "" AndAlso cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                If txtUltimateDebtorAdresse1.Text = "" AndAlso txtUltimateDebtorAdresse2.Text = "" AndAlso CStr(cboUltimateDebtorCodePays.SelectedValue) = "" Then
                 Else
                     If cbosCodeUltimateDebtorDEST.Text = "" OrElse cbosCodeUltimateDebtorDEST.Text = "- Sélectionnez un Destinataire final -" OrElse cbosCodeUltimateDebtorDEST.Text = Nothing Then
                         cbosCodeUltimateDebtorDEST.Focus()
                         Return 5354
-                    ElseIf cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                    ElseIf CStr(cboUltimateDebtorCodePays.SelectedValue) = "" Then
                         cboUltimateDebtorCodePays.Focus()
                         Return 5355
                     ElseIf txtUltimateDebtorIdentification.Text = "" Then
