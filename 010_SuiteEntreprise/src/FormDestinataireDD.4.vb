@@ -336,9 +336,11 @@ Partial Public Class FormDestinataireDD
 
         'Remplissage de la combobox avec les Ics de la société
         ricbMANDAT_ICS.Items.Clear()
-        For Each lignettte In objTableICSdestinataire.Rows()
-            ricbMANDAT_ICS.Items.Add(lignettte("DOS_EMETTEUR"))
-        Next lignettte
+        If objTableICSdestinataire IsNot Nothing Then
+            For Each lignettte In objTableICSdestinataire.Rows()
+                ricbMANDAT_ICS.Items.Add(lignettte("DOS_EMETTEUR"))
+            Next lignettte
+        End If
 
     End Sub
 

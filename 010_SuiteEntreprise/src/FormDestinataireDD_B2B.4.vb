@@ -398,6 +398,7 @@ Partial Public Class FormDestinataireDD_B2B
         myTableIcsMandat = RecupererDonneesBase(strSql, ModuleSociete.BDD)
 
         ricbMANDAT_ICS.Items.Clear()
+        If IsNothing(myTableIcsMandat) Then Return
         For Each rowTemp As DataRow In myTableIcsMandat.Rows
             ricbMANDAT_ICS.Items.Add(rowTemp("DOS_EMETTEUR"))
         Next
