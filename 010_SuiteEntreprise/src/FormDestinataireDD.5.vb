@@ -29,12 +29,12 @@ Partial Public Class FormDestinataireDD
 
         ' The three group fields stay empty unless these checks pass. The reference is then
         ' generated without group data.
-        If GridViewGroupe.FocusedRowHandle > 0 Then
+        If GridViewGroupe.FocusedRowHandle >= 0 Then
             If DataTableGroupe.Rows.Count >= GridViewGroupe.FocusedRowHandle Then
-                Dim dataRow As DataRow = Me.DataTableGroupe.Rows(Me.GridViewGroupe.FocusedRowHandle)
-                strDestIntituleGroupe = dataRow.Item("DEST_REPERE")
-                strDestLibelleGroupe = dataRow.Item("DEST_REF_ID")
-                strDestReference = dataRow.Item("DEST_RI")
+                Dim dataRow As DataRow = Me.GridViewGroupe.GetDataRow(Me.GridViewGroupe.FocusedRowHandle)
+                strDestIntituleGroupe = dataRow.Item("DEST_REPERE").ToString
+                strDestLibelleGroupe = dataRow.Item("DEST_REF_ID").ToString
+                strDestReference = dataRow.Item("DEST_RI").ToString
             End If
         End If
         Dim DestinataireInfos As New CLSInformationsDestinataire
@@ -102,7 +102,7 @@ Partial Public Class FormDestinataireDD
         Dim strRequete As String = Nothing
         Dim dtrResultGroupeVerifMandat() As DataRow = Nothing
 
-        dtrResultGroupeVerifMandat = DataTableGroupe.Select("MANDAT_REF='" & strMandatRef & "'")
+        dtrResultGroupeVerifMandat = DataTableGroupe.Select("MANDAT_REF='" & Replace(strMandatRef, "'", "''") & "'")
 
         ' True as soon as at least one group row in memory uses the reference. The database is not
         ' queried.
@@ -145,7 +145,7 @@ Partial Public Class FormDestinataireDD
             strMandatIcsSelectionneForm = ""
 
             If GridViewMandat.RowCount > 0 AndAlso Not blnEditerMandatVide Then
-                strMandatIcsSelectionneForm = Me.GridViewMandat.GetFocusedRowCellValue("MANDAT_ICS")
+                strMandatIcsSelectionneForm = Convert.ToString(Me.GridViewMandat.GetFocusedRowCellValue("MANDAT_ICS"))
                 strMandatRefSelectionneForm = Me.GridViewMandat.GetFocusedRowCellValue("MANDAT_REF")
                 strMandatTypeSelectionneForm = Me.GridViewMandat.GetFocusedRowCellValue("MANDAT_TYPE")
             End If
@@ -167,9 +167,10 @@ Partial Public Class FormDestinataireDD
             objXR_SDD_Mandat.Dispose()
 
         Catch ex As Exception
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message)
         End Try
 
-        ' This runs even after a printing failure, because the exception is caught silently above.
+        ' This runs even after a printing failure, because the exception is caught above.
         Me.FocuserLaGrilleMandat("ID_MANDAT")
     End Sub
 
@@ -178,7 +179,7 @@ Partial Public Class FormDestinataireDD
 
         fct_SupprimerGroupeAttache = False
 
-        dtrTableauResultatGroupe = DataTableGroupe.Select("MANDAT_REF='" & strReferenceMandatPP & "'")
+        dtrTableauResultatGroupe = DataTableGroupe.Select("MANDAT_REF='" & Replace(strReferenceMandatPP, "'", "''") & "'")
 
         If Not IsNothing(dtrTableauResultatGroupe) AndAlso dtrTableauResultatGroupe.Length > 0 Then
             ' Only the first group row linked to the reference is removed.
@@ -510,7 +511,7 @@ Partial Public Class FormDestinataireDD
 
         ' The motif text box is written into DEST_RI of the focused group row, committed as a
         ' single edit.
-        dtrLigneGroupeSelectionne = Me.GridViewGroupe.GetDataRow(Me.GridViewGroupe.GetDataSourceRowIndex(Me.GridViewGroupe.FocusedRowHandle))
+        dtrLigneGroupeSelectionne = Me.GridViewGroupe.GetDataRow(Me.GridViewGroupe.FocusedRowHandle)
         dtrLigneGroupeSelectionne.BeginEdit()
         dtrLigneGroupeSelectionne("DEST_RI") = Me.txtMotif1.Text
         dtrLigneGroupeSelectionne.EndEdit()
