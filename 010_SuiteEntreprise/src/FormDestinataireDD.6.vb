@@ -177,9 +177,10 @@ Partial Public Class FormDestinataireDD
                 index += 1
                 If strNomTenus.Length + index.ToString.Length > 70 Then
                     'On est obligé de tronquer le nom de la banque pour que cela fasse moins de 70 caractères
-                    strNomBanque = strNomTenus.Substring(0, strNomTenus.Length - index.ToString.Length - 1)
+                    strNomBanque = strNomTenus.Substring(0, 70 - index.ToString.Length) & index.ToString
+                Else
+                    strNomBanque = strNomTenus & index.ToString
                 End If
-                strNomBanque = strNomTenus & index.ToString
                 ligne = BaseDeDonnees.RecupererDonneesDataRow("SELECT * FROM BANQUE WHERE BQE_NOM = '" & Replace(strNomBanque, "'", "''") & "'", ListeModule.ModuleSEPADebitDirect.BDD())
             Loop Until ligne Is Nothing
         End If
@@ -380,7 +381,7 @@ Partial Public Class FormDestinataireDD
 
             strRI = Nothing
             'verifier si RI vide ou non
-            If Trim(objRowGroupe.Item("DEST_RI")) = "" Then
+            If Trim(objRowGroupe.Item("DEST_RI").ToString) = "" Then
                 strRI = "NULL"
             Else
                 strRI = "'" & Replace(objRowGroupe.Item("DEST_RI").ToString, "'", "''") & "'"
