@@ -66,9 +66,9 @@ Partial Public Class FormDestinataireDD
                         Continue For
                     End If
 ' Reached when the grid date matches the stored one, which writes nothing, or when it is null. A
-' null date writes "no longer signed" even if the stored date was already null.
+' null date writes "no longer signed" only when the stored date was not null.
 sisign:
-                    If drL("MANDAT_DATE_SIGN") Is Convert.DBNull Then
+                    If drL("MANDAT_DATE_SIGN") Is Convert.DBNull AndAlso Not drModifierTemp("MANDAT_DATE_SIGN") Is Convert.DBNull Then
                         BaseDeDonnees.ExecuterRequete(String.Format("INSERT INTO HISTO_MANDAT (ID_MANDAT, PROFIL_SE, LIBELLE, CONVERSION) VALUES ({0},'{1}','{2}',0)", _
                                                                 drL("ID_MANDAT").ToString, Replace(gstrNomUtilisateurProfilEnCours, "'", "''"), "Le mandat n''est plus signé"),
                                             ListeModule.ModuleSEPADebitDirect.BDD(), True, Nothing, True, -1, Nothing)
@@ -153,6 +153,14 @@ sisign:
         Return True
     End Function
 
+    Private Sub RestaurerTextesSaisis(ByVal strTextes() As String)
+        txtRaisonSociale.Text = strTextes(0)
+        txtAdresse1.Text = strTextes(1)
+        txtAdresse2.Text = strTextes(2)
+        txtIdentification.Text = strTextes(3)
+        txtMotif1.Text = strTextes(4)
+    End Sub
+
     Private Function Enregistrer() As Boolean
         Dim blnResult As Boolean = True
         Dim intEnregistrerdestinataire As Integer
@@ -189,13 +197,14 @@ sisign:
         End If
 
         ' TestMajDomiciliation writes DOD_AGENCE at once, before the account, mandate and group
-        ' checks, so a later refusal does not undo it. The flag is set back to True only when that
-        ' call succeeds.
+        ' checks, so a later refusal does not undo it. The flag is set back to True after that
+        ' call, whether it succeeds or not.
         blnActiverEventCboSelectChanged = False
         'on prepare la valeur par defaut
         '' mise à jour ou pas
         blTest = TestMajDomiciliation()
         If Not blTest Then
+            blnActiverEventCboSelectChanged = True
             Return False
         End If
 
@@ -242,6 +251,7 @@ sisign:
 
         ' Quotes are doubled only after every check has run, so the checks compare the text as
         ' typed with donnees.
+        Dim strTextesSaisis() As String = {txtRaisonSociale.Text, txtAdresse1.Text, txtAdresse2.Text, txtIdentification.Text, txtMotif1.Text}
         txtRaisonSociale.Text = txtRaisonSociale.strDoubleApostrophe
         txtAdresse1.Text = txtAdresse1.strDoubleApostrophe
         txtAdresse2.Text = txtAdresse2.strDoubleApostrophe
@@ -253,6 +263,7 @@ sisign:
         ' here on stops the later writes, but the earlier ones remain.
         blnResult = AjouterCreationBanque()
         If Not blnResult Then
+            RestaurerTextesSaisis(strTextesSaisis)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -264,6 +275,7 @@ sisign:
             blnResult = Ajouterdestinataire()
         End If
         If Not blnResult Then
+            RestaurerTextesSaisis(strTextesSaisis)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -275,6 +287,7 @@ sisign:
             blnResult = AjouterSocieteDEST()
         End If
         If Not blnResult Then
+            RestaurerTextesSaisis(strTextesSaisis)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -285,6 +298,7 @@ sisign:
             blnResult = AjouterCompte()
         End If
         If Not blnResult Then
+            RestaurerTextesSaisis(strTextesSaisis)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -295,6 +309,7 @@ sisign:
             blnResult = EnregistrerMandats()
         End If
         If Not blnResult Then
+            RestaurerTextesSaisis(strTextesSaisis)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -303,6 +318,7 @@ sisign:
             blnResult = EnregistrerGroupes()
         End If
         If Not blnResult Then
+            RestaurerTextesSaisis(strTextesSaisis)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -320,6 +336,7 @@ sisign:
         End If
 
         If Not blnResult Then
+            RestaurerTextesSaisis(strTextesSaisis)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
