@@ -74,6 +74,7 @@ Partial Public Class FormDestinataireDD
             General.GeneralControlerBicIban(lblIban1, txtCodeBic.Text, RecupererIban(), ErrorProvider1)
             strLibelleBanqueInitial = Nothing
         End If
+        objFct.Dispose()
     End Sub
 
     Private Sub pnlIban_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles pnlIban.Leave
@@ -390,7 +391,7 @@ Partial Public Class FormDestinataireDD
                             lblUltimateDebtorPays.Text = "Pays *"
                             lblUltimateDebtorIdentification.Text = "Identifiant *"
                         Else
-                            If cboUltimateDebtorCodePays.SelectedValue IsNot "" Then
+                            If TurboDLL.General.TransformeCStr(cboUltimateDebtorCodePays.SelectedValue, False, True) <> "" Then
                                 lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                                 lblUltimateDebtorPays.Text = "Pays *"
                                 lblUltimateDebtorIdentification.Text = "Identifiant *"
