@@ -363,12 +363,17 @@ Partial Public Class FormDestinataireDDGroupe
     Private Sub evt_btnEcheancier_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEcheancier.Click
 
         ' In end-date mode the end date is required and may not precede the first date. In every
-        ' mode the first date is required. Both failures show message 8105.
+        ' mode the first date is required. Both failures show message 8105. An empty interval
+        ' shows message 5385, as on saving.
         If (dtpDernierPrel.EditValue Is Nothing OrElse (Not dtpPremierPrel.EditValue Is Nothing AndAlso DirectCast(dtpDernierPrel.EditValue, Date) < DirectCast(dtpPremierPrel.EditValue, Date))) AndAlso radDureeDernierPrel.Checked Then
             Alerte1.AlerteAfficherMessage(8105, "", "", "")
             Exit Sub
         ElseIf dtpPremierPrel.EditValue Is Nothing Then
             Alerte1.AlerteAfficherMessage(8105, "", "", "")
+            Exit Sub
+        ElseIf IsEmpty(txtnumPeriodicite.Text, True) Then
+            txtnumPeriodicite.Focus()
+            Alerte1.AlerteAfficherMessage(5385, "", "", "")
             Exit Sub
         End If
 
@@ -423,7 +428,7 @@ Partial Public Class FormDestinataireDDGroupe
         '(due à la périodicité / durée - nb total prelèvements 
         'soi à la dernière échéance
 
-        If txtnumNbPrel.Text <> "" Then
+        If radDureeNbTotalPrel.Checked AndAlso txtnumNbPrel.Text <> "" Then
             intNbPrelevEnCours = CInt(txtnumNbPrel.Text)
             dtDatePremierPrelEnCours = dtpPremierPrel.EditValue
         ElseIf radDureeDernierPrel.Checked AndAlso Not dtpDernierPrel.EditValue Is Nothing Then

@@ -212,9 +212,9 @@ Partial Public Class FormDestinataireSMRGroupe
         ' and otherwise starts from the first date.
         dateRegCourant = If(TurboDLL.General.IsEmpty(txtDernierDemReg.Text, True), dtpPremierDem.EditValue, Date.Parse(txtDernierDemReg.Text))
 
-        ' A count, when entered, takes priority over the end date and restarts from the first
-        ' date. A count of 3 with a 2-month period from 10 Mar gives 10 Mar, 10 May and 10 Jul.
-        If txtnumNbPrel.Text <> "" Then
+        ' In total-count mode the count restarts from the first date. A count of 3 with a
+        ' 2-month period from 10 Mar gives 10 Mar, 10 May and 10 Jul.
+        If radDureeNbTotalDemReg.Checked AndAlso txtnumNbPrel.Text <> "" Then
             nombre = txtnumNbPrel.Text
             dateRegCourant = CDate(dtpPremierDem.EditValue)
         ElseIf radDureeDernierDemReg.Checked AndAlso dtpDernierPrel.EditValue IsNot Nothing Then
