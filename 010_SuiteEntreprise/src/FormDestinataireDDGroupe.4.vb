@@ -186,7 +186,7 @@ Partial Public Class FormDestinataireDDGroupe
             ' folder, is true, a BIC that does not match the IBAN blocks the save.
             If CBool(FichierIni.LireINI("GENERAL", "EmpecherSaisieBicIncoherent", True)) Then
                 Dim RetourControleCoherenceBank As String, CodeIban As String
-                CodeIban = txtIban1.Text & txtIban2.Text & txtIban3.Text & txtIban4.Text & txtIban5.Text & txtIban6.Text & txtIban7.Text & txtIban8.Text
+                CodeIban = txtIban1.Text & txtIban2.Text & txtIban3.Text & txtIban4.Text & txtIban5.Text & txtIban6.Text & txtIban7.Text & txtIban8.Text & txtIban9.Text
                 RetourControleCoherenceBank = General.GeneralControlerBicIban(CodeIban, txtCodeBic.Text, True)
                 ' A result other than Nothing is the message text to display.
                 If RetourControleCoherenceBank IsNot Nothing Then
