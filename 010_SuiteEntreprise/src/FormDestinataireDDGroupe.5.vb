@@ -124,7 +124,7 @@ Partial Public Class FormDestinataireDDGroupe
           " REPERE_destinataire.ID_MANDAT AS ID_MANDAT" &
           " FROM REPERE_destinataire " &
           " WHERE REPERE_destinataire.ID_DEST = " & intIdDest & " AND REPERE_destinataire.DOD_CODE = " & intIdCompte & " AND REPERE_destinataire.DEST_DEVISE = 'EUR' " &
-          " AND REPERE_destinataire.DEST_DEVISE ORDER BY REPERE_destinataire.DEST_REPERE;"
+          " ORDER BY REPERE_destinataire.DEST_REPERE;"
         objTableGroupesCompteSelectionne = Nothing
         objTableGroupesCompteSelectionne = BaseDeDonnees.RecupererDonneesBase(strRequeteSql, If(blnIsB2b, ListeModule.ModuleSEPADebitDirectB2B.BDD(), ListeModule.ModuleSEPADebitDirect.BDD()), True, Nothing, -1, Nothing, Nothing)
         ' Returns False only when the call yields Nothing. An empty table still returns True.
@@ -195,6 +195,7 @@ Partial Public Class FormDestinataireDDGroupe
 
         tableaux = BaseDeDonnees.RecupererDonneesBase(strRequete, ListeModule.ModuleSociete.BDD(), True, Nothing, -1, Nothing, Nothing)
         ricbMANDAT_ICS.Items.Clear()
+        If IsNothing(tableaux) Then Return
         For Each ligne As DataRow In tableaux.Rows
             ricbMANDAT_ICS.Items.Add(ligne("DOS_EMETTEUR"))
         Next
