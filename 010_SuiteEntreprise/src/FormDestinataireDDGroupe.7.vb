@@ -79,7 +79,7 @@ Partial Public Class FormDestinataireDDGroupe
             ' first debit. The same statement stays in sreReqUpdateMandat and runs again below on
             ' the base chosen by blnIsB2b. On a base where it already ran it matches no rows,
             ' because they are no longer RCUR.
-            BaseDeDonnees.ExecuterRequete(sreReqUpdateMandat, ModuleSEPADebitDirect.BDD())
+            BaseDeDonnees.ExecuterRequete(sreReqUpdateMandat, If(blnIsB2b, ModuleSEPADebitDirectB2B.BDD(), ModuleSEPADebitDirect.BDD))
 
             'Historisation
             Const reqHisto As String = "INSERT INTO HISTO_MANDAT (ID_MANDAT, PROFIL_SE, LIBELLE, CONVERSION) " &
@@ -89,7 +89,7 @@ Partial Public Class FormDestinataireDDGroupe
             ' literal as it is, so its own apostrophes must already be doubled, as in l''état.
             BaseDeDonnees.ExecuterRequete(String.Format(reqHisto, intIdCompte, Replace(gstrNomUtilisateurProfilEnCours, "'", "''"),
                                         "Changement de BIC du destinataire. Ancien code BIC : " & Replace(gstrAncienBIC, "'", "''") & ", nouveau code BIC : " &
-                                        Replace(sreNouveauBIC, "'", "''") & ". Passage à l''état -Première utilisation du mandat (FRST)-"), ModuleSEPADebitDirectB2B.BDD())
+                                        Replace(sreNouveauBIC, "'", "''") & ". Passage à l''état -Première utilisation du mandat (FRST)-"), If(blnIsB2b, ModuleSEPADebitDirectB2B.BDD(), ModuleSEPADebitDirect.BDD))
         ElseIf strIban <> gstrAncienIBAN Then
             ' Le bic est identique mais on a plus le meme compte
             'On ne garde toujours que le dernier ancien IBAN
@@ -100,7 +100,7 @@ Partial Public Class FormDestinataireDDGroupe
                                        "SELECT ID_MANDAT,'{1}','{2}',0 FROM MANDAT WHERE DOD_CODE = {0}"
             BaseDeDonnees.ExecuterRequete(String.Format(reqHisto, intIdCompte, Replace(gstrNomUtilisateurProfilEnCours, "'", "''"),
                                         "Changement de compte du destinataire. Ancien IBAN : " & Replace(gstrAncienIBAN, "'", "''") & ", nouvel IBAN : " &
-                                        Replace(strIban, "'", "''")), ModuleSEPADebitDirect.BDD())
+                                        Replace(strIban, "'", "''")), If(blnIsB2b, ModuleSEPADebitDirectB2B.BDD(), ModuleSEPADebitDirect.BDD))
         End If
         ' The IBAN branch is only stored above, so this is where it is executed.
         If sreReqUpdateMandat <> "" Then
