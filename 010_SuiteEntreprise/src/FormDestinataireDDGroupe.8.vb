@@ -65,6 +65,7 @@ Partial Public Class FormDestinataireDDGroupe
                     If intTestAutreGroupe = 3 Then
                         intIdCompte = intIdCompteMemoire
                         intIdDest = intIdDestMemoire
+                        intIdBanque = intIdBanqueMemoire
                         Return False
                     Else
                         '****************************'
@@ -75,6 +76,7 @@ Partial Public Class FormDestinataireDDGroupe
                         If intTestMandat = 3 Then
                             intIdCompte = intIdCompteMemoire
                             intIdDest = intIdDestMemoire
+                            intIdBanque = intIdBanqueMemoire
                             Return False
                         Else
 
@@ -85,6 +87,7 @@ Partial Public Class FormDestinataireDDGroupe
                             If intTestPrelAuto = 0 Then
                                 intIdCompte = intIdCompteMemoire
                                 intIdDest = intIdDestMemoire
+                                intIdBanque = intIdBanqueMemoire
                                 Return False
                             End If
                         End If
@@ -97,6 +100,7 @@ Partial Public Class FormDestinataireDDGroupe
         ' Only reached once every check has passed, so a refused save leaves these fields as
         ' typed; the INSERT and UPDATE statements built next are made by joining these values into
         ' SQL text.
+        Dim strTextesMemoire() As String = {txtRaisonSociale.Text, txtAdresse1.Text, txtAdresse2.Text, txtIdentification.Text, txtReferenceGroupe.Text, txtMotif1.Text}
         txtRaisonSociale.Text = txtRaisonSociale.strDoubleApostrophe
         txtAdresse1.Text = txtAdresse1.strDoubleApostrophe
         txtAdresse2.Text = txtAdresse2.strDoubleApostrophe
@@ -109,6 +113,7 @@ Partial Public Class FormDestinataireDDGroupe
         '*** ENREGISTREMENT BANQUE ***'
         blnResultat = AjouterCreationBanque()
         If Not blnResultat Then
+            sub_RestaurerTextes(strTextesMemoire)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -123,6 +128,7 @@ Partial Public Class FormDestinataireDDGroupe
         End Select
 
         If Not blnResultat Then
+            sub_RestaurerTextes(strTextesMemoire)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -130,6 +136,7 @@ Partial Public Class FormDestinataireDDGroupe
         If blnAjouterDestASocieteSelectionnee Then
             blnResultat = fct_AjouterSocieteBenef()
             If Not blnResultat Then
+                sub_RestaurerTextes(strTextesMemoire)
                 Alerte1.AlerteAfficherMessage(8124, "", "", "")
                 Return False
             End If
@@ -147,6 +154,7 @@ Partial Public Class FormDestinataireDDGroupe
 
 
         If Not blnResultat Then
+            sub_RestaurerTextes(strTextesMemoire)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -162,6 +170,7 @@ Partial Public Class FormDestinataireDDGroupe
         End If
 
         If Not blnResultat Then
+            sub_RestaurerTextes(strTextesMemoire)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -174,6 +183,7 @@ Partial Public Class FormDestinataireDDGroupe
         End If
 
         If Not blnResultat Then
+            sub_RestaurerTextes(strTextesMemoire)
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -183,12 +193,22 @@ Partial Public Class FormDestinataireDDGroupe
         blnResultat = fct_EnregistrerPrelevementAuto()
         ' Unlike the other steps, no message is shown when the schedule update fails.
         If Not blnResultat Then
+            sub_RestaurerTextes(strTextesMemoire)
             Return False
         End If
 
         Return blnResultat
 
     End Function
+
+    Private Sub sub_RestaurerTextes(ByVal strTextes() As String)
+        txtRaisonSociale.Text = strTextes(0)
+        txtAdresse1.Text = strTextes(1)
+        txtAdresse2.Text = strTextes(2)
+        txtIdentification.Text = strTextes(3)
+        txtReferenceGroupe.Text = strTextes(4)
+        txtMotif1.Text = strTextes(5)
+    End Sub
     ''' <summary>
     ''' Reuses the bank row with the same BIC and sets intIdBanque to it; otherwise inserts a new
     ''' bank. The B2B or core database is chosen by blnIsB2b, as everywhere in this form.
@@ -220,9 +240,10 @@ Partial Public Class FormDestinataireDDGroupe
                     ' A taken name gets a counter appended until no bank row has it, e.g. "BANQUE
                     ' X" taken gives "BANQUE X1", then "BANQUE X2" if that is taken too; the
                     ' insert below keeps only the first 70 characters.
-                    strCleBanque = strCleBanquePP.Substring(0, strCleBanquePP.Length - intNB.ToString.Length - 1)
+                    strCleBanque = strCleBanquePP.Substring(0, 70 - intNB.ToString.Length) & intNB
+                Else
+                    strCleBanque = strCleBanquePP & intNB
                 End If
-                strCleBanque = strCleBanquePP & intNB
                 myRow = BaseDeDonnees.RecupererDonneesDataRow("SELECT * FROM BANQUE WHERE BQE_NOM = '" & strCleBanque.Replace("'", "''") & "'", If(blnIsB2b, ListeModule.ModuleSEPADebitDirectB2B.BDD(), ListeModule.ModuleSEPADebitDirect.BDD()), Nothing, True, -1, Nothing, Nothing)
             Loop Until myRow Is Nothing
         End If
