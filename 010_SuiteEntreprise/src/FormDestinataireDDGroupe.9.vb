@@ -522,6 +522,7 @@ FinSelection:
             strLibelleBanqueInitial = Nothing
 
         End If
+        frmTmp.Dispose()
     End Sub
 
     'Le focus a quitté le pannel Iban => lance tests validité de l'iban
