@@ -650,7 +650,7 @@ Partial Public Class FormDestinataireDD_B2B
                 lblUltimateDebtorPays.Text = "Pays"
                 lblUltimateDebtorIdentification.Text = "Identifiant"
                 If cbosCodeUltimateDebtorDEST.Text <> "" AndAlso cbosCodeUltimateDebtorDEST.Text <> "- Sélectionnez un destinataire final -" AndAlso cbosCodeUltimateDebtorDEST.Text <> Nothing Then
-                    If txtUltimateDebtorAdresse1.Text = "" AndAlso txtUltimateDebtorAdresse2.Text = "" AndAlso cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                    If txtUltimateDebtorAdresse1.Text = "" AndAlso txtUltimateDebtorAdresse2.Text = "" AndAlso Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) = "" Then
                     Else
                         lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                         lblUltimateDebtorPays.Text = "Pays *"
