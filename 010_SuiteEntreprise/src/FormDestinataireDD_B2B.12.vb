@@ -108,8 +108,10 @@ Partial Public Class FormDestinataireDD_B2B
             documentMandat.CreateDocument()
             'On affiche le formulaire d'impression devExpress
             FormImpression.ShowDialog()
+            FormImpression.Dispose()
+            documentMandat.Dispose()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message)
         End Try
         ' Runs after the preview closes, and also when building the printout failed, so the
         ' mandate grid gets focus back either way.
