@@ -403,7 +403,7 @@ Partial Public Class FormDestinataireDD_B2B
         '
         Me.txtNumTelephone.Location = New System.Drawing.Point(390, 185)
         Me.txtNumTelephone.Name = "txtNumTelephone"
-        Me.txtNumTelephone.Properties.MaxLength = 5
+        Me.txtNumTelephone.Properties.MaxLength = 0
         Me.txtNumTelephone.Size = New System.Drawing.Size(128, 20)
         Me.txtNumTelephone.TabIndex = 1008
         '
