@@ -365,7 +365,7 @@ Partial Public Class FormDestinataireDD_B2B
                     AndAlso cbosCodeUltimateDebtorDEST.Text <> Nothing Then
                     ' A final debtor with both address lines and the country empty is accepted as
                     ' it is. Otherwise the country and the identifier are required.
-                    If txtUltimateDebtorAdresse1.Text = "" AndAlso txtUltimateDebtorAdresse2.Text = "" AndAlso cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                    If txtUltimateDebtorAdresse1.Text = "" AndAlso txtUltimateDebtorAdresse2.Text = "" AndAlso CStr(cboUltimateDebtorCodePays.SelectedValue) = "" Then
 
 
                     ElseIf cbosCodeUltimateDebtorDEST.Text = "" OrElse
@@ -374,7 +374,7 @@ Partial Public Class FormDestinataireDD_B2B
                         cbosCodeUltimateDebtorDEST.Focus()
                         Return 5354
                     Else
-                        If cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                        If CStr(cboUltimateDebtorCodePays.SelectedValue) = "" Then
                             cboUltimateDebtorCodePays.Focus()
                             Return 5355
                         End If
