@@ -671,7 +671,7 @@ Partial Public Class FormBeneficiaireEuropeen
         If Not DataTableGroupe.Rows.Count <= 0 Then
 
             'on retrouve le beneficiare que l'on avait mis dans le dataTable
-            objRowGroupe = GridViewGroupe.GetDataRow(GridViewGroupe.GetDataSourceRowIndex(GridViewGroupe.FocusedRowHandle))
+            objRowGroupe = GridViewGroupe.GetDataRow(GridViewGroupe.FocusedRowHandle)
 
             'on met à jour le data table au cas ou on change plusieurs fois de beneficiaire
             'But: récupérer les correspondants à ce beneficiare (caractéristiques)

@@ -50,12 +50,12 @@ Partial Public Class FormDestinataireDD_B2B
         strreferenceGroupe = String.Empty
         strNomGroupe = String.Empty
 
-        If Me.GridViewGroupe.FocusedRowHandle > 0 Then
-            If Me.DataTableGroupe.Rows.Count >= Me.GridViewGroupe.FocusedRowHandle Then
-                objDataRow = Me.DataTableGroupe.Rows(Me.GridViewGroupe.FocusedRowHandle)
-                strRepereGroupe = objDataRow("DEST_REPERE")
-                strreferenceGroupe = objDataRow("DEST_REF_ID")
-                strNomGroupe = objDataRow("DEST_RI")
+        If Me.GridViewGroupe.FocusedRowHandle >= 0 Then
+            If Me.DataTableGroupe.Rows.Count > Me.GridViewGroupe.FocusedRowHandle Then
+                objDataRow = Me.GridViewGroupe.GetDataRow(Me.GridViewGroupe.FocusedRowHandle)
+                strRepereGroupe = objDataRow("DEST_REPERE").ToString
+                strreferenceGroupe = objDataRow("DEST_REF_ID").ToString
+                strNomGroupe = objDataRow("DEST_RI").ToString
             End If
         End If
 
@@ -66,7 +66,7 @@ Partial Public Class FormDestinataireDD_B2B
             .Code = Me.cbosCodeDEST.Text.ToString
             .CodeBanque = strNomBanque
             .CodeGuichet = strCodeGuichet
-            .CodePostal = Me.txtAdresse2.Text
+            .CodePostal = Me.txtCodePostal.Text
             .Complement = Me.txtAdresse2.Text
             .Domiciliation = Me.cbosCompte.Text
             .IntituleGroupe = strRepereGroupe
@@ -76,7 +76,7 @@ Partial Public Class FormDestinataireDD_B2B
             .Mail = Me.txtMail.Text
             .NumeroCompte = strNumCompteIban
             .RaisonSociale = Me.txtRaisonSociale.Text
-            .Ville = Me.txtAdresse2.Text
+            .Ville = Me.cboVille.Text
 
             .RaisonSociale = Me.txtRaisonSociale.Text
         End With
@@ -91,7 +91,7 @@ Partial Public Class FormDestinataireDD_B2B
         If ricbMANDAT_ICS.Items.Count = 1 Then
             objNewRow("MANDAT_ICS") = ricbMANDAT_ICS.Items(0)
         Else
-            objNewRow("MANDAT_ICS") = Nothing
+            objNewRow("MANDAT_ICS") = DBNull.Value
         End If
 
         ' An invalid reference only raises alert 5619; the row is still added to the mandate
@@ -120,7 +120,7 @@ Partial Public Class FormDestinataireDD_B2B
         ' to an empty grid.
         If Me.DataTableMandat.Rows.Count = 0 Then
             ' Reafficher les labels "créancier vide"
-            AfficherPanelMandatVide(False)
+            AfficherPanelMandatVide(True)
 
             Exit Sub
         Else
@@ -268,7 +268,10 @@ Partial Public Class FormDestinataireDD_B2B
 
             ' Montrer le formulaire
             objfrmImpression.ShowDialog()
+            objfrmImpression.Dispose()
+            objMandatSEPAB2B.Dispose()
         Catch ex As Exception
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message)
         End Try
         ' This runs after the Try block, so the mandate grid gets focus back even when building or
         ' showing the report throws.
@@ -624,7 +627,7 @@ Partial Public Class FormDestinataireDD_B2B
 
         If Me.DataTableGroupe.Rows.Count > 0 Then
             Dim objDataRow As DataRow
-            objDataRow = Me.GridViewGroupe.GetDataRow(Me.GridViewGroupe.GetDataSourceRowIndex(Me.GridViewGroupe.FocusedRowHandle))
+            objDataRow = Me.GridViewGroupe.GetDataRow(Me.GridViewGroupe.FocusedRowHandle)
             objDataRow.BeginEdit()
             objDataRow("DEST_RI") = Me.txtMotif1.Text
             objDataRow.EndEdit()
