@@ -322,9 +322,10 @@ Partial Public Class FormDestinataireDD_B2B
         End If
 
         ' test pour savoir si un bic a été modifié, si oui : historisation du passage en état FRST
-        If bic <> gstrAncienBIC Then
-            ' This runs on any difference in the BIC text, including a change past the 8th
-            ' character that moved no mandate. It logs a row for every mandate of the account with
+        If (Microsoft.VisualBasic.Left(bic, 8) <> Microsoft.VisualBasic.Left(gstrAncienBIC, 8)) _
+           OrElse ((bic <> gstrAncienBIC) AndAlso (IBAN <> gstrAncienIBAN)) Then
+            ' This runs under the same condition as the FRST reset above. It logs a row for every
+            ' mandate of the account with
             ' CONVERSION 1. The apostrophe in l''état is doubled because the text lands inside a
             ' SQL literal.
             TurboDLL.BaseDeDonnees.ExecuterRequete(String.Format("INSERT INTO HISTO_MANDAT (ID_MANDAT, PROFIL_SE, LIBELLE, CONVERSION) " & _
@@ -460,7 +461,9 @@ Partial Public Class FormDestinataireDD_B2B
         End If
 
         ' Si l'uitlisateur à modifié le code bic, on place le mandat à l'état FRST.
-        TurboDLL.BaseDeDonnees.ExecuterRequete(strrequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True)
+        If strrequete <> "" Then
+            TurboDLL.BaseDeDonnees.ExecuterRequete(strrequete, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, True)
+        End If
 
         ' The bank row is changed in place by ID_BANQUE, so the new name, country and BIC apply to
         ' every account row holding this ID_BANQUE. The mandate reset above covers only
