@@ -47,7 +47,7 @@ Partial Public Class FormDestinataireDD_B2B
             Dim strRI As String
             Dim strRefID As String = Replace(dr("DEST_REF_ID").ToString, "'", "''")
             strRI = Nothing
-            If Trim(CStr(dr("DEST_RI"))) = "" Then
+            If Trim(dr("DEST_RI").ToString) = "" Then
                 strRI = "NULL"
             Else
                 strRI = "'" & Replace(dr("DEST_RI").ToString, "'", "''") & "'"
@@ -106,8 +106,8 @@ Partial Public Class FormDestinataireDD_B2B
                         End If
                         ' Si le mandat et sa date a changé et que la nouvelle date existe
                         ExecuterRequete(String.Format("INSERT INTO HISTO_MANDAT (ID_MANDAT, PROFIL_SE, LIBELLE, CONVERSION) VALUES ({0},'{1}','{2}',0)", drClient.Item("ID_MANDAT").ToString, Replace(gstrNomUtilisateurProfilEnCours, "'", "''"), "Signature du mandat au " & CType(drClient.Item("MANDAT_DATE_SIGN"), DateTime).ToShortDateString), AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD)
-                    Else
-                        ' Si le mandat n'a pas de date de signature
+                    ElseIf drGetInfo.Item("MANDAT_DATE_SIGN") IsNot DBNull.Value Then
+                        ' Si le mandat n'a plus de date de signature
                         ExecuterRequete(String.Format("INSERT INTO HISTO_MANDAT (ID_MANDAT, PROFIL_SE, LIBELLE, CONVERSION) VALUES ({0},'{1}','{2}',0)", drClient.Item("ID_MANDAT").ToString, Replace(gstrNomUtilisateurProfilEnCours, "'", "''"), "Le mandat n''est plus signé"), AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD)
                     End If
                 Else
@@ -191,6 +191,7 @@ Partial Public Class FormDestinataireDD_B2B
 
         ' SEPA : Création / mise à jour d'un émetteur du flux lors de la validation d'un compte
         If TestMajDomiciliation() = False Then
+            blnActiverEventCboSelectChanged = True
             Return False
         End If
 
