@@ -243,7 +243,7 @@ Partial Public Class FormDestinataireDD_B2B
         GridControlSuiviImpaye.DataSource = dtInfoImpaye
 
         'Message "aucun impayé"
-        If dtInfoImpaye.Rows.Count = 0 Then
+        If dtInfoImpaye Is Nothing OrElse dtInfoImpaye.Rows.Count = 0 Then
             lblAucunImpaye.Visible = True
         Else
             lblAucunImpaye.Visible = False
