@@ -131,6 +131,7 @@ Partial Public Class FormBeneficiaireCTGroupe
                                 End If
 
                             Case DialogResult.No
+                                intIdBenef = CType(drTemp(0).Item("ID_BENEF"), Integer)
                                 Return 4
 
                             Case Else

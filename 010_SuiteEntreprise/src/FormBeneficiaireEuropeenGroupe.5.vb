@@ -493,8 +493,9 @@ Partial Public Class FormBeneficiaireEuropeenGroupe
                                 Return 3
                             End If
                         Case MsgBoxResult.No
-                            ' No keeps intIdBenef as it was and skips writing the beneficiary,
-                            ' while Enregistrer goes on with the account.
+                            ' No takes the existing beneficiary's id and skips writing the
+                            ' beneficiary, while Enregistrer goes on with the account.
+                            intIdBenef = CInt(laDRLigne(0).Item("ID_BENEF"))
                             Return 4
                         Case Else
                             Return 3

@@ -274,6 +274,7 @@ Partial Public Class FormBeneficiaireGroupe
                                 End If
                             Case DialogResult.No
                                 ' Tells Enregistrer to write neither the beneficiary nor an add.
+                                intIdBenef = resultFind(0)("ID_BENEF")
                                 Return 4    ' PASSER A L'ENREGISTREMENT SUIVANT
                             Case Else
                                 ' annuler

@@ -439,6 +439,7 @@ Partial Public Class FormBeneficiaireInternationalGroupe
                             Case DialogResult.No
                                 ' 4 is neither modify nor add, so Enregistrer saves no beneficiary
                                 ' and carries on with the account.
+                                intIdBenef = rowSelectItems(0).Item("ID_BENEF")
                                 Return 4
 
                             Case Else

@@ -469,6 +469,7 @@ Partial Public Class FormDestinataireGroupe
                         End If
 
                     ElseIf dlgResult = DialogResult.No Then
+                        intIdDest = CInt(tabsMyRow(0).Item("ID_DEST"))
                         Return 4
 
                     Else
@@ -501,7 +502,7 @@ Partial Public Class FormDestinataireGroupe
                         ' one.
                         tableTemp = BaseDeDonnees.RecupererDonneesBase(strSql, ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
 
-                        If (tableTemp IsNot Nothing) And (tableTemp.Rows.Count <> 0) Then
+                        If (tableTemp IsNot Nothing) AndAlso (tableTemp.Rows.Count <> 0) Then
                             strNomSociete = CStr(tableTemp.Rows(0).Item("SOC_NOM"))
                         End If
                     End If
