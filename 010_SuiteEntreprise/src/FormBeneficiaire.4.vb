@@ -40,9 +40,9 @@ TestValidErr:
                         i = GridViewGroupe.GetRowHandle(DataTableGroupe.Rows.IndexOf(rowTemp))
                         SelectionnerLigneOuCellule(i, "")
                         e.Cancel = True
-                        ' This return skips FinFermeture, so blnNouveau keeps its value. A failed
-                        ' field check instead goes through the label and clears it.
-                        Exit Sub
+                        ' Like a failed field check, this goes through FinFermeture, which
+                        ' clears blnNouveau.
+                        GoTo FinFermeture
                     End If
                 Next
             End If

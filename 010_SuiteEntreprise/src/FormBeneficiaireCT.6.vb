@@ -40,6 +40,7 @@ NOUVELLEVALIDATION:
                             If intAlerte <> 0 Then
                                 Alerte1.AlerteAfficherMessage(intAlerte, "", "", "")
                                 e.Cancel = True
+                                blnNouveau = False
                                 Exit Sub
                             End If
                         Next

@@ -240,9 +240,9 @@ ValidationSaisie:
                             SelectionnerLigneOuCellule(intRowHandle, "")
 
                             e.Cancel = True
-                            ' Returning here leaves blnNouveau unchanged, unlike every other path,
-                            ' which resets it at the end.
-                            Exit Sub
+                            ' Leaving the loop here reaches the reset of blnNouveau at the end,
+                            ' as every other path does.
+                            Exit Do
 
                         End If
 

@@ -168,7 +168,7 @@ Partial Public Class FormBeneficiaireInternationalGroupe
 SAVE:
             intControle = TestValidationChamps()
             ' A nonzero result is the message number to show. A validation failure still goes to
-            ' NOSAVE and clears blnNouveau, but a group failure exits before that line.
+            ' NOSAVE and clears blnNouveau, and so does a group failure.
             If intControle Then
                 AlerteAfficherMessage(intControle, "", "", "")
                 e.Cancel = True
@@ -179,7 +179,7 @@ SAVE:
             If intControle Then
                 AlerteAfficherMessage(intControle, "", "", "")
                 e.Cancel = True
-                Exit Sub
+                GoTo NOSAVE
             End If
 
             If Not Enregistrer() Then

@@ -20,7 +20,7 @@ Partial Public Class FormDestinataireDD_B2B
 
 ' Cancel handling can jump back to this label when the user answers Yes, so answering Yes to the
 ' unsaved-changes prompt runs the same checks and save as the OK button. The loop runs once: every
-' branch leaves by Exit Do or Exit Sub.
+' branch leaves by Exit Do, Exit Sub or GoTo FinFonction.
 Boucle:
             Do
                 intErreur = TestValidationChamps()
@@ -46,7 +46,7 @@ Boucle:
                                 If intErreur <> 0 Then
                                     Alerte1.AlerteAfficherMessage(intErreur, "", "", "")
                                     e.Cancel = True
-                                    Exit Sub
+                                    GoTo FinFonction
                                 End If
                             Next
                         End If

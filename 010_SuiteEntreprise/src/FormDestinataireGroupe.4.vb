@@ -243,7 +243,7 @@ ControleSaisieChamps:
             If intResultTestSaisieChamps <> 0 Then
                 AlerteAfficherMessage(intResultTestSaisieChamps, "", "", "")
                 e.Cancel = True
-                Exit Sub
+                GoTo LibererFormDestinataire
             End If
 
             If Not Enregistrer() Then
@@ -474,12 +474,13 @@ LibererFormDestinataire:
         ' With several emitter numbers the user picks one, and FormChoixCompteSociete returns it
         ' in its Tag. Closing that dialog without OK prints nothing.
         If DatatableDOM_EMETTEUR.Rows.Count > 1 Then
-            Dim Frm As New FormChoixCompteSociete
+            Using Frm As New FormChoixCompteSociete
             Dim result As DialogResult = Frm.ShowDialog
             If result <> Windows.Forms.DialogResult.OK Then
                 Exit Sub
             End If
             strCopie = Frm.Tag
+            End Using
         Else
             strCopie = DatatableDOM_EMETTEUR.Rows(0)("DOS_EMETTEUR")
 

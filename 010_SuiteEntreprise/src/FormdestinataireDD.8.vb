@@ -330,8 +330,8 @@ EnregistrerDestinataire:
             'Tets de la saisise destinataire
             intResultat = TestValidationChamps()
             ' A positive result is a message code. A negative one cancels without showing a
-            ' message here. Only this failure clears blnNouveau; failures on groups or mandates
-            ' leave it as it is.
+            ' message here. This failure and one on groups clear blnNouveau; a failure on mandates
+            ' leaves it as it is.
             If intResultat > 0 Then
                 AlerteAfficherMessage(intResultat, "", "", "")
                 e.Cancel = True
@@ -357,6 +357,7 @@ EnregistrerDestinataire:
                             'Affiche le message d'erreur appropirié  
                             AlerteAfficherMessage(intResultat, "", "", "")
                             e.Cancel = True
+                            blnNouveau = False
                             Exit Sub
                         End If
                     Next
