@@ -42,9 +42,9 @@ Partial Public Class FormDestinataireGroupe
         If CBool(CType(sender, CheckEdit).EditValue) = True Then
             ' Both branches write an explicit Boolean, so DEST_AUTO gets True or False rather than
             ' the editor's raw value.
-            Me.GridViewGroupe.SetRowCellValue(Me.GridViewGroupe.GetDataSourceRowIndex(Me.GridViewGroupe.FocusedRowHandle), "DEST_AUTO", True)
+            Me.GridViewGroupe.SetRowCellValue(Me.GridViewGroupe.FocusedRowHandle, "DEST_AUTO", True)
         Else
-            Me.GridViewGroupe.SetRowCellValue(Me.GridViewGroupe.GetDataSourceRowIndex(Me.GridViewGroupe.FocusedRowHandle), "DEST_AUTO", False)
+            Me.GridViewGroupe.SetRowCellValue(Me.GridViewGroupe.FocusedRowHandle, "DEST_AUTO", False)
         End If
         ' This runs after the cell has been written, so the group box is refreshed for both
         ' checked and unchecked.
