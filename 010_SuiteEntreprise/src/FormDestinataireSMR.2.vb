@@ -49,8 +49,8 @@ Partial Public Class FormDestinataireSMR
 		If blnBanque Then
 
 			donnees(8) = strIban
-			donnees(9) = strQXBAN
-			donnees(10) = txtNomBanque.Text
+			donnees(9) = txtNomBanque.Text
+			donnees(10) = strQXBAN
 			donnees(12) = txtCodeBic.Text
 			' A bank-only save leaves every other entry of donnees unchanged.
 			Exit Sub
@@ -410,19 +410,21 @@ Partial Public Class FormDestinataireSMR
 		End If
 		If General.gintUltimate = 1 And gbxUltimateDebtor.Visible Then
 
-			' The final debtor fields are checked only when a real final debtor is chosen, not the
-			' placeholder text.
-			If cbosCodeUltimateDebtorDest.Text <> "" _
+			' The final debtor fields are checked when a real final debtor is chosen, not the
+			' placeholder text, or when an address or country is filled in.
+			If (cbosCodeUltimateDebtorDest.Text <> "" _
 			   AndAlso cbosCodeUltimateDebtorDest.Text <> "- Sélectionnez un Destinataire final -" _
-			   AndAlso cbosCodeUltimateDebtorDest.Text <> Nothing Then
+			   AndAlso cbosCodeUltimateDebtorDest.Text <> Nothing) _
+			   OrElse txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" _
+			   OrElse Not String.IsNullOrEmpty(Convert.ToString(cboUltimateDebtorCodePays.SelectedValue)) Then
 
-				If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse cboUltimateDebtorCodePays.SelectedValue IsNot "" Then
+				If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse Not String.IsNullOrEmpty(Convert.ToString(cboUltimateDebtorCodePays.SelectedValue)) Then
 
 					If cbosCodeUltimateDebtorDest.Text <> "" _
 					 AndAlso cbosCodeUltimateDebtorDest.Text <> "- Sélectionnez un Destinataire final -" _
 					 AndAlso cbosCodeUltimateDebtorDest.Text <> Nothing Then
 
-						If cboUltimateDebtorCodePays.SelectedValue Is "" Then
+						If String.IsNullOrEmpty(Convert.ToString(cboUltimateDebtorCodePays.SelectedValue)) Then
 							cboUltimateDebtorCodePays.Focus()
 							Return 5355
 
