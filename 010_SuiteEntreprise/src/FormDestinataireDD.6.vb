@@ -263,7 +263,7 @@ Partial Public Class FormDestinataireDD
                           & Replace(Me.cbosCodeUltimateDebtorDEST.Text, "'", "''") & "', '" _
                           & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse1.strDoubleApostrophe) & "', '" _
                           & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse2.strDoubleApostrophe) & "', '" _
-                          & Me.cboUltimateDebtorCodePays.SelectedValue.ToString & "', '" _
+                          & Convert.ToString(Me.cboUltimateDebtorCodePays.SelectedValue) & "', '" _
                           & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorIdentification.strDoubleApostrophe) & "', " _
                           & intIdDEST & ");"
 
@@ -304,7 +304,7 @@ Partial Public Class FormDestinataireDD
             strRequete = " UPDATE ULTIMATE_DEBTOR SET " _
                           & " ULTDBT_AD1 = '" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse1.strDoubleApostrophe) _
                           & "',  ULTDBT_AD2 = '" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse2.strDoubleApostrophe) _
-                          & "',  ULTDBT_CODEPAYS = '" & Me.cboUltimateDebtorCodePays.SelectedValue.ToString _
+                          & "',  ULTDBT_CODEPAYS = '" & Convert.ToString(Me.cboUltimateDebtorCodePays.SelectedValue) _
                           & "',  ULTDBT_IDENT = '" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorIdentification.strDoubleApostrophe) _
                           & "' WHERE ULTDBT_RS = '" & Replace(Me.cbosCodeUltimateDebtorDEST.Text, "'", "''") _
                           & "' AND ID_DEST = " & intIdDEST _

@@ -523,7 +523,7 @@ Partial Public Class FormDestinataireDD_B2B
             strRequete = " INSERT INTO ULTIMATE_DEBTOR (  ULTDBT_RS,  ULTDBT_AD1,  ULTDBT_AD2, " & _
                          " ULTDBT_CODEPAYS,  ULTDBT_IDENT,  ID_DEST ) VALUES ( '" & _
                          Replace(cbosCodeUltimateDebtorDEST.Text, "'", "''") & "', '" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse1.strDoubleApostrophe, False, True) & "', '" & _
-                         TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse2.strDoubleApostrophe, False, True) & "', '" & Replace(cboUltimateDebtorCodePays.SelectedValue.ToString, "'", "''") & "', '" & _
+                         TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse2.strDoubleApostrophe, False, True) & "', '" & Replace(Convert.ToString(cboUltimateDebtorCodePays.SelectedValue), "'", "''") & "', '" & _
                          TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorIdentification.strDoubleApostrophe, False, True) & "', " & _
                          intIdDEST & ");"
 
@@ -563,7 +563,7 @@ Partial Public Class FormDestinataireDD_B2B
             ' here. Editing the combo text therefore targets the row with the new name, or none.
             strrequete = " UPDATE ULTIMATE_DEBTOR SET  ULTDBT_AD1 = '" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse1.strDoubleApostrophe, False, True) & "', " & _
                          " ULTDBT_AD2 = '" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse2.strDoubleApostrophe, False, True) & "', " & _
-                         " ULTDBT_CODEPAYS = '" & Replace(cboUltimateDebtorCodePays.SelectedValue.ToString, "'", "''") & "', " & _
+                         " ULTDBT_CODEPAYS = '" & Replace(Convert.ToString(cboUltimateDebtorCodePays.SelectedValue), "'", "''") & "', " & _
                          " ULTDBT_IDENT = '" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorIdentification.strDoubleApostrophe, False, True) & "' " & _
                          "WHERE ULTDBT_RS = '" & Replace(cbosCodeUltimateDebtorDEST.Text, "'", "''") & "' AND ID_DEST = " & intIdDEST & ";"
 

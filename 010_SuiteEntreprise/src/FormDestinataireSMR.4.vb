@@ -344,7 +344,7 @@ Partial Public Class FormDestinataireSMR
             strRequete = " UPDATE ULTIMATE_DEBTOR" & _
     " SET  ULTDBT_AD1 = '" & TransformeCStr(txtUltimateDebtorAdresse1.strDoubleApostrophe, False, True) & "', " & _
     " ULTDBT_AD2 = '" & TransformeCStr(txtUltimateDebtorAdresse2.strDoubleApostrophe, False, True) & "', " & _
-    " ULTDBT_CODEPAYS = '" & TransformeCStr(cboUltimateDebtorCodePays.SelectedValue.ToString, False, True) & "', " & _
+    " ULTDBT_CODEPAYS = '" & TransformeCStr(cboUltimateDebtorCodePays.SelectedValue, False, True) & "', " & _
     " ULTDBT_IDENT = '" & TransformeCStr(txtUltimateDebtorIdentification.strDoubleApostrophe, False, True) & "'" & _
     " WHERE ULTDBT_RS = '" & TransformeCStr(cbosCodeUltimateDebtorDest.Text, False, True) & "'" & _
     " AND ID_DEST = " & intIdDest & ";"
@@ -499,6 +499,10 @@ Partial Public Class FormDestinataireSMR
         End If
 
         ' annihilation des ' par des '' pour eviter les erreurs dans les requetes
+        Dim strSauvRaisonSociale As String = txtRaisonSociale.Text
+        Dim strSauvAdresse1 As String = txtAdresse1.Text
+        Dim strSauvAdresse2 As String = txtAdresse2.Text
+        Dim strSauvIdentification As String = txtIdentification.Text
         txtRaisonSociale.Text = txtRaisonSociale.strDoubleApostrophe
         txtAdresse1.Text = txtAdresse1.strDoubleApostrophe
         txtAdresse2.Text = txtAdresse2.strDoubleApostrophe
@@ -507,6 +511,10 @@ Partial Public Class FormDestinataireSMR
         'on sauvegarde la banque
         blnOk = AjouterCreationBanque()
         If Not blnOk Then
+            txtRaisonSociale.Text = strSauvRaisonSociale
+            txtAdresse1.Text = strSauvAdresse1
+            txtAdresse2.Text = strSauvAdresse2
+            txtIdentification.Text = strSauvIdentification
             AlerteAfficherMessage(8124, "", "", "")
             Return False
         End If
@@ -517,6 +525,10 @@ Partial Public Class FormDestinataireSMR
         ElseIf lngCode = 1 Then
             blnOk = Modifierdestinataire()
         End If
+        txtRaisonSociale.Text = strSauvRaisonSociale
+        txtAdresse1.Text = strSauvAdresse1
+        txtAdresse2.Text = strSauvAdresse2
+        txtIdentification.Text = strSauvIdentification
         If blnOk = False Then
             AlerteAfficherMessage(8124, "", "", "")
             Return False

@@ -365,6 +365,7 @@ Partial Public Class FormDestinataireSMRGroupe
       intIdDest = lngIdDest
       Return False
     End If
+    Dim strTextesSaisis() As String = {txtRaisonSociale.Text, txtAdresse1.Text, txtAdresse2.Text, txtIdentification.Text, txtReferenceGroupe.Text, txtMotif1.Text}
     txtRaisonSociale.Text = txtRaisonSociale.strDoubleApostrophe
     txtAdresse1.Text = txtAdresse1.strDoubleApostrophe
     txtAdresse2.Text = txtAdresse2.strDoubleApostrophe
@@ -379,6 +380,7 @@ Partial Public Class FormDestinataireSMRGroupe
     End If
 
     If blnModifOK = False Then
+      RestaurerTextesSaisis(strTextesSaisis)
       Alerte1.AlerteAfficherMessage(8124, "", "", "")
       Return False
     End If
@@ -390,6 +392,7 @@ Partial Public Class FormDestinataireSMRGroupe
     End If
 
     If blnModifOK = False Then
+      RestaurerTextesSaisis(strTextesSaisis)
       Alerte1.AlerteAfficherMessage(8124, "", "", "")
       Return False
     End If
@@ -399,6 +402,7 @@ Partial Public Class FormDestinataireSMRGroupe
     End If
 
     If blnModifOK = False Then
+      RestaurerTextesSaisis(strTextesSaisis)
       Alerte1.AlerteAfficherMessage(8124, "", "", "")
       Return False
     End If
@@ -410,6 +414,7 @@ Partial Public Class FormDestinataireSMRGroupe
     End If
 
     If blnModifOK = False Then
+      RestaurerTextesSaisis(strTextesSaisis)
       Alerte1.AlerteAfficherMessage(8124, "", "", "")
       Return False
     End If
@@ -424,6 +429,7 @@ Partial Public Class FormDestinataireSMRGroupe
     If intRetourGroupe = 1 Then
       blnModifOK = EnregistrerGroupes()
     End If
+    RestaurerTextesSaisis(strTextesSaisis)
 
     If blnModifOK = False Then
       Alerte1.AlerteAfficherMessage(8124, "", "", "")
@@ -445,6 +451,15 @@ Partial Public Class FormDestinataireSMRGroupe
 
     Return blnModifOK
   End Function
+
+  Private Sub RestaurerTextesSaisis(ByVal strTextes() As String)
+    txtRaisonSociale.Text = strTextes(0)
+    txtAdresse1.Text = strTextes(1)
+    txtAdresse2.Text = strTextes(2)
+    txtIdentification.Text = strTextes(3)
+    txtReferenceGroupe.Text = strTextes(4)
+    txtMotif1.Text = strTextes(5)
+  End Sub
 
   Private Function MAJParametresDivers() As String
 
