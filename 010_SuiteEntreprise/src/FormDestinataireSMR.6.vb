@@ -445,6 +445,8 @@ FinSelection:
             strLibelleBanqueInitial = Nothing
         End If
 
+        objFormChoixBanque.Dispose()
+
     End Sub
 
 #End Region
