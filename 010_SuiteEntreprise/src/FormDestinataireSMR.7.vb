@@ -286,7 +286,7 @@ Partial Public Class FormDestinataireSMR
                 lblUltimateDebtorPays.Text = "Pays"
                 lblUltimateDebtorIdentification.Text = "Identifiant"
                 If cbosCodeUltimateDebtorDest.Text <> "" AndAlso cbosCodeUltimateDebtorDest.Text <> "- Sélectionnez un Destinataire final -" AndAlso cbosCodeUltimateDebtorDest.Text <> Nothing Then
-                    If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse cboUltimateDebtorCodePays.SelectedValue IsNot "" Then
+                    If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse Not String.IsNullOrEmpty(Convert.ToString(cboUltimateDebtorCodePays.SelectedValue)) Then
 
                         lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                         lblUltimateDebtorPays.Text = "Pays *"
@@ -363,7 +363,7 @@ Partial Public Class FormDestinataireSMR
             lblUltimateDebtorPays.Text = "Pays"
             lblUltimateDebtorIdentification.Text = "Identifiant"
             If cbosCodeUltimateDebtorDest.Text <> "" AndAlso cbosCodeUltimateDebtorDest.Text <> "- Sélectionnez un Destinataire final -" AndAlso cbosCodeUltimateDebtorDest.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse cboUltimateDebtorCodePays.SelectedValue IsNot "" Then
+                If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse Not String.IsNullOrEmpty(Convert.ToString(cboUltimateDebtorCodePays.SelectedValue)) Then
 
                     lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                     lblUltimateDebtorPays.Text = "Pays *"
@@ -378,7 +378,7 @@ Partial Public Class FormDestinataireSMR
             lblUltimateDebtorPays.Text = "Pays"
             lblUltimateDebtorIdentification.Text = "Identifiant"
             If cbosCodeUltimateDebtorDest.Text <> "" AndAlso cbosCodeUltimateDebtorDest.Text <> "- Sélectionnez un Destinataire final -" AndAlso cbosCodeUltimateDebtorDest.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text IsNot "" OrElse txtUltimateDebtorAdresse2.Text IsNot "" OrElse cboUltimateDebtorCodePays.SelectedValue IsNot "" Then
+                If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse Not String.IsNullOrEmpty(Convert.ToString(cboUltimateDebtorCodePays.SelectedValue)) Then
 
                     lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                     lblUltimateDebtorPays.Text = "Pays *"
@@ -393,7 +393,7 @@ Partial Public Class FormDestinataireSMR
             lblUltimateDebtorPays.Text = "Pays"
             lblUltimateDebtorIdentification.Text = "Identifiant"
             If cbosCodeUltimateDebtorDest.Text <> "" AndAlso cbosCodeUltimateDebtorDest.Text <> "- Sélectionnez un Destinataire final -" AndAlso cbosCodeUltimateDebtorDest.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse cboUltimateDebtorCodePays.SelectedValue IsNot "" Then
+                If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse Not String.IsNullOrEmpty(Convert.ToString(cboUltimateDebtorCodePays.SelectedValue)) Then
 
                     lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                     lblUltimateDebtorPays.Text = "Pays *"
@@ -408,7 +408,7 @@ Partial Public Class FormDestinataireSMR
             lblUltimateDebtorPays.Text = "Pays"
             lblUltimateDebtorIdentification.Text = "Identifiant"
             If cbosCodeUltimateDebtorDest.Text <> "" AndAlso cbosCodeUltimateDebtorDest.Text <> "- Sélectionnez un Destinataire final -" AndAlso cbosCodeUltimateDebtorDest.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text IsNot "" OrElse txtUltimateDebtorAdresse2.Text IsNot "" OrElse cboUltimateDebtorCodePays.SelectedValue IsNot "" Then
+                If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse Not String.IsNullOrEmpty(Convert.ToString(cboUltimateDebtorCodePays.SelectedValue)) Then
 
                     lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                     lblUltimateDebtorPays.Text = "Pays *"
