@@ -255,7 +255,7 @@ Partial Public Class FormDestinataireSMRGroupe
 					Dim marequete As String = "SELECT SOC_NOM from SOCIETE WHERE SOC_CODE = " & drRow.Item("SOC_CODE").ToString & ";"
 					Dim L2 As DataTable = Nothing
 					L2 = TurboDLL.BaseDeDonnees.RecupererDonneesBase(marequete, ListeModule.ModuleSociete.BDD, True)
-					If L2 Is Nothing = False And L2.Rows.Count <> 0 Then
+					If L2 Is Nothing = False AndAlso L2.Rows.Count <> 0 Then
 						strNomSoc = L2.Rows(0).Item("SOC_NOM")
 					End If
 				End If
