@@ -310,7 +310,7 @@ Partial Public Class FormDestinataireSMRGroupe
       strNombreExp = intNombreExp.ToString()
     End If
 
-    strRequeteSQL &= chkModificationPaiementAcceptee.Checked.ToString() & ", " & chkPaiementImmediat.Checked.ToString & ", " & strNombreExp & ", " & chkModificationPaiementAcceptee.Checked.ToString()
+    strRequeteSQL &= chkModificationPaiementAcceptee.Checked.ToString() & ", " & chkPaiementImmediat.Checked.ToString & ", " & strNombreExp & ", " & chkPaiementImmediat.Checked.ToString()
 
     strRequeteSQL &= ");"
 
@@ -464,19 +464,25 @@ Partial Public Class FormDestinataireSMRGroupe
   Private Function MAJParametresDivers() As String
 
     Try
+      ' Same expiry value as the insert of EnregistrerGroupes: NULL unless the box is checked with a number.
+      Dim strNombreExp As String = "NULL"
+      Dim intNombreExp As Integer
+      If chkExpiration.Checked AndAlso txtNombreJoursExpiration.Text <> "-1" AndAlso Integer.TryParse(txtNombreJoursExpiration.Text.Trim(), intNombreExp) Then
+        strNombreExp = intNombreExp.ToString()
+      End If
       Dim strMAJ As New System.Text.StringBuilder()
       With strMAJ
         .Append("UPDATE REPERE_DESTINATAIRE SET ")
         .Append("MODIF_MONTANT_ACCEPTEE = ").Append(chkModificationPaiementAcceptee.Checked.ToString).Append(",")
         .Append("PAIEMENT_IMMEDIAT = ").Append(chkPaiementImmediat.Checked.ToString()).Append(",")
-        .Append("NB_JOURS_AVANT_EXPIRATION = ").Append(txtNombreJoursExpiration.Text).Append(",")
+        .Append("NB_JOURS_AVANT_EXPIRATION = ").Append(strNombreExp).Append(",")
         .Append("PREFERENCE_IMMEDIATE = ").Append(chkPaiementImmediat.Checked.ToString())
         .Append(" WHERE ID_DEST = " & intIdDest)
         .Append(" AND DEST_REPERE = '" & strGroupe & "'")
         .Append(" AND DOD_CODE = " & intIdCompte)
       End With
 
-      BaseDeDonnees.ExecuterRequete(strRequeteSQL, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD(), True, Nothing, True, -1, Nothing)
+      BaseDeDonnees.ExecuterRequete(strMAJ.ToString(), AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD(), True, Nothing, True, -1, Nothing)
 
       Return "OK"
     Catch ex As Exception
