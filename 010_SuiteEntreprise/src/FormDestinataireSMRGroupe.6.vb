@@ -519,7 +519,9 @@ Fin:
 
         txtNomBanque.Text = GetAgenceFromCodeBic(strBic)
 
-        cbosCompte.Text = GetAgenceFromCodeBic(strBic)
+        If cbosCompte.SelectedValue Is Nothing Then
+            cbosCompte.Text = GetAgenceFromCodeBic(strBic)
+        End If
 
         GeneralRecupererBanqueInt("SMR", _
                                    strBic, _
@@ -546,9 +548,13 @@ Fin:
 
         ' DirectCast of a Nothing Tag gives Nothing, which equals "" in VB, so closing the picker
         ' without a choice also exits here.
-        If DirectCast(FormChoixBanque.Tag, String) = "" Then Exit Sub
+        If DirectCast(FormChoixBanque.Tag, String) = "" Then
+            FormChoixBanque.Dispose()
+            Exit Sub
+        End If
 
         txtCodeBic.Text = FormChoixBanque.Tag
+        FormChoixBanque.Dispose()
         ' Reset before the lookup so it does not reuse the previous bank id.
         intIdBanque = -1
         GeneralRecupererBanqueInt("SMR", _
