@@ -207,6 +207,9 @@ Partial Public Class FormDestinataireSMRGroupe
 
         ' The periodicity is a number of months, since each row date is the start date plus
         ' intFrequence * i months.
+        If TurboDLL.General.IsEmpty(txtnumPeriodicite.Text, True) Then
+            Return Nothing
+        End If
         intFrequence = txtnumPeriodicite.Text
         ' Without a count, the schedule continues from the last request date when one is shown,
         ' and otherwise starts from the first date.
@@ -237,11 +240,11 @@ Partial Public Class FormDestinataireSMRGroupe
                 ' date in the end date's month still gets a row. With a first date of 15 Jan, a
                 ' 3-month period and an end date of 1 Jul, the rows are Jan, Apr and Jul, and Oct
                 ' stops the loop.
-                If DateDiff(DateInterval.Month, dateRegCourant.AddMonths(intFrequence * i), endDate) < 0 Then
+                If DateDiff(DateInterval.Month, dateRegCourant.AddMonths(intFrequence * i), endDate) < 0 OrElse (intFrequence <= 0 AndAlso i > 0) Then
                     Exit While
                 Else
                     ' In end-date mode nombre starts at 1 and grows by one for each accepted row,
-                    ' so only the end-date test ends the loop.
+                    ' so the end-date test ends the loop, or a single row when the period is not positive.
                     nombre = nombre + 1
                 End If
             End If
