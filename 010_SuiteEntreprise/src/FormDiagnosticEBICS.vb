@@ -385,7 +385,7 @@ Public Class FormDiagnosticEBICS
                 Dim intIDServeur1 As Integer = _intIDServeur
                 Dim intID1 As Integer = _intIDProfil
                 ' recherche du profil en cours
-                Dim DATA_serveur() As DataRow = DataTableRecuperee.Select("SERVEUR.ID_SERVEUR=" & intIDServeur1 & " AND ID_PROFIL=" & intID1, Nothing)
+                Dim DATA_serveur() As DataRow = DataTableRecuperee.Select("[SERVEUR.ID_SERVEUR]=" & intIDServeur1 & " AND ID_PROFIL=" & intID1, Nothing)
 
                 Dim strNomServeur1, strNomProfil1 As String
                 Dim intIDProfil1 As Integer
