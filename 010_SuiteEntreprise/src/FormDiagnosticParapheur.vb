@@ -174,7 +174,7 @@ Public Class FormDiagnosticParapheur
             clsParapheurValideur = New TurboDLL.ParapheurValideur.ClassParapheurValideur(teFilePath.Text, Nothing)
             meDiagnostic.Text += vbCrLf & "OK"
         Catch ex As Exception
-            meDiagnostic.Text += vbCrLf & clsParapheurValideur.Contenu_Fichier.Commentaire
+            meDiagnostic.Text += vbCrLf & "Problème sur l'analyse du fichier : " & ex.Message
         End Try
         meDiagnostic.Text += vbCrLf
 
@@ -242,6 +242,7 @@ Public Class FormDiagnosticParapheur
         dtSignPanier = Nothing
         dtSignSuperSignataire = Nothing
         dtSociete = Nothing
+        drProfilSignataire = Nothing
 
         ' objParapheur and clsParapheurValideur are rebuilt in the steps, so every diagnostic
         ' works from a fresh analysis of the file.
