@@ -331,7 +331,7 @@ Partial Public Class FormEffet
                     End If
                 Else
                     lblRisqueValeur.ForeColor = Color.Black
-                    lblRisqueValeur.Text = CStr(objTableCoface.Rows(0)("CLI_RATING"))
+                    lblRisqueValeur.Text = objTableCoface.Rows(0)("CLI_RATING").ToString()
                     lblRisqueCouleur.BackColor = Color.Black
                     lblRisqueCouleur.Text = "Score absent"
                     lblRisqueCouleur.Visible = True
