@@ -91,7 +91,9 @@ Partial Public Class FormEffet
             Return False
         End If
 
-        MAJForcage()
+        If MAJForcage() = False Then
+            Return False
+        End If
 
         Return True
     End Function
@@ -473,7 +475,7 @@ questionEnregistrementClient:
                     Dim strSqlSocieteNom As String = "SELECT SOC_NOM from SOCIETE WHERE SOC_CODE = " & ConsultationResume.Item("SOC_CODE").ToString() & ";"
                     Dim objTableSocieteNom As DataTable = Nothing
                     objTableSocieteNom = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strSqlSocieteNom, ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
-                    If Not objTableSocieteNom Is Nothing And objTableSocieteNom.Rows.Count <> 0 Then
+                    If Not objTableSocieteNom Is Nothing AndAlso objTableSocieteNom.Rows.Count <> 0 Then
                         strNomSociete = objTableSocieteNom.Rows(0).Item("SOC_NOM")
                     End If
                 End If
