@@ -343,6 +343,7 @@ Partial Public Class FormEffet
         ImageBaisse = CType(resources.GetObject("datagrid_clients_cr_tendance-"), System.Drawing.Image)
         ImageHausse = CType(resources.GetObject("datagrid_clients_cr_tendance+"), System.Drawing.Image)
         ImageStable = CType(resources.GetObject("datagrid_clients_cr_tendance="), System.Drawing.Image)
+        resources.ReleaseAllResources()
 
         'Remplissage du combo des clients existants
         Portefeuille.PortefeuilleRemplirComboClient(objTableCodesClients, cbosCodeClient, blnActiverEventCboSelectChanged)
