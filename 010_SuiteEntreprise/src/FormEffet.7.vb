@@ -346,7 +346,7 @@ Enregistrement:
                 If chkEffetVue.Checked = False And strTabDonneesInitialesForm(20).ToString = "False" Then
 
                     'Si le champ date a été modifié
-                    If Not strTabDonneesInitialesForm(17) = strTabDonneesInitialesForm(17) Then
+                    If Not strTabDonneesInitialesForm(17) = strDonneesFormFin(17) Then
                         intNbDonnees = 7106
                     End If
 
