@@ -138,7 +138,7 @@ Partial Class FormEllisphereChoixSociete
         'CODE_POSTAL
         '
         Me.CODE_POSTAL.ColumnName = "CODE_POSTAL"
-        Me.CODE_POSTAL.DataType = GetType(Integer)
+        Me.CODE_POSTAL.DataType = GetType(String)
         '
         'VILLE
         '

@@ -66,8 +66,8 @@ Public Class FormEllisphereChoixSociete
                 lignefichier("RAISON_SOCIALE") = TableSocieteTrouvee.Rows(i).Item("RAISON_SOCIALE")
                 lignefichier("VILLE") = TableSocieteTrouvee.Rows(i).Item("VILLE")
                 lignefichier("ACTIVITE") = TableSocieteTrouvee.Rows(i).Item("ACTIVITE")
-                ' CODE_POSTAL is typed Integer in the grid table, so a leading zero is lost, for
-                ' example 01000 shows as 1000.
+                ' CODE_POSTAL is typed String in the grid table, so a leading zero is kept, for
+                ' example 01000 shows as 01000.
                 lignefichier("CODE_POSTAL") = TableSocieteTrouvee.Rows(i).Item("CODE_POSTAL")
                 lignefichier("SIREN") = TableSocieteTrouvee.Rows(i).Item("SIREN")
                 DataTableSociete.Rows.Add(lignefichier)
@@ -98,7 +98,7 @@ Public Class FormEllisphereChoixSociete
                 ' The same SIREN can appear on several rows, so the postal code is added to the
                 ' filter to find the row behind the focused grid line. When two rows share both
                 ' values, the first match is shown.
-                CeSiren = TableSocieteTrouvee.Select("SIREN=" & DirectCast(GridViewSociete.GetFocusedDataRow.Item("SIREN"), String) & " AND CODE_POSTAL=" & (GridViewSociete.GetFocusedDataRow.Item("CODE_POSTAL")).ToString)
+                CeSiren = TableSocieteTrouvee.Select("SIREN=" & DirectCast(GridViewSociete.GetFocusedDataRow.Item("SIREN"), String) & " AND CODE_POSTAL='" & (GridViewSociete.GetFocusedDataRow.Item("CODE_POSTAL")).ToString.Replace("'", "''") & "'")
             End If
 
 
