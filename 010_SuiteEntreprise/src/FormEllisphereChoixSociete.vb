@@ -196,9 +196,13 @@ Public Class FormEllisphereChoixSociete
                 ' The chosen company is synchronized only when the dialog closes with OK, and the
                 ' result is handed back to the caller through Tag. Cancel closes without
                 ' synchronizing.
-                Dim strSiren As String = DirectCast(GridViewSociete.GetFocusedDataRow.Item("SIREN"), String)
+                ' With no company in the grid the dialog closes without a choice, as a cancel.
+                Dim ligneFocus As DataRow = GridViewSociete.GetFocusedDataRow
+                If ligneFocus IsNot Nothing Then
+                    Dim strSiren As String = DirectCast(ligneFocus.Item("SIREN"), String)
 
-                Me.Tag = ModuleEllisphere.EllisphereSynchroUnitaireReturnObj(strSiren, General.gintSocieteSelectionne, Nothing, Nothing, Nothing, Nothing, False)
+                    Me.Tag = ModuleEllisphere.EllisphereSynchroUnitaireReturnObj(strSiren, General.gintSocieteSelectionne, Nothing, Nothing, Nothing, Nothing, False)
+                End If
 
             End If
         End If
