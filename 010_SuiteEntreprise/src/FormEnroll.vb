@@ -181,7 +181,7 @@ Public Class FormEnroll
         ' identifiant.
         Dim strRefClients() As String = strRefClient.Split(",")
 
-        If Not strRefClients Is Nothing AndAlso strRefClients.Length > 0 Then
+        If Not strRefClients Is Nothing AndAlso strRefClients.Length > 0 AndAlso Not TurboDLL.General.IsEmpty(strRefClients(0)) Then
             strIdentifiantPartenaire = strRefClients(0)
         Else
             If Not TurboDLL.General.IsEmpty(strCodeDestFichier) Then
@@ -401,8 +401,8 @@ Public Class FormEnroll
             For Each dr2 As DataRow In drCas
                 Me.pnl2_CboDomiciliation.Properties.Items.Add(TurboDLL.General.TransformeCStr(dr2.Item("DOD_AGENCE")))
             Next
-            Me.pnl2_CboDomiciliation.Properties.Items.EndUpdate()
         End If
+        Me.pnl2_CboDomiciliation.Properties.Items.EndUpdate()
 
         If Me.pnl2_CboDomiciliation.Properties.Items.Count > 1 Then
             Me.pnl2_CboDomiciliation.SelectedIndex = 1
@@ -484,6 +484,7 @@ Public Class FormEnroll
                 Dim tRownHandle() As Integer = gvListeDestinataires.GetSelectedRows
                 For Each rownHandle As Integer In gvListeDestinataires.GetSelectedRows
                     dr = getRow(rownHandle)
+                    If dr Is Nothing Then Continue For
                     dr.Item(13) = "-- Nouveau Destinataire --"
                     dr.Item(24) = "Création"
                     ' The combo text is set on each pass so that updateDTResultEnroll takes its
