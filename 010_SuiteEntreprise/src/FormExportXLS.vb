@@ -113,7 +113,7 @@ Public Class FormExportXLS
                         strContenu.Append(ControlChars.Tab)
                     End If
 
-                    strContenu.Append(dv(cpt1).Item(strColonnes(cpt2))).Append(";")
+                    strContenu.Append(formaterValeurCSV(dv(cpt1).Item(strColonnes(cpt2)))).Append(";")
                 Next
                 strContenu.Remove(strContenu.Length - 1, 1)
                 strContenu.AppendLine()
@@ -171,6 +171,14 @@ Public Class FormExportXLS
         If result Then Me.DialogResult = DialogResult.OK
     End Sub
 
+
+    Private Function formaterValeurCSV(ByVal valeur As Object) As String
+        Dim s As String = If(valeur Is Nothing OrElse IsDBNull(valeur), "", valeur.ToString)
+        If s.IndexOfAny(New Char() {";"c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then
+            s = """" & s.Replace("""", """""") & """"
+        End If
+        Return s
+    End Function
 
     Private Sub chkInsererTabulations_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkInsererTabulations.CheckedChanged
         General.GBPEuroIni.EcrireINI("ExportXLS", "InsererTabulations", CStr(chkInsererTabulations.Checked))
