@@ -46,6 +46,10 @@ Public Class FormFusionCCOP
         Dim tabSelect As Integer()
         Dim AncienIBAN As Object = ""
         tabSelect = GridViewCompte.GetSelectedRows()
+        If tabSelect Is Nothing OrElse tabSelect.Length = 0 Then
+            Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Exit Sub
+        End If
         AncienIBAN = GridViewCompte.GetRowCellValue(tabSelect(0), "Ancien_Iban")
 
         ' The caller reads the chosen old number from Tag, and the OK button's DialogResult then
