@@ -135,6 +135,9 @@ Public Class FormGenerationMails
 
         ' GetDataSourceRowIndex maps the focused grid handle back to the DataTableMail row, so the
         ' right ID is read even after the grid is sorted.
+        If GridViewMail.GetDataSourceRowIndex(GridViewMail.FocusedRowHandle) < 0 Then
+            Exit Sub
+        End If
         intIDFusion = CInt(DataTableMail.Rows(GridViewMail.GetDataSourceRowIndex(GridViewMail.FocusedRowHandle)).Item("ID"))
         ' The ID is an Integer, so the filter only ever holds a number. If several rows match,
         ' only the first after the "ID DESC" sort is used.
@@ -227,17 +230,24 @@ Public Class FormGenerationMails
 
 
                 'execution de la requete
+                Dim intResultat As Integer
                 If (gstrModuleSelectionne = ListeModule.ModuleVIREUR.ValeurModule) Then
                     ' VIREUR runs against its own BDD value; other modules use the module value
                     ' itself.
-                    ExecuterRequete(strReqMajMailGenere, ListeModule.ModuleVIREUR.BDD, True, Nothing, True, -1, Nothing)
+                    intResultat = ExecuterRequete(strReqMajMailGenere, ListeModule.ModuleVIREUR.BDD, True, Nothing, True, -1, Nothing)
                 Else
-                    ExecuterRequete(strReqMajMailGenere, gstrModuleSelectionne, True, Nothing, True, -1, Nothing)
+                    intResultat = ExecuterRequete(strReqMajMailGenere, gstrModuleSelectionne, True, Nothing, True, -1, Nothing)
                 End If
 
+                ' The field name must keep the lowercase "l" of the Designer column. The row is
+                ' marked only once the mail is generated and its flag stored (ExecuterRequete
+                ' gives -1 when the update fails).
+                If intResultat <> -1 Then
+                    Me.GridViewMail.SetRowCellValue(GridViewMail.FocusedRowHandle, "MAIl_GENERE", "Oui")
+                End If
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
 
@@ -290,9 +300,6 @@ Public Class FormGenerationMails
 
     Private Sub GridViewMail_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridViewMail.DoubleClick
         FusionnerMail()
-        ' The field name must keep the lowercase "l" of the Designer column. This runs after
-        ' FusionnerMail returns, whatever its outcome.
-        Me.GridViewMail.SetRowCellValue(GridViewMail.FocusedRowHandle, "MAIl_GENERE", "Oui")
     End Sub
 
 End Class
