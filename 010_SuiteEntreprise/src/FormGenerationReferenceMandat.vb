@@ -1022,7 +1022,7 @@ Public Class FormGenerationReferenceMandat
         ' This is skipped while blnActiverEvenement is False, that is, while
         ' ListBoxResultatCI_SelectedIndexChanged is moving the grid focus itself.
         If blnActiverEvenement AndAlso ListBoxResultatCI.Items.Count >= e.FocusedRowHandle AndAlso ListBoxResultatCI.Items.Count <> 0 Then
-            ListBoxResultatCI.SelectedIndex = e.FocusedRowHandle
+            ListBoxResultatCI.SelectedIndex = GridView1.GetDataSourceRowIndex(e.FocusedRowHandle)
         End If
     End Sub
 
@@ -1040,8 +1040,8 @@ Public Class FormGenerationReferenceMandat
         Dim intIndex As Integer
         intIndex = ListBoxResultatCI.SelectedIndex
         If GridView1.RowCount >= intIndex Then
-            GridView1.SelectRow(intIndex)
-            GridView1.FocusedRowHandle = intIndex
+            GridView1.SelectRow(GridView1.GetRowHandle(intIndex))
+            GridView1.FocusedRowHandle = GridView1.GetRowHandle(intIndex)
         End If
 
         blnActiverEvenement = True
@@ -1195,7 +1195,7 @@ Public Class FormGenerationReferenceMandat
             ' A column range takes precedence over fixed text, and fixed text over a predefined
             ' part.
             If objRegle.FinSelection <> -1 AndAlso objRegle.DebutSelection <> -1 Then
-                intNbCarReglePartielle = objRegle.FinSelection - objRegle.DebutSelection
+                intNbCarReglePartielle = objRegle.FinSelection - objRegle.DebutSelection + 1
             ElseIf Not IsNothing(objRegle.TexteFixe) AndAlso objRegle.TexteFixe <> "" Then
                 intNbCarReglePartielle = objRegle.TexteFixe.Length
             Else
