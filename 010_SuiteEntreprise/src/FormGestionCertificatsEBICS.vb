@@ -87,6 +87,7 @@ Public Class FormGestionCertificatsEBICS
             DataTableGrille.Clear()
 
             Me.cbeProfil.Properties.BeginUpdate()
+            Me.cbeProfil.Properties.Items.Clear()
             Me.cbeProfil.Properties.Items.Add("TOUS")
             For Each rowOrigine In DataTableRecuperee.Rows
                 rowDestination = DataTableGrille.NewRow
@@ -228,7 +229,10 @@ Public Class FormGestionCertificatsEBICS
                             strSRV_URL = rowServ("URL")
                         Next
                     End If
+                    ' The program knows the profile by its suite name, the all-users transport
+                    ' profile as _DEFAULT_, as in the diagnostic and the server's initialisation.
                     strSRV_Profil_EBICS = GridViewProfil.GetFocusedRowCellValue("PROFIL")
+                    If strSRV_Profil_EBICS = "Transport (Tous utilisateurs)" Then strSRV_Profil_EBICS = "_DEFAULT_"
 
                     ' With URL u, HostId h, profile p, server s and user n, this builds:
                     ' /ebi+"ordertype=SPR;URL=u;HostId=h;Profil_ebics=p;server_name=s;"
