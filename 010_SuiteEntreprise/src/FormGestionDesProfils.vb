@@ -101,6 +101,7 @@ Public Class FormGestionDesProfils
             lblAucunElementGrille.Location = New Point(0, 27)
             lblAucunElementGrille.Size = New Size(GridControlProfil.Width, 20)
             lblAucunElementGrille.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
+            GridControlProfil.Controls.Add(lblAucunElementGrille)
             lblAucunElementGrille.Show()
 
             btnModifier.Enabled = False
@@ -133,6 +134,7 @@ Public Class FormGestionDesProfils
         Catch oExc As Exception
             ' Returns False on any failure, and also when the profile collection is Nothing, since
             ' no value is returned then.
+            MsgBox(TurboDLL.General.Traduire("Suppression du profil") & " : " & oExc.Message, MsgBoxStyle.Critical)
             Return False
         End Try
     End Function
@@ -191,6 +193,7 @@ Public Class FormGestionDesProfils
                 If objFormAjoutModifProfil.DialogResult = Windows.Forms.DialogResult.OK Then
                     RemplirRafraichirGrille()
                 End If
+                objFormAjoutModifProfil.Dispose()
             Case CStr(btnModifier.Tag)
                 objEnregCourant = GridViewProfil.GetDataRow(GridViewProfil.FocusedRowHandle)
                 If Not objEnregCourant Is Nothing Then
@@ -199,6 +202,7 @@ Public Class FormGestionDesProfils
                     If objFormAjoutModifProfil.DialogResult = Windows.Forms.DialogResult.OK Then
                         RemplirRafraichirGrille()
                     End If
+                    objFormAjoutModifProfil.Dispose()
                 End If
 
             Case CStr(btnSupprimer.Tag)
@@ -225,9 +229,11 @@ Public Class FormGestionDesProfils
                 If CInt(objFormParametrageGestionDesProfils.Tag) = 0 Then
                     Me.Close()
                 End If
+                objFormParametrageGestionDesProfils.Dispose()
             Case CStr(btnParafeur.Tag)
                 Dim objParafeur As New FormAccueilParamParapheur
                 objParafeur.ShowDialog()
+                objParafeur.Dispose()
             Case CStr(btnQuitter.Tag)
                 ' OK makes Closing reload the configuration and relaunch the TSS linker.
                 Me.DialogResult = DialogResult.OK
@@ -260,7 +266,7 @@ Public Class FormGestionDesProfils
                 TurboDLL.GestionFichierXML.ConfigXMLSe.PARAMETRAGE_PAR_ADMINISTRATEUR = TurboDLL.General.Crypter("non")
                 TurboDLL.GestionFichierXML.ConfigXMLSe.TRANSMISSION_PARAMETRER_PAR_ADMINISTRATEUR = TurboDLL.General.Crypter("non")
                 TurboDLL.GestionFichierXML.ConfigXMLSe.Serialize(Nothing, True)
-                If TurboDLL.AccesModules.AccesModule.NumeroSerie.TSS Then
+                If TurboDLL.AccesModules.AccesModule.NumeroSerie.TSS AndAlso Me.DialogResult <> DialogResult.OK Then
                     If TurboDLL.TSS.IsSuiteActive() Then
                         TurboDLL.TSS.LancementTSS_Linker(Nothing)
                     End If
@@ -270,7 +276,7 @@ Public Class FormGestionDesProfils
             End If
         End If
 
-        If Me.DialogResult = DialogResult.OK Then
+        If Not e.Cancel AndAlso Me.DialogResult = DialogResult.OK Then
             ' Reloads the configuration so changes made on this screen take effect elsewhere.
             Call TurboDLL.LanceurGeneral.ChargementConfigXML(Nothing)
             If TurboDLL.AccesModules.AccesModule.NumeroSerie.TSS Then
