@@ -130,12 +130,14 @@ Partial Public Class FormGestionProcessus
                     Dim frmPasswordEBICSTS As New FormRenouvellementEBICSTS
 
                     frmPasswordEBICSTS.ShowDialog()
+                    frmPasswordEBICSTS.Dispose()
 
                 ElseIf Processus.ExitCode = 6 Then
                     'Renouvellement du mot de passe EBICS T
                     Dim frmPasswordEBICS As New FormRenouvellementEBICST
 
                     frmPasswordEBICS.ShowDialog()
+                    frmPasswordEBICS.Dispose()
 
                 End If
 
