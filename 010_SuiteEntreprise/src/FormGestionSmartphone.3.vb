@@ -18,6 +18,7 @@ Partial Public Class FormGestionSmartphone
                     ' Abort is what makes FormClosing skip the purge and reopen of the databases.
                     Me.DialogResult = DialogResult.Abort
                     Me.Close()
+                    Exit Sub
                 End If
             End If
         End If
@@ -228,7 +229,7 @@ Partial Public Class FormGestionSmartphone
 
     Private Sub GridViewProfil_FocusedRowChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles GridViewProfil.FocusedRowChanged
         ' The smartphone grid shows only the rows of the profile focused in the profile grid.
-        GridViewSmartphone.ActiveFilterString = "[PROFIL_SE] = '" & GridViewProfil.GetFocusedRowCellDisplayText("PROFIL_SE") & "'"
+        GridViewSmartphone.ActiveFilterString = "[PROFIL_SE] = '" & Replace(GridViewProfil.GetFocusedRowCellDisplayText("PROFIL_SE"), "'", "''") & "'"
     End Sub
 
     Private Sub AsynchActivationSmartphone()
