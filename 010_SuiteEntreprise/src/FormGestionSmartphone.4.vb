@@ -20,6 +20,7 @@ Partial Public Class FormGestionSmartphone
 
     Private Sub SimpleButtonActiver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim row As DataRow
+        If strOTA = "ActivationEnCours" Then Exit Sub
         ' on verifie qu'il ny a pas de phone en attente
         If SelectionTable(dtSmarphones, "STATE = '" & "WAITING" & "'", "").Length > 0 Then
             AlerteAfficherMessage(5931)
@@ -70,8 +71,8 @@ Partial Public Class FormGestionSmartphone
 
         ' The UI thread waits here, polling every 100 ms with DoEvents so the wait form keeps
         ' painting. The loop ends only when strOTA leaves the marker value, which this method does
-        ' not change during the wait. Other handlers, including this button's, can run while it
-        ' waits.
+        ' not change during the wait. Other handlers can run while it waits; this button's leaves
+        ' at once while the marker is set.
         Do While strOTA = "ActivationEnCours"
             Thread.Sleep(100)
             Application.DoEvents()
@@ -170,8 +171,8 @@ Partial Public Class FormGestionSmartphone
     End Sub
 
     Private Sub AsynchSuppressionSmartphone()
-        ' The OTP comes from the focused row. After the wait the ID is read from the focused row
-        ' again, so both reads rely on focus staying on the same device.
+        ' The OTP comes from the focused row when the worker starts, right after the click has
+        ' read the same row's ID, so a focus change during the wait does not matter.
         blnSuppressionSmartphoneOK = SuppressionSmartphone(GridViewSmartphone.GetFocusedRowCellValue("OTP"))
         ' The flag is cleared only after the result is stored, so the waiting loop always reads
         ' the finished result.
@@ -181,6 +182,7 @@ Partial Public Class FormGestionSmartphone
     Private Sub SimpleButtonSuppr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButtonSuppr.Click
         If GridViewSmartphone.FocusedRowHandle >= 0 Then
             If AlerteAfficherMessage(6969, GridViewSmartphone.GetFocusedRowCellValue("COMMENTAIRE")) = MsgBoxResult.Yes Then
+                Dim strId = GridViewSmartphone.GetFocusedRowCellValue("ID").ToString
                 If ThreadSuppressionSmartphone.ThreadState = ThreadState.Running Then
                     ThreadSuppressionSmartphone.Abort()
                     ThreadSuppressionSmartphone = New System.Threading.Thread(AddressOf AsynchSuppressionSmartphone)
@@ -207,7 +209,6 @@ Partial Public Class FormGestionSmartphone
                 FormAttenteInfinieUtilisateur.Close()
 
                 If blnSuppressionSmartphoneOK Then
-                    Dim strId = GridViewSmartphone.GetFocusedRowCellValue("ID").ToString
                     ' The local row and the database row are removed only after the server removal
                     ' succeeded, and only if the ID is still in the table.
                     Dim monDrx As DataRow() = dtSmarphones.Select("ID =" & strId)
@@ -296,6 +297,7 @@ Partial Public Class FormGestionSmartphone
                 RemplirService()
                 blnPreventRefresh = False
                 GridViewServices.RefreshData()
+                GridViewServices_FocusedRowChanged(Nothing, Nothing)
             End If
         End If
     End Sub
@@ -389,11 +391,16 @@ Partial Public Class FormGestionSmartphone
                 Dim objResp As System.Net.WebResponse = PostDonnee(gstrServeurTSS, xmlFile.Serialize.ToArray)
                 If objResp IsNot Nothing Then
                     strFichierLog.Append(" - OK" & vbNewLine & Now.ToString & " - Analyse de la réponse du serveur")
-                    Dim streamReader As New StreamReader(objResp.GetResponseStream)
+                    Dim monFlux As String = ""
+                    Try
+                        Using streamReader As New StreamReader(objResp.GetResponseStream)
 
-                    Dim monFlux As String = streamReader.ReadToEnd
+                            monFlux = streamReader.ReadToEnd
 
-                    streamReader.Close()
+                        End Using
+                    Finally
+                        objResp.Close()
+                    End Try
                     Dim xs As XmlSerializer = New XmlSerializer(GetType(TurboDLL.TSS.Tss_Xml))
 
                     ' The reply is rebuilt as ASCII bytes, so any non-ASCII character becomes '?'
