@@ -46,12 +46,14 @@ Partial Public Class FormGestionSmartphone
             LancementTSS_Linker()
         Else
             ' On refusal, the combo goes back to the previous path and nothing is switched.
+            blnChargement = True
             cbeCheminDonnees.SelectedItem = strLastCheminDonnees
+            blnChargement = False
             Exit Sub
         End If
 
         ' Remembered so that a later refused switch can restore the combo.
-        strLastCheminDonnees = gstrCheminDonnees
+        strLastCheminDonnees = cbeCheminDonnees.SelectedItem
 
         ' Close, then change the path, then reopen. OuvertureBasesDeDonnees opens the database
         ' named by gstrCheminDonnees, so this order matters.
@@ -206,7 +208,7 @@ Partial Public Class FormGestionSmartphone
             Me.GridControlSmartphone.DataSource = dtSmarphones
             ' The smartphone grid only shows the devices of the focused profile.
             Me.GridViewSmartphone.ActiveFilterString = "PROFIL_SE = '" & _
-                Me.GridViewProfil.GetFocusedRowCellDisplayText("PROFIL_SE") & "'"
+                Replace(Me.GridViewProfil.GetFocusedRowCellDisplayText("PROFIL_SE"), "'", "''") & "'"
             Me.GridViewSmartphone.FocusedRowHandle = lngRowFocused
 
             ' Profile states are computed only after dtSmarphones is loaded, because
@@ -252,7 +254,7 @@ Partial Public Class FormGestionSmartphone
             ' smartphones.
             For Each rowProfil In SelectionTable(dtProfils, "VALIDATION = False and Releve = False")
                 If SelectionTable(dtSmarphones, "PROFIL_SE = '" & _
-                    TransformeCStr(rowProfil("PROFIL_SE")) & "'").Length > 0 Then
+                    Replace(TransformeCStr(rowProfil("PROFIL_SE")), "'", "''") & "'").Length > 0 Then
                     If AlerteAfficherMessage(MsgTypeEnum.BDD_ProfilInvalideAvecSmartphoneActif, _
                                              TransformeCStr(rowProfil("PROFIL_SE"))) = MsgBoxResult.No Then
                         Return False
@@ -263,7 +265,7 @@ Partial Public Class FormGestionSmartphone
             ' service.
             For Each rowProfil In SelectionTable(dtProfils, "VALIDATION = True")
                 If SelectionTable(dtSmarphones, "PROFIL_SE = '" & _
-                        TransformeCStr(rowProfil("PROFIL_SE")) & "'").Length > 0 AndAlso _
+                        Replace(TransformeCStr(rowProfil("PROFIL_SE")), "'", "''") & "'").Length > 0 AndAlso _
                         RecupererDonneesDataRow("SELECT VALID_SERVICE.ID_SERVICE" & _
                                                 " FROM VALID_SERVICE, VALID_VALIDEUR" & _
                                                 " WHERE PROFIL_SE = '" & _
@@ -393,7 +395,7 @@ Partial Public Class FormGestionSmartphone
         blnActif = True
         Dim tabRows As DataRow() = dtSmarphones.Select("ID = " & strSmartphoneID)
         If tabRows.Length > 0 Then
-            For Each row As DataRow In dtSmarphones.Select("PROFIL_SE = '" & tabRows(0)("PROFIL_SE").ToString() & "'")
+            For Each row As DataRow In dtSmarphones.Select("PROFIL_SE = '" & Replace(tabRows(0)("PROFIL_SE").ToString(), "'", "''") & "'")
                 If row("STATE").ToString() <> "OK" AndAlso _
                     row("STATE").ToString() <> "KO" Then
                     blnActif = False
@@ -408,7 +410,7 @@ Partial Public Class FormGestionSmartphone
                 End If
                 If blnActif = False And blnInactif = False Then Exit For
             Next
-            tabRows = dtProfils.Select("PROFIL_SE = '" & tabRows(0)("PROFIL_SE").ToString() & "'")
+            tabRows = dtProfils.Select("PROFIL_SE = '" & Replace(tabRows(0)("PROFIL_SE").ToString(), "'", "''") & "'")
             If tabRows.Length > 0 Then
                 If blnActif = False And blnInactif = False Then
                     tabRows(0)("ETAT") = 1
@@ -431,7 +433,7 @@ Partial Public Class FormGestionSmartphone
         Dim blnInactif As Boolean
         blnInactif = True
         blnActif = True
-        For Each row As DataRow In dtSmarphones.Select("PROFIL_SE = '" & strProfilSE & "'")
+        For Each row As DataRow In dtSmarphones.Select("PROFIL_SE = '" & Replace(strProfilSE, "'", "''") & "'")
             If row("STATE").ToString() <> "OK" AndAlso _
                 row("STATE").ToString() <> "KO" Then
                 blnActif = False
@@ -446,7 +448,7 @@ Partial Public Class FormGestionSmartphone
             End If
             If blnActif = False And blnInactif = False Then Exit For
         Next
-        Dim tabRows As DataRow() = dtProfils.Select("PROFIL_SE = '" & strProfilSE & "'")
+        Dim tabRows As DataRow() = dtProfils.Select("PROFIL_SE = '" & Replace(strProfilSE, "'", "''") & "'")
         If tabRows.Length > 0 Then
             If blnActif = False And blnInactif = False Then
                 tabRows(0)("ETAT") = 1
@@ -466,7 +468,9 @@ Partial Public Class FormGestionSmartphone
     Private Function RecupererElementXML(ByVal strElementName As String, ByVal strXML As String) As String
         Try
             ' The offset Len + 2 skips the "<", the name and the ">".
-            strXML = strXML.Substring(strXML.IndexOf("<" & strElementName & ">") + Len(strElementName) + 2)
+            Dim intDebut As Integer = strXML.IndexOf("<" & strElementName & ">")
+            If intDebut < 0 Then Return Nothing
+            strXML = strXML.Substring(intDebut + Len(strElementName) + 2)
             strXML = strXML.Substring(0, strXML.IndexOf("</" & strElementName & ">"))
             Return strXML
         Catch ex As Exception
