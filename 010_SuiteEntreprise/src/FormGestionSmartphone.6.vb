@@ -152,6 +152,7 @@ Partial Public Class FormGestionSmartphone
             drService("DOS_INTITULE") = If(drRow.Length = 0, "--TOUS--", drRow(0)("DOS_INTITULE").ToString)
             drService("LIBELLE") = AccueilParamParapheur.RetourneLibelleOperation(drService("TYPE_OPERATION").ToString)
         Next
+        AccueilParamParapheur.Dispose()
 
         ' This refresh of dtValideurs happens here as a side effect of loading the services.
         dtValideurs = RecupererDonneesBase("SELECT * FROM VALID_VALIDEUR ORDER BY PROFIL_SE ASC", ModuleTSS.BDD)
@@ -217,7 +218,7 @@ Partial Public Class FormGestionSmartphone
             Dim intFocusedRow As Integer = GridViewSmartphone.FocusedRowHandle
             GridControlSmartphone.DataSource = dtSmarphones
             ' The smartphone grid stays filtered on the profile focused in the profile grid.
-            GridViewSmartphone.ActiveFilterString = "PROFIL_SE = '" & GridViewProfil.GetFocusedRowCellDisplayText("PROFIL_SE") & "'"
+            GridViewSmartphone.ActiveFilterString = "PROFIL_SE = '" & Replace(GridViewProfil.GetFocusedRowCellDisplayText("PROFIL_SE"), "'", "''") & "'"
             GridViewSmartphone.FocusedRowHandle = intFocusedRow
             Dim drProfil As DataRow
             For Each drProfil In dtProfils.Rows
