@@ -33,11 +33,11 @@ Partial Public Class FormGestionSmartphone
                     ' With ETAT 0, a missing ID_TSS means the code was never linked to a device,
                     ' so it counts as expired rather than invalidated.
                     If dr("ID_TSS") Is DBNull.Value Then
-                        e.DisplayText = "Expiré le " & TransformeCDateTime(dr("DATE_ACTIVATION")).ToShortDateString & " à " & TransformeCDateTime(dr("DATE_INVALIDE")).ToShortTimeString & " (créé il y a plus de 24h et non utilisé)"
+                        e.DisplayText = "Expiré le " & TransformeCDateTime(dr("DATE_INVALIDE")).ToShortDateString & " à " & TransformeCDateTime(dr("DATE_INVALIDE")).ToShortTimeString & " (créé il y a plus de 24h et non utilisé)"
                         e.Appearance.Font = New Font("Tahoma", 8.25!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
                     Else
                         'Cas du OTP utilisé sur Smartphone (relié au TSS via l'ID_TSS
-                        e.DisplayText = "Invalidé le " & TransformeCDateTime(dr("DATE_ACTIVATION")).ToShortDateString & " à " & TransformeCDateTime(dr("DATE_INVALIDE")).ToShortTimeString
+                        e.DisplayText = "Invalidé le " & TransformeCDateTime(dr("DATE_INVALIDE")).ToShortDateString & " à " & TransformeCDateTime(dr("DATE_INVALIDE")).ToShortTimeString
                         e.Appearance.Font = New Font("Tahoma", 8.25!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
                     End If
                 Else
