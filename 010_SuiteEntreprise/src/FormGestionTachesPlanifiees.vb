@@ -45,7 +45,7 @@ Public Class FormGestionTachesPlanifiees
         For Each sfld As TaskFolder In fld.SubFolders
             ' tasks in sfld
             ' and sub-folders follow the same pattern:
-            ListerLesTaches(sfld)
+            lstTachesSe.AddRange(ListerLesTaches(sfld))
         Next
         Return lstTachesSe
     End Function
@@ -163,8 +163,9 @@ Public Class FormGestionTachesPlanifiees
 
     Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sbNouveau.Click
         ' Créer un nouveau batch
-        Dim f As New FormAjoutModificationTachesPlanifiees
-        f.ShowDialog()
+        Using f As New FormAjoutModificationTachesPlanifiees
+            f.ShowDialog()
+        End Using
         chargerGrille()
     End Sub
 
@@ -192,8 +193,9 @@ Public Class FormGestionTachesPlanifiees
         End If
 
         Dim nomBatch As String = CStr(drv("Nom"))
-        Dim f As New FormAjoutModificationTachesPlanifiees(nomBatch)
-        f.ShowDialog()
+        Using f As New FormAjoutModificationTachesPlanifiees(nomBatch)
+            f.ShowDialog()
+        End Using
         chargerGrille()
     End Sub
 
@@ -202,8 +204,9 @@ Public Class FormGestionTachesPlanifiees
         Try
             Dim drv As DataRowView = CType(GridView1.GetFocusedRow(), DataRowView)
             Dim nomBatch As String = CStr(drv("Nom"))
-            Dim f As New FormAjoutModificationTachesPlanifiees(nomBatch)
-            f.ShowDialog()
+            Using f As New FormAjoutModificationTachesPlanifiees(nomBatch)
+                f.ShowDialog()
+            End Using
             chargerGrille()
         Catch
 
@@ -322,8 +325,9 @@ Public Class FormGestionTachesPlanifiees
                     End Using
 
                 Case "tsEditerTache"
-                    Dim f As New FormAjoutModificationTachesPlanifiees(nomBatch)
-                    f.ShowDialog()
+                    Using f As New FormAjoutModificationTachesPlanifiees(nomBatch)
+                        f.ShowDialog()
+                    End Using
                     chargerGrille()
 
                 Case "tsEditerBatch"
@@ -350,6 +354,7 @@ Public Class FormGestionTachesPlanifiees
             End Select
         Catch ex As Exception
             Dim z As String = ""
+            XtraMessageBox.Show("Erreur lors de l'action sur la tâche : " & ex.Message & Chr(13) & Chr(10) & ex.StackTrace, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         ' The grid is reloaded after every menu item, including after an exception or a cancelled
@@ -383,9 +388,8 @@ Public Class FormGestionTachesPlanifiees
                     End If
                 End If
 
-                ' The definition was read before deletion and is re-registered under the same name
-                ' with the toggled Enabled flag.
-                ts.RootFolder.DeleteTask(strNomTacheSelectionnee)
+                ' The definition read above is re-registered over the existing task under the same
+                ' name with the toggled Enabled flag.
 
                 ' On active ou désactive la tâche
                 If blnEtatActuel Then
@@ -397,14 +401,14 @@ Public Class FormGestionTachesPlanifiees
                 If info Is Nothing OrElse info.Login Is Nothing Then
                     ' With no login given, the task is registered for the current Windows user
                     ' with S4U, which stores no password.
-                    ts.RootFolder.RegisterTaskDefinition(strNomTacheSelectionnee, definition, TaskCreation.Create, System.Security.Principal.WindowsIdentity.GetCurrent.Name, Nothing, TaskLogonType.S4U)
+                    ts.RootFolder.RegisterTaskDefinition(strNomTacheSelectionnee, definition, TaskCreation.CreateOrUpdate, System.Security.Principal.WindowsIdentity.GetCurrent.Name, Nothing, TaskLogonType.S4U)
                 Else
                     ' A password left as Nothing is sent as an empty string with a Password logon.
                     If info.Mdp Is Nothing Then
                         info.Mdp = String.Empty
                     End If
 
-                    ts.RootFolder.RegisterTaskDefinition(strNomTacheSelectionnee, definition, TaskCreation.Create, info.Login, info.Mdp, TaskLogonType.Password)
+                    ts.RootFolder.RegisterTaskDefinition(strNomTacheSelectionnee, definition, TaskCreation.CreateOrUpdate, info.Login, info.Mdp, TaskLogonType.Password)
                 End If
 
                 XtraMessageBox.Show("Modification correctement prise en compte", "Modification prise en compte", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -813,6 +817,7 @@ Public Class FormGestionTachesPlanifiees
                     End If
                 Catch ex As Exception
                     Dim y As String = ""
+                    lstUpdates.Add("Erreur lors de la mise à jour du config XML local : " & ex.Message)
                 End Try
             End If
 
@@ -861,6 +866,7 @@ Public Class FormGestionTachesPlanifiees
                 End If
             Catch ex As Exception
                 Dim y As String = ""
+                lstUpdates.Add("Erreur lors de la mise à jour du Config XML partagé : " & ex.Message)
             End Try
 
             ' Mise à jour des chemins d'opérations et des chemins EBICS stockés en BDD
