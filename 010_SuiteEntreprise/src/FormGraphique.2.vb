@@ -571,7 +571,7 @@ Partial Public Class FormGraphique
                 ' 8 gives DateSerial(y, m, -5), which is the 26th of the previous month (for
                 ' 31-day months).
                 p_diagram.AxisX.Range.ScrollingRange.MinValue = DateSerial(dtpDebut.DateTime.Year, dtpDebut.DateTime.Month, dtpDebut.DateTime.Day - 8)
-                p_diagram.AxisX.Range.ScrollingRange.MaxValue = DateSerial(dtpDebut.DateTime.Year, dtpDebut.DateTime.Month, dtpDebut.DateTime.Day + 8)
+                p_diagram.AxisX.Range.ScrollingRange.MaxValue = DateSerial(dtpFin.DateTime.Year, dtpFin.DateTime.Month, dtpFin.DateTime.Day + 8)
 
                 ' Builds the IN list from every id in intIDComptes. For example {3, 7, 9} gives
                 ' "IN (3, 7, 9)". intIDComptes must hold at least one entry. Rows come back sorted
@@ -839,7 +839,11 @@ Partial Public Class FormGraphique
                 ' The zoom is the share of the full span that is not shown. For example, 30
                 ' requested days out of a 120-day span gives 100 - 25 = 75%. A request covering
                 ' the whole span gives 0%.
-                p_PourcentageZoom = 100 - CInt((nbDonneesGraph * 100) / p_nbrJours)
+                If p_nbrJours = 0 Then
+                    p_PourcentageZoom = 0
+                Else
+                    p_PourcentageZoom = 100 - CInt((nbDonneesGraph * 100) / p_nbrJours)
+                End If
 
                 lblZoom.Text = p_PourcentageZoom & "%"
                 ' TrackBar.Value throws when the value is outside its Minimum and Maximum, so the
