@@ -102,7 +102,7 @@ Partial Public Class FormGraphique
                 ChartControl1.OptionsPrint.SizeMode = PrintSizeMode.Zoom
 
                 'duplication du chart
-                Dim _chart As ChartControl = New ChartControl()
+                Dim _chart As ChartControl = Nothing
                 ' Printing works on a clone, so the marker resizing below does not touch the
                 ' on-screen chart.
                 _chart = ChartControl1.Clone()
@@ -266,6 +266,7 @@ Partial Public Class FormGraphique
                 Dim ppd As New PrintPreviewDialog()
                 ppd.Document = pd
                 ppd.ShowDialog()
+                ppd.Dispose()
             Else
                 pd.Print()
             End If
@@ -274,6 +275,7 @@ Partial Public Class FormGraphique
 
         'remettre le parametre initial
         General.gfrmMainForm.PageSetupDialog1.PageSettings.Landscape = blnIsPortrait
+        pd.Dispose()
 
     End Sub
 
@@ -390,7 +392,9 @@ Partial Public Class FormGraphique
                         difference = DateDiff(Microsoft.VisualBasic.DateInterval.Day, DateSerial(d.Year, d.Month, d.Day), DateSerial(d1.Year, d1.Month, d1.Day))
                         ' Grid lines fall every tenth of the visible range, e.g. 6 days for a
                         ' 60-day range.
-                        diag.AxisX.GridSpacing = difference / 10
+                        If ((difference / 10) > 0) Then
+                            diag.AxisX.GridSpacing = difference / 10
+                        End If
 
                     ElseIf strCheminFichier = IO.Path.Combine(General.gstrCheminFichiersXML, "141.xcxyd.xml") Then
                         Dim leftOffset As Date
@@ -638,11 +642,11 @@ Partial Public Class FormGraphique
                 ' Access the drawing options object.
                 scoreColor = CorrectDrawOptions(TryCast(e.SeriesDrawOptions, BarDrawOptions), intColor)
                 If Not String.IsNullOrEmpty(scoreColor) Then
-                    e.LabelText = scoreColor + ": " + e.LabelText
                     ' Each point's Tag must be a DataRowView, otherwise DirectCast throws. The
-                    ' label ends up as that row's first column.
+                    ' label ends up as the score colour followed by that row's first column.
                     Dim view As DataRowView = DirectCast(e.SeriesPoint.Tag, DataRowView)
                     e.LabelText = CStr(view(0))
+                    e.LabelText = scoreColor + ": " + e.LabelText
                 End If
             End If
         End If
