@@ -212,7 +212,7 @@ Partial Public Class FormGraphique
                     ' When the current maximum is at or before the new start, the maximum is
                     ' written before the minimum. This keeps the minimum from passing the maximum
                     ' between the two assignments.
-                    If xyDiagram.AxisX.Range.MaxValue.ToString <= De.ToString Then
+                    If CDate(xyDiagram.AxisX.Range.MaxValue) <= De Then
                         xyDiagram.AxisX.Range.MaxValue = A
                         xyDiagram.AxisX.Range.MinValue = De
                     Else
