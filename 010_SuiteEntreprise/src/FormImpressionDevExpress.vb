@@ -212,7 +212,7 @@ Partial Public Class FormImpressionDevExpress
             beiEvolutionDateFin.EditValue = DirectCast(beiEvolutionDateFin.EditValue, Date).AddDays(1)
         ElseIf e.Button.Index = rideDateFin.Buttons.Item(1).Index Then
             'Décrementer de 1 jour la date fin tout en vérifiant que la date fin ne soit pas plus petite que la date minimum
-            If DateDiff(DateInterval.Day, rideDateFin.MinValue, CDate(beiEvolutionDateFin.EditValue)) > 0 Then
+            If DateDiff(DateInterval.Day, rideDateFin.MinValue, CDate(beiEvolutionDateFin.EditValue)) > 0 AndAlso CDate(beiEvolutionDateFin.EditValue) > CDate(beiEvolutionDateDebut.EditValue) Then
                 beiEvolutionDateFin.EditValue = DirectCast(beiEvolutionDateFin.EditValue, Date).AddDays(-1)
             End If
         End If
@@ -222,7 +222,9 @@ Partial Public Class FormImpressionDevExpress
     Private Sub rideDateDebut_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles rideDateDebut.ButtonClick
         If e.Button.Index = rideDateDebut.Buttons.Item(2).Index Then
             'Incrémenter de 1 jour la date début
-            beiEvolutionDateDebut.EditValue = DirectCast(beiEvolutionDateDebut.EditValue, Date).AddDays(1)
+            If CDate(beiEvolutionDateDebut.EditValue) < CDate(beiEvolutionDateFin.EditValue) Then
+                beiEvolutionDateDebut.EditValue = DirectCast(beiEvolutionDateDebut.EditValue, Date).AddDays(1)
+            End If
         ElseIf e.Button.Index = rideDateDebut.Buttons.Item(1).Index Then
             'Décrementer de 1 jour la date début tout en vérifiant que la date début ne soit pas plus petite que la date minimum
             If DateDiff(DateInterval.Day, rideDateDebut.MinValue, CDate(beiEvolutionDateDebut.EditValue)) > 0 Then
