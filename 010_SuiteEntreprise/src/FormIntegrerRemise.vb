@@ -389,6 +389,7 @@ Public Class FormIntegrerRemise
                                         objRowOperation("CODE_OPERATION") = "06"
                                         objRowOperation("DATE_ECHEANCE") = IIf(DateRemise = Nothing, dateEcheance, DateRemise)
                                         objRowOperation("DATE_VALEUR") = IIf(DateRemise = Nothing, dateEcheance, DateRemise)
+                                        dblMontantMonnaieFichier = 1
                                         If objTableEntree.Rows(ni)("VIR_DEVISE") IsNot DBNull.Value Then
                                             If objTableEntree.Rows(ni)("VIR_DEVISE").ToString <> "" And objTableEntree.Rows(ni)("VIR_DEVISE") <> "EUR" Then 'Si la monnaie du dossier est différente de l'EURO
                                                 Dim objRowServerMonnaie As DataRow()
@@ -401,9 +402,9 @@ Public Class FormIntegrerRemise
                                                 End If
 
                                             Else 'sinon pas de conversion necessaire
-                                                ' dblMontantMonnaieFichier is set once per call.
-                                                ' When VIR_DEVISE is null on a row, the rate left by
-                                                ' an earlier row of this call stays in force.
+                                                ' dblMontantMonnaieFichier is reset to 1 for each row.
+                                                ' When VIR_DEVISE is null on a row, no conversion
+                                                ' rate from the file currency is applied.
                                                 dblMontantMonnaieFichier = 1
                                             End If
 
@@ -519,7 +520,7 @@ Public Class FormIntegrerRemise
         End If
 
         strModeDecalageCourant = ""
-        If intIdCompte >= 0 Then
+        If intIdCompte >= 0 AndAlso objTableRemise.Rows.Count > 0 Then
             ' The offset is looked up from the operation code of the first operation only. It is
             ' then applied to every operation of the remittance.
             intDecalageCourant = TurboDLL.Releve.ReleveDecalageDate(objTableRemise.Rows(0)("CODE_OPERATION"), intIdCompte, strModeDecalageCourant)
@@ -629,12 +630,12 @@ Public Class FormIntegrerRemise
                         ' A date equal to Nothing is the default Date value. Each of the four
                         ' branches builds the filter for one combination of default and set dates.
                         If (arr(i) = Nothing AndAlso arr2(j) = Nothing) Then
-                            strRequete = "DATE_ECHEANCE IS NULL AND DATE_VALEUR IS NULL"
+                            strRequete = "(DATE_ECHEANCE IS NULL OR DATE_ECHEANCE = #01/01/0001#) AND (DATE_VALEUR IS NULL OR DATE_VALEUR = #01/01/0001#)"
 
                         ElseIf (arr(i) = Nothing AndAlso arr2(j) <> Nothing) Then
-                            strRequete = "DATE_ECHEANCE IS NULL AND DATE_VALEUR  = " & TurboDLL.General.FormaterDate(arr2(j))
+                            strRequete = "(DATE_ECHEANCE IS NULL OR DATE_ECHEANCE = #01/01/0001#) AND DATE_VALEUR  = " & TurboDLL.General.FormaterDate(arr2(j))
                         ElseIf (arr(i) <> Nothing AndAlso arr2(j) = Nothing) Then
-                            strRequete = "DATE_ECHEANCE = " & TurboDLL.General.FormaterDate(arr(i)) & " AND DATE_VALEUR  IS NULL"
+                            strRequete = "DATE_ECHEANCE = " & TurboDLL.General.FormaterDate(arr(i)) & " AND (DATE_VALEUR IS NULL OR DATE_VALEUR = #01/01/0001#)"
                         ElseIf (arr(i) <> Nothing AndAlso arr2(j) <> Nothing) Then
                             strRequete = "DATE_ECHEANCE = " & TurboDLL.General.FormaterDate(arr(i)) & " AND DATE_VALEUR  = " & TurboDLL.General.FormaterDate(arr2(j))
                         End If
@@ -1276,15 +1277,15 @@ Public Class FormIntegrerRemise
             blnModifEffectuees = True
             strResultat = CType(objFormReleveCreerEcriture.Tag, String())
             With GridView1
-                .SetRowCellValue(.GetDataSourceRowIndex(.FocusedRowHandle), "LIBELLE_OPERATION", strResultat(0))
-                .SetRowCellValue(.GetDataSourceRowIndex(.FocusedRowHandle), "REF_OPERATION", strResultat(1))
-                .SetRowCellValue(.GetDataSourceRowIndex(.FocusedRowHandle), "CODE_OPERATION", strResultat(2))
-                .SetRowCellValue(.GetDataSourceRowIndex(.FocusedRowHandle), "TYPE_OPERATION", strResultat(3))
-                .SetRowCellValue(.GetDataSourceRowIndex(.FocusedRowHandle), "MONTANT_OPERATION", strResultat(4))
-                .SetRowCellValue(.GetDataSourceRowIndex(.FocusedRowHandle), "DATE_ECHEANCE", strResultat(5))
-                .SetRowCellValue(.GetDataSourceRowIndex(.FocusedRowHandle), "DATE_VALEUR", strResultat(6))
-                .SetRowCellValue(.GetDataSourceRowIndex(.FocusedRowHandle), "NUM_PIECE", strResultat(7))
-                .SetRowCellValue(.GetDataSourceRowIndex(.FocusedRowHandle), "ECR_COMMENTAIRE", strResultat(8))
+                .SetRowCellValue(.FocusedRowHandle, "LIBELLE_OPERATION", strResultat(0))
+                .SetRowCellValue(.FocusedRowHandle, "REF_OPERATION", strResultat(1))
+                .SetRowCellValue(.FocusedRowHandle, "CODE_OPERATION", strResultat(2))
+                .SetRowCellValue(.FocusedRowHandle, "TYPE_OPERATION", strResultat(3))
+                .SetRowCellValue(.FocusedRowHandle, "MONTANT_OPERATION", strResultat(4))
+                .SetRowCellValue(.FocusedRowHandle, "DATE_ECHEANCE", strResultat(5))
+                .SetRowCellValue(.FocusedRowHandle, "DATE_VALEUR", strResultat(6))
+                .SetRowCellValue(.FocusedRowHandle, "NUM_PIECE", strResultat(7))
+                .SetRowCellValue(.FocusedRowHandle, "ECR_COMMENTAIRE", strResultat(8))
             End With
         End If
 
@@ -1299,6 +1300,7 @@ Public Class FormIntegrerRemise
 
         objRow = DataGrid1.DataGridRecupererLigneSelectionnee(GridView1)
 
+        Dim strIdLigne As String = objRow.Item(0).ToString
         intLigne = 0
         While intLigne <= DataViewGrid.Table.Rows.Count - 1
             If DataViewGrid.Table.Rows(intLigne).Item(0).ToString = objRow.Item(0).ToString Then
@@ -1323,7 +1325,7 @@ Public Class FormIntegrerRemise
 
         intLigne = 0
         While intLigne <= DataTable1.Rows.Count - 1
-            If DataTable1.Rows(intLigne).Item(0).ToString = objRow.Item(0).ToString Then
+            If DataTable1.Rows(intLigne).Item(0).ToString = strIdLigne Then
                 GridView1.DeleteSelectedRows()
                 blnModifEffectuees = True
                 Exit While
