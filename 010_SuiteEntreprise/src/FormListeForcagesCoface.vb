@@ -107,6 +107,8 @@ Partial Class FormListeForcagesCoface
             Exit Sub
         End If
 
+        Me.DataTableOperation.Rows.Clear()
+
         'S'il y a des données , 
         If DT_Resultat.Rows.Count > 0 Then
 
@@ -329,19 +331,19 @@ Partial Class FormListeForcagesCoface
             If drFocuseRow("CONT_INDICE_AVANT") IsNot DBNull.Value Then
                 ' Stored indices are divided by 100 before formatting to two decimals. For
                 ' example, 1234 becomes 12.34. A DBNull index shows "-".
-                Me.lblIndiceAvant.Text = CDbl(FormaterMontant((CDbl(drFocuseRow("CONT_INDICE_AVANT")) / 100), 2))
+                Me.lblIndiceAvant.Text = FormaterMontant((CDbl(drFocuseRow("CONT_INDICE_AVANT")) / 100), 2)
             Else
                 Me.lblIndiceAvant.Text = "-"
             End If
 
             If drFocuseRow("CONT_INDICE_LIMITE") IsNot DBNull.Value Then
-                Me.lblIndiceLimite.Text = CDbl(FormaterMontant((CDbl(drFocuseRow("CONT_INDICE_LIMITE")) / 100), 2))
+                Me.lblIndiceLimite.Text = FormaterMontant((CDbl(drFocuseRow("CONT_INDICE_LIMITE")) / 100), 2)
             Else
                 Me.lblIndiceLimite.Text = "-"
             End If
 
             If drFocuseRow("CONT_INDICE_APRES") IsNot DBNull.Value Then
-                Me.lblIndiceApres.Text = CDbl(FormaterMontant((CDbl(drFocuseRow("CONT_INDICE_APRES")) / 100), 2))
+                Me.lblIndiceApres.Text = FormaterMontant((CDbl(drFocuseRow("CONT_INDICE_APRES")) / 100), 2)
             Else
                 Me.lblIndiceApres.Text = "-"
             End If
