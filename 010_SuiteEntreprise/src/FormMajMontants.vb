@@ -194,10 +194,10 @@ Public Class FormMAJMontants
             Select Case gstrModuleSelectionne
                 Case ModulePrelevement.ValeurModule, ModuleSEPADebitDirect.ValeurModule, ModuleSEPADebitDirectB2B.ValeurModule, ModuleSEPAmailRUBIS.ValeurModule
                     'UPGRADE_WARNING: Impossible de résoudre la propriété par défaut de l'objet objRow(). Cliquez pour plus d'informations.
-                    objRow.Item("DEST_MONTANT2") = CDbl(FormaterMontant(objRow.Item("DEST_MONTANT"), 2))
+                    objRow.Item("DEST_MONTANT2") = FormaterMontant(objRow.Item("DEST_MONTANT"), 2)
                 Case ModuleVirement.ValeurModule, ModuleVIREUR.ValeurModule, ModuleSEPACreditTransfert.ValeurModule
                     'UPGRADE_WARNING: Impossible de résoudre la propriété par défaut de l'objet objRow(). Cliquez pour plus d'informations.
-                    objRow.Item("BENEF_MONTANT2") = CDbl(FormaterMontant(objRow.Item("BENEF_MONTANT"), 2))
+                    objRow.Item("BENEF_MONTANT2") = FormaterMontant(objRow.Item("BENEF_MONTANT"), 2)
             End Select
         Next
 
@@ -382,6 +382,8 @@ Public Class FormMAJMontants
                         lblSelection.Text &= Traduire("1 prélèvement")
                     Case ModuleSEPADebitDirect.ValeurModule
                         lblSelection.Text &= Traduire("1 prélèvement SEPA")
+                    Case ModuleSEPADebitDirectB2B.ValeurModule
+                        lblSelection.Text &= Traduire("1 prélèvement SEPA B2B")
                     Case ModuleVirement.ValeurModule
                         lblSelection.Text &= Traduire("1 virement")
                     Case ModuleSEPACreditTransfert.ValeurModule
