@@ -130,8 +130,9 @@ Partial Public Class FormMandatDD
         End If
 
         If TurboDLL.General.isIdentifiantInvalide(teRefMandat.Text) Then
+            Alerte1.AlerteAfficherMessage(5619, "", "", "")
             teRefMandat.Focus()
-            Return True
+            Return False
         End If
 
         ' The reference must be unique, so this runs only for a new mandate or exactly one edited
