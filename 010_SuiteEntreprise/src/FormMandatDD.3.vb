@@ -266,7 +266,7 @@ Partial Public Class FormMandatDD
                 End If
                 Select Case objSaisieMandat.EtatMandat
                     Case "RCUR"
-                        ExecuterRequete(String.Format("INSERT INTO HISTO_MANDAT (ID_MANDAT, PROFIL_SE, LIBELLE, CONVERSION) VALUES ({0},'{1}','{2}',0)", intIdMandat, EchapperSql(gstrNomUtilisateurProfilEnCours), "Création du mandat, état du mandat à -Première utilisation (FIRST)-"), If(blnIsB2b, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, AccesModules.ListeModule.ModuleSEPADebitDirect.BDD), True, Nothing, True, -1, Nothing)
+                        ExecuterRequete(String.Format("INSERT INTO HISTO_MANDAT (ID_MANDAT, PROFIL_SE, LIBELLE, CONVERSION) VALUES ({0},'{1}','{2}',0)", intIdMandat, EchapperSql(gstrNomUtilisateurProfilEnCours), "Passage à l''état -En cours d''utilisation (RCUR)-"), If(blnIsB2b, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, AccesModules.ListeModule.ModuleSEPADebitDirect.BDD), True, Nothing, True, -1, Nothing)
                     Case "FNAL"
                         ExecuterRequete(String.Format("INSERT INTO HISTO_MANDAT (ID_MANDAT, PROFIL_SE, LIBELLE, CONVERSION) VALUES ({0},'{1}','{2}',0)", intIdMandat, EchapperSql(gstrNomUtilisateurProfilEnCours), "Passage du mandat en final"), If(blnIsB2b, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, AccesModules.ListeModule.ModuleSEPADebitDirect.BDD), True, Nothing, True, -1, Nothing)
                 End Select
