@@ -306,8 +306,10 @@ Partial Public Class FormMandatDD
                     Return
                 End If
                 blnEtatEnregistrement = EnregistrerDonneesMandat()
-                ' A Nothing sender makes Load reset the form to creating a new mandate.
-                FormMandatDD_Load(Nothing, Nothing)
+                If blnEtatEnregistrement Then
+                    ' A Nothing sender makes Load reset the form to creating a new mandate.
+                    FormMandatDD_Load(Nothing, Nothing)
+                End If
                 e.Cancel = True
                 Return
             Case Windows.Forms.DialogResult.Cancel
@@ -442,7 +444,7 @@ Partial Public Class FormMandatDD
             'remplir automatiquement la ligne suivante (seulement en cas de modification de la valeur dans le champs lueCodeDestinataire)
             If sender Is lueCodeDestinataire OrElse sender Is lueCompteDestinataire Then
                 RenseignerRaisonSocialDestinataire()
-                RemplirLookUpEditCompteDestinataire(lueCodeDestinataire.EditValue.ToString, -1)
+                RemplirLookUpEditCompteDestinataire(lueCodeDestinataire.EditValue, -1)
                 RemplirLookUpEditICSMandat(lueCodeDestinataire.EditValue, Nothing, False)
             End If
             If sender Is lueTypeMandat Then
@@ -477,6 +479,8 @@ Partial Public Class FormMandatDD
         objEtatDraft.CreateDocument()
 
         FirsFormImpression.ShowDialog()
+        FirsFormImpression.Dispose()
+        objEtatDraft.Dispose()
 
     End Sub
 
