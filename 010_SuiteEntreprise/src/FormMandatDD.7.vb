@@ -190,6 +190,8 @@ Partial Public Class FormMandatDD
             ' with its pages already generated.
             xrRapport.CreateDocument()
             formImp.ShowDialog()
+            formImp.Dispose()
+            xrRapport.Dispose()
         Else
             ' On the consumer form, the ICS, reference and type are always passed, whatever
             ' typeMandat is.
@@ -218,6 +220,8 @@ Partial Public Class FormMandatDD
             formImp.PrintControl1.PrintingSystem = xrRapport.PrintingSystem
             xrRapport.CreateDocument()
             formImp.ShowDialog()
+            formImp.Dispose()
+            xrRapport.Dispose()
         End If
     End Sub
 
