@@ -13,8 +13,8 @@ Public Class FormMessageCoface
         Me.Icon = IconeSuiteEntreprise
         lblMessage.Text = strTexte
         If strTitre <> "" Then Me.Text = strTitre
+        If strTitre = "" Then Me.Text = gstrNomProduit
         If strTitre Is Nothing Then strTitre = gstrNomProduit
-        Me.Text = gstrNomProduit
         GeneralRechercherControlATraduire(Me)
 
     End Sub
