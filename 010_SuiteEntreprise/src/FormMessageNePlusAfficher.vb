@@ -68,8 +68,9 @@ Public Class FormMessageNePlusAfficher
     ''' DialogResult closes this dialog.
     ''' </summary>
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        Dim frmObsolete As New FormControleCoherenceBicIban(Nothing)
-        frmObsolete.ShowDialog()
+        Using frmObsolete As New FormControleCoherenceBicIban(Nothing)
+            frmObsolete.ShowDialog()
+        End Using
     End Sub
 
     Private Sub lblMessage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblMessage.Click
