@@ -37,7 +37,7 @@ Public Class FormModifierCompte
          Catch
             Dim i As Integer = -1
             If cboSocieteImport.Items.Count > 0 Then
-               Dim rowView As System.Data.DataRowView() = cboSocieteImport.SelectedValue
+               Dim rowView As System.Data.DataRowView = cboSocieteImport.SelectedValue
                SocCode = rowView(0).ToString
             End If
          End Try
@@ -45,7 +45,7 @@ Public Class FormModifierCompte
          Try
             DosCode = cboCompteExport.SelectedValue
          Catch
-            Dim rowView As System.Data.DataRowView() = cboCompteExport.SelectedValue
+            Dim rowView As System.Data.DataRowView = cboCompteExport.SelectedValue
             DosCode = rowView(0).ToString
          End Try
          DialogResult = Windows.Forms.DialogResult.OK
