@@ -36,7 +36,7 @@ Public Class FormModifierDate
 #Region "Boutons"
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        Me.dateSelectionnee = Me.cbeDate.SelectedText
+        Me.dateSelectionnee = Me.cbeDate.Text
         ' Setting DialogResult closes a modal form and returns OK from ShowDialog.
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
