@@ -188,6 +188,8 @@ Partial Public Class FormMultiAjoutGroup
     ''' Ajoute les lignes sélectionnées de la grille du haut dans la grille du bas
     ''' </summary>
     Private Sub AjouterElement()
+        Dim lstRowsAjoutees As New List(Of DataRow)
+        Dim blnHautSupprime As Boolean = False
         Try
             ' The selected handles are copied before the grids change, because DeleteSelectedRows
             ' below makes these handles invalid.
@@ -207,8 +209,8 @@ Partial Public Class FormMultiAjoutGroup
             For Each index As Integer In lstSelectedRow
 
                 objRowView = gvHaut.GetRow(index)
-                ' Dictionary.Add throws on a duplicate ID. The Catch below ends the move part way,
-                ' and by then rows may already be in the lower table.
+                ' Dictionary.Add throws on a duplicate ID. The Catch below then ends the move and
+                ' takes the rows already added back out of the lower table.
                 dicICS.Add(objRowView.Row.Item("ID"), True)
                 objRowGrilleBas = objTableGrilleBas.NewRow
                 objRowGrilleBas.Item("ID") = objRowView.Row.Item("ID")
@@ -283,6 +285,7 @@ Partial Public Class FormMultiAjoutGroup
                 objRowGrilleBas.Item("CODE_PAYS_BDF") = lueCodePaysBDF.EditValue
                 objRowGrilleBas.Item("DEVISE") = lueDevise.EditValue
                 objTableGrilleBas.Rows.Add(objRowGrilleBas)
+                lstRowsAjoutees.Add(objRowGrilleBas)
 
                 ' Only the last added row gets focus, but every added row is selected.
                 If lngCount = lstSelectedRow.Count - 1 Then
@@ -297,16 +300,18 @@ Partial Public Class FormMultiAjoutGroup
             ' Runs before EndLoadData and EndSelection so both Begin calls are closed even on an
             ' empty selection. The Exit below comes after them for the same reason.
             gvHaut.DeleteSelectedRows()
+            blnHautSupprime = True
             objTableGrilleBas.EndLoadData()
 
             gvBas.EndSelection()
             If lstSelectedRow.Count = 0 Then Exit Sub
-            ' These handles were read before the deletion but are checked against the view after
-            ' it. The code tries the handle after the last moved one, then the one before the
-            ' first, then row 0.
-            If gvHaut.IsDataRow(lstSelectedRow(lstSelectedRow.Count - 1) + 1) Then
-                gvHaut.SelectRow(lstSelectedRow(lstSelectedRow.Count - 1) + 1)
-                gvHaut.FocusedRowHandle = lstSelectedRow(lstSelectedRow.Count - 1) + 1
+            ' These handles were read before the deletion. The handle after the last moved one is
+            ' shifted back by the number of deleted rows. The code tries that row, then the one
+            ' before the first, then row 0.
+            Dim intHandleSuivant As Integer = lstSelectedRow(lstSelectedRow.Count - 1) + 1 - lstSelectedRow.Count
+            If gvHaut.IsDataRow(intHandleSuivant) Then
+                gvHaut.SelectRow(intHandleSuivant)
+                gvHaut.FocusedRowHandle = intHandleSuivant
             ElseIf gvHaut.IsDataRow(lstSelectedRow(0) - 1) Then
                 gvHaut.SelectRow(lstSelectedRow(0) - 1)
                 gvHaut.FocusedRowHandle = lstSelectedRow(0) - 1
@@ -341,6 +346,14 @@ Partial Public Class FormMultiAjoutGroup
 
 
         Catch ex As Exception
+            If Not blnHautSupprime Then
+                For Each objRowAjoutee As DataRow In lstRowsAjoutees
+                    objTableGrilleBas.Rows.Remove(objRowAjoutee)
+                Next
+                objTableGrilleBas.EndLoadData()
+                gvBas.EndSelection()
+            End If
+            XtraMessageBox.Show(ex.Message)
 
             Dim dd As String = ""
         End Try
@@ -405,9 +418,10 @@ Partial Public Class FormMultiAjoutGroup
         If lstSelectedRow.Count = 0 Then Exit Sub
 
         ' Same handle logic as in AjouterElement, applied to the lower grid after its deletion.
-        If gvBas.IsDataRow(lstSelectedRow(lstSelectedRow.Count - 1) + 1) Then
-            gvBas.SelectRow(lstSelectedRow(lstSelectedRow.Count - 1) + 1)
-            gvBas.FocusedRowHandle = lstSelectedRow(lstSelectedRow.Count - 1) + 1
+        Dim intHandleSuivant As Integer = lstSelectedRow(lstSelectedRow.Count - 1) + 1 - lstSelectedRow.Count
+        If gvBas.IsDataRow(intHandleSuivant) Then
+            gvBas.SelectRow(intHandleSuivant)
+            gvBas.FocusedRowHandle = intHandleSuivant
         ElseIf gvBas.IsDataRow(lstSelectedRow(0) - 1) Then
             gvBas.SelectRow(lstSelectedRow(0) - 1)
             gvBas.FocusedRowHandle = lstSelectedRow(0) - 1
