@@ -291,7 +291,7 @@ Partial Public Class FormMultiAjoutGroup
                         ' at most 35 characters long. Quotes are doubled after cutting, so a piece
                         ' can hold more than 35 characters of SQL text.
                         conditionAuto &= "'" & Replace(Strings.Left(objRow.Item("LIBELLE_MOTIF").ToString, 35), "'", "''") & "', '" & Replace(Mid(objRow.Item("LIBELLE_MOTIF").ToString, 36, 35), "'", "''") & "', '" &
-                        Replace(Mid(objRow.Item("LIBELLE_MOTIF").ToString, 70, 35), "'", "''") & "', '" & Replace(Mid(objRow.Item("LIBELLE_MOTIF").ToString, 105, 35), "'", "''") & "', "
+                        Replace(Mid(objRow.Item("LIBELLE_MOTIF").ToString, 71, 35), "'", "''") & "', '" & Replace(Mid(objRow.Item("LIBELLE_MOTIF").ToString, 106, 35), "'", "''") & "', "
                     End If
                     conditionAuto &= "'" & Replace(objRow.Item("CODE_PAYS_BDF").ToString, "'", "''") & "', "
                     ' These fixed values fill BENEF_AUTO through BENEF_MODE_REG in column order:
