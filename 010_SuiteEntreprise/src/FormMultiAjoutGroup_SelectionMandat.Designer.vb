@@ -275,7 +275,7 @@ Partial Class FormMultiAjoutGroup_SelectionMandat
         'colMANDAT_DATE_SIGN
         '
         Me.colMANDAT_DATE_SIGN.Caption = "Date Signature"
-        Me.colMANDAT_DATE_SIGN.FieldNameSortGroup = "MANDAT_DATE_SIGN"
+        Me.colMANDAT_DATE_SIGN.FieldName = "MANDAT_DATE_SIGN"
         Me.colMANDAT_DATE_SIGN.Name = "colMANDAT_DATE_SIGN"
         Me.colMANDAT_DATE_SIGN.Visible = True
         Me.colMANDAT_DATE_SIGN.VisibleIndex = 4
