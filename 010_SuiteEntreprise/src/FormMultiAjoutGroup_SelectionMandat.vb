@@ -72,8 +72,8 @@ Public Class FormMultiAjoutGroup_SelectionMandat
         'Début de l'ajout de ligne
         Me.objTableGrille.BeginLoadData()
 
-        ' stId only skips a recipient repeated in consecutive rows. Rows are added only when an
-        ' ICS is set, so with no ICS the grid stays empty.
+        ' stId only skips a recipient repeated in consecutive rows. When an ICS is set, only the
+        ' mandates with that ICS are added; with no ICS every mandate is added.
         For Each rwCible As DataRow In Me.objTableCible.Rows
             'Vérification que l'unique choix est d'affecter un mandat ou l'identifiant de l'ICS existe.
             If rwCible("ID").ToString <> stId AndAlso CInt(rwCible("NB_MANDAT")) > 1 AndAlso dicElementSelectionne.ContainsKey(CStr(rwCible("ID"))) Then
@@ -83,10 +83,9 @@ Public Class FormMultiAjoutGroup_SelectionMandat
                 For Each dtrSource As DataRow In drwSource
                     'Ajout des mandats pour chaque destinataire choisis en tant qu'unique mandat.
 
-                    If blnIcsExiste Then
                         'On vérifie que l'on insert uniquement les mandats ayant le même identifiant de l'ICS
                         'que celui enregisté dans le support relatif au modèle de repart.
-                        If dtrSource("MANDAT_ICS").ToString = strIcs Then
+                        If Not blnIcsExiste OrElse dtrSource("MANDAT_ICS").ToString = strIcs Then
                             ' AddNew goes through the view bound to objTableGrille. EndEdit
                             ' commits the row to the table.
                             drwGrille = CType(Me.gvMandat.DataSource, DataView).AddNew()
@@ -103,7 +102,6 @@ Public Class FormMultiAjoutGroup_SelectionMandat
                             drwGrille.EndEdit()
                             stId = rwCible("ID").ToString
                         End If
-                    End If
                 Next
             End If
         Next
