@@ -212,6 +212,9 @@ Public Class FormNouveauGroupe
                     'rafraichissement du treeview
                     RechercheMAJPanelRecherche(False, txtGroupe.Text, False, True)
                 End If
+            Else
+                ' The duplicate check could not be read, so nothing is saved and the dialog stays open.
+                e.Cancel = True
             End If
         End If
     End Sub
