@@ -17,6 +17,7 @@ Partial Public Class FormCompte
             Me.txtNomBanque.Text = TurboDLL.General.GetAgenceFromCodeBic(Me.txtCodeBIC.Text)
             Me.strLibelleBanqueInitial = vbNullString
         End If
+        objFormCodeRna.Dispose()
 
         If Me.txtNomBanque.Visible Then
             Me.txtNomBanque.Select()
@@ -159,6 +160,7 @@ Partial Public Class FormCompte
             Me.strLibelleBanqueDebiterInitial = vbNullString
 
         End If
+        objFormCodeRna.Dispose()
 
         ' Focus returns to the debtor bank combo whether or not a bank was chosen.
         Me.cbosBanqueDebiter.Select()
@@ -196,7 +198,7 @@ Partial Public Class FormCompte
             ElseIf Me.radBBANDebiter.Checked = True Then
                 General.GeneralTransformerIbanBban(Me.pnlCompteDebiter, RecupererIbanBbanDebiter, CInt(IIf(Me.radBBANDebiter.Checked = True, 1, 2)), CInt(IIf(Me.radBBANDebiter.Checked = True, 2, 1)), "VIDE", "Debiter")
             ElseIf Me.radLibreDebiter.Checked = True Then
-                General.GeneralTransformerIbanBban(Me.pnlCompteDebiter, RecupererIbanBbanDebiter, CInt(IIf(Me.radLibreDebiter.Checked = True, 0, 2)), CInt(IIf(Me.radLibreDebiter.Checked = True, 2, 0)), "VIDE", "Debiter")
+                General.GeneralTransformerIbanBban(Me.pnlCompteDebiter, RecupererIbanBbanDebiter, CInt(IIf(Me.radLibreDebiter.Checked = True, 2, 0)), CInt(IIf(Me.radLibreDebiter.Checked = True, 0, 2)), "VIDE", "Debiter")
 
             End If
 
