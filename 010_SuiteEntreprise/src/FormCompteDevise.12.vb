@@ -491,6 +491,7 @@ Partial Public Class FormCompteDevise
         If objForm.DialogResult = DialogResult.OK Then
             LoadListeSociete(True)
         End If
+        objForm.Dispose()
     End Sub
 
     Private Sub radLibreDebiter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radLibreDebiter.CheckedChanged
