@@ -312,6 +312,58 @@ Public Class SocieteTests
     End Sub
 
     <Fact>
+    Public Sub CompteLibre_CreeApresUnCompteLibreSupprime_PrendUnNumeroDeCompteLibre()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Executer(inst, "SE_PaysDevise.accdb",
+                        "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('EURO', 'EUR', 2, 1)")
+                    ' Of the two free accounts made before, numbered 0 and 1, the first was deleted: one is left,
+                    ' with the number 1.
+                    Executer(inst, "SE_SOCW.accdb",
+                        "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_TYPE, DOS_INTITULE, DOS_BANQUE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_DEVISE, DOS_CODEPAYS) " &
+                        "SELECT SOC_CODE, '3', 'CAISSE', 'COFFRE', '00000', '00000', '00000000001', '" & TurboDLL.General.GeneralControlerRib("0000000000" & "00000000001" & "00") & "', 'EUR', 'FR' FROM SOCIETE WHERE SOC_NOM = '" & Installation.SOCIETE & "'")
+                    Dim strIni As String = Path.Combine(inst.Programme, "RalreRex.ini")
+                    Dim strIniAvant As String = File.ReadAllText(strIni)
+                    Call New TurboDLL.GestionDesFichiersIni.GestionFichierIni(strIni).EcrireINI("GENERAL", "CompteLibre", "True")
+                    Try
+                        inst.Demarrer(
+                            Sub(modules) modules.Releve = True,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                                If TypeOf f Is FormException Then Throw New Exception(DirectCast(f, FormException).RichTextBoxInfos.Text)
+                                If TypeOf f Is FormComptePipot Then
+                                    Dim frm As FormComptePipot = DirectCast(f, FormComptePipot)
+                                    frm.txtIntitule.Text = "PETITE CAISSE"
+                                    frm.TextEditBanque.Text = "TIROIR"
+                                    frm.btnEnregistrer.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                ' Comptes libres: Nouveau.
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgSOC
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_SOCComptesLibres.Links(0)
+                                    Toolbar1.bbiBarreDOutilSocieteComptesLibresNouveau.Links(0).PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                    Finally
+                        File.WriteAllText(strIni, strIniAvant)
+                    End Try
+                    ' The new account has its own number, not that of CAISSE.
+                    Dim comptes As DataTable = Lire(inst, "SE_SOCW.accdb", "SELECT DOS_INTITULE, DOS_COMPTE FROM DOMICILIATION_SOCIETE WHERE DOS_TYPE = '3' ORDER BY DOS_CODE")
+                    Assert.Equal(2, comptes.Rows.Count)
+                    Assert.Equal("PETITE CAISSE", CStr(comptes.Rows(1)("DOS_INTITULE")))
+                    Assert.NotEqual(CStr(comptes.Rows(0)("DOS_COMPTE")), CStr(comptes.Rows(1)("DOS_COMPTE")))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ConversionDesSocietesEnBeneficiaires_CreeLesBeneficiairesDeVirement_SelectionVideRefusee()
         Installation.SurLeFilDeLInterface(
             Sub()
