@@ -312,6 +312,58 @@ Public Class SocieteTests
     End Sub
 
     <Fact>
+    Public Sub CompteDevise_EnEurosDansUneBanqueFrancaise_RefuseALaConfirmation_NEstPasEnregistre()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Executer(inst, "SE_PaysDevise.accdb",
+                        "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('EURO', 'EUR', 2, 1)",
+                        "INSERT INTO PAYS (DEV_INTITULE_PAYS, DEV_ISO_PAYS, ID_DEVISE) VALUES ('FRANCE', 'FR', 1)")
+                    Dim intComptesApresRefus As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Releve = True,
+                        Function(f)
+                            ' No to "Ce compte est tenu en euros dans une banque française. Voulez-vous quand même
+                            ' l'enregistrer ?", then No to saving on leaving.
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then Throw New Exception(DirectCast(f, FormException).RichTextBoxInfos.Text)
+                            If TypeOf f Is FormCompteDevise Then
+                                Dim frm As FormCompteDevise = DirectCast(f, FormCompteDevise)
+                                frm.txtIntitule.Text = "COMPTE EUROS"
+                                frm.cboDevise.SelectedValue = "EUR"
+                                frm.cboCodePaysBanque.SelectedValue = "FR"
+                                frm.cbosBanque.Text = "BANQUE ESSAI"
+                                Dim i As Integer = 0
+                                For Each t As Control In {frm.txtIban1, frm.txtIban2, frm.txtIban3, frm.txtIban4, frm.txtIban5, frm.txtIban6, frm.txtIban7, frm.txtIban8}
+                                    t.Text = {"FR", "76", "3000", "4001", "2300", "0123", "4567", "843"}(i)
+                                    i += 1
+                                Next
+                                frm.chkReleve.Checked = True
+                                frm.btnEnregistrer.PerformClick()
+                                intComptesApresRefus = Lire(inst, "SE_SOCW.accdb", "SELECT DOS_CODE FROM DOMICILIATION_SOCIETE").Rows.Count
+                                frm.btnQuitter.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' Comptes devises: Nouveau.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSOC
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SOCComptesDevises.Links(0)
+                                Toolbar1.bbiBarreDOutilSocieteComptesEnDevisesNouveau.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Equal("Ce compte est tenu en euros dans une banque française. Voulez-vous quand même l'enregistrer ?", r.Messages(0))
+                    Assert.Equal(0, intComptesApresRefus)
+                    Assert.Equal(0, Lire(inst, "SE_SOCW.accdb", "SELECT DOS_CODE FROM DOMICILIATION_SOCIETE").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CompteLibre_CreeApresUnCompteLibreSupprime_PrendUnNumeroDeCompteLibre()
         Installation.SurLeFilDeLInterface(
             Sub()
