@@ -90,7 +90,7 @@ Partial Public Class FormDestinataire
             If intRowHandle2 <> -1 Then
                 Dim objRowTable As DataRow
 
-                objRowTable = GridViewDest.GetDataRow(GridViewDest.GetDataSourceRowIndex(GridViewDest.FocusedRowHandle))
+                objRowTable = GridViewDest.GetDataRow(GridViewDest.FocusedRowHandle)
                 objRowTable("DEST_PERIODICITE") = numPeriodicite
                 objRowTable("DEST_PREMIER_AVP") = dtpPremierPrel
                 objRowTable("DEST_NB_AVP") = numNbPrel
@@ -122,7 +122,7 @@ Partial Public Class FormDestinataire
     Private Sub MajCaractPrelAutoDansGroupbox()
         Dim objRowTable As DataRow
         If GridViewDest.RowCount > 0 Then
-            objRowTable = GridViewDest.GetDataRow(GridViewDest.GetDataSourceRowIndex(GridViewDest.FocusedRowHandle))
+            objRowTable = GridViewDest.GetDataRow(GridViewDest.FocusedRowHandle)
             Me.gbxCaracteristiques.Text = TurboDLL.General.Traduire("Caractéristiques Prél. auto pour le groupe") & " " & objRowTable("DEST_REPERE").ToString
 
 
@@ -203,7 +203,7 @@ Partial Public Class FormDestinataire
         _objTable.Columns.Add("DATE_PREL")
 
 
-        objRowTable = GridViewDest.GetDataRow(GridViewDest.GetDataSourceRowIndex(GridViewDest.FocusedRowHandle))
+        objRowTable = GridViewDest.GetDataRow(GridViewDest.FocusedRowHandle)
         noPeriodicite = objRowTable("DEST_PERIODICITE")
         dtpPremierPrel = objRowTable("DEST_PREMIER_AVP")
         ' A stored count takes precedence over an end date. A count of "0" adds no row at all.

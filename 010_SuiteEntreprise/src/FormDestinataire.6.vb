@@ -24,6 +24,7 @@ Partial Public Class FormDestinataire
             ' and saves.
             If cbosCompte.Text = "" Or cbosCompte.Text = "Nouveau....." Then
                 If cbosCompte.Text = "" And blnMajRIB = False Then
+                    btnAssocier.Enabled = False
                     Exit Sub
                 End If
                 'on vide les champs compte
@@ -161,7 +162,7 @@ Partial Public Class FormDestinataire
         Dim intErreur As Integer
         ' The focused row's group is checked before printing the schedule. Any non-zero code is
         ' shown as an alert and focus goes back to that row.
-        intErreur = TestSaisieGroupes(GridViewDest.GetDataRow(GridViewDest.GetDataSourceRowIndex(GridViewDest.FocusedRowHandle)))
+        intErreur = TestSaisieGroupes(GridViewDest.GetDataRow(GridViewDest.FocusedRowHandle))
         If intErreur <> 0 Then
             Alerte1.AlerteAfficherMessage(intErreur, "", "", "")
             Dim intRowHandle As Integer = GridViewDest.GetRowHandle(GridViewDest.GetDataSourceRowIndex(GridViewDest.FocusedRowHandle))
@@ -412,9 +413,9 @@ Partial Public Class FormDestinataire
         ' Both branches write the check box's own value into DEST_AUTO.
         ValeurEditAuto = CBool(itemCheckEditAuto.EditValue)
         If ValeurEditAuto = True Then
-            GridViewDest.SetRowCellValue(GridViewDest.GetDataSourceRowIndex(GridViewDest.FocusedRowHandle), "DEST_AUTO", True)
+            GridViewDest.SetRowCellValue(GridViewDest.FocusedRowHandle, "DEST_AUTO", True)
         Else
-            GridViewDest.SetRowCellValue(GridViewDest.GetDataSourceRowIndex(GridViewDest.FocusedRowHandle), "DEST_AUTO", False)
+            GridViewDest.SetRowCellValue(GridViewDest.FocusedRowHandle, "DEST_AUTO", False)
         End If
         MajCaractPrelAutoDansGroupbox()
     End Sub
