@@ -49,7 +49,7 @@ Partial Public Class FormDestinataireDD
                     ' makes name, country and identifier all required, shown by "*".
                     If txtUltimateDebtorAdresse2.Text = "" Then
 
-                        If cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                        If Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) = "" Then
                         Else
                             lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                             lblUltimateDebtorPays.Text = "Pays *"
@@ -86,7 +86,7 @@ Partial Public Class FormDestinataireDD
 
                     If txtUltimateDebtorAdresse2.Text Is "" Then
 
-                        If cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                        If Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) = "" Then
                         Else
                             lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                             lblUltimateDebtorPays.Text = "Pays *"
@@ -123,7 +123,7 @@ Partial Public Class FormDestinataireDD
 
                     If txtUltimateDebtorAdresse2.Text = "" Then
 
-                        If cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                        If Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) = "" Then
 
                         Else
                             lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
@@ -167,7 +167,7 @@ Partial Public Class FormDestinataireDD
 
                     If txtUltimateDebtorAdresse2.Text Is "" Then
 
-                        If cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                        If Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) = "" Then
 
                         Else
 
@@ -303,7 +303,7 @@ Partial Public Class FormDestinataireDD
 
         ' Quotes are doubled so the reference can sit inside the Select filter literal, e.g. L'EST
         ' becomes L''EST.
-        aResult = DataTableMandat.Select("MANDAT_REF='" & e.NewValue.ToString.Replace("'", "''") & "'")
+        aResult = DataTableMandat.Select("MANDAT_REF='" & Convert.ToString(e.NewValue).Replace("'", "''") & "'")
 
         ' Pour éviter erreur grave : Null Reference Exception si vide
         If Not IsNothing(aResult) AndAlso aResult.Length > 0 Then
@@ -349,7 +349,7 @@ Partial Public Class FormDestinataireDD
         If e.Column Is colMANDAT_REF Then
             ' e.Value is the value being typed, which is not yet committed to the row, so the
             ' combo is refilled from it.
-            Dim strMandatRef As String = e.Value.ToString
+            Dim strMandatRef As String = Convert.ToString(e.Value)
             sub_GrilleGroupe_RemplirComboMandat(GridViewMandat.FocusedRowHandle, strMandatRef)
         ElseIf e.Column Is colMANDAT_TYPE Then
             ' BeginLoadData/EndLoadData batch the row updates so notifications and constraints are
@@ -521,7 +521,9 @@ Partial Public Class FormDestinataireDD
         pop.AddItem(BarButtonEditerMandatAvecCoordonneesCreancier)
         pop.AddItem(barButtonAvecCoordonneesDebiteur)
         pop.AddItem(barButtonComplet)
+        Dim oldPop As DevExpress.XtraBars.PopupMenu = TryCast(DropDownButtonAjouterParametre.DropDownControl, DevExpress.XtraBars.PopupMenu)
         DropDownButtonAjouterParametre.DropDownControl = pop
+        If oldPop IsNot Nothing Then oldPop.Dispose()
     End Sub
 
     ''' <summary>
