@@ -268,6 +268,53 @@ Public Class PrelevementSEPATests
     End Sub
 
     <Fact>
+    Public Sub Destinataires_MandatJamaisSigne_EnregistreAvecUnNouveauMandat_SansLigneDeSignatureRetireeDansLHistorique()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
+                    Executer(inst, "SE_SEPA_DD", "UPDATE MANDAT SET MANDAT_DATE_SIGN = NULL")
+                    Dim strErreur As String = Nothing
+                    Dim intFormulaires As Integer = 0
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormDestinataireDD Then
+                                ' A second mandate, signed today, beside the one never signed.
+                                intFormulaires += 1
+                                Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnAssocierMandat").PerformClick()
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = Champ(Of DevExpress.XtraGrid.Views.Grid.GridView)(f, "GridViewMandat")
+                                gv.SetRowCellValue(gv.FocusedRowHandle, "MANDAT_DATE_SIGN", Today)
+                                Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnEnregistrer").PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user opens the recipient, adds a mandate and saves.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddDestinataires.Links(0)
+                                DataGrid1.DatagridRecupererView().FocusedRowHandle = 0
+                                DataGrid1.DatagridRecupererView().SelectRow(0)
+                                Bouton("Europrelevement", "DestinatairesModifier").PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(1, intFormulaires)
+                    Assert.Equal(2, Lignes(inst, "SE_SEPA_DD", "SELECT * FROM MANDAT").Rows.Count)
+                    ' The first mandate was never signed, so nothing tells it is no longer signed.
+                    Assert.Empty(Lignes(inst, "SE_SEPA_DD", "SELECT LIBELLE FROM HISTO_MANDAT").Rows.Cast(Of DataRow)().Select(Function(l) Convert.ToString(l(0))).Where(Function(s) s.Contains("plus sign")))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Encours_ApercuDansChaqueSelection_DestinataireEtGroupe_AvecSesTotaux()
         Installation.SurLeFilDeLInterface(
             Sub()
