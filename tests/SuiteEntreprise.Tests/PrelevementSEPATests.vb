@@ -315,6 +315,62 @@ Public Class PrelevementSEPATests
     End Sub
 
     <Fact>
+    Public Sub Destinataires_NouveauAvecUnNomDeBanqueDe70CaracteresDejaPris_LaBanqueCreeeGardeUnNomDistinct()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    ' A bank of another BIC whose name fills the 70 characters of BQE_NOM.
+                    Dim strNom As String = "BANQUE REGIONALE DU SUD " & New String("X"c, 46)
+                    Executer(inst, "SE_SEPA_DD", "INSERT INTO BANQUE (BQE_CODEPAYS, BQE_NOM, BQE_BIC) VALUES ('FR', '" & strNom & "', 'BNPAFRPPXXX')")
+                    Dim strErreur As String = Nothing
+                    Dim banques As DataTable = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormDestinataireDD Then
+                                Champ(Of Control)(f, "cbosCodeDEST").Text = "DUPONT"
+                                Champ(Of Control)(f, "txtRaisonSociale").Text = "DUPONT SA"
+                                Champ(Of Control)(f, "txtAdresse1").Text = "1 RUE DU MOULIN"
+                                Champ(Of Control)(f, "txtAdresse2").Text = "69001 LYON"
+                                Champ(Of ControlUtil.ComboAlphaNum)(f, "cboCodePays").SelectedValue = "FR"
+                                Champ(Of ControlUtil.ComboAlphaNum)(f, "cboCodePaysBanque").SelectedValue = "FR"
+                                Champ(Of Control)(f, "txtCodeBic").Text = "CRLYFRPPXXX"
+                                Champ(Of Control)(f, "cbosCompte").Text = "LCL LYON"
+                                Quitter(Champ(Of Control)(f, "cbosCompte"))
+                                SaisirIban(Enumerable.Range(1, 10).Select(Function(i) Champ(Of DevExpress.XtraEditors.TextEdit)(f, "txtIban" & i)).ToArray(), IBAN_DEBITEUR)
+                                ' The new bank is given the same name as the other one.
+                                Champ(Of Control)(f, "txtNomBanque").Text = strNom
+                                Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnAssocierMandat").PerformClick()
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = Champ(Of DevExpress.XtraGrid.Views.Grid.GridView)(f, "GridViewMandat")
+                                gv.SetRowCellValue(gv.FocusedRowHandle, "MANDAT_DATE_SIGN", Today)
+                                Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnEnregistrer").PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user makes a recipient whose bank is new.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddDestinataires.Links(0)
+                                Bouton("Europrelevement", "DestinatairesNouveau").PerformClick()
+                                banques = Lignes(inst, "SE_SEPA_DD", "SELECT BQE_NOM, BQE_BIC FROM BANQUE ORDER BY ID_BANQUE")
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' The new bank's name cut to make room for its counter, so the two names differ.
+                    Assert.Equal({strNom & " BNPAFRPPXXX", strNom.Substring(0, 69) & "1 CRLYFRPPXXX"},
+                                 banques.Rows.Cast(Of DataRow)().Select(Function(l) CStr(l(0)) & " " & CStr(l(1))).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Encours_ApercuDansChaqueSelection_DestinataireEtGroupe_AvecSesTotaux()
         Installation.SurLeFilDeLInterface(
             Sub()
