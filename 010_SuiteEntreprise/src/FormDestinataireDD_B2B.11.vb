@@ -81,7 +81,7 @@ Partial Public Class FormDestinataireDD_B2B
             ' The placeholder text is compared literally. It must be the same string in all four
             ' handlers that set these labels.
             If cbosCodeUltimateDebtorDEST.Text <> "" AndAlso cbosCodeUltimateDebtorDEST.Text <> "- Sélectionnez un destinataire final -" AndAlso cbosCodeUltimateDebtorDEST.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse cboUltimateDebtorCodePays.SelectedValue IsNot "" Then
+                If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse TransformeCStr(cboUltimateDebtorCodePays.SelectedValue, False, True) <> "" Then
                     lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                     lblUltimateDebtorPays.Text = "Pays *"
                     lblUltimateDebtorIdentification.Text = "Identifiant *"
@@ -100,7 +100,7 @@ Partial Public Class FormDestinataireDD_B2B
             lblUltimateDebtorPays.Text = "Pays"
             lblUltimateDebtorIdentification.Text = "Identifiant"
             If cbosCodeUltimateDebtorDEST.Text <> "" AndAlso cbosCodeUltimateDebtorDEST.Text <> "- Sélectionnez un destinataire final -" AndAlso cbosCodeUltimateDebtorDEST.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text IsNot "" OrElse txtUltimateDebtorAdresse2.Text IsNot "" OrElse cboUltimateDebtorCodePays.SelectedValue IsNot "" Then
+                If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse TransformeCStr(cboUltimateDebtorCodePays.SelectedValue, False, True) <> "" Then
                     lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                     lblUltimateDebtorPays.Text = "Pays *"
                     lblUltimateDebtorIdentification.Text = "Identifiant *"
@@ -118,7 +118,7 @@ Partial Public Class FormDestinataireDD_B2B
             lblUltimateDebtorPays.Text = "Pays"
             lblUltimateDebtorIdentification.Text = "Identifiant"
             If cbosCodeUltimateDebtorDEST.Text <> "" AndAlso cbosCodeUltimateDebtorDEST.Text <> "- Sélectionnez un destinataire final -" AndAlso cbosCodeUltimateDebtorDEST.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse cboUltimateDebtorCodePays.SelectedValue IsNot "" Then
+                If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse TransformeCStr(cboUltimateDebtorCodePays.SelectedValue, False, True) <> "" Then
                     lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                     lblUltimateDebtorPays.Text = "Pays *"
                     lblUltimateDebtorIdentification.Text = "Identifiant *"
@@ -136,7 +136,7 @@ Partial Public Class FormDestinataireDD_B2B
             lblUltimateDebtorPays.Text = "Pays"
             lblUltimateDebtorIdentification.Text = "Identifiant"
             If cbosCodeUltimateDebtorDEST.Text <> "" AndAlso cbosCodeUltimateDebtorDEST.Text <> "- Sélectionnez un destinataire final -" AndAlso cbosCodeUltimateDebtorDEST.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text IsNot "" OrElse txtUltimateDebtorAdresse2.Text IsNot "" OrElse cboUltimateDebtorCodePays.SelectedValue IsNot "" Then
+                If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse TransformeCStr(cboUltimateDebtorCodePays.SelectedValue, False, True) <> "" Then
                     lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                     lblUltimateDebtorPays.Text = "Pays *"
                     lblUltimateDebtorIdentification.Text = "Identifiant *"

@@ -235,9 +235,9 @@ Partial Public Class FormPrepDemandeDeReglement
             If cbosCodeUltimateDebtorBenef.Text <> "" _
                And cbosCodeUltimateDebtorBenef.Text <> "- Sélectionnez un Donneur d'ordre initial -" _
                And cbosCodeUltimateDebtorBenef.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text Is "" Then
-                    If txtUltimateDebtorAdresse2.Text Is "" Then
-                        If cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                If txtUltimateDebtorAdresse1.Text = "" Then
+                    If txtUltimateDebtorAdresse2.Text = "" Then
+                        If Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) = "" Then
                             GoTo SortiDeForme
                         End If
                     End If
@@ -454,9 +454,9 @@ SortiDeForme:
             If cbosCodeUltimateDebtorBenef.Text <> "" _
                And cbosCodeUltimateDebtorBenef.Text <> "- Sélectionnez un Donneur d'ordre initial -" _
                And cbosCodeUltimateDebtorBenef.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text Is "" Then
-                    If txtUltimateDebtorAdresse2.Text Is "" Then
-                        If cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                If txtUltimateDebtorAdresse1.Text = "" Then
+                    If txtUltimateDebtorAdresse2.Text = "" Then
+                        If Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) = "" Then
                             GoTo SortiDeForme
                         End If
                     End If
@@ -483,9 +483,9 @@ SortiDeForme:
             If cbosCodeUltimateDebtorBenef.Text <> "" _
                And cbosCodeUltimateDebtorBenef.Text <> "- Sélectionnez un Donneur d'ordre initial -" _
                And cbosCodeUltimateDebtorBenef.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text Is "" Then
-                    If txtUltimateDebtorAdresse2.Text Is "" Then
-                        If cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                If txtUltimateDebtorAdresse1.Text = "" Then
+                    If txtUltimateDebtorAdresse2.Text = "" Then
+                        If Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) = "" Then
                             GoTo SortiDeForme
                         End If
                     End If
@@ -512,9 +512,9 @@ SortiDeForme:
             If cbosCodeUltimateDebtorBenef.Text <> "" _
                And cbosCodeUltimateDebtorBenef.Text <> "- Sélectionnez un Donneur d'ordre initial -" _
                And cbosCodeUltimateDebtorBenef.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text Is "" Then
-                    If txtUltimateDebtorAdresse2.Text Is "" Then
-                        If cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                If txtUltimateDebtorAdresse1.Text = "" Then
+                    If txtUltimateDebtorAdresse2.Text = "" Then
+                        If Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) = "" Then
                             GoTo SortiDeForme
                         End If
                     End If

@@ -203,7 +203,7 @@ Partial Public Class FormPrepRemiseCreditTransfert
             lblUltimateDebtorIdentification.Text = "Identifiant"
 
             If cbosCodeUltimateDebtorBenef.Text <> "" AndAlso cbosCodeUltimateDebtorBenef.Text <> "- Sélectionnez un Donneur d'ordre initial -" AndAlso cbosCodeUltimateDebtorBenef.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text Is "" AndAlso txtUltimateDebtorAdresse2.Text Is "" AndAlso cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                If txtUltimateDebtorAdresse1.Text = "" AndAlso txtUltimateDebtorAdresse2.Text = "" AndAlso Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) = "" Then
                 Else
                     lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                     lblUltimateDebtorPays.Text = "Pays *"
@@ -386,7 +386,7 @@ Partial Public Class FormPrepRemiseCreditTransfert
             lblUltimateDebtorIdentification.Text = "Identifiant"
 
             If cbosCodeUltimateDebtorBenef.Text <> "" AndAlso cbosCodeUltimateDebtorBenef.Text <> "- Sélectionnez un Donneur d'ordre initial -" AndAlso cbosCodeUltimateDebtorBenef.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text Is "" AndAlso txtUltimateDebtorAdresse2.Text Is "" AndAlso cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                If txtUltimateDebtorAdresse1.Text = "" AndAlso txtUltimateDebtorAdresse2.Text = "" AndAlso Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) = "" Then
                 Else
                     lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                     lblUltimateDebtorPays.Text = "Pays *"
@@ -404,7 +404,7 @@ Partial Public Class FormPrepRemiseCreditTransfert
             lblUltimateDebtorIdentification.Text = "Identifiant"
 
             If cbosCodeUltimateDebtorBenef.Text <> "" AndAlso cbosCodeUltimateDebtorBenef.Text <> "- Sélectionnez un Donneur d'ordre initial -" AndAlso cbosCodeUltimateDebtorBenef.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text Is "" AndAlso txtUltimateDebtorAdresse2.Text Is "" AndAlso cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                If txtUltimateDebtorAdresse1.Text = "" AndAlso txtUltimateDebtorAdresse2.Text = "" AndAlso Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) = "" Then
                 Else
                     lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                     lblUltimateDebtorPays.Text = "Pays *"
@@ -422,7 +422,7 @@ Partial Public Class FormPrepRemiseCreditTransfert
             lblUltimateDebtorIdentification.Text = "Identifiant"
 
             If cbosCodeUltimateDebtorBenef.Text <> "" AndAlso cbosCodeUltimateDebtorBenef.Text <> "- Sélectionnez un Donneur d'ordre initial -" AndAlso cbosCodeUltimateDebtorBenef.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text Is "" AndAlso txtUltimateDebtorAdresse2.Text Is "" AndAlso cboUltimateDebtorCodePays.SelectedValue Is "" Then
+                If txtUltimateDebtorAdresse1.Text = "" AndAlso txtUltimateDebtorAdresse2.Text = "" AndAlso Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) = "" Then
                 Else
                     lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                     lblUltimateDebtorPays.Text = "Pays *"

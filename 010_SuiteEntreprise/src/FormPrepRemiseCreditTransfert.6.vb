@@ -165,7 +165,7 @@ Partial Public Class FormPrepRemiseCreditTransfert
             lblUltimateDebtorPays.Text = "Pays"
             lblUltimateDebtorIdentification.Text = "Identifiant"
             If cbosCodeUltimateDebtorBenef.Text <> "" AndAlso cbosCodeUltimateDebtorBenef.Text <> "- Sélectionnez un Donneur d'ordre initial -" AndAlso cbosCodeUltimateDebtorBenef.Text <> Nothing Then
-                If txtUltimateDebtorAdresse1.Text IsNot "" OrElse txtUltimateDebtorAdresse2.Text IsNot "" OrElse cboUltimateDebtorCodePays.SelectedValue IsNot "" Then
+                If txtUltimateDebtorAdresse1.Text <> "" OrElse txtUltimateDebtorAdresse2.Text <> "" OrElse Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) <> "" Then
                     lblUltimateDebtorRaisonSociale.Text = "Raison Sociale *"
                     lblUltimateDebtorPays.Text = "Pays *"
                     lblUltimateDebtorIdentification.Text = "Identifiant *"
