@@ -439,6 +439,8 @@ FinSelection:
             strLibelleBanqueInitial = Nothing
         End If
 
+        objFormChoix.Dispose()
+
     End Sub
 
     ' Remplissage automatique du champ bic
