@@ -255,6 +255,7 @@ Partial Public Class FormBeneficiaireCTGroupe
             strLibelleBanqueInitial = Nothing
 
         End If
+        f.Dispose()
 
     End Sub
 

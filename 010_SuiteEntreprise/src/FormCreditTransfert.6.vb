@@ -399,9 +399,11 @@ FinSelectionBenef:
         Me.cbosCompte.Text = strNomBanque
         If objTableBeneficiaire IsNot Nothing AndAlso objTableBeneficiaire.Rows.Count > 0 AndAlso objTableBeneficiaire.Columns.Contains("DOB_AGENCE") Then
             blnActiverEventCboSelectChanged = False
-            ' Writes the name back to the row at the combo's current index, with the selection
+            ' Writes the name back to the row of the selected account item, with the selection
             ' event off so the write cannot re-enter.
-            objTableBeneficiaire.Rows(Me.cbosCompte.SelectedIndex)("DOB_AGENCE") = strNomBanque
+            If TypeOf Me.cbosCompte.SelectedItem Is DataRowView AndAlso DirectCast(Me.cbosCompte.SelectedItem, DataRowView).Row.Table Is objTableBeneficiaire Then
+                DirectCast(Me.cbosCompte.SelectedItem, DataRowView).Row("DOB_AGENCE") = strNomBanque
+            End If
             blnActiverEventCboSelectChanged = True
         End If
     End Sub
@@ -426,6 +428,7 @@ FinSelectionBenef:
             General.GeneralControlerBicIban(lblIBAN, txtCodeBic.Text, RecupererIban, ErrorProvider1)
             strLibelleBanqueInitial = Nothing
         End If
+        frmC.Dispose()
     End Sub
 
     Private Sub pnlIban_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles pnlIban.Leave

@@ -573,6 +573,7 @@ ChargementMandats:
             strLibelleBanqueInitial = Nothing
 
         End If
+        objFormChoixBanque.Dispose()
 
     End Sub
 

@@ -248,6 +248,7 @@ Partial Public Class FormDemandeDeReglement
             ' Cleared after use so the next lookup does not show a stale label.
             strLibelleBanqueInitial = Nothing
         End If
+        objFrmListeBanques.Dispose()
     End Sub
 
 

@@ -37,6 +37,7 @@ Partial Public Class FormVirementEuropeen
         End If
         ' Focus returns to the bank combo whether or not a bank was chosen.
         cbosBanque.Select()
+        frm.Dispose()
     End Sub
 #End Region
 

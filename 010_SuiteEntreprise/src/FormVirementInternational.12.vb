@@ -524,6 +524,7 @@ Sortie:
         End If
         ' Focus goes back to the bank combo even when nothing was picked.
         cbosBanque.Select()
+        frmChoix.Dispose()
     End Sub
 
 #End Region
