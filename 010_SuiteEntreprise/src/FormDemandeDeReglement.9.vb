@@ -637,7 +637,12 @@ Partial Public Class FormDemandeDeReglement
 
                         Alerte1.AlerteAfficherMessage(89703, "", "", "")
 
-                        TurboDLL.BaseDeDonnees.ExecuterRequete("UPDATE DEMANDE_REGLEMENT SET ID_PIECE_JOINTE = NULL WHERE DRE_NUM = " & CStr(intDREAModifier), TurboDLL.AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD(), True, Nothing, True, -1, Nothing)
+                        Dim intIdPieceJointe As Integer = intIdVir
+                        If TurboDLL.General.IsEmpty(intIdPieceJointe, True) OrElse (intIdPieceJointe = -1 AndAlso intDREAModifier <> -1) Then
+                            intIdPieceJointe = intDREAModifier
+                        End If
+
+                        TurboDLL.BaseDeDonnees.ExecuterRequete("UPDATE DEMANDE_REGLEMENT SET ID_PIECE_JOINTE = NULL WHERE DRE_NUM = " & CStr(intIdPieceJointe), TurboDLL.AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD(), True, Nothing, True, -1, Nothing)
 
                         Return True
 
