@@ -765,6 +765,47 @@ Public Class TransmissionTests
     End Sub
 
     <Fact>
+    Public Sub CertificatsEBICS_SuspensionDuProfilTransport_LeProgrammeRecoitLeProfilDEFAULT()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strJournal As String = ProgrammeDeTransmission(inst)
+                    Try
+                        ServeurEBICS(inst)
+                        Dim strErreur As String = Nothing
+                        inst.Demarrer(
+                            Sub(modules)
+                                modules.Transmission = True
+                                modules.EBICS = True
+                            End Sub,
+                            Function(f)
+                                If ReponseCommune(f, strErreur) Then Return True
+                                If TypeOf f Is FormGestionCertificatsEBICS Then
+                                    ' The user suspends the transport profile's certificate, confirms, and leaves.
+                                    Dim g As FormGestionCertificatsEBICS = DirectCast(f, FormGestionCertificatsEBICS)
+                                    g.btnSuspendre.PerformClick()
+                                    g.btnQuitter.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Try
+                                    DirectCast(f, Mainform).bbiMainMenuParametragesGestionCertificatsEBICS.PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        ' The program gets the profile as it knows it, _DEFAULT_, not the grid's label.
+                        Assert.Equal({"""/ebi+ordertype=SPR;URL=https://ebics.banque-essai.fr/ebics;HostId=HOSTESSAI;Profil_ebics=_DEFAULT_;server_name=BANQUE EBICS;"" /profils+"}, Lancements(strJournal))
+                    Finally
+                        RetirerProgrammeDeTransmission(inst)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ConversionETEBAC3VersEBICS_SansServeursRefusee_PuisLOperationPasseAuServeurEBICS()
         Installation.SurLeFilDeLInterface(
             Sub()
