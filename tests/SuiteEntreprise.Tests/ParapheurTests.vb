@@ -501,6 +501,53 @@ Public Class ParapheurTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SuiteMobile_ProfilAuNomAvecApostrophe_LEcranSOuvreSurSesProfils()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim serveur As ServeurTSS.ServeurTSS = ServeurSmartphones(inst)
+                    ' A profile whose name holds an apostrophe, already in the smartphone settings.
+                    Executer(inst, "SE_TSS", "INSERT INTO VALID_PROFIL (PROFIL_SE, VALIDATION, RELEVE) VALUES ('D''ARTAGNAN', False, False)")
+                    Dim strErreur As String = Nothing
+                    Dim profils As New List(Of String)
+                    Try
+                        inst.Demarrer(
+                            Sub(modules)
+                                modules.Transmission = True
+                                modules.TSS = True
+                                modules.Matricule = MATRICULE
+                            End Sub,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormGestionSmartphone Then
+                                    Dim frm As FormGestionSmartphone = DirectCast(f, FormGestionSmartphone)
+                                    For k As Integer = 0 To frm.GridViewProfil.RowCount - 1
+                                        profils.Add(frm.GridViewProfil.GetRowCellDisplayText(k, "PROFIL_SE"))
+                                    Next
+                                    frm.btnAnnuler.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Try
+                                    DirectCast(f, Mainform).bbiParametrageSmartphones.Links(0).PerformClick()
+                                Catch ex As Exception
+                                    strErreur = ex.ToString()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                    Finally
+                        serveur.Arreter()
+                    End Try
+                    Assert.Null(strErreur)
+                    Assert.Equal({"COMPTA", "D'ARTAGNAN"}, profils.OrderBy(Function(x) x).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>
     ''' What the smartphone link TSSLinker (which the suite starts, TSS.LancementTSS_Linker) does for a
     ''' synchronisation once past its serial gates, as its Main: the suite's id and key, its
