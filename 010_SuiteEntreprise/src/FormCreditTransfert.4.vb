@@ -331,6 +331,7 @@ Partial Public Class FormCreditTransfert
 
         Dim strSaisie() As String = New String() {txtRaisonSociale.Text, txtAdresse1.Text, txtAdresse2.Text, _
             txtReferenceBenef.Text, txtReferencePaiement.Text, txtMotif1.Text}
+        Try
 
         ' correction des ' par ''
         txtRaisonSociale.Text = txtRaisonSociale.strDoubleApostrophe
@@ -345,7 +346,6 @@ Partial Public Class FormCreditTransfert
 
         If blnContinuer = False Then
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
-            RestaurerSaisie(strSaisie)
             Return False
         End If
 
@@ -361,7 +361,6 @@ Partial Public Class FormCreditTransfert
 
         If Not blnContinuer Then
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
-            RestaurerSaisie(strSaisie)
             Return False
         End If
 
@@ -375,7 +374,6 @@ Partial Public Class FormCreditTransfert
 
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
 
-            RestaurerSaisie(strSaisie)
             Return False
         End If
 
@@ -392,7 +390,6 @@ Partial Public Class FormCreditTransfert
 
         If blnContinuer = False Then
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
-            RestaurerSaisie(strSaisie)
             Return False
         End If
 
@@ -414,23 +411,20 @@ Partial Public Class FormCreditTransfert
 
         If blnContinuer = False Then
             Alerte1.AlerteAfficherMessage(8124, "", "", "")
-            RestaurerSaisie(strSaisie)
             Return False
         End If
 
-        RestaurerSaisie(strSaisie)
         Return blnContinuer
+        Finally
+            txtRaisonSociale.Text = strSaisie(0)
+            txtAdresse1.Text = strSaisie(1)
+            txtAdresse2.Text = strSaisie(2)
+            txtReferenceBenef.Text = strSaisie(3)
+            txtReferencePaiement.Text = strSaisie(4)
+            txtMotif1.Text = strSaisie(5)
+        End Try
 
     End Function
-
-    Private Sub RestaurerSaisie(ByVal strSaisie() As String)
-        txtRaisonSociale.Text = strSaisie(0)
-        txtAdresse1.Text = strSaisie(1)
-        txtAdresse2.Text = strSaisie(2)
-        txtReferenceBenef.Text = strSaisie(3)
-        txtReferencePaiement.Text = strSaisie(4)
-        txtMotif1.Text = strSaisie(5)
-    End Sub
 
     Private Function TestEnregistrerBeneficiaire() As Integer
 
