@@ -302,15 +302,7 @@ Partial Public Class FormDestinataireSMRGroupe
       strRequeteSQL &= "NULL, "
     End If
 
-
-    Dim strNombreExp As String = "NULL"
-    Dim intNombreExp As Integer
-    If chkExpiration.Checked AndAlso Not TurboDLL.General.IsEmpty(txtNombreJoursExpiration.Text, True) AndAlso txtNombreJoursExpiration.Text <> "-1" _
-       AndAlso Integer.TryParse(txtNombreJoursExpiration.Text.Trim(), intNombreExp) Then
-      strNombreExp = intNombreExp.ToString()
-    End If
-
-    strRequeteSQL &= chkModificationPaiementAcceptee.Checked.ToString() & ", " & chkPaiementImmediat.Checked.ToString & ", " & strNombreExp & ", " & chkPaiementImmediat.Checked.ToString()
+    strRequeteSQL &= chkModificationPaiementAcceptee.Checked.ToString() & ", " & chkPaiementImmediat.Checked.ToString & ", " & NombreJoursExpiration() & ", " & chkPaiementImmediat.Checked.ToString()
 
     strRequeteSQL &= ");"
 
@@ -461,21 +453,26 @@ Partial Public Class FormDestinataireSMRGroupe
     txtMotif1.Text = strTextes(5)
   End Sub
 
+  ''' <summary>The expiry days as the insert and the update write them: NULL unless the box is checked with a number.</summary>
+  Private Function NombreJoursExpiration() As String
+    Dim strNombreExp As String = "NULL"
+    Dim intNombreExp As Integer
+    If chkExpiration.Checked AndAlso Not TurboDLL.General.IsEmpty(txtNombreJoursExpiration.Text, True) AndAlso txtNombreJoursExpiration.Text <> "-1" _
+       AndAlso Integer.TryParse(txtNombreJoursExpiration.Text.Trim(), intNombreExp) Then
+      strNombreExp = intNombreExp.ToString()
+    End If
+    Return strNombreExp
+  End Function
+
   Private Function MAJParametresDivers() As String
 
     Try
-      ' Same expiry value as the insert of EnregistrerGroupes: NULL unless the box is checked with a number.
-      Dim strNombreExp As String = "NULL"
-      Dim intNombreExp As Integer
-      If chkExpiration.Checked AndAlso txtNombreJoursExpiration.Text <> "-1" AndAlso Integer.TryParse(txtNombreJoursExpiration.Text.Trim(), intNombreExp) Then
-        strNombreExp = intNombreExp.ToString()
-      End If
       Dim strMAJ As New System.Text.StringBuilder()
       With strMAJ
         .Append("UPDATE REPERE_DESTINATAIRE SET ")
         .Append("MODIF_MONTANT_ACCEPTEE = ").Append(chkModificationPaiementAcceptee.Checked.ToString).Append(",")
         .Append("PAIEMENT_IMMEDIAT = ").Append(chkPaiementImmediat.Checked.ToString()).Append(",")
-        .Append("NB_JOURS_AVANT_EXPIRATION = ").Append(strNombreExp).Append(",")
+        .Append("NB_JOURS_AVANT_EXPIRATION = ").Append(NombreJoursExpiration()).Append(",")
         .Append("PREFERENCE_IMMEDIATE = ").Append(chkPaiementImmediat.Checked.ToString())
         .Append(" WHERE ID_DEST = " & intIdDest)
         .Append(" AND DEST_REPERE = '" & strGroupe & "'")
