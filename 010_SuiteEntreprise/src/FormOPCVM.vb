@@ -519,10 +519,10 @@ Public Class FormOPCVM
                         If drOpeCourant("TYPE_OPE").ToString <> drOpeCourantAvant("TYPE_OPE").ToString OrElse drOpeCourant("NB_ACHAT").ToString <> drOpeCourantAvant("NB_ACHAT").ToString Then
                             If drOpeCourant("TYPE_OPE").ToString <> drOpeCourantAvant("TYPE_OPE").ToString Then
                                 Dim nbTotal As Integer = TurboDLL.General.TransformeCInt(drOpeCourant("NB_ACHAT").ToString) + TurboDLL.General.TransformeCInt(drOpeCourantAvant("NB_ACHAT").ToString)
-                                If drOpeCourant("TYPE_OPE").ToString = "Souscription" Then
-                                    soldeIntermediaire = soldeIntermediaire + nbTotal * TurboDLL.General.TransformeCDec(drOpeCourant("PRIX").ToString)
-                                Else
+                                If drOpeCourant("TYPE_OPE").ToString = "Souscription" OrElse (drOpeCourant("TYPE_OPE").ToString <> "Rachat" AndAlso drOpeCourantAvant("TYPE_OPE").ToString = "Rachat") Then
                                     soldeIntermediaire = soldeIntermediaire - nbTotal * TurboDLL.General.TransformeCDec(drOpeCourant("PRIX").ToString)
+                                Else
+                                    soldeIntermediaire = soldeIntermediaire + nbTotal * TurboDLL.General.TransformeCDec(drOpeCourant("PRIX").ToString)
                                 End If
                             Else
                                 Dim valAbsolue As Integer = Math.Abs(TurboDLL.General.TransformeCInt(drOpeCourant("NB_ACHAT").ToString) - TurboDLL.General.TransformeCInt(drOpeCourantAvant("NB_ACHAT").ToString))
@@ -729,6 +729,7 @@ Public Class FormOPCVM
         Dim frm As New FormAttenteInfinieUtilisateur("Analyse des prévisions ...", "")
         ' Non-modal, so the analysis below runs while the wait form is shown.
         frm.Show()
+        Try
 
         Dim strCodePivot As String = drPivot.Item("DOS_CODE").ToString
         Dim strSQL As String
@@ -765,7 +766,7 @@ Public Class FormOPCVM
         drDAT = Me.DataTableDAT.NewRow
         Dim dateEcheance As System.DateTime
         Dim nbMois As Integer
-        If Not drFinal Is Nothing OrElse nouveauSolde < CDec(drPivot.Item("DOS_PIED_COMPTE")) Then
+        If Not drFinal Is Nothing Then
             dateEcheance = CDate(drFinal("ECR_DATEVAL"))
             ' This count is in days: the thresholds of 30 and 365 below compare against days.
             nbMois = CInt((CDate(drFinal("ECR_DATEVAL")) - Now).TotalDays)
@@ -774,7 +775,7 @@ Public Class FormOPCVM
             ' least 150000 and at most 365 days give "CDN". Anything else gives "?".
             If nbMois >= 30 AndAlso nouveauSolde >= 50000 Then
                 drDAT("TYPE_DEPOT") = "DAT"
-                nbMois = (dateEcheance.Year - dateEcheance.Year) * 12 + Now.Month - dateEcheance.Month
+                nbMois = (dateEcheance.Year - Now.Year) * 12 + dateEcheance.Month - Now.Month
             ElseIf nouveauSolde >= 150000 AndAlso nbMois <= 365 Then
                 drDAT("TYPE_DEPOT") = "CDN"
             Else
@@ -793,12 +794,13 @@ Public Class FormOPCVM
             ' The deposit leaves the pivot immediately in the displayed after-placement balance.
             drPivot.Item("SOLDE_APRES_PLACEMENT") = CDec(drPivot.Item("SOLDE_APRES_PLACEMENT")) - nouveauSolde
 
+            DataTableDAT.Rows.Add(drDAT)
             UpdateDetails()
         End If
 
-        DataTableDAT.Rows.Add(drDAT)
-
-        frm.Close()
+        Finally
+            frm.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -867,6 +869,7 @@ Public Class FormOPCVM
                     ' A net quantity of zero turns the row into SensOperation.Aucune. Otherwise
                     ' the row flips to the direction of the new operation.
                     drOpe("SENS_OPE") = IIf(TurboDLL.General.TransformeCDec(drOpe("NB_ACHAT").ToString) = 0, SensOperation.Aucune, SensOperation.Souscription)
+                    drOpe("TYPE_OPE") = IIf(TurboDLL.General.TransformeCDec(drOpe("NB_ACHAT").ToString) = 0, "Aucune opération", strTypeOpe)
                 End If
             End If
 
@@ -890,6 +893,7 @@ Public Class FormOPCVM
                     drOpe("NB_ACHAT") = -1 * (TurboDLL.General.TransformeCDec(drOpe("NB_ACHAT").ToString) - intNbAchat)
                     drOpe("MONTANT") = TurboDLL.General.TransformeCDec(drOpe("NB_ACHAT").ToString) * TurboDLL.General.TransformeCDec(strPrix)
                     drOpe("SENS_OPE") = IIf(TurboDLL.General.TransformeCDec(drOpe("NB_ACHAT").ToString) = 0, SensOperation.Aucune, SensOperation.Rachat)
+                    drOpe("TYPE_OPE") = IIf(TurboDLL.General.TransformeCDec(drOpe("NB_ACHAT").ToString) = 0, "Aucune opération", strTypeOpe)
                 End If
             End If
 
