@@ -379,7 +379,7 @@ Partial Public Class FormOperation
                     If IsDate(dateTime) Then
                         ' The date is stored with ToShortDateString, so its text follows the
                         ' current culture's short date pattern.
-                        GridViewParameters.SetRowCellValue(GridViewParameters.GetDataSourceRowIndex(GridViewParameters.FocusedRowHandle), "OPERATION_VALUE", dateTime.ToShortDateString())
+                        GridViewParameters.SetRowCellValue(GridViewParameters.FocusedRowHandle, "OPERATION_VALUE", dateTime.ToShortDateString())
 
                         Dim strDataTableParameters As String = ""
                         For Each dr As DataRow In DataTableParameters.Rows
@@ -390,13 +390,13 @@ Partial Public Class FormOperation
                         Next
                         txtEbicsParameters.Text = strDataTableParameters
                     Else
-                        GridViewParameters.SetRowCellValue(GridViewParameters.GetDataSourceRowIndex(GridViewParameters.FocusedRowHandle), "OPERATION_VALUE", "")
+                        GridViewParameters.SetRowCellValue(GridViewParameters.FocusedRowHandle, "OPERATION_VALUE", "")
                         CType(sender, DevExpress.XtraEditors.TextEdit).Focus()
                         Alerte1.AlerteAfficherMessage(51155, "", "", "")
                     End If
 
                 Catch ex As Exception
-                    GridViewParameters.SetRowCellValue(GridViewParameters.GetDataSourceRowIndex(GridViewParameters.FocusedRowHandle), "OPERATION_VALUE", "")
+                    GridViewParameters.SetRowCellValue(GridViewParameters.FocusedRowHandle, "OPERATION_VALUE", "")
                     CType(sender, DevExpress.XtraEditors.TextEdit).Focus()
                     Alerte1.AlerteAfficherMessage(51155, "", "", "")
                 End Try
@@ -411,8 +411,9 @@ Partial Public Class FormOperation
         ' A name that already exists in the table clears the value of the focused row and keeps
         ' focus in the editor. An empty name is accepted here.
         If Not DataTableParameters.Rows.Find(CType(sender, DevExpress.XtraEditors.TextEdit).Text) Is Nothing AndAlso _
+        Not DataTableParameters.Rows.Find(CType(sender, DevExpress.XtraEditors.TextEdit).Text) Is GridViewParameters.GetDataRow(GridViewParameters.FocusedRowHandle) AndAlso _
         Not CType(sender, DevExpress.XtraEditors.TextEdit).Text = "" Then
-            GridViewParameters.SetRowCellValue(GridViewParameters.GetDataSourceRowIndex(GridViewParameters.FocusedRowHandle), "OPERATION_VALUE", "")
+            GridViewParameters.SetRowCellValue(GridViewParameters.FocusedRowHandle, "OPERATION_VALUE", "")
             CType(sender, DevExpress.XtraEditors.TextEdit).Focus()
             MsgBox("Il existe déjà une ligne " & CType(sender, DevExpress.XtraEditors.TextEdit).Text)
 
@@ -424,14 +425,14 @@ Partial Public Class FormOperation
         Try
             ' Date rows are skipped because their value is validated and written by the Leave
             ' handler.
-            If Not GridViewParameters.GetFocusedRowCellValue(GridViewParameters.Columns("OPERATION_NAME")).ToString() = "DATE DE DEBUT" AndAlso _
-            Not GridViewParameters.GetFocusedRowCellValue(GridViewParameters.Columns("OPERATION_NAME")).ToString() = "DATE DE FIN" Then
+            If Not Convert.ToString(GridViewParameters.GetFocusedRowCellValue(GridViewParameters.Columns("OPERATION_NAME"))) = "DATE DE DEBUT" AndAlso _
+            Not Convert.ToString(GridViewParameters.GetFocusedRowCellValue(GridViewParameters.Columns("OPERATION_NAME"))) = "DATE DE FIN" Then
                 Dim RepositoryItemTextEdit As DevExpress.XtraEditors.TextEdit = CType(sender, DevExpress.XtraEditors.TextEdit)
 
                 ' A blank editor text does not overwrite the stored value, but the parameter
                 ' string is still rebuilt.
                 If Not TurboDLL.General.TransformeCStr(RepositoryItemTextEdit.Text, False, True) = "" Then
-                    GridViewParameters.SetRowCellValue(GridViewParameters.GetDataSourceRowIndex(GridViewParameters.FocusedRowHandle), "OPERATION_VALUE", RepositoryItemTextEdit.Text)
+                    GridViewParameters.SetRowCellValue(GridViewParameters.FocusedRowHandle, "OPERATION_VALUE", RepositoryItemTextEdit.Text)
                 End If
 
                 Dim strDataTableParameters As String = ""
