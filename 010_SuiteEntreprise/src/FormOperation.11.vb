@@ -230,9 +230,11 @@ Partial Public Class FormOperation
 
                 dtTypeFichierImporte = BaseDeDonnees.RecupererDonneesBase(SelectTypeOp, AccesModules.ListeModule.ModuleTransmission.BDD, True, Nothing, -1, Nothing, Nothing)
 
-                For Each RowOp As DataRow In dtTypeFichierImporte.Rows
-                    DataTableFileFormat.Rows.Add(RowOp("FILE_FORMAT").ToString(), "")
-                Next
+                If dtTypeFichierImporte IsNot Nothing Then
+                    For Each RowOp As DataRow In dtTypeFichierImporte.Rows
+                        DataTableFileFormat.Rows.Add(RowOp("FILE_FORMAT").ToString(), "")
+                    Next
+                End If
 
             ElseIf cboSensOperation.Text = "RETOUR" OrElse cboSensOperation.EditValue.ToString = "FDL" Then
 
@@ -249,9 +251,11 @@ Partial Public Class FormOperation
 
                 dtTypeFichierImporte2 = BaseDeDonnees.RecupererDonneesBase(SelectTypeOp2, AccesModules.ListeModule.ModuleTransmission.BDD, True, Nothing, -1, Nothing, Nothing)
 
-                For Each RowOp2 As DataRow In dtTypeFichierImporte2.Rows
-                    DataTableFileFormat.Rows.Add(RowOp2("FILE_FORMAT").ToString(), "")
-                Next
+                If dtTypeFichierImporte2 IsNot Nothing Then
+                    For Each RowOp2 As DataRow In dtTypeFichierImporte2.Rows
+                        DataTableFileFormat.Rows.Add(RowOp2("FILE_FORMAT").ToString(), "")
+                    Next
+                End If
             End If
 
 
@@ -311,11 +315,14 @@ Partial Public Class FormOperation
                     ' Return defaults come first from the LISTE_DEFAUT_RETOUR rows with sens
                     ' R. The hard-coded list below then adds only what those rows did not
                     ' provide.
-                    For Each RwEtebac3FileFormatRetour2 As DataRow In BaseDeDonnees.RecupererDonneesBase("SELECT * FROM Ebics_Etebac3_FileFormat WHERE Nom_Ebics_Serveur = '" & "LISTE_DEFAUT_RETOUR" & "' AND SENS = '" & "R" & "'", BaseDeDonnees.ListeBDD.BPEURO, True, Nothing, -1, Nothing, Nothing).Rows
-                        If DataTableFileFormat.Rows.Find(RwEtebac3FileFormatRetour2("FILEFORMAT").ToString()) Is Nothing Then
-                            DataTableFileFormat.Rows.Add(RwEtebac3FileFormatRetour2("FILEFORMAT").ToString(), RwEtebac3FileFormatRetour2("FileFormatLibelle").ToString())
-                        End If
-                    Next
+                    Dim dtListeDefautRetour As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM Ebics_Etebac3_FileFormat WHERE Nom_Ebics_Serveur = '" & "LISTE_DEFAUT_RETOUR" & "' AND SENS = '" & "R" & "'", BaseDeDonnees.ListeBDD.BPEURO, True, Nothing, -1, Nothing, Nothing)
+                    If dtListeDefautRetour IsNot Nothing Then
+                        For Each RwEtebac3FileFormatRetour2 As DataRow In dtListeDefautRetour.Rows
+                            If DataTableFileFormat.Rows.Find(RwEtebac3FileFormatRetour2("FILEFORMAT").ToString()) Is Nothing Then
+                                DataTableFileFormat.Rows.Add(RwEtebac3FileFormatRetour2("FILEFORMAT").ToString(), RwEtebac3FileFormatRetour2("FileFormatLibelle").ToString())
+                            End If
+                        Next
+                    End If
 
                     If DataTableFileFormat.Rows.Find("camt.xxx.cfonb560.zenmevel") Is Nothing Then
                         DataTableFileFormat.Rows.Add("camt.xxx.cfonb560.zenmevel", "Accusé de réception applicatif")
