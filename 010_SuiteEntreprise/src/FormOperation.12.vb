@@ -26,7 +26,9 @@ Partial Public Class FormOperation
             pmDropDown.AddItem(Me.BarButtonItemAjouterParametreTest)
             pmDropDown.AddItem(Me.BarButtonItemAjouterParametreABlanc)
 
+            Dim pmAncien As DevExpress.XtraBars.PopupMenu = TryCast(Me.DropDownButtonAjouterParametre.DropDownControl, DevExpress.XtraBars.PopupMenu)
             Me.DropDownButtonAjouterParametre.DropDownControl = pmDropDown
+            If pmAncien IsNot Nothing Then pmAncien.Dispose()
 
         End If
 
@@ -104,7 +106,7 @@ Partial Public Class FormOperation
         Dim TextEdit As DevExpress.XtraEditors.TextEdit = CType(sender, DevExpress.XtraEditors.TextEdit)
         ' An empty name is not written back to the row, so the editor cannot blank a name.
         If TurboDLL.General.TransformeCStr(TextEdit.Text) <> "" Then
-            Me.GridViewParameters.SetRowCellValue(Me.GridViewParameters.GetDataSourceRowIndex(Me.GridViewParameters.FocusedRowHandle), "OPERATION_NAME", TextEdit.Text)
+            Me.GridViewParameters.SetRowCellValue(Me.GridViewParameters.FocusedRowHandle, "OPERATION_NAME", TextEdit.Text)
         End If
 
         Dim str As String = ""
@@ -134,8 +136,8 @@ Partial Public Class FormOperation
             ' edit mask produces fixed-width text. A start equal to or later than the end is
             ' reverted, and only when a schedule is enabled.
             If dtmDebut.Text >= dtmFin.Text Then
-                dtmDebut.EditValue = strDateDebutAvant
                 blndtm = False
+                dtmDebut.EditValue = strDateDebutAvant
             End If
         End If
     End Sub
@@ -143,8 +145,8 @@ Partial Public Class FormOperation
     Private Sub dtmFin_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtmFin.EditValueChanged
         If Me.radioHoraireOui.Checked Then
             If dtmDebut.Text >= dtmFin.Text Then
-                dtmFin.EditValue = strDateFinAvant
                 blndtm = False
+                dtmFin.EditValue = strDateFinAvant
             End If
         End If
     End Sub
