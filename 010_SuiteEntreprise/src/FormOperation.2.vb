@@ -62,7 +62,7 @@ Partial Public Class FormOperation
     ''' Operation types whose default form is named "OperationDefautRetour" instead of
     ''' "OperationDefaut". The entries are upper case and separated by semicolons.
     ''' </summary>
-    Dim lstOperationsRetour As String = "TRVW;CAMT054_SDD;SMRACK;SMRPSR;SMRP14;SMRENR"
+    Dim lstOperationsRetour As String = "TRVW;CAMT054_SDD;SMRACK;SMRPSR;PSR;SMRP14;SMRENR"
 
     Dim _blnActiverEvenement As Boolean = True
 
@@ -101,10 +101,10 @@ Partial Public Class FormOperation
 
         ''Stocke le nom du formulaire
         strForm = "OperationDefaut"
-        ' The type is upper-cased before the lookup, so callers may pass any casing. Contains here
-        ' is a plain text search inside the semicolon list, not a per-item match. A Nothing type
+        ' The type is upper-cased before the lookup, so callers may pass any casing. The lookup
+        ' matches whole entries of the semicolon list only. A Nothing type
         ' throws at ToUpper, so this constructor needs a non-null pstrTypeOperation.
-        If lstOperationsRetour.Contains(strTypeOperation.ToUpper) Then
+        If Array.IndexOf(lstOperationsRetour.Split(";"c), strTypeOperation.ToUpper) >= 0 Then
             strForm = "OperationDefautRetour"
         End If
     End Sub
