@@ -92,7 +92,7 @@ Partial Public Class FormOperation
 
         ' Verifie si un sens d'operation est choisi
         If cboSensOperation.Text = "" Then
-            txtCarteParametre.Focus()
+            cboSensOperation.Focus()
             Return 5214
         End If
 
@@ -243,7 +243,7 @@ Partial Public Class FormOperation
 
         ElseIf TransformeCStr(LookUpEditServeur.GetColumnValue("TYPE_SERVEUR"), False, True) = "EBICS" Then
             donneesOpeEbics = New String(2) {cboSensOperation.Text, _
-                                             DataTableParameters.ToString, _
+                                             txtEbicsParameters.Text, _
                                              cboEbicsFranceFileFormat.Text}
 
             donneesOpeEtebac = New String(3) {"", _
@@ -331,6 +331,10 @@ Partial Public Class FormOperation
 
         DataTableServeur = Nothing
         DataTableServeur = RecupererDonneesBase(strReqServeur, ModuleTransmission.BDD(), True, Nothing, -1, Nothing, Nothing)
+        If DataTableServeur Is Nothing Then
+            blnActiverEventCboSelectChanged = True 'Reactive la procedure normale
+            Exit Sub
+        End If
 
         ' Ajoute une ligne supplementaire a la fin de la Table
         Dim newRow As DataRow
@@ -481,8 +485,9 @@ Partial Public Class FormOperation
             dataTableServeurEtebac = Nothing
 
             dataTableServeurEtebac = RecupererDonneesBase(strReqServeurEtebac, ModuleTransmission.BDD(), True, Nothing, -1, Nothing, Nothing)
-            ' This assumes the join returns a row, meaning the server has a matching SERV_ETEBAC
+            ' The join returns a row only when the server has a matching SERV_ETEBAC
             ' entry.
+            If dataTableServeurEtebac Is Nothing OrElse dataTableServeurEtebac.Rows.Count = 0 Then Return 0
             dataRowServeurEtebac = dataTableServeurEtebac.Rows(0)
 
             Dim strNumClient As String = ""
