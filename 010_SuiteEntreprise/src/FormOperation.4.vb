@@ -379,9 +379,9 @@ Partial Public Class FormOperation
     Private Function Enregistrer(Optional ByVal blnEnregistrerOperation As Boolean = True) As Boolean
         ' -1 marks an operation that has not been saved yet.
         If intIdOperation = -1 Then
-            AjouterOperation()
+            If Not AjouterOperation() Then Return False
         Else
-            ModifierOperation()
+            If Not ModifierOperation() Then Return False
         End If
         Return True
     End Function
