@@ -37,7 +37,7 @@ Partial Public Class FormOperation
         strRangTrame = ""
         If radioTrameOui.Checked = True Then
             strTrame = "Oui"
-            strRangTrame = txtnumRang.Text
+            strRangTrame = EchapperApostrophes(txtnumRang.Text)
         End If
 
         strPlageHoraire = "Non"
@@ -54,8 +54,8 @@ Partial Public Class FormOperation
         strReqUpdate = " UPDATE OPERATION" & _
                        " SET  ID_SERVEUR = '" & intIdServeur & "'," & _
                        "  TYPE_SERVEUR = '" & LookUpEditServeur.GetColumnValue("TYPE_SERVEUR").ToString & "'," & _
-                       "  NOM_OPERATION = '" & txtNomOperation.Text & "'," & _
-                       "  NOM_FICHIER = '" & txtNomFichier.Text & "'," & _
+                       "  NOM_OPERATION = '" & EchapperApostrophes(txtNomOperation.Text) & "'," & _
+                       "  NOM_FICHIER = '" & EchapperApostrophes(txtNomFichier.Text) & "'," & _
                        "  SENS_TRANSFERT = '" & strChaineTemp & "'," & _
                        "  PLAGE_HORAIRE = '" & strPlageHoraire & "' "
         If radioHoraireOui.Checked = True Then
@@ -78,10 +78,10 @@ Partial Public Class FormOperation
                 ' Mise à jour de OPE_ETEBAC
 
                 strReqInsert = " UPDATE OPE_ETEBAC" & _
-                                   " SET  CARTE_PARAM = '" & txtCarteParametre.Text & "'," & _
+                                   " SET  CARTE_PARAM = '" & EchapperApostrophes(txtCarteParametre.Text) & "'," & _
                                    "  TRAME = '" & strTrame & "'," & _
                                    "  RANG = '" & strRangTrame & "'," & _
-                                   "  TAILLE = '" & cboTailleOperation.Text & _
+                                   "  TAILLE = '" & EchapperApostrophes(cboTailleOperation.Text) & _
                                    "' WHERE ID_OPERATION = " & intIdOperation & _
                                    "; "
                 If ExecuterRequete(strReqInsert, ListeModule.ModuleTransmission.BDD(), True, Nothing, True, -1, Nothing) = 0 Then
@@ -110,10 +110,10 @@ Partial Public Class FormOperation
                                "  TAILLE " & _
                                " ) VALUES ( " & _
                                "'" & intIdOperation & "', " & _
-                               "'" & txtCarteParametre.Text & "', " & _
+                               "'" & EchapperApostrophes(txtCarteParametre.Text) & "', " & _
                                "'" & strTrame & "', " & _
                                "'" & strRangTrame & "', " & _
-                               "'" & cboTailleOperation.Text & "' ) ; "
+                               "'" & EchapperApostrophes(cboTailleOperation.Text) & "' ) ; "
 
                 If ExecuterRequete(strOpeReqInsert, ListeModule.ModuleTransmission.BDD(), True, Nothing, True, -1, Nothing) = 0 Then
                     Return False
@@ -144,7 +144,7 @@ Partial Public Class FormOperation
                                   " ) VALUES ( " & _
                                   "'" & intIdOperation & "', " & _
                                   "'" & cboSensOperation.GetColumnValue("ORDER_TYPE").ToString & "', " & _
-                                  "'" & txtEbicsParameters.Text & "', " & _
+                                  "'" & EchapperApostrophes(txtEbicsParameters.Text) & "', " & _
                                   "'" & cboEbicsFranceFileFormat.Text & "') ; "
 
                 If ExecuterRequete(strOpeReqInsert, ListeModule.ModuleTransmission.BDD(), True, Nothing, True, -1, Nothing) = 0 Then
@@ -156,7 +156,7 @@ Partial Public Class FormOperation
                 ' Mise à jour de OPE_EBICS
                 strOpeReqInsert = " UPDATE OPE_EBICS" &
                                    " SET  ORDER_TYPE = '" & cboSensOperation.GetColumnValue("ORDER_TYPE").ToString & "'," &
-                                   "  `_PARAMETERS` = '" & txtEbicsParameters.Text & "'," &
+                                   "  `_PARAMETERS` = '" & EchapperApostrophes(txtEbicsParameters.Text) & "'," &
                                    "  FILE_FORMAT = '" & cboEbicsFranceFileFormat.Text &
                                    "'  WHERE ID_OPERATION = " & intIdOperation & " ; "
 
@@ -171,7 +171,7 @@ Partial Public Class FormOperation
         ElseIf LookUpEditServeur.GetColumnValue("TYPE_SERVEUR").ToString() = "SWIFTNet" Then
             strOpeReqInsert = " UPDATE OPE_SWIFT" & _
                               " SET  REQUESTTYPE = '" & cboSWIFTNetRequestType.EditValue.ToString() & "'," & _
-                                   "  FILEINFO = '" & txtSWIFTNetFileInfo.Text & "', "
+                                   "  FILEINFO = '" & EchapperApostrophes(txtSWIFTNetFileInfo.Text) & "', "
 
             If chkSWIFTNetDecoupage.Checked = True Then
                 strOpeReqInsert = strOpeReqInsert & " TAILLE = '" & cboSWIFTNetTailleOperation.Text & "', "
@@ -191,6 +191,11 @@ Partial Public Class FormOperation
         Return True
     End Function
 
+    Private Shared Function EchapperApostrophes(ByVal strValeur As String) As String
+        If strValeur Is Nothing Then Return ""
+        Return strValeur.Replace("'", "''")
+    End Function
+
 #End Region
 
 
@@ -204,6 +209,7 @@ Partial Public Class FormOperation
         NouveauServeur.ShowDialog()
         RemplirComboNomsServeur()
         LookUpEditServeur.Text = NouveauServeur.txtNomServeur.Text
+        NouveauServeur.Dispose()
     End Sub
 
     Private Sub Form_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
