@@ -134,11 +134,11 @@ Partial Public Class FormOperation
                 strNomDomiciliationVir = strNomDomiciliationVir.Substring(0, 46)
             End If
 
-            ' This fallback only changes the file name. strNomDomiciliationVir was taken earlier,
-            ' so an empty DOS_NOMFIC gives an operation name made of the suffix alone, such as
-            ' "_VIR".
+            ' When DOS_NOMFIC is empty, this fallback sets both the file name and the operation
+            ' name, the latter upper-cased and cut to 46 characters as above.
             If strNomDomiciliation = "" Then
                 strNomDomiciliation = TurboDLL.General.gstrSocieteSelectionne & "_" & strNomCompteClient.ToUpper
+                strNomDomiciliationVir = strNomDomiciliation.ToUpper.Substring(0, Math.Min(46, strNomDomiciliation.Length))
             End If
 
 
@@ -384,8 +384,8 @@ Partial Public Class FormOperation
                                 cboEbicsFranceFileFormat.Text = "camt.xxx.cfonb120.stm"
                                 cboEbicsFranceFileFormat.EditValue = "camt.xxx.cfonb120.stm"
                             Case "VIRETR"
-                                cboEbicsFranceFileFormat.Text = "pain .xxx.cfonb320.xct"
-                                cboEbicsFranceFileFormat.EditValue = "pain .xxx.cfonb320.xct"
+                                cboEbicsFranceFileFormat.Text = "pain.xxx.cfonb320.xct"
+                                cboEbicsFranceFileFormat.EditValue = "pain.xxx.cfonb320.xct"
                             Case "RFT"
                                 cboEbicsFranceFileFormat.Text = "pain.xxx.cfonb320.rft"
                                 cboEbicsFranceFileFormat.EditValue = "pain.xxx.cfonb320.rft"
@@ -522,7 +522,10 @@ Enregistrer:
                 Dim intRetourTestChamp As Integer = TestValidationChamps()
 
                 'annulation de la fermeture de formulaire
-                If intRetourTestChamp = -1 Then Exit Sub
+                If intRetourTestChamp = -1 Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
 
                 'Echec de l'enregistrement
                 If intRetourTestChamp > 0 Then
