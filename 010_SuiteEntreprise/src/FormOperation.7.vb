@@ -127,7 +127,7 @@ Partial Public Class FormOperation
 
         If e.KeyCode = Keys.Right OrElse e.KeyCode = Keys.Down Then
             If intpositionText < 81 Then
-                txtCarteParametre.SelectionStart = intpositionText - 1
+                txtCarteParametre.SelectionStart = intpositionText
                 txtCarteParametre.SelectionLength = 1
                 intLongTextSelectionne = txtCarteParametre.SelectionLength
                 txtnumCompteur.Text = txtCarteParametre.SelectionStart + 1
