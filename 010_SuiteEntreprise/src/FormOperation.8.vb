@@ -30,9 +30,14 @@ Partial Public Class FormOperation
                 " FROM Ebics_Etebac3_FileFormat INNER JOIN Ebics_Serveur ON Ebics_Etebac3_FileFormat.Nom_Ebics_Serveur = Ebics_Serveur.Nom_Ebics_Serveur " & _
                " WHERE CodeBanque = '" & LookUpEditServeur.GetColumnValue("CODE_BANQUE").ToString.Replace("'", "''") & "'"
 
-        ' This filter reads strSensOperation as it was left by the previous call, because the
-        ' value for the current direction is only set further down. On the first call it is
-        ' Nothing, which equals neither "A" nor "R", so formats for both directions are returned.
+        ' strSensOperation is set here from the current selection so the filter uses the current
+        ' direction. When no direction is selected it keeps its earlier value; while it is still
+        ' Nothing, which equals neither "A" nor "R", formats for both directions are returned.
+        If cboSensOperation.Text = "ALLER" Or cboSensOperation.EditValue.ToString = "FUL" Then
+            strSensOperation = "A"
+        ElseIf cboSensOperation.Text = "RETOUR" Or cboSensOperation.EditValue.ToString = "FDL" Then
+            strSensOperation = "R"
+        End If
         If strSensOperation = "A" Or strSensOperation = "R" Then
             cmdSql = cmdSql & " AND Sens = '" & strSensOperation & "'"
         End If
@@ -40,13 +45,14 @@ Partial Public Class FormOperation
         cmdSql = cmdSql & " ; "
 
         DTEbics_EtebacFileFormat = Nothing
+        blnListeExhaustive = False
         ' Configured formats come from the BPEURO database. Past operations in OPE_EBICS come from
         ' the transmission module's database.
         DTEbics_EtebacFileFormat = BaseDeDonnees.RecupererDonneesBase(cmdSql, BaseDeDonnees.ListeBDD.BPEURO, True, Nothing, -1, Nothing, Nothing)
         If Not DTEbics_EtebacFileFormat Is Nothing Then
             If DTEbics_EtebacFileFormat.Rows.Count > 0 Then
                 ' Only the first row's flag is read. When no row matches the bank code,
-                ' blnListeExhaustive keeps its value from the previous call.
+                ' blnListeExhaustive stays False.
                 blnListeExhaustive = DTEbics_EtebacFileFormat.Rows(0).Item("ListeExhaustive")
 
                 If DTEbics_EtebacFileFormat.Rows.Count Then
@@ -95,7 +101,7 @@ Partial Public Class FormOperation
                 DataTableRequestType.Rows.Add(rowEbics_ReQuestType.Item("FILE_FORMAT").ToString, _
                                               "")
             Next
-        ElseIf cboSensOperation.Text = "RETOUR" Or cboSensOperation.EditValue.ToString = "R" Then
+        ElseIf cboSensOperation.Text = "RETOUR" Or cboSensOperation.EditValue.ToString = "FDL" Then
 
             ' RETOUR is the receiving direction. Its format list is completed from past FDL
             ' operations.
