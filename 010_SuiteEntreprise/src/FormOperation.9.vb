@@ -257,9 +257,9 @@ Partial Public Class FormOperation
         If strForm = "OperationDefaut" Or strForm = "OperationDefautRetour" Then
 
 
-            RemplirComboSensTransfert(LookUpEditServeur.GetColumnValue("TYPE_SERVEUR").ToString)
-
             If LookUpEditServeur.ItemIndex > -1 Then
+                RemplirComboSensTransfert(LookUpEditServeur.GetColumnValue("TYPE_SERVEUR").ToString)
+
                 Select Case LookUpEditServeur.GetColumnValue("TYPE_SERVEUR").ToString
                     Case "ETEBAC3"
 
@@ -505,7 +505,7 @@ Partial Public Class FormOperation
 
             cboTailleOperation.Text = strTailleOperation
 
-            If LookUpEditServeur.GetColumnValue("TYPE_SERVEUR").ToString = "EBICS" OrElse LookUpEditServeur.GetColumnValue("TYPE_SERVEUR").ToString = "ETEBAC3" OrElse LookUpEditServeur.GetColumnValue("TYPE_SERVEUR").ToString = "SWIFTNet" Then
+            If LookUpEditServeur.GetColumnValue("TYPE_SERVEUR") IsNot Nothing AndAlso (LookUpEditServeur.GetColumnValue("TYPE_SERVEUR").ToString = "EBICS" OrElse LookUpEditServeur.GetColumnValue("TYPE_SERVEUR").ToString = "ETEBAC3" OrElse LookUpEditServeur.GetColumnValue("TYPE_SERVEUR").ToString = "SWIFTNet") Then
                 If strSensOperation = "A" Then
                     cboSensOperation.Text = "ALLER"
                     cboSensOperation.EditValue = "A"
