@@ -254,8 +254,8 @@ Partial Public Class FormParametrage
         End If
 
         ' This array must follow the same index layout as donnees in SauvegarderDonneesClient,
-        ' since the two are compared entry by entry. Only indexes 0 to 42 are filled here.
-        Dim donneesApresTest(42) As String
+        ' since the two are compared entry by entry. Indexes 0 to 44 are filled here.
+        Dim donneesApresTest(44) As String
 
         donneesApresTest(0) = txtnumDureeHistorique.Text
         donneesApresTest(1) = txtnumDelaiSauvegarde.Text
@@ -300,6 +300,8 @@ Partial Public Class FormParametrage
         donneesApresTest(40) = radIntegRemiseManuelle.Checked
         donneesApresTest(41) = radIntegRemiseAuto.Checked
         donneesApresTest(42) = chkIntegRemiseInconnu.Checked
+        donneesApresTest(43) = chkConfigXML.Checked
+        donneesApresTest(44) = txtCheminConfigXML.Text
 
         If blnRemplirComboModules = True Then
             donneesApresTest(25) = General.gstrCodeEco
