@@ -205,7 +205,7 @@ Partial Public Class FormParametrage
 
         'Chemin de sauvegarde pour les relevés
         '-------------------------------------
-        If GestionINI.LireINI("GENERAL", "CheminSauvegardeAuto", "-1") <> "" Then
+        If GestionINI.LireINI("GENERAL", "CheminSauvegardeAuto", "") <> "" Then
             chkSauvegarde.Checked = True
             txtCheminSauvegarde.Text = GestionINI.LireINI("GENERAL", "CheminSauvegardeAuto", "-1")
         End If
