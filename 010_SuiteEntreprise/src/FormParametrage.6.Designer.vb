@@ -129,7 +129,7 @@ Partial Public Class FormParametrage
         '
         'FormOpenFileDialogConfigXML
         '
-        Me.FormOpenFileDialogConfigXML.DefaultExt = "exe"
+        Me.FormOpenFileDialogConfigXML.DefaultExt = "xml"
         Me.FormOpenFileDialogConfigXML.Filter = "Extensible Markup Language |*.xml"
         Me.FormOpenFileDialogConfigXML.Title = "Rechercher un XML"
         '
