@@ -151,6 +151,8 @@ Public Class FormParametrageAgios
 
             If TextEditValeur.Text = "" Then
                 TextEditValeur.Text = 0
+                blnStop = False
+                blnUserModif = False
                 Exit Sub
             End If
 
@@ -164,6 +166,8 @@ Public Class FormParametrageAgios
                     If e IsNot Nothing Then
                         e.Cancel = True
                     End If
+                    blnStop = False
+                    blnUserModif = False
                     Exit Sub
                 End If
 
@@ -177,6 +181,8 @@ Public Class FormParametrageAgios
                 If e IsNot Nothing Then
                     e.Cancel = True
                 End If
+                blnStop = False
+                blnUserModif = False
                 Exit Sub
             End Try
 
@@ -362,10 +368,11 @@ Public Class FormParametrageAgios
                 drTemp("MONTH") = dateMin.Month
                 blnHasToBeAdded = True
             End If
-            ' With no stored rows at all, every day shows 0 and _ORIGIN is left as it was.
+            ' With no stored rows at all, every day shows 0 and _ORIGIN is cleared.
             If oldAgio = -1 Then
                 'Pas de données, donc on remplit avec des 0
                 drTemp("D" & dateMin.Day) = 0
+                drTemp("D" & dateMin.Day & "_ORIGIN") = DBNull.Value
             Else
                 Dim drsResult() As DataRow
                 drsResult = stResultDT.Select("DATE_VALEUR = " & FormaterDate(dateMin, False))
@@ -376,6 +383,7 @@ Public Class FormParametrageAgios
                     ' A day without a stored row shows 0 but keeps a null _ORIGIN, so it is
                     ' inserted on save if it is not in the past.
                     drTemp("D" & dateMin.Day) = 0
+                    drTemp("D" & dateMin.Day & "_ORIGIN") = DBNull.Value
                 End If
             End If
             If blnHasToBeAdded Then
@@ -402,6 +410,7 @@ Public Class FormParametrageAgios
         GridView.BeginDataUpdate()
         Dim blnEquals As Boolean
         Dim decRefValue As Decimal
+        Dim decGroupRefValue As Decimal = -1
         Dim intDTRefRow As Integer
         Dim intRefCol As Integer = -1
         Dim intRefRow As Integer = -1
@@ -451,6 +460,9 @@ Public Class FormParametrageAgios
         ' Every existing day of a collected month is overwritten. intRefRow ends as the highest
         ' such row handle.
         For Each value As Integer In intArrayRows
+            If intRefRow < value Then
+                decGroupRefValue = TransformeCDec(GridView.GetRowCellValue(value, "D1"), 0D)
+            End If
             For i As Integer = 1 To 31
                 If Not GridView.GetRowCellValue(value, "D" & i) Is System.DBNull.Value Then
                     GridView.SetRowCellValue(value, "D" & i, decValue)
@@ -480,6 +492,9 @@ Public Class FormParametrageAgios
                 Next
                 If Not blnSKipValue Then
                     If cell.RowHandle >= intRefRow Then
+                        If cell.RowHandle > intRefRow Then
+                            intRefCol = -1
+                        End If
                         intRefRow = cell.RowHandle
                         If CType(cell.Column.FieldName.Substring(1), Double) > intRefCol Then
                             intRefCol = CType(cell.Column.FieldName.Substring(1), Integer)
@@ -494,12 +509,12 @@ Public Class FormParametrageAgios
         ' Converts the grid handle to the dtDates index that the propagation loops walk.
         intDTRefRow = GridView.GetDataSourceRowIndex(intRefRow)
 
-        ' No single cell set a reference, so day 1 of the reference row stands in as the
-        ' reference.
+        ' No single cell set a reference, so the old day 1 value of the reference row stands in as
+        ' the reference, and only the later months are checked.
         If intRefCol = -1 Then
-            intRefCol = 1
+            intRefCol = 31
             intRefRow = intRefRow + 1
-            decRefValue = TransformeCDec(dtDates.Rows(intDTRefRow)("D" & intRefCol), 0D)
+            decRefValue = decGroupRefValue
         End If
         ' Propagation check. The new value is carried forward only if every later day, up to the
         ' end of the table, still holds the reference cell's old value. Days set to DBNull (past
@@ -790,7 +805,8 @@ Public Class FormParametrageAgios
 
         Dim oldestNotSelectedDate As Date = Nothing
         Dim newestNotSelectedDate As Date = Date.MaxValue
-        ' The dates pass when each one has another selected date one day before or after it.
+        ' The dates pass when each one has another selected date one day before or after it and
+        ' no day between the first and the last is missing.
         ' blnExceptEqual keeps a date from counting as its own neighbour.
         If tmpDateArray.Length > 1 Then
             For Each tmpDate As Date In tmpDateArray
@@ -813,6 +829,17 @@ Public Class FormParametrageAgios
                     End If
                 End If
             Next
+            If blnAllSameDate Then
+                Dim dayInRange As Date = newestNotSelectedDate
+                While blnAllSameDate AndAlso Date.Compare(dayInRange, oldestNotSelectedDate) < 0
+                    dayInRange = dayInRange.AddDays(1)
+                    If Array.IndexOf(tmpDateArray, dayInRange) < 0 Then
+                        blnAllSameDate = False
+                        resultAgio.dateEnd = Date.MaxValue
+                        resultAgio.dateStart = Nothing
+                    End If
+                End While
+            End If
             If blnAllSameDate Then
                 resultAgio.dateStart = newestNotSelectedDate
                 resultAgio.dateEnd = oldestNotSelectedDate
