@@ -120,7 +120,10 @@ Public Class FormParametrageCashPooling
         End If
     End Sub
     Private Sub TextEditAvant_TextChanged(sender As Object, e As EventArgs) Handles TextEditAvant.TextChanged
-        Dim Dates As DateTime = DateTime.Parse(TextEditAvant.Text)
+        Dim Dates As DateTime
+        If Not DateTime.TryParse(TextEditAvant.Text, Dates) Then
+            Return
+        End If
         If Dates.Hour < 0 Then
             TextEditAvant.Text = "00:00"
         ElseIf Dates.Hour > 23 Then
@@ -158,7 +161,11 @@ Public Class FormParametrageCashPooling
             Return
         End If
         GridViewBENEF.RefreshData()
-        DataViewBenef.RowFilter = "DOS_CODE <> " & GridViewBENEF.GetFocusedDataRow()("DOS_CPT_PIVOT").ToString()
+        If GridViewGroupe.GetFocusedDataRow()("DOS_CPT_PIVOT") IsNot System.DBNull.Value Then
+            DataViewBenef.RowFilter = "DOS_CODE <> " & GridViewGroupe.GetFocusedDataRow()("DOS_CPT_PIVOT").ToString()
+        Else
+            DataViewBenef.RowFilter = ""
+        End If
 
         UpdateInfoCompteBenef()
         RemplirDetailComptePivot()
@@ -200,13 +207,13 @@ Public Class FormParametrageCashPooling
                 ' that flag as it is.
                 RequeteSQL = "UPDATE VIR_EQUI SET " & _
                                      "DOS_PIED_COMPTE = " & BaseDeDonnees.FormaterMontantSQL(DataRow("DOS_PIED_COMPTE").ToString()) & ", " & _
-                                     "DOS_PIVOT_ESCLAVE = 'E', DOS_A_EQUILIBRER = True, EQUI_INTRA_SOC = False " & _
+                                     "DOS_PIVOT_ESCLAVE = '" & If(DataRow("DOS_PIVOT_ESCLAVE").ToString() = "P", "P", "E") & "', DOS_A_EQUILIBRER = True, EQUI_INTRA_SOC = False " & _
                                      "WHERE DOS_CODE = " & DataRow("DOS_CODE").ToString()
 
             Else
                 RequeteSQL = "UPDATE VIR_EQUI SET " & _
                      "DOS_PIED_COMPTE = " & BaseDeDonnees.FormaterMontantSQL(DataRow("DOS_PIED_COMPTE").ToString()) & ", " & _
-                     "DOS_PIVOT_ESCLAVE = 'E', DOS_A_EQUILIBRER = False " & _
+                     "DOS_PIVOT_ESCLAVE = '" & If(DataRow("DOS_PIVOT_ESCLAVE").ToString() = "P", "P", "E") & "', DOS_A_EQUILIBRER = False " & _
                      "WHERE DOS_CODE = " & DataRow("DOS_CODE").ToString()
             End If
             ReDim Preserve ListRequeteSql(ListRequeteSql.Length)
@@ -266,15 +273,15 @@ Public Class FormParametrageCashPooling
             End If
         End If
 
-        GridControlBENEF.DataSource = DataTableBENEF
+        GridControlBENEF.DataSource = DataViewBenef
         ' The designer groups this view by one column, so groups are expanded to show the
         ' accounts.
         GridViewBENEF.ExpandAllGroups()
     End Sub
     Public Sub RemplirBenef()
         DataTableBENEF = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM VIR_EQUI", AccesModules.ListeModule.ModuleReleve.BDD(), True)
-        DataTableBENEF.Columns.Add("INFO")
         If DataTableBENEF IsNot Nothing Then
+            DataTableBENEF.Columns.Add("INFO")
             ' The IBAN is formatted when present. Otherwise the RIB is formatted with the country
             ' code.
             DataTableBENEF.Columns.Add("DOS_BBAN_IBAN")
@@ -285,8 +292,8 @@ Public Class FormParametrageCashPooling
                     DataRow("DOS_BBAN_IBAN") = General.GeneralFormaterIbanBban(DataRow("DOS_RIB"), 2, DataRow("DOS_CODEPAYS"))
                 End If
             Next
+            DataViewBenef = New DataView(DataTableBENEF, "", "DOS_INTITULE ASC", DataViewRowState.CurrentRows)
         End If
-        DataViewBenef = New DataView(DataTableBENEF, "", "DOS_INTITULE ASC", DataViewRowState.CurrentRows)
     End Sub
     Public Sub RemplirPivots()
         ' Only rows tied to a group and marked 'P' are kept as pivots.
@@ -428,6 +435,8 @@ Public Class FormParametrageCashPooling
         ' Pivots and accounts are reloaded so the pivot detail and INFO match the new pivot.
         RemplirPivots()
         RemplirBenef()
+        GridControlBENEF.DataSource = DataViewBenef
+        GridViewBENEF.ExpandAllGroups()
 
         GridViewBENEF.RefreshData()
         If RowNewPivot("DOS_CPT_PIVOT") IsNot System.DBNull.Value Then
