@@ -201,7 +201,7 @@ Public Class FormParametrageDateIntegration
         If Not dt Is Nothing Then
             For Each dr As DataRow In dt.Rows
                 ' Duplicate and blank bank names are skipped.
-                If Not lstBanques.Contains(dr.Item("DOS_BANQUE").ToString) AndAlso dr.Item("DOS_BANQUE").ToString.Trim.Length > 0 Then
+                If Not lstBanques.Contains(dr.Item("DOS_BANQUE").ToString.Trim) AndAlso dr.Item("DOS_BANQUE").ToString.Trim.Length > 0 Then
                     lstBanques.Add(dr.Item("DOS_BANQUE").ToString.Trim)
                 End If
             Next
@@ -335,7 +335,7 @@ Public Class FormParametrageDateIntegration
                     End If
                     strRequete &= "AND ECR_CODEOPE IS NOT NULL"
                     Dim dt As DataTable = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strRequete, TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD, True, Nothing, -1, Nothing, Nothing)
-                    If Not dt Is Nothing Then
+                    If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
                         If strFiltre.Length > 0 Then
                             strFiltre &= " AND "
                         End If
