@@ -133,6 +133,7 @@ Public Class FormParametrageGestionCoface
                 ' Création de la form.
                 Dim frmMsg As New FormMessageCoface(strMessage, "Activer l'utilisation de ""l'indice pondéré de l'encours""")
                 Dim result As DialogResult = frmMsg.ShowDialog
+                frmMsg.Dispose()
                 If result = Windows.Forms.DialogResult.Cancel Then
                     ' Unchecking raises this event again, but Checked is then False, so no second
                     ' dialog appears.
