@@ -9,6 +9,11 @@ Public Class FormParametrageIntegrationEcrituresComptables
     Private _strLastErreur As String = String.Empty
 
     ''' <summary>
+    ''' True when the association file exists but could not be read, so it is not overwritten.
+    ''' </summary>
+    Private _blnFichierAssociationsIllisible As Boolean = False
+
+    ''' <summary>
     ''' True while the Load handler fills controls and grids. It suppresses result recomputation and
     ''' automatic blank rows.
     ''' </summary>
@@ -221,10 +226,11 @@ Public Class FormParametrageIntegrationEcrituresComptables
 
         Catch ex As Exception
             '----- Problème lors de la désérialisation, on prépare un fichier avec elements vides
+            _blnFichierAssociationsIllisible = IO.File.Exists(IO.Path.Combine(TurboDLL.BaseDeDonnees.gstrCheminDonnees, General.FICHIER_CONFIGURATION_ECRITURES_COMPTABLES))
             Dim xDef As New Definition(TurboDLL.BaseDeDonnees.gstrCheminDonnees, gDictionaryComptes, gDictionaryOperations)
             ' Any failure above, including a missing file or a null result, replaces the global
             ' with one empty definition for the current data path. Nothing is written to disk
-            ' until SauvegardeDictionnaires runs.
+            ' until SauvegardeDictionnaires runs, and nothing at all when the file exists.
             General.gAssociationsEcrituresComptables = New Formats_Integration
             General.gAssociationsEcrituresComptables.AjouterAssociation(xDef)
         End Try
@@ -307,13 +313,14 @@ Public Class FormParametrageIntegrationEcrituresComptables
     End Sub
 
     ''' <summary>
-    ''' The grid associations are saved in FormClosing, which can only run after this handler
-    ''' returns, so the integration run below starts before they are written. Errors from the run
-    ''' are ignored, and the form still closes with OK.
+    ''' The grid associations are saved here before the integration run below, and again in
+    ''' FormClosing. Errors from the run are shown, and the form still closes with OK.
     ''' </summary>
     Private Sub QuitterForm(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
         EnregistrerParametres()
+
+        SauvegardeDictionnaires()
 
         Me.DialogResult = Windows.Forms.DialogResult.OK
 
@@ -321,7 +328,7 @@ Public Class FormParametrageIntegrationEcrituresComptables
         Try
             Recherche.RechercheTraitementRecherche(False, False, True)
         Catch ex As Exception
-
+            MessageBox.Show(TurboDLL.General.Traduire("L'intégration des écritures comptables a échoué") & " : " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -664,6 +671,9 @@ Public Class FormParametrageIntegrationEcrituresComptables
 
 
     Private Sub SauvegardeDictionnaires()
+        If _blnFichierAssociationsIllisible Then
+            Exit Sub
+        End If
         gDictionaryComptes.Clear()
         gDictionaryOperations.Clear()
         Dim dRow As DataRow
