@@ -1459,7 +1459,7 @@ Partial Class FormParametrageOPCVM
         '
         'SpinEditDATMontantMin
         '
-        Me.SpinEditDATMontantMin.EditValue = New Decimal(New Integer() {1500, 0, 0, 0})
+        Me.SpinEditDATMontantMin.EditValue = New Decimal(New Integer() {7500, 0, 0, 0})
         Me.SpinEditDATMontantMin.Location = New System.Drawing.Point(101, 54)
         Me.SpinEditDATMontantMin.Name = "SpinEditDATMontantMin"
         Me.SpinEditDATMontantMin.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
