@@ -53,13 +53,13 @@ Partial Public Class FormParametrageOPCVM
             DValeur1 = DValeur1 - DValeurAt
 
         Else
-            ' The excess is split between the two other shares in proportion to their ratio.
+            ' The excess is split between the two other shares in proportion to their values.
             ' Example: Dat set to 70 with Epargne 10 and Sicav 40 gives an excess of 20 and DPrct
-            ' 0.25; Epargne loses 5 and Sicav 15, ending at 5 and 25 for a total of 100.
-            DPrct = Math.Min(DValeur1, DValeur2) / Math.Max(DValeur1, DValeur2)
-            DValeur1 = DValeur1 - (If(DValeur1 < DValeur2, DPrct, 1 - DPrct) * DValeurAt)
-            ' This comparison uses DValeur1 after its reduction above, not its starting value.
-            DValeur2 = DValeur2 - (If(DValeur1 > DValeur2, DPrct, 1 - DPrct) * DValeurAt)
+            ' 0.2; Epargne loses 4 and Sicav 16, ending at 6 and 24 for a total of 100.
+            DPrct = DValeur1 / (DValeur1 + DValeur2)
+            DValeur1 = DValeur1 - (DPrct * DValeurAt)
+            ' DValeur2 takes the rest of the excess.
+            DValeur2 = DValeur2 - ((1 - DPrct) * DValeurAt)
 
         End If
 
