@@ -64,7 +64,10 @@ Public Class FormParametrageVirementEquilibrage
         End If
     End Sub
     Private Sub TextEditAvant_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextEditAvant.TextChanged
-        Dim timeParsed As System.DateTime = System.DateTime.Parse(TextEditAvant.Text)
+        Dim timeParsed As System.DateTime
+        If Not System.DateTime.TryParse(TextEditAvant.Text, timeParsed) Then
+            Return
+        End If
         If timeParsed.Hour < 0 Then
             TextEditAvant.Text = "00:00"
         ElseIf timeParsed.Hour > 23 Then
@@ -126,7 +129,9 @@ Public Class FormParametrageVirementEquilibrage
         GridControlComptes.DataSource = DataTableComptes
         GridViewComptes.ExpandAllGroups()
         ' An example of the label: 0 or 1 gives "0 compte" or "1 compte", and 2 gives "2 comptes".
-        lblNBBenef.Text = CStr(DataTableComptes.Rows.Count) & CStr(IIf(DataTableComptes.Rows.Count <= 1, " compte", " comptes"))
+        If DataTableComptes IsNot Nothing Then
+            lblNBBenef.Text = CStr(DataTableComptes.Rows.Count) & CStr(IIf(DataTableComptes.Rows.Count <= 1, " compte", " comptes"))
+        End If
     End Sub
     Private Sub RemplirOptions()
         Dim Parametre As New TurboDLL.General.Chaine(ListeModule.ModuleReleve.BDD, "PARAM_DIVERS", "PARAM_DIVERS", True)
