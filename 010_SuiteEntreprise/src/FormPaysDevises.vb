@@ -150,7 +150,7 @@ Public Class FormPaysDevises
 
         objTableDevises = Nothing
         objTableDevises = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strRequete, TurboDLL.BaseDeDonnees.ListeBDD.PAYSDEVISE, True, Nothing, -1, Nothing, Nothing)
-        If objTableDevises.Rows.Count <> 0 Then
+        If objTableDevises IsNot Nothing AndAlso objTableDevises.Rows.Count <> 0 Then
             Dim drNouveau As DataRow
             drNouveau = objTableDevises.NewRow
             ' The sentinel row goes at the end with ID 0. The selection handler finds it by its
