@@ -42,10 +42,11 @@ Public Class FormPersonnalisation
                 Using ms As New IO.MemoryStream(bytes, 0, bytes.Length)
                     ms.Write(bytes, 0, bytes.Length)
                     img = System.Drawing.Image.FromStream(ms, True)
+                    PictureBox1.Image = img
+                    ' Scaled to 50x50 to match the PictureBox size.
+                    PictureBox1.Image = New Bitmap(PictureBox1.Image, New Size(50, 50))
+                    img.Dispose()
                 End Using
-                PictureBox1.Image = img
-                ' Scaled to 50x50 to match the PictureBox size.
-                PictureBox1.Image = New Bitmap(PictureBox1.Image, New Size(50, 50))
                 btnSupprimerImage.Visible = True
             End If
             'Récupération du texte 
@@ -108,7 +109,9 @@ Public Class FormPersonnalisation
                 TextEdit1.Text = _strCheminImageChoisie
                 ' The file bytes are kept as Base64, the same form that is read back from LOGO.
                 _strImageBD = Convert.ToBase64String(System.IO.File.ReadAllBytes(_strCheminImageChoisie))
-                PictureBox1.Image = New Bitmap(Image.FromFile(_strCheminImageChoisie), New Size(50, 50))
+                Using imgFichier As Image = Image.FromFile(_strCheminImageChoisie)
+                    PictureBox1.Image = New Bitmap(imgFichier, New Size(50, 50))
+                End Using
                 btnSupprimerImage.Visible = True
                 _blnIsSaveRequired = True
             End If
@@ -127,13 +130,15 @@ Public Class FormPersonnalisation
             ' With nothing changed the form just closes without writing to the database.
             If _blnIsSaveRequired Then
                 Dim strMaRequete As String = "UPDATE SOCIETE SET LOGO = '" & _strImageBD & "', TEXTE = '" &
-                                      TurboDLL.General.CleanSqlArgument(MemoEdit1.Text, True) & "' WHERE SOC_CODE =" & _intSoc
-                TurboDLL.BaseDeDonnees.ExecuterRequete(strMaRequete, TurboDLL.BaseDeDonnees.ListeBDDMemoire.SE_SOC, True, Nothing, True, -1, Nothing)
+                                      TurboDLL.General.CleanSqlArgument(MemoEdit1.Text & If(txtBxAdresse.Text <> "", "|" & txtBxAdresse.Text, ""), True) & "' WHERE SOC_CODE =" & _intSoc
+                If TurboDLL.BaseDeDonnees.ExecuterRequete(strMaRequete, TurboDLL.BaseDeDonnees.ListeBDDMemoire.SE_SOC, True, Nothing, True, -1, Nothing) = -1 Then
+                    Exit Sub
+                End If
                 DevExpress.XtraEditors.XtraMessageBox.Show("Sauvegarde effectuée correctement.", "Mandat personnalisé", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 _blnIsSaveRequired = False
             End If
             ' The flag is already False here, so the Closing handler does not prompt again; if the
-            ' update throws, the form stays open.
+            ' update fails, the form stays open.
             Me.Close()
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -174,7 +179,7 @@ Public Class FormPersonnalisation
                 If intReponse = DialogResult.Yes Then
                     'Sauvegarde de toutes les modifications
                     btnEnregistrer_Click(sender, e)
-                    _blnIsSaveRequired = False
+                    e.Cancel = _blnIsSaveRequired
                 ElseIf intReponse = DialogResult.No Then
                     _blnIsSaveRequired = False
                 ElseIf intReponse = DialogResult.Cancel Then
