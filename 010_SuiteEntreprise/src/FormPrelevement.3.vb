@@ -62,7 +62,6 @@ Partial Public Class FormPrelevement
                 End If
             End If
 
-            txtMontant.setMontantFormate(drwRow.Item("DEST_MONTANT"), txtMontant.longueurPartieEntiereDuMontant, txtMontant.NbDecimales)
         End If
         ' Set only after DOD_CODE was read; the early exit leaves it unchanged.
         blnMajRIB = True
@@ -627,7 +626,7 @@ Partial Public Class FormPrelevement
                             table2 = Nothing
                             table2 = BaseDeDonnees.RecupererDonneesBase(chrRequete2, ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
 
-                            If table2 Is Nothing = False And table2.Rows.Count = 0 = False Then
+                            If table2 Is Nothing = False AndAlso table2.Rows.Count = 0 = False Then
                                 chrSociete = table2.Rows(0).Item("SOC_NOM")
                             End If
                         End If
