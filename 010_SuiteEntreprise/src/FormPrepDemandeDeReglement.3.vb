@@ -75,7 +75,7 @@ Partial Public Class FormPrepDemandeDeReglement
                 Else
                     strUpdateDemandeRegl(i) = strUpdateDemandeRegl(i) & "NULL, "
                 End If
-                If Not IsDBNull(objTable.Rows(i)("DRE_EXECUTION")) Then strUpdateDemandeRegl(i) = strUpdateDemandeRegl(i) & FormaterDate(objTable.Rows(i)("DRE_EXECUTION"), False) & ", "
+                If Not IsDBNull(objTable.Rows(i)("DRE_EXECUTION")) Then strUpdateDemandeRegl(i) = strUpdateDemandeRegl(i) & FormaterDate(objTable.Rows(i)("DRE_EXECUTION"), False) & ", " Else strUpdateDemandeRegl(i) = strUpdateDemandeRegl(i) & "NULL, "
                 strUpdateDemandeRegl(i) = strUpdateDemandeRegl(i) & "'" & Replace(strCodeOpe, "'", "''") & "', "
                 strUpdateDemandeRegl(i) = strUpdateDemandeRegl(i) & "'" & Replace(TransformeCStr(objTable.Rows(i)("MSGID"), False, True), "'", "''") & "', "
                 strUpdateDemandeRegl(i) = strUpdateDemandeRegl(i) & "'" & Replace(TransformeCStr(objTable.Rows(i)("MSVID"), False, True), "'", "''") & "' "
