@@ -95,7 +95,10 @@ Partial Public Class FormPrepDemandeDeReglement
 
             Next x
 
-            BaseDeDonnees.ExecuterTransaction(lstReq.ToArray, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD)
+            If BaseDeDonnees.ExecuterTransaction(lstReq.ToArray, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD) = -1 Then
+                Alerte1.AlerteAfficherMessage(88024, "", "", "")
+                Exit Sub
+            End If
             ' The stored counter is the next unused value, one past the last number given out, and
             ' it is written only after the numbering transaction has run.
             SMRSetIncrementRefID(intnewIDSEPA)
