@@ -105,7 +105,7 @@ Platcodepays:
             Return 89692
         End If
 
-        If chkDecouperSEPA.Checked AndAlso lueCategoryPurpose.SelectedText = "SALA" Then
+        If chkDecouperSEPA.Checked AndAlso lueCategoryPurpose.Text = "SALA" Then
             Return 89789
         End If
 
@@ -284,7 +284,7 @@ Platcodepays:
             strRequete = strRequete & ", '" & Replace(cbosCodeUltimateDebtorBenef.Text, "'", "''") & "', " & _
                                        "'" & TurboDLL.General.TransformeCStr(txtUltimateDebtorAdresse1.strDoubleApostrophe, False, True) & "', " & _
                                        "'" & TurboDLL.General.TransformeCStr(txtUltimateDebtorAdresse2.strDoubleApostrophe, False, True) & "', " & _
-                                       "'" & cboUltimateDebtorCodePays.SelectedValue.ToString & "', " & _
+                                       "'" & Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) & "', " & _
                                        "'" & TurboDLL.General.TransformeCStr(txtUltimateDebtorIdentification.strDoubleApostrophe, False, True) & "', " & _
                                        "" & gintSocieteSelectionne & ""
         End If 'ULTIMATE DEBTOR/Modif 15042013
@@ -303,9 +303,9 @@ Platcodepays:
         If BaseDeDonnees.ExecuterRequete(strRequete, ModuleSEPACreditTransfert.BDD(), True, Nothing, True, -1, Nothing) > 0 Then
             Dim strRequeteTemp As String
 
-            strRequeteTemp = "SELECT RECT_NUM from REMISE_CT ORDER BY RECT_NUM DESC;"
+            strRequeteTemp = "SELECT RECT_NUM from REMISE_CT WHERE DOS_CODE = @P1 AND RECT_REF_ID = @P2 ORDER BY RECT_NUM DESC;"
             objTableTemp = Nothing
-            objTableTemp = BaseDeDonnees.RecupererDonneesBase(strRequeteTemp, ModuleSEPACreditTransfert.BDD(), True, Nothing, -1, Nothing, Nothing)
+            objTableTemp = BaseDeDonnees.RecupererDonneesBase(strRequeteTemp, ModuleSEPACreditTransfert.BDD(), True, Nothing, -1, Nothing, New List(Of System.Data.SqlClient.SqlParameter) From {New System.Data.SqlClient.SqlParameter("@P1", CInt(cboCompte.SelectedValue)), New System.Data.SqlClient.SqlParameter("@P2", strRefRemise)})
 
             If objTableTemp Is Nothing Then
                 Return 0
