@@ -153,8 +153,8 @@ Partial Public Class FormPrepRemiseCreditTransfert
         strNom = My.Application.Info.DirectoryPath & "\bpeuro.ini"
         cin = New GestionDesFichiersIni.GestionFichierIni(strNom)
 
-        ' This always overrides the preference applied at load. "Unitaire" gives 2, "Globale"
-        ' gives 1, and anything else, including a missing key, gives 0.
+        ' A value found here overrides the preference applied at load. "Unitaire" gives 2, "Globale"
+        ' gives 1, and any other value gives 0; a missing key or "NonSpecifiee" keeps the preference.
         a = cin.LireINI("SCT", "Comptabilisation", "NonSpecifiee")
 
         Select Case a
@@ -162,7 +162,7 @@ Partial Public Class FormPrepRemiseCreditTransfert
                 cbeChoixCptGlobale.SelectedIndex = 2
             Case "Globale"
                 cbeChoixCptGlobale.SelectedIndex = 1
-            Case Else
+            Case Is <> "NonSpecifiee"
                 cbeChoixCptGlobale.SelectedIndex = 0
         End Select
 
@@ -234,7 +234,7 @@ Partial Public Class FormPrepRemiseCreditTransfert
                 End If
             Else
                 chkVirInstantane.Enabled = False
-                chkVirInstantane.ToolTip = TurboDLL.General.Traduire("Au moins un virement n'est pas éligible au virement instantané car son montant est trop élevé (" & TurboDLL.General.FormaterMontant(TurboDLL.General.LIMITE_MONTANT_IP, 2) & ").")
+                chkVirInstantane.ToolTip = TurboDLL.General.Traduire("Au moins un virement n'est pas éligible au virement instantané car son montant est trop élevé (") & TurboDLL.General.FormaterMontant(TurboDLL.General.LIMITE_MONTANT_IP, 2) & ")."
             End If
         Else
             If AccesModules.AccesModule.NumeroSerie.VirementInstantane = False Then
