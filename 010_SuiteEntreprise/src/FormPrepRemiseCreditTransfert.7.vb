@@ -269,8 +269,8 @@ Partial Public Class FormPrepRemiseCreditTransfert
                     'Inscription dans remise - Recup du numéro
                     z = EnregistrerRemise(dtExec(i), False)
                     If z > 0 Then
-                        ' The whole saved table is passed, not only the rows of dtExec(i).
-                        If HistorierVir(objTableVirSauvFichierVirement, z, "76") <> True Then
+                        ' Only the saved rows of dtExec(i) are passed.
+                        If HistorierVir(New DataView(objTableVirSauvFichierVirement, "CT_EXECUTION = " & TurboDLL.General.FormaterDate(dtExec(i), False), "", DataViewRowState.CurrentRows).ToTable(), z, "76") <> True Then
                             Alerte1.AlerteAfficherMessage(8802, "", "", "")
                             Return True
                         Else
@@ -278,9 +278,8 @@ Partial Public Class FormPrepRemiseCreditTransfert
                             objTableVir.BeginInit()
                             'Modification de la table principale
                             For Each drowVir As DataRow In objTableVir.Rows
-                                ' DirectCast assumes every row has a date by now. A DBNull here
-                                ' throws.
-                                If DirectCast(drowVir("VIR_EXECUTION"), Date) = dtExec(i) Then
+                                ' Rows without a date are skipped before the DirectCast.
+                                If Not IsDBNull(drowVir("VIR_EXECUTION")) AndAlso DirectCast(drowVir("VIR_EXECUTION"), Date) = dtExec(i) Then
                                     drowVir("REV_NUM") = z
                                     drowVir("REV_REFERENCE") = txtRefRemise.Text
                                     drowVir("TYPE_LIBELLE") = "V.S.O.T. (Vir. Trésorerie)"
@@ -295,7 +294,7 @@ Partial Public Class FormPrepRemiseCreditTransfert
                         Return True
                     End If
                 Else
-                    If bErreurRejetRemise Then
+                    If bErreurRejetRemise = False Then
                         Alerte1.AlerteAfficherMessage(88021, "", "", "")
                     End If
                     Me.Tag = Nothing
