@@ -261,7 +261,7 @@ Partial Public Class FormPrepRemiseDebitDirect
         End If
 
         strIbanComplet = txtIban1.Text & txtIban2.Text & txtIban3.Text & txtIban4.Text & _
-             txtIban5.Text & txtIban6.Text & txtIban7.Text & txtIban8.Text
+             txtIban5.Text & txtIban6.Text & txtIban7.Text & txtIban8.Text & txtIban9.Text & txtIban10.Text
 
         'Enregistrement de la remise :
         strRequete = "INSERT INTO REMISE_DD ( DOS_CODE, REDD_CREATION, "
@@ -301,7 +301,7 @@ Partial Public Class FormPrepRemiseDebitDirect
                 ", '" & cbosCodeUltimateCreditorDEST.Text.Replace("'", "''") & _
                 "', '" & TurboDLL.General.TransformeCStr(txtUltimateCreditorAdresse1.strDoubleApostrophe, False, True) & _
                 "', '" & TurboDLL.General.TransformeCStr(txtUltimateCreditorAdresse2.strDoubleApostrophe, False, True) & _
-                "', '" & cboUltimateCreditorCodePays.SelectedValue.ToString.Replace("'", "''") & _
+                "', '" & Convert.ToString(cboUltimateCreditorCodePays.SelectedValue).Replace("'", "''") & _
                 "', '" & TurboDLL.General.TransformeCStr(txtUltimateCreditorIdentification.strDoubleApostrophe, False, True) & _
                 "', " & gintSocieteSelectionne
             End If
