@@ -391,11 +391,11 @@ Partial Public Class FormPrepRemiseDebitDirect
                                 Me.cboUltimateCreditorCodePays.ResetText()
                                 Me.txtUltimateCreditorIdentification.Text = ""
                                 strUltimateRs = ""
+                                Me.btnSupprimerUltimateCreditorDEST.Enabled = False
                             End If
 
                             'Sauvegarder les données '
                             SauvegarderDonnees(blnUltDeb:=True)
-                            Me.btnSupprimerUltimateCreditorDEST.Enabled = False
                         End If
                     End If
                 End If
@@ -462,7 +462,7 @@ Partial Public Class FormPrepRemiseDebitDirect
                 Me.lblUltimateCreditorIdentification.Text = "Identifiant"
 
 
-                If Not IsEmpty(Me.cbosCodeUltimateCreditorDEST.Text = "", True) Then
+                If Not IsEmpty(Me.cbosCodeUltimateCreditorDEST.Text, True) Then
                     If Me.cbosCodeUltimateCreditorDEST.Text <> "- Sélectionnez un créancier initial -" Then
 
                         If Not IsEmpty(Me.txtUltimateCreditorAdresse1.Text, True) OrElse Not IsEmpty(Me.txtUltimateCreditorAdresse2.Text, True) OrElse Not IsEmpty(Me.cboUltimateCreditorCodePays.SelectedValue, True) Then
