@@ -40,7 +40,7 @@ Partial Public Class FormPrepRemiseDebitDirect
 
         ' Runs only when ultimate creditors are enabled, the panel is visible and a real creditor
         ' is chosen rather than the placeholder entry.
-        If gintUltimate = 1 And gbxUltimateCreditor.Visible = True AndAlso Not IsEmpty(cbosCodeUltimateCreditorDEST.Text = "", True) AndAlso cbosCodeUltimateCreditorDEST.Text <> "- Sélectionnez un créancier initial -" Then
+        If gintUltimate = 1 And gbxUltimateCreditor.Visible = True AndAlso Not IsEmpty(cbosCodeUltimateCreditorDEST.Text, True) AndAlso cbosCodeUltimateCreditorDEST.Text <> "- Sélectionnez un créancier initial -" Then
 
             strRequete = " UPDATE ULTIMATE_CREDITOR"
             strRequete += " SET "
@@ -72,7 +72,7 @@ Partial Public Class FormPrepRemiseDebitDirect
         Dim strRequete As String
         Dim intNbLigneAffe As Integer
 
-        If gintUltimate = 1 And gbxUltimateCreditor.Visible = True AndAlso Not IsEmpty(cbosCodeUltimateCreditorDEST.Text = "", True) AndAlso cbosCodeUltimateCreditorDEST.Text <> "- Sélectionnez un créancier initial -" Then
+        If gintUltimate = 1 And gbxUltimateCreditor.Visible = True AndAlso Not IsEmpty(cbosCodeUltimateCreditorDEST.Text, True) AndAlso cbosCodeUltimateCreditorDEST.Text <> "- Sélectionnez un créancier initial -" Then
 
             strRequete = " INSERT INTO ULTIMATE_CREDITOR ( "
             strRequete += " ULTCDT_RS"
@@ -135,7 +135,7 @@ Partial Public Class FormPrepRemiseDebitDirect
             lblUltimateCreditorPays.Text = "Pays"
             lblUltimateCreditorIdentification.Text = "Identifiant"
 
-            If Not IsEmpty(cbosCodeUltimateCreditorDEST.Text = "", True) AndAlso cbosCodeUltimateCreditorDEST.Text <> "- Sélectionnez un créancier initial -" Then
+            If Not IsEmpty(cbosCodeUltimateCreditorDEST.Text, True) AndAlso cbosCodeUltimateCreditorDEST.Text <> "- Sélectionnez un créancier initial -" Then
                 If Not IsEmpty(txtUltimateCreditorAdresse1.Text, True) OrElse Not IsEmpty(txtUltimateCreditorAdresse2.Text, True) OrElse Not IsEmpty(cboUltimateCreditorCodePays.SelectedValue, True) Then
                     lblUltimateCreditorRaisonSociale.Text = "Raison Sociale *"
                     lblUltimateCreditorPays.Text = "Pays *"
