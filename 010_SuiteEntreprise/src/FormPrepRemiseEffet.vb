@@ -657,7 +657,7 @@ Public Class FormPrepRemiseEffet
                 ' bytes shows "3.4 Mo".
                 If bytFichier.Length < 1000 Then
                     lblTaille_Value.Text = CStr(bytFichier.Length) & " bytes"
-                ElseIf bytFichier.Length > 1000 AndAlso bytFichier.Length < 1000000 Then
+                ElseIf bytFichier.Length >= 1000 AndAlso bytFichier.Length < 1000000 Then
                     lblTaille_Value.Text = CStr(Math.Round(bytFichier.Length / 1000, 2)) & " Ko"
                 Else
                     lblTaille_Value.Text = CStr(Math.Round(bytFichier.Length / 1000000.0, 2)) & " Mo"
