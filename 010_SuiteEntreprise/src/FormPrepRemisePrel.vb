@@ -215,25 +215,37 @@ Partial Class FormPrepRemisePrel
         'Récupérer les champs RIB, IBAN et classification du compte
         If Not drwCompte("DOS_CB") Is DBNull.Value Then
             txtnumRib1.Text = drwCompte("DOS_CB")
+        Else
+            txtnumRib1.Text = ""
         End If
 
         If Not drwCompte("DOS_CG") Is DBNull.Value Then
             txtnumRib2.Text = drwCompte("DOS_CG")
+        Else
+            txtnumRib2.Text = ""
         End If
 
         If Not drwCompte("DOS_COMPTE") Is DBNull.Value Then
             txtRib3.Text = drwCompte("DOS_COMPTE")
+        Else
+            txtRib3.Text = ""
         End If
         If Not drwCompte("DOS_CLERIB") Is DBNull.Value Then
             txtnumRib4.Text = drwCompte("DOS_CLERIB")
+        Else
+            txtnumRib4.Text = ""
         End If
 
         If Not drwCompte("DOS_EMETTEUR") Is DBNull.Value Then
             txtEmetteur.Text = drwCompte("DOS_EMETTEUR")
+        Else
+            txtEmetteur.Text = ""
         End If
 
         If Not drwCompte("DOS_NOMFIC") Is DBNull.Value Then
             strNomFic = drwCompte("DOS_NOMFIC")
+        Else
+            strNomFic = ""
         End If
 
     End Sub
@@ -269,9 +281,9 @@ Partial Class FormPrepRemisePrel
 
         If ExecuterRequete(strSQL, ModulePrelevement.BDD) > 0 Then
             'Récupérer le numéro de la remise créée
-            strSQLSelect = "SELECT REP_NUM from REMISE_PRELEVEMENT ORDER BY REP_NUM DESC;"
+            strSQLSelect = "SELECT REP_NUM from REMISE_PRELEVEMENT WHERE TYP_CODE = @P1 AND DOS_CODE = @P2 AND REP_REFERENCE = @P3 ORDER BY REP_NUM DESC;"
             objTableTemp = Nothing
-            objTableTemp = RecupererDonneesBase(strSQLSelect, ModulePrelevement.BDD)
+            objTableTemp = RecupererDonneesBase(strSQLSelect, ModulePrelevement.BDD, False, Nothing, -1, Nothing, New List(Of System.Data.SqlClient.SqlParameter) From {New System.Data.SqlClient.SqlParameter("@P1", strTypePrelevementCode), New System.Data.SqlClient.SqlParameter("@P2", CInt(Me.cboCompte.SelectedValue)), New System.Data.SqlClient.SqlParameter("@P3", txtRefRemise.Text)})
             If objTableTemp Is Nothing Then Return 0
             If objTableTemp.Rows.Count = 0 Then Return 0
 
@@ -812,7 +824,7 @@ Partial Class FormPrepRemisePrel
             If gstrNoeudSelectionne = ModulePrelevement.PREL_PRELEVEMENT_EN_ATTENTE Then
                 MiseEnFormeFormPrincipale(False, False)
                 RechercheMAJPanelRecherche(False, Nothing, False, True)
-            ElseIf gstrModuleSelectionne <> ModulePrelevement.PREL_PRELEVEMENTS_GROUPES Then
+            ElseIf gstrNoeudSelectionne <> ModulePrelevement.PREL_PRELEVEMENTS_GROUPES Then
                 If gblnFaireGenerationAutoAuDemarrage Then
                     DataGrid1.DatagridRemplirRafraichirDatagrid(PrelevementRecupererRequeteSQLGenerationAutomatiqueAuDemarage)
                 Else
