@@ -650,7 +650,7 @@ Public Class FormPrepRemiseVirement
                 ' Each distinct date becomes its own remittance file, its own REMISE_VIREMENT row
                 ' and its own VIREMENT updates. If a later date fails, the batches already
                 ' recorded for earlier dates stay in place.
-                For i = 0 To dtExecutions.Length - 1
+                For i = 0 To If(dtExecutions Is Nothing, -1, dtExecutions.Length - 1)
                     strCritere = "VIR_EXECUTION = " & FormaterDate(dtExecutions(i), False)
                     drChunk = objTableVir.Select(strCritere, "VIR_EXECUTION")
                     ' Clone copies only the schema of objTableVir, so the intermediate table holds
@@ -709,7 +709,7 @@ Public Class FormPrepRemiseVirement
                             Exit Sub
                         End If
                     Else
-                        If blnFoundInterv Then AlerteAfficherMessage(88021, "", "", "")
+                        If Not blnFoundInterv Then AlerteAfficherMessage(88021, "", "", "")
                         Me.Tag = Nothing
                         e.Cancel = False
                         Exit Sub
