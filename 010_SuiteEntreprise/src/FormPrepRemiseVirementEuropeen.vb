@@ -142,7 +142,7 @@ Public Class FormPrepRemiseVirementEuropeen
         ' 'VIREUR' hides accounts with no issuer number for that application.
         strSQL = "SELECT SOCIETE.SOC_NOM, SOCIETE.SOC_SIRET, DOMICILIATION_SOCIETE.DOS_CODE, DOMICILIATION_SOCIETE.DOS_AGENCE, DOMICILIATION_SOCIETE.DOS_AGENCE & ' - ' & DOMICILIATION_SOCIETE.DOS_INTITULE  AS INTITULE, SOCIETE.SOC_AD1, IIF(SOCIETE.SOC_AD2 IS NULL, '', SOCIETE.SOC_AD2) AS SOC_AD2, SOCIETE.SOC_CP & ' ' & SOCIETE.SOC_VILLE AS SOC_AD3, DOMICILIATION_SOCIETE.DOS_BIC, DOMICILIATION_SOCIETE.DOS_IBAN, DOMICILIATION_SOCIETE.DOS_BANQUE, DOMICILIATION_SOCIETE.DOS_SIEGE, " & _
                 "DOMICILIATION_SOCIETE.DOS_STRUCT_REMISE, DOMICILIATION_SOCIETE.DOS_NOMFIC, NO_EMETTEUR.DOS_EMETTEUR " & _
-                "from SOCIETE, DOMICILIATION_SOCIETE, NO_EMETTEUR WHERE SOCIETE.SOC_CODE = " & CStr(gintSocieteSelectionne) & _
+                "from SOCIETE, DOMICILIATION_SOCIETE, NO_EMETTEUR WHERE SOCIETE.SOC_CODE = " & CStr(If(intCodeSociete <> 0, intCodeSociete, gintSocieteSelectionne)) & _
                 strFiltreSoc & " AND DOMICILIATION_SOCIETE.SOC_CODE = SOCIETE.SOC_CODE  " & _
                 "AND NO_EMETTEUR.DOS_CODE = DOMICILIATION_SOCIETE.DOS_CODE  AND NO_EMETTEUR.APPL_CODE = 'VIREUR' ORDER BY DOS_AGENCE ASC, DOS_INTITULE ASC ;"
 
@@ -197,8 +197,8 @@ Public Class FormPrepRemiseVirementEuropeen
             Exit Sub
         End Try
 
-        ' Null columns are skipped, not cleared, so values from a previously selected account stay
-        ' in place.
+        ' Null issuer and file name columns are skipped, not cleared, so those values from a
+        ' previously selected account stay in place. Null BIC and IBAN columns are cleared.
         If objRow("DOS_EMETTEUR") IsNot Convert.DBNull Then
             txtEmetteur.Text = CStr(objRow("DOS_EMETTEUR"))
         End If
@@ -209,10 +209,14 @@ Public Class FormPrepRemiseVirementEuropeen
 
         If objRow("DOS_BIC") IsNot Convert.DBNull Then
             strCodeBic = CStr(objRow("DOS_BIC"))
+        Else
+            strCodeBic = ""
         End If
 
         If objRow("DOS_BIC") IsNot Convert.DBNull Then
             txtCodeBic.Text = CStr(objRow("DOS_BIC"))
+        Else
+            txtCodeBic.Text = ""
         End If
 
         ' Version : Différence vs /Tréso/Données/Prép_Remises_Virements/FormPrepRemiseVirement.vb
@@ -240,9 +244,12 @@ Public Class FormPrepRemiseVirementEuropeen
         ' Fin Version : Différence vs /Tréso/Données/Prép_Remises_Virements/FormPrepRemiseVirement.vb
         ' pour IBAN
         If objRow("DOS_IBAN") IsNot Convert.DBNull Then
-            ' A null IBAN leaves the previous boxes and strIban unchanged.
+            ' A null IBAN clears the boxes and strIban.
             RemplirChampsIban(CStr(objRow("DOS_IBAN")))
             strIban = CStr(objRow("DOS_IBAN"))
+        Else
+            RemplirChampsIban("")
+            strIban = ""
         End If
 
     End Sub
@@ -348,12 +355,12 @@ Public Class FormPrepRemiseVirementEuropeen
 
         If ExecuterRequete(strSQL, ModuleVIREUR.BDD, True, Nothing, True, -1, Nothing) > 0 Then
 
-            ' Takes the highest REV_NUM in the table as the number of the batch just inserted.
+            ' Takes the highest REV_NUM for this account and reference as the number of the batch just inserted.
             ' Returns 0 when nothing can be read and -1 when the insert reports no row. Callers
             ' treat anything not above 0 as failure.
-            strSQL = "SELECT REV_NUM from REMISE_VIREMENT ORDER BY REV_NUM DESC;"
+            strSQL = "SELECT REV_NUM from REMISE_VIREMENT WHERE DOS_CODE = @DOS_CODE AND REV_REFERENCE = @REV_REFERENCE ORDER BY REV_NUM DESC;"
             objTableTemp = Nothing
-            objTableTemp = RecupererDonneesBase(strSQL, ModuleVIREUR.BDD, True, Nothing, -1, Nothing, Nothing)
+            objTableTemp = RecupererDonneesBase(strSQL, ModuleVIREUR.BDD, True, Nothing, -1, Nothing, New List(Of SqlParameter) From {New SqlParameter("@DOS_CODE", CInt(cboCompte.SelectedValue)), New SqlParameter("@REV_REFERENCE", txtRefRemise.Text)})
 
             If objTableTemp Is Nothing OrElse objTableTemp.Rows.Count = 0 Then
                 Return 0
@@ -543,11 +550,13 @@ Public Class FormPrepRemiseVirementEuropeen
 
         Select Case gstrNoeudSelectionne
             Case ModuleVIREUR.VIREUR_VIREMENT_EN_ATTENTE
-                ' Only the first transfer decides whether the date can be hidden. If it has no
+                ' Every transfer decides whether the date can be hidden. If any has no
                 ' date, the picker stays visible in every mode.
-                If objTableVir.Rows(0)("VIR_EXECUTION") Is DBNull.Value Then
-                    blnMasquerDate = False
-                End If
+                For Each objRowVir As DataRow In objTableVir.Rows
+                    If objRowVir("VIR_EXECUTION") Is DBNull.Value Then
+                        blnMasquerDate = False
+                    End If
+                Next
                 txtSociete.Text = gstrSocieteSelectionne
 
             Case ModuleVIREUR.VIREUR_VIREMENTS_GROUPES
@@ -566,7 +575,7 @@ Public Class FormPrepRemiseVirementEuropeen
         Next
 
         RemplirComboCompte()
-        If (cboCompte.SelectedIndex = -1) Then
+        If (cboCompte.SelectedIndex = -1) OrElse objTableVir.Rows.Count = 0 Then
             btnValider.Enabled = False
         End If
 
@@ -583,7 +592,7 @@ Public Class FormPrepRemiseVirementEuropeen
 
         ' Must come after the Select Case, because the CheckedChanged handler reads
         ' blnMasquerDate. This also leaves radDate2 checked in grouped mode, where the radios are
-        ' hidden, so the radDate2 branches further down are taken there too.
+        ' hidden, so the radDate2 branches further down also test for grouped mode.
         radDate2.Checked = True
 
 
@@ -721,7 +730,7 @@ Public Class FormPrepRemiseVirementEuropeen
 
                 ' S'il ne reste que les virements pour lesquels on n'a pas préciser de date, on doit créer au max une remise pour
                 ' les virements à la date du jour + le nombre de date ou il y a plus de 999 virements
-                If radDate2.Checked Then
+                If radDate2.Checked AndAlso gstrNoeudSelectionne <> ModuleVIREUR.VIREUR_VIREMENTS_GROUPES Then
                     ' The last argument is True only when the undated-only option is checked. A
                     ' copy is passed, so objTableVir is not changed by the call.
                     blnResultatVir = VirementsEuropeensGestionRemise(intIdCompte, objTableVir.Copy, strDonneesSociete, "PI", txtEmetteur.Text, dateVirement, txtRefRemise.Text, True, True)
@@ -735,7 +744,7 @@ Public Class FormPrepRemiseVirementEuropeen
 
                     ' Création de la remise sur l'application tréso
 
-                    If radDate2.Checked Then
+                    If radDate2.Checked AndAlso gstrNoeudSelectionne <> ModuleVIREUR.VIREUR_VIREMENTS_GROUPES Then
                         ' In undated-only mode REV_DATE is left out of the insert, because the
                         ' batch may span several dates.
                         intNumRemise = EnregistrerRemise(dateVirement, True)
@@ -765,7 +774,7 @@ Public Class FormPrepRemiseVirementEuropeen
                             objRow("VIR_DEVISE") = "EUR"
                             objRow("VIR_TYPE") = "1"
                             objRow("VIR_NBDECIMALE") = 2
-                            If radDate2.Checked Then
+                            If radDate2.Checked AndAlso gstrNoeudSelectionne <> ModuleVIREUR.VIREUR_VIREMENTS_GROUPES Then
                                 ' REV_DATE is empty when one batch holds transfers that may have
                                 ' different dates.
                                 objRow("REV_DATE") = ""
@@ -919,8 +928,8 @@ Public Class FormPrepRemiseVirementEuropeen
         If blnActiverEventCboSelectChanged And cboCompte.SelectedIndex <> -1 Then
             RemplirChampsCompte(cboCompte.SelectedIndex)
 
-            ' Valider stays disabled until an account is selected.
-            btnValider.Enabled = True
+            ' Valider stays disabled until an account is selected, and while no transfer remains.
+            btnValider.Enabled = (objTableVir.Rows.Count > 0)
         End If
 
     End Sub
@@ -936,7 +945,7 @@ Public Class FormPrepRemiseVirementEuropeen
     '------------------------------------------------------------------------------------------------
     ' 
     Private Sub radDate2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radDate2.CheckedChanged
-        ' The picker is hidden only when undated-only mode is checked and the first transfer
+        ' The picker is hidden only when undated-only mode is checked and every transfer
         ' already had a date.
         If radDate2.Checked And blnMasquerDate Then
             dtpDateExecution.Visible = False
