@@ -71,7 +71,7 @@ Partial Public Class FormPrepRemiseVirementInternational
         If gblnSaisieIBANObligatoire = True Then
             ' The country match is a substring search in gstrListePaysEuropeens. Type "1" is the
             ' IBAN type, as set in RemplirChampsCompte.
-            If InStr(gstrListePaysEuropeens, strCompte(0)) <> 0 Then
+            If strCompte(0) <> "" AndAlso InStr(gstrListePaysEuropeens, strCompte(0)) <> 0 Then
                 If strCompte(1) <> "1" Then
                     TestValidationChamps = 88192
                     Exit Function
@@ -187,6 +187,7 @@ Partial Public Class FormPrepRemiseVirementInternational
             & "DOMICILIATION_SOCIETE.DOS_BIC, DOMICILIATION_SOCIETE.DOS_CODEPAYS, " _
             & "IIF(DOMICILIATION_SOCIETE.DOS_TYPE IS NULL, '2', DOMICILIATION_SOCIETE.DOS_TYPE) AS DOS_TYPE, " _
             & "DOMICILIATION_SOCIETE.DOS_IBAN, DOMICILIATION_SOCIETE.DOS_BANQUE, DOMICILIATION_SOCIETE.DOS_SIEGE, " _
+            & "DOMICILIATION_SOCIETE.DOS_CB, DOMICILIATION_SOCIETE.DOS_CG, DOMICILIATION_SOCIETE.DOS_COMPTE, DOMICILIATION_SOCIETE.DOS_CLERIB, " _
             & "DOMICILIATION_SOCIETE.DOS_STRUCT_REMISE, DOMICILIATION_SOCIETE.DOS_DEVISE, " _
             & "IIF(DOMICILIATION_SOCIETE.DOS_FRAIS_INTITULE IS NULL or DOMICILIATION_SOCIETE.DOS_FRAIS_INTITULE = '', false, true) as DOS_FRAIS, " _
             & "IIF(DOMICILIATION_SOCIETE.DOS_FRAIS_INTITULE IS NULL, '', DOMICILIATION_SOCIETE.DOS_FRAIS_INTITULE) AS DOS_FRAIS_INTITULE, " _
@@ -217,6 +218,7 @@ Partial Public Class FormPrepRemiseVirementInternational
             & " DOMICILIATION_SOCIETE.DOS_IBAN, " _
             & " DOMICILIATION_SOCIETE.DOS_BANQUE, " _
             & " DOMICILIATION_SOCIETE.DOS_SIEGE, " _
+            & " DOMICILIATION_SOCIETE.DOS_CB, DOMICILIATION_SOCIETE.DOS_CG, DOMICILIATION_SOCIETE.DOS_COMPTE, DOMICILIATION_SOCIETE.DOS_CLERIB, " _
             & " DOMICILIATION_SOCIETE.DOS_STRUCT_REMISE, " _
             & " DOMICILIATION_SOCIETE.DOS_DEVISE, " _
             & " IIF(DOMICILIATION_SOCIETE.DOS_FRAIS_INTITULE IS NULL or DOMICILIATION_SOCIETE.DOS_FRAIS_INTITULE = '', false, true) as DOS_FRAIS, " _
@@ -559,10 +561,10 @@ Partial Public Class FormPrepRemiseVirementInternational
 
         If ExecuterRequete(strInsert, AccesModules.ListeModule.ModuleVIRINT.BDD(), True, Nothing, True, -1, Nothing) > 0 Then
             'RECUPERATION du numéro de la remise créée
-            strSelect = "SELECT REV_NUM from REMISE_VIREMENT ORDER BY REV_NUM DESC;"
+            strSelect = "SELECT TOP 1 REV_NUM from REMISE_VIREMENT WHERE DOS_CODE = @DOS_CODE AND REV_REFERENCE = @REV_REFERENCE ORDER BY REV_NUM DESC;"
 
             objTableTemp = Nothing
-            objTableTemp = BaseDeDonnees.RecupererDonneesBase(strSelect, AccesModules.ListeModule.ModuleVIRINT.BDD(), True, Nothing, -1, Nothing, Nothing)
+            objTableTemp = BaseDeDonnees.RecupererDonneesBase(strSelect, AccesModules.ListeModule.ModuleVIRINT.BDD(), True, Nothing, -1, Nothing, New List(Of SqlParameter) From {New SqlParameter("@DOS_CODE", CInt(cboCompte.SelectedValue)), New SqlParameter("@REV_REFERENCE", txtRefRemise.Text)})
 
             If objTableTemp Is Nothing Then
                 EnregistrerRemise = 0
