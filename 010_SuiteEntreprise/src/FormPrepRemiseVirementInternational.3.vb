@@ -79,7 +79,7 @@ Partial Public Class FormPrepRemiseVirementInternational
                 "'" & CInt(objTable.Rows(i).Item("DOB_CODE")) & "', " & _
                 "'" & CInt(objTable.Rows(i).Item("ID_BENEF")) & "', " & _
                 "'" & EchapperTexteSql(objTable.Rows(i).Item("BENEF_CODE").ToString) & "', " & _
-                "'" & CStr(DirectCast(objTable.Rows(i).Item("VIR_MONTANT"), Double)) & "', " & _
+                "'" & DirectCast(objTable.Rows(i).Item("VIR_MONTANT"), Double).ToString(System.Globalization.CultureInfo.InvariantCulture) & "', " & _
                 "'" & EchapperTexteSql(objTable.Rows(i).Item("VIR_DEVISE").ToString) & "', " & _
                 "'" & CInt(objTable.Rows(i).Item("VIR_NBDECIMALE")) & "', " & _
                 "'" & EchapperTexteSql(objTable.Rows(i).Item("VIR_REF_OPE").ToString) & "', " & _
@@ -206,12 +206,15 @@ Partial Public Class FormPrepRemiseVirementInternational
             lblTotal.Text = CStr(intNb) & " virements"
         End If
 
-        ' The currency and decimal count come from the first remaining row. The default of 2
-        ' decimals stays when that row's currency is null.
-        If Not (objTableVir.Rows.Item(0).Item("VIR_DEVISE") Is System.DBNull.Value) Then
-            strDevise = CStr(objTableVir.Rows.Item(0).Item("VIR_DEVISE"))
-            intNbDecimales = CInt(objTableVir.Rows.Item(0).Item("VIR_NBDECIMALE"))
-        End If
+        ' The currency and decimal count come from the first remaining row with a currency. The
+        ' default of 2 decimals stays when no row has a currency.
+        For i = 0 To objTableVir.Rows.Count - 1
+            If Not (objTableVir.Rows.Item(i).Item("VIR_DEVISE") Is System.DBNull.Value) Then
+                strDevise = CStr(objTableVir.Rows.Item(i).Item("VIR_DEVISE"))
+                intNbDecimales = CInt(objTableVir.Rows.Item(i).Item("VIR_NBDECIMALE"))
+                Exit For
+            End If
+        Next
 
         For i = 1 To objTableVir.Rows.Count - 1
             ' Rows with a null currency are not compared, so they never make the batch
@@ -279,8 +282,8 @@ Partial Public Class FormPrepRemiseVirementInternational
         Select Case gstrNoeudSelectionne
             Case ModuleVIRINT.VIRINT_VIREMENT_EN_ATTENTE, ModuleMT101.MT101_VIREMENT_EN_ATTENTE
                 'Correction BUG 84
-                If objTableVir.Rows.Item(0).Item("VIR_EXECUTION") Is System.DBNull.Value Then
-                    ' Only the first transfer's execution date is checked.
+                If objTableVir.Select("VIR_EXECUTION IS NULL").Length > 0 Then
+                    ' Any transfer without an execution date keeps the date picker shown.
                     blnMasquerDate = False
                 End If
             Case ModuleVIRINT.VIRINT_VIREMENTS_GROUPES, ModuleMT101.MT101_VIREMENTS_GROUPES
