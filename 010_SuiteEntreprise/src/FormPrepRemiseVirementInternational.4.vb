@@ -477,7 +477,7 @@ Partial Public Class FormPrepRemiseVirementInternational
                     For intEx = 0 To objRows.Length - 1
                         objTableVirTempo.Table.Rows.Add(objRows(intEx).ItemArray)
                     Next
-                    strDateVirement = objTableVir.Rows(0).Item("VIR_EXECUTION")
+                    strDateVirement = objRows(0).Item("VIR_EXECUTION")
 
                     Dim blnPremiereRemise As Boolean = True
                     If k > 0 Then blnPremiereRemise = False
@@ -535,7 +535,6 @@ Partial Public Class FormPrepRemiseVirementInternational
                                                                                       txtEmetteur.Text,
                                                                                       intOptionRemise, "",
                                                                                       strDateVirement, txtRefRemise.Text, "", False, True, CheckEditAddPieceJointe.Checked, TextEditPathPieceJointe.Text, TextEditCommentaire.Text, blnInterruptionManuelle)
-                blnResultat = True
                 Me.Refresh()
                 If blnResultat = False Then
                     If blnInterruptionManuelle = True Then Exit Sub
@@ -590,7 +589,7 @@ Partial Public Class FormPrepRemiseVirementInternational
             General.MiseEnFormeFormPrincipale(False, False)
         End If
 
-        If gstrModuleSelectionne <> ModuleVIRINT.VIRINT_VIREMENTS_GROUPES AndAlso gstrModuleSelectionne <> ModuleMT101.MT101_VIREMENTS_GROUPES Then
+        If gstrNoeudSelectionne <> ModuleVIRINT.VIRINT_VIREMENTS_GROUPES AndAlso gstrNoeudSelectionne <> ModuleMT101.MT101_VIREMENTS_GROUPES Then
             Recherche.RechercheMAJPanelRecherche(False, Nothing, False, True)
         End If
 
