@@ -45,7 +45,7 @@ Public Class FormRapport
             _strCheminFichier = IO.Path.Combine(Application.StartupPath, "log\RapportFormate.txt")
         End If
         Using reader As New System.IO.StreamReader(_strCheminFichier)
-            Do
+            Do Until reader.EndOfStream
                 Dim strContenu As String = reader.ReadLine
                 Dim ligneCSV As String() = strContenu.Split(";")
                 ' The first line of the file is always taken as the header and builds the columns.
@@ -89,7 +89,7 @@ Public Class FormRapport
                     dt.Rows.Add(rowGCC)
                 End If
 
-            Loop Until reader.EndOfStream
+            Loop
         End Using
         GridControl1.DataSource = dt
         GridView1.BeginDataUpdate()
@@ -103,7 +103,7 @@ Public Class FormRapport
             End If
         Next GCcol
         ' Rows are grouped by the first column of the file.
-        GridView1.Columns.Item(0).Group()
+        If GridView1.Columns.Count > 0 Then GridView1.Columns.Item(0).Group()
         Try
             ' The last column uses the memo editor so multi-line text is shown; together with
             ' RowAutoHeight, rows grow to fit.
@@ -127,7 +127,7 @@ Public Class FormRapport
     Private Sub sbSauvegarder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sbSauvegarder.Click
         SaveFileDialog1.InitialDirectory = IO.Path.Combine(Application.StartupPath, "log")
         If SaveFileDialog1.ShowDialog = DialogResult.OK Then
-            Dim strCheminSource As String = IO.Path.Combine(Application.StartupPath, "log\RapportFormate.txt")
+            Dim strCheminSource As String = _strCheminFichier
             Try
                 ' The copy overwrites an existing target file.
                 File.Copy(strCheminSource, SaveFileDialog1.FileName, True)
