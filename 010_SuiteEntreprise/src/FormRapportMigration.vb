@@ -71,6 +71,7 @@ Public Class FormRapportMigration
         If strTitre IsNot Nothing Then Me.Text = strTitre
 
         Dim i As Integer = 0
+        intNbTotal = 0
 
         dt = New DataTable
         dt.Columns.Add("NOM_FICHIER")
@@ -99,7 +100,7 @@ Public Class FormRapportMigration
         'de la derniere conversion il sera le dernier 
         'mais on traite le cas ou l'utilisateur aurait supprime le fichier par defaut
         'en introduisant un autre rapport (donc fichier ) en progressif.
-        If Not IO.File.Exists(strFichierRapport) Then
+        If Not IO.File.Exists(strFichierRapport) AndAlso IO.Directory.Exists(IO.Path.Combine(Application.StartupPath, "log")) Then
             Dim strFichier As String
             For Each strFichier In IO.Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "log"), "*.log", IO.SearchOption.TopDirectoryOnly)
                 If IO.Path.GetFileName(strFichier).ToLower.StartsWith("rapportformate") Then
@@ -117,13 +118,14 @@ Public Class FormRapportMigration
         End If
 
         If IO.File.Exists(strFichierRapport) Then
+            sbSauvegarder.Enabled = True
             Using oSR As New StreamReader(strFichierRapport)
                 While Not oSR.EndOfStream
                     Try
-                        ' Only lines with at least two fields count as operations. Such a line
-                        ' must carry ten fields (indices 0 to 9), since all ten are read below.
+                        ' Only lines with at least ten fields (indices 0 to 9) count as operations,
+                        ' since all ten are read below.
                         Dim strLigne() As String = oSR.ReadLine.Split(";"c)
-                        If strLigne.Length > 1 Then
+                        If strLigne.Length > 9 Then
                             intNbTotal += 1
                             i += 1
                             ' Lines past the limit are still counted, so the total stays exact.
@@ -151,9 +153,9 @@ Public Class FormRapportMigration
                             ' A "|" in the stored message becomes a line break in the grid.
                             dr("MESSAGES") = TransformeCStr(strLigne(9), False, True).Replace("|", vbCrLf)
                             dt.Rows.Add(dr)
-                        ElseIf dt.Rows.Count > 0 AndAlso strLigne.Length = 1 Then
+                        ElseIf dt.Rows.Count > 0 Then
                             'appendline pose un retour à la ligne
-                            dt.Rows(dt.Rows.Count - 1)("MESSAGES") = TransformeCStr(dt.Rows(dt.Rows.Count - 1)("MESSAGES"), False, True) & vbCrLf & strLigne(0)
+                            dt.Rows(dt.Rows.Count - 1)("MESSAGES") = TransformeCStr(dt.Rows(dt.Rows.Count - 1)("MESSAGES"), False, True) & vbCrLf & String.Join(";", strLigne)
                         End If
                     Catch ex As OutOfMemoryException
                         ' Rows read so far stay in the table and reading stops.
@@ -235,9 +237,9 @@ Public Class FormRapportMigration
                                 oSW.WriteLine(MemoEditRapportTech.Text)
                             End Using
                         Else
-                            ' This copies the raw report, not the displayed grid. File.Copy throws
-                            ' if the target exists, and the message is shown below.
-                            IO.File.Copy(strFichierRapport, oSave.FileName)
+                            ' This copies the raw report, not the displayed grid. An existing target
+                            ' is overwritten, as confirmed in the dialog.
+                            IO.File.Copy(strFichierRapport, oSave.FileName, True)
                         End If
                         Alerte1.AlerteAfficherMessage(1149, "", "", "")
                     Catch ex As Exception
@@ -330,6 +332,7 @@ Public Class FormRapportMigration
                 Alerte1.AlerteAfficherMessage(89788, "", "", "")
             Else
                 Me.GridControlRapport.Visible = True
+                Me.MemoEditRapportTech.Visible = False
                 blnAncienRapportActive = True
                 ' Rerunning Load rebuilds the table from the chosen file. The flag set above keeps
                 ' the technical report from replacing it when the file has no rows.
