@@ -59,9 +59,8 @@ Public Class FormRecherche
     Friend Function TrouveTexte() As Boolean
         'Cherche le mot dans le rtb
         If chkEntier.Checked = True Then
-            ' Only one option applies: when both boxes are checked, whole-word wins and case is
-            ' ignored.
-            Me.IndexRecherche = Me.RichTextBox.Find(Me.txtRecherche.Text, Me.IndexRecherche, RichTextBoxFinds.WholeWord)
+            ' When both boxes are checked, whole-word and match-case apply together.
+            Me.IndexRecherche = Me.RichTextBox.Find(Me.txtRecherche.Text, Me.IndexRecherche, RichTextBoxFinds.WholeWord Or If(chkCasse.Checked, RichTextBoxFinds.MatchCase, RichTextBoxFinds.None))
         ElseIf chkCasse.Checked = True Then
             Me.IndexRecherche = Me.RichTextBox.Find(Me.txtRecherche.Text, Me.IndexRecherche, RichTextBoxFinds.MatchCase)
         Else
