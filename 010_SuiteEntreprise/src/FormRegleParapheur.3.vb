@@ -368,7 +368,7 @@ Partial Public Class FormRegleParapheur
                     DataTableCompte.Rows.Add(rowToAdd)
                 Next
                 If _intDosCode <> 0 Then
-                    lueCompte.EditValue = _intSocCode
+                    lueCompte.EditValue = _intDosCode
                 End If
             End If
             If _strSociete = Nothing Then
