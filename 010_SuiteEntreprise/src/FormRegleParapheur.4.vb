@@ -102,11 +102,8 @@ Partial Public Class FormRegleParapheur
         Dim objRow As DataRow
 
         DataTableProfilsPotentielsPanier.Clear()
-        ' From here both fields refer to the same DataTable, so changes through one show through
-        ' the other.
-        DataTableProfilsPotentielsPanier = DataTableProfilsPotentielsPanierSuperSignataire
 
-        For Each objRow In DataTableProfilsPotentielsPanier.Rows
+        For Each objRow In DataTableProfilsPotentielsPanierSuperSignataire.Rows
             AjouterRowDataTable("PROFIL_SE", CStr(TurboDLL.General.TransformeCStr(objRow.Item("PROFIL_SE"), False, True)), DataTableProfilsPotentielsPanier, Nothing, Nothing)
         Next
 
@@ -117,9 +114,8 @@ Partial Public Class FormRegleParapheur
         Dim objRow As DataRow
 
         DataTableProfilsPotentielsCollege.Clear()
-        DataTableProfilsPotentielsCollege = DataTableProfilsPotentielsPanierSuperSignataire
 
-        For Each objRow In DataTableProfilsPotentielsCollege.Rows
+        For Each objRow In DataTableProfilsPotentielsPanierSuperSignataire.Rows
             AjouterRowDataTable("PROFIL_SE", CStr(TurboDLL.General.TransformeCStr(objRow.Item("PROFIL_SE"), False, True)), DataTableProfilsPotentielsCollege, Nothing, Nothing)
         Next
 
