@@ -33,21 +33,21 @@ Partial Public Class FormRegleParapheur
                 ' On selectionne tous les profils habilités à signer
                 ' s'il y a déjà des super signataires on les écarte de la table
                 ' donc il y aura l'ensemble des profils
-                If DataTableProfilsPotentielsPanierSuperSignataire.Rows.Count = 0 Then
+                If DataTablePanierSuperSignataire.Rows.Count = 0 Then
                     strRequeteSQL = "SELECT PROFIL_SE FROM SIGN_PROFIL " & _
                                     "WHERE DROITS_S = 1 "
                 Else
-                    ' This branch only runs when the table has rows, so the NOT IN list is never
+                    ' This branch only runs when the super-signer basket has rows, so the NOT IN list is never
                     ' empty. Each profile has its quotes doubled and is followed by a comma, and
                     ' the trailing comma is cut off before the closing parenthesis.
                     strRequeteSQL = "SELECT * FROM SIGN_PROFIL WHERE DROITS_S = 1 AND PROFIL_SE NOT IN ("
-                    For Each DTRow As DataRow In DataTableProfilsPotentielsPanierSuperSignataire.Rows
+                    For Each DTRow As DataRow In DataTablePanierSuperSignataire.Rows
                         strRequeteSQL &= "'" & Replace(TransformeCStr(DTRow("PROFIL_SE"), False, True), "'", "''") & "',"
                     Next
                     strRequeteSQL = strRequeteSQL.Substring(0, strRequeteSQL.Length - 1) & ");"
                 End If
-                ' The query result replaces the table. When super-signer candidates already
-                ' existed, the new table holds only the entitled profiles that were not among
+                ' The query result replaces the table. When super-signers were already
+                ' chosen, the new table holds only the entitled profiles that were not among
                 ' them. The first query returns only PROFIL_SE, the second returns every column.
                 DataTableProfilsPotentielsPanierSuperSignataire = RecupererDonneesBase(strRequeteSQL, Nothing, False, gConnexionETEW, -1, Nothing, Nothing)
         End Select
@@ -540,7 +540,7 @@ Partial Public Class FormRegleParapheur
             Dim profil2 As String
 
             If IsDBNull(DTRow("PROFIL_SE_1")) OrElse IsDBNull(DTRow("PROFIL_SE_2")) Then
-                Return blnMoins1OK
+                Continue For
             End If
 
             profil1 = CStr(DTRow("PROFIL_SE_1"))
