@@ -16,7 +16,7 @@ Partial Public Class FormRegleParapheur
         Dim strTamponPP As String
         Dim blnRetourPP As Boolean = False
 
-        If DataTablePP.Rows.Count > 1 Then
+        If DataTablePP.Rows.Count > 0 Then
             For Each rowPP In DataTablePP.Rows
                 If IsDBNull(rowPP(strNamePP)) = False Then
                     strTamponPP = rowPP(strNamePP).ToString
@@ -44,9 +44,9 @@ Partial Public Class FormRegleParapheur
         strSelectionProfilSE = TransformeCStr(LBCPanierProfilsDispoSuperSignataire.SelectedValue, False, True)
 
         'verification qua la signature ne soit pas en double
-        If (SelectionTable(DataTableGroupeA, "PROFIL_SE = '" & strSelectionProfilSE & "'", "").Length <= 0 _
-               AndAlso SelectionTable(DataTableGroupeB, "PROFIL_SE = '" & strSelectionProfilSE & "'", "").Length <= 0 _
-               AndAlso SelectionTable(DataTablePanier, "PROFIL_SE = '" & strSelectionProfilSE & "'", "").Length <= 0) Then
+        If (SelectionTable(DataTableGroupeA, "PROFIL_SE = '" & strSelectionProfilSE.Replace("'", "''") & "'", "").Length <= 0 _
+               AndAlso SelectionTable(DataTableGroupeB, "PROFIL_SE = '" & strSelectionProfilSE.Replace("'", "''") & "'", "").Length <= 0 _
+               AndAlso SelectionTable(DataTablePanier, "PROFIL_SE = '" & strSelectionProfilSE.Replace("'", "''") & "'", "").Length <= 0) Then
 
             If IsValeurDansDatatable(DataTableP2P, "PROFIL_SE_1", strSelectionProfilSE) = True _
               OrElse IsValeurDansDatatable(DataTableP2P, "PROFIL_SE_2", strSelectionProfilSE) = True Then
