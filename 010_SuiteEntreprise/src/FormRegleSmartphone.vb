@@ -20,6 +20,7 @@ Public Class FormRegleSmartphone
         InitializeComponent()
         Me.Icon = General.IconeSuiteEntreprise
         LogoEvreRa.Image = General.LogoBandeau
+        TurboDLL.General.GeneralRechercherControlATraduire(CType(Me, Control))
         strIdService = strIDServicePP
     End Sub
 
@@ -70,9 +71,15 @@ Public Class FormRegleSmartphone
 
             'Ajout Validation par profil
             If Me.DialogResult = Windows.Forms.DialogResult.OK OrElse Me.DialogResult = Windows.Forms.DialogResult.Retry OrElse Me.DialogResult = Windows.Forms.DialogResult.Ignore Then
+                Dim strMontant As String = MontantSql()
+                If strMontant Is Nothing Then
+                    e.Cancel = True
+                    AlerteAfficherMessage(8974, "", "", "")
+                    Exit Sub
+                End If
                 If strIdService Is Nothing Then
                     'Creation de la règle
-                    strRequete = "INSERT INTO VALID_SERVICE (SOC_CODE,DOS_CODE,TYPE_OPERATION,MONTANT) VALUES (" & TurboDLL.General.TransformeCStr(If(lueSociete.ItemIndex = 0, 0, lueSociete.EditValue), False, True) & "," & TurboDLL.General.TransformeCStr(If(lueCompte.ItemIndex = 0, 0, lueCompte.EditValue), False, True) & "," & TurboDLL.General.TransformeCStr(If(lueOperation.ItemIndex = 0, "0", "'" & TurboDLL.General.TransformeCStr(lueOperation.EditValue, False, True) & "'"), False, True) & "," & If(ckeMontantDoubleSignature.Checked, If(TurboDLL.General.TransformeCStr(txtMontant.EditValue, False, True).Trim() = "", "0", TurboDLL.General.TransformeCStr(txtMontant.EditValue, False, True)), "0") & ");"
+                    strRequete = "INSERT INTO VALID_SERVICE (SOC_CODE,DOS_CODE,TYPE_OPERATION,MONTANT) VALUES (" & TurboDLL.General.TransformeCStr(If(lueSociete.ItemIndex = 0, 0, lueSociete.EditValue), False, True) & "," & TurboDLL.General.TransformeCStr(If(lueCompte.ItemIndex = 0, 0, lueCompte.EditValue), False, True) & "," & TurboDLL.General.TransformeCStr(If(lueOperation.ItemIndex = 0, "0", "'" & TurboDLL.General.TransformeCStr(lueOperation.EditValue, False, True) & "'"), False, True) & "," & strMontant & ");"
                     Dim idS As Integer = BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleTSS.BDD, False, Nothing, True, -1, Nothing)
 
                     ' A return of -1 is treated as failure. Cancelling the close keeps the user's
@@ -98,7 +105,7 @@ Public Class FormRegleSmartphone
                         Exit Sub
                     Else
                         'Modification
-                        strRequete = "UPDATE VALID_SERVICE SET SOC_CODE = " & TurboDLL.General.TransformeCStr(If(lueSociete.ItemIndex = 0, 0, lueSociete.EditValue), False, True) & ", DOS_CODE = " & TurboDLL.General.TransformeCStr(If(lueCompte.ItemIndex = 0, 0, lueCompte.EditValue), False, True) & ", TYPE_OPERATION = " & TurboDLL.General.TransformeCStr(If(lueOperation.ItemIndex = 0, "0", "'" & TurboDLL.General.TransformeCStr(lueOperation.EditValue, False, True) & "'"), False, True) & ", MONTANT = " & If(ckeMontantDoubleSignature.Checked, If(TurboDLL.General.TransformeCStr(txtMontant.EditValue, False, True).Trim() = "", "0", TurboDLL.General.TransformeCStr(txtMontant.EditValue, False, True)), "0") & " WHERE ID_SERVICE = " & strIdService
+                        strRequete = "UPDATE VALID_SERVICE SET SOC_CODE = " & TurboDLL.General.TransformeCStr(If(lueSociete.ItemIndex = 0, 0, lueSociete.EditValue), False, True) & ", DOS_CODE = " & TurboDLL.General.TransformeCStr(If(lueCompte.ItemIndex = 0, 0, lueCompte.EditValue), False, True) & ", TYPE_OPERATION = " & TurboDLL.General.TransformeCStr(If(lueOperation.ItemIndex = 0, "0", "'" & TurboDLL.General.TransformeCStr(lueOperation.EditValue, False, True) & "'"), False, True) & ", MONTANT = " & strMontant & " WHERE ID_SERVICE = " & strIdService
                     End If
 
                     Dim idS As Integer = BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleTSS.BDD, False, Nothing, True, -1, Nothing)
@@ -153,6 +160,16 @@ Public Class FormRegleSmartphone
     Private Sub ckeMontantDoubleSignature_CheckedChanged(sender As Object, e As EventArgs) Handles ckeMontantDoubleSignature.CheckedChanged
         txtMontant.Enabled = ckeMontantDoubleSignature.Checked
     End Sub
+
+    Private Function MontantSql() As String
+        Dim strMontant As String = TurboDLL.General.TransformeCStr(txtMontant.EditValue, False, True).Trim()
+        If Not ckeMontantDoubleSignature.Checked OrElse strMontant = "" Then Return "0"
+        Dim decMontant As Decimal
+        If Decimal.TryParse(strMontant, Globalization.NumberStyles.Number, Globalization.CultureInfo.CurrentCulture, decMontant) OrElse Decimal.TryParse(strMontant, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, decMontant) Then
+            Return decMontant.ToString(Globalization.CultureInfo.InvariantCulture)
+        End If
+        Return Nothing
+    End Function
 
     Private Sub AjouterAuPanier_Click(sender As Object, e As EventArgs) Handles AjouterAuPanier.Click
         Dim listItem As New List(Of String)
