@@ -72,7 +72,7 @@ Public Class FormReleveCreerCompte
         'Renplissage du combo 
         Dim strRequeteSQL As String = "SELECT SOCIETE.SOC_CODE AS SOC_CODE, SOCIETE.SOC_NOM AS SOC_NOM from SOCIETE "
         If General.gblnRestreindreSociete Then
-            strRequeteSQL += " WHERE DOMICILIATION_SOCIETE.DOS_CODE IN (" & General.gstrListeComptes & ") "
+            strRequeteSQL += " WHERE SOCIETE.SOC_CODE IN (SELECT DOMICILIATION_SOCIETE.SOC_CODE FROM DOMICILIATION_SOCIETE WHERE DOMICILIATION_SOCIETE.DOS_CODE IN (" & General.gstrListeComptes & ")) "
         End If
         strRequeteSQL += " ORDER BY SOC_NOM;"
         objTableTemp = Nothing
@@ -139,6 +139,8 @@ Public Class FormReleveCreerCompte
             Dim inAlerte As Integer = TestValidationChamps()
             If inAlerte > 0 Then
                 Alerte1.AlerteAfficherMessage(inAlerte, "", "", "")
+                e.Cancel = True
+            ElseIf inAlerte < 0 Then
                 e.Cancel = True
             Else
                 ' The bank is read from txtBanque, so the combo's text is copied into it whenever
