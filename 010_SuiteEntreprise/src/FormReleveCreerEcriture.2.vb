@@ -217,7 +217,7 @@ Partial Public Class FormReleveCreerEcriture
                     Else
                         Dim strCodeOpe As String = row("ECR_CODEOPE").ToString.Trim
                         If strCodeOpe.Length > 0 Then _
-                        strCodeOpe = strCodeOpe.Substring(1, 2)
+                        strCodeOpe = strCodeOpe.Substring(1).Split("'"c)(0)
                         row("ECR_LIBOPE") = IIf(strCodeOpe.Length > 0, TurboDLL.General.ComblerString(strCodeOpe, True, "0", 2) + " - ", "").ToString() + row("ECR_LIBOPE").ToString()
                     End If
                 Next row
