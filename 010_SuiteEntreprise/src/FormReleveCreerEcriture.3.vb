@@ -158,7 +158,7 @@ Partial Public Class FormReleveCreerEcriture
             If dataRows Is Nothing OrElse dataRows.Length = 0 Then
                 ' If nothing matches the code, the search falls back to a type with no code but
                 ' the same debit/credit direction.
-                strWhereSQL = "ECR_CODEOPE IS NULL AND DEBIT = " & IIf(CDbl(objTableEcriture.Rows(0)("ECR_MONTANT_TRANSMIS").ToString) < 0, 1, 0).ToString & "AND CREDIT = " & IIf(CDbl(objTableEcriture.Rows(0)("ECR_MONTANT_TRANSMIS").ToString) > 0, 1, 0).ToString
+                strWhereSQL = "ECR_CODEOPE IS NULL AND DEBIT = " & IIf(CDbl(objTableEcriture.Rows(0)("ECR_MONTANT_TRANSMIS").ToString) < 0, 1, 0).ToString & " AND CREDIT = " & IIf(CDbl(objTableEcriture.Rows(0)("ECR_MONTANT_TRANSMIS").ToString) > 0, 1, 0).ToString
                 dataRows = Nothing
                 dataRows = objTableTypesOperations.Select(strWhereSQL, strFiltreeColonne)
             End If
@@ -275,7 +275,7 @@ Partial Public Class FormReleveCreerEcriture
 
             dataRows = objTableTypesOperations.Select(strWhereSQL, strFiltreeColonne)
             If dataRows Is Nothing OrElse dataRows.Length = 0 Then
-                strWhereSQL = "ECR_CODEOPE IS NULL AND DEBIT = " & IIf(CDbl(objDonneesIntegration("MONTANT_OPERATION").ToString) < 0, 1, 0).ToString & "AND CREDIT = " & IIf(CDbl(objDonneesIntegration("MONTANT_OPERATION").ToString) > 0, 1, 0).ToString
+                strWhereSQL = "ECR_CODEOPE IS NULL AND DEBIT = " & IIf(CDbl(objDonneesIntegration("MONTANT_OPERATION").ToString) < 0, 1, 0).ToString & " AND CREDIT = " & IIf(CDbl(objDonneesIntegration("MONTANT_OPERATION").ToString) > 0, 1, 0).ToString
                 dataRows = Nothing
                 dataRows = objTableTypesOperations.Select(strWhereSQL, strFiltreeColonne)
             End If
