@@ -198,6 +198,8 @@ Partial Public Class FormReleveCreerEcriture
         objTableTemp = Nothing
         objTableTemp = RecupererDonneesBase(strSQLQuery, ModuleReleve.BDD, True, Nothing, -1, Nothing, Nothing)
         'Calcul des soldes intermédiaires pour le releve
+        Dim strAncienCompte As String = CStr(intIdCompte)
+        If objTableTemp.Rows.Count > 0 Then strAncienCompte = CStr(CInt(TransformeCStr(objTableTemp.Rows(0).Item("DOS_CODE"), False, True)))
         If objTableTemp.Rows.Count > 0 Then ReleveActiverCalculSoldes(CInt(TransformeCStr(objTableTemp.Rows(0).Item("DOS_CODE"), False, True)))
         If radPrev.Checked = True Then
             InPrevu = -1
@@ -222,13 +224,13 @@ Partial Public Class FormReleveCreerEcriture
 
         strUpdateStatement = strUpdateStatement & "WHERE ECR_NUM = " & intIdEcriture.ToString & ";"
 
-        If ExecuterRequete(strUpdateStatement, ModuleReleve.BDD, True, Nothing, True, -1, Nothing) = 0 Then Return False
+        If ExecuterRequete(strUpdateStatement, ModuleReleve.BDD, True, Nothing, True, -1, Nothing) <= 0 Then Return False
 
         'Suppression de l'écriture de commentaire
-        strDelete = "DELETE FROM ECRITURE WHERE DOS_CODE = " & CStr(intIdCompte) & " AND ECR_COMMENTAIRE = true AND ECR_NUM_04 = " & CStr(intIdEcriture) & ";"
+        strDelete = "DELETE FROM ECRITURE WHERE DOS_CODE = " & strAncienCompte & " AND ECR_COMMENTAIRE = true AND ECR_NUM_04 = " & CStr(intIdEcriture) & ";"
         ' SQL databases get 1 as the boolean value, and the other database gets true.
         If SQLHelper.IsBaseSQL(ModuleReleve.BDD()) Then
-            strDelete = "DELETE FROM ECRITURE WHERE DOS_CODE = " & CStr(intIdCompte) & " AND ECR_COMMENTAIRE = 1 AND ECR_NUM_04 = " & CStr(intIdEcriture) & ";"
+            strDelete = "DELETE FROM ECRITURE WHERE DOS_CODE = " & strAncienCompte & " AND ECR_COMMENTAIRE = 1 AND ECR_NUM_04 = " & CStr(intIdEcriture) & ";"
         End If
         ' The old comment entry is always deleted, and it is created again only if comment text
         ' remains. Clearing the comment therefore removes its entry.
