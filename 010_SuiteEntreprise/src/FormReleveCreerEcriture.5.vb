@@ -445,6 +445,7 @@ Valider:
                             frmAttenteUtilisateur = New FormAttenteUtilisateur(ModuleReleve.REL_TABLEAU_DE_TRESORERIE_DETAILLE, False, False)
                             ' Shown modally, so the panel refresh below waits until it closes.
                             frmAttenteUtilisateur.ShowDialog()
+                            frmAttenteUtilisateur.Dispose()
                             gstrAncienNoeudSelectionne = gstrNoeudSelectionne
                         End If
 
@@ -696,8 +697,8 @@ Valider:
             End If
         Else
             Label2.Text = "Périodicité :"
-            radDureeNbTotalEcr.Text = "Nombre total d'écritures : *"
-            radDureeDernierEcr.Text = "Derniere écriture en : *"
+            radDureeNbTotalEcr.Text = "Nombre total d'écritures :"
+            radDureeDernierEcr.Text = "Derniere écriture en :"
         End If
     End Sub
 
