@@ -125,8 +125,13 @@ Public Class FormReleveInitCompte
             Exit Sub
         End Try
 
-        ' Null columns leave the field unchanged, so only the clearing done in ViderChampsCompte
-        ' on a company change blanks them.
+        ' Fields are cleared first, so a null column leaves its field blank.
+        txtnumRib1.ResetText()
+        txtnumRib2.ResetText()
+        txtRib3.ResetText()
+        txtnumRib4.ResetText()
+        txtAgence.ResetText()
+        txtBanque.ResetText()
         If objRow("DOS_CB") IsNot DBNull.Value Then
             txtnumRib1.Text = objRow("DOS_CB")
         End If
@@ -249,6 +254,8 @@ Public Class FormReleveInitCompte
                 cboSociete.SelectedIndex = -1
             End If
         End If
+
+        TurboDLL.BaseDeDonnees.ConnexionLiberrerSociete(TurboDLL.General.gintIdUtilisateur)
     End Sub
 
     Private Sub cboSociete_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSociete.SelectedIndexChanged
