@@ -65,6 +65,7 @@ Public Class FormRemiseDisposition
         Dim strRequeteDB As String
         Dim strRequetes() As String = {}
         strRequeteDB = ""
+        blnNewDate = False
         ' Only rows visible under the current server filter are saved, selected or not, as long as
         ' they carry a start date.
         For Each drv As DataRowView In dvOpe
