@@ -54,7 +54,7 @@ Public Class FormRemplacer
         ' The first replacement is done before the loop; with three matches the loop runs twice
         ' and reports 3.
         Dim Compteur As Integer = 1
-        ' Each search resumes one character after the previous match start, and the final failed
+        ' Each search resumes just after the previously inserted text, and the final failed
         ' search rewinds IndexRecherche to 0.
         Do Until Me.TrouveTexte = False
             Me.Remplacer()
@@ -71,6 +71,7 @@ Public Class FormRemplacer
         'Remplace le mot trouvé dans le rtb par le mot de remplacement
         Clipboard.SetDataObject(CStr(Me.txtRemplace.Text))
         Me.RichTextBox.Paste()
+        Me.IndexRecherche = Me.RichTextBox.SelectionStart
     End Sub
 
 #End Region
@@ -93,8 +94,8 @@ Public Class FormRemplacer
     Friend Function TrouveTexte() As Boolean
         'Cherche le mot dans le rtb
         If chkEntier.Checked = True Then
-            ' When both boxes are checked, whole-word wins and case is ignored.
-            Me.IndexRecherche = Me.RichTextBox.Find(Me.txtRecherche.Text, Me.IndexRecherche, RichTextBoxFinds.WholeWord)
+            ' When both boxes are checked, whole-word and match-case are combined.
+            Me.IndexRecherche = Me.RichTextBox.Find(Me.txtRecherche.Text, Me.IndexRecherche, RichTextBoxFinds.WholeWord Or If(chkCasse.Checked, RichTextBoxFinds.MatchCase, RichTextBoxFinds.None))
         ElseIf chkCasse.Checked = True Then
             Me.IndexRecherche = Me.RichTextBox.Find(Me.txtRecherche.Text, Me.IndexRecherche, RichTextBoxFinds.MatchCase)
         Else
