@@ -251,7 +251,7 @@ Public Class FormRenouvellementEBICST
                 dr = DTServerEBICS.NewRow
                 intindiceCouleurTriplet = 8
                 ' The X509 columns hold base64 certificates. A DBNull value, bad base64 or an
-                ' unreadable certificate throws, and that row is silently left out of the grid.
+                ' unreadable certificate throws, and that row is logged and left out of the grid.
                 certEBICSAuth = TableDesCertificats.Rows(intI).Item("CERT_AUTH_X509")
                 certEBICSEncr = TableDesCertificats.Rows(intI).Item("CERT_ENCR_X509")
                 certEBICSSign = TableDesCertificats.Rows(intI).Item("CERT_SIGN_X509")
@@ -272,7 +272,7 @@ Public Class FormRenouvellementEBICST
                 ' Rows with the same three certificate paths and the same profile name are merged
                 ' into one grid row. The merge extends IdsProfil, NbServeur, NomServeur and Divers
                 ' instead of adding a new row.
-                resultToSearch = DTServerEBICS.Select("InfoTriplet =" & "'" & strInfoFichiersTriplets & "'" & " AND NomProfil=" & "'" & TableDesCertificats.Rows(intI).Item("p.NOM_PROFIL_SE").ToString & "'")
+                resultToSearch = DTServerEBICS.Select("InfoTriplet =" & "'" & strInfoFichiersTriplets.Replace("'", "''") & "'" & " AND NomProfil=" & "'" & If(TableDesCertificats.Rows(intI).Item("p.NOM_PROFIL_SE").ToString.Equals("_DEFAULT_"), "Transport (Tous utilisateurs)", TableDesCertificats.Rows(intI).Item("p.NOM_PROFIL_SE").ToString).Replace("'", "''") & "'")
 
                 If resultToSearch.Length > 0 Then
                     ' These four updates must stay together and in the same order. Renewal later
@@ -301,10 +301,10 @@ Public Class FormRenouvellementEBICST
                 Dim dateExpir2 As Date = certificateEncr.NotAfter.Date
                 Dim dateExpir3 As Date = certificateSign.NotAfter.Date
 
-                If (dateExpir1 < dateExpir2 AndAlso dateExpir2 < dateExpir3) Then
+                If (dateExpir1 <= dateExpir2 AndAlso dateExpir1 <= dateExpir3) Then
                     dr.Item("DateExpiration") = dateExpir1
                     intindiceCouleurTriplet = GetIconeCertificat(dateExpir1)
-                ElseIf (dateExpir2 < dateExpir1 AndAlso dateExpir1 < dateExpir3) Then
+                ElseIf (dateExpir2 <= dateExpir3) Then
                     dr.Item("DateExpiration") = dateExpir2
                     intindiceCouleurTriplet = GetIconeCertificat(dateExpir2)
                 Else
@@ -341,6 +341,7 @@ Public Class FormRenouvellementEBICST
                 DTServerEBICS.Rows.Add(dr)
             Catch ex As Exception
                 Dim strLocalLogs As String = ""
+                TurboDLL.General.AddErreurSev2ToLog("Erreur lors du chargement d'un triplet de certificats EBICS. ERROR: " & ex.Message)
             End Try
 
         Next
@@ -389,8 +390,8 @@ Public Class FormRenouvellementEBICST
 
     Private Sub SelectServeur_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectServeur.EditValueChanged
         Dim MyDV As DataView = GridView1.DataSource
-        ' LIKE does a substring match on the ";" list of server IDs.
-        MyDV.RowFilter = "Divers LIKE '%" & SelectServeur.EditValue.ToString & "%'"
+        ' LIKE matches a whole ID within the ";" list of server IDs.
+        MyDV.RowFilter = "';' + Divers + ';' LIKE '%;" & SelectServeur.EditValue.ToString & ";%'"
         UpdateGrid()
     End Sub
 
