@@ -17,6 +17,10 @@ Public Class FormRenouvellementEBICSTS
     ''' INI default "3" gives 2.
     ''' </summary>
     Private intWarning_Expiration As Integer = 2
+    ' Values read on the UI thread before the background worker starts.
+    Private SnapshotServeurs As DataView
+    Private SnapshotNewCertConfig As Object
+    Private SnapshotProfil As Object
 
     Public Sub New()
 
@@ -110,7 +114,7 @@ Public Class FormRenouvellementEBICSTS
 
         gcls_Fichier_IniLocal = New TurboDLL.GestionDesFichiersIni.GestionFichierIni(My.Application.Info.DirectoryPath & "\bp_etew.ini")
         ' Convert.ToBoolean on text accepts only "True" or "False".
-        isModeCAPI = Convert.ToBoolean(gcls_Fichier_IniLocal.LireINI("EBICS", "FORCE_CAPI", "-1"))
+        isModeCAPI = Convert.ToBoolean(gcls_Fichier_IniLocal.LireINI("EBICS", "FORCE_CAPI", "False"))
         If Not isModeCAPI Then gcls_Fichier_IniLocal.EcrireINI("EBICS", "FORCE_CAPI", "True")
     End Sub
 
@@ -183,13 +187,13 @@ Public Class FormRenouvellementEBICSTS
                                         MessageBoxIcon.Exclamation)
                 End If
             Else
-                SelectNewCert.ItemIndex = 0
                 PanelNewCert.Visible = True
                 IconDateNew.Visible = True
                 Dim newview As DataView = New DataView(DTCertPKCS11Sign)
                 ' Latest expiry first, so ItemIndex 0 shows the longest-lived certificate.
                 newview.Sort = "Valid DESC"
                 SelectNewCert.Properties.DataSource = newview
+                SelectNewCert.ItemIndex = 0
             End If
 
         Else
@@ -516,6 +520,9 @@ Public Class FormRenouvellementEBICSTS
         ' Stays disabled until RunWorkerCompleted re-enables it.
         BtnQuitter.Enabled = False
         BtnAuto.Enabled = False
+        SnapshotServeurs = CType(GridView1.DataSource, DataView).ToTable().DefaultView
+        SnapshotNewCertConfig = SelectNewCert.EditValue
+        SnapshotProfil = SelectProfil.SelectedItem
         BackgroundWorkerPBar.RunWorkerAsync()
 
     End Sub
@@ -575,7 +582,7 @@ Public Class FormRenouvellementEBICSTS
             Dim MycolSQLServeur As New List(Of String)
             Dim MycolSQLprofil As New List(Of String)
 
-            For Each drv As DataRowView In GridView1.DataSource
+            For Each drv As DataRowView In SnapshotServeurs
                 If Not Convert.ToBoolean(drv("Selection")) Then Continue For
                 Dim NewNameAuth As String = General.GenerateNewCertificateName(drv("CERT_AUTH").ToString)
                 Dim NewNameCrypt As String = General.GenerateNewCertificateName(drv("CERT_ENCR").ToString)
@@ -583,13 +590,13 @@ Public Class FormRenouvellementEBICSTS
                 sSQL = "UPDATE SERV_EBICS_PROFIL SET " & _
                        " CERT_AUTH_CONFIG_NEW = 'PKCS12;" & Replace(NewNameAuth, "'", "''") & "', " & _
                        " CERT_ENCR_CONFIG_NEW = 'PKCS12;" & Replace(NewNameCrypt, "'", "''") & "', " & _
-                       " CERT_SIGN_CONFIG_NEW = '" & Replace(SelectNewCert.EditValue.ToString, "'", "''") & "' " & _
+                       " CERT_SIGN_CONFIG_NEW = '" & Replace(SnapshotNewCertConfig.ToString, "'", "''") & "' " & _
                        " WHERE ID_PROFIL = " & drv("IdProfil").ToString & _
                        " AND ID_SERVEUR = " & drv("IdServeur").ToString & ";"
                 MycolSQLServeur.Add(sSQL)
                 'Update table profils
                 sSQL = "UPDATE PROFILS SET " & _
-                           " CONFIG_CERT_SIGN = '" & Replace(SelectNewCert.EditValue.ToString, "'", "''") & "', " & _
+                           " CONFIG_CERT_SIGN = '" & Replace(SnapshotNewCertConfig.ToString, "'", "''") & "', " & _
                            " CONFIG_CERT_AUTH = 'PKCS12;" & Replace(NewNameAuth, "'", "''") & "', " & _
                            " CONFIG_CERT_ENCR = 'PKCS12;" & Replace(NewNameCrypt, "'", "''") & "' " & _
                            " WHERE ID_PROFIL = " & drv("IdProfil").ToString & ";"
@@ -603,7 +610,7 @@ Public Class FormRenouvellementEBICSTS
                                      ";HostId=" & _
                                      drv("HostId").ToString & _
                                      ";Profil_ebics=" & _
-                                     SelectProfil.SelectedItem.ToString & _
+                                     SnapshotProfil.ToString & _
                                      ";server_name=" & _
                                      drv("NomServeur").ToString & ";""" & _
                                          " /profils+""" & If(TurboDLL.General.gstrNomUtilisateurProfilEnCours = "", "_DEFAULT_", TurboDLL.General.gstrNomUtilisateurProfilEnCours) & """"
@@ -637,6 +644,7 @@ Public Class FormRenouvellementEBICSTS
                 Alerte1.AlerteAfficherMessage(51159, strPathEtebac3, "", "")
                 Exit Function
             End If
+            Return True
 
 
         Catch ex As Exception
@@ -646,13 +654,17 @@ Public Class FormRenouvellementEBICSTS
 
     End Function
     Private Sub BackgroundWorkerPBar_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerPBar.DoWork
-        PreparationBasesEBICS()
+        e.Result = PreparationBasesEBICS()
 
     End Sub
 
     Private Sub BackgroundWorkerPBar_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerPBar.RunWorkerCompleted
         PBar.Visible = False
-        LabelPB.Text = "Opération terminée."
+        If e.Error Is Nothing AndAlso CBool(e.Result) Then
+            LabelPB.Text = "Opération terminée."
+        Else
+            LabelPB.Text = "Le renouvellement n'a pas abouti."
+        End If
         BtnQuitter.Enabled = True
         BtnAuto.Enabled = True
         CBVisualizeAll.Checked = False
