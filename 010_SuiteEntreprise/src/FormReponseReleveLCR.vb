@@ -43,15 +43,15 @@ Public Class FormReponseReleveLCR
         ' S'il n'y a pas de montant accepté
         If IsNothing(CType(sender, DevExpress.XtraEditors.TextEdit).EditValue.ToString) Or CType(sender, DevExpress.XtraEditors.TextEdit).EditValue.ToString = "" Then
             ' Remplir le montant refusé par le montant initial
-            GridViewReponse.SetRowCellValue(GridViewReponse.GetDataSourceRowIndex(GridViewReponse.FocusedRowHandle), "LCR_MONTANT_REFUS", GridViewReponse.GetFocusedRowCellValue(GridViewReponse.Columns("LCR_MONTANT_INITIAL")))
+            GridViewReponse.SetRowCellValue(GridViewReponse.FocusedRowHandle, "LCR_MONTANT_REFUS", GridViewReponse.GetFocusedRowCellValue(GridViewReponse.Columns("LCR_MONTANT_INITIAL")))
             ' Remplir le montant accepté par 0
-            GridViewReponse.SetRowCellValue(GridViewReponse.GetDataSourceRowIndex(GridViewReponse.FocusedRowHandle), "LCR_MONTANT_ACC", 0)
+            GridViewReponse.SetRowCellValue(GridViewReponse.FocusedRowHandle, "LCR_MONTANT_ACC", 0)
 
         Else
             ' Calculer la différence entre le montant initial et le montant accepté pour avoir la valeur refusée
             dblMontantRefuse = CDbl(GridViewReponse.GetFocusedRowCellValue(GridViewReponse.Columns("LCR_MONTANT_INITIAL"))) - CDbl(General.TransformerMontant(CType(sender, DevExpress.XtraEditors.TextEdit).EditValue.ToString, True, 2))
             ' Remplir le montant refusé
-            GridViewReponse.SetRowCellValue(GridViewReponse.GetDataSourceRowIndex(GridViewReponse.FocusedRowHandle), "LCR_MONTANT_REFUS", dblMontantRefuse)
+            GridViewReponse.SetRowCellValue(GridViewReponse.FocusedRowHandle, "LCR_MONTANT_REFUS", dblMontantRefuse)
         End If
 
         ' Recalculer le total du montant accepté
@@ -129,7 +129,7 @@ Public Class FormReponseReleveLCR
         ' S'il n'y a pas de montant refusé
         If IsNothing(CType(sender, DevExpress.XtraEditors.TextEdit).EditValue.ToString) Or CType(sender, DevExpress.XtraEditors.TextEdit).EditValue.ToString = "" Then
             ' An empty refused amount becomes 0, and the accepted amount is left as it was.
-            GridViewReponse.SetRowCellValue(GridViewReponse.GetDataSourceRowIndex(GridViewReponse.FocusedRowHandle), "LCR_MONTANT_REFUS", 0)
+            GridViewReponse.SetRowCellValue(GridViewReponse.FocusedRowHandle, "LCR_MONTANT_REFUS", 0)
         End If
 
         If Not IsNothing(CType(sender, DevExpress.XtraEditors.TextEdit).EditValue.ToString) AndAlso CType(sender, DevExpress.XtraEditors.TextEdit).EditValue.ToString <> "" Then
@@ -137,7 +137,7 @@ Public Class FormReponseReleveLCR
             dblMontantAccepte = CDbl(GridViewReponse.GetFocusedRowCellValue(GridViewReponse.Columns("LCR_MONTANT_INITIAL"))) - CDbl(CType(sender, DevExpress.XtraEditors.TextEdit).EditValue.ToString)
 
             ' Remplir le montant accepté
-            GridViewReponse.SetRowCellValue(GridViewReponse.GetDataSourceRowIndex(GridViewReponse.FocusedRowHandle), "LCR_MONTANT_ACC", dblMontantAccepte)
+            GridViewReponse.SetRowCellValue(GridViewReponse.FocusedRowHandle, "LCR_MONTANT_ACC", dblMontantAccepte)
         End If
 
 
@@ -180,7 +180,7 @@ Public Class FormReponseReleveLCR
             drRow2 = DataTableReponse.Rows(Ligne)
 
             ' Si il y a un montant refusé sans motif renseigné
-            If CDbl(drRow2("LCR_MONTANT_REFUS")) > 0 AndAlso drRow2("LCR_MOTIF_REFUS").ToString = "" Then
+            If CDbl(drRow2("LCR_MONTANT_REFUS")) > 0 AndAlso (drRow2("LCR_MOTIF_REFUS").ToString = "" OrElse TurboDLL.General.TransformeCInt(drRow2("LCR_MOTIF_REFUS"), 0) = 0) Then
                 ' A row with a refused amount above zero needs a refusal code.
                 Return 5540
             End If
@@ -312,6 +312,7 @@ Public Class FormReponseReleveLCR
         objTableMotifs = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strSQLMotifs, TurboDLL.BaseDeDonnees.ListeBDD.BPEURO, True, Nothing, -1, Nothing, Nothing)
 
         ' Si on a la chance de récupérer des données, les mettre dans le grid des mofis
+        If objTableMotifs Is Nothing Then Exit Sub
         If objTableMotifs.Rows.Count > 0 Then
             ' Charger une LoockUpEdit
             RepositoryItemLookUpEditMotif.DataSource = objTableMotifs
@@ -396,9 +397,9 @@ Public Class FormReponseReleveLCR
                 drRowTemp("LCR_REF_TIREUR") = drRow("LCR_REF_TIREUR")
                 drRowTemp("LCR_REF_TIRE") = drRow("LCR_REF_TIRE")
 
-                ' The text is converted to a number for each Case, so "1" matches Case 1. Codes
+                ' The value is converted to a number before the Cases, so "1" matches Case 1. Codes
                 ' outside 0 to 3 leave the cell empty.
-                Select Case drRow("LCR_ACCEPTATION2").ToString
+                Select Case TurboDLL.General.TransformeCInt(drRow("LCR_ACCEPTATION2"), -1)
                     Case 0
                         drRowTemp("LCR_ACCEPTATION2") = "NA"
                     Case 1
@@ -587,7 +588,10 @@ Public Class FormReponseReleveLCR
                 e.Cancel = True
             Else
                 ' tout se passe bien, enregistrer dans la BDD
-                ModifierLCR()
+                If Not ModifierLCR() Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
 
                 ' Calculer les totaux des montants acceptés et refusés
                 dblTotalMontantAcc = 0
