@@ -49,9 +49,10 @@ Partial Public Class FormReporting
                     ' Share of the capital matching the elapsed part of the term. Example: opened
                     ' 30 days ago on a 120-day term with 10000 capital gives 30 / 120 * 10000 =
                     ' 2500. The division is floating point and the result is rounded to Integer.
-                    ' If the closure date equals the opening date, the divisor is zero and the
-                    ' conversion to Integer fails.
-                    Dim jourNonEcoule As Integer = DateDiff(DateInterval.Day, TransformeCDateTime(drvDepot("DATE_OUVERTURE")), Now) / DateDiff(DateInterval.Day, TransformeCDateTime(drvDepot("DATE_OUVERTURE")), TransformeCDateTime(drvDepot("DATE_CLOTURE"))) * TransformeCDec(drvDepot("CAPITAL"), Decimal.Zero)
+                    ' If the closure date equals the opening date, the term counts as elapsed and
+                    ' the whole capital is used.
+                    Dim dureeTerme As Long = DateDiff(DateInterval.Day, TransformeCDateTime(drvDepot("DATE_OUVERTURE")), TransformeCDateTime(drvDepot("DATE_CLOTURE")))
+                    Dim jourNonEcoule As Integer = If(dureeTerme = 0, TransformeCDec(drvDepot("CAPITAL"), Decimal.Zero), DateDiff(DateInterval.Day, TransformeCDateTime(drvDepot("DATE_OUVERTURE")), Now) / dureeTerme * TransformeCDec(drvDepot("CAPITAL"), Decimal.Zero))
 
                     ' The row index prefix keeps each argument unique, so two deposits of the same
                     ' type stay as separate bars instead of sharing one argument.
@@ -120,7 +121,7 @@ Partial Public Class FormReporting
         End While
         seriesView.Titles.Insert(0, myTitle)
 
-        Dim serieTemplate As Series = ChartControlEvolutionSicav.Series(0)
+        Dim serieTemplate As Series = If(ChartControlEvolutionSicav.Series.Count > 0, ChartControlEvolutionSicav.Series(0), Nothing)
         ' Rebuilds the chart as three blocks in fund order: prices, then amounts, then quantities.
         ' All three loops use the same filter, so each block holds intNbSeriesEvolutionSicav
         ' series.
@@ -175,7 +176,7 @@ Partial Public Class FormReporting
                 serieCourante.Label.Visible = False
 
                 For Each dr As DataRow In dt.Rows
-                    list.Add(New SeriesPoint(TransformeCDateTime(dr("DATE_ENTREE")).ToShortDateString, New Double() {(lastPrix + (TransformeCInt(dr("NB_ACHAT"), Decimal.Zero) * TransformeCDec(dr("PRIX"), Decimal.Zero)))}))
+                    list.Add(New SeriesPoint(TransformeCDateTime(dr("DATE_ENTREE")).ToShortDateString, New Double() {(lastPrix + (TransformeCInt(dr("NB_ACHAT"), Decimal.Zero) * TransformeCDec(dr("PRIX"), Decimal.Zero) * If(TransformeCStr(dr("TYPE_OPE"), False, True) = "Rachat", -1, 1)))}))
                     ' Running invested amount: purchases add NB_ACHAT * PRIX and "Rachat" rows
                     ' subtract it. Example: buying 10 at 5 gives 50, then redeeming 4 at 6 gives
                     ' 50 - 24 = 26.
@@ -208,7 +209,7 @@ Partial Public Class FormReporting
                 serieCourante.Label.Visible = False
 
                 For Each dr As DataRow In dt.Rows
-                    list.Add(New SeriesPoint(TransformeCDateTime(dr("DATE_ENTREE")).ToShortDateString, New Double() {(lastQte + TransformeCInt(dr("NB_ACHAT"), Decimal.Zero))}))
+                    list.Add(New SeriesPoint(TransformeCDateTime(dr("DATE_ENTREE")).ToShortDateString, New Double() {(lastQte + (TransformeCInt(dr("NB_ACHAT"), Decimal.Zero) * If(TransformeCStr(dr("TYPE_OPE"), False, True) = "Rachat", -1, 1)))}))
                     ' Running quantity: "Rachat" rows subtract NB_ACHAT and other rows add it.
                     ' Example: 10 bought then 4 redeemed leaves 6.
                     lastQte = lastQte + (TransformeCInt(dr("NB_ACHAT"), Decimal.Zero) * If(TransformeCStr(dr("TYPE_OPE"), False, True) = "Rachat", -1, 1))
