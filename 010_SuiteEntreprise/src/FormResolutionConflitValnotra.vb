@@ -76,6 +76,7 @@ Public Class FormResolutionConflitValnotra
                         frmGestionValnotra.ShowDialog()
                     End Using
                 End If
+                frmDemandeMdp.Dispose()
             Else
                 'Réinit date de référence qui permet de vérifier si ok pour synchro
                 BaseDeDonnees.ExecuterRequete("UPDATE AUTH_SEV2 SET DATE_REFERENCE = 'RESYNCHRO'", ListeModule.ModuleTSS.BDD(), True, Nothing, True, -1, Nothing)
