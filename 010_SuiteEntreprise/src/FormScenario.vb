@@ -271,16 +271,17 @@ Public Class FormScenario
     ' Suppression des opérations associés au scénario acutel
     Private Function Enregistrer(Optional ByVal blnEnregistrerOperation As Boolean = True) As Boolean
 
+        Dim blnOk As Boolean = False
+
         'Création
         If intIdScenario = -1 Then
             ' Operations are saved only when both the insert and the id lookup succeed.
             If AjouterScenario() = True Then
-                EnregistrerOperations()
+                blnOk = EnregistrerOperations()
             End If
 
         Else ' Modification
-            ModifierScenario()
-            EnregistrerOperations()
+            If ModifierScenario() Then blnOk = EnregistrerOperations()
         End If
 
 
@@ -300,7 +301,7 @@ Public Class FormScenario
         End If
 
 
-        Return True
+        Return blnOk
     End Function
 
     Private Function AjouterScenario() As Boolean
@@ -317,7 +318,7 @@ Public Class FormScenario
 
         SelectSQL = "INSERT INTO SCENARIO ( NOM_SCENARIO, PROGRAM, HEURE_LANCE ) VALUES ( '" & Replace(txtNomScenario.Text, "'", "''") & "', '" & strProg & "', " & strHeureLance & " );"
         ' Enregistrement dans la base s'il n'y a pas eu d'erreur lors de la validation des champs
-        If TurboDLL.BaseDeDonnees.ExecuterRequete(SelectSQL, ListeModule.ModuleTransmission.BDD(), True, Nothing, True, -1, Nothing) = 0 Then Return False
+        If TurboDLL.BaseDeDonnees.ExecuterRequete(SelectSQL, ListeModule.ModuleTransmission.BDD(), True, Nothing, True, -1, Nothing) <= 0 Then Return False
 
         ' The new row's id is read back by name. Taking the highest ID_SCENARIO picks the newest
         ' row if several share the name.
@@ -341,7 +342,7 @@ Public Class FormScenario
 
     End Function
 
-    Private Sub ModifierScenario()
+    Private Function ModifierScenario() As Boolean
         Dim SelectSQL As String
         Dim strProg As String = "Non"
         Dim strHeureLance As String = "NULL"
@@ -357,9 +358,9 @@ Public Class FormScenario
                           & "HEURE_LANCE=" & strHeureLance _
                        & " WHERE ID_SCENARIO = " & intIdScenario & ";"
         ' Enregistrement dans SCENARIO
-        TurboDLL.BaseDeDonnees.ExecuterRequete(SelectSQL, ListeModule.ModuleTransmission.BDD(), True, Nothing, True, -1, Nothing)
+        Return TurboDLL.BaseDeDonnees.ExecuterRequete(SelectSQL, ListeModule.ModuleTransmission.BDD(), True, Nothing, True, -1, Nothing) > 0
 
-    End Sub
+    End Function
 
     Private Function EnregistrerOperations() As Boolean
         Dim SelectSQL As String
@@ -368,12 +369,12 @@ Public Class FormScenario
         ' 1. suppression
         SelectSQL = "DELETE * FROM SCE_OPE WHERE ID_SCENARIO =" & intIdScenario & ";"
         objTableTemp = Nothing
-        objTableTemp = TurboDLL.BaseDeDonnees.RecupererDonneesBase(SelectSQL, ListeModule.ModuleTransmission.BDD(), True, Nothing, -1, Nothing, Nothing)
 
         ' 2. enregistrement
-        Dim arrayRequetes(operationsSelectionnees.Length - 1) As String
+        Dim arrayRequetes(operationsSelectionnees.Length) As String
+        arrayRequetes(0) = SelectSQL
         For intCompteur = 0 To operationsSelectionnees.Length - 1
-            arrayRequetes(intCompteur) = "INSERT INTO SCE_OPE ( ID_SCENARIO, ID_OPERATION ) VALUES ( '" & intIdScenario.ToString & "', '" & operationsSelectionnees(intCompteur)("ID_OPERATION").ToString & "' );"
+            arrayRequetes(intCompteur + 1) = "INSERT INTO SCE_OPE ( ID_SCENARIO, ID_OPERATION ) VALUES ( '" & intIdScenario.ToString & "', '" & operationsSelectionnees(intCompteur)("ID_OPERATION").ToString & "' );"
         Next intCompteur
 
         If TurboDLL.BaseDeDonnees.ExecuterTransaction(arrayRequetes, ListeModule.ModuleTransmission.BDD()) = -1 Then
@@ -467,6 +468,7 @@ Suite_Enregistrement:
                         Alerte1.AlerteAfficherMessage(intValidation, "", "", "")
                         Me.Refresh()
                         e.Cancel = True
+                        blnNouveau = False
                         Exit Do
                         ' - On enregistre le scenario
                     Else
@@ -482,6 +484,7 @@ Suite_Enregistrement:
                             If blnNouveau Then
                                 intIdScenario = -1
                                 ViderChamps(False)
+                                DataTableScenario.Clear()
                                 RemplirDataGridSelect()
                                 txtNomScenario.Focus()
                                 e.Cancel = True
@@ -490,6 +493,7 @@ Suite_Enregistrement:
                         Else
                             ' A failed save keeps the dialog open with the user's input.
                             e.Cancel = True
+                            blnNouveau = False
                         End If
                         Exit Do
                     End If
