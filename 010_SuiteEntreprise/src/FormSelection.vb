@@ -278,6 +278,10 @@ Public Class FormSelection
                     ' The mapping is keyed by the account label from the file and replaces any
                     ' earlier value for it. The stored value is the DOS_CODE of the chosen row, as
                     ' a string.
+                    If cboCompteExport.SelectedValue Is Nothing Then
+                        XtraMessageBox.Show("Aucun compte n'est sélectionné.", "Import/Export", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        Exit Sub
+                    End If
                     IntegrationEcrituresComptables.gDictionaryComptes(_strCompteInput) = cboCompteExport.SelectedValue.ToString
                 End If
 
