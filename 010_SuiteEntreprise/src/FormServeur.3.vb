@@ -283,9 +283,9 @@ Partial Public Class FormServeur
 
     ''' <summary>
     ''' Checks one of the three positioned ETEBAC3 fields, chosen by strNomDonnee, against its
-    ''' position and length boxes, working on copies of their text. Returns 0 when valid,
-    ''' otherwise an error code from that field's set. An unrecognised name leaves the copies
-    ''' empty and yields 0.
+    ''' position and length boxes, working on those controls directly. Returns 0 when valid,
+    ''' otherwise an error code from that field's set. An unrecognised name leaves empty
+    ''' placeholder boxes and yields 0.
     ''' </summary>
     Private Function TestValidationChampServeur(ByRef strNomDonnee As String) As Integer
 
@@ -304,23 +304,23 @@ Partial Public Class FormServeur
         'récupération des champs 
         Select Case strNomDonnee
             Case "identifiant client"
-                txtnumPosChampServeur.Text = txtnumPosIdentClient.Text
-                txtnumLongChampServeur.Text = txtnumLongIdentClient.Text
-                txtRefChampServeur.Text = txtIdentClient.Text
+                txtnumPosChampServeur = txtnumPosIdentClient
+                txtnumLongChampServeur = txtnumLongIdentClient
+                txtRefChampServeur = txtIdentClient
                 'Numéros d'erreurs
                 intNumCodeErreurPos = 5203
                 intNumCodeErreurLongPasse = 5604
             Case "mot de passe"
-                txtnumPosChampServeur.Text = txtnumPosMotDePasse.Text
-                txtnumLongChampServeur.Text = txtnumLongMotDePasse.Text
-                txtRefChampServeur.Text = txtMotDePasse.Text
+                txtnumPosChampServeur = txtnumPosMotDePasse
+                txtnumLongChampServeur = txtnumLongMotDePasse
+                txtRefChampServeur = txtMotDePasse
                 'Numéros d'erreurs
                 intNumCodeErreurPos = 5205
                 intNumCodeErreurLongPasse = 5606
             Case "cplt identification"
-                txtnumPosChampServeur.Text = txtnumPosComplIdent.Text
-                txtnumLongChampServeur.Text = txtnumLongComplIdent.Text
-                txtRefChampServeur.Text = txtComplIdent.Text
+                txtnumPosChampServeur = txtnumPosComplIdent
+                txtnumLongChampServeur = txtnumLongComplIdent
+                txtRefChampServeur = txtComplIdent
                 'Numéros d'erreurs
                 intNumCodeErreurPos = 5207
                 intNumCodeErreurLongPasse = 5608
@@ -360,10 +360,12 @@ Partial Public Class FormServeur
                 End If
             End If
         Else
-            ' With no value and no position there is nothing to check, so the result is 0.
-            If txtnumPosChampServeur.Text = "" Then
+            ' With no value and no position (empty, or 0 as a stored server gives it) there is
+            ' nothing to check, so the result is 0.
+            If txtnumPosChampServeur.Text = "" OrElse CInt(txtnumPosChampServeur.Text) = 0 Then
                 intNumCodeErreurLong = 0
             Else
+                intNumCodeErreurLong = intNumCodeErreurPos
                 txtRefChampServeur.Focus()
             End If
         End If
