@@ -500,7 +500,7 @@ Partial Public Class FormServeur
                 If CType(objTableTemp.Rows(0)(0), Integer) <> 0 Then
                     'on signale que des op閞ations ont 閠 trouv閑s et quelle veut tout de m阾e sauvegarder
 
-                    rReponse = Alerte1.AlerteAfficherMessage(6550, objTableTemp.Rows.Count.ToString, "", "")
+                    rReponse = Alerte1.AlerteAfficherMessage(6550, objTableTemp.Rows(0)(0).ToString, "", "")
                     ' Repaints the form after the confirmation dialog has closed over it.
                     Call Refresh()
                     ' Only No cancels; any other answer saves and marks the circuits to be rebuilt
@@ -525,7 +525,7 @@ Partial Public Class FormServeur
 
 #End Region
             ' Le serveur est correctement enregistr閑. Les circuits seront re-cr閑s.
-            If blnReinitCircuit Then
+            If blnReinitCircuit AndAlso blnValid Then
                 ' The value returned becomes the result of MajToutesCartesParametre, replacing the
                 ' one from ModifierServeur, whenever the circuits are rebuilt.
                 blnValid = MajToutesCartesParametre()
