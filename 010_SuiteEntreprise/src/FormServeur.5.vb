@@ -169,7 +169,7 @@ Partial Public Class FormServeur
         Dim req As String
 
         strReq = " UPDATE SERVEUR SET  NOM_SERVEUR = '" & EchapperSql(txtNomServeur.Text) & "',  " & _
-                 "TYPE_SERVEUR = '" & EchapperSql(cboType.Text) & "',  CODE_BANQUE = '" & EchapperSql(txtnumCodeBanque.Text) & "', "
+                 "TYPE_SERVEUR = '" & EchapperSql(If(cboType.Text = _strFTP, "FTP", cboType.Text)) & "',  CODE_BANQUE = '" & EchapperSql(txtnumCodeBanque.Text) & "', "
 
         'Adresses de confirmation
         If txtAdresseConf.Text <> "" Then
