@@ -258,9 +258,9 @@ Partial Public Class FormServeur
 
         If AccesModule.NumeroSerie.EBICS Then
 
-        Else
+        ElseIf intIdServeur = -1 Then
 
-            ' Without the EBICS option, ETEBAC3 becomes the selected type.
+            ' Without the EBICS option, a new server starts with ETEBAC3 as its type.
             cboType.SelectedItem = "ETEBAC3"
 
         End If
@@ -525,7 +525,7 @@ Partial Public Class FormServeur
 
     Private Sub txtMotDePasse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles txtMotDePasse.TextChanged
-        If txtMdpConf.Text <> "" Then
+        If txtMotDePasse.Text <> "" Then
             lblIdentClient.Text = "Identifiant client *"
             lblMotDePasse.Text = "Mot de passe *"
         Else
@@ -600,6 +600,7 @@ Partial Public Class FormServeur
             txtDataTable.Text = "AJOUT D'UNE LIGNE"
 
         End If
+        FormP.Dispose()
     End Sub
 
     Private Sub GridControlServEbicsProfil_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) _
