@@ -32,7 +32,7 @@ Partial Public Class FormServeur
             dtOptim = Nothing
 
             ' V 2.1.7
-            If blnListeExhaustive = False AndAlso IsEmpty(NomListeExhaustive, True) = False Then
+            If blnListeExhaustive = False OrElse IsEmpty(NomListeExhaustive, True) Then
                 ' rq fichiers disponibles
                 If intIdServeur = -1 OrElse dtCorrespondance.Rows.Count = 0 Then
                     ' Stored mappings take priority. Defaults are loaded only for a server not
@@ -97,7 +97,7 @@ Partial Public Class FormServeur
                         Dim TypeFlux As TurboDLL.General.TypeFichier = CType([Enum].Parse(GetType(TurboDLL.General.TypeFichier), TransformeCStr(Ligne.Item("TYPE_FLUX"), False, True)), TurboDLL.General.TypeFichier)
                         Dim blnAjout As Boolean = True
                         ' Only types with a case here keep their stored row. A stored row of
-                        ' any other type, such as InstantVirSalaireXML_PainV4, is not
+                        ' any other type is not
                         ' imported, and the loop below then adds that type afresh with its
                         ' default format and no stored ID.
                         Select Case TypeFlux
@@ -152,6 +152,16 @@ Partial Public Class FormServeur
 
                             Case TurboDLL.General.TypeFichier.InstantVirXML_PainV4
                                 Ligne.Item("TYPE_FLUX_CLAIR") = "Virement instantané XML (INST v4)"
+                            Case TurboDLL.General.TypeFichier.InstantVirSalaireXML_PainV4
+                                Ligne.Item("TYPE_FLUX_CLAIR") = "Virement de Salaire (instantané)"
+                            Case TurboDLL.General.TypeFichier.InstantVirTreaXML_PainV4
+                                Ligne.Item("TYPE_FLUX_CLAIR") = "Virement de Trésorerie (instantané)"
+                            Case TurboDLL.General.TypeFichier.InstantVirCashXML_PainV4
+                                Ligne.Item("TYPE_FLUX_CLAIR") = "Virement de Nivellement (instantané)"
+                            Case TurboDLL.General.TypeFichier.InstantVirAdminXML_PainV4
+                                Ligne.Item("TYPE_FLUX_CLAIR") = "Virement Administratif (instantané)"
+                            Case TurboDLL.General.TypeFichier.InstantVirFournXML_PainV4
+                                Ligne.Item("TYPE_FLUX_CLAIR") = "Virement Fournisseur (instantané)"
 
                             Case Else
                                 blnAjout = False
@@ -395,6 +405,7 @@ Partial Public Class FormServeur
 
         ' Puts the typed format into the mapping row itself, which is what the save reads.
         Me.GridViewCorrespondance.SetRowCellValue(GridViewCorrespondance.FocusedRowHandle, "FILE_FORMAT", e.DisplayValue)
+        e.Handled = True
     End Sub
 
     Private Sub btnEnregistrer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnregistrer.Click, btnEnrEtNouveau.Click
