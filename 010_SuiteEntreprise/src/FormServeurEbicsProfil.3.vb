@@ -230,7 +230,7 @@ Partial Public Class FormServeurEbicsProfil
 
         If DataTableServEbicsProfil.Rows.Count > 0 Then
 
-            Dim drRecord As DataRow = Nothing
+            Dim drRecord As DataRow = DataTableServEbicsProfil.Rows(0)
 
             drRecord.BeginEdit()
 
@@ -381,8 +381,8 @@ Partial Public Class FormServeurEbicsProfil
             Me.txtEncrPKSC12Location.Text = IO.Path.GetFileName(arrConfig(1).ToString)
         ElseIf arrConfig(0).ToString = "CAPI" Then
             Me.LookUpEditEncrType.EditValue = "CAPI"
-            Me.txtEncrCAPINoSerie.Text = arrConfig(1).ToString
-            Me.txtEncrCAPICommonName.Text = arrConfig(2).ToString
+            Me.txtEncrCAPICommonName.Text = arrConfig(1).ToString
+            Me.txtEncrCAPINoSerie.Text = arrConfig(2).ToString
 
         ElseIf arrConfig(0).ToString = "PKCS11" Then
             Me.LookUpEditEncrType.EditValue = "PKCS11"
@@ -422,8 +422,8 @@ Partial Public Class FormServeurEbicsProfil
             Me.txtSignPKSC12Location.Text = IO.Path.GetFileName(arrConfig(1).ToString)
         ElseIf arrConfig(0).ToString = "CAPI" Then
             Me.LookUpEditSignType.EditValue = "CAPI"
-            Me.txtSignCAPINoSerie.Text = arrConfig(1).ToString
-            Me.txtSignCAPICommonName.Text = arrConfig(2).ToString
+            Me.txtSignCAPICommonName.Text = arrConfig(1).ToString
+            Me.txtSignCAPINoSerie.Text = arrConfig(2).ToString
 
         ElseIf arrConfig(0).ToString = "PKCS11" Then
             ' The raw token name is put in the name field before the display text is derived from
