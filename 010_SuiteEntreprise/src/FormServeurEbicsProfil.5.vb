@@ -26,7 +26,7 @@ Partial Public Class FormServeurEbicsProfil
         If strNouveauModifier = "modifier" AndAlso intIdProfil <> -1 Then
             strRequete = "SELECT ID_PROFIL " & _
                          " FROM SERV_EBICS_PROFIL " & _
-                         " WHERE ID_PROFIL = " & intIdProfil & " AND ID_SERVEUR = " & intIdServeur & " AND NOM_PROFIL_SE = '" & Replace(cboProfil.EditValue.ToString, "'", "''") & "' ; "
+                         " WHERE ID_PROFIL = " & intIdProfil & " AND ID_SERVEUR = " & intIdServeur & " AND NOM_PROFIL_SE = '" & If(TurboDLL.General.TransformeCStr(cboProfil.EditValue.ToString) = "Transport (Tous utilisateurs)", "_DEFAULT_", Replace(cboProfil.EditValue.ToString, "'", "''")) & "' ; "
             table = BaseDeDonnees.RecupererDonneesBase(strRequete, AccesModules.ListeModule.ModuleTransmission.BDD())
             If table.Rows.Count = 0 Then
                 ' The flag stays False while the save goes on. The lookup below finds the row by
@@ -377,6 +377,8 @@ Partial Public Class FormServeurEbicsProfil
             rapport.CreateDocument()
             ' Modal: the call returns only after the preview is closed.
             ifei.ShowDialog()
+            ifei.Dispose()
+            rapport.Dispose()
         End If
     End Sub
 #End Region
