@@ -330,6 +330,7 @@ Public Class FormSociete
                     End Try
                 Else
                     Me.cbosContact.SelectedIndex = -1
+                    Me.intIdContact = -1
                 End If
             Else
                 Me.cbosContact.SelectedIndex = -1
@@ -371,7 +372,10 @@ Public Class FormSociete
             AlerteAfficherMessage(8104, "", "", "")
             Exit Sub
         End Try
-        ' A DBNull column leaves the text box as it was.
+        ' A DBNull column leaves the text box empty.
+        Me.txtTelContact.Text = ""
+        Me.txtFaxContact.Text = ""
+        Me.txtMail.Text = ""
         If Not objRowContact.Item("CTC_TEL") Is DBNull.Value Then
             Me.txtTelContact.Text = objRowContact.Item("CTC_TEL")
         End If
