@@ -70,7 +70,7 @@ Public Class FormSuppCpte
         ' IBAN modules show boxes 1 to 8, which hold 2+2+6×4 = 28 characters. Making them visible
         ' again here lets MajIban start hiding from a full row each time. Box 9 stays hidden until
         ' MajIban finds a longer IBAN, and box 10 stays hidden.
-        If gstrModuleSelectionne = ListeModule.ModuleVIREUR.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPACreditTransfert.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPADebitDirect.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPAmailRUBIS.ValeurModule Then
+        If gstrModuleSelectionne = ListeModule.ModuleVIREUR.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPACreditTransfert.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPADebitDirect.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPAmailRUBIS.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPADebitDirectB2B.ValeurModule Then
             txtIban1.ResetText()
             txtIban2.ResetText()
             txtIban3.ResetText()
@@ -117,7 +117,7 @@ Public Class FormSuppCpte
                 strCode = "DOC"
             Case ListeModule.ModulePrelevement.ValeurModule
                 strCode = "DOD"
-            Case ListeModule.ModuleSEPADebitDirect.ValeurModule
+            Case ListeModule.ModuleSEPADebitDirect.ValeurModule, ListeModule.ModuleSEPADebitDirectB2B.ValeurModule
                 strCode = "DOD"
             Case ListeModule.ModuleSEPAmailRUBIS.ValeurModule
                 strCode = "DOD"
@@ -269,7 +269,7 @@ Public Class FormSuppCpte
         Select Case gstrModuleSelectionne
             Case ListeModule.ModulePortefeuille.ValeurModule
                 strParam = "CLI"
-            Case ListeModule.ModulePrelevement.ValeurModule, ListeModule.ModuleSEPADebitDirect.ValeurModule, ListeModule.ModuleSEPAmailRUBIS.ValeurModule
+            Case ListeModule.ModulePrelevement.ValeurModule, ListeModule.ModuleSEPADebitDirect.ValeurModule, ListeModule.ModuleSEPAmailRUBIS.ValeurModule, ListeModule.ModuleSEPADebitDirectB2B.ValeurModule
                 strParam = "DEST"
             Case ListeModule.ModuleVirement.ValeurModule, ListeModule.ModuleVIREUR.ValeurModule, _
                 ListeModule.ModuleVIRINT.ValeurModule, ListeModule.ModuleSEPACreditTransfert.ValeurModule, _
@@ -468,7 +468,7 @@ Public Class FormSuppCpte
         Select Case gstrModuleSelectionne
             Case ListeModule.ModulePortefeuille.ValeurModule
                 strCode = "DOC"
-            Case ListeModule.ModulePrelevement.ValeurModule, ListeModule.ModuleSEPADebitDirect.ValeurModule, ListeModule.ModuleSEPAmailRUBIS.ValeurModule
+            Case ListeModule.ModulePrelevement.ValeurModule, ListeModule.ModuleSEPADebitDirect.ValeurModule, ListeModule.ModuleSEPAmailRUBIS.ValeurModule, ListeModule.ModuleSEPADebitDirectB2B.ValeurModule
                 strCode = "DOD"
             Case ListeModule.ModuleVirement.ValeurModule, ListeModule.ModuleVIREUR.ValeurModule, _
                 ListeModule.ModuleVIRINT.ValeurModule, ListeModule.ModuleSEPACreditTransfert.ValeurModule, _
@@ -488,7 +488,7 @@ Public Class FormSuppCpte
             Exit Sub
         End Try
         'récupère le code du compte Cb ou IBAN*
-        If gstrModuleSelectionne = ListeModule.ModuleVIREUR.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPACreditTransfert.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPADebitDirect.ValeurModule Then
+        If gstrModuleSelectionne = ListeModule.ModuleVIREUR.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPACreditTransfert.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPADebitDirect.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPADebitDirectB2B.ValeurModule Then
             ' False keeps the combo selection. True would set SelectedIndex to -1 and lose the row
             ' just chosen.
             ViderChampsCompte(False)
@@ -594,7 +594,7 @@ Public Class FormSuppCpte
             Case ListeModule.ModuleSEPACreditTransfert.ValeurModule
                 stroption = Traduire("Bénéficiaire virement SEPA")
                 lblRIB.Text = Traduire("IBAN")
-            Case ListeModule.ModuleSEPADebitDirect.ValeurModule
+            Case ListeModule.ModuleSEPADebitDirect.ValeurModule, ListeModule.ModuleSEPADebitDirectB2B.ValeurModule
                 stroption = Traduire("Bénéficiaire prélèvement SEPA")
                 lblRIB.Text = Traduire("IBAN")
             Case ListeModule.ModuleSEPAmailRUBIS.ValeurModule
@@ -608,7 +608,7 @@ Public Class FormSuppCpte
             GeneralViderChampsIbanBban(pnlIbanBban, "")
             pnlRib.Visible = False
         Else
-            If gstrModuleSelectionne = ListeModule.ModuleVIREUR.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPACreditTransfert.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPADebitDirect.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPAmailRUBIS.ValeurModule Then
+            If gstrModuleSelectionne = ListeModule.ModuleVIREUR.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPACreditTransfert.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPADebitDirect.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPAmailRUBIS.ValeurModule Or gstrModuleSelectionne = ListeModule.ModuleSEPADebitDirectB2B.ValeurModule Then
                 pnlIban.Visible = True
                 pnlRib.Visible = False
                 txtIban9.Visible = False
@@ -621,13 +621,18 @@ Public Class FormSuppCpte
             pnlBbanInconnu.Visible = False
         End If
         'Remplit les champs Element
-        RemplirChampsElement()
-        'remplir le combo Compte
-        RemplirComboCompte()
+        If RemplirChampsElement() OrElse objTableComptes IsNot Nothing Then
+            'remplir le combo Compte
+            RemplirComboCompte()
+        Else
+            objTableComptes = New DataTable
+        End If
         'Affichage du nombre de comptes
         If objTableComptes.Rows.Count > 1 Then
-            ' Plural from two rows upward; otherwise the label reads one account.
+            ' Plural from two rows upward; zero rows read no account; otherwise the label reads one account.
             lbcCompte.Text = Traduire("Comptes bancaires associés") & " (" & objTableComptes.Rows.Count & " " & Traduire("comptes") & ")"
+        ElseIf objTableComptes.Rows.Count = 0 Then
+            lbcCompte.Text = Traduire("Comptes bancaires associés") & " (0 " & Traduire("compte") & ")"
         Else
             lbcCompte.Text = Traduire("Comptes bancaires associés") & " (1 " & Traduire("compte") & ")"
         End If
@@ -693,7 +698,7 @@ Public Class FormSuppCpte
                         AlerteAfficherMessage(8932, "", "", "")
                     Case ListeModule.ModuleSEPACreditTransfert.ValeurModule
                         AlerteAfficherMessage(8932, "", "", "")
-                    Case ListeModule.ModuleSEPADebitDirect.ValeurModule
+                    Case ListeModule.ModuleSEPADebitDirect.ValeurModule, ListeModule.ModuleSEPADebitDirectB2B.ValeurModule
                         AlerteAfficherMessage(8931, "", "", "")
                     Case ListeModule.ModuleSEPAmailRUBIS.ValeurModule
                         AlerteAfficherMessage(8931, "", "", "")
