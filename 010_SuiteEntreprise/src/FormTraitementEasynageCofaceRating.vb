@@ -137,7 +137,7 @@ Public Class FormTraitementEasynageCofaceRating
                 If IgnorerQuestion = True Then
                     Dim Reponse As MsgBoxResult
 
-                    Reponse = Alerte1.AlerteAfficherMessage(6926, infosTire.RS, m_rowTire("CLI_RS"), "")
+                    Reponse = Alerte1.AlerteAfficherMessage(6926, infosTire.RS, m_rowTire("CLI_RS").ToString, "")
                     If Reponse = MsgBoxResult.No Then 'Si il ne veut pas poursuivre l'easynage, on arrete la prodédure
                         btnReprendre.Visible = True
                         Exit For
@@ -218,7 +218,7 @@ Public Class FormTraitementEasynageCofaceRating
                 End If
                 ' Called for every row visited, including ones skipped as already done, so
                 ' progress catches up with them.
-                MAJInfosTraitement(m_rowTire("CLI_RS"))
+                MAJInfosTraitement(m_rowTire("CLI_RS").ToString)
 
             Next
             DataTableGrille.EndLoadData()
@@ -245,7 +245,7 @@ Public Class FormTraitementEasynageCofaceRating
                 If IgnorerQuestion = True Then
                     Dim Reponse As MsgBoxResult
 
-                    Reponse = Alerte1.AlerteAfficherMessage(6926, infosTire.RS, m_rowTire("CLI_RS"), "")
+                    Reponse = Alerte1.AlerteAfficherMessage(6926, infosTire.RS, m_rowTire("CLI_RS").ToString, "")
                     If Reponse = MsgBoxResult.No Then 'Si il ne veut pas poursuivre l'easynage, on arrete la prodédure
                         btnReprendre.Visible = True
                         Exit For
@@ -317,7 +317,7 @@ Public Class FormTraitementEasynageCofaceRating
                     End If
                     IgnorerQuestion = True
                 End If
-                MAJInfosTraitement(m_rowTire("CLI_RS"))
+                MAJInfosTraitement(m_rowTire("CLI_RS").ToString)
 
             Next
             DataTableGrille.EndLoadData()
