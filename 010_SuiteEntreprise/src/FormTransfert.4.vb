@@ -114,6 +114,9 @@ Partial Public Class FormTransfert
                                & " AND E.DOS_CODE = DS.DOS_CODE;"
 
         Dim tableNoEmetteurs As DataTable = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strRequete, TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD(), True, Nothing, -1, Nothing, Nothing)
+        If tableNoEmetteurs Is Nothing Then
+            Exit Sub
+        End If
 
         ' A module is offered only if the current company has an emitter number for it, and it is
         ' not the module being copied from.
@@ -245,6 +248,7 @@ Partial Public Class FormTransfert
         SelectionnerLigneOuCellule(GridView2, 0)
         ' The rows are deleted only after all of them are copied back into DataTable1.
         GridView2.DeleteSelectedRows()
+        btnValider.Enabled = GridView2.RowCount <> 0
     End Sub
 
     Private Sub AjouterElementModules()
@@ -317,7 +321,7 @@ Partial Public Class FormTransfert
 
         Else
             lblGroupeVideDataGrid1.Hide()
-            btnValider.Enabled = True
+            btnValider.Enabled = GridView2.RowCount <> 0
             Dim intIndice As Integer = DataTable1.Rows.IndexOf(objNewRow)
             Dim rowHandle As Integer = GridView1.GetRowHandle(intIndice)
             SelectionnerLigneOuCellule(GridView1, rowHandle)
@@ -351,6 +355,8 @@ Partial Public Class FormTransfert
             'on active le bouton permettant de valider le module.
             btnValider.Enabled = True
 
+        Else
+            btnValider.Enabled = False
         End If
     End Sub
 
