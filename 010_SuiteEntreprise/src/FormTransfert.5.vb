@@ -118,7 +118,7 @@ Partial Public Class FormTransfert
 
             Dim intID As Integer = dataRow("ID")
             If Not ValiderElement(intIdSoc2, intID) Then
-                TurboDLL.General.AddErreurSev2ToLog("WARNING Copie vers societe " & cboSociete2.SelectedText & "; Element deja present: " & dataRow("ID").ToString & " " & dataRow("CODE").ToString & " " & dataRow("RS").ToString)
+                TurboDLL.General.AddErreurSev2ToLog("WARNING Copie vers societe " & cboSociete2.Text & "; Element deja present: " & dataRow("ID").ToString & " " & dataRow("CODE").ToString & " " & dataRow("RS").ToString)
                 intNumElem += 1
                 BarCopieVers.PerformStep()
                 BarCopieVers.Update()
@@ -159,7 +159,7 @@ Partial Public Class FormTransfert
         End If
         btnQuitter.Text = "Terminer"
 
-        TurboDLL.General.AddErreurSev2ToLog("RAPPORT Copie vers " & cboSociete2.SelectedText & ": copies effectuees (" & intNbInsert & " / " & intNbTotal & ")")
+        TurboDLL.General.AddErreurSev2ToLog("RAPPORT Copie vers " & cboSociete2.Text & ": copies effectuees (" & intNbInsert & " / " & intNbTotal & ")")
         Return True
     End Function
     Private Function EnregistrerDansAutreModule() As Boolean
