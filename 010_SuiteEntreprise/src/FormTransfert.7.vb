@@ -132,7 +132,7 @@ Partial Public Class FormTransfert
 
         ' The duplicate check runs only after the source read and only within
         ' gintSocieteSelectionne. An entry with the same code in another company does not count.
-        Dim intRet As Integer = CheckIfDestBenefExist(moduleDestinataire, strCodeDest)
+        Dim intRet As Integer = CheckIfDestBenefExist(moduleDestinataire, If(moduleDestinataire = AccesModules.ListeModule.ModuleVIRINT.ValeurModule, CutString(strCodeDest, 35), strCodeDest))
 
         ' An existing entry is reused as it stands, and none of the values read above are written
         ' to it.
@@ -211,7 +211,7 @@ Partial Public Class FormTransfert
                 End If
 
                 ' Only international transfer passes the code and the name through CutString with
-                ' 35. The existence check above used the code as read, before this call.
+                ' 35. The existence check above used the same cut code.
                 strCodeDest = CutString(strCodeDest, 35)
                 strCodeDestASC = CutString(strCodeDestASC, 35)
 
@@ -381,15 +381,15 @@ Partial Public Class FormTransfert
                     ' The grid's table must hold a row for this ID, or _rows(0) fails. The same
                     ' holds for the two lookups below.
                     _rows = dtView.Table.Select("ID_DEST = '" + strID + "'")
-                    strAGENCE = _rows(0).Item("DOD_AGENCE")
+                    strAGENCE = _rows(0).Item("DOD_AGENCE").ToString()
 
                 Case AccesModules.ListeModule.ModuleSEPACreditTransfert.ValeurModule, AccesModules.ListeModule.ModuleVIRINT.ValeurModule
                     _rows2 = dtView.Table.Select("ID_BENEF = '" + strID + "'")
-                    strAGENCE = _rows2(0).Item("DOB_AGENCE")
+                    strAGENCE = _rows2(0).Item("DOB_AGENCE").ToString()
 
                 Case AccesModules.ListeModule.ModulePortefeuille.ValeurModule
                     _rows3 = dtView.Table.Select("ID_CLIENT = '" + strID + "'")
-                    strAGENCE = _rows3(0).Item("DOC_AGENCE")
+                    strAGENCE = _rows3(0).Item("DOC_AGENCE").ToString()
 
             End Select
 
