@@ -108,10 +108,14 @@ Public Class FormTransfertDomiciliation
                 Next drv2
 
                 ' All the updates run in one transaction, so the accounts move together.
-                TurboDLL.BaseDeDonnees.ExecuterTransaction(liste, TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD(), Nothing)
+                If TurboDLL.BaseDeDonnees.ExecuterTransaction(liste, TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD(), Nothing) < 0 Then
+                    Alerte1.AlerteAfficherMessage(8108, String.Join(vbCrLf, liste), "")
+                    e.Cancel = True
+                End If
             Catch ex As Exception
                 ' If the transfer throws, closing is cancelled and the dialog stays open with the
                 ' lower grid unchanged.
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 e.Cancel = True
             End Try
         End If
