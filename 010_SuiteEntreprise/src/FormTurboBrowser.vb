@@ -190,7 +190,7 @@ Public Class FormTurboBrowser
             strSelectedFile = strCurrentPath & "\" & lvBrowse.SelectedItems(0).Text
             ' Collapses the doubled separator that appears at a drive root, e.g. "C:\" & "\" &
             ' "a.pdf" gives "C:\\a.pdf", which becomes "C:\a.pdf".
-            strSelectedFile = strSelectedFile.Replace("\\", "\")
+            strSelectedFile = strSelectedFile.Substring(0, 1) & strSelectedFile.Substring(1).Replace("\\", "\")
         End If
     End Sub
 
@@ -439,7 +439,7 @@ Public Class FormTurboBrowser
             item = New ListViewItem(System.IO.Path.GetFileName(strDir), ImageCollectionIconSmall.Images.IndexOfKey("Directory"))
             di2 = New DirectoryInfo(strDir)
             item.Name = System.IO.Path.GetFileName(strDir)
-            item.SubItems.Add(di2.LastWriteTime.ToString("yyyy/MM/dd H:mm:ss"))
+            item.SubItems.Add(di2.LastWriteTime.ToString("yyyy/MM/dd HH:mm:ss"))
             item.SubItems.Add("Répertoire")
             item.SubItems.Add("")
             lvBrowse.Items.Add(item)
@@ -488,7 +488,7 @@ Public Class FormTurboBrowser
                 fi = New FileInfo(strFile)
                 item = New ListViewItem(System.IO.Path.GetFileName(strFile), ImageCollectionIconSmall.Images.IndexOfKey(System.IO.Path.GetExtension(strFile)))
                 item.Name = System.IO.Path.GetFileName(strFile)
-                item.SubItems.Add(fi.LastWriteTime.ToString("yyyy/MM/dd H:mm:ss"))
+                item.SubItems.Add(fi.LastWriteTime.ToString("yyyy/MM/dd HH:mm:ss"))
                 item.SubItems.Add(System.IO.Path.GetExtension(strFile).Replace(".", ""))
                 ' Sizes use 1000-based units with two decimals: under 1000 in bytes, under 1
                 ' 000 000 in Ko, otherwise in Mo.
