@@ -191,7 +191,7 @@ Partial Public Class FormVirement
                         Dim strReq3 As String = "SELECT SOC_NOM from SOCIETE WHERE SOC_CODE = " + CLng(objDataRow("SOC_CODE")).ToString + ";"
                         Dim objTable As DataTable = Nothing
                         objTable = BaseDeDonnees.RecupererDonneesBase(strReq3, AccesModules.ListeModule.ModuleSociete.BDD(), True, Nothing, -1, Nothing, Nothing)
-                        If objTable Is Nothing = False And objTable.Rows.Count <> 0 Then
+                        If objTable Is Nothing = False AndAlso objTable.Rows.Count <> 0 Then
                             strRaisonSocialeSociete = objTable.Rows(0)("SOC_NOM")
                         End If
                     End If
@@ -529,7 +529,7 @@ Partial Public Class FormVirement
                     ElseIf ctlControle.GetType.Name = "CheckEdit" Then
 
 
-                    ElseIf ctlControle.Name = "SimpleButton" Then
+                    ElseIf ctlControle.GetType.Name = "SimpleButton" Then
 
                     Else
                         ctlControle.BackColor = btnCouleur
