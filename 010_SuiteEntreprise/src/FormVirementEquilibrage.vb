@@ -167,6 +167,7 @@ Public Class FormVirementEquilibrage
             ' The grid is grouped and sorted, so the row handle is not the table index; the data
             ' source index must be used.
             DataTableOperationProposee.Rows.RemoveAt(GridView.GetFocusedDataSourceRowIndex())
+            intLastRowHandle = -1
             GridView.RefreshData()
 
             UpdateDetails()
@@ -207,10 +208,9 @@ Public Class FormVirementEquilibrage
                         Dim drMontantDebit As DataRow = BaseDeDonnees.RecupererDonneesDataRow("SELECT ECR_MONTANT_TRANSMIS FROM ECRITURE WHERE ECR_NUM = " & row("ECR_NUM").ToString,
                                                                                           TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD, Nothing, True, -1, Nothing, Nothing)
 
-                        ' Any Exit Sub inside this loop leaves the whole handler. Files already
-                        ' rewritten stay changed, and nothing is deleted from the database or
-                        ' reloaded.
-                        If drMontantDebit Is Nothing Then Exit Sub
+                        ' A missing entry or account skips this file only; the other files and the
+                        ' database are still processed, and the history is reloaded.
+                        If drMontantDebit Is Nothing Then Continue For
 
                         ' Works out which account's bank details identify the transaction in this
                         ' file. With DOS_SENS 0, a negative transmitted amount points to the pivot
@@ -228,12 +228,12 @@ Public Class FormVirementEquilibrage
                         Dim objPivot As New Pivot.Pivot(strNomCpt)
 
                         Dim dtDOMICILIATION_EMETTEUR As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM DOMICILIATION_SOCIETE WHERE DOS_CODE = " & strDosCodeEmetteur, TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
-                        If dtDOMICILIATION_EMETTEUR.Rows.Count = 0 Then Exit Sub
+                        If dtDOMICILIATION_EMETTEUR.Rows.Count = 0 Then Continue For
 
                         Dim drDOMICILIATION_EMETTEUR As DataRow = dtDOMICILIATION_EMETTEUR.Rows(0)
 
                         Dim dtEMMETEUR As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT * FROM SOCIETE WHERE SOC_CODE = (SELECT SOC_CODE FROM DOMICILIATION_SOCIETE WHERE DOS_CODE = " & strDosCodeEmetteur & ")", TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
-                        If dtEMMETEUR.Rows.Count = 0 Then Exit Sub
+                        If dtEMMETEUR.Rows.Count = 0 Then Continue For
 
                         Dim drEMETTEUR As DataRow = dtEMMETEUR.Rows(0)
 
@@ -522,10 +522,12 @@ Public Class FormVirementEquilibrage
         DataTableComptes = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT * FROM VIR_EQUI WHERE EQUI_INTRA_SOC = True ORDER BY DOS_INTITULE ASC",
                                                                         TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD, True, Nothing, -1, Nothing, Nothing)
 
-        DataTableComptes.Columns.Add("SOLDE_APRES_EQUI", System.Type.GetType("System.Decimal"))
-        DataTableComptes.Columns.Add("SOLDE_VALEUR_PREV", System.Type.GetType("System.Decimal"))
-        DataTableComptes.Columns.Add("OPE_AUTORISE")
-        DataTableComptes.Columns.Add("SOC_CODE")
+        If Not DataTableComptes Is Nothing Then
+            DataTableComptes.Columns.Add("SOLDE_APRES_EQUI", System.Type.GetType("System.Decimal"))
+            DataTableComptes.Columns.Add("SOLDE_VALEUR_PREV", System.Type.GetType("System.Decimal"))
+            DataTableComptes.Columns.Add("OPE_AUTORISE")
+            DataTableComptes.Columns.Add("SOC_CODE")
+        End If
 
         DataTableSociete = New DataTable
         DataTableSociete.Columns.Add("SOC_CODE", GetType(Integer))
@@ -574,6 +576,11 @@ Public Class FormVirementEquilibrage
     ''' </summary>
     Public Sub PropositionOperations()
         DataTableOperationProposee.Rows.Clear()
+        intLastRowHandle = -1
+        If DataTableComptes Is Nothing Then
+            UpdateDetails()
+            Exit Sub
+        End If
 
 
         ' Select returns an array, so the set of accounts in deficit is fixed before any balance
@@ -586,6 +593,8 @@ Public Class FormVirementEquilibrage
             Dim drCompteChoisies() As DataRow = {}
 
             Dim decMontantMiseADispo As Decimal = 0.0
+            Dim decMontantRestant As Decimal = decMontantNecessaire
+            Dim decMontantsChoisis() As Decimal = {}
             Dim drCompte As DataRow = Nothing
             Dim drRowChosen As DataRow
 
@@ -610,18 +619,22 @@ Public Class FormVirementEquilibrage
                 If drCompte Is Nothing Then Exit For 'plus de compte à equilibrer
                 ' A donor that cannot cover the need gives its whole surplus and drops to its
                 ' minimum. The strict > in the donor filter then keeps it out of the next pass.
-                If decMontantNecessaire > (CDec(drCompte("SOLDE_APRES_EQUI")) - CDec(drCompte("DOS_PIED_COMPTE"))) Then
+                If decMontantRestant > (CDec(drCompte("SOLDE_APRES_EQUI")) - CDec(drCompte("DOS_PIED_COMPTE"))) Then
                     decMontantMiseADispo = CDec(drCompte("SOLDE_APRES_EQUI")) - CDec(drCompte("DOS_PIED_COMPTE"))
                     drCompte("SOLDE_APRES_EQUI") = drCompte("DOS_PIED_COMPTE")
 
                 Else
-                    decMontantMiseADispo = decMontantNecessaire
+                    decMontantMiseADispo = decMontantRestant
+                    drCompte("SOLDE_APRES_EQUI") = CDec(drCompte("SOLDE_APRES_EQUI")) - decMontantMiseADispo
                 End If
+                decMontantRestant -= decMontantMiseADispo
 
                 ReDim Preserve drCompteChoisies(drCompteChoisies.Length)
                 drCompteChoisies(drCompteChoisies.Length - 1) = drCompte
+                ReDim Preserve decMontantsChoisis(decMontantsChoisis.Length)
+                decMontantsChoisis(decMontantsChoisis.Length - 1) = decMontantMiseADispo
 
-            Loop Until decMontantMiseADispo >= decMontantNecessaire
+            Loop Until decMontantRestant <= 0
 
             'créer les opés de cette ligne
             For Each drRowChosen In drCompteChoisies
@@ -632,9 +645,9 @@ Public Class FormVirementEquilibrage
                 drNewRow("NOM_CPT_DEST") = drRow("DOS_INTITULE").ToString
 
                 drNewRow("TYPE_OPE") = TypeOperationAdequat(drRowChosen("DOS_CODE").ToString)
-                drNewRow("MONTANT") = TurboDLL.General.FormaterMontant(decMontantNecessaire.ToString, 2)
+                drNewRow("MONTANT") = TurboDLL.General.FormaterMontant(decMontantsChoisis(Array.IndexOf(drCompteChoisies, drRowChosen)).ToString, 2)
                 drNewRow("SENS_OPE") = 0
-                drNewRow("SOLDE_APRES_EQUI") = TurboDLL.General.FormaterMontant(CStr(decMontantMiseADispo), 2)
+                drNewRow("SOLDE_APRES_EQUI") = TurboDLL.General.FormaterMontant(CStr(CDec(drRow("SOLDE_VALEUR_PREV")) + decMontantNecessaire - decMontantRestant), 2)
                 drNewRow("SOLDE_VALEUR_PREV") = TurboDLL.General.FormaterMontant(drRow("SOLDE_VALEUR_PREV").ToString, 2)
                 drNewRow("SOC_CODE") = drRowChosen("SOC_CODE").ToString
 
@@ -646,7 +659,7 @@ Public Class FormVirementEquilibrage
                 DataTableOperationProposee.Rows.Add(drNewRow)
             Next
 
-            drRow("SOLDE_APRES_EQUI") = TurboDLL.General.FormaterMontant(CStr(decMontantMiseADispo), 2)
+            drRow("SOLDE_APRES_EQUI") = TurboDLL.General.FormaterMontant(CStr(CDec(drRow("SOLDE_VALEUR_PREV")) + decMontantNecessaire - decMontantRestant), 2)
         Next
 
         UpdateDetails()
