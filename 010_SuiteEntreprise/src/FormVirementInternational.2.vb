@@ -249,7 +249,7 @@ Partial Public Class FormVirementInternational
                     End If
                     ' Find needs the Sort on CBF_PAYS set above. A country with no row gives iIban
                     ' = 0, which skips both the length check and the key check below.
-                    Dim rowIndex As Integer = drCodePays.Find(cboCodePaysBanque.SelectedValue)
+                    Dim rowIndex As Integer = If(drCodePays Is Nothing, -1, drCodePays.Find(cboCodePaysBanque.SelectedValue))
 
                     If rowIndex >= 0 Then
                         iIban = Convert.ToInt32(drCodePays(rowIndex)("IBAN").ToString)
@@ -317,7 +317,7 @@ Partial Public Class FormVirementInternational
                     'RG_CONTRÔLE IBAN
                     Dim strControleIban As String = GeneralControlerValiditeIBAN(strIbanBban)
 
-                    If (Not isPaysEEE(strIbanBban.Substring(0, 2).ToString)) Then
+                    If (strIbanBban.Length >= 2 AndAlso Not isPaysEEE(strIbanBban.Substring(0, 2).ToString)) Then
                         If (String.IsNullOrEmpty(txtAdresse1.Text) OrElse String.IsNullOrEmpty(txtAdresse2.Text)) Then
                             Return 53071
                         End If
@@ -403,10 +403,16 @@ Partial Public Class FormVirementInternational
                 Return 5332
             End If
 
-            ' The text is converted using the current culture, so a non-numeric rate raises an
-            ' exception here. Example: 10000.5 truncates to 10000 and is rejected, while 9999.99
+            ' The text is converted using the current culture, so a non-numeric rate is rejected
+            ' with code 5332. Example: 10000.5 truncates to 10000 and is rejected, while 9999.99
             ' passes.
-            Dim dblCoursChange As Double = txtCoursChange.Text
+            Dim dblCoursChange As Double
+            Try
+                dblCoursChange = txtCoursChange.Text
+            Catch ex As Exception
+                txtCoursChange.Focus()
+                Return 5332
+            End Try
 
             If Fix(dblCoursChange) > 9999 Then
                 txtCoursChange.Focus()
