@@ -99,12 +99,13 @@ Partial Public Class FormVirementInternational
         strNbDecimalesGroupe = CStr(virementInternational.intNbDecimales)
         If virementInternational.strDevise IsNot DBNull.Value AndAlso virementInternational.strDevise <> "" Then
 
-            ' The currency combo is cleared only when it does not have the locked colour, so a
-            ' locked currency keeps its value.
+            ' The currency combo is cleared and set to the saved currency only when it does not
+            ' have the locked colour, so a locked currency keeps its value.
             If Not Object.Equals(cboDevise.BackColor, couleurVerr) Then
                 Me.cboDevise.SelectedValue = -1
             End If
             blnActiverEventCboSelectChanged = True
+            If Not Object.Equals(cboDevise.BackColor, couleurVerr) Then Me.cboDevise.SelectedValue = virementInternational.strDevise
             blnActiverEventCboSelectChanged = blnEventCombo
         Else
             Me.cboDevise.SelectedValue = -1
