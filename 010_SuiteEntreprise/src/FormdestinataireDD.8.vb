@@ -211,6 +211,7 @@ Partial Public Class FormDestinataireDD
         Dim imageResources As System.Resources.ResourceManager = System.Resources.ResourceManager.CreateFileBasedResourceManager("images", My.Application.Info.DirectoryPath, Nothing)
 
         GeneralAjouterImage("toolbar_rechercher", imageResources, objImageList)
+        imageResources.ReleaseAllResources()
 
         btnListeBanques.ImageList = objImageList
         btnListeBanques.ImageIndex = 0
