@@ -16,16 +16,15 @@ Partial Module General
         objTableVille = New DataTable
         objTableVille = RecupererDonneesBase(strSql, ListeBDD.BPCPVille)
 
-        ' The list is cleared only when the query found towns. With no rows, the previous items
-        ' stay in the list.
-        If objTableVille.Rows.Count > 0 Then combo.Properties.Items.Clear()
+        ' The list is cleared before each lookup. With no rows, the list stays empty.
+        combo.Properties.Items.Clear()
 
         i = 0
         For Each objLigneVille In objTableVille.Rows
             combo.Properties.Items.Add(DeCrypter(CStr(objLigneVille.Item("VILLE"))))
         Next
 
-        combo.SelectedIndex = 0
+        combo.SelectedIndex = If(combo.Properties.Items.Count > 0, 0, -1)
     End Sub
 
     Public Sub GeneralRecuperVilleEtAfficherListe(ByVal strCodePostal As String, _
@@ -53,9 +52,8 @@ Partial Module General
             Dim Y As Integer = combo.Location.Y
             Dim ctrl As Control
 
-            ' Each parent's Location is added until the top of the chain. The form's Location is
-            ' in screen coordinates, so the total is a screen point. Title bar and border sizes
-            ' are not added.
+            ' Each parent's Location is added until the top of the chain. The screen point used
+            ' below comes from the combo itself, so title bar and border sizes are included.
             ctrl = combo.Parent
             While Not ctrl Is Nothing
                 X = X + ctrl.Location.X
@@ -63,7 +61,7 @@ Partial Module General
                 ctrl = ctrl.Parent
             End While
 
-            Dim myPoint = New Point(X, Y)
+            Dim myPoint = combo.PointToScreen(Point.Empty)
             ' This moves the mouse pointer itself, not the keyboard focus.
             Cursor.Position = myPoint
             form.Cursor = Cursors.Default
