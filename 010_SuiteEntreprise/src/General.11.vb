@@ -64,6 +64,7 @@ Partial Module General
                     If objTablePays Is Nothing OrElse objTablePays.Rows.Count = 0 Then
 
                         blnMajBanque = True
+                        blnActiverEventCboSelectChanged = True
                         Exit Sub
 
                     Else
@@ -108,6 +109,7 @@ Partial Module General
                     If objTablePays Is Nothing OrElse objTablePays.Rows.Count = 0 Then
 
                         blnMajBanque = True
+                        blnActiverEventCboSelectChanged = True
                         Exit Sub
 
                     Else
@@ -136,6 +138,7 @@ Partial Module General
                     If objTablePays Is Nothing OrElse objTablePays.Rows.Count = 0 Then
 
                         blnMajBanque = True
+                        blnActiverEventCboSelectChanged = True
                         Exit Sub
 
                     Else
