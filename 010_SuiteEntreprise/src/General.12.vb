@@ -193,7 +193,11 @@ Partial Module General
                                     combo.SelectedValue = tableauRow(0).Item("DOS_BANQUE")
                                 End If
                             ElseIf Not txt Is Nothing Then
-                                txt.Text = tableauRow(0).Item("DOS_BANQUE")
+                                If objTableBanque.Columns.Contains("BQE_NOM") Then
+                                    txt.Text = tableauRow(0).Item("BQE_NOM")
+                                Else
+                                    txt.Text = tableauRow(0).Item("DOS_BANQUE")
+                                End If
                             End If
 
                             blnMajBanque = False
@@ -370,7 +374,9 @@ Partial Module General
                     ' IbanCountryCode.
                     requete = "SELECT count(InstitutionName) FROM BANQUE WHERE UniqueBicCode = '" & Replace(TurboDLL.General.Crypter(txtCodeBic.Text), "'", "''") & "' AND IbanCountryCode = '" & TurboDLL.General.Crypter("FR") & "';"
                     datatable = TurboDLL.BaseDeDonnees.RecupererDonneesBase(requete, TurboDLL.BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, True, Nothing, -1, Nothing, Nothing)
-                    If CInt(datatable.Rows(0).Item(0)) = 0 Then
+                    If datatable Is Nothing Then
+                        ErrorPro.SetError(txtCodeBic, "")
+                    ElseIf CInt(datatable.Rows(0).Item(0)) = 0 Then
                         ErrorPro.SetError(txtCodeBic, TurboDLL.General.Traduire("Code BIC non référencé dans la liste des banques françaises"))
                         Return True
                     Else
