@@ -211,18 +211,20 @@ Partial Module General
             Dim strRqtDeletes As String = "DELETE FROM SAISIE_SEMI_AUTO WHERE ID IN ("
             Dim tabRqtAFaire(-1) As String
             Dim hasIdAsuprimer As Boolean = False
+            Dim intNbIdDansRqt As Integer = 0
             For Each strId As String In lstIdATraiter
-                ' This tests the number of queries already built, not the number of ids in the
-                ' current statement.
-                If tabRqtAFaire.Length > 1000 Then
+                ' This tests the number of ids in the current statement.
+                If intNbIdDansRqt >= 1000 Then
                     strRqtDeletes &= ")"
                     ReDim Preserve tabRqtAFaire(tabRqtAFaire.Length)
                     tabRqtAFaire(tabRqtAFaire.Length - 1) = strRqtDeletes
                     strRqtDeletes = "DELETE FROM SAISIE_SEMI_AUTO WHERE ID IN ("
                     hasIdAsuprimer = False
+                    intNbIdDansRqt = 0
                 End If
                 If hasIdAsuprimer = True Then strRqtDeletes &= ", "
                 strRqtDeletes &= strId
+                intNbIdDansRqt += 1
                 hasIdAsuprimer = True
             Next
             If hasIdAsuprimer = True Then
@@ -449,7 +451,7 @@ Partial Module General
             intCharCode = rObj.Next(48, 122)
             Do
                 intCharCode = rObj.Next(48, 122)
-                If intCharCode >= 58 AndAlso intCharCode <= 63 Then Continue Do
+                If intCharCode >= 58 AndAlso intCharCode <= 64 Then Continue Do
                 If intCharCode >= 91 AndAlso intCharCode <= 96 Then Continue Do
                 Exit Do
             Loop
