@@ -57,6 +57,7 @@ Partial Module General
                         Catch ex As Exception
                         End Try
                     End If
+                    myStream.Close()
                 Catch ex As Exception
                 End Try
 
@@ -312,13 +313,21 @@ Partial Module General
 
             ' Only reached when the file carries a ProductVersion. Files without one are compared
             ' by last write time instead.
-            If V.ProductVersion < Version Then
+            If ComparerVersions(V.ProductVersion, Version) < 0 Then
                 Return True
             End If
         End If
 
         Return False
 
+    End Function
+
+    Private Function ComparerVersions(ByVal strVersionA As String, ByVal strVersionB As String) As Integer
+        Try
+            Return New System.Version(strVersionA).CompareTo(New System.Version(strVersionB))
+        Catch ex As Exception
+            Return String.CompareOrdinal(strVersionA, strVersionB)
+        End Try
     End Function
 
     ''' <summary>
