@@ -317,10 +317,9 @@ Partial Public Class FormOperation
                         Dim strSens As String = ""
 
                         If TurboDLL.General.TransformeCStr(LookUpEditServeur.GetColumnValue("PAYS"), False, True) = "FR" Then
-                            ' String.Contains is a substring test, not a list lookup. If the list
-                            ' holds "CAMT054_SDD", then "SDD" matches too. SDD is excluded here so
-                            ' it always gets direction A.
-                            If lstOperationsRetour.Contains(strTypeOperation) AndAlso strTypeOperation <> "SDD" Then
+                            ' Only whole entries of the semicolon list are returns, so "SDD"
+                            ' does not match "CAMT054_SDD" and gets direction A.
+                            If Array.IndexOf(lstOperationsRetour.Split(";"c), strTypeOperation) >= 0 Then
                                 cboSensOperation.Text = "RETOUR"
                                 cboSensOperation.EditValue = "R"
                                 strSens = "R"
