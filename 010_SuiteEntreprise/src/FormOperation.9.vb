@@ -172,12 +172,13 @@ Partial Public Class FormOperation
 
                         strReq = strReq & " ; "
                         Dim dtExec As DataTable = Nothing
+                        blnListeExhaustive = False
                         dtExec = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strReq, TurboDLL.BaseDeDonnees.ListeBDD.BPEURO, True, Nothing, -1, Nothing, Nothing)
 
                         If dtExec IsNot Nothing Then
                             If dtExec.Rows.Count > 0 Then
                                 ' ListeExhaustive comes from the first row only. When the query
-                                ' returns nothing, the value from the previous server is kept.
+                                ' returns nothing, it stays False.
                                 blnListeExhaustive = dtExec.Rows(0).Item("ListeExhaustive")
                                 If dtExec.Rows.Count <> 0 Then
                                     For Each rowExec As DataRow In dtExec.Rows
@@ -360,6 +361,7 @@ Partial Public Class FormOperation
 
 
                             Dim dtExec As DataTable = Nothing
+                            blnListeExhaustive = False
                             dtExec = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strReq, TurboDLL.BaseDeDonnees.ListeBDD.BPEURO, True, Nothing, -1, Nothing, Nothing)
 
                             If Not dtExec Is Nothing Then
