@@ -95,12 +95,14 @@ Partial Public Class FormOperation
 
             DTEbics_RequestType = Nothing
             DTEbics_RequestType = BaseDeDonnees.RecupererDonneesBase(cmdSql, AccesModules.ListeModule.ModuleTransmission.BDD(), True, Nothing, -1, Nothing, Nothing)
-            For Each rowEbics_ReQuestType In DTEbics_RequestType.Rows
-                ' Formats found only in past operations have no label, so they are added with an
-                ' empty description.
-                DataTableRequestType.Rows.Add(rowEbics_ReQuestType.Item("FILE_FORMAT").ToString, _
-                                              "")
-            Next
+            If DTEbics_RequestType IsNot Nothing Then
+                For Each rowEbics_ReQuestType In DTEbics_RequestType.Rows
+                    ' Formats found only in past operations have no label, so they are added with an
+                    ' empty description.
+                    DataTableRequestType.Rows.Add(rowEbics_ReQuestType.Item("FILE_FORMAT").ToString, _
+                                                  "")
+                Next
+            End If
         ElseIf cboSensOperation.Text = "RETOUR" Or cboSensOperation.EditValue.ToString = "FDL" Then
 
             ' RETOUR is the receiving direction. Its format list is completed from past FDL
@@ -122,10 +124,12 @@ Partial Public Class FormOperation
 
             DTEbics_RequestType = Nothing
             DTEbics_RequestType = BaseDeDonnees.RecupererDonneesBase(cmdSql, AccesModules.ListeModule.ModuleTransmission.BDD(), True, Nothing, -1, Nothing, Nothing)
-            For Each rowEbics_ReQuestType In DTEbics_RequestType.Rows
-                DataTableRequestType.Rows.Add(rowEbics_ReQuestType.Item("FILE_FORMAT").ToString, _
-                                              "")
-            Next
+            If DTEbics_RequestType IsNot Nothing Then
+                For Each rowEbics_ReQuestType In DTEbics_RequestType.Rows
+                    DataTableRequestType.Rows.Add(rowEbics_ReQuestType.Item("FILE_FORMAT").ToString, _
+                                                  "")
+                Next
+            End If
         End If
 
         ' The standard formats are added only when the bank's list is not marked exhaustive. Each
