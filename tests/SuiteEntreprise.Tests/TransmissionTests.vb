@@ -387,6 +387,59 @@ Public Class TransmissionTests
     End Sub
 
     <Fact>
+    Public Sub Operation_PlageHoraire_DebutApresLaFinRefuseDeuxFois_GardeLeDebutValable()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strBase As String = Path.Combine(inst.Donnees, "SE_ETEW.accdb")
+                    Executer(strBase, "INSERT INTO SERVEUR (NOM_SERVEUR, TYPE_SERVEUR, CODE_BANQUE) VALUES ('BANQUE ETEBAC', 'ETEBAC3', '30003')",
+                             "INSERT INTO SERV_ETEBAC (ID_SERVEUR, NO_TRANSPAC) VALUES (1, '175012345')")
+                    Dim strErreur As String = Nothing
+                    Dim lstDebuts As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Transmission = True,
+                        Function(f)
+                            If ReponseCommune(f, strErreur) Then Return True
+                            If TypeOf f Is FormOperation Then
+                                ' A time range from 8:00 to 18:00; a start after the end typed twice, each refused.
+                                Dim o As FormOperation = DirectCast(f, FormOperation)
+                                o.LookUpEditServeur.EditValue = 1
+                                o.txtNomOperation.Text = "ENVOI VIREMENTS"
+                                o.cboSensOperation.EditValue = "A"
+                                o.txtCarteParametre.Text = "CARTE PARAMETRE ESSAI"
+                                o.cboTailleOperation.Text = "160"
+                                o.txtNomFichier.Text = Path.Combine(inst.Racine, "Remises", "VIR.TXT")
+                                o.dtmFin.EditValue = "18:00"
+                                o.dtmDebut.EditValue = "08:00"
+                                o.radioHoraireOui.Checked = True
+                                For Each strDebut As String In {"19:00", "20:00"}
+                                    o.dtmDebut.EditValue = strDebut
+                                    lstDebuts.Add(o.dtmDebut.Text)
+                                Next
+                                o.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.bbiMainMenuFichiersTransmission.PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransOperations.Links(0)
+                                Toolbar1.bbiBarreDOutilTransmissionOperationsNouveau.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal({"08:00", "08:00"}, lstDebuts.ToArray())
+                    Dim operation As DataRow = Lire(strBase, "SELECT PLAGE_HORAIRE, HEURE_DEBUT, HEURE_FIN FROM OPERATION").Rows(0)
+                    Assert.Equal("Oui", CStr(operation("PLAGE_HORAIRE")))
+                    Assert.Equal("08:00-18:00", CDate(operation("HEURE_DEBUT")).ToString("HH:mm") & "-" & CDate(operation("HEURE_FIN")).ToString("HH:mm"))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BoiteDEnvoi_ListeLaRemiseDeVirements_EnvoyerLeFichierPuisTousLesFichiers_LaTransmettent()
         Installation.SurLeFilDeLInterface(
             Sub()
