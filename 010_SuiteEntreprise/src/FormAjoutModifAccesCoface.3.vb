@@ -325,6 +325,7 @@ Partial Public Class FormAjoutModifAccesCoface
 
 			frmMessage = New FormMessageCoface(strMsg, "Activer la ""gestion du risque""")
 			response = frmMessage.ShowDialog()
+			frmMessage.Dispose()
 
 			' On ferme le panneau
 			If response = DialogResult.Cancel Then
