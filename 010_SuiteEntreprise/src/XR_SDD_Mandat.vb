@@ -202,7 +202,7 @@ Public Class XR_SDD_Mandat
 
         ' Texte
         If Me._strTexteBD <> "" Then
-            Me.lblAutorisation.Text = Me._strTexteBD
+            Me.lblAutorisation.Text = Me._strTexteBD.Split("|"c)(0)
 
             ' CStr of Today, whose time is midnight, gives the date only, in the current culture's
             ' short format.
