@@ -214,6 +214,52 @@ Public Class SocieteTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Comptes bancaires: Modifier, the account's mandate personalised: the return address typed
+    ''' under the text is saved with it.
+    ''' </summary>
+    <Fact>
+    Public Sub MandatPersonnalise_AdresseDeRetourSaisie_EnregistreeAvecLeTexte()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Executer(inst, "SE_SOCW.accdb", InsererCompte(Installation.SOCIETE, "COMPTE ESSAI"))
+                    inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            ' The save's confirmation; the account's changes left unsaved: No.
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then Throw New Exception(DirectCast(f, FormException).RichTextBoxInfos.Text)
+                            If TypeOf f Is FormPersonnalisation Then
+                                Dim frm As FormPersonnalisation = DirectCast(f, FormPersonnalisation)
+                                frm.MemoEdit1.Text = "Mandat de la SOCIETE EMETTRICE"
+                                frm.txtBxAdresse.Text = "BP 12 75001 PARIS"
+                                frm.btnEnregistrer.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormCompte Then
+                                Dim frm As FormCompte = DirectCast(f, FormCompte)
+                                frm.chkSDD.Checked = True
+                                frm.btPersonnalisation.PerformClick()
+                                frm.btnQuitter.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSOC
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SOCComptesBancaires.Links(0)
+                                Toolbar1.bbiBarreDOutilSocieteComptesBancairesModifier.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Equal("Mandat de la SOCIETE EMETTRICE|BP 12 75001 PARIS", CStr(Lire(inst, "SE_SOCW.accdb", "SELECT TEXTE FROM SOCIETE").Rows(0)(0)))
+                End Using
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub ComptesDevisesEtComptesLibres_CreesPuisModifies_CompteSansApplicationRefuse()
         Installation.SurLeFilDeLInterface(
