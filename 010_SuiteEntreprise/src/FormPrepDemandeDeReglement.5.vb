@@ -199,7 +199,7 @@ Partial Public Class FormPrepDemandeDeReglement
                    And cbosCodeUltimateDebtorBenef.Text <> "- Sélectionnez un Donneur d'ordre initial -" Then
 
                     RemplirChampsUltimateDebtor(cbosCodeUltimateDebtorBenef.Text)
-                    btnSupprimerUltimateDebtorBenef.Enabled = True
+                    btnSupprimerUltimateDebtorBenef.Enabled = (strUltimateRs <> "")
 
                 End If
 
@@ -410,6 +410,13 @@ SortiDeForme:
                     ' instead.
                     blnActiverEventCboSelectChanged = False
                     cbosCodeUltimateDebtorBenef.SelectedIndex = 1
+                    txtUltimateDebtorAdresse1.Text = ""
+                    txtUltimateDebtorAdresse2.Text = ""
+                    cboUltimateDebtorCodePays.SelectedIndex = -1
+                    cboUltimateDebtorCodePays.SelectedIndex = -1
+                    cboUltimateDebtorCodePays.ResetText()
+                    txtUltimateDebtorIdentification.Text = ""
+                    strUltimateRs = ""
                     If objTableUltimateDebtor.Rows(1)("ULTDEB_RS").ToString <> "" And objTableUltimateDebtor.Rows(1)("ULTDEB_RS").ToString <> "- Sélectionnez un Donneur d'ordre initial -" Then
                         RemplirChampsUltimateDebtor(objTableUltimateDebtor.Rows(1)("ULTDEB_RS"))
                     End If
@@ -434,7 +441,7 @@ SortiDeForme:
                 'sauvegarde
                 SauvegarderDonnees(False, False, True)
 
-                btnSupprimerUltimateDebtorBenef.Enabled = False
+                btnSupprimerUltimateDebtorBenef.Enabled = (strUltimateRs <> "")
             End If
 
         End If
