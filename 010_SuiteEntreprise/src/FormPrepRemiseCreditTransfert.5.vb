@@ -171,7 +171,7 @@ Partial Public Class FormPrepRemiseCreditTransfert
                     ' Fields were cleared just above, so a name that the lookup cannot find leaves
                     ' them empty rather than showing the previous payer.
                     RemplirChampsUltimateDebtor(Me.cbosCodeUltimateDebtorBenef.Text)
-                    btnSupprimerUltimateDebtorBenef.Enabled = True
+                    btnSupprimerUltimateDebtorBenef.Enabled = (strUltimateRs <> "")
                 End If
 
                 'Sauvegarde des données
@@ -345,6 +345,13 @@ Partial Public Class FormPrepRemiseCreditTransfert
                     ' the remaining payer is loaded explicitly on the next lines instead.
                     blnActiverEventCboSelectChanged = False
                     Me.cbosCodeUltimateDebtorBenef.SelectedIndex = 1
+                    Me.txtUltimateDebtorAdresse1.Text = ""
+                    Me.txtUltimateDebtorAdresse2.Text = ""
+                    Me.cboUltimateDebtorCodePays.SelectedIndex = -1
+                    Me.cboUltimateDebtorCodePays.SelectedIndex = -1
+                    Me.cboUltimateDebtorCodePays.ResetText()
+                    Me.txtUltimateDebtorIdentification.Text = ""
+                    strUltimateRs = ""
                     If objTableUltimateDebtor.Rows(1).Item("ULTDEB_RS").ToString <> "" _
                        AndAlso objTableUltimateDebtor.Rows(1).Item("ULTDEB_RS").ToString <> "- Sélectionnez un Donneur d'ordre initial -" Then
                         RemplirChampsUltimateDebtor(objTableUltimateDebtor.Rows(1)("ULTDEB_RS"))
@@ -368,9 +375,8 @@ Partial Public Class FormPrepRemiseCreditTransfert
                 End If
                 'Sauvegarde des données
                 SauvegarderDonnees(False, False, True)
-                ' The button ends disabled in both branches, including after the remaining payer
-                ' is reloaded above.
-                btnSupprimerUltimateDebtorBenef.Enabled = False
+                ' The button stays enabled only when the remaining payer was reloaded above.
+                btnSupprimerUltimateDebtorBenef.Enabled = (strUltimateRs <> "")
             End If
         Else
             Exit Sub
