@@ -97,8 +97,8 @@ Partial Public Class FormPrepRemiseCreditTransfert
             'Mettre à jour les informations dans le donneur d'ordre sélectionné
             strSQL = " UPDATE ULTIMATE_DEBTOR SET  ULTDEB_AD1 = '" & TurboDLL.General.TransformeCStr(txtUltimateDebtorAdresse1.strDoubleApostrophe, False, True) & "', " & _
                      " ULTDEB_AD2 = '" & TurboDLL.General.TransformeCStr(txtUltimateDebtorAdresse2.strDoubleApostrophe, False, True) & "', " & _
-                     " ULTDEB_CODEPAYS = '" & cboUltimateDebtorCodePays.SelectedValue.ToString & "', " & _
-                     " ULTDEB_IDENT = ' ' WHERE ULTDEB_RS = '" & Replace(cbosCodeUltimateDebtorBenef.Text, "'", "''") & "' AND SOC_CODE = " & General.gintSocieteSelectionne & ";"
+                     " ULTDEB_CODEPAYS = '" & Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) & "', " & _
+                     " ULTDEB_IDENT = '" & TurboDLL.General.TransformeCStr(txtUltimateDebtorIdentification.strDoubleApostrophe, False, True) & "' WHERE ULTDEB_RS = '" & Replace(cbosCodeUltimateDebtorBenef.Text, "'", "''") & "' AND SOC_CODE = " & General.gintSocieteSelectionne & ";"
             If BaseDeDonnees.ExecuterRequete(strSQL, AccesModules.ListeModule.ModuleSEPACreditTransfert.BDD, True, Nothing, True, -1, Nothing) = 0 Then
                 Return False
             End If
@@ -129,8 +129,8 @@ Partial Public Class FormPrepRemiseCreditTransfert
                             "'" & Replace(cbosCodeUltimateDebtorBenef.Text, "'", "''") & "', " & _
                             "'" & TurboDLL.General.TransformeCStr(txtUltimateDebtorAdresse1.strDoubleApostrophe, False, True) & "', " & _
                             "'" & TurboDLL.General.TransformeCStr(txtUltimateDebtorAdresse2.strDoubleApostrophe, False, True) & "', " & _
-                            "'" & cboUltimateDebtorCodePays.SelectedValue.ToString & "', " & _
-                            "' ', " & _
+                            "'" & Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) & "', " & _
+                            "'" & TurboDLL.General.TransformeCStr(txtUltimateDebtorIdentification.strDoubleApostrophe, False, True) & "', " & _
                             General.gintSocieteSelectionne & ");"
             If BaseDeDonnees.ExecuterRequete(strSQLinsert, AccesModules.ListeModule.ModuleSEPACreditTransfert.BDD, True, Nothing, True, -1, Nothing) = 0 Then
                 Return False
