@@ -62,8 +62,8 @@ Partial Public Class FormPrepDemandeDeReglement
 
             ' ---> Requete de modification d'un Ultimate Debtor
             Dim strRequeteInsertUltimateDebtor As String = " UPDATE ULTIMATE_DEBTOR SET  ULTDEB_AD1 = '" & TurboDLL.General.TransformeCStr(txtUltimateDebtorAdresse1.strDoubleApostrophe, False, True) _
-                   & "',  ULTDEB_AD2 = '" & TurboDLL.General.TransformeCStr(txtUltimateDebtorAdresse2.strDoubleApostrophe, False, True) & "',  ULTDEB_CODEPAYS = '" & cboUltimateDebtorCodePays.SelectedValue.ToString _
-                   & "',  ULTDEB_IDENT = ' ' WHERE ULTDEB_RS = '" & cbosCodeUltimateDebtorBenef.Text.Replace("'", "''") _
+                   & "',  ULTDEB_AD2 = '" & TurboDLL.General.TransformeCStr(txtUltimateDebtorAdresse2.strDoubleApostrophe, False, True) & "',  ULTDEB_CODEPAYS = '" & Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) _
+                   & "',  ULTDEB_IDENT = '" & TurboDLL.General.TransformeCStr(txtUltimateDebtorIdentification.strDoubleApostrophe, False, True) & "' WHERE ULTDEB_RS = '" & cbosCodeUltimateDebtorBenef.Text.Replace("'", "''") _
                    & "' AND SOC_CODE = " & gintSocieteSelectionne & ";"
 
             ' ---> Executer la requete de modification
@@ -117,8 +117,8 @@ Partial Public Class FormPrepDemandeDeReglement
                    & cbosCodeUltimateDebtorBenef.Text.Replace("'", "''") & "', '" _
                    & TurboDLL.General.TransformeCStr(txtUltimateDebtorAdresse1.strDoubleApostrophe, False, True) & "', '" _
                    & TurboDLL.General.TransformeCStr(txtUltimateDebtorAdresse2.strDoubleApostrophe, False, True) & "', '" _
-                   & cboUltimateDebtorCodePays.SelectedValue.ToString & "', '" _
-                   & " ', " _
+                   & Convert.ToString(cboUltimateDebtorCodePays.SelectedValue) & "', '" _
+                   & TurboDLL.General.TransformeCStr(txtUltimateDebtorIdentification.strDoubleApostrophe, False, True) & "', " _
                    & gintSocieteSelectionne & ");"
 
             ' ---> Executer la requete d'ajout
