@@ -191,7 +191,7 @@ Partial Public Class FormPrepRemiseDebitDirect
                             If Me.cbosCodeUltimateCreditorDEST.Text <> "- Sélectionnez un créancier initial -" Then
                                 'Chercher les informations du Ultimate Creditor sélectionné'
                                 Me.RemplirChampsUltimateCreditor(Me.cbosCodeUltimateCreditorDEST.Text)
-                                Me.btnSupprimerUltimateCreditorDEST.Enabled = True
+                                Me.btnSupprimerUltimateCreditorDEST.Enabled = (strUltimateRs <> "")
                             End If
                         End If
                         'Sauvegarder les données '
@@ -370,13 +370,20 @@ Partial Public Class FormPrepRemiseDebitDirect
                                 Me.blnActiverEventCboSelectChanged = False
                                 'Obligation de selectionner un utlimate créancier afin de ne pas passer de code vide '
                                 Me.cbosCodeUltimateCreditorDEST.SelectedIndex = 1
+                                Me.txtUltimateCreditorAdresse1.Text = ""
+                                Me.txtUltimateCreditorAdresse2.Text = ""
+                                Me.cboUltimateCreditorCodePays.SelectedIndex = -1
+                                Me.cboUltimateCreditorCodePays.SelectedIndex = -1
+                                Me.cboUltimateCreditorCodePays.ResetText()
+                                Me.txtUltimateCreditorIdentification.Text = ""
+                                strUltimateRs = ""
                                 'Remplissage des champs Ultimate Créancier par rapport au A Rown '
                                 If objTableUltimateCreditor.Rows(1).Item("ULTCDT_RS").ToString <> "" AndAlso objTableUltimateCreditor.Rows(1).Item("ULTCDT_RS").ToString <> "- Sélectionnez un créancier initial -" Then
                                     RemplirChampsUltimateCreditor(CStr(objTableUltimateCreditor.Rows(1).Item("ULTCDT_RS")))
 
                                 End If
                                 Me.blnActiverEventCboSelectChanged = True
-                                Me.btnSupprimerUltimateCreditorDEST.Enabled = True
+                                Me.btnSupprimerUltimateCreditorDEST.Enabled = (strUltimateRs <> "")
                             Else
                                 'Effacement du combobox '
                                 Me.cbosCodeUltimateCreditorDEST.ResetText()
