@@ -46,7 +46,7 @@ Partial Public Class FormPrepRemiseDebitDirect
             strRequete += " SET "
             strRequete += " ULTCDT_AD1 = '" + TransformeCStr(txtUltimateCreditorAdresse1.strDoubleApostrophe, False, True) + "'"
             strRequete += ",  ULTCDT_AD2 = '" + TransformeCStr(txtUltimateCreditorAdresse2.strDoubleApostrophe, False, True) + "'"
-            strRequete += ",  ULTCDT_CODEPAYS = '" + Replace(cboUltimateCreditorCodePays.SelectedValue.ToString(), "'", "''") + "'"
+            strRequete += ",  ULTCDT_CODEPAYS = '" + Replace(Convert.ToString(cboUltimateCreditorCodePays.SelectedValue), "'", "''") + "'"
             strRequete += ",  ULTCDT_IDENT = '" + TransformeCStr(txtUltimateCreditorIdentification.strDoubleApostrophe, False, True) + "'"
             strRequete += " WHERE ULTCDT_RS = '" + Replace(cbosCodeUltimateCreditorDEST.Text, "'", "''") + "'"
             strRequete += " AND SOC_CODE = " & gintSocieteSelectionne
@@ -85,7 +85,7 @@ Partial Public Class FormPrepRemiseDebitDirect
             strRequete += "'" + Replace(cbosCodeUltimateCreditorDEST.Text, "'", "''") + "'"
             strRequete += ", '" + TransformeCStr(txtUltimateCreditorAdresse1.strDoubleApostrophe, False, True) + "'"
             strRequete += ", '" + TransformeCStr(txtUltimateCreditorAdresse2.strDoubleApostrophe, False, True) + "'"
-            strRequete += ", '" + Replace(cboUltimateCreditorCodePays.SelectedValue.ToString(), "'", "''") + "'"
+            strRequete += ", '" + Replace(Convert.ToString(cboUltimateCreditorCodePays.SelectedValue), "'", "''") + "'"
             strRequete += ", '" + TransformeCStr(txtUltimateCreditorIdentification.strDoubleApostrophe, False, True) + "'"
             strRequete += ", " & gintSocieteSelectionne
             strRequete += ");"
