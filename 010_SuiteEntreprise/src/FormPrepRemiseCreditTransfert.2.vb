@@ -233,7 +233,7 @@ Platcodepays:
 
         'txtIBAN
         Dim strIban8 As String = txtIban1.Text & txtIban2.Text & txtIban3.Text & txtIban4.Text & _
-          txtIban5.Text & txtIban6.Text & txtIban7.Text & txtIban8.Text
+          txtIban5.Text & txtIban6.Text & txtIban7.Text & txtIban8.Text & txtIban9.Text & txtIban10.Text
 
         strRequete = "INSERT INTO REMISE_CT ( DOS_CODE, RECT_CREATION, " 'Modif septembre 2010 RECT_DATE
         'Modif 19112015
