@@ -315,10 +315,10 @@ Partial Public Class FormPrepRemiseDebitDirect
         If blnEnr Then
 
             'Récupération du numéro de remise pour sauvegarder le xml généré :
-            strRequete2 = "SELECT REDD_NUM from REMISE_DD ORDER BY REDD_NUM DESC;"
+            strRequete2 = "SELECT REDD_NUM from REMISE_DD WHERE DOS_CODE = @P1 AND REDD_REF_ID = @P2 ORDER BY REDD_NUM DESC;"
 
             objTableTemp = Nothing
-            objTableTemp = BaseDeDonnees.RecupererDonneesBase(strRequete2, If(blnIsB2b, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD(), AccesModules.ListeModule.ModuleSEPADebitDirect.BDD()), True, Nothing, -1, Nothing, Nothing)
+            objTableTemp = BaseDeDonnees.RecupererDonneesBase(strRequete2, If(blnIsB2b, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD(), AccesModules.ListeModule.ModuleSEPADebitDirect.BDD()), True, Nothing, -1, Nothing, New List(Of SqlParameter) From {New SqlParameter("@P1", CType(Me.LookUpEditCompte.EditValue, Integer)), New SqlParameter("@P2", strRefRemise)})
             If objTableTemp Is Nothing Then Return 0
             If objTableTemp.Rows.Count = 0 Then Return 0
             intNumRemise = CInt(objTableTemp.Rows(0).Item("REDD_NUM"))
