@@ -175,9 +175,9 @@ Public Class FormPrepRemiseEffet
         End If
         strSql = strSql & "'" & txtnumRib1.Text.Replace("'", "''") & "', '" & txtnumRib2.Text.Replace("'", "''") & "', '" & txtRib3.Text.Replace("'", "''") & "', '" & txtnumRib4.Text.Replace("'", "''") & "', '" & objTableComptes.Rows(cboCompte.SelectedIndex)("DOS_AGENCE").ToString().Replace("'", "''") & "', '" & objTableComptes.Rows(cboCompte.SelectedIndex)("DOS_BANQUE").ToString().Replace("'", "''") & "', '" & objTableComptes.Rows(cboCompte.SelectedIndex)("DOS_SIEGE").ToString().Replace("'", "''") & "', '" & txtRefRemise.Text.Replace("'", "''") & "');"
         If TurboDLL.BaseDeDonnees.ExecuterRequete(strSql, TurboDLL.AccesModules.ListeModule.ModulePortefeuille.BDD(), True, Nothing, True, -1, Nothing) > 0 Then
-            strSqlNumero = "SELECT REE_NUM from REMISE_EFFET ORDER BY REE_NUM DESC;"
+            strSqlNumero = "SELECT REE_NUM from REMISE_EFFET WHERE DOS_CODE = @P1 AND REE_REFERENCE = @P2 ORDER BY REE_NUM DESC;"
             objTableTemp = Nothing
-            objTableTemp = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strSqlNumero, TurboDLL.AccesModules.ListeModule.ModulePortefeuille.BDD(), True, Nothing, -1, Nothing, Nothing)
+            objTableTemp = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strSqlNumero, TurboDLL.AccesModules.ListeModule.ModulePortefeuille.BDD(), True, Nothing, -1, Nothing, New List(Of System.Data.SqlClient.SqlParameter) From {New System.Data.SqlClient.SqlParameter("@P1", CInt(cboCompte.SelectedValue)), New System.Data.SqlClient.SqlParameter("@P2", txtRefRemise.Text)})
             If objTableTemp Is Nothing Then
                 Return 0
             End If
