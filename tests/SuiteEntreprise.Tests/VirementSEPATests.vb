@@ -542,6 +542,49 @@ Public Class VirementSEPATests
     End Sub
 
     <Fact>
+    Public Sub PreparerRemiseDeTresorerie_DeuxDatesDExecution_ChaqueVirementDansLaRemiseDeSaDate()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT")
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'SCT01'")
+                    AjouterBeneficiaire(inst)
+                    AjouterVirement(inst, "100", "FACT 20")
+                    AjouterVirement(inst, "200", "FACT 21")
+                    Executer(inst, "SE_SEPA_CT", "UPDATE CREDIT_TRANSFERT SET CT_EXECUTION = " & TurboDLL.General.FormaterDate(Today.AddDays(7)) & " WHERE CT_REF_ID = 'FACT 21'")
+                    Dim strErreur As String = Nothing
+                    inst.Demarrer(
+                        Sub(modules) modules.SEPACreditTransfert = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepRemiseCreditTransfert Then
+                                DirectCast(f, FormPrepRemiseCreditTransfert).cbeTypeOpe.SelectedIndex = 1
+                                DirectCast(f, FormPrepRemiseCreditTransfert).txtRefRemise.Text = "REMISE 3"
+                                DirectCast(f, FormPrepRemiseCreditTransfert).btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctEnAttente.Links(0)
+                                DataGrid1.gvFrame2SCTEnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilEurovirementEurovirementsEnAttentePreparerRemise.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' A treasury remittance (V.S.O.T.) per execution date, each transfer in the one of its date.
+                    Assert.Equal(2, Lignes(inst, "SE_SEPA_CT", "SELECT * FROM REMISE_CT").Rows.Count)
+                    Assert.Equal(2, Lignes(inst, "SE_SEPA_CT", "SELECT * FROM CREDIT_TRANSFERT, REMISE_CT WHERE CREDIT_TRANSFERT.RECT_NUM = REMISE_CT.RECT_NUM AND CT_EXECUTION = RECT_DATE").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ApercusAvantImpression_RapportsDesNoeudsDuModule()
         Installation.SurLeFilDeLInterface(
             Sub()
