@@ -542,6 +542,54 @@ Public Class VirementSEPATests
     End Sub
 
     <Fact>
+    Public Sub PreparerRemise_DonneurDOrdreInitialNommeSansAdresseNiPays_EnregistreAvecSonIdentifiant()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT")
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'SCT01'")
+                    AjouterBeneficiaire(inst)
+                    AjouterVirement(inst, "300", "FACT 22")
+                    ' The initial ordering parties allowed (bpeuro.ini [SCT]).
+                    File.WriteAllLines(Path.Combine(inst.Programme, "bpeuro.ini"), {"[SCT]", "DateActivationUltimate=01/01/2020", "AutoriserUltimate=1"})
+                    Dim strErreur As String = Nothing
+                    inst.Demarrer(
+                        Sub(modules) modules.SEPACreditTransfert = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepRemiseCreditTransfert Then
+                                Dim frm As FormPrepRemiseCreditTransfert = DirectCast(f, FormPrepRemiseCreditTransfert)
+                                frm.btnMontrerUltimate.PerformClick()
+                                frm.cbosCodeUltimateDebtorBenef.Text = "DONNEUR SA"
+                                frm.txtUltimateDebtorIdentification.Text = "ID123"
+                                frm.txtRefRemise.Text = "REMISE 4"
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctEnAttente.Links(0)
+                                DataGrid1.gvFrame2SCTEnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilEurovirementEurovirementsEnAttentePreparerRemise.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' A name alone needs no country: the party is kept with the identifier typed, and named in the file.
+                    Assert.Equal("DONNEUR SA ID123", String.Join(" ", Lignes(inst, "SE_SEPA_CT", "SELECT ULTDEB_RS, ULTDEB_IDENT FROM ULTIMATE_DEBTOR").Rows.Cast(Of DataRow).Single().ItemArray))
+                    Dim doc As XDocument = XDocument.Load(Path.Combine(inst.Racine, "Remises", "SCT01.SCT"))
+                    Dim ns As XNamespace = "urn:iso:std:iso:20022:tech:xsd:pain.001.001.02"
+                    Assert.Equal("DONNEUR SA", doc.Descendants(ns + "UltmtDbtr").Single().Element(ns + "Nm").Value)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PreparerRemiseDeTresorerie_DeuxDatesDExecution_ChaqueVirementDansLaRemiseDeSaDate()
         Installation.SurLeFilDeLInterface(
             Sub()
