@@ -898,7 +898,7 @@ Public Class FormPrepRemiseVirementEuropeen
                 MiseEnFormeFormPrincipale(False, False)
             End If
 
-            If gstrModuleSelectionne <> ModuleVIREUR.VIREUR_VIREMENTS_GROUPES Then
+            If gstrNoeudSelectionne <> ModuleVIREUR.VIREUR_VIREMENTS_GROUPES Then
 
                 RechercheMAJPanelRecherche(False, Nothing, False, True)
 
