@@ -733,7 +733,7 @@ Public Class FormPrepRemiseVirement
             End If
 
             'Uniquement si on n'est pas en virement groupé
-            If gstrModuleSelectionne <> ModuleVirement.VIR_VIREMENTS_GROUPES Then
+            If gstrNoeudSelectionne <> ModuleVirement.VIR_VIREMENTS_GROUPES Then
                 RechercheMAJPanelRecherche(False, Nothing, False, True)
             End If
 
