@@ -434,7 +434,7 @@ Public Class FormPrepRemiseVirementEuropeen
                 & objTable.Rows(i).Item("VIR_BQE_AD3").ToString.Replace("'", "''") & "', '" _
                 & objTable.Rows(i).Item("VIR_BQE_BIC").ToString.Replace("'", "''") & "', '" _
                 & objTable.Rows(i).Item("VIR_IBAN").ToString.Replace("'", "''") & "', '1', '" _
-                & DirectCast(objTable.Rows(i).Item("VIR_MONTANT"), Double).ToString & "', 'EUR', 2, '" _
+                & DirectCast(objTable.Rows(i).Item("VIR_MONTANT"), Double).ToString(Globalization.CultureInfo.InvariantCulture) & "', 'EUR', 2, '" _
                 & objTable.Rows(i).Item("VIR_REF_OPE").ToString.Replace("'", "''") & "', " _
                 & FormaterDate(CDate(objTable.Rows(i).Item("VIR_EXECUTION")), False) & ", '" _
                 & objTable.Rows(i).Item("VIR_CODEPAYS_BDF").ToString.Replace("'", "''") & "', '" _
