@@ -298,7 +298,7 @@ Public Class FormPrepRemiseVirement
                 "VIR_TEL, VIR_CB, VIR_CG, VIR_COMPTE, VIR_CLERIB, VIR_AGENCE, VIR_REPERE ) " & _
                 "VALUES ( '" & ProtegerTexteSql(objTable.Rows.Item(i).Item(21).ToString) & "', '" & intNumRemise.ToString & "', '" & _
                 ProtegerTexteSql(objTable.Rows.Item(i).Item(22).ToString) & "', '" & ProtegerTexteSql(objTable.Rows.Item(i).Item(3).ToString) & _
-                "', '" & ProtegerTexteSql(objTable.Rows.Item(i).Item(16).ToString) & "', '" & ProtegerTexteSql(objTable.Rows.Item(i).Item(5).ToString) & "', '" & _
+                "', '" & ProtegerTexteSql(objTable.Rows.Item(i).Item(16).ToString) & "', '" & ProtegerTexteSql(Convert.ToString(objTable.Rows.Item(i).Item(5), Globalization.CultureInfo.InvariantCulture)) & "', '" & _
                 "E" & "', '" & ProtegerTexteSql(objTable.Rows.Item(i).Item(10).ToString) & "', '" & _
                 ProtegerTexteSql(objTable.Rows.Item(i).Item(24).ToString) & "', " & FormaterDate(DirectCast(objTable.Rows.Item(i).Item(6), Date), False) & ", '" & _
                 ProtegerTexteSql(objTable.Rows.Item(i).Item(4).ToString) & "', '" & _
