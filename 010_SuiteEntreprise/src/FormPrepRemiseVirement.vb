@@ -250,9 +250,9 @@ Public Class FormPrepRemiseVirement
 
         If intNbLignes > 0 Then ' 1 enr inséré
             ' récupération du numéro de la remise créée
-            strRequete = "SELECT REV_NUM from REMISE_VIREMENT ORDER BY REV_NUM DESC;"
+            strRequete = "SELECT REV_NUM from REMISE_VIREMENT WHERE DOS_CODE = @DOS_CODE AND REV_REFERENCE = @REV_REFERENCE ORDER BY REV_NUM DESC;"
             objTableTemp = Nothing
-            objTableTemp = RecupererDonneesBase(strRequete, AccesModules.ListeModule.ModuleVirement.BDD(), True, Nothing, -1, Nothing, Nothing)
+            objTableTemp = RecupererDonneesBase(strRequete, AccesModules.ListeModule.ModuleVirement.BDD(), True, Nothing, -1, Nothing, New List(Of SqlClient.SqlParameter) From {New SqlClient.SqlParameter("@DOS_CODE", CInt(cboCompte.SelectedValue)), New SqlClient.SqlParameter("@REV_REFERENCE", txtRefRemise.Text)})
             If objTableTemp Is Nothing Then
                 Return 0
             Else
