@@ -450,6 +450,53 @@ Public Class VirementEuropeenTests
     End Sub
 
     <Fact>
+    Public Sub PreparerRemise_PremierVirementDateSecondSansDate_DateDonneeAuSecondEtUneRemiseParDate()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteVirementEuropeen(inst)
+                    BeneficiaireAllemand(inst)
+                    VirementEnAttente(inst, "100", "FACT 17")
+                    VirementEnAttente(inst, "80", "FACT 18")
+                    Dim dtmPrevue As Date = Today.AddDays(10)
+                    Executer(inst, "SE_VIRINTW", "UPDATE VIREMENT SET VIR_EXECUTION = #" & dtmPrevue.ToString("MM\/dd\/yyyy") & "# WHERE VIR_REF_OPE = 'FACT 17'")
+                    Dim strErreur As String = Nothing
+                    inst.Demarrer(
+                        Sub(modules) modules.VirementEuropeen = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepRemiseVirementEuropeen Then
+                                ' Kept dates (the default): the first transfer has its own, the second takes the one shown.
+                                DirectCast(f, FormPrepRemiseVirementEuropeen).txtRefRemise.Text = "REMISE 1"
+                                DirectCast(f, FormPrepRemiseVirementEuropeen).btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurEnAttente.Links(0)
+                                ' The user sorts the transfers by date, latest first: the dated one comes first.
+                                DataGrid1.colVirEuroEnAttenteFrame2GrilleVIR_EXECUTION.SortOrder = DevExpress.Data.ColumnSortOrder.Descending
+                                DataGrid1.gvFrame2VirEuroEnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilVirementEuropeenVirementsEuropeensEnAttentePreparerRemise.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' One batch per date: the planned one, and today's for the transfer that had none.
+                    Dim dtVirements As DataTable = Lignes(inst, "SE_VIRINTW", "SELECT VIR_EXECUTION, REV_NUM FROM VIREMENT ORDER BY VIR_REF_OPE")
+                    Assert.Equal({dtmPrevue, Today}, dtVirements.Rows.Cast(Of DataRow).Select(Function(l) CDate(l("VIR_EXECUTION")).Date).ToArray())
+                    Assert.Equal(2, dtVirements.Rows.Cast(Of DataRow).Select(Function(l) CInt(l("REV_NUM"))).Distinct().Count())
+                    Assert.Equal(2, Lignes(inst, "SE_VIRINTW", "SELECT * FROM REMISE_VIREMENT").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub VirementsEnCours_DetailDUnVirementSansCodeEconomique_NonRenseigne()
         Installation.SurLeFilDeLInterface(
             Sub()
