@@ -221,6 +221,37 @@ Public Class ReleveTests
     End Sub
 
     <Fact>
+    Public Sub ReponseAuxLCR_ToutPayer_EnregistreLeMontantAccepteDeLaLCR()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    EcrireReponsesLCR(inst)
+                    Recherche.RecherchePurgerElementRecherche()
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelFichiersAIntegrer)
+                            Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
+                            Ouvrir(m, m.nbi_RelRepLcrAPayer)
+                            DataGrid1.gvFrame2ReleveReponsesAuxLcrEnAttente.FocusedRowHandle = 0
+                            Toolbar1.bbiBarreDOutilReleveReponseAuxLCRAPayerModifier.Links(0).PerformClick()
+                        End Sub,
+                        Function(f)
+                            If TypeOf f IsNot FormReponseReleveLCR Then Return False
+                            ' The user pays every bill of the statement and confirms.
+                            Dim frm As FormReponseReleveLCR = DirectCast(f, FormReponseReleveLCR)
+                            frm.btnPayerTout.PerformClick()
+                            frm.btnValider.PerformClick()
+                            Return True
+                        End Function, blnReleveLCR:=True)
+
+                    Dim lcr As DataTable = Lire(inst, "SELECT LCR_MONTANT_ACC, LCR_MONTANT_REFUS FROM LCR_A_PAYER", "SE_RELLCRW.accdb")
+                    Assert.Equal("123,45 0", CDbl(lcr.Rows(0)(0)).ToString() & " " & CDbl(lcr.Rows(0)(1)).ToString())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Ecritures_AfficherLesEcrituresComplementaires_MontreLesEnregistrements05SousLeurEcriture()
         Installation.SurLeFilDeLInterface(
             Sub()
