@@ -232,8 +232,9 @@ Partial Public Class FormServeur
                 PreremplirDataGridServEbicsProfil()
 
             ' The SWIFTNet and FTP branches compare TYPE_SERVEUR with the values held in these
-            ' fields, whereas ETEBAC3 and EBICS are matched against literals. A stored type that
-            ' equals none of the four fills no field, shows no message and still returns 0.
+            ' fields, whereas ETEBAC3 and EBICS are matched against literals; FTP also takes the
+            ' code FTP that the save stores. A stored type that equals none of these fills no
+            ' field, shows no message and still returns 0.
             Case _strSWIFTNet
                 strRequete = ""
                 strRequete = "SELECT SERVEUR.NOM_SERVEUR AS NOM_SERVEUR, " &
@@ -334,7 +335,7 @@ Partial Public Class FormServeur
                     Call Alerte1.AlerteAfficherMessage(8999, ex.Message, "", "")
                 End Try
 
-            Case _strFTP
+            Case _strFTP, "FTP"
 
                 ' Connexion FTP
                 strRequete = ""
@@ -372,7 +373,7 @@ Partial Public Class FormServeur
                         txtNomServeur.Text = CStr(rowTemp.Item("NOM_SERVEUR"))
                     End If
                     If rowTemp.Item("TYPE_SERVEUR") IsNot DBNull.Value Then
-                        cboType.SelectedItem = rowTemp.Item("TYPE_SERVEUR")
+                        cboType.SelectedItem = _strFTP
                     End If
                     If rowTemp.Item("CODE_BANQUE") IsNot DBNull.Value Then
                         txtnumCodeBanque.Text = CStr(rowTemp.Item("CODE_BANQUE"))
