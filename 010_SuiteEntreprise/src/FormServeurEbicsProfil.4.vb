@@ -26,8 +26,8 @@ Partial Public Class FormServeurEbicsProfil
 
         ElseIf (strTex(0).ToString = "CAPI") Then
             LookUpEditAuthType.EditValue = "CAPI"
-            txtAuthCAPINoSerie.Text = strTex(1).ToString
-            txtAuthCAPICommonName.Text = strTex(2).ToString
+            txtAuthCAPICommonName.Text = strTex(1).ToString
+            txtAuthCAPINoSerie.Text = strTex(2).ToString
 
         ElseIf (strTex(0).ToString = "PKCS11") Then
 
