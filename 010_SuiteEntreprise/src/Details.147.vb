@@ -272,7 +272,7 @@ Partial Module Details
                     lblFrame3TransmissionServeursFTPCodeBanque.Text = IIf(tableEBICS.Rows.Item(0).Item("CODE_BANQUE") IsNot DBNull.Value, tableEBICS.Rows.Item(0).Item("CODE_BANQUE"), "").ToString
                     lblFrame3TransmissionServeursFTPType.Text = IIf(tableEBICS.Rows.Item(0).Item("TYPE_SERVEUR") IsNot DBNull.Value, tableEBICS.Rows.Item(0).Item("TYPE_SERVEUR"), "").ToString
                     lblFrame3TransmissionServeursFTPAdresseConfirmation.Text = IIf(tableEBICS.Rows.Item(0).Item("ADRESSE_CONFIRMATION") IsNot DBNull.Value, tableEBICS.Rows.Item(0).Item("ADRESSE_CONFIRMATION"), "").ToString
-                    lblFrame3TransmissionServeursFTPURL.Text = IIf(tableEBICS.Rows.Item(0).Item("URL") IsNot DBNull.Value, tableEBICS.Rows.Item(0).Item("URL"), "").ToString
+                    lblFrame3TransmissionServeursFTPURL.Text = IIf(tableEBICS.Rows.Item(0).Item("SERV_FTP.URL") IsNot DBNull.Value, tableEBICS.Rows.Item(0).Item("SERV_FTP.URL"), "").ToString
                     lblFrame3TransmissionServeursFTPPort.Text = IIf(tableEBICS.Rows.Item(0).Item("PORT") IsNot DBNull.Value, tableEBICS.Rows.Item(0).Item("PORT"), "").ToString
                     lblFrame3TransmissionServeursFTPTypeRepresentation.Text = IIf(tableEBICS.Rows.Item(0).Item("REPRESENTATION_TYPE") IsNot DBNull.Value, tableEBICS.Rows.Item(0).Item("REPRESENTATION_TYPE"), "").ToString
                     lblFrame3TransmissionServeursFTPTransfertPassif.Text = IIf(tableEBICS.Rows.Item(0).Item("TRANSFERT_PASSIF") IsNot DBNull.Value, tableEBICS.Rows.Item(0).Item("TRANSFERT_PASSIF"), "").ToString
