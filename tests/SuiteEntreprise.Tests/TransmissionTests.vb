@@ -263,6 +263,60 @@ Public Class TransmissionTests
     End Sub
 
     <Fact>
+    Public Sub Serveur_FTPModifie_GardeSonTypeFTP()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' An FTP server as its save stores it: type FTP.
+                    Dim strBase As String = Path.Combine(inst.Donnees, "SE_ETEW.accdb")
+                    Executer(strBase, "INSERT INTO SERVEUR (NOM_SERVEUR, TYPE_SERVEUR, CODE_BANQUE) VALUES ('BANQUE FTP', 'FTP', '" & CB & "')",
+                             "INSERT INTO SERV_FTP (ID_SERVEUR, URL, PORT, MODE_CONNEXION, LOGIN, MDP) VALUES (1, 'ftp.banque-essai.fr', '21', 'SFTP', 'CLIENT1', 'SECRET')")
+                    Dim strErreur As String = Nothing
+                    Dim intFiches As Integer = 0
+                    inst.Demarrer(
+                        Sub(modules)
+                            modules.Transmission = True
+                            modules.SWIFTNet = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) AndAlso Repondeur.TexteMessage(f).Contains("enregistrer") Then f.DialogResult = DialogResult.No : Return True
+                            If ReponseCommune(f, strErreur) Then Return True
+                            If TypeOf f Is FormServeur Then
+                                ' The user changes the port of the server and saves; a refused save is left.
+                                Dim s As FormServeur = DirectCast(f, FormServeur)
+                                intFiches += 1
+                                If intFiches = 1 Then
+                                    s.txtFTPPort.Text = "22"
+                                    s.btnEnregistrer.PerformClick()
+                                Else
+                                    s.btnQuitter.PerformClick()
+                                End If
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransServeurs.Links(0)
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2TransmissionServeurs
+                                gv.FocusedRowHandle = gv.LocateByValue("NOM_SERVEUR", "BANQUE FTP")
+                                Toolbar1.bbiBarreDOutilTransmissionServeursModifier.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(1, intFiches)
+                    Dim serveur As DataTable = Lire(strBase, "SELECT TYPE_SERVEUR, PORT, MODE_CONNEXION FROM SERVEUR INNER JOIN SERV_FTP ON SERVEUR.ID_SERVEUR = SERV_FTP.ID_SERVEUR")
+                    Assert.Equal("FTP", CStr(serveur.Rows(0)("TYPE_SERVEUR")))
+                    Assert.Equal("22", CStr(serveur.Rows(0)("PORT")))
+                    Assert.Equal("SFTP", CStr(serveur.Rows(0)("MODE_CONNEXION")))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OperationsEtScenario_CreesModifiesPuisLances_DemarrentLaTeletransmissionDeLOperationEtDuScenario()
         Installation.SurLeFilDeLInterface(
             Sub()
