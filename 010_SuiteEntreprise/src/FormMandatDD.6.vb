@@ -129,7 +129,7 @@ Partial Public Class FormMandatDD
             Dim strPathTest As String = strCurrentPath & "\" & lvBrowse.SelectedItems(0).Text
             ' Collapses the doubled separator made when strCurrentPath already ends in "\": "C:\"
             ' & "\" & "a.pdf" gives "C:\a.pdf".
-            strPathTest = strPathTest.Replace("\\", "\")
+            strPathTest = strPathTest.Substring(0, 1) & strPathTest.Substring(1).Replace("\\", "\")
 
             If System.IO.File.Exists(strPathTest) Then
                 strSelectedFile = strPathTest
