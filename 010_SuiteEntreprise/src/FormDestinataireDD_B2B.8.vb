@@ -376,6 +376,7 @@ Partial Public Class FormDestinataireDD_B2B
         ' The button uses index 0, which relies on this being the first image added to the new
         ' list.
         General.GeneralAjouterImage("toolbar_rechercher", rm, imglstImages)
+        rm.ReleaseAllResources()
         btnListeBanques.ImageList = imglstImages
         btnListeBanques.ImageIndex = 0
 
