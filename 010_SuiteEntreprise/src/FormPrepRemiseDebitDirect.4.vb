@@ -414,7 +414,7 @@ Partial Public Class FormPrepRemiseDebitDirect
                 General.MiseEnFormeFormPrincipale(False, False)
                 Recherche.RechercheMAJPanelRecherche(False, Nothing, False, True)
 
-            ElseIf TurboDLL.General.gstrModuleSelectionne = AccesModules.ListeModule.ModuleSEPADebitDirect.SDD_GROUPES OrElse TurboDLL.General.gstrModuleSelectionne = AccesModules.ListeModule.ModuleSEPADebitDirectB2B.SDD_B2B_GROUPES Then
+            ElseIf General.gstrNoeudSelectionne = AccesModules.ListeModule.ModuleSEPADebitDirect.SDD_GROUPES OrElse General.gstrNoeudSelectionne = AccesModules.ListeModule.ModuleSEPADebitDirectB2B.SDD_B2B_GROUPES Then
 
 
                 Recherche.RechercheMAJPanelRecherche(False, Nothing, False, True)
