@@ -318,7 +318,7 @@ Suite:
 
             Else
                 strRequete = strRequete & ", '" & Replace(Me.cbosCodeUltimateDebtorBenef.Text, "'", "''") & "', '" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse1.strDoubleApostrophe, False, True) & "', " & _
-                "'" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse2.strDoubleApostrophe, False, True) & "', '" & Replace(Me.cboUltimateDebtorCodePays.SelectedValue.ToString, "'", "''") & "', '" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorIdentification.strDoubleApostrophe, False, True) & "', " & _
+                "'" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorAdresse2.strDoubleApostrophe, False, True) & "', '" & Replace(Convert.ToString(Me.cboUltimateDebtorCodePays.SelectedValue), "'", "''") & "', '" & TurboDLL.General.TransformeCStr(Me.txtUltimateDebtorIdentification.strDoubleApostrophe, False, True) & "', " & _
                 "" & gintSocieteSelectionne & ""
 
             End If
@@ -330,11 +330,11 @@ Suite:
         If BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD, True, Nothing, True, -1, Nothing) > 0 Then
 
             '--Tentative de récupérer l'ID de la demande
-            strRequeteSelect = "SELECT REDRE_NUM from REMISE_DRE ORDER BY REDRE_NUM DESC;"
+            strRequeteSelect = "SELECT REDRE_NUM from REMISE_DRE WHERE DOS_CODE = @P1 AND REDRE_REF_ID = @P2 ORDER BY REDRE_NUM DESC;"
 
             objTableTemp = Nothing
 
-            objTableTemp = BaseDeDonnees.RecupererDonneesBase(strRequeteSelect, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD, True, Nothing, -1, Nothing, Nothing)
+            objTableTemp = BaseDeDonnees.RecupererDonneesBase(strRequeteSelect, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD, True, Nothing, -1, Nothing, New List(Of System.Data.SqlClient.SqlParameter) From {New System.Data.SqlClient.SqlParameter("@P1", CInt(cboCompte.SelectedValue)), New System.Data.SqlClient.SqlParameter("@P2", strRefRemise)})
 
             If objTableTemp Is Nothing Then
                 Return 0
