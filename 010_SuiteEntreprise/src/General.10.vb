@@ -47,20 +47,6 @@ Partial Module General
             If blnModif Then combo.DroppedDown = True
 
             ' Change le curseur de place pour le postionner sur la combo
-            ' Calcul de la position de la combo sur le formulaire
-            Dim X As Integer = combo.Location.X
-            Dim Y As Integer = combo.Location.Y
-            Dim ctrl As Control
-
-            ' Each parent's Location is added until the top of the chain. The screen point used
-            ' below comes from the combo itself, so title bar and border sizes are included.
-            ctrl = combo.Parent
-            While Not ctrl Is Nothing
-                X = X + ctrl.Location.X
-                Y = Y + ctrl.Location.Y
-                ctrl = ctrl.Parent
-            End While
-
             Dim myPoint = combo.PointToScreen(Point.Empty)
             ' This moves the mouse pointer itself, not the keyboard focus.
             Cursor.Position = myPoint
