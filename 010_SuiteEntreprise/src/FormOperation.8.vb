@@ -75,9 +75,6 @@ Partial Public Class FormOperation
         ' from past FUL operations.
         If cboSensOperation.Text = "ALLER" Or cboSensOperation.EditValue.ToString = "FUL" Then
 
-            strSensOperation = "A"
-
-
             Dim rowEbics_ReQuestType As DataRow
             Dim DTEbics_RequestType As DataTable
 
@@ -107,9 +104,6 @@ Partial Public Class FormOperation
 
             ' RETOUR is the receiving direction. Its format list is completed from past FDL
             ' operations.
-            strSensOperation = "R"
-
-
             'Remplissage du DataTable des fichiers en retour
             Dim rowEbics_ReQuestType As DataRow
             Dim DTEbics_RequestType As DataTable
