@@ -133,7 +133,7 @@ Partial Module General
             ElseIf .Item("DATE_RATING_ANTERIEURE5").ToString <> "" Then
                 dataRowTemporaire("SERIE1") = 0.001
                 dataRowTemporaire("DATE1") = FormaterDateJourMoisAnneeMMddyy(CDate(.Item("DATE_RATING_ANTERIEURE5").ToString))
-                ChartControlGraphique.Series("SERIE1").PointOptions.Pattern = .Item("CLI_RATING_ANTERIEUR5")
+                ChartControlGraphique.Series("SERIE1").PointOptions.Pattern = .Item("CLI_RATING_ANTERIEUR5").ToString
             End If
         End With
 
@@ -157,7 +157,7 @@ Partial Module General
             ElseIf .Item("DATE_RATING_ANTERIEURE4").ToString <> "" Then
                 dataRowTemporaire("SERIE2") = 0.001
                 dataRowTemporaire("DATE2") = FormaterDateJourMoisAnneeMMddyy(CDate(.Item("DATE_RATING_ANTERIEURE4").ToString))
-                ChartControlGraphique.Series("SERIE2").PointOptions.Pattern = .Item("CLI_RATING_ANTERIEUR4")
+                ChartControlGraphique.Series("SERIE2").PointOptions.Pattern = .Item("CLI_RATING_ANTERIEUR4").ToString
             End If
         End With
 
@@ -180,7 +180,7 @@ Partial Module General
             ElseIf .Item("DATE_RATING_ANTERIEURE3").ToString <> "" Then
                 dataRowTemporaire("SERIE3") = 0.001
                 dataRowTemporaire("DATE3") = FormaterDateJourMoisAnneeMMddyy(CDate(.Item("DATE_RATING_ANTERIEURE3").ToString))
-                ChartControlGraphique.Series("SERIE3").PointOptions.Pattern = .Item("CLI_RATING_ANTERIEUR3")
+                ChartControlGraphique.Series("SERIE3").PointOptions.Pattern = .Item("CLI_RATING_ANTERIEUR3").ToString
             End If
         End With
 
@@ -204,7 +204,7 @@ Partial Module General
             ElseIf .Item("DATE_RATING_ANTERIEURE2").ToString <> "" Then
                 dataRowTemporaire("SERIE4") = 0.001
                 dataRowTemporaire("DATE4") = FormaterDateJourMoisAnneeMMddyy(CDate(.Item("DATE_RATING_ANTERIEURE2").ToString))
-                ChartControlGraphique.Series("SERIE4").PointOptions.Pattern = .Item("CLI_RATING_ANTERIEUR2")
+                ChartControlGraphique.Series("SERIE4").PointOptions.Pattern = .Item("CLI_RATING_ANTERIEUR2").ToString
             End If
         End With
 
@@ -228,7 +228,7 @@ Partial Module General
             ElseIf .Item("DATE_RATING_ANTERIEURE1").ToString <> "" Then
                 dataRowTemporaire("SERIE5") = 0.001
                 dataRowTemporaire("DATE5") = FormaterDateJourMoisAnneeMMddyy(CDate(.Item("DATE_RATING_ANTERIEURE1").ToString))
-                ChartControlGraphique.Series("SERIE5").PointOptions.Pattern = .Item("CLI_RATING_ANTERIEUR1")
+                ChartControlGraphique.Series("SERIE5").PointOptions.Pattern = .Item("CLI_RATING_ANTERIEUR1").ToString
             End If
         End With
 
@@ -252,13 +252,14 @@ Partial Module General
             ElseIf .Item("DATE_RATING").ToString <> "" Then
                 dataRowTemporaire("SERIE6") = 0.001
                 dataRowTemporaire("DATE6") = FormaterDateJourMoisAnneeMMddyy(CDate(.Item("DATE_RATING").ToString))
-                ChartControlGraphique.Series("SERIE6").PointOptions.Pattern = .Item("CLI_RATING")
+                ChartControlGraphique.Series("SERIE6").PointOptions.Pattern = .Item("CLI_RATING").ToString
             End If
         End With
 
         'Create a palette 
         Dim palette As Palette = New Palette("coface", New PaletteScaleMode, pl)
 
+        If ChartControlGraphique.PaletteRepository.PaletteNames.Contains("PaletteCoface") Then ChartControlGraphique.PaletteRepository.Remove("PaletteCoface")
         ChartControlGraphique.PaletteRepository.Add("PaletteCoface", palette)
         ' This name must match the key used in the Add call just above.
         ChartControlGraphique.PaletteName = "PaletteCoface"
@@ -327,13 +328,12 @@ Partial Module General
 
             ' Blank names are skipped; if every name is blank the result is "".
             If TransformeCStr(strTabTri(i), False, True) <> "" Then
+                If strOrdre <> "" Then strOrdre = strOrdre & ", "
 
                 If strTabOrdreTri(i) = DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending Or strTabOrdreTri(i) = DevExpress.XtraReports.UI.XRColumnSortOrder.Descending Then
                     strOrdre = strOrdre & strTabTri(i) & " " & TransformeCStr(IIf(strTabOrdreTri(i) = DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending, "ASC", "DESC"), False, True)
-                    If TransformeCStr(strTabTri(i + 1), False, True) <> "" Then strOrdre = strOrdre & ", "
                 Else
                     strOrdre = strOrdre & strTabTri(i) & " ASC"
-                    If TransformeCStr(strTabTri(i + 1), False, True) <> "" Then strOrdre = strOrdre & ", "
                 End If
 
 
@@ -342,6 +342,7 @@ Partial Module General
         Next i
 
         If TransformeCStr(strTabTri(strTabTri.Length - 1), False, True) <> "" Then
+            If strOrdre <> "" Then strOrdre = strOrdre & ", "
             If strTabOrdreTri(strTabTri.Length - 1) = DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending Or strTabOrdreTri(strTabTri.Length - 1) = DevExpress.XtraReports.UI.XRColumnSortOrder.Descending Then
                 strOrdre = strOrdre & strTabTri(strTabTri.Length - 1) & " " & TransformeCStr(IIf(strTabOrdreTri(strTabTri.Length - 1) = DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending, "ASC", "DESC"), False, True) & " "
             Else
