@@ -54,16 +54,16 @@ Partial Module General
             endString = fileName.Split(".")(0) & "__" & Now.Month.ToString & "_" & Now.Year.ToString
         Else
             Dim intermArray() As String
-            intermArray = fileName.Split(".")(0).Split(New String() {"__"}, StringSplitOptions.RemoveEmptyEntries)(1).Split("_")
+            intermArray = fileName.Split(".")(0).Substring(fileName.Split(".")(0).LastIndexOf("__") + 2).Split("_")
             If intermArray.Length > 1 Then
                 If intermArray(0).Equals(Now.Month.ToString) AndAlso intermArray(1).Equals(Now.Year.ToString) Then
                     If intermArray.Length = 2 Then
                         endString = fileName.Split(".")(0) & "_1"
                     Else
-                        ' Dropping the last two characters removes the underscore and a one-digit
-                        ' counter before the incremented counter is appended: "cert__3_2024_1.cer"
+                        ' Dropping the underscore and the counter digits before the incremented
+                        ' counter is appended: "cert__3_2024_1.cer"
                         ' becomes "cert__3_2024_2.cer".
-                        endString = fileName.Split(".")(0).Substring(0, fileName.Split(".")(0).ToString.Length - 2) & "_" & Convert.ToInt32(intermArray(2)) + 1
+                        endString = fileName.Split(".")(0).Substring(0, fileName.Split(".")(0).ToString.Length - intermArray(2).Length - 1) & "_" & Convert.ToInt32(intermArray(2)) + 1
                     End If
                     GoTo filename
                 End If
@@ -196,7 +196,7 @@ filename:
                     End If
                 Case Is = 7
                     ' The seventies and nineties are built from sixty or eighty plus 10 to 19: 72
-                    ' gives "soixante-douze" and 91 gives "quatre-vingt-et-onze".
+                    ' gives "soixante-douze" and 91 gives "quatre-vingt-onze".
                     If intNumber >= 71 Then
                         If intNumber = 71 Then
                             strTextNumber = "soixante-et-"
@@ -213,7 +213,7 @@ filename:
                         strTextNumber = "quatre-vingt"
                     End If
                     If intNumber = 81 Then
-                        strTextNumber = "quatre-vingt-et-"
+                        strTextNumber = "quatre-vingt-"
                     End If
                     If intNumber - 80 > 0 Then
                         strTextNumber &= NumberToLiteralNumber(intNumber - 80)
@@ -221,7 +221,7 @@ filename:
                 Case Is = 9
                     If intNumber >= 91 Then
                         If intNumber = 91 Then
-                            strTextNumber = "quatre-vingt-et-"
+                            strTextNumber = "quatre-vingt-"
                         Else
                             strTextNumber = "quatre-vingt-"
                         End If
