@@ -285,13 +285,13 @@ Partial Module General
 
                             ' The first two IBAN characters are the country code, for example "DE"
                             ' from "DE89…". They are passed to FormCompteDevise as its language.
-                            strLangue = strIBAN.Substring(0, 2)
+                            strLangue = If(strIBAN IsNot Nothing, strIBAN.Substring(0, 2), "")
 
                             ' A French IBAN has 27 characters: "FR", two check digits, then the
                             ' 23-character RIB. The RIB layout is 5 bank, 5 branch, 11 account and
                             ' 2 key characters. For example, RIB "12345678900123456789A12" gives
                             ' bank 12345, branch 67890 and account 0123456789A.
-                            If strIBAN.Length = 27 AndAlso strIBAN.StartsWith("FR") Then
+                            If strIBAN IsNot Nothing AndAlso strIBAN.Length = 27 AndAlso strIBAN.StartsWith("FR") Then
 
                                 Dim strRIB As String = CStr(TurboDLL.General.getRibFromIBAN(strIBAN))
                                 Dim CODE_BANQUE As String = Left(strRIB, 5)
