@@ -282,9 +282,9 @@ Partial Module General
                 ' The timestamp is saved before the dialog opens, so the 30-day pause starts even
                 ' if the dialog is dismissed. The format must stay identical to the TryParseExact
                 ' pattern.
-                dctRenouvellement.Add(ClePourLUtilisateur, Now.ToString("dd/MM/yyyy HH:mm:ss"))
+                dctRenouvellement.Add(ClePourLUtilisateur, Now.ToString("dd/MM/yyyy HH:mm:ss", CultureInfo.InvariantCulture))
             Else
-                dctRenouvellement(ClePourLUtilisateur) = Now.ToString("dd/MM/yyyy HH:mm:ss")
+                dctRenouvellement(ClePourLUtilisateur) = Now.ToString("dd/MM/yyyy HH:mm:ss", CultureInfo.InvariantCulture)
             End If
 
             File.WriteAllText(output, JsonConvert.SerializeObject(dctRenouvellement, Newtonsoft.Json.Formatting.Indented))
@@ -357,9 +357,9 @@ Partial Module General
                 AlerteAfficherMessage(5940, "", "", "") = MsgBoxResult.Ok) Then
             Dim frm As New FormRenouvellementEBICST
             If Not dctRenouvellement.ContainsKey(ClePourLUtilisateur) Then
-                dctRenouvellement.Add(ClePourLUtilisateur, Now.ToString("dd/MM/yyyy HH:mm:ss"))
+                dctRenouvellement.Add(ClePourLUtilisateur, Now.ToString("dd/MM/yyyy HH:mm:ss", CultureInfo.InvariantCulture))
             Else
-                dctRenouvellement(ClePourLUtilisateur) = Now.ToString("dd/MM/yyyy HH:mm:ss")
+                dctRenouvellement(ClePourLUtilisateur) = Now.ToString("dd/MM/yyyy HH:mm:ss", CultureInfo.InvariantCulture)
             End If
 
             File.WriteAllText(output, JsonConvert.SerializeObject(dctRenouvellement, Newtonsoft.Json.Formatting.Indented))
@@ -393,9 +393,9 @@ renouvellementHardware:
                 Dim frm As New FormRenouvellementEBICSTS
 
                 If Not dctRenouvellement.ContainsKey(ClePourLUtilisateur) Then
-                    dctRenouvellement.Add(ClePourLUtilisateur, Now.ToString("dd/MM/yyyy HH:mm:ss"))
+                    dctRenouvellement.Add(ClePourLUtilisateur, Now.ToString("dd/MM/yyyy HH:mm:ss", CultureInfo.InvariantCulture))
                 Else
-                    dctRenouvellement(ClePourLUtilisateur) = Now.ToString("dd/MM/yyyy HH:mm:ss")
+                    dctRenouvellement(ClePourLUtilisateur) = Now.ToString("dd/MM/yyyy HH:mm:ss", CultureInfo.InvariantCulture)
                 End If
 
                 File.WriteAllText(output, JsonConvert.SerializeObject(dctRenouvellement, Newtonsoft.Json.Formatting.Indented))
@@ -464,9 +464,11 @@ renouvellementHardware:
 
                         Return lngNbEcrSuppr
                     Else
+                        BaseDeDonnees.ConnexionLiberrerSociete(gintIdUtilisateur)
                         AlerteAfficherMessage(8107, "", "", "")
                     End If
                 Else
+                    BaseDeDonnees.ConnexionLiberrerSociete(gintIdUtilisateur)
                     AlerteAfficherMessage(8948, "", "", "")
                 End If
 
