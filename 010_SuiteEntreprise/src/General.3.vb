@@ -251,13 +251,17 @@ Partial Module General
                 Return False
             End If
 
-            strCheminRemises = IO.Path.Combine(IO.Directory.GetParent(strChemminBase).FullName, "Remises")
+            ' A drive root has no parent: Remises and AFB then go in the chosen folder itself.
+            Dim strCheminParent As String = strChemminBase
+            If IO.Directory.GetParent(strChemminBase) IsNot Nothing Then strCheminParent = IO.Directory.GetParent(strChemminBase).FullName
+
+            strCheminRemises = IO.Path.Combine(strCheminParent, "Remises")
 
             If Not IO.Directory.Exists(strCheminRemises) Then
                 IO.Directory.CreateDirectory(strCheminRemises)
             End If
 
-            strCheminAFB = IO.Path.Combine(IO.Directory.GetParent(strChemminBase).FullName, "AFB")
+            strCheminAFB = IO.Path.Combine(strCheminParent, "AFB")
 
             If Not IO.Directory.Exists(strCheminAFB) Then
                 IO.Directory.CreateDirectory(strCheminAFB)
