@@ -215,10 +215,9 @@ Partial Module General
                             Catch ex As Exception
                                 AddErreurSev2ToLog("Problème lors du compactage de '" + _
                                             Path.Combine(gstrCheminDonnees, UCase(fi.Name)) + "' remplacement de la base par ca copie : " + ex.ToString)
+                                If objconn IsNot Nothing Then objconn.Close()
                                 If File.Exists(strSauvegardeTemp) Then
-                                    If Not File.Exists(sBase) Then
-                                        File.Move(strSauvegardeTemp, sBase)
-                                    End If
+                                    File.Copy(strSauvegardeTemp, sBase, True)
                                 End If
                             Finally
                                 objconn.Close()
@@ -445,7 +444,7 @@ Partial Module General
         ' Si on est sur la touche retour arrière (Backspace, Keycode = 8), que la longueur du contrôle
         ' est à 0, on passe le focus au contrôle précédent
         If DirectCast(sender,DevExpress.XtraEditors.TextEdit).SelectionStart = 0 And I = 8 And DirectCast(sender,DevExpress.XtraEditors.TextEdit).SelectionLength = 0 Then
-            ctl.Focus()
+            If ctl.TabIndex = DirectCast(sender, Control).TabIndex - 1 Then ctl.Focus()
         End If
     End Sub
 
@@ -469,7 +468,8 @@ Partial Module General
             AndAlso Not I = 8) _
             And (Not I = 3 And Not I = 22 And Not I = 24) _
             AndAlso DirectCast(sender,DevExpress.XtraEditors.TextEdit).SelectionLength <> DirectCast(sender,DevExpress.XtraEditors.TextEdit).Properties.MaxLength _
-            AndAlso ctl.Name <> "txtIban1" Then
+            AndAlso ctl.Name <> "txtIban1" _
+            AndAlso ctl.TabIndex = DirectCast(sender, Control).TabIndex + 1 Then
             ctl.Focus()
         End If
 
@@ -494,7 +494,7 @@ Partial Module General
             If Not IsNumeric(pvValue) Then Return blnRetour
             '-----------------
             ' VV2 ------------
-            If Len(Format(CDbl(pvValue), "000000000")) <> 9 Then Return blnRetour
+            If Len(pvValue) <> 9 Then Return blnRetour
             '-----------------
             ' VV3 ----- 
             If pvValue = "000000000" Then Return blnRetour
