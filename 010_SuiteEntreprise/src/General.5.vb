@@ -164,11 +164,13 @@ Partial Module General
                 If objTableCodeBanqueIbanUnique.Rows(0)(0).ToString.Trim <> TurboDLL.General.Crypter(strCodeBic) Then
                     ErrorPro.SetError(lblIban, "L'IBAN n'est pas cohérent avec le code BIC saisi.(BIC associé : " & DeCrypter(objTableCodeBanqueIbanUnique.Rows(0)(0)) & ")")
                     Exit Sub
+                Else
+                    ErrorPro.SetError(lblIban, "")
                 End If
             End If
 
         Else
-            ' Clears the error only when a parent bank matched.
+            ' Clears the error when a parent bank matched.
             ErrorPro.SetError(lblIban, "")
         End If
 
@@ -586,6 +588,7 @@ Partial Module General
     Public Function GeneralFormaterRIB(ByVal strRIB As String) As String
 
         Dim strRIBFormate As String = ""
+        Dim strRIBOrigine As String = strRIB
 
         Try
             Dim banque As String = strRIB.Substring(0, 5)
@@ -600,7 +603,7 @@ Partial Module General
 
         Catch
 
-            strRIBFormate = strRIB
+            strRIBFormate = strRIBOrigine
 
         End Try
 
