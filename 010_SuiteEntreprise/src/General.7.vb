@@ -435,7 +435,7 @@ Adios:
                             Dim blnFound As Boolean = False
 
                             For Each ps As GestionFichierXML.SOCIETE_COMPTE In p.LISTE_SOCIETES_COMPTES
-                                If ps.SOC_CODE = TransformeCStr(drvDB("SOC_CODE")) OrElse ps.DOS_CODE = TransformeCStr(drvDB("DOS_CODE")) Then
+                                If ps.SOC_CODE = TransformeCStr(drvDB("SOC_CODE")) AndAlso ps.DOS_CODE = TransformeCStr(drvDB("DOS_CODE")) Then
                                     blnFound = True
                                     Exit For
                                 End If
