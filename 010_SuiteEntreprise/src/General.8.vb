@@ -305,6 +305,7 @@ Partial Module General
             auth.ACCES_REL = BooleanToCodeCrypte(TransformeCBool(drv("ACCES_REL")))
             auth.ACCES_SCT = BooleanToCodeCrypte(TransformeCBool(drv("ACCES_SCT")))
             auth.ACCES_SDD = BooleanToCodeCrypte(TransformeCBool(drv("ACCES_SDD")))
+            auth.ACCES_SMR = BooleanToCodeCrypte(TransformeCBool(drv("ACCES_SMR")))
             auth.ACCES_SOC = BooleanToCodeCrypte(TransformeCBool(drv("ACCES_SOC")))
             auth.ACCES_TRANS = BooleanToCodeCrypte(TransformeCBool(drv("ACCES_TRANS")))
             auth.ACCES_VIR = BooleanToCodeCrypte(TransformeCBool(drv("ACCES_VIR")))
