@@ -104,9 +104,12 @@ Partial Module General
             Dim cnn As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & getBddPass() &
                                                 ";Data Source=" & Path.Combine(strCheminDonnees, "SE_socw.accdb") & ";Mode=" & ADODB.ConnectModeEnum.adModeReadWrite &
                                                 ";Persist Security Info=False")
-            cnn.Open()
-            ExecuterTransaction(requetes, cnn)
-            cnn.Close()
+            Try
+                cnn.Open()
+                ExecuterTransaction(requetes, cnn)
+            Finally
+                cnn.Close()
+            End Try
         Else
             ExecuterTransaction(requetes, ModuleSociete.BDD, Nothing)
         End If
@@ -124,6 +127,7 @@ Partial Module General
         cnn = Nothing
         ' Only a base whose version number is 6 is changed. Any other version leaves the profile
         ' untouched without a message. cnn may be filled by this call.
+        Try
         If RecupererNumVersion(ModuleSociete.BDD, strCheminDonnees, cnn) = 6 Then
             'list des requetes dans la constitution d'une transaction
             Dim requetes As List(Of String) = New List(Of String)
@@ -139,6 +143,9 @@ Partial Module General
                 ExecuterTransaction(requetes, cnn)
             End If
         End If
+        Finally
+            If Not cnn Is Nothing Then cnn.Close()
+        End Try
     End Sub
 
     ''' <summary>
