@@ -46,7 +46,7 @@ Partial Module General
     ''' The ANSI entry point of GetComputerName is used. lpBuffer must be preallocated to at
     ''' least nSize characters before the call.
     ''' </summary>
-    Public Declare Function GetComputerName Lib "KERNEL32.DLL" Alias "GetComputerNameA" (ByVal lpBuffer As String, ByVal nSize As Long) As Long
+    Public Declare Function GetComputerName Lib "KERNEL32.DLL" Alias "GetComputerNameA" (ByVal lpBuffer As String, ByRef nSize As Integer) As Long
     Public gstrCleRegistreSuiteEntreprise2005 As String = "SOFTWARE\CLASSES\JALMERA\SUITE ENTREPRISE 2005"
     Public gblnAfficherListeClientModifCofaceRating As Boolean = True
     Public gstrNomFichierRapport As String = "rapport.xml"
