@@ -30,6 +30,7 @@ Module GestionBaseRegistre
 
         Catch ex As Exception
 
+            If keyMonRegistre IsNot Nothing Then keyMonRegistre.Close()
             Alerte1.AlerteAfficherMessage(8309, strClePP, "", "")
             Exit Sub
 
@@ -57,6 +58,8 @@ Module GestionBaseRegistre
             End If
 
         Catch ex As Exception
+
+            If keyMonRegistre IsNot Nothing Then keyMonRegistre.Close()
 
             Alerte1.AlerteAfficherMessage(8310, strClePP, "", "")
 
@@ -87,6 +90,8 @@ Module GestionBaseRegistre
 
         Catch ex As Exception
 
+            If keyMonRegistre IsNot Nothing Then keyMonRegistre.Close()
+
             Alerte1.AlerteAfficherMessage(8310, strClePP, "", "")
 
             Exit Sub
@@ -111,6 +116,7 @@ Module GestionBaseRegistre
                 Exit Sub
             End If
         Catch ex As Exception
+            If keyMonRegistre IsNot Nothing Then keyMonRegistre.Close()
             Alerte1.AlerteAfficherMessage(8311, strValue, "", "")
             Exit Sub
         End Try
@@ -150,6 +156,7 @@ Module GestionBaseRegistre
 
         Catch ex As Exception
 
+            If keyMonRegistre IsNot Nothing Then keyMonRegistre.Close()
             If blnAfficherMsgErreur Then
                 Alerte1.AlerteAfficherMessage(8312, strValue, "", "")
             End If
@@ -211,6 +218,7 @@ Module GestionBaseRegistre
                 Exit Sub
             End If
         Catch ex As Exception
+            If keyMonRegistre IsNot Nothing Then keyMonRegistre.Close()
             Alerte1.AlerteAfficherMessage(8313, strValue, "", "")
             Exit Sub
         End Try
