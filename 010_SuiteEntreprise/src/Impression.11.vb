@@ -71,8 +71,8 @@ Partial Module Impression
                 stNomDebut = Recherche.RechercheRecupererElementRecherche(3)
                 stNomFin = Recherche.RechercheRecupererElementRecherche(4)
                 blnRepereVide = False
-                ' The repère test is always added. An empty repère therefore matches only an empty
-                ' BENEF_REPERE, not a Null one.
+                ' The repère test is added only when a repère is given. An empty repère sets
+                ' blnRepereVide instead.
                 stRequete = "SELECT SOCIETE_BENEFICIAIRE.SOC_CODE, " & " " & _
                             "BENEFICIAIRE.ID_BENEF, " & " " & _
                             "BENEFICIAIRE.BENEF_CODE, " & " " & _
@@ -99,8 +99,13 @@ Partial Module Impression
                             "REPERE_BENEFICIAIRE ON DOMICILIATION_BENEFICIAIRE.DOB_CODE = REPERE_BENEFICIAIRE.DOB_CODE) INNER JOIN " & " " & _
                             "BENEFICIAIRE ON DOMICILIATION_BENEFICIAIRE.ID_BENEF = BENEFICIAIRE.ID_BENEF) INNER JOIN " & " " & _
                             "SOCIETE_BENEFICIAIRE ON BENEFICIAIRE.ID_BENEF = SOCIETE_BENEFICIAIRE.ID_BENEF " & " " & _
-                            "WHERE SOCIETE_BENEFICIAIRE.SOC_CODE = " & gintSocieteSelectionne.ToString & " AND REPERE_BENEFICIAIRE.BENEF_REPERE='" & Replace(stRepere, "'", "''") & "'"
+                            "WHERE SOCIETE_BENEFICIAIRE.SOC_CODE = " & gintSocieteSelectionne.ToString
                 StSelFiltre = ""
+                If stRepere <> "" Then
+                    stRequete = stRequete & " AND REPERE_BENEFICIAIRE.BENEF_REPERE='" & Replace(stRepere, "'", "''") & "'"
+                Else
+                    blnRepereVide = True
+                End If
 
                 'Les beneficiaires
                 If stBeneficiaireDebut <> "" Then
@@ -429,6 +434,9 @@ Partial Module Impression
                     Else
                         strCompteOuFiltreSituation = ""
                     End If
+
+                    ' On met en place les restrictions sur le profil utilisateur connecté
+                    tblDonnees = FiltrerParRestriction(tblDonnees)
 
                     Rapport = New XR_REL_FichierDeReleve(tblDonnees, CStr(gblnAfficherLibellesComp), CStr(gblnAfficherEquivalent), strCompteOuFiltreSituation)
                     Rapport.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
