@@ -405,6 +405,8 @@ Partial Module Impression
                                         dr2.Item("SOC_NOM") = dvSoc(intCompteCode)("SOC_NOM")
                                         blnlignemenu = True
                                     End If
+                                Else
+                                    Continue For
                                 End If
                                 ' Find with a two-value key needs the sort columns in the same
                                 ' order as objCle: the date first, then DOS_CODE.
@@ -478,8 +480,8 @@ Partial Module Impression
                         End If
                     Next
                     ' Conversion to EUR happens after all lines are built and works on the
-                    ' formatted text. Cells showing 'Non disponible.' are skipped, and the others
-                    ' are read back with CDbl in the current culture.
+                    ' formatted text. Cells showing 'Non disponible.' or left empty are skipped, and the
+                    ' others are read back with CDbl in the current culture.
                     Dim dtCompte As DataTable = BaseDeDonnees.RecupererDonneesBase("SELECT DOS_CODE, DOS_BANQUE, DOS_DEVISE FROM DOMICILIATION_SOCIETE", AccesModules.ListeModule.ModuleSociete.BDD, True)
                     ' Columns.Add throws if the cloned grid table already has a column of that
                     ' name. The grid's schema must therefore not contain DOS_BANQUE or DOS_DEVISE.
@@ -508,10 +510,10 @@ Partial Module Impression
                                     dbl = 1
                                 End If
                                 For intC As Integer = 0 To 6
-                                    If dr("DATE" & (intC + 1).ToString).ToString <> "Non disponible." Then
+                                    If dr("DATE" & (intC + 1).ToString).ToString <> "Non disponible." AndAlso dr("DATE" & (intC + 1).ToString).ToString <> "" Then
                                         dr("DATE" & (intC + 1).ToString) = CDbl(dr("DATE" & (intC + 1).ToString)) * dbl
                                     End If
-                                    If dr("DATE" & (intC + 1).ToString & "_COMPL").ToString <> "Non disponible." Then
+                                    If dr("DATE" & (intC + 1).ToString & "_COMPL").ToString <> "Non disponible." AndAlso dr("DATE" & (intC + 1).ToString & "_COMPL").ToString <> "" Then
                                         dr("DATE" & (intC + 1).ToString & "_COMPL") = CDbl(dr("DATE" & (intC + 1).ToString & "_COMPL")) * dbl
                                     End If
                                 Next
@@ -712,6 +714,8 @@ Partial Module Impression
                                         dr2.Item("SOC_NOM") = dvSoc(intCompteCode)("SOC_NOM")
                                         blnlignemenu = True
                                     End If
+                                Else
+                                    Continue For
                                 End If
                                 dvCompteGene.Sort = "DATE_COMPTABLE, DOS_CODE"
                                 Dim indDateDeb As Date = New DateTime(dtDateDebut.AddDays(1).Year, dtDateDebut.AddDays(1).Month, dtDateDebut.AddDays(1).Day)
@@ -789,10 +793,10 @@ Partial Module Impression
                                     dbl = 1
                                 End If
                                 For intC As Integer = 0 To 6
-                                    If dr("DATE" & (intC + 1).ToString).ToString <> "Non disponible." Then
+                                    If dr("DATE" & (intC + 1).ToString).ToString <> "Non disponible." AndAlso dr("DATE" & (intC + 1).ToString).ToString <> "" Then
                                         dr("DATE" & (intC + 1).ToString) = CDbl(dr("DATE" & (intC + 1).ToString)) * dbl
                                     End If
-                                    If dr("DATE" & (intC + 1).ToString & "_COMPL").ToString <> "Non disponible." Then
+                                    If dr("DATE" & (intC + 1).ToString & "_COMPL").ToString <> "Non disponible." AndAlso dr("DATE" & (intC + 1).ToString & "_COMPL").ToString <> "" Then
                                         dr("DATE" & (intC + 1).ToString & "_COMPL") = CDbl(dr("DATE" & (intC + 1).ToString & "_COMPL")) * dbl
                                     End If
                                 Next
