@@ -307,14 +307,14 @@ Partial Module Impression
             If lstRech.GetValue(12) IsNot System.DBNull.Value Or lstRech.GetValue(13) IsNot System.DBNull.Value Then
                 If lstRech.GetValue(12) IsNot System.DBNull.Value And lstRech.GetValue(13) IsNot System.DBNull.Value Then
                     If CDate(lstRech.GetValue(12)) = CDate(lstRech.GetValue(13)) Then
-                        strCritere.SetValue("Recherche par date d'opération au " & CDate(lstRech.GetValue(12)).ToShortDateString, 2)
+                        strCritere.SetValue("Recherche par date de valeur au " & CDate(lstRech.GetValue(12)).ToShortDateString, 2)
                     Else
-                        strCritere.SetValue("Recherche par date d'opération entre le " & CDate(lstRech.GetValue(12)).ToShortDateString & " et le " & CDate(lstRech.GetValue(13)).ToShortDateString, 2)
+                        strCritere.SetValue("Recherche par date de valeur entre le " & CDate(lstRech.GetValue(12)).ToShortDateString & " et le " & CDate(lstRech.GetValue(13)).ToShortDateString, 2)
                     End If
                 ElseIf lstRech.GetValue(12) IsNot System.DBNull.Value And lstRech.GetValue(13) Is System.DBNull.Value Then
-                    strCritere.SetValue("Recherche par date d'opération depuis le " & CDate(lstRech.GetValue(12)).ToShortDateString, 2)
+                    strCritere.SetValue("Recherche par date de valeur depuis le " & CDate(lstRech.GetValue(12)).ToShortDateString, 2)
                 ElseIf lstRech.GetValue(12) Is System.DBNull.Value And lstRech.GetValue(13) IsNot System.DBNull.Value Then
-                    strCritere.SetValue("Recherche par date d'opération jusqu'au " & CDate(lstRech.GetValue(13)).ToShortDateString, 2)
+                    strCritere.SetValue("Recherche par date de valeur jusqu'au " & CDate(lstRech.GetValue(13)).ToShortDateString, 2)
                 End If
             End If
             ' ToString turns DBNull into an empty string, so a missing value is not printed.
