@@ -224,6 +224,10 @@ Partial Module Impression
                             categoryPurpose = TurboDLL.General.TransformeCStr(Transmission.Transmission_PivotTableFichierDeRemisePourEditionDevExpress_XCT(strFichier).Tables("Entete").Rows(0)("CATEGORY_PURPOSE"), False, True)
                         End If
 
+                        If categoryPurpose = "SALA" AndAlso General.isProfilAutoriseVisuVirementsSalaire() = False Then
+                            isProcessSalary = True
+                        End If
+
                         If isProcessSalary Then
 
                             '---------------------------------------------------------------------------
