@@ -170,6 +170,7 @@ Partial Module Impression
                     Else
                         Dim listeSocCode As New List(Of Integer)
                         Dim listeDosCode As New List(Of Integer)
+                        Dim listeSocDosCode As New List(Of String)
                         Dim bFiltreSOC_COMPTE_ACTIVE As Boolean = False
                         ' Restriction by company and folder applies only when profile management
                         ' decrypts to "oui" and the current user's profile asks for it. Each code
@@ -186,6 +187,7 @@ Partial Module Impression
                                     If Not (listeDosCode.Contains(CInt(pScctComptes.DOS_CODE))) Then
                                         listeDosCode.Add(pScctComptes.DOS_CODE)
                                     End If
+                                    listeSocDosCode.Add(CInt(pScctComptes.SOC_CODE) & "|" & CInt(pScctComptes.DOS_CODE))
                                 Next
                             End If
                         End If
@@ -201,12 +203,11 @@ Partial Module Impression
                                     Then
                                     Dim ojbParapheurValideur As ParapheurValideur.ClassParapheurValideur = ContenuFichier.GetAvailableObjParapheurValideur(strNomFichierPCEnAttente)
 
-                                    ' SOC_CODE and DOS_CODE are checked against two separate
-                                    ' lists, not as pairs. With profile pairs (SOC 1, DOS 10) and
-                                    ' (SOC 2, DOS 20), a file from SOC 1, DOS 20 also passes. When
-                                    ' the profile sets no restriction, every readable file is
-                                    ' printed.
-                                    If Not bFiltreSOC_COMPTE_ACTIVE OrElse (listeDosCode.Contains(ojbParapheurValideur.Contenu_Fichier.Compte_Emetteur.Dos_Code) AndAlso listeSocCode.Contains(ojbParapheurValideur.Contenu_Fichier.Compte_Emetteur.Soc_Code)) Then
+                                    ' SOC_CODE and DOS_CODE are checked together as a pair. With
+                                    ' profile pairs (SOC 1, DOS 10) and (SOC 2, DOS 20), a file
+                                    ' from SOC 1, DOS 20 does not pass. When the profile sets no
+                                    ' restriction, every readable file is printed.
+                                    If Not bFiltreSOC_COMPTE_ACTIVE OrElse listeSocDosCode.Contains(CInt(ojbParapheurValideur.Contenu_Fichier.Compte_Emetteur.Soc_Code) & "|" & CInt(ojbParapheurValideur.Contenu_Fichier.Compte_Emetteur.Dos_Code)) Then
                                         Dim fi As New FileInfo(strNomFichierPCEnAttente)
                                         ' A file over gintTailleFichierMaxTransmission is reported
                                         ' with message 5917 and skipped. The remaining files are
