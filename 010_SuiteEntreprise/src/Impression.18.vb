@@ -377,7 +377,7 @@ Partial Module Impression
                     ' ExisteHabilitationPlusRestrictif returns True, gets no row.
                     If NumCompte.Length > 0 AndAlso Not ExisteHabilitationPlusRestrictif(drUser, drService("DOS_CODE").ToString, dtService) Then
                         Dim NumCompteCompose As String = NumCompte(0)("DOS_COMPTE").ToString
-                        If drService("NB_SIGNATAIRES").ToString = 1 AndAlso drService("MONTANT").ToString = 0 Then
+                        If (drService("NB_SIGNATAIRES").ToString = 1 AndAlso drService("MONTANT").ToString = 0) OrElse drUser("SUPER_SIGNATAIRE") Then
                             Dim drHabilitation As DataRow = dtHabilitation.NewRow()
                             drHabilitation("ID_HABILITATION") = dtHabilitation.Rows.Count()
                             drHabilitation("ID_USER") = drUser("ID_USER")
