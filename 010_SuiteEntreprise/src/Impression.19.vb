@@ -306,6 +306,7 @@ Partial Module Impression
 
     tblVirement.Columns.Add(New DataColumn("SOC_NOM"))
     Dim intSocieteCourante As Integer = 0
+    Dim objNomSocieteCourante As Object = Nothing
     For Each rowVirement As DataRow In tblVirement.Rows
 
       Dim strFiltre As String
@@ -325,11 +326,12 @@ Partial Module Impression
         End If
 
         intSocieteCourante = CInt(rowVirement("SOC_CODE"))
-        ' SOC_NOM is set only on the first row of each company block. Later rows of the same
-        ' company keep it empty.
-        rowVirement("SOC_NOM") = rowSociete(0)("SOC_NOM")
+        ' The name is looked up on the first row of each company block and reused for the
+        ' later rows of the same company.
+        objNomSocieteCourante = rowSociete(0)("SOC_NOM")
 
       End If
+      rowVirement("SOC_NOM") = objNomSocieteCourante
 
     Next
 
