@@ -98,7 +98,7 @@ Partial Module Impression
             ' different decimal counts gives two total rows.
             Dim Base3bis = BaseDeDonnees.RecupererDonneesBase(strSql3b, AccesModules.ListeModule.ModuleVIRINT.BDD(), True)
             ' Row 0 exists because an empty batch already exited above.
-            Dim strDeviseVir As String = Res.Rows(0).Item("VIR_DEVISE")
+            Dim strDeviseVir As String = Res.Rows(0).Item("VIR_DEVISE").ToString
 
 
             For Each row As DataRow In Res.Rows
