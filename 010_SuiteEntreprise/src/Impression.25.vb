@@ -108,6 +108,7 @@ Partial Module Impression
         Dim strChamp As String
 
         Dim intCodeSociete As Integer
+        Dim objNomSociete As Object = System.DBNull.Value
 
         Dim tblTemp As DataTable
         Dim tblDonnees As DataTable
@@ -147,9 +148,10 @@ Partial Module Impression
                     Exit Sub
                 Else
                     intCodeSociete = drTemp.Item("SOC_CODE")
-                    drTemp.Item("SOC_NOM") = drTemp2(0).Item("SOC_NOM")
+                    objNomSociete = drTemp2(0).Item("SOC_NOM")
                 End If
             End If
+            drTemp.Item("SOC_NOM") = objNomSociete
         Next
 
         ' The flags are passed as the strings "True" or "False".
