@@ -35,7 +35,7 @@ Partial Module Impression
             dtDebitDirect = BaseDeDonnees.RecupererDonneesBase(strSQL, AccesModules.ListeModule.ModuleSEPADebitDirect.BDD)
 
             ' With no debits in the remittance, Rapport is left Nothing and no report is built.
-            If (dtDebitDirect Is Nothing) Or ((Not dtDebitDirect Is Nothing) And (dtDebitDirect.Rows.Count = 0)) Then
+            If (dtDebitDirect Is Nothing) OrElse ((Not dtDebitDirect Is Nothing) AndAlso (dtDebitDirect.Rows.Count = 0)) Then
                 Rapport = Nothing
                 Return
             End If
@@ -85,7 +85,7 @@ Partial Module Impression
             dtSociete = BaseDeDonnees.RecupererDonneesBase(strSQLSociete, AccesModules.ListeModule.ModuleSociete.BDD)
 
             'On affiche que s'il y a des coordonnées de société qui corresondent au code emetteur
-            If (dtSociete Is Nothing) Or ((Not dtSociete Is Nothing) And (dtSociete.Rows.Count = 0)) Then
+            If (dtSociete Is Nothing) OrElse ((Not dtSociete Is Nothing) AndAlso (dtSociete.Rows.Count = 0)) Then
                 Rapport = Nothing
                 Return
             End If
