@@ -167,16 +167,16 @@ Partial Module Impression
                         oSens(0) = SensTriDevExpress
                         oSens(1) = DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending
                         oSens(2) = DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending
-                    Case "DD_LIBELLE"
-                        strChampTri = "DEST_LIBELLE"
+                    Case "DD_LIBELLE", "DD_RI"
+                        strChampTri = "DEST_RI"
                         strListeCol(0) = strChampTri
                         strListeCol(1) = "DEST_CODE"
                         strListeCol(2) = "DEST_MONTANT"
                         oSens(0) = SensTriDevExpress
                         oSens(1) = DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending
                         oSens(2) = DevExpress.XtraReports.UI.XRColumnSortOrder.Descending
-                    Case "DD_REF"
-                        strChampTri = "DEST_REF"
+                    Case "DD_REF", "DEST_REF_ID"
+                        strChampTri = "DEST_REF_ID"
                         strListeCol(0) = strChampTri
                         strListeCol(1) = "DEST_CODE"
                         strListeCol(2) = "DEST_MONTANT"
@@ -335,7 +335,7 @@ Partial Module Impression
                                 ' except when a debit count is set below.
                                 Dim datA As Date = If(drRepereDest("DEST_TOP_DATE") Is DBNull.Value, drRepereDest("DEST_PREMIER_AVP"), drRepereDest("DEST_TOP_DATE"))
                                 Dim intH As Integer = 0
-                                Dim datG As Date
+                                Dim datG As Date = Nothing
                                 Dim oNvCollection As System.Collections.Specialized.NameValueCollection
                                 Dim strSQl As String
                                 Dim objTable As DataTable
