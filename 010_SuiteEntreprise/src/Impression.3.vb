@@ -257,7 +257,7 @@ Partial Module Impression
                             Else
                                 Row.Item("CLI_RATING") = "ALPHA" + CStr(view.Item(ind)("CLI_RATING"))
                             End If
-                            Row.Item("CLI_TENDANCE") = CStr(view.Item(ind).Item("CLI_TENDANCE"))
+                            Row.Item("CLI_TENDANCE") = If(view.Item(ind).Item("CLI_TENDANCE") Is System.DBNull.Value, Nothing, CStr(view.Item(ind).Item("CLI_TENDANCE")))
                         Else
                             Row.Item("CLI_TENDANCE") = Nothing
                             Row.Item("CLI_RATING") = Nothing
