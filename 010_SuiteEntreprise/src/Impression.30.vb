@@ -229,6 +229,9 @@ Partial Module Impression
                                         ' same index twice would delete a different row the second
                                         ' time.
                                         If Not listEffacer.Contains(indAConserver) Then listEffacer.Add(indAConserver)
+                                        dic.Item(drDisplay.Item("MANDAT.ID_MANDAT")) = dateNextPrelevementDestinataire & "|" & CStr(x)
+                                    Else
+                                        If Not listEffacer.Contains(x) Then listEffacer.Add(x)
                                     End If
                                 End If
                             Else
