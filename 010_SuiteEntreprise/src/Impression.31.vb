@@ -25,7 +25,7 @@ Partial Module Impression
         End Using
 
         ' Passing False overwrites any earlier output rather than appending to it.
-        Using monWRTF As New IO.StreamWriter(My.Application.Info.DirectoryPath & "\" & "LettreRTF.rtf", False)
+        Using monWRTF As New IO.StreamWriter(My.Application.Info.DirectoryPath & "\" & "LettreRTF.rtf", False, System.Text.Encoding.Default)
             ' The header is everything before the first section group. The body runs from there to
             ' the end, and it is repeated once per debtor.
             Dim strDebutRtfLu As String = If(strChaineRtfLu.Contains("{\sectd\"), strChaineRtfLu.Substring(0, strChaineRtfLu.IndexOf("{\sectd\")), "")
@@ -184,6 +184,7 @@ Partial Module Impression
         '--- Extension avec la société
         dtVirement.Columns.Add(New DataColumn("SOC_NOM"))
         Dim intCodeSoc As Integer = 0
+        Dim objNomSoc As Object = DBNull.Value
         For Each drCurrent In dtVirement.Rows
             ' The company is looked up again only when SOC_CODE differs from the previous row's.
             If drCurrent.Item("SOC_CODE").ToString <> intCodeSoc Then
@@ -198,9 +199,10 @@ Partial Module Impression
                     Exit Sub
                 Else
                     intCodeSoc = CInt(drCurrent.Item("SOC_CODE"))
-                    drCurrent.Item("SOC_NOM") = drSocs(0).Item("SOC_NOM")
+                    objNomSoc = drSocs(0).Item("SOC_NOM")
                 End If
             End If
+            drCurrent.Item("SOC_NOM") = objNomSoc
         Next
 
         Rapport = New XR_SDD_PrelevementsAExec(dtVirement, Traduire("Liste des prélèvements SEPA dont la date d'exécution est prévue dans moins de") & " " & gintDelaiRappel & " " & Traduire("jours"), CStr(gblnAfficherEquivalent), CStr(False))
