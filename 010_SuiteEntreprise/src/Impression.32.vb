@@ -151,6 +151,11 @@ Partial Module Impression
                     objTableDonneesLocale = BaseDeDonnees.RecupererDonneesBase(strRequeteSQL, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD)
                 End If
 
+                If objTableDonneesLocale Is Nothing Then
+                    Rapport = Nothing
+                    Exit Sub
+                End If
+
                 ' DD_IBAN2 holds the display form of the IBAN. Rows with a null bank country or a
                 ' null or empty IBAN keep it empty.
                 If Not objTableDonneesLocale.Columns.Contains("DD_IBAN2") Then
