@@ -112,6 +112,11 @@ Partial Module Impression
                     dt_Result = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strRequeteSQL, TurboDLL.AccesModules.ListeModule.ModuleSEPACreditTransfert.BDD())
                 End If
 
+                If dt_Result Is Nothing Then
+                    Rapport = Nothing
+                    Exit Sub
+                End If
+
                 ' 22102019
                 If dt_Result.Columns.Contains("CT_IBAN2") = False Then
                     Dim objcolIban2 As DataColumn = New DataColumn("CT_IBAN2")
