@@ -237,6 +237,7 @@ Partial Module Impression
                             End If
 
                             dtrCourante("RECT_REF_ID") = dtrTriTemp("RECT_REF_ID")
+                            dtrCourante("HIGH_PRIORITY") = If(TransformeCBool(dtrTriTemp("HIGH_PRIORITY")), "Elevée", "Normale")
 
                             ' FindRows works because dvTyv is sorted on TYV_CODE. An unknown code
                             ' leaves the label empty.
@@ -245,6 +246,7 @@ Partial Module Impression
 
                             ' Leaves the loop at the first row whose account code is found in the
                             ' company's accounts.
+                            TryCast(DataGrid1.gcFrame2SCTHistorique.DataSource, DataView).Table.EndLoadData()
                             GoTo FinRemplirTableauHISTO
                         End If
                     End If
@@ -254,6 +256,11 @@ Partial Module Impression
             End If
 
 FinRemplirTableauHISTO:
+
+            If dtrCourante Is Nothing Then
+                Rapport = Nothing
+                Exit Sub
+            End If
 
             Dim strDateOperation As String = ""
 
