@@ -315,9 +315,12 @@ Partial Module Impression
                                     " AND NO_EMETTEUR.APPL_CODE = 'TPFW' ;"
 
                         tblSociete = New DataTable
-                        ' Rows(0) is read below without a count check, so this query must return
-                        ' at least one row.
+                        ' With no row for this dossier, Rapport is left as Nothing.
                         tblSociete = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strSource, TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
+                        If tblSociete Is Nothing OrElse tblSociete.Rows.Count = 0 Then
+                            Rapport = Nothing
+                            Exit Sub
+                        End If
 
                         ' The address uses one line per street field, with SOC_AD2 skipped when
                         ' empty, then postcode and city on the last line separated by a space.
