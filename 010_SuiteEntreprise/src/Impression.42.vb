@@ -160,6 +160,7 @@ Partial Module Impression
                 End If
 
                 ordre = Nothing
+                RedreLigne = Nothing
                 blnNouvelleRCT = False
                 intDRECount = 0
                 NbDRE = 0
@@ -241,6 +242,7 @@ Partial Module Impression
 
                             ' Leaves the loop at the first order whose issuing account is found,
                             ' so RedreLigne keeps that order's values.
+                            TryCast(DataGrid1.gcFrame2SCTHistorique.DataSource, DataView).Table.EndLoadData()
                             GoTo PasDeChargementCompteFauxEmetteur
                         End If
                     End If
@@ -253,6 +255,11 @@ Partial Module Impression
 
             End If
 PasDeChargementCompteFauxEmetteur:
+
+            If RedreLigne Is Nothing Then
+                Rapport = Nothing
+                Exit Sub
+            End If
 
             Dim strDateCreationFichier As String = ""
             ' A null REDRE_DATE leaves the creation date empty on the report.
