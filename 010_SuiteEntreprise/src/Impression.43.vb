@@ -215,7 +215,7 @@ Partial Friend Module Impression
                         tabSensTri(1) = XRColumnSortOrder.Ascending
                         tabSensTri(2) = XRColumnSortOrder.Ascending
                     Case "DRE_LIBELLE"
-                        strChampTri = "DEST_LIBELLE"
+                        strChampTri = "DEST_RI"
                         strSortedByLibelle = {strChampTri, "DEST_CODE", "DEST_MONTANT"}
                         sortDevExpressBy(0) = strChampTri
                         sortDevExpressBy(1) = "DEST_CODE"
@@ -224,7 +224,7 @@ Partial Friend Module Impression
                         tabSensTri(1) = XRColumnSortOrder.Ascending
                         tabSensTri(2) = XRColumnSortOrder.Descending
                     Case "DRE_REF"
-                        strChampTri = "DEST_REF"
+                        strChampTri = "DEST_REF_ID"
                         strSortedByReference = {strChampTri, "DEST_CODE", "DEST_MONTANT"}
                         sortDevExpressBy(0) = strChampTri
                         sortDevExpressBy(1) = "DEST_CODE"
@@ -267,9 +267,9 @@ Partial Friend Module Impression
                                                              TurboDLL.General.gstrSocieteSelectionne,
                                                              strTri,
                                                              CStr(Recherche.RecherchePanelRecherchePresent),
-                                                             RecupererSelection(DirectCast(objRechercheRetour(5), String), objRechercheRetour(6).ToString),
-                                                             RecupererSelection(DirectCast(objRechercheRetour(3), String), objRechercheRetour(4).ToString),
-                                                             RecupererSelection(DirectCast(objRechercheRetour(1), String), objRechercheRetour(2).ToString),
+                                                             RecupererSelection(DirectCast(objRechercheRetour(5), String), DirectCast(objRechercheRetour(6), String)),
+                                                             RecupererSelection(DirectCast(objRechercheRetour(3), String), DirectCast(objRechercheRetour(4), String)),
+                                                             RecupererSelection(DirectCast(objRechercheRetour(1), String), DirectCast(objRechercheRetour(2), String)),
                                                              TurboDLL.General.Traduire("Groupe") + " : " + objRechercheRetour(0).ToString,
                                                              sortDevExpressBy, tabSensTri)
                 Rapport.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
@@ -398,7 +398,7 @@ Partial Friend Module Impression
                                     dtDebut = drRepere("DEST_PREMIER_DRE")
                                 ElseIf Not TurboDLL.General.IsEmpty(drRepere("DEST_FIN_DRE"), True) Then
                                     dtFin = drRepere("DEST_FIN_DRE")
-                                    intCount = 1
+                                    intCount = If(intPeriodicite > 0, CInt(DateDiff(DateInterval.Month, dtDebut, dtFin)) \ intPeriodicite, 0) + 1
                                 ElseIf intCount = 0 Then
                                     strEternel = "1"
                                     intCount = 12
