@@ -143,7 +143,7 @@ Partial Module Impression
     Private Sub CreerReportDocumentSMR_SUIVI_FLUX()
         'Créer le report
         Dim view As GridView = DataGrid1.DatagridRecupererView()
-        Dim strCriteres As String = view.ActiveFilterString
+        Dim strCriteres As String = DevExpress.Data.Filtering.CriteriaToWhereClauseHelper.GetDataSetWhere(view.ActiveFilterCriteria)
 
 
         Dim ViewSource1 As DataView = view.DataSource
@@ -171,6 +171,9 @@ Partial Module Impression
 
         ' The report uses only the grid's focused row.
         objDR = objView.GetFocusedDataRow
+        If objDR Is Nothing Then
+            Exit Sub
+        End If
         ' The same file path, under gstrCheminAFB, is passed for both path parameters.
         Rapport = New XR_SMR_PSR(Releves.ReleveRecupererTableDetailFichierInfoComplementaire(), IO.Path.Combine(TurboDLL.General.gstrCheminAFB, TurboDLL.General.TransformeCStr(objDR.Item("NOM_FICHIER"), False, True)), IO.Path.Combine(TurboDLL.General.gstrCheminAFB, TurboDLL.General.TransformeCStr(objDR.Item("NOM_FICHIER"), False, True)))
         Rapport.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False

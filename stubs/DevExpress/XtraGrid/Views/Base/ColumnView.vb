@@ -183,6 +183,13 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Set
         End Property
 
+        ' The filter as a criterion; Nothing when there is none.
+        Public ReadOnly Property ActiveFilterCriteria As DevExpress.Data.Filtering.CriteriaOperator
+            Get
+                Return If(mFilter = "", Nothing, New DevExpress.Data.Filtering.CriteriaOperator(mFilter))
+            End Get
+        End Property
+
         ' Whether the filter applies: a disabled filter is kept but keeps no row out.
         Public Property ActiveFilterEnabled As Boolean
             Get
