@@ -256,6 +256,8 @@ Module ComboSociete
             objOleDbDataAdapter.Fill(DataSet, "societe")
             DataTable = DataSet.Tables("societe")
         Catch exeException
+            XtraMessageBox.Show(exeException.Message)
+            Exit Sub
         End Try
         ' With no rows the combo keeps its previous list and selection, and only message 8504 is
         ' shown.
@@ -325,7 +327,8 @@ Module ComboSociete
                         LanceurModules.LanceurModulesMAJSocieteSelectionneeAccesModule()
                     Else
                         Alerte1.AlerteAfficherMessage(8502, "", "", "")
-                        gfrmMainForm.kcbFrame1Societes.Items.RemoveAt(gfrmMainForm.kcbFrame1Societes.SelectedIndex)
+                        Dim dtrSupprimee As DataRow = DirectCast(gfrmMainForm.kcbFrame1Societes.SelectedItem, DataRowView).Row
+                        dtrSupprimee.Table.Rows.Remove(dtrSupprimee)
                         'And make sure you select the 0 element
                         gfrmMainForm.kcbFrame1Societes.SelectedIndex = 0
                     End If
