@@ -275,7 +275,7 @@ Partial Module Impression
                                          " FROM SOCIETE "
 
                     If gblnRestreindreSociete = True Then
-                        strRequeteSQL = strRequeteSQL & " WHERE DOMICILIATION_SOCIETE.DOS_CODE IN (" & gstrListeComptes & ") "
+                        strRequeteSQL = strRequeteSQL & " WHERE SOCIETE.SOC_CODE IN (SELECT DOMICILIATION_SOCIETE.SOC_CODE FROM DOMICILIATION_SOCIETE WHERE DOMICILIATION_SOCIETE.DOS_CODE IN (" & gstrListeComptes & ")) "
                     End If
 
                     strRequeteSQL = strRequeteSQL & ";"
