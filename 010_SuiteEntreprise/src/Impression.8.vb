@@ -25,13 +25,13 @@ Partial Module Impression
         Dim DvView As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.DatagridRecupererView()
         DrDonnee = DataGrid1.DataGridRecupererLigneSelectionnee(DvView)
 
-        ' DOD_RIB is joined with +, so in Access SQL a Null in any bank-detail part makes the
-        ' whole DOD_RIB Null. The list query below joins with & and keeps the other parts. The
+        ' DOD_RIB is joined with &, as in the list query below, so a Null bank-detail part
+        ' leaves the other parts in DOD_RIB. The
         ' test on REPERE_DESTINATAIRE.DEST_REPERE drops rows with no matching REPERE_DESTINATAIRE,
         ' so the LEFT JOIN behaves as an inner one.
         strRequete = "SELECT DESTINATAIRE.ID_DEST, DESTINATAIRE.DEST_CODE, DESTINATAIRE.DEST_RS, " & _
           " DESTINATAIRE.DEST_AD1, DESTINATAIRE.DEST_AD2, DESTINATAIRE.DEST_CP, DESTINATAIRE.DEST_VILLE, DESTINATAIRE.DEST_TEL, " & _
-          " DOMICILIATION_DESTINATAIRE.DOD_CODE, DOMICILIATION_DESTINATAIRE.DOD_CB + ' ' + DOMICILIATION_DESTINATAIRE.DOD_CG + ' ' + DOMICILIATION_DESTINATAIRE.DOD_COMPTE + ' ' + DOMICILIATION_DESTINATAIRE.DOD_CLERIB AS DOD_RIB, " & _
+          " DOMICILIATION_DESTINATAIRE.DOD_CODE, DOMICILIATION_DESTINATAIRE.DOD_CB & ' ' & DOMICILIATION_DESTINATAIRE.DOD_CG & ' ' & DOMICILIATION_DESTINATAIRE.DOD_COMPTE & ' ' & DOMICILIATION_DESTINATAIRE.DOD_CLERIB AS DOD_RIB, " & _
           " DOMICILIATION_DESTINATAIRE.DOD_AGENCE ," & _
           " REPERE_DESTINATAIRE.DEST_MONTANT, REPERE_DESTINATAIRE.DEST_LIBELLE, " & _
           " REPERE_DESTINATAIRE.DEST_REF, REPERE_DESTINATAIRE.DEST_PERIODICITE, REPERE_DESTINATAIRE.DEST_PREMIER_AVP, REPERE_DESTINATAIRE.DEST_NB_AVP, REPERE_DESTINATAIRE.DEST_FIN_AVP, REPERE_DESTINATAIRE.DEST_TOP_DATE " & _
