@@ -826,7 +826,7 @@ lab:
                     Dim intSigne As Integer = 1
 
                     ' getChampAsEnum maps field index i to its meaning in the format.
-                    For i As Integer = 0 To strDonnee.Length
+                    For i As Integer = 0 To strDonnee.Length - 1
                         Select Case gFormatIntegrationEcrituresComptables.getChampAsEnum(i)
 
                             Case EnumerateursEcrituresComptables.EnumChamp.Commentaire
@@ -910,7 +910,7 @@ lab:
                                 ' S'il existe une colonne signe, récupérer sa valeur.
                                 Dim intPosSigne As Integer = gFormatIntegrationEcrituresComptables.PositionChamp(EnumerateursEcrituresComptables.EnumChamp.Signe)
                                 ' Si le signe est négatif...
-                                If strDonnee(intPosSigne) = gFormatIntegrationEcrituresComptables.FormatMontant.SigneMoins Then
+                                If intPosSigne >= 0 AndAlso strDonnee(intPosSigne) = gFormatIntegrationEcrituresComptables.FormatMontant.SigneMoins Then
                                     ' The sign column, read by its position in the format, decides
                                     ' whether the prompt offers debit or credit codes.
                                     If Not blnModeTest Then DR("CODE_OPERATION") = associerCodeOpe(strDonnee(i), "DEBIT")
@@ -1221,7 +1221,7 @@ lab:
                 If Not RecupererFormatIntegrationEcrituresComptables(strMessageErreur) Then
                     If strFormatPP = "" Then
                         'Erreur : erreur lors de la récupération du format d'intégration des écritures.
-                        Alerte1.AlerteAfficherMessage(890002, strErr, "", "")
+                        Alerte1.AlerteAfficherMessage(890002, strMessageErreur, "", "")
                         Return False
                     End If
                 End If
@@ -1261,6 +1261,8 @@ lab:
                 If strFormatPP = "Spécifique" Then
                     gFormatIntegrationEcrituresComptables = New CLSFormatIntegrationEcritureComptable(strFormatPP)
                     blnLigneEnTete = gFormatIntegrationEcrituresComptables.ElementsCustom.PresenceLigneEnEte
+                Else
+                    blnLigneEnTete = gFormatIntegrationEcrituresComptables.LigneEnTete
                 End If
 
                 Dim oSrRead As New System.IO.StreamReader(strCheminCompletFichierPP, System.Text.Encoding.Default)
@@ -1270,6 +1272,8 @@ lab:
                 If blnLigneEnTete Then
                     ligneATester = oSrRead.ReadLine
                 End If
+                ' Line number of the tested line, read by RecupChampsEcritureAsDatarow.
+                gIntLigne = If(blnLigneEnTete, 2, 1)
 
                 Dim ecr As CLSEcritureComptable = Nothing
                 Dim lstErreurs As New List(Of String)
