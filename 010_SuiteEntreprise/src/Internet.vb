@@ -59,6 +59,9 @@ Module Internet
         Catch e As Exception
             'Notify there was an error so null will be returned
             Return Nothing
+        Finally
+            If Not ReadStream Is Nothing Then ReadStream.Close()
+            If Not HTTPResponse Is Nothing Then HTTPResponse.Close()
         End Try
 
         'Return the results
@@ -75,8 +78,8 @@ Module Internet
         Dim b() As Byte
         Dim lReadBytes As Integer
         Dim HTTPRequest As HttpWebRequest
-        Dim HTTPResponse As HttpWebResponse
-        Dim ReadStream As Stream
+        Dim HTTPResponse As HttpWebResponse = Nothing
+        Dim ReadStream As Stream = Nothing
         Dim objProgressBar As ProgressBar
         Dim Success As Boolean = False
 
@@ -109,7 +112,7 @@ Module Internet
             ReadStream = HTTPRequest.GetResponse().GetResponseStream()
 
             If Not objProgressBar Is Nothing Then
-                objProgressBar.Maximum = HTTPResponse.ContentLength
+                objProgressBar.Maximum = Math.Max(0, HTTPResponse.ContentLength)
             End If
             If Not RichTextBoxInternet Is Nothing Then
                 ' Sizes use 1000 bytes per Ko. For 2500 bytes this text shows 2.5 (culture
@@ -159,6 +162,13 @@ Module Internet
         Catch ex As Exception
             Return False
 
+        Finally
+            If Not ReadStream Is Nothing Then ReadStream.Close()
+            If Not HTTPResponse Is Nothing Then HTTPResponse.Close()
+            FileWriteStream.Close()
+            If Not objProgressBar Is Nothing Then
+                objProgressBar.Visible = False
+            End If
         End Try
 
         If Not objProgressBar Is Nothing Then
@@ -177,9 +187,9 @@ ByVal FileName As String, _
 Optional ByVal FieldName As String = "file") As String
         Dim HTTPGetRequest As HttpWebRequest
         Dim HTTPPostRequest As HttpWebRequest
-        Dim HTTPResponse As HttpWebResponse
-        Dim ReadStream As Stream
-        Dim WriteStream As Stream
+        Dim HTTPResponse As HttpWebResponse = Nothing
+        Dim ReadStream As Stream = Nothing
+        Dim WriteStream As Stream = Nothing
         Dim ReturnValue As String
         Dim FileContents As String
         Dim FormContents As String
@@ -277,6 +287,10 @@ Optional ByVal FieldName As String = "file") As String
         Catch Except As Exception
             MsgBox(Except.Message)
             Return Except.Message
+        Finally
+            If Not WriteStream Is Nothing Then WriteStream.Close()
+            If Not ReadStream Is Nothing Then ReadStream.Close()
+            If Not HTTPResponse Is Nothing Then HTTPResponse.Close()
         End Try
 
     End Function
@@ -291,7 +305,7 @@ Optional ByVal FieldName As String = "file") As String
                 FileMode.Open, FileAccess.Read)
         Catch Except As Exception
             MsgBox(Except.Message)
-            End
+            Throw
         End Try
 
         Dim filelen As Integer
