@@ -444,9 +444,11 @@ Module LanceurGeneral
                         ' following its own sharing setting, and the chain stops after one hop.
                         ConfigXMLSe.FichierConfig = configPathOriginellocal
 
-                        ' The result of this nested check is not used. Only the local checks above
-                        ' decide what this call returns.
-                        LanceurGeneralTestPresenceConfigXML(False, strMessageErreur)
+                        ' If this nested check fails, this call reports the configuration as not
+                        ' valid.
+                        If LanceurGeneralTestPresenceConfigXML(False, strMessageErreur) <> PresenceValiditeConfigXML.Correcte Then
+                            Return PresenceValiditeConfigXML.NonValide
+                        End If
 
                     End If
                 End If
