@@ -461,11 +461,14 @@ Module LanceurModules
 
         Dim blnLigneTrouve As Boolean = True, blnSocieteSelectionneeDisponible As Boolean = False
         Dim blnAuMoinsUneSocieteDisponible As Boolean = False
+        Dim blnMessageDejaAffiche As Boolean = False
 
-        If LanceurModuleTestSociete(blnLigneTrouve, blnAuMoinsUneSocieteDisponible, blnSocieteSelectionneeDisponible) = False Then
+        If LanceurModuleTestSociete(blnLigneTrouve, blnAuMoinsUneSocieteDisponible, blnSocieteSelectionneeDisponible, False, blnMessageDejaAffiche) = False Then
 
-            ' Any failure sends the user back to the Démarrage group.
-            gfrmMainForm.nbcModulesFrame1.ActiveGroup = gfrmMainForm.nbgDemarrage
+            ' Unless the popup already chose where to go, a failure sends the user back to the Démarrage group.
+            If Not blnMessageDejaAffiche Then
+                gfrmMainForm.nbcModulesFrame1.ActiveGroup = gfrmMainForm.nbgDemarrage
+            End If
             Return False
         End If
         Return True
@@ -482,7 +485,7 @@ Module LanceurModules
     Public Sub LanceurModuleMettreCurseurParDefaut()
         ' Skips the work when the cursor is already the default.
         If gfrmMainForm IsNot Nothing AndAlso gfrmMainForm.Cursor IsNot Cursors.Default Then
-            If System.Threading.Thread.CurrentPrincipal Is System.Threading.Thread.CurrentThread Then
+            If Not gfrmMainForm.InvokeRequired Then
                 gfrmMainForm.Cursor = Cursors.Default
             Else
                 gfrmMainForm.CursorModal(Cursors.Default)
