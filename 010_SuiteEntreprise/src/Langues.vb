@@ -80,13 +80,13 @@ Module Langues
                 strTexteTest = ""
             End If
 
-            ' These filters run on the untrimmed text, in this order. Each test is by containment,
-            ' so "Total HT_2" or "lblMontant" is dropped whole.
+            ' These filters run in this order, on the untrimmed text except for the empty test.
+            ' Each test is by containment, so "Total HT_2" or "lblMontant" is dropped whole.
             If IsNumeric(strTexteAAjouter) Then
                 Exit Sub
             End If
             'S'il est vide
-            If strTexteAAjouter = "" Then
+            If Trim(strTexteAAjouter) = "" Then
                 Exit Sub
             End If
             'S'il est de type date
@@ -187,7 +187,6 @@ Module Langues
         ' "Traité" state.
         If Not IO.Directory.Exists(strRepertoireProjetSEv2) Then
             Alerte1.AlerteAfficherMessage(11171, vbNewLine & strRepertoireProjetSEv2, "", "")
-            Alerte1.AlerteAfficherMessage(1117, vbNewLine & strFichierXML, "", "")
             Exit Sub
         End If
         If Not IO.Directory.Exists(strRepertoireProjetTurboDLL) Then
@@ -886,6 +885,7 @@ Module Langues
             Catch ex As Exception
                 ' False means reading or scanning threw, and the texts added before the error stay
                 ' in the dataset. A missing file also gives False.
+                sr.Close()
                 Return False
             End Try
             sr.Close()
