@@ -124,6 +124,7 @@ Partial Module Releves
                 drEcr("ECR_LIBELLE3") = ""
                 drEcr("ECR_LIBELLE1") = ""
                 drEcr("ECR_LIBELLE1") = ""
+                drEcr("ID_InfoCompl") = accountNotif.Id
                 tableDetailFichierInfoComplementaire_CAMT054.Rows.Add(drEcr)
                 ' ID_RELEVE values set in this loop are provisional; the second pass after sorting
                 ' renumbers them.
@@ -157,8 +158,8 @@ Partial Module Releves
                 drEcriture("INTEGRABLE") = True
 
                 ' Fallbacks when no date came from the entry. If the text starts with "/DTCP/",
-                ' the date is parsed from what follows the 6-character prefix, and a failed parse
-                ' leaves the date empty. Otherwise the notification creation date is used, or
+                ' the date is parsed from what follows the 6-character prefix. If there is still
+                ' no date, the notification creation date is used, or
                 ' Date.MinValue.
                 If TurboDLL.General.IsEmpty(drEcriture("DATE_RELEVE"), True) Then
 
@@ -171,7 +172,8 @@ Partial Module Releves
                         If Date.TryParse(TurboDLL.General.CutString(entry.AddtlNtryInf, 6, entry.AddtlNtryInf.Length - 6), dd) Then
                             drEcriture("DATE_RELEVE") = dd
                         End If
-                    Else
+                    End If
+                    If TurboDLL.General.IsEmpty(drEcriture("DATE_RELEVE"), True) Then
                         If Not (IsNothing(accountNotif.CreDtTm)) Then
                             drEcriture("DATE_RELEVE") = accountNotif.CreDtTm
                         Else
@@ -374,8 +376,9 @@ Partial Module Releves
             ' Tri du DataView.
             dvAAC = New DataView(tableDetailFichierInfoComplementaire_CAMT054)
             ' The passes below rely on each "31" header coming before its "34" lines. The header
-            ' shares the date, issuer and type of its lines and has no ETAT_MANDAT.
-            dvAAC.Sort = "DATE_RELEVE DESC, EMETEUR ASC, ETAT_MANDAT ASC, TYPE_EXTRAIT DESC"
+            ' shares the date, issuer, notification and type of its lines and sorts first through
+            ' its empty ETAT_MANDAT and its CODE_ENREGISTREMENT.
+            dvAAC.Sort = "DATE_RELEVE DESC, EMETEUR ASC, ID_InfoCompl ASC, TYPE_EXTRAIT DESC, ETAT_MANDAT ASC, CODE_ENREGISTREMENT ASC"
 
             Dim dateSavePrec As String = String.Empty, dateSave As String = String.Empty
             Dim etatMandSavePrec As String = String.Empty
@@ -390,6 +393,7 @@ Partial Module Releves
             Dim typeRejet As New Hashtable
             Dim cptEcrFils As Integer = 0
             Dim drSaveHead As DataRow = Nothing
+            Dim entetesCopies As New System.Collections.Generic.List(Of DataRow)
 
 
             ' First pass: when ETAT_MANDAT changes among one header's lines, a copy of the header
@@ -411,7 +415,10 @@ Partial Module Releves
                     End If
                     If etatMandSavePrec <> etatMandSave Then
 
-                        dvAAC.Table.ImportRow(drSaveHead)
+                        Dim drCopie As DataRow = dvAAC.Table.NewRow
+                        drCopie.ItemArray = drSaveHead.ItemArray
+                        drCopie("ETAT_MANDAT") = etatMandSave
+                        entetesCopies.Add(drCopie)
                         etatMandSavePrec = etatMandSave
 
                     End If
@@ -420,6 +427,10 @@ Partial Module Releves
 
             Next
 
+
+            For Each drCopie As DataRow In entetesCopies
+                dvAAC.Table.Rows.Add(drCopie)
+            Next
 
             Dim numReleveEcr As Integer = -1
 
