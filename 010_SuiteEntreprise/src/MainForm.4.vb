@@ -118,7 +118,7 @@ Partial Public Class Mainform
         End If
 
         'Demander si arrêter le job de mise à jour des ratings
-        If gintActiverCofaceRating = 1 Then
+        If gintActiverCofaceRating = 1 AndAlso Not e.Cancel Then
             ' Asks only while the rating job is running and has not already been asked to stop.
             If gfrmMainForm.bgwCofaceRatingSychroGlobale.CancellationPending = False AndAlso gfrmMainForm.bgwCofaceRatingSychroGlobale.IsBusy = True Then
                 Dim strInstallationMAJ As String
@@ -144,9 +144,9 @@ Partial Public Class Mainform
 
 
         'Arrêter le job de mise à jour des devises
-        If gfrmMainForm.bgwUpdateDevise.CancellationPending = False AndAlso gfrmMainForm.bgwUpdateDevise.IsBusy = True Then
-            ' Runs whatever e.Cancel holds, so the currency job is stopped even when the close was
-            ' cancelled above.
+        If Not e.Cancel AndAlso gfrmMainForm.bgwUpdateDevise.CancellationPending = False AndAlso gfrmMainForm.bgwUpdateDevise.IsBusy = True Then
+            ' Runs only when the close was not cancelled above, so the currency job keeps running
+            ' otherwise.
             gfrmMainForm.bgwUpdateDevise.CancelAsync()
         End If
 
@@ -555,6 +555,8 @@ Partial Public Class Mainform
                     End If
 
                 End If
+
+                frmModalForm.Dispose()
 
             End If
 
