@@ -94,7 +94,7 @@ Partial Public Class Mainform
             t.Text = "Nom du profil " & gstrNomProduit & " actuellement connecté"
 
             t = bsiStatusBarProfil.SuperTip.Items.Item(0)
-            t.Text = "Nom du profil Suite Entreprise actuellement connecté"
+            t.Text = "Nom du profil " & gstrNomProduit & " actuellement connecté"
             'Fin rajout des infos dans les tooltips --------------------------------------------------------------------------------
 
             Me.Text = gstrNomProduit
