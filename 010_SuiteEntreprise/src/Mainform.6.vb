@@ -363,13 +363,15 @@ Partial Public Class Mainform
     End Sub
 
     Private Sub bbiMainMenuRenewCertMat_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiMainMenuRenewCertMat.ItemClick
-        Dim objFormRenouvellementEBICSTS As New FormRenouvellementEBICSTS
-        objFormRenouvellementEBICSTS.ShowDialog()
+        Using objFormRenouvellementEBICSTS As New FormRenouvellementEBICSTS
+            objFormRenouvellementEBICSTS.ShowDialog()
+        End Using
     End Sub
 
     Private Sub bbiMainMenuRenewCertLog_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiMainMenuRenewCertLog.ItemClick
-        Dim objFormRenouvellementEBICST As New FormRenouvellementEBICST
-        objFormRenouvellementEBICST.ShowDialog()
+        Using objFormRenouvellementEBICST As New FormRenouvellementEBICST
+            objFormRenouvellementEBICST.ShowDialog()
+        End Using
     End Sub
 
     Private Sub bbiMainMenuParametrageEBICSavance_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiMainMenuParametrageEBICSavance.ItemClick
@@ -544,10 +546,10 @@ Partial Public Class Mainform
             Dim objCurrentRow As DataRow
             Dim view As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.DatagridRecupererView()
             objCurrentRow = DataGrid1.DataGridRecupererLigneSelectionnee(view)
+            If objCurrentRow Is Nothing OrElse IsEmpty(TransformeCStr(objCurrentRow("NOM_FICHIER"), False, True), True) Then Exit Sub
             ' The path is the AFB folder plus the row's NOM_FICHIER. For example, C:\AFB and REL01
             ' give C:\AFB\REL01.
             strCheminFichierASRelever = TurboDLL.General.gstrCheminAFB & "\" & TransformeCStr(objCurrentRow("NOM_FICHIER"), False, True)
-            If IsEmpty(strCheminFichierASRelever, True) Then Exit Sub
             Releves.RelevesInitialisationTableInfoFlux5(strCheminFichierASRelever)
         Else
             DebitDirect.ApercuLettreNotification(Transmission.TransmissionRecupererFichierDeRemiseSelectionne(True))
