@@ -331,13 +331,15 @@ Partial Public Class Mainform
         Dim objFormAjoutPJ As FormAjoutPieceJointe
         Dim strNomFic As String = TurboDLL.General.TransformeCStr(DataGrid1.gvFrame2TransmissionBoiteEnvoi.GetFocusedRowCellValue("CHEMIN_COMPLET"), False, True)
         objFormAjoutPJ = New FormAjoutPieceJointe(strNomFic)
-        objFormAjoutPJ.ShowDialog()
-        ' The grid is refreshed only when the dialog reports an attachment was added, removed or
-        ' changed.
-        If objFormAjoutPJ.AjoutSuppressionOuModification Then
-            'On actualise le parapheur
-            DatagridRemplirRafraichirDatagrid()
-        End If
+        Using objFormAjoutPJ
+            objFormAjoutPJ.ShowDialog()
+            ' The grid is refreshed only when the dialog reports an attachment was added, removed or
+            ' changed.
+            If objFormAjoutPJ.AjoutSuppressionOuModification Then
+                'On actualise le parapheur
+                DatagridRemplirRafraichirDatagrid()
+            End If
+        End Using
     End Sub
 
 
@@ -440,8 +442,8 @@ Partial Public Class Mainform
                 ' decoded to bytes before writing.
                 Dim byteArray As Byte() = Convert.FromBase64String(TurboDLL.General.TransformeCStr(rowMandat("MANDAT_DEMATERIALISE"), False, True))
                 ' The stored file name is used as is under the application's temp folder.
-                ' OpenOrCreate reuses a file of the same name if one is already there.
-                Using objFileStream As New FileStream(strNomFichierTemp, FileMode.OpenOrCreate)
+                ' Create overwrites a file of the same name if one is already there.
+                Using objFileStream As New FileStream(strNomFichierTemp, FileMode.Create)
                     objFileStream.Write(byteArray, 0, byteArray.Length)
                 End Using
                 ' Process.Start opens the file with the viewer Windows associates with its
