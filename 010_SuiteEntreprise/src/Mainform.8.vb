@@ -190,10 +190,9 @@ Partial Public Class Mainform
                 If msgValid = DialogResult.Cancel Then Exit For
 
                 If msgValid = DialogResult.Yes Then 'le choix est Ecraser
-                    ' File.Copy without overwrite throws if the target exists, so the old file is
-                    ' deleted first.
-                    File.Delete(gstrCheminModelesFichier)
-                    File.Copy(MyFile, gstrCheminModelesFichier)
+                    ' File.Copy with overwrite replaces the existing file in one step, so the old
+                    ' file is kept if the copy fails.
+                    File.Copy(MyFile, gstrCheminModelesFichier, True)
                     blnActuliser = True
                 End If
             Else
