@@ -143,9 +143,9 @@ Public Class OperationExcedent
         Dim opeExc As New OperationExcedent(dr)
 
         ' Same direction adds the quantities. Opposite directions subtract, and a negative result
-        ' flips the direction while NbAchat stays negative. Example: Souscription 5 merged with
-        ' Rachat 8 leaves -3 and Rachat. From "Aucune opération", a negative result becomes
-        ' Souscription.
+        ' flips the direction and keeps the quantity positive. Example: Souscription 5 merged with
+        ' Rachat 8 leaves 3 and Rachat. From "Aucune opération", a negative result takes the
+        ' direction of the merged operation.
         If opeExc.SensOperation = SensOperation Then
             'On met a jour le nombre d'achat
             NbAchat += opeExc.NbAchat
@@ -153,10 +153,13 @@ Public Class OperationExcedent
             NbAchat -= opeExc.NbAchat
 
             If NbAchat < 0 Then
+                NbAchat = -NbAchat
                 If SensOperation = "Souscription" Then
                     SensOperation = "Rachat"
-                Else
+                ElseIf SensOperation = "Rachat" Then
                     SensOperation = "Souscription"
+                Else
+                    SensOperation = opeExc.SensOperation
                 End If
             End If
         End If
@@ -176,10 +179,13 @@ Public Class OperationExcedent
             NbAchat -= opeExc.NbAchat
 
             If NbAchat < 0 Then
+                NbAchat = -NbAchat
                 If SensOperation = "Souscription" Then
                     SensOperation = "Rachat"
-                Else
+                ElseIf SensOperation = "Rachat" Then
                     SensOperation = "Souscription"
+                Else
+                    SensOperation = opeExc.SensOperation
                 End If
             End If
         End If
