@@ -60,6 +60,8 @@ Public Module PivotGeneral
         Try
 
 
+            pValeur = Trim(pValeur).ToUpperInvariant()
+
             'Déplace les 4 premiers caractères à la fin de la chaine
             pValeur = pValeur.Substring(4, pValeur.Length - 4) & pValeur.Substring(0, 4)
 
@@ -279,7 +281,7 @@ Public Module PivotGeneral
 
             Return listeCodePays
         Catch ex As Exception
-            Return Nothing
+            Return "'" & Crypter("FR") & "'"
         End Try
     End Function
 
@@ -321,8 +323,8 @@ Public Module PivotGeneral
 
             End If
 
-            ' This query matches on the bank code alone, whereas the in-memory lookup also matches
-            ' the country code. Only the first row is read.
+            ' This query matches on the bank code and the country code, like the in-memory lookup.
+            ' Only the first row is read.
             strRequete = " SELECT BANQUE.ID AS ID, " & _
                                                " BANQUE.IbanBicCode AS IbanBicCode, " & _
                                                " BANQUE.IbanCountryCode AS IbanCountryCode, " & _
@@ -332,10 +334,11 @@ Public Module PivotGeneral
                                                "  BANQUE.UniqueBicCode AS UniqueBicCode " & _
                                                " FROM BANQUE " & _
                                                " WHERE BANQUE.UniqueIbanNationalId = '" & Replace(Crypter(strCodeBanque), "'", "''") & "' " & _
+                                               "   AND BANQUE.IbanCountryCode = @P1 " & _
                                                "; "
 
             dtTempo = New DataTable
-            dtTempo = BaseDeDonnees.RecupererDonneesBase(strRequete, BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, True, Nothing, -1, Nothing, Nothing)
+            dtTempo = BaseDeDonnees.RecupererDonneesBase(strRequete, BaseDeDonnees.ListeBDD.SWIFT_BICPlusIBAN, True, Nothing, -1, Nothing, New List(Of System.Data.SqlClient.SqlParameter) From {New System.Data.SqlClient.SqlParameter("@P1", Crypter(strCodePays))})
 
             If dtTempo Is Nothing OrElse dtTempo.Rows.Count = 0 Then
                 Return ""
@@ -388,21 +391,21 @@ Public Module PivotGeneral
                 End If
 
                 ' DATEDIFF('d', DATE_VALIDITE, NOW) >= 0 applies the same validity rule as the
-                ' in-memory Date.Now comparison. The scheme in this query is always SCT.
+                ' in-memory Date.Now comparison. The scheme in this query is the requested mode.
                 strRequete = "SELECT * " & _
                     " FROM LISTE_BIC_SEPA " & _
                     " WHERE CODE_BIC = '" & Replace(Crypter(strCodeIbanBic), "'", "''") & "'" & _
-                    "   AND SCHEME ='" & Crypter("SCT") & "'" & _
+                    "   AND SCHEME ='" & Crypter(strModeSepa) & "'" & _
                     "   AND DATEDIFF('d', DATE_VALIDITE, NOW) >=0 ;"
                 dtTempo = BaseDeDonnees.RecupererDonneesBase(strRequete, BaseDeDonnees.ListeBDD.BPBICSEPA, True, Nothing, -1, Nothing, Nothing)
                 If dtTempo Is Nothing OrElse dtTempo.Rows.Count = 0 Then Return False
             ElseIf strCodeIbanBic.Length = 11 Then
                 If gblnModeSansAcces Then
                     dataRow = RecupererDonneesBase(New Object() {Crypter(strCodeIbanBic), Crypter("SCT")}, New String() {"CODE_BIC", "SCHEME"}, TurboDLL.BaseDeDonnees.ListeBDDMemoire.BPBICSEPA, False)
-                    If dataRow IsNot Nothing Then Return True
+                    If dataRow IsNot Nothing AndAlso CType(dataRow("DATE_VALIDITE"), Date) <= Date.Now Then Return True
 
                     dataRow = RecupererDonneesBase(New Object() {Crypter(General.GeneralSubstring(strCodeIbanBic, 0, 8)), Crypter("SCT")}, New String() {"CODE_BIC", "SCHEME"}, TurboDLL.BaseDeDonnees.ListeBDDMemoire.BPBICSEPA, False)
-                    If dataRow Is Nothing Then Return False
+                    If dataRow Is Nothing OrElse CType(dataRow("DATE_VALIDITE"), Date) > Date.Now Then Return False
 
                     Return True
                 End If
@@ -411,7 +414,7 @@ Public Module PivotGeneral
                     " FROM LISTE_BIC_SEPA " & _
                     " WHERE (CODE_BIC = '" & Replace(Crypter(strCodeIbanBic), "'", "''") & "'" & _
                     "  OR CODE_BIC = '" & Replace(Crypter(General.GeneralSubstring(strCodeIbanBic, 0, 8)), "'", "''") & "')" & _
-                    "  AND SCHEME ='" & Crypter("SCT") & "' AND DATEDIFF('d', DATE_VALIDITE, NOW) >=0 ;"
+                    "  AND SCHEME ='" & Crypter(strModeSepa) & "' AND DATEDIFF('d', DATE_VALIDITE, NOW) >=0 ;"
 
                 dtTempo = BaseDeDonnees.RecupererDonneesBase(strRequete, BaseDeDonnees.ListeBDD.BPBICSEPA, True, Nothing, -1, Nothing, Nothing)
                 If dtTempo Is Nothing OrElse dtTempo.Rows.Count = 0 Then Return False
@@ -700,9 +703,9 @@ Public Module PivotGeneral
         Dim myRandom As New Random
         Dim sngCurrentNumber As Integer
 
-        ' 0 To intSize yields intSize + 1 characters. Next(48, 122) excludes 122, so after
+        ' 0 To intSize - 1 yields intSize characters. Next(48, 122) excludes 122, so after
         ' skipping 58–63 and 91–96 the pool is digits, '@', A–Z and a–y.
-        For i As Integer = 0 To intSize
+        For i As Integer = 0 To intSize - 1
             sngCurrentNumber = myRandom.Next(48, 122)
             Do
                 sngCurrentNumber = myRandom.Next(48, 122)
