@@ -11,13 +11,13 @@ Imports TurboDLL.GestionLogs
 Module Portefeuille
     ''' <summary>
     ''' One record counter serves every record in the remittance file. Each header, detail and
-    ''' address record takes the current value and increments it. Only the total record puts it back
-    ''' to 1.
+    ''' address record takes the current value and increments it. The total record, or a failed
+    ''' remittance, puts it back to 1.
     ''' </summary>
     Dim intNumEnregistrement As Integer = 1
     ''' <summary>
     ''' Running sum of the detail amounts of the remittance being written. Each detail record adds
-    ''' to it, and only the total record clears it.
+    ''' to it, and the total record or a failed remittance clears it.
     ''' </summary>
     Dim dblTotalRemise As Double = 0
     ''' <summary>
@@ -598,8 +598,8 @@ Module Portefeuille
                     arrRisqueAPRES(2) += dblMontant
             End Select
         End If
-        ' With no rated amount at all, no ratio can be computed, so no rule is checked.
-        If CDbl(arrRisqueAPRES(3)) = 0 Then Return ""
+        ' With no rated amount at all, no ratio can be computed, so only the non-scored rule is checked.
+        If CDbl(arrRisqueAPRES(3)) = 0 AndAlso IsNumeric(strScore) Then Return ""
         dblMontantTotal = CDbl(arrRisqueAPRES(3))
         dblRisque1 = CDbl(arrRisqueAPRES(0))
         dblRisque2 = CDbl(arrRisqueAPRES(1))
@@ -608,7 +608,7 @@ Module Portefeuille
         dblRisqueFort = dblRisque1 + dblRisque2 + dblRisque3
         ' Weighted average rating times 100, rounded by CInt: 17000 / 4000 * 100 = 425, and a
         ' midpoint such as 42.5 becomes 42. RIS_COTE_MINI is compared with this scaled value.
-        intRisqueMoyen = CInt(IIf(dblMontantTotal <> 0, CInt(arrRisqueAPRES(4) / dblMontantTotal * 100), 0))
+        intRisqueMoyen = CInt(If(dblMontantTotal <> 0, CInt(arrRisqueAPRES(4) / dblMontantTotal * 100), 0))
 
         'Control des seuils après les actions (en cours)***************************************************************
 
@@ -1179,8 +1179,8 @@ Module Portefeuille
             GestionFichierRemise = New GestionFichier(gstrCheminRemises, gstrNomFichierRemise)
             blnAdd = True
 
-            ' The path is taken from the first GestionFichier, before the conflict form can give a
-            ' new name.
+            ' The path is taken from the first GestionFichier, and taken again if the conflict
+            ' form gives a new name.
             Toolbar1.gstrCheminFichierRemiseCreee = GestionFichierRemise.RecupererCheminFichierRemise
             If GestionFichierRemise.TestFichierExist Then
                 If blnPoserQuestion Then
@@ -1221,6 +1221,7 @@ Module Portefeuille
                     Else
                         'creation de la nouvelle remise
                         GestionFichierRemise = New GestionFichier(gstrCheminRemises, gstrNomFichierRemise)
+                        Toolbar1.gstrCheminFichierRemiseCreee = GestionFichierRemise.RecupererCheminFichierRemise
                         'on cree le fichier
                         GestionFichierRemise.CreerFichier()
 
@@ -1341,6 +1342,8 @@ Module Portefeuille
         Finally
             'traitement déconnexion et revert
             If Not blnOk Then
+                intNumEnregistrement = 1
+                dblTotalRemise = 0
                 'gerer le fichier si il avait deja une remise
                 If Not blnRemiseExistante Then
                     'SUPPRESSION DE LA REMISE OU RESTAURATION SI ELLE EXISTE
@@ -1502,7 +1505,7 @@ Module Portefeuille
                 If objCommande.Item("EFF_VILLE") Is DBNull.Value Then
                     objCommande.Item("EFF_VILLE") = ""
                 End If
-                strEnregistrement += ComblerString(CStr(objCommande.Item("EFF_CP")) & " " & objCommande.Item("EFF_VILLE").ToString, , , 32)
+                strEnregistrement += ComblerString(objCommande.Item("EFF_CP").ToString & " " & objCommande.Item("EFF_VILLE").ToString, , , 32)
                 strEnregistrement += ComblerString("", , , 46)
                 intNumEnregistrement += 1
                 If Not (objgestion.EcrireFichier(strEnregistrement)) Then blnerror = True
@@ -1544,8 +1547,8 @@ Module Portefeuille
         strEnregistrement = strEnregistrement & ComblerString("", , , 5)
         strEnregistrement = strEnregistrement & ComblerString("", , , 6)
 
-        ' The counters are reset only here, after the total record is built. The next remittance
-        ' numbers from 1 again only when a total record has been reached.
+        ' The counters are reset here, after the total record is built, and also when a remittance
+        ' fails. The next remittance then numbers from 1 again.
         intNumEnregistrement = 1
         dblTotalRemise = 0
         If Not (objgestion.EcrireFichier(strEnregistrement)) Then Return False
