@@ -255,7 +255,7 @@ Public Class PortefeuilleExcedent
             For Each sol As SolutionPlacement In listSolutionPlacement
                 If sol.IdGroupe = intIdGroupe Then
 
-                    If sol.Prix > decSommeDisponibleSicav AndAlso sol.NbDispo > 0 Then
+                    If decSommeDisponibleSicav > 0 AndAlso sol.Prix > decSommeDisponibleSicav AndAlso sol.NbDispo > 0 Then
 
                         'on garde l'argent car on peut pas rien vendre
 
@@ -319,8 +319,8 @@ Public Class PortefeuilleExcedent
             ' Walks the forecast entries grouped by value date. Amounts on the current date
             ' are added to decEntre exactly as stored, so outgoing entries must be negative to
             ' lower it. At each change of date, if the running total is below decLimit the
-            ' walk stops and dblx is set. Otherwise intNbJour grows by one, so it counts the
-            ' date changes passed, not elapsed days.
+            ' walk stops and dblx is set. Otherwise intNbJour becomes the number of days from
+            ' today to the new date.
             For Each dr As System.Data.DataRow In dtPrevient.Rows
                 If TransformeCDateTime(dr.Item("ECR_DATEVAL")).Date <> dateEcheance.Date Then
                     If decEntre < decLimit Then
@@ -328,12 +328,11 @@ Public Class PortefeuilleExcedent
                         Exit For
                     End If
 
-                    intNbJour += 1
+                    intNbJour = (TransformeCDateTime(dr.Item("ECR_DATEVAL")).Date - Now.Date).Days
                     dateEcheance = TransformeCDateTime(dr.Item("ECR_DATEVAL")).Date
                     decEventuellementEntre = decSommeDisponibleDAT
-                Else
-                    decEntre += TransformeCDec(dr.Item("ECR_MONTANT_TRANSMIS"), 0D)
                 End If
+                decEntre += TransformeCDec(dr.Item("ECR_MONTANT_TRANSMIS"), 0D)
             Next
 
 
