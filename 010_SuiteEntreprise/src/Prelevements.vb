@@ -649,9 +649,9 @@ Ok:
 
         ' Debits keep their group name in PRE_REPERE, so they are renamed too.
         strRequeteSQL = "UPDATE PRELEVEMENT SET PRE_REPERE = '" & Replace(strNouveauGroupe, "'", "''") & "' WHERE PRE_REPERE = '" & Replace(strAncienGroupe, "'", "''") & "';"
-        ' When no debit carries the old name, this update affects 0 rows. The function then
-        ' returns False, even though the group rows were already renamed.
-        If BaseDeDonnees.ExecuterRequete(strRequeteSQL, ModulePrelevement.BDD, True, Nothing, True, -1, Nothing) = 0 Then Return False
+        ' When no debit carries the old name, this update affects 0 rows, which is accepted.
+        ' Only -1 counts as failure here.
+        If BaseDeDonnees.ExecuterRequete(strRequeteSQL, ModulePrelevement.BDD, True, Nothing, True, -1, Nothing) = -1 Then Return False
         Return True
 
     End Function
@@ -673,6 +673,7 @@ Ok:
         ' Nbre de ligne sélectionnées
         Dim lstSelection As List(Of Integer) = New List(Of Integer)(objGrid.GetSelectedRows)
         Dim intSelectionNum As Integer
+        Dim blnConfirme As Boolean = False
         ' Id de l'élément
         intIdDest = gintIdElementSelectionne
         ' With an explicit identifier, the selection is replaced by a single -1 entry, meaning
@@ -702,6 +703,7 @@ Ok:
                 Return False
             End If
             'Fin des modifications 6075
+            If blnConfirme Then Continue For
             ' Vérification de la présence des destinataires dans d'autres fichiers de données de l'entreprise
             strRequeteSQL = "SELECT DISTINCT REPERE_DESTINATAIRE.DEST_REPERE FROM REPERE_DESTINATAIRE " & _
                             "WHERE REPERE_DESTINATAIRE.ID_DEST = " & intIdDest & ";"
@@ -718,7 +720,7 @@ Ok:
                     intSortie = AlerteAfficherMessage(6420, "", "", "")
                 End If
                 If intSortie = MsgBoxResult.Yes Then
-                    Exit For
+                    blnConfirme = True
                 Else
                     Return False
                 End If
@@ -732,7 +734,7 @@ Ok:
                     intSortie = AlerteAfficherMessage(6406, "", "", "")
                 End If
                 If intSortie = MsgBoxResult.Yes Then
-                    Exit For
+                    blnConfirme = True
                 Else
                     Return False
                 End If
@@ -1580,6 +1582,7 @@ Ok:
             If Not objDataTableTop.Rows(0).Item(0) Is DBNull.Value Then
                 If DirectCast(objDataTableTop.Rows(0).Item(0), Date) >= DirectCast(objDataTableApres.Rows(Ligne).Item(6), Date) Then
                     AlerteAfficherMessage(8814, "", "", "")
+                    Return False
                 End If
             End If
 
@@ -1669,6 +1672,7 @@ Ok:
 
                             ' Fichier Remise
                             FichierRemise = New GestionFichier(gstrCheminRemises, gstrNomFichierRemise)
+                            Toolbar1.gstrCheminFichierRemiseCreee = FichierRemise.RecupererCheminFichierRemise()
 
                             ' "CREATE": a file with the new name is created and written as new.
                             FichierRemise.CreerFichier()
@@ -1801,6 +1805,7 @@ Ok:
             ' Cleanup runs for both a False step and an exception. strMessage stays Nothing when
             ' no exception occurred.
             If Not blnResultat Then
+                dblTotalRemise = 0
 
                 ' A new file is deleted. 8408 is shown if deleting fails, 8407 if it works.
                 If Not blnRemiseExistante Then
