@@ -397,8 +397,8 @@ Partial Module Recherche
         lciselectionReleveTabTresoDetailleDateDebutMin.Control = deselectionReleveTabTresoDetailleDateDebutMin
         lciselectionReleveTabTresoDetailleDateDebutMin.CustomizationFormText = "Date de début :"
         lciselectionReleveTabTresoDetailleDateDebutMin.Location = New Point(336, 31)
-        lciselectionReleveTabTresoDetailleDateDebutMin.MaxSize = New Size(187, 24)
-        lciselectionReleveTabTresoDetailleDateDebutMin.MinSize = New Size(187, 24)
+        lciselectionReleveTabTresoDetailleDateDebutMin.MaxSize = New Size(187, 31)
+        lciselectionReleveTabTresoDetailleDateDebutMin.MinSize = New Size(187, 31)
         lciselectionReleveTabTresoDetailleDateDebutMin.Name = "lciselectionReleveTabTresoDetailleDateDebutMin"
         lciselectionReleveTabTresoDetailleDateDebutMin.Padding = New DevExpress.XtraLayout.Utils.Padding(2, 2, 5, 2)
         lciselectionReleveTabTresoDetailleDateDebutMin.Size = New System.Drawing.Size(187, 31)
