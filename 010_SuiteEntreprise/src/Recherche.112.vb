@@ -690,7 +690,7 @@ Partial Module Recherche
                  "WHERE DOMICILIATION_SOCIETE.SOC_CODE = " & gintSocieteSelectionne & " AND DOMICILIATION_SOCIETE.DOS_CODE=" & CDbl(cboselectionPortEncoursCompteBancaire.SelectedValue).ToString & _
                  " ORDER BY DOMICILIATION_SOCIETE.DOS_INTITULE;"
         datatable = BaseDeDonnees.RecupererDonneesBase(strSql, ModuleSociete.BDD)
-        ' With no matching row, the four fields keep whatever text they held before. With several
+        ' With no matching row, the four fields are cleared. With several
         ' rows, the last one read fills them.
         If datatable.Rows.Count <> 0 Then
             For Each datarow In datatable.Rows
@@ -700,6 +700,11 @@ Partial Module Recherche
                 teselectionPortEncoursCleRib.Text = datarow(3)
             Next
 
+        Else
+            teselectionPortEncoursCodeBanque.Text = String.Empty
+            teselectionPortEncoursCodeAgence.Text = String.Empty
+            teselectionPortEncoursNumCompte.Text = String.Empty
+            teselectionPortEncoursCleRib.Text = String.Empty
         End If
     End Sub
 
