@@ -120,7 +120,13 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel Then
                 intSelection = 0
             Else
-                intSelection = dvTriview.Find(cboselectionPortEncoursTypeRemise.SelectedValue)
+                intSelection = -1
+                For intRow = 0 To tabCombo2.Rows.Count - 1
+                    If Object.Equals(tabCombo2.Rows(intRow).Item(1), cboselectionPortEncoursTypeRemise.SelectedValue) Then
+                        intSelection = intRow
+                        Exit For
+                    End If
+                Next
             End If
 
             'Remplissage de la combo
@@ -130,7 +136,7 @@ Partial Module Recherche
 
             'Selection du dernier element de la combo si elle existe.
             If blnDropDownCombo = True And cboselectionPortEncoursTypeRemise.Items.Count > 0 Then
-                ' Find returns -1 when the previous value is not in the new rows, and the
+                ' The search leaves -1 when the previous value is not in the new rows, and the
                 ' selection then falls back to row 0.
                 If intSelection <> -1 And Not blnForcerRafraichissementPanel Then
                     cboselectionPortEncoursTypeRemise.SelectedIndex = intSelection
@@ -247,6 +253,7 @@ Partial Module Recherche
                 intSelection = 0
             Else
                 intSelection = dvTriview.Find(cbosearchVirementEnAttenteDateExecution.SelectedValue)
+                If intSelection <> -1 Then intSelection = tabCombo2.Rows.IndexOf(dvTriview(intSelection).Row)
             End If
 
             'Remplissage de la combo
@@ -360,9 +367,9 @@ Partial Module Recherche
             'Si il n'y a pas de ligne dans le table
             If tabCombo.Rows.Count = 0 Then
                 'Insert de ligne ""
-                myDataRow = tabCombo.NewRow
+                myDataRow = tabCombo2.NewRow
                 myDataRow.Item(0) = "Aucun groupe"
-                tabCombo.Rows.Add(myDataRow)
+                tabCombo2.Rows.Add(myDataRow)
             End If
 
             'Remplissage des combos à partir du tableau
@@ -763,6 +770,7 @@ Partial Module Recherche
                 intSelection = 0
             Else
                 intSelection = dvTriview.Find(cboselectionVirementEncoursPourLeGroupe.SelectedValue)
+                If intSelection <> -1 Then intSelection = tabCombo2.Rows.IndexOf(dvTriview(intSelection).Row)
             End If
 
             'Remplissage de la combo
