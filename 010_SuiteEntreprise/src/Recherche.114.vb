@@ -115,7 +115,7 @@ Partial Module Recherche
                 idxIndex = 0
             Else
                 'previous selected index
-                idxIndex = dvwDATAVIEW.Find(cboselectionVirEuroEncoursCodeBenef.SelectedValue)
+                idxIndex = dvwDATAVIEW.Find(cboselectionVirEuroEncoursCodeBenef.Text)
             End If
 
             ' Value and display members are set before DataSource so the new binding uses these
@@ -129,7 +129,7 @@ Partial Module Recherche
             If blnDropDownCombo And cboselectionVirEuroEncoursCodeBenef.Items.Count > 0 Then
                 If (idxIndex <> -1) And Not blnForcerRafraichissementPanel Then
                     'set the listvalue to the previously selected index
-                    cboselectionVirEuroEncoursCodeBenef.SelectedIndex = idxIndex
+                    cboselectionVirEuroEncoursCodeBenef.SelectedIndex = dtbDATATABLE_COMBO.Rows.IndexOf(dvwDATAVIEW(idxIndex).Row)
                 Else
                     'No item selected
                     cboselectionVirEuroEncoursCodeBenef.SelectedIndex = 0
@@ -238,6 +238,7 @@ Partial Module Recherche
             Else
                 'previous selected index
                 idxIndex = dvwDATAVIEW.Find(cbosearchVirIntEnAttentePourLaDate.SelectedValue)
+                If idxIndex <> -1 Then idxIndex = dtbDATATABLE_COMBO.Rows.IndexOf(dvwDATAVIEW(idxIndex).Row)
             End If
 
             cbosearchVirIntEnAttentePourLaDate.ValueMember = "VIRINT_EXECUTION"
@@ -344,9 +345,9 @@ Partial Module Recherche
             Next
 
             If dtbDATATABLE.Rows.Count = 0 Then
-                drwDATAROW = dtbDATATABLE.NewRow
+                drwDATAROW = dtbDATATABLE_COMBO.NewRow
                 drwDATAROW.Item(0) = "Aucun groupe"
-                dtbDATATABLE.Rows.Add(drwDATAROW)
+                dtbDATATABLE_COMBO.Rows.Add(drwDATAROW)
             End If
 
             '///On met les données en DataView
