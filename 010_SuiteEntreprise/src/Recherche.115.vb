@@ -132,7 +132,7 @@ Partial Module Recherche
                 ' to row 0.
                 If intNumeroLigneAAfficher <> -1 And Not blnForcerRafraichissementPanel Then
 
-                    cboselectionVirIntEncoursPourLaDevise.SelectedIndex = intNumeroLigneAAfficher
+                    cboselectionVirIntEncoursPourLaDevise.SelectedIndex = tbPrincipal.Rows.IndexOf(drv(intNumeroLigneAAfficher).Row)
                 Else
                     cboselectionVirIntEncoursPourLaDevise.SelectedIndex = 0
                 End If
@@ -227,6 +227,7 @@ Partial Module Recherche
                 intNumeroLigneAAfficher = 0 ' On affiche la premiere ligne par défault
             Else
                 intNumeroLigneAAfficher = drv.Find(cboselectionVirIntEncoursPourLeGroupe.SelectedValue)
+                If intNumeroLigneAAfficher <> -1 Then intNumeroLigneAAfficher = tbPrincipal.Rows.IndexOf(drv(intNumeroLigneAAfficher).Row)
             End If
 
             ' mise à jour du combo
@@ -360,7 +361,7 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel Then
                 intNumeroLigneAAfficher = 0 ' On affiche la premiere ligne par défault
             Else
-                intNumeroLigneAAfficher = drv.Find(cboselectionVirIntEncoursCodeBeneficiaire.SelectedValue)
+                intNumeroLigneAAfficher = drv.Find(cboselectionVirIntEncoursCodeBeneficiaire.Text)
             End If
 
             ' mise à jour du combo
@@ -374,7 +375,7 @@ Partial Module Recherche
             If blnDropDownCombo And cboselectionVirIntEncoursCodeBeneficiaire.Items.Count > 0 Then
                 If intNumeroLigneAAfficher <> -1 And Not blnForcerRafraichissementPanel Then
 
-                    cboselectionVirIntEncoursCodeBeneficiaire.SelectedIndex = intNumeroLigneAAfficher
+                    cboselectionVirIntEncoursCodeBeneficiaire.SelectedIndex = tbPrincipal.Rows.IndexOf(drv(intNumeroLigneAAfficher).Row)
                 Else
                     cboselectionVirIntEncoursCodeBeneficiaire.SelectedIndex = 0
                 End If
@@ -411,7 +412,7 @@ Partial Module Recherche
         datcolColonneAjouter = New DataColumn()
 
         ' GROUP BY works on the full stored value. Two values whose text differs only after the
-        ' tenth character give two rows with the same text after the truncation below.
+        ' tenth character give the same text after the truncation below, which is then kept once.
         strRequete = "SELECT VIREMENT.VIR_EXECUTION AS VIR_EXECUTION " &
          "FROM VIREMENT " &
          "WHERE VIREMENT.REV_NUM IS NULL AND VIREMENT.SOC_CODE=" & gintSocieteSelectionne & " " &
@@ -438,6 +439,7 @@ Partial Module Recherche
                 tbPrincipal.Rows.Add(drwNouvelleLigne)
             End If
         Next
+        tbPrincipal = tbPrincipal.DefaultView.ToTable(True, "MT101_EXECUTION")
 
         ' Ajout de l'élément tous
         drwLigneLue = tbPrincipal.NewRow
@@ -497,7 +499,7 @@ Partial Module Recherche
             If blnDropDownCombo And cbosearchMT101EnAttentePourLaDate.Items.Count > 0 Then
                 If intNumeroLigneAAfficher <> -1 And Not blnForcerRafraichissementPanel Then
 
-                    cbosearchMT101EnAttentePourLaDate.SelectedIndex = intNumeroLigneAAfficher
+                    cbosearchMT101EnAttentePourLaDate.SelectedIndex = tbPrincipal.Rows.IndexOf(drv(intNumeroLigneAAfficher).Row)
                 Else
                     cbosearchMT101EnAttentePourLaDate.SelectedIndex = 0
                 End If
@@ -582,9 +584,9 @@ Partial Module Recherche
             Next
 
             If tbIntermediaire.Rows.Count = 0 Then
-                drwLigneLue = tbIntermediaire.NewRow
+                drwLigneLue = tbPrincipal.NewRow
                 drwLigneLue(0) = "Aucun groupe"
-                tbIntermediaire.Rows.Add(drwLigneLue)
+                tbPrincipal.Rows.Add(drwLigneLue)
             End If
 
             drv = New DataView(tbPrincipal)
@@ -736,7 +738,7 @@ Partial Module Recherche
             blnMAJCombo = True
         End If
 
-        If blnMAJCombo Then  ' SI besoin de metre le combo à jour
+        If blnMAJCombo Or strNomDuGroupeASelectionner <> Nothing Then  ' SI besoin de metre le combo à jour
             ' ou si rafraichissement du panneau forcé, alors on met à jour le combo
 
             Dim intNumeroLigneAAfficher As Integer
