@@ -130,7 +130,7 @@ Partial Module Recherche
             ceselectionMT101EncoursRemisEtNonExecutes.Enabled = False
         Else
             ceselectionMT101EncoursRemisEtExecutes.Enabled = True
-            ceselectionMT101EncoursRemisEtNonExecutes.Enabled = False
+            ceselectionMT101EncoursRemisEtNonExecutes.Enabled = True
         End If
 
         ' On an unforced call, only the lists whose content changed are rebuilt, and each one's
@@ -205,6 +205,7 @@ Partial Module Recherche
         If blnMAJNecessaireCombo Then
             Dim intIndexcombo As Integer
             If blnForcerRafraichissementPanel Then intIndexcombo = 0 Else intIndexcombo = dataviewDataTable.Find(cboselectionMT101EncoursPourLaDevise.SelectedValue)
+            If intIndexcombo <> -1 And Not blnForcerRafraichissementPanel Then intIndexcombo = dtDatasDistinctDestDistinct.Rows.IndexOf(dataviewDataTable(intIndexcombo).Row)
             cboselectionMT101EncoursPourLaDevise.ValueMember = "VIR_DEVISE"
             cboselectionMT101EncoursPourLaDevise.DisplayMember = "VIR_DEVISE"
             cboselectionMT101EncoursPourLaDevise.DataSource = dtDatasDistinctDestDistinct
@@ -282,6 +283,7 @@ Partial Module Recherche
         If blnMAJNecessaireCombo Then
             Dim intIndexcombo As Integer
             If blnForcerRafraichissementPanel Then intIndexcombo = 0 Else intIndexcombo = dataviewDataTable.Find(cboselectionMT101EncoursPourLeGroupe.SelectedValue)
+            If intIndexcombo <> -1 And Not blnForcerRafraichissementPanel Then intIndexcombo = dtDatasDistinctDestDistinct.Rows.IndexOf(dataviewDataTable(intIndexcombo).Row)
             cboselectionMT101EncoursPourLeGroupe.ValueMember = "BENEF_REPERE"
             cboselectionMT101EncoursPourLeGroupe.DisplayMember = "BENEF_REPERE"
             cboselectionMT101EncoursPourLeGroupe.DataSource = dtDatasDistinctDestDistinct
@@ -373,7 +375,9 @@ Partial Module Recherche
         'ON MAJ LE CONTENU DE "cboselectionMT101EncoursCodeBenef" SI BESOIN D'APRÈS LE RÉSUTLTAT DU TEST PRÉCÉDENT
         If blnMAJNecessaireCombo Then
             Dim intIndexcombo As Integer
+            dataviewDataTable.Sort = "ID_BENEF"
             If blnForcerRafraichissementPanel Then intIndexcombo = 0 Else intIndexcombo = dataviewDataTable.Find(cboselectionMT101EncoursCodeBenef.SelectedValue)
+            If intIndexcombo <> -1 And Not blnForcerRafraichissementPanel Then intIndexcombo = dtDatasDistinctDestDistinct.Rows.IndexOf(dataviewDataTable(intIndexcombo).Row)
             ' The combo shows the beneficiary code but its value is the ID.
             cboselectionMT101EncoursCodeBenef.ValueMember = "ID_BENEF"
             cboselectionMT101EncoursCodeBenef.DisplayMember = "BENEF_CODE"
@@ -472,6 +476,7 @@ Partial Module Recherche
         If blnMAJNecessaireCombo Then
             Dim intIndexcombo As Integer
             If blnForcerRafraichissementPanel Then intIndexcombo = 0 Else intIndexcombo = dataviewDataTable.Find(cbosearchPrelEnAttenteDateExecution.SelectedValue)
+            If intIndexcombo <> -1 And Not blnForcerRafraichissementPanel Then intIndexcombo = dtDatasDistinctDestDistinct.Rows.IndexOf(dataviewDataTable(intIndexcombo).Row)
             cbosearchPrelEnAttenteDateExecution.ValueMember = "PRE_EXECUTION"
             cbosearchPrelEnAttenteDateExecution.DisplayMember = "PRE_EXECUTION"
             cbosearchPrelEnAttenteDateExecution.DataSource = dtDatasDistinctDestDistinct
@@ -548,9 +553,9 @@ Partial Module Recherche
                 dtDatasDistinctDestDistinct.Rows.Add(lignedtDatasDistinctDestDistinct)
             Next
             If dtDatasDistinctDest.Rows.Count = 0 Then
-                lignedatadtDatasDistinctDest = dtDatasDistinctDest.NewRow
+                lignedatadtDatasDistinctDest = dtDatasDistinctDestDistinct.NewRow
                 lignedatadtDatasDistinctDest.Item(0) = "Aucun groupe"
-                dtDatasDistinctDest.Rows.Add(lignedatadtDatasDistinctDest)
+                dtDatasDistinctDestDistinct.Rows.Add(lignedatadtDatasDistinctDest)
             End If
             dataviewDataTable = New DataView(dtDatasDistinctDestDistinct)
             dataviewDataTable.Sort = "REPERE"
