@@ -241,6 +241,7 @@ Partial Module Recherche
                 'du cho afin de rechercher l'index du groupe ou il se trouve
                 'aprés le rafraichissement
                 intCurrentItemSelected = dvTri.Find(cboselectionPrelGenerationAutoGroupe.SelectedValue)
+                If intCurrentItemSelected <> -1 Then intCurrentItemSelected = dtRemplir.Rows.IndexOf(dvTri(intCurrentItemSelected).Row)
             End If
 
             cboselectionPrelGenerationAutoGroupe.ValueMember = "DEST_REPERE"
@@ -367,6 +368,7 @@ Partial Module Recherche
                 'aprés le rafraichissemt
                 'aprés le rafraichissement
                 intCurrentItemSelected = dvTri.Find(cboselectionPrelEncoursGroupe.SelectedValue)
+                If intCurrentItemSelected <> -1 Then intCurrentItemSelected = dtRemplir.Rows.IndexOf(dvTri(intCurrentItemSelected).Row)
             End If
 
             cboselectionPrelEncoursGroupe.ValueMember = "DEST_REPERE"
@@ -466,7 +468,9 @@ Partial Module Recherche
                 'du cho afin de rechercher l'index du groupe ou il se trouve
                 'aprés le rafraichissemt
                 'aprés le rafraichissement
-                intCurrentItemSelected = dvTri.Find(cboselectionPrelEncoursCodeDestinataire.SelectedValue)
+                Dim dvId As New DataView(dtRemplir, "", "ID_DEST", DataViewRowState.CurrentRows)
+                intCurrentItemSelected = dvId.Find(cboselectionPrelEncoursCodeDestinataire.SelectedValue)
+                If intCurrentItemSelected <> -1 Then intCurrentItemSelected = dtRemplir.Rows.IndexOf(dvId(intCurrentItemSelected).Row)
             End If
 
             ' The value is ID_DEST while the text is DEST_CODE, so SelectedValue holds the ID as a
@@ -658,6 +662,7 @@ Partial Module Recherche
                 'on retient la date selectionnée avant le raffraichissement
                 'afin de rechercher son index aprés le rafraichissement
                 intCurrentItemSelected = dvTri.Find(cbosearchEuroVirEnAttenteDateExecution.SelectedValue)
+                If intCurrentItemSelected <> -1 Then intCurrentItemSelected = dtRemplir.Rows.IndexOf(dvTri(intCurrentItemSelected).Row)
             End If
 
             cbosearchEuroVirEnAttenteDateExecution.ValueMember = "CT_EXECUTION"
