@@ -342,7 +342,7 @@ Partial Module Recherche
         Next
 
         'Ajout d'une entrée : Aucun groupe si on a aucun groupe de bénéficiaires
-        If objTableType.Rows.Count = 0 Then
+        If objDataTableType.Rows.Count = 0 Then
             dtrRowType = objDataTableType.NewRow()
             dtrRowType.Item(0) = "Aucun groupe"
             objDataTableType.Rows.InsertAt(dtrRowType, 0)
