@@ -83,9 +83,9 @@ Partial Module Recherche
             Next
 
             If DataDestinatairesREPERE.Rows.Count = 0 Then
-                rowREPERE = DataDestinatairesREPERE.NewRow
+                rowREPERE = DataScindee.NewRow
                 rowREPERE(0) = "Aucun groupe"
-                DataDestinatairesREPERE.Rows.Add(rowREPERE)
+                DataScindee.Rows.Add(rowREPERE)
             End If
 
             ViewREPERE = New System.Data.DataView(DataScindee)
