@@ -149,7 +149,7 @@ Partial Module Recherche
 
         If blnSortir Then
             Dim intItemSlelectionne As Integer
-            If blnForcerRafraichissementPanel Then intItemSlelectionne = 0 Else intItemSlelectionne = dvPourMAJ.Find(cboselectionSMREncoursCodeDest.SelectedValue)
+            If blnForcerRafraichissementPanel Then intItemSlelectionne = 0 Else intItemSlelectionne = IndexLigneDansTable(dtbPourMAJComboSansSav, "ID_Dest", cboselectionSMREncoursCodeDest.SelectedValue)
             ' ValueMember and DisplayMember are set before DataSource so the binding uses them as
             ' soon as the table is attached.
             cboselectionSMREncoursCodeDest.ValueMember = "ID_Dest"
@@ -167,6 +167,16 @@ Partial Module Recherche
             End If
         End If
     End Sub
+
+    ''' <summary>
+    ''' Position, in table order, of the first row whose column holds the given value, or -1.
+    ''' </summary>
+    Private Function IndexLigneDansTable(ByVal dtbSource As DataTable, ByVal strColonne As String, ByVal objValeur As Object) As Integer
+        For intIndex As Integer = 0 To dtbSource.Rows.Count - 1
+            If Object.Equals(dtbSource.Rows(intIndex)(strColonne), objValeur) Then Return intIndex
+        Next
+        Return -1
+    End Function
 
     ''' <summary>
     ''' Ajout des mois pour le suivi des flux SEPAmail
@@ -278,7 +288,7 @@ Partial Module Recherche
 
         If blnSortir Then
             Dim intItemSlelectionne As Integer
-            If blnForcerRafraichissementPanel Then intItemSlelectionne = 0 Else intItemSlelectionne = dvPourMAJ.Find(SMR_SuiviFlux_PourLeGroupe.SelectedValue)
+            If blnForcerRafraichissementPanel Then intItemSlelectionne = 0 Else intItemSlelectionne = IndexLigneDansTable(dtbPourMAJComboSansSav, "Dest_REPERE", SMR_SuiviFlux_PourLeGroupe.SelectedValue)
             SMR_SuiviFlux_PourLeGroupe.ValueMember = "Dest_REPERE"
             SMR_SuiviFlux_PourLeGroupe.DisplayMember = "Dest_REPERE"
             SMR_SuiviFlux_PourLeGroupe.DataSource = dtbPourMAJComboSansSav
@@ -372,7 +382,7 @@ Partial Module Recherche
 
         If blnSortir Then
             Dim intItemSlelectionne As Integer
-            If blnForcerRafraichissementPanel Then intItemSlelectionne = 0 Else intItemSlelectionne = dvPourMAJ.Find(SMR_SuiviFlux_PourLeDestinataire.SelectedValue)
+            If blnForcerRafraichissementPanel Then intItemSlelectionne = 0 Else intItemSlelectionne = IndexLigneDansTable(dtbPourMAJComboSansSav, "ID_Dest", SMR_SuiviFlux_PourLeDestinataire.SelectedValue)
             SMR_SuiviFlux_PourLeDestinataire.ValueMember = "ID_Dest"
             SMR_SuiviFlux_PourLeDestinataire.DisplayMember = "Dest_CODE"
             SMR_SuiviFlux_PourLeDestinataire.DataSource = dtbPourMAJComboSansSav
@@ -505,7 +515,7 @@ Partial Module Recherche
 
         If blnSortir Then
             Dim intItemSlelectionne As Integer
-            If blnForcerRafraichissementPanel Then intItemSlelectionne = 0 Else intItemSlelectionne = dvPourMAJ.Find(cboselectionEuroPrelEnAttenteDateExecution.SelectedValue)
+            If blnForcerRafraichissementPanel Then intItemSlelectionne = 0 Else intItemSlelectionne = IndexLigneDansTable(dtbPourMAJComboSansSav, "DD_EXECUTION", cboselectionEuroPrelEnAttenteDateExecution.SelectedValue)
             cboselectionEuroPrelEnAttenteDateExecution.ValueMember = "DD_EXECUTION"
             cboselectionEuroPrelEnAttenteDateExecution.DisplayMember = "DD_EXECUTION"
             cboselectionEuroPrelEnAttenteDateExecution.DataSource = dtbPourMAJComboSansSav
