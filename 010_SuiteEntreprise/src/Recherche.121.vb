@@ -219,6 +219,9 @@ Partial Module Recherche
             Else
                 intIndex = dvCombo.Find(cboselectionEuroPrelGroupesDeDestGroupe.SelectedValue)
             End If
+            If Not blnForcerRafraichissementPanel And Not intIndex = -1 Then
+                intIndex = dtCombo.Rows.IndexOf(dvCombo(intIndex).Row)
+            End If
 
             cboselectionEuroPrelGroupesDeDestGroupe.ValueMember = "DEST_REPERE"
             cboselectionEuroPrelGroupesDeDestGroupe.DisplayMember = "DEST_REPERE"
@@ -371,6 +374,7 @@ Partial Module Recherche
                 intIndex = 0
             Else
                 intIndex = dvCombo.Find(cboselectionEuroPrelGenerationAutoGroupe.SelectedValue)
+                If intIndex <> -1 Then intIndex = dtCombo.Rows.IndexOf(dvCombo(intIndex).Row)
             End If
 
             cboselectionEuroPrelGenerationAutoGroupe.ValueMember = "DEST_REPERE"
