@@ -118,7 +118,7 @@ Partial Module Recherche
             'positionnement dans la combo 
             If blnDropDownCombo And cboselectionEuroPrelEncoursGroupe.Items.Count > 0 Then
                 If (intpositionnement <> -1) And Not blnForcerRafraichissementPanel Then
-                    cboselectionEuroPrelEncoursGroupe.SelectedIndex = intpositionnement
+                    cboselectionEuroPrelEncoursGroupe.SelectedIndex = tableau_cible.Rows.IndexOf(dataview_tableau_cible(intpositionnement).Row)
                 Else
                     cboselectionEuroPrelEncoursGroupe.SelectedIndex = 0
                 End If
@@ -202,8 +202,8 @@ Partial Module Recherche
         tableau_cible.Rows.InsertAt(row_cible, 0)
 
         dataview_tableau_cible = New DataView(tableau_cible)
-        ' The sort is on the displayed code while ValueMember is ID_DEST. Find therefore looks up
-        ' whatever it is given against the codes.
+        ' The sort is on the displayed code while ValueMember is ID_DEST. The content check below
+        ' therefore looks up codes, and the selection lookup switches the sort to the ID.
         dataview_tableau_cible.Sort = "DEST_CODE"
 
         'inutile de recharger les données si la liste a été chargé avec toutes les données
@@ -239,6 +239,7 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel Then
                 intpositionnement = 0
             Else
+                dataview_tableau_cible.Sort = "ID_DEST"
                 intpositionnement = dataview_tableau_cible.Find(cboselectionEuroPrelEncoursCodeDest.SelectedValue)
             End If
 
@@ -249,7 +250,7 @@ Partial Module Recherche
 
             If blnDropDownCombo And cboselectionEuroPrelEncoursCodeDest.Items.Count > 0 Then
                 If (intpositionnement <> -1) And Not blnForcerRafraichissementPanel Then
-                    cboselectionEuroPrelEncoursCodeDest.SelectedIndex = intpositionnement
+                    cboselectionEuroPrelEncoursCodeDest.SelectedIndex = tableau_cible.Rows.IndexOf(dataview_tableau_cible(intpositionnement).Row)
                 Else
                     cboselectionEuroPrelEncoursCodeDest.SelectedIndex = 0
                 End If
@@ -415,7 +416,7 @@ Partial Module Recherche
                 If (intpositionnement <> -1) AndAlso Not blnForcerRafraichissementPanel Then
                     ' ItemIndex plays the same role for the LookUpEdit that SelectedIndex plays
                     ' for the combos.
-                    lueselectionEuroPrelGestionDesMandatsPourLeGroupe.ItemIndex = intpositionnement
+                    lueselectionEuroPrelGestionDesMandatsPourLeGroupe.ItemIndex = tableau_cible.Rows.IndexOf(dataview_tableau_cible(intpositionnement).Row)
                 Else
                     lueselectionEuroPrelGestionDesMandatsPourLeGroupe.ItemIndex = 0
                 End If
@@ -552,7 +553,7 @@ Partial Module Recherche
             'positionnement dans la combo 
             If blnDropDownCombo And cboselectionEuroPrel_B2BEnAttenteDateExecution.Items.Count > 0 Then
                 If (intpositionnement <> -1) And Not blnForcerRafraichissementPanel Then
-                    cboselectionEuroPrel_B2BEnAttenteDateExecution.SelectedIndex = intpositionnement
+                    cboselectionEuroPrel_B2BEnAttenteDateExecution.SelectedIndex = tableau_cible.Rows.IndexOf(dataview_tableau_cible(intpositionnement).Row)
                 Else
                     cboselectionEuroPrel_B2BEnAttenteDateExecution.SelectedIndex = 0
                 End If
@@ -718,9 +719,9 @@ Partial Module Recherche
             'on teste si le datatable d'origine ne contient aucune ligne 
             If tableau_origine.Rows.Count = 0 Then
 
-                row_origine = tableau_origine.NewRow
-                row_origine(0) = "Aucun groupe"
-                tableau_origine.Rows.Add(row_origine)
+                row_cible = tableau_cible.NewRow
+                row_cible(0) = "Aucun groupe"
+                tableau_cible.Rows.Add(row_cible)
             End If
 
             dataview_tableau_cible = New DataView(tableau_cible)
@@ -773,7 +774,7 @@ Partial Module Recherche
                 'positionnement dans la combo 
                 If blnDropDownCombo And cbosearchEuroPrel_B2BDestinatairesGroupe.Items.Count > 0 Then
                     If (intpositionnement <> -1) And Not blnForcerRafraichissementCombo Then
-                        cbosearchEuroPrel_B2BDestinatairesGroupe.SelectedIndex = intpositionnement
+                        cbosearchEuroPrel_B2BDestinatairesGroupe.SelectedIndex = tableau_cible.Rows.IndexOf(dataview_tableau_cible(intpositionnement).Row)
                     Else
                         cbosearchEuroPrel_B2BDestinatairesGroupe.SelectedIndex = 0
                     End If
