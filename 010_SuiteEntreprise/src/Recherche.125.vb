@@ -552,7 +552,7 @@ Partial Module Recherche
                 ' value.
                 cboselectionReleveEcrituresCompteBancaire.Tag = CStr(drwRetour("DOS_CB")) & " " & CStr(drwRetour!DOS_CG) & " " & CStr(drwRetour!DOS_COMPTE) & " " & CStr(drwRetour!DOS_CLERIB)
                 lciselectionReleveEcrituresCompteBancaire.Tag = drwRetour!DOS_DEVISE
-                lciselectionReleveEcrituresCompteBancaire.Text = TurboDLL.General.Traduire("Compte bancaire (") & CType(drwRetour!DOS_DEVISE, String) & ") :"
+                lciselectionReleveEcrituresCompteBancaire.Text = TurboDLL.General.Traduire("Compte bancaire (") & drwRetour!DOS_DEVISE.ToString() & ") :"
                 ' The company combo's Tag carries the account's decimal count, read elsewhere for
                 ' amount formatting.
                 cboselectionReleveEcrituresSociete.Tag = drwRetour!DOS_NBDECIMALE
