@@ -116,9 +116,9 @@ Partial Module Recherche
         strRequeteSQL = "SELECT * FROM GROUPE_OPERATION;"
         DT_OperationGroupe = BaseDeDonnees.RecupererDonneesBase(strRequeteSQL, BaseDeDonnees.ListeBDD.BPEURO)
 
-        ' The groups are loaded only when the query returns exactly 14 rows. With any other count,
-        ' the list holds just the "Tous" row.
-        If DT_OperationGroupe.Rows().Count = 14 Then
+        ' The groups are loaded whenever the query returns rows. With none, the list holds just
+        ' the "Tous" row.
+        If DT_OperationGroupe.Rows().Count > 0 Then
             For Each DR_OperationGroupe In DT_OperationGroupe.Rows
                 DR_TypeOPeSI = DT_TypeOPeSI.NewRow
                 DR_TypeOPeSI("LIB_GROUPE_OPE") = DR_OperationGroupe("LIB_GROUPE_OPE")
@@ -519,6 +519,10 @@ Partial Module Recherche
                 ' Only a real bank name reaches here, never "-1".
                 strBanqueReleve = CStr(cboselectionReleveTabTresoBanque.SelectedValue)
                 strSelectionTabTreso(1) = CStr(cboselectionReleveTabTresoBanque.SelectedValue)
+            Else
+                ' The "-- TOUTES --" row stores "-1", as for the company.
+                strBanqueReleve = "-1"
+                strSelectionTabTreso(1) = "-1"
             End If
         End If
     End Sub
