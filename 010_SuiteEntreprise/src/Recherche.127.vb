@@ -140,6 +140,7 @@ Partial Module Recherche
                 intCodeSelectionner = 0
             Else
                 intCodeSelectionner = CInt(dtvDonnees.Find(cboselectionReleveTabTresoCompteBancaire.SelectedValue))
+                If intCodeSelectionner <> -1 Then intCodeSelectionner = dtbDonnees.Rows.IndexOf(dtvDonnees(intCodeSelectionner).Row)
             End If
             cboselectionReleveTabTresoCompteBancaire.ValueMember = "DOS_CODE"
             cboselectionReleveTabTresoCompteBancaire.DisplayMember = "DOS_INTITULE"
@@ -295,6 +296,7 @@ Partial Module Recherche
                 intCodeSelectionner = 0
             Else
                 intCodeSelectionner = CInt(dtvDonnees.Find(cboselectionReleveTabTresoDevise.SelectedValue))
+                If intCodeSelectionner <> -1 Then intCodeSelectionner = dtbDonnees.Rows.IndexOf(dtvDonnees(intCodeSelectionner).Row)
             End If
             ' The value column duplicates the currency code so that every real entry's value
             ' equals its label. Only "Multi Devise" differs.
@@ -504,7 +506,9 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel Then
                 intCodeSelectionner = 0
             Else
+                dtvDonnees.Sort = "SOC_CODE ASC"
                 intCodeSelectionner = CInt(dtvDonnees.Find(cboselectionReleveTabTresoDetailleSociete.SelectedValue))
+                If intCodeSelectionner <> -1 Then intCodeSelectionner = dtbDonnees.Rows.IndexOf(dtvDonnees(intCodeSelectionner).Row)
             End If
             cboselectionReleveTabTresoDetailleSociete.DataSource = dtbDonnees
             cboselectionReleveTabTresoDetailleSociete.ValueMember = "SOC_CODE"
