@@ -299,7 +299,7 @@ Partial Module Recherche
             If blnDropDownCombo = True And cboselectionReleveTabTresoDetailleCompteBancaire.Items.Count > 0 Then
                 '*** On s'assure que l'item sauvgardé existe bien et que ce n'est pas un nouveau panel, pour le sélectionner...
                 If intChampsComboSelectinne <> -1 And (Not blnForcerRafraichissementPanel) Then
-                    cboselectionReleveTabTresoDetailleCompteBancaire.SelectedIndex = intChampsComboSelectinne
+                    cboselectionReleveTabTresoDetailleCompteBancaire.SelectedIndex = dtbDOS_INTITULEView.Rows.IndexOf(dtvDOS_INTITULE(intChampsComboSelectinne).Row)
                 Else
                     cboselectionReleveTabTresoDetailleCompteBancaire.SelectedIndex = 0
                 End If
