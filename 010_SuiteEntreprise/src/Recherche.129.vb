@@ -204,6 +204,7 @@ Partial Module Recherche
         MAJlueselectionTransmissionJournalActionActionEffectuee(False, blnForcerRafraichissementPanel)
 
         ' Saved actions are keyed by this control's Name and appended oldest first.
+        cbeSelectionTransmissionJournalActionActionEffectuee.Properties.Items.Clear()
         Dim dtsaisie_semi_auto As DataTable = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT TEXTE_SAISI FROM SAISIE_SEMI_AUTO WHERE NOM_COMPOSANT = '" & cbeSelectionTransmissionJournalActionActionEffectuee.Name & "' ORDER BY DATE_DERNIERE_SAISIE ASC, TEXTE_SAISI ASC", TurboDLL.BaseDeDonnees.ListeBDD.CUSTOM)
 
         If dtsaisie_semi_auto IsNot Nothing Then
