@@ -143,6 +143,7 @@ Partial Module Recherche
                 ' Find returns -1 when the current EditValue is not in the new list. That case
                 ' falls back to row 0 below.
                 ItemIndex = dvLibellesProfils.Find(lueSelectionTransmissionJournalActionProfilUtilise.EditValue)
+                If ItemIndex <> -1 Then ItemIndex = dtResultat.Rows.IndexOf(dvLibellesProfils(ItemIndex).Row)
             End If
 
             lueSelectionTransmissionJournalActionProfilUtilise.Properties.ValueMember = "NOM_PROFIL"
@@ -214,9 +215,9 @@ Partial Module Recherche
 
         'on charge la table dans la dataview assignée au Lookup
         dvLibelleFichiers = New DataView(dtResultat)
-        ' Find on this view matches against LIBELLE, the sort key. DataView.Find throws when no
+        ' Find on this view matches against CODE, the sort key. DataView.Find throws when no
         ' sort is set.
-        dvLibelleFichiers.Sort = "LIBELLE"
+        dvLibelleFichiers.Sort = "CODE"
 
         If Not blnForcerRafraichissementPanel Then
             'Redimensionnement avec reconstruct nécessaire car modif de la datasource
@@ -246,6 +247,7 @@ Partial Module Recherche
                 ' Without a forced refresh, the lookup's current EditValue is searched in the new
                 ' view. A result of -1 falls back to row 0 below.
                 ItemIndex = dvLibelleFichiers.Find(lueSelectionTransmissionJournalActionActionEffectuee.EditValue)
+                If ItemIndex <> -1 Then ItemIndex = dtResultat.Rows.IndexOf(dvLibelleFichiers(ItemIndex).Row)
             End If
 
             lueSelectionTransmissionJournalActionActionEffectuee.Properties.ValueMember = "CODE"
@@ -290,6 +292,7 @@ Partial Module Recherche
         ' A Nothing result leaves the suggestion list as it is.
         If dtListe IsNot Nothing Then
             Dim drNewRow As DataRow
+            cbeSelectionTransmissionJournalTeletransmissionActionEffectuee.Properties.Items.Clear()
             For Each drNewRow In dtListe.Rows
                 cbeSelectionTransmissionJournalTeletransmissionActionEffectuee.Properties.Items.Add(drNewRow.Item("TEXTE_SAISI").ToString)
             Next
@@ -446,7 +449,7 @@ Partial Module Recherche
             'Redimensionnement avec reconstruct nécessaire car modif de la datasource
             If Not IsNothing(lueSelectionTransmissionJournalTeletransmissionActionEffectuee.Properties.DataSource) AndAlso TryCast(lueSelectionTransmissionJournalTeletransmissionActionEffectuee.Properties.DataSource, DataTable).Rows.Count > 0 AndAlso TryCast(lueSelectionTransmissionJournalTeletransmissionActionEffectuee.Properties.DataSource, DataTable).Rows.Count = dvLibelleFichiers.Table.Rows.Count Then
                 For Each dr As DataRow In TryCast(lueSelectionTransmissionJournalTeletransmissionActionEffectuee.Properties.DataSource, DataTable).Rows
-                    If dvLibelleFichiers.Find(dr.Item(1)) = -1 Then
+                    If dvLibelleFichiers.Find(dr.Item(0)) = -1 Then
                         boolMAJProcess = True
                         Exit For
                     End If
