@@ -109,7 +109,7 @@ Partial Module Recherche
 
             If blnDropDownCombo = True AndAlso IsNothing(lueselectionParapheurHistoriqueProfilUtilise.Properties.DataSource) = False AndAlso TryCast(lueselectionParapheurHistoriqueProfilUtilise.Properties.DataSource, DataTable).Rows.Count > 0 Then
                 If intFindCode <> -1 And blnForcerRafraichissementPanel = False Then
-                    lueselectionParapheurHistoriqueProfilUtilise.ItemIndex = intFindCode
+                    lueselectionParapheurHistoriqueProfilUtilise.ItemIndex = objDataTableTemp.Rows.IndexOf(objDataView(intFindCode).Row)
                 Else
                     lueselectionParapheurHistoriqueProfilUtilise.ItemIndex = 0
                 End If
@@ -168,7 +168,7 @@ Partial Module Recherche
 
         ' Trier
         objDataView = New DataView(objDataTable)
-        objDataView.Sort = "LIBELLE"
+        objDataView.Sort = "CODE"
 
         ' On n'altère pas la datasource si les données ont changé et que l'on ne force pas le rafraichissement
         If blnForcerRafraichissementPanel = False Then
@@ -200,7 +200,7 @@ Partial Module Recherche
 
             If blnDropDownCombo = True AndAlso IsNothing(lueselectionParapheurHistoriqueActionEffectuee.Properties.DataSource) = False AndAlso TryCast(lueselectionParapheurHistoriqueActionEffectuee.Properties.DataSource, DataTable).Rows.Count > 0 Then
                 If intFindCode <> -1 AndAlso blnForcerRafraichissementPanel = False Then
-                    lueselectionParapheurHistoriqueActionEffectuee.ItemIndex = intFindCode
+                    lueselectionParapheurHistoriqueActionEffectuee.ItemIndex = objDataTable.Rows.IndexOf(objDataView(intFindCode).Row)
                 Else
                     lueselectionParapheurHistoriqueActionEffectuee.ItemIndex = 0
                 End If
@@ -325,9 +325,9 @@ Partial Module Recherche
             If lueSelectionTresorerieRapprochementSociete.EditValue Is Nothing OrElse CDbl(lueSelectionTresorerieRapprochementSociete.EditValue.ToString()) = -1 Then
                 objTable = BaseDeDonnees.RecupererDonneesBase("SELECT DISTINCT( DOS_BANQUE) FROM DOMICILIATION_SOCIETE" & strRestriction & " ORDER BY DOS_BANQUE ASC", ListeModule.ModuleSociete.BDD(), True, Nothing, -1, Nothing, Nothing)
             Else
-                ' This appends " AND" directly, so it assumes strRestriction already begins with "
-                ' WHERE".
-                objTable = BaseDeDonnees.RecupererDonneesBase("SELECT DISTINCT( DOS_BANQUE) FROM DOMICILIATION_SOCIETE" & strRestriction & " AND SOC_CODE = " & lueSelectionTresorerieRapprochementSociete.EditValue.ToString() & " ORDER BY DOS_BANQUE ASC", ListeModule.ModuleSociete.BDD(), True, Nothing, -1, Nothing, Nothing)
+                ' The company condition opens with WHERE when strRestriction is empty, else it
+                ' chains with AND.
+                objTable = BaseDeDonnees.RecupererDonneesBase("SELECT DISTINCT( DOS_BANQUE) FROM DOMICILIATION_SOCIETE" & strRestriction & If(strRestriction = "", " WHERE ", " AND ") & "SOC_CODE = " & lueSelectionTresorerieRapprochementSociete.EditValue.ToString() & " ORDER BY DOS_BANQUE ASC", ListeModule.ModuleSociete.BDD(), True, Nothing, -1, Nothing, Nothing)
             End If
 
             If objTable Is Nothing Then
