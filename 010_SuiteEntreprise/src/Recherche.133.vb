@@ -34,8 +34,8 @@ Partial Module Recherche
             Dim SngMontantVoulu As Single
 
             ' Val reads only a period as the decimal separator and stops at the first character it
-            ' cannot parse, so "12,5" gives 12.
-            SngMontantVoulu = Val(teSearchPortEnAttentePourUnMontantTotalDe.Text)
+            ' cannot parse, so the locale separator is turned into a period first.
+            SngMontantVoulu = Val(Replace(teSearchPortEnAttentePourUnMontantTotalDe.Text, gstrSymboleSepDecimales, "."))
 
             ValeurMontantVoulu = Replace((Val(teSearchPortEnAttentePourUnMontantTotalDe.Text) + ((Val(teSearchPortEnAttentePourUnMontantTotalDe.Text) * 10) / 100)).ToString, gstrSymboleSepDecimales, ".")
 
@@ -108,6 +108,7 @@ Partial Module Recherche
         Dim I, Min As Integer
         Dim Encore1Min As Boolean
         Dim Montant As Single = 0
+        Dim MontantMin As Double = Double.MaxValue
         Dim sngValeurMontantSuperieurLimite As Double
         Dim sngValeurMontantInferieurLimite As Double
         Dim strSQL As String = ""
@@ -126,10 +127,10 @@ Partial Module Recherche
         ' order decides which bills are taken. With a target of 1000, amounts 600, 700 and 400
         ' give 600 then 400, a total of 1000. 700 is skipped because 1300 would exceed 1100.
         For Each Ligne In DataTable.Rows
-            ' Keeps the number of the last row read whose own amount is above the target, not the
-            ' smallest such amount.
-            If CDbl(Ligne.Item(4)) > sngValeurMontantVoulu Then
+            ' Keeps the number of the row with the smallest amount above the target.
+            If CDbl(Ligne.Item(4)) > sngValeurMontantVoulu And CDbl(Ligne.Item(4)) < MontantMin Then
                 Min = Ligne.Item(0)
+                MontantMin = CDbl(Ligne.Item(4))
             End If
             If CDbl(Ligne.Item(4)) <= sngValeurMontantSuperieurLimite And Montant + CDbl(Ligne.Item(4)) <= sngValeurMontantSuperieurLimite Then
                 Montant += CDbl(Ligne.Item(4))
