@@ -143,10 +143,10 @@ Partial Module Recherche
       "AND Domiciliation_Beneficiaire.ID_BANQUE=Banque.ID_BANQUE " & _
       "AND CREDIT_TRANSFERT.SOC_CODE=" & gintSocieteSelectionne.ToString
         Else
-            ' REMISE_CT is listed without a join condition; the condition added just below
-            ' restricts the pairs.
+            ' REMISE_CT is left-joined on RECT_NUM, so a transfer not yet in a remise appears once
+            ' with a NULL CATEGORY_PURPOSE.
             strSelection = "SELECT DISTINCT CREDIT_TRANSFERT.CT_NUM, CREDIT_TRANSFERT.CT_EXECUTION, CREDIT_TRANSFERT.CT_MONTANT, CREDIT_TRANSFERT.CT_REPERE, CREDIT_TRANSFERT.BENEF_CODE, CREDIT_TRANSFERT.CT_RS, CREDIT_TRANSFERT.CT_REF_ID, IIF(CREDIT_TRANSFERT.RECT_NUM IS NULL,0,2) AS NUM_REM, IIF(CREDIT_TRANSFERT.RECT_NUM IS NOT NULL and  CREDIT_TRANSFERT.CT_EXECUTION>" & FormaterDate(Today, False) & ",1,NUM_REM) AS NUM_REMISE, CREDIT_TRANSFERT.CT_IBAN, Banque.BQE_NOM AS CT_BQE_NOM, Banque.BQE_CODEPAYS AS CT_BQE_CODEPAYS, CREDIT_TRANSFERT.CT_RI AS CT_RI, REMISE_CT.CATEGORY_PURPOSE " & _
-        "FROM CREDIT_TRANSFERT, Domiciliation_Beneficiaire, Beneficiaire, Banque, REMISE_CT " & _
+        "FROM (CREDIT_TRANSFERT LEFT JOIN REMISE_CT ON CREDIT_TRANSFERT.RECT_NUM = REMISE_CT.RECT_NUM), Domiciliation_Beneficiaire, Beneficiaire, Banque " & _
         "WHERE CREDIT_TRANSFERT.DOB_CODE=Domiciliation_Beneficiaire.DOB_CODE " & _
         "AND CREDIT_TRANSFERT.ID_BENEF=Beneficiaire.ID_BENEF " & _
         "AND Domiciliation_Beneficiaire.ID_BENEF=Beneficiaire.ID_BENEF " & _
