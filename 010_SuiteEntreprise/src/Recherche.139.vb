@@ -279,15 +279,15 @@ Partial Module Recherche
     '''''' modif du 23 10 2013
     Private Function RechercheTraitementRechercheSDD_B2B_GENERATION_AUTOMATIQUE() As String
         ' Before building the query, the ICS lookup is forced onto a value present in its own data
-        ' source. If the current value is not found, it is reset to the first row's ICS. The query
-        ' therefore always filters on one listed ICS, and the lookup shown on screen changes as a
-        ' side effect.
+        ' source. If the current value is not found and the source has rows, it is reset to the
+        ' first row's ICS. The query then filters on one listed ICS, and the lookup shown on screen
+        ' changes as a side effect.
         Dim fldrSelection() As DataRow
         ' DirectCast throws if the lookup's DataSource is not a DataTable.
         Dim dtbb2b As DataTable = DirectCast(lueselectionEuroPrel_B2BGenerationAutoICS.Properties.DataSource, DataTable)
         fldrSelection = dtbb2b.Select("MANDAT_ICS = '" & lueselectionEuroPrel_B2BGenerationAutoICS.EditValue.ToString & "'")
 
-        If fldrSelection.Length = 0 Then
+        If fldrSelection.Length = 0 AndAlso dtbb2b.Rows.Count > 0 Then
             lueselectionEuroPrel_B2BGenerationAutoICS.EditValue = dtbb2b.Rows(0)("MANDAT_ICS").ToString
         End If
         '************************************************************************************************************
