@@ -454,13 +454,13 @@ Partial Module Recherche
                 Select Case cbosearchReleveEcrituresTypeOpeGroupe.Text
                     ' Zero amounts fall in both "Divers crédit" and "Divers débit".
                     Case "Divers crédit"
-                        strRequete &= " AND Ecriture.ECR_MONTANT_TRANSMIS>=0 AND Ecriture.ECR_CODEOPE NOT IN (" & strCodeOpeAQOOuA6D5 & ");"
+                        strRequete &= " AND Ecriture.ECR_MONTANT_TRANSMIS>=0 AND Ecriture.ECR_CODEOPE NOT IN (" & strCodeOpeAQOOuA6D5 & ")"
                     Case "Divers débit"
-                        strRequete &= " AND Ecriture.ECR_MONTANT_TRANSMIS<=0 AND Ecriture.ECR_CODEOPE NOT IN (" & strCodeOpeAQOOuA6D5 & ");"
+                        strRequete &= " AND Ecriture.ECR_MONTANT_TRANSMIS<=0 AND Ecriture.ECR_CODEOPE NOT IN (" & strCodeOpeAQOOuA6D5 & ")"
                     Case Else
                         ' SelectedValue goes straight into IN (...), so each group value must
                         ' already be a code list in SQL form.
-                        strRequete &= " AND Ecriture.ECR_CODEOPE In (" & cbosearchReleveEcrituresTypeOpeGroupe.SelectedValue & ");"
+                        strRequete &= " AND Ecriture.ECR_CODEOPE In (" & cbosearchReleveEcrituresTypeOpeGroupe.SelectedValue & ")"
                 End Select
 
             End If
