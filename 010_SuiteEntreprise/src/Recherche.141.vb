@@ -181,13 +181,14 @@ Partial Module Recherche
 
         'empty the tags
         cboselectionReleveTabTresoCompteBancaire.Tag = ""
+        lueselectionReleveTabTresoGroupeCompte.Tag = ""
 
 
         'Release 1.6.46 La selection du groupe de comptes ecrase la selection des comptes selectionnés
         If (lueselectionReleveTabTresoGroupeCompte.EditValue IsNot Nothing AndAlso
          CInt(lueselectionReleveTabTresoGroupeCompte.EditValue) <> -1) Then
 
-            Dim dt As DataTable = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT * FROM VIR_EQUI, GROUPE_EQUILIBRAGE WHERE VIR_EQUI.ID_GROUPE=GROUPE_EQUILIBRAGE.ID AND VIR_EQUI.ID_GROUPE IS NOT NULL ORDER BY DOS_INTITULE", TurboDLL.AccesModules.ListeModule.ModuleTresorerie.BDD(), True, Nothing, -1, Nothing, Nothing)
+            Dim dt As DataTable = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT * FROM VIR_EQUI, GROUPE_EQUILIBRAGE WHERE VIR_EQUI.ID_GROUPE=GROUPE_EQUILIBRAGE.ID AND VIR_EQUI.ID_GROUPE IS NOT NULL AND VIR_EQUI.ID_GROUPE= " & lueselectionReleveTabTresoGroupeCompte.EditValue.ToString & " ORDER BY DOS_INTITULE", TurboDLL.AccesModules.ListeModule.ModuleTresorerie.BDD(), True, Nothing, -1, Nothing, Nothing)
             If dt IsNot Nothing Then
                 For Each dr As DataRow In dt.Rows
                     lueselectionReleveTabTresoGroupeCompte.Tag = CStr(lueselectionReleveTabTresoGroupeCompte.Tag) & "" & CInt(dr("DOS_CODE")).ToString & ","
