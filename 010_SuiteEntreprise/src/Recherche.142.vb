@@ -165,10 +165,10 @@ Partial Module Recherche
                         End If
                     End If
 
-                    ' When Max is set, both bounds are used and both are inclusive. Otherwise only
+                    ' When both are set, both bounds are used and both are inclusive. Otherwise only
                     ' whichever single bound is set is used.
                     If ceSelectionTransmissionJournalActionActionEffectueeDu.Checked = True Then
-                        If Not IsDBNull(deSelectionTransmissionJournalActionDateActionMax.EditValue) AndAlso Not IsNothing(deSelectionTransmissionJournalActionDateActionMax.EditValue) Then
+                        If Not IsDBNull(deSelectionTransmissionJournalActionDateActionMax.EditValue) AndAlso Not IsNothing(deSelectionTransmissionJournalActionDateActionMax.EditValue) AndAlso Not IsDBNull(deSelectionTransmissionJournalActionDateActionMin.EditValue) AndAlso Not IsNothing(deSelectionTransmissionJournalActionDateActionMin.EditValue) Then
                             If Not IsDBNull(deSelectionTransmissionJournalActionDateActionMax.EditValue) AndAlso Not IsNothing(deSelectionTransmissionJournalActionDateActionMax.EditValue) Then
                                 If IsEmpty(strFiltre, True) = False Then
                                     strFiltre &= " AND "
@@ -187,7 +187,7 @@ Partial Module Recherche
                                 If IsEmpty(strFiltre, True) = False Then
                                     strFiltre &= " AND "
                                 End If
-                                strFiltre &= "DATEHEURE=<" & FormaterDate(CDate(deSelectionTransmissionJournalActionDateActionMax.EditValue.ToString), False)
+                                strFiltre &= "DATEHEURE<=" & FormaterDate(CDate(deSelectionTransmissionJournalActionDateActionMax.EditValue.ToString), False)
                             End If
                         End If
                     End If
@@ -277,10 +277,10 @@ Partial Module Recherche
                     End If
                 End If
 
-                ' When Max is set, both bounds are used and both are inclusive. Otherwise only
+                ' When both are set, both bounds are used and both are inclusive. Otherwise only
                 ' whichever single bound is set is used.
                 If ceSelectionTransmissionJournalTeletransmissionActionEffectueeDu.Checked = True Then
-                    If Not IsDBNull(deSelectionTransmissionJournalTeletransmissionDateActionMax.EditValue) AndAlso Not IsNothing(deSelectionTransmissionJournalTeletransmissionDateActionMax.EditValue) Then
+                    If Not IsDBNull(deSelectionTransmissionJournalTeletransmissionDateActionMax.EditValue) AndAlso Not IsNothing(deSelectionTransmissionJournalTeletransmissionDateActionMax.EditValue) AndAlso Not IsDBNull(deSelectionTransmissionJournalTeletransmissionDateActionMin.EditValue) AndAlso Not IsNothing(deSelectionTransmissionJournalTeletransmissionDateActionMin.EditValue) Then
                         If Not IsDBNull(deSelectionTransmissionJournalTeletransmissionDateActionMax.EditValue) AndAlso Not IsNothing(deSelectionTransmissionJournalTeletransmissionDateActionMax.EditValue) Then
                             If IsEmpty(strFiltre, True) = False Then
                                 strFiltre &= " AND "
@@ -299,7 +299,7 @@ Partial Module Recherche
                             If IsEmpty(strFiltre, True) = False Then
                                 strFiltre &= " AND "
                             End If
-                            strFiltre &= "DATEHEURE=<" & FormaterDate(CDate(deSelectionTransmissionJournalTeletransmissionDateActionMax.EditValue.ToString), False)
+                            strFiltre &= "DATEHEURE<=" & FormaterDate(CDate(deSelectionTransmissionJournalTeletransmissionDateActionMax.EditValue.ToString), False)
                         End If
                     End If
                 End If
@@ -359,7 +359,7 @@ Partial Module Recherche
         End If
 
         If ceselectionParapheurHistoriqueActionEffectueeDu.Checked = True Then
-            If Not IsDBNull(deselectionParapheurHistoriqueDateActionMax.EditValue) AndAlso Not IsNothing(deselectionParapheurHistoriqueDateActionMax.EditValue) Then
+            If Not IsDBNull(deselectionParapheurHistoriqueDateActionMax.EditValue) AndAlso Not IsNothing(deselectionParapheurHistoriqueDateActionMax.EditValue) AndAlso Not IsDBNull(deselectionParapheurHistoriqueDateActionMin.EditValue) AndAlso Not IsNothing(deselectionParapheurHistoriqueDateActionMin.EditValue) Then
                 If Not IsDBNull(deselectionParapheurHistoriqueDateActionMax.EditValue) AndAlso Not IsNothing(deselectionParapheurHistoriqueDateActionMax.EditValue) Then
                     ' BETWEEN includes both bounds, the same as the >= and <= range used in the
                     ' journals.
@@ -371,7 +371,7 @@ Partial Module Recherche
                 End If
             ElseIf Not IsDBNull(deselectionParapheurHistoriqueDateActionMax.EditValue) AndAlso Not IsNothing(deselectionParapheurHistoriqueDateActionMax.EditValue) Then
                 If Not IsDBNull(deselectionParapheurHistoriqueDateActionMax.EditValue) AndAlso Not IsNothing(deselectionParapheurHistoriqueDateActionMax.EditValue) Then
-                    strRequete &= " AND DATE_ACTION=<" & FormaterDate(CDate(deselectionParapheurHistoriqueDateActionMax.EditValue.ToString), False)
+                    strRequete &= " AND DATE_ACTION<=" & FormaterDate(CDate(deselectionParapheurHistoriqueDateActionMax.EditValue.ToString), False)
                 End If
             End If
         End If
