@@ -17,6 +17,7 @@ Imports ComponentFactory.Krypton.Navigator
 
 Imports Formatting = System.Xml.Formatting
 Imports System.Windows.Forms
+Imports System.Text.RegularExpressions
 #End Region
 
 
@@ -39,7 +40,7 @@ Partial Module Recherche
                     ' RowFilter uses * as its wildcard, so the name may match anywhere, while the
                     ' operation type below matches only as a prefix; doubled quotes keep a typed
                     ' apostrophe from closing the literal.
-                    SQL = "NOM_FICHIER LIKE '*" & cbeSelectionparapheurFichierEnAttenteNomFichier.Text.Replace("'", "''") & "*'"
+                    SQL = "NOM_FICHIER LIKE '*" & Regex.Replace(cbeSelectionparapheurFichierEnAttenteNomFichier.Text.Replace("'", "''"), "[\[\]*%]", "[$0]") & "*'"
                 End If
                 If cbeSelectionparapheurFichierEnAttenteTypeOperation IsNot Nothing AndAlso cbeSelectionparapheurFichierEnAttenteTypeOperation.EditValue IsNot Nothing AndAlso _
                                 cbeSelectionparapheurFichierEnAttenteTypeOperation.Text.Trim <> "" Then
