@@ -58,7 +58,7 @@ Partial Module Recherche
                     kcSearchPortEnAttenteAEcheanceDu.Enabled = False
                     kcSearchPortEnAttentePourLAcceptation.Enabled = False
 
-                    ceSearchPortEnAttentePourLaCategorie.Enabled = True
+                    ceSearchPortEnAttentePourLaCategorie.Enabled = (rsinit.Rows.Count <> 0)
                     ceSearchPortEnAttentePourLAcceptation.Enabled = True
                     teSearchPortEnAttentePourUnMontantTotalDe.Enabled = False
 
@@ -90,7 +90,7 @@ Partial Module Recherche
                     kcSearchPortEnAttentePourLaCategorie.DataSource = Nothing
                     kcSearchPortEnAttenteJusquaLEcheanceDu.DataSource = Nothing
 
-                    kcSearchPortEnAttenteJusquaLEcheanceDu.DataSource = Nothing
+                    kcSearchPortEnAttenteAEcheanceDu.DataSource = Nothing
                     kcSearchPortEnAttentePourLAcceptation.DataSource = Nothing
                     sbSearchPortEnAttenteCalculer.Enabled = False
                     teSearchPortEnAttentePourUnMontantTotalDe.Enabled = False
@@ -123,12 +123,12 @@ Partial Module Recherche
                 kcSearchPortEnAttentePourLaCategorie.Enabled = False
                 kcSearchPortEnAttenteAEcheanceDu.Enabled = False
                 kcSearchPortEnAttentePourLAcceptation.Enabled = False
-                ceSearchPortEnAttentePourLaCategorie.Enabled = True
+                ceSearchPortEnAttentePourLaCategorie.Enabled = (rsinit.Rows.Count <> 0)
                 ceSearchPortEnAttentePourLAcceptation.Enabled = True
                 ' The lists are dropped rather than kept, so each combo starts empty.
                 kcSearchPortEnAttentePourLaCategorie.DataSource = Nothing
                 kcSearchPortEnAttenteJusquaLEcheanceDu.DataSource = Nothing
-                kcSearchPortEnAttenteJusquaLEcheanceDu.DataSource = Nothing
+                kcSearchPortEnAttenteAEcheanceDu.DataSource = Nothing
                 kcSearchPortEnAttentePourLAcceptation.DataSource = Nothing
                 sbSearchPortEnAttenteCalculer.Enabled = False
                 teSearchPortEnAttentePourUnMontantTotalDe.Enabled = False
