@@ -464,7 +464,7 @@ Partial Module Recherche
 
     Private Sub cboselectionEuroPrel_B2BEnAttenteDateExecution_ParentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboselectionEuroPrel_B2BEnAttenteDateExecution.ParentChanged
         If blnActiverEvenementsRecherche Then
-            MAJcbosearchEuroVirEnAttenteDateExecution(False, False)
+            MAJcboselectionEuroPrel_B2BEnAttenteDateExecution(False, False)
         End If
     End Sub
 
