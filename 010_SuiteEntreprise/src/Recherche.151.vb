@@ -342,9 +342,11 @@ Partial Module Recherche
             Do
                 objInfosIssuEllisphere = ModuleEllisphere.EllisphereRecupJSONRapport(intIDSocieteDemandeRapport, "", strSIREN, "")
                 If objInfosIssuEllisphere.ProblemeAutre = False AndAlso objInfosIssuEllisphere.ProblemeEllisphere = False Then
+                    intEtatRecupRapport = 0
                     Exit Do
                 Else
                     If intCompteur = 2 AndAlso (objInfosIssuEllisphere.ProblemeAutre OrElse objInfosIssuEllisphere.ProblemeEllisphere) Then
+                        intEtatRecupRapport = 3
                         ModuleEllisphere.EllisphereGestionErreurs(objInfosIssuEllisphere, False)
                     ElseIf intEtatRecupRapport = 3 Then
                         CofaceRatingRequeteErreurCoface(intIDSocieteDemandeRapport, strSIREN)
@@ -403,6 +405,7 @@ Partial Module Recherche
                                         intPrepaRapport = 1
                                     End If
                             End Select
+                            frmVisuRapport.Dispose()
                         Else
                             ' No archived report exists, so a fetch is forced without asking.
                             intPrepaRapport = 2
@@ -424,6 +427,7 @@ Partial Module Recherche
 
                                 frmPreparerRapport = New FormAttenteUtilisateur2("Préparation du Rapport@Rating en cours.", True, 0, True)
                                 frmPreparerRapport.ShowDialog()
+                                frmPreparerRapport.Dispose()
 
                                 ' The state read here is the one the worker left: 0 opens the
                                 ' report, and 1 and 2 show their messages. State 3 needs nothing
@@ -479,6 +483,7 @@ Partial Module Recherche
                                     intPrepaRapport = 1
                                 End If
                         End Select
+                        frmVisuRapport.Dispose()
                     Else
                         intPrepaRapport = 2
                     End If
@@ -493,6 +498,7 @@ Partial Module Recherche
 
                             frmPreparerRapport = New FormAttenteUtilisateur2("Préparation du Rapport Ellisphère en cours.", True, 0, True)
                             frmPreparerRapport.ShowDialog()
+                            frmPreparerRapport.Dispose()
 
                             If intEtatRecupRapport = 0 Then
                                 RechercheMAJPanelRecherche(False, Nothing, False, True)
