@@ -237,9 +237,9 @@ Partial Module Recherche
         SDDGCGroupControl1.PerformLayout()
         CType(teselectionEuroPrelEuroPrelGroupesMotif.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(teselectionEuroPrelEuroPrelGroupesReference.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        ' The host resumes without an immediate layout pass. It is laid out the next time layout
-        ' is triggered.
-        General.gfrmMainForm.kpSelection_SDD6.ResumeLayout(False)
+        ' The host resumes with an immediate layout pass, which sizes the docked panel to fill
+        ' it.
+        General.gfrmMainForm.kpSelection_SDD6.ResumeLayout(True)
 
 
     End Sub
