@@ -212,6 +212,7 @@ Partial Module Releves
                                 DR.Item("ECR_LIBELLE1") = Trim(Mid(strLigneFichier, 22, 16))
                                 DR.Item("ECR_DATE1") = TurboDLL.Releve.RelevesFormaterDates(Trim(Mid(strLigneFichier, 38, 6)))
                                 DR.Item("NUMERO_RELEVE") = Trim(Mid(strLigneFichier, 50, 6))
+                                DR.Item("ECR_MONNAIE") = "EUR"
 
                                 DR.Item("RAPPORT_CONFORMITE") = strMessage
                                 DR.Item("NB_ECRITURES") = intNumEcriture
@@ -675,11 +676,11 @@ Partial Module Releves
 
                                         ' Any other value leaves ECR_LIBELLE1 unset.
                                         Select Case Trim(Mid(strLigneFichier, 162, 1))
-                                            Case 0
+                                            Case "0"
                                                 DR.Item("ECR_LIBELLE1") = "Accepté"
-                                            Case 1
+                                            Case "1"
                                                 DR.Item("ECR_LIBELLE1") = "Non accepté"
-                                            Case 2
+                                            Case "2"
                                                 DR.Item("ECR_LIBELLE1") = "Billet à ordre"
                                         End Select
 
@@ -1168,7 +1169,7 @@ Partial Module Releves
                                 TableDetailFichierInfoComplementaire.Rows.Add(DR)
                                 If strTypeInfoCompl <> "60" Then
                                     TableDetailFichierInfoComplementaire.Rows(intNumExtraitFichier).Item("NB_ECRITURES") = intNumEcritureExtrait
-                                Else
+                                ElseIf intNumExtraitFichier < TableDetailFichierInfoComplementaire.Rows.Count - 1 Then
                                     ' For type 60 the header gets the count since the last 36, the
                                     ' same counter the 36 rows report. Other types get the
                                     ' per-extract count.
@@ -1528,7 +1529,7 @@ Partial Module Releves
                                         DR.Item("CODE_STATUT") = strStatut
 
                                         Select Case strStatut
-                                            Case 7 : DR.Item("STATUT") = "LOHE"
+                                            Case "7" : DR.Item("STATUT") = "LOHE"
                                             Case "O" : DR.Item("STATUT") = "LOHO"
                                             Case "X"
                                                 ' Pas de statut
@@ -1536,7 +1537,7 @@ Partial Module Releves
                                             Case "P"
                                                 ' Pas de statut
                                             Case "C" : DR.Item("STATUT") = "LOHP"
-                                            Case 5
+                                            Case "5"
                                                 ' Pas de description
                                             Case "Q" : DR.Item("STATUT") = "LOHN"
                                             ' Any status not listed becomes LOHX. X and P keep no
