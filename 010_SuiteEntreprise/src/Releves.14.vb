@@ -118,6 +118,7 @@ Partial Module Releves
                     Next
                 End Using
             End If
+            Return True
         Catch ex As Exception
             strMessageErreur = "Erreur bloquante lors de l'intégration de la missive SEPAmail pain 14 " & strFilePath & " : " & ex.Message & ex.StackTrace
             Return False
