@@ -578,7 +578,7 @@ Partial Module Releves
                                 requete = String.Format(insertQuery, drOpeTreso("ID_COMPTE"), drOpeTreso("CODE_GROUPE"), drOpeTreso("ECR_DATEVAL"), CStr(Math.Abs(DirectCast(drOpeTreso("MONTANT"), Double))), CStr(Math.Abs(DirectCast(drOpeTreso("MONTANTPREV"), Double))))
                                 If SQLHelper.IsBaseSQL(ModuleReleve.BDD()) Then
                                     insertQuery = "INSERT INTO TRESO_DETAILLEE_QUOTA (DOS_CODE, CODE_OPE_GROUPE, DATE_VALEUR, MONTANT_VALEUR, MONTANT_VALEUR_PREV) VALUES ( {0}, '{1}', {2}, {3}, {4});"
-                                    requete = String.Format(insertQuery, drOpeTreso("ID_COMPTE"), drOpeTreso("CODE_GROUPE"), "CONVERT(DATETIME,'" & drOpeTreso("ECR_DATEVAL").ToString & "',105)", TransformeCStr(Math.Abs(DirectCast(drOpeTreso("MONTANT"), Double)), False, True).Replace(",", "."), TransformeCStr(Math.Abs(DirectCast(drOpeTreso("MONTANTPREV"), Double)), False, True).Replace(",", "."))
+                                    requete = String.Format(insertQuery, drOpeTreso("ID_COMPTE"), drOpeTreso("CODE_GROUPE"), "CONVERT(DATETIME," & SQLFormaterDateRaw(CDate(drOpeTreso("ECR_DATEVAL"))) & ",105)", TransformeCStr(Math.Abs(DirectCast(drOpeTreso("MONTANT"), Double)), False, True).Replace(",", "."), TransformeCStr(Math.Abs(DirectCast(drOpeTreso("MONTANTPREV"), Double)), False, True).Replace(",", "."))
                                 End If
                                 SqlCmdTab.Add(requete)
                             Next
@@ -650,7 +650,7 @@ FinTraitementCompte:
 
                 ' DateMaxRelev becomes the earlier of itself and this group's first placement
                 ' date; with no history it stays as it is.
-                DateMaxRelev = If(DateMaxRelev < (If(Trésorerie.DataViewHistoriquePlacementExcedent.Count > 0, TransformeCDateTime(Trésorerie.DataViewHistoriquePlacementExcedent(0)("DATE_PLACEMENT")), DateTime.MaxValue)), If(Trésorerie.DataViewHistoriquePlacementExcedent.Count > 0, TransformeCDateTime(Trésorerie.DataViewHistoriquePlacementExcedent(0)("DATE_PLACEMENT")), DateTime.MaxValue), DateMaxRelev)
+                DateMaxRelev = If(DateMaxRelev < (If(Trésorerie.DataViewHistoriquePlacementExcedent.Count > 0, TransformeCDateTime(Trésorerie.DataViewHistoriquePlacementExcedent(0)("DATE_PLACEMENT")), DateTime.MaxValue)), DateMaxRelev, If(Trésorerie.DataViewHistoriquePlacementExcedent.Count > 0, TransformeCDateTime(Trésorerie.DataViewHistoriquePlacementExcedent(0)("DATE_PLACEMENT")), DateTime.MaxValue))
 
 
                 'Génération du groupe pour la période ou il y a eu des placements excédent
