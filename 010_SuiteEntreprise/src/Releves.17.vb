@@ -190,7 +190,7 @@ Partial Module Releves
         'on vient de vider la table des écritures non pointées. On va compléter cette table avec les écritures non attribué à un relevé mais souhaitées
         If General.gblnSuppressionEcritureAuto = True Then
             'supprimer les écritures transmises mais pas sur relevé
-            strRequete = "SELECT DOS_CODE, ECR_DATEOPE, ECR_PREV, ECR_MONTANT_TRANSMIS, ECR_DATEVAL, ECR_LIBELLE FROM ECRITURE WHERE ECRITURE.ECR_DATEVAL<" & TurboDLL.General.FormaterDate(datDateMax.AddDays(1), False) & " AND ECRITURE.ECR_PREV=-1;"
+            strRequete = "SELECT DOS_CODE, ECR_DATEOPE, ECR_PREV, ECR_MONTANT_TRANSMIS, ECR_DATEVAL, ECR_LIBELLE FROM ECRITURE WHERE ECRITURE.ECR_DATEVAL<" & TurboDLL.General.FormaterDate(datDateMax.AddDays(1), False) & " AND ECRITURE.ECR_PREV=-1 AND ECRITURE.REL_NUM IS NULL;"
             ' This pass ignores the retention period. The date limit is tomorrow, so it reaches
             ' every transmitted entry up to the end of today.
             tblListeRelevesDepassesDuree = BaseDeDonnees.RecupererDonneesBase(strRequete, AccesModules.ListeModule.ModuleReleve.BDD(), True, Nothing, -1, Nothing, Nothing)
@@ -295,8 +295,8 @@ Partial Module Releves
             Next
         End If
         ' The collected updates are sent together in one call. This happens only when at least one
-        ' statement remains in RELEVE.
-        If Not tblListeReleves.Rows.Count = 0 Then
+        ' update was collected.
+        If Not tabReq Is Nothing Then
             BaseDeDonnees.ExecuterTransaction(tabReq, AccesModules.ListeModule.ModuleSociete.BDD())
         End If
 
