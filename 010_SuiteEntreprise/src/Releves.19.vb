@@ -383,7 +383,7 @@ Partial Module Releves
                                 NewRowDetailFichierReleveLcr("NOM_FICHIER") = objInfosFichierDPS.Name
                                 NewRowDetailFichierReleveLcr("CODE_ENREGISTREMENT") = "36"
                                 NewRowDetailFichierReleveLcr("ID_RELEVE") = intIdReleveLcr
-                                NewRowDetailFichierReleveLcr("ECR_MONTANT") = CDbl(Mid(strLigneReleve, 229, 12)) / 100
+                                NewRowDetailFichierReleveLcr("ECR_MONTANT") = If(Trim(Mid(strLigneReleve, 229, 12)) = "", 0.0, CDbl(Mid(strLigneReleve, 229, 12)) / 100)
                                 NewRowDetailFichierReleveLcr("DATE_REGLEMENT") = TurboDLL.Releve.RelevesFormaterDates(Trim(Mid(strLigneReleve, 11, 6)))
                                 NewRowDetailFichierReleveLcr("DATE_LIMITE") = TurboDLL.Releve.RelevesFormaterDates(Trim(Mid(strLigneReleve, 25, 6)))
                                 NewRowDetailFichierReleveLcr("DATE_VALEUR") = TurboDLL.Releve.RelevesFormaterDates(Trim(Mid(strLigneReleve, 31, 6)))
@@ -470,7 +470,6 @@ Partial Module Releves
                                             TableDetailFichierReleveLCR.Rows.Add(NewRowDetailFichierReleveLcr)
                                             TableDetailFichierReleveLCR.Rows(intIndexInsertionCorps)("NB_ECRITURES_RELEVE") = NewRowDetailFichierReleveLcr("NB_ECRITURES_RELEVE")
                                             TableDetailFichierReleveLCR.Rows(intIndexInsertionCorps)("MONTANT_TOTAL") = NewRowDetailFichierReleveLcr("MONTANT_TOTAL")
-                                            intIdReleveLcr += 1
                                             intNbEcritures = 0
                                         End If
                                     End If
