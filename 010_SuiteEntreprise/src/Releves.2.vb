@@ -47,6 +47,7 @@ Partial Module Releves
                 If strCodeBanque = "14707" Then
                     Dim strNouveauCodeBanque As String = "17607"
                     Dim strNouveauBIC As String = "CCBPFRPPMTZ"
+                    datResultat = Releve.ReleveMigrationFusionBanque(strCodeBanque, strCodeGuichet, strCompte, strDeviseExtrait, intNBDeDecimal, strNouveauCodeBanque, strNouveauBIC)
                 ElseIf strCodeBanque = "10907" Then
                     Dim strNouveauCodeBanque As String = "10638"
                     Dim strNouveauBIC As String = "CCBPFRPPBDX"
@@ -94,7 +95,7 @@ Partial Module Releves
                             If strChoix = "exit" Then
                                 Return 2
                             Else
-                                Releve.ReleveMigrationFusionBanqueMemeCodeBanque(strCodeBanque, strCodeGuichet, strCompte, strDeviseExtrait, intNBDeDecimal, CDbl(dblSoldeIniDuCompte), datePremierRel, strNouveauBIC, strChoix)
+                                datResultat = Releve.ReleveMigrationFusionBanqueMemeCodeBanque(strCodeBanque, strCodeGuichet, strCompte, strDeviseExtrait, intNBDeDecimal, CDbl(dblSoldeIniDuCompte), datePremierRel, strNouveauBIC, strChoix)
                             End If
                         End Using
                     End If
@@ -110,7 +111,7 @@ Partial Module Releves
                             If strChoix = "exit" Then
                                 Return 2
                             Else
-                                Releve.ReleveMigrationFusionBanqueMemeCodeBanque(strCodeBanque, strCodeGuichet, strCompte, strDeviseExtrait, intNBDeDecimal, CDbl(dblSoldeIniDuCompte), datePremierRel, strNouveauBIC, strChoix)
+                                datResultat = Releve.ReleveMigrationFusionBanqueMemeCodeBanque(strCodeBanque, strCodeGuichet, strCompte, strDeviseExtrait, intNBDeDecimal, CDbl(dblSoldeIniDuCompte), datePremierRel, strNouveauBIC, strChoix)
                             End If
                         End Using
                     End If
@@ -355,9 +356,11 @@ Partial Module Releves
                                 strNomSociete = tblSociete.Rows(0)(0)
                             End If
                             Call AlerteAfficherMessage(8114, strMessage, strNomSociete, "")
-                            ' Unlike the non-forcing path, this sets neither
-                            ' blnStopperIntegration nor the question flag. The caller only
-                            ' sees 0.
+                            ' Like the non-forcing path, this stops the whole integration
+                            ' through the ByRef flag and switches the question off.
+                            intForcage = 0
+                            blnPoserQuestionForcage = False
+                            blnStopperIntegration = True
                             Return False
                     End Select
                 Else
