@@ -248,7 +248,7 @@ Partial Module Releves
         If strFichierReleveLCRAInteger <> Nothing Then
             clsDonneesUtilisateurAttenteUtilisateur.TextLblTitre = "Intégration du fichier : " & System.IO.Path.GetFileName(strFichierReleveLCRAInteger)
             clsDonneesUtilisateurAttenteUtilisateur.TextLblDescription = Nothing
-            FormAttenteIntegration.bgwAttenteUtilisateur.ReportProgress(-1, clsDonneesUtilisateurAttenteUtilisateur)
+            If FormAttenteIntegration IsNot Nothing Then FormAttenteIntegration.bgwAttenteUtilisateur.ReportProgress(-1, clsDonneesUtilisateurAttenteUtilisateur)
 
             ' ------------------------------------ Contrôle de conformité du fichier de relevé bancaire
             strResultControleConformiteLCR = RelevesControleConformiteFichiersReleveLCR(strFichierReleveLCRAInteger, False)
@@ -261,7 +261,7 @@ Partial Module Releves
 
             ' ------------------------------------ Intégration des relevés bancaires LCR
             If strResultControleConformiteLCR = "" Then
-                RelevesIntegrationReleveLCR(strFichierReleveLCRAInteger, False, FormAttenteIntegration)
+                blnIntegrationOK = RelevesIntegrationReleveLCR(strFichierReleveLCRAInteger, False, FormAttenteIntegration)
             End If
         End If
 
@@ -364,7 +364,7 @@ Partial Module Releves
                                 strTypeNumCompte = Trim(Mid(strLigneReleveLCR, 17, 1))
 
                                 clsDonneesUtilisateurAttenteUtilisateur.TextLblDescription = "Traitement du compte : " & strCodeBanque & " " & strCodeGuichet & " " & strCompte & " " & strCleRIB
-                                FormAttenteIntegration.bgwAttenteUtilisateur.ReportProgress(-1)
+                                If FormAttenteIntegration IsNot Nothing Then FormAttenteIntegration.bgwAttenteUtilisateur.ReportProgress(-1)
                                 blnCompteAControler = True
                                 blnReleveIntegrable = True
 
@@ -376,7 +376,7 @@ Partial Module Releves
                                 strTypeNumCompte = Trim(Mid(strLigneReleveLCR, 17, 1))
 
                                 clsDonneesUtilisateurAttenteUtilisateur.TextLblDescription = "Traitement du compte : " & strCodeBanque & " " & strCodeGuichet & " " & strCompte & " " & strCleRIB
-                                FormAttenteIntegration.bgwAttenteUtilisateur.ReportProgress(-1)
+                                If FormAttenteIntegration IsNot Nothing Then FormAttenteIntegration.bgwAttenteUtilisateur.ReportProgress(-1)
                                 blnCompteAControler = True
                                 blnReleveIntegrable = True
 
@@ -422,6 +422,9 @@ Partial Module Releves
                         End If
 
                     Catch ExceptionIO
+                        blnRelevesIntegres = False
+                        intNBRelevesLCRRejetes += 1
+                        Exit While
                     End Try
                 End While
 
