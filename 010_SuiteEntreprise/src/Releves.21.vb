@@ -114,8 +114,8 @@ Partial Module Releves
 
                     'Il faut maintenant mettre à jour les écritures 34 avec ce ID_RELEVE
                     strRequete = "UPDATE LCR_A_PAYER SET ID_RELEVE_LCR=" & intIDReleve & " " & _
-                                 "WHERE ID_RELEVE_LCR=-1;"
-                    Code = BaseDeDonnees.ExecuterRequete(strRequete, BaseDeDonnees.ListeBDD.RELEVELCR, True, Nothing, True, -1, Nothing)
+                                 "WHERE ID_RELEVE_LCR=-1 AND DOS_CODE=@P1;"
+                    Code = BaseDeDonnees.ExecuterRequete(strRequete, BaseDeDonnees.ListeBDD.RELEVELCR, True, Nothing, True, -1, New List(Of System.Data.SqlClient.SqlParameter) From {New System.Data.SqlClient.SqlParameter("@P1", intIDCompte)})
                     If Code = 0 Or Code = -1 Then Return False
 
                     'Si le relevé de lettre de change relevé a bien été ajouté 
@@ -173,7 +173,7 @@ Partial Module Releves
                 Dim requeteCommentaire As String = requeteCom.ToRequeteString(False, False)
                 lstRequetes.Add(requeteCommentaire)
                 If (blnExecuterRequete) Then ExecuterRequete(requeteCommentaire, AccesModules.ListeModule.ModuleReleve.BDD, True, Nothing, True, -1, Nothing)
-                Dim requeteSupp As String = "DELETE FROM ECRITURE WHERE ECR_PREV = -1 AND ECR_NUM_04 = " & EcrNumCommentaire & " AND ECR_COMMENTAIRE = -1"
+                Dim requeteSupp As String = "DELETE FROM ECRITURE WHERE ECR_PREV = " & strPourBaseSQLSigne & " AND ECR_NUM_04 = " & EcrNumCommentaire & " AND ECR_COMMENTAIRE = " & strPourBaseSQLSigne
                 lstRequetes.Add(requeteSupp)
                 If blnExecuterRequete Then ExecuterRequete(requeteSupp, AccesModules.ListeModule.ModuleReleve.BDD, True, Nothing, True, -1, Nothing)
             End If
