@@ -166,7 +166,7 @@ Partial Module Releves
                 Case ".940"
                     Dim str940 As String = objInfo.FullName
 
-                    Dim sr As New StreamReader(str940, System.Text.Encoding.Default)
+                    Using sr As New StreamReader(str940, System.Text.Encoding.Default)
                     os = sr.ReadLine
 
 
@@ -174,7 +174,7 @@ Partial Module Releves
                     ' ddMMyy plus ".EXT". GetFiles returned a fixed array, so the renamed file is
                     ' only picked up by the next scan. The reader must be closed first, or the
                     ' open handle blocks the rename.
-                    If os.StartsWith("01") Then
+                    If os IsNot Nothing AndAlso os.StartsWith("01") Then
                         sr.Close()
                         Rename(str940, Path.Combine(Path.GetDirectoryName(str940), Path.GetFileNameWithoutExtension(str940) & DateTime.Now.ToString("ddMMyy") & ".EXT"))
                     Else
@@ -183,6 +183,7 @@ Partial Module Releves
                         sr.Close()
                         LancerProcessus(Path.GetDirectoryName(Application.ExecutablePath) & "\TurboFileConverter.exe", gfrmMainForm, argument)
                     End If
+                    End Using
             End Select
         Next
 
