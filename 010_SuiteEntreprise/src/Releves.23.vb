@@ -171,9 +171,9 @@ Partial Module Releves
                         ' The "Divers" groups keep only entries whose code belongs to no group,
                         ' split by the sign of the amount. An amount of exactly zero matches both
                         ' the credit and the debit case.
-                        strFiltreGlobal = strFiltreGlobal & "ECR_MONTANT_TRANSMIS>=0 AND ECR_CODEOPE_HIDE NOT IN (" & strIDOperations & ")"
+                        strFiltreGlobal = strFiltreGlobal & "ECR_MONTANT_TRANSMIS>=0" & If(IsEmpty(strIDOperations, True), "", " AND ECR_CODEOPE_HIDE NOT IN (" & strIDOperations & ")")
                     Case "Divers débit"
-                        strFiltreGlobal = strFiltreGlobal & "ECR_MONTANT_TRANSMIS<=0 AND ECR_CODEOPE_HIDE NOT IN (" & strIDOperations & ")"
+                        strFiltreGlobal = strFiltreGlobal & "ECR_MONTANT_TRANSMIS<=0" & If(IsEmpty(strIDOperations, True), "", " AND ECR_CODEOPE_HIDE NOT IN (" & strIDOperations & ")")
                     Case "Cartes débit"
                         ' For card groups, the combo's SelectedValue holds the code list and the
                         ' amount sign picks debit or credit. Other groups filter by code alone.
