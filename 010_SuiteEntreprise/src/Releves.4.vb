@@ -254,9 +254,10 @@ Partial Module Releves
                             ' The report appears only when FormEnroll sets its Tag to "OK". Both
                             ' branches read the same log file under the application folder.
                             If TurboDLL.General.TransformeCStr(frme.Tag, False, True) = "OK" Then
-                                Dim frmb As New FormRapport("Rapport d'intégration des enrôlements SEPAmail", _
+                                Using frmb As New FormRapport("Rapport d'intégration des enrôlements SEPAmail", _
                                                             System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "log\RapportSMR.txt"))
-                                frmb.ShowDialog()
+                                    frmb.ShowDialog()
+                                End Using
 
                             End If
                         End Using
