@@ -74,6 +74,7 @@ Partial Module Releves
 
                 'Ouvre le fichier
                 sr = New StreamReader(fi.FullName, Encoding.Default)
+                Try
                 Dim intNumLine As Integer = 0
                 Dim intID As Integer
                 Releve.intNBExtraitsIntegres = 0
@@ -214,7 +215,9 @@ Partial Module Releves
                     End If
                 Loop
 
-                sr.Close()
+                Finally
+                    sr.Close()
+                End Try
 
             Else
                 'Affiche un message comme quoi le fichier
