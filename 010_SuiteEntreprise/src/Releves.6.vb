@@ -70,8 +70,8 @@ Partial Module Releves
                 ' balances never trip the date check further down.
                 Dim dtEndDate As Date = Date.MaxValue
                 Dim bolRibConvertable As Boolean = True
-                ' Othr.Id is read without a null check, so a statement without Othr ends the whole
-                ' run through the outer Catch.
+                ' A statement without Othr gets an empty one from its getter, so strIban is empty
+                ' and the RIB parts come from the IBAN.
                 Dim strCompte As String = extrait.Acct.Id.IBAN
                 Dim strIban As String = extrait.Acct.Id.Othr.Id
 
@@ -211,7 +211,7 @@ Partial Module Releves
                         End If
 
 
-                        If rapportDeConformite IsNot Nothing Then
+                        If rapportDeConformite Is Nothing Then
                             If montantActuel - dcmTotalCalculeDebit + dcmTotalCalculeCredit <> montantEndDate Then
                                 rapportDeConformite = "Le solde de début additionné au montant des opérations est différent du solde de fin"
                             End If
