@@ -391,10 +391,12 @@ Partial Module Releves
 
                 Dim strNomCompte As String = acctStmt.Acct.Ownr.Nm
 
+                If Not frm Is Nothing AndAlso Not frm.bgwAttenteUtilisateur Is Nothing Then
                 If blnUtiliseIbanInsteadBban Then
                     frm.bgwAttenteUtilisateur.ReportProgress(-1, "Traitement du compte " & GetIntituleCompteFromRibIban(strQxBAN, ""))
                 Else
                     frm.bgwAttenteUtilisateur.ReportProgress(-1, "Traitement du compte " & GetIntituleCompteFromRib(strBBAN))
+                End If
                 End If
 
                 'Calcul du nombre de mouvements pour le relevé en cours.
