@@ -334,8 +334,8 @@ Partial Module Releves
             rowInfoClientCorrectionDom("CLT_ADRESSE") = clientAd1
             rowInfoClientCorrectionDom("CLT_ADRESSE2") = clientAd2
 
-            rowInfoClientCorrectionDom("CLT_DOM_DEPART") = ""
-            rowInfoClientCorrectionDom("CLT_DOM_CIBLE") = ""
+            rowInfoClientCorrectionDom("CLT_DOM_DEPART") = dommiciliationDepart
+            rowInfoClientCorrectionDom("CLT_DOM_CIBLE") = dommiciliationCible
             rowInfoClientCorrectionDom("CLT_MANDAT_MOB") = idMandatMob
 
             ' A new report per modification, merged with this single row.
