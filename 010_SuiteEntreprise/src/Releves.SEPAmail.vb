@@ -471,6 +471,8 @@ Partial Module Releves
                             End Select
                         Catch ex As Exception
                             Dim AbortReportImport As String = ""
+                            LigneFichierOk = False
+                            TurboDLL.General.AddErreurSev2ToLog("Erreur lors de l'analyse d'un acquittement SEPAmail (" & fi.Name & ") : " & ex.Message & " " & ex.StackTrace)
                         End Try
 
                     Case "SEPAmail - Requet"
@@ -540,6 +542,9 @@ Partial Module Releves
 
                         Catch ex_ema As Exception
                             Dim AbortWrittingErrorEmail As String = ""
+                            NewLigneFichier("INTEGRABLE") = False
+                            LigneFichierOk = False
+                            TurboDLL.General.AddErreurSev2ToLog("Erreur lors de l'analyse d'un enrôlement SEPAmail (" & fi.Name & ") : " & ex_ema.Message & " " & ex_ema.StackTrace)
                         End Try
 
                         details.Rows.Add(NewLigneFichier)
@@ -554,7 +559,7 @@ Partial Module Releves
                 details.Rows(Index)("NB_EXTRAITS_FICHIER") = doc.MsvCollection.Count()
                 details.Rows(Index)("NB_ECRITURES") = doc.MsvCollection.Count()
                 ' The header stays integrable only if no detail row of this missive cleared
-                ' LigneFichierOk. The Enroll branch never clears it.
+                ' LigneFichierOk. The Enroll branch clears it only when its row cannot be built.
                 details.Rows(Index)("INTEGRABLE") = LigneFichierOk
             Next
 
