@@ -136,7 +136,7 @@ Partial Module Releves
                 End Try
 
                 ' The ANSI default encoding keeps 'É' and 'È' readable as amount sign characters.
-                Dim srStreamReader As New StreamReader(fiInfoFichier.FullName, System.Text.Encoding.Default)
+                Using srStreamReader As New StreamReader(fiInfoFichier.FullName, System.Text.Encoding.Default)
 
                 i = 0
 
@@ -382,6 +382,7 @@ Partial Module Releves
                     End If
                 Loop
                 srStreamReader.Close()
+                End Using
             End If
         Else
             'Fichier Inexistant
@@ -502,15 +503,17 @@ Partial Module Releves
                         Exit Function
                     End If
 
-                    ' Here a blank decimal column means 2 decimals whatever the currency, while
-                    ' the caller uses 0 for non-EUR currencies.
+                    ' As in the caller, a blank decimal column means 2 decimals for EUR and 0 for
+                    ' any other currency.
                     If Trim(Mid(strLigneExtrait, 20, 1)) <> "" Then
                         intNBDec = CInt(Trim(Mid(strLigneExtrait, 20, 1)))
+                    ElseIf Trim(Mid(strLigneExtrait, 17, 3)) <> "EUR" Then
+                        intNBDec = 0
                     End If
 
-                    ' CLng rounds the difference to the nearest whole number. Only a gap of half a
-                    ' currency unit or more gives 1014.
-                    If CLng(dblSommeDesMontants - RelevesControlerMontant(Trim(Mid(strLigneExtrait, 91, 14)), intNBDec)) <> 0 Then
+                    ' The difference is rounded to the currency's decimals. Any gap of one
+                    ' smallest unit or more gives 1014.
+                    If Math.Round(dblSommeDesMontants - RelevesControlerMontant(Trim(Mid(strLigneExtrait, 91, 14)), intNBDec), intNBDec) <> 0 Then
                         strMessageControle = "1014 : Le solde de fin n'est pas cohérent avec le solde de début de relevé."
                         RelevesControlerEnregistrementsFichiersExtraits = strMessageControle
                         Exit Function
