@@ -5,7 +5,7 @@ Imports SuiteEntreprise.Pivot
 Module Reponse_aux_LCR
     ''' <summary>
     ''' Each detail record adds to this sum, and the total record writes it. It is set back to zero
-    ''' only after the total record has been built.
+    ''' when a remittance starts and after the total record has been built.
     ''' </summary>
     Dim dblTotalRemise As Double = 0
     ''' <summary>
@@ -272,8 +272,9 @@ Module Reponse_aux_LCR
     Private Function ReponseAuxLCRCreerRemise(ByRef FichierRemise As TurboDLL.GestionDesFichiers.GestionFichier, Optional ByVal blnRemiseExistante As Boolean = False) As Boolean
         Dim blnOK As Boolean = True
         Dim strMsgErreur As String = ""
-        ' Each remittance numbers its records from 1, whatever a previous run left.
+        ' Each remittance numbers its records from 1 and sums from 0, whatever a previous run left.
         intNumEnregistrement = 1
+        dblTotalRemise = 0
         Try
 
             ' ----- Creation du Fichier
