@@ -372,10 +372,8 @@ Public Class DateAndPlaceOfBirth
             End Set
         End Property
         ''' <summary>
-        ''' Converts between the stored local value and UTC. Because only the date part is
-        ''' serialized, the conversion can shift the written date. On a machine at UTC+2, a UTC
-        ''' value at 23:30 is stored as 01:30 on the following day, and that later date is what goes
-        ''' out.
+        ''' Stores the value as UTC, so the written date is the UTC calendar date of the value.
+        ''' Reading converts a stored local value to UTC.
         ''' </summary>
         <System.Xml.Serialization.XmlIgnoreAttribute()> _
         Property BirthDtUtc() As Date
@@ -385,9 +383,9 @@ Public Class DateAndPlaceOfBirth
                 Return Me.objBirthDt.ToUniversalTime()
             End Get
             Set(ByVal Value As Date)
-                ' ToLocalTime treats a value of Kind Unspecified as UTC and leaves a Local value
-                ' unchanged, so the Kind of the argument decides whether any shift happens.
-                Me.objBirthDt = Value.ToLocalTime()
+                ' A value of Kind Unspecified is taken as UTC, and a Local value is converted to
+                ' UTC, so the stored calendar date is the UTC one.
+                Me.objBirthDt = If(Value.Kind = DateTimeKind.Local, Value.ToUniversalTime(), DateTime.SpecifyKind(Value, DateTimeKind.Utc))
                 Me.objBirthDtSpecified = True
             End Set
         End Property
