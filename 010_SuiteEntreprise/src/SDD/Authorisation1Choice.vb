@@ -19,6 +19,15 @@ Namespace SDD
         ''' Only the Cd setter sets this flag; writing objCd directly leaves it unchanged.
         ''' </summary>
         <System.Xml.Serialization.XmlIgnoreAttribute(), System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)> Public blnCdSpecified As Boolean
+        <System.Xml.Serialization.XmlIgnoreAttribute(), System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)> _
+        Public Property objCdSpecified() As Boolean
+            Get
+                Return blnCdSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                blnCdSpecified = value
+            End Set
+        End Property
         <System.Xml.Serialization.XmlElementAttribute(ElementName:="Prtry", IsNullable:=False, Form:=System.Xml.Schema.XmlSchemaForm.Qualified, DataType:="string", Namespace:="urn:iso:std:iso:20022:tech:xsd:pain.008.001.02")> _
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)> Public strPrtry As String
 
