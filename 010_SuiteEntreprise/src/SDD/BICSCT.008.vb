@@ -63,6 +63,17 @@ Public Class PaymentInstructionInformation4
     <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)> _
     Public blnCtrlSumSpecified As Boolean
 
+    <System.Xml.Serialization.XmlIgnoreAttribute()> _
+    <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Public Property decCtrlSumSpecified() As Boolean
+        Get
+            Return Me.blnCtrlSumSpecified
+        End Get
+        Set(ByVal Value As Boolean)
+            Me.blnCtrlSumSpecified = Value
+        End Set
+    End Property
+
     <System.Xml.Serialization.XmlElementAttribute([Type]:=GetType(PaymentTypeInformation20), ElementName:="PmtTpInf", IsNullable:=False, Form:=System.Xml.Schema.XmlSchemaForm.Qualified, Namespace:="urn:iso:std:iso:20022:tech:xsd:pain.008.001.02")> _
     <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)> _
     Public objPmtTpInf As PaymentTypeInformation20
@@ -106,6 +117,17 @@ Public Class PaymentInstructionInformation4
     <System.Xml.Serialization.XmlIgnoreAttribute()> _
     <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)> _
     Public blnChrgBrSpecified As Boolean
+
+    <System.Xml.Serialization.XmlIgnoreAttribute()> _
+    <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Public Property objChrgBrSpecified() As Boolean
+        Get
+            Return Me.blnChrgBrSpecified
+        End Get
+        Set(ByVal Value As Boolean)
+            Me.blnChrgBrSpecified = Value
+        End Set
+    End Property
 
     <System.Xml.Serialization.XmlElementAttribute([Type]:=GetType(CashAccount16), ElementName:="ChrgsAcct", IsNullable:=False, Form:=System.Xml.Schema.XmlSchemaForm.Qualified, Namespace:="urn:iso:std:iso:20022:tech:xsd:pain.008.001.02")> _
     <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)> _
@@ -508,6 +530,17 @@ Public Class ReferredDocumentType1Choice
     <System.Xml.Serialization.XmlIgnoreAttribute()> _
     <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)> _
     Public blnCdSpecified As Boolean
+
+    <System.Xml.Serialization.XmlIgnoreAttribute()> _
+    <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Public Property objCdSpecified() As Boolean
+        Get
+            Return Me.blnCdSpecified
+        End Get
+        Set(ByVal Value As Boolean)
+            Me.blnCdSpecified = Value
+        End Set
+    End Property
 
     ''' <summary>
     ''' When left Nothing, Prtry is omitted because IsNullable is False.
