@@ -184,12 +184,21 @@ Public Class PaymentTypeInformation20
     ''' record of whether a priority was set.
     ''' </summary>
     <System.Xml.Serialization.XmlElementAttribute("InstrPrty", Form:=System.Xml.Schema.XmlSchemaForm.Qualified, IsNullable:=False, ElementName:="InstrPrty", Namespace:="urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"), System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> _
-    Private objInstrPrty As Priority2Code
+    Public objInstrPrty As Priority2Code
     ''' <summary>
     ''' Raised only by the InstrPrty setter. Until then objInstrPrty still holds the enum's default
     ''' member.
     ''' </summary>
     <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced), System.Xml.Serialization.XmlIgnore()> Public blnInstrPrtySpecified As Boolean
+    <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced), System.Xml.Serialization.XmlIgnore()> _
+    Public Property objInstrPrtySpecified() As Boolean
+        Get
+            Return blnInstrPrtySpecified
+        End Get
+        Set(ByVal value As Boolean)
+            blnInstrPrtySpecified = value
+        End Set
+    End Property
     <System.Xml.Serialization.XmlElementAttribute("SvcLvl", Type:=GetType(ServiceLevel8Choice), Form:=System.Xml.Schema.XmlSchemaForm.Qualified, IsNullable:=False, ElementName:="SvcLvl", Namespace:="urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"), System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> _
     Public objSvcLvl As ServiceLevel8Choice
     <System.Xml.Serialization.XmlElementAttribute("LclInstrm", Type:=GetType(LocalInstrument2Choice), Form:=System.Xml.Schema.XmlSchemaForm.Qualified, IsNullable:=False, ElementName:="LclInstrm", Namespace:="urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"), System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> _
