@@ -254,6 +254,59 @@ Public Class ProfilsTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The full synchronisation of the profiles at the start: a profile that the company base holds
+    ''' (made on another workstation) comes into Config.XML with its SEPAmail right.
+    ''' </summary>
+    <Fact>
+    Public Sub SynchronisationDesProfils_ProfilDeLaBase_GardeSonDroitSEPAmail()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(blnGestionDesProfils:=True)
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SOCW.accdb"))
+                        cnx.Open()
+                        Using cmd As OleDbCommand = cnx.CreateCommand()
+                            cmd.CommandText = "INSERT INTO PROFILS_SE (PROFIL_SE, MDP, CHEMIN_DONNEES, ACCES_REL, ACCES_SMR) VALUES ('TRESORIER', ?, ?, True, True)"
+                            cmd.Parameters.AddWithValue("@p0", TurboDLL.General.Crypter("Tresor7"))
+                            cmd.Parameters.AddWithValue("@p1", inst.Donnees)
+                            Assert.Equal(1, cmd.ExecuteNonQuery())
+                        End Using
+                    End Using
+                    Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "RalreRex.ini"))
+                    ini.EcrireINI("GENERAL", "SynchroProfilXML", "True")
+                    Dim strErreur As String = Nothing
+                    Try
+                        inst.Demarrer(
+                            Sub(modules)
+                                modules.Releve = True
+                                modules.SEPAmailRUBIS = True
+                            End Sub,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormDemandeMdp Then
+                                    Dim frm As FormDemandeMdp = DirectCast(f, FormDemandeMdp)
+                                    frm.cboUtilisateurs.EditValue = Installation.PROFIL
+                                    frm.txtMDP.Text = Installation.MOT_DE_PASSE
+                                    frm.btnOK.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                f.Close()
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        Dim tresorier As XElement = ProfilDuFichier(inst, "TRESORIER")
+                        Assert.NotNull(tresorier)
+                        Assert.Equal("oui", Droit(tresorier, "AUTORISATIONS/ACCES_REL"))
+                        Assert.Equal("oui", Droit(tresorier, "AUTORISATIONS/ACCES_SMR"))
+                    Finally
+                        TurboDLL.General.gstrNomUtilisateurProfilEnCours = ""
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub ParametrageGeneral_ReglagesDeChaqueOngletEnregistres_RelusAuDemarrageSuivant()
         Installation.SurLeFilDeLInterface(
