@@ -133,7 +133,7 @@ Module ComboSociete
 
             ' Only the Case Else query uses this form: it has no WHERE of its own, so the filter
             ' brings the keyword with it.
-            strFiltreSouDomiciliation = " WHERE DOMICILIATION_SOCIETE.DOS_CODE IN (" & gstrListeComptes & ") "
+            strFiltreSouDomiciliation = " WHERE SOCIETE.SOC_CODE IN (SELECT DOMICILIATION_SOCIETE.SOC_CODE FROM DOMICILIATION_SOCIETE WHERE DOMICILIATION_SOCIETE.DOS_CODE IN (" & gstrListeComptes & ")) "
         End If
 
         gfrmMainForm.kcbFrame1Societes.Visible = True
