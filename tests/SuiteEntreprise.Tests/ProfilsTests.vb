@@ -308,6 +308,51 @@ Public Class ProfilsTests
     End Sub
 
     <Fact>
+    Public Sub ProfilRestreintAUnCompte_AuDemarrage_LaSocieteDuCompteEstChoisie()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(blnGestionDesProfils:=True)
+                    Dim intCompte As Integer = inst.AjouterCompte()
+                    ' The accountant's profile, restricted to the company's account.
+                    Assert.True(ConfigXMLSe.Deserialize(inst.Config, False))
+                    Dim p As PROFILS = ConfigXMLSe.PROFILSCollection(ConfigXMLSe.RecupIndexProfils(Installation.PROFIL))
+                    p.RESTREINDRE_SOCIETES_COMPTES = True
+                    p.LISTE_SOCIETES_COMPTES.Add(New TurboDLL.GestionFichierXML.SOCIETE_COMPTE("1", CStr(intCompte)))
+                    ConfigXMLSe.Serialize(inst.Config, True)
+                    Dim strErreur As String = Nothing
+                    Dim strSociete As String = Nothing
+                    Try
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules) modules.Virement = True,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormDemandeMdp Then
+                                    Dim frm As FormDemandeMdp = DirectCast(f, FormDemandeMdp)
+                                    frm.cboUtilisateurs.EditValue = Installation.PROFIL
+                                    frm.txtMDP.Text = Installation.MOT_DE_PASSE
+                                    frm.btnOK.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                ' On the start page, the user opens the list of the companies: the account's is chosen.
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                ComboSociete.ComboSociete_kcbFrame1Societes_DropDown(m.kcbFrame1Societes, EventArgs.Empty)
+                                strSociete = m.kcbFrame1Societes.Text
+                                m.Close()
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        Assert.Empty(r.Messages)
+                        Assert.Equal(Installation.SOCIETE, strSociete)
+                    Finally
+                        TurboDLL.General.gstrNomUtilisateurProfilEnCours = ""
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ParametrageGeneral_ReglagesDeChaqueOngletEnregistres_RelusAuDemarrageSuivant()
         Installation.SurLeFilDeLInterface(
             Sub()
