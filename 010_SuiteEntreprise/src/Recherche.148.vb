@@ -649,9 +649,9 @@ Partial Module Recherche
             teselectionEuroPrelEuroPrelGroupesMotif.Text = ""
             RechercheTraitementRecherche(False, False, True)
             gstrDataGridLastIntituleGroupe_SDD = cboselectionEuroPrelEuroPrelGroupesGroupe.Text
-            ' Tests the ICS control reference, not its EditValue. The key below calls
-            ' EditValue.ToString(), so an ICS must already be selected when a group is committed.
-            If lueselectionEuroPrelEuroPrelGroupesICS IsNot Nothing Then
+            ' Tests the ICS EditValue as well as the control, so the key below is built and the
+            ' notice updated only once an ICS is selected.
+            If lueselectionEuroPrelEuroPrelGroupesICS IsNot Nothing AndAlso lueselectionEuroPrelEuroPrelGroupesICS.EditValue IsNot Nothing Then
                 ' SDD keys append the ICS value after the group label: company 3, group "Loyers"
                 ' and ICS value "X" give "SDD3|LoyersX". The same group therefore has a separate
                 ' cache entry for each ICS.
@@ -676,7 +676,7 @@ Partial Module Recherche
         If blnActiverEvenementsRecherche = True Then
             ' Built exactly like the keys in the selection and ICS handlers, so the entry removed
             ' is the one for the group and ICS currently shown.
-            Dim strLookupCache As String = "SDD" & General.gintSocieteSelectionne & "|" & cboselectionEuroPrelEuroPrelGroupesGroupe.Text & lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString()
+            Dim strLookupCache As String = "SDD" & General.gintSocieteSelectionne & "|" & cboselectionEuroPrelEuroPrelGroupesGroupe.Text & Convert.ToString(lueselectionEuroPrelEuroPrelGroupesICS.EditValue)
             If DataGrid1.DataGridDictionaryDatatablesMontantBackup IsNot Nothing AndAlso DataGrid1.DataGridDictionaryDatatablesMontantBackup.ContainsKey(strLookupCache) Then
                 DataGrid1.DataGridDictionaryDatatablesMontantBackup.Remove(strLookupCache)
             End If
@@ -700,7 +700,7 @@ Partial Module Recherche
             ' already visible to ContainsKey below.
             DatagridBackuperMontantsGroupes()
             If cboselectionEuroPrelEuroPrelGroupesGroupe IsNot Nothing AndAlso lueselectionEuroPrelEuroPrelGroupesICS IsNot Nothing Then
-                Dim strLookupCache As String = "SDD" & General.gintSocieteSelectionne & "|" & cboselectionEuroPrelEuroPrelGroupesGroupe.Text & lueselectionEuroPrelEuroPrelGroupesICS.EditValue.ToString()
+                Dim strLookupCache As String = "SDD" & General.gintSocieteSelectionne & "|" & cboselectionEuroPrelEuroPrelGroupesGroupe.Text & Convert.ToString(lueselectionEuroPrelEuroPrelGroupesICS.EditValue)
 
 
                 If IsEmpty(gstrDataGridLastIntituleGroupe_SDD, True) = False AndAlso DataGrid1.DataGridDictionaryDatatablesMontantBackup IsNot Nothing AndAlso
