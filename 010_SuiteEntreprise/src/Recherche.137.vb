@@ -368,9 +368,9 @@ Partial Module Recherche
         ' filter.
         rows = tc.Select("MANDAT_ICS = '" & EchapperSQL(lueselectionEuroPrelGenerationAutoICS.EditValue.ToString) & "'")
 
-        ' When the current ICS is not in the list, the first listed ICS is selected instead; this
-        ' needs at least one row, since Rows(0) on an empty table raises an error.
-        If rows.Length = 0 Then
+        ' When the current ICS is not in the list and the list has rows, the first listed ICS is
+        ' selected instead.
+        If rows.Length = 0 AndAlso tc.Rows.Count > 0 Then
             ' Changes the value shown in the editor, not just the value used in the query.
             lueselectionEuroPrelGenerationAutoICS.EditValue = tc.Rows(0)("MANDAT_ICS").ToString
         End If
