@@ -726,6 +726,49 @@ Public Class TransmissionTests
             End Sub)
     End Sub
 
+    ''' <summary>The teletransmission journal searched up to a date, the start date left empty.</summary>
+    <Fact>
+    Public Sub JournalDeTeletransmission_RechercheJusquAUneDateSansDateDeDebut_ListeLEnvoi()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_LOGW.accdb"))
+                        cnx.Open()
+                        Using cmd As OleDbCommand = cnx.CreateCommand()
+                            cmd.CommandText = "INSERT INTO LOG (CODE_ACTION, MODULE_ACTION, TYPE_ELEMENT, FICHIER_ACTION, LIBELLE_ACTION, SUCCES, PRIORITAIRE, PROFIL, NOM_MACHINE, DATE_ACTION) " &
+                                              "VALUES (15, '6', 1, 'VIR.TXT', 'Envoi du fichier VIR.TXT', True, True, '_DEFAULT_', 'POSTE-ESSAI', ?)"
+                            cmd.Parameters.AddWithValue("@p0", Date.Today.AddHours(8))
+                            cmd.ExecuteNonQuery()
+                        End Using
+                    End Using
+                    Dim strErreur As String = Nothing
+                    Dim teletransmissions As New List(Of String)
+                    inst.Demarrer(
+                        Sub(modules) modules.Transmission = True,
+                        Function(f)
+                            If ReponseCommune(f, strErreur) Then Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransJournalTransmission.Links(0)
+                                Recherche.ceSelectionTransmissionJournalTeletransmissionActionEffectueeDu.Checked = True
+                                Recherche.deSelectionTransmissionJournalTeletransmissionDateActionMax.EditValue = Date.Today.AddDays(1)
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2TransmissionJournalTeletransmission
+                                For i As Integer = 0 To gv.RowCount - 1
+                                    teletransmissions.Add(CStr(gv.GetRowCellValue(i, "ACTION_EFFECTUEE")))
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal({"Envoi du fichier VIR.TXT"}, teletransmissions)
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>
     ''' The French EBICS server (1) of the bank and its transport profile (1), its PKCS12
     ''' certificates in the data folder's Keys, their X509 (a made-up self-signed certificate
