@@ -56,6 +56,48 @@ Public Class ReleveTests
     End Sub
 
     <Fact>
+    Public Sub ControleDeConformite_ReleveCFONB120DontLeSoldeDeFinDiffereDeCinqCentimes_Erreur1014()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    ' 1000.00 - 150.00 gives 850.00, the closing balance says 850.05.
+                    Dim strFichier As String = Path.Combine(inst.Racine, "AFB", "RELEVE.EXT")
+                    File.WriteAllLines(strFichier, {
+                        Enregistrement("01", "", "011126", "", 100000),
+                        Enregistrement("04", "01", "021126", "PRELEVEMENT ESSAI", -15000),
+                        Enregistrement("07", "", "021126", "", 85005)})
+                    Dim strRapport As String = Nothing
+                    Essayer(inst, New List(Of String), Sub(m) strRapport = Releves.RelevesControleConformiteFichiersExtraits(strFichier, False))
+                    Assert.StartsWith("Erreur 1014", strRapport)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ControleDeConformite_ReleveCamt053DontLeSoldeDeFinNeSuitPasSesEcritures_RapportDIncoherence()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE, IBAN)
+                    ' 1000 - 150 + 250 gives 1100, the closing balance says 1200.
+                    Dim strFichier As String = Path.Combine(inst.Racine, "AFB", "CAMT053.EXT")
+                    File.WriteAllText(strFichier, Camt053(IBAN, 1000, 1200, {"2026-11-02|DBIT|150.00|PRELEVEMENT ESSAI|IDDT", "2026-11-03|CRDT|250.00|VIREMENT RECU ESSAI|RCDT"}))
+                    Dim lstRapports As New List(Of String)
+                    Essayer(inst, New List(Of String),
+                        Sub(m)
+                            ' The check of the AFB folder's files, as the list of the files to integrate makes it.
+                            Releves.RelevesVerifierLesFichiersExtraits()
+                            For Each dr As DataRow In TurboDLL.Releve.TableDetailFichierAIntegrer.Select("NOM_FICHIER = 'CAMT053.EXT' AND CODE_ENREGISTREMENT = '01'")
+                                lstRapports.Add(dr("RAPPORT_CONFORMITE_EXTRAIT").ToString())
+                            Next
+                        End Sub)
+                    Assert.Equal({"Le solde de début additionné au montant des opérations est différent du solde de fin"}, lstRapports.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Integrer_ReleveCFONB120DeDeuxComptes_ExtraitsEtEcrituresEnBase_FichierArchive_PuisRefuseUneSecondeFois()
         Installation.SurLeFilDeLInterface(
             Sub()
