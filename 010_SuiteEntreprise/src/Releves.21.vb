@@ -92,7 +92,7 @@ Partial Module Releves
                                  "VALUES ( '" & intIDCompte & "', " & _
                                          "" & TurboDLL.General.FormaterDate(TurboDLL.Releve.RelevesFormaterDates(Trim(Mid(strLigneFichier, 11, 6))), False) & ", " & _
                                          "" & TurboDLL.General.FormaterDate(TurboDLL.Releve.RelevesFormaterDates(Trim(Mid(strLigneFichier, 25, 6))), False) & ", " & _
-                                         "" & General.TransformerMontant(CStr(CDbl(Mid(strLigneFichier, 229, 12)) / 100), False, 2) & ", " & _
+                                         "" & General.TransformerMontant(CStr(If(Trim(Mid(strLigneFichier, 229, 12)) = "", 0.0, CDbl(Mid(strLigneFichier, 229, 12)) / 100)), False, 2) & ", " & _
                                          "'EUR', '" & CleanSqlArgument(Trim(Mid(strLigneFichier, 17, 8)), False) & "', " & _
                                          "'" & CleanSqlArgument(strCBTire, False) & "', " & _
                                          "'" & CleanSqlArgument(strCGTire, False) & "', " & _
@@ -102,7 +102,7 @@ Partial Module Releves
                                          "'" & CleanSqlArgument(Trim(Mid(strLigneFichier, 73, 5)), False) & "', " & _
                                          "'" & TurboDLL.Releve.RelevesFormaterTexte(Trim(Mid(strLigneFichier, 99, 24))) & "', " & _
                                          "" & TurboDLL.General.FormaterDate(TurboDLL.Releve.RelevesFormaterDates(Trim(Mid(strLigneFichier, 31, 6))), False) & ", " & _
-                                         "" & General.TransformerMontant(CStr(CDbl(Mid(strLigneFichier, 229, 12)) / 100), False, 2) & ", " & _
+                                         "" & General.TransformerMontant(CStr(If(Trim(Mid(strLigneFichier, 229, 12)) = "", 0.0, CDbl(Mid(strLigneFichier, 229, 12)) / 100)), False, 2) & ", " & _
                                          "0);"
 
                     Code = BaseDeDonnees.ExecuterRequete(strRequete, BaseDeDonnees.ListeBDD.RELEVELCR, True, Nothing, True, -1, Nothing)
