@@ -525,11 +525,12 @@ Partial Module DebitDirect
 				Return False
 			Else
 
-				' A null top date skips the check. A top date on or after the execution date only
-				' shows 8814 and does not stop the remittance.
+				' A null top date skips the check. A top date on or after the execution date
+				' shows 8814 and stops the remittance.
 				If dtTmp.Rows(0)("DEST_TOP_DATE") IsNot DBNull.Value Then
 					If CDate(dtTmp.Rows(0)("DEST_TOP_DATE")) >= CDate(dtCopy.Rows(I)("DD_EXECUTION")) Then
 						Call AlerteAfficherMessage(8814)
+						Return False
 					End If
 				End If
 
