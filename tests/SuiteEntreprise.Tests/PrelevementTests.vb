@@ -106,6 +106,43 @@ Public Class PrelevementTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Destinataires_SuppressionDeDeux_LeSecondAvecPrelevementNonRemis_AucunSupprime()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteOuvertAuxPrelevements(inst)
+                    Destinataire(inst, "DUPONT", "DUPONT SA")
+                    Destinataire(inst, "MARTIN", "MARTIN SARL")
+                    Dim strErreur As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Prelevement = True,
+                        Function(f)
+                            ' 64061 (delete the 2 recipients?): Yes.
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The second recipient of the list still has a pending direct debit; the
+                            ' user selects both recipients and deletes them.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPREL
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PrelDest.Links(0)
+                                Prelevement(inst, CInt(DataGrid1.DatagridRecupererView().GetDataRow(1)("ID_DEST")), 12.5, "COTISATION", "COT1")
+                                DataGrid1.DatagridRecupererView().SelectAll()
+                                Toolbar1.bsiBarreDOutilPrelevementDestinatairesSupprimer.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal({"Voulez-vous supprimer les 2 destinataires sélectionnés ?", "Ce destinataire ne peut pas être supprimé : il a encore des prélèvements non remis."}, r.Messages.Take(2))
+                    Assert.Equal(2, Table(inst, "SELECT ID_DEST FROM DESTINATAIRE").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>A recipient of the company, with its bank account; returns its ID_DEST.</summary>
     Private Shared Function Destinataire(ByVal inst As Installation, ByVal strCode As String, ByVal strRaisonSociale As String) As Integer
         Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_PREW.accdb"))
