@@ -1229,6 +1229,7 @@ Module Virements
 			' in it are kept.
 			If blnBonDeroulementDeLaTransaction Then
 			Else
+				dblTotalRemise = 0
 				'si on a créé le fichier
 				'et qu'il y a eu une erreur avant que le fichier ne soit fermé, 
 				'il faut le supprimer
