@@ -1775,6 +1775,7 @@ Friend Module VirementsInternationaux
         Dim blnRetour As Boolean = True
         Dim strMsgErreur As String = Nothing
         intNumEnregistrement = 1
+        dblTotalRemise = 0
         Try
             If Not blnRemiseExistante Then
                 If Not FichierRemise.CreerFichier() Then
