@@ -153,6 +153,42 @@ Public Class EcrituresComptablesTests
     End Sub
 
     ''' <summary>
+    ''' A file of the predefined format POSTE BANQUE, which declares a header line: its first line
+    ''' is the header, and the file is listed among the files to integrate.
+    ''' </summary>
+    <Fact>
+    Public Sub FichiersAIntegrer_FormatPredefiniAvecEnTete_FichierListe()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strDossier As String = Path.Combine(inst.Racine, "Compta")
+                    Directory.CreateDirectory(strDossier)
+                    ' Piece, date, account, amount, sign and label at their columns.
+                    File.WriteAllLines(Path.Combine(strDossier, "POSTE.CSV"), {"PIECE     DATE                COMPTE    MONTANT   SENS      LIBELLE",
+                                                                            "PIECE00001" & "03/11/2026" & Space(10) & "0000512000" & "    250,00" & " 1" & Space(8) & "VIREMENT CLIENT"})
+                    File.WriteAllLines(Path.Combine(inst.Programme, "bpeuro.ini"), {"[IntegrationEcrituresComptables]", "Chemin=" & Path.Combine(strDossier, "*.CSV"), "Format=POSTE BANQUE"})
+                    ' The format is read from bpeuro.ini at the first check, as at a start of the program.
+                    General.gFormatIntegrationEcrituresComptables = Nothing
+                    Dim lstFichiers As New List(Of String)
+                    Essayer(inst,
+                        Sub(m)
+                            m.nbcModulesFrame1.ActiveGroup = m.nbgREL
+                            m.nbcModulesFrame1.SelectedLink = m.nbgREL.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)().First(Function(l) l.Item Is m.nbi_RelFichiersAIntegrer)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveFichiersAIntegrer
+                            For i As Integer = 0 To gv.RowCount - 1
+                                lstFichiers.Add(gv.GetDataRow(i)("NOM_FICHIER").ToString() & " " & gv.GetDataRow(i)("TYPE_FICHIER").ToString())
+                            Next
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                            Return False
+                        End Function)
+                    Assert.Equal({"POSTE.CSV 2"}, lstFichiers)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' The same entry (its label with an apostrophe) in a second file: the preview counts it as
     ''' already integrated, and it is not written twice.
     ''' </summary>
