@@ -111,11 +111,11 @@ Partial Module Recherche
                 ' Find searches the DEST_REPERE sort key set on the view and returns -1 when the
                 ' name is absent. In VB an empty string equals Nothing, so an empty name also
                 ' falls through to the current selection.
-                intRowToSelect = TableDataview.Find(strNomDuGroupeASelectionner)
+                intRowToSelect = IndexDansTableDeLaVue(TableDataview, strNomDuGroupeASelectionner)
             Else
                 ' The current value is read before DataSource is replaced, because rebinding
                 ' changes the combo's current selection.
-                intRowToSelect = TableDataview.Find(cboselectionEuroPrel_B2BGroupesDeDestGroupe.SelectedValue)
+                intRowToSelect = IndexDansTableDeLaVue(TableDataview, cboselectionEuroPrel_B2BGroupesDeDestGroupe.SelectedValue)
             End If
 
             'Les données à afficher
@@ -319,7 +319,7 @@ Partial Module Recherche
                 Else
                     ' Find works on the sorted view and returns -1 when the previous value is
                     ' gone.
-                    intRowToSelect = TableDataview.Find(cboselectionEuroPrel_B2BGenerationAutoGroupe.SelectedValue)
+                    intRowToSelect = IndexDansTableDeLaVue(TableDataview, cboselectionEuroPrel_B2BGenerationAutoGroupe.SelectedValue)
                 End If
 
                 'Les données à afficher
@@ -495,7 +495,7 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel = True Then
                 intRowToSelect = 0
             Else
-                intRowToSelect = TableDataview.Find(cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.SelectedValue)
+                intRowToSelect = IndexDansTableDeLaVue(TableDataview, cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.SelectedValue)
             End If
 
             'Les données à afficher
@@ -579,7 +579,7 @@ Partial Module Recherche
         ' This cache key adds the creditor identifier to the one built in the group method. For
         ' example, company 12, group "G1" and identifier "X" give "B2B12|G1X". The label text set
         ' here replaces the one the group method wrote.
-        strKeySearchB2B = "B2B" & CStr(gintSocieteSelectionne) & "|" & cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text & lueselectionEuroPrel_B2B_EuroPrel_B2B_GroupesICS.EditValue.ToString
+        strKeySearchB2B = "B2B" & CStr(gintSocieteSelectionne) & "|" & cboselectionEuroPrel_B2B_EuroPrel_B2B_GroupesGroupe.Text & Convert.ToString(lueselectionEuroPrel_B2B_EuroPrel_B2B_GroupesICS.EditValue)
         If IsEmpty(gstrDataGridLastIntituleGroupe_B2B, True) = False AndAlso DataGridDictionaryDatatablesMontantBackup IsNot Nothing AndAlso DataGridDictionaryDatatablesMontantBackup.ContainsKey(strKeySearchB2B) Then
             Recherche.SDD_B2B_Groupes_txtReinitialiser.Text = "Données en cache, cliquer sur ""Réinitialiser"" pour revenir aux données par défaut"
         Else
@@ -689,7 +689,7 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel = True Then
                 intRowToSelect = 0
             Else
-                intRowToSelect = TableDataview.Find(cboselectionEuroPrel_B2BEncoursGroupe.SelectedValue)
+                intRowToSelect = IndexDansTableDeLaVue(TableDataview, cboselectionEuroPrel_B2BEncoursGroupe.SelectedValue)
             End If
 
             'Les données à afficher
@@ -715,6 +715,14 @@ Partial Module Recherche
         End If
 
     End Sub
+    ''' <summary>
+    ''' Returns the index, in the view's table, of the row the sorted view finds for the value, or -1.
+    ''' </summary>
+    Private Function IndexDansTableDeLaVue(ByVal vue As DataView, ByVal valeur As Object) As Integer
+        Dim intPosition As Integer = vue.Find(valeur)
+        If intPosition = -1 Then Return -1
+        Return vue.Table.Rows.IndexOf(vue(intPosition).Row)
+    End Function
 
 #End Region
 
