@@ -482,6 +482,37 @@ Public Class VirementInternationalTests
     End Sub
 
     <Fact>
+    Public Sub MT101_Encours_SansRestrictionDeProfil_LesDeuxCasesDeVirementsRemisSontOffertes()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("RFT")
+                    Dim strErreur As String = Nothing
+                    Dim blnExecutes As Boolean, blnNonExecutes As Boolean
+                    inst.Demarrer(
+                        Sub(modules) modules.OperationSwift = True,
+                        Function(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgMT101
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_Mt101EnCours.Links(0)
+                                blnExecutes = Recherche.ceselectionMT101EncoursRemisEtExecutes.Enabled
+                                blnNonExecutes = Recherche.ceselectionMT101EncoursRemisEtNonExecutes.Enabled
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' The profile may see the history: "Remis et exécutés" and "Remis et non exécutés" can both be ticked.
+                    Assert.Equal({True, True}, {blnExecutes, blnNonExecutes})
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MT101_NouveauVirementPuisRemise_DateDepasseeRefusee_FichierRFTDansRemisesEtBoiteDEnvoi_VirementsEnEncoursEtHistorique()
         Installation.SurLeFilDeLInterface(
             Sub()
