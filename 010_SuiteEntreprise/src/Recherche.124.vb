@@ -606,8 +606,8 @@ Partial Module Recherche
                         "' ORDER BY DOMICILIATION_SOCIETE.DOS_INTITULE;"
 
         tableIBAN = RecupererDonneesBase(strSelectIBAN, ModuleSociete.BDD(), True)
-        ' With the "Aucun compte." row, code -1 matches nothing, so the bank fields, tags and
-        ' label keep the previous account's values.
+        ' With the "Aucun compte." row, code -1 matches nothing, so the bank fields are cleared;
+        ' the tags and label keep the previous account's values.
         If tableIBAN.Rows.Count <> 0 Then
             ' If several rows match, the last one wins.
             For Each rowIBAN In tableIBAN.Rows
@@ -622,6 +622,11 @@ Partial Module Recherche
                 lciselectionReleveExtraitsCompteBancaire.Text = Traduire("Compte bancaire (") & DirectCast(rowIBAN("DOS_DEVISE"), String) & ") :"
                 cboselectionReleveExtraitsSociete.Tag = rowIBAN("DOS_NBDECIMALE")
             Next
+        Else
+            teselectionReleveExtraitsCodeBanque.Text = String.Empty
+            teselectionReleveExtraitsCodeAgence.Text = String.Empty
+            teselectionReleveExtraitsNumCompte.Text = String.Empty
+            teselectionReleveExtraitsCleRib.Text = String.Empty
         End If
     End Sub
 #End Region
