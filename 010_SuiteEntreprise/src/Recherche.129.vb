@@ -538,8 +538,8 @@ Partial Module Recherche
         strSelectionReleveReponseAuxLCRAPayerRib = strSelectionReleveReponseAuxLCRAPayerRib + " AND DOMICILIATION_SOCIETE.DOS_CODE=" + CDbl(cboselectionReleveReponseAuxLCRAPayerCompteBancaire.SelectedValue).ToString + " AND DOMICILIATION_SOCIETE.DOS_INTITULE='" + cboselectionReleveReponseAuxLCRAPayerCompteBancaire.Text.Replace("'", "''") + "' ORDER BY DOMICILIATION_SOCIETE.DOS_INTITULE;"
         dtSelectionReleveReponseAuxLCRAPayerRib = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strSelectionReleveReponseAuxLCRAPayerRib, TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD())
 
-        ' When no row matches, the RIB fields, the tags and the account label keep the values from
-        ' the previous account.
+        ' When no row matches, the RIB fields are cleared; the tags and the account label keep the
+        ' values from the previous account.
         If dtSelectionReleveReponseAuxLCRAPayerRib.Rows.Count <> 0 Then
             ' If several rows match, the last one read sets the fields.
             For Each drSelectionReleveReponseAuxLCRAPayerRib In dtSelectionReleveReponseAuxLCRAPayerRib.Rows
@@ -555,6 +555,11 @@ Partial Module Recherche
                 lciselectionReleveReponseAuxLCRAPayerCompteBancaire.Text = TurboDLL.General.Traduire("Compte bancaire (") & CStr(drSelectionReleveReponseAuxLCRAPayerRib("DOS_DEVISE")) & ") :"
                 cboselectionReleveReponseAuxLCRAPayerSociete.Tag = drSelectionReleveReponseAuxLCRAPayerRib("DOS_NBDECIMALE")
             Next
+        Else
+            teselectionReleveReponseAuxLCRAPayerCodeBanque.Text = String.Empty
+            teselectionReleveReponseAuxLCRAPayerCodeAgence.Text = String.Empty
+            teselectionReleveReponseAuxLCRAPayerNumCompte.Text = String.Empty
+            teselectionReleveReponseAuxLCRAPayerCleRib.Text = String.Empty
         End If
     End Sub
 
