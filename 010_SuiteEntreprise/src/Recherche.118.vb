@@ -513,6 +513,7 @@ Partial Module Recherche
                 lngPositionCboselectionType = 0
             Else
                 lngPositionCboselectionType = objDataViewType.Find(cboselectionEuroVirEncoursGroupe.SelectedValue)
+                If lngPositionCboselectionType <> -1 Then lngPositionCboselectionType = objDataTableType.Rows.IndexOf(objDataViewType(lngPositionCboselectionType).Row)
             End If
             cboselectionEuroVirEncoursGroupe.ValueMember = "BENEF_REPERE"
             cboselectionEuroVirEncoursGroupe.DisplayMember = "BENEF_REPERE"
@@ -743,6 +744,7 @@ Partial Module Recherche
                 lngPositionCboselectionType = 0
             Else
                 lngPositionCboselectionType = objDataViewType.Find(cbosearchSMREnAttenteDateExecution.SelectedValue)
+                If lngPositionCboselectionType <> -1 Then lngPositionCboselectionType = objDataTableType.Rows.IndexOf(objDataViewType(lngPositionCboselectionType).Row)
             End If
             cbosearchSMREnAttenteDateExecution.ValueMember = "DRE_EXECUTION"
             cbosearchSMREnAttenteDateExecution.DisplayMember = "DRE_EXECUTION"
