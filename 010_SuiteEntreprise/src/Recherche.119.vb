@@ -414,6 +414,7 @@ Partial Module Recherche
                 intIndiceSuivant = 0
             Else
                 intIndiceSuivant = ViewREPERE.Find(cboselectionSMRGenerationAutoGroupe.SelectedValue)
+                If intIndiceSuivant <> -1 Then intIndiceSuivant = DataScindee.Rows.IndexOf(ViewREPERE(intIndiceSuivant).Row)
             End If
 
             cboselectionSMRGenerationAutoGroupe.ValueMember = "DEST_REPERE"
@@ -653,6 +654,7 @@ Partial Module Recherche
                 intIndiceSuivant = 0
             Else
                 intIndiceSuivant = ViewREPERE.Find(cboselectionSMREncoursGroupe.SelectedValue)
+                If intIndiceSuivant <> -1 Then intIndiceSuivant = DataScindee.Rows.IndexOf(ViewREPERE(intIndiceSuivant).Row)
             End If
 
             cboselectionSMREncoursGroupe.ValueMember = "Dest_REPERE"
