@@ -248,6 +248,7 @@ Partial Module Recherche
                 ' used when blnDropDownCombo is True. Otherwise the selection goes back to row 0
                 ' after rebinding.
                 intIndiceRow = DV_CboTypeInformations.Find(cboselectionReleveInfoComplTypeInformations.SelectedValue)
+                If intIndiceRow <> -1 Then intIndiceRow = DT_CboTypeInformations.Rows.IndexOf(DV_CboTypeInformations(intIndiceRow).Row)
             End If
 
             cboselectionReleveInfoComplTypeInformations.ValueMember = "INFO_CODE_OPERATION"
