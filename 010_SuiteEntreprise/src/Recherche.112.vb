@@ -535,7 +535,9 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel = True Then
                 intIndexComboBox = 0
             Else
+                dataview.Sort = "ID_CLIENT"
                 intIndexComboBox = dataview.Find(cboselectionPortEncoursCodeClient.SelectedValue)
+                If intIndexComboBox <> -1 Then intIndexComboBox = datatableSortie.Rows.IndexOf(dataview(intIndexComboBox).Row)
             End If
 
             cboselectionPortEncoursCodeClient.ValueMember = "ID_CLIENT"
