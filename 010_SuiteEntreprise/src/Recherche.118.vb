@@ -628,7 +628,9 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel Then
                 lngPositionCboselectionType = 0
             Else
+                objDataViewType.Sort = "ID_BENEF"
                 lngPositionCboselectionType = objDataViewType.Find(cboselectionEuroVirEncoursCodeBenef.SelectedValue)
+                If lngPositionCboselectionType <> -1 Then lngPositionCboselectionType = objDataTableType.Rows.IndexOf(objDataViewType(lngPositionCboselectionType).Row)
             End If
             ' The value is the beneficiary ID while the text shown is its code, so SelectedValue
             ' returns the ID.
