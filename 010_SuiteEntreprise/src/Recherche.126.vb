@@ -382,7 +382,9 @@ Partial Module Recherche
             Else
                 ' Find returns -1 when the current value is absent, which later selects row 0. The
                 ' index only matters when blnDropDownCombo is True.
+                DV_CboSociete.Sort = "SOC_CODE ASC"
                 intIndiceRow = DV_CboSociete.Find(cboselectionReleveTabTresoSociete.SelectedValue)
+                If intIndiceRow <> -1 Then intIndiceRow = DT_CboSociete.Rows.IndexOf(DV_CboSociete(intIndiceRow).Row)
             End If
 
             'initialisation de la combo des sociétés
