@@ -445,30 +445,34 @@ Partial Module Impression
 
                         Case "COURS_DEVISE"
                             ' The exchange rate layout reads the file itself from gstrCheminAFB,
-                            ' replacing the filtered rows in dTableReportsPage. It always assigns
-                            ' Rapport and never rapportPage, so the method exits after this case.
+                            ' replacing the filtered rows in dTableReportsPage.
                             Dim filePath As String = IO.Path.Combine(gstrCheminAFB, drSelected("NOM_FICHIER"))
                             dTableReportsPage = CoursDeDeviseToDataTable(filePath)
-                            Rapport = New XR_CoursDevise(dTableReportsPage, IIf(drSelected("NOM_FICHIER") Is DBNull.Value, "", drSelected("NOM_FICHIER")))
-                            Rapport.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
-                            Rapport.ExportOptions.PrintPreview.SaveMode = SaveMode.SingleFile
+                            If iNombredOperation > 1 Then
+                                rapportPage = New XR_CoursDevise(dTableReportsPage, IIf(drSelected("NOM_FICHIER") Is DBNull.Value, "", drSelected("NOM_FICHIER")))
+                                rapportPage.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
+                                rapportPage.ExportOptions.PrintPreview.SaveMode = SaveMode.SingleFile
+                            Else
+                                Rapport = New XR_CoursDevise(dTableReportsPage, IIf(drSelected("NOM_FICHIER") Is DBNull.Value, "", drSelected("NOM_FICHIER")))
+                                Rapport.ExportOptions.PrintPreview.ShowOptionsBeforeExport = False
+                                Rapport.ExportOptions.PrintPreview.SaveMode = SaveMode.SingleFile
+                            End If
                         Case Else
                             Alerte1.AlerteAfficherMessage(1134, "", "", "")
                     End Select
 
 
             End Select
-            ' Every branch that leaves rapportPage as Nothing ends the method here, skipping the
-            ' preview and Dispose below. With a single operation type, every branch except LC does
-            ' this, so Rapport still holds that one layout when the method returns. An
-            ' unrecognised code or COURS_DEVISE does the same even when there are several
-            ' operation types.
+            ' With a single operation type, every branch that leaves rapportPage as Nothing ends
+            ' the method here, skipping the preview and Dispose below. Every branch except LC does
+            ' this, so Rapport still holds that one layout when the method returns. With several
+            ' operation types, an unrecognised code adds no page and the loop goes on.
             If Not IsNothing(rapportPage) Then
                 ' CreateDocument must run before Pages is read; until then the page collection
                 ' holds nothing to copy.
                 rapportPage.CreateDocument()
                 Rapport.Pages.AddRange(rapportPage.Pages)
-            Else
+            ElseIf iNombredOperation <= 1 Then
                 Exit Sub
             End If
         Next
