@@ -207,8 +207,8 @@ Partial Module Impression
                         tabSensTri(0) = SensTriDevExpress
                         tabSensTri(1) = DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending
                         tabSensTri(2) = DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending
-                    Case "DD_LIBELLE"
-                        strChampTri = "DEST_LIBELLE"
+                    Case "DD_LIBELLE", "DD_RI"
+                        strChampTri = "DEST_RI"
                         tabNomsColonnes4 = {strChampTri, "DEST_CODE", "DEST_MONTANT"}
                         tabNomsColonnes(0) = strChampTri
                         tabNomsColonnes(1) = "DEST_CODE"
@@ -216,8 +216,8 @@ Partial Module Impression
                         tabSensTri(0) = SensTriDevExpress
                         tabSensTri(1) = DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending
                         tabSensTri(2) = DevExpress.XtraReports.UI.XRColumnSortOrder.Descending
-                    Case "DD_REF"
-                        strChampTri = "DEST_REF"
+                    Case "DD_REF", "DEST_REF_ID"
+                        strChampTri = "DEST_REF_ID"
                         tabNomsColonnes5 = {strChampTri, "DEST_CODE", "DEST_MONTANT"}
                         tabNomsColonnes(0) = strChampTri
                         tabNomsColonnes(1) = "DEST_CODE"
