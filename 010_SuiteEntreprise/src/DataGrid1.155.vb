@@ -201,10 +201,10 @@ Partial Module DataGrid1
                         If intIndexSIREN <> -1 Then
 
 
-                            ' CLI_RATING and CLI_TENDANCE are converted without a DBNull check, so
-                            ' both must be non-null for every SIREN found in the rating table.
+                            ' CLI_RATING is converted without a DBNull check, so it must be non-null
+                            ' for every SIREN found in the rating table. A null CLI_TENDANCE gives "".
                             strRating = CStr(dtwRating.Item(intIndexSIREN).Item("CLI_RATING"))
-                            strTendance = CStr(dtwRating.Item(intIndexSIREN).Item("CLI_TENDANCE"))
+                            strTendance = dtwRating.Item(intIndexSIREN).Item("CLI_TENDANCE").ToString
 
 
                             If dtwRating.Item(intIndexSIREN).Item("DATE_RATING") IsNot System.DBNull.Value Then
