@@ -281,6 +281,42 @@ Public Class EllisphereTests
     End Sub
 
     <Fact>
+    Public Sub ListeDesClients_NoteSansTendance_LEtatEstImprime()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("TPFW")
+                    AccesEtClients(inst, "DURAND MENUISERIE", "69003", "LYON")
+                    ' The client's score, from the service, came without a trend.
+                    Executer(inst, "SE_PtfW.accdb", "UPDATE CLIENT SET CLI_SIREN = '552100554'",
+                             "INSERT INTO DOMICILIATION_CLIENT (DOC_AGENCE, DOC_CB, DOC_CG, DOC_COMPTE, DOC_CLERIB, ID_CLIENT) VALUES ('COMPTE DURAND', '30004', '00123', '00012345678', '43', 1)")
+                    Executer(inst, "SE_cofacerating.accdb", "INSERT INTO RATING (CLI_SIREN, CLI_RATING, DATE_RATING) VALUES ('552100554', '3', #12/01/2026#)")
+                    Dim erreurs As New List(Of String), apercus As New List(Of String)
+                    Demarrer(inst,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then erreurs.Add(Repondeur.TexteMessage(f)) : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then apercus.Add(Repondeur.TexteApercu(f)) : f.Close() : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                ' The user opens the clients and prints their list.
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortClients.Links(0)
+                                Toolbar1.bbiBarreDOutilPortefeuilleClientsApercuAvantImpressionTout.Links(0).PerformClick()
+                            Finally
+                                m.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    Assert.Single(apercus)
+                    Assert.Contains("DURAND MENUISERIE", apercus(0))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OperationsFiltrees_EffetHorsLimitesForce_ListeEtValidationDuForcage()
         Installation.SurLeFilDeLInterface(
             Sub()
