@@ -706,6 +706,7 @@ Partial Module General
         If isLectureRepertoireAuthorisee(gstrCheminRemises) AndAlso Directory.Exists(gstrCheminRemises) Then
             Dim lcmpt_filtrage_fichier_par_societe_Code As New List(Of Integer)
             Dim lcmpt_filtrage_fichier_par_doscode As New List(Of Integer)
+            Dim lcmpt_filtrage_fichier_par_paire As New List(Of String)
 
             Dim IsFiltrageFichierParCompte As Boolean = False
             ' Files are filtered only when profiles are enabled and the active profile restricts
@@ -724,6 +725,7 @@ Partial Module General
                         If Not lcmpt_filtrage_fichier_par_doscode.Contains(cmptSoc.DOS_CODE) Then
                             lcmpt_filtrage_fichier_par_doscode.Add(cmptSoc.DOS_CODE)
                         End If
+                        lcmpt_filtrage_fichier_par_paire.Add(CInt(cmptSoc.SOC_CODE) & "|" & CInt(cmptSoc.DOS_CODE))
                     Next
                 End If
             End If
@@ -734,12 +736,11 @@ Partial Module General
                 If Path.GetExtension(filepath).ToUpper <> ".BAK" _
                     AndAlso Path.GetExtension(filepath).ToUpper <> ".SIG" Then
 
-                    ' With filtering, a file counts only if its sender's DOS_CODE and SOC_CODE are
-                    ' each in the profile's lists. They are checked separately, not as a pair.
+                    ' With filtering, a file counts only if its sender's SOC_CODE and DOS_CODE
+                    ' form one of the profile's pairs.
                     _ParaValideur = If(Not IsFiltrageFichierParCompte, Nothing, GetAvailableObjParapheurValideur(filepath))
                     If (Not IsFiltrageFichierParCompte) _
-                        OrElse (lcmpt_filtrage_fichier_par_doscode.Contains(_ParaValideur.Contenu_Fichier.Compte_Emetteur.Dos_Code) _
-                                AndAlso lcmpt_filtrage_fichier_par_societe_Code.Contains(_ParaValideur.Contenu_Fichier.Compte_Emetteur.Soc_Code)) Then
+                        OrElse lcmpt_filtrage_fichier_par_paire.Contains(_ParaValideur.Contenu_Fichier.Compte_Emetteur.Soc_Code & "|" & _ParaValideur.Contenu_Fichier.Compte_Emetteur.Dos_Code) Then
 
                         ' The first matching file is enough, so the rest of the directory is not
                         ' read.
