@@ -536,8 +536,7 @@ Partial Module Recherche
                 intIndexComboBox = 0
             Else
                 dataview.Sort = "ID_CLIENT"
-                intIndexComboBox = dataview.Find(cboselectionPortEncoursCodeClient.SelectedValue)
-                If intIndexComboBox <> -1 Then intIndexComboBox = datatableSortie.Rows.IndexOf(dataview(intIndexComboBox).Row)
+                intIndexComboBox = IndexDansTableDeLaVue(dataview, cboselectionPortEncoursCodeClient.SelectedValue)
             End If
 
             cboselectionPortEncoursCodeClient.ValueMember = "ID_CLIENT"

@@ -252,8 +252,7 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel Then
                 intSelection = 0
             Else
-                intSelection = dvTriview.Find(cbosearchVirementEnAttenteDateExecution.SelectedValue)
-                If intSelection <> -1 Then intSelection = tabCombo2.Rows.IndexOf(dvTriview(intSelection).Row)
+                intSelection = IndexDansTableDeLaVue(dvTriview, cbosearchVirementEnAttenteDateExecution.SelectedValue)
             End If
 
             'Remplissage de la combo
@@ -769,8 +768,7 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel Then
                 intSelection = 0
             Else
-                intSelection = dvTriview.Find(cboselectionVirementEncoursPourLeGroupe.SelectedValue)
-                If intSelection <> -1 Then intSelection = tabCombo2.Rows.IndexOf(dvTriview(intSelection).Row)
+                intSelection = IndexDansTableDeLaVue(dvTriview, cboselectionVirementEncoursPourLeGroupe.SelectedValue)
             End If
 
             'Remplissage de la combo

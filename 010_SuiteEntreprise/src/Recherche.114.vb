@@ -237,8 +237,7 @@ Partial Module Recherche
                 idxIndex = 0
             Else
                 'previous selected index
-                idxIndex = dvwDATAVIEW.Find(cbosearchVirIntEnAttentePourLaDate.SelectedValue)
-                If idxIndex <> -1 Then idxIndex = dtbDATATABLE_COMBO.Rows.IndexOf(dvwDATAVIEW(idxIndex).Row)
+                idxIndex = IndexDansTableDeLaVue(dvwDATAVIEW, cbosearchVirIntEnAttentePourLaDate.SelectedValue)
             End If
 
             cbosearchVirIntEnAttentePourLaDate.ValueMember = "VIRINT_EXECUTION"

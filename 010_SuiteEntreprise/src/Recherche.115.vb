@@ -226,8 +226,7 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel Then
                 intNumeroLigneAAfficher = 0 ' On affiche la premiere ligne par défault
             Else
-                intNumeroLigneAAfficher = drv.Find(cboselectionVirIntEncoursPourLeGroupe.SelectedValue)
-                If intNumeroLigneAAfficher <> -1 Then intNumeroLigneAAfficher = tbPrincipal.Rows.IndexOf(drv(intNumeroLigneAAfficher).Row)
+                intNumeroLigneAAfficher = IndexDansTableDeLaVue(drv, cboselectionVirIntEncoursPourLeGroupe.SelectedValue)
             End If
 
             ' mise à jour du combo

@@ -204,8 +204,7 @@ Partial Module Recherche
         'ON MAJ LE CONTENU DE "cboselectionMT101EncoursPourLaDevise" SI BESOIN D'APRÈS LE RÉSUTLTAT DU TEST PRÉCÉDENT
         If blnMAJNecessaireCombo Then
             Dim intIndexcombo As Integer
-            If blnForcerRafraichissementPanel Then intIndexcombo = 0 Else intIndexcombo = dataviewDataTable.Find(cboselectionMT101EncoursPourLaDevise.SelectedValue)
-            If intIndexcombo <> -1 And Not blnForcerRafraichissementPanel Then intIndexcombo = dtDatasDistinctDestDistinct.Rows.IndexOf(dataviewDataTable(intIndexcombo).Row)
+            If blnForcerRafraichissementPanel Then intIndexcombo = 0 Else intIndexcombo = IndexDansTableDeLaVue(dataviewDataTable, cboselectionMT101EncoursPourLaDevise.SelectedValue)
             cboselectionMT101EncoursPourLaDevise.ValueMember = "VIR_DEVISE"
             cboselectionMT101EncoursPourLaDevise.DisplayMember = "VIR_DEVISE"
             cboselectionMT101EncoursPourLaDevise.DataSource = dtDatasDistinctDestDistinct
@@ -282,8 +281,7 @@ Partial Module Recherche
         'ON MAJ LE CONTENU DE "cboselectionMT101EncoursPourLeGroupe" SI BESOIN D'APRÈS LE RÉSUTLTAT DU TEST PRÉCÉDENT
         If blnMAJNecessaireCombo Then
             Dim intIndexcombo As Integer
-            If blnForcerRafraichissementPanel Then intIndexcombo = 0 Else intIndexcombo = dataviewDataTable.Find(cboselectionMT101EncoursPourLeGroupe.SelectedValue)
-            If intIndexcombo <> -1 And Not blnForcerRafraichissementPanel Then intIndexcombo = dtDatasDistinctDestDistinct.Rows.IndexOf(dataviewDataTable(intIndexcombo).Row)
+            If blnForcerRafraichissementPanel Then intIndexcombo = 0 Else intIndexcombo = IndexDansTableDeLaVue(dataviewDataTable, cboselectionMT101EncoursPourLeGroupe.SelectedValue)
             cboselectionMT101EncoursPourLeGroupe.ValueMember = "BENEF_REPERE"
             cboselectionMT101EncoursPourLeGroupe.DisplayMember = "BENEF_REPERE"
             cboselectionMT101EncoursPourLeGroupe.DataSource = dtDatasDistinctDestDistinct
@@ -376,8 +374,7 @@ Partial Module Recherche
         If blnMAJNecessaireCombo Then
             Dim intIndexcombo As Integer
             dataviewDataTable.Sort = "ID_BENEF"
-            If blnForcerRafraichissementPanel Then intIndexcombo = 0 Else intIndexcombo = dataviewDataTable.Find(cboselectionMT101EncoursCodeBenef.SelectedValue)
-            If intIndexcombo <> -1 And Not blnForcerRafraichissementPanel Then intIndexcombo = dtDatasDistinctDestDistinct.Rows.IndexOf(dataviewDataTable(intIndexcombo).Row)
+            If blnForcerRafraichissementPanel Then intIndexcombo = 0 Else intIndexcombo = IndexDansTableDeLaVue(dataviewDataTable, cboselectionMT101EncoursCodeBenef.SelectedValue)
             ' The combo shows the beneficiary code but its value is the ID.
             cboselectionMT101EncoursCodeBenef.ValueMember = "ID_BENEF"
             cboselectionMT101EncoursCodeBenef.DisplayMember = "BENEF_CODE"
@@ -475,8 +472,7 @@ Partial Module Recherche
         'ON MAJ LE CONTENU DE "cbosearchPrelEnAttenteDateExecution" SI BESOIN D'APRÈS LE RÉSUTLTAT DU TEST PRÉCÉDENT
         If blnMAJNecessaireCombo Then
             Dim intIndexcombo As Integer
-            If blnForcerRafraichissementPanel Then intIndexcombo = 0 Else intIndexcombo = dataviewDataTable.Find(cbosearchPrelEnAttenteDateExecution.SelectedValue)
-            If intIndexcombo <> -1 And Not blnForcerRafraichissementPanel Then intIndexcombo = dtDatasDistinctDestDistinct.Rows.IndexOf(dataviewDataTable(intIndexcombo).Row)
+            If blnForcerRafraichissementPanel Then intIndexcombo = 0 Else intIndexcombo = IndexDansTableDeLaVue(dataviewDataTable, cbosearchPrelEnAttenteDateExecution.SelectedValue)
             cbosearchPrelEnAttenteDateExecution.ValueMember = "PRE_EXECUTION"
             cbosearchPrelEnAttenteDateExecution.DisplayMember = "PRE_EXECUTION"
             cbosearchPrelEnAttenteDateExecution.DataSource = dtDatasDistinctDestDistinct

@@ -240,8 +240,7 @@ Partial Module Recherche
                 'on retient le numéro du groupe selectionné avant le raffraichissement
                 'du cho afin de rechercher l'index du groupe ou il se trouve
                 'aprés le rafraichissement
-                intCurrentItemSelected = dvTri.Find(cboselectionPrelGenerationAutoGroupe.SelectedValue)
-                If intCurrentItemSelected <> -1 Then intCurrentItemSelected = dtRemplir.Rows.IndexOf(dvTri(intCurrentItemSelected).Row)
+                intCurrentItemSelected = IndexDansTableDeLaVue(dvTri, cboselectionPrelGenerationAutoGroupe.SelectedValue)
             End If
 
             cboselectionPrelGenerationAutoGroupe.ValueMember = "DEST_REPERE"
@@ -367,8 +366,7 @@ Partial Module Recherche
                 'du cho afin de rechercher l'index du groupe ou il se trouve
                 'aprés le rafraichissemt
                 'aprés le rafraichissement
-                intCurrentItemSelected = dvTri.Find(cboselectionPrelEncoursGroupe.SelectedValue)
-                If intCurrentItemSelected <> -1 Then intCurrentItemSelected = dtRemplir.Rows.IndexOf(dvTri(intCurrentItemSelected).Row)
+                intCurrentItemSelected = IndexDansTableDeLaVue(dvTri, cboselectionPrelEncoursGroupe.SelectedValue)
             End If
 
             cboselectionPrelEncoursGroupe.ValueMember = "DEST_REPERE"
@@ -469,8 +467,7 @@ Partial Module Recherche
                 'aprés le rafraichissemt
                 'aprés le rafraichissement
                 Dim dvId As New DataView(dtRemplir, "", "ID_DEST", DataViewRowState.CurrentRows)
-                intCurrentItemSelected = dvId.Find(cboselectionPrelEncoursCodeDestinataire.SelectedValue)
-                If intCurrentItemSelected <> -1 Then intCurrentItemSelected = dtRemplir.Rows.IndexOf(dvId(intCurrentItemSelected).Row)
+                intCurrentItemSelected = IndexDansTableDeLaVue(dvId, cboselectionPrelEncoursCodeDestinataire.SelectedValue)
             End If
 
             ' The value is ID_DEST while the text is DEST_CODE, so SelectedValue holds the ID as a
@@ -661,8 +658,7 @@ Partial Module Recherche
                 'Si ce n'est pas un forcage du rafraichissement
                 'on retient la date selectionnée avant le raffraichissement
                 'afin de rechercher son index aprés le rafraichissement
-                intCurrentItemSelected = dvTri.Find(cbosearchEuroVirEnAttenteDateExecution.SelectedValue)
-                If intCurrentItemSelected <> -1 Then intCurrentItemSelected = dtRemplir.Rows.IndexOf(dvTri(intCurrentItemSelected).Row)
+                intCurrentItemSelected = IndexDansTableDeLaVue(dvTri, cbosearchEuroVirEnAttenteDateExecution.SelectedValue)
             End If
 
             cbosearchEuroVirEnAttenteDateExecution.ValueMember = "CT_EXECUTION"

@@ -512,8 +512,7 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel Then
                 lngPositionCboselectionType = 0
             Else
-                lngPositionCboselectionType = objDataViewType.Find(cboselectionEuroVirEncoursGroupe.SelectedValue)
-                If lngPositionCboselectionType <> -1 Then lngPositionCboselectionType = objDataTableType.Rows.IndexOf(objDataViewType(lngPositionCboselectionType).Row)
+                lngPositionCboselectionType = IndexDansTableDeLaVue(objDataViewType, cboselectionEuroVirEncoursGroupe.SelectedValue)
             End If
             cboselectionEuroVirEncoursGroupe.ValueMember = "BENEF_REPERE"
             cboselectionEuroVirEncoursGroupe.DisplayMember = "BENEF_REPERE"
@@ -629,8 +628,7 @@ Partial Module Recherche
                 lngPositionCboselectionType = 0
             Else
                 objDataViewType.Sort = "ID_BENEF"
-                lngPositionCboselectionType = objDataViewType.Find(cboselectionEuroVirEncoursCodeBenef.SelectedValue)
-                If lngPositionCboselectionType <> -1 Then lngPositionCboselectionType = objDataTableType.Rows.IndexOf(objDataViewType(lngPositionCboselectionType).Row)
+                lngPositionCboselectionType = IndexDansTableDeLaVue(objDataViewType, cboselectionEuroVirEncoursCodeBenef.SelectedValue)
             End If
             ' The value is the beneficiary ID while the text shown is its code, so SelectedValue
             ' returns the ID.
@@ -745,8 +743,7 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel Then
                 lngPositionCboselectionType = 0
             Else
-                lngPositionCboselectionType = objDataViewType.Find(cbosearchSMREnAttenteDateExecution.SelectedValue)
-                If lngPositionCboselectionType <> -1 Then lngPositionCboselectionType = objDataTableType.Rows.IndexOf(objDataViewType(lngPositionCboselectionType).Row)
+                lngPositionCboselectionType = IndexDansTableDeLaVue(objDataViewType, cbosearchSMREnAttenteDateExecution.SelectedValue)
             End If
             cbosearchSMREnAttenteDateExecution.ValueMember = "DRE_EXECUTION"
             cbosearchSMREnAttenteDateExecution.DisplayMember = "DRE_EXECUTION"

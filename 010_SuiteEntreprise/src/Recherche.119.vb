@@ -413,8 +413,7 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel Then
                 intIndiceSuivant = 0
             Else
-                intIndiceSuivant = ViewREPERE.Find(cboselectionSMRGenerationAutoGroupe.SelectedValue)
-                If intIndiceSuivant <> -1 Then intIndiceSuivant = DataScindee.Rows.IndexOf(ViewREPERE(intIndiceSuivant).Row)
+                intIndiceSuivant = IndexDansTableDeLaVue(ViewREPERE, cboselectionSMRGenerationAutoGroupe.SelectedValue)
             End If
 
             cboselectionSMRGenerationAutoGroupe.ValueMember = "DEST_REPERE"
@@ -653,8 +652,7 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel Then
                 intIndiceSuivant = 0
             Else
-                intIndiceSuivant = ViewREPERE.Find(cboselectionSMREncoursGroupe.SelectedValue)
-                If intIndiceSuivant <> -1 Then intIndiceSuivant = DataScindee.Rows.IndexOf(ViewREPERE(intIndiceSuivant).Row)
+                intIndiceSuivant = IndexDansTableDeLaVue(ViewREPERE, cboselectionSMREncoursGroupe.SelectedValue)
             End If
 
             cboselectionSMREncoursGroupe.ValueMember = "Dest_REPERE"

@@ -373,8 +373,7 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel Then
                 intIndex = 0
             Else
-                intIndex = dvCombo.Find(cboselectionEuroPrelGenerationAutoGroupe.SelectedValue)
-                If intIndex <> -1 Then intIndex = dtCombo.Rows.IndexOf(dvCombo(intIndex).Row)
+                intIndex = IndexDansTableDeLaVue(dvCombo, cboselectionEuroPrelGenerationAutoGroupe.SelectedValue)
             End If
 
             cboselectionEuroPrelGenerationAutoGroupe.ValueMember = "DEST_REPERE"

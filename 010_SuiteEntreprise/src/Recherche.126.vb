@@ -247,8 +247,7 @@ Partial Module Recherche
                 ' DataView.Find returns -1 when the current value is absent. The index is only
                 ' used when blnDropDownCombo is True. Otherwise the selection goes back to row 0
                 ' after rebinding.
-                intIndiceRow = DV_CboTypeInformations.Find(cboselectionReleveInfoComplTypeInformations.SelectedValue)
-                If intIndiceRow <> -1 Then intIndiceRow = DT_CboTypeInformations.Rows.IndexOf(DV_CboTypeInformations(intIndiceRow).Row)
+                intIndiceRow = IndexDansTableDeLaVue(DV_CboTypeInformations, cboselectionReleveInfoComplTypeInformations.SelectedValue)
             End If
 
             cboselectionReleveInfoComplTypeInformations.ValueMember = "INFO_CODE_OPERATION"
@@ -383,8 +382,7 @@ Partial Module Recherche
                 ' Find returns -1 when the current value is absent, which later selects row 0. The
                 ' index only matters when blnDropDownCombo is True.
                 DV_CboSociete.Sort = "SOC_CODE ASC"
-                intIndiceRow = DV_CboSociete.Find(cboselectionReleveTabTresoSociete.SelectedValue)
-                If intIndiceRow <> -1 Then intIndiceRow = DT_CboSociete.Rows.IndexOf(DV_CboSociete(intIndiceRow).Row)
+                intIndiceRow = IndexDansTableDeLaVue(DV_CboSociete, cboselectionReleveTabTresoSociete.SelectedValue)
             End If
 
             'initialisation de la combo des sociétés

@@ -246,8 +246,7 @@ Partial Module Recherche
             Else
                 ' Without a forced refresh, the lookup's current EditValue is searched in the new
                 ' view. A result of -1 falls back to row 0 below.
-                ItemIndex = dvLibelleFichiers.Find(lueSelectionTransmissionJournalActionActionEffectuee.EditValue)
-                If ItemIndex <> -1 Then ItemIndex = dtResultat.Rows.IndexOf(dvLibelleFichiers(ItemIndex).Row)
+                ItemIndex = IndexDansTableDeLaVue(dvLibelleFichiers, lueSelectionTransmissionJournalActionActionEffectuee.EditValue)
             End If
 
             lueSelectionTransmissionJournalActionActionEffectuee.Properties.ValueMember = "CODE"
