@@ -704,8 +704,6 @@ Partial Module General
         GeneralFichiersRemisePresent = False
 
         If isLectureRepertoireAuthorisee(gstrCheminRemises) AndAlso Directory.Exists(gstrCheminRemises) Then
-            Dim lcmpt_filtrage_fichier_par_societe_Code As New List(Of Integer)
-            Dim lcmpt_filtrage_fichier_par_doscode As New List(Of Integer)
             Dim lcmpt_filtrage_fichier_par_paire As New List(Of String)
 
             Dim IsFiltrageFichierParCompte As Boolean = False
@@ -717,14 +715,6 @@ Partial Module General
 
                 If IsFiltrageFichierParCompte Then
                     For Each cmptSoc As GestionFichierXML.SOCIETE_COMPTE In _ProfilActif.LISTE_SOCIETES_COMPTES
-
-                        If Not lcmpt_filtrage_fichier_par_societe_Code.Contains(cmptSoc.SOC_CODE) Then
-                            lcmpt_filtrage_fichier_par_societe_Code.Add(cmptSoc.SOC_CODE)
-                        End If
-
-                        If Not lcmpt_filtrage_fichier_par_doscode.Contains(cmptSoc.DOS_CODE) Then
-                            lcmpt_filtrage_fichier_par_doscode.Add(cmptSoc.DOS_CODE)
-                        End If
                         lcmpt_filtrage_fichier_par_paire.Add(CInt(cmptSoc.SOC_CODE) & "|" & CInt(cmptSoc.DOS_CODE))
                     Next
                 End If

@@ -168,25 +168,17 @@ Partial Module Impression
                     If IsNothing(strNomFichiersPCEnAttente) Then
                         CreerReportDocumentTRANS_BOITE_DENVOI("", False)
                     Else
-                        Dim listeSocCode As New List(Of Integer)
-                        Dim listeDosCode As New List(Of Integer)
                         Dim listeSocDosCode As New List(Of String)
                         Dim bFiltreSOC_COMPTE_ACTIVE As Boolean = False
                         ' Restriction by company and folder applies only when profile management
-                        ' decrypts to "oui" and the current user's profile asks for it. Each code
-                        ' is collected once.
+                        ' decrypts to "oui" and the current user's profile asks for it. Each
+                        ' company-account pair is collected.
                         If TurboDLL.General.DeCrypter(TurboDLL.GestionFichierXML.ConfigXMLSe.GESTION_DES_PROFILS) = "oui" Then
                             Dim Profil As TurboDLL.GestionFichierXML.PROFILS = TurboDLL.GestionFichierXML.ConfigXMLSe.PROFILSCollection(TurboDLL.GestionFichierXML.ConfigXMLSe.RecupIndexProfils(TurboDLL.General.gstrNomUtilisateurProfilEnCours))
                             bFiltreSOC_COMPTE_ACTIVE = Profil.RESTREINDRE_SOCIETES_COMPTES
                             If bFiltreSOC_COMPTE_ACTIVE Then
                                 bFiltreSOC_COMPTE_ACTIVE = Profil.RESTREINDRE_SOCIETES_COMPTES
                                 For Each pScctComptes As TurboDLL.GestionFichierXML.SOCIETE_COMPTE In Profil.LISTE_SOCIETES_COMPTES
-                                    If Not (listeSocCode.Contains(CInt(pScctComptes.SOC_CODE))) Then
-                                        listeSocCode.Add(pScctComptes.SOC_CODE)
-                                    End If
-                                    If Not (listeDosCode.Contains(CInt(pScctComptes.DOS_CODE))) Then
-                                        listeDosCode.Add(pScctComptes.DOS_CODE)
-                                    End If
                                     listeSocDosCode.Add(CInt(pScctComptes.SOC_CODE) & "|" & CInt(pScctComptes.DOS_CODE))
                                 Next
                             End If
