@@ -105,12 +105,23 @@ Namespace SDD
         Public dtDt As System.DateTime
 
         ''' <summary>
-        ''' Only the Dt and DtUtc setters raise this flag. The constructor's default value in dtDt
+        ''' Only the Dt, DtUtc and dtDtSpecified setters raise this flag. The constructor's default value in dtDt
         ''' leaves it False.
         ''' </summary>
         <System.Xml.Serialization.XmlIgnore(), _
         System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> _
         Public blnDtSpecified As Boolean
+
+        <System.Xml.Serialization.XmlIgnore(), _
+        System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> _
+        Public Property dtDtSpecified() As Boolean
+            Get
+                Return blnDtSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                blnDtSpecified = value
+            End Set
+        End Property
 
         ''' <summary>
         ''' A Nothing string is omitted. An empty string is still written, as an empty Ctry element.
