@@ -588,7 +588,7 @@ Namespace SDD
         ''' Returns the stored local value unchanged. It holds the moment of construction until
         ''' something assigns it.
         ''' </summary>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        <System.Xml.Serialization.XmlElementAttribute(ElementName:="OrgnlFnlColltnDt", Form:=System.Xml.Schema.XmlSchemaForm.Qualified, IsNullable:=false, DataType:="date", [Namespace]:="urn:iso:std:iso:20022:tech:xsd:pain.008.001.02")>  _
         Public Property OrgnlFnlColltnDt() As Date
             Get
                 Return Me.dtOrgnlFnlColltnDt
@@ -616,7 +616,7 @@ Namespace SDD
             End Set
         End Property
         
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        <System.Xml.Serialization.XmlElementAttribute(ElementName:="OrgnlFrqcy", Form:=System.Xml.Schema.XmlSchemaForm.Qualified, IsNullable:=false, [Namespace]:="urn:iso:std:iso:20022:tech:xsd:pain.008.001.02")>  _
         Public Property OrgnlFrqcy() As Frequency1Code
             Get
                 Return Me.objOrgnlFrqcy
@@ -626,6 +626,32 @@ Namespace SDD
                 ' Once set, the flag is never cleared here, even if the first enum member is
                 ' assigned afterwards.
                 Me.blnOrgnlFrqcySpecified = true
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' The serializer writes OrgnlFnlColltnDt only while this is true, so an unset date is left
+        ''' out. Reading the element sets it.
+        ''' </summary>
+        <System.Xml.Serialization.XmlIgnoreAttribute(),  _
+         System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Property OrgnlFnlColltnDtSpecified() As Boolean
+            Get
+                Return Me.blnOrgnlFnlColltnDtSpecified
+            End Get
+            Set
+                Me.blnOrgnlFnlColltnDtSpecified = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute(),  _
+         System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Property OrgnlFrqcySpecified() As Boolean
+            Get
+                Return Me.blnOrgnlFrqcySpecified
+            End Get
+            Set
+                Me.blnOrgnlFrqcySpecified = value
             End Set
         End Property
     End Class
