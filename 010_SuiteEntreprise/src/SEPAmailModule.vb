@@ -425,7 +425,7 @@ Module SEPAmailModule
                         ' belongs to this destinataire alone. An empty group row is queued for
                         ' it so that deleting the destinataire does not make the repère
                         ' disappear.
-                        dr = objTableAutresComptesPP.Select("DEST_REPERE = '" & CStr(lstDr(j)("DEST_REPERE")) & "'", "DEST_REPERE")
+                        dr = objTableAutresComptesPP.Select("DEST_REPERE = '" & Replace(CStr(lstDr(j)("DEST_REPERE")), "'", "''") & "'", "DEST_REPERE")
                         If dr Is Nothing Then
                             Return False
                         End If
@@ -484,15 +484,16 @@ Module SEPAmailModule
         Dim Rps As MsgBoxResult
         ' After confirmation, this refuses while a request of this destinataire still uses the
         ' ultimate creditor name. Otherwise it deletes the matching ULTIMATE_CREDITOR rows for
-        ' that name and destinataire. Returns False on refusal or cancel.
+        ' that name and destinataire. Returns False on refusal, cancel or a failed lookup.
         Rps = AlerteAfficherMessage(64081)
         If Rps = MsgBoxResult.Yes Then
             strSelect = " SELECT * FROM DEMANDE_REGLEMENT " & _
                            " WHERE ULTCDT_RS = '" & Replace(StrUltCdtRS, "'", "''") & "'" & _
                                  " AND ID_DEST= " & intIdDest & _
-                                 " AND RECT_NUM IS NULL;"
+                                 " AND REDRE_NUM IS NULL;"
             objTable = RecupererDonneesBase(strSelect, _
                                             AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD, True)
+            If objTable Is Nothing Then Return False
             If objTable Is Nothing OrElse objTable.Rows.Count = 0 Then
                 strSelect = " SELECT * FROM ULTIMATE_CREDITOR " & _
                                " WHERE ULTCDT_RS = '" & Replace(StrUltCdtRS, "'", "''") & "' AND ID_DEST = " & intIdDest & " ; "
@@ -713,10 +714,10 @@ Module SEPAmailModule
         Dim strETAT_DRE As String = "2;4;5"
         Dim arrLignesSelectionnee() As Integer = gvFrame2SMR_SuiviFlux.GetSelectedRows
         For Each lignetraitée As Integer In arrLignesSelectionnee
-            ' Only rows whose ETAT_DRE text appears in "2;4;5" are counted and reset. Other
+            ' Only rows whose grid ETAT_DRE code is one of those in "2;4;5" are counted and reset. Other
             ' selected rows are ignored, and the count shown to the user covers the counted
             ' rows only.
-            If strETAT_DRE.Contains(TransformeCStr(DatagridRecupererView.GetDataRow(lignetraitée).Item("ETAT_DRE"))) Then
+            If Array.IndexOf(strETAT_DRE.Split(";"c), TransformeCStr(DatagridRecupererView.GetDataRow(lignetraitée).Item("ETAT_DRE"))) >= 0 Then
                 intNbligneselectionnees += 1
                 lstDre.Add(TransformeCInt(gvFrame2SMR_SuiviFlux.GetDataRow(lignetraitée).Item("DRE_NUM")))
             End If
@@ -730,6 +731,7 @@ Module SEPAmailModule
                 'MAJ La DRE On remet tous les champs DRE à NULL et on passe l'état de la DRE relancé (EN_ATTENTE)
                 strRequete = "UPDATE DEMANDE_REGLEMENT SET REDRE_NUM = NULL, DRE_EXPIRATION = NULL, DRE_EXECUTION = NULL, ETAT_DRE = 'EN_ATTENTE', DATE_LAST_ETAT=NULL, MONTANT_ACCEPTE = NULL, DATE_ACCEPTE = NULL, MSGID=NULL, MSVID=NULL WHERE DRE_NUM IN ({0})"
                 intNbLignesUpdate = BaseDeDonnees.ExecuterRequeteManyIndices(strRequete, lstDre, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD, True)
+                blnValidation = True
 
                 'Efface les info correspondantes aux anciennes dres dans histo_dre
                 BaseDeDonnees.ExecuterRequeteManyIndices("DELETE FROM HISTO_DRE WHERE DRE_NUM IN ({0})", lstDre, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD, False)
@@ -1253,11 +1255,11 @@ Module SEPAmailModule
     ''' <summary>
     ''' Fonction permettant de purger les Remises inscrites dans l'historique 
     ''' de la période antérieure. 
-    ''' Tables Modifiées = DEMANDE_REGLEMENT, REMISE_DD
+    ''' Tables Modifiées = DEMANDE_REGLEMENT, REMISE_DRE
     ''' </summary>
     Public Sub SMRPurgerHistorique(Optional ByVal intIdCompte As Integer = 0)
         ' Remise numbers are taken from REMISE_DRE. For each of them, the requests in
-        ' DEMANDE_REGLEMENT and the rows in REMISE_DD are deleted by number, as two batches
+        ' DEMANDE_REGLEMENT and the rows in REMISE_DRE are deleted by number, as two batches
         ' run one after the other.
         Dim objTablePurgerHistorique As DataTable
         Dim strArrayRequete() As String
@@ -1292,7 +1294,7 @@ Module SEPAmailModule
             strArrayRequete(instCount) = "DELETE * FROM DEMANDE_REGLEMENT " & _
                                          "WHERE REDRE_NUM = " & CInt(objTablePurgerHistorique.Rows(instCount).Item("REDRE_NUM")) & ";"
 
-            strArrayRequete1(instCount) = "DELETE * FROM REMISE_DD " & _
+            strArrayRequete1(instCount) = "DELETE * FROM REMISE_DRE " & _
                                           "WHERE REDRE_NUM = " & CInt(objTablePurgerHistorique.Rows(instCount).Item("REDRE_NUM")) & ";"
         Next
 
@@ -2170,7 +2172,8 @@ Module SEPAmailModule
             gblnIntegrationSMREffectuee = True
 
         Catch ex As Exception
-            Dim strMessageException As String = String.Empty
+            Dim strMessageException As String = ex.Message
+            MessageBox.Show(strMessageException, TurboDLL.General.Traduire("SEPAmail RUBIS"), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -2344,9 +2347,10 @@ Module SEPAmailModule
                     Dim docSEPAmailExistant As TurboDLL.SEPAMAIL.SEPAMAIL_Fichier
                     Dim strErreurLecture As String = Nothing
                     docSEPAmailExistant = New TurboDLL.SEPAMAIL.SEPAMAIL_Fichier(strCheminRemise, strErreurLecture)
+                    If Not TurboDLL.General.IsEmpty(strErreurLecture) Then docSEPAmailExistant = Nothing
                     ' In ADD mode the existing file's MsgId becomes the remise reference, so
                     ' the rewritten file keeps the same identifier.
-                    strReferenceRemise = docSEPAmailExistant.MsgId
+                    If docSEPAmailExistant IsNot Nothing Then strReferenceRemise = docSEPAmailExistant.MsgId
                     If docSEPAmailExistant Is Nothing Then
                         If AlerteAfficherMessage(6930, FichierRemise.RecupererCheminFichierRemise) = MsgBoxResult.Yes Then
                             FichierRemise.SupprimeFichier()
@@ -2454,7 +2458,7 @@ Module SEPAmailModule
             If docSEPAmailExistant IsNot Nothing Then docSEPAmail.MsvCollection.AddRange(docSEPAmailExistant.MsvCollection)
             ' The partner receiver is the BIC taken from the society's QXBAN, and otherwise
             ' DOS_BIC.
-            If objDonneesEntete("DOS_QXBAN") IsNot Nothing AndAlso getBICFromQXBAN(CStr(objDonneesEntete("DOS_QXBAN"))) IsNot Nothing Then
+            If Not TurboDLL.General.IsEmpty(objDonneesEntete("DOS_QXBAN")) AndAlso getBICFromQXBAN(CStr(objDonneesEntete("DOS_QXBAN"))) <> "" Then
                 docSEPAmail.Partner.Receiver = getBICFromQXBAN(CStr(objDonneesEntete("DOS_QXBAN")))
             ElseIf objDonneesEntete("DOS_BIC") IsNot Nothing Then
                 docSEPAmail.Partner.Receiver = CStr(objDonneesEntete("DOS_BIC"))
@@ -3103,7 +3107,7 @@ Module SEPAmailModule
                 If lstDr.Count Then
                     For j As Integer = 0 To lstDr.Count - 1
                         Dim dr() As DataRow
-                        dr = objTableAutresComptesPP.Select("DEST_REPERE = '" & CStr(lstDr(j)("DEST_REPERE")) & "'", "DEST_REPERE")
+                        dr = objTableAutresComptesPP.Select("DEST_REPERE = '" & Replace(CStr(lstDr(j)("DEST_REPERE")), "'", "''") & "'", "DEST_REPERE")
                         If dr Is Nothing Then
                             Return False
                         End If
