@@ -28,12 +28,13 @@ Module Serialisation
         Dim ObjetIG As Object
         Try
             Dim myXmlSerialiser As New XmlSerializer(objectPP)
-            Dim FileReader As New System.IO.StreamReader(strPathFichierPP)
-            ObjetIG = DirectCast(myXmlSerialiser.Deserialize(FileReader), Object)
+            Using FileReader As New System.IO.StreamReader(strPathFichierPP)
+                ObjetIG = DirectCast(myXmlSerialiser.Deserialize(FileReader), Object)
 
-            Dim Objet As Type = objectPP.GetType
-            FileReader.Close()
-            Return ObjetIG
+                Dim Objet As Type = objectPP.GetType
+                FileReader.Close()
+                Return ObjetIG
+            End Using
         Catch e As Exception
             ' Any failure returns the Boolean False, not Nothing, and Erreur is not called.
             Return False
@@ -47,9 +48,10 @@ Module Serialisation
 
             Dim myXmlSerialiser As New XmlSerializer(objectPP.GetType)
             ' Creates the file or overwrites an existing one.
-            Dim FileSDF As TextWriter = New StreamWriter(strNomFichierOutputPP)
-            myXmlSerialiser.Serialize(FileSDF, DirectCast(objectPP, Object))
-            FileSDF.Close()
+            Using FileSDF As TextWriter = New StreamWriter(strNomFichierOutputPP)
+                myXmlSerialiser.Serialize(FileSDF, DirectCast(objectPP, Object))
+                FileSDF.Close()
+            End Using
 
             Return True
 
