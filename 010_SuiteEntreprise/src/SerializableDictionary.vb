@@ -1,5 +1,6 @@
 Imports System.Xml.Serialization
 Imports System.Collections.Generic
+Imports System.ComponentModel
 
 <XmlRoot("dictionary")> _
 Public Class SerializableDictionary(Of TKey, TValue)
@@ -22,14 +23,9 @@ Public Class SerializableDictionary(Of TKey, TValue)
         End If
         While reader.NodeType <> System.Xml.XmlNodeType.EndElement
             reader.ReadStartElement("item")
-            reader.ReadStartElement("key")
-            ' Key and value text are cast directly, so TKey and TValue must be String; any other
-            ' type throws InvalidCastException.
-            Dim key As TKey = DirectCast(CObj(reader.ReadString()), TKey)
-            reader.ReadEndElement()
-            reader.ReadStartElement("value")
-            Dim value As TValue = DirectCast(CObj(reader.ReadString()), TValue)
-            reader.ReadEndElement()
+            ' Key and value text are converted to TKey and TValue with their type converters.
+            Dim key As TKey = DirectCast(TypeDescriptor.GetConverter(GetType(TKey)).ConvertFromString(reader.ReadElementString("key")), TKey)
+            Dim value As TValue = DirectCast(TypeDescriptor.GetConverter(GetType(TValue)).ConvertFromString(reader.ReadElementString("value")), TValue)
             ' A key repeated in the XML makes Add throw ArgumentException.
             Me.Add(key, value)
             reader.ReadEndElement()
@@ -46,10 +42,10 @@ Public Class SerializableDictionary(Of TKey, TValue)
         For Each key As TKey In Me.Keys
             Dim value As TValue = Me(key)
             writer.WriteStartElement("item")
-            ' Writes the item/key/value shape ReadXml expects; a Nothing value makes ToString
-            ' throw.
+            ' Writes the item/key/value shape ReadXml expects; a Nothing value is written as empty
+            ' text.
             writer.WriteElementString("key", key.ToString())
-            writer.WriteElementString("value", value.ToString())
+            writer.WriteElementString("value", If(value Is Nothing, String.Empty, value.ToString()))
             writer.WriteEndElement()
         Next
     End Sub
