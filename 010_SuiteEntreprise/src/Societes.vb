@@ -19,6 +19,7 @@ Module Societes
 				Dim frm As New FormCompte(Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, True, Nothing, Nothing, Nothing, False)
 
 				dr = frm.ShowDialog
+				frm.Dispose()
 
 				' fiche #1540 - onglet synchro - masquage #
 				gfrmMainForm.Refresh()
@@ -190,7 +191,7 @@ Module Societes
 			If (drResultat = MsgBoxResult.Yes) Then
 				' The log is written before the DELETE so the account label can still be read from
 				' SE_SOC_DOMICILIATION.
-				Call TurboDLL.GestionLogs.GestionLog.InsertLog(TurboDLL.General.Traduire("Compte"), CodeActionLog.Annulation, TypeElementLog.Compte, _
+				Call TurboDLL.GestionLogs.GestionLog.InsertLog(TurboDLL.General.Traduire("Compte"), CodeActionLog.Suppression, TypeElementLog.Compte, _
 																			   "", True, , True, , , TurboDLL.General.Traduire("Suppression du compte") & " '" & TurboDLL.General.TransformeCStr(TurboDLL.BaseDeDonnees.RecupererDonneeChampMemoire(TurboDLL.BaseDeDonnees.ListeBDDMemoire.SE_SOC_DOMICILIATION, "DOS_INTITULE", New Object() {gintIdElementSelectionne}, {"DOS_CODE"})) & "'", True)
 
 				' The account row and its COMPTE_RFT rows go first. Then come the history purges,
