@@ -17,7 +17,7 @@ Public Class SolutionPlacement
         Dim strSQL As String = "SELECT * FROM PORTEFEUILLE_SOLUTION WHERE "
         ' Each optional condition ends with AND, so the group condition always closes the WHERE.
         If decPrix <> -1 Then
-            strSQL &= "PRIX <= " & decPrix & " AND "
+            strSQL &= "PRIX <= " & BaseDeDonnees.FormaterMontantSQL(CStr(decPrix)) & " AND "
         End If
         strSQL &= "ID_GROUPE = " & intIdGroupe
 
