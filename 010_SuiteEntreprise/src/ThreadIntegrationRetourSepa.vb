@@ -150,6 +150,13 @@ Public Class ThreadIntegrationRetourSepa
                 If blnIntegrerVirementRecu Then intNbEcrituresTotal += nbVir
 
             Catch ex As Exception
+                intNbEcrituresTotal = 0
+                blnIntegrerPrelevement = False
+                blnIntegrerSct = False
+                blnIntegrerSdd = False
+                blnIntegrerB2B = False
+                blnIntegrerVirement = False
+                blnIntegrerVirementRecu = False
             End Try
 
         ElseIf Releves.IsAcmt022(strPath, docAcmt022) Then
@@ -345,6 +352,7 @@ Public Class ThreadIntegrationRetourSepa
                                     End If
 
                                 Case "05" 'virement recus
+                                  If blnIntegrerVirementRecu Then
 
                                     If dvDemandeReglement Is Nothing Then
                                         ' The LEFT JOIN keeps payment requests that have no
@@ -383,6 +391,7 @@ Public Class ThreadIntegrationRetourSepa
                                     ' nothing for this case. IntegrationVirementRecu receives
                                     ' lstRapportFormate itself.
                                     strLigneCouranteRapport = ""
+                                  End If
 
                             End Select
 
@@ -439,6 +448,8 @@ Public Class ThreadIntegrationRetourSepa
 
                 ' Each modification yields one log line, built like the camt lines: result, ";;",
                 ' then messages joined by "|".
+                strLigneCouranteRapport = Nothing
+                lstMessagesCourant.Clear()
                 blnFaire = IntegrationCorrectionDomiciliation(modif)
 
                 ' Here intIndiceNotif counts modifications, and that number appears in the report
@@ -466,6 +477,8 @@ Public Class ThreadIntegrationRetourSepa
 
             For Each modif As TurboDLL.acmt_02z_001_01.IdentificationModification2 In docAcmt02z.AcctSwtchngInfSvcRptV01.ModCollection
 
+                strLigneCouranteRapport = Nothing
+                lstMessagesCourant.Clear()
                 blnFaire = IntegrationCorrectionDomiciliationFlux5(modif)
 
                 intIndiceNotif += 1
