@@ -105,6 +105,7 @@ Public Class ThreadIntegrationSEPAmail
                     blnIntegrerSmr_Enroll = blnEnrollIncremente
                     blnIntegrerSmr_P13 = blnP13Incremente
                     blnIntegrerSmr_P14 = blnP14Incremente
+                    blnIntegrerSmr_ACK = blnACKIncremente
 
                 ElseIf intNbEcrituresTotal > 1 Then
                     'Demandes des flags d'intégration en fonction du nombre de "Missives" différentes si plus d'un seul "Message"
@@ -141,6 +142,13 @@ Public Class ThreadIntegrationSEPAmail
                 End If
 
             Catch exxml As Exception
+            Finally
+                If xtrReader IsNot Nothing Then
+                    xtrReader.Close()
+                End If
+                If fsFichier IsNot Nothing Then
+                    fsFichier.Dispose()
+                End If
             End Try
         End If
         ' Archives the previous report. Failures are swallowed so construction always completes.
@@ -215,9 +223,10 @@ Public Class ThreadIntegrationSEPAmail
 
             'Compteur des Missives traitées dans le SEPAmail
             intNbEcrituresFaites = 0
-            ' lstMessagesCourant is cleared once per run, not per missive. Each report line
-            ' therefore also carries the messages of earlier missives.
+            ' lstMessagesCourant is cleared for each missive, so each report line carries only
+            ' the messages of its own missive.
             For Each Missive_SMR As TurboDLL.smr.Missive In docSMR.MsvCollection
+                lstMessagesCourant.Clear()
                 'Boucle sur les MsgType de chaque Missive
                 Select Case strMsgType_SMR
                     Case smr.MessageType.camt_054_001_02.ToString 'SEPAmail Report 
