@@ -14,7 +14,7 @@ Public Class ThreadMaintenanceBases
 
     ReadOnly Property NbModule() As Integer
         Get
-            Return 6
+            Return 8
         End Get
     End Property
 
