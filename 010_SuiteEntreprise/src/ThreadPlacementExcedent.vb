@@ -59,6 +59,7 @@ Public Class ThreadPlacementExcedent
     Public Sub ThreadLoop()
         'refresh Treso
         Trésorerie.PortefeuilleCourant.CleanOperations()
+        If dvListeGroupe IsNot Nothing AndAlso dvListeComptePivot IsNot Nothing Then
         For Each drv As DataRowView In dvListeGroupe
             Dim montant As Decimal
             If Not IsDBNull(drv("DOS_CPT_PLACEMENT")) Then
@@ -75,6 +76,7 @@ Public Class ThreadPlacementExcedent
                 End If
             End If
         Next
+        End If
         dvPlacementExcedent = Trésorerie.PortefeuilleCourant.OperationToDataViewResume()
 
         dvPlacementExcedent.Sort = "ID_GROUPE ASC"
@@ -82,6 +84,7 @@ Public Class ThreadPlacementExcedent
 
         ' Runs only after every group is placed, and copies the account balances onto each summary
         ' row of that group.
+        If dvListeGroupe IsNot Nothing AndAlso dvListeComptePivot IsNot Nothing Then
         For Each drv As DataRowView In dvListeGroupe
             If Not IsDBNull(drv("DOS_CPT_PLACEMENT")) Then
                 Dim dr2() As DataRowView = dvListeComptePivot.FindRows(drv("DOS_CPT_PLACEMENT"))
@@ -94,6 +97,7 @@ Public Class ThreadPlacementExcedent
                 End If
             End If
         Next
+        End If
         dvOPCVM = New DataView(Trésorerie.PortefeuilleCourant.OperationsToDataTable(Global.SuiteEntreprise.PlacementExcedent.TypePlacementExcedent.Sicav), "", "ID_SICAV ASC", DataViewRowState.CurrentRows)
 
 
