@@ -121,7 +121,8 @@ Friend Class ThreadRapprochementEcriture
                     Dim listEcrituresRecuesCompatibles As List(Of EcritureRapprochee) = Trésorerie.RapprochementEcrituresCompatible(listEcritureRealisee, regleCourant)
 
                     Dim listEcrituresPrevCompatibles As List(Of EcritureRapprochee) = Trésorerie.RapprochementEcrituresCompatible(listEcriturePrevisionelle, regleCourant)
-                    Me.intNBEcritureAFaires = listEcrituresPrevCompatibles.Count
+                    Me.intNBEcritureAFaires = listEcrituresRecuesCompatibles.Count + listEcrituresPrevCompatibles.Count
+                    Me.intNBEcritureFaites = 0
                     If listEcrituresPrevCompatibles.Count > 0 AndAlso listEcrituresRecuesCompatibles.Count > 0 Then
                         For Each ecrRel As EcritureRapprochee In listEcrituresRecuesCompatibles
 
@@ -307,7 +308,7 @@ Friend Class ThreadRapprochementEcriture
             ' Si aucune des sous listes ne fonctionne on passe à la boucle de déplacement d'elements de l'une à l'autre en focntion du résultat toujours différent de 0.
             ' Contient '-1 si ce point est nécessaire. Mais est tout de meme verifié, par sécurité et pour ne rien louper d'exotique qui pourrait survenir.
             ' Variable de boucle jusqu'à trouver 0 ou que la boucle ne résolve pas le problème.
-            Dim lngcomptAvant As Long = 0
+            Dim lngcomptAvant As Decimal = 0
             'condition d'arrêt si 0 pas trouvé au bout de lngNBmaxIteration
             Do
                 If iNbIteration > lngNbmaxIteration Then Return New List(Of EcritureRapprochee)
@@ -337,7 +338,7 @@ Friend Class ThreadRapprochementEcriture
                         listSub2.Insert(listSub2.Count - 1, listSub1(i))
                         listSub1.RemoveAt(i)
                     Else
-                        Dim rnd As New Random()   ' Génération d'un nombre aléatoire
+                        Dim rnd As Random = rndGenerateur   ' Génération d'un nombre aléatoire
                         Dim rndRandom As New Random(rnd.Next())   ' Calcul de l'element à supprimer
                         Dim indexAdelete As Integer = rndRandom.Next(listSub1.Count)
                         listSub2.Add(listSub1(indexAdelete))
@@ -360,7 +361,7 @@ Friend Class ThreadRapprochementEcriture
                         listSub1.Insert(listSub1.Count - 1, listSub2(i))
                         listSub2.RemoveAt(i)
                     Else
-                        Dim rnd As New Random()   ' Génération d'un nombre aléatoire
+                        Dim rnd As Random = rndGenerateur   ' Génération d'un nombre aléatoire
                         Dim rndRandom As New Random(rnd.Next())   ' Calcul de l'element à supprimer
                         Dim indexAdelete As Integer = rndRandom.Next(listSub2.Count)
                         listSub1.Add(listSub2(indexAdelete))
@@ -390,7 +391,7 @@ Friend Class ThreadRapprochementEcriture
         list2.Clear()
 
         Dim blnToList1 As Boolean = True
-        Dim rnd As New Random()
+        Dim rnd As Random = rndGenerateur
         Dim index As Integer
         Do
             index = rnd.Next(listAllEcritures.Count)
@@ -581,6 +582,7 @@ Friend Class ThreadRapprochementEcriture
     Private blnIsEcrPrevIncrNonRapp As Boolean = False
 
     Private lngLimiteIteration As Long = 10000
+    Private rndGenerateur As New Random()
     Private hstTableDosCodeEtDate_Fin_Releve As New Hashtable
 
 
