@@ -304,6 +304,7 @@ Public Class ThreadVirementsEquilibrage
                 ' The shortfall to cover is positive because the forecast is below the floor.
                 Dim decDecouvertAsseche As Decimal = Math.Abs(TurboDLL.General.TransformeCDec(drCompteEquilibrer("DOS_PIED_COMPTE").ToString, 0D) - TurboDLL.General.TransformeCDec(drCompteEquilibrer("SOLDE_VALEUR_PREV").ToString, 0D))
                 Dim adrCompteSynchroEquilibrage(-1) As DataRowView
+                Dim adecMontantCompteSynchro(-1) As Decimal
                 Dim decTotalSoldeCompteSynchroEquilibrer As Decimal = 0
                 Dim drvCompteSynchro As DataRowView = Nothing
                 'On va chercher un compte dans le meme groupe qui a un solde net > 0
@@ -336,17 +337,20 @@ Public Class ThreadVirementsEquilibrage
                     ' The shortfall is larger than what this donor can still give, so drain it to
                     ' its floor and look for another. Example: shortfall 800, donor balance 1500
                     ' with floor 1000; 500 is taken and the donor ends at 1000.
-                    If decDecouvertAsseche > (CDec(drvCompteSynchro("DOS_SOLDE_APRES_EQUI")) - CDec(drvCompteSynchro("DOS_PIED_COMPTE"))) Then
+                    Dim decSoldeAvantSynchro As Decimal = CDec(drvCompteSynchro("DOS_SOLDE_APRES_EQUI"))
+                    If decDecouvertAsseche - decTotalSoldeCompteSynchroEquilibrer > (CDec(drvCompteSynchro("DOS_SOLDE_APRES_EQUI")) - CDec(drvCompteSynchro("DOS_PIED_COMPTE"))) Then
                         decTotalSoldeCompteSynchroEquilibrer += CDec(drvCompteSynchro("DOS_SOLDE_APRES_EQUI")) - CDec(drvCompteSynchro("DOS_PIED_COMPTE"))
                         drvCompteSynchro("DOS_SOLDE_APRES_EQUI") = drvCompteSynchro("DOS_PIED_COMPTE")
                     Else
+                        drvCompteSynchro("DOS_SOLDE_APRES_EQUI") = CDec(drvCompteSynchro("DOS_SOLDE_APRES_EQUI")) - (decDecouvertAsseche - decTotalSoldeCompteSynchroEquilibrer)
                         decTotalSoldeCompteSynchroEquilibrer = decDecouvertAsseche
-                        drvCompteSynchro("DOS_SOLDE_APRES_EQUI") = CDec(drvCompteSynchro("SOLDE_VALEUR_PREV")) - decTotalSoldeCompteSynchroEquilibrer
                     End If
 
                     ' The array starts empty, with upper bound -1, and grows by one per donor.
                     ReDim Preserve adrCompteSynchroEquilibrage(adrCompteSynchroEquilibrage.Length)
                     adrCompteSynchroEquilibrage(adrCompteSynchroEquilibrage.Length - 1) = drvCompteSynchro
+                    ReDim Preserve adecMontantCompteSynchro(adrCompteSynchroEquilibrage.Length - 1)
+                    adecMontantCompteSynchro(adrCompteSynchroEquilibrage.Length - 1) = decSoldeAvantSynchro - CDec(drvCompteSynchro("DOS_SOLDE_APRES_EQUI"))
                 Loop While decTotalSoldeCompteSynchroEquilibrer < decDecouvertAsseche
 
                 Dim intIncrementCompteSynchro As Integer = 0
@@ -368,13 +372,12 @@ Public Class ThreadVirementsEquilibrage
                     drVirementEquilibrage("DOS_MONTANT_DECOUVERT_EMETTEUR") = dr("DOS_MONTANT_DECOUVERT")
 
                     drVirementEquilibrage("TYPE_OPE") = Trésorerie.TypeOperationAdequat(dr("DOS_CODE").ToString, drCompteEquilibrer("DOS_BIC"), drCompteEquilibrer("DOS_INTITULE"), lstAvertissement)
-                    ' The amount is the donor's total drop from its forecast to its running
-                    ' balance.
-                    drVirementEquilibrage("MONTANT") = Math.Round(TurboDLL.General.TransformeCDec(dr("SOLDE_VALEUR_PREV").ToString, 0D) - TurboDLL.General.TransformeCDec(dr("DOS_SOLDE_APRES_EQUI").ToString, 0D), 2)
+                    ' The amount is what this donor gives to this account in this round.
+                    drVirementEquilibrage("MONTANT") = Math.Round(adecMontantCompteSynchro(intIncrementCompteSynchro), 2)
                     drVirementEquilibrage("SENS_OPE") = 0
                     ' Uses the receiving account's balance before this round. The account is
                     ' credited with the total only after all rows are written.
-                    drVirementEquilibrage("SOLDE_APRES_EQUI") = CDec(drCompteEquilibrer("DOS_SOLDE_APRES_EQUI")) + CDec(dr("SOLDE_VALEUR_PREV")) - CDec(dr("DOS_SOLDE_APRES_EQUI"))
+                    drVirementEquilibrage("SOLDE_APRES_EQUI") = CDec(drCompteEquilibrer("DOS_SOLDE_APRES_EQUI")) + adecMontantCompteSynchro(intIncrementCompteSynchro)
                     drVirementEquilibrage("SOLDE_VALEUR_PREV") = drCompteEquilibrer("SOLDE_VALEUR_PREV")
                     drVirementEquilibrage("SOLDE_VALEUR_PREV_EMETTEUR") = dr("SOLDE_VALEUR_PREV")
                     drVirementEquilibrage("SOLDE_APRES_EQUI_EMETTEUR") = dr("DOS_SOLDE_APRES_EQUI")
@@ -383,6 +386,9 @@ Public Class ThreadVirementsEquilibrage
                     dvListeVirementsEquilibrage.Table.Rows.Add(drVirementEquilibrage)
 
                     intIncrementCompteSynchro += 1
+
+                    'Stocker le nb d'operation effectuer
+                    intNbOperationGroupeCourant += 1
                 Next
 
                 drCompteEquilibrer("DOS_SOLDE_APRES_EQUI") = CDec(drCompteEquilibrer("DOS_SOLDE_APRES_EQUI")) + TurboDLL.General.FormaterMontant(decTotalSoldeCompteSynchroEquilibrer, 2)
@@ -393,9 +399,6 @@ Public Class ThreadVirementsEquilibrage
 
             End If
         Next
-
-        'Stocker le nb d'operation effectuer
-        intNbOperationGroupeCourant += 1
     End Sub
 
     Public Sub MiseAJourAlertEtNbOperaton(ByVal drvGroupe As DataRowView)
