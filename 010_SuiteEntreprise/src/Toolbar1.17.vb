@@ -144,7 +144,7 @@ Partial Module Toolbar1
         ' Moyens de paiement / Virements Internationaux / Virements Internationaux en attente
         ' Ouvrir menu contextuel Aperçu avant impression
         bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteApercuAvantImpressionTout.Checked = True
-        bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteImprimerElementSelectionne.Checked = False
+        bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteApercuAvantImpressionElementSelectionne.Checked = False
         ' Ouvrir menu contextuel Imprimer
         bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteImprimerTout.Checked = True
         bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteImprimerElementSelectionne.Checked = False
@@ -152,7 +152,7 @@ Partial Module Toolbar1
         ' Moyens de paiement / Virements Internationaux / Bénéficiaires
         ' Ouvrir menu contextuel Aperçu avant impression
         bbiBarreDOutilVirementInternationalBeneficiairesApercuAvantImpressionTout.Checked = True
-        bbiBarreDOutilVirementInternationalBeneficiairesImprimerElementSelectionne.Checked = False
+        bbiBarreDOutilVirementInternationalBeneficiairesApercuAvantImpressionElementSelectionne.Checked = False
         ' Ouvrir menu contextuel Imprimer
         bbiBarreDOutilVirementInternationalBeneficiairesImprimerTout.Checked = True
         bbiBarreDOutilVirementInternationalBeneficiairesImprimerElementSelectionne.Checked = False
@@ -389,7 +389,7 @@ Partial Module Toolbar1
         ' Moyens de paiement / Virements Internationaux / Virements Internationaux en attente
         ' Activer menu contextuel Aperçu avant impression
         bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteApercuAvantImpressionTout.Enabled = True
-        bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteImprimerElementSelectionne.Enabled = True
+        bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteApercuAvantImpressionElementSelectionne.Enabled = True
         ' Activer menu contextuel Imprimer
         bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteImprimerTout.Enabled = True
         bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteImprimerElementSelectionne.Enabled = True
@@ -397,7 +397,7 @@ Partial Module Toolbar1
         ' Moyens de paiement / Virements Internationaux / Bénéficiaires
         ' Activer menu contextuel Aperçu avant impression
         bbiBarreDOutilVirementInternationalBeneficiairesApercuAvantImpressionTout.Enabled = True
-        bbiBarreDOutilVirementInternationalBeneficiairesImprimerElementSelectionne.Enabled = True
+        bbiBarreDOutilVirementInternationalBeneficiairesApercuAvantImpressionElementSelectionne.Enabled = True
         ' Activer menu contextuel Imprimer
         bbiBarreDOutilVirementInternationalBeneficiairesImprimerTout.Enabled = True
         bbiBarreDOutilVirementInternationalBeneficiairesImprimerElementSelectionne.Enabled = True
