@@ -318,6 +318,12 @@ Partial Module Toolbar1
         sttBarreDOutilVirEqui.Items.Add(ttiBarreDOutilVirEqui)
         sttBarreDOutilVirEqui.OwnerAllowHtmlText = False
 
+        With ttiBarreDOutilPlacementExce
+            .Text = "Placement des excédents"
+        End With
+        sttBarreDOutilPlacementExce.Items.Add(ttiBarreDOutilPlacementExce)
+        sttBarreDOutilPlacementExce.OwnerAllowHtmlText = False
+
 
         With ttiBarreDOutilTresorerie
             .Text = "Gestion de trésorerie"
@@ -820,6 +826,12 @@ Partial Module Toolbar1
         End With
         sttBarreDOutilIntegrerFichier.Items.Add(ttiBarreDOutilIntegrerFichier)
         sttBarreDOutilIntegrerFichier.OwnerAllowHtmlText = False
+
+        With ttiBarreDOutilEditerNotif
+            .Text = "Editer la notification"
+        End With
+        sttBarreDOutilEditerNotif.Items.Add(ttiBarreDOutilEditerNotif)
+        sttBarreDOutilEditerNotif.OwnerAllowHtmlText = False
 
         ' The cancellation caption applies only to the selected balancing transfer, not to every
         ' proposal.
