@@ -237,7 +237,7 @@ Partial Module Toolbar1
                             MontrerBouton(bbiBarreDOutilPortefeuilleHistoriqueGraphique)
                             MontrerBouton(bbiBarreDOutilPortefeuilleHistoriqueApercuAvantImpression)
                             MontrerBouton(bbiBarreDOutilPortefeuilleHistoriqueExport)
-                            MontrerBouton(bbiBarreDOutilPortefeuilleHistoriqueSupprimer)
+                            MontrerBouton(bbiBarreDOutilPortefeuilleHistoriqueImprimer)
                             MontrerBouton(bbiBarreDOutilPortefeuilleHistoriqueAide)
 
                         Else
@@ -245,7 +245,7 @@ Partial Module Toolbar1
                             MontrerBouton(bbiBarreDOutilPortefeuilleHistoriqueSupprimer)
                             MontrerBouton(bbiBarreDOutilPortefeuilleHistoriqueApercuAvantImpression)
                             MontrerBouton(bbiBarreDOutilPortefeuilleHistoriqueExport)
-                            MontrerBouton(bbiBarreDOutilPortefeuilleHistoriqueSupprimer)
+                            MontrerBouton(bbiBarreDOutilPortefeuilleHistoriqueImprimer)
                             MontrerBouton(bbiBarreDOutilPortefeuilleHistoriqueAide)
                         End If
                 End Select
@@ -432,7 +432,7 @@ Partial Module Toolbar1
                         MontrerBouton(bbiBarreDOutilVirementHistoriqueLettreDAccompagnement)
                         MontrerBouton(bbiBarreDOutilVirementHistoriqueExport)
                         MontrerBouton(bbiBarreDOutilVirementHistoriqueApercuAvantImpression)
-                        MontrerBouton(bbiBarreDOutilVirementHistoriqueSupprimer)
+                        MontrerBouton(bbiBarreDOutilVirementHistoriqueImprimer)
                         MontrerBouton(bbiBarreDOutilVirementHistoriqueAide)
                 End Select
 
@@ -1241,9 +1241,10 @@ Partial Module Toolbar1
 
                     Case (AccesModules.ListeModule.ModuleSEPADebitDirect.SDD_BANQUE)
                         MontrerBouton(bbiBarreDOutilEuroprelevementBanquesNouveau)
+                        MontrerBouton(bbiBarreDOutilEuroprelevementBanquesModifier)
                         MontrerBouton(bbiBarreDOutilEuroprelevementBanquesSupprimer)
                         MontrerBouton(bbiBarreDOutilEuroprelevementBanquesApercuAvantImpression)
-                        MontrerBouton(bbiBarreDOutilEuroprelevementBanquesSupprimer)
+                        MontrerBouton(bbiBarreDOutilEuroprelevementBanquesImprimer)
                         MontrerBouton(bbiBarreDOutilEuroprelevementBanquesAide)
 
                     Case (AccesModules.ListeModule.ModuleSEPADebitDirect.SDD_GENERATION_AUTOMATIQUE)
@@ -1374,9 +1375,10 @@ Partial Module Toolbar1
 
                     Case (AccesModules.ListeModule.ModuleSEPADebitDirectB2B.SDD_B2B_BANQUE)
                         MontrerBouton(bbiBarreDOutilEuroprelevementBanquesNouveau)
+                        MontrerBouton(bbiBarreDOutilEuroprelevementBanquesModifier)
                         MontrerBouton(bbiBarreDOutilEuroprelevementBanquesSupprimer)
                         MontrerBouton(bbiBarreDOutilEuroprelevementBanquesApercuAvantImpression)
-                        MontrerBouton(bbiBarreDOutilEuroprelevementBanquesSupprimer)
+                        MontrerBouton(bbiBarreDOutilEuroprelevementBanquesImprimer)
                         MontrerBouton(bbiBarreDOutilEuroprelevementBanquesAide)
 
                     Case (AccesModules.ListeModule.ModuleSEPADebitDirectB2B.SDD_B2B_GENERATION_AUTOMATIQUE)
@@ -1494,7 +1496,7 @@ Partial Module Toolbar1
                         MontrerBouton(bbiBarreDOutilEurovirementBanquesModifier)
                         MontrerBouton(bbiBarreDOutilEurovirementBanquesSupprimer)
                         MontrerBouton(bbiBarreDOutilEurovirementBanquesApercuAvantImpression)
-                        MontrerBouton(bbiBarreDOutilEurovirementBanquesSupprimer)
+                        MontrerBouton(bbiBarreDOutilEurovirementBanquesImprimer)
                         MontrerBouton(bbiBarreDOutilEurovirementBanquesAide)
 
                     Case (AccesModules.ListeModule.ModuleSEPACreditTransfert.SCT_GROUPES)
