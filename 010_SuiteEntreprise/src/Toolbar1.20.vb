@@ -412,8 +412,8 @@ Partial Module Toolbar1
                 ' Select, so its calls decide the final state of these buttons. Under the
                 ' restriction, Nouveau, Modifier, Supprimer and CopierVers end up False even when
                 ' two or more companies allowed copying. Otherwise, Modifier, Supprimer and
-                ' CopierVers are set again from blnActiverBouton, and whatever the company count
-                ' set for this screen's copy button is replaced here.
+                ' CopierVers are set again from blnActiverBouton, and this screen's copy button
+                ' stays greyed when fewer than two companies exist.
                 If TurboDLL.General.DeCrypter(TurboDLL.GestionFichierXML.ConfigXMLSe.GESTION_DES_PROFILS) = "oui" AndAlso TurboDLL.General.DeCrypter(TurboDLL.GestionFichierXML.ConfigXMLSe.PROFILSCollection(TurboDLL.GestionFichierXML.ConfigXMLSe.RecupIndexProfils(TurboDLL.General.gstrNomUtilisateurProfilEnCours)).INTERDIRE_GESTION_CLIENT) = "oui" AndAlso General.gblnProfilEnCoursAdministrateur = False Then
                     Call ToolbarActiverBouton(bbiBarreDOutilEuroprelevementDestinatairesNouveau, False)
                     Call ToolbarActiverBouton(bbiBarreDOutilEuroprelevementDestinatairesModifier, False)
@@ -433,7 +433,7 @@ Partial Module Toolbar1
                     End If
                     Call ToolbarActiverBouton(bbiBarreDOutilEuroprelevementDestinatairesModifier, blnActiverBouton)
                     Call ToolbarActiverBouton(bsiBarreDOutilEuroprelevementDestinatairesSupprimer, blnActiverBouton)
-                    Call ToolbarActiverBouton(bbiBarreDOutilEuroprelevementDestinatairesCopierVers, blnActiverBouton)
+                    Call ToolbarActiverBouton(bbiBarreDOutilEuroprelevementDestinatairesCopierVers, blnActiverBouton AndAlso ComboSociete.ComboSocieteNBSocietes() >= 2)
                     Call ToolbarActiverBouton(bciBarreDOutilEuroprelevementDestinatairesRechercher, blnActiverBouton)
                     Call ToolbarActiverBouton(bbiBarreDOutilEuroprelevementDestinatairesEuroprelevement, blnActiverBouton)
                     Call ToolbarActiverBouton(bsiBarreDOutilEuroprelevementDestinatairesImprimer, blnActiverBouton)
@@ -521,7 +521,7 @@ Partial Module Toolbar1
                     End If
                     Call ToolbarActiverBouton(bbiBarreDOutilEuroprelevementDestinatairesModifier, blnActiverBouton)
                     Call ToolbarActiverBouton(bsiBarreDOutilEuroprelevementDestinatairesSupprimer, blnActiverBouton)
-                    Call ToolbarActiverBouton(bbiBarreDOutilEuroprelevementDestinatairesCopierVers, blnActiverBouton)
+                    Call ToolbarActiverBouton(bbiBarreDOutilEuroprelevementDestinatairesCopierVers, blnActiverBouton AndAlso ComboSociete.ComboSocieteNBSocietes() >= 2)
                     Call ToolbarActiverBouton(bciBarreDOutilEuroprelevementDestinatairesRechercher, blnActiverBouton)
                     Call ToolbarActiverBouton(bbiBarreDOutilEuroprelevementDestinatairesEuroprelevement, blnActiverBouton)
                     Call ToolbarActiverBouton(bsiBarreDOutilEuroprelevementDestinatairesImprimer, blnActiverBouton)
@@ -604,7 +604,7 @@ Partial Module Toolbar1
                     End If
                     Call ToolbarActiverBouton(bbiBarreDOutilEurovirementBeneficiairesModifier, blnActiverBouton)
                     Call ToolbarActiverBouton(bsiBarreDOutilEurovirementBeneficiairesSupprimer, blnActiverBouton)
-                    Call ToolbarActiverBouton(bbiBarreDOutilEurovirementBeneficiairesCopierVers, blnActiverBouton)
+                    Call ToolbarActiverBouton(bbiBarreDOutilEurovirementBeneficiairesCopierVers, blnActiverBouton AndAlso ComboSociete.ComboSocieteNBSocietes() >= 2)
                     Call ToolbarActiverBouton(bciBarreDOutilEurovirementBeneficiairesRechercher, blnActiverBouton)
                     Call ToolbarActiverBouton(bbiBarreDOutilEurovirementBeneficiairesEurovirement, blnActiverBouton)
                     Call ToolbarActiverBouton(bsiBarreDOutilEurovirementBeneficiairesImprimer, blnActiverBouton)
@@ -612,13 +612,13 @@ Partial Module Toolbar1
                 End If
             Case ModuleSEPAmailRUBIS.SMR_DESTINATAIRES
                 If ComboSociete.ComboSocieteNBSocietes() < 2 Then
-                    Call ToolbarActiverBouton(bbiBarreDOutilPortefeuilleClientsCopierVers, blnActiverBouton)
-                    Call ToolbarActiverBouton(bbiBarreDOutilPrelevementDestinatairesCopierVers, blnActiverBouton)
-                    Call ToolbarActiverBouton(bbiBarreDOutilVirementBeneficiairesCopierVers, blnActiverBouton)
+                    Call ToolbarActiverBouton(bbiBarreDOutilPortefeuilleClientsCopierVers, False)
+                    Call ToolbarActiverBouton(bbiBarreDOutilPrelevementDestinatairesCopierVers, False)
+                    Call ToolbarActiverBouton(bbiBarreDOutilVirementBeneficiairesCopierVers, False)
                     Call ToolbarActiverBouton(bbiBarreDOutilVirementEuropeenBeneficiairesCopierVers, False)
                     Call ToolbarActiverBouton(bbiBarreDOutilVirementInternationalBeneficiairesCopierVers, False)
-                    Call ToolbarActiverBouton(bbiBarreDOutilEurovirementBeneficiairesCopierVers, blnActiverBouton)
-                    Call ToolbarActiverBouton(bbiBarreDOutilSMRBeneficiairesCopierVers, blnActiverBouton)
+                    Call ToolbarActiverBouton(bbiBarreDOutilEurovirementBeneficiairesCopierVers, False)
+                    Call ToolbarActiverBouton(bbiBarreDOutilSMRBeneficiairesCopierVers, False)
                 Else
                     ' With 2 or more companies, every copy button in this list, the SMR one
                     ' included, follows blnActiverBouton.
@@ -800,9 +800,9 @@ Partial Module Toolbar1
                 Call ToolbarActiverBouton(bsiBarreDOutilPrelevementGroupesDeDestinatairesApercuAvantImpression, blnActiverBouton)
             Case ModuleVirement.VIR_GROUPE_BENEF
                 If Recherche.cboselectionVirementGroupeDeBenefSelectionnezUnGroupe.Text = "Aucun groupe" Then
-                    Call ToolbarActiverBouton(bbiBarreDOutilVirementGroupesDeBeneficiairesModifierLeGroupe, blnActiverBouton)
-                    Call ToolbarActiverBouton(bbiBarreDOutilVirementGroupesDeBeneficiairesSupprimerLeGroupe, blnActiverBouton)
-                    Call ToolbarActiverBouton(bbiBarreDOutilVirementGroupesDeBeneficiairesAjouterAuGroupe, blnActiverBouton)
+                    Call ToolbarActiverBouton(bbiBarreDOutilVirementGroupesDeBeneficiairesModifierLeGroupe, False)
+                    Call ToolbarActiverBouton(bbiBarreDOutilVirementGroupesDeBeneficiairesSupprimerLeGroupe, False)
+                    Call ToolbarActiverBouton(bbiBarreDOutilVirementGroupesDeBeneficiairesAjouterAuGroupe, False)
                 End If
                 Call ToolbarActiverBouton(bbiBarreDOutilVirementGroupesDeBeneficiairesModifierLeBeneficiaireDuGoupe, blnActiverBouton)
                 Call ToolbarActiverBouton(bbiBarreDOutilVirementGroupesDeBeneficiairesSupprimerLeBeneficiaireDuGroupe, blnActiverBouton)
