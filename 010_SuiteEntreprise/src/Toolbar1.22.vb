@@ -276,11 +276,11 @@ Partial Module Toolbar1
                             Dim fnoInt As New FormVirementInternational(clsTmp)
                             fnoInt.ShowDialog()
                         End If
-                        ' Here too the globals are restored to the pending transfer node, not to
-                        ' the beneficiaries node this case was started from.
+                        ' Here the globals are restored to the beneficiaries node this case was
+                        ' started from.
                         gintIdElementSelectionne = intIdTmp
                         gstrModuleSelectionne = ModuleVirement.ValeurModule
-                        gstrNoeudSelectionne = ModuleVirement.VIR_VIREMENT_EN_ATTENTE
+                        gstrNoeudSelectionne = ModuleVirement.VIR_BENEFICIAIRES
                     End If
                 Else
                     Dim fnoRien As New FormBeneficiaire(False)
