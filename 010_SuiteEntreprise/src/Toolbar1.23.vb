@@ -23,6 +23,7 @@ Partial Module Toolbar1
             intServeur = -1
         End If
         opeBan.Close()
+        opeBan.Dispose()
         'ON LIVRE QU UNE SEULE FOIS LA BANQUE CHOISIE COMME PREFERENCE DE L UTILISATEUR
         boolPremiereOperationBancaire = True
     End Sub
