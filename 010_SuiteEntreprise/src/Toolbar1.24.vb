@@ -234,7 +234,7 @@ Partial Module Toolbar1
                     Dim reqDest As String = "SELECT ID_DEST from PRELEVEMENT WHERE PRELEVEMENT.PRE_NUM = " & gintIdElementSelectionne & ";"
                     Dim dtDonnees As New DataTable
                     dtDonnees = RecupererDonneesBase(reqDest, ModulePrelevement.BDD, True, Nothing, -1, Nothing, Nothing)
-                    If dtDonnees.Rows.Count = 0 Then Exit Select
+                    If dtDonnees Is Nothing OrElse dtDonnees.Rows.Count = 0 Then Exit Select
                     Try
                         Dim intIDDest As Integer = CInt(dtDonnees.Rows(0).Item("ID_DEST"))
                         blnConnexionSociete = ConnexionVerouiller(gintIdUtilisateur, intIDDest, 0, gintSocieteSelectionne, -1, ListeTypeElement.TYPE_DEST, 0, -1)
@@ -291,7 +291,7 @@ Partial Module Toolbar1
                 Else
                     AlerteAfficherMessage(8720, "", "", "")
                 End If
-                Exit Sub
+                Exit Select
 
             Case ModuleVirement.VIR_VIREMENT_EN_ATTENTE
                 blnConnexionSociete = ConnexionVerouiller(gintIdUtilisateur, gintIdElementSelectionne, 0, gintSocieteSelectionne, -1, ListeTypeElement.TYPE_VIR, 0, -1)
@@ -301,7 +301,7 @@ Partial Module Toolbar1
                     Dim reqBenef As String = "SELECT ID_BENEF from VIREMENT WHERE VIREMENT.VIR_NUM = " & gintIdElementSelectionne & ";"
                     Dim dtDonnees As New DataTable
                     dtDonnees = RecupererDonneesBase(reqBenef, ModuleVirement.BDD, True, Nothing, -1, Nothing, Nothing)
-                    If dtDonnees.Rows.Count = 0 Then Exit Select
+                    If dtDonnees Is Nothing OrElse dtDonnees.Rows.Count = 0 Then Exit Select
                     Try
                         Dim intIDbenef As Integer = CInt(dtDonnees.Rows(0).Item("ID_BENEF"))
                         blnConnexionSociete = ConnexionVerouiller(gintIdUtilisateur, intIDbenef, 0, gintSocieteSelectionne, -1, ListeTypeElement.TYPE_BENEF, 0, -1)
@@ -354,7 +354,7 @@ Partial Module Toolbar1
                 Else
                     AlerteAfficherMessage(8721, "", "", "")
                 End If
-                Exit Sub
+                Exit Select
 
             Case ModuleReleve.REL_ECRITURES
                 ' Three locks are taken in a fixed order: the company with 0 as fifth argument,
@@ -635,7 +635,7 @@ Partial Module Toolbar1
                     blnConnexionSociete = ConnexionVerouiller(gintIdUtilisateur, intIDDest, 0, gintSocieteSelectionne, -1, ListeTypeElement.TYPE_DEST_SDD, 0, -1)
                     If blnConnexionSociete = True Then
                         'Banque destinataire (eventuellement on a pas de banque destinataire)
-                        If dtDonnees.Rows(0).Item("ID_BANQUE") Is DBNull.Value OrElse CInt(dtDonnees.Rows(0).Item("ID_BANQUE")) > 0 Then
+                        If dtDonnees.Rows(0).Item("ID_BANQUE") Is DBNull.Value OrElse CInt(dtDonnees.Rows(0).Item("ID_BANQUE")) <= 0 Then
                             blnConnexionSociete = True
                         Else
                             Dim intIDBanq As Integer = CInt(dtDonnees.Rows(0).Item("ID_BANQUE"))
@@ -726,7 +726,7 @@ Partial Module Toolbar1
                 Else
                     AlerteAfficherMessage(8720, "", "", "")
                 End If
-                Exit Sub
+                Exit Select
 
             Case ModuleSEPADebitDirect.SDD_GESTION_DES_MANDATS
                 Dim listMandatChoisi As New List(Of Integer)
@@ -778,7 +778,7 @@ Partial Module Toolbar1
                     blnConnexionSociete = ConnexionVerouiller(gintIdUtilisateur, intIDDest, 0, gintSocieteSelectionne, -1, ListeTypeElement.TYPE_DEST_SDD_B2B, 0, -1)
                     If blnConnexionSociete = True Then
                         'Banque destinataire (eventuellement on a pas de banque destinataire)
-                        If dtDonnees.Rows(0).Item("ID_BANQUE") Is DBNull.Value OrElse CInt(dtDonnees.Rows(0).Item("ID_BANQUE")) > 0 Then
+                        If dtDonnees.Rows(0).Item("ID_BANQUE") Is DBNull.Value OrElse CInt(dtDonnees.Rows(0).Item("ID_BANQUE")) <= 0 Then
                             blnConnexionSociete = True
                         Else
                             Dim intIDBanq As Integer = CInt(dtDonnees.Rows(0).Item("ID_BANQUE"))
@@ -873,7 +873,7 @@ Partial Module Toolbar1
                 Else
                     AlerteAfficherMessage(8720, "", "", "")
                 End If
-                Exit Sub
+                Exit Select
 
             Case ModuleSEPADebitDirectB2B.SDD_B2B_GESTION_DES_MANDATS
                 ' This is the same as SDD_GESTION_DES_MANDATS, except that FormMandatDD gets True
@@ -918,7 +918,7 @@ Partial Module Toolbar1
                     blnConnexionSociete = ConnexionVerouiller(gintIdUtilisateur, intIDbenef, 0, gintSocieteSelectionne, -1, ListeTypeElement.TYPE_BENEF_SCT, 0, -1)
                     If blnConnexionSociete = True Then
                         'banq (eventuellement on a pas de banq )
-                        If dtDonnees.Rows(0).Item("ID_BANQUE") Is DBNull.Value OrElse CInt(dtDonnees.Rows(0).Item("ID_BANQUE")) > 0 Then
+                        If dtDonnees.Rows(0).Item("ID_BANQUE") Is DBNull.Value OrElse CInt(dtDonnees.Rows(0).Item("ID_BANQUE")) <= 0 Then
                             blnConnexionSociete = True
                         Else
                             Dim intIDBanq As Integer = CInt(dtDonnees.Rows(0).Item("ID_BANQUE"))
@@ -1003,7 +1003,12 @@ Partial Module Toolbar1
                     Dim req As String = "SELECT DOD_CODE, ID_BANQUE from DOMICILIATION_DESTINATAIRE WHERE DOMICILIATION_DESTINATAIRE.ID_DEST =" & gintIdElementSelectionne & ";"
                     Dim dtDonnees As New DataTable
                     dtDonnees = RecupererDonneesBase(req, ModuleSEPAmailRUBIS.BDD, True, Nothing, -1, Nothing, Nothing)
-                    Dim intIDBanq As Integer = CInt(dtDonnees.Rows(0).Item("ID_BANQUE"))
+                    If dtDonnees Is Nothing Then
+                        AlerteAfficherMessage(8104, "", "", "")
+                        Exit Select
+                    End If
+                    Dim intIDBanq As Integer = -1
+                    If dtDonnees.Rows.Count > 0 Then intIDBanq = CInt(dtDonnees.Rows(0).Item("ID_BANQUE"))
 
                     Dim frmDEst As New FormDestinataireSMRGroupe(True, intIDBanq)
                     frmDEst.ShowDialog()
@@ -1023,7 +1028,7 @@ Partial Module Toolbar1
                 Else
                     AlerteAfficherMessage(8720, "", "", "")
                 End If
-                Exit Sub
+                Exit Select
 
             Case ModuleSEPACreditTransfert.SCT_BENEFICIAIRES
                 ' The beneficiary is locked first. When there is exactly one domiciliation row,
@@ -1097,7 +1102,7 @@ Partial Module Toolbar1
                 Else
                     AlerteAfficherMessage(8721, "", "", "")
                 End If
-                Exit Sub
+                Exit Select
 
             Case ModuleTresorerie.TRESO_GROUPE_DE_COMPTE
                 SelectionDesComptesPourCeGroupe()
