@@ -240,7 +240,8 @@ Partial Module Toolbar1
                         AlerteAfficherMessage(8902, "", "", "")
                     End If
                     ' Exit Sub returns before the release at the end of the method, so the
-                    ' beneficiary lock taken just above is not released by this call.
+                    ' lock taken just above is released here first.
+                    BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
                     Exit Sub
                 End If
 
@@ -370,7 +371,8 @@ Partial Module Toolbar1
                             AlerteAfficherMessage(8902, "", "", "")
                         End If
                         ' Exit Sub returns before the release at the end of the method, so the
-                        ' beneficiary lock taken just above is not released by this call.
+                        ' beneficiary lock taken just above is released here first.
+                        BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
                         Exit Sub
                     End If
                 Else
@@ -908,8 +910,9 @@ Partial Module Toolbar1
                         gvDernierView = DataGrid1.DatagridRecupererView
                         aliasCTE = DataGrid1.DataGridRecupererLigneSelectionnee(gvDernierView)
                         If aliasCTE Is Nothing Then
-                            ' With no selected row, the method returns here and skips the release
-                            ' at the end, even though the recipient lock above succeeded.
+                            ' With no selected row, the recipient lock above is released and the
+                            ' method returns here.
+                            BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
                             Exit Sub
                         End If
 
@@ -969,7 +972,8 @@ Partial Module Toolbar1
                         AlerteAfficherMessage(8902, "", "", "")
                     End If
                     ' Exit Sub returns before the release at the end of the method, so the
-                    ' recipient lock taken just above is not released by this call.
+                    ' recipient lock taken just above is released here first.
+                    BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
                     Exit Sub
                 End If
 
@@ -1032,8 +1036,9 @@ Partial Module Toolbar1
                         gvDernierView = DataGrid1.DatagridRecupererView()
                         aliasCTE = DataGrid1.DataGridRecupererLigneSelectionnee(gvDernierView)
                         If aliasCTE Is Nothing Then
-                            ' With no selected row, the method returns here and skips the release
-                            ' at the end, even though the recipient lock above succeeded.
+                            ' With no selected row, the recipient lock above is released and the
+                            ' method returns here.
+                            BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
                             Exit Sub
                         End If
 
@@ -1092,7 +1097,8 @@ Partial Module Toolbar1
                             AlerteAfficherMessage(8902, "", "", "")
                         End If
                         ' Exit Sub returns before the release at the end of the method, so the
-                        ' recipient lock taken just above is not released by this call.
+                        ' recipient lock taken just above is released here first.
+                        BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
                         Exit Sub
                     End If
                 Else
@@ -1113,7 +1119,7 @@ Partial Module Toolbar1
                 If DataGrid1.DataGridRecupererNBLignes > NumLigneSelectionne_Avant Then
                     DataGrid1.DatagridRecupererView.FocusedRowHandle = NumLigneSelectionne_Avant
                 Else
-                    DataGrid1.DatagridRecupererView.FocusedRowHandle = DataGrid1.DataGridRecupererNBLignes
+                    DataGrid1.DatagridRecupererView.FocusedRowHandle = DataGrid1.DataGridRecupererNBLignes - 1
                 End If
 
             Case ListeModule.ModuleSEPADebitDirectB2B.SDD_B2B_EN_ATTENTE
@@ -1179,8 +1185,9 @@ Partial Module Toolbar1
 
 
                         If aliasCTE Is Nothing Then
-                            ' With no selected row, the method returns here and skips the release
-                            ' at the end, even though the recipient lock above succeeded.
+                            ' With no selected row, the recipient lock above is released and the
+                            ' method returns here.
+                            BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
                             Exit Sub
                         End If
 
@@ -1244,7 +1251,8 @@ Partial Module Toolbar1
 
                     End If
                     ' Exit Sub returns before the release at the end of the method, so the
-                    ' recipient lock taken just above is not released by this call.
+                    ' recipient lock taken just above is released here first.
+                    BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
                     Exit Sub
 
                 End If
@@ -1369,7 +1377,8 @@ Partial Module Toolbar1
                         AlerteAfficherMessage(8902, "", "", "")
                     End If
                     ' Exit Sub returns before the release at the end of the method, so the
-                    ' beneficiary lock taken just above is not released by this call.
+                    ' beneficiary lock taken just above is released here first.
+                    BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
                     Exit Sub
                 End If
             Case ListeModule.ModuleTresorerie.TRESO_RAPPROCHEMENT
@@ -1409,7 +1418,8 @@ Partial Module Toolbar1
 
         ' Every path that reaches this line releases all elements locked for the current user,
         ' whether the deletion ran, was refused, or failed partway. Any branch ending in Exit Sub
-        ' returns before this release, so its locks stay set until a later release.
+        ' returns before this release, so locks it does not release itself stay set until a
+        ' later release.
         BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
 
     End Sub
