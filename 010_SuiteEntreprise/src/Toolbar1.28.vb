@@ -69,7 +69,7 @@ Partial Module Toolbar1
             If blnModif = True Then
 
                 ' Vérrouillage OK.
-                If lntData.Rows(0)("ID_BANQUE") Is System.DBNull.Value OrElse CInt(lntData.Rows(0)("ID_BANQUE")) > 0 Then
+                If lntData.Rows(0)("ID_BANQUE") Is System.DBNull.Value OrElse CInt(lntData.Rows(0)("ID_BANQUE")) <= 0 Then
 
                     ' Vérrouillage sans objet.
                     blnModif = True
@@ -552,6 +552,12 @@ Partial Module Toolbar1
 
             ' Exécution de la requête
             Dim lntData As DataTable = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strSQL, TurboDLL.AccesModules.ListeModule.ModuleVIRINT.BDD())
+            If lntData Is Nothing Then
+
+                Alerte1.AlerteAfficherMessage(8104)
+                Return blnModif
+
+            End If
             ' An empty group deletes nothing and returns blnModif as the caller passed it.
             If lntData.Rows.Count <> 0 Then
 
@@ -707,7 +713,7 @@ Partial Module Toolbar1
     ''' <param name="blnResult">Le résultat du test avant remise</param>
     ''' <param name="blnProposerAccesTransmission">Proposer ou pas l'accès à la transmission des remise après création par Garverio</param>
     ''' <remarks></remarks>
-    Private Sub ToolbarCreerRemiseListeModuleModuleVIRINTVIRINT_VIREMENTS_GROUPES(ByVal blnResult As Boolean, ByVal blnProposerAccesTransmission As Boolean)
+    Private Sub ToolbarCreerRemiseListeModuleModuleVIRINTVIRINT_VIREMENTS_GROUPES(ByRef blnResult As Boolean, ByRef blnProposerAccesTransmission As Boolean)
 
         ' Test Avant Remise
         blnResult = VirementsInternationaux.VirementsInternationauxTestAvantRemiseVirGroupes()
