@@ -23,9 +23,9 @@ Partial Module Trésorerie
 
     Private Sub RegroupementEcritureRel()
 
-        ' The selected row handles are read before the grouping is rebuilt, so the same handles
-        ' can be selected again afterwards.
-        Dim selection As Integer() = DataGrid1.gvFrame2TresoRapprochementEcrRel.GetSelectedRows
+        ' The data source indexes of the selected rows are read before the grouping is rebuilt, so
+        ' the same rows can be selected again afterwards.
+        Dim selection As Integer() = DataGrid1.gvFrame2TresoRapprochementEcrRel.GetSelectedRows.Select(Function(h) DataGrid1.gvFrame2TresoRapprochementEcrRel.GetDataSourceRowIndex(h)).ToArray()
         Dim i As Integer
         Dim groupcount As Integer = 0
 
@@ -70,13 +70,13 @@ Partial Module Trésorerie
         DataGrid1.colTresoRapprochementEcrRelFrame2_Montant.VisibleIndex = 3
         DataGrid1.colTresoRapprochementEcrRelFrame2_Rappro.VisibleIndex = 4
 
-        ' Groups are expanded before the old handles are selected again, so the selected rows are
+        ' Groups are expanded before the saved rows are selected again, so the selected rows are
         ' shown.
         DataGrid1.gvFrame2TresoRapprochementEcrRel.ExpandAllGroups()
         DataGrid1.gvFrame2TresoRapprochementEcrRel.ClearSelection()
 
         For Each i In selection
-            DataGrid1.gvFrame2TresoRapprochementEcrRel.SelectRow(i)
+            DataGrid1.gvFrame2TresoRapprochementEcrRel.SelectRow(DataGrid1.gvFrame2TresoRapprochementEcrRel.GetRowHandle(i))
         Next
 
     End Sub
@@ -209,7 +209,7 @@ Partial Module Trésorerie
             ' listEcritureRealisee.Count and multiplied by 100. For example, 30 matched out of 120
             ' gives 25 %. It is only recomputed when blnRapproNeedStatusBarRefresh is set, and the
             ' flag is then cleared.
-            StatusBarChangerTexte(TurboDLL.General.Traduire(TurboDLL.General.FormaterMontant((SelectionTable(DataViewEcritureRecue.Table, DataViewEcritureRecue.RowFilter & "NOT RAPPRO IS NULL AND RAPPRO <> ''", "").Length / listEcritureRealisee.Count * 100).ToString(), 2) & " % d'écritures réalisées rapprochées automatiquement"), Nothing, Nothing, False, False)
+            StatusBarChangerTexte(TurboDLL.General.Traduire(TurboDLL.General.FormaterMontant((SelectionTable(DataViewEcritureRecue.Table, If(String.IsNullOrEmpty(DataViewEcritureRecue.RowFilter), "", "(" & DataViewEcritureRecue.RowFilter & ") AND ") & "NOT RAPPRO IS NULL AND RAPPRO <> ''", "").Length / listEcritureRealisee.Count * 100).ToString(), 2) & " % d'écritures réalisées rapprochées automatiquement"), Nothing, Nothing, False, False)
             blnRapproNeedStatusBarRefresh = False
         End If
 
@@ -280,10 +280,10 @@ Partial Module Trésorerie
             premierCompte = True
             'Récupération des libelle des comptes associés
             For Each myRow In myDatatable.Rows
-                If premierCompte = False Then
-                    strComptes = strComptes & ", "
-                End If
                 If myRow("ECR_COMPL").ToString() <> "" Then
+                    If premierCompte = False Then
+                        strComptes = strComptes & ", "
+                    End If
                     strComptes = strComptes & myRow("ECR_COMPL").ToString()
                     premierCompte = False
                 End If
@@ -381,10 +381,10 @@ Partial Module Trésorerie
                 Dim premierCompte As Boolean = True
                 'Récupération des libelle des comptes associés
                 For Each myRow In myDatatable.Rows
-                    If premierCompte = False Then
-                        strComptes = strComptes & ", "
-                    End If
                     If myRow("ECR_COMPL").ToString() <> "" Then
+                        If premierCompte = False Then
+                            strComptes = strComptes & ", "
+                        End If
                         strComptes = strComptes & myRow("ECR_COMPL").ToString()
                         premierCompte = False
                     End If
