@@ -44,7 +44,7 @@ Partial Module Trésorerie
 
         If Recherche.lueSelectionTresorerieRapprochementBanque.EditValue IsNot Nothing AndAlso Recherche.lueSelectionTresorerieRapprochementBanque.EditValue.ToString <> "-TOUTES-" Then
             If strSelectionTueEnteteRapproEcrPrev.Length > 0 Then strSelectionTueEnteteRapproEcrPrev += " AND "
-            strSelectionTueEnteteRapproEcrPrev += "DOS_BANQUE = '" & Recherche.lueSelectionTresorerieRapprochementBanque.EditValue.ToString & "'"
+            strSelectionTueEnteteRapproEcrPrev += "DOS_BANQUE = '" & Replace(Recherche.lueSelectionTresorerieRapprochementBanque.EditValue.ToString, "'", "''") & "'"
         End If
 
         If Recherche.lueSelectionTresorerieRapprochementCompte.EditValue IsNot Nothing AndAlso CDbl(Recherche.lueSelectionTresorerieRapprochementCompte.EditValue.ToString) <> -1 Then
@@ -363,6 +363,7 @@ Partial Module Trésorerie
                 frmCreerEcriture = New FormReleveCreerEcriture(True, drv.Row, Nothing, blnEcritureProvenantTableRapprochee, EcritureBase, True, False, Nothing)
                 ' The result is True only when the dialog closes with OK.
                 blnModificationOk = frmCreerEcriture.ShowDialog() = Windows.Forms.DialogResult.OK
+                frmCreerEcriture.Dispose()
             Else
                 Alerte1.AlerteAfficherMessage(8107, "", "", "")
             End If
