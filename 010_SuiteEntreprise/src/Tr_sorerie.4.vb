@@ -183,7 +183,11 @@ Partial Module Trésorerie
             If blnPurge Then
                 MiseAJourDesEcrituresIntegreesApresRapprochement(listeRequetes)
             End If
-            MiseAJourEtSuppressionDesEcrituresPrevisionellesApresRapprochement(listeRequetes, False)
+            Try
+                MiseAJourEtSuppressionDesEcrituresPrevisionellesApresRapprochement(listeRequetes, False)
+            Catch
+                Return False
+            End Try
             ' All statements are built first and run only after the save returns "OK". If the save
             ' fails, nothing in the list is executed.
             Dim strResultatEnregistrement As String = EnregistrementDesRapprochementsEffectues(listeRequetes)
@@ -438,9 +442,9 @@ Partial Module Trésorerie
                 Next
             End If
         Catch ex As Exception
-            ' Any error shows a message and returns with the statements added so far. The caller
-            ' goes on to execute them.
+            ' Any error shows a message and is passed on to the caller.
             MessageBox.Show(ex.ToString)
+            Throw
         End Try
     End Sub
 #End Region
@@ -528,7 +532,7 @@ Partial Module Trésorerie
 
             ' This format must stay the one parsed by
             ' TresorerieGetDateDernierRapprochementEffectue.
-            strDateDernierRappro = dateDernierRappro.ToString(strFormat)
+            strDateDernierRappro = dateDernierRappro.ToString(strFormat, System.Globalization.CultureInfo.InvariantCulture)
             chParamDivers.Remove("DATE_DERNIER_RAPPRO")
             chParamDivers.Add("DATE_DERNIER_RAPPRO", strDateDernierRappro)
         End If

@@ -1003,17 +1003,24 @@ Module mNavBarControl
         Dim strDosCode As String ' Janus 14985  mettre a jour les ecritures previsionnelles de rapprochement  
         ' This block runs when the node left is the reconciliation node. If entries were moved,
         ' the forecast entries are updated or deleted in one transaction on the statement
-        ' database. Balances are then recomputed for each code in
+        ' database, unless building the statements failed. Balances are then recomputed for each code in
         ' ListeDosCodeMiseAJourRapprochement, and every code must convert with CInt.
         If gstrAncienNoeudSelectionne = ListeModule.ModuleTresorerie.TRESO_RAPPROCHEMENT Then
 
             If IsEcritureDeplaceeAJ Then
                 lstrCodeTravail = New List(Of String)
-                MiseAJourEtSuppressionDesEcrituresPrevisionellesApresRapprochement(lstrCodeTravail)
-                BaseDeDonnees.ExecuterTransaction(lstrCodeTravail, ListeModule.ModuleReleve.BDD)
-                For Each strDosCode In ListeDosCodeMiseAJourRapprochement
-                    Releve.ReleveActiverCalculSoldes(CInt(strDosCode))
-                Next
+                Dim blnListeComplete As Boolean = True
+                Try
+                    MiseAJourEtSuppressionDesEcrituresPrevisionellesApresRapprochement(lstrCodeTravail)
+                Catch
+                    blnListeComplete = False
+                End Try
+                If blnListeComplete Then
+                    BaseDeDonnees.ExecuterTransaction(lstrCodeTravail, ListeModule.ModuleReleve.BDD)
+                    For Each strDosCode In ListeDosCodeMiseAJourRapprochement
+                        Releve.ReleveActiverCalculSoldes(CInt(strDosCode))
+                    Next
+                End If
             End If
             ' The moved flag is cleared and the reconciliation resources are released whether or
             ' not any entry was moved.
