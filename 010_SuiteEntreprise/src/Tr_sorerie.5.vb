@@ -146,13 +146,29 @@ Partial Module Trésorerie
         End If
     End Sub
     Public Sub CreerUnGroupeDeCompte()
+        Dim lstIdAvant As New List(Of String)
+        Dim strIdFocus As String = ""
+        For i As Integer = 0 To DataGrid1.gvFrame2TresorerieGroupeCompte.DataRowCount - 1
+            lstIdAvant.Add(DataGrid1.gvFrame2TresorerieGroupeCompte.GetDataRow(i).Item("ID").ToString)
+        Next
+        If DataGrid1.gvFrame2TresorerieGroupeCompte.FocusedRowHandle >= 0 Then strIdFocus = DataGrid1.gvFrame2TresorerieGroupeCompte.GetFocusedDataRow.Item("ID").ToString
         ' The value -1 is passed where SelectionDesComptesPourCeGroupe passes a real group ID.
         Using frm As New FormSelectionCompteGroupe(CStr(-1))
             frm.ShowDialog()
         End Using
         DataGrid1.DatagridRemplirRafraichirDatagrid(Nothing)
-        ' After the refresh, focus moves to the last row of the grid by position.
-        DataGrid1.gvFrame2TresorerieGroupeCompte.FocusedRowHandle = DataGrid1.gvFrame2TresorerieGroupeCompte.RowCount - 1
+        ' After the refresh, focus moves to the new group by ID, or back to the previously
+        ' focused group when none was created.
+        Dim intLigne As Integer = -1
+        For i As Integer = 0 To DataGrid1.gvFrame2TresorerieGroupeCompte.DataRowCount - 1
+            Dim strId As String = DataGrid1.gvFrame2TresorerieGroupeCompte.GetDataRow(i).Item("ID").ToString
+            If Not lstIdAvant.Contains(strId) Then
+                intLigne = i
+                Exit For
+            End If
+            If strId = strIdFocus Then intLigne = i
+        Next
+        If intLigne >= 0 Then DataGrid1.gvFrame2TresorerieGroupeCompte.FocusedRowHandle = intLigne
     End Sub
     Public Sub TresorerieAjouterGroupe(ByVal strNomGroupe As String)
         ' Single quotes are doubled so that a name containing an apostrophe stays inside the SQL
