@@ -120,7 +120,7 @@ Partial Module Trésorerie
             Else
                 spnDuree = CDate(drHistoDat("DATE_CLOTURE")) - Now
                 If spnDuree.TotalDays < 60 Then
-                    Dim intDuree As Integer = DateDiff("d", Now, CDate(drHistoDat("DATE_CLOTURE")))
+                    Dim intDuree As Integer = Math.Max(0L, DateDiff("d", Now, CDate(drHistoDat("DATE_CLOTURE"))))
                     strDuree = intDuree & " jour" & Pluriel(intDuree, False) & " restant"
                 Else
                     Dim intDuree As Integer = DateDiff("m", Now, CDate(drHistoDat("DATE_CLOTURE")))
@@ -129,7 +129,8 @@ Partial Module Trésorerie
                 Details.lblFrame3TresorerieHistoriquePlacementDATDureeRestante.Text = strDuree
                 ' Progress is the elapsed share of the full term. For example, 30 days into a
                 ' 120-day deposit gives 25.
-                Details.tbcFrame3TresorerieHistoriquePlacementOPCVMDuree.Value = CInt(((Now - CDate(drHistoDat("DATE_OUVERTURE"))).TotalDays / (CDate(drHistoDat("DATE_CLOTURE")) - CDate(drHistoDat("DATE_OUVERTURE"))).TotalDays) * 100)
+                Dim dblDureeTotale As Double = (CDate(drHistoDat("DATE_CLOTURE")) - CDate(drHistoDat("DATE_OUVERTURE"))).TotalDays
+                Details.tbcFrame3TresorerieHistoriquePlacementOPCVMDuree.Value = If(dblDureeTotale <= 0, 100, CInt(Math.Min(100.0, Math.Max(0.0, ((Now - CDate(drHistoDat("DATE_OUVERTURE"))).TotalDays / dblDureeTotale) * 100))))
                 Details.lblFrame3TresorerieHistoriquePlacementDATDateClotureShow.Text = CDate(drHistoDat("DATE_CLOTURE")).ToShortDateString
             End If
 
