@@ -145,6 +145,7 @@ Partial Module Trésorerie
         If blnLoading Then Exit Sub
 
         blnLoading = True
+        Try
 
         If Not dtOperationsEffectuees Is Nothing Then dtOperationsEffectuees.Dispose()
 
@@ -171,7 +172,9 @@ Partial Module Trésorerie
         RegroupementEcriturePrev()
         RegroupementEcritureRel()
 
-        blnLoading = False
+        Finally
+            blnLoading = False
+        End Try
     End Sub
 
     Private Function RecupererLesGroupesOperations() As Boolean
@@ -186,6 +189,7 @@ Partial Module Trésorerie
 
         Dim dtTable As DataTable = BaseDeDonnees.RecupererDonneesBase(strSql, AccesModules.ListeModule.ModuleReleve.BDD, True, Nothing, -1, Nothing, Nothing)
 
+        listGroupesOperation.Clear()
         If Not dtTable Is Nothing Then
             If dtTable.Rows.Count > 0 Then
                 For Each drGroupeOperation In dtTable.Rows
@@ -276,8 +280,9 @@ Partial Module Trésorerie
             ' Ticking the checkbox adds account -1 to the list.
             strCriteresWhereDOScode = "DOS_CODE IN (" & General.RecupererListeCompleteDOS_CODE(", ", gblnRestreindreSociete, True, False) & If(Recherche.CheckEditInclureEcrNonAffectees.Checked, ", -1", "").ToString & ") AND "
             ' If no account is listed, the result would be "IN ()" or "IN (, -1)". The filter is
-            ' then dropped entirely, so every account's entries load.
-            If strCriteresWhereDOScode.EndsWith("() AND ") OrElse strCriteresWhereDOScode.EndsWith("(, -1) AND ") Then strCriteresWhereDOScode = ""
+            ' then dropped entirely, so every account's entries load, unless company restriction
+            ' is active, in which case only the unassigned entries asked for load.
+            If strCriteresWhereDOScode.EndsWith("() AND ") OrElse strCriteresWhereDOScode.EndsWith("(, -1) AND ") Then strCriteresWhereDOScode = If(gblnRestreindreSociete, If(Recherche.CheckEditInclureEcrNonAffectees.Checked, "DOS_CODE IN (-1) AND ", "1 = 0 AND "), "")
 
             strCriteresEcriture = "SELECT * " &
            "FROM ECRITURE " &
@@ -380,7 +385,7 @@ Partial Module Trésorerie
 
             Return True
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
         ' Any exception ends here and the grid keeps its previous data source.
@@ -413,7 +418,7 @@ Partial Module Trésorerie
             strCriteresWhereDOScode = ""
 
             strCriteresWhereDOScode = "DOS_CODE IN (" & General.RecupererListeCompleteDOS_CODE(", ", gblnRestreindreSociete, True, False) & ") AND "
-            If strCriteresWhereDOScode.EndsWith("() AND ") OrElse strCriteresWhereDOScode.EndsWith("(, -1) AND ") Then strCriteresWhereDOScode = ""
+            If strCriteresWhereDOScode.EndsWith("() AND ") OrElse strCriteresWhereDOScode.EndsWith("(, -1) AND ") Then strCriteresWhereDOScode = If(gblnRestreindreSociete, "1 = 0 AND ", "")
 
             ' The two queries differ only in how boolean columns are compared: 0 where IsBaseSQL
             ' is true, False otherwise.
@@ -504,7 +509,7 @@ Partial Module Trésorerie
 
             Return True
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
         Return False
@@ -515,9 +520,9 @@ Partial Module Trésorerie
         Dim gridView As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2TresoRapprochementEcrPrev
         Dim intSelectedRows As Integer()
         Dim intNbGrouping As Integer
-        ' Selected row handles are taken before grouping is rebuilt, then selected again by the
-        ' same handle values.
-        intSelectedRows = gridView.GetSelectedRows
+        ' Selected rows are kept as data source indices before grouping is rebuilt, then selected
+        ' again through their new row handles.
+        intSelectedRows = Array.ConvertAll(gridView.GetSelectedRows, Function(h) gridView.GetDataSourceRowIndex(h))
 
         DataGrid1.gvFrame2TresoRapprochementEcrPrev.ClearGrouping()
 
@@ -558,7 +563,7 @@ Partial Module Trésorerie
         gridView.ClearSelection()
         Dim i As Integer
         For Each i In intSelectedRows
-            DataGrid1.gvFrame2TresoRapprochementEcrPrev.SelectRow(i)
+            If i >= 0 Then DataGrid1.gvFrame2TresoRapprochementEcrPrev.SelectRow(gridView.GetRowHandle(i))
         Next
 
     End Sub
