@@ -37,7 +37,7 @@ Partial Module Transmission
     ''' <remarks></remarks>
     Public Function Transmission_PivotTableFichierDeRemisePourEditionDevExpress_VIR(Optional ByVal strFichier As String = "") As DataSet
 
-        ' Any exception is swallowed and the caller gets Nothing instead of a partial data set.
+        ' Any exception is traced and the caller gets Nothing instead of a partial data set.
         ' This covers a missing source column, a DBNull count or amount, and
         ' TableDetailFichierDeRemise being Nothing. A file with no matching records still yields a
         ' data set with two empty tables.
@@ -307,6 +307,7 @@ Partial Module Transmission
             Return datasetImpression
 
         Catch ex As Exception
+            System.Diagnostics.Trace.TraceError("Transmission_PivotTableFichierDeRemisePourEditionDevExpress_VIR : " & ex.ToString)
             Return Nothing
         End Try
 
@@ -579,6 +580,7 @@ Partial Module Transmission
             Return datasetImpression
 
         Catch ex As Exception
+            System.Diagnostics.Trace.TraceError("Transmission_PivotTableFichierDeRemisePourEditionDevExpress_VMO : " & ex.ToString)
             Return Nothing
         End Try
 
@@ -810,6 +812,7 @@ Partial Module Transmission
             Return datasetImpression
 
         Catch ex As Exception
+            System.Diagnostics.Trace.TraceError("Transmission_PivotTableFichierDeRemisePourEditionDevExpress_TLMC : " & ex.ToString)
             Return Nothing
         End Try
 
