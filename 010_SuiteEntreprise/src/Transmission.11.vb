@@ -239,12 +239,12 @@ Partial Module Transmission
             End If
 
             ' The dates are kept in order of first appearance, which sets the order of the
-            ' regrouped headers. Every detail must carry a due date: CDate of DBNull throws, and
-            ' the Catch then returns Nothing.
-            Dim dates As New List(Of Date)
+            ' regrouped headers. Details without a due date are grouped under an empty date.
+            Dim dates As New List(Of Date?)
             For Each row As DataRow In tabDetails.Rows
-                If Not dates.Contains(CDate(row("DATE_ECHEANCE"))) Then
-                    dates.Add(CDate(row("DATE_ECHEANCE")))
+                Dim dEch As Date? = If(row("DATE_ECHEANCE") Is DBNull.Value, CType(Nothing, Date?), CDate(row("DATE_ECHEANCE")))
+                If Not dates.Contains(dEch) Then
+                    dates.Add(dEch)
                 End If
             Next
 
@@ -259,10 +259,10 @@ Partial Module Transmission
             ' Each distinct due date becomes one header, numbered from 0. Every header copies its
             ' bank and company fields from the first original header only. If there are no detail
             ' lines, no header is produced at all.
-            For Each d As Date In dates
+            For Each d As Date? In dates
                 idd = idd + 1
 
-                Dim drLignes() As DataRow = tabDetails.Select("DATE_ECHEANCE = " & FormaterDate(d, False))
+                Dim drLignes() As DataRow = tabDetails.Select(If(d.HasValue, "DATE_ECHEANCE = " & FormaterDate(d.Value, False), "DATE_ECHEANCE IS NULL"))
 
                 Dim rowTeteVa As DataRow = tabTetesVA.NewRow()
                 Dim rowTeteRef As DataRow = tabTetes.Rows(0)
@@ -320,6 +320,7 @@ Partial Module Transmission
         Catch ex As Exception
             ' Any failure, including a missing header or a bad cast, yields Nothing, so callers
             ' must test the result.
+            System.Diagnostics.Trace.TraceError(ex.ToString())
             Return Nothing
         End Try
 
@@ -513,6 +514,7 @@ Partial Module Transmission
             Return ds
 
         Catch ex As Exception
+            System.Diagnostics.Trace.TraceError(ex.ToString())
             Return Nothing
         End Try
 
