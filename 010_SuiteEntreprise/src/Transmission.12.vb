@@ -686,7 +686,7 @@ Partial Module Transmission
             AndAlso IO.Directory.Exists(path) AndAlso IO.Directory.GetFiles(path, IO.Path.GetFileName(strCheminCompletFichierOperation)).Length > 0 Then
                 Dim Transmission_DirectoryInfo2 As New IO.DirectoryInfo(path)
                 If strCheminCompletFichierOperation.Contains("*") OrElse strCheminCompletFichierOperation.Contains("?") Then
-                    For Each Transmission_Fichier In Transmission_DirectoryInfo2.GetFiles("*")
+                    For Each Transmission_Fichier In Transmission_DirectoryInfo2.GetFiles(IO.Path.GetFileName(strCheminCompletFichierOperation))
                         Dim fichier As String = Transmission_Fichier.FullName
                         Call TransmissionControleConformiteFichiersDeRemise(fichier, Nothing)
                     Next
