@@ -358,8 +358,11 @@ Partial Module Transmission
             ' Lecture de la première ligne
             'Récupération du type de fichier
 
-            strChaines = LineInput(nFile)
-            FileClose(nFile)
+            Try
+                strChaines = LineInput(nFile)
+            Finally
+                FileClose(nFile)
+            End Try
             ' These prefixes mark a fixed-width file. Any other first line is tried as XML.
             If Left$(strChaines, 2) <> "03" And Left$(strChaines, 4) <> "EOCA" And Left$(strChaines, 2) <> "01" And Left$(strChaines, 2) <> "04" And Left$(strChaines, 2) <> "09" And Left$(strChaines, 2) <> "H " Then
 
