@@ -23,9 +23,9 @@ Partial Module Transmission
             StrConvSCT = GBPEuroIni.LireINI("GENERAL", "ConvSCT", "")
 
             ' ConvSCT holds the data folders already migrated, joined by ";" (see the append
-            ' below). The match ignores case and is a substring test. With "C:\Donnees;D:\Compta"
+            ' below). The match ignores case and compares whole entries. With "C:\Donnees;D:\Compta"
             ' stored, the folder "c:\donnees" is skipped.
-            If StrConvSCT.ToLower.Contains(BaseDeDonnees.gstrCheminDonnees.ToLower) Then
+            If Array.Exists(StrConvSCT.Split(";"c), Function(s) String.Equals(s, BaseDeDonnees.gstrCheminDonnees, StringComparison.OrdinalIgnoreCase)) Then
                 blnConvSCT = False
             End If
         End If
@@ -33,7 +33,7 @@ Partial Module Transmission
         If blnConvSDD Then
             StrConvSDD = GBPEuroIni.LireINI("GENERAL", "ConvSDD", "")
 
-            If StrConvSDD.ToLower.Contains(BaseDeDonnees.gstrCheminDonnees.ToLower) Then
+            If Array.Exists(StrConvSDD.Split(";"c), Function(s) String.Equals(s, BaseDeDonnees.gstrCheminDonnees, StringComparison.OrdinalIgnoreCase)) Then
                 blnConvSDD = False
             End If
         End If
@@ -352,14 +352,14 @@ Partial Module Transmission
 
         ' 04/07/2011
         ' Vérifier que le fichier est "signé" avant de l'envoyer
-        If Not TransmissionVerifierSignatureAvantEnvoi(, , intIDOperation) Then
+        If Not TransmissionVerifierSignatureAvantEnvoi(strNomDuFichierDeRemise, , intIDOperation) Then
             ' Signature is checked before validation, and both must pass before any transfer or
             ' copy.
             Exit Sub
         End If
 
         'Déplacé - 27/02/2016 : TSS31 Transmission CFEnvoyer
-        If Not TransmissionVerifierValidationAvantEnvoi(, , intIDOperation) Then
+        If Not TransmissionVerifierValidationAvantEnvoi(strNomDuFichierDeRemise, , intIDOperation) Then
             Exit Sub
         End If
 
@@ -374,8 +374,8 @@ Partial Module Transmission
             Dim strCheminETEBACIni As String = ParamIni.LireINI("GENERAL", "ETEBAC", "-1")
             Dim strProfilUtilisateur As String = ""
 
-            ' Only an empty value stops here. A missing key yields "-1" and goes on to the launch.
-            If strCheminETEBACIni = "" Then
+            ' An empty value, or the "-1" yielded by a missing key, stops here.
+            If strCheminETEBACIni = "" OrElse strCheminETEBACIni = "-1" Then
                 AlerteAfficherMessage(8120, "", "", "")
                 Exit Sub
             End If
@@ -478,6 +478,11 @@ Partial Module Transmission
         Dim strNomScenario As String = ""
         Dim strProfilUtilisateur As String = ""
 
+        If strCheminETEBACIni = "" OrElse strCheminETEBACIni = "-1" Then
+            AlerteAfficherMessage(8120, "", "", "")
+            Exit Sub
+        End If
+
         ' Effectuer les contrôles avant l'envoi
         If Not blnScenarioParDefaut Then
             ' Without the default flag, the scenario comes from the selected grid row.
@@ -518,7 +523,7 @@ Partial Module Transmission
             Dim strSerializationFileName As String = Nothing
 
             ' Contrôle que l'ETEBAC soit paramètré
-            If strCheminETEBACIni = "" Then
+            If strCheminETEBACIni = "" OrElse Not File.Exists(strCheminETEBACIni) Then
                 AlerteAfficherMessage(8120, "", "", "") ' ETEBAC non paramétré
                 Exit Sub
             End If

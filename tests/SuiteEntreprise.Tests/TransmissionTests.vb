@@ -550,6 +550,39 @@ Public Class TransmissionTests
     End Sub
 
     <Fact>
+    Public Sub BoiteDEnvoi_ProgrammeDeTransmissionAbsent_EnvoyerTousLesFichiers_DitQueLaTransmissionNEstPasParametree()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' bpeuro.ini names the transmission program beside the suite, which is not there.
+                    RetirerProgrammeDeTransmission(inst)
+                    RemiseDeVirements(inst)
+                    Dim strErreur As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.Transmission = True
+                            modules.Virement = True
+                        End Sub,
+                        Function(f)
+                            If ReponseCommune(f, strErreur) Then Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiEnvoyerTousLesFichiers.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("Le paramétrage de la transmission n'a pas été réalisé.", r.Messages(0))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BoiteDEnvoi_ParapheurActif_FichierNonSigneRefuse_AlerterLeSignataireEcritSonCourriel()
         Installation.SurLeFilDeLInterface(
             Sub()
