@@ -377,6 +377,9 @@ Partial Module Transmission
             If Not IO.Directory.Exists(cheminLog) Then
                 IO.Directory.CreateDirectory(cheminLog)
             End If
+        Else
+            Alerte1.AlerteAfficherMessage(8120, "", "", "")
+            Exit Sub
         End If
         ' The list of pending files is written as XML before the tool starts with /msign.
         SerializeObjectToFileXML(Path.Combine(cheminLog, gstrNomFichierXMLToutSigner), listeFichier, GetType(Liste_Fichier))
