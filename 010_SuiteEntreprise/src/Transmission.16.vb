@@ -64,9 +64,9 @@ Partial Module Transmission
             ' stores it and sets it back to 0. In the 400-character layout it is also reset at
             ' every recipient record.
             Dim nbOperationParRemise As Integer = 0
-            ' Incremented together with nbOperationParRemise but reset only at the start of the
-            ' call, so it counts operation rows across every remittance read from this file. Only
-            ' the 400-character trailer reads it.
+            ' Incremented together with nbOperationParRemise and reset at every 400-character
+            ' header, so it counts the operation rows of the current remittance across all its
+            ' recipients. Only the 400-character trailer reads it.
             Dim nbOperationParRemiseSCT As Integer = 0
 
             ' The currency of the first operation of the current 320-character remittance. An
@@ -2126,6 +2126,7 @@ Partial Module Transmission
                                                 rowRemise("NUM_DEBUT_REMISE") = nbLigneEnClair
 
                                                 montantRemise = 0.0
+                                                nbOperationParRemiseSCT = 0
 
                                                 rowRemise("CODE_ENREGISTREMENT") = "03"
                                                 rowRemise("CODE_OPERATION") = strTypeEnreg
@@ -2314,7 +2315,7 @@ Partial Module Transmission
                                                     rowRemise("ADRESSE_OPERANT") = rowRemise("ADRESSE_OPERANT").ToString() & vbCrLf & Trim(Mid$(strLigneEnCours, 197, 32))
                                                 End If
                                                 rowRemise("CODE_POSTAL_OPERANT") = rowRemise("CODE_POSTAL_OPERANT").ToString() & Trim(Mid$(strLigneEnCours, 232, 5))
-                                                rowRemise("VILLE_OPERANT") = rowRemise("VILLE_OPERANT").ToString() & Trim(Mid$(strLigneEnCours, 236, 23))
+                                                rowRemise("VILLE_OPERANT") = rowRemise("VILLE_OPERANT").ToString() & Trim(Mid$(strLigneEnCours, 237, 22))
                                                 ' Here the RIB is stored without separators, and its
                                                 ' key is read from position 282 rather than
                                                 ' computed.
@@ -2462,7 +2463,7 @@ Partial Module Transmission
                                                 rowRemise("MONTANT_TOTAL_REMISE") = TransmissionFormaterMontant(Trim(Mid$(strLigneEnCours, 386, 15)), 2)
                                                 rowRemise("NUM_LIGNE") = nbLigneEnClair
 
-                                                ' The header gets the file-wide counter
+                                                ' The header gets the remittance counter
                                                 ' nbOperationParRemiseSCT and the total amount read
                                                 ' from position 386 of the trailer.
                                                 dtTableTraitee.Rows(lastLigneEnregActif)("NB_OPERATIONS") = nbOperationParRemiseSCT
@@ -2533,7 +2534,8 @@ Partial Module Transmission
                 End If
 
             Catch ce As Exception
-
+                strTexteErreur = TurboDLL.General.Traduire("Erreur lors du traitement du fichier.")
+                TransmissionErreurFichierRemise(strTexteErreur, "03", nbLigneEnClair, idRemise, New System.IO.FileInfo(strFichierDeRemise), Nothing)
             End Try
 
         End Sub
