@@ -31,7 +31,7 @@ Partial Module Transmission
         If PmtInf.objChrgBrSpecified Then
             If PmtInf.ChrgBr = SCTv4.ChargeBearerType1Code.SLEV Then
                 Return False
-            ElseIf PmtInf.PmtTpInf.CtgyPurp.Cd = "TREA" Then
+            ElseIf Not PmtInf.PmtTpInf Is Nothing AndAlso Not PmtInf.PmtTpInf.CtgyPurp Is Nothing AndAlso PmtInf.PmtTpInf.CtgyPurp.Cd = "TREA" Then
                 Return False
             End If
         End If
@@ -153,7 +153,7 @@ Partial Module Transmission
 
                             drApp("DOS_BANQUE") = TrfXCT.DbtrAgt.FinInstnId.BIC
 
-                            If Not IsNothing(TrfXCT.Dbtr.PstlAdr.AdrLineCollection) Then
+                            If Not IsNothing(TrfXCT.Dbtr.PstlAdr) AndAlso Not IsNothing(TrfXCT.Dbtr.PstlAdr.AdrLineCollection) Then
                                 If TrfXCT.Dbtr.PstlAdr.AdrLineCollection.Count > 0 Then
                                     drApp("SOC_AD1") = TrfXCT.Dbtr.PstlAdr.AdrLineCollection.Item(0)
                                     If TrfXCT.Dbtr.PstlAdr.AdrLineCollection.Count > 1 Then
@@ -262,10 +262,10 @@ _1:
             For Each trCreditTransfer As SCTv4.CreditTransferTransactionInformation10 In TrfXCT.CdtTrfTxInfCollection
                 ' Transfers are numbered 1..n within each batch.
                 l_id_lot_operation = l_id_lot_operation + 1
-                drApp("MODE_REG_TEXT") = TrfXCT.PmtMtd
                 drApp = Nothing
 
                 drApp = TableDetailFichierDeRemise.NewRow()
+                drApp("MODE_REG_TEXT") = TrfXCT.PmtMtd
 
                 drApp("CODE_ENREGISTREMENT") = "CTTI"
                 drApp("CODE_OPERATION") = strTypeFichier
