@@ -164,8 +164,7 @@ Partial Module Transmission
                                 Try
 
                                     ' Any exception while loading the SEPAMAIL file is caught
-                                    ' below and ends this branch with no error recorded and no
-                                    ' row added.
+                                    ' below and recorded as an error on the file.
                                     Dim gf As New GestionFichier(Path.GetDirectoryName(strFichierDeRemise), Path.GetFileName(strFichierDeRemise))
                                     ObjectSEPAMAIL = New TurboDLL.SEPAMAIL.SEPAMAIL_Fichier(gf.RecupererCheminFichierRemise)
                                     'Remplir les table détail et remise à partir d'un objet SMR
@@ -181,7 +180,9 @@ Partial Module Transmission
                                     End If
 
                                 Catch ex As Exception
-
+                                    strMsgErreur = TurboDLL.General.Traduire("Erreur lors du traitement du fichier.")
+                                    infFichier = New FileInfo(strFichierDeRemise)
+                                    TransmissionErreurFichierRemise(strMsgErreur, "PII", 0, intObjetTransmission, infFichier)
                                 End Try
 
                         End Select
@@ -297,15 +298,12 @@ Partial Module Transmission
                                                     If Trim$(Mid$(strLigneDuFichier, 26, 5)) <> "" Then
                                                         drNouvelleLigne("DATE_REMISE") = TransmissionFormaterDates(Trim$(Mid$(strLigneDuFichier, 26, 5)))
                                                     End If
-                                                    ' The lookup table is loaded only for the first
-                                                    ' header of the file that reaches one of these
-                                                    ' branches. After that, bolRecupFirstDEvise stays
-                                                    ' False for the rest of the file, and the
-                                                    ' 320-character branch shares it too. Vue1 keeps the
-                                                    ' table and sort column chosen here, and later
-                                                    ' headers with another operation code search that
-                                                    ' same view.
-                                                    If bolRecupFirstDEvise Then
+                                                    ' The lookup table is loaded for the first header of
+                                                    ' the file that reaches one of these branches, and
+                                                    ' again when Vue1 is sorted for another table.
+                                                    ' bolRecupFirstDEvise is shared with the
+                                                    ' 320-character branch.
+                                                    If bolRecupFirstDEvise OrElse Vue1.Sort <> "Typ_code" Then
                                                         strRequeteSQL = "SELECT * FROM TYPE_PRELEVEMENT;"
                                                         rsTable = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strRequeteSQL, TurboDLL.BaseDeDonnees.ListeBDD.BPEURO, True)
                                                         Vue1 = New DataView(rsTable)
@@ -352,7 +350,7 @@ Partial Module Transmission
                                                     If Trim$(Mid$(strLigneDuFichier, 119, 6)) <> "" And Trim$(Mid$(strLigneDuFichier, 119, 6)) <> "000000" Then
                                                         drNouvelleLigne("DATE_VALEUR") = TransmissionFormaterDates(Trim$(Mid$(strLigneDuFichier, 119, 6)))
                                                     End If
-                                                    If bolRecupFirstDEvise Then
+                                                    If bolRecupFirstDEvise OrElse Vue1.Sort <> "Tyr_code" Then
                                                         strRequeteSQL = "SELECT * FROM TYPE_REMISE;"
                                                         rsTable = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strRequeteSQL, TurboDLL.BaseDeDonnees.ListeBDD.BPEURO, True)
                                                         Vue1 = New DataView(rsTable)
@@ -385,7 +383,7 @@ Partial Module Transmission
                                                     If Trim$(Mid$(strLigneDuFichier, 26, 5)) <> "" Then
                                                         drNouvelleLigne("DATE_REMISE") = TransmissionFormaterDates(Trim$(Mid$(strLigneDuFichier, 26, 5)))
                                                     End If
-                                                    If bolRecupFirstDEvise Then
+                                                    If bolRecupFirstDEvise OrElse Vue1.Sort <> "Tyv_code" Then
                                                         strRequeteSQL = "SELECT * FROM TYPE_VIREMENT;"
                                                         rsTable = TurboDLL.BaseDeDonnees.RecupererDonneesBase(strRequeteSQL, TurboDLL.BaseDeDonnees.ListeBDD.BPEURO, True)
                                                         Vue1 = New DataView(rsTable)
@@ -1894,6 +1892,7 @@ Partial Module Transmission
                                             ' and by EC records, and each EC by FA records, as
                                             ' the expected-record strings below set.
                                             strEnregistrementAttendu = "FO/T "
+                                            intIdNbOperations = 0
                                             drNouvelleLigne = Nothing
                                             drNouvelleLigne = TableDetailFichierDeRemise.NewRow
                                             intObjetTransmission = intObjetTransmission + 1
@@ -2113,7 +2112,7 @@ Partial Module Transmission
                                                 drNouvelleLigne("ADRESSE_OPERANT") = drNouvelleLigne("ADRESSE_OPERANT").ToString & vbNewLine & Trim$(Mid$(strLigneDuFichier, 197, 32))
                                             End If
                                             drNouvelleLigne("CODE_POSTAL_OPERANT") = drNouvelleLigne("CODE_POSTAL_OPERANT").ToString + Trim$(Mid$(strLigneDuFichier, 232, 5))
-                                            drNouvelleLigne("VILLE_OPERANT") = drNouvelleLigne("VILLE_OPERANT").ToString + Trim$(Mid$(strLigneDuFichier, 236, 23))
+                                            drNouvelleLigne("VILLE_OPERANT") = drNouvelleLigne("VILLE_OPERANT").ToString + Trim$(Mid$(strLigneDuFichier, 237, 22))
                                             ' Unlike RIB_OPERANT in the other layouts, the parts
                                             ' are joined without spaces and without a
                                             ' GeneralControlerRib result.
@@ -2256,9 +2255,8 @@ Partial Module Transmission
                                                 drNouvelleLigne("MONTANT_TOTAL_REMISE") = 0
                                             End If
                                             drNouvelleLigne("NUM_LIGNE") = ligneCourante
-                                            ' intIdNbOperations is never reset in this method.
-                                            ' The header therefore gets the number of EC records
-                                            ' since the start of the file, not just since its
+                                            ' intIdNbOperations is reset at each "H " record, so
+                                            ' the header gets the number of EC records since its
                                             ' own "H " record, whereas intNbOperations is reset
                                             ' at each FO and at the trailer.
                                             TableDetailFichierDeRemise.Rows.Item(intIdLignesAPayer)("NB_OPERATIONS") = intIdNbOperations
