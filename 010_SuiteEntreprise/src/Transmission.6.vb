@@ -165,7 +165,7 @@ Partial Module Transmission
     Private Function TransmissionRecupTypeFichierRemise(ByVal strFichierRemise As String) As String
         Dim FileTemp As FileInfo
         FileTemp = Nothing
-        Dim StreamReaderRemise As StreamReader
+        Dim StreamReaderRemise As StreamReader = Nothing
         Dim StrLigne As String = ""
         Dim strCodeOperation As String = ""
         Dim strCodeEnregistrement As String = "" 'code enregistrement
@@ -243,6 +243,7 @@ Partial Module Transmission
                 End If
             End If
         Catch ex As Exception
+            If StreamReaderRemise IsNot Nothing Then StreamReaderRemise.Close()
             Return "Type de fichier inconnu"
         End Try
         ' Returns an empty string when the file does not exist.
@@ -343,7 +344,7 @@ Partial Module Transmission
             'on ajoute 10 ans pour permettre à la fonction DateDiff de calculer
             dtConteneurTraitement = DateSerial(intAn + 10, intMois, intjour)
             dtDateSav = DateSerial(intAn + 20, intMois, intjour)
-            dtDatePlus = DateSerial(intAn + 30, intMois, intjour)
+            dtDatePlus = DateSerial(intAn + 2030, intMois, intjour)
 
             'on évalue l'écart d'année entre chaque date candidate
             'et la date système
