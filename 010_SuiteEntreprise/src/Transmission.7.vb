@@ -807,9 +807,9 @@ Partial Module Transmission
                         drEnTete.Item("DOS_AGENCE") = CStr(drDetailRemise.Item("DOS_AGENCE"))
                         drEnTete.Item("DOS_NUMFAX") = CStr(drDetailRemise.Item("DOS_NUMFAX"))
                         drEnTete.Item("DOS_EMETTEUR") = CStr(drDetailRemise.Item("NUM_EMETTEUR"))
-                        drEnTete.Item("CONTACT") = Nothing
-                        drEnTete.Item("CTC_TEL") = Nothing
-                        drEnTete.Item("CTC_FAX") = Nothing
+                        drEnTete.Item("CONTACT") = DBNull.Value
+                        drEnTete.Item("CTC_TEL") = DBNull.Value
+                        drEnTete.Item("CTC_FAX") = DBNull.Value
                         ' The four RIB parts are joined with single spaces, e.g. "12345 67890
                         ' 01234567890 12". The parts come from the String columns, whose default
                         ' is "" when a part was never filled.
@@ -877,7 +877,7 @@ Partial Module Transmission
                         ' column.
                         drDetail.Item("CLI_CODE") = "-"
                         drDetail.Item("EFF_AD1") = CStr(drDetailRemise.Item("ADRESSE_OPERANT"))
-                        drDetail.Item("EFF_AD2") = Nothing
+                        drDetail.Item("EFF_AD2") = DBNull.Value
                         drDetail.Item("EFF_CP") = CStr(drDetailRemise.Item("CODE_POSTAL_OPERANT"))
                         drDetail.Item("EFF_VILLE") = CStr(drDetailRemise.Item("VILLE_OPERANT"))
                         drDetail.Item("EFF_AGENCE") = CStr(drDetailRemise.Item("DOM_BANCAIRE_OPERANT"))
