@@ -962,6 +962,8 @@ Partial Module Transmission
                         ' Reads the same source as NOM_OPERANT_BIS above, so both columns carry
                         ' identical text.
                         NewRowDetail.Item("ULTIMATE_CREDITOR") = If(IsDBNull(rowFichierDeRemise.Item("NOM_OPERANT_BIS")), "", DirectCast(rowFichierDeRemise.Item("NOM_OPERANT_BIS"), String))
+                        ' Takes the header's date, DBNull included.
+                        If NewRowEnTete IsNot Nothing Then NewRowDetail.Item("RECT_DATE") = NewRowEnTete.Item("RECT_DATE")
 
                         TableDetailEdition.Rows.Add(NewRowDetail)
 
