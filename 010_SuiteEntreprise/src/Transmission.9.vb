@@ -436,8 +436,8 @@ Partial Module Transmission
                     ' example, rows of 100, 250.50 and 49.50 give 3 operations and 400. Select
                     ' must find a PII row here. A group without one yields an empty array,
                     ' indexing (0) throws, and the function returns Nothing.
-                    currentTableDetailTempDestinationDRow.Select("DATE_REMISE = '" & TurboDLL.General.TransformeCStr(currentDRowDateSpec1("DATE_REMISE"), False, True) & "' AND CODE_ENREGISTREMENT = 'PII'")(0)("NB_OPERATIONS") = nbTransaction
-                    currentTableDetailTempDestinationDRow.Select("DATE_REMISE = '" & TurboDLL.General.TransformeCStr(currentDRowDateSpec1("DATE_REMISE"), False, True) & "' AND CODE_ENREGISTREMENT = 'PII'")(0)("MONTANT_TOTAL_REMISE") = montantTotal
+                    currentTableDetailTempDestinationDRow.Select("DATE_REMISE = '" & TurboDLL.General.TransformeCStr(currentDRowDateSpec1("DATE_REMISE"), False, True) & "' AND DOS_INTITULE = '" & Replace(TurboDLL.General.TransformeCStr(currentDRowDateSpec1("DOS_INTITULE"), False, True), "'", "''") & "' AND CODE_ENREGISTREMENT = 'PII'")(0)("NB_OPERATIONS") = nbTransaction
+                    currentTableDetailTempDestinationDRow.Select("DATE_REMISE = '" & TurboDLL.General.TransformeCStr(currentDRowDateSpec1("DATE_REMISE"), False, True) & "' AND DOS_INTITULE = '" & Replace(TurboDLL.General.TransformeCStr(currentDRowDateSpec1("DOS_INTITULE"), False, True), "'", "''") & "' AND CODE_ENREGISTREMENT = 'PII'")(0)("MONTANT_TOTAL_REMISE") = montantTotal
 
                 End If
             Next
