@@ -132,7 +132,8 @@ Partial Module Transmission
                     corpsDeMailRTF = StripRTF(corpsDeMailRTF)
                     text = ""
                 Catch ex As Exception
-
+                    MsgBox("Le modèle de mail 'Mail_Signataires_Valideurs.rtf' n'a pas pu être lu : " & ex.Message, MsgBoxStyle.Exclamation)
+                    Exit Sub
                 End Try
                 Dim listChampColVues() As String = New String() {"SOCIETE", "BANQUE", "CHEMIN COMPLET FICHIER", "MONTANT TOTAL", "NOM FICHIER", "RIB/IBAN", "INTITULE DU COMPTE", "TYPE_OPERATION"}
                 Dim listChampColSeuls() As String = New String() {"SOCIETE", "BANQUE", "CHEMIN_COMPLET", "MONTANT_TOTAL", "NOM_FICHIER", "RIB", "LIBELLE", "TYPE_OPERATION"}
@@ -351,6 +352,8 @@ Partial Module Transmission
                                 ' listOfFileDone.
                                 Dim contenuFichier As New TurboDLL.CLSContenuFichier(item, False, False, False)
                                 listOfFileDone.Add(item)
+                            Catch fnfInner As System.IO.FileNotFoundException
+                                Throw
                             Catch ioe As System.IO.IOException
                                 If index <> listFile.Count - 1 AndAlso Not lstRecursiveLoop.Contains(item) Then
                                     listFile(index) = listFile(listFile.Count - 1)
