@@ -289,11 +289,11 @@ Partial Module Trésorerie
             If DataGrid1.gvFrame2TresorerieHistoriquePlacement.RowCount = 0 Then
                 DataGrid1.DataGridAfficherPanelAucunElements(True, Nothing, "Aucun élément sélectionné.", True)
                 StatusBar.StatusBarChangerTexte(TurboDLL.General.Traduire("Aucun placement d'excédent"), Nothing, Nothing, False, False)
-                DataGrid1.DataGridAfficherPanelAucunElements(True, DataGrid1.gcFrame2TresoreriePlacementExcedent, "Aucun élément sélectionné.", True)
+                DataGrid1.DataGridAfficherPanelAucunElements(True, DataGrid1.gcFrame2TresorerieHistoriquePlacement, "Aucun élément sélectionné.", True)
                 DataGrid1.DataGridGestionBoutonsToolbar()
             Else
                 StatusBar.StatusBarChangerTexte(CStr(DataGrid1.gvFrame2TresorerieHistoriquePlacement.RowCount) & " " & TurboDLL.General.Traduire("placement(s) d'excédent"), Nothing, Nothing, False, False)
-                DataGrid1.DataGridAfficherPanelAucunElements(False, Nothing, "Aucun élément sélectionné.", True)
+                DataGrid1.DataGridAfficherPanelAucunElements(False, DataGrid1.gcFrame2TresorerieHistoriquePlacement, "Aucun élément sélectionné.", True)
                 StatusBar.StatusBarChangerTexte(strToolTip, Nothing, Nothing, False, False)
             End If
         End If
