@@ -438,10 +438,13 @@ Partial Module Trésorerie
         Dim objSctV3 As New SCTv3.Document
         Dim srSCTv3 As New StreamReader(strFileName)
         Dim xs As New System.Xml.Serialization.XmlSerializer(objSctV3.GetType())
-        objSctV3 = xs.Deserialize(srSCTv3)
-        ' The reader is closed before any write, since the same path is rewritten or deleted at
-        ' the end.
-        srSCTv3.Close()
+        Try
+            objSctV3 = xs.Deserialize(srSCTv3)
+        Finally
+            ' The reader is closed before any write, since the same path is rewritten or deleted at
+            ' the end.
+            srSCTv3.Close()
+        End Try
 
         Dim ListPaiementToDelete As New List(Of SCTv3.PaymentInstructionInformation1)
 
@@ -579,8 +582,11 @@ Partial Module Trésorerie
         Dim objSctV4 As New SCTv4.Document
         Dim srSCTv4 As New StreamReader(strFileName)
         Dim xs As New System.Xml.Serialization.XmlSerializer(objSctV4.GetType())
-        objSctV4 = xs.Deserialize(srSCTv4)
-        srSCTv4.Close()
+        Try
+            objSctV4 = xs.Deserialize(srSCTv4)
+        Finally
+            srSCTv4.Close()
+        End Try
 
         Dim ListPaiementToDelete As New List(Of SCTv4.PaymentInstructionInformation3)
 
