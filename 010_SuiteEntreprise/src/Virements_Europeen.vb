@@ -263,7 +263,7 @@ Module Virements_Europeen
                     .DataSource = Nothing
                     .DisplayMember = "DEV_INTITULE_PAYS".ToUpper
                     .ValueMember = "DEV_ISO_PAYS".ToUpper
-                    .DataSource = objTableCodesPaysBDF
+                    .DataSource = objTableTemporaire
                 End With
             End If
         End If
