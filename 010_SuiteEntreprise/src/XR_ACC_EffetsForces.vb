@@ -23,6 +23,7 @@ Public Class XR_ACC_EffetsForces
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
+        intCompteurLigne = 0
         ' With no data source bound, the detail band prints once per table row, so this count
         ' drives Detail_BeforePrint.
         Detail.RepeatCountOnEmptyDataSource = dTable.Rows.Count
