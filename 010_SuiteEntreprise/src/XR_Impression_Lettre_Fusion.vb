@@ -106,7 +106,7 @@ Public Class XR_Impression_Lettre_Fusion
                 Dim drComptepacement As DataRow = RecupererDonneesDataRow("SELECT * FROM VIR_EQUI WHERE DOS_CODE = " & drGroupe("DOS_CPT_PLACEMENT").ToString, ListeModule.ModuleReleve.BDD)
                 ' This local drSociete hides the field of the same name, so the field is not read
                 ' in this branch.
-                Dim drSociete As DataRow = RecupererDonneesDataRow("SELECT * FROM SOCIETE WHERE SOC_CODE = (SELECT SOC_CODE FROM DOMICILIATION_SOCIETE WHERE DOS_CODE = " & drComptepacement("DOS_CODE").ToString & ")", ListeModule.ModuleSociete.BDD)
+                Dim drSociete As DataRow = If(drComptepacement Is Nothing, Nothing, RecupererDonneesDataRow("SELECT * FROM SOCIETE WHERE SOC_CODE = (SELECT SOC_CODE FROM DOMICILIATION_SOCIETE WHERE DOS_CODE = " & drComptepacement("DOS_CODE").ToString & ")", ListeModule.ModuleSociete.BDD))
                 For Each strColumn As String In listOfColumns
                     ' Hashtable.Add throws on a duplicate key, so this check keeps a repeated name
                     ' in the list from failing.
