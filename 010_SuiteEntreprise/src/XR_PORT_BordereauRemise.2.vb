@@ -62,8 +62,12 @@ Partial Public Class XR_PORT_BordereauRemise
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
         Me.lblDate.Text = Format(Now, "dd/MM/yyyy")
-        ' Counts each firing of the report's BeforePrint. The deed prints this value as the last
-        ' sheet number ("numbered 1 to N").
+        intIndiceEnteteEnTraitement = -1
+        intIndiceOperationEnTraitement = -1
+        blnFirst = True
+        intNombrePage = 0
+        ' Counts each firing of the report's BeforePrint in this run. The deed prints this value as
+        ' the last sheet number ("numbered 1 to N").
         intNombrePage = intNombrePage + 1
         ' DetailListe prints nothing until fillGroupHeader has selected the bills of the first
         ' remise.
@@ -209,9 +213,9 @@ Partial Public Class XR_PORT_BordereauRemise
                             ' bills into tabDetailsEnTraitement and resets the bill index to -1,
                             ' so the next DetailListe pass starts with that remise's first bill.
                             Me.fillGroupHeader()
-                            ' DOS_ACC is read from the row that fillGroupHeader has just made
-                            ' current.
-                            If dtEnTete.Rows(intIndiceEnteteEnTraitement).Item("DOS_ACC").ToString = "1" Then
+                            ' DOS_ACC is read from the remise just listed, the row before the
+                            ' one fillGroupHeader has just made current.
+                            If dtEnTete.Rows(intIndiceEnteteEnTraitement - 1).Item("DOS_ACC").ToString = "1" Then
                                 affichageTitle(False)
                                 affichageHeader(False)
                                 Me.DetailCreance.Visible = True
@@ -241,6 +245,9 @@ Partial Public Class XR_PORT_BordereauRemise
                         ' the title stays visible for every bill.
                         If intIndiceOperationEnTraitement = 0 Then
                             affichageHeader(True)
+                            If dtEnTete.Rows(intIndiceEnteteEnTraitement).Item("CONTACT").ToString = "" Then Me.GroupHeaderContact.Visible = False
+                            If dtEnTete.Rows(intIndiceEnteteEnTraitement).Item("CTC_TEL").ToString = "" Then Me.GroupHeaderTelContact.Visible = False
+                            If dtEnTete.Rows(intIndiceEnteteEnTraitement).Item("CTC_FAX").ToString = "" Then Me.GroupHeaderFax.Visible = False
                         Else
                             affichageHeader(False)
                         End If
