@@ -50,6 +50,7 @@ Public Class XR_PORT_ClientsDetail
         Dim blnFirst As Boolean = False
         Dim intPositionCompte As Integer = -1
 
+        intPositionComptePrecedent = -1
         Me.lblDate.Text = Format$(Now(), "dd/MM/yyyy HH:mm")
         Me.lblNomSociete.Text = Traduire("Société :") & " " & strNomSoc
 
