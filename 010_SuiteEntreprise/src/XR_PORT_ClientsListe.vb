@@ -94,14 +94,18 @@ Public Class XR_PORT_ClientsListe
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         lblNomSoc.Text = TurboDLL.General.Traduire("Société :") & " " & strNomSoc
 
+        intCompteurLigne = 0
+        intNBBenef = 0
+        strCLI_CODETraite = Nothing
+
         'Permet de forcer l'affichage même avec une source de données vide
-        Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
+        Detail.RepeatCountOnEmptyDataSource = viewDataView.Count
         Detail.PrintOnEmptyDataSource = True
 
     End Sub
 
     ''' <summary>
-    ''' The report has no bound data source. The zero-height Detail band is repeated once per table
+    ''' The report has no bound data source. The zero-height Detail band is repeated once per view
     ''' row, and each pass reads the view row at intCompteurLigne, so the row count set in
     ''' Me_BeforePrint decides how many rows print.
     ''' </summary>
@@ -134,8 +138,8 @@ Public Class XR_PORT_ClientsListe
         ' The label is rewritten on every row, so the report footer shows the value left after the
         ' last row.
         lblTotal.Text = TurboDLL.General.Traduire("Nombre de clients sélectionnés :") & " " & intNBBenef.ToString
-        ' This advances only after the row is read. This counter and strCLI_CODETraite are never
-        ' reset, so they carry across the whole print run.
+        ' This advances only after the row is read. This counter and strCLI_CODETraite are reset
+        ' in Me_BeforePrint, so they carry across one print run.
         intCompteurLigne += 1
 
     End Sub
