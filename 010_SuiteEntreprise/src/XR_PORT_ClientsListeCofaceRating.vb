@@ -707,9 +707,13 @@ Public Class XR_PORT_ClientsListeCofaceRating
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         lblNomSoc.Text = TurboDLL.General.Traduire("Société :") & " " & strNomSoc
 
+        intCompteurLigne = 0
+        intNBBenef = 0
+        strCLI_CODETraite = Nothing
+
         'on prévoit pour une liste vide au moins une ligne
 
-        Me.Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
+        Me.Detail.RepeatCountOnEmptyDataSource = viewDataView.Count
         Me.Detail.PrintOnEmptyDataSource = True
 
     End Sub
@@ -796,6 +800,7 @@ Public Class XR_PORT_ClientsListeCofaceRating
 
         ' Colour bands compare the whole rating exactly. NUM01–NUM03 are green, NUM04–NUM06 are
         ' brown and NUM07–NUM10 are red.
+        lblScore.ForeColor = Color.Black
         If TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne)("CLI_RATING"), False, True) = "NUM01" _
             OrElse TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne)("CLI_RATING"), False, True) = "NUM02" _
             OrElse TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne)("CLI_RATING"), False, True) = "NUM03" Then
@@ -845,13 +850,13 @@ Public Class XR_PORT_ClientsListeCofaceRating
     ''' </summary>
     Private Sub lblSelCodeClient_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles lblSelCodeClient.BeforePrint
         If strSelectionCodeClient1 = "" And strSelectionCodeClient2 = "" Then
-            lblSelCodeClient.Text = "Tous"
+            lblSelCodeClient.Text = TurboDLL.General.Traduire("Tous")
         ElseIf strSelectionCodeClient1 = "" And strSelectionCodeClient2 <> "" Then
-            lblSelCodeClient.Text = "jusqu'à " & strSelectionCodeClient2
+            lblSelCodeClient.Text = TurboDLL.General.Traduire("jusqu'à") & " " & strSelectionCodeClient2
         ElseIf strSelectionCodeClient1 <> "" And strSelectionCodeClient2 = "" Then
-            lblSelCodeClient.Text = "à partir de " & strSelectionCodeClient1
+            lblSelCodeClient.Text = TurboDLL.General.Traduire("à partir de") & " " & strSelectionCodeClient1
         ElseIf strSelectionCodeClient1 <> "" And strSelectionCodeClient2 <> "" Then
-            lblSelCodeClient.Text = "de " & strSelectionCodeClient1 & " à " & strSelectionCodeClient2
+            lblSelCodeClient.Text = TurboDLL.General.Traduire("de") & " " & strSelectionCodeClient1 & " " & TurboDLL.General.Traduire("à") & " " & strSelectionCodeClient2
         End If
     End Sub
 
