@@ -56,7 +56,15 @@ Public Class XR_PORT_EffetsAEcheance
 
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
 
-        lblSocNom.Text = Traduire("Société :") & " " & TransformeCStr(viewDataView.Item(0).Item("SOC_NOM"), False, True)
+        If viewDataView.Count > 0 Then lblSocNom.Text = Traduire("Société :") & " " & TransformeCStr(viewDataView.Item(0).Item("SOC_NOM"), False, True)
+
+        intCompteurSOC_CODE = 0
+        intCompteurCompteurSOC_CODE = 0
+        intCompteurLigne = 0
+        intSOC_CODEPrecedent = -1
+        intPositionOperationTraitee = -1
+        intTotalNbVir = 0
+        dblTotalMontant = 0#
 
 
         '============= Gestion du nombre de sous-totaux SOC_CODE dans la vue ===============
