@@ -138,6 +138,13 @@ Public Class XR_PORT_EffetsStockListe
             Me.GroupHeader_2.Visible = False
         End If
 
+        intCompteurCT_NUM = 0
+        intCompteurCompteurCT_NUM = 0
+        intCompteurLigne = 0
+        intPositionOperationTraitee = -1
+        strDD_NUMPrecedent = "-1"
+        dblTotalMontant = 0
+
         Dim strMemo As String = "-1"
 
         Dim rowView As DataRowView
@@ -168,7 +175,7 @@ Public Class XR_PORT_EffetsStockListe
         intCompteurCompteurCT_NUM = intCompteurCompteurCT_NUM + 1
 
         Dim intCompteur As Integer = 0
-        For intCompteur = 0 To viewDataView.Count
+        For intCompteur = 0 To viewDataView.Count - 1
 
 
             If TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteur).Item(strTri)) <> strDD_NUMPrecedent OrElse strDD_NUMPrecedent = "-1" Then
@@ -199,7 +206,13 @@ Public Class XR_PORT_EffetsStockListe
 
                     Else
 
-                        tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " = " & "'" & strDD_NUMPrecedent.Replace("'", "''") & "'")
+                        ' An empty key string also stands for a null value, which an equality
+                        ' filter cannot match, so IS NULL is added.
+                        If strDD_NUMPrecedent = "" Then
+                            tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " is NULL OR Convert(" & strTri & ", 'System.String') = ''")
+                        Else
+                            tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " = " & "'" & strDD_NUMPrecedent.Replace("'", "''") & "'")
+                        End If
 
                     End If
 
@@ -315,8 +328,8 @@ Public Class XR_PORT_EffetsStockListe
 
     ''' <summary>
     ''' One handler serves both line bands and fills both label sets. intCompteurLigne walks the
-    ''' view rows in order across all groups and is never reset, so printing order must match group
-    ''' order.
+    ''' view rows in order across all groups and is reset only in Me_BeforePrint, so printing order
+    ''' must match group order.
     ''' </summary>
     Private Sub Detail1_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail_1.BeforePrint, Detail_2.BeforePrint
 
