@@ -46,6 +46,7 @@ Public Class XR_PORT_EnCoursCBListe
         ' and each row is filled by hand in Detail_BeforePrint.
         Me.Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
         Me.Detail.PrintOnEmptyDataSource = True
+        intCompteurLigne = 0
     End Sub
 
     Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
