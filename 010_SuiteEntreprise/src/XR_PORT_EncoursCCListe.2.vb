@@ -128,6 +128,8 @@ Partial Public Class XR_PORT_EncoursCCListe
 
         'Pour faire une sous-requete sur une requete obligé d'appliquer une methode Select
         'Intégre dans la méthode select les champs du tri pour qu'elle soit triée
+        lstAffichageAEffectuer.Clear()
+        intEnTetePrecedent = -1
         drNonRemis = viewDataView.Table.Select("NUM_REMISE = 0", strFunctionOrdre(strTabTri, strTabOrdreTri))
         intNbDetailsEnAttente = drNonRemis.Length()
 
