@@ -148,6 +148,8 @@ Partial Public Class XR_PORT_Historique
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
         '==== Mise en forme de l'en-tête.
         lblDate.Text = Format(Now, "dd/MM/yyyy")
+        intCompteurLigne = 0
+        intNombrePage = 0
 
         ' Only "1" selects the teletransmitted title; every other value, including "", gives the
         ' magnetic title.
@@ -285,7 +287,7 @@ Partial Public Class XR_PORT_Historique
         lblEFF_REFTIREUR.Text = TurboDLL.General.Traduire("Ref Tireur :") & " " & TurboDLL.General.TransformeCStr(Me.viewDataView.Item(intCompteurLigne).Item("EFF_REFTIREUR"), False, True)
 
         ' This must stay the last step so each repetition reads the next view row. The counter
-        ' starts at 0 and is never reset in this class.
+        ' is reset to 0 at the start of each print run.
         intCompteurLigne = intCompteurLigne + 1 'incrémentation du n° de ligne
 
     End Sub
