@@ -41,6 +41,7 @@ Public Class XR_PORT_HistoriqueClient
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
+        intCompteurLigne = 0
 
         ' Without portfolio, the due column holds DATE_EXECUTION and the status column is hidden.
         If blnIsPortefeuille = False Then
