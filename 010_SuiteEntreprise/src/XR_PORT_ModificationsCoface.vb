@@ -41,6 +41,7 @@ Public Class XR_PORT_ModificationsCoface
   Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
 
     lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
+    intCompteurLigne = 0
     ' Rows are read by index through intCompteurLigne, so the detail band is repeated once per
     ' table row and also prints when no data source is bound.
     Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
