@@ -99,6 +99,7 @@ Public Class XR_PORT_RisqueClient
         ' With no data source, the Detail band repeats once per row of the sorted view, and
         ' Detail_BeforePrint reads those rows by position.
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Count
+        intIndexLigneEnCours = -1
 
     End Sub
     Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
@@ -140,6 +141,8 @@ Public Class XR_PORT_RisqueClient
             picBoxTendance.Image = My.Resources.nav_right_blue
         ElseIf viewDataView.Item(intIndexLigneEnCours).Item("CLI_TENDANCE").ToString = "-" Then
             picBoxTendance.Image = My.Resources.nav_down_right_red
+        Else
+            picBoxTendance.Image = Nothing
         End If
 
     End Sub
