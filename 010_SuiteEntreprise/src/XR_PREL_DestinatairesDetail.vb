@@ -106,6 +106,7 @@ Public Class XR_PREL_DestinatairesDetail
             If intPositionComptePrecedent = -1 OrElse (i > intPositionComptePrecedent AndAlso DirectCast(DataTableDestinataire.Rows(i)("DOD_CODE"), Integer) <> DirectCast(DataTableDestinataire.Rows(intPositionComptePrecedent)("DOD_CODE"), Integer)) Then
 
                 intPositionComptePrecedent = i
+                intPositionGroupePrecedent = -1
 
                 lblLibelle.Text = TransformeCStr(DataTableDestinataire.Rows(i)("DOD_AGENCE"), False, True)
                 lblRIB.Text = TransformeCStr(DataTableDestinataire.Rows(i)("DOD_RIB"), False, True)
