@@ -87,6 +87,7 @@ Public Class XR_PREL_DestinatairesListe
         ' Stamped when printing starts, not when the data was loaded.
         lblDate.Text = Format(Now(), "dd/MM/yyyy HH:mm")
         lblSoc.Text = Traduire("Société :") & " " & strNomSoc
+        intCompteurLigne = 0
 
         ' The Detail band is 0 high and repeats once per table row. Detail_BeforePrint reads one
         ' view row per repetition, so this count must match the number of rows in the view.
@@ -225,11 +226,11 @@ Public Class XR_PREL_DestinatairesListe
 
 
             ' Without a fixed count, the total is derived from the end date. For example, January
-            ' to December with periodicity 3: 11 / 3 + 1 = 4.67. Unlike the Fix above, assigning
-            ' this to Integer rounds it, giving 5.
+            ' to December with periodicity 3: 11 / 3 = 3.67. As with the Fix above, this is
+            ' truncated to 3, plus 1 = 4.
             If intNbTotal = 0 Then
                 ''calcule le nombre de prelevement jusqu'à la date de FIN (si il n'y en a pas de données )
-                intNbTotal = DateDiff("m", viewDataView(intCompteurLigne)("DEST_PREMIER_AVP"), viewDataView(intCompteurLigne)("DEST_FIN_AVP")) / intPeriodicite + 1
+                intNbTotal = Fix(DateDiff("m", viewDataView(intCompteurLigne)("DEST_PREMIER_AVP"), viewDataView(intCompteurLigne)("DEST_FIN_AVP")) / intPeriodicite) + 1
             End If
 
             ' Remaining = total minus already made. A top date past the end gives a negative
