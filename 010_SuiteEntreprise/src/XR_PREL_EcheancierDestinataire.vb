@@ -31,6 +31,7 @@ Public Class XR_PREL_EcheancierDestinataire
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
+        intCompteurLigne = 0
         ' Header values all come from the first row.
         lblDestinataire.Text = "DESTINATAIRE : " & TransformeCStr(viewDataView.Item(0).Item("DEST_RS"), False, True)
         ' This placeholder text means no account was chosen. A message is shown instead, and the
