@@ -162,6 +162,11 @@ Partial Public Class XR_PREL_EnCours
     ' Queries the underlying table, so the view's Sort does not apply to these rows. NUM_REMISE 0
     ' means not yet remitted. The categories are added in this order, which sets the order of the
     ' header repeats.
+    lstAffichageAEffectuer.Clear()
+    intEnTetePrecedent = -1
+    intDetailPrecedent = -1
+    intCompteurDateExec = 0
+    blnEnTeteGroupHeaderAffiche = False
     drNonRemis = viewDataView.Table.Select("NUM_REMISE = 0")
     intCompteurEnAttente = drNonRemis.Length
     If intCompteurEnAttente > 0 Then
