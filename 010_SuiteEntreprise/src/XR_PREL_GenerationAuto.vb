@@ -92,6 +92,8 @@ Public Class XR_PREL_GenerationAuto
         ' Detail_BeforePrint fetches each row itself through intCompteurLigne.
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Count
         Detail.PrintOnEmptyDataSource = True
+        intCompteurLigne = 0
+        dblNbTotalPrel = 0
 
     End Sub
 
