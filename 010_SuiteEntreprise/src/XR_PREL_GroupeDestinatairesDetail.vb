@@ -98,7 +98,7 @@ Public Class XR_PREL_GroupeDestinatairesDetail
         'Initialiser nombre de prélèvement restant à effectuer
         iTemp = 0 : iNbPeriode = 0 : i_Periodicite = TurboDLL.General.TransformeCInt(viewDataView.Item(0).Item("DEST_PERIODICITE"), 0D) : iNbAvp = TurboDLL.General.TransformeCInt(viewDataView.Item(0).Item("DEST_NB_AVP"), 0D) : sAvp = "-"
         ' traiter si on a pas de prélèvement déjà effectué
-        If iNbAvp = 0 And TurboDLL.General.TransformeCStr(viewDataView.Item(0).Item("DEST_FIN_AVP"), False, True) = "" Then
+        If (iNbAvp = 0 And TurboDLL.General.TransformeCStr(viewDataView.Item(0).Item("DEST_FIN_AVP"), False, True) = "") Or i_Periodicite = 0 Then
             ' ne pas afficher pour les prélèvements permanats
         Else
             ' calculer le nombre de prélèvement déjà effectués
@@ -111,10 +111,9 @@ Public Class XR_PREL_GroupeDestinatairesDetail
             End If
             ' calculer le nombre de prélèvement restant à faire
             If iNbAvp = 0 Then
-                ' With no fixed count, the total comes from the end date. Here the quotient is not
-                ' truncated: assigning the Double to an Integer rounds half to even, so 11 / 2 + 1
-                ' = 6.5 becomes 6.
-                iNbAvp = DateDiff("m", TurboDLL.General.TransformeCStr(viewDataView.Item(0).Item("DEST_PREMIER_AVP"), False, True), TurboDLL.General.TransformeCStr(viewDataView.Item(0).Item("DEST_FIN_AVP"), False, True)) / i_Periodicite + 1
+                ' With no fixed count, the total comes from the end date. The quotient is
+                ' truncated as above, so 11 / 2 + 1 gives 5 + 1 = 6.
+                iNbAvp = Fix(DateDiff("m", TurboDLL.General.TransformeCStr(viewDataView.Item(0).Item("DEST_PREMIER_AVP"), False, True), TurboDLL.General.TransformeCStr(viewDataView.Item(0).Item("DEST_FIN_AVP"), False, True)) / i_Periodicite) + 1
             End If
             iNbPeriode = iNbAvp - iTemp
             ' When more debits were made than planned, the label shows 0 rather than a negative
