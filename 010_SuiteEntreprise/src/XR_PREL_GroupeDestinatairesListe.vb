@@ -258,7 +258,8 @@ Public Class XR_PREL_GroupeDestinatairesListe
         strNbPrelAEffectuer = Traduire("Nb de prél. à effectuer : -")
 
         ' With neither a count nor an end date the debit is permanent, so the "-" text is kept.
-        If intNbPrlevTotal = 0 And TransformeCStr(viewDataView(intCompteurLigne - 1)("DEST_FIN_AVP"), False, True) = "" Then
+        ' A periodicity of 0 gives no schedule either, so the "-" text is kept as well.
+        If (intNbPrlevTotal = 0 And TransformeCStr(viewDataView(intCompteurLigne - 1)("DEST_FIN_AVP"), False, True) = "") Or intPeriodicite = 0 Then
         Else
             If TransformeCStr(viewDataView(intCompteurLigne - 1)("DEST_TOP_DATE"), False, True) <> "" Then
                 ' DateDiff "m" counts month boundaries and ignores the day. For example, a first
@@ -268,9 +269,9 @@ Public Class XR_PREL_GroupeDestinatairesListe
             End If
 
             ' Without a fixed count, the total is derived from the end date. The Double result is
-            ' rounded into an Integer rather than truncated: a 10-month span at periodicity 3
-            ' gives 10/3+1 = 4.33, stored as 4.
-            If intNbPrlevTotal = 0 Then intNbPrlevTotal = CDbl(DateDiff("m", viewDataView(intCompteurLigne - 1)("DEST_PREMIER_AVP"), viewDataView(intCompteurLigne - 1)("DEST_FIN_AVP")) / intPeriodicite) + 1
+            ' truncated into an Integer: an 11-month span at periodicity 3
+            ' gives Fix(11/3)+1 = 4.
+            If intNbPrlevTotal = 0 Then intNbPrlevTotal = Fix(CDbl(DateDiff("m", viewDataView(intCompteurLigne - 1)("DEST_PREMIER_AVP"), viewDataView(intCompteurLigne - 1)("DEST_FIN_AVP"))) / intPeriodicite) + 1
 
             intNBPrelRestant = intNbPrlevTotal - intNbPrelEffectues
 
