@@ -131,15 +131,14 @@ Public Class XR_PREL_Historique
             If (Not dtEnTete Is Nothing) Then
                 For Each dr As DataRow In dtEnTete.Rows
                     ' Quotes are doubled so the company name stays inside the SQL string literal.
-                    ' The first header row whose company has a contact sets the contact for the
-                    ' first slip.
+                    ' Only the first header row's company sets the contact for the first slip.
                     Dim drInfos As DataRow = TurboDLL.BaseDeDonnees.RecupererDonneesDataRow("SELECT CONTACT.CTC_NOM, CONTACT.CTC_PRENOM, CONTACT.CTC_TEL, CONTACT.CTC_FAX, CONTACT.CTC_EMAIL FROM CONTACT, SOCIETE WHERE SOCIETE.SOC_NOM = '" & Replace(TurboDLL.General.TransformeCStr(dr("SOC_NOM"), False, True), "'", "''") & "' AND CONTACT.ID_CONTACT = SOCIETE.ID_CONTACT", TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD, Nothing, True, -1, Nothing, Nothing)
                     If Not drInfos Is Nothing Then
                         strContact = TurboDLL.General.TransformeCStr(drInfos("CTC_NOM"), False, True) & " " & TurboDLL.General.TransformeCStr(drInfos("CTC_PRENOM"), False, True)
                         strTelContact = TurboDLL.General.TransformeCStr(drInfos("CTC_TEL"), False, True)
                         strFaxContact = TurboDLL.General.TransformeCStr(drInfos("CTC_FAX"), False, True)
-                        Exit For
                     End If
+                    Exit For
                 Next
             End If
 
@@ -148,6 +147,7 @@ Public Class XR_PREL_Historique
             ' into the Select filter, so an empty value is a filter syntax error, which is
             ' rethrown below.
             drCurrentRows = dtDetail.Select("ID_REMISE = " & dtEnTete.Rows(intNumeroLigneEntete).Item("ID_REMISE").ToString)
+            Me.Detail1.Visible = (drCurrentRows.Length > 0)
             ' Every handler branches on this flag: True reads drCurrentRows, False reads
             ' viewDataView.
             blnSourceBoiteEnvoi = True
@@ -229,8 +229,12 @@ Public Class XR_PREL_Historique
 
         If blnSourceBoiteEnvoi = True Then
             ' In inbox mode this counts the detail rows of every remittance together. A remittance
-            ' with no rows adds one more pass later, when its slip starts.
+            ' with no rows adds one more pass: here for the first one, later for the others when
+            ' their slip starts.
             Me.Detail.RepeatCountOnEmptyDataSource = dtDetail.Rows.Count
+            If drCurrentRows.Length = 0 Then
+                Me.Detail.RepeatCountOnEmptyDataSource += 1
+            End If
         Else
             Me.Detail.RepeatCountOnEmptyDataSource = viewDataView.Count
         End If
