@@ -58,8 +58,8 @@ Public Class XR_PREL_PrelAutoAEcheance
         lblDATE_DERNIER_PREL.Text = Format(viewDataView.Item(intCompteurLigne - 1)("DATE_DERNIER_PREL"), "dd/MM/yyyy")
 
         If TransformeCInt(viewDataView.Item(intCompteurLigne - 1)("NB_JOURS_AVANT_ECHEANCE"), 0) < 0 Then
-            ' The stored sign is kept: -3 prints "Terminé depuis -3 jours".
-            lblNB_JOURS_AVANT_ECHEANCE.Text = Traduire("Terminé depuis") & " " & TransformeCInt(viewDataView.Item(intCompteurLigne - 1)("NB_JOURS_AVANT_ECHEANCE"), 0) & " " & Traduire("jours")
+            ' The absolute value is shown: -3 prints "Terminé depuis 3 jours".
+            lblNB_JOURS_AVANT_ECHEANCE.Text = Traduire("Terminé depuis") & " " & CStr(Math.Abs(TransformeCInt(viewDataView.Item(intCompteurLigne - 1)("NB_JOURS_AVANT_ECHEANCE"), 0))) & " " & Traduire("jours")
         Else
             lblNB_JOURS_AVANT_ECHEANCE.Text = CStr(TransformeCInt(viewDataView.Item(intCompteurLigne - 1)("NB_JOURS_AVANT_ECHEANCE"), 0)) & " " & Traduire("jours")
         End If
