@@ -60,6 +60,9 @@ Public Class XR_PREL_PrelevementsAExecution
         Me.lblTitre.Text = Traduire("Liste des prélèvements dont la date d'exécution est prévue") & " " & vbCrLf _
         & Traduire("dans moins de") & " " & strNbJours & " " & Traduire("jours")
 
+        intCompteurLigne = 0
+        dblTotalMontant = 0
+
         Dim lsocCodeEncours As Integer = 0
 
         Dim nbMaxLigne As Integer = 0
