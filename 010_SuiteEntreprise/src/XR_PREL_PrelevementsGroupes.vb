@@ -57,6 +57,9 @@ Public Class XR_PREL_PrelevementsGroupes
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
 
+        intCompteurLigne = 0
+        dblTotalMontant = 0
+
         lblDate.Text = Format(Now(), "dd/MM/yyyy HH:mm")
         lblSocNom.Text = Traduire("Société :") & " " & strSocNom
         lblGroup.Text = Traduire("Groupe :") & " " & strGroupe
