@@ -53,7 +53,7 @@ Public Class XR_PREL_PrelevementsStockListe
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         lblSoc.Text = Traduire("Société :") & " " & strSocNom
         'recherche
-        If strRecherche = "True" Then
+        If Not strRecherche = "" Then
             GroupHeaderRecherche.Visible = True
         Else
             GroupHeaderRecherche.Visible = False
