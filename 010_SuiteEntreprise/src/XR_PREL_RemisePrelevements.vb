@@ -182,22 +182,13 @@ Public Class XR_PREL_RemisePrelevements
         Me.Detail.RepeatCountOnEmptyDataSource = intNombreTotal
         Me.Detail.PrintOnEmptyDataSource = True
         ' Tag holds how many remittances are still to finish. It is decremented after each
-        ' remittance's last operation, and the page break shows only while it is above zero, so no
+        ' remittance, and the page break shows only while it is above zero, so no
         ' break follows the last remittance.
         Me.Detail.Tag = intNombreTotal
 
     End Sub
 
     Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
-
-        ' A simplified slip prints only the remittance headers. HideAllDetails turns on the page
-        ' break band for every remittance.
-        If strBordereauSimplifie = "True" Then
-            'Ne pas afficher les données de l'opération
-            HideAllDetails()
-            Me.DetailOperation_1.Visible = False
-            Exit Sub
-        End If
 
         Dim i1 As Integer
 
@@ -223,6 +214,20 @@ Public Class XR_PREL_RemisePrelevements
             End If
         Next
 
+        ' A simplified slip prints only the remittance headers. HideAllDetails turns on the page
+        ' break band, which is hidden again after the last remittance.
+        If strBordereauSimplifie = "True" Then
+            'Ne pas afficher les données de l'opération
+            HideAllDetails()
+            Me.DetailOperation_1.Visible = False
+            If IsNumeric(Me.Detail.Tag) Then
+                Me.Detail.Tag = CInt(Me.Detail.Tag) - 1
+                Me.DetailSautDePage.Visible = CInt(Me.Detail.Tag) > 0
+            End If
+            blnSautDePageAffiche = Me.DetailSautDePage.Visible
+            Exit Sub
+        End If
+
     End Sub
 
     Private Sub DetailOperation_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles DetailOperation_1.BeforePrint
@@ -234,9 +239,9 @@ Public Class XR_PREL_RemisePrelevements
                 intOperationTraiteePrecedement = i1
 
                 Me.lblPRE_RS.Text = TransformeCStr(tabDataRowEnTraitement(i1)("PRE_RS"), False, True)
-                ' DirectCast keeps a string code as is. The column must hold a String, and a null
-                ' or other type makes the cast throw.
-                Me.lblDEST_CODE.Text = DirectCast(tabDataRowEnTraitement(i1)("DEST_CODE"), String) 'Possibilité que le DEST_CODE commence par des '0'
+                ' Convert.ToString keeps a string code as is. A null gives an empty text and another
+                ' type gives its text form.
+                Me.lblDEST_CODE.Text = Convert.ToString(tabDataRowEnTraitement(i1)("DEST_CODE")) 'Possibilité que le DEST_CODE commence par des '0'
                 Me.lblPRE_AGENCE.Text = TransformeCStr(tabDataRowEnTraitement(i1)("PRE_AGENCE"), False, True)
                 Me.lblPRE_CB_PRE_CG_PRE_COMPTE_PRE_CLERIB.Text = TransformeCStr(tabDataRowEnTraitement(i1)("PRE_CB"), False, True) & " " & TransformeCStr(tabDataRowEnTraitement(i1)("PRE_CG"), False, True) & " " & TransformeCStr(tabDataRowEnTraitement(i1)("PRE_COMPTE"), False, True) & " " & TransformeCStr(tabDataRowEnTraitement(i1)("PRE_CLERIB"), False, True)
                 ' Separators follow the current culture. Under en-US, 1234.5 prints as "1,234.50
