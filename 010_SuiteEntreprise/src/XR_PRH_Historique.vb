@@ -34,6 +34,7 @@ Public Class XR_PRH_Historique
 
     Private Sub XR_PRH_Historique_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
 
+        intIndexLigne = -1
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         ' Repeats the empty Detail band once per row in the view.
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Count
