@@ -83,6 +83,7 @@ Partial Public Class XR_REL_EvolutionSoldes
 
     Private Sub Detail2_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail2.BeforePrint
         Dim i As Integer = -1
+        Dim dateAffichee As Date = dateFin.AddDays(-intNbDatesTraitees)
         ' Detail2 requires drFiltre to be set, even if empty, before its first print.
         If drFiltre.Length > 0 Then
             If blnAfficherUniquementSoldesConnus Then
@@ -93,6 +94,7 @@ Partial Public Class XR_REL_EvolutionSoldes
                 If dateDebut <> Nothing AndAlso drFiltre.Length > 0 AndAlso DateDiff(DateInterval.Day, CDate(drFiltre(intCompteurLigneDatesSoldes).Item("DATE_COMPTABLE")), dateDebut) <= 0 AndAlso dateFin <> Nothing AndAlso DateDiff(DateInterval.Day, CDate(drFiltre(intCompteurLigneDatesSoldes).Item("DATE_COMPTABLE")), dateFin) >= 0 Then
                     '' On affiche la date et le solde correspondant à cette date
                     i = intCompteurLigneDatesSoldes
+                    dateAffichee = CDate(drFiltre(i).Item("DATE_COMPTABLE"))
                     intCompteurLigneDatesSoldes = intCompteurLigneDatesSoldes + 1
                 Else
                     ' A skipped row still advances intCompteurLigneDatesSoldes, but Exit Sub also
@@ -124,16 +126,16 @@ Partial Public Class XR_REL_EvolutionSoldes
                 End If
             End If
 
-            ' The date shown comes from dateFin minus the number of rows handled so far, not from
-            ' the row's DATE_COMPTABLE. For example, with dateFin on 31/03, the third row
+            ' Outside known-balances mode, the date shown comes from dateFin minus the number of
+            ' rows handled so far, not from the row's DATE_COMPTABLE. For example, with dateFin on 31/03, the third row
             ' (intNbDatesTraitees = 2) shows 29/03. The label matches the row only when drFiltre
             ' holds one row per day, newest first, starting at dateFin.
-            Me.lblDATE_COMPTABLE_1.Text = CStr(dateFin.AddDays(-intNbDatesTraitees).ToShortDateString)
-            Me.lblDATE_COMPTABLE_2.Text = CStr(dateFin.AddDays(-intNbDatesTraitees).ToShortDateString)
-            Me.lblDATE_COMPTABLE_3.Text = CStr(dateFin.AddDays(-intNbDatesTraitees).ToShortDateString)
-            Me.lblDATE_COMPTABLE_4.Text = CStr(dateFin.AddDays(-intNbDatesTraitees).ToShortDateString)
-            Me.lblDATE_COMPTABLE_5.Text = CStr(dateFin.AddDays(-intNbDatesTraitees).ToShortDateString)
-            Me.lblDATE_COMPTABLE_6.Text = CStr(dateFin.AddDays(-intNbDatesTraitees).ToShortDateString)
+            Me.lblDATE_COMPTABLE_1.Text = CStr(dateAffichee.ToShortDateString)
+            Me.lblDATE_COMPTABLE_2.Text = CStr(dateAffichee.ToShortDateString)
+            Me.lblDATE_COMPTABLE_3.Text = CStr(dateAffichee.ToShortDateString)
+            Me.lblDATE_COMPTABLE_4.Text = CStr(dateAffichee.ToShortDateString)
+            Me.lblDATE_COMPTABLE_5.Text = CStr(dateAffichee.ToShortDateString)
+            Me.lblDATE_COMPTABLE_6.Text = CStr(dateAffichee.ToShortDateString)
             '---------------------------------------------------------
 
             ' SOLDE COMPTABLE
