@@ -243,6 +243,10 @@ Partial Public Class XR_REL_EvolutionSoldes
                 dtSoldesTmp = Nothing
                 dtSoldesTmp = BaseDeDonnees.RecupererDonneesBase(strSelect, AccesModules.ListeModule.ModuleReleve.BDD)
 
+                If dtSoldesTmp.Rows.Count = 0 Then
+                    Continue For
+                End If
+
                 intNombreLigneExec = 0
 
                 d = 0
@@ -269,11 +273,11 @@ Partial Public Class XR_REL_EvolutionSoldes
                     If drNewRow("DATE_COMPTABLE") Is DBNull.Value Then
 
                     Else
-                        ' Once this account's index reaches its last stored row, that row's
-                        ' balances are added to every remaining date, carrying the last known
+                        ' Once this account's index reaches its last stored row and the dates reach
+                        ' that row's date, its balances are added to every remaining date, carrying the last known
                         ' balance forward instead of leaving zeros. Example: stored 10/01 = 1000
                         ' and 11/01 = 1200 give rows 09/01 = 1000, 10/01 = 1200 and 11/01 = 1200.
-                        If intNombreLigneExec >= dtSoldesTmp.Rows.Count - 1 Then
+                        If intNombreLigneExec > dtSoldesTmp.Rows.Count - 1 OrElse (intNombreLigneExec = dtSoldesTmp.Rows.Count - 1 AndAlso DateDiff(DateInterval.Day, CDate(dtSoldesTmp.Rows(intNombreLigneExec)("DATE_COMPTABLE1")), CDate(drNewRow("DATE_COMPTABLE"))) >= 0) Then
                             drNewRow("SOLDE_COMPTABLE") = DirectCast(drNewRow("SOLDE_COMPTABLE"), Double) + (CDbl(dtSoldesTmp.Rows(dtSoldesTmp.Rows.Count - 1)("SOLDE_COMPTABLE")) * d)
                             drNewRow("SOLDE_VALEUR") = DirectCast(drNewRow("SOLDE_VALEUR"), Double) + (CDbl(dtSoldesTmp.Rows(dtSoldesTmp.Rows.Count - 1)("SOLDE_VALEUR")) * d)
                             drNewRow("SOLDE_COMPTABLE_PREV") = DirectCast(drNewRow("SOLDE_COMPTABLE_PREV"), Double) + (CDbl(dtSoldesTmp.Rows(dtSoldesTmp.Rows.Count - 1)("SOLDE_COMPTABLE_PREV")) * d)
@@ -292,7 +296,7 @@ Partial Public Class XR_REL_EvolutionSoldes
                             intNombreLigneExec = intNombreLigneExec + 1
                         Else
                             'Si nous sommes dans la même date ou que nous avons affaire à un groupe de compte
-                            If (DateDiff(DateInterval.Day, CDate(dtSoldesTmp.Rows(intNombreLigneExec)("DATE_COMPTABLE1")), CDate(drNewRow("DATE_COMPTABLE"))) = 0) OrElse (Array.FindIndex(arrDosCode, AddressOf Releves.FindComptePlacement) >= 0) Then
+                            If (DateDiff(DateInterval.Day, CDate(dtSoldesTmp.Rows(intNombreLigneExec)("DATE_COMPTABLE1")), CDate(drNewRow("DATE_COMPTABLE"))) = 0) OrElse Releves.FindComptePlacement(arrDosCode(i)) Then
                                 drNewRow("SOLDE_COMPTABLE") = CDbl(drNewRow("SOLDE_COMPTABLE")) + (CDbl(dtSoldesTmp.Rows(intNombreLigneExec)("SOLDE_COMPTABLE")) * d)
                                 drNewRow("SOLDE_VALEUR") = CDbl(drNewRow("SOLDE_VALEUR")) + (CDbl(dtSoldesTmp.Rows(intNombreLigneExec)("SOLDE_VALEUR")) * d)
                                 drNewRow("SOLDE_COMPTABLE_PREV") = CDbl(drNewRow("SOLDE_COMPTABLE_PREV")) + (CDbl(dtSoldesTmp.Rows(intNombreLigneExec)("SOLDE_COMPTABLE_PREV")) * d)
