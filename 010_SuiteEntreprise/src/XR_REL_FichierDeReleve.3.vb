@@ -53,7 +53,7 @@ Partial Public Class XR_REL_FichierDeReleve
                     strLibelleTitre = strLibelleTitre & Format(dRowsFichierDeReleve(intCompteurLigne)("REL_DATE_DEBUT"), "dd/MM/yyyy") & " " & Traduire("en") & " " & TransformeCStr(dRowsFichierDeReleve(intCompteurLigne)("REL_DEVISE"), False, True)
                 End If
             Else
-                strLibelleTitre = strLibelleTitre & Format(dRowsFichierDeReleve(intCompteurLigne)("REL_DATE_DEBUT"), "dd/MM/yyyy") & " " & Traduire("au") & " " & Format(dRowsFichierDeReleve(intCompteurLigne)("REL_DATE_FIN"), "dd/MM/yyyy") & " en " & TransformeCStr(dRowsFichierDeReleve(intCompteurLigne)("REL_DEVISE"), False, True)
+                strLibelleTitre = strLibelleTitre & Format(dRowsFichierDeReleve(intCompteurLigne)("REL_DATE_DEBUT"), "dd/MM/yyyy") & " " & Traduire("au") & " " & Format(dRowsFichierDeReleve(intCompteurLigne)("REL_DATE_FIN"), "dd/MM/yyyy") & " " & Traduire("en") & " " & TransformeCStr(dRowsFichierDeReleve(intCompteurLigne)("REL_DEVISE"), False, True)
             End If
             Me.lblTitre.Text = strLibelleTitre
 
