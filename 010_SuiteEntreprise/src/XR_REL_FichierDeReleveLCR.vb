@@ -48,7 +48,7 @@ Public Class XR_REL_FichierDeReleveLCR
 
         intCompteurLigne = 0
         ' Row 0 is read as the first statement's header.
-        fillHeader()
+        If dataView.Count > 0 Then fillHeader()
         intCompteurLigne = intCompteurLigne + 1
 
     End Sub
@@ -112,9 +112,6 @@ Public Class XR_REL_FichierDeReleveLCR
                         fillHeader()
                         intCompteurLigne = intCompteurLigne + 1
                         DetailSautDePage.Visible = True
-                        ' Hides the summary labels again after the next statement's header has
-                        ' been filled.
-                        HideRecap()
                     Else
                         DetailSautDePage.Visible = False
                     End If
