@@ -55,12 +55,13 @@ Partial Class XR_REL_InfosComplementaires
 
         lblECR_DATE2_13.Text = TransformeCStr(viewDataView(intCompteurLigne).Item("ECR_DATE2"), False, True)
         lblECR_LIBELLE3_13_.Text = TransformeCStr(viewDataView(intCompteurLigne).Item("ECR_LIBELLE3"), False, True)
-        ' Any value other than "D" or "C" leaves the label with the text it had for the previous
-        ' entry.
+        ' Any value other than "D" or "C" leaves the label empty.
         If TransformeCStr(viewDataView(intCompteurLigne).Item("ECR_LIBELLE2"), False, True) = "D" Then
             lblECR_LIBELLE2_13_.Text = "Débit"
         ElseIf TransformeCStr(viewDataView(intCompteurLigne).Item("ECR_LIBELLE2"), False, True) = "C" Then
             lblECR_LIBELLE2_13_.Text = "Crédit"
+        Else
+            lblECR_LIBELLE2_13_.Text = ""
         End If
         ' The pattern groups thousands and always shows two decimals, with a leading zero under
         ' one. Under a culture with comma grouping and point decimals, 1234567.5 prints as
