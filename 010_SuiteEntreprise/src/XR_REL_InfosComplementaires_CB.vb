@@ -77,7 +77,7 @@ Public Class XR_REL_InfosComplementaires_CB
                 Me.lblDate.Text = Date.Now.ToString
 
                 Try
-                    Me.PH_NOM_FICHIER.Text = viewDataView(intIndexLigneFichier)("NOM_FICHIER")
+                    Me.PH_NOM_FICHIER.Text = viewDataView(intIndexLigneFichier)("NOM_FICHIER").ToString
                     Me.PH_DATE_RECEPTION.Text = Format(viewDataView(intIndexLigneFichier)("DATE_RECEPTION"), "dd/MM/yyyy")
 
                     Me.PH_NUMERO_COMMERCANT.Text = viewDataView(intIndexLigneFichier)("ECR_LIBELLE1")
@@ -89,8 +89,8 @@ Public Class XR_REL_InfosComplementaires_CB
 
                     ' On "31" rows ECR_LIBELLE2 holds the bank. On "33" rows the same column holds
                     ' the direction, D or C.
-                    Me.PH_BANQUE.Text = viewDataView(intIndexLigneFichier)("ECR_LIBELLE2")
-                    Me.PH_NUMERO_RELEVE.Text = viewDataView(intIndexLigneFichier)("NUMERO_RELEVE")
+                    Me.PH_BANQUE.Text = viewDataView(intIndexLigneFichier)("ECR_LIBELLE2").ToString
+                    Me.PH_NUMERO_RELEVE.Text = viewDataView(intIndexLigneFichier)("NUMERO_RELEVE").ToString
 
                     ' This must be set before DetailReport_BeforePrint runs, because that handler
                     ' counts this statement's transactions by this id.
@@ -117,6 +117,8 @@ Public Class XR_REL_InfosComplementaires_CB
 
                 If Not IsEmpty(viewDataView(intIndexLigneFichier)("ECR_DATE2"), True) Then
                     Me.DT_DATE_VENTE.Text = Format(viewDataView(intIndexLigneFichier)("ECR_DATE2"), "dd/MM/yyyy")
+                Else
+                    Me.DT_DATE_VENTE.Text = ""
                 End If
                 Me.DT_NUMERO_CARTE.Text = viewDataView(intIndexLigneFichier)("ECR_LIBELLE3").ToString
                 ' On "33" rows the authorisation number is stored in ECR_MOTIF_REJET.
