@@ -964,8 +964,9 @@ Public Class XR_REL_InfosComplementaires_CBImpaye
         strTempMotifSecondaire = Trim(Mid(drLignesFichierComplet(intLigneFichier).Item("ECR_LIBELLE3").ToString, 2, 2))
 
         ' Reason codes are translated only for the FRANCE network, after trimming. Other networks
-        ' and unlisted codes leave DT_CODE_IMPAYE with the previous item's text, because the label
-        ' is reused for each item.
+        ' and unlisted codes print "-", because the label is reused for each item and is reset
+        ' first.
+        Me.DT_CODE_IMPAYE.Text = "-"
         If Trim(drLignesFichierComplet(intLigneFichier).Item("ECR_LIBELLE1").ToString) = "FRANCE" Then
             Select Case strTempMotifSecondaire
                 Case "12" : Me.DT_CODE_IMPAYE.Text = "Transaction non autorisée pour une C.A.S"
@@ -996,12 +997,13 @@ Public Class XR_REL_InfosComplementaires_CBImpaye
         strTempMotifRejet = drLignesFichierComplet(intLigneFichier).Item("ECR_MOTIF_REJET").ToString
 
 
-        ' Unlisted codes likewise leave the previous nature text in place.
+        ' Unlisted codes likewise print "-".
         Select Case strTempMotifRejet
             Case "01" : Me.DT_NATURE_IMPAYE.Text = "Impayé sur facture achat"
             Case "02" : Me.DT_NATURE_IMPAYE.Text = "Impayé sur facture crédit"
             Case "03" : Me.DT_NATURE_IMPAYE.Text = "Annulation impayé CB sur facture achat"
             Case "04" : Me.DT_NATURE_IMPAYE.Text = "Annulation impayé CB sur facture crédit"
+            Case Else : Me.DT_NATURE_IMPAYE.Text = "-"
         End Select
 
         AfficherDetails()
