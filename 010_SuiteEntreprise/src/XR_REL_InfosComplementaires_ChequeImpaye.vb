@@ -97,7 +97,7 @@ Public Class XR_REL_InfosComplementaires_ChequeImpaye
 
 
     Private Sub sub_entete_BackupInfos()
-        entete_DateReception = Format(drLignesFichierComplet(intLigneFichier)("DATE_RECEPTION"), "dd/MM/yyyy")
+        entete_DateReception = CDate(drLignesFichierComplet(intLigneFichier)("DATE_RECEPTION")).Date
         entete_strDateRejetPrelevement = "Prélèvements rejetés du " & Format(drLignesFichierComplet(intLigneFichier)("DATE_RELEVE"), "dd/MM/yyyy")
         Me.entete_strDomiciliationBancaire = drLignesFichierComplet(intLigneFichier)("DOS_CB").ToString & " " & drLignesFichierComplet(intLigneFichier)("DOS_CG").ToString & " " & drLignesFichierComplet(intLigneFichier)("DOS_COMPTE").ToString & " " & drLignesFichierComplet(intLigneFichier)("DOS_CLERIB").ToString
         entete_strEmetteur = drLignesFichierComplet(intLigneFichier)("EMETEUR")
@@ -126,7 +126,7 @@ Public Class XR_REL_InfosComplementaires_ChequeImpaye
             blnNouveauReleve = False
         End If
 
-        Me.DT_NUM_CHEQUE.Text = drLignesFichierComplet(intLigneFichier)("ECR_LIBELLE2")
+        Me.DT_NUM_CHEQUE.Text = drLignesFichierComplet(intLigneFichier)("ECR_LIBELLE2").ToString
         ' A missing operation date prints as "-".
         If drLignesFichierComplet(intLigneFichier)("ECR_DATE1") Is DBNull.Value Then
             Me.DT_DATE_OPERATION.Text = "-"
