@@ -61,6 +61,7 @@ Public Class XR_REL_InfosComplementaires_CorrectionDomiciliation
     End Sub
 
     Private Sub XR_REL_InfosComplementaires_CB_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        intIndiceModCourante = 0
 
         If TypeAcmt = "acmt22" Then
 
@@ -160,7 +161,7 @@ Public Class XR_REL_InfosComplementaires_CorrectionDomiciliation
                 _strIbanEmetteur = String.Empty
             End Try
             If (Not TurboDLL.General.IsEmpty(_strIbanEmetteur, True)) Then
-                strEmetteur = strEmetteur & If(strEmetteur.Length = 0, "", " ") & String.Format("({0})", _strIbanEmetteur)
+                strEmetteur = strEmetteur & If(String.IsNullOrEmpty(strEmetteur), "", " ") & String.Format("({0})", _strIbanEmetteur)
             End If
 
             Me.lblEmetteur_Value.Text = strEmetteur
@@ -251,9 +252,9 @@ Public Class XR_REL_InfosComplementaires_CorrectionDomiciliation
 
     Private Sub NomClient_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles NomClient.BeforePrint
         If TypeAcmt = "acmt22" Then
-            If docAcmt.IdModAdvc.ModCollection.Count > intIndiceModCourante Then
+            If intIndiceModCourante > 0 AndAlso docAcmt.IdModAdvc.ModCollection.Count >= intIndiceModCourante Then
 
-                With docAcmt.IdModAdvc.ModCollection.Item(intIndiceModCourante)
+                With docAcmt.IdModAdvc.ModCollection.Item(intIndiceModCourante - 1)
                     Me.NomClient.Text = .OrgnlPtyAndAcctId.Pty.Nm
                 End With
             End If
