@@ -179,7 +179,7 @@ Public Class XR_REL_InfosComplementaires_Flux5
             MasquerApp()
 
             ' A change in either the name or the account counts as a new sender.
-            If Not _strNomEmetteur.Equals(DataSource.Rows(intIndiceModCourante).Item("SOC_NOM")) OrElse Not _strIbanEmetteur.Equals(DataSource.Rows(intIndiceModCourante).Item("SOC_COMPTE")) Then
+            If Not _strNomEmetteur.Equals(DataSource.Rows(intIndiceModCourante).Item("SOC_NOM").ToString()) OrElse Not _strIbanEmetteur.Equals(DataSource.Rows(intIndiceModCourante).Item("SOC_COMPTE").ToString()) Then
                 If DataSource.Rows(intIndiceModCourante).Item("SOC_COMPTE") IsNot DBNull.Value Then
                     _strIbanEmetteur = DataSource.Rows(intIndiceModCourante).Item("SOC_COMPTE")
                 Else
@@ -191,6 +191,7 @@ Public Class XR_REL_InfosComplementaires_Flux5
                     _strNomEmetteur = ""
                 End If
 
+                strEmetteur = String.Empty
                 If Not IsEmpty(_strNomEmetteur, True) Then
                     strEmetteur = _strNomEmetteur
                 End If
@@ -209,19 +210,23 @@ Public Class XR_REL_InfosComplementaires_Flux5
             lblOldCompte_Value.Text = DataSource.Rows(intIndiceModCourante).Item("CLT_CPT_DEPART")
             If DataSource.Rows(intIndiceModCourante).Item("CLT_DOM_DEPART") IsNot DBNull.Value Then
                 lblOldBic_Value.Text = DataSource.Rows(intIndiceModCourante).Item("CLT_DOM_DEPART")
+            Else
+                lblOldBic_Value.Text = ""
             End If
 
             If DataSource.Rows(intIndiceModCourante).Item("CLT_CPT_CIBLE") IsNot DBNull.Value Then
                 lblNewBic_Value.Text = DataSource.Rows(intIndiceModCourante).Item("CLT_CPT_CIBLE")
             End If
 
-            lblNewCompte_Value.Text = DataSource.Rows(intIndiceModCourante).Item("CLT_CPT_CIBLE")
-            lblNewBic_Value.Text = DataSource.Rows(intIndiceModCourante).Item("CLT_DOM_CIBLE")
+            lblNewCompte_Value.Text = DataSource.Rows(intIndiceModCourante).Item("CLT_CPT_CIBLE").ToString()
+            lblNewBic_Value.Text = DataSource.Rows(intIndiceModCourante).Item("CLT_DOM_CIBLE").ToString()
 
 
-            ' Null columns leave the label with its previous text.
+            ' Null columns leave the label empty.
             If DataSource.Rows(intIndiceModCourante).Item("CLT_NOM") IsNot DBNull.Value Then
                 NomClient.Text = DataSource.Rows(intIndiceModCourante).Item("CLT_NOM")
+            Else
+                NomClient.Text = ""
             End If
 
             If DataSource.Rows(intIndiceModCourante).Item("TYPE OPE") IsNot DBNull.Value Then
@@ -230,6 +235,8 @@ Public Class XR_REL_InfosComplementaires_Flux5
 
             If DataSource.Rows(intIndiceModCourante).Item("CLT_MANDAT_MOB") IsNot DBNull.Value Then
                 MandatMobilite.Text = DataSource.Rows(intIndiceModCourante).Item("CLT_MANDAT_MOB")
+            Else
+                MandatMobilite.Text = ""
             End If
 
             ' Advances once per Detail print, which keeps the index in step with the printed rows.
