@@ -72,6 +72,7 @@ Public Class XR_REL_InfosComplementaires_HAC
             If TurboDLL.General.gblnAdministrationDesLanguesEnCours Then Exit Sub
 
             Me.strNomFichier = strNomFichierPP
+            Me.docPSRProtocolaireSMR = docPSRProtocolaireSMRPP
 
             ' The version 02 parse runs only when the version 03 parse fails, so at most one of
             ' doc213 and doc212 is set. The exception message names the report with the text after
@@ -103,6 +104,8 @@ Public Class XR_REL_InfosComplementaires_HAC
         Me.lblDate.Text = Format(Now(), "dd/MM/yyyy HH:mm")
 
         Me.lblFichierAnalyse_Value.Text = IO.Path.GetFileName(Me.strNomFichier)
+
+        cpt = -1
 
         Call Me.FillHeader()
 
