@@ -45,7 +45,9 @@ Public Class XR_REL_InfosComplementaires_ImpayeTeleReglement
             intLigneFichier = 0
             Detail1.Visible = True
             AfficherDetails()
-            sub_entete_BackupInfos()
+            If drLignesFichierComplet.Length > 0 Then
+                sub_entete_BackupInfos()
+            End If
             intLigneFichier = 1
 
         Catch ex As System.Exception
@@ -92,9 +94,8 @@ Public Class XR_REL_InfosComplementaires_ImpayeTeleReglement
     End Sub
     Private Sub sub_entete_BackupInfos()
 
-        ' Formatting to dd/MM/yyyy and parsing back drops the time of day. The parse uses the
-        ' current culture.
-        entete_DateReception = CDate(Format(drLignesFichierComplet(intLigneFichier)("DATE_RECEPTION"), "dd/MM/yyyy"))
+        ' Taking the date part drops the time of day.
+        entete_DateReception = CDate(drLignesFichierComplet(intLigneFichier)("DATE_RECEPTION")).Date
         entete_strDateRejetPrelevement = "Impayés de Télérèglements du " & Format(drLignesFichierComplet(intLigneFichier)("DATE_RELEVE"), "dd/MM/yyyy")
 
         entete_strDomiciliationBancaire = drLignesFichierComplet(intLigneFichier)("DOS_CB").ToString & " " &
@@ -168,9 +169,9 @@ Public Class XR_REL_InfosComplementaires_ImpayeTeleReglement
                 intNombreInformation = 0
                 RECAP_MONTANT_TOTAL.Text = TurboDLL.General.FormaterMontant(drLignesFichierComplet(intLigneFichier)("MONTANT_TOTAL").ToString, 2) & " " & drLignesFichierComplet(intLigneFichier)("ECR_MONNAIE").ToString
                 If gblnAfficherEquivalent Then
-                    ' MONTANT_TOTAL must parse as a whole number, or this throws. For example, 150
+                    ' MONTANT_TOTAL is parsed as a decimal, so cents are kept. For example, 150
                     ' × 7 gives 1050 FRF.
-                    RECAP_MONTANT_TOTAL.Text &= " Equivalent à " & TurboDLL.General.FormaterMontant(CStr(Integer.Parse(drLignesFichierComplet(intLigneFichier)("MONTANT_TOTAL").ToString) * TAUX_FRANC), 2) & " FRF"
+                    RECAP_MONTANT_TOTAL.Text &= " Equivalent à " & TurboDLL.General.FormaterMontant(CStr(Decimal.Parse(drLignesFichierComplet(intLigneFichier)("MONTANT_TOTAL").ToString) * TAUX_FRANC), 2) & " FRF"
 
                 End If
         End Select
