@@ -69,15 +69,15 @@ Public Class XR_REL_InfosComplementaires_LC
         intLigneFichier = 0
         AfficherDetails()
 
-        sub_entete_BackupInfos()
+        If intNombreLignes >= 0 Then sub_entete_BackupInfos()
 
         ' Permet de faire fonctionner le cas avec uniquement l'entête
-        If intNombreLignes < 0 Then
+        If intNombreLignes > 0 Then
             intLigneFichier = intLigneFichier + 1
             Dim code As String = CStr(drLignesFichierComplet(intLigneFichier).Item("STATUT"))
 
             If code = "LOHN" Then
-                Me.LB_DATE_MOTIF.Text = CStr(True)
+                Me.LB_DATE_MOTIF.Text = ""
                 Me.LB_DATE_CREATION.Text = ""
                 Me.LB_DATE_CREATION.Visible = False
             Else
@@ -183,6 +183,7 @@ Public Class XR_REL_InfosComplementaires_LC
             XrPageBreak1.Visible = False
 
             Dim code As String = CStr(drLignesFichierComplet(intLigneFichier).Item("STATUT"))
+            Me.DT_DATE_MOTIF.Visible = True
 
             ' LOHM shows the creation date with time and the raw status code; the other codes show
             ' a date only and the status text.
