@@ -104,9 +104,8 @@ Public Class XR_REL_InfosComplementaires_LCRRejete
 
     Private Sub sub_entete_BackupInfos()
 
-        ' The text from Format is converted back to Date when assigned, so the value depends on
-        ' the current culture's date parsing.
-        entete_DateReception = Format(drLignesFichierComplet(intLigneFichier)("DATE_RECEPTION"), "dd/MM/yyyy")
+        ' The value is kept as a Date with its time part dropped, so no text parsing is involved.
+        entete_DateReception = CDate(drLignesFichierComplet(intLigneFichier)("DATE_RECEPTION")).Date
 
         entete_strDateRejetPrelevement = "Effets de commerce rejetés du " & Format(drLignesFichierComplet(intLigneFichier)("DATE_RELEVE"), "dd/MM/yyyy")
 
