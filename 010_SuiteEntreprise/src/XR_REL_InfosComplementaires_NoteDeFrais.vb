@@ -56,6 +56,10 @@ Public Class XR_REL_InfosComplementaires_NoteDeFrais
         Detail.RepeatCountOnEmptyDataSource = drLignesFichierComplet.Length
         Details.Visible = True
         intLigneFichier = 0
+        decCommissionDebit = 0
+        decCommissionCredit = 0
+        decMontantTotalDebit = 0
+        decMontantTotalCredit = 0
 
 
         If drLignesFichierComplet.Length > 0 Then
