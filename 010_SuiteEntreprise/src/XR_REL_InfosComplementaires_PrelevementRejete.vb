@@ -55,13 +55,13 @@ Public Class XR_REL_InfosComplementaires_PrelevementRejete
                 Case TypeOperation.DébitTIPRejeté
                     lblTitre.Text = "Débit T.I.P Rejetés"
                     lblNBPrelRejetes.Text = "Nb de T.I.P Rejetés"
-                    lblDestinataire_Value.Text = "Destinataire"
+                    lblDestinataire.Text = "Destinataire"
                     lblDateRejetPrelevement.Text = "T.I.P rejetés du :"
 
                 Case TypeOperation.PrélèvementsDomiciliés
                     lblTitre.Text = "Prélèvements domiciliés"
                     lblNBPrelRejetes.Text = "Nb de prélèvements reçus"
-                    lblDestinataire_Value.Text = "Destinataire"
+                    lblDestinataire.Text = "Destinataire"
                     lblDateRejetPrelevement.Text = "Prélèvements reçus du :"
             End Select
 
@@ -93,13 +93,14 @@ Public Class XR_REL_InfosComplementaires_PrelevementRejete
             GroupHeaderEntetes.Visible = False
             GroupFooterRecap.Visible = False
             Details.Visible = False
-            Detail.Visible = False
+            ' Detail, which has no height, stays visible: its BeforePrint moves to the next statement.
             XrCrossBandBox1.Visible = False
             XrCrossBandBox2.Visible = False
             XrCrossBandBox3.Visible = False
         End If
 
         ' Fills the first statement's header before any band prints.
+        intNumeroLigneEntete = 0
         FillHeader()
         ' The report has no data source, so Detail prints once per header row; each pass handles
         ' one statement.
@@ -125,6 +126,9 @@ Public Class XR_REL_InfosComplementaires_PrelevementRejete
             Else
                 GroupFooterPageBreak.Visible = False
             End If
+
+            FillRecap()
+            FillHeader()
 
         Else
 
@@ -160,7 +164,7 @@ Public Class XR_REL_InfosComplementaires_PrelevementRejete
 
         If intNumeroLigneCurrentRow < drCurrentRows.Length Then
 
-            lblDestinataire_Value.Text = drCurrentRows(intNumeroLigneCurrentRow)("ECR_DESTINATAIRE")
+            lblDestinataire_Value.Text = drCurrentRows(intNumeroLigneCurrentRow)("ECR_DESTINATAIRE").ToString
 
             ' A missing due date prints as "-".
             If drCurrentRows(intNumeroLigneCurrentRow)("ECR_DATE1") Is DBNull.Value Then
