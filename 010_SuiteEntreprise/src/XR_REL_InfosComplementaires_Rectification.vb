@@ -119,11 +119,11 @@ Public Class XR_REL_InfosComplementaires_Rectification
 
             Case "83"
                 Me.Text16.Text = "Prélèvements rectifiés ou ""à vérifier irrecevables"""
-                entete_strDateRejetPrelevement = "Prélèvements rejetés du " & Format(drLignesFichierComplet(intLigneFichier)("DATE_RELEVE"), "dd/MM/yyyy")
+                entete_strDateRejetPrelevement = "Prélèvements rectifiés du " & Format(drLignesFichierComplet(intLigneFichier)("DATE_RELEVE"), "dd/MM/yyyy")
         End Select
 
         '       CONTROLE 01
-        entete_DateReception = Format(drLignesFichierComplet(intLigneFichier)("DATE_RECEPTION"), "dd/MM/yyyy")
+        entete_DateReception = If(IsDBNull(drLignesFichierComplet(intLigneFichier)("DATE_RECEPTION")), Nothing, CDate(drLignesFichierComplet(intLigneFichier)("DATE_RECEPTION")).Date)
 
         '       CONTROLE 03
         entete_strDomiciliationBancaire = drLignesFichierComplet(intLigneFichier)("DOS_CB").ToString & " " & drLignesFichierComplet(intLigneFichier)("DOS_CG").ToString & " " & drLignesFichierComplet(intLigneFichier)("DOS_COMPTE").ToString & " " & drLignesFichierComplet(intLigneFichier)("DOS_CLERIB").ToString
@@ -135,8 +135,8 @@ Public Class XR_REL_InfosComplementaires_Rectification
     Private Sub sub_entete_RemplirInfos()
         Me.PH_NOM_FICHIER.Text = entete_strNomFichier
         ' Converting a Date to String uses the current culture, so the printed format depends on
-        ' the machine.
-        Me.PH_DATE_RECEPTION.Text = CType(entete_DateReception, String)
+        ' the machine. A missing reception date prints empty.
+        Me.PH_DATE_RECEPTION.Text = If(entete_DateReception = Nothing, "", CType(entete_DateReception, String))
         Me.PH_DOMICILIATION_BANCAIRE.Text = entete_strDomiciliationBancaire
         Me.PH_DATE_REJET_PRELEVEMENT.Text = entete_strDateRejetPrelevement
         Me.PH_EMETTEUR.Text = entete_strEmetteur
