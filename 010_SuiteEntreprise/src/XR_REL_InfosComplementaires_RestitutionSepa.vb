@@ -31,7 +31,7 @@ Public Class XR_REL_InfosComplementaires_RestitutionSepa
 
             ' Keeps only the rows of the file being printed; every later table is built from this
             ' subset.
-            viewDataView = New DataView(dtDataTableTraitementPP, "NOM_FICHIER = '" & strNomFichier & "'", "", DataViewRowState.CurrentRows)
+            viewDataView = New DataView(dtDataTableTraitementPP, "NOM_FICHIER = '" & strNomFichier.Replace("'", "''") & "'", "", DataViewRowState.CurrentRows)
 
             dtMain = viewDataView.ToTable
 
@@ -110,7 +110,7 @@ Public Class XR_REL_InfosComplementaires_RestitutionSepa
                 GroupHeaderEntetes.Visible = False
                 GroupFooterRecap.Visible = False
                 Details.Visible = False
-                Detail.Visible = False
+                ' Detail, which has no height, stays visible: its BeforePrint moves to the next statement.
                 XrCrossBandBox1.Visible = False
                 XrCrossBandBox2.Visible = False
                 XrCrossBandBox3.Visible = False
@@ -142,6 +142,8 @@ Public Class XR_REL_InfosComplementaires_RestitutionSepa
             ' Simplified mode prints headers only, with a page break between statements but not
             ' after the last one.
             If (Not dtEntetes Is Nothing) AndAlso (intNumeroLigneEntete < dtEntetes.Rows.Count - 1) Then DetailSautDePage.Visible = True Else DetailSautDePage.Visible = False
+            FillRecap()
+            FillHeader()
             Exit Sub
         End If
 
@@ -294,7 +296,7 @@ Public Class XR_REL_InfosComplementaires_RestitutionSepa
         If (intNumeroLigneEntete < dtEntetes.Rows.Count) Then
             lblDateReception_Value.Text = Format(dtEntetes.Rows(intNumeroLigneEntete)("DATE_RECEPTION"), "dd/MM/yyyy")
 
-            If Not dtEntetes.Rows(intNumeroLigneEntete)("STATUT") Is Nothing Then
+            If Not dtEntetes.Rows(intNumeroLigneEntete)("STATUT") Is System.DBNull.Value Then
                 Select Case dtEntetes.Rows(intNumeroLigneEntete)("STATUT").ToString
                     Case "PDNG"
                         If Not dtEntetes.Rows(intNumeroLigneEntete)("INFOS_ADD") Is Nothing AndAlso dtEntetes.Rows(intNumeroLigneEntete)("INFOS_ADD").ToString.StartsWith("/DTCP/") Then
