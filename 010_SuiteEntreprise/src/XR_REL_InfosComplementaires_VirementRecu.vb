@@ -53,6 +53,7 @@ Public Class XR_REL_InfosComplementaires_VirementRecu
 
         ' The title comes from the first row only. Codes not listed leave the designer text
         ' "Virements".
+        If dvTable Is Nothing OrElse intIndex >= dvTable.Count Then Exit Sub
         Select Case CStr(dvTable(intIndex)("CODE_OPERATION"))
             Case "20"
                 Text16.Text = "Virement"
