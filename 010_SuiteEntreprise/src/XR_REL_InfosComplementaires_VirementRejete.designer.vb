@@ -762,7 +762,7 @@ Partial Public Class XR_REL_InfosComplementaires_VirementRejete
         Me.GroupHeaderRectifie.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.XrLabel8, Me.XrLabel7, Me.XrLabel14})
         Me.GroupHeaderRectifie.Height = 52
         Me.GroupHeaderRectifie.KeepTogether = True
-        Me.GroupHeaderRectifie.Level = 3
+        Me.GroupHeaderRectifie.Level = 1
         Me.GroupHeaderRectifie.Name = "GroupHeaderRectifie"
         Me.GroupHeaderRectifie.RepeatEveryPage = True
         '
