@@ -187,7 +187,7 @@ Public Class XR_REL_InfosComplementaires_VirementRejete
                         ' Steps past the 31 record so the detail rows start at the first 34.
                         Me.intIndex += 1
 
-                    Case "23"
+                    Case Else
                         Dim intNbVirementSurOperation As Integer
                         Dim intI As Integer
                         '== Cas de virement rejeté ou rectifié
