@@ -341,7 +341,7 @@ Partial Public Class XR_REL_InfosComplementaires_ZENMEVEL_Bancaire
         'sender is a primative type...
         '===> se conformer au mode d'emploi de l'aide pour conserver le Handles et se passer de l'ajout de l'vnement dans le designer
         If docPSRProtocolaireSMR IsNot Nothing Then 'SEPAmail ACK RECAP (issus de EBICS ou manuel)
-            lblRefOrigine_Value.Text = doc213.CstmrPmtStsRpt.OrgnlGrpInfAndSts.OrgnlMsgId
+            lblRefOrigine_Value.Text = docPSRProtocolaireSMR.CstmrPmtStsRpt.OrgnlGrpInfAndSts.OrgnlMsgId
             If docPSRProtocolaireSMR.CstmrPmtStsRpt.OrgnlGrpInfAndSts.objGrpStsSpecified Then
                 lblStatus_Value.Text = TransactionGroupCodeToString(docPSRProtocolaireSMR.CstmrPmtStsRpt.OrgnlGrpInfAndSts.GrpSts, "Ordre", False, False)
                 lblStatus_Value.Visible = True
@@ -394,7 +394,7 @@ Partial Public Class XR_REL_InfosComplementaires_ZENMEVEL_Bancaire
             Dim intNombreOperations As Integer = 0
 
             If doc213.CstmrPmtStsRpt.OrgnlGrpInfAndSts.NbOfTxsPerStsCollection.Count > 0 Then
-                Integer.TryParse(doc213.CstmrPmtStsRpt.OrgnlGrpInfAndSts.NbOfTxsPerStsCollection(0).ToString, intNombreOperations)
+                Integer.TryParse(doc213.CstmrPmtStsRpt.OrgnlGrpInfAndSts.NbOfTxsPerStsCollection(0).DtldNbOfTxs, intNombreOperations)
             End If
 
             ' When OrgnlNbOfTxs is present, it replaces the count taken from the first per-status
