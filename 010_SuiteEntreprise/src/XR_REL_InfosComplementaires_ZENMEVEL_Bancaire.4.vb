@@ -47,6 +47,7 @@ Partial Public Class XR_REL_InfosComplementaires_ZENMEVEL_Bancaire
                         End If
                     End If
                     If .MndtRltdInf Is Nothing = False Then
+                        DataSDD.Visible = True
                         If .MndtRltdInf.objDtOfSgntrSpecified Then
                             strMandat = "signé le  " & .MndtRltdInf.DtOfSgntr
                         End If
@@ -76,12 +77,14 @@ Partial Public Class XR_REL_InfosComplementaires_ZENMEVEL_Bancaire
                     End If
 
                     ' The execution date takes precedence over the collection date. If neither is
-                    ' specified, the label keeps its previous text.
+                    ' specified, the label is cleared.
                     If .objReqdExctnDtSpecified Then
                         DateEx_Value.Text = .ReqdExctnDt
                     Else
                         If .objReqdColltnDtSpecified Then
                             DateEx_Value.Text = .ReqdColltnDt
+                        Else
+                            DateEx_Value.Text = ""
                         End If
                     End If
 
