@@ -159,6 +159,7 @@ Public Class XR_REL_InfosComplementaires_ZENMEVEL_Protocolaire
         ' The batch band has no data source; it repeats once per batch, and prints nothing when
         ' the file was not found.
         Me.DetailRemise.RepeatCountOnEmptyDataSource = If(Not objContenuFichier Is Nothing, objContenuFichier.RemiseCollection.Count, 0)
+        Me.intCompteurRemise = 0
     End Sub
 
     Private Sub DetailRemise_BeforePrint(sender As Object, e As PrintEventArgs) Handles DetailRemise.BeforePrint
