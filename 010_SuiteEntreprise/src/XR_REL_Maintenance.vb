@@ -37,6 +37,7 @@ Public Class XR_REL_Maintenance
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
 
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
+        intCompteurLigne = 0
 
         ' The report has no data source, so the Detail band is repeated once per table row, and
         ' Detail_BeforePrint fills each repeat from the row at intCompteurLigne.
@@ -54,8 +55,8 @@ Public Class XR_REL_Maintenance
         lblECR_DATEVAL.Text = TransformeCStr(viewDataView(intCompteurLigne).Item("ECR_DATEVAL"), False, True)
         lblECR_MONTANT_TRANSMIS_DOS_DEVISE.Text = FormaterMontant(CStr(viewDataView(intCompteurLigne).Item("ECR_MONTANT_TRANSMIS")), 2) & " " & TransformeCStr(viewDataView(intCompteurLigne).Item("DOS_DEVISE"), False, True)
 
-        ' Moves to the next row. The counter is never reset, so it follows the order in which
-        ' Detail bands are printed.
+        ' Moves to the next row. The counter is reset when the report starts printing, then
+        ' follows the order in which Detail bands are printed.
         intCompteurLigne += 1
 
     End Sub
