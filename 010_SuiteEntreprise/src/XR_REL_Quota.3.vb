@@ -149,7 +149,7 @@ Partial Public Class XR_REL_Quota
 
             '	- Si intLigneTraitee=-1 alors c est la premiere fois que l on traite la banque  actuelle code_ope_groupe
             '	- Pour les cas ou on change de banque
-            If intDepensesLigneTraitee = -1 OrElse (Not IsDBNull(drDataRowDepenses(intDepensesLigneTraitee)("DOS_BANQUE")) AndAlso intNumLigneDataSource > intDepensesLigneTraitee AndAlso strBanqueTraitee <> DirectCast(drDataRowDepenses(intNumLigneDataSource)("DOS_BANQUE"), String)) Then
+            If Not IsDBNull(drDataRowDepenses(intNumLigneDataSource)("DOS_BANQUE")) AndAlso (intDepensesLigneTraitee = -1 OrElse (intNumLigneDataSource > intDepensesLigneTraitee AndAlso strBanqueTraitee <> DirectCast(drDataRowDepenses(intNumLigneDataSource)("DOS_BANQUE"), String))) Then
 
 
                 'stocker intDepensesLigneTraitee=intNumLigneDataSource
