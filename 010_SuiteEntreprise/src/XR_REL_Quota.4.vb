@@ -34,9 +34,9 @@ Partial Public Class XR_REL_Quota
             ' A bank is handled only when row i differs from the last handled bank and lies after
             ' the last handled row. -1 means no bank has been handled yet, so the first row is
             ' taken.
-            If intRecettesLigneTraitee = -1 OrElse _
-               ((Not IsDBNull(drDataRowRecettes(intRecettesLigneTraitee).Item("DOS_BANQUE"))) AndAlso _
-                i > intRecettesLigneTraitee AndAlso Me.strBanqueTraitee <> DirectCast(drDataRowRecettes(i).Item("DOS_BANQUE"), String)) Then
+            If (Not IsDBNull(drDataRowRecettes(i).Item("DOS_BANQUE"))) AndAlso _
+               (intRecettesLigneTraitee = -1 OrElse _
+                (i > intRecettesLigneTraitee AndAlso Me.strBanqueTraitee <> DirectCast(drDataRowRecettes(i).Item("DOS_BANQUE"), String))) Then
                 intRecettesLigneTraitee = i
                 strBanqueTraitee = DirectCast(drDataRowRecettes(intRecettesLigneTraitee).Item("DOS_BANQUE"), String)
                 ' Quotes are doubled so a bank name with an apostrophe stays a valid Select
@@ -82,7 +82,7 @@ Partial Public Class XR_REL_Quota
                     'Partie pourcentage Recette Omni
                     objCellPorto = Me.xrtPORecettes.Rows(0).Cells(DirectCast(listeRecettesCodeOpeGroupe(drRowRecettes.Item("CODE_OPE_GROUPE")), Integer))
                     If objCellPorto.Text = "" Then objCellPorto.Text = Format("0", "#0.00%")
-                    objCellPorto.Text = (CDec(drRowRecettes.Item("MONTANT_VALEUR1")) / CDec(listeTotalParType(drRowRecettes.Item("CODE_OPE_GROUPE")))).ToString("#0.00%")
+                    objCellPorto.Text = (CDec(objCell.Text) / CDec(listeTotalParType(drRowRecettes.Item("CODE_OPE_GROUPE")))).ToString("#0.00%")
 
                     objCellTot = CType(Me.xrtMPRecettes.Rows(0).Cells("tcRecettes_MP_PourcentageTOTAL"), DevExpress.XtraReports.UI.XRTableCell)
                     'Partie pourcentage Recette TOTAL
