@@ -187,8 +187,8 @@ Partial Public Class XR_REL_Quota
 
             rcdDosBanque = BaseDeDonnees.RecupererDonneesBase(strSqlDosBanque, AccesModules.ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
 
-            ' If the company has no account, no DOS_CODE filter is added and the query is not
-            ' limited to that company.
+            ' If the company has no account, or the account query fails, a condition that is never
+            ' true is added so the query returns no row.
             If Not rcdDosBanque Is Nothing Then
                 If rcdDosBanque.Rows.Count > 0 Then
                     ' This builds the IN list with a comma before every code but the first. Codes
@@ -198,7 +198,11 @@ Partial Public Class XR_REL_Quota
                         strSql = strSql & ", " & rcdDosBanque.Rows(intBanque).Item("DOS_CODE").ToString
                     Next intBanque
                     strSql = strSql & ")"
+                Else
+                    strSql = strSql & " and 1 = 0"
                 End If
+            Else
+                strSql = strSql & " and 1 = 0"
             End If
 
         End If
