@@ -300,7 +300,7 @@ Public Class XR_REL_RapportIntegration
     End Sub
 
     Private Sub GroupHeaderFichier_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles GroupHeaderFichier.BeforePrint
-        If viewDataView.Table.Rows.Count >= intCompteurLigne Then
+        If viewDataView.Count > 0 AndAlso viewDataView.Table.Rows.Count >= intCompteurLigne Then
             Dim i As Integer
             ' Before any Detail row has printed, the counter is still 0, so the first row is used.
             If intCompteurLigne = 0 Then
