@@ -72,6 +72,10 @@ Public Class XR_REL_RapproEffectues
 
         Me.lblDate.Text = Format(Now(), "dd/MM/yyyy HH:mm")
 
+        intCompteurLigne = 0
+        strLastEcrRelNum = ""
+        strLastEcrPrevNum = ""
+
         Dim nbCptDetruits As Integer = 0
         Dim oldCpt As String = ""
 
