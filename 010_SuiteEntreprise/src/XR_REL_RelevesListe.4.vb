@@ -307,7 +307,7 @@ Partial Public Class XR_REL_RelevesListe
         If TransformeCDbl(Me.strSoldeFin, 0) >= 0 Then
             Me.lblSoldeFin_1.Text = Traduire("Solde créditeur au") & " " & Me.strDateFin & " : "
         Else
-            Me.lblSoldeFin_1.Text = "Solde débiteur au " & Me.strDateFin & " : "
+            Me.lblSoldeFin_1.Text = Traduire("Solde débiteur au") & " " & Me.strDateFin & " : "
         End If
         ' The closing balance keeps its sign. A zero balance is worded as a credit.
         Me.lblSoldeFin_2.Text = Format(TransformeCDbl(Me.strSoldeFin, 0), "###,###,###,###,###,##0.00") & " " & Me.strDevise
