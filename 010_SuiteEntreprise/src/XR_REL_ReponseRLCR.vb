@@ -32,8 +32,8 @@ Public Class XR_REL_ReponseRLCR
     Private dblTotalCredit As Double = 0
 
     ''' <summary>
-    ''' Row cursor into viewDataView. Every Detail print advances it, including separator prints
-    ''' whose controls are hidden.
+    ''' Row cursor into viewDataView. Every Detail print that shows a row advances it; separator
+    ''' prints, whose controls are hidden, do not.
     ''' </summary>
     Private intCompteurLigne As Integer = 0
 
@@ -178,13 +178,16 @@ Public Class XR_REL_ReponseRLCR
 
     Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
         Dim ctlControlLocal As XRControl
+        Dim blnSeparateur As Boolean = False
 
         If General.IsEditionSimplifiee = True Then Exit Sub
 
-        ' This print is a separator when the view is empty, or when the row at the cursor belongs
-        ' to a different ID_REMISE than the current header. Its cells are hidden and it can
-        ' trigger the page break to the next batch.
-        If viewDataView.Count = 0 OrElse (blnSourceBoiteEnvoi = True AndAlso intCompteurLigne < viewDataView.Count() AndAlso intNumeroLigneEntete < dtEnTete.Rows.Count AndAlso dtEnTete.Rows(intNumeroLigneEntete)("ID_REMISE").ToString <> viewDataView(intCompteurLigne)("ID_REMISE").ToString) Then
+        ' This print is a separator when the view is empty, when the cursor is past the end of the
+        ' view, or when the row at the cursor belongs to a different ID_REMISE than the current
+        ' header. Its cells are hidden and it can trigger the page break to the next batch.
+        If viewDataView.Count = 0 OrElse (blnSourceBoiteEnvoi = True AndAlso intNumeroLigneEntete < dtEnTete.Rows.Count AndAlso (intCompteurLigne >= viewDataView.Count() OrElse dtEnTete.Rows(intNumeroLigneEntete)("ID_REMISE").ToString <> viewDataView(intCompteurLigne)("ID_REMISE").ToString)) Then
+
+            blnSeparateur = True
 
             For Each ctlControlLocal In Detail.Controls()
                 ctlControlLocal.Visible = False
@@ -195,7 +198,8 @@ Public Class XR_REL_ReponseRLCR
             Else
                 DetailSautDePage.Visible = False
             End If
-            ' Group headers are made visible again only on a separator print. Data rows hide them.
+            ' Group headers are made visible again on a separator print or on the last data row
+            ' before a page break. Other data rows hide them.
             GroupHeaderDetail.Visible = True
             GroupHeaderTire.Visible = True
             GroupHeaderRefuses.Visible = True
@@ -204,16 +208,15 @@ Public Class XR_REL_ReponseRLCR
             For Each ctlControlLocal In Detail.Controls()
                 ctlControlLocal.Visible = True
             Next
-            DetailSautDePage.Visible = False
-            GroupHeaderDetail.Visible = False
-            GroupHeaderTire.Visible = False
-            GroupHeaderRefuses.Visible = False
+            DetailSautDePage.Visible = (blnSourceBoiteEnvoi = True AndAlso intNumeroLigneEntete < (dtEnTete.Rows.Count - 1) AndAlso (intCompteurLigne + 1 >= viewDataView.Count() OrElse dtEnTete.Rows(intNumeroLigneEntete)("ID_REMISE").ToString <> viewDataView(intCompteurLigne + 1)("ID_REMISE").ToString))
+            GroupHeaderDetail.Visible = DetailSautDePage.Visible
+            GroupHeaderTire.Visible = DetailSautDePage.Visible
+            GroupHeaderRefuses.Visible = DetailSautDePage.Visible
 
         End If
 
 
-        ' Past the end of the view, labels keep their previous text, but the cursor still advances
-        ' below.
+        ' Past the end of the view, labels keep their previous text.
         If intCompteurLigne < viewDataView.Count Then
 
             lblLCR_NOM_TIREUR.Text = TurboDLL.General.TransformeCStr(viewDataView(intCompteurLigne).Item("LCR_NOM_TIREUR"), False, True)
@@ -284,9 +287,9 @@ Public Class XR_REL_ReponseRLCR
 
         End If
 
-        ' Must run on every Detail print, separators included, because
-        ' RepeatCountOnEmptyDataSource counted those prints.
-        intCompteurLigne = intCompteurLigne + 1
+        ' Runs only on prints that show a row, so a separator does not consume the next batch's
+        ' first row.
+        If Not blnSeparateur Then intCompteurLigne = intCompteurLigne + 1
 
 
     End Sub
