@@ -37,7 +37,7 @@ Partial Public Class XR_REL_SituationFinanciere
             DetailListeSocietes.RepeatCountOnEmptyDataSource = i
         Else
             i = 0
-            dvComptes = New DataView(dt, "DOS_BANQUE = '" & strBanques(intBanqueCourante) & "'", _
+            dvComptes = New DataView(dt, "DOS_BANQUE = '" & strBanques(intBanqueCourante).Replace("'", "''") & "'", _
                                      "SOC_CODE ASC", DataViewRowState.CurrentRows)
             If dvComptes.Count > 0 Then
                 For n = 0 To 6
