@@ -212,8 +212,8 @@ Public Class XR_PREL_DestinatairesListe
         Dim strNbPrelaEffectuer As String = Traduire("Nb de prél. à effectuer : -")
 
         ' With no fixed count and no end date, the remaining count cannot be derived, so the label
-        ' keeps its "-" text.
-        If intNbTotal = 0 And TransformeCStr(viewDataView(intCompteurLigne)("DEST_FIN_AVP"), False, True) = "" Then
+        ' keeps its "-" text. A periodicity of 0 gives no schedule either.
+        If (intNbTotal = 0 And TransformeCStr(viewDataView(intCompteurLigne)("DEST_FIN_AVP"), False, True) = "") Or intPeriodicite = 0 Then
             'Si c'est un nombre perpetuel de prélèvement et qu'il n'y a comme top_date la dernière date calculée
             '=> On ne peut pas savoir combien de prelevement reste a faire => on ne met aucune information 
         Else
