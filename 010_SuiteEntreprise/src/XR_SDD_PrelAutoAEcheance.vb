@@ -64,9 +64,10 @@ Public Class XR_SDD_PrelAutoAEcheance
             lblSOC_NOM.Text = TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("SOC_NOM"), False, True)
             lblDEST_RS.Text = TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DEST_RS"), False, True)
             lblDATE_DERNIER_PREL.Text = Format(viewDataView.Item(intCompteurLigne - 1).Item("DATE_DERNIER_PREL"), "dd/MM/yyyy")
-            ' A negative count means the debit has ended; the value prints with its sign.
+            ' A negative count means the debit has ended; its absolute value is shown: -3 prints
+            ' "Terminé depuis 3 jours".
             If TransformeCInt(viewDataView.Item(intCompteurLigne - 1).Item("NB_JOURS_AVANT_ECHEANCE"), 0) < 0 Then
-                lblNB_JOURS_AVANT_ECHEANCE.Text = TurboDLL.General.Traduire("Terminé depuis") & " " & TransformeCInt(viewDataView.Item(intCompteurLigne - 1).Item("NB_JOURS_AVANT_ECHEANCE"), 0) & " " & TurboDLL.General.Traduire("jours")
+                lblNB_JOURS_AVANT_ECHEANCE.Text = TurboDLL.General.Traduire("Terminé depuis") & " " & Math.Abs(TransformeCInt(viewDataView.Item(intCompteurLigne - 1).Item("NB_JOURS_AVANT_ECHEANCE"), 0)) & " " & TurboDLL.General.Traduire("jours")
             Else
                 lblNB_JOURS_AVANT_ECHEANCE.Text = TransformeCInt(viewDataView.Item(intCompteurLigne - 1).Item("NB_JOURS_AVANT_ECHEANCE"), 0) & " " & TurboDLL.General.Traduire("jours")
             End If
