@@ -62,7 +62,7 @@ Public Class XR_SMR_DREAutoAEcheance
 
         Me.lblDATE_DERNIER_PREL.Text = Format(viewDataView(intCompteurLigne - 1)("DATE_DERNIER_DRE"), "dd/MM/yyyy")
         If TransformeCInt(viewDataView(intCompteurLigne - 1)("NB_JOURS_AVANT_ECHEANCE"), 0D) < 0 Then
-            Me.lblNB_JOURS_AVANT_ECHEANCE.Text = Traduire("Terminé depuis") & " " & TransformeCInt(viewDataView(intCompteurLigne - 1)("NB_JOURS_AVANT_ECHEANCE"), 0D) & " " & Traduire("jours")
+            Me.lblNB_JOURS_AVANT_ECHEANCE.Text = Traduire("Terminé depuis") & " " & Math.Abs(TransformeCInt(viewDataView(intCompteurLigne - 1)("NB_JOURS_AVANT_ECHEANCE"), 0D)) & " " & Traduire("jours")
         Else
             Me.lblNB_JOURS_AVANT_ECHEANCE.Text = TransformeCInt(viewDataView(intCompteurLigne - 1)("NB_JOURS_AVANT_ECHEANCE"), 0D) & " " & Traduire("jours")
         End If
