@@ -173,10 +173,9 @@ Public Class XR_VIREUR_BeneficiairesListe
             If TransformeCStr(viewDataView(intCompteurLigne)("BENEF_TOP_DATE"), False, True) <> "" Then intNBVirEffectues = Fix(DateDiff("m", TransformeCStr(viewDataView(intCompteurLigne)("BENEF_PREMIER_VIR"), False, True), TransformeCStr(viewDataView(intCompteurLigne)("BENEF_TOP_DATE"), False, True)) / intPeriodicite) + 1
             'si le nombre total de virements n'est pas renseigné, on le calcule à partir de la date de fin
             If intNbVir = 0 Then
-                ' With no total count, it is derived from the end date. The assignment to Integer
-                ' rounds rather than truncates, unlike the line above. For example, January to
-                ' December every 3 months gives 11 / 3 + 1 = 4.67, stored as 5.
-                intNbVir = DateDiff("m", TransformeCStr(viewDataView(intCompteurLigne)("BENEF_PREMIER_VIR"), False, True), TransformeCStr(viewDataView(intCompteurLigne)("BENEF_FIN_VIR"), False, True)) / intPeriodicite + 1
+                ' With no total count, it is derived from the end date, truncated as in the line
+                ' above. For example, January to December every 3 months gives Fix(11 / 3) + 1 = 4.
+                intNbVir = Fix(DateDiff("m", TransformeCStr(viewDataView(intCompteurLigne)("BENEF_PREMIER_VIR"), False, True), TransformeCStr(viewDataView(intCompteurLigne)("BENEF_FIN_VIR"), False, True)) / intPeriodicite) + 1
             End If
             'le nombre de prélèvement restant à effectuer est donc la différence entre le nombre de prélèvement à effectuer et le nombre de prélèvement réalisé
             intNBVirAEffectuer = intNbVir - intNBVirEffectues
