@@ -150,9 +150,8 @@ Public Class XR_VIREUR_GroupeBeneficiairesDetail
 
             If intNbTotalVir = 0 Then
                 ' Without a stored count, the total comes from the end date. The division is
-                ' rounded by CInt, not truncated as above: 12 months at periodicity 3 gives 12 / 3
-                ' + 1 = 5.
-                intNbTotalVir = CInt(DateDiff("m", TransformeCStr(viewDataView(0).Item("BENEF_PREMIER_VIR"), False, True), TransformeCStr(viewDataView(0).Item("BENEF_FIN_VIR"), False, True)) / intPeriodicite + 1)
+                ' truncated as above: 11 months at periodicity 3 gives Fix(11 / 3) + 1 = 4.
+                intNbTotalVir = CInt(Fix(DateDiff("m", TransformeCStr(viewDataView(0).Item("BENEF_PREMIER_VIR"), False, True), TransformeCStr(viewDataView(0).Item("BENEF_FIN_VIR"), False, True)) / intPeriodicite) + 1)
             End If
             intNbTotalRestant = intNbTotalVir - intNbDejaRealise
             ' A count that reaches zero or below, from dates past the planned end, is shown as
