@@ -121,11 +121,10 @@ Partial Public Class XR_VIREUR_GroupeBeneficiairesListe
                 nbVirFaits = CInt(Fix(DateDiff("m", viewDataView(intCompteurLigne - 1)("BENEF_PREMIER_VIR"), viewDataView(intCompteurLigne - 1)("BENEF_TOP_DATE")) / periodicite) + 1)
             End If
             If intNbVir = 0 Then
-                ' With no stored count, the total is taken from the end date. CInt rounds to the
-                ' nearest integer (half to even) here, whereas the count of transfers done
-                ' truncates with Fix. Example: January to December, periodicity 1: 11 / 1 + 1 =
-                ' 12.
-                intNbVir = CInt(DateDiff("m", viewDataView(intCompteurLigne - 1)("BENEF_PREMIER_VIR"), viewDataView(intCompteurLigne - 1)("BENEF_FIN_VIR")) / periodicite + 1)
+                ' With no stored count, the total is taken from the end date, truncated with Fix
+                ' as the count of transfers done. Example: January to December, periodicity 3:
+                ' Fix(11 / 3) + 1 = 4.
+                intNbVir = CInt(Fix(DateDiff("m", viewDataView(intCompteurLigne - 1)("BENEF_PREMIER_VIR"), viewDataView(intCompteurLigne - 1)("BENEF_FIN_VIR")) / periodicite) + 1)
             End If
             nbVirRestants = intNbVir - nbVirFaits
 
