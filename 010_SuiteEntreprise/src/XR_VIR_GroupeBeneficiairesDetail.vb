@@ -118,10 +118,9 @@ Public Class XR_VIR_GroupeBeneficiairesDetail
                 nbVirEffectue = Fix(DateDiff("m", TransformeCStr(viewDataView(0)("BENEF_PREMIER_VIR"), False, True), TransformeCStr(viewDataView(0)("BENEF_TOP_DATE"), False, True)) / intPeriodicite) + 1
             End If
             If intNbVirement1 = 0 Then
-                ' With no count given, the total comes from the end date. The Double is assigned
-                ' to an Integer, so it is rounded, not truncated. Example: January to December,
-                ' period 3 gives 11 / 3 + 1 = 4.67, which becomes 5.
-                intNbVirement1 = DateDiff("m", TransformeCStr(viewDataView(0)("BENEF_PREMIER_VIR"), False, True), TransformeCStr(viewDataView(0)("BENEF_FIN_VIR"), False, True)) / intPeriodicite + 1
+                ' With no count given, the total comes from the end date, truncated as above.
+                ' Example: January to December, period 3 gives Fix(11 / 3) + 1 = 4.
+                intNbVirement1 = Fix(DateDiff("m", TransformeCStr(viewDataView(0)("BENEF_PREMIER_VIR"), False, True), TransformeCStr(viewDataView(0)("BENEF_FIN_VIR"), False, True)) / intPeriodicite) + 1
             End If
             nbVirRestant = intNbVirement1 - nbVirEffectue
             If nbVirRestant > 0 Then
