@@ -275,10 +275,10 @@ Public Class XR_VIR_GroupeBeneficiairesListe
             End If
 
             If decDureeExemple = 0 Then
-                ' Without a fixed count, the total comes from the end date. The quotient is not
-                ' truncated, so the Integer conversion rounds it. For example, January to December
-                ' every 3 months gives 11 / 3 + 1 = 4.67, stored as 5.
-                decDureeExemple = DateDiff("m", viewDataView(intCompteurLigne - 1)("BENEF_PREMIER_VIR"), viewDataView(intCompteurLigne - 1)("BENEF_FIN_VIR")) / decPeriodicite + 1
+                ' Without a fixed count, the total comes from the end date. The quotient is
+                ' truncated as above. For example, January to December every 3 months gives
+                ' Fix(11 / 3) + 1 = 4.
+                decDureeExemple = Fix(DateDiff("m", viewDataView(intCompteurLigne - 1)("BENEF_PREMIER_VIR"), viewDataView(intCompteurLigne - 1)("BENEF_FIN_VIR")) / decPeriodicite) + 1
             End If
 
             ' decDureeVirTotal holds the remaining transfers, total minus done. Zero or less
