@@ -152,6 +152,9 @@ Public Class XR_PREL_GroupeDestinatairesListe
         ' table row; an empty table prints no rows at all.
         Me.Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
         Me.Detail.PrintOnEmptyDataSource = True
+        intCompteurLigne = 0
+        intNBDEST = 0
+        strDEST_CODETraite = Nothing
 
     End Sub
 
