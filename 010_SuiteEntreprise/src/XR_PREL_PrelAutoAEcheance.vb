@@ -46,9 +46,13 @@ Public Class XR_PREL_PrelAutoAEcheance
         lblTitre.Text = Traduire("Liste des prélèvements automatiques se terminant") & " " & vbCr & Traduire("dans moins de") & " " & strNbJours & " " & Traduire("jours")
     End Sub
 
+    Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        intCompteurLigne = 0
+    End Sub
+
     Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
 
-        ' The counter is never reset, so it assumes each row prints once, in the view's sorted
+        ' The counter restarts with each document, and each row prints once, in the view's sorted
         ' order.
         intCompteurLigne = intCompteurLigne + 1
 
