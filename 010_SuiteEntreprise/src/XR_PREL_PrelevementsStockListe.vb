@@ -50,6 +50,12 @@ Public Class XR_PREL_PrelevementsStockListe
     Dim intCompteurTRI As Integer = 0
     Private Sub Me_BeforePrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
         'init
+        intCompteurTRI = 0
+        Me.strTRIPrecedent = "-1"
+        intPositionOperationTraitee = -1
+        intCompteurCompteurTRI = 0
+        dblTotalMontant = 0
+        intCompteurLigne = 0
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         lblSoc.Text = Traduire("Société :") & " " & strSocNom
         'recherche
