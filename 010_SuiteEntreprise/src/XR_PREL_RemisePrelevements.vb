@@ -104,6 +104,11 @@ Public Class XR_PREL_RemisePrelevements
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
         Dim intMontantTotal, intNombreTotal As Integer
         intParcourir = 0
+        intREP_NUMPrecedent = -1
+        intPositionTraitementTable = -1
+        intOperationTraiteePrecedement = -1
+        tabDataRowEnTraitement = Nothing
+        blnSautDePageAffiche = False
 
         ' On empty data this returns before the Detail repeat count is set.
         If viewDataView Is Nothing OrElse viewDataView.Count = 0 Then '24/06/2008: véfirier si la DataView est pleine avant de traiter les données
