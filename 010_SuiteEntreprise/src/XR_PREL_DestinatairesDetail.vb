@@ -36,6 +36,7 @@ Public Class XR_PREL_DestinatairesDetail
         Dim intLigne As Integer = 0
         Dim booPremierDest As Boolean = False
         Dim intDestCodeCpte As Integer = -1
+        intPositionComptePrecedent = -1
 
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         lblSociete.Text = Traduire("Société :") & " " & strNomSoc
