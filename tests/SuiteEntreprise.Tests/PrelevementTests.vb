@@ -454,6 +454,55 @@ Public Class PrelevementTests
     End Sub
 
     <Fact>
+    Public Sub GroupesDeDestinataires_ApercuDuMembre_PrelevementTrimestrielJusquEnDecembre_QuatreRestantsAEffectuer()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' A group member debited every three months, without a fixed count, from January
+                    ' to December (11 months): January, April, July, October.
+                    CompteOuvertAuxPrelevements(inst)
+                    Dim intIdDest As Integer = Destinataire(inst, "DUPONT", "DUPONT SA")
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_PREW.accdb"))
+                        cnx.Open()
+                        Using cmd As OleDbCommand = cnx.CreateCommand()
+                            cmd.CommandText = "INSERT INTO REPERE_DESTINATAIRE (ID_DEST, DOD_CODE, DEST_REPERE, DEST_MONTANT, DEST_MONNAIE, DEST_LIBELLE, DEST_REF, DEST_AUTO, DEST_PERIODICITE, DEST_PREMIER_AVP, DEST_FIN_AVP, DEST_NB_AVP) SELECT ID_DEST, DOD_CODE, 'TRIMESTRE', 45.5, 'E', 'ABONNEMENT', 'ABO1', True, 3, ?, ?, 0 FROM DOMICILIATION_DESTINATAIRE WHERE ID_DEST = " & intIdDest
+                            cmd.Parameters.AddWithValue("@p0", New Date(Today.Year + 1, 1, 1))
+                            cmd.Parameters.AddWithValue("@p1", New Date(Today.Year + 1, 12, 1))
+                            cmd.ExecuteNonQuery()
+                        End Using
+                    End Using
+                    Dim strErreur As String = Nothing
+                    Dim apercus As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Prelevement = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                apercus.Add(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText)
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user previews the group's selected member.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPREL
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PrelGroupeDest.Links(0)
+                                Toolbar1.bbiBarreDOutilPrelevementGroupesDeDestinatairesApercuAvantImpressionElementSelectionne.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(1, apercus.Count)
+                    Assert.True(apercus(0).Contains("Nombre de prélèvement restant à effectuer : 4"), apercus(0))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ApercuAvantImpression_ChaqueNoeudMontreSonEtat()
         Installation.SurLeFilDeLInterface(
             Sub()
