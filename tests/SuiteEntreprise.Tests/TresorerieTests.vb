@@ -68,6 +68,35 @@ Public Class TresorerieTests
     End Sub
 
     <Fact>
+    Public Sub Rapprochement_RegleParRegroupement_MontantsAvecCentimes_LettreLesPrevisionsDontLaSommeEgaleLEcriture()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim intCompte As Integer = CreerCompte(inst, "COMPTE COURANT", "00012345678", 1000)
+                    ' A remittance of 10.40 on the statement, forecast as three cheques (10.20 + 0.10 + 0.10) beside one of 0.40.
+                    Executer(inst, "INSERT INTO ECRITURE (DOS_CODE, REL_NUM, ECR_DATEOPE, ECR_DATEVAL, ECR_CODEOPE, ECR_MONTANT_TRANSMIS, ECR_LIBELLE, ECR_DEVISE_TRANSMISE) VALUES (" & intCompte & ", 1, " & DateAccess(-2) & ", " & DateAccess(-2) & ", '02', 10.4, 'REMISE CHEQUES ESSAI', 'EUR')")
+                    For Each strMontant As String In {"10.2", "0.4", "0.1", "0.1"}
+                        Executer(inst, "INSERT INTO ECRITURE (DOS_CODE, ECR_DATEOPE, ECR_DATEVAL, ECR_CODEOPE, ECR_MONTANT_TRANSMIS, ECR_LIBELLE, ECR_PREV, ECR_DEVISE_TRANSMISE) VALUES (" & intCompte & ", " & DateAccess(0) & ", " & DateAccess(0) & ", '02', " & strMontant & ", 'CHEQUE PREVU " & strMontant & "', True, 'EUR')")
+                    Next
+                    ' The rule of the cheques remitted, matching one entry with several forecasts.
+                    Executer(inst, "INSERT INTO RAPPRO_REGLES (LIBELLE_REGLE, ECART_MONTANT, ECART_JOURS, REGROUPE, NUMERO_DE_PIECE, ECR_CODEOPE, DEBIT_CREDIT, LETTRAGE, INDICE_PRIORITE) VALUES ('REMISES DE CHEQUES', '0', 3, True, False, '''02''', 'C', 'CHQ', 1)")
+                    Dim lstLettres As New List(Of String)
+                    Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_TresoRapprochement)
+                            For Each dv As DataView In {Trésorerie.DataViewRapprochementEcriturePrevisionelle, Trésorerie.DataViewRapprochementEcritureRealisee}
+                                For Each d As DataRowView In dv
+                                    lstLettres.Add(d("ECR_LIBELLE").ToString() & " " & d("RAPPRO").ToString())
+                                Next
+                            Next
+                        End Sub)
+                    lstLettres.Sort()
+                    Assert.Equal({"CHEQUE PREVU 0.1 CHQ0", "CHEQUE PREVU 0.1 CHQ0", "CHEQUE PREVU 0.4 ", "CHEQUE PREVU 10.2 CHQ0", "REMISE CHEQUES ESSAI CHQ0"}, lstLettres.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GroupeDeComptesAvecPivot_VirementsDEquilibrageProposesDesSoldes_ValidesEnAttenteEtHistorique()
         Installation.SurLeFilDeLInterface(
             Sub()
@@ -128,6 +157,41 @@ Public Class TresorerieTests
                     Assert.Equal(0, intPropositionsApres)
                     ' Kept in their history.
                     Assert.Equal({"COMPTE PIVOT COMPTE FILIALE 300 1100", "COMPTE PIVOT COMPTE DEBITEUR 200 1100"}, lstHistorique.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GroupeSansPivot_DecouvertCouvertParDeuxComptes_LeSecondNeDonneQueLeReste()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE DEBITEUR", "00033333333", -800)
+                    CreerCompte(inst, "COMPTE FILIALE", "00022222222", 500)
+                    CreerCompte(inst, "COMPTE TIERS", "00044444444", 400)
+                    Dim lstPropositions As New List(Of String)
+                    Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_TresoGroupeDeCompte)
+                            Toolbar1.bbiBarreDOutilTresorerieGroupeDeCompteNouveau.Links(0).PerformClick()
+                            Ouvrir(m, m.nbi_TresoVirementsEquilibrage)
+                            For Each d As DataRowView In Trésorerie.DataViewVirementsEquilibrage
+                                lstPropositions.Add(String.Join(" ", d("NOM_CPT_EMETTEUR"), d("NOM_CPT_DEST"), CDec(d("MONTANT")).ToString("0.##")))
+                            Next
+                        End Sub,
+                        Function(f)
+                            If TypeOf f IsNot FormSelectionCompteGroupe Then Return False
+                            ' A group of the three accounts, with no pivot.
+                            Dim frm As FormSelectionCompteGroupe = DirectCast(f, FormSelectionCompteGroupe)
+                            For i As Integer = 0 To frm.clbComptes.Items.Count - 1
+                                frm.clbComptes.SetItemChecked(i, True)
+                            Next
+                            frm.txtNom.Text = "GROUPE ESSAI"
+                            frm.sbOK.PerformClick()
+                            Return True
+                        End Function)
+                    ' The richer account gives all it has above its floor (500), the other only the 300 still missing.
+                    Assert.Equal({"COMPTE FILIALE COMPTE DEBITEUR 500", "COMPTE TIERS COMPTE DEBITEUR 300"}, lstPropositions.ToArray())
                 End Using
             End Sub)
     End Sub
