@@ -140,22 +140,27 @@ Partial Module Toolbar1
                                         ' in which the forms appear.
                                         Dim fnoEtr As New FormOperation("VIRETR")
                                         fnoEtr.ShowDialog()
+                                        fnoEtr.Dispose()
                                     End If
                                     If AffichageElement(1) = True Then
                                         Dim fnoTrw As New FormOperation("TRVW")
                                         fnoTrw.ShowDialog()
+                                        fnoTrw.Dispose()
                                     End If
                                     If AffichageElement(2) = True Then
                                         Dim fnoSct As New FormOperation("RFT")
                                         fnoSct.ShowDialog()
+                                        fnoSct.Dispose()
                                     End If
                                     If AffichageElement(3) = True Then
                                         Dim fnoSct As New FormOperation("SCT")
                                         fnoSct.ShowDialog()
+                                        fnoSct.Dispose()
                                     End If
                                     If AffichageElement(4) = True Then
                                         Dim fnoSdd As New FormOperation("SDD")
                                         fnoSdd.ShowDialog()
+                                        fnoSdd.Dispose()
                                     End If
                             End Select
                         End If
