@@ -141,22 +141,27 @@ Partial Module Toolbar1
                                     ' after the previous one closes.
                                     Dim frmOpe As New FormOperation("VIRETR", -1)
                                     frmOpe.ShowDialog()
+                                    frmOpe.Dispose()
                                 End If
                                 If tabBooleens(1) = True Then
                                     Dim frmOpe As New FormOperation("TRVW", -1)
                                     frmOpe.ShowDialog()
+                                    frmOpe.Dispose()
                                 End If
                                 If tabBooleens(2) = True Then
                                     Dim frmOpe As New FormOperation("RFT", -1)
                                     frmOpe.ShowDialog()
+                                    frmOpe.Dispose()
                                 End If
                                 If tabBooleens(3) = True Then
                                     Dim frmOpe As New FormOperation("SCT", -1)
                                     frmOpe.ShowDialog()
+                                    frmOpe.Dispose()
                                 End If
                                 If tabBooleens(4) = True Then
                                     Dim frmOpe As New FormOperation("SDD", -1)
                                     frmOpe.ShowDialog()
+                                    frmOpe.Dispose()
                                 End If
                             End If
                         End If
