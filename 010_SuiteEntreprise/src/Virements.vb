@@ -377,14 +377,14 @@ Module Virements
 		Dim strSQL As String
 
 		' The rename is applied to the group rows first, then to the transfers carrying the group
-		' name. A 0-row result counts as failure.
+		' name. A 0-row result on the group rows counts as failure.
 		strSQL = "UPDATE REPERE_BENEFICIAIRE SET BENEF_REPERE = '" & Replace(strNouveauGroupe, "'", "''") & _
 			"' WHERE BENEF_REPERE = '" & Replace(strAncienGroupe, "'", "''") & "';"
 		If BaseDeDonnees.ExecuterRequete(strSQL, AccesModules.ListeModule.ModuleVirement.BDD) = 0 Then Return False
 
 		strSQL = "UPDATE VIREMENT SET VIR_REPERE = '" & Replace(strNouveauGroupe, "'", "''") & _
 			"' WHERE VIR_REPERE = '" & Replace(strAncienGroupe, "'", "''") & "';"
-		If BaseDeDonnees.ExecuterRequete(strSQL, AccesModules.ListeModule.ModuleVirement.BDD) = 0 Then Return False
+		If BaseDeDonnees.ExecuterRequete(strSQL, AccesModules.ListeModule.ModuleVirement.BDD) = -1 Then Return False
 
 		Return True
 
@@ -412,9 +412,10 @@ Module Virements
 			BeneficiairesSelectionnes = New List(Of Integer)
 			BeneficiairesSelectionnes.Add(-1)
 		End If
-		' Both branches end with Exit For, so the pending-transfer check and the confirmation run
-		' for the first selected entry only. The wording of the prompt depends on whether that
+		' The pending-transfer check runs for every selected entry, and the confirmation is asked
+		' once, for the first selected entry. The wording of the prompt depends on whether that
 		' beneficiary belongs to a group.
+		Dim blnConfirme As Boolean = False
 		For Each Index As Integer In BeneficiairesSelectionnes
 			'---
 			Dim drv As DataRowView
@@ -435,6 +436,7 @@ Module Virements
 				Alerte1.AlerteAfficherMessage(8912)
 				Return False
 			End If
+			If blnConfirme Then Continue For
 			'13/05/2009 - 1981
 			strSQL = "SELECT DISTINCT REPERE_BENEFICIAIRE.BENEF_REPERE" & _
 			" FROM REPERE_BENEFICIAIRE" & _
@@ -450,14 +452,14 @@ Module Virements
 				Else
 					If Alerte1.AlerteAfficherMessage(6421) <> MsgBoxResult.Yes Then Return False
 				End If
-				Exit For
+				blnConfirme = True
 			Else
 				If BeneficiairesSelectionnes.Count > 1 Then
 					If Alerte1.AlerteAfficherMessage(64071, CStr(BeneficiairesSelectionnes.Count)) <> MsgBoxResult.Yes Then Return False
 				Else
 					If Alerte1.AlerteAfficherMessage(6407) <> MsgBoxResult.Yes Then Return False
 				End If
-				Exit For
+				blnConfirme = True
 			End If
 		Next
 
@@ -1153,6 +1155,7 @@ Module Virements
 					blnAjouter = False
 				Else
 					fichierRemise = New GestionFichier(TurboDLL.General.gstrCheminRemises, gstrNomFichierRemise)
+					Toolbar1.gstrCheminFichierRemiseCreee = fichierRemise.RecupererCheminFichierRemise
 					fichierRemise.CreerFichier()
 					Dim ok As Boolean = VirementsCreerRemise(fichierRemise, TableATraiter, strDonneesSociete, intIdCompte, strTypeVirement, strNumEmeteur, DateDeRemise, strReferenceRemise)
 					If ok Then If blnAddPieceJointe Then TSS.AjoutPieceJointe(fichierRemise.RecupererCheminFichierRemise(), strPathPieceJointe, strCommentairePieceJointe)
