@@ -611,6 +611,9 @@ Friend Module VirementsInternationaux
             Dim temp() As Integer = {-1}
             ListeElement = New List(Of Integer)(temp)
         End If
+        ' Every selected beneficiary is checked for pending transfers; the confirmation is asked
+        ' once, for the first one.
+        Dim blnConfirme As Boolean = False
         For Each IntIdx As Integer In ListeElement
 
             Dim ObjELementGrid As DataRowView = objViewElementsBene.GetRow(IntIdx)
@@ -629,6 +632,7 @@ Friend Module VirementsInternationaux
                 AlerteAfficherMessage(8913)
                 Return False
             End If
+            If blnConfirme Then Continue For
 
             'Vérifier si le beneficiaire selectionné n'est pas lié au sein de Repère Beneficiare
             strStockReqSql = "SELECT DISTINCT REPERE_BENEFICIAIRE.BENEF_REPERE " _
@@ -645,8 +649,9 @@ Friend Module VirementsInternationaux
                 Else
                     ObjReponse = AlerteAfficherMessage(6421)
                 End If
-                If ObjReponse = MsgBoxResult.Yes Then Exit For
-                Return False
+                If ObjReponse <> MsgBoxResult.Yes Then Return False
+                blnConfirme = True
+                Continue For
             End If
 
             'Suppression du bénéficiare et de la société lié ou domiciliation en fonction des cas
@@ -655,8 +660,8 @@ Friend Module VirementsInternationaux
             Else
                 ObjReponse = AlerteAfficherMessage(6407)
             End If
-            If ObjReponse = MsgBoxResult.Yes Then Exit For
-            Return False
+            If ObjReponse <> MsgBoxResult.Yes Then Return False
+            blnConfirme = True
         Next
 
         For Each IntIdx As Integer In ListeElement
@@ -1564,6 +1569,7 @@ Friend Module VirementsInternationaux
         objDvVirRepereBenef.Sort = "ID_BENEF, DOB_CODE, BENEF_REPERE"
         '//=====================================================================================
         tabKeyNameRepereBenef = New Object(2) {}
+        objTableRemise = objTableRemiseTemp
 
 
         For intIDXIBan = 0 To (objTableRemise.Rows.Count - 1)
