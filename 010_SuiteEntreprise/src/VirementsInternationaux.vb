@@ -588,7 +588,7 @@ Friend Module VirementsInternationaux
         strReqSql = "UPDATE VIREMENT " _
                     & "SET VIR_REPERE = '" & Replace(strNouveauGroupe, "'", "''") & "' " _
                     & "WHERE VIR_REPERE = '" & Replace(strAncienGroupe, "'", "''") & "';"
-        If ExecuterRequete(strReqSql, AccesModules.ListeModule.ModuleVIRINT.BDD()) = 0 Then Return False
+        If ExecuterRequete(strReqSql, AccesModules.ListeModule.ModuleVIRINT.BDD()) = -1 Then Return False
 
         Return True
     End Function
