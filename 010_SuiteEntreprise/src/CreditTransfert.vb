@@ -512,10 +512,8 @@ Partial Module CreditTransfert
                      "SET CT_REPERE = '" & Replace(strNouveauGroupe, "'", "''") & "' " & _
                      "WHERE CT_REPERE = '" & Replace(strAncienGroupe, "'", "''") & "';"
 
-        ' A group with no transfers yet makes this return False even though its
-        ' REPERE_BENEFICIAIRE rows were already renamed by the first update, so False does not
-        ' mean nothing changed.
-        If ExecuterRequete(strRequete, ModuleSEPACreditTransfert.BDD, True, Nothing, True, -1, Nothing) = 0 Then Return (False)
+        ' A group with no transfers yet updates no row here, which is not a failure.
+        If ExecuterRequete(strRequete, ModuleSEPACreditTransfert.BDD, True, Nothing, True, -1, Nothing) = -1 Then Return (False)
 
         Return (True)
 
