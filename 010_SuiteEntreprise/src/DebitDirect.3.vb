@@ -404,11 +404,12 @@ Partial Module DebitDirect
             Return False
         End If
 
-        ' Each update is a separate call. If this one returns 0, the rename already made by the
-        ' first call is not undone here, and False is returned.
+        ' Each update is a separate call. If this one fails, the rename already made by the
+        ' first call is not undone here, and False is returned. A group with no debit yet updates
+        ' no row here, which is not a failure.
         strUpdate = "UPDATE DEBIT_DIRECT SET DD_REPERE = '" & Replace(strNouveauGroupe, "'", "''") & "' WHERE DD_REPERE = '" & Replace(strAncienGroupe, "'", "''") & "';"
 
-        If BaseDeDonnees.ExecuterRequete(strUpdate, If(blnIsB2B, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, AccesModules.ListeModule.ModuleSEPADebitDirect.BDD), True, Nothing, True, -1, Nothing) = 0 Then
+        If BaseDeDonnees.ExecuterRequete(strUpdate, If(blnIsB2B, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, AccesModules.ListeModule.ModuleSEPADebitDirect.BDD), True, Nothing, True, -1, Nothing) = -1 Then
             Return False
         End If
 
