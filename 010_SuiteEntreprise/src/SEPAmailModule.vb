@@ -2911,7 +2911,7 @@ Module SEPAmailModule
         strRequete = "UPDATE DEMANDE_REGLEMENT SET DRE_REPERE = '" & Replace(strNouveauGroupe, "'", "''") & "' WHERE DRE_REPERE = '" & Replace(strAncienGroupe, "'", "''") & "';"
 
         If ExecuterRequete(strRequete, _
-                               AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD) = False Then
+                               AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD) = -1 Then
 
             Return False
         End If
