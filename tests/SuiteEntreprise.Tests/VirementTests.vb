@@ -142,6 +142,47 @@ Public Class VirementTests
     End Sub
 
     <Fact>
+    Public Sub Beneficiaires_DeuxSelectionnesDontLeSecondAUnVirementEnAttente_AucunSupprime()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteOuvertAuxVirements(inst)
+                    BeneficiaireEnregistre(inst, "DURAND", "DURAND SARL")
+                    BeneficiaireEnregistre(inst, "MARTIN", "MARTIN SA")
+                    VirementEnAttente(inst, "MARTIN", 100, "LOYER")
+                    Dim strErreur As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Virement = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user selects both beneficiaries (DURAND first) and deletes them.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirBenef.Links(0)
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2VirBeneficiaires
+                                gv.FocusedRowHandle = 0
+                                gv.SelectRow(0)
+                                gv.SelectRow(1)
+                                Toolbar1.bciBarreDOutilVirementBeneficiairesSupprimerBeneficiaire.Links(0).PerformClick()
+                            Catch ex As Exception
+                                strErreur = ex.ToString()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' MARTIN's pending transfer stops the whole deletion.
+                    Assert.Equal({"DURAND", "MARTIN"}, Lire(inst, "SELECT BENEF_CODE FROM BENEFICIAIRE ORDER BY BENEF_CODE").Rows.Cast(Of DataRow)().Select(Function(dr) dr(0).ToString()).ToArray())
+                    Assert.Equal(1, Lire(inst, "SELECT VIR_NUM FROM VIREMENT INNER JOIN BENEFICIAIRE ON VIREMENT.ID_BENEF = BENEFICIAIRE.ID_BENEF").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GroupesDeBeneficiaires_NomVideRefuse_PuisMembresAjoutesMontantsMisAJourEtMembreRetire()
         Installation.SurLeFilDeLInterface(
             Sub()
@@ -219,6 +260,64 @@ Public Class VirementTests
                     Dim membres As DataTable = Lire(inst, "SELECT BENEF_CODE, BENEF_REPERE, BENEF_MONTANT FROM REPERE_BENEFICIAIRE INNER JOIN BENEFICIAIRE ON REPERE_BENEFICIAIRE.ID_BENEF = BENEFICIAIRE.ID_BENEF")
                     Assert.Equal(1, membres.Rows.Count)
                     Assert.Equal({"MARTIN", "LOYERS", "110"}, membres.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VirementsGroupes_BeneficiaireRetireDuGroupe_SonVerrouEstLibere()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteOuvertAuxVirements(inst)
+                    BeneficiaireEnregistre(inst, "DURAND", "DURAND SARL")
+                    BeneficiaireEnregistre(inst, "MARTIN", "MARTIN SA")
+                    ' The group LOYERS, as FormNouveauGroupe and FormBeneficiaireGroupe write it.
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_VIRW.accdb"))
+                        cnx.Open()
+                        Using cmd As OleDbCommand = cnx.CreateCommand()
+                            For Each strValeurs As String In {"-100, -100, 0", "1, 1, 100", "2, 2, 250"}
+                                cmd.CommandText = "INSERT INTO REPERE_BENEFICIAIRE (ID_BENEF, DOB_CODE, BENEF_MONTANT, BENEF_REPERE, BENEF_MONNAIE) VALUES (" & strValeurs & ", 'LOYERS', 'E')"
+                                Assert.Equal(1, cmd.ExecuteNonQuery())
+                            Next
+                        End Using
+                    End Using
+                    Dim strErreur As String = Nothing
+                    Dim intVerrous As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Virement = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user takes DURAND out of the group from the grouped transfers.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirGroupes.Links(0)
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2VirVirGroupes
+                                For i As Integer = 0 To gv.RowCount - 1
+                                    If gv.GetRowCellValue(i, "BENEF_CODE").ToString() = "DURAND" Then gv.FocusedRowHandle = i
+                                Next
+                                Toolbar1.bbiBarreDOutilVirementVirementsGroupesSupprimerLeBeneficiaireDuGroupe.Links(0).PerformClick()
+                                Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_CONNEXION.accdb"))
+                                    cnx.Open()
+                                    Using cmd As OleDbCommand = cnx.CreateCommand()
+                                        cmd.CommandText = "SELECT COUNT(*) FROM CONNEXION WHERE AccesSociete < 0 AND idElement <> 0"
+                                        intVerrous = CInt(cmd.ExecuteScalar())
+                                    End Using
+                                End Using
+                            Catch ex As Exception
+                                strErreur = ex.ToString()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(1, Lire(inst, "SELECT * FROM REPERE_BENEFICIAIRE WHERE ID_BENEF > 0").Rows.Count)
+                    ' No beneficiary stays locked once it is out of the group.
+                    Assert.Equal(0, intVerrous)
                 End Using
             End Sub)
     End Sub
