@@ -322,6 +322,53 @@ Public Class VirementInternationalTests
     End Sub
 
     <Fact>
+    Public Sub VirementsGroupes_MembreAMontantNulSansIban_RemisePreparee()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("VIRINT")
+                    BeneficiaireJaponais(inst)
+                    ' A second member, with no IBAN, at 0 in the group: the remittance leaves it out.
+                    Executer(inst, "SE_VIRINTW",
+                        "INSERT INTO BENEFICIAIRE (BENEF_CODE, BENEF_RS, BENEF_AD1, BENEF_AD2, BENEF_AD3, BENEF_CODEPAYS) VALUES ('SATO', 'SATO KK', '3-4 UMEDA', '530-0001 OSAKA', '', 'JP')",
+                        "INSERT INTO DOMICILIATION_BENEFICIAIRE (DOB_AGENCE, DOB_COMPTE, DOB_IBAN, DOB_TYPE, ID_BANQUE, ID_BENEF) VALUES ('OSAKA UMEDA', '', '', '2', 1, 2)",
+                        "INSERT INTO SOCIETE_BENEFICIAIRE (ID_BENEF, SOC_CODE) VALUES (2, 1)",
+                        "INSERT INTO REPERE_BENEFICIAIRE (BENEF_REPERE, ID_BENEF, DOB_CODE, BENEF_MONTANT, BENEF_DEVISE, BENEF_NBDECIMALE, BENEF_REF_OPE, BENEF_MOTIF1, BENEF_ECO, BENEF_FRAIS, BENEF_MODE_REG) VALUES ('FOURNIS', 1, 1, 40000, 'JPY', 0, 'LOYER', 'LOYER MARS', '010', '14', '0')",
+                        "INSERT INTO REPERE_BENEFICIAIRE (BENEF_REPERE, ID_BENEF, DOB_CODE, BENEF_MONTANT, BENEF_DEVISE, BENEF_NBDECIMALE, BENEF_REF_OPE, BENEF_MOTIF1, BENEF_ECO, BENEF_FRAIS, BENEF_MODE_REG) VALUES ('FOURNIS', 2, 2, 0, 'JPY', 0, 'LOYER', 'LOYER MARS', '010', '14', '0')")
+                    Dim strErreur As String = Nothing
+                    Dim intVirementsGroupes As Integer = -1
+                    Dim blnRemiseOuverte As Boolean = False
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.VirementInternational = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepRemiseVirementInternational Then
+                                blnRemiseOuverte = True
+                                f.DialogResult = DialogResult.Cancel
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIRINT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirIntGroupes.Links(0)
+                                intVirementsGroupes = DataGrid1.gvFrame2VirIntVirGroupes.RowCount
+                                Toolbar1.bbiBarreDOutilVirementInternationalVirementsInternationauxGroupesCreerRemise.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(2, intVirementsGroupes)
+                    Assert.Empty(r.Messages)
+                    Assert.True(blnRemiseOuverte)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub VirementsEnAttente_DetailDUnVirementSansCodeEconomique_NonRenseigne()
         Installation.SurLeFilDeLInterface(
             Sub()
