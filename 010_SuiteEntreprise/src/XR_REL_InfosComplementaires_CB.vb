@@ -129,6 +129,8 @@ Public Class XR_REL_InfosComplementaires_CB
                     Me.DT_SENS_TRANSACTION.Text = "Débit"
                 ElseIf viewDataView(intIndexLigneFichier)("ECR_LIBELLE2").ToString = "C" Then
                     Me.DT_SENS_TRANSACTION.Text = "Crédit"
+                Else
+                    Me.DT_SENS_TRANSACTION.Text = ""
                 End If
 
                 Me.DT_MONTANT_TRANSACTION.Text = FormaterMontant(viewDataView(intIndexLigneFichier)("ECR_MONTANT").ToString, 2) + " " + viewDataView(intIndexLigneFichier)("ECR_MONNAIE").ToString
