@@ -871,9 +871,8 @@ Public Class XR_REL_InfosComplementaires_CBImpaye
     End Sub
 
     Private Sub sub_entete_BackupInfos()
-        ' The formatted string is converted back into a Date, so only the day is kept, and the
-        ' conversion follows the current culture.
-        entete_DateReception = Format(drLignesFichierComplet(intLigneFichier).Item("DATE_RECEPTION"), "dd/MM/yyyy")
+        ' Only the day is kept; the value stays a Date, so no text is parsed back.
+        entete_DateReception = CDate(drLignesFichierComplet(intLigneFichier).Item("DATE_RECEPTION")).Date
 
         ' The four codes are joined with single spaces. For example, "A", "B", "C" and "D" give "A
         ' B C D". An empty field still leaves its space.
