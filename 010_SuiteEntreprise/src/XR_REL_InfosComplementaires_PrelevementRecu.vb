@@ -99,7 +99,7 @@ Public Class XR_REL_InfosComplementaires_PrelevementRecu
     End Sub
 
     Private Sub sub_entete_BackupInfos()
-        entete_DateReception = Format(drLignesFichierComplet(intLigneFichier).Item("DATE_RECEPTION"), "dd/MM/yyyy")
+        entete_DateReception = CDate(drLignesFichierComplet(intLigneFichier).Item("DATE_RECEPTION")).Date
         entete_strDateRejetPrelevement = "Prélèvements reçus du " & Format(drLignesFichierComplet(intLigneFichier).Item("DATE_RELEVE"), "dd/MM/yyyy")
         ' The bank details are joined with spaces; a missing part becomes empty but its spaces
         ' remain.
