@@ -103,8 +103,8 @@ Public Class XR_REL_InfosComplementaires_VirementRejete
 
         If intIndex >= dvInfo.Count Then Exit Sub
 
-        Me.entete_DateReception = Format(dvInfo.Item(intIndex)("DATE_RECEPTION"), "dd/MM/yyyy")
-        Me.entete_DateVirement = Format(dvInfo.Item(intIndex)("DATE_RELEVE"), "dd/MM/yyyy")
+        Me.entete_DateReception = CDate(dvInfo.Item(intIndex)("DATE_RECEPTION")).Date
+        Me.entete_DateVirement = CDate(dvInfo.Item(intIndex)("DATE_RELEVE")).Date
         Me.entete_Emetteur = dvInfo.Item(intIndex)("EMETEUR")
         ' Built as DOS_CB DOS_CG DOS_COMPTE DOS_CLERIB separated by single spaces. A DBNull field
         ' leaves an empty slot between two spaces.
