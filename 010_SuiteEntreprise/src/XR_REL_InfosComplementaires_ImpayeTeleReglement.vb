@@ -125,7 +125,7 @@ Public Class XR_REL_InfosComplementaires_ImpayeTeleReglement
             blnNouveauReleve = False
         End If
 
-        DT_DESTINATAIRE.Text = drLignesFichierComplet(intLigneFichier)("ECR_DESTINATAIRE")
+        DT_DESTINATAIRE.Text = drLignesFichierComplet(intLigneFichier)("ECR_DESTINATAIRE").ToString
 
         If drLignesFichierComplet(intLigneFichier)("ECR_DATE1") Is DBNull.Value Then
             DT_DATE_ECHEANCE.Text = "-"
