@@ -132,7 +132,7 @@ Public Class XR_REL_InfosComplementaires_LCRRejete
             intLigneFichier += 1
             blnNouveauReleve = False
         End If
-        Me.DT_TIRE.Text = drLignesFichierComplet(intLigneFichier)("ECR_DESTINATAIRE")
+        Me.DT_TIRE.Text = drLignesFichierComplet(intLigneFichier)("ECR_DESTINATAIRE").ToString
 
         If drLignesFichierComplet(intLigneFichier)("ECR_DATE1") Is DBNull.Value Then
             Me.DT_DATE_ECHEANCE.Text = "-"
