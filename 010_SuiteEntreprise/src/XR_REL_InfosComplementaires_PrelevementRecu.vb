@@ -123,7 +123,7 @@ Public Class XR_REL_InfosComplementaires_PrelevementRecu
             blnNouveauReleve = False
         End If
 
-        Me.lblEmetteur_Value.Text = drLignesFichierComplet(intLigneFichier).Item("ECR_DESTINATAIRE")
+        Me.lblEmetteur_Value.Text = drLignesFichierComplet(intLigneFichier).Item("ECR_DESTINATAIRE").ToString
         Me.DT_LIBELLE_2.Text = drLignesFichierComplet(intLigneFichier).Item("ECR_LIBELLE2").ToString
         Me.lblDomBancaireEmetteur_Value.Text = drLignesFichierComplet(intLigneFichier).Item("ECR_LIBELLE1").ToString
 
