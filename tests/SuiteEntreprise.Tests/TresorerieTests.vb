@@ -451,6 +451,27 @@ Public Class TresorerieTests
     End Sub
 
     <Fact>
+    Public Sub TableauDeTresorerie_ApercuSituationParBanque_BanqueDontLeNomPorteUneApostrophe()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim intCompte As Integer = CreerCompte(inst, "COMPTE COURANT", "00012345678", 1000)
+                    ' A bank whose name holds an apostrophe, as many French banks' names do.
+                    Executer(inst, "UPDATE DOMICILIATION_SOCIETE SET DOS_BANQUE = 'CAISSE D''EPARGNE' WHERE DOS_CODE = " & intCompte, "SE_SOCW.accdb")
+                    Dim apercus As New List(Of String)
+                    Essayer(inst, apercus,
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelTabTreso)
+                            Toolbar1.bbiBarreDOutilReleveTableauDeTresorerieApercuSituationParBanque.Links(0).PerformClick()
+                        End Sub)
+                    ' The bank's block: its company's balances, as for any other bank.
+                    Assert.Equal(1, apercus.Count)
+                    Assert.Contains("CAISSE D'EPARGNE" & vbLf & " SOCIETE ESSAI SVP 0,00 0,00 1 000,00 1 000,00 1 000,00 1 000,00 1 000,00", apercus(0).Replace(vbCr, ""))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TableauDeTresorerie_ReleveCFONB120IntegreEnCentimes_SoldesDuTableauGraphiqueEtApercu()
         Installation.SurLeFilDeLInterface(
             Sub()
