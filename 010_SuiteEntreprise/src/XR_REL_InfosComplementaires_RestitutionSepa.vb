@@ -119,6 +119,7 @@ Public Class XR_REL_InfosComplementaires_RestitutionSepa
 
         ' Fills the header for statement 0 before any band prints; the index only moves forward in
         ' FillRecap.
+        intNumeroLigneEntete = 0
         FillHeader()
         ' Detail has no data source, so it prints once per header row, and each pass handles one
         ' statement.
