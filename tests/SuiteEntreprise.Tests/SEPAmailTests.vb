@@ -459,6 +459,86 @@ Public Class SEPAmailTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SuiviDesFlux_DemandeRemiseSansReponseEncore_NonRepresentee()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    DestinataireDurand(inst)
+                    ' The request, remitted today, its recipient's answer not yet come.
+                    DemandeDurand(inst)
+                    Dim strJour As String = "#" & Today.ToString("yyyy-MM-dd") & "#"
+                    Executer(inst, "SE_SMR", "INSERT INTO REMISE_DRE (SOC_CODE, DOS_CODE, REDRE_REF_ID, REDRE_CREATION, REDRE_DATE, REDRE_AGENCE, REDRE_IBAN) VALUES (1, 1, 'REMISE 1', " & strJour & ", " & strJour & ", 'PARIS', 'FR7630004001230001234567843')",
+                             "UPDATE DEMANDE_REGLEMENT SET REDRE_NUM = 1, DRE_EXECUTION = " & strJour & ", CODE_OPE = 'SMR', ETAT_DRE = 'EN_ATTENTE', MSGID = 'MSG1', MSVID = 'MSV1' WHERE DRE_NUM = 1")
+                    Dim strErreur As String = Nothing
+                    Dim intSuivi As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then
+                                f.DialogResult = If(Repondeur.TexteMessage(f).Contains("relancer"), DialogResult.Yes, DialogResult.OK)
+                                Return True
+                            End If
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrSuiviFlux.Links(0)
+                                DataGrid1.gvFrame2SMR_SuiviFlux.FocusedRowHandle = 0
+                                DataGrid1.gvFrame2SMR_SuiviFlux.SelectRow(0)
+                                Toolbar1.bbiBarreDOutilSMRSuiviDeFluxRepresenterDRE.Links(0).PerformClick()
+                                intSuivi = DataGrid1.gvFrame2SMR_SuiviFlux.RowCount
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' Not offered for re-presentation: it stays in its remittance, waiting for its answer.
+                    Assert.DoesNotContain(r.Messages, Function(s) s.Contains("relancer"))
+                    Assert.Equal(1, intSuivi)
+                    Assert.Equal({"1", "EN_ATTENTE", "MSV1"}, Lignes(inst, "SE_SMR", "SELECT REDRE_NUM, ETAT_DRE, MSVID FROM DEMANDE_REGLEMENT").Rows(0).ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Historique_RemiseAuDelaDeLaDureeDHistorique_PurgeeAvecSesDemandes()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    DestinataireDurand(inst)
+                    ' A remittance of 2020, older than the history kept (999 days by default), and its request.
+                    DemandeDurand(inst)
+                    Executer(inst, "SE_SMR", "INSERT INTO REMISE_DRE (SOC_CODE, DOS_CODE, REDRE_REF_ID, REDRE_CREATION, REDRE_DATE, REDRE_AGENCE, REDRE_IBAN) VALUES (1, 1, 'REMISE 1', #2020-01-02#, #2020-01-02#, 'PARIS', 'FR7630004001230001234567843')",
+                             "UPDATE DEMANDE_REGLEMENT SET REDRE_NUM = 1, DRE_EXECUTION = #2020-01-02#, CODE_OPE = 'SMR', ETAT_DRE = 'ACCEPTE' WHERE DRE_NUM = 1")
+                    Dim strErreur As String = Nothing
+                    inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' Entering the module purges the history.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrHistorique.Links(0)
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(0, Lignes(inst, "SE_SMR", "SELECT * FROM DEMANDE_REGLEMENT").Rows.Count)
+                    Assert.Equal(0, Lignes(inst, "SE_SMR", "SELECT * FROM REMISE_DRE").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>
     ''' A SEPAmail file of activation reports (P14), as the recipients' bank sends them back: one missive
     ''' per request, its report giving the status of the original message (the request's MSGID).
