@@ -265,6 +265,57 @@ Public Class VirementTests
     End Sub
 
     <Fact>
+    Public Sub VirementsGroupes_BeneficiaireDuGroupeModifie_VerrouRenduALaFermeture()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteOuvertAuxVirements(inst)
+                    BeneficiaireEnregistre(inst, "DURAND", "DURAND SARL")
+                    MembreDuGroupe(inst, "DURAND", "LOYERS", 500)
+                    Dim strErreur As String = Nothing
+                    Dim blnFormulaire As Boolean = False
+                    Dim intVerrous As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Virement = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormBeneficiaireGroupe Then
+                                blnFormulaire = True
+                                DirectCast(f, FormBeneficiaireGroupe).btnQuitter.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' From the grouped transfers, the user opens the group's beneficiary and leaves it:
+                            ' no lock of this workstation may stay on it for the others.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirGroupes.Links(0)
+                                DataGrid1.gvFrame2VirVirGroupes.FocusedRowHandle = 0
+                                Toolbar1.bbiBarreDOutilVirementVirementsGroupesModifierLeBeneficiaireDuGoupe.Links(0).PerformClick()
+                                Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_CONNEXION.accdb"))
+                                    cnx.Open()
+                                    Using cmd As OleDbCommand = cnx.CreateCommand()
+                                        cmd.CommandText = "SELECT COUNT(*) FROM CONNEXION WHERE AccesSociete < 0 AND idElement <> 0"
+                                        intVerrous = CInt(cmd.ExecuteScalar())
+                                    End Using
+                                End Using
+                            Catch ex As Exception
+                                strErreur = ex.ToString()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.True(blnFormulaire)
+                    Assert.Equal(0, intVerrous)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub VirementsGroupes_BeneficiaireRetireDuGroupe_SonVerrouEstLibere()
         Installation.SurLeFilDeLInterface(
             Sub()
