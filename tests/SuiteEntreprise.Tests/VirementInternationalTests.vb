@@ -529,6 +529,53 @@ Public Class VirementInternationalTests
     End Sub
 
     <Fact>
+    Public Sub VirementsGroupes_RemiseCreee_TransmissionProposee()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("VIRINT")
+                    BeneficiaireJaponais(inst)
+                    CompteDeRemise(inst, "VINT01")
+                    ' TANAKA in the group FOURNIS with its standing transfer in yen, as the group's form writes it.
+                    Executer(inst, "SE_VIRINTW",
+                        "INSERT INTO REPERE_BENEFICIAIRE (BENEF_REPERE, ID_BENEF, DOB_CODE, BENEF_MONTANT, BENEF_DEVISE, BENEF_NBDECIMALE, BENEF_REF_OPE, BENEF_MOTIF1, BENEF_ECO, BENEF_FRAIS, BENEF_MODE_REG) " &
+                        "VALUES ('FOURNIS', 1, 1, 40000, 'JPY', 0, 'LOYER', 'LOYER MARS', '010', '14', '0')")
+                    Dim strErreur As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.VirementInternational = True
+                            modules.Transmission = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepRemiseVirementInternational Then
+                                DirectCast(f, FormPrepRemiseVirementInternational).txtRefRemise.Text = "REMISE 1"
+                                DirectCast(f, FormPrepRemiseVirementInternational).btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user remits the group's transfers: as for the waiting ones, sending the remittance is then offered.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIRINT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirIntGroupes.Links(0)
+                                Toolbar1.bbiBarreDOutilVirementInternationalVirementsInternationauxGroupesCreerRemise.Links(0).PerformClick()
+                            Catch ex As Exception
+                                strErreur = ex.ToString()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal({"REMISE 1"}, Lignes(inst, "SE_VIRINTW", "SELECT REV_REFERENCE FROM REMISE_VIREMENT").Rows.Cast(Of DataRow).Select(Function(l) CStr(l("REV_REFERENCE"))).ToArray())
+                    Assert.Contains("Voulez-vous transmettre la remise maintenant ?", r.Messages)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MT101_Encours_SansRestrictionDeProfil_LesDeuxCasesDeVirementsRemisSontOffertes()
         Installation.SurLeFilDeLInterface(
             Sub()
