@@ -96,7 +96,7 @@ Partial Public Class XR_PORT_EncoursCCListe
                 lblTri.Text = Traduire("Tri par") & " " & Traduire("code client") & " " & strOrdreTri
             Case "EFF_RS"
                 lblTri.Text = Traduire("Tri par") & " " & Traduire("raison sociale client") & " " & strOrdreTri
-            Case "CLI_REFTIRE"
+            Case "CLI_REFTIRE", "EFF_REFTIRE"
                 lblTri.Text = Traduire("Tri par") & " " & Traduire("référence tiré") & " " & strOrdreTri
             Case "EFF_MONTANT"
                 lblTri.Text = Traduire("Tri par") & " " & Traduire("montant") & " " & strOrdreTri
