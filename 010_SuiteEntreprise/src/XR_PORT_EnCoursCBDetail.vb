@@ -84,6 +84,8 @@ Public Class XR_PORT_EnCoursCBDetail
         'remplir le détail-----------------------------------------------
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count 'N°32
         Detail.PrintOnEmptyDataSource = True
+        intCompteurLigne = 0
+        dblSousTotalFormule = 0
         'Remplir les champs du Detail dans le BeforePrint du Detail qui est appelé pour chaque ligne
     End Sub
 
