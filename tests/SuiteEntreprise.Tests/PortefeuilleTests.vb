@@ -443,6 +443,80 @@ Public Class PortefeuilleTests
     End Sub
 
     <Fact>
+    Public Sub ApercusDesNoeuds_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteLCR(inst)
+                    ClientEtEffets(inst, 800D, Today.AddDays(20), "1", 300D, Today.AddDays(10), "1")
+                    ' The second bill was remitted three days ago.
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_PtfW.accdb"))
+                        cnx.Open()
+                        Using cmd As OleDbCommand = cnx.CreateCommand()
+                            cmd.CommandText = "INSERT INTO REMISE_EFFET (TYR_CODE, TYC_CODE, DOS_CODE, REE_CREATION, REE_DATE, REE_CB, REE_CG, REE_COMPTE, REE_CLERIB) VALUES ('1', '0', 1, ?, ?, '30004', '00123', '00012345678', '43')"
+                            cmd.Parameters.AddWithValue("@p0", Today.AddDays(-3))
+                            cmd.Parameters.AddWithValue("@p1", Today.AddDays(-3))
+                            cmd.ExecuteNonQuery()
+                            cmd.Parameters.Clear()
+                            cmd.CommandText = "UPDATE EFFET SET REE_NUM = 1 WHERE EFF_MONTANT = 300"
+                            cmd.ExecuteNonQuery()
+                        End Using
+                    End Using
+                    Dim erreurs As New List(Of String), apercus As New List(Of String), secondes As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Portefeuille = True,
+                        Function(f)
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The report shown is built a second time, as the preview does when
+                                ' it is printed or exported again; the time of day is left out.
+                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Try
+                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
+                                    secondes.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Catch ex As Exception
+                                    secondes.Add(ex.Message)
+                                End Try
+                                f.Close()
+                                ' The same preview window shows the next report.
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return Repondre(f, erreurs, apercus)
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortEnAttente.Links(0)
+                                Toolbar1.bbiBarreDOutilPortefeuilleEffetsEnStockApercuAvantImpressionTout.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortClients.Links(0)
+                                Toolbar1.bbiBarreDOutilPortefeuilleClientsApercuAvantImpressionTout.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortGestionRisqueClient.Links(0)
+                                Toolbar1.bbiBarreDOutilPortefeuilleGestionRisqueClientApercuAvantImpresssion.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortEncours.Links(0)
+                                Recherche.ceselectionPortEncoursRemisEtNonEchus.Checked = True
+                                Toolbar1.bbiBarreDOutilPortefeuilleEnCoursCodeClientApercuAvantImpressionTout.Links(0).PerformClick()
+                                Recherche.ceselectionPortEncoursCompteBancaire.Checked = True
+                                Toolbar1.bbiBarreDOutilPortefeuilleEnCoursCompteBancaireApercuAvantImpressionTout.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortHistorique.Links(0)
+                                Toolbar1.bbiBarreDOutilPortefeuilleHistoriqueApercuAvantImpression.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    Assert.Equal(6, apercus.Count)
+                    Assert.Contains("Nombre d'effets en attente (non remis) : 1", apercus(3))
+                    ' The outstanding's group header, painted white at its first printing, keeps in
+                    ' its label the title of the last section built: the report is compared from its
+                    ' sort line on.
+                    apercus(3) = apercus(3).Substring(apercus(3).IndexOf("Tri par"))
+                    secondes(3) = secondes(3).Substring(Math.Max(0, secondes(3).IndexOf("Tri par")))
+                    Assert.Equal(apercus, secondes)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PreparerRemise_DUnEffetEnAttenteDAcceptation_EstRefuseeSansFichier()
         Installation.SurLeFilDeLInterface(
             Sub()
