@@ -93,7 +93,7 @@ Public Class XR_PORT_EffetsAEcheance
 
         intCompteurCompteurSOC_CODE = intCompteurCompteurSOC_CODE + 1
 
-        For intCompteur As Integer = 0 To viewDataView.Count
+        For intCompteur As Integer = 0 To viewDataView.Count - 1
             If TransformeCInt(viewDataView.Item(intCompteur).Item("SOC_CODE"), 0) <> intSOC_CODEPrecedent OrElse intSOC_CODEPrecedent = -1 Then
                 ' Only a company start beyond the last one handled is taken, so each Detail pass
                 ' moves to the next company.
