@@ -443,6 +443,48 @@ Public Class PortefeuilleTests
     End Sub
 
     <Fact>
+    Public Sub ApercuDesEffetsEnStock_TriesParReferenceTireeParfoisVide_TotaliseChaqueReference()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteLCR(inst)
+                    ClientEtEffets(inst, 800D, Today.AddDays(20), "1", 450D, Today.AddDays(45), "1", 300D, Today.AddDays(10), "1")
+                    ' Only the last bill has a drawee reference.
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_PtfW.accdb"))
+                        cnx.Open()
+                        Using cmd As OleDbCommand = cnx.CreateCommand()
+                            cmd.CommandText = "UPDATE EFFET SET EFF_REFTIRE = 'REF1' WHERE EFF_MONTANT = 300"
+                            cmd.ExecuteNonQuery()
+                        End Using
+                    End Using
+                    Dim erreurs As New List(Of String), apercus As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Portefeuille = True,
+                        Function(f)
+                            If TypeOf f IsNot Mainform Then Return Repondre(f, erreurs, apercus)
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPORT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PortEnAttente.Links(0)
+                                DataGrid1.gvFrame2PortEnAttente.ClearSorting()
+                                DataGrid1.gvFrame2PortEnAttente.Columns("EFF_REFTIRE").SortOrder = DevExpress.Data.ColumnSortOrder.Ascending
+                                Toolbar1.bbiBarreDOutilPortefeuilleEffetsEnStockApercuAvantImpressionTout.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    Dim strTexte As String = apercus.Single().Replace(ChrW(160), " ").Replace(ChrW(&H202F), " ")
+                    ' The bills without a reference make one group, the referenced one another.
+                    Assert.Contains("Sous-total réf. tiré : 2 effets pour 1 250,00 EUR", strTexte)
+                    Assert.Contains("300,00 EUR REF1", strTexte)
+                    Assert.Contains("Sous-total réf. tiré : 1 effet pour 300,00 EUR", strTexte)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ApercusDesNoeuds_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
         Installation.SurLeFilDeLInterface(
             Sub()
