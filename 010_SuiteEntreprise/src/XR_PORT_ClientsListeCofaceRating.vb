@@ -766,7 +766,7 @@ Public Class XR_PORT_ClientsListeCofaceRating
         If TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne)("CLI_TENDANCE"), False, True) = "=" Then
 			picTendance.Image = My.Resources.nav_right_blue
         End If
-        If TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne)("CLI_TENDANCE"), False, True) = "" Then
+        If Not {"+", "-", "="}.Contains(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne)("CLI_TENDANCE"), False, True)) Then
             picTendance.Visible = False
         End If
 
