@@ -239,10 +239,9 @@ Partial Module Toolbar1
                     Else
                         AlerteAfficherMessage(8902, "", "", "")
                     End If
-                    ' Exit Sub returns before the release at the end of the method, so the
-                    ' lock taken just above is released here first.
-                    BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
-                    Exit Sub
+                    ' Exit Select goes on to the release at the end of the method, so the
+                    ' beneficiary lock taken just above is released there.
+                    Exit Select
                 End If
 
             Case ListeModule.ModulePrelevement.PREL_HISTORIQUE
@@ -370,10 +369,9 @@ Partial Module Toolbar1
                         Else
                             AlerteAfficherMessage(8902, "", "", "")
                         End If
-                        ' Exit Sub returns before the release at the end of the method, so the
-                        ' beneficiary lock taken just above is released here first.
-                        BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
-                        Exit Sub
+                        ' Exit Select goes on to the release at the end of the method, so the
+                        ' beneficiary lock taken just above is released there.
+                        Exit Select
                     End If
                 Else
                     DataGrid1.DataGridSupprimerElementSelectionneGrille()
@@ -910,10 +908,9 @@ Partial Module Toolbar1
                         gvDernierView = DataGrid1.DatagridRecupererView
                         aliasCTE = DataGrid1.DataGridRecupererLigneSelectionnee(gvDernierView)
                         If aliasCTE Is Nothing Then
-                            ' With no selected row, the recipient lock above is released and the
-                            ' method returns here.
-                            BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
-                            Exit Sub
+                            ' With no selected row, nothing is deleted, and the release at the end
+                            ' frees the recipient lock above.
+                            Exit Select
                         End If
 
                         SDDSupprimerDestinataireDuGroupe(aliasCTE("ID_DEST"), aliasCTE("DOD_CODE"), aliasCTE("DD_REPERE"), False)
@@ -971,10 +968,9 @@ Partial Module Toolbar1
                     Else
                         AlerteAfficherMessage(8902, "", "", "")
                     End If
-                    ' Exit Sub returns before the release at the end of the method, so the
-                    ' recipient lock taken just above is released here first.
-                    BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
-                    Exit Sub
+                    ' Exit Select goes on to the release at the end of the method, so the
+                    ' recipient lock taken just above is released there.
+                    Exit Select
                 End If
 
             Case ListeModule.ModuleSEPADebitDirect.SDD_GESTION_DES_MANDATS
@@ -1036,10 +1032,9 @@ Partial Module Toolbar1
                         gvDernierView = DataGrid1.DatagridRecupererView()
                         aliasCTE = DataGrid1.DataGridRecupererLigneSelectionnee(gvDernierView)
                         If aliasCTE Is Nothing Then
-                            ' With no selected row, the recipient lock above is released and the
-                            ' method returns here.
-                            BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
-                            Exit Sub
+                            ' With no selected row, nothing is deleted, and the release at the end
+                            ' frees the recipient lock above.
+                            Exit Select
                         End If
 
                         SMRSupprimerDestinataireDuGroupe(aliasCTE("ID_DEST"), aliasCTE("DOD_CODE"), aliasCTE("DRE_REPERE"))
@@ -1096,10 +1091,9 @@ Partial Module Toolbar1
                         Else
                             AlerteAfficherMessage(8902, "", "", "")
                         End If
-                        ' Exit Sub returns before the release at the end of the method, so the
-                        ' recipient lock taken just above is released here first.
-                        BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
-                        Exit Sub
+                        ' Exit Select goes on to the release at the end of the method, so the
+                        ' recipient lock taken just above is released there.
+                        Exit Select
                     End If
                 Else
                     DataGrid1.DataGridSupprimerElementSelectionneGrille()
@@ -1185,10 +1179,9 @@ Partial Module Toolbar1
 
 
                         If aliasCTE Is Nothing Then
-                            ' With no selected row, the recipient lock above is released and the
-                            ' method returns here.
-                            BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
-                            Exit Sub
+                            ' With no selected row, nothing is deleted, and the release at the end
+                            ' frees the recipient lock above.
+                            Exit Select
                         End If
 
                         SDDSupprimerDestinataireDuGroupe(aliasCTE("ID_DEST"), aliasCTE("DOD_CODE"), aliasCTE("DD_REPERE"), True)
@@ -1250,10 +1243,9 @@ Partial Module Toolbar1
                         AlerteAfficherMessage(8902, "", "", "")
 
                     End If
-                    ' Exit Sub returns before the release at the end of the method, so the
-                    ' recipient lock taken just above is released here first.
-                    BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
-                    Exit Sub
+                    ' Exit Select goes on to the release at the end of the method, so the
+                    ' recipient lock taken just above is released there.
+                    Exit Select
 
                 End If
 
@@ -1376,10 +1368,9 @@ Partial Module Toolbar1
                     Else
                         AlerteAfficherMessage(8902, "", "", "")
                     End If
-                    ' Exit Sub returns before the release at the end of the method, so the
-                    ' beneficiary lock taken just above is released here first.
-                    BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
-                    Exit Sub
+                    ' Exit Select goes on to the release at the end of the method, so the
+                    ' beneficiary lock taken just above is released there.
+                    Exit Select
                 End If
             Case ListeModule.ModuleTresorerie.TRESO_RAPPROCHEMENT
                 Dim res As Boolean
@@ -1417,9 +1408,7 @@ Partial Module Toolbar1
         End Select
 
         ' Every path that reaches this line releases all elements locked for the current user,
-        ' whether the deletion ran, was refused, or failed partway. Any branch ending in Exit Sub
-        ' returns before this release, so locks it does not release itself stay set until a
-        ' later release.
+        ' whether the deletion ran, was refused, or failed partway.
         BaseDeDonnees.ConnexionLiberrerElements(gintIdUtilisateur, True)
 
     End Sub
