@@ -183,11 +183,7 @@ Partial Module Trésorerie
             If blnPurge Then
                 MiseAJourDesEcrituresIntegreesApresRapprochement(listeRequetes)
             End If
-            Try
-                MiseAJourEtSuppressionDesEcrituresPrevisionellesApresRapprochement(listeRequetes, False)
-            Catch
-                Return False
-            End Try
+            If Not MiseAJourEtSuppressionDesEcrituresPrevisionellesApresRapprochement(listeRequetes, False) Then Return False
             ' All statements are built first and run only after the save returns "OK". If the save
             ' fails, nothing in the list is executed.
             Dim strResultatEnregistrement As String = EnregistrementDesRapprochementsEffectues(listeRequetes)
@@ -325,7 +321,7 @@ Partial Module Trésorerie
     ''' après le rapprochement.
     ''' Réalise également la suppression des écritures prévisionnelles
     ''' </summary>
-    Public Sub MiseAJourEtSuppressionDesEcrituresPrevisionellesApresRapprochement(ByRef strRequetes As List(Of String), Optional blnPreventFromDeleting As Boolean = False)
+    Public Function MiseAJourEtSuppressionDesEcrituresPrevisionellesApresRapprochement(ByRef strRequetes As List(Of String), Optional blnPreventFromDeleting As Boolean = False) As Boolean
         Try
 
             ' The list lives at module level, so bank codes collected here stay there until it is
@@ -442,11 +438,12 @@ Partial Module Trésorerie
                 Next
             End If
         Catch ex As Exception
-            ' Any error shows a message and is passed on to the caller.
+            ' Any error shows a message and returns False, so the caller runs none of the list.
             MessageBox.Show(ex.ToString)
-            Throw
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
 #End Region
 #Region "GRAPHES "
 

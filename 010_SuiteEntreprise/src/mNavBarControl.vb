@@ -1009,13 +1009,7 @@ Module mNavBarControl
 
             If IsEcritureDeplaceeAJ Then
                 lstrCodeTravail = New List(Of String)
-                Dim blnListeComplete As Boolean = True
-                Try
-                    MiseAJourEtSuppressionDesEcrituresPrevisionellesApresRapprochement(lstrCodeTravail)
-                Catch
-                    blnListeComplete = False
-                End Try
-                If blnListeComplete Then
+                If MiseAJourEtSuppressionDesEcrituresPrevisionellesApresRapprochement(lstrCodeTravail) Then
                     BaseDeDonnees.ExecuterTransaction(lstrCodeTravail, ListeModule.ModuleReleve.BDD)
                     For Each strDosCode In ListeDosCodeMiseAJourRapprochement
                         Releve.ReleveActiverCalculSoldes(CInt(strDosCode))
