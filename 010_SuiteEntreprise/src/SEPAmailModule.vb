@@ -494,7 +494,7 @@ Module SEPAmailModule
             objTable = RecupererDonneesBase(strSelect, _
                                             AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD, True)
             If objTable Is Nothing Then Return False
-            If objTable Is Nothing OrElse objTable.Rows.Count = 0 Then
+            If objTable.Rows.Count = 0 Then
                 strSelect = " SELECT * FROM ULTIMATE_CREDITOR " & _
                                " WHERE ULTCDT_RS = '" & Replace(StrUltCdtRS, "'", "''") & "' AND ID_DEST = " & intIdDest & " ; "
 

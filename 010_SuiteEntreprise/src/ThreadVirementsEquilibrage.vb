@@ -334,15 +334,15 @@ Public Class ThreadVirementsEquilibrage
                         Exit For
                     End If
 
+                    Dim decSoldeAvantSynchro As Decimal = CDec(drvCompteSynchro("DOS_SOLDE_APRES_EQUI"))
                     ' The shortfall is larger than what this donor can still give, so drain it to
                     ' its floor and look for another. Example: shortfall 800, donor balance 1500
                     ' with floor 1000; 500 is taken and the donor ends at 1000.
-                    Dim decSoldeAvantSynchro As Decimal = CDec(drvCompteSynchro("DOS_SOLDE_APRES_EQUI"))
-                    If decDecouvertAsseche - decTotalSoldeCompteSynchroEquilibrer > (CDec(drvCompteSynchro("DOS_SOLDE_APRES_EQUI")) - CDec(drvCompteSynchro("DOS_PIED_COMPTE"))) Then
+                    If decDecouvertAsseche - decTotalSoldeCompteSynchroEquilibrer > (decSoldeAvantSynchro - CDec(drvCompteSynchro("DOS_PIED_COMPTE"))) Then
                         decTotalSoldeCompteSynchroEquilibrer += CDec(drvCompteSynchro("DOS_SOLDE_APRES_EQUI")) - CDec(drvCompteSynchro("DOS_PIED_COMPTE"))
                         drvCompteSynchro("DOS_SOLDE_APRES_EQUI") = drvCompteSynchro("DOS_PIED_COMPTE")
                     Else
-                        drvCompteSynchro("DOS_SOLDE_APRES_EQUI") = CDec(drvCompteSynchro("DOS_SOLDE_APRES_EQUI")) - (decDecouvertAsseche - decTotalSoldeCompteSynchroEquilibrer)
+                        drvCompteSynchro("DOS_SOLDE_APRES_EQUI") = decSoldeAvantSynchro - (decDecouvertAsseche - decTotalSoldeCompteSynchroEquilibrer)
                         decTotalSoldeCompteSynchroEquilibrer = decDecouvertAsseche
                     End If
 
