@@ -35,6 +35,17 @@ Public Class VirementTests
         Return dt
     End Function
 
+    ''' <summary>The element locks (not the company ones) that this workstation still holds.</summary>
+    Private Shared Function VerrousDElements(ByVal inst As Installation) As Integer
+        Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_CONNEXION.accdb"))
+            cnx.Open()
+            Using cmd As OleDbCommand = cnx.CreateCommand()
+                cmd.CommandText = "SELECT COUNT(*) FROM CONNEXION WHERE AccesSociete < 0 AND idElement <> 0"
+                Return CInt(cmd.ExecuteScalar())
+            End Using
+        End Using
+    End Function
+
     ''' <summary>A beneficiary typed in its form: code, name, account and RIB (bank, branch, account number, key).</summary>
     Private Shared Sub SaisirBeneficiaire(ByVal frm As FormBeneficiaire, ByVal strCode As String, ByVal strRaisonSociale As String, ByVal strCle As String)
         frm.cbosCodeBenef.Text = strCode
@@ -294,13 +305,7 @@ Public Class VirementTests
                                 m.nbcModulesFrame1.SelectedLink = m.nbi_VirGroupes.Links(0)
                                 DataGrid1.gvFrame2VirVirGroupes.FocusedRowHandle = 0
                                 Toolbar1.bbiBarreDOutilVirementVirementsGroupesModifierLeBeneficiaireDuGoupe.Links(0).PerformClick()
-                                Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_CONNEXION.accdb"))
-                                    cnx.Open()
-                                    Using cmd As OleDbCommand = cnx.CreateCommand()
-                                        cmd.CommandText = "SELECT COUNT(*) FROM CONNEXION WHERE AccesSociete < 0 AND idElement <> 0"
-                                        intVerrous = CInt(cmd.ExecuteScalar())
-                                    End Using
-                                End Using
+                                intVerrous = VerrousDElements(inst)
                             Catch ex As Exception
                                 strErreur = ex.ToString()
                             Finally
@@ -351,13 +356,7 @@ Public Class VirementTests
                                     If gv.GetRowCellValue(i, "BENEF_CODE").ToString() = "DURAND" Then gv.FocusedRowHandle = i
                                 Next
                                 Toolbar1.bbiBarreDOutilVirementVirementsGroupesSupprimerLeBeneficiaireDuGroupe.Links(0).PerformClick()
-                                Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_CONNEXION.accdb"))
-                                    cnx.Open()
-                                    Using cmd As OleDbCommand = cnx.CreateCommand()
-                                        cmd.CommandText = "SELECT COUNT(*) FROM CONNEXION WHERE AccesSociete < 0 AND idElement <> 0"
-                                        intVerrous = CInt(cmd.ExecuteScalar())
-                                    End Using
-                                End Using
+                                intVerrous = VerrousDElements(inst)
                             Catch ex As Exception
                                 strErreur = ex.ToString()
                             Finally
