@@ -97,7 +97,7 @@ Partial Module Recherche
             Dim i As Integer
 
             ' Read before DataSource is replaced, because rebinding changes the current selection.
-            If blnForcerRafraichissementPanel Then i = 0 Else i = IndexLigneParValeur(dtTableAConvertir, "ID_BENEF", cboselectionVirementEncoursCodeBenef.SelectedValue)
+            If blnForcerRafraichissementPanel Then i = 0 Else i = IndexLigneDansTable(dtTableAConvertir, "ID_BENEF", cboselectionVirementEncoursCodeBenef.SelectedValue)
 
             cboselectionVirementEncoursCodeBenef.ValueMember = "ID_BENEF"
             cboselectionVirementEncoursCodeBenef.DisplayMember = "BENEF_CODE"
@@ -115,15 +115,6 @@ Partial Module Recherche
             End If
         End If
     End Sub
-
-    ' Returns the position, in table order, of the first row whose column holds the value, or -1.
-    Private Function IndexLigneParValeur(ByVal dtTable As DataTable, ByVal strColonne As String, ByVal valeur As Object) As Integer
-        If valeur Is Nothing OrElse valeur Is DBNull.Value Then Return -1
-        For k As Integer = 0 To dtTable.Rows.Count - 1
-            If Object.Equals(dtTable.Rows(k)(strColonne), valeur) Then Return k
-        Next
-        Return -1
-    End Function
 
 #Region "Virements"
 
