@@ -24,9 +24,12 @@ Public Class XR_REL_TableauTresoDetaille2
     Dim intCompteurID_LIGNE_Debit As Integer = 0
     Dim intCompteurID_LIGNE_Credit As Integer = 0
     ''' <summary>
-    ''' Index in viewDataView of the row the next Detail print fills. It is only ever incremented.
+    ''' Index in viewDataView of the row the next Detail print fills. It is reset when the report
+    ''' prints and incremented after each Detail.
     ''' </summary>
     Dim intCompteurLigne As Integer = 0
+    Dim fntGras As New Font("Arial", 8.25, FontStyle.Bold)
+    Dim fntNormal As New Font("Arial", 8.25, FontStyle.Regular)
 
 #End Region
 
@@ -176,6 +179,7 @@ Public Class XR_REL_TableauTresoDetaille2
 
         ' No data source is bound in this class, so Detail is repeated once per view row.
         ' Detail_BeforePrint relies on this to walk viewDataView through intCompteurLigne.
+        intCompteurLigne = 0
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Count
         Detail.PrintOnEmptyDataSource = True
     End Sub
@@ -205,16 +209,16 @@ Public Class XR_REL_TableauTresoDetaille2
         ' labels, matching the band that is visible for them.
         Select Case TransformeCInt(viewDataView(intCompteurLigne)("TYPE_LIGNE"), 0D)
             Case 5, 7
-                lblIntitule_2.Font = New Font("Arial", 8.25, FontStyle.Bold)
-                lblMONTANT_TOTAL_IMP_2.Font = New Font("Arial", 8.25, FontStyle.Bold)
+                lblIntitule_2.Font = fntGras
+                lblMONTANT_TOTAL_IMP_2.Font = fntGras
             Case 6, 8
-                lblIntitule_1.Font = New Font("Arial", 8.25, FontStyle.Bold)
-                lblMONTANT_TOTAL_IMP_1.Font = New Font("Arial", 8.25, FontStyle.Bold)
+                lblIntitule_1.Font = fntGras
+                lblMONTANT_TOTAL_IMP_1.Font = fntGras
             Case Else
-                lblIntitule_1.Font = New Font("Arial", 8.25, FontStyle.Regular)
-                lblIntitule_2.Font = New Font("Arial", 8.25, FontStyle.Regular)
-                lblMONTANT_TOTAL_IMP_1.Font = New Font("Arial", 8.25, FontStyle.Regular)
-                lblMONTANT_TOTAL_IMP_2.Font = New Font("Arial", 8.25, FontStyle.Regular)
+                lblIntitule_1.Font = fntNormal
+                lblIntitule_2.Font = fntNormal
+                lblMONTANT_TOTAL_IMP_1.Font = fntNormal
+                lblMONTANT_TOTAL_IMP_2.Font = fntNormal
         End Select
 
         ' Both bands are hidden first, because their visibility otherwise carries over from the
