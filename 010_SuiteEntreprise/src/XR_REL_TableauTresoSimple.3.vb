@@ -276,8 +276,8 @@ Partial Public Class XR_REL_TableauTresoSimple
     Private Sub lblDATE1_IMP_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles lblDATE1_IMP.BeforePrint
 
         ' The counter was already advanced at the end of DetailA_BeforePrint, so index minus one
-        ' is the row this band is printing. If the amount is empty, the font is left as the
-        ' previous row set it, so "Non disponible" can come out in italics.
+        ' is the row this band is printing. If the amount is empty, the upright style is
+        ' restored, so "Non disponible" never comes out in italics.
         If TransformeCStr(viewDataView(intCompteurLigne - 1)("DATE1_IMP"), False, True) <> "" Then
             ' DATE1_COMPL = "1" prints the amount in italics. The font is built from lblIntitule1,
             ' not from this label's own font. The else branch restores the upright style, because
@@ -287,6 +287,8 @@ Partial Public Class XR_REL_TableauTresoSimple
             Else
                 lblDATE1_IMP.Font = New Font(lblIntitule1.Font, lblIntitule1.Font.Style)
             End If
+        Else
+            lblDATE1_IMP.Font = New Font(lblIntitule1.Font, lblIntitule1.Font.Style)
         End If
 
     End Sub
@@ -298,6 +300,8 @@ Partial Public Class XR_REL_TableauTresoSimple
             Else
                 lblDATE2_IMP.Font = New Font(lblIntitule1.Font, lblIntitule1.Font.Style)
             End If
+        Else
+            lblDATE2_IMP.Font = New Font(lblIntitule1.Font, lblIntitule1.Font.Style)
         End If
     End Sub
 End Class
