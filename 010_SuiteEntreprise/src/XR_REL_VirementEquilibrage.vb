@@ -547,6 +547,7 @@ Public Class XR_REL_VirementEquilibrage
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
         'Indique la date d'impression
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
+        intCompteurLigne = -1
         'Record count empty
         Details.RepeatCountOnEmptyDataSource = viewDataView.Count
         Details.PrintOnEmptyDataSource = True
@@ -590,7 +591,7 @@ Public Class XR_REL_VirementEquilibrage
                 lblBenef_Value.Text = viewDataView(intCompteurLigne)("NOM_CPT_BENEF").ToString
 
                 'Récupère les coordonnées bancaires du compte
-                Dim dtInfoLibelle As DataTable = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_IBAN FROM DOMICILIATION_SOCIETE WHERE DOS_CODE = " & viewDataView(intCompteurLigne)("DOS_CODE_BENEF").ToString, TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
+                Dim dtInfoLibelle As DataTable = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_IBAN FROM DOMICILIATION_SOCIETE WHERE DOS_CODE = " & viewDataView(intCompteurLigne)("DOS_CODE_PIVOT").ToString, TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
 
                 'Récupère la première ligne
                 If Not dtInfoLibelle Is Nothing AndAlso dtInfoLibelle.Rows.Count > 0 Then
@@ -610,7 +611,7 @@ Public Class XR_REL_VirementEquilibrage
                 End If
 
                 'Récupère les coordonnées bancaires du compte
-                dtInfoLibelle = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_IBAN FROM DOMICILIATION_SOCIETE WHERE DOS_CODE = " & viewDataView(intCompteurLigne)("DOS_CODE_PIVOT").ToString, TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
+                dtInfoLibelle = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_IBAN FROM DOMICILIATION_SOCIETE WHERE DOS_CODE = " & viewDataView(intCompteurLigne)("DOS_CODE_BENEF").ToString, TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
                 'Récupère la première ligne
                 If Not dtInfoLibelle Is Nothing AndAlso dtInfoLibelle.Rows.Count > 0 Then
                     If TurboDLL.General.TransformeCStr(dtInfoLibelle.Rows(0)("DOS_IBAN"), False, True) <> "" Then
@@ -627,8 +628,8 @@ Public Class XR_REL_VirementEquilibrage
             Else
                 'avec un sens 1 c'est que c'est créditeur
 
-                lblEmetteur_Value.Text = viewDataView(intCompteurLigne)("NOM_CPT_PIVOT").ToString
-                lblBenef_Value.Text = viewDataView(intCompteurLigne)("NOM_CPT_BENEF").ToString
+                lblEmetteur_Value.Text = viewDataView(intCompteurLigne)("NOM_CPT_BENEF").ToString
+                lblBenef_Value.Text = viewDataView(intCompteurLigne)("NOM_CPT_PIVOT").ToString
 
                 'Récupère les coordonnées bancaires du compte
                 Dim dtInfoLibelle As DataTable = TurboDLL.BaseDeDonnees.RecupererDonneesBase("SELECT DOS_CB, DOS_CG, DOS_COMPTE, DOS_CLERIB, DOS_IBAN FROM DOMICILIATION_SOCIETE WHERE DOS_CODE = " & viewDataView(intCompteurLigne)("DOS_CODE_BENEF").ToString, TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD, True, Nothing, -1, Nothing, Nothing)
