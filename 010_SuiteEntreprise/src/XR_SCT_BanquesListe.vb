@@ -40,6 +40,7 @@ Public Class XR_SCT_BanquesListe
     End Sub
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        intCompteurLigne = 0
         lblDate.Text = Format(Now(), "dd/MM/yyyy HH:mm")
         lblTitre.Text = strTitre
         lblTri.Text = strTri
