@@ -95,6 +95,10 @@ Public Class XR_SCT_BeneficiairesListe
         Me.lblSelectionRaisonSociale.Text = Traduire("Raison sociale :") & " " & strSelectionRaisonSociale
         Me.lblSelectionRepere.Text = Traduire("Groupe :") & " " & strSelRepere
 
+        intCompteurLigne = 0
+        intNBBenef = 0
+        strBenef_CODETraite = Nothing
+
         ' The report has no data source, so Detail is repeated once per table row. Each pass reads
         ' the next view row through intCompteurLigne.
         Me.Detail.RepeatCountOnEmptyDataSource = viewBeneficiairesSCT.Table.Rows.Count()
