@@ -134,6 +134,12 @@ Partial Public Class XR_SCT_EnCours
             gfbGroupFooterEnTeteAAfficher = GroupFooterSelectionBeneficiaireSelectionGroupe
         End If
 
+        lstAffichageAEffectuer.Clear()
+        intEnTetePrecedent = -1
+        intDetailPrecedent = -1
+        intCompteurDateExec = 0
+        blnEnTeteGroupHeaderAffiche = False
+        blnDetailTotalAffiche = False
         'Recupere le nombre d'element dans une collection pour la selection Non Remis
         drNonRemis = dTable.Select("NUM_REMISE = 0")
         'Recupere le nombre d'element dans une collection
