@@ -104,6 +104,9 @@ Public Class XR_SCT_GroupeBeneficiaireListe
 
         'redéfinir le nombre de lignes 
         Me.Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
+        intCompteurLigne = 0
+        intNBBenef = 0
+        strBenef_CODETraite = Nothing
 
         'redéfinir la propriété du détail pour qu'il soit imprimé
         Me.Detail.PrintOnEmptyDataSource = True
