@@ -32,6 +32,7 @@ Public Class XR_SCT_GroupeBeneficiairesDetail
             Try
                 ' A sort failure only shows a message, and construction continues.
                 viewDataView.Sort = "BENEF_CODE ASC, DOB_CODE ASC"
+                viewDataView = New DataView(viewDataView.ToTable())
             Catch ex As Exception
                 MsgBox("erreur de tri pour la Form :" & Me.Name)
             End Try
@@ -63,8 +64,8 @@ Public Class XR_SCT_GroupeBeneficiairesDetail
         Dim blnPremierCoup As Boolean = False
         Dim intCode As Integer = -1
 
-        ' One detail band prints per change of DOB_CODE in table row order, not per distinct code:
-        ' codes 5, 5, 7, 5 give 3. The beneficiary fields are read from the first row only.
+        ' One detail band prints per change of DOB_CODE in table row order; the table is a sorted
+        ' copy, so codes 5, 7, 5 give 2. The beneficiary fields are read from the first row only.
         For Each dr In viewDataView.Table.Rows
             If blnPremierCoup = False Then
                 blnPremierCoup = True
@@ -123,8 +124,8 @@ Public Class XR_SCT_GroupeBeneficiairesDetail
         For intPosition = 0 To viewDataView.Table.Rows.Count - 1  ' boucle tant que on n'est arrivé à la position de la remise
 
             'imprimer sur la première remise  
-            If intPositionComptePrecedent = -1 _
-            OrElse (intPosition > intPositionComptePrecedent _
+            If (intPositionComptePrecedent = -1 AndAlso CInt(viewDataView.Table.Rows(intPosition).Item("DOB_CODE")) <> -1) _
+            OrElse (intPositionComptePrecedent <> -1 AndAlso intPosition > intPositionComptePrecedent _
             AndAlso CInt(viewDataView.Table.Rows(intPosition).Item("DOB_CODE")) <> CInt(viewDataView.Table.Rows(intPositionComptePrecedent).Item("DOB_CODE"))) Then
 
                 intPositionComptePrecedent = intPosition
