@@ -206,10 +206,10 @@ Public Class XR_SCT_Historique
         lblBanque.Text = strBanque
 
         ' The account title is appended in parentheses after the IBAN.
-        If Not TurboDLL.General.IsEmpty(strIntituleCompte, True) Then
-            strIbanSoc = strIbanSoc & " (" & strIntituleCompte & ")"
-        End If
         lblIbanSoc.Text = strIbanSoc
+        If Not TurboDLL.General.IsEmpty(strIntituleCompte, True) Then
+            lblIbanSoc.Text = strIbanSoc & " (" & strIntituleCompte & ")"
+        End If
 
         lblDeviseSoc.Text = strDeviseCompte
 
@@ -248,6 +248,7 @@ Public Class XR_SCT_Historique
 
         ' The report has no bound data source, so the detail band is printed once per row of the
         ' underlying table and each pass reads its row by hand in Detail_BeforePrint.
+        intCompteurLigne = 0
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
         Detail.PrintOnEmptyDataSource = True
 
