@@ -159,6 +159,9 @@ Public Class XR_SCT_RemiseVirements
 
         '*****************************************
         intParcourir = 0
+        intRECT_NUMPrecedent = -1
+        intPositionTraitementTable = -1
+        intOperationTraiteePrecedement = -1
         '*****************************************
         If viewDataView Is Nothing OrElse viewDataView.Count = 0 Then
             ' The method exits before any header label is filled, so the layout defaults remain.
@@ -257,11 +260,12 @@ Public Class XR_SCT_RemiseVirements
         Me.lblBanque.Text = strBanque
         '****************************************************
         'Ajout du libellé du compte à la suite de l'IBAN du CC destinataire
+        Dim strIbanAffiche As String = strIbanSoc
         If Not TurboDLL.General.IsEmpty(strIntituleCompte, True) Then
-            strIbanSoc += " (" & strIntituleCompte & ")"
+            strIbanAffiche += " (" & strIntituleCompte & ")"
         End If
         '****************************************************
-        Me.lblIBANSociete.Text = strIbanSoc
+        Me.lblIBANSociete.Text = strIbanAffiche
 
         '****************************************************
         'Affichage de la devise du compte
@@ -313,16 +317,16 @@ Public Class XR_SCT_RemiseVirements
         ' new RECT_NUM beyond intPositionTraitementTable. This is what advances the report one
         ' group per Detail repetition. It depends on the view being sorted on RECT_NUM first, so
         ' that each group's rows are contiguous.
-        For intRowView As Integer = intCpt To viewDataView.Count
+        For intRowView As Integer = intCpt To viewDataView.Count - 1
             If TurboDLL.General.TransformeCInt(viewDataView.Item(intRowView)("RECT_NUM"), 0D) <> intRECT_NUMPrecedent OrElse intRECT_NUMPrecedent = -1 Then
                 If intRowView > intPositionTraitementTable Then
                     intRECT_NUMPrecedent = TurboDLL.General.TransformeCInt(viewDataView.Item(intRowView)("RECT_NUM"), 0D)
                     intPositionTraitementTable = intRowView
                     ' DataTable.Select reads the underlying table, not the view, so the view's
-                    ' secondary sort does not order these rows. Their count must match the group's
+                    ' sort is passed to order these rows. Their count must match the group's
                     ' run of rows in the view, because GroupHeader1 and the next pass both skip
                     ' ahead by this length.
-                    tabDataRowEnTraitement = Me.viewDataView.Table.Select("RECT_NUM = " & intRECT_NUMPrecedent)
+                    tabDataRowEnTraitement = Me.viewDataView.Table.Select("RECT_NUM = " & intRECT_NUMPrecedent, Me.viewDataView.Sort)
                     ' Resetting to -1 makes the next DetailOperation pass start again at index 0
                     ' of the new group.
                     intOperationTraiteePrecedement = -1
@@ -353,9 +357,9 @@ Public Class XR_SCT_RemiseVirements
             If intCpt > intOperationTraiteePrecedement Then
                 intOperationTraiteePrecedement = intCpt
                 Me.lblBeneficiaire.Text = TurboDLL.General.TransformeCStr(tabDataRowEnTraitement(intCpt)("CT_RS"), False, True)
-                ' DirectCast needs an actual String, so a DBNull BENEF_CODE throws
-                ' InvalidCastException.
-                Me.lblBENEF_CODE.Text = DirectCast(tabDataRowEnTraitement(intCpt)("BENEF_CODE"), String)
+                ' BENEF_CODE is converted like the other text columns, so a DBNull value
+                ' gives an empty text.
+                Me.lblBENEF_CODE.Text = TurboDLL.General.TransformeCStr(tabDataRowEnTraitement(intCpt)("BENEF_CODE"), False, True)
                 '*************************************************************************************
                 'Affichage de l'opérant bis si le bénéf. est un donneur d'ordre initial
                 '*************************************************************************************
