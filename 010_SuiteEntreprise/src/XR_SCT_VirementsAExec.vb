@@ -67,7 +67,7 @@ Public Class XR_SCT_VirementsAExec
         lblTitre.Text = strTitre
 
         If strblnVirInt = "True" Then lblSousTotalMontant.Visible = False Else lblSousTotalMontant.Visible = True
-        If strblnVirInt = "False" And strEquivalent = "True" Then lblSousTotalEqu.Visible = False Else lblSousTotalEqu.Visible = False
+        If strblnVirInt = "False" And strEquivalent = "True" Then lblSousTotalEqu.Visible = True Else lblSousTotalEqu.Visible = False
         ' Set here for the first company; later names are set in DetailListe ahead of the row they
         ' belong to.
         lblSocNom.Text = Traduire("Société :") & " " & TransformeCStr(viewDataView(0).Item("SOC_NOM"), False, True)
