@@ -69,11 +69,11 @@ Public Class XR_SCT_VirementsGroupes
             lblTri.Text = strTri
         End If
 
-        ' The count comes from the underlying table, not the view.
-        lblTotalNbVir.Text = Traduire("Nombre de virements SEPA sélectionnés :") & " " & viewDataView.Table.Rows.Count
+        ' The count comes from the view, not the underlying table.
+        lblTotalNbVir.Text = Traduire("Nombre de virements SEPA sélectionnés :") & " " & viewDataView.Count
         ' Detail is driven by a repeat count rather than a bound source, so it prints once per
-        ' table row. That keeps the counter in step with the view's rows.
-        Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
+        ' view row. That keeps the counter in step with the view's rows.
+        Detail.RepeatCountOnEmptyDataSource = viewDataView.Count
         Detail.PrintOnEmptyDataSource = True
     End Sub
     ''' <summary>
