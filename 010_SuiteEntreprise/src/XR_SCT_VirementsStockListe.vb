@@ -83,6 +83,12 @@ Public Class XR_SCT_VirementsStockListe
 
         Dim strDD_NUMTemp As String = "-1"
         Dim drvEnTraitement As DataRowView
+        intCompteurCT_NUM = 0
+        intCompteurCompteurCT_NUM = 0
+        strDD_NUMPrecedent = "-1"
+        intPositionOperationTraitee = -1
+        dblTotalMontant = 0
+        intCompteurLigne = 0
         ' Walks the sorted view and counts the runs of equal sort-field values. Sorted values A,
         ' A, B, C, C give 3 groups, so Detail prints 3 times. The "-1" check makes the first row
         ' always open a group.
@@ -105,7 +111,7 @@ Public Class XR_SCT_VirementsStockListe
         ' Each Detail print resumes after the row that opened the previous group
         ' (intPositionOperationTraitee). It stops at the next row whose sort value differs. This
         ' advances one group per call and depends on the view being sorted.
-        For i As Integer = 0 To viewDataView.Count
+        For i As Integer = 0 To viewDataView.Count - 1
             If (TransformeCStr(viewDataView.Item(i).Item(strTri), False, True) <> strDD_NUMPrecedent) OrElse (strDD_NUMPrecedent = "-1") Then
                 'cas ou l'on doit créer une instruction de séparation
                 'avant de passer au élément suivant on traite les nouvelles données
@@ -195,8 +201,8 @@ Public Class XR_SCT_VirementsStockListe
 
     Private Sub Detail1_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles DetailListe.BeforePrint
 
-        ' intCompteurLigne walks the sorted view once across all groups and is never reset. Its
-        ' order must match the group order found in Detail_BeforePrint.
+        ' intCompteurLigne walks the sorted view once across all groups and is reset with each
+        ' build of the report. Its order must match the group order found in Detail_BeforePrint.
         Me.lblBenefCode.Text = TransformeCStr(viewDataView.Item(intCompteurLigne).Item("BENEF_CODE"), False, True)
         Me.lblRaisonSociale.Text = TransformeCStr(viewDataView.Item(intCompteurLigne).Item("CT_RS"), False, True)
         Me.lblPays.Text = TransformeCStr(viewDataView.Item(intCompteurLigne).Item("CT_BENEF_CODEPAYS"), False, True)
