@@ -27,6 +27,7 @@ Public Class XR_SDD_BanquesListe
             End If
             viewDataView = New DataView(dTablePP)                                                                     'On récupére le dataView
             Me.strTitre = strTitrePP                                                                                        'On récupére le nom de la chaine de caractère à mettre en entête d'édition 
+            Me.strTri = strTriPP
             Me.Name = "XR_SDD_BanquesListe"
 
             Try
@@ -50,6 +51,7 @@ Public Class XR_SDD_BanquesListe
 
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        Me.intCompteurLigne = 0
         lblDate.Text = Format(Now(), "dd/MM/yyyy HH:mm")
 
         Me.lblTitre.Text = Me.strTitre                           ' on indique le titre du rapport 
