@@ -20,6 +20,14 @@ Partial Public Class XR_SDD_BordereauRemise
         End If
 
         intParcourir = 0
+        ' A second build of the document starts again from the first remittance.
+        intIndexEntete = -1
+        blnFirstRun = True
+        Me.intID_REMISEPrecedent = -1
+        intPositionTraitementTable = -1
+        intOperationTraiteePrecedement = -1
+        tabDataRowEnTraitement = Nothing
+        blnSautDePageAffiche = False
 
         'lblDate
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
@@ -245,8 +253,8 @@ Partial Public Class XR_SDD_BordereauRemise
         ' current one, then loads every row of that remittance at once. This relies on dvDetail
         ' being grouped by ID_REMISE: with IDs 5,5,7 the first pass takes index 0 (remittance 5)
         ' and the next takes index 2 (remittance 7).
-        For i As Integer = 0 To dvDetail.Count
-            If TurboDLL.General.TransformeCInt(dvDetail(i)("ID_REMISE"), 0) <> intID_REMISEPrecedent OrElse intID_REMISEPrecedent = -1 Then
+        For i As Integer = 0 To dvDetail.Count - 1
+            If TurboDLL.General.TransformeCStr(dvDetail(i)("ID_REMISE"), False, True) <> "" AndAlso (TurboDLL.General.TransformeCInt(dvDetail(i)("ID_REMISE"), 0) <> intID_REMISEPrecedent OrElse intID_REMISEPrecedent = -1) Then
                 If i > intPositionTraitementTable Then
                     intID_REMISEPrecedent = TurboDLL.General.TransformeCInt(dvDetail(i)("ID_REMISE"), 0)
                     intPositionTraitementTable = i
@@ -282,10 +290,12 @@ Partial Public Class XR_SDD_BordereauRemise
             If i > intOperationTraiteePrecedement Then
                 intOperationTraiteePrecedement = i
                 lblDestinataire.Text = TurboDLL.General.TransformeCStr(tabDataRowEnTraitement(i).Item("DD_RS"), False, True)
-                lblDEST_CODE.Text = tabDataRowEnTraitement(i).Item("DEST_CODE")
+                lblDEST_CODE.Text = TurboDLL.General.TransformeCStr(tabDataRowEnTraitement(i).Item("DEST_CODE"), False, True)
 
                 If TurboDLL.General.TransformeCStr(tabDataRowEnTraitement(i).Item("NOM_OPERANT_BIS"), False, True).ToString <> "" Then
                     lblCreancierFinal.Text = "Créancier final : " & vbCrLf & TurboDLL.General.TransformeCStr(tabDataRowEnTraitement(i).Item("NOM_OPERANT_BIS"), False, True)
+                Else
+                    lblCreancierFinal.Text = ""
                 End If
 
                 ' Groups the debtor IBAN in blocks of four separated by spaces. Mid returns
@@ -348,6 +358,7 @@ Partial Public Class XR_SDD_BordereauRemise
                 End If
 
                 'Autre chose sur le mandat
+                lblEtat.Text = ""
                 If TurboDLL.General.TransformeCStr(tabDataRowEnTraitement(i).Item("DD_ETAT_MANDAT").ToString, False, True) <> "" Then
                     strTypeMandatInformation = tabDataRowEnTraitement(i).Item("DD_ETAT_MANDAT").ToString
 
