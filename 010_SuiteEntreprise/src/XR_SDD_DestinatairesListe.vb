@@ -108,6 +108,10 @@ Partial Public Class XR_SDD_DestinatairesListe
         Detail.RepeatCountOnEmptyDataSource = viewDestinatairesSDD.Table.Rows.Count
         Detail.PrintOnEmptyDataSource = True
 
+        intCompteurLigne = 0
+        intNBDest = 0
+        strDEST_CODETraite = Nothing
+
     End Sub
 
    
@@ -159,12 +163,24 @@ Partial Public Class XR_SDD_DestinatairesListe
             ' not add to intNBDest.
             Detail_1.Visible = False
             Detail_2.Visible = True
-            fldBQE_BIC_2.Text = viewDestinatairesSDD.Item(intCompteurLigne)("BQE_BIC")
-            fldBQE_NOM_2.Text = viewDestinatairesSDD.Item(intCompteurLigne)("BQE_NOM")
+            If viewDestinatairesSDD.Item(intCompteurLigne)("BQE_BIC") IsNot DBNull.Value Then
+                fldBQE_BIC_2.Text = viewDestinatairesSDD.Item(intCompteurLigne)("BQE_BIC")
+            Else
+                fldBQE_BIC_2.Text = "-"
+            End If
+            If viewDestinatairesSDD.Item(intCompteurLigne)("BQE_NOM") IsNot DBNull.Value Then
+                fldBQE_NOM_2.Text = viewDestinatairesSDD.Item(intCompteurLigne)("BQE_NOM")
+            Else
+                fldBQE_NOM_2.Text = "-"
+            End If
             fldDEST_CODEPAYS_2.Text = viewDestinatairesSDD.Item(intCompteurLigne)("DEST_CODEPAYS")
             fldDEST_REP_2.Text = TransformeCStr(viewDestinatairesSDD.Item(intCompteurLigne)("DEST_REPERE"), False, True)
             fldDOD_AGENCE_2.Text = TransformeCStr(viewDestinatairesSDD.Item(intCompteurLigne)("DOD_AGENCE"), False, True)
-            fldDOD_IBAN2_2.Text = viewDestinatairesSDD.Item(intCompteurLigne)("DOD_IBAN2")
+            If viewDestinatairesSDD.Item(intCompteurLigne)("DOD_IBAN2") IsNot DBNull.Value Then
+                fldDOD_IBAN2_2.Text = viewDestinatairesSDD.Item(intCompteurLigne)("DOD_IBAN2")
+            Else
+                fldDOD_IBAN2_2.Text = "-"
+            End If
         End If
 
         ' Rewritten on every row so the report footer, printed after the last row, shows the final
