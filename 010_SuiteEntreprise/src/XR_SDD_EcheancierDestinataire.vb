@@ -69,6 +69,7 @@ Public Class XR_SDD_EcheancierDestinataire
         ' Detail is repeated once per table row with no bound data source, so Detail_BeforePrint
         ' supplies each line's values.
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
+        intCompteurLigne = 0
         Detail.PrintOnEmptyDataSource = True
         lblSociete_value.Text = gstrSocieteSelectionne
 
@@ -85,9 +86,12 @@ Public Class XR_SDD_EcheancierDestinataire
 
     Private Sub GroupFooterTotal_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles GroupFooterTotal.BeforePrint
         lblNbPrel.Text = Traduire("Nombre de prélèvements :") & " " & CStr(viewDataView.Table.Rows.Count)
-        ' The total is the first row's amount times the row count, so it assumes every debit has
-        ' the same amount; 45.50 and 12 rows give 546.00.
-        lblMontantTotal.Text = Traduire("Montant total :") & " " & Format(TransformeCDbl(TransformeCDbl(viewDataView.Item(0)("DEST_MONTANT"), 0) * viewDataView.Table.Rows.Count, 0), "###,###,###,###,###,##0.00") & " EUR "
+        ' The total is the sum of the amounts of every listed row.
+        Dim dblMontantTotal As Double = 0
+        For i As Integer = 0 To viewDataView.Table.Rows.Count - 1
+            dblMontantTotal += TransformeCDbl(viewDataView.Item(i)("DEST_MONTANT"), 0)
+        Next
+        lblMontantTotal.Text = Traduire("Montant total :") & " " & Format(TransformeCDbl(dblMontantTotal, 0), "###,###,###,###,###,##0.00") & " EUR "
     End Sub
 
     Private Sub PageFooter_BeforePrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PageFooter.BeforePrint
