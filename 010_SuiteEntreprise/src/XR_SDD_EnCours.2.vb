@@ -135,6 +135,9 @@ Partial Public Class XR_SDD_EnCours
         drNonRemis = viewDataView.Table.Select("NUM_REMISE = 0")
         intNbNonRemis = drNonRemis.Length
 
+        lstAffichageAEffectuer.Clear()
+        intEnTetePrecedent = -1
+
         If intNbNonRemis > 0 Then
             lstAffichageAEffectuer.Add(SelectionEnCoursDeTraitement.EnAttente)
         End If
