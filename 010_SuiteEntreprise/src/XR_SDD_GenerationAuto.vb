@@ -62,8 +62,8 @@ Public Class XR_SDD_GenerationAuto
                          Handles MyBase.BeforePrint
 
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
-        ' Reads the company from the first row, so the view must hold at least one row.
-        lblSoc.Text = TurboDLL.General.Traduire("Société :") & " " & TurboDLL.General.TransformeCStr(viewDataView.Item(0)("SOC_NOM"), False, True)
+        ' Reads the company from the first row; an empty view leaves only the caption.
+        If viewDataView.Count > 0 Then lblSoc.Text = TurboDLL.General.Traduire("Société :") & " " & TurboDLL.General.TransformeCStr(viewDataView.Item(0)("SOC_NOM"), False, True) Else lblSoc.Text = TurboDLL.General.Traduire("Société :")
         ' strMois must be a string that CDate can read as a date.
         lblMois.Text = TurboDLL.General.Traduire("Jusqu'au mois de") & " " & Format(CDate(strMois), "MMMM yyyy")
 
@@ -92,6 +92,8 @@ Public Class XR_SDD_GenerationAuto
 
         ' No data source is bound, so the Detail band is repeated once per view row and each pass
         ' reads its row through intCompteurLigne.
+        intCompteurLigne = 0
+        dblNbTotalPrel = 0
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Count
         Detail.PrintOnEmptyDataSource = True
     End Sub
