@@ -57,6 +57,9 @@ Public Class XR_SDD_GroupeDestinataireListe
     End Sub
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        intCompteurLigne = 0
+        intNBDEST = 0
+        strDEST_CODETraite = Nothing
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         lblNomSoc.Text = TurboDLL.General.Traduire("Société :") & " " & strNomSoc
         ' strTriPP must not be Nothing here, since ToString is called on it.
