@@ -39,9 +39,10 @@ Public Class XR_SDD_GroupeDestinatairesDetail
         Dim intLigne As Integer = 0
         Dim blnEncoursTraitement As Boolean = False
         Dim intCodeCompteInf As Integer = -1
-        ' Walks the table in its own row order, not the view's sort, so rows of one account (same
-        ' DOD_CODE) must already be adjacent or they are counted more than once.
-        For Each doDataRow0 As DataRow In viewDataView.Table.Rows
+        intPositionComptePrecedent = -1
+        ' Walks the rows in the view's sort order, so rows of one account (same DOD_CODE) are
+        ' adjacent and counted once.
+        For Each doDataRow0 As DataRowView In viewDataView
             If blnEncoursTraitement = False Then
                 blnEncoursTraitement = True
                 ' Recipient fields come only from the first row, so every row is taken to belong
@@ -82,21 +83,22 @@ Public Class XR_SDD_GroupeDestinatairesDetail
         End If
     End Sub
     Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
-        For i As Integer = 0 To viewDataView.Table.Rows.Count - 1
+        For i As Integer = 0 To viewDataView.Count - 1
             ' intPositionComptePrecedent keeps the last shown row between passes; at -1 the first
-            ' row is taken, otherwise the first later row with a new DOD_CODE.
-            If intPositionComptePrecedent = -1 OrElse (i > intPositionComptePrecedent AndAlso DirectCast(viewDataView.Table.Rows(i).Item("DOD_CODE"), Integer) <> DirectCast(viewDataView.Table.Rows(intPositionComptePrecedent).Item("DOD_CODE"), Integer)) Then
+            ' row with an account (DOD_CODE other than -1) is taken, otherwise the first later row
+            ' with a new DOD_CODE.
+            If (intPositionComptePrecedent = -1 AndAlso DirectCast(viewDataView(i).Item("DOD_CODE"), Integer) <> -1) OrElse (intPositionComptePrecedent <> -1 AndAlso i > intPositionComptePrecedent AndAlso DirectCast(viewDataView(i).Item("DOD_CODE"), Integer) <> DirectCast(viewDataView(intPositionComptePrecedent).Item("DOD_CODE"), Integer)) Then
                 intPositionComptePrecedent = i
-                Me.lblDodAgence.Text = TransformeCStr(viewDataView.Table.Rows(i).Item("DOD_AGENCE"), False, True)
-                Me.lblBqeNom.Text = TransformeCStr(viewDataView.Table.Rows(i).Item("BQE_NOM"), False, True)
-                Me.lblPaysBanque.Text = TransformeCStr(viewDataView.Table.Rows(i).Item("PAYS_BANQUE"), False, True)
-                Me.lblBqueBIC.Text = TransformeCStr(viewDataView.Table.Rows(i).Item("BQE_BIC"), False, True)
-                Me.lblDodIban2.Text = TransformeCStr(viewDataView.Table.Rows(i).Item("DOD_IBAN2"), False, True)
+                Me.lblDodAgence.Text = TransformeCStr(viewDataView(i).Item("DOD_AGENCE"), False, True)
+                Me.lblBqeNom.Text = TransformeCStr(viewDataView(i).Item("BQE_NOM"), False, True)
+                Me.lblPaysBanque.Text = TransformeCStr(viewDataView(i).Item("PAYS_BANQUE"), False, True)
+                Me.lblBqueBIC.Text = TransformeCStr(viewDataView(i).Item("BQE_BIC"), False, True)
+                Me.lblDodIban2.Text = TransformeCStr(viewDataView(i).Item("DOD_IBAN2"), False, True)
                 ' A DEST_MONTANT of 1234567.5 prints as 1,234,567.50 followed by the currency,
                 ' with separators taken from the current culture.
-                Me.lblDestMontantBenefDevise.Text = Format(TransformeCDbl(viewDataView.Table.Rows(i).Item("DEST_MONTANT"), 0), "###,###,###,###,###,##0.00") & " " & TransformeCStr(viewDataView.Table.Rows(i).Item("DEST_DEVISE"), False, True)
-                Me.lblRefId.Text = TransformeCStr(viewDataView.Table.Rows(i).Item("DEST_REF_ID"), False, True)
-                Me.lblDestRI.Text = TransformeCStr(viewDataView.Table.Rows(i).Item("DEST_RI"), False, True)
+                Me.lblDestMontantBenefDevise.Text = Format(TransformeCDbl(viewDataView(i).Item("DEST_MONTANT"), 0), "###,###,###,###,###,##0.00") & " " & TransformeCStr(viewDataView(i).Item("DEST_DEVISE"), False, True)
+                Me.lblRefId.Text = TransformeCStr(viewDataView(i).Item("DEST_REF_ID"), False, True)
+                Me.lblDestRI.Text = TransformeCStr(viewDataView(i).Item("DEST_RI"), False, True)
                 Exit For
             End If
         Next i
