@@ -212,6 +212,7 @@ Public Class XR_SDD_Historique
         lblMontantTotal.Text = strMontantTotal
 
         ' permet de gérer le nombre de ligne detail et création des pages suivantes
+        intCompteurLigne = 0
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
 
         'Gestion entete et pied de page sur la page vide 
@@ -333,7 +334,7 @@ Public Class XR_SDD_Historique
             lblEtat.Text = ""
         End If
 
-        ' The counter is never reset, so it must be incremented exactly once per detail print.
+        ' The counter is reset only when the report starts building, so it must be incremented exactly once per detail print.
         intCompteurLigne += 1
     End Sub
 
