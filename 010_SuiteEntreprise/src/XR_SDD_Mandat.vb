@@ -187,11 +187,13 @@ Public Class XR_SDD_Mandat
             Dim img As Image = Nothing
             Using mstream As System.IO.MemoryStream = New System.IO.MemoryStream(b, 0, b.Length)
                 mstream.Write(b, 0, b.Length)
+                mstream.Position = 0
                 img = Image.FromStream(mstream, True)
+                ' GDI+ needs the source stream kept open for an image loaded from it; copying into a
+                ' new Bitmap keeps the logo usable after the Using block closes the stream.
+                Me.XrPictureBox1.Image = New Bitmap(img)
+                img.Dispose()
             End Using
-            ' GDI+ needs the source stream kept open for an image loaded from it; copying into a
-            ' new Bitmap keeps the logo usable after the Using block closes the stream.
-            Me.XrPictureBox1.Image = New Bitmap(img)
 
             ' The logo sits at the same place as the creditor name box, so only one of them is
             ' shown.
