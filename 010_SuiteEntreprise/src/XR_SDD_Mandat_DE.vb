@@ -229,12 +229,14 @@ Public Class XR_SDD_Mandat_DE
 
             Using objMemStream = New MemoryStream(barray, 0, barray.Length)
                 objMemStream.Write(barray, 0, barray.Length)
+                objMemStream.Position = 0
                 logo = Image.FromStream(objMemStream, True)
+                ' Image.FromStream needs its stream open for as long as the image is used, so the logo
+                ' is copied into a new Bitmap before the Using block disposes the stream.
+                Me.XrPictureBox1.Image = New Bitmap(logo)
+                logo.Dispose()
             End Using
 
-            ' Image.FromStream needs its stream open for as long as the image is used, so the logo
-            ' is copied into a new Bitmap before the Using block disposes the stream.
-            Me.XrPictureBox1.Image = New Bitmap(logo)
             ' The logo takes the same header slot as lblCreancier, so the creditor text is hidden
             ' when a logo is shown.
             Me.lblCreancier.Visible = False
