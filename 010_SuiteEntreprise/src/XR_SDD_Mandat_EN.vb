@@ -218,9 +218,9 @@ Public Class XR_SDD_Mandat_EN
             Using ms As New System.IO.MemoryStream(myBlob, 0, myBlob.Length)
                 ms.Write(myBlob, 0, myBlob.Length)
                 myImage = Image.FromStream(ms, True)
+                ' -- Tenue d'une image bitmap
+                XrPictureBox1.Image = New Bitmap(myImage)
             End Using
-            ' -- Tenue d'une image bitmap
-            XrPictureBox1.Image = New Bitmap(myImage)
 
             ' -- Paramétrage de la visibilité
             lblCreancier.Visible = False
