@@ -79,6 +79,7 @@ Public Class XR_SDD_Mise_A_Jour_Mandat
         ' The report has no data source, so the Detail band repeats once per mandate row.
         ' Detail_BeforePrint walks those rows through _intCompteurMandat, one row per pass.
         Detail.RepeatCountOnEmptyDataSource = _dtTableInfoMandatDest.Rows.Count
+        _intCompteurMandat = 0
     End Sub
 #End Region
     ''' <summary>
