@@ -88,7 +88,7 @@ Public Class XR_SDD_PrelevementsAExec
         Dim dblSousTotalMontant As Double = 0 'Cumul des montants sur la répétition de la sociéte en cours
 
         intCompteurCompteurSOC_CODE += 1
-        For intIndexTraitementListeDataRow = 0 To viewDataView.Count
+        For intIndexTraitementListeDataRow = 0 To viewDataView.Count - 1
             If TransformeCInt(viewDataView(intIndexTraitementListeDataRow)("SOC_CODE"), 0) <> intSOC_CODEPrecedent OrElse intSOC_CODEPrecedent = -1 Then
                 ' Only a company whose first row lies after the last one handled is taken, so each
                 ' Detail print moves on to the next company in sort order.
