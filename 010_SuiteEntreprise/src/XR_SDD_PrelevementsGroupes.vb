@@ -9,8 +9,8 @@ Public Class XR_SDD_PrelevementsGroupes
     Private strTri As String = ""
     Private strGroupe As String = ""
     ''' <summary>
-    ''' Index of the view row the next Detail print reads. It is advanced once per print and never
-    ''' reset.
+    ''' Index of the view row the next Detail print reads. It is advanced once per print and reset
+    ''' each time the report starts printing.
     ''' </summary>
     Private intCompteurLigne As Integer = 0
     ''' <summary>
@@ -66,6 +66,8 @@ Public Class XR_SDD_PrelevementsGroupes
 #End Region
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
+        intCompteurLigne = 0
+        strdest_CODETraite = Nothing
         lblDate.Text = Format(Now(), "dd/MM/yyyy HH:mm")
         lblNomSoc.Text = TurboDLL.General.Traduire("Société :") & " " & strNomSoc
         lblGroupe.Text = strGroupe
