@@ -2,6 +2,7 @@ Imports TurboDLL
 Imports DevExpress.XtraPrinting
 Imports DevExpress.XtraReports.UI
 Imports DevExpress.Utils
+Imports System.Collections.Generic
 
 Public Class XR_SDD_PrelevementsStockListe
     Private viewDataView As Data.DataView = Nothing
@@ -62,7 +63,7 @@ Public Class XR_SDD_PrelevementsStockListe
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         lblSocNom.Text = Traduire("Société :") & " " & strNomSoc
         'Visibilité des groupHeader uniquement s'ils sont remplis
-        If strRecherche = "True" Then GroupHeaderRecherche.Visible = True Else GroupHeaderRecherche.Visible = False
+        If strRecherche <> "" Then GroupHeaderRecherche.Visible = True Else GroupHeaderRecherche.Visible = False
 
         '#Region "DetailReport Principal"
         ' Détermination du nombre de répétitions du Détail principal de la Liste
@@ -94,17 +95,13 @@ Public Class XR_SDD_PrelevementsStockListe
                     strDD_NUMPrecedent = TransformeCStr(viewDataView(intCpt).Item(strTri))
                     intPositionOperationTraitee = intCpt
                     'extraction de toutes les lignes détails associées au précédent
-                    If strTri = "DD_EXECUTION" Then
-                        If strDD_NUMPrecedent = "" Then
-                            tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " is NULL")
-                        Else
-                            tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " = " & FormaterDate(CDate(strDD_NUMPrecedent), False))
-                        End If
-                    ElseIf strTri = "DD_MONTANT" Then
-                        tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " = '" & strDD_NUMPrecedent & "'")
-                    Else
-                        tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " = '" & strDD_NUMPrecedent & "'")
-                    End If
+                    ' Only the consecutive run of view rows that forms this group is taken.
+                    Dim lstLignesGroupe As New List(Of Data.DataRow)
+                    For intLigneGroupe As Integer = intCpt To viewDataView.Count - 1
+                        If TransformeCStr(viewDataView(intLigneGroupe).Item(strTri)) <> strDD_NUMPrecedent Then Exit For
+                        lstLignesGroupe.Add(viewDataView(intLigneGroupe).Row)
+                    Next
+                    tabDataRowEnTraitement = lstLignesGroupe.ToArray()
 
                     '#Region "DetailReportListe"
                     '#Region "Traitement du sous-total"
