@@ -102,6 +102,7 @@ Partial Public Class XR_SDD_RemisePrelevements
                     viewDataView.Sort = "REDD_NUM, " & strFunctionOrdre(strTabTriPP, strTabOrdreTriPP)
                 End If
             Catch ex As Exception
+                viewDataView.Sort = "REDD_NUM"
             End Try
 
             'pour l'impression du bordereau en mode simplifié, ne sont pas imprimées les entêtes et pieds de page avec les totaux
