@@ -14,6 +14,12 @@ Partial Public Class XR_SDD_RemisePrelevements
             lblTitre.Text = Traduire("Bordereau de remise en banque de prélèvement SEPA B2B télétransmis")
         End If
         intParcourir = 0
+        ' A second build of the document starts again from the first batch.
+        Me.intREDD_NUMPrecedent = -1
+        intPositionTraitementTable = -1
+        intOperationTraiteePrecedement = -1
+        tabDataRowEnTraitement = Nothing
+        blnSautDePageAffiche = False
         ' alerte au cas oû la table en entrée serait vide
         If viewDataView Is Nothing OrElse viewDataView.Count = 0 Then
             ' Exits before the Detail repeat count is set, so no batch is printed.
@@ -89,8 +95,8 @@ Partial Public Class XR_SDD_RemisePrelevements
 
     Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
         Dim intCpt As Integer
-        For intCpt = 0 To viewDataView.Count
-            If (TransformeCInt(viewDataView.Item(intCpt)("REDD_NUM"), 0) <> intREDD_NUMPrecedent OrElse intREDD_NUMPrecedent = -1) Then
+        For intCpt = 0 To viewDataView.Count - 1
+            If TransformeCStr(viewDataView.Item(intCpt)("REDD_NUM"), False, True) <> "" AndAlso (TransformeCInt(viewDataView.Item(intCpt)("REDD_NUM"), 0) <> intREDD_NUMPrecedent OrElse intREDD_NUMPrecedent = -1) Then
                 If intCpt > intPositionTraitementTable Then
                     intREDD_NUMPrecedent = TransformeCInt(viewDataView.Item(intCpt)("REDD_NUM"), 0)
                     intPositionTraitementTable = intCpt
@@ -184,6 +190,7 @@ Partial Public Class XR_SDD_RemisePrelevements
                     lblDateSignature_Value.Text = ""
                 End If
 
+                lblEtat.Text = ""
                 If TransformeCStr(tabDataRowEnTraitement(intCpt).Item("DD_ETAT_MANDAT").ToString(), False, True) = "" Then
                 Else
                     strStatut = tabDataRowEnTraitement(intCpt).Item("DD_ETAT_MANDAT").ToString
@@ -292,7 +299,7 @@ Partial Public Class XR_SDD_RemisePrelevements
         Else
             lblMontantDeLaRemiseEUR_Value.Text = Format((TransformeCDbl(viewDataView.Item(intPositionDataView)("MONTANT_TOTAL"), 0)), "###,###,###,###,###,##0.00") & " EUR"
         End If
-        lblReferenceRemise_Value.Text = CStr(viewDataView.Item(intPositionDataView)("REDD_REF_ID"))
+        lblReferenceRemise_Value.Text = viewDataView.Item(intPositionDataView)("REDD_REF_ID").ToString()
     End Sub
 
 End Class
