@@ -31,9 +31,8 @@ Public Class XR_SMR_ACK
             strNomFichier = strNomFichierPP
 
             If Not dTablePP Is Nothing Then
-                ' Reading Rows(0) assumes the table has at least one row. On an empty table this
-                ' throws, and the Catch below rethrows it.
-                Me.txtSMRGroupHeaderIntegre_Fichier.Text = TransformeCStr(dTablePP.Rows(0).Item("NOM_FICHIER"), False, True)
+                ' The file name is read from Rows(0) only when the table has at least one row.
+                If dTablePP.Rows.Count > 0 Then Me.txtSMRGroupHeaderIntegre_Fichier.Text = TransformeCStr(dTablePP.Rows(0).Item("NOM_FICHIER"), False, True)
 
                 ' This counts the type 34 records in the whole file. GroupHeaderFichier later
                 ' overwrites it for each issuer.
@@ -216,7 +215,7 @@ Public Class XR_SMR_ACK
 
         If IsEmpty(TransformeCStr(viewDataView(intCompteurLigne).Item("QXBAN_EMETTEUR"), False, True), True) = False Then
             strEmetteur = strNomEmetteur & " - " & TransformeCStr(viewDataView(intCompteurLigne).Item("QXBAN_EMETTEUR"), False, True)
-            Me.txtSMRGroupHeaderIntegre_NombreMissives.Text = viewDataView.Table.Select(("NOM_EMETTEUR = '" & strEmetteur.Replace("'", "''") & "'")).Length
+            Me.txtSMRGroupHeaderIntegre_NombreMissives.Text = viewDataView.Table.Select(("NOM_EMETTEUR = '" & strNomEmetteur.Replace("'", "''") & "'")).Length
         Else
             Me.txtSMRGroupHeaderIntegre_NombreMissives.Text = viewDataView.Table.Select(("NOM_EMETTEUR = '" & strEmetteur.Replace("'", "''") & "'")).Length
             Me.txtSMRGroupHeaderIntegre_NombreMissives.Text = "-"
