@@ -94,6 +94,8 @@ Public Class XR_SMR_ActivationEnroll
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
         Try
             Me.lblDate.Text = Format(Now(), "dd/MM/yyyy HH:mm")
+            intCompteurLigne = 0
+            Me.GroupFooterEtat.PageBreak = DevExpress.XtraReports.UI.PageBreak.AfterBand
 
             'Cette instruction car - si aucune donnée, la bande de détail n'est pas affichée. Et du coup, on ne déclenche pas le recalcul de l'etat et donc des compteurs.
             'De plus, comme les bandes de groupes sont recalculées après la bande detail, il faut afficher plusieurs bandes detail pour etre sur que les calculs sont faits avant la bande groupe
@@ -142,11 +144,12 @@ Public Class XR_SMR_ActivationEnroll
         Try
             ' Fill before advancing, so each repetition shows the row at the cursor.
             remplirLigneDetail(intCompteurLigne)
-            intCompteurLigne += 1
         Catch ex As Exception
+            viderLigneDetail()
             Dim strDescription As String = ""
         End Try
-        If intCompteurLigne = viewDataView.Count - 1 Then
+        intCompteurLigne += 1
+        If intCompteurLigne = viewDataView.Count Then
             Me.GroupFooterEtat.PageBreak = DevExpress.XtraReports.UI.PageBreak.None
         End If
 
@@ -167,7 +170,10 @@ Public Class XR_SMR_ActivationEnroll
 
     Private Sub GroupHeaderFichier_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles GroupHeaderFichier.BeforePrint
         Me.txtSMRGroupHeaderFichier_Fichier.Text = Traduire("Fichier traité :") & " " & strNomFichier
-        Dim intNbDestinataires As Integer = dtReport.Select("ICQX = '" & TransformeCStr(viewDataView.Item(intCompteurLigne).Item("ICQX"), False, True) & "'").Length
+        Dim intNbDestinataires As Integer = 0
+        If intCompteurLigne < viewDataView.Count Then
+            intNbDestinataires = dtReport.Select("ICQX = '" & TransformeCStr(viewDataView.Item(intCompteurLigne).Item("ICQX"), False, True) & "'").Length
+        End If
         Me.txtSMRGroupHeaderIntegre_NbDestinataires.Text = If(intNbDestinataires > 0, intNbDestinataires.ToString, "0")
     End Sub
 
