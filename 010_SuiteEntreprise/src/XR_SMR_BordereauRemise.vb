@@ -150,6 +150,8 @@ Public Class XR_SMR_BordereauRemise
                 lblDonneurDordreInitialTitre.Visible = False
                 lblDonneurDordreInitialValue.Visible = False
             Else
+                lblDonneurDordreInitialTitre.Visible = True
+                lblDonneurDordreInitialValue.Visible = True
                 lblDonneurDordreInitialValue.Text = TransformeCStr(dtEnTete.Rows(intIndiceEnteteEnTraitement).Item("ULTIMATE_DEBTOR"), False, True)
             End If
 
