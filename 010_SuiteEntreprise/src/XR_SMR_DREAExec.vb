@@ -68,7 +68,7 @@ Public Class XR_SMR_DREAExec
         End If
 
         If strblnVirInt = "False" And strEquivalent = "True" Then
-            lblSousTotalEqu.Visible = False
+            lblSousTotalEqu.Visible = True
         Else
             lblSousTotalEqu.Visible = False
         End If
@@ -78,6 +78,13 @@ Public Class XR_SMR_DREAExec
 
         'calcul du nombre de Soc_code pour le repeat de Detail
         Dim intSOC_CODEPrecedent As Integer = -1
+        intCompteurSOC_CODE = 0
+        intCompteurCompteurSOC_CODE = 0
+        Me.intSOC_CODEPrecedent = -1
+        intPositionOperationTraitee = -1
+        intTotalNbVir = 0
+        dblTotalMontant = 0
+        intCompteurLigne = 0
         Dim monDataRowView As DataRowView
         For Each monDataRowView In viewDataView
             If TransformeCStr(monDataRowView.Item("SOC_CODE")) <> "" Then
@@ -96,7 +103,7 @@ Public Class XR_SMR_DREAExec
 
     Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
         intCompteurCompteurSOC_CODE = intCompteurCompteurSOC_CODE + 1
-        For intIndex As Integer = 0 To viewDataView.Count
+        For intIndex As Integer = 0 To viewDataView.Count - 1
             If TransformeCInt(viewDataView.Item(intIndex).Item("SOC_CODE")) <> intSOC_CODEPrecedent Or intSOC_CODEPrecedent = -1 Then
                 ' Skips positions already handled, so each pass takes the next company in view
                 ' order.
