@@ -47,6 +47,8 @@ Public Class XR_SMR_DREGroupes
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
 
+        intCompteurLigne = 0
+        strDEST_CODETraite = Nothing
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         lblNomSoc.Text = TurboDLL.General.Traduire("Société :") & " " & strNomSoc
         lblGroupe.Text = strGroupe
