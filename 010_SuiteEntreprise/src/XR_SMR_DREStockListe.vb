@@ -91,13 +91,19 @@ Public Class XR_SMR_DREStockListe
         lblSocNom.Text = Traduire("Société :") & " " & strNomSoc
         ''Recherche prise en compte
         ''Afficher ou masquer la barre de recherche
-        If strRecherche = "True" Then
+        If strRecherche <> "" Then
             GroupHeaderRecherche.Visible = True
         Else
             GroupHeaderRecherche.Visible = False
         End If
 
         Dim strCleEnTraitement As String = "-1"
+        intCompteurDRE_NUM = 0
+        intCompteurCompteurDRE_NUM = 0
+        strDD_NUMPrecedent = "-1"
+        intPositionOperationTraitee = -1
+        intCompteurLigne = 0
+        dblTotalMontant = 0
 
         ' Counts groups as runs of equal strTri values in view order, before any band prints.
         For Each drvRow As DataRowView In viewDataView
@@ -136,9 +142,9 @@ Public Class XR_SMR_DREStockListe
                             tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " = " & TurboDLL.General.FormaterDate(CDate(strDD_NUMPrecedent),False))
                         End If
                     ElseIf strTri="DRE_RI" Then
-                            ' Blank or whitespace-only reasons are looked up as NULL.
+                            ' Blank or whitespace-only reasons are looked up together with NULL.
                             If strDD_NUMPrecedent.trim.length=0 Then
-                                tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " is NULL")
+                                tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " is NULL OR " & strTri & " = ''")
                             Else
                                 ' Single quotes are doubled so a key containing one still forms a
                                 ' valid filter literal.
