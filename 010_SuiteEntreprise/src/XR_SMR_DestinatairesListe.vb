@@ -55,6 +55,9 @@ Public Class XR_SMR_DestinatairesListe
     End Sub
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        intCompteurLigne = 0
+        intNBBenef = 0
+        strDEST_CODETraite = Nothing
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         lblNomSoc.Text = Traduire("Société :") & " " & strNomSoc
 
