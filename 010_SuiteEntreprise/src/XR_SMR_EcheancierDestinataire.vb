@@ -56,6 +56,7 @@ Public Class XR_SMR_EcheancierDestinataire
         ' Detail_BeforePrint fills each copy from the view by position.
         Me.Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
         Me.Detail.PrintOnEmptyDataSource = True
+        intCompteurLigne = 0
 
         lblSociete_value.Text = gstrSocieteSelectionne
 
