@@ -44,6 +44,8 @@ Public Class XR_SMR_GenerationAuto
     End Sub
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        intCompteurLigne = 0
+        dblNbTotalPrel = 0
         lblDate.Text = Format(Now(), "dd/MM/yyyy HH:mm")
         ' The company name comes from the first row, so the view needs at least one row here.
         lblSoc.Text = Traduire("Société :") & " " & TransformeCStr(viewDataView(0).Item("SOC_NOM"), False, True)
