@@ -87,6 +87,8 @@ Public Class XR_SMR_GroupeDestinataireListe
         ' reads the sorted view by intCompteurLigne.
         Me.Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
         Me.Detail.PrintOnEmptyDataSource = True
+        intCompteurLigne = 0
+        strDEST_CODETraite = Nothing
     End Sub
 
     Private Sub Detail_BeforePrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
