@@ -67,6 +67,7 @@ Public Class XR_SMR_GroupeDestinatairesDetail
         Dim intKey As Integer = 0
         Dim blnPremierTour As Boolean = False
         Dim lngCodeDODPrecedent As Integer = -1
+        intPositionComptePrecedent = -1
 
         Dim viewRowAnalyse As DataRow
         ' This reads the table, not the sorted view, so rows of one account must already sit
@@ -90,6 +91,9 @@ Public Class XR_SMR_GroupeDestinatairesDetail
                     ' A first DOD_CODE of -1 is not counted, but every later change is. Codes
                     ' 5,5,7,9,9 give 3.
                     intKey += 1
+                Else
+                    ' The -1 row is treated as already shown so Detail starts at the next account.
+                    intPositionComptePrecedent = 0
                 End If
             Else
                 ' --- Compte du nbre de comptes différents
@@ -123,8 +127,8 @@ Public Class XR_SMR_GroupeDestinatairesDetail
         ' --- Récupération des infos de la DOD
         For intCpt As Integer = 0 To viewDataView.Table.Rows.Count - 1
 
-            ' The first pass takes row 0. Later passes take the first later row whose DOD_CODE
-            ' differs from the one last shown.
+            ' The first pass takes row 0 unless its account is -1. Later passes take the first later
+            ' row whose DOD_CODE differs from the one last shown.
             If intPositionComptePrecedent = -1 OrElse _
                (intCpt > intPositionComptePrecedent AndAlso DirectCast(viewDataView.Table.Rows(intCpt)("DOD_CODE"), Integer) <> DirectCast(viewDataView.Table.Rows(intPositionComptePrecedent) _
                       ("DOD_CODE"), Integer)) Then
