@@ -38,7 +38,7 @@ Public Class XR_SMR_Historique
     Private blnForcerEditionSimplifiee As Boolean = False
 
     ''' <summary>
-    ''' Index of the next row of viewDataView to print. It starts at 0 and is only ever incremented.
+    ''' Index of the next row of viewDataView to print. It is reset to 0 each time the report is generated, then incremented.
     ''' </summary>
     Private intCompteurLigne As Integer = 0
 
@@ -214,6 +214,7 @@ Public Class XR_SMR_Historique
         ' No DataSource is bound, so the Detail band is repeated once per table row. Each pass
         ' reads its row from viewDataView through intCompteurLigne. PrintOnEmptyDataSource is what
         ' lets Detail print at all without a data source.
+        intCompteurLigne = 0
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
         Detail.PrintOnEmptyDataSource = True
     End Sub
