@@ -198,6 +198,9 @@ Public Class XR_SMR_MissiveDRE
         End If
 
         intParcourir = 0
+        intREDRE_NUMPrecedent = -1
+        intPositionTraitementTable = -1
+        intOperationTraiteePrecedement = -1
 
         ' With no rows, the header labels and the Detail repeat count are left unset.
         If viewDataView Is Nothing OrElse viewDataView.Count = 0 Then
@@ -309,18 +312,18 @@ Public Class XR_SMR_MissiveDRE
     Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
         Dim intOrdreEnCours As Integer
 
-        For intOrdreEnCours = 0 To Me.viewDataView.Count
+        For intOrdreEnCours = 0 To Me.viewDataView.Count - 1
             ' Finds the first row that starts a new batch. The position test stops an earlier
             ' batch from being picked again when the scan restarts at row 0.
-            If TurboDLL.General.TransformeCInt(Me.viewDataView.Item(intOrdreEnCours)("REDRE_NUM"), 0D) <> Me.intREDRE_NUMPrecedent OrElse Me.intREDRE_NUMPrecedent = -1 Then
+            If TurboDLL.General.TransformeCStr(Me.viewDataView.Item(intOrdreEnCours)("REDRE_NUM"), False, True) <> "" AndAlso (TurboDLL.General.TransformeCInt(Me.viewDataView.Item(intOrdreEnCours)("REDRE_NUM"), 0D) <> Me.intREDRE_NUMPrecedent OrElse Me.intREDRE_NUMPrecedent = -1) Then
                 If intOrdreEnCours > intPositionTraitementTable Then
 
                     Me.intREDRE_NUMPrecedent = TurboDLL.General.TransformeCInt(Me.viewDataView(intOrdreEnCours)("REDRE_NUM"), 0D)
                     Me.intPositionTraitementTable = intOrdreEnCours
 
-                    ' All rows of the batch come from the table with this filter alone. The view's
-                    ' secondary sort keys are not passed to Select.
-                    Me.tabDataRowEnTraitement = Me.viewDataView.Table.Select("REDRE_NUM = " & CStr(Me.intREDRE_NUMPrecedent))
+                    ' All rows of the batch come from the table with this filter. The view's
+                    ' sort keys are passed to Select.
+                    Me.tabDataRowEnTraitement = Me.viewDataView.Table.Select("REDRE_NUM = " & CStr(Me.intREDRE_NUMPrecedent), Me.viewDataView.Sort)
                     Me.intOperationTraiteePrecedement = -1
                     ' DetailOperation repeats once per row of the batch. The index is reset to -1
                     ' so the next pass starts at row 0 of the new batch.
@@ -363,7 +366,7 @@ Public Class XR_SMR_MissiveDRE
                 Me.intOperationTraiteePrecedement = intItemTemp
 
                 Me.lblBeneficiaire.Text = TurboDLL.General.TransformeCStr(Me.tabDataRowEnTraitement(intItemTemp)("DRE_RS"), False, True)
-                Me.lblDEST_CODE.Text = DirectCast(Me.tabDataRowEnTraitement(intItemTemp)("DEST_CODE"), String)
+                Me.lblDEST_CODE.Text = TurboDLL.General.TransformeCStr(Me.tabDataRowEnTraitement(intItemTemp)("DEST_CODE"), False, True)
 
                 If TurboDLL.General.TransformeCStr(Me.tabDataRowEnTraitement(intItemTemp)("NOM_OPERANT_BIS"), False, True).ToString <> "" Then
 
@@ -468,6 +471,7 @@ Public Class XR_SMR_MissiveDRE
 
                 If TurboDLL.General.TransformeCStr(Me.tabDataRowEnTraitement(intItemTemp)("DRE_MONTANT"), False, True) = "" Then
                     ' Montant modifiable
+                    Me.lblMontant.Text = ""
                 Else
                     ' Group and decimal separators follow the current culture. Example: 1234.5
                     ' prints as "1,234.50 EUR" under an English culture.
