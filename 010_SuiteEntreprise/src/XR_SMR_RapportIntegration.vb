@@ -65,6 +65,7 @@ Public Class XR_SMR_RapportIntegration
 
                 Dim i As Integer
                 Dim blnX As Boolean = False
+                If File.Exists(Path.Combine(Application.StartupPath, "log\RapportSMR.txt")) Then
                 Using SR As New StreamReader(Path.Combine(Application.StartupPath, "log\RapportSMR.txt"))
                     While Not SR.EndOfStream
                         Dim line As String = SR.ReadLine()
@@ -90,6 +91,7 @@ Public Class XR_SMR_RapportIntegration
                         End If
                     End While
                 End Using
+                End If
                 ' The view is rebuilt because the earlier one wraps the empty input table.
                 viewDataView = New DataView(dt)
             End If
@@ -150,9 +152,7 @@ Public Class XR_SMR_RapportIntegration
 
 
                 ' From the 36th row on, band visibility is left as set for the previous row.
-                If intCompteurLigne >= 36 Then
-                    Exit Sub
-                End If
+                If intCompteurLigne < 36 Then
                 ' Headers show only when the file name or integration code differs from the
                 ' previous row. Otherwise they are hidden so rows of one file share one header.
                 If TransformeCStr(viewDataView(intCompteurLigne).Item("NOM_FICHIER"), False, True) <> strNomFichierEnCours OrElse TransformeCBool(viewDataView(intCompteurLigne).Item("CODE_INTEGRATION")) <> blnIntegrationOK Then
@@ -164,6 +164,7 @@ Public Class XR_SMR_RapportIntegration
                     DetailEtat.Visible = False
                     GroupFooterEtat.Visible = False
                     GroupHeaderIntegre.Visible = False
+                End If
                 End If
             End If
 
@@ -211,11 +212,13 @@ Public Class XR_SMR_RapportIntegration
             txtSMRDetailIntegre_CompteDestinataire.Text = TransformeCStr(viewDataView(i).Item("QXBAN_DESTINATAIRE"), False, True)
 
             Dim strResultat As String = TransformeCStr(viewDataView(i).Item("RESULTAT"), False, True)
-            ' Only "0" and "1" are mapped. Any other value keeps the text from the previous row.
+            ' Only "0" and "1" are mapped. Any other value leaves the cell empty.
             If strResultat = "0" Then
                 txtSMRDetailIntegre_Resultat.Text = Traduire("Erreur")
             ElseIf strResultat = "1" Then
                 txtSMRDetailIntegre_Resultat.Text = Traduire("OK")
+            Else
+                txtSMRDetailIntegre_Resultat.Text = ""
             End If
             ' "|" in a comment becomes a line break in the multiline label.
             txtSMRDetailIntegre_Commentaires.Text = TransformeCStr(viewDataView(i).Item("COMMENTAIRES"), False, True).Replace("|", vbCrLf)
@@ -224,9 +227,13 @@ Public Class XR_SMR_RapportIntegration
         End Try
     End Sub
     Private Sub GroupHeaderFichier_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles GroupHeaderFichier.BeforePrint
+        Try
         txtSMRGroupHeaderFichier_Fichier.Text = Traduire("Fichier traité :") & " " & TransformeCStr(viewDataView(intCompteurLigne).Item("NOM_FICHIER"), False, True)
         ' Unlike the count in Me_BeforePrint, only rows with RESULTAT '1' are counted here.
         Dim nb As Integer = dt.Select("NOM_FICHIER = '" & TransformeCStr(viewDataView(intCompteurLigne).Item("NOM_FICHIER"), False, True).Replace("'", "''") & "' AND RESULTAT = '1'").Length
         txtSMRGroupHeaderIntegre_NbMissivesIntegrees.Text = If(nb > 0, nb.ToString, "0")
+        Catch ex As Exception
+            Dim strTest As String = ""
+        End Try
     End Sub
 End Class
