@@ -39,6 +39,7 @@ Public Class XR_SMR_SuiviFlux
         ' The detail band has no data source, so it repeats once per row of dv. With an empty dv
         ' the repeat count is left unchanged.
         If dv.Count > 0 Then DetailIntegre.RepeatCountOnEmptyDataSource = dv.Count
+        intCompteurLigne = 0
 
     End Sub
 
