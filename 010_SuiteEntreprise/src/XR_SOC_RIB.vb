@@ -61,7 +61,7 @@ Public Class XR_SOC_RIB
 
         ' Only the first row is read. With no rows the bank texts are cleared and the
         ' domiciliation, IBAN and bank bands are hidden.
-        If viewDataView.Count > 0 Then
+        If viewDataView IsNot Nothing AndAlso viewDataView.Count > 0 Then
 
             lblBanque_Value.Text = viewDataView(0)("DOS_BANQUE").ToString
             lblAgence_Value.Text = viewDataView(0)("DOS_AGENCE").ToString
