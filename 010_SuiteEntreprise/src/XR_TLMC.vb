@@ -86,6 +86,10 @@ Public Class XR_TLMC
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles Me.BeforePrint
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")          ' Affichage date impression
+        intCompteurLigne = -1
+        intNumeroLigneEntete = -1
+        fillHeader()
+        afficheHeaders(True)
         ' The report has no data source. The Detail band is repeated once per detail row, and each
         ' repetition advances intCompteurLigne.
         Detail.RepeatCountOnEmptyDataSource = dtDetail.Rows.Count
