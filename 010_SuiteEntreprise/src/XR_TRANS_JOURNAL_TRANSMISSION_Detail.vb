@@ -47,7 +47,7 @@ Public Class XR_TRANS_JOURNAL_TRANSMISSION_Detail
         ' Print time, not the action's time, which comes from DATE_ACTION.
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
 
-        lblAction_Value.Text = IIf(drAction("CODE_ACTION") IsNot System.DBNull.Value,
+        lblAction_Value.Text = If(drAction("CODE_ACTION") IsNot System.DBNull.Value,
                              GestionLogs.GetLibelleAction(CType(drAction("CODE_ACTION"), GestionLogs.CodeActionLog), True), "")
 
         ' Le code de module 6 correspond aux télétransmissions
