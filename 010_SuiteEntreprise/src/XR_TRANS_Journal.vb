@@ -49,6 +49,7 @@ Public Class XR_TRANS_Journal
 
         ' Nombre de tours pour chaque groupBand (page)
         Me.Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
+        intCompteurLigne = 0
         ' With no data source, the band prints Rows.Count times; for 3 rows the label shows rows
         ' 0, 1, 2.
         Me.Detail.PrintOnEmptyDataSource = True
