@@ -142,6 +142,8 @@ Public Class XR_TRANS_Operations
             lblRangEtebac.Text = TransformeCStr(objDataTable.Rows(intParcourir)("RANG"), False, True)
 
             lblPageHoraireEtebac.Text = TransformeCStr(objDataTable.Rows(intParcourir)("PLAGE_HORAIRE"), False, True)
+            lblHeureOuvertureEtebac.Text = ""
+            lblHeureFermetureEtebac.Text = ""
 
             ' The hours are only formatted when PLAGE_HORAIRE is exactly "Oui" and the stored time
             ' is not empty.
@@ -167,6 +169,8 @@ Public Class XR_TRANS_Operations
 
             'Horaires du serveur
             lblPlageHoraireEbics.Text = TransformeCStr(objDataTable.Rows(intParcourir)("PLAGE_HORAIRE"), False, True)
+            lblHeureOuvertureEbics.Text = ""
+            lblHeureFermetureEbics.Text = ""
 
             If TransformeCStr(objDataTable.Rows(intParcourir)("PLAGE_HORAIRE"), False, True) = "Oui" And TransformeCStr(objDataTable.Rows(intParcourir)("HEURE_DEBUT"), False, True) <> "" Then
                 lblHeureOuvertureEbics.Text = Format(objDataTable.Rows(intParcourir)("HEURE_DEBUT"), "HH:mm")      ' Heure de début
