@@ -75,7 +75,7 @@ Public Class XR_TRANS_Scenario
 
         ' The detail band prints this many times without a bound data source, so the count must
         ' not exceed the rows in dTablePP, or Detail_BeforePrint reads past the view.
-        Detail.RepeatCountOnEmptyDataSource = CInt(strNbTotalOperations)
+        Detail.RepeatCountOnEmptyDataSource = TransformeCInt(strNbTotalOperations, 0D)
         Detail.PrintOnEmptyDataSource = True
 
     End Sub
