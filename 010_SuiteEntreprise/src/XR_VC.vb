@@ -87,6 +87,7 @@ Public Class XR_VC
         ' dans le cas de la télétransmission et de la non édition détaillée on n'execute pas le code en dessous
         If Not gblnEditionDetailleeTrans AndAlso _
             gstrModuleSelectionne = ListeModule.ModuleTransmission.ValeurModule() Then
+            If intIndiceOperationEnTraitement > 0 Then fillHeader()
             Exit Sub
         End If
 
