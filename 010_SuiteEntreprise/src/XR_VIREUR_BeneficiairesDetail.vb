@@ -128,6 +128,7 @@ Public Class XR_VIREUR_BeneficiairesDetail
             ' the count in Me_BeforePrint does.
             If (Me.intPositionComptePrecedent = -1) OrElse (i > Me.intPositionComptePrecedent AndAlso DirectCast(Me.DataTableBeneficiaire.Rows(i).Item("DOB_CODE"), Integer) <> DirectCast(Me.DataTableBeneficiaire.Rows(Me.intPositionComptePrecedent).Item("DOB_CODE"), Integer)) Then
                 Me.intPositionComptePrecedent = i
+                Me.intPositionGroupePrecedent = -1
 
                 Me.lblDOB_AGENCE.Text = TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("DOB_AGENCE"), False, True)
                 Me.lblBQE_NOM.Text = TurboDLL.General.TransformeCStr(DataTableBeneficiaire.Rows(i).Item("BQE_NOM"), False, True)
