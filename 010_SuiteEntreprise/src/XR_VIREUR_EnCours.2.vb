@@ -131,6 +131,12 @@ Partial Public Class XR_VIREUR_EnCours
 
         ' Select runs on the underlying table, not on the view. So these arrays do not follow the
         ' sort applied to viewDataView.
+        lstAffichageAEffectuer.Clear()
+        intEnTetePrecedent = -1
+        intDetailPrecedent = -1
+        intCompteurDateExec = 0
+        blnEnTeteGroupHeaderAffiche = False
+        blnDetailTotalAffiche = False
         drNonRemis = viewDataView.Table.Select("NUM_REMISE = 0")
         compteEnAttendant = drNonRemis.Length
 
