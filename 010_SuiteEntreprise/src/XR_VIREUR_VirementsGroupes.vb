@@ -90,6 +90,11 @@ Public Class XR_VIREUR_VirementsGroupes
         ' The date and time are taken when printing starts, not when the report is built.
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
 
+        ' Each document creation restarts the row index and the running totals.
+        intCompteurLigne = 0
+        intTotal = 0
+        dblTotal = 0
+
         lblSoc.Text = Traduire("Société :") & " " & strSocNom
         lblGroupe.Text = Traduire("Groupe :") & " " & strGroupe
 
@@ -113,27 +118,27 @@ Public Class XR_VIREUR_VirementsGroupes
         If TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length >= 8 Then
             strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 5, 4)
         Else
-            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 5, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4)
+            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 5, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4))
         End If
         If TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length >= 12 Then
             strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 9, 4)
         Else
-            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 9, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4)
+            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 9, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4))
         End If
         If TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length >= 16 Then
             strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 13, 4)
         Else
-            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 13, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4)
+            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 13, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4))
         End If
         If TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length >= 20 Then
             strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 17, 4)
         Else
-            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 17, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4)
+            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 17, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4))
         End If
         If TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length >= 24 Then
             strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 21, 4) & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 25, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4)
         Else
-            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 21, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4)
+            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 21, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4))
         End If
 
         Me.lblBENEF_CODE.Text = TransformeCStr(viewDataView(intCompteurLigne)("BENEF_CODE"), False, True)
