@@ -96,7 +96,7 @@ Public Class XR_VIREUR_VirementsStockDetail
             strIban = strIban & " " & _
                 Mid(TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True), _
                     5, _
-                    TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4)
+                    Math.Max(0, TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4))
         End If
 
         If TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length >= 12 Then
@@ -105,7 +105,7 @@ Public Class XR_VIREUR_VirementsStockDetail
             strIban = strIban & " " & _
                 Mid(TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True), _
                     9, _
-                    TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4)
+                    Math.Max(0, TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4))
         End If
 
         If TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length >= 16 Then
@@ -114,7 +114,7 @@ Public Class XR_VIREUR_VirementsStockDetail
             strIban = strIban & " " & _
                 Mid(TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True), _
                     13, _
-                    TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4)
+                    Math.Max(0, TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4))
         End If
 
 
@@ -124,7 +124,7 @@ Public Class XR_VIREUR_VirementsStockDetail
             strIban = strIban & " " & _
                 Mid(TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True), _
                     17, _
-                    TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4)
+                    Math.Max(0, TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4))
         End If
         If TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length >= 24 Then
             strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True), 21, 4) & " " & Mid(TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True), 25, TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4)
@@ -132,7 +132,7 @@ Public Class XR_VIREUR_VirementsStockDetail
             strIban = strIban & " " & _
                 Mid(TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True), _
                     21, _
-                    TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4)
+                    Math.Max(0, TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4))
         End If
 
         lblIBAN.Text = strIban
