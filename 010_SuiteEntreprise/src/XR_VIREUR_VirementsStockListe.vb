@@ -50,6 +50,13 @@ Public Class XR_VIREUR_VirementsStockListe
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
         Dim varBookMark As DataRowView = Nothing
 
+        intCompteurCT_NUM = 0
+        Me.strDD_NUMPrecedent = "-1"
+        intPositionOperationTraitee = -1
+        intCompteurCompteurCT_NUM = 0
+        dblTotalMontant = 0
+        intCompteurLigne = 0
+
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         lblSocNom.Text = Traduire("Société :") & " " & strNomSoc
 
@@ -69,7 +76,7 @@ Public Class XR_VIREUR_VirementsStockListe
         ' view must already be sorted on strTri. Sorted values A, A, B give 2 groups; unsorted A,
         ' B, A would give 3.
         For Each varBookMark In viewDataView
-            If TransformeCStr(varBookMark(strTri), False, True) <> strDD_NUMPrecedent Or strDD_NUMPrecedent = "-1" Then
+            If String.Compare(TransformeCStr(varBookMark(strTri), False, True), strDD_NUMPrecedent, Not viewDataView.Table.CaseSensitive) <> 0 Or strDD_NUMPrecedent = "-1" Then
                 strDD_NUMPrecedent = TransformeCStr(varBookMark(strTri), False, True)
                 intCompteurCT_NUM = intCompteurCT_NUM + 1
             End If
@@ -109,8 +116,8 @@ Public Class XR_VIREUR_VirementsStockListe
         Dim i As Int32
         Dim iThisMontant As Double
         intCompteurCompteurCT_NUM = intCompteurCompteurCT_NUM + 1
-        For i = 0 To viewDataView.Count
-            If TransformeCStr(viewDataView.Item(i)(strTri), False, True) <> strDD_NUMPrecedent Or strDD_NUMPrecedent = "-1" Then
+        For i = 0 To viewDataView.Count - 1
+            If String.Compare(TransformeCStr(viewDataView.Item(i)(strTri), False, True), strDD_NUMPrecedent, Not viewDataView.Table.CaseSensitive) <> 0 Or strDD_NUMPrecedent = "-1" Then
                 ' Only rows after the last handled position may start a group, which keeps groups
                 ' moving forward.
                 If i > intPositionOperationTraitee Then
