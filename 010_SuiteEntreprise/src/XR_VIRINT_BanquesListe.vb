@@ -55,6 +55,8 @@ Public Class XR_VIRINT_BanquesListe
 
         lblTitre_Value.Text = strTitre
 
+        intNumeroLigne = -1
+
         ' Detail has no rows of its own. Repeating it once per table row makes DetailReportListe
         ' print once per bank.
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
