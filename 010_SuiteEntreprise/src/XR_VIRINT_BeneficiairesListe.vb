@@ -80,6 +80,10 @@ Public Class XR_VIRINT_BeneficiairesListe
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         lblNomSoc.Text = Me.strNomSoc
 
+        Me.intCompteurLigne = 0
+        Me.intNBBenef = 0
+        Me.strBENEF_CODETraite = Nothing
+
         ' Detail has no bound data source, so it prints once per table row and Detail_BeforePrint
         ' reads the sorted view by position.
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
@@ -103,7 +107,7 @@ Public Class XR_VIRINT_BeneficiairesListe
             Me.lblBENEF_RS1.Text = TransformeCStr(Me.viewDataView(Me.intCompteurLigne).Item("BENEF_RS"), False, True)
             Me.lblBENEF_CODEPAYS1.Text = TransformeCStr(Me.viewDataView(Me.intCompteurLigne).Item("BENEF_CODEPAYS"), False, True)
             Me.lblDOB_AGENCE1.Text = TransformeCStr(Me.viewDataView(Me.intCompteurLigne).Item("DOB_AGENCE"), False, True)
-            Me.lblDOB_IBAN2_1.Text = TransformeCStr(Me.viewDataView(Me.intCompteurLigne).Item("DOB_IBAN"), False, True)
+            Me.lblDOB_IBAN2_1.Text = TransformeCStr(Me.viewDataView(Me.intCompteurLigne).Item("DOB_IBAN2"), False, True)
 
             Me.lblBENEF_REPERE1.Text = TransformeCStr(Me.viewDataView(Me.intCompteurLigne).Item("BENEF_REPERE"), False, True)
             Me.lblBQE_NOM1.Text = TransformeCStr(Me.viewDataView(Me.intCompteurLigne).Item("BQE_NOM"), False, True)
@@ -128,8 +132,8 @@ Public Class XR_VIRINT_BeneficiairesListe
         ' This is rewritten on every row so the report footer shows the final total.
         Me.lblNbVirSel.Text = Traduire("Nombre de bénéficiaires sélectionnés :") & " " & Me.intNBBenef.ToString
 
-        ' This is advanced once per Detail print and never reset, so it tracks the row being
-        ' printed.
+        ' This is advanced once per Detail print and reset when the document is generated, so it
+        ' tracks the row being printed.
         Me.intCompteurLigne = Me.intCompteurLigne + 1
     End Sub
 
