@@ -101,6 +101,10 @@ Public Class XR_VIRINT_GroupeBeneficiairesListe
         lblSelectionRaisonSociale.Text = strSelectionRaisonSociale
         lblSelectionBanque.Text = strSelectionBanque
 
+        intCompteurLigne = 0
+        intNBBENEF = 0
+        strBENEF_CODETraite = Nothing
+
         ' The Detail band has no data source, so it prints once per table row, and each pass
         ' drives one row of the view. This counts the table's rows, which matches the view only
         ' while the view has no row filter.
