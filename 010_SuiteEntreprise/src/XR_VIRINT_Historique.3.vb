@@ -293,8 +293,8 @@ Partial Public Class XR_VIRINT_Historique
                 ' fillHeader must run first: fillGroupHeader reads the fields it loads, and the
                 ' recap view must already point at the new remittance.
                 fillHeader()
-                fillGroupHeader()
                 afficheGroupeHeader(True)
+                fillGroupHeader()
             Else
                 afficheGroupeHeader(False)
             End If
