@@ -41,6 +41,7 @@ Public Class XR_VIRINT_PaysDevisesListe
 
   Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
     lblDate.Text = Format(Now(), "dd/MM/yyyy HH:mm")
+    intNumeroLigne = -1
     ' There is no data source, so the Detail band is repeated once per table row; each repetition
     ' prints DetailReportListe, which reads the next row of the sorted view.
     Me.Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
