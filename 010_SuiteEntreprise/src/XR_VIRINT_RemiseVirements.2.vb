@@ -34,6 +34,7 @@ Partial Public Class XR_VIRINT_RemiseVirements
     ''' </summary>
     Private intCompteurLigne As Integer = -1
     Private blnMultiDevise As Boolean = True
+    Private intHauteurLigneDevise As Integer = -1
     Private strLastRefRemise As String = ""
     '==========================================================================================
 
@@ -116,7 +117,7 @@ Partial Public Class XR_VIRINT_RemiseVirements
             Next
             '==
             If intNombreTotal <> viewDataView.Count Then
-                intNombreTotal = Integer.Parse(viewDataView(viewDataViewRecap.Count - 1).Row("NOMBRE_TOTAL").ToString)
+                intNombreTotal = Integer.Parse(viewDataViewRecap(viewDataViewRecap.Count - 1).Row("NOMBRE_TOTAL").ToString)
                 intMontantTotal = Long.Parse(viewDataViewRecap(viewDataViewRecap.Count - 1).Row("MONTANT_TOTAL").ToString)
             End If
 
@@ -315,7 +316,10 @@ Partial Public Class XR_VIRINT_RemiseVirements
             Dim i As Integer
             ' The label gets one line of height per summary row. For example, 3 rows with a height
             ' of 20 give 60, and the band is set to 70.
-            lblVIR_DEVISE_ENTETE.Size = New System.Drawing.Size(lblVIR_DEVISE_ENTETE.Size.Width, lblVIR_DEVISE_ENTETE.Size.Height * viewDataViewRecap.Count)
+            If intHauteurLigneDevise < 0 Then
+                intHauteurLigneDevise = lblVIR_DEVISE_ENTETE.Size.Height
+            End If
+            lblVIR_DEVISE_ENTETE.Size = New System.Drawing.Size(lblVIR_DEVISE_ENTETE.Size.Width, intHauteurLigneDevise * viewDataViewRecap.Count)
             GroupHeaderDevise.Height = lblVIR_DEVISE_ENTETE.Size.Height + 10
 
             lblVIR_DEVISE_ENTETE.Text = ""
