@@ -61,6 +61,8 @@ Public Class XR_VIRINT_VirementGroupe
     ' Each pass moves intCompteurLigne to the next row for DetailVirement.
     Detail.RepeatCountOnEmptyDataSource = viewDataView.Count
     Detail.PrintOnEmptyDataSource = True
+    intCompteurLigne = -1
+    dblMontantTotal = 0
   End Sub
 
 
