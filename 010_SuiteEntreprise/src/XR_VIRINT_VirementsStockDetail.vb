@@ -115,6 +115,10 @@ Public Class XR_VIRINT_VirementsStockDetail
     ''' </summary>
     Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
 
+        If intParcourir >= objDataTable.Rows.Count Then
+            e.Cancel = True
+            Exit Sub
+        End If
         Me.lblCodeBeneficiaire.Text = TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("BENEF_CODE"), False, True)
         Me.lblRaisonSociale.Text = TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_RS"), False, True)
         Me.lblIdNational.Text = TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IDNAT"), False, True)
@@ -137,7 +141,11 @@ Public Class XR_VIRINT_VirementsStockDetail
         Me.lblCodeBICCompteBancaire.Text = TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_BQE_BIC"), False, True)
         Me.lblIBANBBAN.Text = TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN2"), False, True)
 
-        Me.lblMontant.Text = TurboDLL.General.FormaterMontant(CStr(objDataTable.Rows(intParcourir)("VIR_MONTANT2")), CInt(objDataTable.Rows(intParcourir)("VIR_NBDECIMALE"))) & " " & objDataTable.Rows(intParcourir)("VIR_DEVISE").ToString
+        If objDataTable.Rows(intParcourir)("VIR_MONTANT2") Is DBNull.Value Then
+            Me.lblMontant.Text = ""
+        Else
+            Me.lblMontant.Text = TurboDLL.General.FormaterMontant(CStr(objDataTable.Rows(intParcourir)("VIR_MONTANT2")), CInt(objDataTable.Rows(intParcourir)("VIR_NBDECIMALE"))) & " " & objDataTable.Rows(intParcourir)("VIR_DEVISE").ToString
+        End If
         ' An empty execution date prints as "-".
         If TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_EXECUTION"), False, True) = "" Then
             Me.lblDateExecution.Text = "-"
