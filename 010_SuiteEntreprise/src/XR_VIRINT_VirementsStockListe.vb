@@ -74,6 +74,11 @@ Public Class XR_VIRINT_VirementsStockListe
         End If
 
         DD_NUMPrecedent = "-1"
+        intCompteurCT_NUM = 0
+        intCompteurCompteurCT_NUM = 0
+        intCompteurLigne = 0
+        intPositionOperationTraitee = -1
+        strDD_NUMPrecedent = "-1"
         For Each viewrowview As DataRowView In viewDataView
             ' The view is sorted on strTri, so each change of key text starts a new group. The
             ' "-1" start value makes the first row always open a group.
