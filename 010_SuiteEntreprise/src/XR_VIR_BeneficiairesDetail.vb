@@ -33,6 +33,9 @@ Public Class XR_VIR_BeneficiairesDetail
     Private Sub Me_BeforePrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
         Dim boolPremierPassage As Boolean
 
+        intPositionComptePrecedent = -1
+        intPositionGroupePrecedent = -1
+
         Me.lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
 
         ' Needs at least one row; an empty table throws here.
