@@ -134,6 +134,7 @@ Public Class XR_VIR_BeneficiairesListe
         ' view has no RowFilter.
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count()
         Detail.PrintOnEmptyDataSource = True
+        intCompteurLigne = 0
 
     End Sub
 
