@@ -104,6 +104,12 @@ Partial Public Class XR_VIR_EnCours
         ' Select runs on the underlying table, not the view, so the view's sort order does not
         ' apply to these arrays. Rows whose NUM_REMISE is not 0, 1 or 2 fall into none of the
         ' three groups.
+        lstAffichageAEffectuer.Clear()
+        intEnTetePrecedent = -1
+        intDetailPrecedent = -1
+        intCompteurDateExec = 0
+        blnEnTeteGroupHeaderAffiche = False
+        blnDetailTotalAffiche = False
         Me.drNonRemis = Me.viewDataView.Table.Select("NUM_REMISE = 0")
         lngNbDetailNonRemis = Me.drNonRemis.Length
         If lngNbDetailNonRemis > 0 Then
