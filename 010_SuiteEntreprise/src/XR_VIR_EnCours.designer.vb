@@ -1400,7 +1400,7 @@ Partial Public Class XR_VIR_EnCours
         'SousDetailReportSelectionBeneficiaireSelectionGroupe
         '
         Me.SousDetailReportSelectionBeneficiaireSelectionGroupe.Bands.AddRange(New DevExpress.XtraReports.UI.Band() {Me.SousDetailSelectionBeneficiaireSelectionGroupe, Me.DetailReportSousTotal4, Me.DetailReportTraitFinDetail4})
-        Me.SousDetailReportSelectionBeneficiaireSelectionGroupe.Level = 1
+        Me.SousDetailReportSelectionBeneficiaireSelectionGroupe.Level = 0
         Me.SousDetailReportSelectionBeneficiaireSelectionGroupe.Name = "SousDetailReportSelectionBeneficiaireSelectionGroupe"
         '
         'SousDetailSelectionBeneficiaireSelectionGroupe
@@ -1524,7 +1524,7 @@ Partial Public Class XR_VIR_EnCours
         'DetailReportTotal4
         '
         Me.DetailReportTotal4.Bands.AddRange(New DevExpress.XtraReports.UI.Band() {Me.DetailTotal4})
-        Me.DetailReportTotal4.Level = 0
+        Me.DetailReportTotal4.Level = 1
         Me.DetailReportTotal4.Name = "DetailReportTotal4"
         '
         'DetailTotal4
