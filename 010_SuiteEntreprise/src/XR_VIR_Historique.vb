@@ -292,6 +292,10 @@ Public Class XR_VIR_Historique
                 strFaxContact = dr("CTC_FAX").ToString
                 Exit For
             Next
+            ' An empty contact, phone or fax hides its whole band for this remittance too.
+            GroupHeaderContact.Visible = GroupHeaderContact.Visible AndAlso strContact <> ""
+            GroupHeaderTelContact.Visible = GroupHeaderTelContact.Visible AndAlso strTelContact <> ""
+            GroupHeaderFaxContact.Visible = GroupHeaderFaxContact.Visible AndAlso strFaxContact <> ""
         End If
     End Sub
     ''' <summary>
