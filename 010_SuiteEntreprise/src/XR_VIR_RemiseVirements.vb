@@ -117,8 +117,8 @@ Public Class XR_VIR_RemiseVirements
             ' dates only when the view is sorted by date. Example: A, A, B gives 2, while A, B, A
             ' gives 3.
             For intLigneDataView = 0 To Me.viewDataView.Count - 1
-                If strDateCourante <> Format(Me.viewDataView.Item(intLigneDataView).Row.Item("VIR_EXECUTION"), "") Then
-                    strDateCourante = Format(Me.viewDataView.Item(intLigneDataView).Row.Item("VIR_EXECUTION"), "")
+                If strDateCourante <> Format(Me.viewDataView.Item(intLigneDataView).Row.Item("VIR_EXECUTION"), "dd/MM/yyyy") Then
+                    strDateCourante = Format(Me.viewDataView.Item(intLigneDataView).Row.Item("VIR_EXECUTION"), "dd/MM/yyyy")
                     intNbLignesDataView = intNbLignesDataView + 1
                 End If
             Next intLigneDataView
@@ -261,7 +261,7 @@ Public Class XR_VIR_RemiseVirements
             ' Jumps the index to the first row that differs from the printed date. The break stays
             ' visible, so Detail_BeforePrint no longer advances the counter in this mode.
             For intIndexDataView = Me.intIndexLigneDataView To Me.viewDataView.Count - 1
-                If Me.lblDateRemise.Text <> Format(Me.viewDataView.Item(intIndexDataView).Row.Item("VIR_EXECUTION"), "") Then
+                If Me.lblDateRemise.Text <> If(Me.viewDataView.Item(intIndexDataView).Row.Item("VIR_EXECUTION").ToString = "", "-", Format(Me.viewDataView.Item(intIndexDataView).Row.Item("VIR_EXECUTION"), "dd/MM/yyyy")) Then
                     Me.intIndexLigneDataView = intIndexDataView
                     Me.XrPageBreak1.Visible = True
                     Exit Sub
