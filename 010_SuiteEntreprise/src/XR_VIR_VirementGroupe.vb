@@ -89,6 +89,8 @@ Public Class XR_VIR_VirementGroupe
         ' view; each repeat advances the row counter read by DetailVirement.
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Count
         Detail.PrintOnEmptyDataSource = True
+        intCompteurLigne = -1
+        dblMontantTotal = 0
 
     End Sub
 
@@ -97,9 +99,8 @@ Public Class XR_VIR_VirementGroupe
     End Sub
 
     Private Sub Detail1_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles DetailVirement.BeforePrint
-        ' DirectCast only accepts a boxed Double, so a VIR_MONTANT column of any other type, or a
-        ' null value, throws here.
-        dblMontantTotal = dblMontantTotal + DirectCast(viewDataView.Item(intCompteurLigne)("VIR_MONTANT"), Double)
+        ' A null VIR_MONTANT counts as zero in the total.
+        dblMontantTotal = dblMontantTotal + TransformeCDbl(viewDataView.Item(intCompteurLigne)("VIR_MONTANT"), 0)
         lblCodeBenef_Value.Text = TransformeCStr(viewDataView.Item(intCompteurLigne)("BENEF_CODE"), False, True)
         lblRaisonSocial_Value.Text = TransformeCStr(viewDataView.Item(intCompteurLigne)("VIR_RS"), False, True)
         lblRib_Value.Text = TransformeCStr(viewDataView.Item(intCompteurLigne)("RIB"), False, True)
