@@ -85,9 +85,8 @@ Public Class XR_VIR_VirementsStockListe
             GeneralRechercherControlATraduireEtat(Me)
 
         Catch ex As Exception
-            ' The last character of the message is dropped before the report name is added. An
-            ' empty message makes Remove throw.
-            Throw New Exception(ex.Message.Remove(ex.Message.Length - 1) & " dans la création de " & Me.ToString().Substring(Me.ToString().LastIndexOf(".") + 1))
+            ' A final period of the message is dropped before the report name is added.
+            Throw New Exception(If(ex.Message.EndsWith("."), ex.Message.Remove(ex.Message.Length - 1), ex.Message) & " dans la création de " & Me.ToString().Substring(Me.ToString().LastIndexOf(".") + 1))
         End Try
     End Sub
 
@@ -130,6 +129,14 @@ Public Class XR_VIR_VirementsStockListe
         Else
             Me.GroupHeaderRecherche.Visible = False
         End If
+
+        Me.intCompteurCT_NUM = 0
+        Me.strDD_NUMPrecedent = "-1"
+        Me.intPositionOperationTraitee = -1
+        Me.intCompteurCompteurCT_NUM = 0
+        Me.dblTotalMontant = 0.0#
+        Me.intCompteurLigne = 0
+        Me.intCompteurTemp = 0
 
         ' This local hides the field of the same name, so the field still holds "-1" when Detail
         ' first prints.
@@ -185,7 +192,11 @@ Public Class XR_VIR_VirementsStockListe
 
                     Else
                         ' Quotes are doubled so a key like O'Neil stays one literal.
-                        Me.tabDataRowEnTraitement = Me.viewDataView.Table.Select(Me.strTri & " = '" & Me.strDD_NUMPrecedent.Replace("'", "''") & "'")
+                        If Me.strDD_NUMPrecedent = "" Then
+                            Me.tabDataRowEnTraitement = Me.viewDataView.Table.Select(Me.strTri & " is NULL OR " & Me.strTri & " = ''")
+                        Else
+                            Me.tabDataRowEnTraitement = Me.viewDataView.Table.Select(Me.strTri & " = '" & Me.strDD_NUMPrecedent.Replace("'", "''") & "'")
+                        End If
                     End If
 
                     ' Any other sort column leaves the subtotal wording with no precision.
