@@ -53,7 +53,7 @@ Public Class XR_VMO_Remisevirements
             ' unquoted.
             drCurrentRows = dtDetail.Select("ID_REMISE = " & dtEnTete.Rows(intNumeroLigneEntete)("ID_REMISE").ToString)
 
-            blnSourceBoiteEnvoi = True
+            blnSourceBoiteEnvoi = False
             strNom_Soc = dtEnTete.Rows(intNumeroLigneEntete)("SOC_NOM").ToString
             strAgence = dtEnTete.Rows(intNumeroLigneEntete)("DOS_AGENCE").ToString
             strRib = dtEnTete.Rows(intNumeroLigneEntete)("DOS_RIB").ToString
