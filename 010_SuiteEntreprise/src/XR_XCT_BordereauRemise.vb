@@ -122,6 +122,7 @@ Public Class XR_XCT_BordereauRemise
             XrLabelTypeVirement_Value.Text = strCategoryPurpose
 
             ' HIGH_PRIORITY is optional, so the column is checked before it is read.
+            lblHighPriority.Visible = False
             If dtEnTete.Columns.Contains("HIGH_PRIORITY") Then
                 If Not IsEmpty(dtEnTete.Rows(intIndiceEnteteEnTraitement)("HIGH_PRIORITY"), True) Then
                     If TransformeCBool(dtEnTete.Rows(intIndiceEnteteEnTraitement)("HIGH_PRIORITY")) Then
@@ -182,6 +183,9 @@ Public Class XR_XCT_BordereauRemise
             End If
             If dtEnTete.Rows(intIndiceEnteteEnTraitement)("RECT_DEVISE").ToString = "Multi-Devises" Then
                 ismultidevise = True
+            Else
+                ismultidevise = False
+                lblCT_DEVISE_ENTETE.Text = ""
             End If
             If TransformeCStr(dtEnTete.Rows(intIndiceEnteteEnTraitement)("RECT_MONTANT_TOTAL"), False, True) = "" Then
                 lblMontantDeLaRemiseEUR_Value.Text = "-"
@@ -195,6 +199,8 @@ Public Class XR_XCT_BordereauRemise
                 lblDonneurDordreInitialTitre.Visible = False
                 lblDonneurDordreInitialValue.Visible = False
             Else
+                lblDonneurDordreInitialTitre.Visible = True
+                lblDonneurDordreInitialValue.Visible = True
                 lblDonneurDordreInitialValue.Text = TransformeCStr(dtEnTete.Rows(intIndiceEnteteEnTraitement)("ULTIMATE_DEBTOR"), False, True)
             End If
 
@@ -384,7 +390,7 @@ Public Class XR_XCT_BordereauRemise
                     IsNothing(tabDetailsEnTraitement(intIndiceOperationEnTraitement)("ULTIMATE_CREDITOR")) = True Then
                     lblBeneficiaireFinal.Text = String.Empty
                 Else
-                    If tabDetailsEnTraitement(intIndiceOperationEnTraitement)("ULTIMATE_CREDITOR") IsNot "" Then
+                    If tabDetailsEnTraitement(intIndiceOperationEnTraitement)("ULTIMATE_CREDITOR").ToString <> "" Then
                         lblBeneficiaireFinal.Text = "Bénéficiaire final : " & tabDetailsEnTraitement(intIndiceOperationEnTraitement)("ULTIMATE_CREDITOR").ToString
                     Else
                         lblBeneficiaireFinal.Text = String.Empty
