@@ -285,7 +285,7 @@ Public Class clsDemandeReglementSMR
                         "PAIEMENT_IMMEDIAT, " &
                         "MODIF_MONTANT_ACCEPTEE " &
                         ") " &
-                        "VALUES ( '" & gintSocieteSelectionne & "', '" & intIdCompte & "', '" & EchapperTexte(strCodeDest) & "', '" _
+                        "VALUES ( '" & gintSocieteSelectionne & "', '" & If(intIdCompte <> -1, intIdCompte, 0) & "', '" & EchapperTexte(strCodeDest) & "', '" _
                         & intIdDest & "', '" & EchapperTexte(strRaisonSociale) & "',"
 
         If strAdresse1 <> "" Then
@@ -543,7 +543,7 @@ Public Class clsDemandeReglementSMR
         Dim requete As String
         CompterDoublonsBase = -1
 
-        requete = "SELECT DRE_NUM from DEMANDE_REGLEMENT Where ID_DEST = " & intIdDest & " AND DRE_NUM <> " & intIdDRE & " AND SOC_CODE = " & gintSocieteSelectionne & " AND DOD_CODE = " & intIdCompte & " AND DRE_MONTANT = " & strMontant & " AND REDRE_NUM IS NULL "
+        requete = "SELECT DRE_NUM from DEMANDE_REGLEMENT Where ID_DEST = " & intIdDest & " AND DRE_NUM <> " & intIdDRE & " AND SOC_CODE = " & gintSocieteSelectionne & " AND DOD_CODE = " & If(intIdCompte <> -1, intIdCompte, 0) & " AND DRE_MONTANT = " & strMontant & " AND REDRE_NUM IS NULL "
 
         If blnDateExecution = False Then
         Else
