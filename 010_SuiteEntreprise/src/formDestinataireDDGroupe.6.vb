@@ -121,7 +121,7 @@ Partial Public Class FormDestinataireDDGroupe
 
     End Sub
 
-    Private Sub sub_MAJLookUpEditMandat(Optional ByVal intIDMandatTemporaire As Integer = -1)
+    Private Sub sub_MAJLookUpEditMandat(Optional ByVal intIDMandatTemporaire As Integer = 0)
         'Cette procédure sert à déterminer le mandat actuel du destinataire et à le sélectionner dans le lookupedit
 
         Dim drLigne As DataRow
@@ -166,7 +166,13 @@ Partial Public Class FormDestinataireDDGroupe
 
         End If
 
-        If intIDMandat <> -1 Then
+        If intIDMandatTemporaire < 0 Then
+
+            LookUpEditMandat.EditValue = intIDMandatTemporaire
+
+            chkRefMandat.Checked = True
+
+        ElseIf intIDMandat <> -1 Then
 
             LookUpEditMandat.EditValue = intIDMandat
 
