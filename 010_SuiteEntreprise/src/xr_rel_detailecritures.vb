@@ -96,7 +96,7 @@ Public Class XR_REL_DetailEcritures
 
             If strLastCodeOpe <> TransformeCStr(viewDetailEcritures(intCompteurLigne)("ECR_CODEOPE"), False, True) Then
 
-                strLastCodeOpe = viewDetailEcritures(intCompteurLigne)("ECR_CODEOPE")
+                strLastCodeOpe = TransformeCStr(viewDetailEcritures(intCompteurLigne)("ECR_CODEOPE"), False, True)
                 ' Starts at 1 because the current row is the first of its group.
                 intNbEcritureCodeOpe = 1
                 decSomme = 0
