@@ -20,8 +20,8 @@ Imports TurboDLL.TSS
 ''' </summary>
 Public Module General
     ''' <summary>
-    ''' Hashes waiting for local deletion once their DELETED ack has been accepted. Being
-    ''' module-level, the list lives across exchange rounds.
+    ''' Hashes waiting for local deletion once their DELETED ack has been accepted. The list
+    ''' is emptied each time a round's messages are built.
     ''' </summary>
     Private lstFluxToDelete As New List(Of String)
 
@@ -226,6 +226,7 @@ Public Module General
         Try
             Dim drSyncTss As DataRowView = Nothing
             Dim lstFichier_Mini As New List(Of Fichier_Mini)
+            lstFluxToDelete.Clear()
             Dim lstProfils As String() = RecupererProfilSeAvecSmartphone()
             Dim lstAckToSend As New List(Of Fichier_Mini)
             Dim strCheminFichier As String = Nothing
@@ -336,7 +337,7 @@ Public Module General
                             End If
                             ' An order id is the Base64 of the file hash, so a match means the
                             ' same content is still waiting for validation for this phone.
-                            If Convert.ToBase64String(dicHashB64FileToSendToZip(strCheminFichierValide)) = smartPhoneExistant.Order_Id Then
+                            If dicHashB64FileToSendToZip.ContainsKey(strCheminFichierValide) AndAlso Convert.ToBase64String(dicHashB64FileToSendToZip(strCheminFichierValide)) = smartPhoneExistant.Order_Id Then
                                 'OK, c'est toujours d'actualité
                                 blnFichierTrouve = True
                                 Exit For
@@ -508,18 +509,18 @@ Public Module General
                                 Dim blnFichierDejaTrouve As Boolean = False
                                 For Each FichierTemp As Fichier_Mini In lstFichierMiniTemp
                                     If FichierTemp.Fichier = drNewAck.Fichier AndAlso FichierTemp.Zip = blnCapableZip Then
-                                        FichierTemp.Destinataires &= ";" & strIdSmartphone
+                                        FichierTemp.Destinataires &= ";" & idValnotra
                                         blnFichierDejaTrouve = True
                                         Exit For
                                     End If
                                 Next
                                 If Not blnFichierDejaTrouve Then
-                                    lstFichierMiniTemp.Add(New Fichier_Mini(drNewAck.Fichier, strIdSmartphone, blnCapableZip, drNewAck.HashB64))
+                                    lstFichierMiniTemp.Add(New Fichier_Mini(drNewAck.Fichier, idValnotra, blnCapableZip, drNewAck.HashB64))
                                 End If
                             Next
                             AddEntreeRapport("Renvoi du flux '" & drNewAck.Fichier & "' car l'état est Validé/Refusé et non connu des smarphones " & ListOfStringToListWithComma(lstSmartphonesToSend, " et ", "", False), , , , True)
                             For Each fichier As Fichier_Mini In lstFichierMiniTemp
-                                lstTssXmlRet.Add(New Tss_Xml(Type_Message_TSS.USERS_ORDER, Nothing, ListOfStringToListWithComma(lstSmartphonesToSend, ";", "", False), Nothing, Nothing, Nothing, fichier.Fichier, Nothing, Nothing, Nothing, Nothing, fichier.HashB64, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, fichier.Zip))
+                                lstTssXmlRet.Add(New Tss_Xml(Type_Message_TSS.USERS_ORDER, Nothing, fichier.Destinataires, Nothing, Nothing, Nothing, fichier.Fichier, Nothing, Nothing, Nothing, Nothing, fichier.HashB64, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, fichier.Zip))
                             Next
                         End If
 
@@ -1649,18 +1650,20 @@ Public Module General
         End Try
 
         ' Balance generation has its own Try, so it still runs after integration errors.
-        ' FinGeneration runs even when generation did not start.
+        ' FinGeneration runs only when this run started the generation.
+        Dim blnGenerationLancee As Boolean = False
         Try
             ' S'il y a de nouvelles écritures à l'issue de l'intégration
             If TurboDLL.Releve.ReleveGenerationNecessaire AndAlso Not TurboDLL.Releve.IsGenerationEnCours() Then
                 ' Démarrage de la génération des soldes
                 TurboDLL.Releve.GenerationEnCours()
+                blnGenerationLancee = True
                 TurboDLL.Releve.GenerationDesSoldes()
             End If
         Catch ex As Exception
             TurboDLL.General.AddEntreeRapport("Problème de génération des soldes (Repertoire de données : " & BaseDeDonnees.gstrCheminDonnees & ") : " & ex.Message,,, True)
         Finally
-            TurboDLL.Releve.FinGeneration()
+            If blnGenerationLancee Then TurboDLL.Releve.FinGeneration()
         End Try
 
     End Sub
@@ -1737,17 +1740,19 @@ Public Module General
 
         End Try
 
+        Dim blnGenerationLancee As Boolean = False
         Try
             ' S'il y a de nouvelles écritures à l'issue de l'intégration
             If TurboDLL.Releve.ReleveGenerationNecessaire AndAlso Not TurboDLL.Releve.IsGenerationEnCours() Then
                 ' Démarrage de la génération des soldes
                 TurboDLL.Releve.GenerationEnCours()
+                blnGenerationLancee = True
                 TurboDLL.Releve.GenerationDesSoldes()
             End If
         Catch ex As Exception
             TurboDLL.General.AddEntreeRapport("Problème de génération des soldes (Repertoire de données : " & BaseDeDonnees.gstrCheminDonnees & ") : " & ex.Message,,, True)
         Finally
-            TurboDLL.Releve.FinGeneration()
+            If blnGenerationLancee Then TurboDLL.Releve.FinGeneration()
         End Try
 
     End Sub
@@ -1807,17 +1812,19 @@ Public Module General
 
         End Try
 
+        Dim blnGenerationLancee As Boolean = False
         Try
             ' S'il y a de nouvelles écritures à l'issue de l'intégration
             If TurboDLL.Releve.ReleveGenerationNecessaire AndAlso Not TurboDLL.Releve.IsGenerationEnCours() Then
                 ' Démarrage de la génération des soldes
                 TurboDLL.Releve.GenerationEnCours()
+                blnGenerationLancee = True
                 TurboDLL.Releve.GenerationDesSoldes()
             End If
         Catch ex As Exception
             TurboDLL.General.AddEntreeRapport("Problème de génération des soldes (Repertoire de données : " & BaseDeDonnees.gstrCheminDonnees & ") : " & ex.Message,,, True)
         Finally
-            TurboDLL.Releve.FinGeneration()
+            If blnGenerationLancee Then TurboDLL.Releve.FinGeneration()
         End Try
 
     End Sub
@@ -1995,16 +2002,18 @@ Public Module General
         '- Récupération de la base des comptes domestiques
         Dim lstRqt As New List(Of String)
         Dim ht As New Hashtable
+        Dim lstDosSct As New List(Of Integer)
 
         Try
             If dtDomiciliations IsNot Nothing AndAlso dtDomiciliations.Rows.Count > 0 Then
                 For Each dr As DataRow In dtDomiciliations.Rows
                     Dim dos As Integer = Integer.Parse(dr("DOMICILIATION_SOCIETE.DOS_CODE").ToString)
                     If Not IsEmpty(dr("APPL_CODE")) AndAlso dr("APPL_CODE").ToString.ToUpper = "GTVW" Then
-                        If Not lstDos_code.Contains(dos) Then
+                        If Not lstDos_code.Contains(dos) AndAlso Not lstDosSct.Contains(dos) Then
                             lstDos_code.Add(dos)
                         End If
                     ElseIf Not IsEmpty(dr("APPL_CODE")) AndAlso dr("APPL_CODE").ToString.ToUpper = "SCT" Then
+                        lstDosSct.Add(dos)
                         If lstDos_code.Contains(dos) Then
                             lstDos_code.Remove(dos)
                         End If
@@ -2032,8 +2041,8 @@ Public Module General
                     lstRqt.Add("UPDATE DOMICILIATION_SOCIETE SET DOS_IBAN = '" & Replace(iban, "'", "''") & "', DOS_BIC = '" & Replace(bic, "'", "''") & "' WHERE DOS_CODE = " & dos)
                 End If
             Next
-            ' The count assumes one INSERT and one UPDATE per account.
-            Dim nb As Integer = CInt(BaseDeDonnees.ExecuterTransaction(lstRqt.ToArray, ModuleSociete.BDD) / 2)
+            ' The rows of the IBAN updates are taken off, leaving one INSERT per account.
+            Dim nb As Integer = Math.Max(0, BaseDeDonnees.ExecuterTransaction(lstRqt.ToArray, ModuleSociete.BDD) - (lstRqt.Count - lstDos_code.Count))
             TurboDLL.General.AddEntreeRapport(nb & " compte" & TurboDLL.General.Pluriel(nb, False) & " émetteur" & TurboDLL.General.Pluriel(nb, False) & " migré" & TurboDLL.General.Pluriel(nb, False) & " en SCT")
         Catch ex As Exception
             TurboDLL.General.AddEntreeRapport("Erreur lors de la conversion des comptes domestiques de VIR en SCT : " & ex.Message & ex.StackTrace,,,)
@@ -2047,6 +2056,7 @@ Public Module General
 
             lstDos_code = New List(Of Object)
             Dim htemeteur As Hashtable = New Hashtable
+            Dim lstDosSdd As New List(Of Integer)
 
             '- Récupération de la base des comptes domestiques
             lstRqt = New List(Of String)
@@ -2055,13 +2065,14 @@ Public Module General
                 For Each dr As DataRow In dtDomiciliations.Rows
                     Dim dos As Integer = Integer.Parse(dr("DOMICILIATION_SOCIETE.DOS_CODE").ToString)
                     If Not IsEmpty(dr("APPL_CODE")) AndAlso dr("APPL_CODE").ToString.ToUpper = "GTAW" Then
-                        If Not lstDos_code.Contains(dos) Then
+                        If Not lstDos_code.Contains(dos) AndAlso Not lstDosSdd.Contains(dos) Then
                             lstDos_code.Add(dos)
                         End If
                         If Not htemeteur.ContainsKey(dos) AndAlso Not IsEmpty(dr("DOS_EMETTEUR")) Then
                             htemeteur.Add(dos, dr("DOS_EMETTEUR").ToString)
                         End If
                     ElseIf Not IsEmpty(dr("APPL_CODE")) AndAlso dr("APPL_CODE").ToString.ToUpper = "SDD" Then
+                        lstDosSdd.Add(dos)
                         If lstDos_code.Contains(dos) Then
                             lstDos_code.Remove(dos)
                         End If
@@ -2091,7 +2102,7 @@ Public Module General
                     lstRqt.Add("UPDATE DOMICILIATION_SOCIETE SET DOS_IBAN = '" & Replace(iban, "'", "''") & "', DOS_BIC = '" & Replace(bic, "'", "''") & "' WHERE DOS_CODE = " & dos)
                 End If
             Next
-            Dim nb As Integer = CInt(BaseDeDonnees.ExecuterTransaction(lstRqt.ToArray, ModuleSociete.BDD) / 2)
+            Dim nb As Integer = Math.Max(0, BaseDeDonnees.ExecuterTransaction(lstRqt.ToArray, ModuleSociete.BDD) - (lstRqt.Count - lstDos_code.Count))
             TurboDLL.General.AddEntreeRapport(nb & " compte" & TurboDLL.General.Pluriel(nb, False) & " émetteur" & TurboDLL.General.Pluriel(nb, False) & " migré" & TurboDLL.General.Pluriel(nb, False) & " en SDD")
         Catch ex As Exception
             TurboDLL.General.AddEntreeRapport("Erreur lors de la conversion des comptes domestiques d'AVP en SDD : " & ex.Message & ex.StackTrace,,,)
