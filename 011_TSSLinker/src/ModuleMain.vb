@@ -77,7 +77,7 @@ Module ModuleMain
       'On charge la config xml en mémoire
       If Not ChargementConfigXML() Then
         TurboDLL.General.AddEntreeRapport("Problème au chargement du Config XML", , False, True)
-        Exit Sub
+        Exit Try
       End If
 
       'Identifiant utilisateur qui sera utilisé tout au long de ce programme d'intégration.
@@ -94,6 +94,7 @@ Module ModuleMain
         TurboDLL.General.AddEntreeRapport("---------------------------------------------------------------", , , , True)
         TurboDLL.General.AddEntreeRapport("- Parcours du chemin n° " & idx + 1 & " : chemin : " & TurboDLL.TSS.glstCheminBaseDeDonnee(idx), , , , True)
         BaseDeDonnees.gstrCheminDonnees = TurboDLL.TSS.glstCheminBaseDeDonnee(idx)
+        SynchronisationReussie = False
 
         'On initialise l'accès à la base de données
         Try
@@ -112,6 +113,7 @@ Module ModuleMain
         Catch ex As Exception
           TurboDLL.General.AddEntreeRapport("Erreur lors de la vérification que pour ce jeu de bases de données, un jeu de bases de données SQL " &
                                    "est présent : " & ex.Message & ex.StackTrace)
+          TurboDLL.SQLHelper.GetParametresSQLServer()
         End Try
 
         Try
@@ -168,7 +170,7 @@ Module ModuleMain
               ElseIf gblnEnvoiReleves Then
                 TurboDLL.TSS.gstrId = RecupererID()
                 General.EnvoyerReleve(True) 'Cycle spécifique aux relevés
-                Exit Sub
+                Exit Try
               End If
 
               'On récupère toutes les suites existantes pour le matricule
