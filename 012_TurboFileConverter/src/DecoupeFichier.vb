@@ -83,13 +83,6 @@ Module DecoupeFichier
 				If objPMT.PmtTpInf.CtgyPurp = TurboDLL.SCT.PaymentCategoryPurpose1Code.SALA Then Return Nothing
 			Next
 
-			' Rename raises an error when the target exists, so an older .bak is deleted first.
-			If File.Exists(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak")) Then
-				File.Delete(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak"))
-			End If
-
-			Rename(gstrFileToCut, Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak"))
-
 			'Comptage du nombre d'opérations dans le fichier
 			Dim intCountOpe As Integer = 0
 			' The value of gintNBMaxOpeDecoupage only switches this check on; the bounds are
@@ -108,6 +101,14 @@ Module DecoupeFichier
 					Exit Function
 				End If
 			End If
+
+			' Rename raises an error when the target exists, so an older .bak is deleted first.
+			If File.Exists(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak")) Then
+				File.Delete(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak"))
+			End If
+
+			Rename(gstrFileToCut, Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak"))
+			Dim strMsgIdSource As String = objDocSCTv3PP.pain00100102.GrpHdr.MsgId
 
 			Dim intCompteurFichier As Integer = 0
 			Dim objResultatSCTv3 As TurboDLL.SCT.Document = Nothing
@@ -132,7 +133,7 @@ Module DecoupeFichier
 						' MsgId keeps at most 29 characters, then a space and the counter padded
 						' to 3 digits, so "MSG" with piece 7 becomes "MSG 007". From 1000 on, the
 						' suffix has 4 digits.
-						.GrpHdr.MsgId = Left(.GrpHdr.MsgId, 29) & " " & intCompteurFichier.ToString().PadLeft(3, "0")
+						.GrpHdr.MsgId = Left(strMsgIdSource, 29) & " " & intCompteurFichier.ToString().PadLeft(3, "0")
 
 						Dim lstPainInfo As New List(Of TurboDLL.SCT.PaymentInstructionInformation1)
 						lstPainInfo.Add(objPMT)
@@ -176,12 +177,6 @@ Module DecoupeFichier
 				If objPMT.PmtTpInf.CtgyPurp.Cd = "SALA" Then Return Nothing
 			Next
 
-			If File.Exists(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak")) Then
-				File.Delete(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak"))
-			End If
-
-			Rename(gstrFileToCut, Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak"))
-
 			'Comptage du nombre d'opérations dans le fichier
 			Dim intCountOpe As Integer = 0
 			If gintNBMaxOpeDecoupage > 0 Then
@@ -194,6 +189,13 @@ Module DecoupeFichier
 
 				If intCountOpe = 1 OrElse intCountOpe >= 100 Then Return Nothing
 			End If
+
+			If File.Exists(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak")) Then
+				File.Delete(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak"))
+			End If
+
+			Rename(gstrFileToCut, Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak"))
+			Dim strMsgIdSource As String = objDocSCTv4PP.CstmrCdtTrfInitn.GrpHdr.MsgId
 			' This sets the shared gintNBRemiseDecoupeFichier to 1. The value stays for every
 			' later call in the process, including the batch grouping in DecoupeSCTv3,
 			' DecoupeSCTv4 and DecoupeSDD.
@@ -217,7 +219,7 @@ Module DecoupeFichier
 						.GrpHdr.NbOfTxs = 1
 						.GrpHdr.CtrlSum = objCDT.Amt.InstdAmt.Value
 
-						.GrpHdr.MsgId = Left(.GrpHdr.MsgId, 29) & " " & intCompteurFichier.ToString().PadLeft(3, "0")
+						.GrpHdr.MsgId = Left(strMsgIdSource, 29) & " " & intCompteurFichier.ToString().PadLeft(3, "0")
 
 						.PmtInfCollection = New SCTv4.PaymentInstructionInformation3Collection
 						.PmtInfCollection.Add(objPMT)
@@ -395,10 +397,7 @@ Module DecoupeFichier
 
 						intCompteurFichier += 1
 
-						' There is no existence check here, unlike in GetNextNomFichier, so
-						' StreamWriter overwrites a piece of the same name from an earlier run.
-						' DecoupeSDD and DecoupeSMR name their pieces the same way.
-						Dim strNextNomFichier As String = Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileNameWithoutExtension(gstrFileToCut) & "__" & ComblerString(intCompteurFichier, True, "0", 4) & Path.GetExtension(gstrFileToCut))
+						Dim strNextNomFichier As String = GetNextNomFichier(gstrFileToCut, intCompteurFichier)
 						Dim writer As New StreamWriter(strNextNomFichier)
 
 						Dim serializer As New XmlSerializer(objResultatSCTv4.GetType())
@@ -416,6 +415,9 @@ Module DecoupeFichier
 
 				Next
 				'renommer le fichier si découpé
+				If File.Exists(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak")) Then
+					File.Delete(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak"))
+				End If
 				Rename(gstrFileToCut, Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak"))
 
 			Else
@@ -480,7 +482,7 @@ Module DecoupeFichier
 
 						intCompteurFichier += 1
 
-						Dim strNextNomFichier As String = Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileNameWithoutExtension(gstrFileToCut) & "__" & ComblerString(intCompteurFichier, True, "0", 4) & Path.GetExtension(gstrFileToCut))
+						Dim strNextNomFichier As String = GetNextNomFichier(gstrFileToCut, intCompteurFichier)
 
 						Dim writer As New StreamWriter(strNextNomFichier)
 
@@ -499,6 +501,9 @@ Module DecoupeFichier
 
 				Next
 				'renommer le fichier si découpé
+				If File.Exists(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak")) Then
+					File.Delete(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak"))
+				End If
 				Rename(gstrFileToCut, Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak"))
 
 
@@ -569,7 +574,7 @@ Module DecoupeFichier
 						intCompteurFichier = intCompteurFichier + 1
 
 
-						Dim strNextNomFichier As String = Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileNameWithoutExtension(gstrFileToCut) & "__" & ComblerString(intCompteurFichier, True, "0", 4) & Path.GetExtension(gstrFileToCut))
+						Dim strNextNomFichier As String = GetNextNomFichier(gstrFileToCut, intCompteurFichier)
 
 						Dim writer As New StreamWriter(strNextNomFichier)
 
@@ -585,6 +590,9 @@ Module DecoupeFichier
 
 				Next
 
+				If File.Exists(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak")) Then
+					File.Delete(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak"))
+				End If
 				Rename(gstrFileToCut, Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak"))
 
 			Else
