@@ -361,22 +361,20 @@ Public Module ModuleMain
                                     Case General.FormatDeFichierEnEntree.SEPA_SCT_DE
                                         Try
                                             ' These variants only get their namespace rewritten in
-                                            ' place. The file is read with the system ANSI code
-                                            ' page and rewritten as UTF-8, which File.WriteAllText
+                                            ' place. The file is read as UTF-8 unless a byte order
+                                            ' mark says otherwise, and rewritten as UTF-8, which File.WriteAllText
                                             ' writes with a byte order mark. The Exit Sub skips
                                             ' the database close and the report.
-                                            Dim ListeLigneRecup = System.IO.File.ReadAllBytes(gstrFileFrom)
                                             'Replace strTexte replace dans un fichier texte le "pain.001.002.03" par un "pain.001.001.03"
-                                            File.WriteAllText(gstrFileFrom, Replace(System.Text.Encoding.Default.GetString(ListeLigneRecup), "pain.001.002.03", "pain.001.001.03"), System.Text.Encoding.UTF8)
+                                            File.WriteAllText(gstrFileFrom, Replace(System.IO.File.ReadAllText(gstrFileFrom), "pain.001.002.03", "pain.001.001.03"), System.Text.Encoding.UTF8)
                                             Exit Sub
                                         Catch ex As Exception
                                             Throw New Exception("Traitement pain.001.002.03 impossible " + ex.Message)
                                         End Try
                                     Case General.FormatDeFichierEnEntree.SEPA_SCT_DE3
                                         Try
-                                            Dim ListeLigneRecup = System.IO.File.ReadAllBytes(gstrFileFrom)
                                             'Replace strTexte replace dans un fichier texte le "pain.001.003.03" par un "pain.001.001.03"
-                                            File.WriteAllText(gstrFileFrom, Replace(System.Text.Encoding.Default.GetString(ListeLigneRecup), "pain.001.003.03", "pain.001.001.03"), System.Text.Encoding.UTF8)
+                                            File.WriteAllText(gstrFileFrom, Replace(System.IO.File.ReadAllText(gstrFileFrom), "pain.001.003.03", "pain.001.001.03"), System.Text.Encoding.UTF8)
                                             Exit Sub
                                         Catch ex As Exception
                                             Throw New Exception("Traitement pain.001.003.03 impossible " + ex.Message)
