@@ -80,6 +80,13 @@ Partial Public Class Pivot
                                 Return -1
                             End If
                         End If
+                        If IsDBNull(row("DOMICILIATION_DESTINATAIRE.ID_DEST")) Then
+                            Dim drDest As DataRowView = RecupererDonneesDataRowMemoire(New Object() {row("DEST_CODE")}, New String() {"DEST_CODE"}, ListeBDDMemoire.SDD_DESTINATAIRE)
+                            If Not IsNothing(drDest) Then
+                                strComputedIdDest = drDest("ID_DEST")
+                            End If
+                            Continue For
+                        End If
                         strComputedIdDest = row("DOMICILIATION_DESTINATAIRE.ID_DEST")
                         If row("DOD_IBAN") = tr.DomiciliationBancaireDestinataire.IBAN.ToUpper Then
                             intDodCode = row("DOD_CODE")
@@ -94,10 +101,10 @@ Partial Public Class Pivot
             If gblnRapprocherRUMUniquementAvecCompteBancaire Then
                 TableDestinataires = RecupererDonneesBase("SELECT DOMICILIATION_DESTINATAIRE.ID_DEST, DOD_CODE, DEST_RS, DOD_IBAN FROM (DESTINATAIRE LEFT JOIN DOMICILIATION_DESTINATAIRE ON DESTINATAIRE.ID_DEST = DOMICILIATION_DESTINATAIRE.ID_DEST) WHERE DOD_IBAN = '" & EchapperApostrophes(tr.DomiciliationBancaireDestinataire.IBAN) & "'", ModuleSEPADebitDirect.BDD, True)
             Else
-                TableDestinataires = RecupererDonneesBase("SELECT DOMICILIATION_DESTINATAIRE.ID_DEST, DOD_CODE, DEST_RS, DOD_IBAN FROM (DESTINATAIRE LEFT JOIN DOMICILIATION_DESTINATAIRE ON DESTINATAIRE.ID_DEST = DOMICILIATION_DESTINATAIRE.ID_DEST) WHERE DEST_CODE = '" & EchapperApostrophes(tr.Destinataire.Code) & "'", ModuleSEPADebitDirect.BDD, True)
+                TableDestinataires = RecupererDonneesBase("SELECT DESTINATAIRE.ID_DEST, DOD_CODE, DEST_RS, DOD_IBAN FROM (DESTINATAIRE LEFT JOIN DOMICILIATION_DESTINATAIRE ON DESTINATAIRE.ID_DEST = DOMICILIATION_DESTINATAIRE.ID_DEST) WHERE DEST_CODE = '" & EchapperApostrophes(tr.Destinataire.Code) & "'", ModuleSEPADebitDirect.BDD, True)
                 'verify if the dest code exist on 20
                 If TableDestinataires IsNot Nothing AndAlso TableDestinataires.Rows.Count = 0 AndAlso tr.Destinataire.Code.Length > 20 AndAlso gblnCheckPositionSur20 = True Then
-                    TableDestinataires = RecupererDonneesBase("SELECT DOMICILIATION_DESTINATAIRE.ID_DEST, DOD_CODE, DEST_RS, DOD_IBAN FROM (DESTINATAIRE LEFT JOIN DOMICILIATION_DESTINATAIRE ON DESTINATAIRE.ID_DEST = DOMICILIATION_DESTINATAIRE.ID_DEST) WHERE DEST_CODE = '" & EchapperApostrophes(TurboDLL.General.CutString(tr.Destinataire.Code, 20).Trim) & "'", ModuleSEPADebitDirect.BDD, True)
+                    TableDestinataires = RecupererDonneesBase("SELECT DESTINATAIRE.ID_DEST, DOD_CODE, DEST_RS, DOD_IBAN FROM (DESTINATAIRE LEFT JOIN DOMICILIATION_DESTINATAIRE ON DESTINATAIRE.ID_DEST = DOMICILIATION_DESTINATAIRE.ID_DEST) WHERE DEST_CODE = '" & EchapperApostrophes(TurboDLL.General.CutString(tr.Destinataire.Code, 20).Trim) & "'", ModuleSEPADebitDirect.BDD, True)
                 End If
             End If
             If Not IsNothing(TableDestinataires) AndAlso TableDestinataires.Rows.Count > 0 Then
@@ -124,7 +131,7 @@ Partial Public Class Pivot
                     End If
                     If Not IsDBNull(row("ID_DEST")) Then
                         strComputedIdDest = row("ID_DEST")
-                        If CBool(row.Item("DOD_IBAN") = tr.DomiciliationBancaireDestinataire.IBAN.ToUpper) Then
+                        If Not IsDBNull(row.Item("DOD_IBAN")) AndAlso CBool(row.Item("DOD_IBAN") = tr.DomiciliationBancaireDestinataire.IBAN.ToUpper) Then
                             intDodCode = row("DOD_CODE")
                             Return row("ID_DEST")
                         End If
@@ -144,8 +151,8 @@ Partial Public Class Pivot
                     ' code.
                     Dim destDr As DataRow = RecupererDonneesDataRow("SELECT ID_DEST FROM DESTINATAIRE WHERE DEST_CODE = '" & EchapperApostrophes(tr.Destinataire.Code) & "'", ModuleSEPADebitDirect.BDD, Nothing, False)
                     'verify if the dest code exist on 20
-                    If destDr Is Nothing AndAlso tr.Destinataire.Code.Length > 20 Then
-                        destDr = RecupererDonneesDataRow("SELECT ID_DEST FROM DESTINATAIRE WHERE DEST_CODE = '" & EchapperApostrophes(TurboDLL.General.CutString(tr.Destinataire.Code, 20)) & "'", ModuleSEPADebitDirect.BDD, Nothing, False)
+                    If destDr Is Nothing AndAlso tr.Destinataire.Code.Length > 20 AndAlso gblnCheckPositionSur20 = True Then
+                        destDr = RecupererDonneesDataRow("SELECT ID_DEST FROM DESTINATAIRE WHERE DEST_CODE = '" & EchapperApostrophes(TurboDLL.General.CutString(tr.Destinataire.Code, 20).Trim) & "'", ModuleSEPADebitDirect.BDD, Nothing, False)
                     End If
                     If Not destDr Is Nothing Then
                         strComputedIdDest = CStr(destDr("ID_DEST"))
@@ -286,7 +293,7 @@ Partial Public Class Pivot
                             ' The BIC is recorded as amended, and the mandate moves to FRST, only
                             ' when both the bank id and the BIC text differ from the old ones.
                             If oldIdBanque <> bqeId AndAlso tr.DomiciliationBancaireDestinataire.BIC <> oldBic Then
-                                strQuery += String.Format(",OLD_UPDATE_DEST_BIC = Yes, OLD_DEST_BIC = '{0}'", EchapperApostrophes(oldBic))
+                                strQuery += String.Format(",OLD_UPDATE_DEST_BIC = Yes, OLD_DEST_BIC = '{0}', ETAT_MANDAT = 'FRST'", EchapperApostrophes(oldBic))
                             End If
                             AddRequeteTransaction(strQuery & " WHERE DOD_CODE = " & TurboDLL.General.TransformeCStr(rowsDomicil(0)("DOD_CODE")), ModuleSEPADebitDirect.BDD, True, "")
                             If oldIdBanque <> bqeId AndAlso tr.DomiciliationBancaireDestinataire.BIC <> oldBic Then
@@ -381,7 +388,7 @@ DestNotFound:
             End If
         End If
         If gblnModeSansAcces Then
-            If BaseDeDonnees.InsertionDonneesMemoire(New String() {"DEST_CODE", "DEST_RS", "DOMICILIATION_DESTINATAIRE.ID_DEST", "DOD_IBAN", "DOD_CODE"}, New Object() {tr.Destinataire.Code, tr.Destinataire.Nom, strComputedIdDest, tr.DomiciliationBancaireDestinataire.IBAN, intDodCode}, ListeBDDMemoire.SDD_DESTINATAIRE_LEFT_JOIN_DOMICILIATION_DESTINATAIRE) = False Then
+            If BaseDeDonnees.InsertionDonneesMemoire(New String() {"DEST_CODE", "DEST_RS", "DOMICILIATION_DESTINATAIRE.ID_DEST", "DOD_IBAN", "DOD_CODE"}, New Object() {tr.Destinataire.Code, tr.Destinataire.Nom, strComputedIdDest, tr.DomiciliationBancaireDestinataire.IBAN.ToUpper, intDodCode}, ListeBDDMemoire.SDD_DESTINATAIRE_LEFT_JOIN_DOMICILIATION_DESTINATAIRE) = False Then
                 BaseDeDonnees.PurgeBddMemoire(ListeBDDMemoire.SDD_DESTINATAIRE_LEFT_JOIN_DOMICILIATION_DESTINATAIRE)
             End If
         End If
