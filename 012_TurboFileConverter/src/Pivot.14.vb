@@ -404,7 +404,7 @@ Partial Public Class Pivot
                                        sqlconnect,
                                        sqlTransc)
 
-                    UpdateDonneesMemoire(New Object() {intDodCode}, {"DOD_CODE"}, {"OLD_UPDATE_DEST_IBAN", "OLD_DEST_IBAN"}, {True, strOldIban}, BaseDeDonnees.ListeBDDMemoire.SDD_MANDAT)
+                    UpdateDonneesMemoire(New Object() {intDodCode}, {"DOD_CODE"}, {"OLD_UPDATE_DEST_IBAN", "OLD_DEST_IBAN"}, {True, DernierCompteUtiliseSurBIC(intDodCode, strNewBIC)}, BaseDeDonnees.ListeBDDMemoire.SDD_MANDAT)
 
                     '---> Enregistrement de l'historique mandat
                     For Each drv As DataRowView In listMandat
