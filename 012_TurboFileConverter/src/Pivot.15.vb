@@ -58,6 +58,8 @@ Partial Public Class Pivot
                         _strLignesFichierTemporaire.Clear()
                     End Using
                     blnDebutFichier = False
+                Else
+                    _strLignesFichierTemporaire.Clear()
                 End If
             Next
 
@@ -112,6 +114,8 @@ Partial Public Class Pivot
                         _strLignesFichierTemporaire.Clear()
                     End Using
                     blnDebutFichier = False
+                Else
+                    _strLignesFichierTemporaire.Clear()
                 End If
             Next
 
@@ -153,9 +157,8 @@ Partial Public Class Pivot
                 ' The operation code defaults to "08". It is replaced by characters 3 and 4 of the
                 ' first transaction's LigneRemise06, which is where detail lines carry the code
                 ' after the "06" record type. For example, "0685..." gives "85". If
-                ' ListOfTransaction is empty, index 0 throws, and the outer Catch ends the whole
-                ' conversion, so the remaining batches and the backup are skipped.
-                If remise.ListOfTransaction IsNot Nothing AndAlso remise.ListOfTransaction(0).LigneRemise06 IsNot Nothing AndAlso remise.ListOfTransaction(0).LigneRemise06.Length > 4 Then
+                ' ListOfTransaction is empty, the default is kept.
+                If remise.ListOfTransaction IsNot Nothing AndAlso remise.ListOfTransaction.Count > 0 AndAlso remise.ListOfTransaction(0).LigneRemise06 IsNot Nothing AndAlso remise.ListOfTransaction(0).LigneRemise06.Length > 4 Then
                     ' Mid is 1-based, so (3, 2) reads the 3rd and 4th characters.
                     strCodeOpe = Mid(remise.ListOfTransaction(0).LigneRemise06, 3, 2)
                 End If
@@ -170,6 +173,8 @@ Partial Public Class Pivot
                         _strLignesFichierTemporaire.Clear()
                     End Using
                     blnDebutFichier = False
+                Else
+                    _strLignesFichierTemporaire.Clear()
                 End If
             Next
 
@@ -213,6 +218,8 @@ Partial Public Class Pivot
                         _strLignesFichierTemporaire.Clear()
                     End Using
                     blnDebutFichier = False
+                Else
+                    _strLignesFichierTemporaire.Clear()
                 End If
             Next
 
