@@ -186,6 +186,7 @@ Partial Public Class Pivot
                 _dblTotalRemise += transaction.Montant
                 'add the line to file
                 If strLigneRemise <> "" Then _strLignesFichierTemporaire.Add(strLigneRemise)
+                currentLineNumber += 1
             Next
         Catch ex As Exception
             AddEntreeRapportPivot("Problèmes lors de la création des détails de la remise du VMO : " & If(gblnDebug, ex.ToString, ex.Message))
@@ -262,12 +263,15 @@ Partial Public Class Pivot
                             fic.WriteLine(cline)
                         Next
 
-                        ' The buffer is emptied only here, once a successful batch has been
+                        ' The buffer is emptied here once a successful batch has been
                         ' written.
+                        intNumeroLigneCourante += _strLignesFichierTemporaire.Count
                         _strLignesFichierTemporaire.Clear()
                     End Using
                     ' update variables
                     blnFichierACreer = False
+                Else
+                    _strLignesFichierTemporaire.Clear()
                 End If
             Next
 
