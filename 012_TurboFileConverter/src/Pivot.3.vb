@@ -214,9 +214,11 @@ Partial Public Class Pivot
         Dim objStreamReader As New StreamReader(strFilePath)
         Dim objXmlSerializer1 As XmlSerializer = New XmlSerializer(objDocument.GetType)
 
-        objDocument = DirectCast(objXmlSerializer1.Deserialize(objStreamReader), SCTv3.Document)
-
-        objStreamReader.Close()
+        Try
+            objDocument = DirectCast(objXmlSerializer1.Deserialize(objStreamReader), SCTv3.Document)
+        Finally
+            objStreamReader.Close()
+        End Try
 
         FichierPivot = New Fichier
 
@@ -271,9 +273,11 @@ Partial Public Class Pivot
         Dim objStreamReader As New StreamReader(strFilePath)
         Dim objXmlSerializer1 As XmlSerializer = New XmlSerializer(objDocument.GetType)
 
-        objDocument = DirectCast(objXmlSerializer1.Deserialize(objStreamReader), SCTv4.Document)
-
-        objStreamReader.Close()
+        Try
+            objDocument = DirectCast(objXmlSerializer1.Deserialize(objStreamReader), SCTv4.Document)
+        Finally
+            objStreamReader.Close()
+        End Try
 
         FichierPivot = New Fichier
 
@@ -308,9 +312,9 @@ Partial Public Class Pivot
                     Transaction.Montant = t.Amt.InstdAmt.Value
                     Transaction.DomiciliationBancaireDestinataire.BIC = t.CdtrAgt.FinInstnId.BIC
                     Transaction.Destinataire.Nom = t.Cdtr.Nm
-                    ' This replaces the instructed-amount currency set above, so the creditor
-                    ' account currency is the value that remains.
-                    Transaction.DomiciliationBancaireDestinataire.Devise = t.CdtrAcct.Ccy
+                    ' When present, the creditor account currency replaces the instructed-amount
+                    ' currency set above.
+                    If Not String.IsNullOrEmpty(t.CdtrAcct.Ccy) Then Transaction.DomiciliationBancaireDestinataire.Devise = t.CdtrAcct.Ccy
                     Transaction.DomiciliationBancaireDestinataire.IBAN = t.CdtrAcct.Id.IBAN.ToUpper
                     ' AndAlso skips the indexing when either collection is empty.
                     If t.RgltryRptgCollection.Count > 0 AndAlso t.RgltryRptgCollection(0).DtlsCollection.Count > 0 Then Transaction.CodeEco = t.RgltryRptgCollection(0).DtlsCollection(0).Cd
