@@ -264,6 +264,8 @@ Partial Public Class Pivot
 
                 '/// Si la date d'exécution est nulle c'est que le CFONB a été généré sans prise en compte de la date.
                 If remise_Renamed.DateExecution = DateTime.MinValue Then
+                    DateExecutionPrec = DateTime.MinValue
+                    remiseTemp = New Remise
                     ' Only batches without an execution date are split. After sorting, each
                     ' change of due date closes the temporary batch and opens a new one. The
                     ' new batch copies the issuer, account, reference and 03 line, so each
@@ -330,11 +332,11 @@ Partial Public Class Pivot
         Dim documentCamt054 As camt_054_001_02.Document = Nothing
         Try
             Dim xmlSer As New XmlSerializer(GetType(camt_054_001_02.Document))
-            Dim fs As New FileStream(gstrFileFrom, FileMode.Open)
-            Dim xtr As New XmlTextReader(fs)
-            documentCamt054 = DirectCast(xmlSer.Deserialize(xtr), camt_054_001_02.Document)
-            xtr.Close()
-            fs.Close()
+            Using fs As New FileStream(gstrFileFrom, FileMode.Open)
+                Dim xtr As New XmlTextReader(fs)
+                documentCamt054 = DirectCast(xmlSer.Deserialize(xtr), camt_054_001_02.Document)
+                xtr.Close()
+            End Using
 
             If TurboDLL.General.IsEmpty(gstrFileTo) = True Then gstrFileTo = gstrFileFrom & ".IMP"
 
@@ -436,9 +438,12 @@ Partial Public Class Pivot
             End If
 
         Catch ex As Exception
-            ' Unlike the error branch above, this handler neither deletes the output file nor
-            ' moves the source.
+            ' Like the error branch above, this handler deletes the output file of this run and
+            ' leaves the source in place.
             AddEntreeRapportPivot("Problème de conversion de camt54 en CFONB 240 : " & ex.Message)
+            If documentCamt054 IsNot Nothing AndAlso File.Exists(gstrFileTo) Then
+                File.Delete(gstrFileTo)
+            End If
         End Try
     End Sub
 
