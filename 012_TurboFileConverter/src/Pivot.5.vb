@@ -201,7 +201,11 @@ Partial Public Class Pivot
                     strLigneARemplir &= ComblerString(strCodeMotifRejet, True, "0", 2)
 
                     ''Montant (2 décimales implicites)
-                    decMontant = ntry.Amt.Value
+                    If ntd.TxDtlsCollection.Count > 1 Then
+                        decMontant = txD.AmtDtls.TxAmt.Amt.Value
+                    Else
+                        decMontant = ntry.Amt.Value
+                    End If
                     decTotal += decMontant
                     ' Fix truncates rather than rounds: 12.345 gives "1234", padded to
                     ' "000000001234".
@@ -309,7 +313,7 @@ Partial Public Class Pivot
         Else
             index = InStr(data, "ORSD/")
             ' With the 1-based InStr, index + 4 is the 0-based position just after "ORSD/".
-            If index > 0 AndAlso isBic(data.Substring(index + 4, Biclength)) Then
+            If index > 0 AndAlso index + 4 + Biclength <= data.Length AndAlso isBic(data.Substring(index + 4, Biclength)) Then
                 Return data.Substring(index + 4, Biclength)
             Else
                 ' Sliding window that returns the first match. It returns "" when there is none,
