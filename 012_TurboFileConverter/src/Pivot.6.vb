@@ -277,12 +277,12 @@ Partial Public Class Pivot
                             End If
                             If reportEntry2.ValDt.Dt.Month = 12 Then
                                 If reportEntry2.BookgDt.Dt.Month = 1 Then
-                                    Dim fff = reportEntry2.BookgDt.Dt.AddYears(1)
+                                    reportEntry2.BookgDt.Dt = reportEntry2.BookgDt.Dt.AddYears(1)
                                 End If
                             End If
                             If reportEntry2.ValDt.Dt.Month = 1 Then
                                 If reportEntry2.BookgDt.Dt.Month = 12 Then
-                                    Dim fff = reportEntry2.BookgDt.Dt.AddYears(-1)
+                                    reportEntry2.BookgDt.Dt = reportEntry2.BookgDt.Dt.AddYears(-1)
                                 End If
                             End If
 
@@ -351,10 +351,10 @@ Partial Public Class Pivot
                             End If
                             ' Reference Account Owner 	  X[16]
                             iPosEcriture = iPosEcriture + 4
-                            ' The owner reference is at most 16 characters and never includes the
-                            ' last two characters of the line. A "//" found after its first
+                            ' The owner reference is at most 16 characters and may run to the end
+                            ' of the line. A "//" found after its first
                             ' character cuts it there.
-                            Dim partieAlphanumerique As String = newNtry.Substring(iPosEcriture, Math.Min(16, newNtry.Length - iPosEcriture - 2))
+                            Dim partieAlphanumerique As String = newNtry.Substring(iPosEcriture, Math.Min(16, newNtry.Length - iPosEcriture))
                             If partieAlphanumerique.IndexOf("//") > 0 Then
                                 PartieNumeriqueLength = partieAlphanumerique.IndexOf("//") + 2
 
@@ -520,9 +520,9 @@ Partial Public Class Pivot
                         Case Else
                             Dim debut As String = CStr(s.Length)
                             ' Continuation lines are joined without a separator and are kept only
-                            ' once the statement holds more than one entry.
+                            ' once the statement holds an entry.
                             If (bSousTotal) Then
-                                If totalreportEntry.Count() > 1 Then
+                                If totalreportEntry.Count() > 0 Then
                                     If totalreportEntry(totalreportEntry.Count() - 1).AddtlNtryInf IsNot Nothing Then
                                         totalreportEntry(totalreportEntry.Count - 1).AddtlNtryInf = totalreportEntry(totalreportEntry.Count - 1).AddtlNtryInf.ToString() & s
                                     Else
@@ -538,17 +538,17 @@ Partial Public Class Pivot
                             End If
                             'En fonction de la liste code retorné par BEL dans les détails des condréglement
                             If bBalanceBEL Then
-                                If totalreportEntry.Count() > 1 Then
+                                If totalreportEntry.Count() > 0 Then
                                     If totalreportEntry(totalreportEntry.Count() - 1).NtryDtlsCollection(0).TxDtlsCollection IsNot Nothing Then
                                         If s.StartsWith("/REMI/") Then
                                             Dim RemittanceInf5 As New camt_053_001_02.RemittanceInformation5
-                                            RemittanceInf5.UstrdCollection(0) = s.Substring(s.Length - 6)
+                                            RemittanceInf5.UstrdCollection.Add(s.Substring(6))
                                             totalreportEntry(totalreportEntry.Count() - 1).NtryDtlsCollection(0).TxDtlsCollection(0).RmtInf = RemittanceInf5
                                         ElseIf s.StartsWith("/BENM/") Then
                                             Dim transactiondata As New camt_053_001_02.TransactionParty2
                                             Dim PartyCreditor32 As New camt_053_001_02.PartyIdentification32
                                             transactiondata.Cdtr = PartyCreditor32
-                                            transactiondata.Cdtr.Nm = s.Substring(s.Length - 6)
+                                            transactiondata.Cdtr.Nm = s.Substring(6)
                                             totalreportEntry(totalreportEntry.Count() - 1).NtryDtlsCollection(0).TxDtlsCollection(0).RltdPties = transactiondata
                                         Else
                                             totalreportEntry(totalreportEntry.Count() - 1).NtryDtlsCollection(0).TxDtlsCollection(0).AddtlTxInf = totalreportEntry(totalreportEntry.Count() - 1).NtryDtlsCollection(0).TxDtlsCollection(0).AddtlTxInf & " " & s.Substring(0, IIf(s.Length > 500, 500, s.Length))
