@@ -189,7 +189,9 @@ Partial Public Class Pivot : Implements IDisposable
                             .Dbtr.PstlAdr.AdrLineCollection.Add(Trim([rem].Emetteur.CodePostal & " " & [rem].Emetteur.Ville))
                         End If
 
-                        .PmtTpInf.SvcLvl.Cd = "SEPA"
+                        If .PmtTpInf.SvcLvl IsNot Nothing Then
+                            .PmtTpInf.SvcLvl.Cd = "SEPA"
+                        End If
                         .DbtrAcct.Id.IBAN = [rem].DomiciliationBancaireEmetteur.IBAN.ToUpper
 
                         ' Currency is filled only when missing. Any other value leaves Ccy unset.
@@ -199,7 +201,9 @@ Partial Public Class Pivot : Implements IDisposable
 
                         .DbtrAgt.FinInstnId.BIC = [rem].DomiciliationBancaireEmetteur.BIC
 
-                        .ChrgBr = SCTv4.ChargeBearerType1Code.SLEV
+                        If IsEmpty(gstrChargeBearer, True) AndAlso Not gstrCategoryPurpose.Contains("TREA") Then
+                            .ChrgBr = SCTv4.ChargeBearerType1Code.SLEV
+                        End If
 
                         Me._intIndiceOperationCourante = -1
 
@@ -383,7 +387,7 @@ Partial Public Class Pivot : Implements IDisposable
                     'Creation du fichier temporaire d'erreur si necessaire
                     If Me.FichierErreur Is Nothing Then
                         Me.FichierErreur = New Fichier
-                        Me.FichierErreur.Entete = Me.FichierPivot.Entete
+                        Me.FichierErreur.Entete = Me.FichierPivot.Entete.Copy
                         Me.FichierErreur.TypeOrigine = FichierPivot.TypeOrigine
                     End If
 
