@@ -213,7 +213,7 @@ Partial Public Class Pivot
                                     strMessageErreur = String.Empty
                                     If FichierErreur Is Nothing Then
                                         FichierErreur = New Fichier
-                                        FichierErreur.Entete = FichierPivot.Entete
+                                        FichierErreur.Entete = FichierPivot.Entete.Copy
                                         FichierErreur.TypeOrigine = FichierPivot.TypeOrigine
                                     End If
                                     ' _intNbTransactionErreur is reset for each accepted remise.
@@ -247,7 +247,8 @@ Partial Public Class Pivot
                     Else 'Erreur de conversion de remise
                         ' A rejected remise moves progress forward by all of its transactions at
                         ' once, keeping the overall count in step.
-                        UpdateInformationAvancement(doc.pain_001_001_02.PmtInfCollection.Count, _intIndiceRemiseCourante + 1, Remise.ListOfTransaction.Count, 1, _intNbOperationTotal, _intIndiceOperation + Remise.ListOfTransaction.Count, False)
+                        _intIndiceOperation += Remise.ListOfTransaction.Count
+                        UpdateInformationAvancement(FichierPivot.ListOfRemise.Count, _intIndiceRemiseCourante + 1, Remise.ListOfTransaction.Count, 1, _intNbOperationTotal, _intIndiceOperation, False)
                         ' The remise is sent whole to the error file, with every transaction it
                         ' holds.
                         Remise.Messages.Add(strMessageErreur)
@@ -370,11 +371,11 @@ Partial Public Class Pivot
 
             ' Tmp récupère les données du XML recherché
             Dim tmp As New SCTv4.Document
-            Dim sr As New IO.StreamReader(strExistingFilePath)
+            Using sr As New IO.StreamReader(strExistingFilePath)
 
-            Dim s3 As New XmlSerializer(tmp.GetType)
-            tmp = CType(s3.Deserialize(sr), SCTv4.Document)
-            sr.Close()
+                Dim s3 As New XmlSerializer(tmp.GetType)
+                tmp = CType(s3.Deserialize(sr), SCTv4.Document)
+            End Using
 
             ' Copie de toutes les remises du fichier XML déjà existant dans le fichier SCT en cours de traitement
             For Each pii4 As SCTv4.PaymentInstructionInformation3 In tmp.CstmrCdtTrfInitn.PmtInfCollection
@@ -382,9 +383,9 @@ Partial Public Class Pivot
             Next
 
         Catch ex As Exception
-            ' The totals below are still recomputed when reading fails, from the new document
-            ' alone.
+            ' Thrown again, so the caller does not overwrite the existing file.
             AddEntreeRapportPivot("Problème lors de la concaténation avec le fichier existant : " & If(gblnDebug, ex.ToString, ex.Message))
+            Throw
         End Try
 
         ' Récupération des montants et des nombres de transaction
@@ -407,8 +408,8 @@ Partial Public Class Pivot
     End Sub
     ''' <summary>
     ''' Appends the instructions of an existing SCTv3 file and adds its header totals to the new
-    ''' document. On failure the error is only reported, and the document keeps whatever was already
-    ''' added.
+    ''' document. On failure the error is reported and thrown again, so the caller does not overwrite
+    ''' the existing file.
     ''' </summary>
     Public Sub ConcatenationSCTv3(ByRef sctV3NewDoc As SCTv3.Document, ByVal strExistingFilePath As String)
 
@@ -420,11 +421,11 @@ Partial Public Class Pivot
 
             ' Tmp récupère les données du XML recherché
             Dim tmp As New SCTv3.Document
-            Dim sr As New StreamReader(strExistingFilePath)
+            Using sr As New StreamReader(strExistingFilePath)
 
-            Dim s3 As New XmlSerializer(tmp.GetType)
-            tmp = CType(s3.Deserialize(sr), SCTv3.Document)
-            sr.Close()
+                Dim s3 As New XmlSerializer(tmp.GetType)
+                tmp = CType(s3.Deserialize(sr), SCTv3.Document)
+            End Using
 
 
             ' Copie de toutes les remises du fichier XML déjà existant dans le fichier SCT en cours de traitement
@@ -440,6 +441,7 @@ Partial Public Class Pivot
 
         Catch ex As Exception
             AddEntreeRapportPivot("Problème lors de la concaténation avec le fichier existant : " & If(gblnDebug, ex.ToString, ex.Message))
+            Throw
         End Try
 
     End Sub
