@@ -342,8 +342,8 @@ Partial Public Class Pivot
                                             genericPersonIdentification.Id = strICS
                                             genericPersonIdentification.SchmeNm.Prtry = "SEPA"
                                             remiseDecalee.CdtrSchmeId.Id.PrvtId.OthrCollection.Add(genericPersonIdentification)
-                                            remiseDecalee.CtrlSum = directDebit.CtrlSum
-                                            remiseDecalee.NbOfTxs = directDebit.NbOfTxs
+                                            remiseDecalee.CtrlSum = 0
+                                            remiseDecalee.NbOfTxs = 0
                                             remiseDecalee.ChrgBr = directDebit.ChrgBr
 
                                             ' lstRemiseCouranteDecalee outlives the transaction
@@ -651,7 +651,7 @@ Partial Public Class Pivot
 
                     Else
                         'Gestion de l'affichage dans la listview pour la regrouperment en cours (non traité)
-                        UpdateInformationAvancement(DocSDD.CstmrDrctDbtInitn.PmtInfCollection.Count, _
+                        UpdateInformationAvancement(FichierPivot.ListOfRemise.Count, _
                             _intIndiceRemiseCourante + 1, remiseCourante.ListOfTransaction.Count, 1, _
                             _intNbOperationTotal, _intIndiceOperation + remiseCourante.ListOfTransaction.Count, _
                             False _
