@@ -310,7 +310,9 @@ Partial Public Class Pivot
 
             End Using
         Catch ex As Exception
-
+            Using sw As New IO.StreamWriter(Path.Combine(IO.Path.GetDirectoryName(System.Windows.Forms.Application.ExecutablePath), "log\RapportDeConversion.txt"), True)
+                sw.WriteLine(Now.ToString() + ": Impossible de generer le rapport formate : " + ex.Message)
+            End Using
         End Try
 
         ' The formatted report is copied before the conversion log, so a failure to copy it is
