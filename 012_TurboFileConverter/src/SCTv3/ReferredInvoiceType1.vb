@@ -15,10 +15,15 @@ Namespace SCTv3
 
         '         :> Cd
         '     :> Prtry
-        <System.Xml.Serialization.XmlElement("Cd", Form:=System.Xml.Schema.XmlSchemaForm.Qualified, DataType:="string", _
+        <System.Xml.Serialization.XmlElement("Cd", Form:=System.Xml.Schema.XmlSchemaForm.Qualified, _
                                   IsNullable:=False, [Namespace]:="urn:iso:std:iso:20022:tech:xsd:pain.001.001.02"), _
     System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> _
          Public _Cd As ReferredInvoiceType1Code
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> _
+        Public Function ShouldSerialize_Cd() As Boolean
+            Return _Prtry Is Nothing
+        End Function
         ''' <summary>
         ''' An unset Cd holds CMCN, the enum's first member, so a missing assignment cannot be told
         ''' apart from choosing CMCN.
