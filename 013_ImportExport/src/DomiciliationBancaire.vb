@@ -132,6 +132,7 @@ Public Class DomiciliationBancaire
         _blnIsSeppableSCT = False
         _strBBAN = Nothing
         _strBIC = Nothing
+        _strIBAN = Nothing
         _strDevise = Nothing
         _strNomAgence = Nothing
         _strNomBanque = Nothing
