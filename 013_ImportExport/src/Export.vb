@@ -2065,31 +2065,31 @@ Module Export
 
 
         ' Opening balance per account, first case. Take the statement with the highest REL_NUM
-        ' among those ending before gDateDebutReleve. Add to its closing balance this account's
+        ' among this account's statements ending before gDateDebutReleve. Add to its closing balance this account's
         ' entries dated strictly between that statement's end and gDateDebutReleve. Example:
         ' closing balance 1000.00 with +200.00 and -50.00 in the gap gives 1150.00.
         For Each dosCode As Integer In listeCodeDossier
             Dim soldeDossierCode As Decimal = 0
 
-            Dim dataTable As DataTable = General.RecupererDonneesBase(String.Format("SELECT REL_NUM, REL_DATE_FIN, REL_SOLDE_FIN FROM RELEVE WHERE REL_DATE_FIN < {0} ORDER BY REL_NUM DESC", "#" & gDateDebutReleve.ToShortDateString & "#"), objConnExp)
+            Dim dataTable As DataTable = General.RecupererDonneesBase(String.Format("SELECT REL_NUM, REL_DATE_FIN, REL_SOLDE_FIN FROM RELEVE WHERE DOS_CODE = {1} AND REL_DATE_FIN < {0} ORDER BY REL_NUM DESC", General.FormaterDate(gDateDebutReleve, False), dosCode), objConnExp)
             If Not dataTable Is Nothing AndAlso dataTable.Rows.Count > 0 Then
                 Dim montantDernierReleveConnu As Decimal = TurboDLL.General.TransformeCDec(dataTable.Rows(0)("REL_SOLDE_FIN"), 0D)
                 Dim dateDernierReleveConnu As Date = TurboDLL.General.TransformeCDateTime(dataTable.Rows(0)("REL_DATE_FIN"))
 
                 soldeDossierCode = montantDernierReleveConnu
 
-                dataTable = General.RecupererDonneesBase(String.Format("SELECT ECR_MONTANT_TRANSMIS FROM ECRITURE WHERE DOS_CODE = {0} AND ECR_DATEOPE < #{1}# AND ECR_DATEOPE > #{2}#", dosCode, gDateDebutReleve.ToShortDateString, dateDernierReleveConnu.ToShortDateString), objConnExp)
+                dataTable = General.RecupererDonneesBase(String.Format("SELECT ECR_MONTANT_TRANSMIS FROM ECRITURE WHERE DOS_CODE = {0} AND ECR_DATEOPE < {1} AND ECR_DATEOPE > {2}", dosCode, General.FormaterDate(gDateDebutReleve, False), General.FormaterDate(dateDernierReleveConnu, False)), objConnExp)
                 If Not dataTable Is Nothing AndAlso dataTable.Rows.Count > 0 Then
                     For Each dataRow As DataRow In dataTable.Rows
                         soldeDossierCode += TurboDLL.General.TransformeCDec(dataRow("ECR_MONTANT_TRANSMIS"), 0D)
                     Next
                 End If
             Else
-                ' Second case, when no statement ends before gDateDebutReleve. Take the lowest
+                ' Second case, when no statement ends before gDateDebutReleve. Take this account's lowest
                 ' REL_NUM starting after gDateDebutReleve and add to its opening balance this
                 ' account's entries dated strictly between gDateDebutReleve and that start. With
                 ' neither kind of statement the balance stays 0.
-                dataTable = General.RecupererDonneesBase(String.Format("SELECT REL_NUM, REL_DATE_DEBUT, REL_SOLDE_DEBUT FROM RELEVE WHERE REL_DATE_DEBUT > {0} ORDER BY REL_NUM ASC", "#" & gDateDebutReleve.ToShortDateString & "#"), objConnExp)
+                dataTable = General.RecupererDonneesBase(String.Format("SELECT REL_NUM, REL_DATE_DEBUT, REL_SOLDE_DEBUT FROM RELEVE WHERE DOS_CODE = {1} AND REL_DATE_DEBUT > {0} ORDER BY REL_NUM ASC", "#" & gDateDebutReleve.ToShortDateString & "#", dosCode), objConnExp)
                 If Not dataTable Is Nothing AndAlso dataTable.Rows.Count > 0 Then
                     Dim date_debut_releve_plus_proche = TurboDLL.General.TransformeCDateTime(dataTable.Rows(0)("REL_DATE_DEBUT"))
                     Dim solde_debut_releve_plus_proche = TurboDLL.General.TransformeCDec(dataTable.Rows(0)("REL_SOLDE_DEBUT"), 0D)
@@ -2186,7 +2186,7 @@ Module Export
 
                     strWriter.WriteLine(stringBuilder.ToString)
 
-                    dateFinReleveDossierCodeEnCours = dateFinReleveDossierCodeEnCours.AddDays(1)
+                    dateFinReleveDossierCodeEnCours = dateDebutReleve
 
                 Next
             Catch ex As Exception
@@ -2219,8 +2219,8 @@ Module Export
 
     ''' <summary>
     ''' Builds one ';'-separated line for row intCountLignes, unquoted and without a trailing ';'.
-    ''' It also adds one report entry for that row on every call. If a column throws, the empty
-    ''' Catch returns the line built up to that column, and the entry is still added.
+    ''' It also adds one report entry for that row on every call. If a column throws, the
+    ''' Catch returns the line built up to that column, and the entry is added marked incorrect.
     ''' </summary>
     Private Function Extrait_Donnees_Dataset(ByVal DataSetExport As DataSet, ByVal strNomTable As String, _
                                             ByVal intCountLignes As Integer, ByVal strNomChampAuto As String) As String
@@ -2232,6 +2232,7 @@ Module Export
         Dim strRIBParent As String = String.Empty
         Dim colonneRIB As Integer = 1
         Dim sb As New System.Text.StringBuilder
+        Dim strErreurColonne As String = String.Empty
 
         Try
             For intCountColonnes = 0 To DataSetExport.Tables(strNomTable).Columns.Count - 1
@@ -2332,12 +2333,13 @@ Module Export
 
             Next intCountColonnes
         Catch ex As Exception
+            strErreurColonne = ex.Message
         End Try
 
         ligneRapportModif.IBAN = strRIBParent
-        ligneRapportModif.listeMessages.Add("Traitement correct")
+        ligneRapportModif.listeMessages.Add(If(strErreurColonne = String.Empty, "Traitement correct", "Erreur : " & strErreurColonne))
         ligneRapportModif.intIndexLigne = intCountLignes
-        ligneRapportModif.isCorrect = True
+        ligneRapportModif.isCorrect = (strErreurColonne = String.Empty)
         ligneRapportModif.nomFichier = Path.Combine(gstrCheminFichierCible, gstrNomFichierExp)
         gRapport.Add(ligneRapportModif)
 
