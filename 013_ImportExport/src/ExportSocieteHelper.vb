@@ -129,10 +129,11 @@ Public Module ExportSocieteHelper
                     End If
 
                 Catch ex As Exception
+                    Throw
                 End Try
 
-                ' An error while reading ends the loop. Rows gathered up to that point are still
-                ' written and counted.
+                ' An error while reading is passed on to the outer handler, so no file is written
+                ' and no rows are counted.
                 If Not tblExport Is Nothing AndAlso tblExport.Rows.Count > 0 Then
 
                     Dim file = Path.Combine(Main.gstrCheminFichierCible, Main.gstrNomFichierExp)
