@@ -6,13 +6,14 @@ Public Module ExporterMandatsHelper
     ''' summary. It always returns "OK".
     ''' </summary>
     Public Function ExporterMandats(ByVal CheminBDD As String) As String
-        Dim i As Integer = 1
+        Dim i As Integer = 0
         ' On met un timestamp
         Dim timestampcolnum As Long = (CType(System.DateTime.Now.Subtract(New System.DateTime(1970, 1, 1)).TotalMilliseconds, Long))
 
         ' Ici on exporte les pdf
 
         For Each connect As MandatsDemats In Main.gListeMandatDemats
+            i += 1
             ' All PDFs of one run share the same timestamp: milliseconds since 1970-01-01, taken
             ' from local time.
             connect.ConvertMandatToPdf(CheminBDD, timestampcolnum)
