@@ -55,6 +55,7 @@ Partial Public Class Pivot
                         For Each strLigne As [String] In _strLignesFichierTemporaire
                             swFichier.WriteLine(strLigne)
                         Next
+                        intIndexFile += _strLignesFichierTemporaire.Count
                         _strLignesFichierTemporaire.Clear()
                     End Using
                     blnDebutFichier = False
