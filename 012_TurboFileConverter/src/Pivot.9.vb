@@ -362,7 +362,7 @@ Partial Public Class Pivot
                                         'La transaction est erronée
                                         If FichierErreur Is Nothing Then
                                             FichierErreur = New Fichier
-                                            FichierErreur.Entete = FichierPivot.Entete
+                                            FichierErreur.Entete = FichierPivot.Entete.Copy()
                                             FichierErreur.TypeOrigine = FichierPivot.TypeOrigine
                                         End If
 
@@ -601,7 +601,7 @@ Partial Public Class Pivot
                                 strMessageErreur = String.Empty
                                 If FichierErreur Is Nothing Then
                                     FichierErreur = New Fichier
-                                    FichierErreur.Entete = FichierPivot.Entete
+                                    FichierErreur.Entete = FichierPivot.Entete.Copy()
                                     FichierErreur.TypeOrigine = FichierPivot.TypeOrigine
                                 End If
 
@@ -667,8 +667,6 @@ Partial Public Class Pivot
 
                         If FichierErreur Is Nothing Then
                             FichierErreur = New Fichier
-                            ' The error header is copied here, whereas the
-                            ' transaction-rejection paths assign FichierPivot.Entete directly.
                             FichierErreur.Entete = FichierPivot.Entete.Copy()
                             FichierErreur.TypeOrigine = FichierPivot.TypeOrigine
                         End If
