@@ -380,9 +380,9 @@ Partial Public Class Pivot : Implements IDisposable
                     'Erreur rencontree insertion de la remise dans le fichier des erreurs
                     [rem].Messages.Add(Me.strMessageErreur)
                     Me.strMessageErreur = String.Empty
-                    ' Progress for a rejected batch jumps by its whole transaction count. The
-                    ' stored operation index itself is not advanced.
-                    UpdateInformationAvancement(Me.FichierPivot.ListOfRemise.Count, Me._intIndiceRemiseCourante + 1, [rem].ListOfTransaction.Count, 1, Me._intNbOperationTotal, Me._intIndiceOperation + [rem].ListOfTransaction.Count, False)
+                    ' Progress for a rejected batch jumps by its whole transaction count.
+                    Me._intIndiceOperation += [rem].ListOfTransaction.Count
+                    UpdateInformationAvancement(Me.FichierPivot.ListOfRemise.Count, Me._intIndiceRemiseCourante + 1, [rem].ListOfTransaction.Count, 1, Me._intNbOperationTotal, Me._intIndiceOperation, False)
 
                     'Creation du fichier temporaire d'erreur si necessaire
                     If Me.FichierErreur Is Nothing Then
