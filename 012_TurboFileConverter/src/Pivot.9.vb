@@ -651,9 +651,10 @@ Partial Public Class Pivot
 
                     Else
                         'Gestion de l'affichage dans la listview pour la regrouperment en cours (non traité)
+                        _intIndiceOperation += remiseCourante.ListOfTransaction.Count
                         UpdateInformationAvancement(FichierPivot.ListOfRemise.Count, _
                             _intIndiceRemiseCourante + 1, remiseCourante.ListOfTransaction.Count, 1, _
-                            _intNbOperationTotal, _intIndiceOperation + remiseCourante.ListOfTransaction.Count, _
+                            _intNbOperationTotal, _intIndiceOperation, _
                             False _
                         )
 
