@@ -68,4 +68,18 @@ Public Class DecoupageEtInstantPaymentTests
         Assert.Equal({BIC_EMETTEUR & ":10", "1/10"}, Lots(Path.Combine(strDossier, "PAIE_IP.SCT")))
     End Sub
 
+    <Fact>
+    Public Sub FileToCut_MorceauEtBakDUnePremiereDecoupeDejaLa_RienNEstEcraseEtSourceEnBak()
+        ' A piece and the backup of an earlier file of the same name, not yet sent.
+        FichierSCTv4("VIRS__0001.SCT", 1D, 2D)
+        Dim strFichier As String = FichierSCTv4("VIRS.SCT", 10D, 20.5D)
+        File.WriteAllText(strFichier & ".bak", "")
+
+        Assert.Equal(0, LancerConvertisseur("/fileToCut=" & strFichier).Item1)
+
+        Assert.Equal({"1", "2"}, Montants(Path.Combine(strDossier, "VIRS__0001.SCT")))
+        Assert.Equal({"10", "20.5"}, Montants(Path.Combine(strDossier, "VIRS__0002.SCT")))
+        Assert.False(File.Exists(strFichier))
+    End Sub
+
 End Class
