@@ -122,4 +122,18 @@ Public Class ConversionPrelevementsTests
         Assert.Equal("22222222222", Mid(strLigne, 92, 11))
     End Sub
 
+    <Fact>
+    Public Sub ConversionCFONB160_Prelevements_DebiteurExistantSansCompte_CompteAjouteSansSecondDebiteur()
+        ExecuterRequete("INSERT INTO DESTINATAIRE (DEST_CODE, DEST_RS, DEST_CODEPAYS) VALUES ('DEBITEUR UN', 'DEBITEUR UN', 'FR')", ModuleSEPADebitDirect.BDD, False)
+        Dim strFichier As String = FichierPrelevementsCfonb160()
+        General.gstrFileFrom = strFichier
+        General.gblnCreationCompteAuto = True
+
+        NewPivot.RemplirPivotCFONB_160(strFichier, Pivot.GetFileType(strFichier))
+        NewPivot.ToSDD(strFichier & ".SDD")
+
+        Assert.Equal(1, TransformeCInt(RecupererDonneesDataRow("SELECT COUNT(ID_DEST) FROM DESTINATAIRE WHERE DEST_CODE = 'DEBITEUR UN'", ModuleSEPADebitDirect.BDD)(0)))
+        Assert.Equal(1, TransformeCInt(RecupererDonneesDataRow("SELECT COUNT(DOD_CODE) FROM DOMICILIATION_DESTINATAIRE", ModuleSEPADebitDirect.BDD)(0)))
+    End Sub
+
 End Class
