@@ -75,7 +75,7 @@ Public Class XR_SCT_VirementsStockListe
 
         'gestion de l'affichage de l'information de la recherche
 
-        If strRecherche = "True" Then
+        If strRecherche <> "" Then
             Me.GroupHeaderRecherche.Visible = True
         Else
             Me.GroupHeaderRecherche.Visible = False
@@ -133,8 +133,8 @@ Public Class XR_SCT_VirementsStockListe
                     ElseIf strTri = "CT_RI" Then
                         If (strDD_NUMPrecedent.Trim.Length = 0) Then
                             ' A blank or whitespace-only motif selects the rows where CT_RI is
-                            ' NULL.
-                            tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " is NULL")
+                            ' NULL, blank or whitespace-only.
+                            tabDataRowEnTraitement = viewDataView.Table.Select(strTri & " is NULL OR " & strTri & " = ''")
                         Else
                             ' Single quotes are doubled so the value stays a valid literal in the
                             ' DataTable.Select expression.
