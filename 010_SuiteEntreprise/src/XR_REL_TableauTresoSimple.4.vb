@@ -16,7 +16,7 @@ Partial Class XR_REL_TableauTresoSimple
 
     Private Sub lblDATE3_IMP_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles lblDATE3_IMP.BeforePrint
         ' The index is intCompteurLigne - 1, so the counter must already be 1 or more when these
-        ' labels print. An empty date leaves the font as it was last set.
+        ' labels print. An empty date gets the upright style back.
         If TransformeCStr(viewDataView(intCompteurLigne - 1).Item("DATE3_IMP"), False, True) <> "" Then
             If TransformeCStr(viewDataView(intCompteurLigne - 1).Item("DATE3_COMPL"), False, True) = "1" Then
                 ' Passing FontStyle.Italic replaces the style of lblIntitule1 instead of adding to
@@ -25,6 +25,8 @@ Partial Class XR_REL_TableauTresoSimple
             Else
                 lblDATE3_IMP.Font = New Font(lblIntitule1.Font, lblIntitule1.Font.Style)
             End If
+        Else
+            lblDATE3_IMP.Font = New Font(lblIntitule1.Font, lblIntitule1.Font.Style)
         End If
     End Sub
     Private Sub lblDATE4_IMP_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles lblDATE4_IMP.BeforePrint
@@ -34,6 +36,8 @@ Partial Class XR_REL_TableauTresoSimple
             Else
                 lblDATE4_IMP.Font = New Font(lblIntitule1.Font, lblIntitule1.Font.Style)
             End If
+        Else
+            lblDATE4_IMP.Font = New Font(lblIntitule1.Font, lblIntitule1.Font.Style)
         End If
     End Sub
     Private Sub lblDATE5_IMP_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles lblDATE5_IMP.BeforePrint
@@ -43,6 +47,8 @@ Partial Class XR_REL_TableauTresoSimple
             Else
                 lblDATE5_IMP.Font = New Font(lblIntitule1.Font, lblIntitule1.Font.Style)
             End If
+        Else
+            lblDATE5_IMP.Font = New Font(lblIntitule1.Font, lblIntitule1.Font.Style)
         End If
     End Sub
     Private Sub lblDATE6_IMP_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles lblDATE6_IMP.BeforePrint
@@ -52,6 +58,8 @@ Partial Class XR_REL_TableauTresoSimple
             Else
                 lblDATE6_IMP.Font = New Font(lblIntitule1.Font, lblIntitule1.Font.Style)
             End If
+        Else
+            lblDATE6_IMP.Font = New Font(lblIntitule1.Font, lblIntitule1.Font.Style)
         End If
     End Sub
     Private Sub lblDATE7_IMP_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles lblDATE7_IMP.BeforePrint
@@ -61,6 +69,8 @@ Partial Class XR_REL_TableauTresoSimple
             Else
                 lblDATE7_IMP.Font = New Font(lblIntitule1.Font, lblIntitule1.Font.Style)
             End If
+        Else
+            lblDATE7_IMP.Font = New Font(lblIntitule1.Font, lblIntitule1.Font.Style)
         End If
     End Sub
 
