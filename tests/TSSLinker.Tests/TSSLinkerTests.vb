@@ -327,4 +327,18 @@ Public Class TSSLinkerTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Conversion_operations_cfonb_compte_le_compte_migre_qui_a_deja_son_IBAN()
+        Using env As New EnvironnementTSS()
+            Dim intDosCode As Integer = env.CreerCompte()
+            EnvironnementTSS.Executer("INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE, DOS_EMETTEUR) VALUES (@P1, 'GTVW', '123456')", ListeBDD.SE_SOCW, intDosCode)
+            EnvironnementTSS.Executer("UPDATE DOMICILIATION_SOCIETE SET DOS_IBAN = 'FR7630002005500000157841Z25' WHERE DOS_CODE = @P1", ListeBDD.SE_SOCW, intDosCode)
+
+            EnvironnementTSS.LancerTSSLinker("/conversion_operations_cfonb")
+
+            Assert.Equal(1, EnvironnementTSS.Lire("SELECT * FROM NO_EMETTEUR WHERE APPL_CODE = 'SCT'", ListeBDD.SE_SOCW).Rows.Count)
+            Assert.Contains("1 compte émetteur migré en SCT", env.Rapport())
+        End Using
+    End Sub
+
 End Class
