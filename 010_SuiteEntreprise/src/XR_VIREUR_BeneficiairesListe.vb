@@ -99,27 +99,27 @@ Public Class XR_VIREUR_BeneficiairesListe
         If TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True).Length >= 8 Then
             strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 5, 4)
         Else
-            strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 5, TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True).Length - 4)
+            strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 5)
         End If
         If TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True).Length >= 12 Then
             strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 9, 4)
         Else
-            strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 9, TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True).Length - 4)
+            strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 9)
         End If
         If TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True).Length >= 16 Then
             strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 13, 4)
         Else
-            strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 13, TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True).Length - 4)
+            strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 13)
         End If
         If TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True).Length >= 20 Then
             strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 17, 4)
         Else
-            strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 17, TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True).Length - 4)
+            strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 17)
         End If
         If TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True).Length >= 24 Then
             strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 21, 4) + " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 25, TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True).Length - 4)
         Else
-            strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 21, TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True).Length - 4)
+            strIban += " " + Mid(TransformeCStr(viewDataView(intCompteurLigne)("DOB_IBAN"), False, True), 21)
         End If
         lblIban1.Text = strIban
         lblBQE_BIC1.Text = TransformeCStr(viewDataView(intCompteurLigne)("BQE_BIC"), False, True)
@@ -165,7 +165,7 @@ Public Class XR_VIREUR_BeneficiairesListe
         ' This placeholder stays when neither a count nor an end date is set.
         Dim strNbPrelAEffectuer As String = Traduire("Nb de prél. à effectuer : -")
         'si pas de nb de virement, ni de fin de virement renseignés !!!
-        If intNbVir = 0 And TransformeCStr(viewDataView(intCompteurLigne)("BENEF_FIN_VIR"), False, True) = "" Then
+        If (intNbVir = 0 And TransformeCStr(viewDataView(intCompteurLigne)("BENEF_FIN_VIR"), False, True) = "") Or intPeriodicite = 0 Then
             'il n'y a rien d'affiché et on ne calcul pas le Nb de virement à effectuer
         Else
             'si la date du dernier prélèvement complétée on calcul le nombre de mois depuis le premier virement
