@@ -67,6 +67,8 @@ Public Class XR_SDD_PrelevementsStockListe
 
         '#Region "DetailReport Principal"
         ' Détermination du nombre de répétitions du Détail principal de la Liste
+        intCompteurCT_NUM = 0 : strDD_NUMPrecedent = "-1" : intPositionOperationTraitee = -1
+        intCompteurCompteurCT_NUM = 0 : dblTotalMontant = 0 : intCompteurLigne = 0
         Dim strPPNumPrecedent As String = "-1"
         ' The main Detail band has no data source of its own, so it is repeated once per group. A
         ' group is a run of consecutive rows in the sorted view that share the same value of
@@ -153,7 +155,7 @@ Public Class XR_SDD_PrelevementsStockListe
 
     '#Region "DetailListe"
     Private Sub Detail1_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles DetailListe.BeforePrint
-        ' intCompteurLigne is never reset. It walks the sorted view once across all groups.
+        ' intCompteurLigne walks the sorted view once across all groups.
         lblBenefCode.Text = TransformeCStr(viewDataView(intCompteurLigne).Item("DEST_CODE"))
         lblRaisonSociale.Text = TransformeCStr(viewDataView(intCompteurLigne).Item("DD_RS"))
         lblPays.Text = TransformeCStr(viewDataView(intCompteurLigne).Item("DD_DEST_CODEPAYS"))
