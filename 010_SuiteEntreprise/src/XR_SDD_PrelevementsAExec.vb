@@ -62,7 +62,7 @@ Public Class XR_SDD_PrelevementsAExec
             lblSousTotalMontant.Visible = True
         End If
         If strblnVirInt = "False" And strEquivalent = "True" Then
-            lblSousTotalEqu.Visible = False
+            lblSousTotalEqu.Visible = True
         Else
             lblSousTotalEqu.Visible = False
         End If
