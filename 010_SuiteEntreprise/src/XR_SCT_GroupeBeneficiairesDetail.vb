@@ -63,6 +63,7 @@ Public Class XR_SCT_GroupeBeneficiairesDetail
         Dim intNbreLignes As Integer = 0
         Dim blnPremierCoup As Boolean = False
         Dim intCode As Integer = -1
+        intPositionComptePrecedent = -1
 
         ' One detail band prints per change of DOB_CODE in table row order; the table is a sorted
         ' copy, so codes 5, 7, 5 give 2. The beneficiary fields are read from the first row only.
