@@ -39,6 +39,7 @@ Public Class XR_SCT_BeneficiairesDetail
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) _
     Handles Me.BeforePrint
+        intPositionComptePrecedent = -1
         lblDate.Text = Strings.Format(Now, "dd/MM/yyyy HH:mm")
         lblTitre.Text = strTitre
         lblNomSoc.Text = TurboDLL.General.Traduire("Société :") & " " & strNomSoc
