@@ -32,6 +32,7 @@ Public Class XR_SDD_DestinatairesDetail
     ''' of one DOD_CODE are contiguous; a change between consecutive rows counts as a new account.
     ''' </summary>
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        intPositionComptePrecedent = -1
         Dim intNbLignes As Integer = 0
         Dim boolPremier As Boolean = False
         Dim intCodeCompte As Integer = -1
