@@ -31,6 +31,7 @@ Public Class XR_SMR_DestinatairesDetail
     End Sub
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        intPositionComptePrecedent = -1
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         lblTitre.Text = strTitre
         lblNomSoc.Text = Traduire("Société :") & " " & strNomSoc
