@@ -29,6 +29,7 @@ Public Class XR_VIRINT_BeneficiairesDetail
         End Try
     End Sub
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
+        intPositionComptePrecedent = -1
         Me.lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         Me.lblNomSoc.Text = strNomSoc
         Me.lblTitre.Text = strTitre
