@@ -40,6 +40,7 @@ Public Class XR_SMR_GroupeDestinatairesDetail
             Me.Name = "XR_SMR_DestinatairesDetails"
             Try
                 viewDataView.Sort = "DEST_CODE ASC, DOD_CODE ASC"
+                viewDataView = New DataView(viewDataView.ToTable())
             Catch ex As Exception
                 MsgBox("erreur de tri pour la Form :" & Me.Name)
             End Try
@@ -70,8 +71,8 @@ Public Class XR_SMR_GroupeDestinatairesDetail
         intPositionComptePrecedent = -1
 
         Dim viewRowAnalyse As DataRow
-        ' This reads the table, not the sorted view, so rows of one account must already sit
-        ' together in table order. DOD_CODE must hold an Integer for DirectCast.
+        ' This reads the table, a copy in the view's sort order, so rows of one account sit
+        ' together. DOD_CODE must hold an Integer for DirectCast.
         For Each viewRowAnalyse In viewDataView.Table.Rows
             ' The recipient block is filled from the first row only.
             If blnPremierTour = False Then
