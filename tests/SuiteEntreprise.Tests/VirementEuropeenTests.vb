@@ -609,4 +609,43 @@ Public Class VirementEuropeenTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Beneficiaires_CompteSansIban_ListeApercue()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteVirementEuropeen(inst)
+                    BeneficiaireAllemand(inst)
+                    ' An account kept without its IBAN (empty column).
+                    Executer(inst, "SE_VIRINTW", "UPDATE DOMICILIATION_BENEFICIAIRE SET DOB_IBAN = NULL")
+                    Dim strErreur As String = Nothing
+                    Dim strApercu As String = Nothing
+                    inst.Demarrer(
+                        Sub(modules) modules.VirementEuropeen = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                strApercu = Text.RegularExpressions.Regex.Replace(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText, "\s+", " ")
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurBenef.Links(0)
+                                Toolbar1.bbiBarreDOutilVirementEuropeenBeneficiairesApercuAvantImpressionTout.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Contains("Liste des bénéficiaires européens", strApercu)
+                    Assert.Contains("MULLER MULLER GMBH", strApercu)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
