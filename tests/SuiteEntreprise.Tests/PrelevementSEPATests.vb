@@ -1288,4 +1288,53 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub EnAttente_ApercuConstruitUneSecondeFois_RedonneLeMemeTexte()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
+                    Dim intMartin As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 150.25, "F12")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 20.5, "F14")
+                    Dim erreurs As New List(Of String), apercus As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The report shown is built a second time, as the preview does when it is
+                                ' printed or exported again; the time of day is left out.
+                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Try
+                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
+                                    apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Catch ex As Exception
+                                    apercus.Add(ex.Message)
+                                End Try
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then f.Close() : Return True
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnAttente.Links(0)
+                                Bouton("Europrelevement", "EuroprelevementsEnAttenteApercuAvantImpressionTout").PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    Assert.Equal(2, apercus.Count)
+                    Assert.Contains("Montant total : 170,75 EUR", apercus(0))
+                    Assert.Equal(apercus(0), apercus(1))
+                End Using
+            End Sub)
+    End Sub
+
 End Class
