@@ -651,4 +651,54 @@ Public Class VirementTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub EnAttente_ApercuConstruitUneSecondeFois_RedonneLeMemeTexte()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteOuvertAuxVirements(inst)
+                    BeneficiaireEnregistre(inst, "DURAND", "DURAND SARL")
+                    BeneficiaireEnregistre(inst, "MARTIN", "MARTIN SA")
+                    VirementEnAttente(inst, "MARTIN", 1234.56, "FACTURE 42")
+                    VirementEnAttente(inst, "DURAND", 100.1, "LOYER MARS")
+                    Dim strErreur As String = Nothing
+                    Dim apercus As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Virement = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The report shown is built a second time, as the preview does when it is
+                                ' printed or exported again; the time of day is left out.
+                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Try
+                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
+                                    apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Catch ex As Exception
+                                    apercus.Add(ex.Message)
+                                End Try
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEnAttente.Links(0)
+                                Toolbar1.bbiBarreDOutilVirementVirementsEnAttenteApercuAvantImpressionTout.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(2, apercus.Count)
+                    Assert.Contains("Liste des virements en attente", apercus(0))
+                    Assert.Equal(apercus(0), apercus(1))
+                End Using
+            End Sub)
+    End Sub
+
 End Class
