@@ -260,9 +260,9 @@ Public Class XR_SCT_Historique
     ''' </summary>
     Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
         lblCtRs.Text = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne)("CT_RS"), False, True) '**//Titulaire du compte
-        ' BENEF_CODE must hold a string. DirectCast does not convert, and a DBNull value raises
-        ' InvalidCastException.
-        lblBENEF_CODE.Text = DirectCast(viewDataView.Item(intCompteurLigne)("BENEF_CODE"), String)
+        ' BENEF_CODE is converted like the other text columns, so a DBNull value gives an empty
+        ' text.
+        lblBENEF_CODE.Text = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne)("BENEF_CODE"), False, True)
 
         If TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne)("NOM_OPERANT_BIS"), False, True) = "" Then
             lblNomOperantBis.Text = ""
