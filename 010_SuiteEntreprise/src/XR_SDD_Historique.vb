@@ -229,9 +229,9 @@ Public Class XR_SDD_Historique
 
 
         lblDdRs.Text = TransformeCStr(viewDataView.Item(intCompteurLigne).Item("DD_RS"), False, True)
-        ' DirectCast here, and CType for DD_BQE_BIC, need a non-null string value. DBNull in
-        ' either column raises InvalidCastException.
-        lblDEST_CODE.Text = DirectCast(viewDataView.Item(intCompteurLigne).Item("DEST_CODE"), String)
+        ' CType for DD_BQE_BIC needs a non-null string value; DBNull there raises
+        ' InvalidCastException. DEST_CODE is converted, so DBNull gives an empty text.
+        lblDEST_CODE.Text = TransformeCStr(viewDataView.Item(intCompteurLigne).Item("DEST_CODE"), False, True)
 
         If TransformeCStr(viewDataView.Item(intCompteurLigne).Item("NOM_OPERANT_BIS"), False, True) <> "" Then
             lblCreancierFinal.Text = Traduire("Creancier final :") & " " & TransformeCStr(viewDataView.Item(intCompteurLigne).Item("NOM_OPERANT_BIS"), False, True)
