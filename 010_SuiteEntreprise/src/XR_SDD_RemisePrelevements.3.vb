@@ -123,8 +123,8 @@ Partial Public Class XR_SDD_RemisePrelevements
             If intCpt > intOperationTraiteePrecedement Then
                 intOperationTraiteePrecedement = intCpt
                 lblDestinataire.Text = TransformeCStr(tabDataRowEnTraitement(intCpt)("DD_RS"), False, True)
-                ' DEST_CODE must hold a string; a DBNull there makes DirectCast throw.
-                lblDEST_CODE.Text = DirectCast(tabDataRowEnTraitement(intCpt).Item("DEST_CODE"), String)
+                ' DEST_CODE is converted like the other text columns; a DBNull gives an empty text.
+                lblDEST_CODE.Text = TransformeCStr(tabDataRowEnTraitement(intCpt).Item("DEST_CODE"), False, True)
 
                 ' Gestion du débiteur final si il est différent de Destinataire
                 If TransformeCStr(tabDataRowEnTraitement(intCpt).Item("NOM_OPERANT_BIS"), False, True).ToString() <> "" Then
