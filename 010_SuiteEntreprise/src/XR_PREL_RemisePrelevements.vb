@@ -197,8 +197,8 @@ Public Class XR_PREL_RemisePrelevements
 
         Dim i1 As Integer
 
-        For i1 = 0 To viewDataView.Count
-            If TransformeCInt(viewDataView(i1)("REP_NUM"), 0) <> intREP_NUMPrecedent OrElse intREP_NUMPrecedent = -1 Then
+        For i1 = 0 To viewDataView.Count - 1
+            If TransformeCStr(viewDataView(i1)("REP_NUM"), False, True) <> "" AndAlso (TransformeCInt(viewDataView(i1)("REP_NUM"), 0) <> intREP_NUMPrecedent OrElse intREP_NUMPrecedent = -1) Then
                 ' This skips rows at or before the remittance already cached, so each call
                 ' advances to the next REP_NUM.
                 If i1 > intPositionTraitementTable Then
@@ -207,7 +207,7 @@ Public Class XR_PREL_RemisePrelevements
                     intPositionTraitementTable = i1
 
                     'On a trouvé le prochain REP_NUM. Il faut maintenant déterminer le nombre d'opérations associées à cette remise en banque (REP_NUM)
-                    tabDataRowEnTraitement = viewDataView.Table.Select("REP_NUM = " & CStr(intREP_NUMPrecedent))
+                    tabDataRowEnTraitement = viewDataView.Table.Select("REP_NUM = " & CStr(intREP_NUMPrecedent), viewDataView.Sort)
                     intOperationTraiteePrecedement = -1
                     ' Operation rows are not bound. The band repeats once per row of this
                     ' remittance, and DetailOperation_BeforePrint fills each repeat from the
