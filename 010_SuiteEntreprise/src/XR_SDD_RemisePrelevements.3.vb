@@ -102,7 +102,7 @@ Partial Public Class XR_SDD_RemisePrelevements
                     intPositionTraitementTable = intCpt
 
                     ' c'est ici qu'on récupère la portion du clause Where du Datasource
-                    tabDataRowEnTraitement = viewDataView.Table.Select("REDD_NUM = " & intREDD_NUMPrecedent)
+                    tabDataRowEnTraitement = viewDataView.Table.Select("REDD_NUM = " & intREDD_NUMPrecedent, viewDataView.Sort)
                     ' Makes DetailOperation start again at the first debit of the new batch.
                     intOperationTraiteePrecedement = -1
                     ' DetailOperation prints once per debit in the batch.
