@@ -96,7 +96,7 @@ Public Class XR_SCT_VirementsAExec
         ' Counts from 1; when it equals intCompteurSOC_CODE, the last company is printing.
         intCompteurCompteurSOC_CODE += 1
 
-        For intCompteur As Integer = 0 To viewDataView.Count
+        For intCompteur As Integer = 0 To viewDataView.Count - 1
             If TransformeCInt(viewDataView(intCompteur).Item("SOC_CODE"), 0) <> intSOC_CODEPrecedent Or intSOC_CODEPrecedent = -1 Then
                 If intCompteur > intPositionOperationTraitee Then
                     intSOC_CODEPrecedent = TransformeCInt(viewDataView(intCompteur).Item("SOC_CODE"), 0)
