@@ -44,7 +44,7 @@ Partial Public Class FormDestinataireDDGroupe
         End If
 
         ' Refreshes the mandate lookup after the grid changed.
-        sub_MAJLookUpEditMandat(-1)
+        sub_MAJLookUpEditMandat()
     End Sub
 
     Private Sub PreremplirDataGridMandat()
