@@ -265,7 +265,7 @@ Partial Public Class FormDestinataireDDGroupe
             lbcCompte.Text = Traduire("Comptes bancaires associés")
         End If
 
-        sub_MAJLookUpEditMandat(-1)
+        sub_MAJLookUpEditMandat()
         sub_PreremplirChampsPrelevementAuto()
         sub_RemplirCombosPrelevementAuto()
 
