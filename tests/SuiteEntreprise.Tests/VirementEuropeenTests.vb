@@ -648,4 +648,46 @@ Public Class VirementEuropeenTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub GroupesDeBeneficiaires_CompteSansIban_ApercuDuGroupeImprime()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteVirementEuropeen(inst)
+                    BeneficiaireAllemand(inst)
+                    ' An account kept without its IBAN (empty column), in a group.
+                    Executer(inst, "SE_VIRINTW", "UPDATE DOMICILIATION_BENEFICIAIRE SET DOB_IBAN = NULL",
+                             "INSERT INTO REPERE_BENEFICIAIRE (ID_BENEF, DOB_CODE, BENEF_REPERE, BENEF_MONTANT, BENEF_DEVISE, BENEF_NBDECIMALE, BENEF_REF_OPE, BENEF_MOTIF1, BENEF_AUTO) " &
+                             "VALUES (1, 1, 'LOYERS', 300, 'EUR', 2, 'LOYER', 'LOYER MARS', False)")
+                    Dim strErreur As String = Nothing
+                    Dim strApercu As String = Nothing
+                    inst.Demarrer(
+                        Sub(modules) modules.VirementEuropeen = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                strApercu = Text.RegularExpressions.Regex.Replace(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText, "\s+", " ")
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurGroupesBenef.Links(0)
+                                Toolbar1.bbiBarreDOutilVirementEuropeenGroupesDeBeneficiairesApercuAvantImpressionTout.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    ' XR_VIREUR_GroupeBeneficiairesListe
+                    Assert.Null(strErreur)
+                    Assert.Contains("Groupe : LOYERS", strApercu)
+                    Assert.Contains("LOYER 300,00 EUR", strApercu)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
