@@ -916,4 +916,64 @@ Public Class VirementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub PreparerRemise_BordereauConstruitUneSecondeFois_RedonneLeMemeTexte()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT")
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'SCT01'")
+                    AjouterBeneficiaire(inst)
+                    AjouterVirement(inst, "1250.5", "FACT 17")
+                    Dim strErreur As String = Nothing
+                    Dim strPremier As String = Nothing, strSecond As String = Nothing
+                    inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPACreditTransfert = True
+                            modules.Transmission = True
+                        End Sub,
+                        Function(f)
+                            ' The remittance's slip is printed, then built a second time, as the preview does when
+                            ' it is printed or exported again; the time of day is left out.
+                            If Repondeur.EstMessage(f) AndAlso Repondeur.TexteMessage(f).Contains("bordereau") Then f.DialogResult = DialogResult.Yes : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                                strPremier = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
+                                Try
+                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
+                                    strSecond = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
+                                Catch ex As Exception
+                                    strSecond = ex.Message
+                                End Try
+                                f.Close()
+                                Return False
+                            End If
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepRemiseCreditTransfert Then
+                                Dim frm As FormPrepRemiseCreditTransfert = DirectCast(f, FormPrepRemiseCreditTransfert)
+                                frm.txtRefRemise.Text = "REMISE 1"
+                                frm.btnValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctEnAttente.Links(0)
+                                DataGrid1.gvFrame2SCTEnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilEurovirementEurovirementsEnAttentePreparerRemise.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    ' XR_SCT_RemiseVirements: the company's IBAN with its account's title, once.
+                    Assert.Null(strErreur)
+                    Assert.Contains("(COMPTE COURANT)", strPremier)
+                    Assert.Equal(strPremier, strSecond)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
