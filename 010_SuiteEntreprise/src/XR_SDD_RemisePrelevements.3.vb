@@ -134,6 +134,7 @@ Partial Public Class XR_SDD_RemisePrelevements
                     lblCreancierFinal.Text = Traduire("Créancier final :") & " " & vbCrLf & TransformeCStr(tabDataRowEnTraitement(intCpt).Item("NOM_OPERANT_BIS"), False, True)
                 Else
                     GroupHeaderUltimate.Visible = False
+                    lblCreancierFinal.Text = ""
                 End If
 
                 ' découpage de l'IBAN avec un blanc après les 4 premiers caractères puis le 8eme, le 12eme, le 16eme, le 20eme, le 24eme et le reste.
