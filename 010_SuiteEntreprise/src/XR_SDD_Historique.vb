@@ -229,8 +229,8 @@ Public Class XR_SDD_Historique
 
 
         lblDdRs.Text = TransformeCStr(viewDataView.Item(intCompteurLigne).Item("DD_RS"), False, True)
-        ' CType for DD_BQE_BIC needs a non-null string value; DBNull there raises
-        ' InvalidCastException. DEST_CODE is converted, so DBNull gives an empty text.
+        ' CType for DD_BQE_BIC needs a non-null string value. DBNull there raises
+        ' InvalidCastException.
         lblDEST_CODE.Text = TransformeCStr(viewDataView.Item(intCompteurLigne).Item("DEST_CODE"), False, True)
 
         If TransformeCStr(viewDataView.Item(intCompteurLigne).Item("NOM_OPERANT_BIS"), False, True) <> "" Then
@@ -319,7 +319,8 @@ Public Class XR_SDD_Historique
         If TransformeCStr(viewDataView.Item(intCompteurLigne).Item("DD_ETAT_MANDAT").ToString, False, True) <> "" Then
             Dim strEtatMandat As String = viewDataView.Item(intCompteurLigne).Item("DD_ETAT_MANDAT").ToString
             ' The asterisk points to the legend in the page footer. Any other code leaves lblEtat
-            ' as it was set for the previous line.
+            ' empty.
+            lblEtat.Text = ""
             Select Case strEtatMandat
                 Case "FRST"
                     lblEtat.Text = "FRST *"
