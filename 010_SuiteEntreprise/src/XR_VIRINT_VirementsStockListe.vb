@@ -82,7 +82,7 @@ Public Class XR_VIRINT_VirementsStockListe
         For Each viewrowview As DataRowView In viewDataView
             ' The view is sorted on strTri, so each change of key text starts a new group. The
             ' "-1" start value makes the first row always open a group.
-            If TransformeCStr(viewrowview(strTri), False, True) <> DD_NUMPrecedent OrElse DD_NUMPrecedent = "-1" Then
+            If String.Compare(TransformeCStr(viewrowview(strTri), False, True), DD_NUMPrecedent, Not viewDataView.Table.CaseSensitive) <> 0 OrElse DD_NUMPrecedent = "-1" Then
                 DD_NUMPrecedent = TransformeCStr(viewrowview(strTri), False, True)
                 intCompteurCT_NUM += 1
             End If
@@ -98,8 +98,8 @@ Public Class XR_VIRINT_VirementsStockListe
     Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
         intCompteurCompteurCT_NUM += 1
 
-        For intBoucleRowView As Integer = 0 To viewDataView.Count
-            If TransformeCStr(viewDataView(intBoucleRowView)(strTri), False, True) <> strDD_NUMPrecedent OrElse strDD_NUMPrecedent = "-1" Then
+        For intBoucleRowView As Integer = 0 To viewDataView.Count - 1
+            If String.Compare(TransformeCStr(viewDataView(intBoucleRowView)(strTri), False, True), strDD_NUMPrecedent, Not viewDataView.Table.CaseSensitive) <> 0 OrElse strDD_NUMPrecedent = "-1" Then
 
                 'Ajout d'une condition pour ne pas avoir deux lignes identique car la clause de tri ne porte pas que sur des champs de Extrait_entete
                 If intBoucleRowView > intPositionOperationTraitee Then
