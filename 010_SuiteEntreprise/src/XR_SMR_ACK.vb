@@ -190,12 +190,14 @@ Public Class XR_SMR_ACK
             Me.txtSMRDetailIntegre_CompteDestinataire.Text = TransformeCStr(viewDataView(i).Item("QXBAN_DESTINATAIRE"), False, True)
             Me.txtSMRDetailIntegre_DateAccepte.Text = CutString(TransformeCStr(viewDataView(i).Item("DATE_ACCEPTE"), False, True), 10)
             Dim strEtat As String = TransformeCStr(viewDataView(i).Item("ETAT"), False, True)
-            ' Any other status leaves the label as it was for the previous line.
+            ' Any other status leaves the label empty.
             Select Case strEtat
                 Case "ACK"
                     Me.txtSMRDetailIntegre_Etat.Text = "ACK"
                 Case "NAK"
                     Me.txtSMRDetailIntegre_Etat.Text = "ERREUR"
+                Case Else
+                    Me.txtSMRDetailIntegre_Etat.Text = ""
             End Select
             Me.txtSMRDetailIntegre_MontantAccepte.Text = TransformeCStr(viewDataView(i).Item("MONTANT_ACCEPTE"), False, True)
             Me.txtSMRDetailIntegre_NomDestinataire.Text = TransformeCStr(viewDataView(i).Item("NOM_DESTINATAIRE"), False, True)
