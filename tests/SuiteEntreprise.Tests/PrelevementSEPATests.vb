@@ -1337,4 +1337,66 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Apercus_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA", "MENSUEL")
+                    Dim intMartin As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL")
+                    ' A waiting debit, a remitted one, and DUPONT debited monthly from today (automatic generation).
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 150.25, "F12", "MENSUEL")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 20.5, "F14", "", True)
+                    Executer(inst, "SE_SEPA_DD", "UPDATE REPERE_DESTINATAIRE SET DEST_AUTO = True, DEST_PERIODICITE = '1', DEST_PREMIER_AVP = Date(), DEST_NB_AVP = 12")
+                    Dim erreurs As New List(Of String), apercus As New List(Of String), secondes As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The report shown is built a second time, as the preview does when it is
+                                ' printed or exported again; the time of day is left out.
+                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Try
+                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
+                                    secondes.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Catch ex As Exception
+                                    secondes.Add(ex.Message)
+                                End Try
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then f.Close() : Return True
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnCours.Links(0)
+                                Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes.Checked = True
+                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                Toolbar1.bbiBarreDOutilEuroprelevementEnCoursApercuAvantImpressionTout.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddGeneAuto.Links(0)
+                                Bouton("Europrelevement", "GenerationAutomatiqueApercuAvantImpression").PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddHistorique.Links(0)
+                                Bouton("Europrelevement", "HistoriqueApercuAvantImpression").PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    Assert.Equal(3, apercus.Count)
+                    Assert.Contains("Nombre de prélèvements remis et non exécutés :1", apercus(0))
+                    ' The outstanding's group header, painted white at its first printing, keeps in
+                    ' its label the title of the last section built: the report is compared from its
+                    ' column titles on.
+                    apercus(0) = apercus(0).Substring(apercus(0).IndexOf("Exécution Montant"))
+                    secondes(0) = secondes(0).Substring(Math.Max(0, secondes(0).IndexOf("Exécution Montant")))
+                    Assert.Equal(apercus, secondes)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
