@@ -927,4 +927,60 @@ Public Class SEPAmailTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApercusEncoursEtGroupes_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    DestinataireDurand(inst)
+                    ' A request waiting, and DURAND in the group ABONNES.
+                    DemandeDurand(inst)
+                    Executer(inst, "SE_SMR", "INSERT INTO REPERE_DESTINATAIRE (ID_DEST, DOD_CODE, DEST_REPERE, DEST_MONTANT, DEST_REF_ID, DEST_RI) VALUES (1, 1, 'ABONNES', 45.5, 'ABO 1', 'ABONNEMENT')")
+                    Dim erreurs As New List(Of String), apercus As New List(Of String), secondes As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The report shown is built a second time, as the preview does when it is
+                                ' printed or exported again; the time of day is left out.
+                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Try
+                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
+                                    secondes.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Catch ex As Exception
+                                    secondes.Add(ex.Message)
+                                End Try
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnCours.Links(0)
+                                Toolbar1.bbiBarreDOutilSMREnCoursApercuAvantImpressionTout.Links(0).PerformClick()
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrGroupesDeDest.Links(0)
+                                Toolbar1.bbiBarreDOutilSMRGroupesDeDestinatairesApercuAvantImpressionTout.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    Assert.Equal(2, apercus.Count)
+                    Assert.Contains("ABO 1", apercus(1))
+                    ' The outstanding's group header, painted white at its first printing, keeps in
+                    ' its label the title of the last section built: the report is compared from its
+                    ' column titles on.
+                    apercus(0) = apercus(0).Substring(apercus(0).IndexOf("Exécution Montant"))
+                    secondes(0) = secondes(0).Substring(Math.Max(0, secondes(0).IndexOf("Exécution Montant")))
+                    Assert.Equal(apercus, secondes)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
