@@ -81,28 +81,28 @@ Public Class XR_VIREUR_GroupeBeneficiairesDetail
         If TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True).Length >= 8 Then
             strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 5, 4)
         Else
-            strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 5, TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True).Length - 4)
+            strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 5)
         End If
         If TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True).Length >= 12 Then
             strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 9, 4)
         Else
-            strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 9, TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True).Length - 4)
+            strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 9)
         End If
         If TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True).Length >= 16 Then
             strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 13, 4)
         Else
-            strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 13, TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True).Length - 4)
+            strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 13)
         End If
         If TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True).Length >= 20 Then
             strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 17, 4)
         Else
-            strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 17, TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True).Length - 4)
+            strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 17)
         End If
 
         If TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True).Length >= 24 Then
             strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 21, 4) & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 25, TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True).Length - 4)
         Else
-            strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 21, TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True).Length - 4)
+            strTmpIban = strTmpIban & " " & Mid(TransformeCStr(viewDataView(0).Item("DOB_IBAN"), False, True), 21)
         End If
 
         lblIban.Text = strTmpIban
