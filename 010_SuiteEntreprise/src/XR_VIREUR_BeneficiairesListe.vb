@@ -78,6 +78,9 @@ Public Class XR_VIREUR_BeneficiairesListe
         detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
         'nécessaire pour imprimer sur un DataSource null sans afficher d'erreur
         detail.PrintOnEmptyDataSource = True
+        intCompteurLigne = 0
+        intNBBenef = 0
+        strDOB_CODETraite = Nothing
     End Sub
 
     ''' <summary>
