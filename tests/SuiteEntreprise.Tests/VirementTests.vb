@@ -701,4 +701,69 @@ Public Class VirementTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApercusDesNoeuds_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteOuvertAuxVirements(inst)
+                    BeneficiaireEnregistre(inst, "DURAND", "DURAND SARL")
+                    BeneficiaireEnregistre(inst, "MARTIN", "MARTIN SA")
+                    MembreDuGroupe(inst, "DURAND", "LOYERS", 500)
+                    MembreDuGroupe(inst, "MARTIN", "LOYERS", 450)
+                    VirementEnAttente(inst, "MARTIN", 1234.56, "FACTURE 42")
+                    VirementEnAttente(inst, "DURAND", 100.1, "LOYER MARS")
+                    Dim strErreur As String = Nothing
+                    Dim strNoeud As String = Nothing
+                    Dim apercus As New Dictionary(Of String, String), secondes As New Dictionary(Of String, String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Virement = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The report shown is built a second time, as the preview does when
+                                ' it is printed or exported again; the time of day is left out.
+                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                                apercus(strNoeud) = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
+                                Try
+                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
+                                    secondes(strNoeud) = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
+                                Catch ex As Exception
+                                    secondes(strNoeud) = ex.Message
+                                End Try
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIR
+                                For Each noeud In {Tuple.Create(m.nbi_VirBenef, Toolbar1.bbiBarreDOutilVirementBeneficiairesApercuAvantImpressionTout),
+                                                   Tuple.Create(m.nbi_VirGroupes, Toolbar1.bbiBarreDOutilVirementVirementsGroupesApercuAvantImpression),
+                                                   Tuple.Create(m.nbi_VirEnCours, Toolbar1.bbiBarreDOutilVirementEnCoursApercuAvantImpressionTout)}
+                                    m.nbcModulesFrame1.SelectedLink = noeud.Item1.Links(0)
+                                    strNoeud = noeud.Item1.Caption
+                                    noeud.Item2.Links(0).PerformClick()
+                                Next
+                            Catch ex As Exception
+                                strErreur = ex.ToString()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal({"Bénéficiaires", "Virements groupés", "Encours"}, apercus.Keys.ToArray())
+                    ' The outstanding's group header, painted white at its first printing, keeps in
+                    ' its label the title of the last section built: the line before each column
+                    ' header is left out.
+                    For Each textes In {apercus, secondes}
+                        textes("Encours") = Text.RegularExpressions.Regex.Replace(textes("Encours"), "(?m)^.*\r?\n(?= Exécution)", "")
+                    Next
+                    Assert.Equal(apercus, secondes)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
