@@ -738,4 +738,72 @@ Public Class VirementEuropeenTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApercusAvantImpression_CompteSansIban_ConstruitsDeuxFoisAuMemeTexte()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteVirementEuropeen(inst)
+                    BeneficiaireAllemand(inst)
+                    VirementEnAttente(inst, "1250.5", "FACT 17")
+                    ' An account kept without its IBAN (empty column), in a group.
+                    Executer(inst, "SE_VIRINTW", "UPDATE DOMICILIATION_BENEFICIAIRE SET DOB_IBAN = NULL",
+                             "INSERT INTO REPERE_BENEFICIAIRE (ID_BENEF, DOB_CODE, BENEF_REPERE, BENEF_MONTANT, BENEF_DEVISE, BENEF_NBDECIMALE, BENEF_REF_OPE, BENEF_MOTIF1, BENEF_AUTO) " &
+                             "VALUES (1, 1, 'LOYERS', 300, 'EUR', 2, 'LOYER', 'LOYER MARS', False)")
+                    Dim strErreur As String = Nothing
+                    Dim strBouton As String = Nothing
+                    Dim apercus As New Dictionary(Of String, String), secondes As New Dictionary(Of String, String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.VirementEuropeen = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The report shown is built a second time, as the preview does when
+                                ' it is printed or exported again; the time of day is left out.
+                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                                apercus(strBouton) = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
+                                Try
+                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
+                                    secondes(strBouton) = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
+                                Catch ex As Exception
+                                    secondes(strBouton) = ex.Message
+                                End Try
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
+                                For Each etape In {Tuple.Create(m.nbi_VirEurBenef, CType(Toolbar1.bbiBarreDOutilVirementEuropeenBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirEurGroupesBenef, CType(Toolbar1.bbiBarreDOutilVirementEuropeenGroupesDeBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirEurGroupesBenef, CType(Toolbar1.bbiBarreDOutilVirementEuropeenGroupesDeBeneficiairesApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirEurEnCours, CType(Toolbar1.bbiBarreDOutilVirementEuropeenEnCoursApercuAvantImpressionTout, DevExpress.XtraBars.BarItem))}
+                                    m.nbcModulesFrame1.SelectedLink = etape.Item1.Links(0)
+                                    DataGrid1.DatagridRecupererView().FocusedRowHandle = 0
+                                    DataGrid1.DatagridRecupererView().SelectRow(0)
+                                    strBouton = etape.Item2.Name.Substring("bbiBarreDOutilVirementEuropeen".Length)
+                                    etape.Item2.Links(0).PerformClick()
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(4, apercus.Count)
+                    Assert.Contains("MULLER GMBH", apercus("GroupesDeBeneficiairesApercuAvantImpressionElementSelectionne"))
+                    Assert.Contains("Nombre de virements en attente (non remis) :1", apercus("EnCoursApercuAvantImpressionTout"))
+                    ' The outstanding's group header, painted white at its first printing, keeps in
+                    ' its label the title of the last section built: the line before each column
+                    ' header is left out.
+                    For Each textes In {apercus, secondes}
+                        textes("EnCoursApercuAvantImpressionTout") = Text.RegularExpressions.Regex.Replace(textes("EnCoursApercuAvantImpressionTout"), "(?m)^.*\r?\n(?= Exécution)", "")
+                    Next
+                    Assert.Equal(apercus, secondes)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
