@@ -158,6 +158,9 @@ Partial Public Class XR_VIREUR_GroupeBeneficiairesListe
         ' filter, so table and view hold the same rows.
         Detail.RepeatCountOnEmptyDataSource = viewDataView.Table.Rows.Count
         Detail.PrintOnEmptyDataSource = True
+        intCompteurLigne = 0
+        intNBBENEF = 0
+        strBENEF_CODETraite = Nothing
 
     End Sub
 
