@@ -42,6 +42,7 @@ Partial Module Details
         lblFrame3VirEuroEnAttenteDetailVirementCodePays.Text = ""
         lblFrame3VirEuroEnAttenteDetailVirementCodeEco.Text = ""
         lblFrame3VirEuroEnAttenteDetailVirementFrais.Text = ""
+        lblFrame3VirEuroEnAttenteDetailVirementModeReglement.Text = ""
         meFrame3VirEuroEnAttenteDetailVirementMotif.Text = ""
 
         ' The transfer is selected by gintIdElementSelectionne and restricted to module 1; only
@@ -63,7 +64,7 @@ Partial Module Details
         lciFrame3VirEuroEnAttenteDetailBenefAdresseBanque2.Text = " "
         lciFrame3VirEuroEnAttenteDetailBenefAdresseBanque3.Text = " "
 
-        If dt3 Is Nothing = False Then
+        If dt3 Is Nothing = False AndAlso dt3.Rows.Count > 0 Then
             ' A null column is shown as an empty string rather than the text of DBNull.
             lblFrame3VirEuroEnAttenteDetailBenefCodeBenef.Text = IIf(Not dt3.Rows(0)("BENEF_CODE") Is DBNull.Value, dt3.Rows(0)("BENEF_CODE"), "").ToString
             lblFrame3VirEuroEnAttenteDetailBenefNomBenef.Text = IIf(Not dt3.Rows(0)("VIR_RS") Is DBNull.Value, dt3.Rows(0)("VIR_RS"), "").ToString
@@ -134,9 +135,7 @@ Partial Module Details
             strSQL = "SELECT * FROM CODE_REGLEMENT" & " WHERE Code='" & Replace(dt3.Rows(0)("VIR_MODE_REG").ToString, "'", "''") & "';"
             dt4 = RecupererDonneesBase(strSQL, ListeBDD.BPEURO)
             If dt4 Is Nothing = False AndAlso dt4.Rows.Count > 0 Then
-                ' The payment mode is shown as the caption of a layout item, not in a label, so it
-                ' is not among the fields blanked at the top.
-                lciFrame3VirEuroEnAttenteDetailVirementModeReglement.Text = DirectCast(dt4.Rows(0)("Libelle"), String)
+                lblFrame3VirEuroEnAttenteDetailVirementModeReglement.Text = DirectCast(dt4.Rows(0)("Libelle"), String)
             End If
 
             ' The purpose is the four motif fields appended in order with no separator between
