@@ -73,9 +73,12 @@ Public Class XR_SMR_EcheancierDestinataire
     End Sub
     Private Sub GroupFooterTotal_BeforePrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles GroupFooterTotal.BeforePrint
         lblNbPrel.Text = Traduire("Nombre de demandes de règlement :") & " " & viewDataView.Table.Rows.Count
-        ' Total is the first row's amount times the row count, e.g. 3 rows with 45.50 first gives
-        ' 136.50.
-        lblMontantTotal.Text = Traduire("Montant total :") & " " & Format(TransformeCDbl((TransformeCDbl(viewDataView.Item(0).Item("DEST_MONTANT"), 0)) * viewDataView.Table.Rows.Count, 0), "###,###,###,###,###,##0.00") & " EUR "
+        ' The total is the sum of the amounts of every listed row.
+        Dim dblMontantTotal As Double = 0
+        For i As Integer = 0 To viewDataView.Table.Rows.Count - 1
+            dblMontantTotal += TransformeCDbl(viewDataView.Item(i).Item("DEST_MONTANT"), 0)
+        Next
+        lblMontantTotal.Text = Traduire("Montant total :") & " " & Format(dblMontantTotal, "###,###,###,###,###,##0.00") & " EUR "
 
     End Sub
 
