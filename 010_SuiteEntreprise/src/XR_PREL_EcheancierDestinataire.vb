@@ -64,13 +64,16 @@ Public Class XR_PREL_EcheancierDestinataire
 
     Private Sub GroupFooterTotal_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles GroupFooterTotal.BeforePrint
         lblNbPrel.Text = Traduire("Nombre de prélèvements :") & " " & viewDataView.Table.Rows.Count
-        ' The total is the first row's amount times the row count, not a sum of each row. For
-        ' example, 50.00 × 12 gives 600.00 EUR.
-        lblMontantTotal.Text = Traduire("Montant total :") & " " & Format(TransformeCDbl(TransformeCDbl(viewDataView.Item(0).Item("DEST_MONTANT"), 0) * viewDataView.Table.Rows.Count, 0), "###,###,###,###,###,##0.00") & " EUR "
+        ' The total is the sum of the amounts of every listed row, e.g. 12 × 50.00 gives 600.00 EUR.
+        Dim dblMontantTotal As Double = 0
+        For i As Integer = 0 To viewDataView.Table.Rows.Count - 1
+            dblMontantTotal += TransformeCDbl(viewDataView.Item(i).Item("DEST_MONTANT"), 0)
+        Next
+        lblMontantTotal.Text = Traduire("Montant total :") & " " & Format(dblMontantTotal, "###,###,###,###,###,##0.00") & " EUR "
         If strEquivalent = "True" Then
             ' 6.55957 is the fixed euro-to-franc rate, so 600.00 EUR prints as 3,935.74 FRF. It
             ' shows only when strEquivalent is the exact text "True".
-            lblEquivalent.Text = Traduire("Equivalent à :") & " " & Format(TransformeCDbl(TransformeCDbl(viewDataView.Item(0).Item("DEST_MONTANT"), 0) * viewDataView.Table.Rows.Count * 6.55957, 0), "###,###,###,###,###,##0.00") & " FRF "
+            lblEquivalent.Text = Traduire("Equivalent à :") & " " & Format(dblMontantTotal * 6.55957, "###,###,###,###,###,##0.00") & " FRF "
         Else
             lblEquivalent.Text = ""
         End If
