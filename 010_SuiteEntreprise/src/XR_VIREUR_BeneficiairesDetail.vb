@@ -38,6 +38,8 @@ Public Class XR_VIREUR_BeneficiairesDetail
 
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
 
+        Me.intPositionComptePrecedent = -1
+
         '**********Header********************'
         lblDate.Text = Format(Now, "dd/MM/yyyy HH:mm")
         lblNomSoc.Text = TurboDLL.General.Traduire("Société :") & " " & strNomSoc
