@@ -139,6 +139,7 @@ Partial Public Class XR_VIRINT_RemiseVirements
         '==============================================================================================
         '== date de l'état
         lblDate.Text = Format(Now(), "dd/MM/yyyy HH:mm")
+        intCompteurLigne = -1
 
         ' Simplified edition hides the transfer lines and the detail title, and prints the
         ' page-break band once per group.
