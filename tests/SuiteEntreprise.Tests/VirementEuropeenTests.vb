@@ -806,4 +806,46 @@ Public Class VirementEuropeenTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub VirementsEnAttente_DetailDUnVirementSansModeDeReglementApresUnAutre_ModeDeReglementVide()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteVirementEuropeen(inst)
+                    BeneficiaireAllemand(inst)
+                    VirementEnAttente(inst, "100", "FACT 17")
+                    VirementEnAttente(inst, "200", "FACT 18")
+                    ' The second transfer is stored without settlement code.
+                    Executer(inst, "SE_VIRINTW", "UPDATE VIREMENT SET VIR_MODE_REG = NULL WHERE VIR_REF_OPE = 'FACT 18'")
+                    Dim strErreur As String = Nothing
+                    Dim modes As New Dictionary(Of String, String)
+                    inst.Demarrer(
+                        Sub(modules) modules.VirementEuropeen = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                ' The user selects the transfer with a settlement code, then the one without.
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurEnAttente.Links(0)
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2VirEuroEnAttente
+                                For Each strReference As String In {"FACT 17", "FACT 18"}
+                                    Dim strRef As String = strReference
+                                    gv.FocusedRowHandle = Enumerable.Range(0, gv.RowCount).First(Function(h) gv.GetDataRow(h)("VIR_REF_OPE").ToString() = strRef)
+                                    modes(strReference) = Details.lblFrame3VirEuroEnAttenteDetailVirementModeReglement.Text
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.NotEqual("", modes("FACT 17"))
+                    Assert.Equal("", modes("FACT 18"))
+                End Using
+            End Sub)
+    End Sub
+
 End Class
