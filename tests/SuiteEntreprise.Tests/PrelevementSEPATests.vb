@@ -1399,4 +1399,51 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApercuDesDestinataires_ConstruitUneSecondeFois_RedonneLeMemeTexte()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL")
+                    Dim erreurs As New List(Of String), apercus As New List(Of String), secondes As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The report shown is built a second time, as the preview does when it
+                                ' is printed or exported again; the time of day is left out.
+                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Try
+                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
+                                    secondes.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Catch ex As Exception
+                                    secondes.Add(ex.Message)
+                                End Try
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then f.Close() : Return True
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddDestinataires.Links(0)
+                                Bouton("Europrelevement", "DestinatairesApercuAvantImpressionTout").PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Empty(erreurs)
+                    Assert.Equal(1, apercus.Count)
+                    Assert.Contains("Nombre de destinataires sélectionnés : 2", apercus(0))
+                    Assert.Equal(apercus, secondes)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
