@@ -108,8 +108,8 @@ Public Class XR_VIR_GroupeBeneficiairesDetail
         Dim intPeriodicite As Integer = TransformeCInt(viewDataView(0)("BENEF_PERIODICITE"), 0)
         Dim intNbVirement1 As Integer = TransformeCInt(viewDataView(0)("BENEF_NB_VIR"), 0)
         Dim strAffichage As String = "-"
-        ' A permanent transfer (no count and no end date) keeps "-" as the remaining count.
-        If intNbVirement1 = 0 And TransformeCStr(viewDataView(0)("BENEF_FIN_VIR"), False, True) = "" Then
+        ' A permanent transfer (no count and no end date) or a zero period keeps "-" as the remaining count.
+        If (intNbVirement1 = 0 And TransformeCStr(viewDataView(0)("BENEF_FIN_VIR"), False, True) = "") Or intPeriodicite = 0 Then
         Else
             If TransformeCStr(viewDataView(0)("BENEF_TOP_DATE"), False, True) <> "" Then
                 ' Fix truncates the months elapsed over the period, and the +1 counts the first
