@@ -59,6 +59,12 @@ Public Class XR_SDD_PrelAutoAEcheance
         ' The counter maps each detail pass to a row: pass 1 reads view index 0.
         intCompteurLigne = intCompteurLigne + 1
 
+        lblSOC_NOM.Text = ""
+        lblDEST_RS.Text = ""
+        lblDATE_DERNIER_PREL.Text = ""
+        lblNB_JOURS_AVANT_ECHEANCE.Text = ""
+        lblDEST_MONTANT.Text = ""
+
         Try
 
             lblSOC_NOM.Text = TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("SOC_NOM"), False, True)
