@@ -75,6 +75,12 @@ Partial Public Class XR_VIRINT_EnCours
             gfbGroupFooterEnTeteAAfficher = GroupFooterSelectionBeneficiaireSelectionGroupe
         End If
 
+        lstAffichageAEffectuer.Clear()
+        intEnTetePrecedent = -1
+        intDetailPrecedent = -1
+        intCompteurDateExec = 0
+        blnEnTeteGroupHeaderAffiche = False
+        blnDetailTotalAffiche = False
         ' METTRE EN LISTES CHAINEES LES AFFICHAGES A PRENDRE EN COMPTE EN FONCTION DES DONNEES
         'NON REMISES or REMISES AND NON EXECUTEES
         drNonRemis = viewDataView.Table.Select("NUM_REMISE = 0")
