@@ -124,6 +124,12 @@ Partial Public Class XR_SMR_EnCours
             gfbGroupFooterEnTeteAAfficher = GroupFooterSelectionBeneficiaireSelectionGroupe
         End If
 
+        lstAffichageAEffectuer.Clear()
+        intEnTetePrecedent = -1
+        intDetailPrecedent = -1
+        intCompteurDateExec = 0
+        blnEnTeteGroupHeaderAffiche = False
+        blnDetailTotalAffiche = False
         ' NUM_REMISE 0, 1 and 2 map to pending, remitted and executed, and remitted but not
         ' executed. Rows with any other value fall in no section.
         drNonRemis = dTable.Select("NUM_REMISE = 0")
