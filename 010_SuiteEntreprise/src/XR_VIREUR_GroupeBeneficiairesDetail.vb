@@ -138,8 +138,8 @@ Public Class XR_VIREUR_GroupeBeneficiairesDetail
 
         Dim strRestant As String = "-"
 
-        ' A standing order with no count and no end date has no remaining total, so "-" is kept.
-        If intNbTotalVir = 0 And TransformeCStr(viewDataView(0).Item("BENEF_FIN_VIR"), False, True) = "" Then  'virement permanent
+        ' A standing order with no count and no end date, or with a zero period, has no remaining total, so "-" is kept.
+        If (intNbTotalVir = 0 And TransformeCStr(viewDataView(0).Item("BENEF_FIN_VIR"), False, True) = "") Or intPeriodicite = 0 Then  'virement permanent
         Else
             If TransformeCStr(viewDataView(0).Item("BENEF_TOP_DATE"), False, True) <> "" Then
                 ' Transfers already made is the whole months from the first transfer to the last
