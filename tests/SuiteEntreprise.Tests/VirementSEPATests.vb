@@ -976,4 +976,57 @@ Public Class VirementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApercuDeLEncours_ConstruitUneSecondeFois_RedonneLeMemeTexte()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT")
+                    AjouterBeneficiaire(inst)
+                    AjouterVirement(inst, "1250.5", "FACT 17")
+                    AjouterVirement(inst, "80", "FACT 18")
+                    Dim strErreur As String = Nothing
+                    Dim strBouton As String = "EnCours"
+                    Dim apercus As New Dictionary(Of String, Tuple(Of String, String))
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPACreditTransfert = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The report shown is built a second time, as the preview does when it
+                                ' is printed or exported again; the time of day is left out.
+                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                                Dim strPremier As String = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
+                                Try
+                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
+                                    apercus(strBouton) = Tuple.Create(strPremier, Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Catch ex As Exception
+                                    apercus(strBouton) = Tuple.Create(strPremier, ex.Message)
+                                End Try
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctEnCours.Links(0)
+                                Toolbar1.bbiBarreDOutilEurovirementEnCoursApercuAvantImpressionTout.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Contains("Nombre de virements SEPA en attente (non remis) :2", apercus(strBouton).Item1)
+                    ' The sections' group header, painted white at its first printing, keeps in its
+                    ' label the title of the last section built: the report is compared from its
+                    ' column titles on.
+                    Dim strAvant As String = apercus(strBouton).Item1, strApres As String = apercus(strBouton).Item2
+                    Assert.Equal(strAvant.Substring(strAvant.IndexOf("Exécution")), strApres.Substring(Math.Max(0, strApres.IndexOf("Exécution"))))
+                End Using
+            End Sub)
+    End Sub
+
 End Class
