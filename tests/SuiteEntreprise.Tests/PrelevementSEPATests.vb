@@ -1446,4 +1446,59 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApercusDesGroupes_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA", "MENSUEL")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL", "MENSUEL")
+                    Dim strErreur As String = Nothing
+                    Dim strBouton As String = Nothing
+                    Dim apercus As New Dictionary(Of String, Tuple(Of String, String))
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The report shown is built a second time, as the preview does when it
+                                ' is printed or exported again; the time of day is left out.
+                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                                Dim strPremier As String = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
+                                Try
+                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
+                                    apercus(strBouton) = Tuple.Create(strPremier, Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Catch ex As Exception
+                                    apercus(strBouton) = Tuple.Create(strPremier, ex.Message)
+                                End Try
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                For Each e In {Tuple.Create(m.nbi_SddGroupesDest, "GroupesDeDestinatairesApercuAvantImpressionTout"),
+                                               Tuple.Create(m.nbi_SddGroupes, "EuroprelevementsGroupesApercuAvantImpression")}
+                                    m.nbcModulesFrame1.SelectedLink = e.Item1.Links(0)
+                                    strBouton = e.Item2
+                                    Bouton("Europrelevement", e.Item2).PerformClick()
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(2, apercus.Count)
+                    Assert.Contains("ABO-MARTIN", apercus("EuroprelevementsGroupesApercuAvantImpression").Item1)
+                    For Each apercu In apercus.Values
+                        Assert.Equal(apercu.Item1, apercu.Item2)
+                    Next
+                End Using
+            End Sub)
+    End Sub
+
 End Class
