@@ -875,4 +875,67 @@ Public Class VirementInternationalTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApercusDesGroupesEtDeLEncours_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("VIRINT", "RFT")
+                    BeneficiaireJaponais(inst)
+                    CompteDeRemise(inst, "VINT01")
+                    CompteADebiterALEtranger(inst)
+                    VirementEnAttente(inst, "250000", "FACT 17")
+                    VirementEnAttente(inst, "90000", "FACT 18")
+                    Executer(inst, "SE_VIRINTW", "INSERT INTO REPERE_BENEFICIAIRE (ID_BENEF, DOB_CODE, BENEF_REPERE, BENEF_MONTANT, BENEF_DEVISE, BENEF_NBDECIMALE, BENEF_REF_OPE, BENEF_MOTIF1, BENEF_AUTO) VALUES (1, 1, 'FOURNIS', 40000, 'JPY', 0, 'LOYER', 'LOYER MARS', False)")
+                    Dim strErreur As String = Nothing
+                    Dim strBouton As String = Nothing
+                    Dim apercus As New Dictionary(Of String, Tuple(Of String, String))
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.VirementInternational = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormImpressionDevExpress Then
+                                ' The report shown is built a second time, as the preview does when it
+                                ' is printed or exported again; the time of day is left out.
+                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                                Dim strPremier As String = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
+                                Try
+                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
+                                    apercus(strBouton) = Tuple.Create(strPremier, Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Catch ex As Exception
+                                    apercus(strBouton) = Tuple.Create(strPremier, ex.Message)
+                                End Try
+                                f.Close()
+                                Return False
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIRINT
+                                For Each etape In {Tuple.Create(m.nbi_VirIntGroupesBenef, CType(Toolbar1.bbiBarreDOutilVirementInternationalGroupesDeBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntGroupes, CType(Toolbar1.bbiBarreDOutilVirementInternationalVirementsInternationauxGroupesApercuAvantImpression, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntEnCours, CType(Toolbar1.bbiBarreDOutilVirementInternationalEnCoursApercuAvantImpressionTout, DevExpress.XtraBars.BarItem))}
+                                    m.nbcModulesFrame1.SelectedLink = etape.Item1.Links(0)
+                                    strBouton = etape.Item2.Name.Substring("bbiBarreDOutilVirementInternational".Length)
+                                    etape.Item2.Links(0).PerformClick()
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(3, apercus.Count)
+                    Assert.Contains("BOTKJPJTXXX LOYER 40 000,00 JPY", Text.RegularExpressions.Regex.Replace(apercus("GroupesDeBeneficiairesApercuAvantImpressionTout").Item1, "\s+", " "))
+                    ' The outstanding's group header, painted white at its first printing, keeps in its
+                    ' label the title of the last section built: each report is compared from its
+                    ' column titles on.
+                    For Each apercu In apercus.Values
+                        Assert.Equal(apercu.Item1.Substring(Math.Max(0, apercu.Item1.IndexOf("Exécution"))), apercu.Item2.Substring(Math.Max(0, apercu.Item2.IndexOf("Exécution"))))
+                    Next
+                End Using
+            End Sub)
+    End Sub
+
 End Class
