@@ -1289,67 +1289,24 @@ Public Class PrelevementSEPATests
     End Sub
 
     <Fact>
-    Public Sub EnAttente_ApercuConstruitUneSecondeFois_RedonneLeMemeTexte()
+    Public Sub ApercusDesNoeuds_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
                     inst.AjouterCompte("SDD")
-                    Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
-                    Dim intMartin As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL")
-                    PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 150.25, "F12")
-                    PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 20.5, "F14")
-                    Dim erreurs As New List(Of String), apercus As New List(Of String)
-                    Dim r As Repondeur = inst.Demarrer(
-                        Sub(modules) modules.SEPADebitDirect = True,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
-                            If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when it is
-                                ' printed or exported again; the time of day is left out.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Catch ex As Exception
-                                    apercus.Add(ex.Message)
-                                End Try
-                                f.Close()
-                                Return False
-                            End If
-                            If TypeOf f IsNot Mainform Then f.Close() : Return True
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnAttente.Links(0)
-                                Bouton("Europrelevement", "EuroprelevementsEnAttenteApercuAvantImpressionTout").PerformClick()
-                            Finally
-                                f.Close()
-                            End Try
-                            Return True
-                        End Function)
-                    Assert.Empty(erreurs)
-                    Assert.Equal(2, apercus.Count)
-                    Assert.Contains("Montant total : 170,75 EUR", apercus(0))
-                    Assert.Equal(apercus(0), apercus(1))
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub Apercus_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                Using inst As New Installation()
-                    inst.AjouterCompte("SDD")
+                    ' Two recipients in the group MENSUEL; a waiting debit each, one remitted (Encours,
+                    ' Historique), and DUPONT debited monthly from today (automatic generation).
                     Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA", "MENSUEL")
-                    Dim intMartin As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL")
-                    ' A waiting debit, a remitted one, and DUPONT debited monthly from today (automatic generation).
+                    Dim intMartin As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL", "MENSUEL")
                     PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 150.25, "F12", "MENSUEL")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 20.5, "F13")
                     PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 20.5, "F14", "", True)
-                    Executer(inst, "SE_SEPA_DD", "UPDATE REPERE_DESTINATAIRE SET DEST_AUTO = True, DEST_PERIODICITE = '1', DEST_PREMIER_AVP = Date(), DEST_NB_AVP = 12")
-                    Dim erreurs As New List(Of String), apercus As New List(Of String), secondes As New List(Of String)
+                    Executer(inst, "SE_SEPA_DD", "UPDATE REPERE_DESTINATAIRE SET DEST_AUTO = True, DEST_PERIODICITE = '1', DEST_PREMIER_AVP = Date(), DEST_NB_AVP = 12 WHERE ID_DEST = " & intDupont)
+                    Dim erreurs As New List(Of String)
+                    Dim strBouton As String = Nothing
+                    ' By toolbar button: the preview's text, and that of the report built a second time.
+                    Dim apercus As New List(Of Tuple(Of String, String, String))
+                    Dim sansHeure As Func(Of DevExpress.XtraPrinting.PrintingSystem, String) = Function(ps) Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
                     Dim r As Repondeur = inst.Demarrer(
                         Sub(modules) modules.SEPADebitDirect = True,
                         Function(f)
@@ -1359,12 +1316,12 @@ Public Class PrelevementSEPATests
                                 ' The report shown is built a second time, as the preview does when it is
                                 ' printed or exported again; the time of day is left out.
                                 Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Dim strPremier As String = sansHeure(ps)
                                 Try
                                     DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    secondes.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                    apercus.Add(Tuple.Create(strBouton, strPremier, sansHeure(ps)))
                                 Catch ex As Exception
-                                    secondes.Add(ex.Message)
+                                    apercus.Add(Tuple.Create(strBouton, strPremier, ex.Message))
                                 End Try
                                 f.Close()
                                 Return False
@@ -1373,116 +1330,19 @@ Public Class PrelevementSEPATests
                             Dim m As Mainform = DirectCast(f, Mainform)
                             Try
                                 m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnCours.Links(0)
-                                Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes.Checked = True
-                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-                                Toolbar1.bbiBarreDOutilEuroprelevementEnCoursApercuAvantImpressionTout.Links(0).PerformClick()
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddGeneAuto.Links(0)
-                                Bouton("Europrelevement", "GenerationAutomatiqueApercuAvantImpression").PerformClick()
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddHistorique.Links(0)
-                                Bouton("Europrelevement", "HistoriqueApercuAvantImpression").PerformClick()
-                            Finally
-                                f.Close()
-                            End Try
-                            Return True
-                        End Function)
-                    Assert.Empty(erreurs)
-                    Assert.Equal(3, apercus.Count)
-                    Assert.Contains("Nombre de prélèvements remis et non exécutés :1", apercus(0))
-                    ' The outstanding's group header, painted white at its first printing, keeps in
-                    ' its label the title of the last section built: the report is compared from its
-                    ' column titles on.
-                    apercus(0) = apercus(0).Substring(apercus(0).IndexOf("Exécution Montant"))
-                    secondes(0) = secondes(0).Substring(Math.Max(0, secondes(0).IndexOf("Exécution Montant")))
-                    Assert.Equal(apercus, secondes)
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ApercuDesDestinataires_ConstruitUneSecondeFois_RedonneLeMemeTexte()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                Using inst As New Installation()
-                    inst.AjouterCompte("SDD")
-                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
-                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL")
-                    Dim erreurs As New List(Of String), apercus As New List(Of String), secondes As New List(Of String)
-                    Dim r As Repondeur = inst.Demarrer(
-                        Sub(modules) modules.SEPADebitDirect = True,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
-                            If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when it
-                                ' is printed or exported again; the time of day is left out.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    secondes.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Catch ex As Exception
-                                    secondes.Add(ex.Message)
-                                End Try
-                                f.Close()
-                                Return False
-                            End If
-                            If TypeOf f IsNot Mainform Then f.Close() : Return True
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddDestinataires.Links(0)
-                                Bouton("Europrelevement", "DestinatairesApercuAvantImpressionTout").PerformClick()
-                            Finally
-                                f.Close()
-                            End Try
-                            Return True
-                        End Function)
-                    Assert.Empty(erreurs)
-                    Assert.Equal(1, apercus.Count)
-                    Assert.Contains("Nombre de destinataires sélectionnés : 2", apercus(0))
-                    Assert.Equal(apercus, secondes)
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ApercusDesGroupes_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                Using inst As New Installation()
-                    inst.AjouterCompte("SDD")
-                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA", "MENSUEL")
-                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL", "MENSUEL")
-                    Dim strErreur As String = Nothing
-                    Dim strBouton As String = Nothing
-                    Dim apercus As New Dictionary(Of String, Tuple(Of String, String))
-                    Dim r As Repondeur = inst.Demarrer(
-                        Sub(modules) modules.SEPADebitDirect = True,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
-                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when it
-                                ' is printed or exported again; the time of day is left out.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                Dim strPremier As String = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    apercus(strBouton) = Tuple.Create(strPremier, Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Catch ex As Exception
-                                    apercus(strBouton) = Tuple.Create(strPremier, ex.Message)
-                                End Try
-                                f.Close()
-                                Return False
-                            End If
-                            If TypeOf f IsNot Mainform Then Return False
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
-                                For Each e In {Tuple.Create(m.nbi_SddGroupesDest, "GroupesDeDestinatairesApercuAvantImpressionTout"),
+                                For Each e In {Tuple.Create(m.nbi_SddEnAttente, "EuroprelevementsEnAttenteApercuAvantImpressionTout"),
+                                               Tuple.Create(m.nbi_SddEnCours, "EnCoursApercuAvantImpressionTout"),
+                                               Tuple.Create(m.nbi_SddGeneAuto, "GenerationAutomatiqueApercuAvantImpression"),
+                                               Tuple.Create(m.nbi_SddHistorique, "HistoriqueApercuAvantImpression"),
+                                               Tuple.Create(m.nbi_SddDestinataires, "DestinatairesApercuAvantImpressionTout"),
+                                               Tuple.Create(m.nbi_SddGroupesDest, "GroupesDeDestinatairesApercuAvantImpressionTout"),
                                                Tuple.Create(m.nbi_SddGroupes, "EuroprelevementsGroupesApercuAvantImpression")}
                                     m.nbcModulesFrame1.SelectedLink = e.Item1.Links(0)
+                                    If e.Item1 Is m.nbi_SddEnCours Then
+                                        ' Encours shows also the remitted debits not executed.
+                                        Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes.Checked = True
+                                        GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                    End If
                                     strBouton = e.Item2
                                     Bouton("Europrelevement", e.Item2).PerformClick()
                                 Next
@@ -1491,11 +1351,25 @@ Public Class PrelevementSEPATests
                             End Try
                             Return True
                         End Function)
-                    Assert.Null(strErreur)
-                    Assert.Equal(2, apercus.Count)
-                    Assert.Contains("ABO-MARTIN", apercus("EuroprelevementsGroupesApercuAvantImpression").Item1)
-                    For Each apercu In apercus.Values
-                        Assert.Equal(apercu.Item1, apercu.Item2)
+                    Assert.Empty(erreurs)
+                    ' One preview for each button.
+                    Assert.Equal(7, apercus.Count)
+                    Dim apercu As Dictionary(Of String, Tuple(Of String, String, String)) = apercus.ToDictionary(Function(a) a.Item1)
+                    Assert.Contains("Montant total : 170,75 EUR", apercu("EuroprelevementsEnAttenteApercuAvantImpressionTout").Item2)
+                    Assert.Contains("Nombre de prélèvements remis et non exécutés :1", apercu("EnCoursApercuAvantImpressionTout").Item2)
+                    Assert.Contains("Nombre de destinataires sélectionnés : 2", apercu("DestinatairesApercuAvantImpressionTout").Item2)
+                    Assert.Contains("ABO-MARTIN", apercu("EuroprelevementsGroupesApercuAvantImpression").Item2)
+                    For Each a In apercus
+                        Dim strPremier As String = a.Item2, strSecond As String = a.Item3
+                        If a.Item1 = "EnCoursApercuAvantImpressionTout" Then
+                            ' The outstanding's group header, painted white at its first printing, keeps in
+                            ' its label the title of the last section built: the report is compared from its
+                            ' column titles on.
+                            Assert.Contains("Exécution Montant", strPremier)
+                            strPremier = strPremier.Substring(strPremier.IndexOf("Exécution Montant"))
+                            strSecond = strSecond.Substring(Math.Max(0, strSecond.IndexOf("Exécution Montant")))
+                        End If
+                        Assert.Equal(strPremier, strSecond)
                     Next
                 End Using
             End Sub)
