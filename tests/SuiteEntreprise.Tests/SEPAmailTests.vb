@@ -830,114 +830,23 @@ Public Class SEPAmailTests
     End Sub
 
     <Fact>
-    Public Sub ApercuDesDemandesEnAttente_ConstruitUneSecondeFois_RedonneLeMemeTexte()
+    Public Sub ApercusDesNoeuds_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
                     CompteSEPAmail(inst)
                     DestinataireDurand(inst)
+                    ' Request 1 remitted on 2 December and refused, requests 2 and 3 waiting,
+                    ' and DURAND in the group ABONNES.
                     DemandeDurand(inst)
                     DemandeDurand(inst)
-                    Dim strErreur As String = Nothing
-                    Dim apercus As New List(Of String), secondes As New List(Of String)
-                    Dim r As Repondeur = inst.Demarrer(
-                        Sub(modules) modules.SEPAmailRUBIS = True,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
-                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormImpressionDevExpress Then
-                                ' The list is built a second time, as the preview does when it is printed or exported.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    secondes.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Catch ex As Exception
-                                    secondes.Add(ex.Message)
-                                End Try
-                                f.Close()
-                                Return False
-                            End If
-                            If TypeOf f IsNot Mainform Then Return False
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnAttente.Links(0)
-                                Toolbar1.bbiBarreDOutilSMRSMRsEnAttenteApercuAvantImpressionTout.Links(0).PerformClick()
-                            Finally
-                                f.Close()
-                            End Try
-                            Return True
-                        End Function)
-                    Assert.Null(strErreur)
-                    Assert.Single(apercus)
-                    Assert.Contains("Liste des demandes de règlements en attente SEPAmail", apercus(0))
-                    Assert.Equal(apercus, secondes)
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub SuiviDesFlux_ApercuConstruitUneSecondeFois_RedonneLeMemeTexte()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                Using inst As New Installation()
-                    CompteSEPAmail(inst)
-                    DestinataireDurand(inst)
                     DemandeDurand(inst)
                     Executer(inst, "SE_SMR", "INSERT INTO REMISE_DRE (SOC_CODE, DOS_CODE, REDRE_REF_ID, REDRE_CREATION, REDRE_DATE, REDRE_AGENCE, REDRE_IBAN) VALUES (1, 1, 'REMISE 1', #2026-12-01#, #2026-12-02#, 'PARIS', 'FR7630004001230001234567843')",
-                             "UPDATE DEMANDE_REGLEMENT SET REDRE_NUM = 1, DRE_EXECUTION = #2026-12-02#, CODE_OPE = 'SMR', ETAT_DRE = 'REFUSE', DRE_REF_ID = 'FACT 16' WHERE DRE_NUM = 1")
-                    Dim strErreur As String = Nothing
-                    Dim apercus As New List(Of String)
-                    Dim r As Repondeur = inst.Demarrer(
-                        Sub(modules) modules.SEPAmailRUBIS = True,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
-                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when it is
-                                ' printed or exported again; the time of day is left out.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Catch ex As Exception
-                                    apercus.Add(ex.Message)
-                                End Try
-                                f.Close()
-                                Return False
-                            End If
-                            If TypeOf f IsNot Mainform Then Return False
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrSuiviFlux.Links(0)
-                                Toolbar1.bbiBarreDOutilSMRSuiviDeFluxApercuAvantImpressionTout.Links(0).PerformClick()
-                            Finally
-                                f.Close()
-                            End Try
-                            Return True
-                        End Function)
-                    Assert.Null(strErreur)
-                    Assert.Equal(2, apercus.Count)
-                    Assert.Contains("FACT 16", apercus(0))
-                    Assert.Equal(apercus(0), apercus(1))
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ApercusEncoursEtGroupes_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                Using inst As New Installation()
-                    CompteSEPAmail(inst)
-                    DestinataireDurand(inst)
-                    ' A request waiting, and DURAND in the group ABONNES.
-                    DemandeDurand(inst)
-                    Executer(inst, "SE_SMR", "INSERT INTO REPERE_DESTINATAIRE (ID_DEST, DOD_CODE, DEST_REPERE, DEST_MONTANT, DEST_REF_ID, DEST_RI) VALUES (1, 1, 'ABONNES', 45.5, 'ABO 1', 'ABONNEMENT')")
-                    Dim erreurs As New List(Of String), apercus As New List(Of String), secondes As New List(Of String)
+                             "UPDATE DEMANDE_REGLEMENT SET REDRE_NUM = 1, DRE_EXECUTION = #2026-12-02#, CODE_OPE = 'SMR', ETAT_DRE = 'REFUSE', DRE_REF_ID = 'FACT 16' WHERE DRE_NUM = 1",
+                             "INSERT INTO REPERE_DESTINATAIRE (ID_DEST, DOD_CODE, DEST_REPERE, DEST_MONTANT, DEST_REF_ID, DEST_RI) VALUES (1, 1, 'ABONNES', 45.5, 'ABO 1', 'ABONNEMENT')")
+                    Dim erreurs As New List(Of String)
+                    Dim strNoeud As String = Nothing
+                    Dim apercus As New Dictionary(Of String, String), secondes As New Dictionary(Of String, String)
                     Dim r As Repondeur = inst.Demarrer(
                         Sub(modules) modules.SEPAmailRUBIS = True,
                         Function(f)
@@ -947,12 +856,12 @@ Public Class SEPAmailTests
                                 ' The report shown is built a second time, as the preview does when it is
                                 ' printed or exported again; the time of day is left out.
                                 Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                apercus.Add(strNoeud, Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
                                 Try
                                     DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    secondes.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                    secondes.Add(strNoeud, Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
                                 Catch ex As Exception
-                                    secondes.Add(ex.Message)
+                                    secondes.Add(strNoeud, ex.Message)
                                 End Try
                                 f.Close()
                                 Return False
@@ -961,23 +870,29 @@ Public Class SEPAmailTests
                             Dim m As Mainform = DirectCast(f, Mainform)
                             Try
                                 m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnCours.Links(0)
-                                Toolbar1.bbiBarreDOutilSMREnCoursApercuAvantImpressionTout.Links(0).PerformClick()
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrGroupesDeDest.Links(0)
-                                Toolbar1.bbiBarreDOutilSMRGroupesDeDestinatairesApercuAvantImpressionTout.Links(0).PerformClick()
+                                For Each noeud In {Tuple.Create(m.nbi_SmrEnAttente, Toolbar1.bbiBarreDOutilSMRSMRsEnAttenteApercuAvantImpressionTout),
+                                                   Tuple.Create(m.nbi_SmrSuiviFlux, Toolbar1.bbiBarreDOutilSMRSuiviDeFluxApercuAvantImpressionTout),
+                                                   Tuple.Create(m.nbi_SmrEnCours, Toolbar1.bbiBarreDOutilSMREnCoursApercuAvantImpressionTout),
+                                                   Tuple.Create(m.nbi_SmrGroupesDeDest, Toolbar1.bbiBarreDOutilSMRGroupesDeDestinatairesApercuAvantImpressionTout)}
+                                    m.nbcModulesFrame1.SelectedLink = noeud.Item1.Links(0)
+                                    strNoeud = noeud.Item1.Caption
+                                    noeud.Item2.Links(0).PerformClick()
+                                Next
                             Finally
                                 f.Close()
                             End Try
                             Return True
                         End Function)
                     Assert.Empty(erreurs)
-                    Assert.Equal(2, apercus.Count)
-                    Assert.Contains("ABO 1", apercus(1))
+                    Assert.Equal({"Demandes de règlement", "Suivi des Demandes", "Encours", "Groupes de destinataires"}, apercus.Keys.ToArray())
+                    Assert.Contains("Liste des demandes de règlements en attente SEPAmail", apercus("Demandes de règlement"))
+                    Assert.Contains("FACT 16", apercus("Suivi des Demandes"))
+                    Assert.Contains("ABO 1", apercus("Groupes de destinataires"))
                     ' The outstanding's group header, painted white at its first printing, keeps in
                     ' its label the title of the last section built: the report is compared from its
                     ' column titles on.
-                    apercus(0) = apercus(0).Substring(apercus(0).IndexOf("Exécution Montant"))
-                    secondes(0) = secondes(0).Substring(Math.Max(0, secondes(0).IndexOf("Exécution Montant")))
+                    apercus("Encours") = apercus("Encours").Substring(apercus("Encours").IndexOf("Exécution Montant"))
+                    secondes("Encours") = secondes("Encours").Substring(Math.Max(0, secondes("Encours").IndexOf("Exécution Montant")))
                     Assert.Equal(apercus, secondes)
                 End Using
             End Sub)
