@@ -65,6 +65,11 @@ Public Class VirementEuropeenTests
         Return dt.Rows(0)
     End Function
 
+    ''' <summary>A preview's text without the time of day.</summary>
+    Private Shared Function SansHeure(ByVal strTexte As String) As String
+        Return Text.RegularExpressions.Regex.Replace(strTexte, "\d\d:\d\d", "")
+    End Function
+
     ''' <summary>The boxes of an IBAN, in their order: country, key, then groups of four.</summary>
     Private Shared Sub SaisirIban(ByVal cases As Control(), ByVal strIban As String)
         Dim i As Integer = 0
@@ -610,88 +615,7 @@ Public Class VirementEuropeenTests
     End Sub
 
     <Fact>
-    Public Sub Beneficiaires_CompteSansIban_ListeApercue()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                Using inst As New Installation()
-                    CompteVirementEuropeen(inst)
-                    BeneficiaireAllemand(inst)
-                    ' An account kept without its IBAN (empty column).
-                    Executer(inst, "SE_VIRINTW", "UPDATE DOMICILIATION_BENEFICIAIRE SET DOB_IBAN = NULL")
-                    Dim strErreur As String = Nothing
-                    Dim strApercu As String = Nothing
-                    inst.Demarrer(
-                        Sub(modules) modules.VirementEuropeen = True,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
-                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormImpressionDevExpress Then
-                                strApercu = Text.RegularExpressions.Regex.Replace(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText, "\s+", " ")
-                                f.Close()
-                                Return False
-                            End If
-                            If TypeOf f IsNot Mainform Then Return False
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurBenef.Links(0)
-                                Toolbar1.bbiBarreDOutilVirementEuropeenBeneficiairesApercuAvantImpressionTout.Links(0).PerformClick()
-                            Finally
-                                f.Close()
-                            End Try
-                            Return True
-                        End Function)
-                    Assert.Null(strErreur)
-                    Assert.Contains("Liste des bénéficiaires européens", strApercu)
-                    Assert.Contains("MULLER MULLER GMBH", strApercu)
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub GroupesDeBeneficiaires_CompteSansIban_ApercuDuGroupeImprime()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                Using inst As New Installation()
-                    CompteVirementEuropeen(inst)
-                    BeneficiaireAllemand(inst)
-                    ' An account kept without its IBAN (empty column), in a group.
-                    Executer(inst, "SE_VIRINTW", "UPDATE DOMICILIATION_BENEFICIAIRE SET DOB_IBAN = NULL",
-                             "INSERT INTO REPERE_BENEFICIAIRE (ID_BENEF, DOB_CODE, BENEF_REPERE, BENEF_MONTANT, BENEF_DEVISE, BENEF_NBDECIMALE, BENEF_REF_OPE, BENEF_MOTIF1, BENEF_AUTO) " &
-                             "VALUES (1, 1, 'LOYERS', 300, 'EUR', 2, 'LOYER', 'LOYER MARS', False)")
-                    Dim strErreur As String = Nothing
-                    Dim strApercu As String = Nothing
-                    inst.Demarrer(
-                        Sub(modules) modules.VirementEuropeen = True,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
-                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormImpressionDevExpress Then
-                                strApercu = Text.RegularExpressions.Regex.Replace(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText, "\s+", " ")
-                                f.Close()
-                                Return False
-                            End If
-                            If TypeOf f IsNot Mainform Then Return False
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurGroupesBenef.Links(0)
-                                Toolbar1.bbiBarreDOutilVirementEuropeenGroupesDeBeneficiairesApercuAvantImpressionTout.Links(0).PerformClick()
-                            Finally
-                                f.Close()
-                            End Try
-                            Return True
-                        End Function)
-                    ' XR_VIREUR_GroupeBeneficiairesListe
-                    Assert.Null(strErreur)
-                    Assert.Contains("Groupe : LOYERS", strApercu)
-                    Assert.Contains("LOYER 300,00 EUR", strApercu)
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ApercusDesListes_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
+    Public Sub ApercusDesNoeuds_CompteSansIban_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
@@ -699,73 +623,28 @@ Public Class VirementEuropeenTests
                     BeneficiaireAllemand(inst)
                     VirementEnAttente(inst, "1250.5", "FACT 17")
                     VirementEnAttente(inst, "80", "FACT 18")
-                    Dim erreurs As New List(Of String), apercus As New List(Of String), secondes As New List(Of String)
+                    ' An account kept without its IBAN (empty column), in a group.
+                    Executer(inst, "SE_VIRINTW", "UPDATE DOMICILIATION_BENEFICIAIRE SET DOB_IBAN = NULL",
+                             "INSERT INTO REPERE_BENEFICIAIRE (ID_BENEF, DOB_CODE, BENEF_REPERE, BENEF_MONTANT, BENEF_DEVISE, BENEF_NBDECIMALE, BENEF_REF_OPE, BENEF_MOTIF1, BENEF_AUTO) " &
+                             "VALUES (1, 1, 'LOYERS', 300, 'EUR', 2, 'LOYER', 'LOYER MARS', False)")
+                    Dim erreurs As New List(Of String), ouverts As New List(Of String)
+                    Dim strBouton As String = Nothing
+                    Dim documents As New Dictionary(Of String, String), apercus As New Dictionary(Of String, String), secondes As New Dictionary(Of String, String)
                     Dim r As Repondeur = inst.Demarrer(
                         Sub(modules) modules.VirementEuropeen = True,
                         Function(f)
                             If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
                             If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
                             If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when it is
-                                ' printed or exported again; the time of day is left out.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    secondes.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Catch ex As Exception
-                                    secondes.Add(ex.Message)
-                                End Try
-                                f.Close()
-                                Return False
-                            End If
-                            If TypeOf f IsNot Mainform Then Return False
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEurEnAttente.Links(0)
-                                Toolbar1.bbiBarreDOutilVirementEuropeenVirementsEuropeensEnAttenteApercuAvantImpressionTout.Links(0).PerformClick()
-                            Finally
-                                f.Close()
-                            End Try
-                            Return True
-                        End Function)
-                    Assert.Empty(erreurs)
-                    Assert.Single(apercus)
-                    Assert.Contains("FACT 17", apercus(0))
-                    Assert.Equal(apercus, secondes)
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ApercusAvantImpression_CompteSansIban_ConstruitsDeuxFoisAuMemeTexte()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                Using inst As New Installation()
-                    CompteVirementEuropeen(inst)
-                    BeneficiaireAllemand(inst)
-                    VirementEnAttente(inst, "1250.5", "FACT 17")
-                    ' An account kept without its IBAN (empty column), in a group.
-                    Executer(inst, "SE_VIRINTW", "UPDATE DOMICILIATION_BENEFICIAIRE SET DOB_IBAN = NULL",
-                             "INSERT INTO REPERE_BENEFICIAIRE (ID_BENEF, DOB_CODE, BENEF_REPERE, BENEF_MONTANT, BENEF_DEVISE, BENEF_NBDECIMALE, BENEF_REF_OPE, BENEF_MOTIF1, BENEF_AUTO) " &
-                             "VALUES (1, 1, 'LOYERS', 300, 'EUR', 2, 'LOYER', 'LOYER MARS', False)")
-                    Dim strErreur As String = Nothing
-                    Dim strBouton As String = Nothing
-                    Dim apercus As New Dictionary(Of String, String), secondes As New Dictionary(Of String, String)
-                    Dim r As Repondeur = inst.Demarrer(
-                        Sub(modules) modules.VirementEuropeen = True,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
-                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormImpressionDevExpress Then
                                 ' The report shown is built a second time, as the preview does when
                                 ' it is printed or exported again; the time of day is left out.
                                 Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                apercus(strBouton) = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
+                                ouverts.Add(strBouton)
+                                documents(strBouton) = Text.RegularExpressions.Regex.Replace(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText, "\s+", " ")
+                                apercus(strBouton) = SansHeure(Repondeur.TexteApercu(ps))
                                 Try
                                     DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    secondes(strBouton) = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
+                                    secondes(strBouton) = SansHeure(Repondeur.TexteApercu(ps))
                                 Catch ex As Exception
                                     secondes(strBouton) = ex.Message
                                 End Try
@@ -776,7 +655,8 @@ Public Class VirementEuropeenTests
                             Dim m As Mainform = DirectCast(f, Mainform)
                             Try
                                 m.nbcModulesFrame1.ActiveGroup = m.nbgVIREUR
-                                For Each etape In {Tuple.Create(m.nbi_VirEurBenef, CType(Toolbar1.bbiBarreDOutilVirementEuropeenBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                For Each etape In {Tuple.Create(m.nbi_VirEurEnAttente, CType(Toolbar1.bbiBarreDOutilVirementEuropeenVirementsEuropeensEnAttenteApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirEurBenef, CType(Toolbar1.bbiBarreDOutilVirementEuropeenBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
                                                    Tuple.Create(m.nbi_VirEurGroupesBenef, CType(Toolbar1.bbiBarreDOutilVirementEuropeenGroupesDeBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
                                                    Tuple.Create(m.nbi_VirEurGroupesBenef, CType(Toolbar1.bbiBarreDOutilVirementEuropeenGroupesDeBeneficiairesApercuAvantImpressionElementSelectionne, DevExpress.XtraBars.BarItem)),
                                                    Tuple.Create(m.nbi_VirEurEnCours, CType(Toolbar1.bbiBarreDOutilVirementEuropeenEnCoursApercuAvantImpressionTout, DevExpress.XtraBars.BarItem))}
@@ -791,10 +671,19 @@ Public Class VirementEuropeenTests
                             End Try
                             Return True
                         End Function)
-                    Assert.Null(strErreur)
-                    Assert.Equal(4, apercus.Count)
+                    Assert.Empty(erreurs)
+                    ' One preview for each button.
+                    Assert.Equal({"VirementsEuropeensEnAttenteApercuAvantImpressionTout", "BeneficiairesApercuAvantImpressionTout", "GroupesDeBeneficiairesApercuAvantImpressionTout",
+                                  "GroupesDeBeneficiairesApercuAvantImpressionElementSelectionne", "EnCoursApercuAvantImpressionTout"}, ouverts)
+                    Assert.Contains("FACT 17", apercus("VirementsEuropeensEnAttenteApercuAvantImpressionTout"))
+                    Assert.Contains("Liste des bénéficiaires européens", documents("BeneficiairesApercuAvantImpressionTout"))
+                    Assert.Contains("MULLER MULLER GMBH", documents("BeneficiairesApercuAvantImpressionTout"))
+                    ' XR_VIREUR_GroupeBeneficiairesListe
+                    Assert.Contains("Groupe : LOYERS", documents("GroupesDeBeneficiairesApercuAvantImpressionTout"))
+                    Assert.Contains("LOYER 300,00 EUR", documents("GroupesDeBeneficiairesApercuAvantImpressionTout"))
                     Assert.Contains("MULLER GMBH", apercus("GroupesDeBeneficiairesApercuAvantImpressionElementSelectionne"))
-                    Assert.Contains("Nombre de virements en attente (non remis) :1", apercus("EnCoursApercuAvantImpressionTout"))
+                    ' Both waiting transfers (FACT 17 and FACT 18) are counted.
+                    Assert.Contains("Nombre de virements en attente (non remis) :2", apercus("EnCoursApercuAvantImpressionTout"))
                     ' The outstanding's group header, painted white at its first printing, keeps in
                     ' its label the title of the last section built: the line before each column
                     ' header is left out.
