@@ -825,58 +825,13 @@ Public Class VirementInternationalTests
             End Sub)
     End Sub
 
-    <Fact>
-    Public Sub ApercusDesListes_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                Using inst As New Installation()
-                    inst.AjouterCompte("VIRINT")
-                    BeneficiaireJaponais(inst)
-                    VirementEnAttente(inst, "250000", "FACT 17")
-                    VirementEnAttente(inst, "5000", "FACT 19")
-                    Dim erreurs As New List(Of String), apercus As New List(Of String), secondes As New List(Of String)
-                    Dim r As Repondeur = inst.Demarrer(
-                        Sub(modules) modules.VirementInternational = True,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
-                            If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when it is
-                                ' printed or exported again; the time of day is left out.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    secondes.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Catch ex As Exception
-                                    secondes.Add(ex.Message)
-                                End Try
-                                f.Close()
-                                Return False
-                            End If
-                            If TypeOf f IsNot Mainform Then Return False
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIRINT
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirIntEnAttente.Links(0)
-                                Toolbar1.bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteApercuAvantImpressionTout.Links(0).PerformClick()
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirIntBanques.Links(0)
-                                Toolbar1.bbiBarreDOutilVirementInternationalBanquesApercuAvantImpression.Links(0).PerformClick()
-                            Finally
-                                f.Close()
-                            End Try
-                            Return True
-                        End Function)
-                    Assert.Empty(erreurs)
-                    Assert.Equal(2, apercus.Count)
-                    Assert.Contains("BANK OF TOKYO", apercus(1))
-                    Assert.Equal(apercus, secondes)
-                End Using
-            End Sub)
-    End Sub
+    ''' <summary>A preview's text without the time of day, which changes from one build to the next.</summary>
+    Private Shared Function SansHeure(ByVal ps As DevExpress.XtraPrinting.PrintingSystem) As String
+        Return Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
+    End Function
 
     <Fact>
-    Public Sub ApercusDesGroupesEtDeLEncours_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
+    Public Sub ApercusDesNoeuds_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
@@ -886,23 +841,24 @@ Public Class VirementInternationalTests
                     CompteADebiterALEtranger(inst)
                     VirementEnAttente(inst, "250000", "FACT 17")
                     VirementEnAttente(inst, "90000", "FACT 18")
+                    VirementEnAttente(inst, "5000", "FACT 19")
                     Executer(inst, "SE_VIRINTW", "INSERT INTO REPERE_BENEFICIAIRE (ID_BENEF, DOB_CODE, BENEF_REPERE, BENEF_MONTANT, BENEF_DEVISE, BENEF_NBDECIMALE, BENEF_REF_OPE, BENEF_MOTIF1, BENEF_AUTO) VALUES (1, 1, 'FOURNIS', 40000, 'JPY', 0, 'LOYER', 'LOYER MARS', False)")
-                    Dim strErreur As String = Nothing
+                    Dim erreurs As New List(Of String)
                     Dim strBouton As String = Nothing
                     Dim apercus As New Dictionary(Of String, Tuple(Of String, String))
                     Dim r As Repondeur = inst.Demarrer(
                         Sub(modules) modules.VirementInternational = True,
                         Function(f)
                             If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
-                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
                             If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when it
-                                ' is printed or exported again; the time of day is left out.
+                                ' The report shown is built a second time, as the preview does when it is
+                                ' printed or exported again.
                                 Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                Dim strPremier As String = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
+                                Dim strPremier As String = SansHeure(ps)
                                 Try
                                     DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    apercus(strBouton) = Tuple.Create(strPremier, Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                    apercus(strBouton) = Tuple.Create(strPremier, SansHeure(ps))
                                 Catch ex As Exception
                                     apercus(strBouton) = Tuple.Create(strPremier, ex.Message)
                                 End Try
@@ -913,7 +869,9 @@ Public Class VirementInternationalTests
                             Dim m As Mainform = DirectCast(f, Mainform)
                             Try
                                 m.nbcModulesFrame1.ActiveGroup = m.nbgVIRINT
-                                For Each etape In {Tuple.Create(m.nbi_VirIntGroupesBenef, CType(Toolbar1.bbiBarreDOutilVirementInternationalGroupesDeBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                For Each etape In {Tuple.Create(m.nbi_VirIntEnAttente, CType(Toolbar1.bbiBarreDOutilVirementInternationalVirementsInternationauxEnAttenteApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntBanques, CType(Toolbar1.bbiBarreDOutilVirementInternationalBanquesApercuAvantImpression, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create(m.nbi_VirIntGroupesBenef, CType(Toolbar1.bbiBarreDOutilVirementInternationalGroupesDeBeneficiairesApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
                                                    Tuple.Create(m.nbi_VirIntGroupes, CType(Toolbar1.bbiBarreDOutilVirementInternationalVirementsInternationauxGroupesApercuAvantImpression, DevExpress.XtraBars.BarItem)),
                                                    Tuple.Create(m.nbi_VirIntEnCours, CType(Toolbar1.bbiBarreDOutilVirementInternationalEnCoursApercuAvantImpressionTout, DevExpress.XtraBars.BarItem))}
                                     m.nbcModulesFrame1.SelectedLink = etape.Item1.Links(0)
@@ -925,9 +883,14 @@ Public Class VirementInternationalTests
                             End Try
                             Return True
                         End Function)
-                    Assert.Null(strErreur)
-                    Assert.Equal(3, apercus.Count)
+                    Assert.Empty(erreurs)
+                    Assert.Equal(5, apercus.Count)
+                    Assert.Contains("BANK OF TOKYO", apercus("BanquesApercuAvantImpression").Item1)
                     Assert.Contains("BOTKJPJTXXX LOYER 40 000,00 JPY", Text.RegularExpressions.Regex.Replace(apercus("GroupesDeBeneficiairesApercuAvantImpressionTout").Item1, "\s+", " "))
+                    ' The lists come back whole.
+                    For Each strListe In {"VirementsInternationauxEnAttenteApercuAvantImpressionTout", "BanquesApercuAvantImpression"}
+                        Assert.Equal(apercus(strListe).Item1, apercus(strListe).Item2)
+                    Next
                     ' The outstanding's group header, painted white at its first printing, keeps in its
                     ' label the title of the last section built: each report is compared from its
                     ' column titles on.
