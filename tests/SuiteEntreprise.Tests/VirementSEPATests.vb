@@ -869,7 +869,7 @@ Public Class VirementSEPATests
     End Sub
 
     <Fact>
-    Public Sub ApercuDesVirementsEnAttente_ConstruitUneSecondeFois_RedonneLeMemeTexte()
+    Public Sub ApercusDesNoeuds_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
@@ -878,22 +878,27 @@ Public Class VirementSEPATests
                     AjouterVirement(inst, "1250.5", "FACT 17")
                     AjouterVirement(inst, "300", "FACT 18")
                     Dim strErreur As String = Nothing
-                    Dim apercus As New List(Of String), secondes As New List(Of String)
+                    Dim strNoeud As String = Nothing
+                    ' Each preview shown: its node, its text, then its text built a second time.
+                    Dim apercus As New List(Of Tuple(Of String, String, String))
                     Dim r As Repondeur = inst.Demarrer(
                         Sub(modules) modules.SEPACreditTransfert = True,
                         Function(f)
                             If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
                             If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
                             If TypeOf f Is FormImpressionDevExpress Then
-                                ' The list is built a second time, as the preview does when it is printed or exported.
+                                ' The report shown is built a second time, as the preview does when it
+                                ' is printed or exported again; the time of day is left out.
                                 Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                Dim strPremier As String = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
+                                Dim strSecond As String
                                 Try
                                     DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    secondes.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
+                                    strSecond = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
                                 Catch ex As Exception
-                                    secondes.Add(ex.Message)
+                                    strSecond = ex.Message
                                 End Try
+                                apercus.Add(Tuple.Create(strNoeud, strPremier, strSecond))
                                 f.Close()
                                 Return False
                             End If
@@ -901,17 +906,28 @@ Public Class VirementSEPATests
                             Dim m As Mainform = DirectCast(f, Mainform)
                             Try
                                 m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctEnAttente.Links(0)
-                                Toolbar1.bbiBarreDOutilEurovirementEurovirementsEnAttenteApercuAvantImpressionTout.Links(0).PerformClick()
+                                For Each noeud In {Tuple.Create("EnAttente", m.nbi_SctEnAttente, CType(Toolbar1.bbiBarreDOutilEurovirementEurovirementsEnAttenteApercuAvantImpressionTout, DevExpress.XtraBars.BarItem)),
+                                                   Tuple.Create("EnCours", m.nbi_SctEnCours, CType(Toolbar1.bbiBarreDOutilEurovirementEnCoursApercuAvantImpressionTout, DevExpress.XtraBars.BarItem))}
+                                    m.nbcModulesFrame1.SelectedLink = noeud.Item2.Links(0)
+                                    strNoeud = noeud.Item1
+                                    noeud.Item3.Links(0).PerformClick()
+                                Next
                             Finally
                                 f.Close()
                             End Try
                             Return True
                         End Function)
                     Assert.Null(strErreur)
-                    Assert.Single(apercus)
-                    Assert.Contains("Liste des Virements SEPA en attente", apercus(0))
-                    Assert.Equal(apercus, secondes)
+                    ' One preview a node.
+                    Assert.Equal({"EnAttente", "EnCours"}, apercus.Select(Function(a) a.Item1).ToArray())
+                    Dim enAttente As Tuple(Of String, String, String) = apercus(0), enCours As Tuple(Of String, String, String) = apercus(1)
+                    Assert.Contains("Liste des Virements SEPA en attente", enAttente.Item2)
+                    Assert.Equal(enAttente.Item2, enAttente.Item3)
+                    Assert.Contains("Nombre de virements SEPA en attente (non remis) :2", enCours.Item2)
+                    ' The outstanding's group header, painted white at its first printing, keeps in its
+                    ' label the title of the last section built: that report is compared from its
+                    ' column titles on.
+                    Assert.Equal(enCours.Item2.Substring(enCours.Item2.IndexOf("Exécution")), enCours.Item3.Substring(Math.Max(0, enCours.Item3.IndexOf("Exécution"))))
                 End Using
             End Sub)
     End Sub
@@ -972,59 +988,6 @@ Public Class VirementSEPATests
                     Assert.Null(strErreur)
                     Assert.Contains("(COMPTE COURANT)", strPremier)
                     Assert.Equal(strPremier, strSecond)
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ApercuDeLEncours_ConstruitUneSecondeFois_RedonneLeMemeTexte()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                Using inst As New Installation()
-                    inst.AjouterCompte("SCT")
-                    AjouterBeneficiaire(inst)
-                    AjouterVirement(inst, "1250.5", "FACT 17")
-                    AjouterVirement(inst, "80", "FACT 18")
-                    Dim strErreur As String = Nothing
-                    Dim strBouton As String = "EnCours"
-                    Dim apercus As New Dictionary(Of String, Tuple(Of String, String))
-                    Dim r As Repondeur = inst.Demarrer(
-                        Sub(modules) modules.SEPACreditTransfert = True,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
-                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when it
-                                ' is printed or exported again; the time of day is left out.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                Dim strPremier As String = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    apercus(strBouton) = Tuple.Create(strPremier, Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Catch ex As Exception
-                                    apercus(strBouton) = Tuple.Create(strPremier, ex.Message)
-                                End Try
-                                f.Close()
-                                Return False
-                            End If
-                            If TypeOf f IsNot Mainform Then Return False
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctEnCours.Links(0)
-                                Toolbar1.bbiBarreDOutilEurovirementEnCoursApercuAvantImpressionTout.Links(0).PerformClick()
-                            Finally
-                                f.Close()
-                            End Try
-                            Return True
-                        End Function)
-                    Assert.Null(strErreur)
-                    Assert.Contains("Nombre de virements SEPA en attente (non remis) :2", apercus(strBouton).Item1)
-                    ' The sections' group header, painted white at its first printing, keeps in its
-                    ' label the title of the last section built: the report is compared from its
-                    ' column titles on.
-                    Dim strAvant As String = apercus(strBouton).Item1, strApres As String = apercus(strBouton).Item2
-                    Assert.Equal(strAvant.Substring(strAvant.IndexOf("Exécution")), strApres.Substring(Math.Max(0, strApres.IndexOf("Exécution"))))
                 End Using
             End Sub)
     End Sub
