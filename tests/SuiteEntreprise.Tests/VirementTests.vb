@@ -652,56 +652,6 @@ Public Class VirementTests
     End Sub
 
     <Fact>
-    Public Sub EnAttente_ApercuConstruitUneSecondeFois_RedonneLeMemeTexte()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                Using inst As New Installation()
-                    CompteOuvertAuxVirements(inst)
-                    BeneficiaireEnregistre(inst, "DURAND", "DURAND SARL")
-                    BeneficiaireEnregistre(inst, "MARTIN", "MARTIN SA")
-                    VirementEnAttente(inst, "MARTIN", 1234.56, "FACTURE 42")
-                    VirementEnAttente(inst, "DURAND", 100.1, "LOYER MARS")
-                    Dim strErreur As String = Nothing
-                    Dim apercus As New List(Of String)
-                    Dim r As Repondeur = inst.Demarrer(
-                        Sub(modules) modules.Virement = True,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
-                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when it is
-                                ' printed or exported again; the time of day is left out.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Catch ex As Exception
-                                    apercus.Add(ex.Message)
-                                End Try
-                                f.Close()
-                                Return False
-                            End If
-                            If TypeOf f IsNot Mainform Then Return False
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIR
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirEnAttente.Links(0)
-                                Toolbar1.bbiBarreDOutilVirementVirementsEnAttenteApercuAvantImpressionTout.Links(0).PerformClick()
-                            Finally
-                                f.Close()
-                            End Try
-                            Return True
-                        End Function)
-                    Assert.Null(strErreur)
-                    Assert.Equal(2, apercus.Count)
-                    Assert.Contains("Liste des virements en attente", apercus(0))
-                    Assert.Equal(apercus(0), apercus(1))
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
     Public Sub ApercusDesNoeuds_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
         Installation.SurLeFilDeLInterface(
             Sub()
@@ -716,6 +666,7 @@ Public Class VirementTests
                     Dim strErreur As String = Nothing
                     Dim strNoeud As String = Nothing
                     Dim apercus As New Dictionary(Of String, String), secondes As New Dictionary(Of String, String)
+                    Dim noeudsMontres As New List(Of String)
                     Dim r As Repondeur = inst.Demarrer(
                         Sub(modules) modules.Virement = True,
                         Function(f)
@@ -725,6 +676,7 @@ Public Class VirementTests
                                 ' The report shown is built a second time, as the preview does when
                                 ' it is printed or exported again; the time of day is left out.
                                 Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+                                noeudsMontres.Add(strNoeud)
                                 apercus(strNoeud) = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
                                 Try
                                     DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
@@ -739,7 +691,8 @@ Public Class VirementTests
                             Dim m As Mainform = DirectCast(f, Mainform)
                             Try
                                 m.nbcModulesFrame1.ActiveGroup = m.nbgVIR
-                                For Each noeud In {Tuple.Create(m.nbi_VirBenef, Toolbar1.bbiBarreDOutilVirementBeneficiairesApercuAvantImpressionTout),
+                                For Each noeud In {Tuple.Create(m.nbi_VirEnAttente, Toolbar1.bbiBarreDOutilVirementVirementsEnAttenteApercuAvantImpressionTout),
+                                                   Tuple.Create(m.nbi_VirBenef, Toolbar1.bbiBarreDOutilVirementBeneficiairesApercuAvantImpressionTout),
                                                    Tuple.Create(m.nbi_VirGroupes, Toolbar1.bbiBarreDOutilVirementVirementsGroupesApercuAvantImpression),
                                                    Tuple.Create(m.nbi_VirEnCours, Toolbar1.bbiBarreDOutilVirementEnCoursApercuAvantImpressionTout)}
                                     m.nbcModulesFrame1.SelectedLink = noeud.Item1.Links(0)
@@ -754,7 +707,9 @@ Public Class VirementTests
                             Return True
                         End Function)
                     Assert.Null(strErreur)
-                    Assert.Equal({"Bénéficiaires", "Virements groupés", "Encours"}, apercus.Keys.ToArray())
+                    ' Each node's preview shows once, in the order clicked.
+                    Assert.Equal({"En attente", "Bénéficiaires", "Virements groupés", "Encours"}, noeudsMontres)
+                    Assert.Contains("Liste des virements en attente", apercus("En attente"))
                     ' The outstanding's group header, painted white at its first printing, keeps in
                     ' its label the title of the last section built: the line before each column
                     ' header is left out.
