@@ -509,16 +509,9 @@ Public Class PortefeuilleTests
                         Sub(modules) modules.Portefeuille = True,
                         Function(f)
                             If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when
-                                ' it is printed or exported again; the time of day is left out.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                apercus.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    secondes.Add(Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Catch ex As Exception
-                                    secondes.Add(ex.Message)
-                                End Try
+                                Dim textes As Tuple(Of String, String) = Repondeur.TexteApercuEtSecondeConstruction(f)
+                                apercus.Add(textes.Item1)
+                                secondes.Add(textes.Item2)
                                 f.Close()
                                 ' The same preview window shows the next report.
                                 Return False

@@ -1306,23 +1306,14 @@ Public Class PrelevementSEPATests
                     Dim strBouton As String = Nothing
                     ' By toolbar button: the preview's text, and that of the report built a second time.
                     Dim apercus As New List(Of Tuple(Of String, String, String))
-                    Dim sansHeure As Func(Of DevExpress.XtraPrinting.PrintingSystem, String) = Function(ps) Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
                     Dim r As Repondeur = inst.Demarrer(
                         Sub(modules) modules.SEPADebitDirect = True,
                         Function(f)
                             If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
                             If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
                             If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when it is
-                                ' printed or exported again; the time of day is left out.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                Dim strPremier As String = sansHeure(ps)
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    apercus.Add(Tuple.Create(strBouton, strPremier, sansHeure(ps)))
-                                Catch ex As Exception
-                                    apercus.Add(Tuple.Create(strBouton, strPremier, ex.Message))
-                                End Try
+                                Dim textes As Tuple(Of String, String) = Repondeur.TexteApercuEtSecondeConstruction(f)
+                                apercus.Add(Tuple.Create(strBouton, textes.Item1, textes.Item2))
                                 f.Close()
                                 Return False
                             End If

@@ -49,6 +49,22 @@ Public NotInheritable Class Repondeur
         Return TexteApercu(DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem)
     End Function
 
+    ''' <summary>
+    ''' The text of the report that a print preview window shows, then that of the report built a
+    ''' second time, as the preview does when it is printed or exported again (or the message of what
+    ''' that second build threw); the time of day, which changes from one build to the next, is left out.
+    ''' </summary>
+    Public Shared Function TexteApercuEtSecondeConstruction(ByVal f As Form) As Tuple(Of String, String)
+        Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
+        Dim strPremier As String = Text.RegularExpressions.Regex.Replace(TexteApercu(ps), "\d\d:\d\d", "")
+        Try
+            DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
+            Return Tuple.Create(strPremier, Text.RegularExpressions.Regex.Replace(TexteApercu(ps), "\d\d:\d\d", ""))
+        Catch ex As Exception
+            Return Tuple.Create(strPremier, ex.Message)
+        End Try
+    End Function
+
     Public Shared Function EstMessage(ByVal f As Form) As Boolean
         Return f.GetType().Name = "MessageBoxForm"
     End Function

@@ -853,16 +853,9 @@ Public Class SEPAmailTests
                             If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
                             If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
                             If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when it is
-                                ' printed or exported again; the time of day is left out.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                apercus.Add(strNoeud, Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    secondes.Add(strNoeud, Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", ""))
-                                Catch ex As Exception
-                                    secondes.Add(strNoeud, ex.Message)
-                                End Try
+                                Dim textes As Tuple(Of String, String) = Repondeur.TexteApercuEtSecondeConstruction(f)
+                                apercus.Add(strNoeud, textes.Item1)
+                                secondes.Add(strNoeud, textes.Item2)
                                 f.Close()
                                 Return False
                             End If

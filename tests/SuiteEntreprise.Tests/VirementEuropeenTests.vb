@@ -65,11 +65,6 @@ Public Class VirementEuropeenTests
         Return dt.Rows(0)
     End Function
 
-    ''' <summary>A preview's text without the time of day.</summary>
-    Private Shared Function SansHeure(ByVal strTexte As String) As String
-        Return Text.RegularExpressions.Regex.Replace(strTexte, "\d\d:\d\d", "")
-    End Function
-
     ''' <summary>The boxes of an IBAN, in their order: country, key, then groups of four.</summary>
     Private Shared Sub SaisirIban(ByVal cases As Control(), ByVal strIban As String)
         Dim i As Integer = 0
@@ -636,18 +631,11 @@ Public Class VirementEuropeenTests
                             If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
                             If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
                             If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when
-                                ' it is printed or exported again; the time of day is left out.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
                                 ouverts.Add(strBouton)
                                 documents(strBouton) = Text.RegularExpressions.Regex.Replace(DirectCast(f, FormImpressionDevExpress).PrintControl1.DocumentText, "\s+", " ")
-                                apercus(strBouton) = SansHeure(Repondeur.TexteApercu(ps))
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    secondes(strBouton) = SansHeure(Repondeur.TexteApercu(ps))
-                                Catch ex As Exception
-                                    secondes(strBouton) = ex.Message
-                                End Try
+                                Dim textes As Tuple(Of String, String) = Repondeur.TexteApercuEtSecondeConstruction(f)
+                                apercus(strBouton) = textes.Item1
+                                secondes(strBouton) = textes.Item2
                                 f.Close()
                                 Return False
                             End If

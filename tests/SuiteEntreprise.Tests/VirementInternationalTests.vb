@@ -825,11 +825,6 @@ Public Class VirementInternationalTests
             End Sub)
     End Sub
 
-    ''' <summary>A preview's text without the time of day, which changes from one build to the next.</summary>
-    Private Shared Function SansHeure(ByVal ps As DevExpress.XtraPrinting.PrintingSystem) As String
-        Return Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
-    End Function
-
     <Fact>
     Public Sub ApercusDesNoeuds_ConstruitsUneSecondeFois_RedonnentLeMemeTexte()
         Installation.SurLeFilDeLInterface(
@@ -852,16 +847,7 @@ Public Class VirementInternationalTests
                             If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
                             If TypeOf f Is FormException Then erreurs.Add(DirectCast(f, FormException).RichTextBoxInfos.Text) : f.DialogResult = DialogResult.OK : Return True
                             If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when it is
-                                ' printed or exported again.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                Dim strPremier As String = SansHeure(ps)
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    apercus(strBouton) = Tuple.Create(strPremier, SansHeure(ps))
-                                Catch ex As Exception
-                                    apercus(strBouton) = Tuple.Create(strPremier, ex.Message)
-                                End Try
+                                apercus(strBouton) = Repondeur.TexteApercuEtSecondeConstruction(f)
                                 f.Close()
                                 Return False
                             End If

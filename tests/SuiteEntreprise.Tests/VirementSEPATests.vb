@@ -887,18 +887,8 @@ Public Class VirementSEPATests
                             If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
                             If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
                             If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when it
-                                ' is printed or exported again; the time of day is left out.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                Dim strPremier As String = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
-                                Dim strSecond As String
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    strSecond = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
-                                Catch ex As Exception
-                                    strSecond = ex.Message
-                                End Try
-                                apercus.Add(Tuple.Create(strNoeud, strPremier, strSecond))
+                                Dim textes As Tuple(Of String, String) = Repondeur.TexteApercuEtSecondeConstruction(f)
+                                apercus.Add(Tuple.Create(strNoeud, textes.Item1, textes.Item2))
                                 f.Close()
                                 Return False
                             End If
@@ -953,14 +943,9 @@ Public Class VirementSEPATests
                             ' it is printed or exported again; the time of day is left out.
                             If Repondeur.EstMessage(f) AndAlso Repondeur.TexteMessage(f).Contains("bordereau") Then f.DialogResult = DialogResult.Yes : Return True
                             If TypeOf f Is FormImpressionDevExpress Then
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
-                                strPremier = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    strSecond = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
-                                Catch ex As Exception
-                                    strSecond = ex.Message
-                                End Try
+                                Dim textes As Tuple(Of String, String) = Repondeur.TexteApercuEtSecondeConstruction(f)
+                                strPremier = textes.Item1
+                                strSecond = textes.Item2
                                 f.Close()
                                 Return False
                             End If

@@ -673,17 +673,10 @@ Public Class VirementTests
                             If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
                             If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
                             If TypeOf f Is FormImpressionDevExpress Then
-                                ' The report shown is built a second time, as the preview does when
-                                ' it is printed or exported again; the time of day is left out.
-                                Dim ps As DevExpress.XtraPrinting.PrintingSystem = DirectCast(f, FormImpressionDevExpress).PrintControl1.PrintingSystem
                                 noeudsMontres.Add(strNoeud)
-                                apercus(strNoeud) = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
-                                Try
-                                    DirectCast(ps.Document, DevExpress.XtraReports.UI.XtraReport).CreateDocument()
-                                    secondes(strNoeud) = Text.RegularExpressions.Regex.Replace(Repondeur.TexteApercu(ps), "\d\d:\d\d", "")
-                                Catch ex As Exception
-                                    secondes(strNoeud) = ex.Message
-                                End Try
+                                Dim textes As Tuple(Of String, String) = Repondeur.TexteApercuEtSecondeConstruction(f)
+                                apercus(strNoeud) = textes.Item1
+                                secondes(strNoeud) = textes.Item2
                                 f.Close()
                                 Return False
                             End If
