@@ -102,12 +102,7 @@ Module DecoupeFichier
 				End If
 			End If
 
-			' Rename raises an error when the target exists, so an older .bak is deleted first.
-			If File.Exists(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak")) Then
-				File.Delete(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak"))
-			End If
-
-			Rename(gstrFileToCut, Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak"))
+			RenommerEnBak()
 			Dim strMsgIdSource As String = objDocSCTv3PP.pain00100102.GrpHdr.MsgId
 
 			Dim intCompteurFichier As Integer = 0
@@ -190,11 +185,7 @@ Module DecoupeFichier
 				If intCountOpe = 1 OrElse intCountOpe >= 100 Then Return Nothing
 			End If
 
-			If File.Exists(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak")) Then
-				File.Delete(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak"))
-			End If
-
-			Rename(gstrFileToCut, Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) + ".bak"))
+			RenommerEnBak()
 			Dim strMsgIdSource As String = objDocSCTv4PP.CstmrCdtTrfInitn.GrpHdr.MsgId
 			' This sets the shared gintNBRemiseDecoupeFichier to 1. The value stays for every
 			' later call in the process, including the batch grouping in DecoupeSCTv3,
@@ -338,12 +329,9 @@ Module DecoupeFichier
 
 				Next
 				'renommer le fichier si découpé
-				If IO.File.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(gstrFileToCut), IO.Path.GetFileName(gstrFileToCut) + ".bak")) Then
-					IO.File.Delete(IO.Path.Combine(IO.Path.GetDirectoryName(gstrFileToCut), IO.Path.GetFileName(gstrFileToCut) + ".bak"))
-				End If
 				' Runs only after every piece is written. An exception while writing leaves the
 				' source under its own name, next to the pieces already created.
-				Rename(gstrFileToCut, IO.Path.Combine(IO.Path.GetDirectoryName(gstrFileToCut), IO.Path.GetFileName(gstrFileToCut) + ".bak"))
+				RenommerEnBak()
 			Else
 				Return Nothing
 			End If
@@ -415,10 +403,7 @@ Module DecoupeFichier
 
 				Next
 				'renommer le fichier si découpé
-				If File.Exists(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak")) Then
-					File.Delete(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak"))
-				End If
-				Rename(gstrFileToCut, Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak"))
+				RenommerEnBak()
 
 			Else
 				Return Nothing
@@ -501,10 +486,7 @@ Module DecoupeFichier
 
 				Next
 				'renommer le fichier si découpé
-				If File.Exists(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak")) Then
-					File.Delete(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak"))
-				End If
-				Rename(gstrFileToCut, Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak"))
+				RenommerEnBak()
 
 
 			Else
@@ -590,10 +572,7 @@ Module DecoupeFichier
 
 				Next
 
-				If File.Exists(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak")) Then
-					File.Delete(Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak"))
-				End If
-				Rename(gstrFileToCut, Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak"))
+				RenommerEnBak()
 
 			Else
 				Return Nothing
@@ -608,5 +587,14 @@ Module DecoupeFichier
 
 	End Function
 
+	''' <summary>The source file becomes its .bak; Rename raises an error when the target exists, so an
+	''' older .bak is deleted first.</summary>
+	Private Sub RenommerEnBak()
+		Dim strBak As String = Path.Combine(Path.GetDirectoryName(gstrFileToCut), Path.GetFileName(gstrFileToCut) & ".bak")
+		If File.Exists(strBak) Then
+			File.Delete(strBak)
+		End If
+		Rename(gstrFileToCut, strBak)
+	End Sub
 
 End Module

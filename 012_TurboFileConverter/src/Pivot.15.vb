@@ -56,12 +56,10 @@ Partial Public Class Pivot
                             swFichier.WriteLine(strLigne)
                         Next
                         intIndexFile += _strLignesFichierTemporaire.Count
-                        _strLignesFichierTemporaire.Clear()
                     End Using
                     blnDebutFichier = False
-                Else
-                    _strLignesFichierTemporaire.Clear()
                 End If
+                _strLignesFichierTemporaire.Clear()
             Next
 
             ' The backup always uses the pivot header's original path, even when the error file
@@ -112,12 +110,10 @@ Partial Public Class Pivot
                         For Each strLigne As [String] In _strLignesFichierTemporaire
                             swFichier.WriteLine(strLigne)
                         Next
-                        _strLignesFichierTemporaire.Clear()
                     End Using
                     blnDebutFichier = False
-                Else
-                    _strLignesFichierTemporaire.Clear()
                 End If
+                _strLignesFichierTemporaire.Clear()
             Next
 
             If File.Exists(Me.FichierPivot.Entete.CheminFichierOrigine) Then
@@ -171,12 +167,10 @@ Partial Public Class Pivot
                         For Each strLigne As [String] In _strLignesFichierTemporaire
                             swFichier.WriteLine(strLigne)
                         Next
-                        _strLignesFichierTemporaire.Clear()
                     End Using
                     blnDebutFichier = False
-                Else
-                    _strLignesFichierTemporaire.Clear()
                 End If
+                _strLignesFichierTemporaire.Clear()
             Next
 
             If File.Exists(Me.FichierPivot.Entete.CheminFichierOrigine) Then
@@ -216,12 +210,10 @@ Partial Public Class Pivot
                         For Each strLigne As [String] In _strLignesFichierTemporaire
                             swFichier.WriteLine(strLigne)
                         Next
-                        _strLignesFichierTemporaire.Clear()
                     End Using
                     blnDebutFichier = False
-                Else
-                    _strLignesFichierTemporaire.Clear()
                 End If
+                _strLignesFichierTemporaire.Clear()
             Next
 
             If File.Exists(Me.FichierPivot.Entete.CheminFichierOrigine) Then

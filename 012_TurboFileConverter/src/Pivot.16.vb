@@ -263,16 +263,13 @@ Partial Public Class Pivot
                             fic.WriteLine(cline)
                         Next
 
-                        ' The buffer is emptied here once a successful batch has been
-                        ' written.
                         intNumeroLigneCourante += _strLignesFichierTemporaire.Count
-                        _strLignesFichierTemporaire.Clear()
                     End Using
                     ' update variables
                     blnFichierACreer = False
-                Else
-                    _strLignesFichierTemporaire.Clear()
                 End If
+                ' The buffer is emptied after each batch, written or failed.
+                _strLignesFichierTemporaire.Clear()
             Next
 
             'Clean file if needed
