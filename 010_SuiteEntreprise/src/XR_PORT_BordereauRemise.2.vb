@@ -65,10 +65,9 @@ Partial Public Class XR_PORT_BordereauRemise
         intIndiceEnteteEnTraitement = -1
         intIndiceOperationEnTraitement = -1
         blnFirst = True
-        intNombrePage = 0
-        ' Counts each firing of the report's BeforePrint in this run. The deed prints this value as
-        ' the last sheet number ("numbered 1 to N").
-        intNombrePage = intNombrePage + 1
+        ' The deed prints this value as the last sheet number ("numbered 1 to N"). The report's
+        ' BeforePrint fires once per build, so it is 1.
+        intNombrePage = 1
         ' DetailListe prints nothing until fillGroupHeader has selected the bills of the first
         ' remise.
         tabDetailsEnTraitement = Nothing

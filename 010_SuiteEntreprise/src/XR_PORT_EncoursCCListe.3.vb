@@ -230,8 +230,8 @@ Partial Public Class XR_PORT_EncoursCCListe
                         Else
                             dbDetailAAfficher.Visible = False
                         End If
-                        lblTotal1.Text = Traduire("Nombre d'effets en attente (non remis) :") + " " + If(drNonRemis Is Nothing, 0, drNonRemis.Length).ToString
-                        lblTotal2.Text = Traduire("Nombre d'effets en attente (non remis) :") + " " + If(drNonRemis Is Nothing, 0, drNonRemis.Length).ToString
+                        lblTotal1.Text = Traduire("Nombre d'effets en attente (non remis) :") + " " + drNonRemis.Length.ToString
+                        lblTotal2.Text = Traduire("Nombre d'effets en attente (non remis) :") + " " + drNonRemis.Length.ToString
                     Case SelectionEnCoursDeTraitement.RemiseEtEchus
                         lblSelectionClients.Text = Traduire("Effets remis et échus")
 
@@ -252,8 +252,8 @@ Partial Public Class XR_PORT_EncoursCCListe
                         Else
                             dbDetailAAfficher.Visible = False
                         End If
-                        lblTotal1.Text = Traduire("Nombre d'effets remis et échus :") + " " + If(drRemisEchus Is Nothing, 0, drRemisEchus.Length).ToString
-                        lblTotal2.Text = Traduire("Nombre d'effets remis et échus :") + " " + If(drRemisEchus Is Nothing, 0, drRemisEchus.Length).ToString
+                        lblTotal1.Text = Traduire("Nombre d'effets remis et échus :") + " " + drRemisEchus.Length.ToString
+                        lblTotal2.Text = Traduire("Nombre d'effets remis et échus :") + " " + drRemisEchus.Length.ToString
                     Case SelectionEnCoursDeTraitement.RemiseEtNonEchus
                         lblSelectionClients.Text = Traduire("Effets remis et non échus")
                         lblSelection1.Text = Traduire("Effets remis et non échus")
@@ -272,8 +272,8 @@ Partial Public Class XR_PORT_EncoursCCListe
                         Else
                             dbDetailAAfficher.Visible = False
                         End If
-                        lblTotal1.Text = Traduire("Nombre d'effets remis et non échus :") + " " + If(drRemisNonEchus Is Nothing, 0, drRemisNonEchus.Length).ToString
-                        lblTotal2.Text = Traduire("Nombre d'effets remis et non échus :") + " " + If(drRemisNonEchus Is Nothing, 0, drRemisNonEchus.Length).ToString
+                        lblTotal1.Text = Traduire("Nombre d'effets remis et non échus :") + " " + drRemisNonEchus.Length.ToString
+                        lblTotal2.Text = Traduire("Nombre d'effets remis et non échus :") + " " + drRemisNonEchus.Length.ToString
 
                 End Select
 

@@ -230,7 +230,6 @@ Public Class XR_PREL_RemisePrelevements
                 Me.DetailSautDePage.Visible = CInt(Me.Detail.Tag) > 0
             End If
             blnSautDePageAffiche = Me.DetailSautDePage.Visible
-            Exit Sub
         End If
 
     End Sub

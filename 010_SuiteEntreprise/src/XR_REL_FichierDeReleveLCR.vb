@@ -187,16 +187,4 @@ Public Class XR_REL_FichierDeReleveLCR
         Text123.Visible = True
 
     End Sub
-    Private Sub HideRecap()
-        lblRib.Visible = False
-        lblNumeroReleve.Visible = False
-        lblEcrituresReleve.Visible = False
-        lblMontantTotal.Visible = False
-        lblDateReglement.Visible = False
-        Text5.Visible = False
-        Text120.Visible = False
-        Text121.Visible = False
-        Text122.Visible = False
-        Text123.Visible = False
-    End Sub
 End Class

@@ -135,10 +135,10 @@ Partial Public Class XR_SCT_EnCours
                             Me.dbDetailAAfficher.Visible = False
                         End If
 
-                        Me.lblTotal1.Text = TurboDLL.General.Traduire("Nombre de virements SEPA en attente (non remis) :") & If(drNonRemis Is Nothing, 0, drNonRemis.Length).ToString
-                        Me.lblTotal2.Text = TurboDLL.General.Traduire("Nombre de virements SEPA en attente (non remis) :") & If(drNonRemis Is Nothing, 0, drNonRemis.Length).ToString
-                        Me.lblTotal3.Text = TurboDLL.General.Traduire("Nombre de virements SEPA en attente (non remis) :") & If(drNonRemis Is Nothing, 0, drNonRemis.Length).ToString
-                        Me.lblTotal4.Text = TurboDLL.General.Traduire("Nombre de virements SEPA en attente (non remis) :") & If(drNonRemis Is Nothing, 0, drNonRemis.Length).ToString
+                        Me.lblTotal1.Text = TurboDLL.General.Traduire("Nombre de virements SEPA en attente (non remis) :") & drNonRemis.Length.ToString
+                        Me.lblTotal2.Text = TurboDLL.General.Traduire("Nombre de virements SEPA en attente (non remis) :") & drNonRemis.Length.ToString
+                        Me.lblTotal3.Text = TurboDLL.General.Traduire("Nombre de virements SEPA en attente (non remis) :") & drNonRemis.Length.ToString
+                        Me.lblTotal4.Text = TurboDLL.General.Traduire("Nombre de virements SEPA en attente (non remis) :") & drNonRemis.Length.ToString
                     Case SelectionEnCoursDeTraitement.RemiseEtExecute
                         Me.lblTitre1.Text = TurboDLL.General.Traduire("Virements SEPA remis et exécutés")
                         Me.lblTitre2.Text = TurboDLL.General.Traduire("Virements SEPA remis et exécutés")
@@ -159,10 +159,10 @@ Partial Public Class XR_SCT_EnCours
                             Me.dbDetailAAfficher.Visible = False
                         End If
 
-                        Me.lblTotal1.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et exécutés :") & If(drRemisEchus Is Nothing, 0, drRemisEchus.Length).ToString
-                        Me.lblTotal2.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et exécutés :") & If(drRemisEchus Is Nothing, 0, drRemisEchus.Length).ToString
-                        Me.lblTotal3.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et exécutés :") & If(drRemisEchus Is Nothing, 0, drRemisEchus.Length).ToString
-                        Me.lblTotal4.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et exécutés :") & If(drRemisEchus Is Nothing, 0, drRemisEchus.Length).ToString
+                        Me.lblTotal1.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et exécutés :") & drRemisEchus.Length.ToString
+                        Me.lblTotal2.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et exécutés :") & drRemisEchus.Length.ToString
+                        Me.lblTotal3.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et exécutés :") & drRemisEchus.Length.ToString
+                        Me.lblTotal4.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et exécutés :") & drRemisEchus.Length.ToString
                     Case SelectionEnCoursDeTraitement.RemiseEtNonExecute
                         Me.lblTitre1.Text = TurboDLL.General.Traduire("Virements SEPA remis et non exécutés")
                         Me.lblTitre2.Text = TurboDLL.General.Traduire("Virements SEPA remis et non exécutés")
@@ -183,10 +183,10 @@ Partial Public Class XR_SCT_EnCours
                             Me.dbDetailAAfficher.Visible = False
                         End If
 
-                        Me.lblTotal1.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et non exécutés :") & If(drRemisNonEchus Is Nothing, 0, drRemisNonEchus.Length).ToString
-                        Me.lblTotal2.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et non exécutés :") & If(drRemisNonEchus Is Nothing, 0, drRemisNonEchus.Length).ToString
-                        Me.lblTotal3.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et non exécutés :") & If(drRemisNonEchus Is Nothing, 0, drRemisNonEchus.Length).ToString
-                        Me.lblTotal4.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et non exécutés :") & If(drRemisNonEchus Is Nothing, 0, drRemisNonEchus.Length).ToString
+                        Me.lblTotal1.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et non exécutés :") & drRemisNonEchus.Length.ToString
+                        Me.lblTotal2.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et non exécutés :") & drRemisNonEchus.Length.ToString
+                        Me.lblTotal3.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et non exécutés :") & drRemisNonEchus.Length.ToString
+                        Me.lblTotal4.Text = TurboDLL.General.Traduire("Nombre de virements SEPA remis et non exécutés :") & drRemisNonEchus.Length.ToString
 
                 End Select
 

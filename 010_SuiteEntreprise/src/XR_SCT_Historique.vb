@@ -281,31 +281,31 @@ Public Class XR_SCT_Historique
             ' Mid returns only the characters that exist, so a length of len-4 means "the rest of
             ' the string". On a short value the later groups come out empty and only their spaces
             ' are added.
-            strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 5, Math.Max(0, viewDataView.Item(intCompteurLigne)("CT_IBAN").ToString.Length - 4))
+            strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 5)
         End If
 
         If viewDataView.Item(intCompteurLigne)("CT_IBAN").ToString.Length >= 12 Then
             strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 9, 4)
         Else
-            strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 9, Math.Max(0, viewDataView.Item(intCompteurLigne)("CT_IBAN").ToString.Length - 4))
+            strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 9)
         End If
 
         If viewDataView.Item(intCompteurLigne)("CT_IBAN").ToString.Length >= 16 Then
             strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 13, 4)
         Else
-            strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 13, Math.Max(0, viewDataView.Item(intCompteurLigne)("CT_IBAN").ToString.Length - 4))
+            strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 13)
         End If
 
         If viewDataView.Item(intCompteurLigne)("CT_IBAN").ToString.Length >= 20 Then
             strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 17, 4)
         Else
-            strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 17, Math.Max(0, viewDataView.Item(intCompteurLigne)("CT_IBAN").ToString.Length - 4))
+            strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 17)
         End If
 
         If viewDataView.Item(intCompteurLigne)("CT_IBAN").ToString.Length >= 24 Then
             strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 21, 4)
         Else
-            strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 21, Math.Max(0, viewDataView.Item(intCompteurLigne)("CT_IBAN").ToString.Length - 4))
+            strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 21)
         End If
 
         If viewDataView.Item(intCompteurLigne)("CT_IBAN").ToString.Length >= 28 Then
@@ -313,7 +313,7 @@ Public Class XR_SCT_Historique
             ' onward.
             strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 25, 4) & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 29, viewDataView.Item(intCompteurLigne)("CT_IBAN").ToString.Length - 4)
         Else
-            strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 25, Math.Max(0, viewDataView.Item(intCompteurLigne)("CT_IBAN").ToString.Length - 4))
+            strIBan = strIBan & " " & Mid(viewDataView.Item(intCompteurLigne)("CT_IBAN"), 25)
         End If
 
 

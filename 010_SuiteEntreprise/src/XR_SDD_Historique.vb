@@ -316,11 +316,11 @@ Public Class XR_SDD_Historique
             lblDateSignature_Value.Text = ""
         End If
 
+        ' The asterisk points to the legend in the page footer. Any other code, or none, leaves
+        ' lblEtat empty.
+        lblEtat.Text = ""
         If TransformeCStr(viewDataView.Item(intCompteurLigne).Item("DD_ETAT_MANDAT").ToString, False, True) <> "" Then
             Dim strEtatMandat As String = viewDataView.Item(intCompteurLigne).Item("DD_ETAT_MANDAT").ToString
-            ' The asterisk points to the legend in the page footer. Any other code leaves lblEtat
-            ' empty.
-            lblEtat.Text = ""
             Select Case strEtatMandat
                 Case "FRST"
                     lblEtat.Text = "FRST *"
@@ -331,8 +331,6 @@ Public Class XR_SDD_Historique
                 Case "OOFF"
                     lblEtat.Text = "OOFF *"
             End Select
-        Else
-            lblEtat.Text = ""
         End If
 
         ' The counter is reset only when the report starts building, so it must be incremented exactly once per detail print.

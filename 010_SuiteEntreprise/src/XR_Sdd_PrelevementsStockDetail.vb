@@ -67,27 +67,27 @@ Public Class XR_Sdd_PrelevementsStockDetail
         If TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True).Length >= 8 Then
             strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 5, 4)
         Else
-            strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 5, Math.Max(0, TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True).Length - 4))
+            strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 5)
         End If
         If TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True).Length >= 12 Then
             strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 9, 4)
         Else
-            strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 9, Math.Max(0, TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True).Length - 4))
+            strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 9)
         End If
         If TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True).Length >= 16 Then
             strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 13, 4)
         Else
-            strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 13, Math.Max(0, TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True).Length - 4))
+            strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 13)
         End If
         If TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True).Length >= 20 Then
             strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 17, 4)
         Else
-            strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 17, Math.Max(0, TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True).Length - 4))
+            strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 17)
         End If
         If TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True).Length >= 24 Then
             strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 21, 4) & " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 25, TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True).Length - 4)
         Else
-            strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 21, Math.Max(0, TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True).Length - 4))
+            strIBan &= " " & Mid(TransformeCStr(viewDataView(0).Item("DD_IBAN"), False, True), 21)
         End If
 
         lblDdIban.Text = strIBan

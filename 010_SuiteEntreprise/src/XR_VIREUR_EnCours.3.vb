@@ -77,34 +77,34 @@ Partial Public Class XR_VIREUR_EnCours
                 If TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True).Length >= 8 Then
                     strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 5, 4)
                 Else
-                    strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 5, Math.Max(0, TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True).Length - 4))
+                    strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 5)
                 End If
 
                 If TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True).Length >= 12 Then
                     strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 9, 4)
                 Else
-                    strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 9, Math.Max(0, TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True).Length - 4))
+                    strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 9)
                 End If
 
 
                 If TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True).Length >= 16 Then
                     strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 13, 4)
                 Else
-                    strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 13, Math.Max(0, TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True).Length - 4))
+                    strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 13)
                 End If
 
 
                 If TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True).Length >= 20 Then
                     strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 17, 4)
                 Else
-                    strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 17, Math.Max(0, TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True).Length - 4))
+                    strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 17)
                 End If
 
 
                 If TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True).Length >= 24 Then
                     strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 21, 4) & " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 25, TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True).Length - 4)
                 Else
-                    strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 21, Math.Max(0, TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True).Length - 4))
+                    strIBANFormater &= " " & Mid(TurboDLL.General.TransformeCStr(drEnTraitement(intBoucle)("VIR_IBAN"), False, True), 21)
                 End If
 
 

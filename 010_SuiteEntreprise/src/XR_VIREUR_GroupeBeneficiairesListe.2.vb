@@ -216,35 +216,34 @@ Partial Public Class XR_VIREUR_GroupeBeneficiairesListe
         If TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True).Length >= 8 Then
             strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 5, 4)
         Else
-            ' Mid clips a count past the end of the string, so Length - 4 just means "the rest". A
-            ' start past the end gives "". A 10-character value becomes "AAAA BBBB CC" followed by
-            ' trailing spaces. Under 4 characters, including an empty value, the count is held
-            ' at zero, so Mid gives "".
-            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 5, Math.Max(0, TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True).Length - 4))
+            ' Mid with no count takes the rest of the string; a start past the end gives "". A
+            ' 10-character value becomes "AAAA BBBB CC" followed by trailing spaces, and one under
+            ' 4 characters, including an empty value, gives "".
+            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 5)
         End If
 
         If TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True).Length >= 12 Then
             strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 9, 4)
         Else
-            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 9, Math.Max(0, TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True).Length - 4))
+            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 9)
         End If
 
         If TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True).Length >= 16 Then
             strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 13, 4)
         Else
-            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 13, Math.Max(0, TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True).Length - 4))
+            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 13)
         End If
 
         If TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True).Length >= 20 Then
             strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 17, 4)
         Else
-            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 17, Math.Max(0, TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True).Length - 4))
+            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 17)
         End If
 
         If TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True).Length >= 24 Then
             strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 21, 4) & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 25, TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True).Length - 4)
         Else
-            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 21, Math.Max(0, TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True).Length - 4))
+            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("DOB_IBAN"), False, True), 21)
         End If
         lblIban1.Text = strIban
         lblBQE_CODEPAYS1.Text = TurboDLL.General.TransformeCStr(viewDataView.Item(intCompteurLigne - 1).Item("BQE_CODEPAYS"), False, True)

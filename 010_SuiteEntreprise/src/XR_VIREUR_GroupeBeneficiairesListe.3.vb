@@ -27,30 +27,29 @@ Partial Public Class XR_VIREUR_GroupeBeneficiairesListe
         If TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True).Length >= 8 Then
             strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 5, 4)
         Else
-            ' Length - 4 is passed as a count that reaches past the end of the string; Mid then
-            ' returns only the characters left. Under 4 characters the count is held at zero.
-            strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 5, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True).Length - 4))
+            ' Mid with no count returns only the characters left; under 4 characters it gives "".
+            strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 5)
         End If
         If TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True).Length >= 12 Then
             strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 9, 4)
         Else
-            strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 9, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True).Length - 4))
+            strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 9)
         End If
 
         If TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True).Length >= 16 Then
             strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 13, 4)
         Else
-            strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 13, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True).Length - 4))
+            strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 13)
         End If
         If TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True).Length >= 20 Then
             strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 17, 4)
         Else
-            strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 17, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True).Length - 4))
+            strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 17)
         End If
         If TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True).Length >= 24 Then
             strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 21, 4) & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 25, TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True).Length - 4)
         Else
-            strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 21, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True).Length - 4))
+            strAff &= " " & Mid(TransformeCStr(viewDataView(intCompteurLigne - 1)("DOB_IBAN"), False, True), 21)
         End If
         lblIban2.Text = strAff
         lblBQE_CODEPAYS2.Text = TransformeCStr(viewDataView(intCompteurLigne - 1)("BQE_CODEPAYS"), False, True)

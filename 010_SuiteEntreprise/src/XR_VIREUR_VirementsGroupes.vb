@@ -118,27 +118,27 @@ Public Class XR_VIREUR_VirementsGroupes
         If TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length >= 8 Then
             strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 5, 4)
         Else
-            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 5, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4))
+            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 5)
         End If
         If TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length >= 12 Then
             strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 9, 4)
         Else
-            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 9, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4))
+            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 9)
         End If
         If TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length >= 16 Then
             strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 13, 4)
         Else
-            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 13, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4))
+            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 13)
         End If
         If TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length >= 20 Then
             strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 17, 4)
         Else
-            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 17, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4))
+            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 17)
         End If
         If TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length >= 24 Then
             strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 21, 4) & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 25, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4)
         Else
-            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 21, Math.Max(0, TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True).Length - 4))
+            strTabulationIBAN = strTabulationIBAN & " " & Mid(TransformeCStr(viewDataView(intCompteurLigne)("VIR_IBAN"), False, True), 21)
         End If
 
         Me.lblBENEF_CODE.Text = TransformeCStr(viewDataView(intCompteurLigne)("BENEF_CODE"), False, True)

@@ -95,8 +95,7 @@ Public Class XR_VIREUR_VirementsStockDetail
         Else
             strIban = strIban & " " & _
                 Mid(TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True), _
-                    5, _
-                    Math.Max(0, TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4))
+                    5)
         End If
 
         If TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length >= 12 Then
@@ -104,8 +103,7 @@ Public Class XR_VIREUR_VirementsStockDetail
         Else
             strIban = strIban & " " & _
                 Mid(TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True), _
-                    9, _
-                    Math.Max(0, TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4))
+                    9)
         End If
 
         If TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length >= 16 Then
@@ -113,8 +111,7 @@ Public Class XR_VIREUR_VirementsStockDetail
         Else
             strIban = strIban & " " & _
                 Mid(TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True), _
-                    13, _
-                    Math.Max(0, TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4))
+                    13)
         End If
 
 
@@ -123,16 +120,14 @@ Public Class XR_VIREUR_VirementsStockDetail
         Else
             strIban = strIban & " " & _
                 Mid(TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True), _
-                    17, _
-                    Math.Max(0, TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4))
+                    17)
         End If
         If TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length >= 24 Then
             strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True), 21, 4) & " " & Mid(TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True), 25, TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4)
         Else
             strIban = strIban & " " & _
                 Mid(TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True), _
-                    21, _
-                    Math.Max(0, TurboDLL.General.TransformeCStr(objDataTable.Rows(intParcourir)("VIR_IBAN"), False, True).Length - 4))
+                    21)
         End If
 
         lblIBAN.Text = strIban
