@@ -338,9 +338,7 @@ Friend Class ThreadRapprochementEcriture
                         listSub2.Insert(listSub2.Count - 1, listSub1(i))
                         listSub1.RemoveAt(i)
                     Else
-                        Dim rnd As Random = rndGenerateur   ' Génération d'un nombre aléatoire
-                        Dim rndRandom As New Random(rnd.Next())   ' Calcul de l'element à supprimer
-                        Dim indexAdelete As Integer = rndRandom.Next(listSub1.Count)
+                        Dim indexAdelete As Integer = rndGenerateur.Next(listSub1.Count)   ' Calcul de l'element à supprimer
                         listSub2.Add(listSub1(indexAdelete))
                         listSub1.RemoveAt(indexAdelete)
                     End If
@@ -361,9 +359,7 @@ Friend Class ThreadRapprochementEcriture
                         listSub1.Insert(listSub1.Count - 1, listSub2(i))
                         listSub2.RemoveAt(i)
                     Else
-                        Dim rnd As Random = rndGenerateur   ' Génération d'un nombre aléatoire
-                        Dim rndRandom As New Random(rnd.Next())   ' Calcul de l'element à supprimer
-                        Dim indexAdelete As Integer = rndRandom.Next(listSub2.Count)
+                        Dim indexAdelete As Integer = rndGenerateur.Next(listSub2.Count)   ' Calcul de l'element à supprimer
                         listSub1.Add(listSub2(indexAdelete))
                         listSub2.RemoveAt(indexAdelete)
                     End If

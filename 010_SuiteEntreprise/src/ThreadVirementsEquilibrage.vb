@@ -339,7 +339,7 @@ Public Class ThreadVirementsEquilibrage
                     ' its floor and look for another. Example: shortfall 800, donor balance 1500
                     ' with floor 1000; 500 is taken and the donor ends at 1000.
                     If decDecouvertAsseche - decTotalSoldeCompteSynchroEquilibrer > (decSoldeAvantSynchro - CDec(drvCompteSynchro("DOS_PIED_COMPTE"))) Then
-                        decTotalSoldeCompteSynchroEquilibrer += CDec(drvCompteSynchro("DOS_SOLDE_APRES_EQUI")) - CDec(drvCompteSynchro("DOS_PIED_COMPTE"))
+                        decTotalSoldeCompteSynchroEquilibrer += decSoldeAvantSynchro - CDec(drvCompteSynchro("DOS_PIED_COMPTE"))
                         drvCompteSynchro("DOS_SOLDE_APRES_EQUI") = drvCompteSynchro("DOS_PIED_COMPTE")
                     Else
                         drvCompteSynchro("DOS_SOLDE_APRES_EQUI") = decSoldeAvantSynchro - (decDecouvertAsseche - decTotalSoldeCompteSynchroEquilibrer)
