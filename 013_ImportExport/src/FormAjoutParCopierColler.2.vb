@@ -183,6 +183,7 @@ Partial Public Class FormAjoutParCopierColler
 
         Catch ex As Exception
             Dim str As String = String.Empty
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -193,12 +194,15 @@ Partial Public Class FormAjoutParCopierColler
     Private Sub gererIconeValidation()
         Try
             GridView1.BeginDataUpdate()
-            Dim col As DevExpress.XtraGrid.Columns.GridColumn = GridView1.Columns("Validation")
-            col.ColumnEdit = RII
-            col.Width = 15
-            col.Visible = showValid
-            GridView1.Columns("Commentaire").Visible = False
-            GridView1.EndDataUpdate()
+            Try
+                Dim col As DevExpress.XtraGrid.Columns.GridColumn = GridView1.Columns("Validation")
+                col.ColumnEdit = RII
+                col.Width = 15
+                col.Visible = showValid
+                GridView1.Columns("Commentaire").Visible = False
+            Finally
+                GridView1.EndDataUpdate()
+            End Try
             GridView1.RefreshData()
         Catch ex As Exception
 
@@ -385,7 +389,7 @@ Partial Public Class FormAjoutParCopierColler
 
             Case Else
 
-                If Not e.ClickedItem.ToString = "Supprimer la colonne" Then
+                If Not e.ClickedItem.ToString = "Supprimer la colonne" AndAlso strColonneSelectionnee <> "Validation" Then
 
                     Dim intIndexColDest As Integer = -1
                     Dim intIndexColSource As Integer = -1
