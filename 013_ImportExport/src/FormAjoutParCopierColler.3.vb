@@ -460,7 +460,8 @@ Partial Public Class FormAjoutParCopierColler
             For idx As Integer = 0 To 3
                 Dim dr As DataRow = dataTableEnreg.NewRow
                 For colIdx = 0 To dr.ItemArray.Length - 1
-                    dr.ItemArray(colIdx) = ""
+                    ' The saved schema keeps Validation as Int32, which cannot hold "".
+                    If dataTableEnreg.Columns(colIdx).DataType Is GetType(String) Then dr.Item(colIdx) = ""
                 Next
                 dataTableEnreg.Rows.Add(dr)
             Next
@@ -509,7 +510,7 @@ Partial Public Class FormAjoutParCopierColler
                         ' An empty line ends the reading, and lines after it are not loaded. An
                         ' empty file does the same, because ReadLine returns Nothing, which equals
                         ' String.Empty in Visual Basic.
-                        If strLine = String.Empty Then Exit Sub
+                        If strLine = String.Empty Then Exit Do
 
                         'Analyse de la ligne
                         Dim stable As String() = strLine.Split(";")
