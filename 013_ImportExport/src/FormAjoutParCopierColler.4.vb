@@ -237,7 +237,7 @@ Partial Public Class FormAjoutParCopierColler
 
                 ' For SEPAmail types the row goes to validerFichierImportPersonnalise_SEPAmail
                 ' instead. The verdict block at the end of the Else branch is not reached, so this
-                ' method writes no Validation or Commentaire for these rows.
+                ' method writes no Validation or Commentaire for these rows unless their check throws.
                 If (typeImport = General.enumTypeImport.SEPAmail__Destinataires) OrElse (typeImport = General.enumTypeImport.SEPAmail__Destinataires_Et_Demandes_De_Reglement) Then
                     validerFichierImportPersonnalise_SEPAmail(dataTableEnreg.Rows(i), listeInfosErreur, blnImportSimplifie)
 
@@ -311,7 +311,7 @@ Partial Public Class FormAjoutParCopierColler
 
                     ' This check runs on the value after the cleaning and conversions above, so it
                     ' sees what will be imported.
-                    If Not General.IsEmpty(dataTableEnreg.Rows(i)(getClean(strColonneRIBDestinataire, typeImport, blnImportSimplifie)), True) Then
+                    If dataTableEnreg.Columns.Contains(getClean(strColonneRIBDestinataire, typeImport, blnImportSimplifie)) AndAlso Not General.IsEmpty(dataTableEnreg.Rows(i)(getClean(strColonneRIBDestinataire, typeImport, blnImportSimplifie)), True) Then
                         Dim taille As Integer = General.getTailleIBANFromCodePays(TurboDLL.General.CutString(CStr(dataTableEnreg.Rows(i)(getClean(strColonneRIBDestinataire, typeImport, blnImportSimplifie))), 2))
                         ' RIB-based import types always expect 23 characters, whatever the first
                         ' two characters are. The country-code table is used only for IBAN types,
@@ -534,7 +534,7 @@ Partial Public Class FormAjoutParCopierColler
                             listeInfosErreur.Add("Date non renseignée")
                         End If
 
-                        Dim strCompteManager As String = dataTableEnreg.Rows(i)(getClean(strColonneRIBDestinataire, typeImport, blnImportSimplifie))
+                        Dim strCompteManager As String = General.TransformeCStr(dataTableEnreg.Rows(i)(getClean(strColonneRIBDestinataire, typeImport, blnImportSimplifie)), False, True)
                         Dim numDossier As String = General.TransformeCStr(cboSocieteImport.EditValue, False, True)
 
                         ' If the lookup itself throws, no error is added and the account is
@@ -564,10 +564,12 @@ Partial Public Class FormAjoutParCopierColler
                 End If
 
             Catch ex As Exception
-                ' Any exception while checking a row is swallowed and the loop goes on. That row
-                ' keeps the empty Commentaire and DBNull Validation set at the start, but changes
-                ' already written to its cells stay.
-                Dim strErreur As String = String.Empty
+                ' Any exception while checking a row is recorded and the loop goes on. That row
+                ' is rejected with the errors collected so far and the exception message, and
+                ' changes already written to its cells stay.
+                listeInfosErreur.Add(ex.Message)
+                dataTableEnreg.Rows(i)("Validation") = 0
+                dataTableEnreg.Rows(i)("Commentaire") = String.Join(vbNewLine, CType(listeInfosErreur.ToArray, String()))
             End Try
         Next
 
@@ -576,9 +578,8 @@ Partial Public Class FormAjoutParCopierColler
         If dataTableEnreg.Rows.Count = 0 Then
             Return 0
         Else
-            ' Rows still holding DBNull in Validation do not match "VALIDATION <> 0" in a
-            ' DataTable filter, so they are not counted. These are rows that threw while being
-            ' checked, and SEPAmail rows unless the helper sets a verdict.
+            ' Every row has a verdict by now: from the checks above, the SEPAmail helper or the
+            ' Catch.
             Return dataTableEnreg.Select("VALIDATION <> 0").Length
         End If
 
