@@ -164,7 +164,7 @@ Partial Public Class FormAjoutParCopierColler
                 strLibelleChampIBAN = "IBAN"
                 strChampBeneficiaire = "DEST_CODE"
                 strChampRaisonSocialeRaw = "DEST_RS"
-                strChampCodePaysBeneficiaire = "BENEF_CODEPAYS"
+                strChampCodePaysBeneficiaire = "DEST_CODEPAYS"
                 strChampCodePaysBanqueTiers = "BQE_CODEPAYS"
                 strChampTypeDbt = "DEST_TYPE_JURIDIQUE"
                 strChampEtatMandat = "ETAT_MANDAT"
@@ -188,7 +188,7 @@ Partial Public Class FormAjoutParCopierColler
                 strLibelleChampIBAN = "IBAN"
                 strChampBeneficiaire = "DEST_CODE"
                 strChampRaisonSocialeRaw = "DD_RS"
-                strChampCodePaysBeneficiaire = "DD_BENEF_CODEPAYS"
+                strChampCodePaysBeneficiaire = "DD_DEST_CODEPAYS"
                 strChampCodePaysBanqueTiers = "DD_BQE_CODEPAYS"
                 strChampTypeDbt = "DD_DEST_TYPE_JURIDIQUE"
                 strChampEtatMandat = "ETAT_MANDAT"
@@ -212,7 +212,7 @@ Partial Public Class FormAjoutParCopierColler
                 strLibelleChampIBAN = "IBAN"
                 strChampBeneficiaire = "DEST_CODE"
                 strChampRaisonSocialeRaw = "DEST_RS"
-                strChampCodePaysBeneficiaire = "BENEF_CODEPAYS"
+                strChampCodePaysBeneficiaire = "DEST_CODEPAYS"
                 strChampCodePaysBanqueTiers = "BQE_CODEPAYS"
                 strChampTypeDbt = "DEST_TYPE_JURIDIQUE"
                 strChampEtatMandat = "ETAT_MANDAT"
@@ -237,7 +237,7 @@ Partial Public Class FormAjoutParCopierColler
                 strLibelleChampIBAN = "IBAN"
                 strChampBeneficiaire = "DEST_CODE"
                 strChampRaisonSocialeRaw = "DD_RS"
-                strChampCodePaysBeneficiaire = "DD_BENEF_CODEPAYS"
+                strChampCodePaysBeneficiaire = "DD_DEST_CODEPAYS"
                 strChampCodePaysBanqueTiers = "DD_BQE_CODEPAYS"
                 strChampTypeDbt = "DD_DEST_TYPE_JURIDIQUE"
                 strChampEtatMandat = "ETAT_MANDAT"
@@ -633,9 +633,9 @@ Partial Public Class FormAjoutParCopierColler
                         If IsEmpty(rawAG, True) Then
 
                             If IsEmpty(strRawIbanEmail, True) = False Then
-                                ' This looks up the agency from a BIC cut out of the IBAN
+                                ' This looks up the agency from a BIC cut out of the QXBAN
                                 ' field, and only for SEPAmail rows.
-                                rawAG = TurboDLL.General.GetAgenceFromCodeBic(TurboDLL.General.CutString(myHashTable.h.Item(strChampIBAN), 4, 11))
+                                rawAG = TurboDLL.General.GetAgenceFromCodeBic(TurboDLL.General.CutString(myHashTable.h.Item(strRawIbanEmail), 4, 11))
                             End If
 
                         End If
