@@ -113,13 +113,13 @@ Partial Public Class FormAjoutParCopierColler
                     'la correspondance de l'IBAN et du BIC est controllée
                     Dim strCodeBicFromIban As String = String.Empty
                     ' When the check returns a message but also a BIC taken from the IBAN, the
-                    ' row's BIC is silently replaced and no error is added. Only the row changes;
-                    ' strBic keeps the entered value, and the agency, bank name and country
-                    ' lookups below use it.
+                    ' row's BIC is silently replaced and no error is added. strBic takes the same
+                    ' value, and the agency, bank name and country lookups below use it.
                     Dim controlBicIban As String = TurboDLL.General.GeneralControlerBicIbanBDD(strIban, strBic, strCodeBicFromIban, False)
                     If Not General.IsEmpty(controlBicIban, True) Then
                         If Not General.IsEmpty(strCodeBicFromIban, True) Then
                             dr(strF_BIC) = strCodeBicFromIban 'on assure que le BIC trouvé correcpond à l'IBAN
+                            strBic = strCodeBicFromIban
                         Else
                             lstErreurs.Add(controlBicIban)
                         End If
@@ -178,14 +178,14 @@ Partial Public Class FormAjoutParCopierColler
             If Not dt.Columns.Contains(strF_IBAN) AndAlso Not dt.Columns.Contains(strF_QXIBAN) Then
                 lstErreurs.Add("Colonnes IBAN et QXBAN absentes")
             Else
-                If General.IsEmpty(dr(strF_IBAN), True) AndAlso General.IsEmpty(dr(strF_QXIBAN), True) Then
+                If (Not dt.Columns.Contains(strF_IBAN) OrElse General.IsEmpty(dr(strF_IBAN), True)) AndAlso (Not dt.Columns.Contains(strF_QXIBAN) OrElse General.IsEmpty(dr(strF_QXIBAN), True)) Then
                     lstErreurs.Add("Aucun IBAN ni QXBAN renseigné")
                 End If
             End If
 
             '------------------ AGENCE --------------------
-            Dim strF_AGENCE As String = New ImportSMR.MCD.Domiciliation().DOD_AGENCE
-            Dim strF_NOMBANQUE As String = New ImportSMR.MCD.Banque().BQE_NOM
+            Dim strF_AGENCE As String = ImportSMR.Formats.getClean(New ImportSMR.MCD.Domiciliation().DOD_AGENCE)
+            Dim strF_NOMBANQUE As String = ImportSMR.Formats.getClean(New ImportSMR.MCD.Banque().BQE_NOM)
             Dim strF_CODEPAYSBANQUE As String = New ImportSMR.MCD.Destinataire().DEST_CODEPAYS
             Dim strF_BQE_CODEPAYS As String = New ImportSMR.MCD.Banque().BQE_CODEPAYS
 
@@ -229,7 +229,7 @@ Partial Public Class FormAjoutParCopierColler
             ' BIC derived from the QXBAN. If none applies, an empty string is written back.
             If dt.Columns.Contains(strF_NOMBANQUE) Then
                 If General.IsEmpty(dr(strF_NOMBANQUE), True) Then
-                    nomBanque = CStr(dr(strF_NOMBANQUE))
+                    nomBanque = General.TransformeCStr(dr(strF_NOMBANQUE), False, True)
                     If General.IsEmpty(nomBanque, True) Then
                         If Not General.IsEmpty(strBic, True) Then
                             nomBanque = TurboDLL.General.GetAgenceFromCodeBic(strBic)
@@ -277,11 +277,12 @@ Partial Public Class FormAjoutParCopierColler
                 End If
             End If
         Catch ex As Exception
+            lstErreurs.Add(ex.Message)
         End Try
 
-        ' This runs even after a swallowed exception. For example, two messages give Validation =
-        ' 0 and a comment of "IBAN incorrect" and "Montant non renseigné" on separate lines
-        ' (CRLF).
+        ' This runs even after an exception, whose message is among the errors. For example, two
+        ' messages give Validation = 0 and a comment of "IBAN incorrect" and "Montant non
+        ' renseigné" on separate lines (CRLF).
         If lstErreurs.Count > 0 Then
             dr("Validation") = 0
             dr("Commentaire") = String.Join(vbCrLf, lstErreurs.ToArray())
