@@ -110,12 +110,15 @@ Partial Public Class FormAjoutParCopierColler
             Dim ibanOK As Boolean = False
 
 
+            Dim lignesEnEchec As New HashSet(Of Integer)
             Do While Not ibanOK
+                Dim indexLigne As Integer = rnd.Next(_dtBqueAgence.Rows.Count)
                 Try
                     ' The loop ends only when GeneralControlerBicIban accepts the BIC and IBAN
                     ' pair. Any exception, whether from decryption, a missing column or an empty
-                    ' table, is swallowed, and the next pass draws another row.
-                    Dim dr1 As DataRow = _dtBqueAgence.Rows(rnd.Next(_dtBqueAgence.Rows.Count - 1))
+                    ' table, is swallowed, and the next pass draws another row, until every row
+                    ' has failed, in which case the exception is thrown again.
+                    Dim dr1 As DataRow = _dtBqueAgence.Rows(indexLigne)
 
                     ' The join returns code_banque and bic from both tables, so these two reads
                     ' use the table-qualified column names.
@@ -170,7 +173,8 @@ Partial Public Class FormAjoutParCopierColler
                     End If
 
                 Catch
-
+                    lignesEnEchec.Add(indexLigne)
+                    If lignesEnEchec.Count >= _dtBqueAgence.Rows.Count Then Throw
                 End Try
             Loop
         End Sub
@@ -201,8 +205,8 @@ Partial Public Class FormAjoutParCopierColler
                 _dtBqueInt = RecupererDonneesBase("SELECT * FROM " & TableBanque.name, BaseDeDonnees.ListeBDD.BPBQUEINT)
             End If
 
-            ' Here an empty table makes rnd.Next(-1) throw, and there is no Catch in this method.
-            Dim dr1 As DataRow = _dtBqueInt.Rows(rnd.Next(_dtBqueInt.Rows.Count - 1))
+            ' Here an empty table makes the row read throw, and there is no Catch in this method.
+            Dim dr1 As DataRow = _dtBqueInt.Rows(rnd.Next(_dtBqueInt.Rows.Count))
 
             Dim bqe_ad1 As String = DeCrypter(General.TransformeCStr(dr1(TableBanque.BQE_AD1), False, True))
             Dim bqe_ad2 As String = DeCrypter(General.TransformeCStr(dr1(TableBanque.BQE_AD2), False, True))
@@ -325,10 +329,9 @@ Partial Public Class FormAjoutParCopierColler
             Me.CODE = rnd.Next(10000, 99999)
             Select Case typeData
                 Case enumTypeImport.Virements_Internationaux__Bénéficiaires, enumTypeImport.Virements_Internationaux__Bénéficiaires_et_Virements_Internationaux
-                    ' Indexes here run from 0 to Length - 2.
-                    Dim Prenom As String = LstPrenomsInternationaux(rnd.Next(LstPrenomsInternationaux.Length - 1))
-                    Dim NomDeFamille As String = LstNomsInternationaux(rnd.Next(LstNomsInternationaux.Length - 1))
-                    Dim NomDDCnx As String = LstNomsInternationaux(rnd.Next(LstNomsInternationaux.Length - 1))
+                    Dim Prenom As String = LstPrenomsInternationaux(rnd.Next(LstPrenomsInternationaux.Length))
+                    Dim NomDeFamille As String = LstNomsInternationaux(rnd.Next(LstNomsInternationaux.Length))
+                    Dim NomDDCnx As String = LstNomsInternationaux(rnd.Next(LstNomsInternationaux.Length))
                     ' International names use a first name and two surnames. They are returned
                     ' before the upper-casing below, so their case is kept.
                     Me.RS = Prenom & " " & NomDeFamille & " " & NomDDCnx
@@ -336,14 +339,14 @@ Partial Public Class FormAjoutParCopierColler
             End Select
 
             'génération de la raison sociale
-            Dim PrenomCapitale As String = LstPrenoms(rnd.Next(LstPrenoms.Length - 1))
+            Dim PrenomCapitale As String = LstPrenoms(rnd.Next(LstPrenoms.Length))
             ' rnd.Next(1, 2) always returns 1, so the loop adds exactly one surname.
             Dim TypePleusierNoms As Integer = rnd.Next(1, 2)
             Dim strNomDeFamille As String = String.Empty
             Dim espace As String = ""
             For i As Integer = 1 To TypePleusierNoms
                 strNomDeFamille &= espace
-                strNomDeFamille &= LstNomsDeFamille(rnd.Next(LstNomsDeFamille.Length - 1))
+                strNomDeFamille &= LstNomsDeFamille(rnd.Next(LstNomsDeFamille.Length))
                 espace = " "
             Next
 
