@@ -59,8 +59,9 @@ Public Class FormDemandeMotDePasse
         Dim strMDP As String = ""
         strProfil = cboUtilisateurs.Text
         strMDP = txtMDP.Text
+        Dim blnValide As Boolean = Not e.Cancel AndAlso CBool(Tag)
 
-        If Not strIDVA = String.Empty Then
+        If Not strIDVA = String.Empty AndAlso blnValide Then
             Dim strCrypt As String = iniProfilMDP.LireINI("IMPEXP", strIDVA, "-1")
 
             Dim strMDPDeCrypt As String = String.Empty
@@ -89,7 +90,7 @@ Public Class FormDemandeMotDePasse
             End If
         End If
 
-        If Not General.IsEmpty(strProfil, True) Then gstrProfil = strProfil
+        If blnValide AndAlso Not General.IsEmpty(strProfil, True) Then gstrProfil = strProfil
     End Sub
 
     Private Sub FormDemandeMdp_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested
@@ -137,7 +138,7 @@ Public Class FormDemandeMotDePasse
                 cboUtilisateurs.Properties.DataSource = dv
                 cboUtilisateurs.Properties.DisplayMember = "Utilisateur"
                 cboUtilisateurs.Properties.ValueMember = "Utilisateur"
-                cboUtilisateurs.EditValue = dv(0)("Utilisateur")
+                If dv.Count > 0 Then cboUtilisateurs.EditValue = dv(0)("Utilisateur")
             Else
                 Tag = False
                 DialogResult = DialogResult.Cancel
