@@ -174,6 +174,7 @@ Partial Public Class FormExport
 
             If Not General.IsEmpty(TurboDLL.BaseDeDonnees.gstrCheminDonnees, True) Then txtCheminBasesDeDonnees.Text = TurboDLL.BaseDeDonnees.gstrCheminDonnees
 
+            If Not General.IsEmpty(strFileCheminFileExp, True) AndAlso strFileCheminFileExp <> "-1" Then txtFichierExport.Text = Path.Combine(strFileCheminFileExp, "EXPORT")
             remplirNomFichierExport()
 
 
@@ -346,6 +347,7 @@ Partial Public Class FormExport
                 '-----------------------------------------------
                 Dim frmPG As New FormAttenteUtilisateur(Main.gstrModuleSelec, Me, Nothing, "Exportation en cours ...")
                 frmPG.ShowDialog()
+                frmPG.Dispose()
             End If
         End If
     End Sub
@@ -372,8 +374,9 @@ Partial Public Class FormExport
                 ' company is picked again.
                 If strNewCodeSocSelec <> strCodeSocSelec Then
                     ' "0" stands for no company here. It empties and locks the account list
-                    ' without touching strCodeSocSelec.
+                    ' and records "0" in strCodeSocSelec.
                     If strNewCodeSocSelec = "0" Then
+                        strCodeSocSelec = strNewCodeSocSelec
                         cboCompteExport.Enabled = False
                         cboCompteExport.EditValue = 0
                         Exit Sub
