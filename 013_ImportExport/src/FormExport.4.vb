@@ -304,8 +304,8 @@ Partial Public Class FormExport
 
                 Next
                 ' Drops the trailing ", " left by the loop: codes 3 and 7 give "IN (3, 7, " and
-                ' then "IN (3, 7 )". The list needs at least one entry, otherwise the two removed
-                ' characters are the " (" just added.
+                ' then "IN (3, 7 )". An empty list gets "NULL, ", which matches no company.
+                If gProfil.objLISTE_SOCIETES_COMPTES.Count = 0 Then strSql += "NULL, "
                 strSql = strSql.Remove(strSql.Length - 2, 2)
                 strSql += " ) "
             End If
@@ -366,8 +366,8 @@ Partial Public Class FormExport
 #Region "REMPLIR_COMBO_COMPTE"
     ''' <summary>
     ''' Loads the accounts of strCodeSocSelec from SE_SOCW.accdb into cboCompteExport, limited to
-    ''' the profile's company/account pairs, and selects the first. With no rows, the previous
-    ''' values stay.
+    ''' the profile's company/account pairs, and selects the first. With no rows, the combo gets
+    ''' the empty list and strCodeDomSelec is cleared.
     ''' </summary>
     Private Sub Remplir_CboCompte()
 
@@ -447,6 +447,11 @@ Partial Public Class FormExport
 
                     strCodeDomSelec = cboCompteExport.EditValue
 
+                Else
+                    cboCompteExport.Properties.DataSource = DataTableDom
+                    cboCompteExport.EditValue = Nothing
+                    strCodeDomSelec = cboCompteExport.EditValue
+
                 End If
 
             Catch ex As Exception
@@ -522,15 +527,14 @@ Partial Public Class FormExport
             strSql += " AND ECR_PREV = 0 "
         End If
 
-        strSql += " ORDER BY ECR_DATEVAL ASC ;"
+        strSql += " ORDER BY " & gstrTypeDate & " ASC ;"
 
         objDataTable = General.RecupererDonneesBase(strSql, ListeModule.ModuleReleve.BDD)
 
         If objDataTable IsNot Nothing AndAlso objDataTable.Rows.Count <> 0 Then
 
-            ' Rows are sorted by ECR_DATEVAL, so the first and last rows hold the earliest and
-            ' latest value dates. The value read from those rows comes from the column named by
-            ' gstrTypeDate.
+            ' Rows are sorted by the column named by gstrTypeDate, so the first and last rows
+            ' hold its earliest and latest dates.
             dtpDateEcrMin.EditValue = objDataTable.Rows(0)(gstrTypeDate)
             dtpDateEcrMax.EditValue = objDataTable.Rows(objDataTable.Rows.Count - 1)(gstrTypeDate)
 
@@ -566,11 +570,11 @@ Partial Public Class FormExport
 
         Dim connexion As OleDbConnection = Nothing
 
-        ' cstr turns the date into text, so the DateEdit receives a string. With no ORDER BY, the
-        ' first and last rows follow the order Access returns them in, not necessarily the
-        ' earliest and latest dates.
-        strSql = "SELECT (cstr(REL_DATE_DEBUT)) AS DATE_DEBUT, REL_NUM FROM RELEVE " & _
-        " WHERE DOS_CODE = " & strCodeDomSelec & " ;"
+        ' cstr turns the date into text, so the DateEdit receives a string. Rows are ordered by
+        ' start date, so the first and last rows hold the earliest and latest statements; the end
+        ' field gets the last statement's end date.
+        strSql = "SELECT (cstr(REL_DATE_DEBUT)) AS DATE_DEBUT, (cstr(REL_DATE_FIN)) AS DATE_FIN, REL_NUM FROM RELEVE " & _
+        " WHERE DOS_CODE = " & strCodeDomSelec & " ORDER BY REL_DATE_DEBUT ASC ;"
         strSource = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & TurboDLL.General.getBddPass & ";" & "data source=" & Path.Combine(txtCheminBasesDeDonnees.Text, "SE_RELW.accdb") & ";persist security info=false"
         Try
             connexion = New OleDbConnection(strSource)
@@ -585,7 +589,7 @@ Partial Public Class FormExport
 
 
                 dateDebutReleve.EditValue = objDataTable.Rows(0)("DATE_DEBUT")
-                dateFinReleve.EditValue = objDataTable.Rows(objDataTable.Rows.Count - 1)("DATE_DEBUT")
+                dateFinReleve.EditValue = objDataTable.Rows(objDataTable.Rows.Count - 1)("DATE_FIN")
 
             End If
         Catch ex As Exception
