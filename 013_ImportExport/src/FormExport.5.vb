@@ -166,9 +166,13 @@ Partial Public Class FormExport
                         dtOleConn = New OleDbConnection(strConn)
 
 
-                        dtOleConn.Open()
-                        'Envoie dataset
-                        dsTaf = Fonctions_gestion_bdd.Recup_Donnees_Base(strSQLTaf, strNomTable, dtOleConn)
+                        Try
+                            dtOleConn.Open()
+                            'Envoie dataset
+                            dsTaf = Fonctions_gestion_bdd.Recup_Donnees_Base(strSQLTaf, strNomTable, dtOleConn)
+                        Finally
+                            dtOleConn.Dispose()
+                        End Try
 
                         'Vidage des TALBES
                         dtTaf1 = Nothing
@@ -208,7 +212,7 @@ Partial Public Class FormExport
                     Main.gstrNomBaseExp = "SE_SEPA_DD_B2B.accdb"
                 Case "Mandats SDD Business to Client"
                     Main.gstrModuleExp = "Mandats SDD Business to Client"
-                    Main.gstrNomBaseBIC = "SE_SEPA_DD.accdb"
+                    Main.gstrNomBaseExp = "SE_SEPA_DD.accdb"
                 Case "Informations relatives aux sociétés"
                     Main.gstrModuleExp = "Informations relatives aux sociétés"
                     Main.gstrNomBaseExp = "SE_SOCW.accdb"
