@@ -331,11 +331,11 @@ Partial Public Class FormExport
                     mandat.Rum = rowMandat("MANDAT_REF")
                     ' ID_MANDAT_DEMAT must read "<id>-<base>": "152-3" gives idMandats 152 and
                     ' idBase 3, so the document is later read from SE_MANDATS_03.ACCDB. A value
-                    ' without "-" throws here, and the Catch then ends the whole load. Only
+                    ' without "-" is in base 1, as the main program reads it. Only
                     ' mandates that pass these checks enter gListeMandatDemats.
                     If Not rowMandat("ID_MANDAT_DEMAT") Is Nothing AndAlso rowMandat("ID_MANDAT_DEMAT").ToString <> "" AndAlso rowMandat("ID_MANDAT_DEMAT") IsNot DBNull.Value AndAlso rowMandat("ID_MANDAT_DEMAT") <> "#N/A" Then
                         Dim idtemp As String() = rowMandat("ID_MANDAT_DEMAT").ToString.Split("-")
-                        mandat.idBase = idtemp(1)
+                        mandat.idBase = If(idtemp.Length > 1, idtemp(1), "1")
                         mandat.idMandats = idtemp(0)
                         gListeMandatDemats.Add(mandat)
                     End If
@@ -394,10 +394,10 @@ Partial Public Class FormExport
                 If Not dtMandats Is Nothing Then
                     For Each row As DataRow In dtMandats.Rows
 
-                        If Not row("MANDAT_DEMATERIALISE") Is Nothing Then
+                        If Not row("MANDAT_DEMATERIALISE") Is Nothing AndAlso row("MANDAT_DEMATERIALISE") IsNot DBNull.Value Then
                             mandatDemat.contenu = row("MANDAT_DEMATERIALISE")
                         End If
-                        If Not row("NOM_FICHIER") Is Nothing Then
+                        If Not row("NOM_FICHIER") Is Nothing AndAlso row("NOM_FICHIER") IsNot DBNull.Value Then
                             mandatDemat.oldNomFichier = row("NOM_FICHIER")
                         End If
 
