@@ -32,13 +32,13 @@ Public Class FormExportEcritures
                 Me.chkExporterEcrituresRealisees.Visible = True
                 Me.chkRecalculerSoldes.Visible = False
 
-                Me.TabControl1.SelectedTab.Name = Me.TabPage1.Name
+                Me.TabControl1.SelectedTab = Me.TabPage2
 
             Case EnumTypeExport.Releves
                 Me.Text = "Exportation des relevés CFONB"
                 Me.chkRecalculerSoldes.Visible = True
                 Me.lblEcrituresRelevesDu.Text = "Relevés du : "
-                Me.TabControl1.SelectedTab.Name = Me.TabPage2.Name
+                Me.TabControl1.SelectedTab = Me.TabPage1
 
             ' None, or any other value, is refused because the form has no layout for it.
             Case Else
@@ -443,12 +443,15 @@ Public Class FormExportEcritures
         Dim dossier As SocieteEtCompte
         General.ChargerListeSocEtComptesAutorises(Main.frmExport.txtCheminBasesDeDonnees.Text)
 
-        ' Needs at least one authorised pair; its codes serve only as defaults for the INI values
-        ' below.
-        dossier = General.lstSocEtComptesAutorises(0)
-
-        Dim soc_code As Integer = CInt(dossier.SOC_CODE)
-        Dim dos_code As Integer = CInt(dossier.DOS_CODE)
+        ' The first authorised pair, if any, gives the defaults for the INI values below; without
+        ' one they default to 0.
+        Dim soc_code As Integer = 0
+        Dim dos_code As Integer = 0
+        If General.lstSocEtComptesAutorises.Count > 0 Then
+            dossier = General.lstSocEtComptesAutorises(0)
+            soc_code = CInt(dossier.SOC_CODE)
+            dos_code = CInt(dossier.DOS_CODE)
+        End If
 
 
         ' Charger les settings
@@ -516,7 +519,9 @@ Public Class FormExportEcritures
 
         Main.GBPEuroIni.EcrireINI("IMPEXP", Me.chkRecalculerSoldes.Name, Me.chkRecalculerSoldes.Checked.ToString)
 
-        Main.GBPEuroIni.EcrireINI("IMPEXP", "DossierExportEcritures", Path.GetDirectoryName(Me.beCheminExport.Text).ToString)
+        If Not String.IsNullOrEmpty(Me.beCheminExport.Text) Then
+            Main.GBPEuroIni.EcrireINI("IMPEXP", "DossierExportEcritures", Path.GetDirectoryName(Me.beCheminExport.Text).ToString)
+        End If
 
     End Sub
 
@@ -642,6 +647,7 @@ Public Class FormExportEcritures
                 Dim ch As String = Main.gProfil.objLISTE_SOCIETES_COMPTES.SOCIETE_COMPTECollection(ct).SOC_CODE.ToString
                 req = req & ch & ", "
             Next
+            If Main.gProfil.objLISTE_SOCIETES_COMPTES.Count = 0 Then req = req & "NULL, "
             req = req.Remove(req.Length - 2, 2)
             req = req & " ) "
         End If
@@ -721,6 +727,8 @@ Public Class FormExportEcritures
                 lstSOC_CODE.Add(General.lstSocEtComptesAutorises(i).SOC_CODE)
             End If
         Next
+        ' With no authorised account, -1 keeps the IN list valid and matches nothing.
+        If lstSOC_CODE.Count = 0 Then lstSOC_CODE.Add(-1)
         Dim tmpSOC_CODE As String = CStr(Me.cboSocieteExport.EditValue)
 
         If Not General.IsEmpty(tmpSOC_CODE, True) AndAlso tmpSOC_CODE <> 0 Then
@@ -877,7 +885,7 @@ Public Class FormExportEcritures
         End If
 
         Me.MarqueeProgressBarControl1.Visible = True
-        Me.BackgroundWorker1.RunWorkerAsync()
+        Me.BackgroundWorker1.RunWorkerAsync(Me._dtSource)
 
     End Sub
 
@@ -1041,8 +1049,8 @@ Public Class FormExportEcritures
         End Try
 
         If Not dvRecalcul Is Nothing Then
-            ' The ByRef argument is replaced by a sorted copy. When the worker passes _dtSource,
-            ' _dtSource afterwards holds its rows in account and statement-date order, and
+            ' The ByRef argument is replaced by a sorted copy. When the worker passes its table,
+            ' the copy becomes _dtSource on completion, holding its rows in account and statement-date order, and
             ' UpdateLabels and the exports rely on that order for "first" and "last". When
             ' sbInclure passes Nothing, the grid's table has already been updated in place and the
             ' copy is discarded.
@@ -1058,7 +1066,7 @@ Public Class FormExportEcritures
 
     ''' <summary>
     ''' Marks the selected data rows; group rows have negative handles and are skipped. It then
-    ''' recalculates balances on the grid's table and re-marks _dtSource from the date rules. The
+    ''' recalculates balances on the grid's table and, when no run is in progress, re-marks _dtSource from the date rules. The
     ''' grid is not refreshed here.
     ''' </summary>
     Private Sub sbInclure_Click(sender As Object, e As EventArgs) Handles sbInclure.Click
@@ -1077,12 +1085,14 @@ Public Class FormExportEcritures
         Dim dt As DataTable = Nothing
         Me.UpdateSoldesRecalcules(dt)
 
-        Select Case Me.TypeExport
-            Case EnumTypeExport.Ecritures
-                Me.CalculerEcrituresIncluses_Ecriture(_dtSource)
-            Case Else
-                Me.CalculerEcrituresIncluses_Releve(_dtSource)
-        End Select
+        If Not Me.BackgroundWorker1.IsBusy Then
+            Select Case Me.TypeExport
+                Case EnumTypeExport.Ecritures
+                    Me.CalculerEcrituresIncluses_Ecriture(_dtSource)
+                Case Else
+                    Me.CalculerEcrituresIncluses_Releve(_dtSource)
+            End Select
+        End If
 
     End Sub
 
@@ -1105,12 +1115,14 @@ Public Class FormExportEcritures
 
             End Try
 
-            Select Case Me.TypeExport
-                Case EnumTypeExport.Ecritures
-                    Me.CalculerEcrituresIncluses_Ecriture(_dtSource)
-                Case Else
-                    Me.CalculerEcrituresIncluses_Releve(_dtSource)
-            End Select
+            If Not Me.BackgroundWorker1.IsBusy Then
+                Select Case Me.TypeExport
+                    Case EnumTypeExport.Ecritures
+                        Me.CalculerEcrituresIncluses_Ecriture(_dtSource)
+                    Case Else
+                        Me.CalculerEcrituresIncluses_Releve(_dtSource)
+                End Select
+            End If
 
         Else
 
@@ -1250,8 +1262,8 @@ Public Class FormExportEcritures
                         Dim tmpDateDebut As DateTime = CType(Me.dateDebutReleve.EditValue, DateTime)
                         Dim dateDebutString As String = tmpDateDebut.ToString("dd/MM/yyyy")
 
-                        RelEcrSoldeCalc = TransformeCDec(Me.dv(0)("REL_SOLDE_DEBUT"), 0)
-                        DOS_INTITULE = TransformeCStr(Me.dv(0)("DOS_INTITULE"), False, True)
+                        RelEcrSoldeCalc = TransformeCDec(dv(0)("REL_SOLDE_DEBUT"), 0)
+                        DOS_INTITULE = TransformeCStr(dv(0)("DOS_INTITULE"), False, True)
                         sb.AppendLine("------ COMPTE " & DOS_INTITULE & " - SOLDE AU " & dateDebutString & " = " & CStr(RelEcrSoldeCalc) & " EUR")
                     End If
 
@@ -1573,27 +1585,39 @@ Public Class FormExportEcritures
 
     ''' <summary>
     ''' Runs on the worker thread. Errors are swallowed, so RunWorkerCompleted still shows whatever
-    ''' _dtSource holds. _dtSource is passed ByRef and comes back as the sorted copy from
-    ''' UpdateSoldesRecalcules.
+    ''' the run's table holds. The table given by RefreshGrille is passed ByRef and comes back as
+    ''' the sorted copy from UpdateSoldesRecalcules; the result pairs it with the starting table.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        Dim dtTravail As DataTable = CType(e.Argument, DataTable)
         Try
             General.chargerDataViewEcrituresEtReleves(Main.frmExport.txtCheminBasesDeDonnees.Text, Me.chkRecalculerSoldes.Checked, False)
 
             Select Case Me.TypeExport
                 Case EnumTypeExport.Ecritures
-                    Me.CalculerEcrituresIncluses_Ecriture(_dtSource)
+                    Me.CalculerEcrituresIncluses_Ecriture(dtTravail)
                 Case Else
-                    Me.CalculerEcrituresIncluses_Releve(_dtSource)
+                    Me.CalculerEcrituresIncluses_Releve(dtTravail)
             End Select
-            Me.UpdateSoldesRecalcules(_dtSource)
+            Me.UpdateSoldesRecalcules(dtTravail)
         Catch ex As Exception
 
         End Try
+        e.Result = New DataTable() {CType(e.Argument, DataTable), dtTravail}
 
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+
+        ' A table replaced by LoadGrille during the run is computed again rather than overwritten
+        ' by the older result.
+        Dim resultat() As DataTable = CType(e.Result, DataTable())
+        If resultat(0) IsNot Me._dtSource Then
+            Me.MarqueeProgressBarControl1.Visible = False
+            Me.RefreshGrille()
+            Exit Sub
+        End If
+        Me._dtSource = resultat(1)
 
         ' The grid gets a copy so that user edits never touch _dtSource; any earlier grid edits
         ' are replaced.
