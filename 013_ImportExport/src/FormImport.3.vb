@@ -30,6 +30,7 @@ Partial Public Class FormImport
         If blnResult = False Then
             DevExpress.XtraEditors.XtraMessageBox.Show("Erreur lors de l'analyse du config XML, l'application va s'arrêter")
             Application.Exit()
+            Exit Sub
         End If
         BaseDeDonnees.gstrCheminDonnees = gProfil.CHEMINDONNEES
         If Not IsNothing(gProfil) Then
@@ -317,8 +318,8 @@ Partial Public Class FormImport
                     ' Each allowed pair adds "(SOC_CODE = s AND DOS_CODE = d)", joined by OR after
                     ' the first. Pairs (1,10) and (2,20) give " AND ( (SOC_CODE = 1 AND DOS_CODE =
                     ' 10) OR (SOC_CODE = 2 AND DOS_CODE = 20) )". The company filter above still
-                    ' applies, so pairs for other companies match nothing. An empty list leaves
-                    ' nothing between the parentheses.
+                    ' applies, so pairs for other companies match nothing. An empty list matches
+                    ' no account.
                     strrequete = strrequete & " AND ( "
                     For A As Integer = 0 To gProfil.objLISTE_SOCIETES_COMPTES.Count - 1
                         Dim cleSOCCode As String = gProfil.objLISTE_SOCIETES_COMPTES.SOCIETE_COMPTECollection(A).SOC_CODE.ToString
@@ -334,6 +335,7 @@ Partial Public Class FormImport
                             strrequete &= " OR (SOC_CODE = " & CLng(cleSOCCode) & " AND DOS_CODE = " & cleDOSCode & ") "
                         End If
                     Next
+                    If BoolAddParenthese = 1 Then strrequete &= " 1 = 0 "
                     strrequete &= " ) "
                 End If
             End If
@@ -346,6 +348,7 @@ Partial Public Class FormImport
                         "data source=" & IO.Path.Combine(txtCheminBasesDeDonnees.Text, "SE_SOCW.accdb") & ";persist security info=false"
 
             cn = New OleDbConnection(Strchemin)
+            Try
             cn.Open()
             ListeTable = Recup_Donnees_Base(strrequete, spNomtable, cn)
             DataTableDom = Nothing
@@ -357,10 +360,12 @@ Partial Public Class FormImport
                     ' NameValueCollection keeps duplicate keys by joining their values, so two
                     ' accounts with the same RIB and DOS_CODE 3 and 7 are stored as "3,7" under
                     ' one key.
-                    gNVCComptesImport.Add(CStr(dRow.Item("RIB")), CStr(dRow.Item("DOS_CODE")))
+                    If Not IsDBNull(dRow.Item("RIB")) Then gNVCComptesImport.Add(CStr(dRow.Item("RIB")), CStr(dRow.Item("DOS_CODE")))
                 Next
             End If
+            Finally
             cn.Close()
+            End Try
 
         Catch ex As Exception
             ' Any failure, including a non-numeric company code, ends here. The account collection
@@ -414,6 +419,7 @@ Partial Public Class FormImport
                         End If
 
                     Next
+                    If BoolAddParenthese = 1 Then strrequete &= " 1 = 0 "
                     strrequete &= " ) "
                 End If
             End If
@@ -424,16 +430,19 @@ Partial Public Class FormImport
                         "data source=" & IO.Path.Combine(txtCheminBasesDeDonnees.Text, "SE_SOCW.accdb") & ";persist security info=false"
 
             cn = New OleDbConnection(Strchemin)
+            Try
             cn.Open()
             ListeTable = Recup_Donnees_Base(strrequete, spNomtable, cn)
             DataTableDom = Nothing
             DataTableDom = ListeTable.Tables(spNomtable)
             If Not DataTableDom Is Nothing AndAlso DataTableDom.Rows.Count <> 0 Then
                 For Each dRow As DataRow In DataTableDom.Rows
-                    gNVCComptesImport.Add(CStr(dRow.Item("RIB")), CStr(dRow.Item("DOS_CODE")))
+                    If Not IsDBNull(dRow.Item("RIB")) Then gNVCComptesImport.Add(CStr(dRow.Item("RIB")), CStr(dRow.Item("DOS_CODE")))
                 Next
             End If
+            Finally
             cn.Close()
+            End Try
 
         Catch ex As Exception
             Main.frmImport.XtraMessageBoxModal("Une erreur inconnue s'est produite dans getListeComptes. Détail : " & vbNewLine & vbNewLine & ex.Message & ex.StackTrace, _
