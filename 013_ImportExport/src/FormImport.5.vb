@@ -232,6 +232,9 @@ Partial Public Class FormImport
         radDestinataires_SDD_B2B.Checked = False
         radDestinataires_SDD_B2C.Checked = False
         radVirEur.Checked = False
+        radVirSCT.Checked = False
+        radMandats_SDD_B2B.Checked = False
+        radMandats_SDD_B2C.Checked = False
 
         Select Case strCoche
             Case "radClients"
@@ -326,6 +329,7 @@ Partial Public Class FormImport
 
                 ' Drops the trailing ", " left by the loop. For example, codes 3 and 12 give
                 ' "WHERE SOC_CODE IN (3, 12 )".
+                If gProfil.objLISTE_SOCIETES_COMPTES.Count = 0 Then strRequeteGB += "NULL, "
                 strRequeteGB = strRequeteGB.Remove(strRequeteGB.Length - 2, 2)
                 strRequeteGB += " ) "
             End If
