@@ -232,6 +232,7 @@ Partial Public Class FormImport
         ' Blocks the UI thread until the report closes. The result goes into the shared object,
         ' which the waiting thread reads once the flag drops.
         objClsModalForm.dr = clsForm.ShowDialog()
+        clsForm.Dispose()
 
 
         blnAttenteFormModal = False
@@ -264,7 +265,7 @@ Partial Public Class FormImport
         End If
 
         Clsmsgbox.drResultat = Main.frmImport.XtraMessageBoxModal(Clsmsgbox.StrContenuMsgBox, Clsmsgbox.strCaptionMsgbox, Clsmsgbox.MsgBoxButtons, Clsmsgbox.IconMsgBox, _
-                                                                  MessageBoxDefaultButton.Button1)
+                                                                  Clsmsgbox.MsgBoxDefaultButton)
 
         blnAttenteMsgBoxModal = False
 
@@ -374,12 +375,13 @@ Partial Public Class FormImport
             ' In folder mode a folder already typed is kept. Otherwise the profile's remittance
             ' folder is used, then REMISES under the application folder. If neither exists, the
             ' field is left unchanged.
-            If IO.Directory.Exists(txtFichierImport.EditValue) Then Exit Sub
+            If Not IO.Directory.Exists(txtFichierImport.EditValue) Then
 
-            If gProfil IsNot Nothing AndAlso IO.Directory.Exists(gProfil.CHEMINREMISES) Then
-                txtFichierImport.EditValue = gProfil.CHEMINREMISES
-            ElseIf IO.Directory.Exists(IO.Path.Combine(Application.StartupPath(), "REMISES")) Then
-                txtFichierImport.EditValue = IO.Path.Combine(Application.StartupPath(), "REMISES")
+                If gProfil IsNot Nothing AndAlso IO.Directory.Exists(gProfil.CHEMINREMISES) Then
+                    txtFichierImport.EditValue = gProfil.CHEMINREMISES
+                ElseIf IO.Directory.Exists(IO.Path.Combine(Application.StartupPath(), "REMISES")) Then
+                    txtFichierImport.EditValue = IO.Path.Combine(Application.StartupPath(), "REMISES")
+                End If
             End If
         End If
 
@@ -425,6 +427,7 @@ Partial Public Class FormImport
     Private Sub SimpleButton1_Click_1(ByVal sender As Object, ByVal e As EventArgs) Handles SimpleButton1.Click
         Dim frm As New FormRapportImportation("")
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub chkGestionAutoCycleVieMandat_CheckedChanged(sender As Object, e As EventArgs) Handles chkGestionAutoCycleVieMandat.CheckedChanged
