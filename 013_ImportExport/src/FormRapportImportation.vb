@@ -368,7 +368,7 @@ Public Class FormRapportImportation
                   End If
                 Next
                 If sb.Length > 0 Then
-                  sb.Remove(sb.Length - 1, 1)
+                  sb.Remove(sb.Length - ControlChars.NewLine.Length, ControlChars.NewLine.Length)
                 End If
 
                 rd("MESSAGES") = sb.ToString()
@@ -426,7 +426,7 @@ Public Class FormRapportImportation
 
         LoadRapportTechnique()
       Else
-        Me.lblNbInfo.Text = dtEnregistrements.Rows.Count & " information" + General.Pluriel(Me.GridViewRapport.RowCount, False)
+        Me.lblNbInfo.Text = dtEnregistrements.Rows.Count & " information" + General.Pluriel(dtEnregistrements.Rows.Count, False)
       End If
 
     Catch ex As Exception
@@ -501,7 +501,7 @@ L:        If DevExpress.XtraEditors.XtraMessageBox.Show("Fichier correctement en
   Private Sub ceQueIncorrect_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ceQueIncorrect.CheckedChanged
 
     If isRapportDynamique Then
-      If ceQueIncorrect.Checked AndAlso Not String.IsNullOrEmpty(ParametresRapportDynamique.Colonne_OK) Then
+      If ceQueIncorrect.Checked AndAlso Not String.IsNullOrEmpty(ParametresRapportDynamique.Colonne_OK) AndAlso dtEnregistrements.Columns.Contains(ParametresRapportDynamique.Colonne_OK) Then
         ' A ']' in the column name is escaped for the RowFilter bracket syntax. With no OK column,
         ' the filter is cleared instead.
         CType(Me.GridViewRapport.DataSource, DataView).RowFilter = "[" & ParametresRapportDynamique.Colonne_OK.Replace("]", "\]") & "] = 0"
