@@ -440,7 +440,7 @@ Partial Public Module General
         End If
 
         'vérification de la présence du code pays qui est obligatoire dans le code BIC
-        Dim strCodeBanquePaysIBAN As String = strIban.Substring(0, 2)
+        Dim strCodeBanquePaysIBAN As String = If(Len(strIban) < 2, "", strIban.Substring(0, 2))
 
 
         If strCodeBanquePaysIBAN = "" Then
