@@ -255,6 +255,7 @@ Partial Public Module General
 
         Exit Function
 erreur:
+        FileClose()
         If Dir(Fic_dest, FileAttribute.Normal) <> "" Then
             Kill(Fic_dest)
         End If
