@@ -124,6 +124,12 @@ Partial Public Module General
         Return res
     End Function
 
+    Private Function getClauseInDosCodeAutorises(ByVal CheminBDD As String) As String
+        Dim lst = getListeDosCodeAutorises(CheminBDD)
+        If lst.Count = 0 Then Return "NULL"
+        Return String.Join(",", lst.ToArray)
+    End Function
+
     Public Sub chargerDataViewEcrituresEtReleves(ByVal CheminBDD As String, ByVal isRecalculSoldes As Boolean, Optional ByVal ForcerChargement As Boolean = False)
 
         ' The views are cached after the first non-empty load. ForcerChargement reloads them, and
@@ -149,14 +155,14 @@ Partial Public Module General
             ' content.
             If Not isRecalculSoldes Then
                 ' On requete pour afficher dans la grid des relevés , sans le solde debut , ni solde fin (recherchés une après , parcourt fonction recherchée)
-                req_rel = String.Format("SELECT * FROM RELEVE WHERE DOS_CODE IN ({0})", String.Join(",", getListeDosCodeAutorises(CheminBDD).ToArray))
+                req_rel = String.Format("SELECT * FROM RELEVE WHERE DOS_CODE IN ({0})", getClauseInDosCodeAutorises(CheminBDD))
                 dvRel = New DataView(TurboDLL.BaseDeDonnees.RecupererDonneesBase(req_rel,
                                                                                  TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD,
                                                                                  False, Nothing, -1, Nothing, Nothing))
             End If
 
             ' ON recupere les ecritures reliée aux releves de ces societes
-            Dim request = String.Format("SELECT * FROM RELEVE LEFT JOIN ECRITURE ON  RELEVE.REL_NUM = ECRITURE.REL_NUM WHERE RELEVE.DOS_CODE IN ({0})", String.Join(",", getListeDosCodeAutorises(CheminBDD).ToArray))
+            Dim request = String.Format("SELECT * FROM RELEVE LEFT JOIN ECRITURE ON  RELEVE.REL_NUM = ECRITURE.REL_NUM WHERE RELEVE.DOS_CODE IN ({0})", getClauseInDosCodeAutorises(CheminBDD))
             dvEcrituresEtReleves = New DataView(TurboDLL.BaseDeDonnees.RecupererDonneesBase(request,
                                                                                             TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD,
                                                                                             False, Nothing, -1, Nothing, Nothing))
@@ -188,7 +194,7 @@ Partial Public Module General
                 Dim req_rel = String.Empty
                 If Not isRecalculSoldes Then
                     ' On requete pour afficher dans la grid des relevés , sans le solde debut , ni solde fin (recherchés une après , parcourt fonction recherchée)
-                    req_rel = String.Format("SELECT * FROM RELEVE WHERE DOS_CODE IN ({0})", String.Join(",", getListeDosCodeAutorises(CheminBDD).ToArray))
+                    req_rel = String.Format("SELECT * FROM RELEVE WHERE DOS_CODE IN ({0})", getClauseInDosCodeAutorises(CheminBDD))
                     ' In Access mode the connection is opened and closed around each group of
                     ' queries. The same connection object is reused for the later batch.
                     openConnect.Open()
@@ -199,7 +205,7 @@ Partial Public Module General
                 End If
 
                 ' ON recupere les ecritures reliée aux releves de ces societes
-                Dim request = String.Format("SELECT * FROM RELEVE LEFT JOIN ECRITURE ON  RELEVE.REL_NUM = ECRITURE.REL_NUM WHERE RELEVE.DOS_CODE IN ({0})", String.Join(",", getListeDosCodeAutorises(CheminBDD).ToArray))
+                Dim request = String.Format("SELECT * FROM RELEVE LEFT JOIN ECRITURE ON  RELEVE.REL_NUM = ECRITURE.REL_NUM WHERE RELEVE.DOS_CODE IN ({0})", getClauseInDosCodeAutorises(CheminBDD))
 
                 openConnect.Open()
 
