@@ -210,10 +210,15 @@ Partial Public Module General
             ' Montant_total is never assigned in this overload.
             Select Case Main.gstrModuleImp
 
-                Case "AVP", "VIR", "VCOM", "SCT", "SDD", "RLC", "LCR", "VMO"
+                Case "AVP", "VIR", "VCOM", "SCT", "SDD", "RLC", "LCR", "VMO", _
+                     "Clients", "Effets", "Virements", "Virements Internationaux", "Prélèvements", _
+                     "Destinataires", "bénéficiaires SEPA", "Virements SEPA", _
+                     "Destinataires de prélèvements SEPA Business to Client", "Prélèvements SEPA Business to Client", _
+                     "Destinataires de Prélèvements SEPA Business to Business", "Prélèvements SEPA Business to Business", _
+                     "Destinataires SEPAmail", "Demandes de règlement SEPAmail"
                     Main.gstrDevise = "EUR"
 
-                Case "ETR"
+                Case "ETR", "Bénéficiaires Internationaux"
                     Main.gstrDevise = "Toutes devises"
 
                 Case Else
@@ -366,8 +371,8 @@ Partial Public Module General
 
         Select Case Main.gstrModuleImp
 
-            ' This overload keys on display labels, while the stream overload keys on short codes.
-            ' Bénéficiaires is not listed here, so it gets Devise inconnue.
+            ' This overload keys on display labels, as the stream overload does besides its short
+            ' codes. Bénéficiaires is not listed here, so it gets Devise inconnue.
             Case "Clients", "Effets", "Virements", "Virements Internationaux", "Prélèvements", _
                  "Destinataires", "bénéficiaires SEPA", "Virements SEPA", _
                  "Destinataires de prélèvements SEPA Business to Client", "Prélèvements SEPA Business to Client", _
