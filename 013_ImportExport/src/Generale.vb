@@ -503,6 +503,7 @@ Partial Public Module General
             Dim BufferCourant As Byte()                                 'tableau contenant les buffers à la lecture
             Dim NBRE_Octets_lus As Integer                              'renvoie le nombre d'octets lus à chaque cycle de lecture
             Dim ASupprimer As Boolean = False
+            Dim decodeurUTF8 As Decoder = System.Text.Encoding.UTF8.GetDecoder()
             ' The chunk count is the ceiling of length over buffer size. For example, 2,500,000
             ' bytes gives 2 full chunks plus 1 partial, so 3. An empty file gives 0, so the
             ' function returns False and the temporary file is deleted.
@@ -514,12 +515,13 @@ Partial Public Module General
                     ReDim Preserve BufferCourant(NBRE_Octets_lus - 1)
                 End If
 
-                Dim strBufferCourant As String = TurboDLL.General.ReplaceAccent(System.Text.Encoding.UTF8.GetString(BufferCourant))     'supression des accents et cedilles
+                Dim tabCaracteres(decodeurUTF8.GetCharCount(BufferCourant, 0, BufferCourant.Length, Nb = NBRE_Buffer - 1) - 1) As Char
+                decodeurUTF8.GetChars(BufferCourant, 0, BufferCourant.Length, tabCaracteres, 0, Nb = NBRE_Buffer - 1)
+                Dim strBufferCourant As String = TurboDLL.General.ReplaceAccent(New String(tabCaracteres))     'supression des accents et cedilles
+                If strFiltreSEPA.IsMatch(strBufferCourant) Then ASupprimer = True
                 strBufferCourant = strFiltreSEPA.Replace(strBufferCourant, strCaractereRemplacement)
-                ' The cleaned chunk is compared with the byte count, not with its length before
-                ' filtering. With a one-character replacement the regex never shortens the text,
-                ' so the file counts as changed only when decoding or accent removal left fewer
-                ' characters than bytes read.
+                ' The chunk is flagged when the filter finds a forbidden character, or when
+                ' decoding or accent removal left fewer characters than bytes read.
                 If strBufferCourant.Length < NBRE_Octets_lus Then       'caractere interdit détecté ?
                     ASupprimer = True
                 End If
