@@ -197,8 +197,8 @@ Module GestionDesFichiers
 		Function LireFichierParLigne_v2(ByRef lngOffset As Long, ByRef intErr As Integer, Optional ByRef intNumLigne As Integer = 0, Optional ByRef form As Form = Nothing, Optional ByVal objConn As OleDbConnection = Nothing) As String
 
 			Dim strLigne As String
-			Dim objFile As System.IO.FileStream
-			Dim objReader As System.IO.StreamReader
+			Dim objFile As System.IO.FileStream = Nothing
+			Dim objReader As System.IO.StreamReader = Nothing
 
 			Try
 
@@ -277,7 +277,7 @@ Module GestionDesFichiers
 										lngOffset = lngOffset + 320
 									End If
 								End If
-							Catch ex As Exception
+							Catch ex As NullReferenceException
 							End Try
 						End If
 
@@ -379,9 +379,13 @@ Module GestionDesFichiers
 						End Try
 
 						Try
-							' If either number fails to parse, this whole group of columns is
-							' dropped and the line has fewer fields.
-							libelleBen = libelleBen & libelleBenCourt & ";" & objVirInternational.O5_CODE_BIC_BANQUE_BENEFICIAIRE & ";" & objVirInternational.O5_NOM_BANQUE_BENEFICIAIRE & ";" & objVirInternational.O5_LOCALISATION_AGENCE_BENEFICIAIRE_1 & ";" & objVirInternational.O5_LOCALISATION_AGENCE_BENEFICIAIRE_2 & ";" & objVirInternational.O5_LOCALISATION_AGENCE_BENEFICIAIRE_3 & ";" & objVirInternational.O5_CODE_PAYS_BANQUE_BENEFICIAIRE & ";" & General.LireMontant(Double.Parse(objVirInternational.O4_MONTANT_ORDRE), Integer.Parse(objVirInternational.O4_NOMBRE_DECIMALES)) & ";" & objVirInternational.O3_CODE_DEVISE_COMPTE_A_DEBITER & ";" & objVirInternational.O4_REFERENCE_OPERATION & ";" & objVirInternational.O4_CODE_PAYS_BDF & ";"
+							' If either number fails to parse, the amount column is left empty.
+							Dim strMontant As String = String.Empty
+							Try
+								strMontant = General.LireMontant(Double.Parse(objVirInternational.O4_MONTANT_ORDRE), Integer.Parse(objVirInternational.O4_NOMBRE_DECIMALES))
+							Catch ex As Exception
+							End Try
+							libelleBen = libelleBen & libelleBenCourt & ";" & objVirInternational.O5_CODE_BIC_BANQUE_BENEFICIAIRE & ";" & objVirInternational.O5_NOM_BANQUE_BENEFICIAIRE & ";" & objVirInternational.O5_LOCALISATION_AGENCE_BENEFICIAIRE_1 & ";" & objVirInternational.O5_LOCALISATION_AGENCE_BENEFICIAIRE_2 & ";" & objVirInternational.O5_LOCALISATION_AGENCE_BENEFICIAIRE_3 & ";" & objVirInternational.O5_CODE_PAYS_BANQUE_BENEFICIAIRE & ";" & strMontant & ";" & objVirInternational.O3_CODE_DEVISE_COMPTE_A_DEBITER & ";" & objVirInternational.O4_REFERENCE_OPERATION & ";" & objVirInternational.O4_CODE_PAYS_BDF & ";"
 						Catch ex As Exception
 
 						End Try
@@ -427,9 +431,8 @@ Module GestionDesFichiers
 							End If
 						End While
 
-						' The 06 record itself always adds 2 for a CR LF, whatever
-						' gblnPresenceVbCrLf says.
-						lngOffset = lngOffset + Long.Parse(strLigne.Length) + 2
+						' The 06 record adds 2 for a CR LF only when gblnPresenceVbCrLf is set.
+						lngOffset = lngOffset + Long.Parse(strLigne.Length) + IIf(gblnPresenceVbCrLf, 2, 0)
 						' A blank 24-character field at position 54 is replaced by a lookup from
 						' the fields at 149 and 86. gintIndiceDomVide counts how often that
 						' happens.
@@ -672,6 +675,9 @@ Module GestionDesFichiers
 				' is prefixed with the method name. A missing file arrives here too.
 				intErr = 1
 				Return "LireFichierParLigne_v2 : " & ex.Message
+			Finally
+				If objReader IsNot Nothing Then objReader.Close()
+				If objFile IsNot Nothing Then objFile.Close()
 			End Try
 
 		End Function
