@@ -280,7 +280,7 @@ Module Import
                 End If
 
             Case "mt"
-                FormaterMontantSQL(strDonnee)
+                strDonnee = FormaterMontantSQL(strDonnee)
                 Dim pos As Integer = 1
                 Dim bVirgule As Boolean = False
 
@@ -891,7 +891,7 @@ Module Import
 
                     'Sur Destinataire fichier CSV il peut manquer des champs 
                     '--> on les rajoute pour continuer le traitement même si pas parfait
-                    If gstrModuleImp = "Destinataires" AndAlso strSript.Split(";").Length < 20 Then
+                    If gstrModuleImp = "Destinataires" AndAlso strSript <> "False" AndAlso strSript <> "FIN" AndAlso strSript <> "" AndAlso strSript.Split(";").Length < 20 Then
                         strSript = strSript & "".PadRight(20 - strSript.Split(";").Length, ";")
                     End If
 
@@ -1810,9 +1810,10 @@ Module Import
                             " IS NULL AND ", _
                             " = '" & strDonneesEnregistrement(gintIndiceChampsFichierRem + gintNbreChampsFichierRem - 1) & "' AND ") & _
                         gstrChampsBaseRem(gintIndiceChampsBaseCoord) & " = '" & strDonneesEnregistrement(gintIndiceChampsFichierCoord) & "'"
-            dataTableRecupCodeDomSocMontantDate.Select(Condition, strTriDom)
+            Dim lstDataRowRem As DataRow() = dataTableRecupCodeDomSocMontantDate.Select(Condition, strTriDom)
 
-            If Not Rem_CollecRem(CollectionRequetesRem, _
+            If lstDataRowRem.Length = 0 AndAlso _
+               Not Rem_CollecRem(CollectionRequetesRem, _
                                  strDonneesEnregistrement(gintIndiceChampsFichierCoord), _
                                  strDonneesEnregistrement(gintIndiceChampsFichierDom + gintNbreChampsFichierDom - 2), _
                                  strDonneesEnregistrement(gintIndiceChampsFichierRem), _
