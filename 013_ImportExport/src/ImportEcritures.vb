@@ -47,6 +47,7 @@ Module ImportEcritures
         Else
             Dim i As Integer = -1
             Dim numImportRecord As Integer = 0
+            Dim rapEcritures As List(Of EntreeRapportMeta) = rap.FindAll(Function(r) r.isCorrect)
             For Each ecr As CLSEcriture In ListeEcritures
                 i += 1
                 'REQUETE 0
@@ -110,8 +111,8 @@ Module ImportEcritures
                         requeteInsert05.addInteger("RAPPROCHE", 0)
 
                         If Not (TurboDLL.BaseDeDonnees.AddRequeteTransaction(requeteInsert05.ToRequeteString(False, False), TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD(), False, message, Nothing, Nothing)) Then
-                            gRapport(i).isCorrect = False
-                            gRapport(i).ajouterMessage("L'écriture complémentaire n'a pas pu être insérée correctement : " & message)
+                            rapEcritures(i).isCorrect = False
+                            rapEcritures(i).listeMessages.Add("L'écriture complémentaire n'a pas pu être insérée correctement : " & message)
                             ' Continue For skips the count below, so numImportRecord counts only
                             ' entries whose every step succeeded. The main insert above is not
                             ' undone here.
@@ -122,15 +123,15 @@ Module ImportEcritures
                                                                     & "ECR_NUM_04 = " & il & " " _
                                                                     & "WHERE ECR_NUM = " & il
                         If Not (TurboDLL.BaseDeDonnees.AddRequeteTransaction(requeteUpdateEcrituresOperation, TurboDLL.AccesModules.ListeModule.ModuleReleve.BDD(), False, message, Nothing, Nothing)) Then
-                            gRapport(i).isCorrect = False
-                            gRapport(i).ajouterMessage("L'écriture n'a pas pu être mise à jour avec le numéro de l'écriture complémentaire : " & message)
+                            rapEcritures(i).isCorrect = False
+                            rapEcritures(i).listeMessages.Add("L'écriture n'a pas pu être mise à jour avec le numéro de l'écriture complémentaire : " & message)
                             Continue For
                         End If
                     End If
                     numImportRecord = numImportRecord + 1
                 Else
-                    gRapport(i).isCorrect = False
-                    gRapport(i).ajouterMessage("L'écriture n'a pas pu être insérée correctement : " & message)
+                    rapEcritures(i).isCorrect = False
+                    rapEcritures(i).listeMessages.Add("L'écriture n'a pas pu être insérée correctement : " & message)
                 End If
             Next
             gRecapitulatif.Add(New clsRecapRapport("Nombre d'écritures prévisionnelles insérées", numImportRecord))
@@ -189,7 +190,7 @@ Module ImportEcritures
             ecr.RIB = segments(5)
             ecr.DosCode = gNVCComptesImport.GetValues(ecr.RIB)(0)
         Catch ex As Exception
-            entreeRapport.listeMessages.Add("Le RIB " & segments(5) & " n'est pas connu de la SEv2 ou est inaccessible pour ce profil")
+            entreeRapport.listeMessages.Add("Le RIB " & ecr.RIB & " n'est pas connu de la SEv2 ou est inaccessible pour ce profil")
             Return Nothing
         End Try
 
