@@ -304,8 +304,8 @@ Public Class Importation
 
     Private Sub Valider_Enregistrements()
 
-        ' Validate catches its own errors, so every record reaches Insert and the report, valid or
-        ' not.
+        ' Validate catches its own errors, so every record reaches the report, valid or not. Only
+        ' valid records are inserted.
         For Each cl As Client In LstClients
             cl.Validate()
         Next
@@ -341,7 +341,7 @@ Public Class Importation
                     Dim blnClientAjoute As Boolean = False
                     Dim blnDomiciliationAjoutee As Boolean = False
                     Dim blnClientRattacheALaSociete As Boolean = False
-                    Client.Insert(blnClientAjoute, blnClientRattacheALaSociete, blnDomiciliationAjoutee)
+                    If Client.isValid Then Client.Insert(blnClientAjoute, blnClientRattacheALaSociete, blnDomiciliationAjoutee)
 
                     'Ajout d'un compteur si nécessaire
                     If blnClientAjoute Then
@@ -374,8 +374,8 @@ Public Class Importation
                 Dim iClientsRattachesALaSociete As Integer = 0
                 Dim irappel As Integer = -1
 
-                ' Each bill goes through the full client, link and account sequence. Several bills
-                ' for one client create the client once, then report it as already present.
+                ' Each valid bill goes through the full client, link and account sequence. Several
+                ' bills for one client create the client once, then report it as already present.
                 For Each Effet As Effet In LstEffets
                     irappel = irappel + 1
                     Dim e As New EntreeRapport
@@ -390,7 +390,7 @@ Public Class Importation
                     Dim blnDomiciliationAjoutee As Boolean = False
                     Dim blnEffetAjoute As Boolean = False
                     Dim blnClientRattacheALaSociete As Boolean = False
-                    Effet.Insert(blnClientAjoute, blnClientRattacheALaSociete, blnDomiciliationAjoutee, blnEffetAjoute)
+                    If Effet.isValid Then Effet.Insert(blnClientAjoute, blnClientRattacheALaSociete, blnDomiciliationAjoutee, blnEffetAjoute)
 
                     'Ajout d'un compteur si nécessaire
                     If blnClientAjoute Then
@@ -936,7 +936,7 @@ Public Class Importation
                     .addInteger("ID_CLIENT", strID_CLIENT)
 
                     .addMontant("EFF_MONTANT", Me.EFF_MONTANT)
-                    .add("EFF_MONNAIE", "E", 0, True, "", False)
+                    .add("EFF_MONNAIE", Me.EFF_MONNAIE, 0, True, "", False)
                     .addDate("EFF_ECHEANCE", Me.EFF_ECHEANCE)
                     .addDate("EFF_CREATION", Me.EFF_CREATION)
 
