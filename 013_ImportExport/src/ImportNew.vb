@@ -130,7 +130,8 @@ Module ImportNew
                 BaseDeDonnees.ExecuterRequete("DELETE FROM DOMICILIATION_DESTINATAIRE WHERE DOD_CODE = " & intIndiceDomiciliationCourant, AccesModules.ListeModule.ModulePrelevement.BDD)
 
                 ' Every AddRequeteTransaction call in parseFichier joins this transaction. It is
-                ' committed once, at the end of parseFichier. Only these two modules open it.
+                ' committed at the end of parseFichier, or empty when the CSV header is refused.
+                ' Only these two modules open it.
                 BaseDeDonnees.OuvrirTransaction(AccesModules.ListeModule.ModulePrelevement.BDD)
         End Select
 
@@ -582,12 +583,17 @@ Module ImportNew
                                 ' and the field list together. CSV files of other modules get no
                                 ' header check here.
                                 If strLgEnCoursTrt.Replace(" ", "").Trim.ToUpper <> "DEST_CODE;DEST_RS;DEST_AD1;DEST_AD2;DEST_CP;DEST_VILLE;DEST_TEL;DOD_RIB;DOD_AGENCE;DEST_REPERE;DEST_MONTANT;DEST_MONNAIE;DEST_LIBELLE;DEST_REF;DEST_AUTO;DEST_PERIODICITE;DEST_PREMIER_AVP;DEST_NB_AVP;DEST_FIN_AVP;DEST_TOP_DATE" Then
-                                    ' Returns before any query is queued and before the commit.
+                                    ' Returns before any query is queued; the empty transaction
+                                    ' is committed and the BIC connection closed.
                                     ' The Finally below still closes the reader.
+                                    BaseDeDonnees.CommitTransaction(AccesModules.ListeModule.ModulePrelevement.BDD)
+                                    If import_SDD.gConnexionBIC.State = ConnectionState.Open Then import_SDD.gConnexionBIC.Close()
                                     Return "Le format CSV du fichier d'import n'est pas correct"
                                 End If
                             ElseIf Main.gstrModuleImp = "Prélèvements" Then
                                 If strLgEnCoursTrt.Replace(" ", "").Trim.ToUpper <> "DEST_CODE;PRE_RS;PRE_AD1;PRE_AD2;PRE_CP;PRE_VILLE;PRE_TEL;PRE_RIB;PRE_AGENCE;PRE_MONTANT;PRE_MONNAIE;PRE_LIBELLE;PRE_REF;PRE_EXECUTION" Then
+                                    BaseDeDonnees.CommitTransaction(AccesModules.ListeModule.ModulePrelevement.BDD)
+                                    If import_SDD.gConnexionBIC.State = ConnectionState.Open Then import_SDD.gConnexionBIC.Close()
                                     Return "Le format CSV du fichier d'import n'est pas correct"
                                 End If
                             End If
