@@ -215,8 +215,10 @@ Namespace ImportSMR
             Try
 
                 If System.IO.Path.GetExtension(NomFichier).ToLower = ".csv" Then
+                    _isFichierCSV = True
                     Analyse_Fichier_CSV()
                 Else
+                    _isFichierCSV = False
                     Analyse_Fichier_Classique()
                 End If
 
@@ -258,8 +260,6 @@ Namespace ImportSMR
             Dim lngIndexLigne As Integer = -1
             ' traitement enregistrement par enregistrement
             For Each entry As EntrySepaMail In LstEntrySepaMail
-                entry.lstErreurs.Clear()
-
                 lngIndexLigne = lngIndexLigne + 1
 
                 'instanciation classe rapport
@@ -270,6 +270,7 @@ Namespace ImportSMR
 
                 MsgRapport.BIC = strBIC
                 MsgRapport.commentaire = String.Join("|", entry.lstErreurs.ToArray)
+                entry.lstErreurs.Clear()
 
                 MsgRapport.raisonSociale = entry.DEST_RS
                 MsgRapport.nomFichier = NomFichier
@@ -284,7 +285,7 @@ Namespace ImportSMR
                 Dim blnGroupeAjoute As Boolean = False           'rattachement groupe
                 Dim blnDemandeReglementAjoutee As Boolean = False        'création demande règlement
 
-                entry.Insert(blnDestinataireAjoute, blnDestinataireRattacheALaSociete, blnDomiciliationAjoutee, blnGroupeAjoute, blnDemandeReglementAjoutee)
+                If entry.isValid Then entry.Insert(blnDestinataireAjoute, blnDestinataireRattacheALaSociete, blnDomiciliationAjoutee, blnGroupeAjoute, blnDemandeReglementAjoutee)
                 If blnDestinataireAjoute = True Then intCompteurDEstinataireAjoute += 1
                 If blnDomiciliationAjoutee = True Then intCompteurDomiciliationAjoutee += 1
                 If blnDestinataireRattacheALaSociete = True Then intCompteurDestinataireRattacheALaSociete += 1        'création « SOCIETE_DESTINATAIRE »
@@ -475,7 +476,7 @@ Namespace ImportSMR
 
                     insertDOS.addInteger("DOS_SOLDE_INI", 0)
 
-                    insertDOS.add("DOS_NOMFIC", String.Format("{0}_{1}", TurboDLL.General.CleanSqlArgument(Main.gstrNomSocieteImport), TurboDLL.General.CleanSqlArgument(strNomBanque).ToUpper.Replace(" ", "_"), 45))
+                    insertDOS.add("DOS_NOMFIC", String.Format("{0}_{1}", TurboDLL.General.CleanSqlArgument(Main.gstrNomSocieteImport), TurboDLL.General.CleanSqlArgument(strNomBanque).ToUpper.Replace(" ", "_")), 45)
 
                     insertDOS.addInteger("SOC_CODE", Main.gstrNumSocImp)
 
@@ -675,10 +676,10 @@ Namespace ImportSMR
                     Patterns.Clean(GROUPE_DATE_PREMIER_DRE, Patterns.TypeDonneeAttendu.type_date, eGroupe.DEST_PREMIER_DRE, _dtMCD, lstErr)
                     Patterns.Clean(GROUPE_NB_DRE, Patterns.TypeDonneeAttendu.type_entier, eGroupe.DEST_NB_DRE, _dtMCD, lstErr)
                     Patterns.Clean(GROUPE_DATE_FIN_DRE, Patterns.TypeDonneeAttendu.type_date, eGroupe.DEST_FIN_DRE, _dtMCD, lstErr)
-                    Patterns.Clean(GROUPE_DATE_DERNIER_DRE, Patterns.TypeDonneeAttendu.type_date, eGroupe.DEST_FIN_DRE, _dtMCD, lstErr)
+                    Patterns.Clean(GROUPE_DATE_DERNIER_DRE, Patterns.TypeDonneeAttendu.type_date, eGroupe.DEST_TOP_DATE, _dtMCD, lstErr)
                     Patterns.Clean(GROUPE_NB_JOURS_AVANT_EXPIRATION, Patterns.TypeDonneeAttendu.type_entier, eGroupe.NB_JOURS_AVANT_EXPIRATION, _dtMCD, lstErr)
                     Patterns.Clean(GROUPE_MODIF_MONTANT_ACCEPTEE, Patterns.TypeDonneeAttendu.type_boolean, eGroupe.MODIF_MONTANT_ACCEPTEE, _dtMCD, lstErr)
-                    Patterns.Clean(GROUPE_PAIEMENT_IMMEDIAT, Patterns.TypeDonneeAttendu.type_boolean, eGroupe.NB_JOURS_AVANT_EXPIRATION, _dtMCD, lstErr)
+                    Patterns.Clean(GROUPE_PAIEMENT_IMMEDIAT, Patterns.TypeDonneeAttendu.type_boolean, eGroupe.PAIEMENT_IMMEDIAT, _dtMCD, lstErr)
                     Patterns.Clean(GROUPE_PREFERENCE_IMMEDIATE, Patterns.TypeDonneeAttendu.type_boolean, eGroupe.PREFERENCE_IMMEDIATE, _dtMCD, lstErr)
                     Patterns.Clean(GROUPE_ULTDBT_RS, Patterns.TypeDonneeAttendu.type_string_classique, eGroupe.ULTDEB_RS, _dtMCD, lstErr)
                     eGroupe = Nothing
@@ -711,6 +712,11 @@ Namespace ImportSMR
                     Patterns.Clean(DRE_CODE_OPE, Patterns.TypeDonneeAttendu.type_string_classique, eDemandeReglement.CODE_OPE, _dtMCD, lstErr)
 
                     eDemandeReglement = Nothing
+
+                    If lstErr.Count > 0 Then
+                        lstErreurs.AddRange(lstErr)
+                        isValid = False
+                    End If
 
                     If General.IsEmpty(GROUPE_NOM) = False Then
 
