@@ -240,9 +240,8 @@ Public Class Formats
                         End If
                     End If
 
-                    ' This is set after every included property, including ones skipped in
-                    ' simplified mode.
-                    laSeparation = ";"
+                    ' This is set after every property that was appended to the list.
+                    If Not isSimplifie OrElse CBool(isChampObligatoire) Then laSeparation = ";"
 
                 End If
 
