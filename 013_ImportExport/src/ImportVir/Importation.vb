@@ -116,11 +116,11 @@ Public Class Importation
             Dim DATE_VALEUR As String = String.Empty
             Do While Not myReader.EndOfStream
                 strLigne = myReader.ReadLine
-                ' Every line must have at least two characters, or Substring throws. The first
-                ' line read by the outer loop is tested here too, so a file may start directly
-                ' with a "06" line.
-                Do While strLigne.Substring(0, 2) <> "06"
-                    If strLigne.Substring(0, 2) = "03" Then
+                ' Lines shorter than two characters are skipped like any other non-"06" line. The
+                ' first line read by the outer loop is tested here too, so a file may start
+                ' directly with a "06" line.
+                Do While Not strLigne.StartsWith("06", StringComparison.Ordinal)
+                    If strLigne.StartsWith("03", StringComparison.Ordinal) Then
                         ' This is five characters read as day, month and one year digit. For
                         ' example, "15031" gives 15/03/2011.
                         strCDirection = Trim(strLigne.Substring(25, 5))
@@ -646,9 +646,8 @@ Public Class Importation
                 VIR_TEL = Patterns.Clean(VIR_TEL, Patterns.TypeDonneeAttendu.type_string_alphanum, "VIR_TEL", Importation.dtMCD, lstErreurs)
                 VIR_VILLE = Patterns.Clean(VIR_VILLE, Patterns.TypeDonneeAttendu.type_string_alphanum, "VIR_VILLE", Importation.dtMCD, lstErreurs)
                 VIR_AGENCE = Patterns.Clean(VIR_AGENCE, Patterns.TypeDonneeAttendu.type_string_alphanum, "VIR_AGENCE", Importation.dtMCD, lstErreurs)
-                ' This is cleaned as type_string_alphanum, whereas Beneficiaire cleans DOB_RIB as
-                ' type_rib.
-                VIR_RIB = Patterns.Clean(VIR_RIB, Patterns.TypeDonneeAttendu.type_string_alphanum, "VIR_RIB", Importation.dtMCD, lstErreurs)
+                ' This is cleaned as type_rib, as Beneficiaire cleans DOB_RIB.
+                VIR_RIB = Patterns.Clean(VIR_RIB, Patterns.TypeDonneeAttendu.type_rib, "VIR_RIB", Importation.dtMCD, lstErreurs)
                 VIR_EXECUTION = Patterns.Clean(VIR_EXECUTION, Patterns.TypeDonneeAttendu.type_date, "VIR_EXECUTION", Importation.dtMCD, lstErreurs)
 
                 If lstErreurs.Count > 0 Then
