@@ -147,32 +147,33 @@ Module Import_Vir_Benef_SCT
             End If
 
             If isFichierCSV(gstrCheminCompletFichierImport) Then
-                Dim sr As New StreamReader(gstrCheminCompletFichierImport)
+                Using sr As New StreamReader(gstrCheminCompletFichierImport)
 
-                ' The first line is a header and is dropped unread. A file with only the
-                ' header yields no records.
-                sr.ReadLine() 'Elimine l'entete 
+                    ' The first line is a header and is dropped unread. A file with only the
+                    ' header yields no records.
+                    sr.ReadLine() 'Elimine l'entete 
 
-                While sr.Peek <> -1
-                    ' Fields are split on ';' only, with no quoting. A value that contains a
-                    ' ';' therefore shifts every following column.
-                    Dim ligne() As String = sr.ReadLine().Split(";"c)
-                    'Rajout du controle a partir de donnee par donnee
-                    If gstrModuleImp = "Virements SEPA" Then
-                        Nettoyage_Donnees_Enr_SCT(ligne, gstrChampsFichierRem)
-                    Else
-                        Nettoyage_Donnees_Enr_SCT(ligne, gstrChampsFichier)
-                    End If
+                    While sr.Peek <> -1
+                        ' Fields are split on ';' only, with no quoting. A value that contains a
+                        ' ';' therefore shifts every following column.
+                        Dim ligne() As String = sr.ReadLine().Split(";"c)
+                        'Rajout du controle a partir de donnee par donnee
+                        If gstrModuleImp = "Virements SEPA" Then
+                            Nettoyage_Donnees_Enr_SCT(ligne, gstrChampsFichierRem)
+                        Else
+                            Nettoyage_Donnees_Enr_SCT(ligne, gstrChampsFichier)
+                        End If
 
-                    ' A blank line splits into a single empty element. Such lines are skipped
-                    ' after cleaning.
-                    If ligne Is Nothing OrElse ligne.Length = 1 Then
-                        Continue While
-                    End If
+                        ' A blank line splits into a single empty element. Such lines are skipped
+                        ' after cleaning.
+                        If ligne Is Nothing OrElse ligne.Length = 1 Then
+                            Continue While
+                        End If
 
-                    _listeEnregistrements.Add(ligne)
+                        _listeEnregistrements.Add(ligne)
 
-                End While
+                    End While
+                End Using
 
             ElseIf documentImport IsNot Nothing Then
                 For Each infoCdt As TurboDLL.SCT.PaymentInstructionInformation1 In documentImport.pain00100102.PmtInf
@@ -352,6 +353,8 @@ Module Import_Vir_Benef_SCT
                 If gstrNomGroupeImport <> String.Empty Then
                     CleValeur.add("BENEF_REPERE", gstrNomGroupeImport)
                     listeChampsValueImport.Add(gstrNomGroupeImport)
+                Else
+                    listeChampsValueImport.Add("")
                 End If
 
                 CleValeur.add("BENEF_MONTANT", "")
@@ -373,7 +376,7 @@ Module Import_Vir_Benef_SCT
                     chainefinale = chainefinale & valeur & ";"
                 Next
 
-                Return chainefinale
+                Return chainefinale.Substring(0, chainefinale.Length - 1)
             End If
 
             Dim montant As String = CreditTransferTransactionInformation.Amt.Item.value
@@ -396,7 +399,7 @@ Module Import_Vir_Benef_SCT
             End If
 
             Dim RI As String = String.Empty
-            If Not IsNothing(CreditTransferTransactionInformation.RmtInf) Then
+            If Not IsNothing(CreditTransferTransactionInformation.RmtInf) AndAlso Not IsNothing(CreditTransferTransactionInformation.RmtInf.Ustrd) AndAlso CreditTransferTransactionInformation.RmtInf.Ustrd.Length > 0 Then
                 ' Only the first unstructured remittance line is kept.
                 RI = CreditTransferTransactionInformation.RmtInf.Ustrd(0)
             End If
@@ -572,6 +575,8 @@ Module Import_Vir_Benef_SCT
                 'If we have received a group name, attach it to the group
                 If gstrNomGroupeImport <> String.Empty Then
                     listeChampsValueImport.Add(gstrNomGroupeImport)
+                Else
+                    listeChampsValueImport.Add("")
                 End If
                 listeChampsValueImport.Add("")
                 listeChampsValueImport.Add("")
@@ -586,7 +591,7 @@ Module Import_Vir_Benef_SCT
                     chainefinale = chainefinale & valeur & ";"
                 Next
 
-                Return chainefinale
+                Return chainefinale.Substring(0, chainefinale.Length - 1)
             End If
 
             Dim montant As String = CreditTransferTransactionInformation.Amt.InstdAmt.Value
@@ -1149,7 +1154,7 @@ Module Import_Vir_Benef_SCT
             Select Case gstrModuleImp
                 Case "Virements SEPA"
                     strNomsChamps = gstrChampsFichierRem
-                    strChampRepere = "CT_REPERE"
+                    strChampRepere = "BENEF_REPERE"
                     strChampMontant = "CT_MONTANT"
                     strChampRI = "CT_RI"
                     strChampRefId = "CT_REF_ID"
@@ -1366,6 +1371,8 @@ Module Import_Vir_Benef_SCT
                     intIndex += 1
                 Catch exLigne As Exception
                     wLog("Erreur lors de la création du virement SCT : " & exLigne.Message & exLigne.StackTrace)
+                    _rapport(intIndex).isCorrect = False
+                    _rapport(intIndex).ajouterMessage("Erreur lors de la création du virement SCT : " & exLigne.Message)
                     intIndex += 1
                 End Try
             Next
