@@ -90,7 +90,7 @@ Public Class MandatsDemats
         Try
             Dim nomFichier As String = ""
             'on cré un dossier mandats dans le dossier chemin
-            Dim dossierCreeFinal As String = chemin & " \mandats" & timestamp & "\ "
+            Dim dossierCreeFinal As String = chemin & "\mandats" & timestamp & "\"
             If Not Directory.Exists(dossierCreeFinal) Then
                 Directory.CreateDirectory(dossierCreeFinal)
             End If
@@ -102,10 +102,11 @@ Public Class MandatsDemats
             nomFichier = Me._Rum & "-" & Me._Destinataire.RaisonSociale & ".pdf"
             ' CreateNew throws if the file already exists, so a second mandate with the same RUM
             ' and company name is reported as incorrect instead of overwriting the first.
-            Dim fs As New FileStream(dossierCreeFinal & NettoyageNomFichier(nomFichier), System.IO.FileMode.CreateNew)
-            Dim s As New BinaryWriter(fs)
-            s.Write(b, 0, b.Length)
-            s.Close()
+            Using fs As New FileStream(dossierCreeFinal & NettoyageNomFichier(nomFichier), System.IO.FileMode.CreateNew)
+                Dim s As New BinaryWriter(fs)
+                s.Write(b, 0, b.Length)
+                s.Close()
+            End Using
             'ajouter la ligne dans le rapport
             Dim rapp As New EntreeRapport
             rapp.IBAN = Me._Rum
@@ -114,6 +115,7 @@ Public Class MandatsDemats
             rapp.isCorrect = True
             rapp.nomFichier = dossierCreeFinal & NettoyageNomFichier(nomFichier)
             Main.gRapport.Add(rapp)
+            Return True
         Catch ex As Exception
 
             Dim rapp As New EntreeRapport
