@@ -59,8 +59,8 @@ Public Class Patterns
         rows = dtMCD.Select("CHAMP = '" & strNomChamp & "'")
         If rows.Length > 0 Then
             intTailleMaxChamp = General.TransformeCInt(rows(0)("TAILLE_MAX"), Decimal.Zero)
-            ' This variable holds NULL_AUTORISE and is used in the final emptiness test.
-            booleanChampObligatoire = TurboDLL.General.TransformeCBool(rows(0)("NULL_AUTORISE"))
+            ' This variable holds the opposite of NULL_AUTORISE and is used in the final emptiness test.
+            booleanChampObligatoire = Not TurboDLL.General.TransformeCBool(rows(0)("NULL_AUTORISE"))
             strTypeChamp = General.TransformeCStr(rows(0)("TYPE"), False, True)
         Else
             ' A field not described in dtMCD is cut to 255 characters and its flag is True.
@@ -75,15 +75,15 @@ Public Class Patterns
         'Si le champ est vide alors le champ retourné vide est valide
 
         Select Case TypeDonneeAttendu
-            ' An empty value is accepted. Otherwise the value is written back as an integer, so
-            ' leading zeros are lost: "01000" becomes "1000".
+            ' An empty value is accepted. Otherwise the value must parse as an integer; its
+            ' digits are kept, leading zeros included: "01000" stays "01000".
             Case patterns.TypeDonneeAttendu.type_code_postal
                 If General.IsEmpty(FieldToClean, True) = False Then
                     Dim integerValue As Integer = 0
                     If Integer.TryParse(FieldToClean, integerValue) = False Then
                         lstRetours.Add("Impossible de convertir la valeur du champ '" & strNomChamp & "' : '" & FieldToClean & "' en un code postal valide")
                     Else
-                        FieldToClean = integerValue
+                        FieldToClean = FieldToClean.Trim()
                     End If
                 End If
 
