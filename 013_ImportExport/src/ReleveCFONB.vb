@@ -591,9 +591,9 @@ Public Class ReleveCFONB
                 .Append(New String(" "c, 16)).Append(ControlChars.NewLine)
             End With
 
-            NbEcritures = dvEcritures.Count
+            NbEcritures = If(dvEcritures Is Nothing, 0, dvEcritures.Count)
 
-            For k As Integer = 0 To dvEcritures.Count - 1
+            For k As Integer = 0 To NbEcritures - 1
 
                 '----Ecriture
                 Dim EntreeRapport As EntreeRapport = New EntreeRapport
@@ -637,12 +637,11 @@ Public Class ReleveCFONB
                     Dim Current_decMntTransmis As Decimal = TransformeCDec(dvEcritures.Item(k).Item("ECR_MONTANT_TRANSMIS"), 0)
 
                     decSoldeApresDernierMouvement += Current_decMntTransmis
-                    If isExportEcrituresComplementaires Then
+                    If isExportEcrituresComplementaires AndAlso Not String.IsNullOrEmpty(General.TransformeCStr(dvEcritures(k).Item("ECR_NUM_04"), False, True)) Then
 
                         ' Select runs on the whole table behind dvEcrituresEtReleves, so the
                         ' view's filter and sort do not apply. The expression is built from the
-                        ' raw ECR_NUM_04, and an empty value makes an invalid expression that
-                        ' lands in the Catch.
+                        ' raw ECR_NUM_04, and an empty value writes no 05 lines.
                         Dim rows() As DataRow = General.dvEcrituresEtReleves.Table.Select("ECR_NUM_04 = " & dvEcritures(k).Item("ECR_NUM_04") & " AND ECR_05 = True")
                         If rows.Length > 0 Then
                             For j As Integer = 0 To rows.Length - 1
