@@ -20,6 +20,17 @@ Namespace SDD
         System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> _
         Public strPrtry As String
 
+        <XmlIgnore(), _
+        System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> _
+        Public Property objCdSpecified() As Boolean
+            Get
+                Return Me.blnCdSpecified
+            End Get
+            Set(ByVal Value As Boolean)
+                Me.blnCdSpecified = Value
+            End Set
+        End Property
+
         <XmlIgnore()> _
         Public Property Cd() As CashAccountType4Code
             Get
@@ -27,8 +38,8 @@ Namespace SDD
             End Get
             Set(ByVal Value As CashAccountType4Code)
                 Me.objCd = Value
-                ' Only this setter raises blnCdSpecified, so writing objCd directly leaves the
-                ' flag False. Nothing in this class ever sets the flag back to False.
+                ' This setter and objCdSpecified (set by the serializer when it reads a Cd) raise
+                ' blnCdSpecified, so writing objCd directly leaves the flag False.
                 Me.blnCdSpecified = True
             End Set
         End Property
