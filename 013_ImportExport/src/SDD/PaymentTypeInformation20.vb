@@ -12,8 +12,17 @@ Namespace SDD
     Public Class PaymentTypeInformation20
         <XmlElement("InstrPrty", IsNullable:=False, Form:=System.Xml.Schema.XmlSchemaForm.Qualified, Namespace:="urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"), _
         System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> _
-        Private objInstrPrty As Priority2Code
+        Public objInstrPrty As Priority2Code
         <XmlIgnore(), System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> Public blnInstrPrtySpecified As Boolean
+        <XmlIgnore(), System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> _
+        Public Property objInstrPrtySpecified() As Boolean
+            Get
+                Return blnInstrPrtySpecified
+            End Get
+            Set(ByVal Value As Boolean)
+                blnInstrPrtySpecified = Value
+            End Set
+        End Property
         <XmlElement("SvcLvl", GetType(ServiceLevel8Choice), IsNullable:=False, Form:=System.Xml.Schema.XmlSchemaForm.Qualified, Namespace:="urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"), System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> Public objSvcLvl As ServiceLevel8Choice
         <XmlElement("LclInstrm", GetType(LocalInstrument2Choice), IsNullable:=False, Form:=System.Xml.Schema.XmlSchemaForm.Qualified, Namespace:="urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"), System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> Public objLclInstrm As LocalInstrument2Choice
         <XmlElement("SeqTp", IsNullable:=False, Form:=System.Xml.Schema.XmlSchemaForm.Qualified, Namespace:="urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"), System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)> Public objSeqTp As SequenceType1Code
