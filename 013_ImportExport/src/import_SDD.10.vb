@@ -128,7 +128,7 @@ Partial Public Module import_SDD
 
                 If Not IsNothing(strNumRepere) AndAlso strNumRepere.Length > 0 Then
                     Dim tripletRepere As New ClsTripletRepere
-                    tripletRepere.ID_BENEF_DEST = dictionnaireBenefDest.Item(arrayEnregistement(Array.IndexOf(arrayChamps, "DEST_CODE")))
+                    tripletRepere.ID_BENEF_DEST = dictionnaireBenefDest.Item(arrayEnregistement(Array.IndexOf(arrayChamps, "DEST_CODE")).ToUpper)
                     Dim strDomCode As String = String.Empty
                     ' The bank account is found by destinatary ID plus IBAN, in the in-memory
                     ' table chosen by the B2B flag.
@@ -142,7 +142,7 @@ Partial Public Module import_SDD
                         Continue For
                     End If
 
-                    Dim listeRepereDestinataire As DataRow() = tableReperesDestinataires.Select("ID_DEST = " & dictionnaireBenefDest.Item(arrayEnregistement(Array.IndexOf(arrayChamps, "DEST_CODE"))) & " AND DOD_CODE = " & strDomCode & " AND DEST_REPERE = '" & strNumRepere.Replace("'", "''") & "'")
+                    Dim listeRepereDestinataire As DataRow() = tableReperesDestinataires.Select("ID_DEST = " & dictionnaireBenefDest.Item(arrayEnregistement(Array.IndexOf(arrayChamps, "DEST_CODE")).ToUpper) & " AND DOD_CODE = " & strDomCode & " AND DEST_REPERE = '" & strNumRepere.Replace("'", "''") & "'")
                     tripletRepere.DOMICILIATION_CODE = strDomCode
                     tripletRepere.REPERE = strNumRepere
 
@@ -169,7 +169,7 @@ Partial Public Module import_SDD
                     listeTripletsReperes.Add(tripletRepere)
 
                     Dim reqInsertRepereDestinataire As New CLSRequeteInsert("REPERE_DESTINATAIRE")
-                    reqInsertRepereDestinataire.addInteger("ID_DEST", dictionnaireBenefDest.Item(arrayEnregistement(Array.IndexOf(arrayChamps, "DEST_CODE"))))
+                    reqInsertRepereDestinataire.addInteger("ID_DEST", dictionnaireBenefDest.Item(arrayEnregistement(Array.IndexOf(arrayChamps, "DEST_CODE")).ToUpper))
                     reqInsertRepereDestinataire.addInteger("DOD_CODE", strDomCode)
                     reqInsertRepereDestinataire.add("DEST_REPERE", strNumRepere, 70, True, "", False)
                     reqInsertRepereDestinataire.addMontant("DEST_MONTANT", arrayEnregistement(Array.IndexOf(arrayChamps, strChampMontant)))
