@@ -602,13 +602,13 @@ Partial Public Module import_SDD
 
         Dim objSDDDocument As TurboDLL.SDD.Document = Nothing
 
-        ' Any failure, such as a missing file or XML that does not match the schema, is swallowed
+        ' Any failure, such as a missing file or XML that does not match the schema, is logged
         ' and the function returns Nothing.
         Try
             Dim xmlSerializer As New System.Xml.Serialization.XmlSerializer(GetType(TurboDLL.SDD.Document))
 
             ' Création d'un objet XmlReader pour le document XML
-            objReader = New FileStream(strFilePath, FileMode.Open)
+            objReader = New FileStream(strFilePath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
             docXML = New XmlTextReader(objReader)
             ' With no resolver, external resources named in the document, such as a DTD, are not
             ' fetched.
@@ -618,6 +618,7 @@ Partial Public Module import_SDD
 
 
         Catch ex As Exception
+            General.wLog("Fonction DeserialiserXMLDebitDirect : " & ex.Message)
         Finally
             If Not objReader Is Nothing Then objReader.Close()
         End Try
