@@ -25,6 +25,11 @@ Partial Public Module import_SDD
         Dim strMessageErreurFonction As String = ""
 
         Try
+            ' Teste si l'ICS du prélèvement appartient bien à la société importée
+            If Not Teste_ICS_Mandat(strDonneesEnregistrement, objConnImp) Then
+                Throw New Exception("L'ICS du prélèvement n'est pas rattaché à la société en cours")
+            End If
+
             Requete_Coord = ""
             RequeteDom = ""
             RequeteSoc = ""
@@ -76,7 +81,7 @@ Partial Public Module import_SDD
             End If
 
             ' Tri pour la méthode "Select" des tableau de données
-            strCritere = gstrChampsBase(gintIndiceChampsBaseCoord) & " = '" & strDonneesEnregistrement(gintIndiceChampsFichierCoord) & "'"
+            strCritere = gstrChampsBase(gintIndiceChampsBaseCoord) & " = '" & strDonneesEnregistrement(gintIndiceChampsFichierCoord).Replace("'", "''") & "'"
             ' Récupération du code coordonnée s'il existe, et remplissage de la table temporaire récupération code domiciliation
             ' Un select est fait avec le tableau récupcodecoord
             dataRowRecupCodeDom = dataTableRecupCodeDomSoc.Select(strCritere, strTriSQL)
@@ -86,7 +91,7 @@ Partial Public Module import_SDD
                 gstrMessageRapport = "Coordonnée déjà insérée"
 
                 ' On insert une domiciliation recherchée par rapport à ses code coord et dom
-                strCritere = gstrChampsBase(gintIndiceChampsBaseCoord) & " = '" & strDonneesEnregistrement(gintIndiceChampsFichierCoord) & "' AND " _
+                strCritere = gstrChampsBase(gintIndiceChampsBaseCoord) & " = '" & strDonneesEnregistrement(gintIndiceChampsFichierCoord).Replace("'", "''") & "' AND " _
                     & gstrChampsBase(gintIndiceChampsBaseDom + gintNbreChampsBaseDom - 1) & " = '" & strDonneesEnregistrement(gintIndiceChampsFichierDom + gintNbreChampsFichierDom - 1) & "' AND " _
                     & "SOC_CODE = '" & gstrNumSocImp & "'"
                 dataRowRecupCodeDom = dataTableRecupCodeDomSoc.Select(strCritere, strTriSQL)
@@ -101,7 +106,7 @@ Partial Public Module import_SDD
                         ' 1) on a déjà inséré la coordonnée et la domiciliation associée, on test chaque dom associée à la coord
                         ' 2) on a déjà inséré la coordonnée en base mais on ajoute une dom dans la requête dom, on recherche juste la coord dans le datatable DataTableRecupCodeDom, on s'assure que l'insert est strictement correct en le recherchant dans la table temporaire récup code domiciliation
                         If CollectionRequetesDom.Contains(strDonneesEnregistrement(gintIndiceChampsFichierCoord)) Then
-                            strCritere = gstrChampsBase(gintIndiceChampsBaseCoord) & " = '" & strDonneesEnregistrement(gintIndiceChampsFichierCoord) & "' AND " _
+                            strCritere = gstrChampsBase(gintIndiceChampsBaseCoord) & " = '" & strDonneesEnregistrement(gintIndiceChampsFichierCoord).Replace("'", "''") & "' AND " _
                                 & gstrChampsBase(gintIndiceChampsBaseDom + gintNbreChampsBaseDom - 1) & " = '" & strDonneesEnregistrement(gintIndiceChampsFichierDom + gintNbreChampsFichierDom - 1) & "'"
                             dataRowRecupCodeDom = dataTableRecupCodeDomSoc.Select(strCritere, strTriSQL)
 
@@ -117,7 +122,7 @@ Partial Public Module import_SDD
                             ' A t'on déjà créé une requête pour cette coordonnée ?
                             ' Si oui, il faut ajouter une requête d'insert sans importer la coordonnée en base
                             ' On a déjà inséré la coordonnée en base et créé une requête insert de création de domiciliation
-                            strCritere = gstrChampsBase(gintIndiceChampsBaseCoord) & " = '" & strDonneesEnregistrement(gintIndiceChampsFichierCoord) & "' AND SOC_CODE = '" & gstrNumSocImp & "'"
+                            strCritere = gstrChampsBase(gintIndiceChampsBaseCoord) & " = '" & strDonneesEnregistrement(gintIndiceChampsFichierCoord).Replace("'", "''") & "' AND SOC_CODE = '" & gstrNumSocImp & "'"
                             dataRowRecupCodeDom = dataTableRecupCodeDomSoc.Select(strCritere, strTriSQL)
 
                             If dataRowRecupCodeDom IsNot Nothing AndAlso dataRowRecupCodeDom.Length <> 0 Then
@@ -129,7 +134,7 @@ Partial Public Module import_SDD
                                 If Not CollectionRequetesSoc.Contains(strDonneesEnregistrement(gintIndiceChampsFichierCoord)) Then
                                     Inser_Requete_Soc(CollectionRequetesSoc, RequeteSoc, strDonneesEnregistrement)
                                 End If
-                                strCritere = gstrChampsBase(gintIndiceChampsBaseCoord) & " = '" & strDonneesEnregistrement(gintIndiceChampsFichierCoord) & "' AND " _
+                                strCritere = gstrChampsBase(gintIndiceChampsBaseCoord) & " = '" & strDonneesEnregistrement(gintIndiceChampsFichierCoord).Replace("'", "''") & "' AND " _
                                                 & gstrChampsBase(gintIndiceChampsBaseDom + gintNbreChampsBaseDom - 1) & " = '" & strDonneesEnregistrement(gintIndiceChampsFichierDom + gintNbreChampsFichierDom - 1) & "'"
                                 dataRowRecupCodeDom = dataTableRecupCodeDomSoc.Select(strCritere, strTriSQL)
 
@@ -189,9 +194,6 @@ Partial Public Module import_SDD
             If Not Test_et_Inser_Req_Bqe(CollectionRequetesBqe, RequeteBqe, strDonneesEnregistrement, strMessageErreurFonction, dataTableRecupBqe) Then
                 Throw New Exception(MessageErreur(1009, strMessageErreurFonction, CStr(intNumEnregCourant + 2)))
             End If
-
-            ' Teste si l'ICS du prélèvement appartient bien à la société importée
-            Teste_ICS_Mandat(strDonneesEnregistrement, objConnImp)
 
             Return True
 
@@ -334,7 +336,7 @@ Partial Public Module import_SDD
                 End If
 
 
-                If succesParsageEntier Then
+                If succesParsageEntier AndAlso indiceDestCode <> -1 AndAlso indiceBqeID <> -1 Then
                     reqbdom.add("ID_DEST", indiceDestCode.ToString(), 0, True, "", False)
                     reqbdom.add("ID_BANQUE", indiceBqeID.ToString(), 0, True, "", False)
 
@@ -421,7 +423,6 @@ Partial Public Module import_SDD
                                 Dim dicDestinataire As DictionaryEntry
                                 For Each dicDestinataire In CType(dicEntreeCollMandat.Value, Specialized.ListDictionary)
                                     ' insertion du représentant
-                                    ReDim Preserve strTabRepresentants(intNbreRequetesRepATraiter)
                                     Dim lngIdMandat As Integer = -1
                                     If gListeMandatsAvecId.ContainsKey(strIdDom) Then
                                         lngIdMandat = gListeMandatsAvecId.Item(strIdDom)
@@ -429,7 +430,10 @@ Partial Public Module import_SDD
                                     Else
                                         ' log d'erreur
                                         wLog("Le mandat de dod code " & strIdDom & " n'a pas été trouvé en base")
+                                        Continue For
                                     End If
+
+                                    ReDim Preserve strTabRepresentants(intNbreRequetesRepATraiter)
 
                                     strTabRepresentants(intNbreTotalRequetesRepCrees) = dicDestinataire.Value & "'" & lngIdMandat & "','" & strIdCoord & "', '" & strIdDom & "');"
                                     wLog(strTabRepresentants(intNbreTotalRequetesRepCrees))
