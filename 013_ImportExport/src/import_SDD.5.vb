@@ -129,7 +129,7 @@ Partial Public Module import_SDD
                     ' The legal type is always "CORE" for remittances built here.
                     t.add("DD_DEST_TYPE_JURIDIQUE", "CORE", , True)
                     If IsNothing(dom_migration) = False Then
-                        t.add("DD_MIGRATION", dom_migration, , True)
+                        t.addBoolean("DD_MIGRATION", dom_migration)
                     End If
                     t.addBoolean("DD_MIGRATION_EFFECTUEE", dom_migration_effectuee)
                     listeRequetes.Add(t.ToRequeteString)
@@ -218,7 +218,7 @@ Partial Public Module import_SDD
                 Else
                     index = Array.IndexOf(gstrChampsFichierRem, "DD_BQE_BIC")
                 End If
-                existsDom = Bqe_CollecBqe(CollectionRequetesBqe, index)
+                existsDom = Bqe_CollecBqe(CollectionRequetesBqe, strDonneesEnregistrement(index).Trim(New Char() {CType(" ", Char)}))
                 If Not existsDom Then
 
                     'on insère la requete d'ajout de la banque
@@ -479,13 +479,13 @@ Partial Public Module import_SDD
                 ' An existing representative must match on all three fields: coordinate, first
                 ' domiciliation field and representative.
                 strSelectionChampsBase = gstrChampsBase(gintIndiceChampsBaseCoord) & _
-                                     " = '" & strDonneesEnregistrement(gintIndiceChampsFichierCoord) & _
+                                     " = '" & strDonneesEnregistrement(gintIndiceChampsFichierCoord).Replace("'", "''") & _
                                      "' AND " & _
                                      gstrChampsBase(gintIndiceChampsBaseDom) & _
-                                     " = '" & strDonneesEnregistrement(gintIndiceChampsFichierDom) & _
+                                     " = '" & strDonneesEnregistrement(gintIndiceChampsFichierDom).Replace("'", "''") & _
                                       "' AND " & _
                                      gstrChampsBase(gintIndiceChampsBaseRep) & _
-                                     " = '" & strDonneesEnregistrement(gintIndiceChampsFichierRep) & "'"
+                                     " = '" & strDonneesEnregistrement(gintIndiceChampsFichierRep).Replace("'", "''") & "'"
                 ' A missing table counts as "not in the database", so the record goes on to the
                 ' collection check.
                 If dataTableRecupCodeDomRep IsNot Nothing Then
