@@ -30,11 +30,10 @@ Partial Public Module import_SDD
                 strDonneesEnregistrement = strEnregistrement.Split(";")
 
                 Dim blnEnrValide As Boolean = True
-                If Not gListeICSSocieteEnCours.Contains(strDonneesEnregistrement(intPosMandat_ICS)) Then
-                    General.addInformationRapport("L'ICS " + strDonneesEnregistrement(intPosMandat_ICS) + " n'a pas été trouvé dans la société " + gstrNomSocieteImport + "|" + "Le mandat n'a pas été inséré")
-                    blnEnrValide = False
-                End If
                 If strDonneesEnregistrement.Length < gstrChampsBase.Length Then
+                    blnEnrValide = False
+                ElseIf Not gListeICSSocieteEnCours.Contains(strDonneesEnregistrement(intPosMandat_ICS)) Then
+                    General.addInformationRapport("L'ICS " + strDonneesEnregistrement(intPosMandat_ICS) + " n'a pas été trouvé dans la société " + gstrNomSocieteImport + "|" + "Le mandat n'a pas été inséré")
                     blnEnrValide = False
                 End If
 
@@ -81,7 +80,7 @@ Partial Public Module import_SDD
                            " WHERE DESTINATAIRE.ID_DEST = " & lastIndexID & ""
                                 val_dod_code = Fonctions_gestion_bdd.Recup_Donnees_Base(strsql_existe_deja, "DESTINATAIRE", objConnImp).Tables(0).Rows(0).Item("DOD_CODE")
 
-                                If strDonneesEnregistrement(intPosMandatType) = "FNAL" Then
+                                If strDonneesEnregistrement(intPosEtatMandat) = "FNAL" Then
                                     val_std_sig = "True"
                                 Else
                                     val_std_sig = "False"
@@ -198,10 +197,9 @@ Partial Public Module import_SDD
 
                 'contrôle de validité des données
                 Dim blnEnrValide As Boolean = True
-                If Not gListeICSSocieteEnCours.Contains(strDonneesEnregistrement(Array.IndexOf(gstrChampsFichier, "MANDAT_ICS"))) Then
-                    blnEnrValide = False
-                End If
                 If strDonneesEnregistrement.Length < gstrChampsBase.Length Then
+                    blnEnrValide = False
+                ElseIf Not gListeICSSocieteEnCours.Contains(strDonneesEnregistrement(Array.IndexOf(gstrChampsFichier, "MANDAT_ICS"))) Then
                     blnEnrValide = False
                 End If
 
@@ -415,14 +413,19 @@ Partial Public Module import_SDD
         strReqConnexion = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=" & _
                      TurboDLL.General.getBddPass() & ";data source=" & gstrCheminDonneesImp & "\SE_SOCW.accdb;persist security info=false"
         Dim connSocWeb As New OleDbConnection(strReqConnexion)
-        connSocWeb.Open()
+        Try
+            connSocWeb.Open()
+        Catch
+            ConnSoc.Close()
+            Throw
+        End Try
 
         Try
             Dim lesRowsEmetteur As DataTable = General.RecupererDonneesBase("SELECT * FROM DOMICILIATION_SOCIETE, NO_EMETTEUR WHERE DOMICILIATION_SOCIETE.DOS_CODE = NO_EMETTEUR.DOS_CODE " & _
                              " AND DOMICILIATION_SOCIETE.SOC_CODE = " & gstrNumSocImp, connSocWeb)
 
             For Each dr As DataRow In lesRowsEmetteur.Rows
-                If dr("APPL_CODE") = "SDD" Then
+                If dr("APPL_CODE") = If(gstrModuleImp = "Prélèvements SEPA Business to Client" OrElse gstrModuleImp = "Destinataires de prélèvements SEPA Business to Client" OrElse gstrModuleImp = "Mandats SDD Business to Client", "SDD", "B2B") Then
                     If Not gListeICSSocieteEnCours.Contains(dr("DOS_EMETTEUR")) Then
                         gListeICSSocieteEnCours.Add(dr("DOS_EMETTEUR").ToString().Trim())
                     End If
@@ -460,7 +463,7 @@ Partial Public Module import_SDD
                 End If
             End If
         Catch ex As Exception
-
+            AlerteAfficherMessage(9999, ex.Message & Chr(13) & Chr(10) & ex.StackTrace, "")
         Finally
             If connSocWeb.State = ConnectionState.Open Then
                 connSocWeb.Close()
@@ -532,7 +535,7 @@ Partial Public Module import_SDD
             'on fait 2 requêtes au lieu d'une transaction sur 2 tables pour rapporter l'erreur à l'utilisateur
             req = New CLSRequeteInsert("NO_EMETTEUR")
             req.add("DOS_CODE", id_compte)
-            req.add("APPL_CODE", If(gstrModuleImp = "Prélèvements SEPA Business to Client" OrElse gstrModuleImp = "Destinataires de prélèvements SEPA Business to Client", "SDD", "B2B"), 0, True, "", False)
+            req.add("APPL_CODE", If(gstrModuleImp = "Prélèvements SEPA Business to Client" OrElse gstrModuleImp = "Destinataires de prélèvements SEPA Business to Client" OrElse gstrModuleImp = "Mandats SDD Business to Client", "SDD", "B2B"), 0, True, "", False)
             req.add("DOS_EMETTEUR", strICS)
             strRequete = req.ToRequeteString
             lastID = lastID + TurboDLL.BaseDeDonnees.ExecuterRequete(strRequete, Nothing, False, objConnSoc)
