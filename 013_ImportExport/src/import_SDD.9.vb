@@ -180,7 +180,7 @@ Public Module import_SDD
                     ' mise à jour BDD mémoire 
                     If Not BaseDeDonnees.AddRequeteTransaction(requete1.ToRequeteString, strNomTableSDD_MANDAT) Then
                         Main.gRapport(iDossier).ajouterMessage("Erreur lors de l'ajout du mandat " & clsMandat.MANDAT_REF)
-
+                        Main.gRapport(iDossier).isCorrect = False
                     Else
                         _intNbMandatCrees += 1
                         Main.gRapport(iDossier).ajouterMessage("Ajout du mandat " & clsMandat.MANDAT_REF)
@@ -249,6 +249,7 @@ Public Module import_SDD
 
                     ' ne lancer cette partie que si on n'a pas encore traité le mandat (on amende 1 fois max si le mandat a déja été traité)
                     If _blnGestionAutoCycleVieMandat AndAlso Not _lstMandatsAmendes.Contains(intIdMandatBDD) Then
+                        _lstMandatsAmendes.Add(intIdMandatBDD)
                         Dim strEtatActuelMandat As String = rowViewMandat("ETAT_MANDAT")
                         ' A null MANDAT_TERMINE makes this conversion throw. The outer Catch then
                         ' logs it and flags the record.
@@ -287,7 +288,7 @@ Public Module import_SDD
                                 Main.gRapport(iDossier).ajouterMessage("Erreur lors de la mise à jour de l'état du mandat")
                             Else
                                 ' Mise à jour bdd mémoire sur l'état du mandat
-                                If Not BaseDeDonnees.UpdateDonneesMemoire(New String() {intIdMandatBDD}, {"ID_MANDAT"}, {"ETAT_MANDAT"}, New Object() {clsMandat.ETAT_MANDAT}, strNomTableSDD_MANDAT) Then
+                                If Not BaseDeDonnees.UpdateDonneesMemoire(New String() {intIdMandatBDD}, {"ID_MANDAT"}, {"ETAT_MANDAT"}, New Object() {If(strEtatActuelMandat = "FRST", "RCUR", strEtatActuelMandat)}, strNomTableSDD_MANDAT) Then
                                     BaseDeDonnees.PurgeBddMemoire(strNomTableSDD_MANDAT)
                                 End If
                                 Main.gRapport(iDossier).ajouterMessage(strLibellePasageEtat)
