@@ -75,8 +75,8 @@ Partial Public Module import_SDD
 
         Dim strDestinataireMessageErreur As String
 
-        ' Each step has its own Try. An exception is only logged, the next step still runs, and
-        ' the final commit happens anyway.
+        ' Each step has its own Try. An exception is logged and rethrown, so the following
+        ' steps and the final commit are skipped.
         Try
             'On initialise toutes les variables nécessaires à l'import
             initialiserVariables()
@@ -84,6 +84,7 @@ Partial Public Module import_SDD
             ' GetCurrentMethod returns importe_SDD here. The failing step is identified only by
             ' the literal text.
             General.wLog("Erreur bloquante dans initialiserVariables : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & ex.Message & ex.StackTrace)
+            Throw
         End Try
 
         FormAttenteImport.clsDonneesUtilisateur.textLabelActionEnCours = "Récupération des ICS de la société en cours"
@@ -94,6 +95,7 @@ Partial Public Module import_SDD
             getListeICSSocieteEnCours()
         Catch ex As Exception
             General.wLog("Erreur bloquante dans getListeICSSocieteEnCours : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & ex.Message & ex.StackTrace)
+            Throw
         End Try
 
         FormAttenteImport.clsDonneesUtilisateur.textLabelActionEnCours = "Récupération des variables globales"
@@ -105,6 +107,7 @@ Partial Public Module import_SDD
             Renseigne_var_globales_SDD("")
         Catch ex As Exception
             General.wLog("Erreur bloquante dans Renseigne_var_globales_SDD : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & ex.Message & ex.StackTrace)
+            Throw
         End Try
 
         FormAttenteImport.clsDonneesUtilisateur.textLabelActionEnCours = "Connexion à la base SEPA_DD"
@@ -116,6 +119,7 @@ Partial Public Module import_SDD
             connexionBDD()
         Catch ex As Exception
             General.wLog("Erreur bloquante dans connexionBDD : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & ex.Message & ex.StackTrace)
+            Throw
         End Try
 
         FormAttenteImport.clsDonneesUtilisateur.textLabelActionEnCours = "Analyse du fichier à importer"
@@ -127,6 +131,7 @@ Partial Public Module import_SDD
             parseFichierSDD()
         Catch ex As Exception
             General.wLog("Erreur bloquante dans parseFichierSDD : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & ex.Message & ex.StackTrace)
+            Throw
         End Try
 
         ' This first report step only starts the report through creerRapport. The full report is
@@ -139,6 +144,7 @@ Partial Public Module import_SDD
             creerRapport()
         Catch ex As Exception
             General.wLog("Erreur bloquante dans creerRapport : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & ex.Message & ex.StackTrace)
+            Throw
         End Try
 
         FormAttenteImport.clsDonneesUtilisateur.textLabelActionEnCours = "Test des champs"
@@ -149,6 +155,7 @@ Partial Public Module import_SDD
             testerChamps(FormAttenteImport)
         Catch ex As Exception
             General.wLog("Erreur bloquante dans testerChamps : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & ex.Message & ex.StackTrace)
+            Throw
         End Try
 
         FormAttenteImport.clsDonneesUtilisateur.textLabelActionEnCours = "Insertion des banques"
@@ -158,6 +165,7 @@ Partial Public Module import_SDD
             insereBanques(FormAttenteImport)
         Catch ex As Exception
             General.wLog("Erreur bloquante dans insereBanques : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & ex.Message & ex.StackTrace)
+            Throw
         End Try
 
         FormAttenteImport.clsDonneesUtilisateur.textLabelActionEnCours = "Insertion des destinataires"
@@ -169,6 +177,7 @@ Partial Public Module import_SDD
         strDestinataireMessageErreur = String.Empty
         If insereDestinataires(FormAttenteImport, strDestinataireMessageErreur) = False Then
             General.wLog("Erreur bloquante lors de l'insertion des destinataires SDD : " & strDestinataireMessageErreur)
+            Throw New Exception("Erreur bloquante lors de l'insertion des destinataires SDD : " & strDestinataireMessageErreur)
         End If
 
 
@@ -181,6 +190,7 @@ Partial Public Module import_SDD
             insereDomiciliations(FormAttenteImport)
         Catch ex As Exception
             General.wLog("Erreur bloquante dans insereDomiciliations : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & ex.Message & ex.StackTrace)
+            Throw
         End Try
 
         FormAttenteImport.clsDonneesUtilisateur.textLabelActionEnCours = "Insertion des mandats"
@@ -192,6 +202,7 @@ Partial Public Module import_SDD
             insereMandats()
         Catch ex As Exception
             General.wLog("Erreur bloquante dans insereMandats : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & ex.Message & ex.StackTrace)
+            Throw
         End Try
 
         FormAttenteImport.clsDonneesUtilisateur.textLabelActionEnCours = "Insertion des groupes"
@@ -203,6 +214,7 @@ Partial Public Module import_SDD
             insereGroupesPrelevements(FormAttenteImport)
         Catch ex As Exception
             General.wLog("Erreur bloquante dans insereGroupesPrelevements : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & ex.Message & ex.StackTrace)
+            Throw
         End Try
 
         FormAttenteImport.clsDonneesUtilisateur.textLabelActionEnCours = "Insertion des prélèvements"
@@ -213,6 +225,7 @@ Partial Public Module import_SDD
             inserePrelevements(FormAttenteImport)
         Catch ex As Exception
             General.wLog("Erreur bloquante dans inserePrelevements : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & ex.Message & ex.StackTrace)
+            Throw
         End Try
 
         FormAttenteImport.clsDonneesUtilisateur.textLabelActionEnCours = "Génération du rapport"
@@ -224,6 +237,7 @@ Partial Public Module import_SDD
             General.ecrireRapport(FormAttenteImport, Main.gRapport, gRecapitulatif)
         Catch ex As Exception
             General.wLog("Erreur bloquante dans ecrireRapport : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & ex.Message & ex.StackTrace)
+            Throw
         End Try
 
         'Une fois terminé Commit de l'import
@@ -423,8 +437,8 @@ Partial Public Module import_SDD
                 For Each c In strDonnee
                     If Not Char.IsDigit(c) Then
                         If bDonneeModifiable Then
-                            ' For example, "12A4" on a modifiable field becomes "12 4".
-                            strDonnee = strDonnee.Replace(c, " ")
+                            ' For example, "12A4" on a modifiable field becomes "124".
+                            strDonnee = strDonnee.Replace(c, String.Empty)
                             blnNettoyageOk = False
                         Else
                             strDonnee = " "
@@ -433,6 +447,7 @@ Partial Public Module import_SDD
                         End If
                     End If
                 Next
+                If strDonnee.Length = 0 Then strDonnee = "0"
             ' Only the characters are checked (digits and '/'), not whether the date exists.
             ' "99/99/9999" passes as long as it fits the size.
             Case "dt"
