@@ -58,9 +58,10 @@ Public Class FrmParamInternet
                 If currentUserIEProxyConfig.lpszProxy <> "" Then
                     ' Values from the INI file take priority; the system proxy only fills empty
                     ' boxes.
-                    If TxtAdresseProxy.Text = "" Then
-                        TxtAdresseProxy.Text = Split(currentUserIEProxyConfig.lpszProxy, ":")(0)
-                        TxtPortProxy.Text = Split(currentUserIEProxyConfig.lpszProxy, ":")(1)
+                    Dim partiesProxy() As String = Split(currentUserIEProxyConfig.lpszProxy, ":")
+                    If TxtAdresseProxy.Text = "" AndAlso partiesProxy.Length = 2 AndAlso InStr(currentUserIEProxyConfig.lpszProxy, "=") = 0 Then
+                        TxtAdresseProxy.Text = partiesProxy(0)
+                        TxtPortProxy.Text = partiesProxy(1)
                     End If
                 End If
             Catch ex As Exception
@@ -133,7 +134,7 @@ Public Class FrmParamInternet
         Try
             ' Writes the current, still unsaved choices to a separate Internet.ini so the proxy is
             ' built from what is on screen rather than from bpeuro.ini.
-            EnregistreParametreProxyINI(Me, pathINI)
+            Me.Invoke(New MethodInvoker(Sub() EnregistreParametreProxyINI(Me, pathINI)))
             proxy = InitialisationProxyINI(True, pathINI)
             ' 10000 ms, so an unreachable server fails after 10 seconds.
             objet.Timeout = 10000
