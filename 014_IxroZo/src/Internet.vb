@@ -21,8 +21,8 @@ Module Internet
         Dim byData() As Byte
         Dim Webpage As String
         Dim objHttpRequest As HttpWebRequest
-        Dim objHttpResponse As HttpWebResponse
-        Dim objStream As Stream
+        Dim objHttpResponse As HttpWebResponse = Nothing
+        Dim objStream As Stream = Nothing
         Dim byteLoaded As Integer
         Dim n As Integer
 
@@ -72,6 +72,9 @@ Module Internet
         Catch exp As Exception
             Call Ecrit_Log("Download URL Exception : " & exp.Message)
             Return ("Erreur Internet : Connexion impossible vers le serveur. " & vbCrLf & vbCrLf & "Message d'erreur : " & vbCrLf & exp.Message)
+        Finally
+            If objStream IsNot Nothing Then objStream.Close()
+            If objHttpResponse IsNot Nothing Then objHttpResponse.Close()
         End Try
         Call Ecrit_Log("<-- " & Webpage)
         Return Webpage
@@ -155,8 +158,8 @@ Module Internet
         End If
 
         Dim objHttpRequest As HttpWebRequest
-        Dim objHttpResponse As HttpWebResponse
-        Dim objStream As Stream
+        Dim objHttpResponse As HttpWebResponse = Nothing
+        Dim objStream As Stream = Nothing
         Dim objStreamToWrite As New FileStream(Filename, FileMode.Create)
         Dim byData() As Byte
         Dim byteLoaded As Double = 0
@@ -246,6 +249,10 @@ Module Internet
 
             Call Ecrit_Log("Download URL Exception : " & exp.Message)
             Return False
+        Finally
+            If objStream IsNot Nothing Then objStream.Close()
+            If objHttpResponse IsNot Nothing Then objHttpResponse.Close()
+            If objStreamToWrite IsNot Nothing Then objStreamToWrite.Close()
         End Try
 
         clsDonneesUtilisateurAAfficherFrmMiseAJour.EnableProgressBar1 = False
@@ -330,12 +337,12 @@ Module Internet
 
             objHttpRequest.Method = "POST"
             objHttpRequest.ContentType = "multipart/form-data; boundary=---------------------------0123456789012"
-            objHttpRequest.ContentLength = strpostdata.Length
 
             Dim postData() As Byte
             Dim postWrite As UnicodeEncoding = New UnicodeEncoding()
             postData = postWrite.GetBytes(strpostdata)
             postData = System.Text.Encoding.Convert(System.Text.Encoding.Unicode, System.Text.Encoding.Default, postData)
+            objHttpRequest.ContentLength = postData.Length
             Dim newStream As Stream
             newStream = objHttpRequest.GetRequestStream()
             newStream.Write(postData, 0, postData.Length)
@@ -395,7 +402,7 @@ Module Internet
         Catch exp As System.Exception
 
             XtraMessageBox.Show(exp.Message)
-            End
+            Throw
 
         End Try
 
