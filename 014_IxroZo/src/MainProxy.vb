@@ -71,8 +71,8 @@ Public Module MainProxy
     End Function
 
     ''' <summary>
-    ''' Asks WinHTTP for the proxy to use for a fixed URL, using only the given configuration script
-    ''' URL and no auto-detection. It returns WinHTTP's proxy string, or an empty string when the
+    ''' Asks WinHTTP for the proxy to use for a fixed URL, using the given configuration script
+    ''' URL, or auto-detection when none is given. It returns WinHTTP's proxy string, or an empty string when the
     ''' lookup fails or throws.
     ''' </summary>
     Public Function Detection_Proxy_Auto(Optional ByVal URLScriptAuto As String = "") As String
@@ -81,8 +81,13 @@ Public Module MainProxy
         Dim Url As String = "http://se.update.example"
         Dim wphOption As New WINHTTP_AUTOPROXY_OPTIONS
         Dim ProxyInfo As New PROXY_INFO
-        wphOption.dwFlags = WINHTTP_AUTOPROXY_CONFIG_URL
-        wphOption.dwAutoDetectFlags = 0
+        If URLScriptAuto = "" Then
+            wphOption.dwFlags = WINHTTP_AUTOPROXY_AUTO_DETECT
+            wphOption.dwAutoDetectFlags = WINHTTP_AUTO_DETECT_TYPE_DHCP Or WINHTTP_AUTO_DETECT_TYPE_DNS_A
+        Else
+            wphOption.dwFlags = WINHTTP_AUTOPROXY_CONFIG_URL
+            wphOption.dwAutoDetectFlags = 0
+        End If
         wphOption.autoConfigUrl = URLScriptAuto
         wphOption.lpReserved = IntPtr.Zero
         wphOption.dwReserved = 0
