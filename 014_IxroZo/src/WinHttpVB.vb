@@ -24,7 +24,9 @@ Module winhttpvb
     Public Declare Unicode Function WinHttpGetProxyForUrl Lib "Winhttp" (ByVal hSession As IntPtr, ByVal URL As String, ByRef ProxyOption As WINHTTP_AUTOPROXY_OPTIONS, ByRef ProxyInfo As PROXY_INFO) As Boolean
 
     Public Declare Unicode Function WinHttpCloseHandle Lib "Winhttp" (ByVal hSession As IntPtr) As Integer
-    Public Declare Function GetLastError Lib "kernel32" () As Long
+    Public Function GetLastError() As Long
+        Return Marshal.GetLastWin32Error() And &HFFFFFFFFL
+    End Function
     ''' <summary>
     ''' Fields must keep this order and sequential layout, since they map one to one onto the native
     ''' structure passed by reference.
