@@ -24,7 +24,8 @@ Module GestionBaseRegistre
 
         Try
             If Not appKey Is Nothing Then
-                appKey.CreateSubKey(strClePP)
+                Dim subKey As RegistryKey = appKey.CreateSubKey(strClePP)
+                If Not subKey Is Nothing Then subKey.Close()
                 appKey.Close()
             End If
 
@@ -46,6 +47,8 @@ Module GestionBaseRegistre
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If Not appKey Is Nothing Then appKey.Close()
         End Try
 
     End Sub
@@ -90,10 +93,9 @@ Module GestionBaseRegistre
         Dim appKey As RegistryKey
         Dim strRet As String
 
-        ' The key is opened for writing even though it is only read, so reading needs write
-        ' rights. The result is Nothing when the key is missing, when the value is missing, or
-        ' after an error.
-        appKey = Registry.LocalMachine.OpenSubKey(strChemin, True)
+        ' The key is opened read-only, so reading works without write rights. The result is
+        ' Nothing when the key is missing, when the value is missing, or after an error.
+        appKey = Registry.LocalMachine.OpenSubKey(strChemin, False)
         Try
             If Not appKey Is Nothing Then
                 strRet = appKey.GetValue(strValue)
@@ -689,7 +691,7 @@ Public Class CONFIG_SE
         Catch ex As Exception
             XtraMessageBox.Show(GDefautLookAndFeel, _
                                "Une erreur est intervenue lors de la lecture du fichier de configuration (Config.XML)  : " + ControlChars.NewLine & _
-                               ControlChars.Tab + GConfigXMLSe.FichierConfig + _
+                               ControlChars.Tab + strfichierXMLSource + _
                                ControlChars.NewLine + "Détails : " + ex.Message, _
                                "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
