@@ -63,4 +63,25 @@ Public Class ExportEcrituresTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub OuvrirLExportDesEcritures_SansCompte()
+        Using inst As New Installation()
+            inst.Executer("SE_SOCW.accdb", "DELETE FROM DOMICILIATION_SOCIETE")
+            Dim blnOuverte As Boolean = False
+            Dim r As Repondeur = Exporter(inst, Sub(f)
+                                                    ChoisirExport(inst, f, "Ecritures", Nothing, Nothing)
+                                                    Clic(f, "sbInterfaceExportEcritures")
+                                                End Sub,
+                                          Function(f)
+                                              If Not TypeOf f Is FormExportEcritures Then Return False
+                                              If Ctrl(Of Control)(f, "MarqueeProgressBarControl1").Visible Then Return False
+                                              blnOuverte = True
+                                              f.Close()
+                                              Return True
+                                          End Function)
+            Assert.True(blnOuverte)
+            Assert.Empty(r.Messages)
+        End Using
+    End Sub
+
 End Class
