@@ -112,6 +112,7 @@ Public Class FormModifierCompte
                      requete &= " OR (SOC_CODE = " & SocCode2 & " AND DOS_CODE = " & DosCode2 & ") "
                   End If
                Next
+               If sAnd = 1 Then requete &= " 1 = 0 "
                requete += " ) "
             End If
          End If
@@ -164,6 +165,7 @@ Public Class FormModifierCompte
                   requete += SocCode1 + ", "
                Next
                ' This drops the trailing ", ", so codes 4 and 7 give "IN (4, 7 )".
+               If P.objLISTE_SOCIETES_COMPTES.Count = 0 Then requete += "NULL, "
                requete = requete.Remove(requete.Length - 2, 2)
                requete += " ) "
             End If
