@@ -154,6 +154,7 @@ Public Class FormSelection
                             rqComptes = rqComptes & " OR (SOC_CODE = " & soc_code & " AND DOS_CODE = " & dos_code & ") "
                         End If
                     Next
+                    If nombreTrouve = 1 Then rqComptes = rqComptes & " 1 = 0 "
                     rqComptes = rqComptes & " ) "
                 End If
             End If
@@ -228,6 +229,7 @@ Public Class FormSelection
                     Next
                     ' Removes the trailing ", " after the last code, so "IN (1, 2, " becomes "IN
                     ' (1, 2".
+                    If ObjProfilSelectionne.objLISTE_SOCIETES_COMPTES.Count = 0 Then rqSoc = rqSoc & "NULL, "
                     rqSoc = rqSoc.Remove(rqSoc.Length - 2, 2)
                     rqSoc = rqSoc & " ) "
                 End If
