@@ -56,4 +56,21 @@ Public Class ConnexionTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TachePlanifiee_UnProfilQuiNExistePlus_DemandeLeMotDePasse()
+        Using inst As New Installation(True)
+            Dim intUtilisateurs As Integer = -1
+            Dim r As Repondeur = inst.Lancer(Function(f)
+                                                 If TypeOf f Is FormDemandeMotDePasse Then
+                                                     intUtilisateurs = CType(Ctrl(Of DevExpress.XtraEditors.LookUpEdit)(f, "cboUtilisateurs").Properties.DataSource, DataView).Count
+                                                     Clic(f, "btnQuitter")
+                                                     Return True
+                                                 End If
+                                                 Return False
+                                             End Function, "/import", "/profil=SUPPRIME", "/societe=" & Installation.SOCIETE, "/file=" & Path.Combine(inst.Fichiers, "avp.csv"))
+            Assert.Equal({"FormDemandeMotDePasse"}, r.Fenetres.ToArray())
+            Assert.Equal(0, intUtilisateurs)
+        End Using
+    End Sub
+
 End Class
