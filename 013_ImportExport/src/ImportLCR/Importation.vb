@@ -136,9 +136,9 @@ Public Class Importation
                 ' Only "06" lines produce a record; every other line is skipped. A "03" line sets
                 ' the creation date (offset 24, 6 characters) for all "06" lines after it.
                 ' Reaching end of file while skipping ends the analysis and keeps the records
-                ' already read. A line shorter than 2 characters makes Substring throw.
-                Do Until str.Substring(0, 2) = "06"
-                    If str.Substring(0, 2) = "03" Then
+                ' already read. A line shorter than 2 characters is skipped like the others.
+                Do Until str.StartsWith("06", StringComparison.Ordinal)
+                    If str.StartsWith("03", StringComparison.Ordinal) Then
                         strDateCreationFichier = str.Substring(24, 6)
                     End If
 

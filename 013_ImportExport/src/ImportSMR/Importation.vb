@@ -713,11 +713,6 @@ Namespace ImportSMR
 
                     eDemandeReglement = Nothing
 
-                    If lstErr.Count > 0 Then
-                        lstErreurs.AddRange(lstErr)
-                        isValid = False
-                    End If
-
                     If General.IsEmpty(GROUPE_NOM) = False Then
 
                         If General.IsEmpty(GROUPE_MONTANT) Then
