@@ -139,6 +139,15 @@ Public Class CashAccountType2
     ''' member. This flag is the record that a code was actually chosen.
     ''' </summary>
     <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced), System.Xml.Serialization.XmlIgnore()> Public blnCdSpecified As Boolean
+    <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced), System.Xml.Serialization.XmlIgnore()> _
+    Public Property objCdSpecified() As Boolean
+        Get
+            Return blnCdSpecified
+        End Get
+        Set(ByVal value As Boolean)
+            blnCdSpecified = value
+        End Set
+    End Property
     ''' <summary>
     ''' Prtry is independent of Cd, so both can be set at the same time.
     ''' </summary>
@@ -152,8 +161,8 @@ Public Class CashAccountType2
         End Get
         Set(ByVal value As CashAccountType4Code)
             Me.objCd = value
-            ' Only this setter raises the flag. Writing objCd directly leaves it unchanged, and
-            ' nothing here sets it back to False.
+            ' This setter and objCdSpecified (set by the serializer when it reads a Cd) raise the
+            ' flag. Writing objCd directly leaves it unchanged.
             blnCdSpecified = True
         End Set
     End Property
