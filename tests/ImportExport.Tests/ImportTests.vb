@@ -130,8 +130,8 @@ Public Class ImportTests
     <InlineData("SDD_B2B", "radPrelevements_SDD_B2B", "B2B", "SE_SEPA_DD_B2B.accdb")>
     Public Sub ImporterDesPrelevementsSDD_AvecDestinatairesEtMandats(ByVal strOnglet As String, ByVal strOption As String, ByVal strType As String, ByVal strBase As String)
         Using inst As New Installation()
-            ' The company's creditor identifier (ICS), on its account's SDD application.
-            inst.Executer("SE_SOCW.accdb", "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE, DOS_EMETTEUR) VALUES (?, 'SDD', 'FR72ZZZ123456')", inst.DosCode)
+            ' The company's creditor identifier (ICS), on its account's SDD or B2B application.
+            inst.Executer("SE_SOCW.accdb", "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE, DOS_EMETTEUR) VALUES (?, ?, 'FR72ZZZ123456')", inst.DosCode, If(strType = "B2B", "B2B", "SDD"))
             Dim f As String = inst.Fichier("sdd.csv", ENTETE_SDD, LigneSDD("PETIT", "RUM-PETIT-1", strType))
             Dim r As Repondeur = ImporterUnFichier(inst, strOnglet, strOption, f)
             Assert.Contains("FormRapportImportation", r.Fenetres)
