@@ -407,8 +407,8 @@ Module GestionDesFichiers
 
 						' Skips header records up to the next 06 detail record. An 03 record on
 						' the way sets the execution date for .AVP and .VIR files only.
-						While strLigne.Substring(0, 2) <> "06"
-							If strLigne.Substring(0, 2) = "03" Then
+						While Not strLigne.StartsWith("06", StringComparison.Ordinal)
+							If strLigne.StartsWith("03", StringComparison.Ordinal) Then
 								If UCase(gstrExtFichierSource) = ".AVP" OrElse UCase(gstrExtFichierSource) = ".VIR" Then
 									strDateExecution = strLigne.Substring(25, 5)
 								End If
@@ -431,8 +431,9 @@ Module GestionDesFichiers
 							End If
 						End While
 
-						' The 06 record adds 2 for a CR LF only when gblnPresenceVbCrLf is set.
-						lngOffset = lngOffset + Long.Parse(strLigne.Length) + IIf(gblnPresenceVbCrLf, 2, 0)
+						' The 06 record itself always adds 2 for a CR LF, whatever
+						' gblnPresenceVbCrLf says.
+						lngOffset = lngOffset + Long.Parse(strLigne.Length) + 2
 						' A blank 24-character field at position 54 is replaced by a lookup from
 						' the fields at 149 and 86. gintIndiceDomVide counts how often that
 						' happens.
@@ -595,7 +596,7 @@ Module GestionDesFichiers
 					ElseIf UCase(gstrExtFichierSource) = ".LCR" AndAlso gstrModuleImp = "Effets" Then
 
 						strLigne = objReader.ReadLine
-						While strLigne.Substring(0, 2) <> "06"
+						While Not strLigne.StartsWith("06", StringComparison.Ordinal)
 							strLigne = objReader.ReadLine
 							If strLigne Is Nothing Then
 								objReader.Close() : objFile.Close()
@@ -609,7 +610,7 @@ Module GestionDesFichiers
 						' offset is not moved past this line, so the next call reads it again.
 						lcrCredit = objReader.ReadLine()
 
-						If lcrCredit IsNot Nothing AndAlso lcrCredit.Substring(0, 2) = "16" Then
+						If lcrCredit IsNot Nothing AndAlso lcrCredit.StartsWith("16", StringComparison.Ordinal) Then
 							'************************************************************
 							'GESTION DES 16 POUR CREDIT
 							'************************************************************
