@@ -159,4 +159,21 @@ Public Class ImportTests
         End Using
     End Sub
 
+    <Theory>
+    <InlineData("radClients", "CLI_CODE;CLI_RS;CLI_AD1;CLI_CP;CLI_VILLE;DOC_RIB")>
+    <InlineData("radEffets", "CLI_CODE;EFF_RS;EFF_AD1;EFF_CP;EFF_VILLE;EFF_RIB;EFF_MONTANT;EFF_CREATION;EFF_ECHEANCE")>
+    Public Sub ImporterDesClientsOuDesEffets_LigneSansCodeClientNonInseree(ByVal strOption As String, ByVal strEntete As String)
+        Using inst As New Installation()
+            Dim strFin As String = If(strOption = "radEffets", ";125,50;01/03/2024;31/03/2024", "")
+            Dim f As String = inst.Fichier("portefeuille.csv", strEntete,
+                "DUPONT;DUPONT SA;1 RUE DU PORT;44000;NANTES;30001007941234567890185" & strFin,
+                ";SANS CODE;2 RUE BASSE;44000;NANTES;30001007941234567890185" & strFin)
+            Dim r As Repondeur = ImporterUnFichier(inst, "Portefeuille", strOption, f)
+            Assert.Contains("FormRapportImportation", r.Fenetres)
+            Assert.Equal("DUPONT", inst.Valeur("SE_PtfW.accdb", "SELECT CLI_CODE FROM CLIENT"))
+            Assert.Equal(1, CInt(inst.Valeur("SE_PtfW.accdb", "SELECT COUNT(*) FROM CLIENT")))
+            Assert.Equal(1, CInt(inst.Valeur("SE_PtfW.accdb", "SELECT COUNT(*) FROM DOMICILIATION_CLIENT")))
+        End Using
+    End Sub
+
 End Class
