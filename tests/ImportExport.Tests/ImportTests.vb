@@ -176,4 +176,35 @@ Public Class ImportTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ImporterDesEcritures_LigneACinqChampsPuisTexteComplementaire()
+        Using inst As New Installation()
+            ' A line of five fields is refused alone; the next line, with its complementary text,
+            ' is imported, and both rows are in the group that the main row's number heads.
+            Dim f As String = inst.Fichier("ecritures.csv",
+                "ECR_DATEVAL;ECR_DATEOPE;ECR_MONTANT_TRANSMIS;ECR_DEVISE_TRANSMISE;ECR_MONTANT_ORIGINE;ECR_RIB;ECR_LIBELLE;ECR_REF;ECR_NUMPIECE;ECR_CODEOPE;ECR_OPE_INTERNE;ECR_MOTIF_REJET;ECR_EXO;ECR_COMPL",
+                "04/03/2024;01/03/2024;-10,00;EUR;-10,00",
+                "05/03/2024;02/03/2024;-80,25;EUR;-80,25;30001007941234567890185;PRLV EDF;EDF123;0000001;01;;;;FACTURE 42")
+            Dim r As Repondeur = ImporterUnFichier(inst, "Ecritures", Nothing, f)
+            Assert.Contains("FormRapportImportation", r.Fenetres)
+            Dim ecr As DataTable = inst.Lire("SE_RELW.accdb", "SELECT ECR_NUM, ECR_NUM_04, ECR_COMMENTAIRE FROM ECRITURE ORDER BY ECR_NUM")
+            Assert.Equal(2, ecr.Rows.Count)
+            Assert.Equal(CInt(ecr.Rows(0)("ECR_NUM")), CInt(ecr.Rows(0)("ECR_NUM_04")))
+            Assert.Equal(CInt(ecr.Rows(0)("ECR_NUM")), CInt(ecr.Rows(1)("ECR_NUM_04")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImporterDesVirementsSCT_CSV_RattacheLeBeneficiaireAuGroupeDuFichier()
+        Using inst As New Installation()
+            Dim f As String = inst.Fichier("sct.csv",
+                "BENEF_CODE;CT_RS;CT_AD1;CT_AD2;CT_BENEF_MAIL;CT_BENEF_REF;CT_BENEF_CODEPAYS;CT_IBAN;CT_AGENCE;CT_BQE_BIC;CT_BQE_NOM;CT_BQE_CODEPAYS;CT_MONTANT;CT_EXECUTION;CT_REF_ID;CT_CODEPAYS_BDF;CT_RI;CT_ECO;BENEF_REPERE;BENEF_MONTANT;BENEF_DEVISE;BENEF_RI;BENEF_REF_ID;BENEF_ECO;BENEF_CODEPAYS_BDF",
+                "LEROY;LEROY SAS;4 PLACE VERTE;;;;FR;FR7630001007941234567890185;AGENCE;BDFEFRPPCCT;BANQUE DE FRANCE;FR;250,00;15/03/2024;FACT-7;;FACTURE 7;;LOYERS;;;;;;")
+            Dim r As Repondeur = ImporterUnFichier(inst, "SCT", "radVirSCT", f)
+            Assert.Contains("FormRapportImportation", r.Fenetres)
+            Assert.Equal(1, CInt(inst.Valeur("SE_SEPA_CT.accdb", "SELECT COUNT(*) FROM CREDIT_TRANSFERT")))
+            Assert.Equal("LOYERS", inst.Valeur("SE_SEPA_CT.accdb", "SELECT BENEF_REPERE FROM REPERE_BENEFICIAIRE"))
+        End Using
+    End Sub
+
 End Class
