@@ -207,4 +207,15 @@ Public Class ImportTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ImporterDesVirements_CSV_CodePostalCommencantParZero()
+        Using inst As New Installation()
+            Dim f As String = inst.Fichier("virements.csv",
+                "BENEF_CODE;VIR_RS;VIR_AD1;VIR_CP;VIR_VILLE;VIR_RIB;VIR_MONTANT;VIR_LIBELLE;VIR_EXECUTION",
+                "MARTIN;MARTIN SARL;2 RUE DU LAC;01000;BOURG EN BRESSE;30001007941234567890185;300,00;LOYER MARS;15/03/2024")
+            ImporterUnFichier(inst, "Virements", "radVirements", f)
+            Assert.Equal("01000", CStr(inst.Valeur("SE_VIRW.accdb", "SELECT VIR_CP FROM VIREMENT")))
+        End Using
+    End Sub
+
 End Class
