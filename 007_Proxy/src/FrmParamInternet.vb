@@ -87,9 +87,10 @@ Private Sub Frmproxy_Load(ByVal sender As System.Object, ByVal e As System.Event
             If lpProxyConfig.lpszProxy <> "" Then
                 ' Windows values only fill fields the INI left empty, so saved settings always
                 ' win.
-                If Me.TxtAdresseProxy.Text = "" Then
-                    Me.TxtAdresseProxy.Text = Split(lpProxyConfig.lpszProxy, ":")(0)
-                    Me.TxtPortProxy.Text = Split(lpProxyConfig.lpszProxy, ":")(1)
+                Dim partiesProxy() As String = Split(lpProxyConfig.lpszProxy, ":")
+                If Me.TxtAdresseProxy.Text = "" AndAlso partiesProxy.Length = 2 AndAlso InStr(lpProxyConfig.lpszProxy, "=") = 0 Then
+                    Me.TxtAdresseProxy.Text = partiesProxy(0)
+                    Me.TxtPortProxy.Text = partiesProxy(1)
                 End If
             End If
         Catch ex As Exception
