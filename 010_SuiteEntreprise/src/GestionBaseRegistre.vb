@@ -21,7 +21,7 @@ Module GestionBaseRegistre
             If Not (keyMonRegistre Is Nothing) Then
                 ' CreateSubKey opens the key if it already exists, so a duplicate call is not an
                 ' error.
-                keyMonRegistre.CreateSubKey(strClePP)
+                keyMonRegistre.CreateSubKey(strClePP).Close()
                 keyMonRegistre.Close()
             Else
                 Alerte1.AlerteAfficherMessage(8315, strChemin, "", "")
