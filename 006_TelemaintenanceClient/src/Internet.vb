@@ -36,8 +36,8 @@ Module Internet
         'modif du 27/02/2007
         'Modif le 07/06/2007
 
-        Dim dataStream As System.IO.Stream
-        Dim response As System.Net.HttpWebResponse
+        Dim dataStream As System.IO.Stream = Nothing
+        Dim response As System.Net.HttpWebResponse = Nothing
         Dim recieve(999) As Byte
         Dim rc As Integer
         Dim request As System.Net.HttpWebRequest
@@ -96,6 +96,9 @@ Module Internet
 
             Result = "Connexion impossible vers le serveur. " & vbCrLf & vbCrLf & "Message d'erreur : " & vbCrLf & err.Message
             Return Result
+        Finally
+            If dataStream IsNot Nothing Then dataStream.Close()
+            If response IsNot Nothing Then response.Close()
         End Try
 
         If loading_finish Then
@@ -117,14 +120,14 @@ Module Internet
 
         Dim ProgressBarTemporaire As ProgressBarControl = ProgressBarInternet
 
-        Dim objStream As IO.FileStream
+        Dim objStream As IO.FileStream = Nothing
         Dim bDownload As Boolean = False
         Dim pbuffer() As Byte
         Dim valeur_max As Integer
         Dim nLength As Integer
         Dim nTotalLength As Double
-        Dim dataStream As System.IO.Stream
-        Dim response As System.Net.HttpWebResponse
+        Dim dataStream As System.IO.Stream = Nothing
+        Dim response As System.Net.HttpWebResponse = Nothing
         Dim request As System.Net.HttpWebRequest
 
         Try
@@ -197,6 +200,10 @@ Module Internet
         Catch err As Exception
             Ecrit_Log("Download URL Exception : " & err.Message)
             Return False
+        Finally
+            If dataStream IsNot Nothing Then dataStream.Close()
+            If response IsNot Nothing Then response.Close()
+            If objStream IsNot Nothing Then objStream.Close()
         End Try
 
         clsDonneesUtilisateurReception.MontrerProgressBar1 = False
