@@ -242,18 +242,17 @@ Optional ByVal FieldName As String = "file") As String
             'Change the content type as per the RFC for the protocol
             HTTPGetRequest.ContentType = "multipart/form-data; boundary=" + strBoundary
 
-            'Change the length so we know when the request has completed
-            HTTPGetRequest.ContentLength = FormContents.Length
-
             'Convert the form contents to unicode and an array of bytes
             u = New UnicodeEncoding
             unicodeb = u.GetBytes(FormContents)
             ' FileToString decoded the bytes with Encoding.Default and they are encoded back with
-            ' it here. With a single-byte code page the file bytes come out unchanged and the byte
-            ' count equals the ContentLength set from the character count. The request body must
-            ' match ContentLength exactly.
+            ' it here. The request body must match ContentLength exactly, so the length is the
+            ' byte count, not the character count.
             unicodeb = Encoding.Convert(Encoding.Unicode,  _
             Encoding.Default, unicodeb)
+
+            'Change the length so we know when the request has completed
+            HTTPGetRequest.ContentLength = unicodeb.Length
 
             'Get a reference to the request stream
             WriteStream = HTTPGetRequest.GetRequestStream()
