@@ -342,4 +342,21 @@ Public Class MiseAJourTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Telechargement_un_fichier_absent_du_serveur_echoue_sans_garder_le_fichier_du_cache_ouvert()
+        Using inst As New Installation()
+            inst.AjouterFichier("Aide.txt", "", New Date(2024, 6, 1), "Fichier", "Aide.txt.maj", "aide 2")
+            File.Delete(Path.Combine(inst.MisesAJour, Installation.Version, "Aide.txt.zip"))
+            IniFile = Application.StartupPath & "\bpeuro.ini"
+            ServeurWeb = LireFichierINI(IniFile, "INTERNET", "ServeurTurboUpdate", "")
+            FormMiseAjour = New FrmMiseAJour
+            Assert.True(Get_NumeroVersionGlobale())
+            Directory.CreateDirectory(inst.Cache)
+            Assert.True(Get_ServeurTelechargement(""))
+            Assert.False(Get_Fichier_A_Jour(ServeurWebTelechargement, "Aide.txt"))
+            ' The failed download released the file it had begun in the cache.
+            File.Open(Path.Combine(inst.Cache, "Aide.txt.zip"), FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
+        End Using
+    End Sub
+
 End Class
