@@ -392,11 +392,12 @@ Partial Public Class Pivot
                 ' only see earlier changes. Moving the inserts first would make the new IBAN
                 ' always look known. DernierCompteUtiliseSurBIC returning "" also makes InStr
                 ' return 0 and takes this branch.
-                If CutString(strOldBIC, 8) = CutString(strNewBIC, 8) OrElse InStr(DernierCompteUtiliseSurBIC(intDodCode, strNewBIC), strNewIBAN) = 0 Then
+                Dim strDernierCompte As String = DernierCompteUtiliseSurBIC(intDodCode, strNewBIC)
+                If CutString(strOldBIC, 8) = CutString(strNewBIC, 8) OrElse InStr(strDernierCompte, strNewIBAN) = 0 Then
 
                     ' The WHERE clause is DOD_CODE, so this updates every mandate of the debtor,
                     ' not only those in listMandat.
-                    AddRequeteTransaction(" UPDATE MANDAT SET OLD_UPDATE_DEST_IBAN = Yes, OLD_DEST_IBAN = '" & Replace(DernierCompteUtiliseSurBIC(intDodCode, strNewBIC), "'", "''") & "'" &
+                    AddRequeteTransaction(" UPDATE MANDAT SET OLD_UPDATE_DEST_IBAN = Yes, OLD_DEST_IBAN = '" & Replace(strDernierCompte, "'", "''") & "'" &
                                        " WHERE DOD_CODE = " & TransformeCStr(intDodCode),
                                        ModuleSEPADebitDirect.BDD(),
                                        True,
@@ -404,7 +405,7 @@ Partial Public Class Pivot
                                        sqlconnect,
                                        sqlTransc)
 
-                    UpdateDonneesMemoire(New Object() {intDodCode}, {"DOD_CODE"}, {"OLD_UPDATE_DEST_IBAN", "OLD_DEST_IBAN"}, {True, DernierCompteUtiliseSurBIC(intDodCode, strNewBIC)}, BaseDeDonnees.ListeBDDMemoire.SDD_MANDAT)
+                    UpdateDonneesMemoire(New Object() {intDodCode}, {"DOD_CODE"}, {"OLD_UPDATE_DEST_IBAN", "OLD_DEST_IBAN"}, {True, strDernierCompte}, BaseDeDonnees.ListeBDDMemoire.SDD_MANDAT)
 
                     '---> Enregistrement de l'historique mandat
                     For Each drv As DataRowView In listMandat
