@@ -78,11 +78,12 @@ Public Class ImportTests
         End Using
     End Sub
 
+    Private Const ENTETE_ECRITURES As String = "ECR_DATEVAL;ECR_DATEOPE;ECR_MONTANT_TRANSMIS;ECR_DEVISE_TRANSMISE;ECR_MONTANT_ORIGINE;ECR_RIB;ECR_LIBELLE;ECR_REF;ECR_NUMPIECE;ECR_CODEOPE;ECR_OPE_INTERNE;ECR_MOTIF_REJET;ECR_EXO;ECR_COMPL"
+
     <Fact>
     Public Sub ImporterDesEcritures_CSV()
         Using inst As New Installation()
-            Dim f As String = inst.Fichier("ecritures.csv",
-                "ECR_DATEVAL;ECR_DATEOPE;ECR_MONTANT_TRANSMIS;ECR_DEVISE_TRANSMISE;ECR_MONTANT_ORIGINE;ECR_RIB;ECR_LIBELLE;ECR_REF;ECR_NUMPIECE;ECR_CODEOPE;ECR_OPE_INTERNE;ECR_MOTIF_REJET;ECR_EXO;ECR_COMPL",
+            Dim f As String = inst.Fichier("ecritures.csv", ENTETE_ECRITURES,
                 "04/03/2024;01/03/2024;-80,25;EUR;-80,25;30001007941234567890185;PRLV EDF;EDF123;0000001;01;;;;")
             Dim r As Repondeur = ImporterUnFichier(inst, "Ecritures", Nothing, f)
             Assert.Contains("FormRapportImportation", r.Fenetres)
@@ -148,8 +149,7 @@ Public Class ImportTests
         Using inst As New Installation()
             ' An account known by its IBAN only (no RIB key): its RIB reads Null, and it comes first.
             inst.Executer("SE_SOCW.accdb", "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_CB, DOS_CG, DOS_COMPTE, DOS_IBAN, DOS_DEVISE) VALUES (?, 'A COMPTE EN DEVISE', '30001', '00794', '99999999999', 'FR7630001007949999999999915', 'USD')", inst.SocCode)
-            Dim f As String = inst.Fichier("ecritures.csv",
-                "ECR_DATEVAL;ECR_DATEOPE;ECR_MONTANT_TRANSMIS;ECR_DEVISE_TRANSMISE;ECR_MONTANT_ORIGINE;ECR_RIB;ECR_LIBELLE;ECR_REF;ECR_NUMPIECE;ECR_CODEOPE;ECR_OPE_INTERNE;ECR_MOTIF_REJET;ECR_EXO;ECR_COMPL",
+            Dim f As String = inst.Fichier("ecritures.csv", ENTETE_ECRITURES,
                 "04/03/2024;01/03/2024;-80,25;EUR;-80,25;30001007941234567890185;PRLV EDF;EDF123;0000001;01;;;;")
             Dim r As Repondeur = ImporterUnFichier(inst, "Ecritures", Nothing, f)
             Assert.DoesNotContain(r.Messages, Function(m) m.Contains("getListeComptes"))
@@ -181,8 +181,7 @@ Public Class ImportTests
         Using inst As New Installation()
             ' A line of five fields is refused alone; the next line, with its complementary text,
             ' is imported, and both rows are in the group that the main row's number heads.
-            Dim f As String = inst.Fichier("ecritures.csv",
-                "ECR_DATEVAL;ECR_DATEOPE;ECR_MONTANT_TRANSMIS;ECR_DEVISE_TRANSMISE;ECR_MONTANT_ORIGINE;ECR_RIB;ECR_LIBELLE;ECR_REF;ECR_NUMPIECE;ECR_CODEOPE;ECR_OPE_INTERNE;ECR_MOTIF_REJET;ECR_EXO;ECR_COMPL",
+            Dim f As String = inst.Fichier("ecritures.csv", ENTETE_ECRITURES,
                 "04/03/2024;01/03/2024;-10,00;EUR;-10,00",
                 "05/03/2024;02/03/2024;-80,25;EUR;-80,25;30001007941234567890185;PRLV EDF;EDF123;0000001;01;;;;FACTURE 42")
             Dim r As Repondeur = ImporterUnFichier(inst, "Ecritures", Nothing, f)
