@@ -210,19 +210,15 @@ Partial Public Module General
             ' Montant_total is never assigned in this overload.
             Select Case Main.gstrModuleImp
 
-                Case "AVP", "VIR", "VCOM", "SCT", "SDD", "RLC", "LCR", "VMO", _
-                     "Clients", "Effets", "Virements", "Virements Internationaux", "Prélèvements", _
-                     "Destinataires", "bénéficiaires SEPA", "Virements SEPA", _
-                     "Destinataires de prélèvements SEPA Business to Client", "Prélèvements SEPA Business to Client", _
-                     "Destinataires de Prélèvements SEPA Business to Business", "Prélèvements SEPA Business to Business", _
-                     "Destinataires SEPAmail", "Demandes de règlement SEPAmail"
+                Case "AVP", "VIR", "VCOM", "SCT", "SDD", "RLC", "LCR", "VMO"
                     Main.gstrDevise = "EUR"
 
-                Case "ETR", "Bénéficiaires Internationaux"
+                Case "ETR"
                     Main.gstrDevise = "Toutes devises"
 
                 Case Else
-                    Main.gstrDevise = "Devise inconnue"
+                    ' Display labels get the currency that the file-name overload gives them.
+                    RenseignerDeviseDuModule()
 
             End Select
         End If
@@ -368,11 +364,17 @@ Partial Public Module General
         Type_Fichier = Detection_Type_Remise(Nom_Fichier)
         Compte = Detection_Compte_Remise(Nom_Fichier)
         Montant_total = Detection_Montant_Total(Nom_Fichier)
+        RenseignerDeviseDuModule()
+    End Sub
 
+    ''' <summary>
+    ''' Sets Main.gstrDevise from the display label in Main.gstrModuleImp.
+    ''' </summary>
+    Private Sub RenseignerDeviseDuModule()
         Select Case Main.gstrModuleImp
 
-            ' This overload keys on display labels, as the stream overload does besides its short
-            ' codes. Bénéficiaires is not listed here, so it gets Devise inconnue.
+            ' Display labels only; the stream overload keys on the short codes first. Bénéficiaires
+            ' is not listed here, so it gets Devise inconnue.
             Case "Clients", "Effets", "Virements", "Virements Internationaux", "Prélèvements", _
                  "Destinataires", "bénéficiaires SEPA", "Virements SEPA", _
                  "Destinataires de prélèvements SEPA Business to Client", "Prélèvements SEPA Business to Client", _
