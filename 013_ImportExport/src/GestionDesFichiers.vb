@@ -415,7 +415,6 @@ Module GestionDesFichiers
 							End If
 							strLigne = objReader.ReadLine
 							If strLigne Is Nothing Then
-								objReader.Close() : objFile.Close()
 								Return "FIN"
 							Else
 								' gblnPresenceVbCrLf tells whether each line is followed by CR LF.
@@ -599,7 +598,6 @@ Module GestionDesFichiers
 						While Not strLigne.StartsWith("06", StringComparison.Ordinal)
 							strLigne = objReader.ReadLine
 							If strLigne Is Nothing Then
-								objReader.Close() : objFile.Close()
 								Return "FIN"
 							End If
 							lngOffset = lngOffset + Long.Parse(strLigne.Length) + 2
@@ -668,7 +666,6 @@ Module GestionDesFichiers
 
 					End If
 
-					objReader.Close() : objFile.Close()
 					Return strLigne
 				End If
 			Catch ex As Exception
