@@ -352,10 +352,8 @@ Module Import_Vir_Benef_SCT
                 'If we have received a group name, attach it to the group
                 If gstrNomGroupeImport <> String.Empty Then
                     CleValeur.add("BENEF_REPERE", gstrNomGroupeImport)
-                    listeChampsValueImport.Add(gstrNomGroupeImport)
-                Else
-                    listeChampsValueImport.Add("")
                 End If
+                listeChampsValueImport.Add(gstrNomGroupeImport)
 
                 CleValeur.add("BENEF_MONTANT", "")
                 listeChampsValueImport.Add("")
@@ -370,13 +368,7 @@ Module Import_Vir_Benef_SCT
                 CleValeur.add("BENEF_CODEPAYS_BDF", "")
                 listeChampsValueImport.Add("")
 
-                Dim chainefinale As String = String.Empty
-
-                For Each valeur As String In listeChampsValueImport
-                    chainefinale = chainefinale & valeur & ";"
-                Next
-
-                Return chainefinale.Substring(0, chainefinale.Length - 1)
+                Return String.Join(";", listeChampsValueImport)
             End If
 
             Dim montant As String = CreditTransferTransactionInformation.Amt.Item.value
@@ -573,11 +565,7 @@ Module Import_Vir_Benef_SCT
                 listeChampsValueImport.Add(strLibBanque)
                 listeChampsValueImport.Add(strCodePay)
                 'If we have received a group name, attach it to the group
-                If gstrNomGroupeImport <> String.Empty Then
-                    listeChampsValueImport.Add(gstrNomGroupeImport)
-                Else
-                    listeChampsValueImport.Add("")
-                End If
+                listeChampsValueImport.Add(gstrNomGroupeImport)
                 listeChampsValueImport.Add("")
                 listeChampsValueImport.Add("")
                 listeChampsValueImport.Add("")
@@ -585,13 +573,7 @@ Module Import_Vir_Benef_SCT
                 listeChampsValueImport.Add("")
                 listeChampsValueImport.Add("")
 
-                Dim chainefinale As String = String.Empty
-
-                For Each valeur As String In listeChampsValueImport
-                    chainefinale = chainefinale & valeur & ";"
-                Next
-
-                Return chainefinale.Substring(0, chainefinale.Length - 1)
+                Return String.Join(";", listeChampsValueImport)
             End If
 
             Dim montant As String = CreditTransferTransactionInformation.Amt.InstdAmt.Value
