@@ -214,11 +214,10 @@ Namespace ImportSMR
         Private Sub Analyse_Fichier()
             Try
 
-                If System.IO.Path.GetExtension(NomFichier).ToLower = ".csv" Then
-                    _isFichierCSV = True
+                _isFichierCSV = System.IO.Path.GetExtension(NomFichier).ToLower = ".csv"
+                If _isFichierCSV Then
                     Analyse_Fichier_CSV()
                 Else
-                    _isFichierCSV = False
                     Analyse_Fichier_Classique()
                 End If
 
