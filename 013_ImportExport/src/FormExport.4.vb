@@ -433,9 +433,9 @@ Partial Public Class FormExport
                 DataTableDom = Nothing
                 DataTableDom = objDataSet.Tables(strTable)
 
+                cboCompteExport.Properties.DataSource = DataTableDom
                 If DataTableDom IsNot Nothing AndAlso DataTableDom.Rows.Count <> 0 Then
 
-                    cboCompteExport.Properties.DataSource = DataTableDom
                     cboCompteExport.Properties.ValueMember = "DOS_CODE"
                     cboCompteExport.Properties.DisplayMember = "DOS_INTITULE"
 
@@ -445,14 +445,10 @@ Partial Public Class FormExport
                         End If
                     End If
 
-                    strCodeDomSelec = cboCompteExport.EditValue
-
                 Else
-                    cboCompteExport.Properties.DataSource = DataTableDom
                     cboCompteExport.EditValue = Nothing
-                    strCodeDomSelec = cboCompteExport.EditValue
-
                 End If
+                strCodeDomSelec = cboCompteExport.EditValue
 
             Catch ex As Exception
                 frmExport.XtraMessageBoxModal("Une erreur inconnue s'est produite dans Remplir_CboCompte. Détail : " & vbNewLine & vbNewLine & ex.Message, _
