@@ -142,7 +142,7 @@ Partial Public Module import_SDD
                         Continue For
                     End If
 
-                    Dim listeRepereDestinataire As DataRow() = tableReperesDestinataires.Select("ID_DEST = " & dictionnaireBenefDest.Item(arrayEnregistement(Array.IndexOf(arrayChamps, "DEST_CODE")).ToUpper) & " AND DOD_CODE = " & strDomCode & " AND DEST_REPERE = '" & strNumRepere.Replace("'", "''") & "'")
+                    Dim listeRepereDestinataire As DataRow() = tableReperesDestinataires.Select("ID_DEST = " & tripletRepere.ID_BENEF_DEST & " AND DOD_CODE = " & strDomCode & " AND DEST_REPERE = '" & strNumRepere.Replace("'", "''") & "'")
                     tripletRepere.DOMICILIATION_CODE = strDomCode
                     tripletRepere.REPERE = strNumRepere
 
@@ -169,7 +169,7 @@ Partial Public Module import_SDD
                     listeTripletsReperes.Add(tripletRepere)
 
                     Dim reqInsertRepereDestinataire As New CLSRequeteInsert("REPERE_DESTINATAIRE")
-                    reqInsertRepereDestinataire.addInteger("ID_DEST", dictionnaireBenefDest.Item(arrayEnregistement(Array.IndexOf(arrayChamps, "DEST_CODE")).ToUpper))
+                    reqInsertRepereDestinataire.addInteger("ID_DEST", tripletRepere.ID_BENEF_DEST)
                     reqInsertRepereDestinataire.addInteger("DOD_CODE", strDomCode)
                     reqInsertRepereDestinataire.add("DEST_REPERE", strNumRepere, 70, True, "", False)
                     reqInsertRepereDestinataire.addMontant("DEST_MONTANT", arrayEnregistement(Array.IndexOf(arrayChamps, strChampMontant)))
