@@ -94,9 +94,10 @@ Public Class XR_REL_DetailEcritures
 
         If viewDetailEcritures.Table.Rows.Count > 0 Then
 
-            If strLastCodeOpe <> TransformeCStr(viewDetailEcritures(intCompteurLigne)("ECR_CODEOPE"), False, True) Then
+            Dim strCodeOpe As String = TransformeCStr(viewDetailEcritures(intCompteurLigne)("ECR_CODEOPE"), False, True)
+            If strLastCodeOpe <> strCodeOpe Then
 
-                strLastCodeOpe = TransformeCStr(viewDetailEcritures(intCompteurLigne)("ECR_CODEOPE"), False, True)
+                strLastCodeOpe = strCodeOpe
                 ' Starts at 1 because the current row is the first of its group.
                 intNbEcritureCodeOpe = 1
                 decSomme = 0
