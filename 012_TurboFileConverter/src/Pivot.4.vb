@@ -251,8 +251,6 @@ Partial Public Class Pivot
 
 
             '/// Prendre en compte la date d'exécution des transactions.
-            Dim DateExecutionPrec As DateTime = DateTime.MinValue
-            Dim remiseTemp As New Remise
             Dim remiseRetour As New List(Of Remise)
             Dim listTransac As New List(Of TransactionInformation)
 
@@ -264,8 +262,8 @@ Partial Public Class Pivot
 
                 '/// Si la date d'exécution est nulle c'est que le CFONB a été généré sans prise en compte de la date.
                 If remise_Renamed.DateExecution = DateTime.MinValue Then
-                    DateExecutionPrec = DateTime.MinValue
-                    remiseTemp = New Remise
+                    Dim DateExecutionPrec As DateTime = DateTime.MinValue
+                    Dim remiseTemp As New Remise
                     ' Only batches without an execution date are split. After sorting, each
                     ' change of due date closes the temporary batch and opens a new one. The
                     ' new batch copies the issuer, account, reference and 03 line, so each
