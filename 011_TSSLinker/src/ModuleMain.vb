@@ -85,8 +85,6 @@ Module ModuleMain
       '-> Meilleure mutualisation des verrous et connexions.
       TurboDLL.General.gintIdUtilisateur = TurboDLL.General.rnd.Next(0, 1000000000)
 
-      Dim SynchronisationReussie As Boolean = False
-
       For idx As Integer = 0 To TurboDLL.TSS.glstCheminBaseDeDonnee.Count - 1
         '_____________________________________________________________________________________________________________________________
         'Commun à tous les processus
@@ -94,7 +92,7 @@ Module ModuleMain
         TurboDLL.General.AddEntreeRapport("---------------------------------------------------------------", , , , True)
         TurboDLL.General.AddEntreeRapport("- Parcours du chemin n° " & idx + 1 & " : chemin : " & TurboDLL.TSS.glstCheminBaseDeDonnee(idx), , , , True)
         BaseDeDonnees.gstrCheminDonnees = TurboDLL.TSS.glstCheminBaseDeDonnee(idx)
-        SynchronisationReussie = False
+        Dim SynchronisationReussie As Boolean = False
 
         'On initialise l'accès à la base de données
         Try
