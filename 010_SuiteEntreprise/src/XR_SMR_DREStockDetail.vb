@@ -66,7 +66,7 @@ Public Class XR_SMR_DREStockDetail
             If TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True).Length >= 12 Then strIBAN = strIBAN & " " & Mid(TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True), 9, 4) Else strIBAN = strIBAN & " " & Mid(TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True), 9, TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True).Length - 4)
             If TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True).Length >= 16 Then strIBAN = strIBAN & " " & Mid(TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True), 13, 4) Else strIBAN = strIBAN & " " & Mid(TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True), 13, TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True).Length - 4)
             If TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True).Length >= 20 Then strIBAN = strIBAN & " " & Mid(TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True), 17, 4) Else strIBAN = strIBAN & " " & Mid(TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True), 17, TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True).Length - 4)
-            If TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True).Length >= 24 Then strIBAN = strIBAN & " " & Mid(TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True), 21, 4) & GrouperIBAN(TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True), 25) Else strIBAN = strIBAN & " " & Mid(TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True), 21, TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True).Length - 4)
+            If TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True).Length >= 24 Then strIBAN = GeneralFormaterIbanBban(TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True), 1) Else strIBAN = strIBAN & " " & Mid(TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True), 21, TransformeCStr(viewDataView.Item(0)("DRE_IBAN"), False, True).Length - 4)
         End If
 
         ' A QXBAN of at least three characters takes precedence and is printed as stored.
@@ -87,15 +87,5 @@ Public Class XR_SMR_DREStockDetail
         lblCtRi.Text = TransformeCStr(viewDataView.Item(0)("DRE_RI"), False, True)
 
     End Sub
-
-    Private Function GrouperIBAN(ByVal strValeur As String, ByVal intDebut As Integer) As String
-        Dim strResultat As String = ""
-        Dim intPos As Integer = intDebut
-        While intPos <= strValeur.Length
-            strResultat = strResultat & " " & Mid(strValeur, intPos, 4)
-            intPos += 4
-        End While
-        Return strResultat
-    End Function
 
 End Class
