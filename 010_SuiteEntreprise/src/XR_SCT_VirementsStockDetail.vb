@@ -56,27 +56,27 @@ Public Class XR_SCT_VirementsStockDetail
         If TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True).Length >= 8 Then
             strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 5, 4)
         Else
-            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 5, TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True).Length)
+            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 5)
         End If
         If TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True).Length >= 12 Then
             strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 9, 4)
         Else
-            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 9, TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True).Length)
+            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 9)
         End If
         If TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True).Length >= 16 Then
             strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 13, 4)
         Else
-            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 13, TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True).Length)
+            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 13)
         End If
         If TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True).Length >= 20 Then
             strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 17, 4)
         Else
-            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 17, TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True).Length)
+            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 17)
         End If
         If TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True).Length >= 24 Then
             strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 21, 4) & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 25, TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True).Length - 4)
         Else
-            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 21, TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True).Length)
+            strIban = strIban & " " & Mid(TurboDLL.General.TransformeCStr(viewDataView(0)("CT_IBAN"), False, True), 21)
         End If
         lblCtIban.Text = strIban
 
