@@ -91,7 +91,7 @@ Public Class XR_SDD_EcheancierDestinataire
         For i As Integer = 0 To viewDataView.Table.Rows.Count - 1
             dblMontantTotal += TransformeCDbl(viewDataView.Item(i)("DEST_MONTANT"), 0)
         Next
-        lblMontantTotal.Text = Traduire("Montant total :") & " " & Format(TransformeCDbl(dblMontantTotal, 0), "###,###,###,###,###,##0.00") & " EUR "
+        lblMontantTotal.Text = Traduire("Montant total :") & " " & Format(dblMontantTotal, "###,###,###,###,###,##0.00") & " EUR "
     End Sub
 
     Private Sub PageFooter_BeforePrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PageFooter.BeforePrint
