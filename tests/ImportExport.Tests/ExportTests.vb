@@ -34,20 +34,30 @@ Public Class ExportTests
         End Using
     End Sub
 
+    ' PETIT, a debtor of the company, with an account.
+    Private Shared Sub DebiteurPETIT(ByVal inst As Installation)
+        inst.Executer("SE_SEPA_DD.accdb", "INSERT INTO DESTINATAIRE (DEST_CODE, DEST_RS) VALUES ('PETIT', 'PETIT SARL')")
+        inst.Executer("SE_SEPA_DD.accdb", "INSERT INTO SOCIETE_DESTINATAIRE (ID_DEST, SOC_CODE) VALUES (1, ?)", inst.SocCode)
+        inst.Executer("SE_SEPA_DD.accdb", "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_IBAN) VALUES (1, ?)", Installation.IBAN_COMPTE)
+    End Sub
+
+    ' The B2C dematerialised mandates' export; gives the PDF files written under the install.
+    Private Shared Function ExporterLesMandatsEnPDF(ByVal inst As Installation) As String()
+        Exporter(inst, Sub(f)
+                           ChoisirExport(inst, f, "SDD_B2C", "radMandatNum_B2C", Path.Combine(inst.Fichiers, "mandats.csv"))
+                           Clic(f, "BtnExport")
+                       End Sub)
+        Return Directory.GetFiles(inst.Racine, "*.pdf", SearchOption.AllDirectories)
+    End Function
+
     <Fact>
     Public Sub ExporterLesMandatsDematerialises_EnPDF()
         Using inst As New Installation()
             Dim pdf As Byte() = Text.Encoding.ASCII.GetBytes("%PDF-1.4 mandat signe")
-            inst.Executer("SE_SEPA_DD.accdb", "INSERT INTO DESTINATAIRE (DEST_CODE, DEST_RS) VALUES ('PETIT', 'PETIT SARL')")
-            inst.Executer("SE_SEPA_DD.accdb", "INSERT INTO SOCIETE_DESTINATAIRE (ID_DEST, SOC_CODE) VALUES (1, ?)", inst.SocCode)
-            inst.Executer("SE_SEPA_DD.accdb", "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_IBAN) VALUES (1, ?)", Installation.IBAN_COMPTE)
+            DebiteurPETIT(inst)
             inst.Executer("SE_SEPA_DD.accdb", "INSERT INTO MANDAT (SOC_CODE, DOD_CODE, MANDAT_REF, MANDAT_DATE_SIGN, ID_MANDAT_DEMAT) VALUES (?, 1, 'RUM-PETIT-1', #02/01/2024#, '1-1')", inst.SocCode)
             inst.Executer("SE_MANDATS.accdb", "INSERT INTO MANDATS (ID, MANDAT_DEMATERIALISE, NOM_FICHIER) VALUES (1, ?, 'mandat.pdf')", Convert.ToBase64String(pdf))
-            Dim r As Repondeur = Exporter(inst, Sub(f)
-                                                    ChoisirExport(inst, f, "SDD_B2C", "radMandatNum_B2C", Path.Combine(inst.Fichiers, "mandats.csv"))
-                                                    Clic(f, "BtnExport")
-                                                End Sub)
-            Dim fichiers As String() = Directory.GetFiles(inst.Racine, "*.pdf", SearchOption.AllDirectories)
+            Dim fichiers As String() = ExporterLesMandatsEnPDF(inst)
             Assert.Single(fichiers)
             Assert.Contains("RUM-PETIT-1-PETIT SARL", fichiers(0))
             Assert.Equal(pdf, File.ReadAllBytes(fichiers(0)))
@@ -83,19 +93,13 @@ Public Class ExportTests
         Using inst As New Installation()
             Dim pdf1 As Byte() = Text.Encoding.ASCII.GetBytes("%PDF-1.4 mandat un")
             Dim pdf2 As Byte() = Text.Encoding.ASCII.GetBytes("%PDF-1.4 mandat deux")
-            inst.Executer("SE_SEPA_DD.accdb", "INSERT INTO DESTINATAIRE (DEST_CODE, DEST_RS) VALUES ('PETIT', 'PETIT SARL')")
-            inst.Executer("SE_SEPA_DD.accdb", "INSERT INTO SOCIETE_DESTINATAIRE (ID_DEST, SOC_CODE) VALUES (1, ?)", inst.SocCode)
-            inst.Executer("SE_SEPA_DD.accdb", "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_IBAN) VALUES (1, ?)", Installation.IBAN_COMPTE)
+            DebiteurPETIT(inst)
             ' "1" names its document without the base number: base 1, as the main program reads it.
             inst.Executer("SE_SEPA_DD.accdb", "INSERT INTO MANDAT (SOC_CODE, DOD_CODE, MANDAT_REF, MANDAT_DATE_SIGN, ID_MANDAT_DEMAT) VALUES (?, 1, 'RUM-PETIT-1', #02/01/2024#, '1')", inst.SocCode)
             inst.Executer("SE_SEPA_DD.accdb", "INSERT INTO MANDAT (SOC_CODE, DOD_CODE, MANDAT_REF, MANDAT_DATE_SIGN, ID_MANDAT_DEMAT) VALUES (?, 1, 'RUM-PETIT-2', #02/02/2024#, '2-1')", inst.SocCode)
             inst.Executer("SE_MANDATS.accdb", "INSERT INTO MANDATS (ID, MANDAT_DEMATERIALISE) VALUES (1, ?)", Convert.ToBase64String(pdf1))
             inst.Executer("SE_MANDATS.accdb", "INSERT INTO MANDATS (ID, MANDAT_DEMATERIALISE, NOM_FICHIER) VALUES (2, ?, 'mandat2.pdf')", Convert.ToBase64String(pdf2))
-            Dim r As Repondeur = Exporter(inst, Sub(f)
-                                                    ChoisirExport(inst, f, "SDD_B2C", "radMandatNum_B2C", Path.Combine(inst.Fichiers, "mandats.csv"))
-                                                    Clic(f, "BtnExport")
-                                                End Sub)
-            Dim fichiers As String() = Directory.GetFiles(inst.Racine, "*.pdf", SearchOption.AllDirectories)
+            Dim fichiers As String() = ExporterLesMandatsEnPDF(inst)
             Assert.Equal(2, fichiers.Length)
             Assert.Equal(pdf1, File.ReadAllBytes(fichiers.Single(Function(f) f.Contains("RUM-PETIT-1-PETIT SARL"))))
             Assert.Equal(pdf2, File.ReadAllBytes(fichiers.Single(Function(f) f.Contains("RUM-PETIT-2-PETIT SARL"))))
