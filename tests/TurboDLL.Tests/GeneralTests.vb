@@ -14,7 +14,7 @@ Public Class GeneralTests
             Dim strMontant As String = General.FormaterMontant(CStr(1234.5), 2)
 
             Assert.Equal("1 234,50", strMontant.Replace(ChrW(160), " ").Replace(ChrW(8239), " "))
-            ' DataGrid1.192 and XR_REL_Quota add to the displayed amounts after reading them back.
+            ' DataGrid1.DatagridRemplirRafraichirDatagridREL_TABLEAU_DE_TRESORERIE_DETAILLE and XR_REL_Quota add to the displayed amounts after reading them back.
             Assert.Equal(1234.5, CDbl(strMontant))
             Assert.Equal("-1 234,50", General.FormaterMontant(-1234.5D, 2).Replace(ChrW(160), " ").Replace(ChrW(8239), " "))
             Assert.Equal("0,00", General.FormaterMontant(DBNull.Value, 2))
