@@ -105,7 +105,7 @@ Public Class MessagesISOTests
             Assert.Null(strErreur)
             With docLu.MsvCollection(0).sepamail_missive_001
                 Dim strMsgType As String = .MsvBdy.sepamail_message_001.MsgHdr.MsgTyp.ToString
-                ' ThreadIntegrationSEPAmail, SEPAmailModule and General.17 each test the kind
+                ' ThreadIntegrationSEPAmail, SEPAmailModule and General.creerComptesAvantIntegration each test the kind
                 ' under their own name.
                 Assert.Equal(smr.MessageType.pain_008_001_02.ToString, strMsgType)
                 Assert.Equal(smr.MessageType.sepamail_message_payment_activation_request_001.ToString, strMsgType)
