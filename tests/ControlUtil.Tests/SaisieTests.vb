@@ -63,7 +63,7 @@ Public Class SaisieTests
 
     <Fact>
     Public Sub TextboxAlphaNum_casse_et_alignement_donnes_par_enumeration_ou_en_texte()
-        ' tesearchPrelDestinatairesNomMax de Recherche.19.vb
+        ' tesearchPrelDestinatairesNomMax de Recherche.RechercheCreerPanelRecherchePREL_DESTINATAIRES.vb
         Using txt As New TextboxAlphaNum
             txt.AutoriserCaractEspace = True
             txt.AutoriserCaractNonAlphaNum = True
@@ -173,7 +173,7 @@ Public Class SaisieTests
 
     <Fact>
     Public Sub Longueur_maximale_nulle_ne_coupe_pas_le_texte()
-        ' Recherche.19.vb : MaxLength = 0 et aucune limite dans Properties
+        ' Recherche.RechercheCreerPanelRecherchePREL_DESTINATAIRES.vb : MaxLength = 0 et aucune limite dans Properties
         Using txt As New TextboxAlphaNum
             txt.AutoriserCaractEspace = True
             txt.MaxLength = 0
