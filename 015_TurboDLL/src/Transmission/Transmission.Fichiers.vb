@@ -3,7 +3,7 @@ Partial Public Module Transmission
     ''' <summary>
     ''' True when the file starts as an XML document: "&lt;?xml" within its first 10 characters (a
     ''' byte order mark doesn't count). False when it can't be read. Joined from 010's
-    ''' Transmission.6.vb, which the other programs call through TurboDLL.
+    ''' Transmission.TypeFichierRemiseEtFormatage.vb, which the other programs call through TurboDLL.
     ''' </summary>
     Public Function isXML(ByVal StrPathFile As String) As Boolean
         Try
