@@ -6,7 +6,7 @@ Imports System.Xml
 ''' </summary>
 Partial Public Module Acceuil
 
-    ' Joined from 013 (General.3.vb).
+    ' Joined from 013 (General.RapportEtControleBicIban.vb).
     ''' <summary>
     ''' The number of mandates allowed (the first NB_MANDATS of accueil.XML): 0 for an empty or
     ''' non-numeric value, -1 when the file or the element is missing or unreadable.

@@ -4,7 +4,7 @@ Partial Public Module General
 
     ' The account and bank helpers: RIB parts, IBAN keys and checks, the company account of a RIB
     ' or an IBAN, the banks and branches of the reference bases. GeneralControlerIban is joined
-    ' from 012 (Pivot.10.vb; 013's General.3.vb holds the same).
+    ' from 012 (Pivot.ConcatenationSDDEtGetICS.vb; 013's General.RapportEtControleBicIban.vb holds the same).
 
     ''' <summary>The request parameters @P1, @P2... of the values given.</summary>
     Private Function ParametresBanque(ByVal ParamArray valeurs() As Object) As List(Of SqlParameter)

@@ -1,6 +1,6 @@
 Partial Public Module General
 
-    ' Joined from 013's General.3.vb (the same helpers stand in 005's Main.vb).
+    ' Joined from 013's General.RapportEtControleBicIban.vb (the same helpers stand in 005's Main.vb).
 
     Public Function FormaterDate(ByVal date1 As Date, Optional ByVal blnAddHeure As Boolean = False) As String
         Dim strTemp As String

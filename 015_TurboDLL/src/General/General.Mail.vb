@@ -1,7 +1,7 @@
 Partial Public Module General
 
     ''' <summary>
-    ''' valide que l'adresse mail passée est au format xxx@yyy.zzzz. Joined from 013's General.5.vb.
+    ''' valide que l'adresse mail passée est au format xxx@yyy.zzzz. Joined from 013's General.GetRawEtEcrireRapport.vb.
     ''' </summary>
     Public Function isMailValide(ByVal emailaddress As String) As Boolean
         ' Acceptance follows MailAddress parsing, which is looser than the summary says. For

@@ -62,7 +62,7 @@ Partial Public Module General
         Return strTexte.Substring(intDebut, Math.Min(intLongueur, strTexte.Length - intDebut))
     End Function
 
-    ''' <summary>"s" (or "x") for a number other than 0, 1 and -1. Joined from 013's General.3.vb.</summary>
+    ''' <summary>"s" (or "x") for a number other than 0, 1 and -1. Joined from 013's General.RapportEtControleBicIban.vb.</summary>
     Public Function Pluriel(ByVal intNb As Integer, Optional ByVal IsX As Boolean = False) As String
         ' 0, 1 and -1 take the singular.
         If IsX = False Then Return If(Math.Abs(intNb) <= 1, "", "s")
@@ -85,7 +85,7 @@ Partial Public Module General
         Return String.Join(strSeparateur, lst)
     End Function
 
-    ''' <summary>True when the folder exists and can be read. Joined from 013's General.4.vb.</summary>
+    ''' <summary>True when the folder exists and can be read. Joined from 013's General.FiltrageEtConversionFichier.vb.</summary>
     Public Function isLectureRepertoireAuthorisee(ByVal strDirectoryPath As String) As Boolean
 
         Dim blnRetour As Boolean = True
