@@ -1,4 +1,0 @@
-Imports DevExpress.XtraGrid.Columns
-
-Partial Module DataGrid1
-End Module

@@ -1,4 +1,0 @@
-Partial Class FormGraphique
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class FormServeurEbicsProfil
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class

@@ -1,4 +1,0 @@
-Partial Public Class XR_SOC_SocietesComptes
-    Inherits DevExpress.XtraReports.UI.XtraReport
-
-End Class
