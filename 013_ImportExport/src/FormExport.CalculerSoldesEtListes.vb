@@ -427,7 +427,7 @@ Partial Public Class FormExport
             Exit Sub
         End If
         ' Only tab pages 4, 5 and 6 offer the "Toutes Sociétés" and "Tous Comptes" choices.
-        If Not XtraTabControl1.SelectedTabPageIndex = 4 AndAlso Not XtraTabControl1.SelectedTabPageIndex = 6 AndAlso Not XtraTabControl1.SelectedTabPageIndex = 5 Then
+        If Not XtraTabControl1.SelectedTabPageIndex = Onglets.Releves AndAlso Not XtraTabControl1.SelectedTabPageIndex = Onglets.VirSEPA AndAlso Not XtraTabControl1.SelectedTabPageIndex = Onglets.Ecritures Then
             removeRowTousComptesToutesSocietes()
             Exit Sub
         Else
