@@ -135,7 +135,7 @@ Public Class FrmMiseAJour   ' MODES : LIGNE DE COMMANDE : MAJTURBOMAJ SILENT = L
                 'Process:  on vérifie le /MODE(/SILENT) SI SILENT   & ON EST EN BACKGROUND
                 MAJTooltips("Entrée en file d'attente..")
                 Dim _Cls_Etat_File_Attente As Cls_Etat_File_Attente
-                Dim intTpsAttente As Long = 10000
+                Dim intTpsAttente As Long = CST_TEMPS_FILE_ATTENTE_DEFAUT
 
                 Do
                     'Stopper la mise à jour avant le lancement(variable globale FLAG_ARRET_MAJ)
