@@ -1224,7 +1224,7 @@ Public Module General
             'Création de la sérialisation pour avoir le hash b64
             Dim xmls As New Xml.Serialization.XmlSerializer(GetType(List(Of TSS.Releve)))
             Dim ms As New System.IO.MemoryStream
-            xmls.Serialize(ms, CType(lstReleves, Object))
+            xmls.Serialize(ms, lstReleves)
             ' The key is the SHA-1 of the XML-serialized statement list in Base64. The same
             ' statements give the same key in SYNC_REL_TSS.
             Dim strB64Hash As String = Convert.ToBase64String(New SHA1Managed().ComputeHash(ms.ToArray))
