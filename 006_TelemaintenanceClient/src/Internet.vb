@@ -445,7 +445,7 @@ Module Internet
     Private Sub UploadProgressChangedCallback(ByVal sender As Object, ByVal e As UploadProgressChangedEventArgs)
 
         Try
-            Dim intProgressPourcent As Integer = TurboDLL.General.TransformeCInt(CDbl(CDbl(e.BytesSent) / CDbl(e.TotalBytesToSend)) * 100, 0)
+            Dim intProgressPourcent As Integer = TurboDLL.General.TransformeCInt(CDbl(e.BytesSent) / CDbl(e.TotalBytesToSend) * 100, 0)
 
 
             If intLastProgressionSent < intProgressPourcent Then
