@@ -51,7 +51,7 @@ Public Class FrmReception
         ' Code -3 carries the array {form, True}, whose two items the handler passes to
         ' DetectionProxy.
         Call bgwReception.ReportProgress(-3, New Object() {Me, True})
-        While CBool(gBlnAttenteForm) = True
+        While gBlnAttenteForm = True
             Thread.Sleep(100)
             Windows.Forms.Application.DoEvents()
         End While
