@@ -919,7 +919,7 @@ Public Class FormExportEcritures
             Next
         End If
 
-        If CBool(ajouterToutesSocietes) Then
+        If ajouterToutesSocietes Then
             If dt_soc.Columns.Count = 0 Then
                 Me.RemplirComboSocietes()
                 Me.RemplirComboComptes()
@@ -932,7 +932,7 @@ Public Class FormExportEcritures
 
         End If
 
-        If CBool(ajouterTousComptes) Then
+        If ajouterTousComptes Then
             Dim row As DataRow = dt_dos.NewRow
             row("DOS_CODE") = 0
             row("DOS_INTITULE") = "Tous Comptes"
