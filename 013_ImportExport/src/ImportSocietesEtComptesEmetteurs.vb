@@ -21,9 +21,9 @@ Public Module ImportSocietesEtComptesEmetteurs
             Dim PremiereLigne As Boolean = True
             Dim hstIndiceChamps As New Hashtable
             Dim dt As New DataTable
-            Dim A As Integer
-            Dim C As Integer
-            Dim OC As Integer
+            Dim intNbComptes As Integer
+            Dim intNbSocietes As Integer
+            Dim intNbApplications As Integer
 
             'Récupération des données
             Using MonStream As New IO.StreamReader(strNomFichier)
@@ -67,11 +67,11 @@ Public Module ImportSocietesEtComptesEmetteurs
                 End If
             Next
 
-            ' C counts companies, A accounts and OC application links, each only after a
+            ' intNbSocietes counts companies, intNbComptes accounts and intNbApplications application links, each only after a
             ' successful insert.
-            A = 0
-            C = 0
-            OC = 0
+            intNbComptes = 0
+            intNbSocietes = 0
+            intNbApplications = 0
 
             'Boucle de traitement
             For Each dr As DataRow In dt.Rows
@@ -190,7 +190,7 @@ Public Module ImportSocietesEtComptesEmetteurs
                             ' between.
                             strCodeSociete = TurboDLL.BaseDeDonnees.RecupererDonneeIdDernierChampInserer(TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD())
 
-                            C += 1
+                            intNbSocietes += 1
 
                             objEntreeRapportRead.ajouterMessage("Ajout de la société '" & TurboDLL.General.CleanSqlArgument(dr("SOC_NOM")) & "'")
 
@@ -290,7 +290,7 @@ Public Module ImportSocietesEtComptesEmetteurs
                                 ' the account insert.
                                 strDOS_CODE = TurboDLL.BaseDeDonnees.RecupererDonneeIdDernierChampInserer(TurboDLL.AccesModules.ListeModule.ModuleSociete.BDD())
 
-                                A += 1
+                                intNbComptes += 1
 
                                 objEntreeRapportRead.ajouterMessage("Ajout du compte émetteur '" & TurboDLL.General.CleanSqlArgument(dr("DOS_INTITULE")) & "'")
 
@@ -352,14 +352,14 @@ Public Module ImportSocietesEtComptesEmetteurs
 
                                         ' Throwing here marks the line incorrect, but the company
                                         ' and account inserted earlier for it stay in the
-                                        ' database, and C and A keep their increments.
+                                        ' database, and intNbSocietes and intNbComptes keep their increments.
                                         Throw New Exception("Erreur lors de l'ajout de l'application " & getCleanAppName(strChampsApplication(0)) & " au compte émetteur '" & dr("DOS_INTITULE") & "' : " & strChampKey)
 
                                     Else
 
                                         objEntreeRapportRead.ajouterMessage("Activation de " & getCleanAppName(strChampsApplication(0)) & " pour ce compte")
 
-                                        OC += 1
+                                        intNbApplications += 1
 
                                     End If
 
@@ -387,9 +387,9 @@ Public Module ImportSocietesEtComptesEmetteurs
 
             Next
 
-            Dim objCreationSociete As New clsRecapRapport("Nombre de sociétés insérées", CStr(C))
-            Dim objCreationCompteEmetteur As New clsRecapRapport("Nombre de comptes émetteurs insérés", CStr(A))
-            Dim objCreationNoEmetteur As New clsRecapRapport("Nombre d'applications rattachées aux comptes", CStr(OC))
+            Dim objCreationSociete As New clsRecapRapport("Nombre de sociétés insérées", CStr(intNbSocietes))
+            Dim objCreationCompteEmetteur As New clsRecapRapport("Nombre de comptes émetteurs insérés", CStr(intNbComptes))
+            Dim objCreationNoEmetteur As New clsRecapRapport("Nombre d'applications rattachées aux comptes", CStr(intNbApplications))
 
             listeRecap.Add(objCreationSociete)
             listeRecap.Add(objCreationCompteEmetteur)
