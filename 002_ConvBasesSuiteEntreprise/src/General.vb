@@ -946,11 +946,11 @@ Module General
         Dim item As String = ""
 
         For Each item In strFicATraiter
-            Dim strFicSource As New FileInfo(item)
+            Dim fiFicSource As New FileInfo(item)
             Dim strFicBak As String = ""
             Dim strFicCpy As String = ""
 
-            Select Case UCase(strFicSource.Name)
+            Select Case UCase(fiFicSource.Name)
                 ' Only the two exact attribute values ReadOnly and ReadOnly+Archive are cleared
                 ' below. The file must end up writable, because it is deleted and replaced further
                 ' down.
@@ -964,10 +964,10 @@ Module General
                         File.SetAttributes(item, FileAttributes.Archive)
                     End If
                     'Pour les fichiers systèmes le fichier est le même alors on le compacte juste. C'est le cas des fichiers COFACERATING, CONNEXION
-                    strFicBak = strFicSource.FullName.Substring(0, strFicSource.FullName.Length - 3) & "bak"
+                    strFicBak = fiFicSource.FullName.Substring(0, fiFicSource.FullName.Length - 3) & "bak"
                     ' Dropping the last three characters of ".accdb" leaves ".ac". SE_SOCW.accdb
                     ' therefore uses the work files SE_SOCW.acbak and SE_SOCW.accpy.
-                    strFicCpy = strFicSource.FullName.Substring(0, strFicSource.FullName.Length - 3) & "cpy"
+                    strFicCpy = fiFicSource.FullName.Substring(0, fiFicSource.FullName.Length - 3) & "cpy"
                     Try
                         ' A .bak left over from an earlier run is removed first, because
                         ' CompactDatabase will not write over an existing file.
@@ -981,17 +981,17 @@ Module General
                         End If
                         ' The .cpy file is taken before the database is touched, and it is the
                         ' only copy the Catch can put back.
-                        strFicSource.CopyTo(strFicCpy, True)
+                        fiFicSource.CopyTo(strFicCpy, True)
                         Dim daoEngine As Microsoft.Office.Interop.Access.Dao.DBEngine = New Microsoft.Office.Interop.Access.Dao.DBEngineClass
                         ' The compacted result is written under the .bak name because
                         ' CompactDatabase needs a destination that differs from its source and
                         ' does not exist yet.
-                        daoEngine.CompactDatabase(strFicSource.FullName, strFicBak, , , ";pwd=<MOT_DE_PASSE_BASES>")
+                        daoEngine.CompactDatabase(fiFicSource.FullName, strFicBak, , , ";pwd=<MOT_DE_PASSE_BASES>")
                         ' Order matters: the database is deleted first, then the compacted file is
                         ' moved onto its name. A failure between these two steps leaves no file
                         ' under that name, which the Catch detects.
-                        strFicSource.Delete()
-                        File.Move(strFicBak, strFicSource.FullName)
+                        fiFicSource.Delete()
+                        File.Move(strFicBak, fiFicSource.FullName)
                         ' After the move no .bak file remains. File.Delete on a missing file does
                         ' nothing, so this line has no effect in the normal path.
                         File.Delete(strFicBak)
@@ -1007,7 +1007,7 @@ Module General
                             End If
                         End If
                         File.Delete(strFicCpy)
-                        strFicSource = Nothing
+                        fiFicSource = Nothing
 
                         ' Returning here stops the whole loop, so databases later in the folder
                         ' listing are not compacted in this call.
@@ -1015,7 +1015,7 @@ Module General
                     End Try
             End Select
 
-            strFicSource = Nothing
+            fiFicSource = Nothing
         Next
         Return True
     End Function
