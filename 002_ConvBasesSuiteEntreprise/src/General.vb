@@ -1907,11 +1907,11 @@ Module General
                 Dim objStreamReader As StreamReader = New StreamReader(Path.Combine(strRepertoireDonneesSE2005PP, "RapportConversion.txt"), System.Text.Encoding.Default)
                 Dim strRapportConversion As String = objStreamReader.ReadToEnd()
                 Dim strDonneesRapport As String() = Split(strRapportConversion, ";")
-                Dim blnContinuerConver As MsgBoxResult
+                Dim reponseContinuerConver As MsgBoxResult
                 objStreamReader.Close()
 
                 If gblnGestionDeProfilsEnCours Then
-                    blnContinuerConver = DevExpress.XtraEditors.XtraMessageBox.Show( _
+                    reponseContinuerConver = DevExpress.XtraEditors.XtraMessageBox.Show( _
                         " La conversion automatique à été interrompue car  le " + strDonneesRapport(0) + " à " + strDonneesRapport(1) + _
                         ", " + vbCrLf + " l'ordinateur " + strDonneesRapport(2) + vbCrLf + _
                         " a migré l'ancien répertoire ""DONNEES"" de la Suite Entreprise 2005 : " + strDonneesRapport(3) + vbCrLf + _
@@ -1924,7 +1924,7 @@ Module General
                         "Voulez-vous continuer avec le profil " + gstrProfilEncoursDeTraitement + " ?", _
                         MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                 Else
-                    blnContinuerConver = DevExpress.XtraEditors.XtraMessageBox.Show( _
+                    reponseContinuerConver = DevExpress.XtraEditors.XtraMessageBox.Show( _
                         " La conversion automatique à été interrompue car  le " + strDonneesRapport(0) + " à " + strDonneesRapport(1) + _
                         ", " + vbCrLf + " l'ordinateur " + strDonneesRapport(2) + vbCrLf + _
                         " a migré l'ancien répertoire ""DONNEES"" de la Suite Entreprise 2005 : " + strDonneesRapport(3) + vbCrLf + _
@@ -1938,9 +1938,9 @@ Module General
                         MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                 End If
 
-                If blnContinuerConver = MsgBoxResult.Yes Then
+                If reponseContinuerConver = MsgBoxResult.Yes Then
 
-                ElseIf blnContinuerConver = MsgBoxResult.No Then
+                ElseIf reponseContinuerConver = MsgBoxResult.No Then
                     End
                 End If
 
@@ -1981,11 +1981,11 @@ Module General
                 Dim objStreamReader As StreamReader = New StreamReader(Path.Combine(strRepertoireDonneesSE2005PP, "RapportConversion.txt"), System.Text.Encoding.Default)
                 Dim strRapportConversion As String = objStreamReader.ReadToEnd()
                 Dim strDonneesRapport As String() = Split(strRapportConversion, ";")
-                Dim blnContinuerConver As MsgBoxResult
+                Dim reponseContinuerConver As MsgBoxResult
                 objStreamReader.Close()
 
                 If gblnGestionDeProfilsEnCours Then
-                    blnContinuerConver = DevExpress.XtraEditors.XtraMessageBox.Show( _
+                    reponseContinuerConver = DevExpress.XtraEditors.XtraMessageBox.Show( _
                         " La conversion automatique à été interrompue car  le " + strDonneesRapport(0) + " à " + strDonneesRapport(1) + _
                         ", " + vbCrLf + " l'ordinateur " + strDonneesRapport(2) + vbCrLf + _
                         " a migré l'ancien répertoire ""DONNEES"" de la Suite Entreprise 2005 : " + strDonneesRapport(3) + vbCrLf + _
@@ -1998,7 +1998,7 @@ Module General
                         "Voulez-vous continuer avec le profil " + gstrProfilEncoursDeTraitement + " ?", _
                         MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                 Else
-                    blnContinuerConver = DevExpress.XtraEditors.XtraMessageBox.Show( _
+                    reponseContinuerConver = DevExpress.XtraEditors.XtraMessageBox.Show( _
                         " La conversion automatique à été interrompue car  le " + strDonneesRapport(0) + " à " + strDonneesRapport(1) + _
                         ", " + vbCrLf + " l'ordinateur " + strDonneesRapport(2) + vbCrLf + _
                         " a migré l'ancien répertoire ""DONNEES"" de la Suite Entreprise 2005 : " + strDonneesRapport(3) + vbCrLf + _
@@ -2012,9 +2012,9 @@ Module General
                         MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                 End If
 
-                If blnContinuerConver = MsgBoxResult.Yes Then
+                If reponseContinuerConver = MsgBoxResult.Yes Then
 
-                ElseIf blnContinuerConver = MsgBoxResult.No Then
+                ElseIf reponseContinuerConver = MsgBoxResult.No Then
                     End
                 End If
             End If
