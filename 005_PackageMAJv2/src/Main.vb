@@ -77,8 +77,8 @@ Module Main
                 Dim strFileZipTurboRating = Application.StartupPath & "\rapportturborating\rapport.zip"
                 Try
                     'on extrait le fichier archivé embarqué dans le pakage de MAJ
-                    Dim strResourceStream As Stream = myAdsi.GetManifestResourceStream(fichierEmbedded)
-                    EcrireFichier(strFileZipTurboRating, strResourceStream)
+                    Dim resourceStream As Stream = myAdsi.GetManifestResourceStream(fichierEmbedded)
+                    EcrireFichier(strFileZipTurboRating, resourceStream)
                     Dim zipRatingDir As New ZipClass(strFileZipTurboRating, "")
                     zipRatingDir.ZipDecompresserFichier(Application.StartupPath & "\rapportturborating\")
                 Catch ex As Exception
@@ -98,16 +98,16 @@ Module Main
             'DOSSIER DESIGN
             If InStr(LCase(fichierEmbedded), ".xml") Then
                 Try
-                    Dim strResourceStream As Stream = myAdsi.GetManifestResourceStream(fichierEmbedded)
+                    Dim resourceStream As Stream = myAdsi.GetManifestResourceStream(fichierEmbedded)
                     ' Manifest names carry the "PackageMAJv2." prefix. The text compare removes it
                     ' case-insensitively before the rest is used as the file name.
                     Dim strFichierCible As String = Path.Combine(Application.StartupPath & "\Design", Replace(fichierEmbedded, "PackageMAJv2.", "", 1, -1, CompareMethod.Text))
-                    EcrireFichier(strFichierCible, strResourceStream)
+                    EcrireFichier(strFichierCible, resourceStream)
 
                     'MAJ DES FICHIERS XML MODELE (EN PLUS DANS Design\Defaut)
-                    strResourceStream = myAdsi.GetManifestResourceStream(fichierEmbedded)
+                    resourceStream = myAdsi.GetManifestResourceStream(fichierEmbedded)
                     strFichierCible = Path.Combine(Application.StartupPath & "\Design\Defaut", Replace(fichierEmbedded, "PackageMAJv2.", "", 1, -1, CompareMethod.Text))
-                    EcrireFichier(strFichierCible, strResourceStream)
+                    EcrireFichier(strFichierCible, resourceStream)
                 Catch e As Exception
                     Call MsgBox("Erreur lors de la mise à jour des fichiers de Design." + vbNewLine + "Veuillez relancer manuellement le programme PackageMAJv2.exe pour terminer la mise à jour." + vbNewLine + "Message d'erreur : " + e.Message)
                 End Try
@@ -116,13 +116,13 @@ Module Main
             'DOSSIER XSD3
             If InStr(LCase(fichierEmbedded), ".xsd") <> 0 Or InStr(LCase(fichierEmbedded), ".dtd") <> 0 Then
                 Try
-                    Dim strResourceStream As Stream = myAdsi.GetManifestResourceStream(fichierEmbedded)
+                    Dim resourceStream As Stream = myAdsi.GetManifestResourceStream(fichierEmbedded)
                     Dim strFichierCible As String = Path.Combine(Application.StartupPath & "\xsd3", Replace(fichierEmbedded, "PackageMAJv2.", "", 1, -1, CompareMethod.Text))
 
                     ' Schema files are only created when absent and are never overwritten, even if
                     ' the embedded version differs.
                     If Not File.Exists(strFichierCible) Then
-                        EcrireFichier(strFichierCible, strResourceStream)
+                        EcrireFichier(strFichierCible, resourceStream)
                     End If
                 Catch e As Exception
                     Call MsgBox("Erreur lors de la mise à jour des fichiers de Design." + vbNewLine + "Veuillez relancer manuellement le programme PackageMAJv2.exe pour terminer la mise à jour." + vbNewLine + "Message d'erreur : " + e.Message)
@@ -131,19 +131,19 @@ Module Main
 
             'DOSSIER DONNEES
             If InStr(LCase(fichierEmbedded), ".accdb") Or InStr(LCase(fichierEmbedded), ".rtf") Then
-                Dim strResourceStream As Stream
+                Dim resourceStream As Stream
                 Dim strFichierCible As String
                 For Each sCheminDonnees As String In Liste_CheminDonnees_Profils_XML()
                     Try
                         ' The stream is fetched again for every target folder, because
                         ' EcrireFichier reads it to the end.
-                        strResourceStream = myAdsi.GetManifestResourceStream(fichierEmbedded)
+                        resourceStream = myAdsi.GetManifestResourceStream(fichierEmbedded)
                         strFichierCible = Path.Combine(sCheminDonnees, Replace(fichierEmbedded, "PackageMAJv2.", "", 1, -1, CompareMethod.Text))
 
                         If Not File.Exists(strFichierCible) Then
                             'Si le fichier de base de données n'existe pas, on le cré.
                             Try
-                                EcrireFichier(strFichierCible, strResourceStream)
+                                EcrireFichier(strFichierCible, resourceStream)
                             Catch exSdd As Exception
                                 Call MsgBox("Problème lors de la création de la base de donnée dans le répertoire " & sCheminDonnees & "." + vbNewLine + "Veuillez relancer manuellement le programme PaquetMAJv2.exe pour terminer la mise à jour." + vbNewLine + "Message d'erreur : " + exSdd.Message)
                             End Try
@@ -152,7 +152,7 @@ Module Main
                             '--------------SDD MISE A JOUR-----------------
 
                             Try
-                                EcrireFichier(strFichierCible, strResourceStream)
+                                EcrireFichier(strFichierCible, resourceStream)
                             Catch exSdd As Exception
                                 Call MsgBox("Problème lors de la création de la base de donnée dans le répertoire " & sCheminDonnees & "." + vbNewLine + "Veuillez relancer manuellement le programme PaquetMAJv2.exe pour terminer la mise à jour." + vbNewLine + "Message d'erreur : " + exSdd.Message)
                             End Try
@@ -161,7 +161,7 @@ Module Main
                             '--------------LOG WINDOWS MISE A JOUR-----------------
 
                             Try
-                                EcrireFichier(strFichierCible, strResourceStream)
+                                EcrireFichier(strFichierCible, resourceStream)
                             Catch exSdd As Exception
                                 Call MsgBox("Problème lors de la création de la base de donnée dans le répertoire " & sCheminDonnees & "." + vbNewLine + "Veuillez relancer manuellement le programme PaquetMAJv2.exe pour terminer la mise à jour." + vbNewLine + "Message d'erreur : " + exSdd.Message)
                             End Try
@@ -172,7 +172,7 @@ Module Main
                             Dim dtDate1 As Date = dtfinfo.LastWriteTime
                             Dim dtDate2 As New Date(2012, 11, 26)
                             If dtDate1 < dtDate2 Then
-                                EcrireFichier(strFichierCible, strResourceStream)
+                                EcrireFichier(strFichierCible, resourceStream)
                             End If
 
                         End If
