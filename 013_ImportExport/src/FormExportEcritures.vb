@@ -1144,23 +1144,23 @@ Public Class FormExportEcritures
     ''' </summary>
     Private Sub sbExporter_Click(sender As Object, e As EventArgs) Handles sbExporter.Click
 
-        Dim val As String = String.Empty
+        Dim strResultatExport As String = String.Empty
 
         If Me.TypeExport = EnumTypeExport.Releves Then
             If Me.chkSeparerParMois.Checked Then
-                val = Me.ExporterReleves_SeparesParMois(Me.beCheminExport.Text)
+                strResultatExport = Me.ExporterReleves_SeparesParMois(Me.beCheminExport.Text)
             Else
-                val = Me.ExporterReleves(Me.beCheminExport.Text)
+                strResultatExport = Me.ExporterReleves(Me.beCheminExport.Text)
             End If
 
         ElseIf Me.TypeExport = EnumTypeExport.Ecritures Then
-            val = Me.ExporterEcritures()
+            strResultatExport = Me.ExporterEcritures()
         End If
 
         ' The export functions return "OK" on success and an error text otherwise.
-        If val <> "OK" Then
+        If strResultatExport <> "OK" Then
 
-            DevExpress.XtraEditors.XtraMessageBox.Show("Erreur lors de l'exportation : " & val, "Erreur lors de l'exportation", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            DevExpress.XtraEditors.XtraMessageBox.Show("Erreur lors de l'exportation : " & strResultatExport, "Erreur lors de l'exportation", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         Else
 
