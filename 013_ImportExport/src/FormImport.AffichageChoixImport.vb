@@ -318,13 +318,13 @@ Partial Public Class FormImport
                 strRequeteGB += " WHERE SOC_CODE IN ("
 
                 For i As Integer = 0 To gProfil.objLISTE_SOCIETES_COMPTES.Count - 1
-                    Dim str As String = gProfil.objLISTE_SOCIETES_COMPTES.SOCIETE_COMPTECollection(i).SOC_CODE.ToString
+                    Dim strCodeSociete As String = gProfil.objLISTE_SOCIETES_COMPTES.SOCIETE_COMPTECollection(i).SOC_CODE.ToString
                     Dim lngCode As Long
                     ' Only integer literals are concatenated into the SQL. Any code that does not
                     ' parse as a Long becomes NULL, which matches no row in an IN list.
-                    If Not Long.TryParse(str, NumberStyles.Integer, CultureInfo.InvariantCulture, lngCode) Then str = "NULL"
+                    If Not Long.TryParse(strCodeSociete, NumberStyles.Integer, CultureInfo.InvariantCulture, lngCode) Then strCodeSociete = "NULL"
 
-                    strRequeteGB += str + ", "
+                    strRequeteGB += strCodeSociete + ", "
                 Next
 
                 ' Drops the trailing ", " left by the loop. For example, codes 3 and 12 give
