@@ -26,10 +26,10 @@ Public Class FrmReception
 
     Private Sub BtnAnnuler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAnnuler.Click
 
-        Dim itemp As DialogResult
+        Dim reponseUtilisateur As DialogResult
         'affiche une boite de message pour confirmation de l'abandon
-        itemp = DevExpress.XtraEditors.XtraMessageBox.Show("Etes-vous sur de vouloir interrompre l'envoi des bases ?", "Interruption de l'envoi", MessageBoxButtons.YesNo)
-        If itemp = Windows.Forms.DialogResult.Yes Then
+        reponseUtilisateur = DevExpress.XtraEditors.XtraMessageBox.Show("Etes-vous sur de vouloir interrompre l'envoi des bases ?", "Interruption de l'envoi", MessageBoxButtons.YesNo)
+        If reponseUtilisateur = Windows.Forms.DialogResult.Yes Then
             'l'utilisateur confirme l'abandon
             'la variable globale "Interruption_Utilisateur" est mise à -1
             Internet.Interruption_Utilisateur = -1
