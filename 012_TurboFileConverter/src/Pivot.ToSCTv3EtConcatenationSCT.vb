@@ -389,21 +389,21 @@ Partial Public Class Pivot
         End Try
 
         ' Récupération des montants et des nombres de transaction
-        Dim i As Integer = 0
-        Dim c As Decimal = 0
+        Dim intNbTxTotal As Integer = 0
+        Dim decCtrlSumTotal As Decimal = 0
 
 
         ' Calcul du montant de contrôle total et du nombre total de transaction
         For Each pii4 As SCTv4.PaymentInstructionInformation3 In sctV4NewDoc.CstmrCdtTrfInitn.PmtInfCollection
-            c += pii4.CtrlSum
-            i += pii4.NbOfTxs
+            decCtrlSumTotal += pii4.CtrlSum
+            intNbTxTotal += pii4.NbOfTxs
         Next
 
         ' Montant de controle total du fichier
-        sctV4NewDoc.CstmrCdtTrfInitn.GrpHdr.CtrlSum = c
+        sctV4NewDoc.CstmrCdtTrfInitn.GrpHdr.CtrlSum = decCtrlSumTotal
 
         'Fixing the total nb of transactions
-        sctV4NewDoc.CstmrCdtTrfInitn.GrpHdr.NbOfTxs = i.ToString
+        sctV4NewDoc.CstmrCdtTrfInitn.GrpHdr.NbOfTxs = intNbTxTotal.ToString
 
     End Sub
     ''' <summary>
