@@ -312,16 +312,16 @@ Public Module General
                 ' Each phone works on its own copy of the operations table, so the
                 ' remittance-folder row added below does not stay in the table used for the next
                 ' phone.
-                Dim dtDocTssTest = dtDocTSS.Copy
-                Dim drDocTss = dtDocTssTest.NewRow
+                Dim dtDocTssCopie = dtDocTSS.Copy
+                Dim drDocTss = dtDocTssCopie.NewRow
                 drDocTss("SENS_TRANSFERT") = "A"
                 Dim indexProfil As Integer = ConfigXMLSe.RecupIndexProfils(strProfilSE)
                 ' A phone whose SE profile is not in the config XML is skipped entirely. Its known
                 ' order ids are then neither checked nor deleted in this pass.
                 If indexProfil >= 0 Then
                     drDocTss("NOM_FICHIER") = ConfigXMLSe.PROFILSCollection(indexProfil).CHEMINREMISES & "\*.*"
-                    dtDocTssTest.Rows.Add(drDocTss)
-                    Dim lstFichiersAValider As List(Of String) = RecupererListeFichierAValider(strProfilSE, dtDocTssTest, lstAckToSend, True)
+                    dtDocTssCopie.Rows.Add(drDocTss)
+                    Dim lstFichiersAValider As List(Of String) = RecupererListeFichierAValider(strProfilSE, dtDocTssCopie, lstAckToSend, True)
 
                     'Vérification que les Orderids connu sont toujours d'actualité
                     For Each smartPhoneExistant As Order_Id In lstOrderId.FindAll(Function(oiT) oiT.Id_Valnotra = strIdSmartphone AndAlso (oiT.Action = TSS.Action.PENDING OrElse oiT.Action = TSS.Action.ACCEPTED))
