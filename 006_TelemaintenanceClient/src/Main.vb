@@ -297,8 +297,7 @@ Recommencer:
 
         Try
             Zip.InitZip(Nom_Archive, "", ProgressBarEnCours)
-            Dim decompresse As Boolean = Zip.ZipDecompresserFichier(strBddPathDefaut)
-            Return decompresse
+            Return Zip.ZipDecompresserFichier(strBddPathDefaut)
         Catch ex As Exception
             Ecrit_Log("Problème lors de la décompression. " & vbCrLf & "Message d'erreur : " & ex.Message)
             Return False
