@@ -689,8 +689,7 @@ Module Main
             dtOperationServeur = RecupData(strRequeteSQL, varCnx)
 
             If Not dtOperationServeur Is Nothing AndAlso dtOperationServeur.Rows.Count > 0 Then
-                Dim boolRes As Boolean = MigrationDupliquerServeur(strCheminAccesBases, varCnx, dtOperationServeur, lstServeurMigres, strNouveauCodeBanque, strAcronymeNomBanque)
-                Return boolRes
+                Return MigrationDupliquerServeur(strCheminAccesBases, varCnx, dtOperationServeur, lstServeurMigres, strNouveauCodeBanque, strAcronymeNomBanque)
             End If
 
         Catch e As Exception
