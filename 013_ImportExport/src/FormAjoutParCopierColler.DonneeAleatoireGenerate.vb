@@ -406,8 +406,7 @@ TableCPVille.Ville, TableCPVille.name, TableCPVille.Code_Postal, Crypter(CodePos
                        BaseDeDonnees.ListeBDD.BPCPVille)
 
             If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
-                Dim ville As String = DeCrypter(dt.Rows(0).Item(TableCPVille.Ville))
-                Return ville
+                Return DeCrypter(dt.Rows(0).Item(TableCPVille.Ville))
             Else
                 Return Nothing
             End If
