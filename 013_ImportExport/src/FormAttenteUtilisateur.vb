@@ -439,9 +439,7 @@ Public Class FormAttenteUtilisateur
   Public Function getSDDCoreOuB2B(ByVal strFichier As String) As String
     Try
       Dim doc = import_SDD.DeserialiserXMLDebitDirect(strFichier)
-      Dim code As String = doc.CstmrDrctDbtInitn.PmtInfCollection(0).PmtTpInf.LclInstrm.Cd.ToString
-
-      Return code
+      Return doc.CstmrDrctDbtInitn.PmtInfCollection(0).PmtTpInf.LclInstrm.Cd.ToString
     Catch
       Return "Erreur : document non conforme XML"
     End Try
