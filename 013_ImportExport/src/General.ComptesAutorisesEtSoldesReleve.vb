@@ -388,9 +388,7 @@ Partial Public Module General
         Dim guichet = TurboDLL.General.CutString(strRIB, 5, 5)
 
         Dim valCache As String = Nothing
-        Dim nomBanque = TurboDLL.General.GetAgenceFromCodeBanqueCodeGuichet(banque, guichet, valCache)
-
-        Return nomBanque
+        Return TurboDLL.General.GetAgenceFromCodeBanqueCodeGuichet(banque, guichet, valCache)
     End Function
 
     Public Function ImportGeneralGetNomBankFromIban(ByVal strIban As String) As String
