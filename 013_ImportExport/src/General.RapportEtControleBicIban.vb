@@ -145,9 +145,7 @@ Partial Public Module General
         ' Every character outside the SEPA set, including spaces and accented letters, becomes a
         ' space, so the length is kept. "Zoé & Co" gives "Zo    Co".
         Dim regExSaisie As New System.Text.RegularExpressions.Regex("[^a-zA-Z0-9/\-\?:\(\)\.,'\+]")
-        Dim strConvert As String = regExSaisie.Replace(strOrigin, " ")
-
-        Return strConvert
+        Return regExSaisie.Replace(strOrigin, " ")
 
     End Function
 
