@@ -116,10 +116,10 @@ Public Class FormSauvegardeAttenteUtilisateur
     ''' <remarks>Légèrement modifiée, mais attention certaines goutière ne sont pas gérée</remarks>
     Private Function Connexion_Base_SEETEW(ByVal strCheminBase As String) As OleDbConnection
 
-        Dim s As String
-        s = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=MOT_DE_PASSE_BASE;" & _
+        Dim strConnexion As String
+        strConnexion = "Provider=Microsoft.ACE.OLEDB.12.0;Jet OLEDB:Database Password=MOT_DE_PASSE_BASE;" & _
             "Data Source=" & strCheminBase & ";Mode=" & 3 & ";Persist Security Info=False"
-        Connexion_Base_SEETEW = New OleDbConnection(s)
+        Connexion_Base_SEETEW = New OleDbConnection(strConnexion)
         ' The connection is returned open; the caller must close it.
         Connexion_Base_SEETEW.Open()
 
