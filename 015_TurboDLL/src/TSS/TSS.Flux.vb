@@ -87,7 +87,7 @@ Partial Public Module TSS
                 Next
                 Dim xmls As New XmlSerializer(GetType(List(Of Releve)))
                 Dim ms As New MemoryStream()
-                xmls.Serialize(ms, CType(lstReleves, Object))
+                xmls.Serialize(ms, lstReleves)
                 Dim strB64Hash As String = Convert.ToBase64String(New SHA1Managed().ComputeHash(ms.ToArray()))
                 Dim lstRequetes As New List(Of String)
                 Dim lstParametres As New List(Of Object)
