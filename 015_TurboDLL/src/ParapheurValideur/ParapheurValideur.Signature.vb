@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Module ParapheurValideur
 
     ''' <summary>The action code of a signature in the journal (LOG.CODE_ACTION).</summary>
-    Friend Const CODE_ACTION_SIGNATURE As Integer = 6
+    Friend Const CODE_ACTION_SIGNATURE As Integer = GestionLogs.CodeActionLog.Signature
 
     ''' <summary>The signature file of a file: its path followed by .SIG.</summary>
     Friend Function CheminFichierSignature(ByVal strCheminFichier As String) As String
