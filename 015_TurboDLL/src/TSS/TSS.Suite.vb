@@ -54,13 +54,13 @@ Partial Public Module TSS
     ''' or when it is not the server's.
     ''' </summary>
     Friend Function EnvoyerATSS(ByVal tsX As Tss_Xml, Optional ByRef strErreur As String = Nothing) As Tss_Xml
-        Dim rqt As Net.WebResponse = Internet.PostDonnee(gstrServeurTSS, tsX.Serialize.ToArray, strErreur)
-        If rqt Is Nothing Then Return Nothing
+        Dim reponse As Net.WebResponse = Internet.PostDonnee(gstrServeurTSS, tsX.Serialize.ToArray, strErreur)
+        If reponse Is Nothing Then Return Nothing
         Dim strReponse As String
-        Using lecteur As New StreamReader(rqt.GetResponseStream())
+        Using lecteur As New StreamReader(reponse.GetResponseStream())
             strReponse = lecteur.ReadToEnd()
         End Using
-        rqt.Close()
+        reponse.Close()
         Dim tsXReponse As Tss_Xml
         Try
             tsXReponse = CType(New XmlSerializer(GetType(Tss_Xml)).Deserialize(New MemoryStream(New Text.UTF8Encoding().GetBytes(strReponse))), Tss_Xml)
