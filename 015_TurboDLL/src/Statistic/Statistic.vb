@@ -23,16 +23,16 @@ Partial Public Module Statistic
                 xs.Serialize(ecrivain, gCurrentStatistic)
             End Using
             Dim strErreur As String = Nothing
-            Dim rqt As Net.WebResponse = Internet.PostDonnee(TSS.gstrServeurTSS, ms.ToArray(), strErreur)
-            If rqt Is Nothing Then
+            Dim reponse As Net.WebResponse = Internet.PostDonnee(TSS.gstrServeurTSS, ms.ToArray(), strErreur)
+            If reponse Is Nothing Then
                 AddEntreeRapport("Envoi des statistiques impossible : " & strErreur, , True, True)
                 Return
             End If
             Dim strReponse As String
-            Using lecteur As New StreamReader(rqt.GetResponseStream())
+            Using lecteur As New StreamReader(reponse.GetResponseStream())
                 strReponse = lecteur.ReadToEnd().Trim()
             End Using
-            rqt.Close()
+            reponse.Close()
             If strReponse = "OK" Then
                 AddEntreeRapport("Statistiques envoyées (" & gCurrentStatistic.Dossiers.Count & " jeu" & Pluriel(gCurrentStatistic.Dossiers.Count, True) & " de bases)", , True)
             Else
