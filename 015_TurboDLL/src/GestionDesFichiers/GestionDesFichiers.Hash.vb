@@ -45,16 +45,16 @@ Partial Public Module GestionDesFichiers
 
             streamFichier.Read(tabByte2, 0, streamFichier.Length)
 
-            Dim mo5 As New MD5CryptoServiceProvider()
-            Dim hash1() As Byte = mo5.ComputeHash(tabByte2)
-            Return ByteArrayToString(hash1)
+            Dim md5 As New MD5CryptoServiceProvider()
+            Dim hash() As Byte = md5.ComputeHash(tabByte2)
+            Return ByteArrayToString(hash)
 
         Else
-            Dim mo4 As New MD5CryptoServiceProvider()
+            Dim md5 As New MD5CryptoServiceProvider()
 
             'Avant le 03/11/2008, la création du hash était basé sur une copie du stream du fichier, or le stream contient le BOM
             'Le calcul du hash doit être ajusté avec le bom
-            Dim hash As Byte() = mo4.ComputeHash(tabByte)
+            Dim hash As Byte() = md5.ComputeHash(tabByte)
 
             Return ByteArrayToString(hash)
         End If
