@@ -131,11 +131,11 @@ Partial Public Module Releve
 
         ' One row a day from the first statement's start to the day after the last day; each
         ' row holds the balances before that day's entries.
-        Dim SqlCmdTab As New List(Of String)
+        Dim lstRequetes As New List(Of String)
         Dim lstParametres As New List(Of Object)
         Dim dtJour As Date = CDate(dtReleves.Rows(0)("DATE_MIN")).Date
         While DateDiff(DateInterval.Day, dtJour, DateMaxRelEcr.AddDays(1)) >= 0
-            SqlCmdTab.Add("INSERT INTO TRESO_GENERALE (DOS_CODE, DATE_COMPTABLE, SOLDE_COMPTABLE, SOLDE_COMPTABLE_PREV, SOLDE_VALEUR, SOLDE_VALEUR_PREV, DOS_DEVISE) VALUES (@P1, @P2, @P3, @P4, @P5, @P6, @P7)")
+            lstRequetes.Add("INSERT INTO TRESO_GENERALE (DOS_CODE, DATE_COMPTABLE, SOLDE_COMPTABLE, SOLDE_COMPTABLE_PREV, SOLDE_VALEUR, SOLDE_VALEUR_PREV, DOS_DEVISE) VALUES (@P1, @P2, @P3, @P4, @P5, @P6, @P7)")
             lstParametres.Add(ParametresReleve(drReleve("DOS_CODE"), dtJour, CDbl(SoldeComptableGlobale), CDbl(SoldeComptableGlobalePrev), CDbl(SoldeValeurGlobale), CDbl(SoldeValeurGlobalePrev), DeviseReleve))
             Dim totaux As Decimal() = Nothing
             If dicComptable.TryGetValue(dtJour, totaux) Then
@@ -148,7 +148,7 @@ Partial Public Module Releve
             End If
             dtJour = dtJour.AddDays(1)
         End While
-        Return BaseDeDonnees.ExecuterTransaction(SqlCmdTab, bddReleve, lstParametres) >= 0
+        Return BaseDeDonnees.ExecuterTransaction(lstRequetes, bddReleve, lstParametres) >= 0
     End Function
 
     ''' <summary>The totals of the account's entries by day of a date field: actual, and with the forecast entries.</summary>
