@@ -1220,7 +1220,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             SelectionChangedByCode()
         End Sub
 
-        Private Sub SelectionChangedByCode(Optional ByVal action As CollectionChangeAction = CollectionChangeAction.Refresh, Optional ByVal rowHandle As Integer = Integer.MinValue)
+        Private Sub SelectionChangedByCode(Optional ByVal action As CollectionChangeAction = CollectionChangeAction.Refresh, Optional ByVal rowHandle As Integer = XtraGrid.GridControl.InvalidRowHandle)
             DataChanged(False)
             OnSelectionChanged(action, rowHandle)
         End Sub
