@@ -197,7 +197,7 @@ Namespace DevExpress.XtraBars
             End If
             RefreshView()
             Dim dockControl As BarDockControl = mManager.FindDockControl(mDockStyle)
-            Dim parent As Control = If(CType(dockControl, Control), mManager.Form)
+            Dim parent As Control = If(dockControl, mManager.Form)
             If StandaloneBarDockControl IsNot Nothing Then parent = StandaloneBarDockControl
             Select Case mDockStyle
                 Case BarDockStyle.Bottom : mStrip.Dock = System.Windows.Forms.DockStyle.Bottom
