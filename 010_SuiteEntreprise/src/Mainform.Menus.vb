@@ -1,7 +1,7 @@
 Partial Public Class Mainform
 
-    ' The three main-menu items that had no click handler, redirected to module Menu like the
-    ' others (Mainform.RedirectbbiMainMenu.vb).
+    ' Three main-menu items redirected to module Menu (Menu.Complements.vb) like the others
+    ' (Mainform.RedirectbbiMainMenu.vb).
     Private Sub RedirectbbiMainMenuFichiersEuroprelevementSepa_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiMainMenuFichiersEuroprelevementSepa.ItemClick
         SuiteEntreprise.Menu.bbiMainMenuFichiersEuroprelevementSepa_ItemClick(sender, e)
     End Sub
