@@ -79,7 +79,7 @@ Partial Public Class Pivot
 
         Try
             'Controler les caractères spéciaux
-            pValeur_Calcul = CType(pValeur.Substring(4, (pValeur.Length - 4)) & pValeur.Substring(0, 4), String)
+            pValeur_Calcul = pValeur.Substring(4, (pValeur.Length - 4)) & pValeur.Substring(0, 4)
             valeurCalcul = ""
             For i = 1 To longueur_compte
                 pSuiteCaractere = Mid(pValeur_Calcul, i, 1)
