@@ -94,7 +94,7 @@ Namespace AccesModules
             End Select
         End Sub
 
-        ' The check of the serial number, as 010's General.PreremplirIbanBbanEtGestionClique.vb (Controle_Numero_serie) makes it.
+        ' The check of the serial number, as 010's module General makes it in its own Controle_Numero_serie.
         Private Shared Function Controle_Numero_serie(ByVal Numero_Serie As String) As Boolean
             'DESCRIPTION  : Validate the Input Serial number
 
