@@ -102,7 +102,7 @@ Partial Module Details
             lblFrame3VirIntEncoursDetailBenefTelephone.Text = IIf(dtDetail.Rows(0).Item("VIR_TEL") Is DBNull.Value, "", dtDetail.Rows(0).Item("VIR_TEL")).ToString
             lblFrame3VirIntEncoursDetailBenefIdentenfiantNational.Text = IIf(dtDetail.Rows(0).Item("VIR_IDNAT") Is DBNull.Value, "", dtDetail.Rows(0).Item("VIR_IDNAT")).ToString
 
-            lblFrame3VirIntEncoursDetailBenefIdentenfiantNational.Text = IIf(dtDetail.Rows(0).Item("VIR_BENEF_CODEPAYS") Is DBNull.Value, "", dtDetail.Rows(0).Item("VIR_BENEF_CODEPAYS")).ToString
+            lblFrame3VirIntEncoursDetailBenefCodePaysBDF.Text = IIf(dtDetail.Rows(0).Item("VIR_BENEF_CODEPAYS") Is DBNull.Value, "", dtDetail.Rows(0).Item("VIR_BENEF_CODEPAYS")).ToString
 
             lblFrame3VirIntEncoursDetailBenefEmail.Text = IIf(dtDetail.Rows(0).Item("BENEF_MAIL") Is DBNull.Value, "", dtDetail.Rows(0).Item("BENEF_MAIL")).ToString
 

@@ -887,4 +887,39 @@ Public Class VirementInternationalTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub EnCours_DetailDUnVirement_IdentifiantNationalEtPaysDuBeneficiaireChacunDansSonChamp()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("VIRINT")
+                    BeneficiaireJaponais(inst)
+                    VirementEnAttente(inst, "250000", "FACT 17")
+                    Executer(inst, "SE_VIRINTW", "UPDATE VIREMENT SET VIR_IDNAT = 'JP-4510' WHERE VIR_MODULE = 0")
+                    Dim strErreur As String = Nothing
+                    Dim champs As New List(Of String)
+                    inst.Demarrer(
+                        Sub(modules) modules.VirementInternational = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                ' Encours lists the waiting transfers too; the detail panel shows the first one.
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIRINT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirIntEnCours.Links(0)
+                                champs.Add(Details.lblFrame3VirIntEncoursDetailBenefIdentenfiantNational.Text)
+                                champs.Add(Details.lblFrame3VirIntEncoursDetailBenefCodePaysBDF.Text)
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal({"JP-4510", "JP"}, champs.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
 End Class
