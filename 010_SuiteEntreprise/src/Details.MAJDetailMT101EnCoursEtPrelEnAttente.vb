@@ -96,7 +96,7 @@ Partial Module Details
             lblFrame3MT101EncoursDetailBenefAdresseBenef3.Text = IIf(dtsDonnees.Rows(0)("VIR_AD3") IsNot DBNull.Value, dtsDonnees.Rows(0)("VIR_AD3"), "").ToString
             lblFrame3MT101EncoursDetailBenefTelephone.Text = IIf(dtsDonnees.Rows(0)("VIR_TEL") IsNot DBNull.Value, dtsDonnees.Rows(0)("VIR_TEL"), "").ToString
             lblFrame3MT101EncoursDetailBenefIdentenfiantNational.Text = IIf(dtsDonnees.Rows(0)("VIR_IDNAT") IsNot DBNull.Value, dtsDonnees.Rows(0)("VIR_IDNAT"), "").ToString
-            lblFrame3MT101EncoursDetailBenefIdentenfiantNational.Text = IIf(dtsDonnees.Rows(0)("VIR_BENEF_CODEPAYS") IsNot DBNull.Value, dtsDonnees.Rows(0)("VIR_BENEF_CODEPAYS"), "").ToString
+            lblFrame3MT101EncoursDetailBenefCodePaysBDF.Text = IIf(dtsDonnees.Rows(0)("VIR_BENEF_CODEPAYS") IsNot DBNull.Value, dtsDonnees.Rows(0)("VIR_BENEF_CODEPAYS"), "").ToString
             lblFrame3MT101EncoursDetailBenefEmail.Text = IIf(dtsDonnees.Rows(0)("BENEF_MAIL") IsNot DBNull.Value, dtsDonnees.Rows(0)("BENEF_MAIL"), "").ToString
             lblFrame3MT101EncoursDetailBenefNomBanque.Text = IIf(dtsDonnees.Rows(0)("VIR_BQE_NOM") IsNot DBNull.Value, dtsDonnees.Rows(0)("VIR_BQE_NOM"), "").ToString
             lblFrame3MT101EncoursDetailBenefAdresseBanque1.Text = IIf(dtsDonnees.Rows(0)("VIR_BQE_AD1") IsNot DBNull.Value, dtsDonnees.Rows(0)("VIR_BQE_AD1"), "").ToString

@@ -892,14 +892,18 @@ Public Class VirementInternationalTests
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
-                    inst.AjouterCompte("VIRINT")
+                    inst.AjouterCompte("VIRINT", "RFT")
                     BeneficiaireJaponais(inst)
                     VirementEnAttente(inst, "250000", "FACT 17")
-                    Executer(inst, "SE_VIRINTW", "UPDATE VIREMENT SET VIR_IDNAT = 'JP-4510' WHERE VIR_MODULE = 0")
+                    VirementEnAttente(inst, "5000", "FACT 19", 2)
+                    Executer(inst, "SE_VIRINTW", "UPDATE VIREMENT SET VIR_IDNAT = 'JP-4510' WHERE VIR_MODULE = 0", "UPDATE VIREMENT SET VIR_IDNAT = 'JP-4510' WHERE VIR_MODULE = 2")
                     Dim strErreur As String = Nothing
                     Dim champs As New List(Of String)
                     inst.Demarrer(
-                        Sub(modules) modules.VirementInternational = True,
+                        Sub(modules)
+                            modules.VirementInternational = True
+                            modules.OperationSwift = True
+                        End Sub,
                         Function(f)
                             If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
                             If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
@@ -911,13 +915,17 @@ Public Class VirementInternationalTests
                                 m.nbcModulesFrame1.SelectedLink = m.nbi_VirIntEnCours.Links(0)
                                 champs.Add(Details.lblFrame3VirIntEncoursDetailBenefIdentenfiantNational.Text)
                                 champs.Add(Details.lblFrame3VirIntEncoursDetailBenefCodePaysBDF.Text)
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgMT101
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_Mt101EnCours.Links(0)
+                                champs.Add(Details.lblFrame3MT101EncoursDetailBenefIdentenfiantNational.Text)
+                                champs.Add(Details.lblFrame3MT101EncoursDetailBenefCodePaysBDF.Text)
                             Finally
                                 f.Close()
                             End Try
                             Return True
                         End Function)
                     Assert.Null(strErreur)
-                    Assert.Equal({"JP-4510", "JP"}, champs.ToArray())
+                    Assert.Equal({"JP-4510", "JP", "JP-4510", "JP"}, champs.ToArray())
                 End Using
             End Sub)
     End Sub
