@@ -291,9 +291,9 @@ Partial Module Details
                 If(tblDonnees.Rows(0)!CT_MONTANT Is DBNull.Value, "", (TurboDLL.General.FormaterMontant(CDbl(tblDonnees.Rows(0)!CT_MONTANT) * ValeurEuro, 2) & " FRF")).ToString
             End If
             If tblDonnees.Rows(0)!CT_EXECUTION Is DBNull.Value Then
-                lblFrame3SCTEnAttenteDetailVirementEquivalent.Text = TurboDLL.General.Traduire("Non définie")
+                lblFrame3SCTEnAttenteDetailVirementExecutionPrev.Text = TurboDLL.General.Traduire("Non définie")
             Else
-                lblFrame3SCTEnAttenteDetailVirementEquivalent.Text = IIf(tblDonnees.Rows(0)!CT_EXECUTION Is DBNull.Value, "", Left(tblDonnees.Rows(0)!CT_EXECUTION, 10)).ToString
+                lblFrame3SCTEnAttenteDetailVirementExecutionPrev.Text = IIf(tblDonnees.Rows(0)!CT_EXECUTION Is DBNull.Value, "", Left(tblDonnees.Rows(0)!CT_EXECUTION, 10)).ToString
             End If
             lblFrame3SCTEnAttenteDetailVirementReference.Text = IIf(tblDonnees.Rows(0)!CT_REF_ID Is DBNull.Value, "", tblDonnees.Rows(0)!CT_REF_ID).ToString
             lblFrame3SCTEnAttenteDetailVirementCodePays.Text = IIf(tblDonnees.Rows(0)!CT_CODEPAYS_BDF Is DBNull.Value, "", tblDonnees.Rows(0)!CT_CODEPAYS_BDF).ToString

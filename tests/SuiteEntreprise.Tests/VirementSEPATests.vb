@@ -977,4 +977,39 @@ Public Class VirementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub EnAttente_DetailDUnVirement_DateDExecutionEtEquivalentChacunDansSonChamp()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT")
+                    AjouterBeneficiaire(inst)
+                    AjouterVirement(inst, "100", "FACT001")
+                    Executer(inst, "SE_SEPA_CT", "UPDATE CREDIT_TRANSFERT SET CT_EXECUTION = Date() + 5")
+                    Dim strErreur As String = Nothing
+                    Dim champs As String() = Nothing
+                    inst.Demarrer(
+                        Sub(modules) modules.SEPACreditTransfert = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                ' The franc equivalent shown, as the settings ask it.
+                                General.gblnAfficherEquivalent = True
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SctEnAttente.Links(0)
+                                champs = {Details.lblFrame3SCTEnAttenteDetailVirementExecutionPrev.Text, Details.lblFrame3SCTEnAttenteDetailVirementEquivalent.Text}
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal({Today.AddDays(5).ToString("dd/MM/yyyy"), "655,96 FRF"}, champs)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
