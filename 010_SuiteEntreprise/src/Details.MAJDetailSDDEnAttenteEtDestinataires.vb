@@ -64,9 +64,9 @@ Partial Module Details
             ' 10 characters of its string form are kept, so a dd/MM/yyyy date followed by a time
             ' keeps just the dd/MM/yyyy part.
             If tmpDataTable.Rows(0)("DD_EXECUTION") Is DBNull.Value Then
-                lblFrame3SDDEnAttenteDetailEuroPrelEquivalent.Text = TurboDLL.General.Traduire("Non définie")
+                lblFrame3SDDEnAttenteDetailEuroPrelExecutionPrev.Text = TurboDLL.General.Traduire("Non définie")
             Else
-                lblFrame3SDDEnAttenteDetailEuroPrelEquivalent.Text = IIf(Not tmpDataTable.Rows(0)("DD_EXECUTION") Is DBNull.Value, Left(CStr(tmpDataTable.Rows(0)(CStr("DD_EXECUTION"))), 10), "").ToString
+                lblFrame3SDDEnAttenteDetailEuroPrelExecutionPrev.Text = IIf(Not tmpDataTable.Rows(0)("DD_EXECUTION") Is DBNull.Value, Left(CStr(tmpDataTable.Rows(0)(CStr("DD_EXECUTION"))), 10), "").ToString
             End If
 
             lblFrame3SDDEnAttenteDetailEuroPrelReference.Text = IIf(Not tmpDataTable.Rows(0)(CStr("DD_REF_ID")) Is DBNull.Value, tmpDataTable.Rows(0)(CStr("DD_REF_ID")), "").ToString

@@ -1366,4 +1366,39 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub EnAttente_DetailDUnPrelevement_DateDExecutionEtEquivalentChacunDansSonChamp()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    PrelevementSEPA(inst, "SE_SEPA_DD", DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA"), 100, "F12")
+                    Dim strErreur As String = Nothing
+                    Dim champs As New List(Of String)
+                    inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                ' The franc equivalent shown, as the settings ask it.
+                                General.gblnAfficherEquivalent = True
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnAttente.Links(0)
+                                champs.Add(Details.lblFrame3SDDEnAttenteDetailEuroPrelExecutionPrev.Text)
+                                champs.Add(Details.lblFrame3SDDEnAttenteDetailEuroPrelEquivalent.Text)
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Dim strExecution As String = Today.AddDays(5).ToString("dd/MM/yyyy")
+                    Assert.Equal({strExecution, "655,96 FRF"}, champs.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
 End Class
