@@ -285,11 +285,10 @@ Partial Module Details
             End If
 
             If Not dtDonneesSdd.Rows(0).Item("DD_EXECUTION") Is DBNull.Value Then
-                ' This writes the same label as the equivalent amount above, so the execution date
-                ' text (first 10 characters) is what stays displayed.
-                lblFrame3SDD_B2BEnAttenteDetailEuroPrel_B2BEquivalent.Text = IIf(dtDonneesSdd.Rows(0).Item("DD_EXECUTION") IsNot DBNull.Value, Left(dtDonneesSdd.Rows(0).Item("DD_EXECUTION"), 10), "").ToString
+                ' The execution date keeps its first 10 characters.
+                lblFrame3SDD_B2BEnAttenteDetailEuroPrel_B2BExecutionPrev.Text = IIf(dtDonneesSdd.Rows(0).Item("DD_EXECUTION") IsNot DBNull.Value, Left(dtDonneesSdd.Rows(0).Item("DD_EXECUTION"), 10), "").ToString
             Else
-                lblFrame3SDD_B2BEnAttenteDetailEuroPrel_B2BEquivalent.Text = Traduire("Non définie")
+                lblFrame3SDD_B2BEnAttenteDetailEuroPrel_B2BExecutionPrev.Text = Traduire("Non définie")
             End If
 
             lblFrame3SDD_B2BEnAttenteDetailEuroPrel_B2BReference.Text = IIf(dtDonneesSdd.Rows(0).Item("DD_REF_ID") IsNot DBNull.Value, dtDonneesSdd.Rows(0).Item("DD_REF_ID"), "").ToString

@@ -1371,12 +1371,16 @@ Public Class PrelevementSEPATests
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
-                    inst.AjouterCompte("SDD")
+                    inst.AjouterCompte("SDD", "B2B")
                     PrelevementSEPA(inst, "SE_SEPA_DD", DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA"), 100, "F12")
+                    PrelevementSEPA(inst, "SE_SEPA_DD_B2B", DestinataireAvecMandat(inst, "SE_SEPA_DD_B2B", "MARTIN", "MARTIN SARL"), 80, "F13")
                     Dim strErreur As String = Nothing
                     Dim champs As New List(Of String)
                     inst.Demarrer(
-                        Sub(modules) modules.SEPADebitDirect = True,
+                        Sub(modules)
+                            modules.SEPADebitDirect = True
+                            modules.SEPADebitDirectB2b = True
+                        End Sub,
                         Function(f)
                             If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
                             If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
@@ -1389,6 +1393,10 @@ Public Class PrelevementSEPATests
                                 m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnAttente.Links(0)
                                 champs.Add(Details.lblFrame3SDDEnAttenteDetailEuroPrelExecutionPrev.Text)
                                 champs.Add(Details.lblFrame3SDDEnAttenteDetailEuroPrelEquivalent.Text)
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD_B2B
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddB2bEnAttente.Links(0)
+                                champs.Add(Details.lblFrame3SDD_B2BEnAttenteDetailEuroPrel_B2BExecutionPrev.Text)
+                                champs.Add(Details.lblFrame3SDD_B2BEnAttenteDetailEuroPrel_B2BEquivalent.Text)
                             Finally
                                 f.Close()
                             End Try
@@ -1396,7 +1404,7 @@ Public Class PrelevementSEPATests
                         End Function)
                     Assert.Null(strErreur)
                     Dim strExecution As String = Today.AddDays(5).ToString("dd/MM/yyyy")
-                    Assert.Equal({strExecution, "655,96 FRF"}, champs.ToArray())
+                    Assert.Equal({strExecution, "655,96 FRF", strExecution, "524,77 FRF"}, champs.ToArray())
                 End Using
             End Sub)
     End Sub
