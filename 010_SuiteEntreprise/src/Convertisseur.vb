@@ -572,6 +572,7 @@ Module Convertisseur
                                                     Case DialogResult.No
                                                         blnGestionEmetteurOk = True
                                                     Case Else
+                                                        blnGestionEmetteurOk = True
                                                         blnConvertirPrelevement = False
                                                 End Select
                                             ElseIf strApplCode <> "SCT" AndAlso IsEmpty(drwSDD.Item("DOS_EMETTEUR"), True) Then
@@ -595,6 +596,7 @@ Module Convertisseur
                                                     Case DialogResult.No
                                                         blnGestionEmetteurOk = True
                                                     Case Else
+                                                        blnGestionEmetteurOk = True
                                                         blnConvertirPrelevement = False
                                                 End Select
 
@@ -935,6 +937,7 @@ Module Convertisseur
                                                                 Case DialogResult.No
                                                                     blnGestionEmetteurOk = True
                                                                 Case Else
+                                                                    blnGestionEmetteurOk = True
                                                                     blnConvertirPrelevement = False
 
                                                             End Select
@@ -959,6 +962,7 @@ Module Convertisseur
                                                                 Case DialogResult.No
                                                                     blnGestionEmetteurOk = True
                                                                 Case Else
+                                                                    blnGestionEmetteurOk = True
                                                                     blnConvertirPrelevement = False
                                                             End Select
 

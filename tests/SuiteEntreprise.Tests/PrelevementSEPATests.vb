@@ -1409,4 +1409,44 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ConversionDeFichiers_CompteSansIdentifiantCreancier_AnnulerNeRedemandePas()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' The account has the domestic direct debits' issuer number, not the SEPA creditor identifier.
+                    inst.AjouterCompte("GTAW")
+                    ' A CFONB 160 direct debits file of that account (branch, account, bank in the 03 record).
+                    Dim strFichier As String = Path.Combine(inst.Racine, "PRELEVEMENTS.160")
+                    Dim strLigne03 As String = ("0308        123456".PadRight(86) & "00123" & "00012345678").PadRight(149) & "30004"
+                    File.WriteAllLines(strFichier, {strLigne03.PadRight(160), Ligne06("F12", "DUPONT SA", "15025"), "0808        123456" & Space(142)})
+                    Dim intQuestions As Integer = 0
+                    Dim strErreur As String = Nothing
+                    inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPADebitDirect = True
+                            modules.ConvertisseurSDD = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then
+                                ' The user cancels the creditor identifier's question; asked again, No ends it.
+                                If Repondeur.TexteMessage(f).Contains("identifiant créancier") Then intQuestions += 1
+                                f.DialogResult = If(intQuestions = 1, DialogResult.Cancel, DialogResult.No)
+                                Return True
+                            End If
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Try
+                                Convertisseur.ConvertirFichiers(New List(Of String) From {strFichier})
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(1, intQuestions)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
