@@ -239,8 +239,8 @@ Partial Module DebitDirect
 
         If blnRetour Then
             ' ''controle de validité de la remise XML
-            strXSD = My.Application.Info.DirectoryPath & "\pain.001.001.02.xsd"
-            strNameSpace = "urn:iso:std:iso:20022:tech:xsd:pain.001.001.02"
+            strXSD = My.Application.Info.DirectoryPath & "\pain.008.001.02.xsd"
+            strNameSpace = "urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"
 
             ValiderXML_SDD(gstrCheminRemises & "\" & gstrNomFichierRemise, strXSD, strNameSpace, True, Nothing)
 

@@ -1449,4 +1449,55 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub PreparerRemise_FichierPain008ControleParLeSchemaPain008()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                ' The pain.008.001.02 schema beside the program, as the product's updates bring it (here one
+                ' that takes any content of the message).
+                Dim strSchema As String = Path.Combine(Path.GetDirectoryName(GetType(Mainform).Assembly.Location), "pain.008.001.02.xsd")
+                File.WriteAllText(strSchema, "<xs:schema xmlns:xs=""http://www.w3.org/2001/XMLSchema"" targetNamespace=""urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"" elementFormDefault=""qualified"">" &
+                    "<xs:element name=""Document""><xs:complexType><xs:sequence><xs:element name=""CstmrDrctDbtInitn""><xs:complexType><xs:sequence>" &
+                    "<xs:any processContents=""lax"" maxOccurs=""unbounded""/></xs:sequence></xs:complexType></xs:element></xs:sequence></xs:complexType></xs:element></xs:schema>")
+                Try
+                    Using inst As New Installation(), banque As IDisposable = BanqueJoignable()
+                        inst.AjouterCompte("SDD")
+                        Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'SDD01'")
+                        PrelevementSEPA(inst, "SE_SEPA_DD", DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA"), 150.25, "F12")
+                        Dim strErreur As String = Nothing
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules) modules.SEPADebitDirect = True,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormImpressionDevExpress Then f.Close() : Return False
+                                If TypeOf f Is FormPrepRemiseDebitDirect Then
+                                    Dim frm As FormPrepRemiseDebitDirect = DirectCast(f, FormPrepRemiseDebitDirect)
+                                    frm.txtRefRemise.Text = "REMISE 1"
+                                    frm.btnValider.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnAttente.Links(0)
+                                    DataGrid1.DatagridRecupererView().SelectAll()
+                                    Toolbar1.bbiBarreDOutilEuroprelevementEuroprelevementsEnAttentePreparerRemise.Links(0).PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        ' The file written, then found as its schema expects.
+                        Assert.True(File.Exists(Path.Combine(inst.Racine, "Remises", "SDD01.B2C.SDD")))
+                        Assert.DoesNotContain(r.Messages, Function(t) t.Contains("n'est pas conforme au format attendu"))
+                    End Using
+                Finally
+                    File.Delete(strSchema)
+                End Try
+            End Sub)
+    End Sub
+
 End Class
