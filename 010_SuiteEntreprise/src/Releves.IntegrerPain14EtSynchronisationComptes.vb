@@ -77,8 +77,7 @@ Partial Module Releves
         Next
     End Sub
 
-    Public Function RelevesIntegrerPain14(ByRef strMessageErreur As String) As Boolean
-        Dim strFilePath As String = ""
+    Public Function RelevesIntegrerPain14(ByVal strFilePath As String, ByRef strMessageErreur As String) As Boolean
         Try
             Dim xmlSerializer As System.Xml.Serialization.XmlSerializer = Nothing
             Dim fsReadFile As System.IO.FileStream = Nothing

@@ -1132,4 +1132,22 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub IntegrationPain14_FichierSEPAmailLuDepuisSonChemin()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' A SEPAmail file of the profile's AFB folder.
+                    Dim strFichier As String = Path.Combine(inst.Racine, "AFB", "PAIN14.XML")
+                    Call New TurboDLL.SEPAMAIL.SEPAMAIL_Fichier With {.MsgId = "MSG-PAIN14", .DatTim = "2026-11-02T10:00:00"}.Serialize(strFichier)
+                    Dim blnIntegre As Boolean = False
+                    Dim strMessage As String = Nothing
+                    Essayer(inst, New List(Of String), Sub(m) blnIntegre = Releves.RelevesIntegrerPain14(strFichier, strMessage))
+                    Assert.Null(strMessage)
+                    Assert.True(blnIntegre)
+                    Assert.Equal(strFichier, TurboDLL.Releve.strFilePath)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
