@@ -129,8 +129,8 @@ Partial Public Class FormCompte
                         If TurboDLL.General.IsEmpty(txtPrelevements.Text, True) Then txtPrelevements.Text = strNNESuggere
                     Case AccesModules.ListeModule.ModuleSEPADebitDirect.ValeurModule, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.ValeurModule
                         '### check des cases SDD
-                        chkSDD.Checked = strTempoChaine = AccesModules.ListeModule.ModuleSEPADebitDirect.ValeurModule
-                        chkSDD_B2B.Checked = strTempoChaine = AccesModules.ListeModule.ModuleSEPADebitDirectB2B.ValeurModule
+                        If strTempoChaine = AccesModules.ListeModule.ModuleSEPADebitDirect.ValeurModule Then chkSDD.Checked = True
+                        If strTempoChaine = AccesModules.ListeModule.ModuleSEPADebitDirectB2B.ValeurModule Then chkSDD_B2B.Checked = True
                         '### ICS prélèvement (SDD)
                         If TurboDLL.General.IsEmpty(txtSDD.Text, True) Then txtSDD.Text = strICSSuggere
                         If Not TurboDLL.General.IsEmpty(strBbanIbanCreation, True) Then

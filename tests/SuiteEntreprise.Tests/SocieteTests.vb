@@ -748,4 +748,40 @@ Public Class SocieteTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub NouveauCompte_ProposePourLesPrelevementsSEPACoreEtB2B_CocheLesDeuxModules()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim coches As Boolean() = Nothing
+                    inst.Demarrer(
+                        Sub(modules)
+                            modules.SEPADebitDirect = True
+                            modules.SEPADebitDirectB2b = True
+                        End Sub,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then Throw New Exception(DirectCast(f, FormException).RichTextBoxInfos.Text)
+                            If TypeOf f Is FormCompte Then
+                                Dim frm As FormCompte = DirectCast(f, FormCompte)
+                                coches = {frm.chkSDD.Checked, frm.chkSDD_B2B.Checked}
+                                frm.btnQuitter.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' A new account offered from its IBAN for both SEPA direct debit modules.
+                            Try
+                                Using frm As New FormCompte(False, "FR7630004001230001234567843", True, ListeModule.ModuleSEPADebitDirect.ValeurModule & "|" & ListeModule.ModuleSEPADebitDirectB2B.ValeurModule, "FR12ZZZ123456")
+                                    frm.ShowDialog()
+                                End Using
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Equal({True, True}, coches)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
