@@ -109,6 +109,9 @@ Partial Public Class FormCompteDevise
 
         End If
 
+        If donnees(35) <> donneesFromInterface(35) Then
+            Return True
+        End If
         If chkSMR.Checked = True Then
             For intI = 35 To 36
                 If donnees(intI) <> donneesFromInterface(intI) Then

@@ -784,4 +784,51 @@ Public Class SocieteTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub CompteDevise_SEPAmailDecocheSeul_PuisQuitter_DemandeDEnregistrer_EtLeRetire()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Executer(inst, "SE_PaysDevise.accdb",
+                        "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('EURO', 'EUR', 2, 1)",
+                        "INSERT INTO DEVISE (DEV_INTITULE_DEVISE, DEV_ISO_DEVISE, DEV_DECIMALE, DEV_TAUX) VALUES ('DOLLAR US', 'USD', 2, 0.9)",
+                        "INSERT INTO PAYS (DEV_INTITULE_PAYS, DEV_ISO_PAYS, ID_DEVISE) VALUES ('FRANCE', 'FR', 1)")
+                    ' A USD account for the statements and the SEPAmail requests.
+                    Executer(inst, "SE_SOCW.accdb", InsererCompte(Installation.SOCIETE, "COMPTE USD"),
+                        "UPDATE DOMICILIATION_SOCIETE SET DOS_TYPE = '1', DOS_DEVISE = 'USD', DOS_IBAN = 'FR7630004001230001234567843', DOS_BIC = 'BNPAFRPPXXX', DOS_QXBAN = 'QX21BDFEFRPP000777'",
+                        "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE) SELECT DOS_CODE, 'TRVW' FROM DOMICILIATION_SOCIETE",
+                        "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE, DOS_EMETTEUR) SELECT DOS_CODE, 'SMR', '12345' FROM DOMICILIATION_SOCIETE")
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.Releve = True
+                            modules.SEPAmailRUBIS = True
+                        End Sub,
+                        Function(f)
+                            ' Yes to saving the changes on leaving, No to the rest.
+                            If Repondeur.EstMessage(f) Then f.DialogResult = If(Repondeur.TexteMessage(f).Contains("Voulez-vous enregistrer les modifications"), DialogResult.Yes, DialogResult.No) : Return True
+                            If TypeOf f Is FormException Then Throw New Exception(DirectCast(f, FormException).RichTextBoxInfos.Text)
+                            If TypeOf f Is FormCompteDevise Then
+                                Dim frm As FormCompteDevise = DirectCast(f, FormCompteDevise)
+                                frm.chkSMR.Checked = False
+                                frm.btnQuitter.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' Comptes devises: Modifier.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSOC
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SOCComptesDevises.Links(0)
+                                Toolbar1.bbiBarreDOutilSocieteComptesEnDevisesModifier.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Contains("Les informations du compte ont été modifiées. Voulez-vous enregistrer les modifications ?", r.Messages)
+                    Assert.Equal({"TRVW"}, Lire(inst, "SE_SOCW.accdb", "SELECT APPL_CODE FROM NO_EMETTEUR").Rows.Cast(Of DataRow)().Select(Function(dr) CStr(dr(0))).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
 End Class
