@@ -37,12 +37,15 @@ Partial Public Class FormDestinataireDD_B2B
             lngNombreLignesRD = dtRD.Rows.Count
         End If
         ' --- Suppression des reperes destinataires du compte :
+        ' The deletions and inserts are written together at the end, so a group that cannot be
+        ' written leaves the stored groups of the account as they were.
+        Dim lstRequetes As New List(Of String)
         Dim strDELETE As String
         strDELETE = "DELETE *  FROM REPERE_DESTINATAIRE  WHERE DOD_CODE = " & intIdCompte.ToString & ";"
-        ExecuterRequete(strDELETE, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD)
+        lstRequetes.Add(strDELETE)
         For Each dr As DataRow In DataTableGroupe.Rows
             Dim strdeleteDest As String = "DELETE *  FROM REPERE_DESTINATAIRE  WHERE ID_DEST = -100  AND DEST_REPERE = '" & Replace(dr("DEST_REPERE").ToString, "'", "''") & "';"
-            ExecuterRequete(strdeleteDest, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD)
+            lstRequetes.Add(strdeleteDest)
             'remplir le repère destinataire des valeurs par défaut.
             Dim strRI As String
             Dim strRefID As String = Replace(dr("DEST_REF_ID").ToString, "'", "''")
@@ -60,12 +63,10 @@ Partial Public Class FormDestinataireDD_B2B
             Else
                 strRequeteSQL = "INSERT INTO REPERE_DESTINATAIRE ( ID_DEST, DOD_CODE, DEST_REPERE, DEST_MONTANT, DEST_DEVISE, DEST_REF_ID, DEST_RI, ID_MANDAT ) " & _
                     "VALUES ( '" & intIdDEST & "', '" & intIdCompte & "', '" & Replace(dr("DEST_REPERE").ToString, "'", "''") & "', " & TransformerMontant(dr("DEST_MONTANT").ToString, False, 2) & ", '" & "EUR" & "', '" & strRefID & "', " & strRI & ", " & id_mandat(0)("ID_MANDAT").ToString & ");"
-                If ExecuterRequete(strRequeteSQL, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD) = 0 Then
-                    Return False
-                End If
+                lstRequetes.Add(strRequeteSQL)
             End If
         Next
-        Return True
+        Return ExecuterTransaction(lstRequetes, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD) >= 0
     End Function
 
     ''' <summary>

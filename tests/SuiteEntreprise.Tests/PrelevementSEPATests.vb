@@ -1500,4 +1500,49 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub B2B_DestinataireModifie_ReferenceDeMandatMalSaisieDansUnGroupe_SesGroupesRestentEnregistres()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("B2B")
+                    ' DUPONT in two groups of its account, ABONNES and ANCIENS, under its mandate.
+                    Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD_B2B", "DUPONT", "DUPONT SA")
+                    Executer(inst, "SE_SEPA_DD_B2B",
+                        "INSERT INTO REPERE_DESTINATAIRE (ID_DEST, DOD_CODE, ID_MANDAT, DEST_REPERE, DEST_MONTANT, DEST_DEVISE, DEST_REF_ID, DEST_RI) SELECT " & intDupont & ", DOD_CODE, ID_MANDAT, 'ABONNES', 45.5, 'EUR', 'ABO-DUPONT', 'ABONNEMENT' FROM MANDAT",
+                        "INSERT INTO REPERE_DESTINATAIRE (ID_DEST, DOD_CODE, ID_MANDAT, DEST_REPERE, DEST_MONTANT, DEST_DEVISE, DEST_REF_ID, DEST_RI) SELECT " & intDupont & ", DOD_CODE, ID_MANDAT, 'ANCIENS', 20, 'EUR', 'ANC-DUPONT', 'ANCIEN' FROM MANDAT")
+                    Dim strErreur As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirectB2b = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormDestinataireDD_B2B Then
+                                ' The user mistypes the mandate of ANCIENS (a reference that no mandate has) and saves.
+                                Dim frm As FormDestinataireDD_B2B = DirectCast(f, FormDestinataireDD_B2B)
+                                frm.GridViewGroupe.SetRowCellValue(frm.GridViewGroupe.GetRowHandle(1), "MANDAT_REF", "MANDAT-DUPOND")
+                                frm.btnEnregistrer.PerformClick()
+                                If frm.Visible Then frm.Close()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD_B2B
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddB2bDestinataires.Links(0)
+                                DataGrid1.DatagridRecupererView().FocusedRowHandle = 0
+                                DataGrid1.DatagridRecupererView().SelectRow(0)
+                                Bouton("SDD_B2B_", "DestinatairesModifier").PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal({"ABONNES 45.5", "ANCIENS 20"}, Lignes(inst, "SE_SEPA_DD_B2B", "SELECT DEST_REPERE, DEST_MONTANT FROM REPERE_DESTINATAIRE ORDER BY DEST_REPERE").Rows.Cast(Of DataRow)().
+                                 Select(Function(dr) CStr(dr(0)) & " " & Convert.ToString(dr(1), Globalization.CultureInfo.InvariantCulture)).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
 End Class
