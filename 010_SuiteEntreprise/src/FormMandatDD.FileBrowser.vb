@@ -62,7 +62,7 @@ Partial Public Class FormMandatDD
                     strCurrentPath = PathParent.FullName
                 End If
 
-            Loop Until strCurrentPath.Length <= 2 OrElse Directory.Exists(strCurrentPath)
+            Loop Until PathParent Is Nothing OrElse strCurrentPath.Length <= 2 OrElse Directory.Exists(strCurrentPath)
 
             If Not Directory.Exists(strCurrentPath) Then
                 strCurrentPath = My.Application.Info.DirectoryPath
@@ -446,7 +446,7 @@ Partial Public Class FormMandatDD
                     strCurrentPath = PathParent.FullName
                 End If
 
-            Loop Until strCurrentPath.Length <= 3 OrElse Directory.Exists(strCurrentPath)
+            Loop Until PathParent Is Nothing OrElse strCurrentPath.Length <= 3 OrElse Directory.Exists(strCurrentPath)
 
             ' If no ancestor exists, falls back to the application folder and resyncs the drive
             ' combo to it.
