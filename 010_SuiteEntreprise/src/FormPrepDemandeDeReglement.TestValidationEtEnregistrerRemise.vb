@@ -276,7 +276,7 @@ Suite:
         intRefRemise = -1
         '-- Enregistre la ligne
         Dim strIBAN As String
-        strIBAN = Me.txtIban1.Text & Me.txtIban2.Text & Me.txtIban3.Text & Me.txtIban4.Text & Me.txtIban5.Text & Me.txtIban6.Text & Me.txtIban7.Text & Me.txtIban8.Text
+        strIBAN = Me.txtIban1.Text & Me.txtIban2.Text & Me.txtIban3.Text & Me.txtIban4.Text & Me.txtIban5.Text & Me.txtIban6.Text & Me.txtIban7.Text & Me.txtIban8.Text & Me.txtIban9.Text & Me.txtIban10.Text
         Dim strRequeteSelect As String
         strRequete = "INSERT INTO REMISE_DRE ( DOS_CODE, REDRE_CREATION, "
         ' The column list and the VALUES list are built separately. The multi-date test here and

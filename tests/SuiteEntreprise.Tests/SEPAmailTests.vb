@@ -891,4 +891,39 @@ Public Class SEPAmailTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub DemandesEnAttente_PreparerLaRemise_DUnCompteALIbanDe31Caracteres_LaRemiseGardeLIbanEntier()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    ' The account is in Malta: its IBAN fills the ninth box.
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_QXBAN = 'QX21BDFEFRPP000777', DOS_NOMFIC = 'SMR01', DOS_IBAN = 'MT84MALT011000012345MTLCAST001S', DOS_CODEPAYS = 'MT'")
+                    DestinataireDurand(inst)
+                    DemandeDurand(inst)
+                    Dim strErreur As String = Nothing
+                    inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepDemandeDeReglement Then DirectCast(f, FormPrepDemandeDeReglement).btnValider.PerformClick() : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnAttente.Links(0)
+                                DataGrid1.gvFrame2SMREnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilSMRSMRsEnAttentePreparerRemise.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("MT84MALT011000012345MTLCAST001S", CStr(Lignes(inst, "SE_SMR", "SELECT REDRE_IBAN FROM REMISE_DRE").Rows.Cast(Of DataRow).Single()(0)))
+                End Using
+            End Sub)
+    End Sub
+
 End Class
