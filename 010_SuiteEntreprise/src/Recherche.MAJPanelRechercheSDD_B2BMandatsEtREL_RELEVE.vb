@@ -136,7 +136,8 @@ Partial Module Recherche
             If blnForcerRafraichissementPanel Then
                 intIndex = 0
             Else
-                intIndex = dv.Find(cboselectionEuroPrel_B2BEncoursCodeDest.SelectedValue)
+                dv.Sort = "ID_DEST"
+                intIndex = IndexDansTableDeLaVue(dv, cboselectionEuroPrel_B2BEncoursCodeDest.SelectedValue)
             End If
             ' Members are set before DataSource so the combo binds with them from the first fill.
             cboselectionEuroPrel_B2BEncoursCodeDest.ValueMember = "ID_DEST"

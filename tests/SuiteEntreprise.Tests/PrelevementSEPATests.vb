@@ -1545,4 +1545,43 @@ Public Class PrelevementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub B2B_Encours_DestinataireChoisi_GardeQuandLaListeSeRefaitALOuverture()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("B2B")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD_B2B", "DUPONT", "DUPONT SA")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD_B2B", "MARTIN", "MARTIN SARL")
+                    Dim strErreur As String = Nothing
+                    Dim strChoisi As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirectB2b = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user picks MARTIN; a recipient made meanwhile (ALPHA, first by its code)
+                            ' rebuilds the list when the user opens it again.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD_B2B
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddB2bEnCours.Links(0)
+                                Dim c As ComboBox = Recherche.cboselectionEuroPrel_B2BEncoursCodeDest.ComboBox
+                                c.SelectedIndex = c.FindStringExact("MARTIN")
+                                DestinataireAvecMandat(inst, "SE_SEPA_DD_B2B", "ALPHA", "ALPHA SAS")
+                                c.DroppedDown = True
+                                strChoisi = c.Text
+                                c.DroppedDown = False
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal("MARTIN", strChoisi)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
