@@ -280,7 +280,7 @@ Partial Module Recherche
 
         Dim objGestionIni As GestionFichierIni
 
-        objGestionIni = New GestionFichierIni(Path.GetDirectoryName(Application.ExecutablePath) & "bpeuro.ini")
+        objGestionIni = New GestionFichierIni(Path.GetDirectoryName(Application.ExecutablePath) & "\bpeuro.ini")
         ' A missing key falls back to "True", so the box starts checked. CBool accepts only
         ' Boolean or numeric text.
         ceSelectionReleveReponseAuxLCRAPayerAfficherUniquementCompteAvecInfo.Checked = CBool(objGestionIni.LireINI("Portefeuille", "AfficherCompteAvecLCRAPayer", "True"))

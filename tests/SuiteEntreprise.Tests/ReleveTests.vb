@@ -1150,4 +1150,26 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ReponseAuxLCR_CaseDesComptesAvecLCRDecochee_ResteDecocheeQuandLePanneauSeReinitialise()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    Dim strIni As String = Path.Combine(inst.Programme, "bpeuro.ini")
+                    Dim blnCoche As Boolean = True
+                    Essayer(inst, New List(Of String),
+                        Sub(m)
+                            ' The user unticks the box (bpeuro.ini keeps it), then the panel is reset.
+                            Ouvrir(m, m.nbi_RelRepLcrAPayer)
+                            Recherche.ceSelectionReleveReponseAuxLCRAPayerAfficherUniquementCompteAvecInfo.Checked = False
+                            Recherche.RechercheMAJPanelRecherche(True, Nothing, False, True)
+                            blnCoche = Recherche.ceSelectionReleveReponseAuxLCRAPayerAfficherUniquementCompteAvecInfo.Checked
+                        End Sub, blnReleveLCR:=True)
+                    Assert.False(blnCoche)
+                    Assert.Equal("False", TurboDLL.GestionDesFichiersIni.LireFichierINI(strIni, "Portefeuille", "AfficherCompteAvecLCRAPayer", ""))
+                End Using
+            End Sub)
+    End Sub
+
 End Class
