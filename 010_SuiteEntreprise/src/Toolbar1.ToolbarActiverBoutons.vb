@@ -665,29 +665,29 @@ Partial Module Toolbar1
                         Call ToolbarActiverBouton(bbiBarreDOutilEuroprelevementDestinatairesEuroprelevement, blnActiverBouton)
                 End Select
                 If TurboDLL.General.DeCrypter(TurboDLL.GestionFichierXML.ConfigXMLSe.GESTION_DES_PROFILS) = "oui" AndAlso TurboDLL.General.DeCrypter(TurboDLL.GestionFichierXML.ConfigXMLSe.PROFILSCollection(TurboDLL.GestionFichierXML.ConfigXMLSe.RecupIndexProfils(TurboDLL.General.gstrNomUtilisateurProfilEnCours)).INTERDIRE_GESTION_CLIENT) = "oui" AndAlso General.gblnProfilEnCoursAdministrateur = False Then
-                    Call ToolbarActiverBouton(bbiBarreDOutilEurovirementBeneficiairesNouveau, False)
-                    Call ToolbarActiverBouton(bbiBarreDOutilEurovirementBeneficiairesModifier, False)
-                    Call ToolbarActiverBouton(bsiBarreDOutilEurovirementBeneficiairesSupprimer, False)
-                    Call ToolbarActiverBouton(bbiBarreDOutilEurovirementBeneficiairesCopierVers, False)
-                    Call ToolbarActiverBouton(bbiBarreDOutilEurovirementBeneficiairesEurovirement, blnActiverBouton)
-                    Call ToolbarActiverBouton(bciBarreDOutilEurovirementBeneficiairesRechercher, blnActiverBouton)
-                    Call ToolbarActiverBouton(bsiBarreDOutilEurovirementBeneficiairesImprimer, blnActiverBouton)
-                    Call ToolbarActiverBouton(bsiBarreDOutilEurovirementBeneficiairesApercuAvantImpression, blnActiverBouton)
+                    Call ToolbarActiverBouton(bbiBarreDOutilSMRBeneficiairesNouveau, False)
+                    Call ToolbarActiverBouton(bbiBarreDOutilSMRBeneficiairesModifier, False)
+                    Call ToolbarActiverBouton(bsiBarreDOutilSMRBeneficiairesSupprimer, False)
+                    Call ToolbarActiverBouton(bbiBarreDOutilSMRBeneficiairesCopierVers, False)
+                    Call ToolbarActiverBouton(bbiBarreDOutilSMRNouvelleDemandeReglement, blnActiverBouton)
+                    Call ToolbarActiverBouton(bciBarreDOutilSMRBeneficiairesRechercher, blnActiverBouton)
+                    Call ToolbarActiverBouton(bsiBarreDOutilSMRBeneficiairesImprimer, blnActiverBouton)
+                    Call ToolbarActiverBouton(bsiBarreDOutilSMRBeneficiairesApercuAvantImpression, blnActiverBouton)
                 Else
                     ' Skipped when blnActiverBouton is False, so Nouveau keeps the True from the
                     ' reset loop.
                     If blnActiverBouton = True Then
                         'On active le bouton nouveau si blnActiverBouton = true, la modification de la Toolbar se fait depuis un autre formulaire que l'écran principal
                         'Donc dans ce cas là on ne dois pas griser le bouton Nouveau
-                        Call ToolbarActiverBouton(bbiBarreDOutilEurovirementBeneficiairesNouveau, blnActiverBouton)
+                        Call ToolbarActiverBouton(bbiBarreDOutilSMRBeneficiairesNouveau, blnActiverBouton)
                     End If
-                    Call ToolbarActiverBouton(bbiBarreDOutilEurovirementBeneficiairesModifier, blnActiverBouton)
-                    Call ToolbarActiverBouton(bsiBarreDOutilEurovirementBeneficiairesSupprimer, blnActiverBouton)
-                    Call ToolbarActiverBouton(bbiBarreDOutilEurovirementBeneficiairesCopierVers, blnActiverBouton)
-                    Call ToolbarActiverBouton(bciBarreDOutilEurovirementBeneficiairesRechercher, blnActiverBouton)
-                    Call ToolbarActiverBouton(bbiBarreDOutilEurovirementBeneficiairesEurovirement, blnActiverBouton)
-                    Call ToolbarActiverBouton(bsiBarreDOutilEurovirementBeneficiairesImprimer, blnActiverBouton)
-                    Call ToolbarActiverBouton(bsiBarreDOutilEurovirementBeneficiairesApercuAvantImpression, blnActiverBouton)
+                    Call ToolbarActiverBouton(bbiBarreDOutilSMRBeneficiairesModifier, blnActiverBouton)
+                    Call ToolbarActiverBouton(bsiBarreDOutilSMRBeneficiairesSupprimer, blnActiverBouton)
+                    Call ToolbarActiverBouton(bbiBarreDOutilSMRBeneficiairesCopierVers, blnActiverBouton AndAlso ComboSociete.ComboSocieteNBSocietes() >= 2)
+                    Call ToolbarActiverBouton(bciBarreDOutilSMRBeneficiairesRechercher, blnActiverBouton)
+                    Call ToolbarActiverBouton(bbiBarreDOutilSMRNouvelleDemandeReglement, blnActiverBouton)
+                    Call ToolbarActiverBouton(bsiBarreDOutilSMRBeneficiairesImprimer, blnActiverBouton)
+                    Call ToolbarActiverBouton(bsiBarreDOutilSMRBeneficiairesApercuAvantImpression, blnActiverBouton)
                 End If
             ' History screens carry no profile check; correct, delete, print, preview and export
             ' all follow blnActiverBouton.

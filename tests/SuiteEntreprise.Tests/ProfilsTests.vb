@@ -630,4 +630,67 @@ Public Class ProfilsTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ProfilSansGestionDesClients_DestinatairesSEPAmail_NiNouveauNiModifierNiSupprimer()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(blnGestionDesProfils:=True)
+                    inst.AjouterCompte("SMR")
+                    ' A SEPAmail recipient of the company.
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_SMR.accdb"))
+                        cnx.Open()
+                        Using cmd As OleDbCommand = cnx.CreateCommand()
+                            For Each strRequete As String In {"INSERT INTO BANQUE (BQE_NOM, BQE_BIC, BQE_CODEPAYS) VALUES ('LA BANQUE POSTALE', 'PSSTFRPPXXX', 'FR')",
+                                                              "INSERT INTO DESTINATAIRE (DEST_CODE, DEST_RS, DEST_AD1, DEST_CODEPAYS) VALUES ('DURAND', 'DURAND SARL', '3 RUE DU PORT', 'FR')",
+                                                              "INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_IBAN, DOD_QXBAN, ID_BANQUE, DOD_AGENCE) VALUES (1, 'FR1420041010050500013M02606', 'QX09PSSTFRPP000123', 1, 'LYON')",
+                                                              "INSERT INTO SOCIETE_DESTINATAIRE (SOC_CODE, ID_DEST) VALUES (1, 1)"}
+                                cmd.CommandText = strRequete
+                                Assert.Equal(1, cmd.ExecuteNonQuery())
+                            Next
+                        End Using
+                    End Using
+                    ' The accountant's profile: SEPAmail, not administrator, the management of the clients barred.
+                    Assert.True(ConfigXMLSe.Deserialize(inst.Config, False))
+                    Dim p As PROFILS = ConfigXMLSe.PROFILSCollection(ConfigXMLSe.RecupIndexProfils(Installation.PROFIL))
+                    p.DROITS_ADMINISTRATEUR = TurboDLL.General.Crypter("non")
+                    p.INTERDIRE_GESTION_CLIENT = TurboDLL.General.Crypter("oui")
+                    p.AUTORISATIONSCollection(0).ACCES_SMR = TurboDLL.General.Crypter("oui")
+                    ConfigXMLSe.Serialize(inst.Config, True)
+                    Dim strErreur As String = Nothing
+                    Dim strEtats As String = Nothing
+                    Try
+                        inst.Demarrer(
+                            Sub(modules) modules.SEPAmailRUBIS = True,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormDemandeMdp Then
+                                    Dim frm As FormDemandeMdp = DirectCast(f, FormDemandeMdp)
+                                    frm.cboUtilisateurs.EditValue = Installation.PROFIL
+                                    frm.txtMDP.Text = Installation.MOT_DE_PASSE
+                                    frm.btnOK.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                ' The user opens the SEPAmail recipients: New, Modify and Delete greyed, the request and the print left.
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_SmrDestinataires.Links(0)
+                                    strEtats = String.Join(" ", New DevExpress.XtraBars.BarItem() {Toolbar1.bbiBarreDOutilSMRBeneficiairesNouveau, Toolbar1.bbiBarreDOutilSMRBeneficiairesModifier,
+                                        Toolbar1.bsiBarreDOutilSMRBeneficiairesSupprimer, Toolbar1.bbiBarreDOutilSMRNouvelleDemandeReglement, Toolbar1.bsiBarreDOutilSMRBeneficiairesImprimer}.Select(Function(b) b.Enabled))
+                                Finally
+                                    m.Close()
+                                End Try
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        Assert.Equal("False False False True True", strEtats)
+                    Finally
+                        TurboDLL.General.gstrNomUtilisateurProfilEnCours = ""
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
 End Class
