@@ -81,22 +81,9 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
 
         Dim ts As New TaskService
         Try
-            ' This prefixed, trimmed name is used for the lookup, the deletion and the
-            ' registration, so the three must agree.
+            ' This prefixed, trimmed name is used for the registration and for the deletion of
+            ' the previous task, so the two must agree.
             Dim strTitre As String = gstrNomDebutTachePlanifiee & " " & txtIntituleTache.Text.Trim
-            Try
-                If _tache IsNot Nothing Then
-                    ' Editing deletes the task under its previous name, so a changed title leaves
-                    ' no old task behind. Registration below uses TaskCreation.Create, so any task
-                    ' already under the new name is removed first.
-                    ts.RootFolder.DeleteTask(_tache.Name)
-                ElseIf ts.FindTask(strTitre, True) IsNot Nothing Then
-                    ts.RootFolder.DeleteTask(strTitre)
-                End If
-            Catch ex As Exception
-                ' A failed deletion stops here, before any new definition is built or registered.
-                Return "Erreur lors de la suppression de la tâche " & strTitre & ex.Message & vbCrLf & ex.StackTrace
-            End Try
             Dim td As TaskDefinition = ts.NewTask
             td.Actions.Add(New ExecAction(beCheminBatch.Text, Nothing, Nothing))
             td.Settings.Enabled = chkTacheActivee.Checked
@@ -189,7 +176,7 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
             If _login Is Nothing OrElse _login.Login Is Nothing OrElse _login.Login = String.Empty Then
                 ' With no login, the task runs as the current Windows identity using S4U, so no
                 ' password is stored.
-                ts.RootFolder.RegisterTaskDefinition(strTitre, td, TaskCreation.Create, System.Security.Principal.WindowsIdentity.GetCurrent.Name, Nothing, TaskLogonType.S4U, Nothing)
+                ts.RootFolder.RegisterTaskDefinition(strTitre, td, TaskCreation.CreateOrUpdate, System.Security.Principal.WindowsIdentity.GetCurrent.Name, Nothing, TaskLogonType.S4U, Nothing)
             Else
                 ' A Nothing password is sent as an empty string.
                 If _login.Mdp Is Nothing Then : _login.Mdp = String.Empty : End If
@@ -199,14 +186,14 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
                     ' Three logon types are tried in turn: Password, InteractiveTokenOrPassword,
                     ' then InteractiveToken. Each attempt runs only if the one before failed, and
                     ' the first success ends the sequence.
-                    ts.RootFolder.RegisterTaskDefinition(strTitre, td, TaskCreation.Create, _login.Login, _login.Mdp, TaskLogonType.Password, Nothing)
+                    ts.RootFolder.RegisterTaskDefinition(strTitre, td, TaskCreation.CreateOrUpdate, _login.Login, _login.Mdp, TaskLogonType.Password, Nothing)
                     bEnregistre = True
                 Catch ex As Exception
                     lstErr.Add(ex.Message)
                 End Try
                 If bEnregistre = False Then
                     Try
-                        ts.RootFolder.RegisterTaskDefinition(strTitre, td, TaskCreation.Create, _login.Login, _login.Mdp, TaskLogonType.InteractiveTokenOrPassword, Nothing)
+                        ts.RootFolder.RegisterTaskDefinition(strTitre, td, TaskCreation.CreateOrUpdate, _login.Login, _login.Mdp, TaskLogonType.InteractiveTokenOrPassword, Nothing)
                         bEnregistre = True
                     Catch ex As Exception
                         lstErr.Add(ex.Message)
@@ -214,7 +201,7 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
                 End If
                 If bEnregistre = False Then
                     Try
-                        ts.RootFolder.RegisterTaskDefinition(strTitre, td, TaskCreation.Create, _login.Login, _login.Mdp, TaskLogonType.InteractiveToken, Nothing)
+                        ts.RootFolder.RegisterTaskDefinition(strTitre, td, TaskCreation.CreateOrUpdate, _login.Login, _login.Mdp, TaskLogonType.InteractiveToken, Nothing)
                         bEnregistre = True
                     Catch ex As Exception
                         lstErr.Add(ex.Message)
@@ -224,6 +211,16 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
                 ' error prefix.
                 If bEnregistre = False Then : Return vbCrLf & "Veuillez vérifier vos identifiants Windows ou enregistrer la tâche sans login Windows, la tâche s'enregistrera avec vos identifiants actuels." : End If
             End If
+            Try
+                ' TaskCreation.CreateOrUpdate above replaces a task already under the new name only
+                ' once the new definition is registered; editing then deletes the task under its
+                ' previous name, so a changed title leaves no old task behind.
+                If _tache IsNot Nothing AndAlso Not String.Equals(_tache.Name, strTitre, StringComparison.OrdinalIgnoreCase) Then
+                    ts.RootFolder.DeleteTask(_tache.Name)
+                End If
+            Catch ex As Exception
+                Return "Erreur lors de la suppression de la tâche " & strTitre & ex.Message & vbCrLf & ex.StackTrace
+            End Try
         Catch ex As Exception
             Return "Erreur lors de l'enregistrement de la tâche planifiée : " & ex.Message & vbCrLf & ex.StackTrace
         End Try

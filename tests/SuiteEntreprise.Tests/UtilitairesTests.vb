@@ -454,4 +454,55 @@ Public Class UtilitairesTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TachesPlanifiees_ModificationQuiNeSEnregistrePas_GardeLaTacheExistante()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation(blnGestionDesProfils:=True)
+                    Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(inst.Racine, "share"))
+                    Dim intFiches As Integer
+                    Try
+                        ' A backup task created, then modified: disabled, with its day count cleared,
+                        ' which the save refuses.
+                        Dim r As Repondeur = Essayer(inst,
+                            Sub(m) m.bbiMainMenuUtilitairesCreationBatch.PerformClick(),
+                            Function(f)
+                                If TypeOf f Is FormGestionTachesPlanifiees Then
+                                    Dim frm As FormGestionTachesPlanifiees = DirectCast(f, FormGestionTachesPlanifiees)
+                                    frm.sbNouveau.PerformClick()
+                                    frm.GridView1.FocusedRowHandle = frm.GridView1.LocateByValue("Nom", "TurboSEv2 SAUVEGARDE")
+                                    frm.sbModifier.PerformClick()
+                                    frm.sbOK.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f Is FormAjoutModificationTachesPlanifiees Then
+                                    Dim frm As FormAjoutModificationTachesPlanifiees = DirectCast(f, FormAjoutModificationTachesPlanifiees)
+                                    intFiches += 1
+                                    If intFiches = 1 Then
+                                        frm.cboAction.SelectedIndex = 5
+                                        frm.txtIntituleTache.Text = "SAUVEGARDE"
+                                    Else
+                                        frm.chkTacheActivee.Checked = False
+                                        frm.chkChaqueJour.Checked = True
+                                        frm.txtNombreJoursRepetition.Text = ""
+                                    End If
+                                    frm.btnEnregistrer.PerformClick()
+                                    If frm.DialogResult = DialogResult.None Then frm.DialogResult = DialogResult.Cancel
+                                    Return True
+                                End If
+                                Return RepondreCompteWindows(f)
+                            End Function)
+
+                        Assert.Equal(2, intFiches)
+                        Assert.Contains(r.Messages, Function(m) m.StartsWith("Erreur lors de l'enregistrement de la tâche dans le planificateur"))
+                        Using ts As New Microsoft.Win32.TaskScheduler.TaskService
+                            Assert.NotNull(ts.FindTask("TurboSEv2 SAUVEGARDE"))
+                        End Using
+                    Finally
+                        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Nothing)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
 End Class
