@@ -202,16 +202,16 @@ Public Class FormChampsDelimites
 
     ''' <summary>
     ''' Each press doubles the zoom. RichTextBox accepts ZoomFactor only strictly between 1/64 and
-    ''' 64, so starting from 1.0 the sixth consecutive press in either direction falls outside that
-    ''' range.
+    ''' 64, so starting from 1.0 the sixth consecutive press in either direction, which would fall
+    ''' outside that range, leaves the zoom as it is.
     ''' </summary>
     Private Sub sbZoomIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sbZoomIn.Click
         ' Si tu veux agrandir le texte d'un Rich Text Box lorsqu’il a le focus tu vas utiliser la propriété ZoomFactor , certe si tu utilises le double de l’original comme valeur de départ, l’agrandissement de la taille  du texte sera plus significatif. Il faut ainsi déterminer du texte d’origine de la zone Rich Text Box. 
-        Me.RichTextBox1.ZoomFactor *= 2
+        If Me.RichTextBox1.ZoomFactor * 2 < 64 Then Me.RichTextBox1.ZoomFactor *= 2
     End Sub
 
     Private Sub sbZoomOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sbZoomOut.Click
-        Me.RichTextBox1.ZoomFactor /= 2
+        If Me.RichTextBox1.ZoomFactor / 2 > 1 / 64 Then Me.RichTextBox1.ZoomFactor /= 2
     End Sub
 #End Region
 
