@@ -115,10 +115,10 @@ My.Application.Info.DirectoryPath(), Nothing)
         btnDeselect2.Image = rm.GetObject("fleche_gauche")
         RemplirComboSociete2()
         RemplirComboModules()
-        ' No target company is preselected. Confirming without choosing one shows
+        ' No target company or module is preselected. Confirming without choosing a company shows
         ' Afficher_Selection_Societe and keeps the form open.
         cboSociete2.SelectedIndex = -1
-        cboModules.SelectionStart = -1
+        cboModules.ItemIndex = -1
         txtSociete1.Text = gstrSocieteSelectionne
         Select Case TurboDLL.General.gstrModuleSelectionne
             Case AccesModules.ListeModule.ModulePortefeuille.ValeurModule
