@@ -386,7 +386,7 @@ My.Application.Info.DirectoryPath(), Nothing)
         End Select
 
         'At this stade, the Bic can nothing if the user is not ibanService
-        If strBIC Is Nothing Then
+        If String.IsNullOrEmpty(strBIC) Then
             strBIC = GetBicFromIban(strIBAN)
         End If
 

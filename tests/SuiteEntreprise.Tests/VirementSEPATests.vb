@@ -1012,4 +1012,70 @@ Public Class VirementSEPATests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub CopierVersLePrelevementSEPA_BanqueSansBic_BicPrisDeLAnnuaire()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SCT", "SDD")
+                    ' A second company, so that the copy is offered.
+                    Executer(inst, "SE_SOCW",
+                             "INSERT INTO SOCIETE (SOC_NOM, SOC_CODEPAYS) VALUES ('VILLE NOUVELLE', 'FR')",
+                             "INSERT INTO DOMICILIATION_SOCIETE (SOC_CODE, DOS_INTITULE, DOS_IBAN, DOS_BIC, DOS_DEVISE, DOS_CODEPAYS) VALUES (2, 'COMPTE FILIALE', 'FR7630004001230001234567843', 'BNPAFRPPXXX', 'EUR', 'FR')",
+                             "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE, DOS_EMETTEUR) VALUES (2, 'SCT', '654321')")
+                    ' DURAND's bank, at LE CREDIT LYONNAIS (30002 00550), was saved without its BIC.
+                    Executer(inst, "SE_SEPA_CT",
+                             "INSERT INTO BANQUE (BQE_NOM, BQE_BIC, BQE_CODEPAYS) VALUES ('LE CREDIT LYONNAIS', '', 'FR')",
+                             "INSERT INTO BENEFICIAIRE (BENEF_CODE, BENEF_RS, BENEF_CODEPAYS) VALUES ('DURAND', 'DURAND SARL', 'FR')",
+                             "INSERT INTO DOMICILIATION_BENEFICIAIRE (ID_BENEF, DOB_AGENCE, DOB_IBAN, ID_BANQUE) VALUES (1, 'LYON', 'FR3330002005500000157841Z25', 1)",
+                             "INSERT INTO SOCIETE_BENEFICIAIRE (ID_BENEF, SOC_CODE) VALUES (1, 1)")
+                    AnnuaireSwift(inst, True)
+                    Dim strErreur As String = Nothing
+                    Dim blnCopie As Boolean = False
+                    Try
+                        inst.Demarrer(
+                            Sub(modules)
+                                modules.SEPACreditTransfert = True
+                                modules.SEPADebitDirect = True
+                            End Sub,
+                            Function(f)
+                                If Repondeur.EstMessage(f) AndAlso blnCopie Then f.DialogResult = DialogResult.Yes : Return True
+                                If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormTransfert Then
+                                    ' DURAND copied to the SEPA direct debits as a payee.
+                                    Dim frm As FormTransfert = DirectCast(f, FormTransfert)
+                                    frm.XtraTabControl1.SelectedTabPage = frm.XtraTabPage2
+                                    frm.cboModules.EditValue = TurboDLL.AccesModules.ListeModule.ModuleSEPADebitDirect.ValeurModule()
+                                    frm.GridView4.SelectAll()
+                                    frm.btnSelect2.PerformClick()
+                                    blnCopie = True
+                                    frm.btnValider.PerformClick()
+                                    blnCopie = False
+                                    frm.DialogResult = DialogResult.Cancel
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgSCT
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_SctBenef.Links(0)
+                                    Toolbar1.bbiBarreDOutilEurovirementBeneficiairesCopierVers.Links(0).PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                    Finally
+                        AnnuaireSwift(inst, False)
+                    End Try
+                    Assert.Null(strErreur)
+                    ' The payee at a bank with the directory's BIC.
+                    Dim dt As DataTable = Lignes(inst, "SE_SEPA_DD", "SELECT DEST_CODE, DOD_IBAN, BQE_BIC FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, BANQUE " &
+                        "WHERE DOMICILIATION_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST AND BANQUE.ID_BANQUE = DOMICILIATION_DESTINATAIRE.ID_BANQUE")
+                    Assert.Equal({"DURAND", "FR3330002005500000157841Z25", "CRLYFRPPXXX"}, dt.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(o) o.ToString()).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
 End Class
