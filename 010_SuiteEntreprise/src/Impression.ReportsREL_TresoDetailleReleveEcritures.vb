@@ -395,10 +395,15 @@ Partial Module Impression
 
         End Select
 
-        ' The period is seeded from the first row, so the table needs at least one row with an
-        ' operation date.
-        Dim dtmDateDebut As Date = dtOperations.Rows(0)("ECR_DATEOPE")
-        Dim dtmDateFin As Date = dtOperations.Rows(0)("ECR_DATEOPE")
+        ' The period is seeded from the first row with an operation date. With none (an empty
+        ' view among them), as for an empty statement list, there is no report to build.
+        Dim drDatees() As DataRow = dtOperations.Select("ECR_DATEOPE IS NOT NULL")
+        If drDatees.Length = 0 Then
+            Rapport = Nothing
+            Exit Sub
+        End If
+        Dim dtmDateDebut As Date = drDatees(0)("ECR_DATEOPE")
+        Dim dtmDateFin As Date = drDatees(0)("ECR_DATEOPE")
 
         Dim dtrEnr As DataRow
         For Each dtrEnr In dtOperations.Rows

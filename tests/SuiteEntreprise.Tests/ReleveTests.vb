@@ -1172,4 +1172,22 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApercuDesEcritures_AucuneEcriture_PasDApercuNiDErreur()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE)
+                    ' No statement integrated: the entries' grid is empty when its preview is asked.
+                    Dim apercus As New List(Of String)
+                    Essayer(inst, apercus,
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelEcritures)
+                            Toolbar1.bbiBarreDOutilReleveEcrituresApercuAvantImpression.Links(0).PerformClick()
+                        End Sub)
+                    Assert.Empty(apercus)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
