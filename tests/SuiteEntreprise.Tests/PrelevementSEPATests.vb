@@ -506,85 +506,97 @@ Public Class PrelevementSEPATests
     Public Sub PreparerRemise_SansReferenceRefusee_PuisFichierPain008DansRemises_EncoursHistoriqueEtEtatDuMandat()
         Installation.SurLeFilDeLInterface(
             Sub()
-                Using inst As New Installation(), banque As IDisposable = BanqueJoignable()
-                    inst.AjouterCompte("SDD")
-                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'SDD01'")
-                    Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
-                    Dim intMartin As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL")
-                    ' DUPONT's mandate has not been used yet (FRST), MARTIN's has (RCUR).
-                    Executer(inst, "SE_SEPA_DD", "UPDATE MANDAT SET ETAT_MANDAT = 'RCUR' WHERE MANDAT_REF = 'MANDAT-MARTIN'")
-                    PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 150.25, "F12")
-                    PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 80, "F13")
-                    Dim strRemises As String = Path.Combine(inst.Racine, "Remises")
-                    Dim strErreur As String = Nothing
-                    Dim strTotal As String = Nothing
-                    Dim intFichiersApresRefus As Integer = -1, intRemisesApresRefus As Integer = -1
-                    Dim intEnAttente As Integer = -1, intEnCours As Integer = -1, intHistorique As Integer = -1, intBoite As Integer = -1
-                    Dim r As Repondeur = inst.Demarrer(
-                        Sub(modules)
-                            modules.SEPADebitDirect = True
-                            modules.Transmission = True
-                        End Sub,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
-                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormImpressionDevExpress Then f.Close() : Return False
-                            If TypeOf f Is FormPrepRemiseDebitDirect Then
-                                Dim frm As FormPrepRemiseDebitDirect = DirectCast(f, FormPrepRemiseDebitDirect)
-                                strTotal = Text.RegularExpressions.Regex.Replace(frm.lblTotal.Text, "\s", " ")
-                                ' The company's only account comes chosen; without a remittance reference, refused.
-                                frm.txtRefRemise.Text = ""
-                                frm.btnValider.PerformClick()
-                                intFichiersApresRefus = If(Directory.Exists(strRemises), Directory.GetFiles(strRemises).Length, 0)
-                                intRemisesApresRefus = Lignes(inst, "SE_SEPA_DD", "SELECT * FROM REMISE_DD").Rows.Count
-                                frm.txtRefRemise.Text = "REMISE 1"
-                                frm.btnValider.PerformClick()
+                ' The pain.008.001.02 schema beside the program, as the product's updates bring it (here one
+                ' that takes any content of the message).
+                Dim strSchema As String = Path.Combine(Path.GetDirectoryName(GetType(Mainform).Assembly.Location), "pain.008.001.02.xsd")
+                File.WriteAllText(strSchema, "<xs:schema xmlns:xs=""http://www.w3.org/2001/XMLSchema"" targetNamespace=""urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"" elementFormDefault=""qualified"">" &
+                    "<xs:element name=""Document""><xs:complexType><xs:sequence><xs:element name=""CstmrDrctDbtInitn""><xs:complexType><xs:sequence>" &
+                    "<xs:any processContents=""lax"" maxOccurs=""unbounded""/></xs:sequence></xs:complexType></xs:element></xs:sequence></xs:complexType></xs:element></xs:schema>")
+                Try
+                    Using inst As New Installation(), banque As IDisposable = BanqueJoignable()
+                        inst.AjouterCompte("SDD")
+                        Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'SDD01'")
+                        Dim intDupont As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
+                        Dim intMartin As Integer = DestinataireAvecMandat(inst, "SE_SEPA_DD", "MARTIN", "MARTIN SARL")
+                        ' DUPONT's mandate has not been used yet (FRST), MARTIN's has (RCUR).
+                        Executer(inst, "SE_SEPA_DD", "UPDATE MANDAT SET ETAT_MANDAT = 'RCUR' WHERE MANDAT_REF = 'MANDAT-MARTIN'")
+                        PrelevementSEPA(inst, "SE_SEPA_DD", intDupont, 150.25, "F12")
+                        PrelevementSEPA(inst, "SE_SEPA_DD", intMartin, 80, "F13")
+                        Dim strRemises As String = Path.Combine(inst.Racine, "Remises")
+                        Dim strErreur As String = Nothing
+                        Dim strTotal As String = Nothing
+                        Dim intFichiersApresRefus As Integer = -1, intRemisesApresRefus As Integer = -1
+                        Dim intEnAttente As Integer = -1, intEnCours As Integer = -1, intHistorique As Integer = -1, intBoite As Integer = -1
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules)
+                                modules.SEPADebitDirect = True
+                                modules.Transmission = True
+                            End Sub,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                                If TypeOf f Is FormImpressionDevExpress Then f.Close() : Return False
+                                If TypeOf f Is FormPrepRemiseDebitDirect Then
+                                    Dim frm As FormPrepRemiseDebitDirect = DirectCast(f, FormPrepRemiseDebitDirect)
+                                    strTotal = Text.RegularExpressions.Regex.Replace(frm.lblTotal.Text, "\s", " ")
+                                    ' The company's only account comes chosen; without a remittance reference, refused.
+                                    frm.txtRefRemise.Text = ""
+                                    frm.btnValider.PerformClick()
+                                    intFichiersApresRefus = If(Directory.Exists(strRemises), Directory.GetFiles(strRemises).Length, 0)
+                                    intRemisesApresRefus = Lignes(inst, "SE_SEPA_DD", "SELECT * FROM REMISE_DD").Rows.Count
+                                    frm.txtRefRemise.Text = "REMISE 1"
+                                    frm.btnValider.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                ' The user selects the waiting debits and prepares their remittance, then looks at Encours, Historique and the send box.
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnAttente.Links(0)
+                                    DataGrid1.DatagridRecupererView().SelectAll()
+                                    Toolbar1.bbiBarreDOutilEuroprelevementEuroprelevementsEnAttentePreparerRemise.Links(0).PerformClick()
+                                    intEnAttente = DataGrid1.DatagridRecupererView().RowCount
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnCours.Links(0)
+                                    Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes.Checked = True
+                                    GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                    intEnCours = DataGrid1.DatagridRecupererView().RowCount
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_SddHistorique.Links(0)
+                                    intHistorique = DataGrid1.DatagridRecupererView().RowCount
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                    intBoite = DataGrid1.DatagridRecupererView().RowCount
+                                Finally
+                                    f.Close()
+                                End Try
                                 Return True
-                            End If
-                            If TypeOf f IsNot Mainform Then Return False
-                            ' The user selects the waiting debits and prepares their remittance, then looks at Encours, Historique and the send box.
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnAttente.Links(0)
-                                DataGrid1.DatagridRecupererView().SelectAll()
-                                Toolbar1.bbiBarreDOutilEuroprelevementEuroprelevementsEnAttentePreparerRemise.Links(0).PerformClick()
-                                intEnAttente = DataGrid1.DatagridRecupererView().RowCount
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnCours.Links(0)
-                                Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes.Checked = True
-                                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Recherche.ceselectionEuroPrelEncoursRemisEtNonExecutes, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-                                intEnCours = DataGrid1.DatagridRecupererView().RowCount
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddHistorique.Links(0)
-                                intHistorique = DataGrid1.DatagridRecupererView().RowCount
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
-                                intBoite = DataGrid1.DatagridRecupererView().RowCount
-                            Finally
-                                f.Close()
-                            End Try
-                            Return True
-                        End Function)
-                    Assert.Null(strErreur)
-                    ' Without a remittance reference: the form's message, no file, no remittance.
-                    Assert.Equal("2 prélèvements SEPA pour un montant de 230,25 EUR", strTotal)
-                    Assert.Contains("Veuillez saisir le numéro de remise.", r.Messages)
-                    Assert.Equal(0, intFichiersApresRefus)
-                    Assert.Equal(0, intRemisesApresRefus)
-                    ' The pain.008 file of the account (DOS_NOMFIC, CORE): the totals, then a batch per
-                    ' sequence type, first debit (FRST) or recurrent (RCUR) as each mandate's state said.
-                    Dim ns As XNamespace = "urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"
-                    Dim doc As XDocument = XDocument.Load(Path.Combine(strRemises, "SDD01.B2C.SDD"))
-                    Dim entete As XElement = doc.Descendants(ns + "GrpHdr").Single()
-                    Assert.Equal({"2", "230.25"}, {entete.Element(ns + "NbOfTxs").Value, entete.Element(ns + "CtrlSum").Value})
-                    Dim lots = doc.Descendants(ns + "PmtInf").Select(Function(p) String.Join(" ", p.Descendants(ns + "SeqTp").Single().Value, p.Descendants(ns + "Cd").Last().Value,
-                                    p.Element(ns + "NbOfTxs").Value, p.Element(ns + "CtrlSum").Value, p.Descendants(ns + "CdtrSchmeId").Single().Descendants(ns + "Id").Last().Value,
-                                    p.Descendants(ns + "MndtId").Single().Value, p.Descendants(ns + "InstdAmt").Single().Value, p.Descendants(ns + "EndToEndId").Single().Value,
-                                    p.Descendants(ns + "DbtrAcct").Single().Value)).ToArray()
-                    Assert.Equal({"FRST CORE 1 150.25 FR12ZZZ123456 MANDAT-DUPONT 150.25 F12 " & IBAN_DEBITEUR, "RCUR CORE 1 80 FR12ZZZ123456 MANDAT-MARTIN 80 F13 " & IBAN_DEBITEUR}, lots)
-                    ' The debits left En attente for Encours and Historique; the file waits in the send box; the first debit's mandate is now recurrent.
-                    Assert.Equal({0, 2, 2, 1}, {intEnAttente, intEnCours, intHistorique, intBoite})
-                    Assert.Equal({"RCUR", "RCUR"}, Lignes(inst, "SE_SEPA_DD", "SELECT ETAT_MANDAT FROM MANDAT ORDER BY MANDAT_REF").Rows.Cast(Of DataRow)().Select(Function(l) CStr(l(0))).ToArray())
-                End Using
+                            End Function)
+                        Assert.Null(strErreur)
+                        ' Without a remittance reference: the form's message, no file, no remittance.
+                        Assert.Equal("2 prélèvements SEPA pour un montant de 230,25 EUR", strTotal)
+                        Assert.Contains("Veuillez saisir le numéro de remise.", r.Messages)
+                        Assert.Equal(0, intFichiersApresRefus)
+                        Assert.Equal(0, intRemisesApresRefus)
+                        ' The pain.008 file of the account (DOS_NOMFIC, CORE): the totals, then a batch per
+                        ' sequence type, first debit (FRST) or recurrent (RCUR) as each mandate's state said.
+                        Dim ns As XNamespace = "urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"
+                        Dim doc As XDocument = XDocument.Load(Path.Combine(strRemises, "SDD01.B2C.SDD"))
+                        Dim entete As XElement = doc.Descendants(ns + "GrpHdr").Single()
+                        Assert.Equal({"2", "230.25"}, {entete.Element(ns + "NbOfTxs").Value, entete.Element(ns + "CtrlSum").Value})
+                        Dim lots = doc.Descendants(ns + "PmtInf").Select(Function(p) String.Join(" ", p.Descendants(ns + "SeqTp").Single().Value, p.Descendants(ns + "Cd").Last().Value,
+                                        p.Element(ns + "NbOfTxs").Value, p.Element(ns + "CtrlSum").Value, p.Descendants(ns + "CdtrSchmeId").Single().Descendants(ns + "Id").Last().Value,
+                                        p.Descendants(ns + "MndtId").Single().Value, p.Descendants(ns + "InstdAmt").Single().Value, p.Descendants(ns + "EndToEndId").Single().Value,
+                                        p.Descendants(ns + "DbtrAcct").Single().Value)).ToArray()
+                        Assert.Equal({"FRST CORE 1 150.25 FR12ZZZ123456 MANDAT-DUPONT 150.25 F12 " & IBAN_DEBITEUR, "RCUR CORE 1 80 FR12ZZZ123456 MANDAT-MARTIN 80 F13 " & IBAN_DEBITEUR}, lots)
+                        ' The debits left En attente for Encours and Historique; the file waits in the send box; the first debit's mandate is now recurrent.
+                        Assert.Equal({0, 2, 2, 1}, {intEnAttente, intEnCours, intHistorique, intBoite})
+                        Assert.Equal({"RCUR", "RCUR"}, Lignes(inst, "SE_SEPA_DD", "SELECT ETAT_MANDAT FROM MANDAT ORDER BY MANDAT_REF").Rows.Cast(Of DataRow)().Select(Function(l) CStr(l(0))).ToArray())
+                        ' The file checked against the pain.008.001.02 schema beside the program.
+                        Assert.DoesNotContain(r.Messages, Function(t) t.Contains("n'est pas conforme au format attendu"))
+                    End Using
+                Finally
+                    File.Delete(strSchema)
+                End Try
             End Sub)
     End Sub
 
@@ -1446,57 +1458,6 @@ Public Class PrelevementSEPATests
                     Assert.Null(strErreur)
                     Assert.Equal(1, intQuestions)
                 End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub PreparerRemise_FichierPain008ControleParLeSchemaPain008()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                ' The pain.008.001.02 schema beside the program, as the product's updates bring it (here one
-                ' that takes any content of the message).
-                Dim strSchema As String = Path.Combine(Path.GetDirectoryName(GetType(Mainform).Assembly.Location), "pain.008.001.02.xsd")
-                File.WriteAllText(strSchema, "<xs:schema xmlns:xs=""http://www.w3.org/2001/XMLSchema"" targetNamespace=""urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"" elementFormDefault=""qualified"">" &
-                    "<xs:element name=""Document""><xs:complexType><xs:sequence><xs:element name=""CstmrDrctDbtInitn""><xs:complexType><xs:sequence>" &
-                    "<xs:any processContents=""lax"" maxOccurs=""unbounded""/></xs:sequence></xs:complexType></xs:element></xs:sequence></xs:complexType></xs:element></xs:schema>")
-                Try
-                    Using inst As New Installation(), banque As IDisposable = BanqueJoignable()
-                        inst.AjouterCompte("SDD")
-                        Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_NOMFIC = 'SDD01'")
-                        PrelevementSEPA(inst, "SE_SEPA_DD", DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA"), 150.25, "F12")
-                        Dim strErreur As String = Nothing
-                        Dim r As Repondeur = inst.Demarrer(
-                            Sub(modules) modules.SEPADebitDirect = True,
-                            Function(f)
-                                If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
-                                If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
-                                If TypeOf f Is FormImpressionDevExpress Then f.Close() : Return False
-                                If TypeOf f Is FormPrepRemiseDebitDirect Then
-                                    Dim frm As FormPrepRemiseDebitDirect = DirectCast(f, FormPrepRemiseDebitDirect)
-                                    frm.txtRefRemise.Text = "REMISE 1"
-                                    frm.btnValider.PerformClick()
-                                    Return True
-                                End If
-                                If TypeOf f IsNot Mainform Then Return False
-                                Dim m As Mainform = DirectCast(f, Mainform)
-                                Try
-                                    m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
-                                    m.nbcModulesFrame1.SelectedLink = m.nbi_SddEnAttente.Links(0)
-                                    DataGrid1.DatagridRecupererView().SelectAll()
-                                    Toolbar1.bbiBarreDOutilEuroprelevementEuroprelevementsEnAttentePreparerRemise.Links(0).PerformClick()
-                                Finally
-                                    f.Close()
-                                End Try
-                                Return True
-                            End Function)
-                        Assert.Null(strErreur)
-                        ' The file written, then found as its schema expects.
-                        Assert.True(File.Exists(Path.Combine(inst.Racine, "Remises", "SDD01.B2C.SDD")))
-                        Assert.DoesNotContain(r.Messages, Function(t) t.Contains("n'est pas conforme au format attendu"))
-                    End Using
-                Finally
-                    File.Delete(strSchema)
-                End Try
             End Sub)
     End Sub
 
