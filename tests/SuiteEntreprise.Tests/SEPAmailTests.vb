@@ -267,8 +267,9 @@ Public Class SEPAmailTests
             Sub()
                 Using inst As New Installation()
                     CompteSEPAmail(inst)
-                    ' The account's own SEPAmail address and the name of its remittance file.
-                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_QXBAN = 'QX21BDFEFRPP000777', DOS_NOMFIC = 'SMR01'")
+                    ' The account's own SEPAmail address and the name of its remittance file. The account is in
+                    ' Malta: its IBAN fills the ninth box.
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_QXBAN = 'QX21BDFEFRPP000777', DOS_NOMFIC = 'SMR01', DOS_IBAN = 'MT84MALT011000012345MTLCAST001S', DOS_CODEPAYS = 'MT'")
                     DestinataireDurand(inst)
                     DemandeDurand(inst)
                     Dim strErreur As String = Nothing
@@ -324,8 +325,8 @@ Public Class SEPAmailTests
                     Assert.Matches("<Cdtr>\s*<Nm>SOCIETE ESSAI</Nm>", strFichier)
                     Assert.Contains("<Ustrd>FACTURE 17</Ustrd>", strFichier)
                     ' The remittance and its request, which left the waiting ones for Encours.
-                    Dim drRemise As DataRow = Lignes(inst, "SE_SMR", "SELECT REDRE_NUM, DOS_CODE, REDRE_QXBAN FROM REMISE_DRE").Rows.Cast(Of DataRow).Single()
-                    Assert.Equal({"1", "1", "QX21BDFEFRPP000777"}, {CStr(drRemise(0)), CStr(drRemise(1)), CStr(drRemise(2))})
+                    Dim drRemise As DataRow = Lignes(inst, "SE_SMR", "SELECT REDRE_NUM, DOS_CODE, REDRE_QXBAN, REDRE_IBAN FROM REMISE_DRE").Rows.Cast(Of DataRow).Single()
+                    Assert.Equal({"1", "1", "QX21BDFEFRPP000777", "MT84MALT011000012345MTLCAST001S"}, {CStr(drRemise(0)), CStr(drRemise(1)), CStr(drRemise(2)), CStr(drRemise(3))})
                     Assert.Equal({"1", "SMR"}, Lignes(inst, "SE_SMR", "SELECT REDRE_NUM, CODE_OPE FROM DEMANDE_REGLEMENT").Rows(0).ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
                     Assert.Equal(0, intEnAttente)
                     Assert.Equal(1, intEnCours)
@@ -887,41 +888,6 @@ Public Class SEPAmailTests
                     apercus("Encours") = apercus("Encours").Substring(apercus("Encours").IndexOf("Exécution Montant"))
                     secondes("Encours") = secondes("Encours").Substring(Math.Max(0, secondes("Encours").IndexOf("Exécution Montant")))
                     Assert.Equal(apercus, secondes)
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub DemandesEnAttente_PreparerLaRemise_DUnCompteALIbanDe31Caracteres_LaRemiseGardeLIbanEntier()
-        Installation.SurLeFilDeLInterface(
-            Sub()
-                Using inst As New Installation()
-                    CompteSEPAmail(inst)
-                    ' The account is in Malta: its IBAN fills the ninth box.
-                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_QXBAN = 'QX21BDFEFRPP000777', DOS_NOMFIC = 'SMR01', DOS_IBAN = 'MT84MALT011000012345MTLCAST001S', DOS_CODEPAYS = 'MT'")
-                    DestinataireDurand(inst)
-                    DemandeDurand(inst)
-                    Dim strErreur As String = Nothing
-                    inst.Demarrer(
-                        Sub(modules) modules.SEPAmailRUBIS = True,
-                        Function(f)
-                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
-                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
-                            If TypeOf f Is FormPrepDemandeDeReglement Then DirectCast(f, FormPrepDemandeDeReglement).btnValider.PerformClick() : Return True
-                            If TypeOf f IsNot Mainform Then Return False
-                            Dim m As Mainform = DirectCast(f, Mainform)
-                            Try
-                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
-                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnAttente.Links(0)
-                                DataGrid1.gvFrame2SMREnAttente.SelectAll()
-                                Toolbar1.bbiBarreDOutilSMRSMRsEnAttentePreparerRemise.Links(0).PerformClick()
-                            Finally
-                                f.Close()
-                            End Try
-                            Return True
-                        End Function)
-                    Assert.Null(strErreur)
-                    Assert.Equal("MT84MALT011000012345MTLCAST001S", CStr(Lignes(inst, "SE_SMR", "SELECT REDRE_IBAN FROM REMISE_DRE").Rows.Cast(Of DataRow).Single()(0)))
                 End Using
             End Sub)
     End Sub
