@@ -81,8 +81,8 @@ Partial Public Class FormAjoutModificationTachesPlanifiees
 
         Dim ts As New TaskService
         Try
-            ' This prefixed, trimmed name is used for the registration and for the deletion of
-            ' the previous task, so the two must agree.
+            ' This prefixed, trimmed name is the one registered, and the one the previous task's name
+            ' is compared with to tell whether the title changed.
             Dim strTitre As String = gstrNomDebutTachePlanifiee & " " & txtIntituleTache.Text.Trim
             Dim td As TaskDefinition = ts.NewTask
             td.Actions.Add(New ExecAction(beCheminBatch.Text, Nothing, Nothing))

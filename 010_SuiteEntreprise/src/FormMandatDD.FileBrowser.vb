@@ -437,8 +437,8 @@ Partial Public Class FormMandatDD
 
             Dim PathParent As DirectoryInfo
 
-            ' Walks up toward the root until an existing folder is found or only the drive root is
-            ' left.
+            ' Walks up toward the root until an existing folder is found, only the drive root is left
+            ' or the folder has no parent (a share that is gone).
             Do
                 PathParent = Directory.GetParent(strCurrentPath)
 
