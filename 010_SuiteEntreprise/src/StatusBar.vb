@@ -13,7 +13,7 @@ Imports TurboDLL.General
 #Region " Class Preference "
 
 Public Module Preference
-    <Configuration.SettingsSerializeAs(Configuration.SettingsSerializeAs.Xml)> Public Class TurboKey
+    <Serializable(), Configuration.SettingsSerializeAs(Configuration.SettingsSerializeAs.Xml)> Public Class TurboKey
     Private strKey As String
     Private strValue As String
     ''' <summary>
@@ -51,7 +51,7 @@ Public Module Preference
     ''' Key/value list backed by an array. Lookups are linear and all values are kept as
     ''' strings.
     ''' </summary>
-    <Configuration.SettingsSerializeAs(Configuration.SettingsSerializeAs.Binary)> Public Class TurboDico
+    <Serializable(), Configuration.SettingsSerializeAs(Configuration.SettingsSerializeAs.Binary)> Public Class TurboDico
 
     Private lstPair() As TurboKey
     Private currentKey As String = Nothing
@@ -117,7 +117,7 @@ Public Module Preference
     ''' <summary>
     ''' Splitter positions are keyed by node name and checkbox states by component name.
     ''' </summary>
-    <Configuration.SettingsSerializeAs(Configuration.SettingsSerializeAs.Binary)> Public Class ConfigurationPreferences
+    <Serializable(), Configuration.SettingsSerializeAs(Configuration.SettingsSerializeAs.Binary)> Public Class ConfigurationPreferences
     Private _dicSplitterPosition As Preference.TurboDico
     Private _dicCoches As Preference.TurboDico
     Private _blnCacherMandatConnu As Boolean
