@@ -440,9 +440,9 @@ Partial Public Class FormAccueilParamParapheur
 
                 Catch ex As Exception
                     ' A service whose company or account no longer resolves in the company
-                    ' database fails here and is deleted from all five SIGN_ tables, so opening
-                    ' this grid can remove stored services.
-                    SupprimerService(Integer.Parse(drPP.Item("ID_SERVICE").ToString()))
+                    ' database (no row at position 0 of dtTiers) is deleted from all five SIGN_
+                    ' tables; a row that fails for another reason is only left out of the grid.
+                    If TypeOf ex Is IndexOutOfRangeException Then SupprimerService(Integer.Parse(drPP.Item("ID_SERVICE").ToString()))
                 End Try
 
             Next

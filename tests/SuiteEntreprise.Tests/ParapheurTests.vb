@@ -39,6 +39,7 @@ Public Class ParapheurTests
                     Dim serviceAffiche As String = Nothing
                     Dim blnServiceRefuseEcrit As Boolean = True
                     Dim blnGroupeParapheur As Boolean
+                    Dim intOuvertures As Integer
                     Try
                         Dim r As Repondeur = inst.Demarrer(
                             Sub(modules)
@@ -51,6 +52,8 @@ Public Class ParapheurTests
                                 If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
                                 If TypeOf f Is FormDemandeMdp Then Connecter(f, Installation.PROFIL, Installation.MOT_DE_PASSE) : Return True
                                 If TypeOf f Is FormAccueilParamParapheur Then
+                                    intOuvertures += 1
+                                    If intOuvertures = 2 Then DirectCast(f, FormAccueilParamParapheur).XtraTabControl1.SelectedTabPageIndex = 1 : f.Close() : Return True
                                     ' The signing book switched on, the accountant and the director given the right to sign,
                                     ' then a new rule on the Services tab.
                                     Dim frm As FormAccueilParamParapheur = DirectCast(f, FormAccueilParamParapheur)
@@ -93,9 +96,15 @@ Public Class ParapheurTests
                                 Try
                                     m.bbiParametrageParapheur.Links(0).PerformClick()
                                     blnGroupeParapheur = m.nbgPARAPH.Visible
+                                    ' The screen opened again on its Services tab on a workstation in Belgian French, whose
+                                    ' amounts ("1.000") the grid's French table can't read: the service's row fails, and the
+                                    ' service stays.
+                                    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-BE")
+                                    m.bbiParametrageParapheur.Links(0).PerformClick()
                                 Catch ex As Exception
                                     strErreur = ex.ToString()
                                 Finally
+                                    Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
                                     f.Close()
                                 End Try
                                 Return True
@@ -104,6 +113,7 @@ Public Class ParapheurTests
                         Assert.Equal({"Le panier doit contenir au moins deux signataires."}, r.Messages.ToArray())
                         Assert.False(blnServiceRefuseEcrit)
                         Assert.Equal(2, intRegles)
+                        Assert.Equal(2, intOuvertures)
                         Assert.Equal("SOCIETE ESSAI|COMPTE COURANT|Virements Domestiques|2|1000|PANIER", serviceAffiche)
                         ' The signing book now shows in the module panel of the accountant, who may sign.
                         Assert.True(blnGroupeParapheur)
