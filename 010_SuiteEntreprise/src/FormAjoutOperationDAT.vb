@@ -106,6 +106,7 @@ Public Class FormAjoutOperationDAT
             End If
 
             operationPlacement.DepotConcerne.DateDebut = CDate(DateEditOuverture.EditValue)
+            operationPlacement.DepotConcerne.ModeVersement = If(Me.ComboBoxEditModeVersement.SelectedIndex = 1, DepotATerme.ModeVersementDAT.VersementMensuel, If(Me.ComboBoxEditModeVersement.SelectedIndex = 2, DepotATerme.ModeVersementDAT.VersementTrimestriel, If(Me.ComboBoxEditModeVersement.SelectedIndex = 3, DepotATerme.ModeVersementDAT.VersementSemestriel, If(Me.ComboBoxEditModeVersement.SelectedIndex = 4, DepotATerme.ModeVersementDAT.VersementAnnuel, DepotATerme.ModeVersementDAT.VersementATerme))))
             ' On edit the ID is copied first, then the old operation is removed and the new one
             ' added, so the deposit is replaced under its original ID.
             If Not Me.operationInitiale Is Nothing Then

@@ -253,6 +253,7 @@ Public Class TresorerieTests
                     Dim intSicavSansCode As Integer = -1
                     Dim lstPropositionsApres As New List(Of String)
                     Dim lstReporting As New List(Of String)
+                    Dim strModeVersement As String = Nothing
                     Dim apercus As New List(Of String)
                     Dim r As Repondeur = Essayer(inst, apercus,
                         Sub(m)
@@ -265,6 +266,13 @@ Public Class TresorerieTests
                             For Each d As DataRowView In Trésorerie.DataViewPlacementExcedent
                                 lstPropositions.Add(String.Join("|", d("TYPE_PLACEMENT"), d("NAME"), d("MONTANT"), d("SOLDE_VALEUR_PREV"), d("SOLDE_APRES_PLACEMENT"), d("COMMENTAIRE").ToString().Replace(ChrW(160), " ")))
                             Next
+                            ' The term deposit modified: its interest paid quarterly; its detail shown again.
+                            Dim gvp = DataGrid1.gvFrame2TresoreriePlacementExcedent
+                            gvp.FocusedRowHandle = gvp.LocateByValue("TYPE_PLACEMENT", "Dépôt à terme")
+                            Toolbar1.bbiBarreDOutilTresoreriePlacementExcedentModifier.Links(0).PerformClick()
+                            gvp.FocusedRowHandle = gvp.LocateByValue("TYPE_PLACEMENT", "OPCVM")
+                            gvp.FocusedRowHandle = gvp.LocateByValue("TYPE_PLACEMENT", "Dépôt à terme")
+                            strModeVersement = Details.lblFrame3TresoreriePlacementExcedentDATModeVersement_Value.Text
                             Toolbar1.bbiBarreDOutilTresoreriePlacementExcedentValidation.Links(0).PerformClick()
                             For Each d As DataRowView In Trésorerie.DataViewPlacementExcedent
                                 lstPropositionsApres.Add(d("COMMENTAIRE").ToString())
@@ -310,6 +318,12 @@ Public Class TresorerieTests
                                 frm.btnValider.PerformClick()
                                 Return True
                             End If
+                            If TypeOf f Is FormAjoutOperationDAT Then
+                                Dim frm As FormAjoutOperationDAT = DirectCast(f, FormAjoutOperationDAT)
+                                frm.ComboBoxEditModeVersement.SelectedIndex = 2
+                                frm.sbAdd.PerformClick()
+                                Return True
+                            End If
                             If TypeOf f Is FormLettreDeFusion Then
                                 Dim rtb As RichTextBox = Controles(f).OfType(Of RichTextBox)().First()
                                 rtb.Text = "Veuillez ouvrir un << TYPE DE DEPOT >> de << CAPITAL >> pour << DUREE >> sur le compte << INTITULE COMPTE EMETTEUR >>."
@@ -342,6 +356,7 @@ Public Class TresorerieTests
                     ' The placement account's 250 000 placed: 70 % in the SICAV, 30 % in a term deposit.
                     Assert.Equal({"OPCVM|SICAV MONETAIRE|175000|250000|0,0|Souscription de 175 'SICAV MONETAIRE' a 1 000,00 EUR pour 175 000,00 EUR",
                                   "Dépôt à terme|Dépôt À Terme|75000,0|250000|0,0|Ouverture d'un Dépôt À Terme pour un capital de 75 000,00 sur une durée de 5 ans"}, lstPropositions.ToArray())
+                    Assert.Equal("trimestriel", strModeVersement)
                     ' Validated: the units held, the history, the account's forecasts, the deposit's letter; not proposed again.
                     Assert.Equal("SICAV MONETAIRE|FR0000000001|175", String.Join("|", Lire(inst, "SELECT NOM_SICAV, CODE_VALEUR, NB_DISPO FROM PORTEFEUILLE_SOLUTION").Rows(0).ItemArray))
                     Assert.Equal("1|Souscription|175|1000|175000", String.Join("|", Lire(inst, "SELECT ID_GROUPE, TYPE_OPE, NB_ACHAT, PRIX, MONTANT FROM HISTO_SICAV").Rows(0).ItemArray))
