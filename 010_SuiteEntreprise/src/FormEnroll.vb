@@ -483,6 +483,9 @@ Public Class FormEnroll
                 Dim dr As DataRow = Nothing
                 Dim tRownHandle() As Integer = gvListeDestinataires.GetSelectedRows
                 For Each rownHandle As Integer In gvListeDestinataires.GetSelectedRows
+                    ' Each selected row is focused first, so that the panels that
+                    ' updateDTResultEnroll reads show that row's own values.
+                    gvListeDestinataires.FocusedRowHandle = rownHandle
                     dr = getRow(rownHandle)
                     If dr Is Nothing Then Continue For
                     dr.Item(13) = "-- Nouveau Destinataire --"

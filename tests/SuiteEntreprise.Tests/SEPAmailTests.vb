@@ -698,18 +698,24 @@ Public Class SEPAmailTests
     End Sub
 
     ''' <summary>
-    ''' A SEPAmail file of one enrolment: the debtor MARTIN, known to its bank by its SEPAmail address,
-    ''' enrolled with the company (its creditor ICQX) under its customer reference.
+    ''' A SEPAmail file of enrolments, one a debtor (its name, customer reference and SEPAmail address,
+    ''' by threes), each known to its bank by its SEPAmail address, enrolled with the company (its
+    ''' creditor ICQX) under its customer reference.
     ''' </summary>
-    Private Shared Function FichierEnrolement(ByVal strIcqx As String, ByVal strQxban As String) As String
-        Return "<?xml version=""1.0"" encoding=""utf-8""?><SEPAMAIL_Fichier><MsgId>ENROL1</MsgId><DatTim>2026-12-03T10:00:00</DatTim><NbMsv>1</NbMsv><Partner />" &
-            "<Msv><sepamail_missive_001><MsvId>E1</MsvId><MsvTyp>message</MsvTyp><MsvPri>normal</MsvPri>" &
-            "<MsvHdr><Snd><BIC>CCBPFRPPXXX</BIC><IBAN>" & strQxban & "</IBAN></Snd><SndDtTm>2026-12-03T10:00:00</SndDtTm><Rcv><BIC>BDFEFRPPXXX</BIC><IBAN>QX21BDFEFRPP000777</IBAN></Rcv></MsvHdr>" &
-            "<MsvBdy><sepamail_message_001><MsgHdr><MsgId>E1</MsgId><MsgTyp>sepamail_message_client_bank_details_update_001</MsgTyp></MsgHdr>" &
-            "<MsgBdy><PaymentActivationEnroll><sepamail_message_payment_activation_enroll_001><CdtrICQX>" & strIcqx & "</CdtrICQX><DbtrName>MARTIN SA</DbtrName><DbtrDsplName>MARTIN</DbtrDsplName>" &
-            "<DbtrAcct><Id><IBAN>" & strQxban & "</IBAN></Id></DbtrAcct><DbtrAgt><FinInstnId><BIC>CCBPFRPPXXX</BIC></FinInstnId></DbtrAgt><CustRef>CLI042</CustRef>" &
+    Private Shared Function FichierEnrolement(ByVal strIcqx As String, ByVal ParamArray debiteurs As String()) As String
+        Dim strMissives As String = ""
+        For k As Integer = 0 To debiteurs.Length - 1 Step 3
+            Dim strId As String = "E" & (k \ 3 + 1)
+            strMissives &= "<Msv><sepamail_missive_001><MsvId>" & strId & "</MsvId><MsvTyp>message</MsvTyp><MsvPri>normal</MsvPri>" &
+            "<MsvHdr><Snd><BIC>CCBPFRPPXXX</BIC><IBAN>" & debiteurs(k + 2) & "</IBAN></Snd><SndDtTm>2026-12-03T10:00:00</SndDtTm><Rcv><BIC>BDFEFRPPXXX</BIC><IBAN>QX21BDFEFRPP000777</IBAN></Rcv></MsvHdr>" &
+            "<MsvBdy><sepamail_message_001><MsgHdr><MsgId>" & strId & "</MsgId><MsgTyp>sepamail_message_client_bank_details_update_001</MsgTyp></MsgHdr>" &
+            "<MsgBdy><PaymentActivationEnroll><sepamail_message_payment_activation_enroll_001><CdtrICQX>" & strIcqx & "</CdtrICQX><DbtrName>" & debiteurs(k) & " SA</DbtrName><DbtrDsplName>" & debiteurs(k) & "</DbtrDsplName>" &
+            "<DbtrAcct><Id><IBAN>" & debiteurs(k + 2) & "</IBAN></Id></DbtrAcct><DbtrAgt><FinInstnId><BIC>CCBPFRPPXXX</BIC></FinInstnId></DbtrAgt><CustRef>" & debiteurs(k + 1) & "</CustRef>" &
             "<CommCond><Enrolled>true</Enrolled><SendFullInvoice>false</SendFullInvoice></CommCond>" &
-            "</sepamail_message_payment_activation_enroll_001></PaymentActivationEnroll></MsgBdy></sepamail_message_001></MsvBdy></sepamail_missive_001></Msv></SEPAMAIL_Fichier>"
+            "</sepamail_message_payment_activation_enroll_001></PaymentActivationEnroll></MsgBdy></sepamail_message_001></MsvBdy></sepamail_missive_001></Msv>"
+        Next
+        Return "<?xml version=""1.0"" encoding=""utf-8""?><SEPAMAIL_Fichier><MsgId>ENROL1</MsgId><DatTim>2026-12-03T10:00:00</DatTim><NbMsv>" & (debiteurs.Length \ 3) & "</NbMsv><Partner />" &
+            strMissives & "</SEPAMAIL_Fichier>"
     End Function
 
     <Fact>
@@ -718,9 +724,10 @@ Public Class SEPAmailTests
             Sub()
                 Using inst As New Installation()
                     CompteSEPAmail(inst)
-                    File.WriteAllText(Path.Combine(inst.Racine, "AFB", "ENROL.xml"), FichierEnrolement("123456", "QX55CCBPFRPP004242"))
+                    File.WriteAllText(Path.Combine(inst.Racine, "AFB", "ENROL.xml"), FichierEnrolement("123456", "MARTIN", "CLI042", "QX55CCBPFRPP004242", "DUPONT", "CLI043", "QX66CCBPFRPP004343"))
                     Dim strErreur As String = Nothing
                     Dim strType As String = Nothing, strProposition As String = Nothing, strRapport As String = Nothing
+                    Dim nouveaux As String() = Nothing
                     Dim intApres As Integer = -1
                     Dim r As Repondeur = inst.Demarrer(
                         Sub(modules) modules.SEPAmailRUBIS = True,
@@ -728,10 +735,17 @@ Public Class SEPAmailTests
                             If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.Yes : Return True
                             If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
                             If TypeOf f Is FormEnroll Then
-                                ' The recipient the file enrols, unknown here: its creation proposed under its customer reference.
-                                Dim dr As DataRow = SEPAmailModule.dtResultEnroll.Rows.Cast(Of DataRow).Single()
-                                strProposition = String.Join(" ", {dr(12), dr(24), dr(25), dr(29)})
-                                DirectCast(f, FormEnroll).btnIntegrer.PerformClick()
+                                ' The recipients the file enrols, unknown here: the first one's creation proposed under its customer reference.
+                                Dim frm As FormEnroll = DirectCast(f, FormEnroll)
+                                Dim dr0 As DataRow = SEPAmailModule.dtResultEnroll.Rows(0)
+                                strProposition = String.Join(" ", {dr0(12), dr0(24), dr0(25), dr0(29)})
+                                ' Both rows selected, the first focused, and 'new recipient' chosen in the grid's menu (as the
+                                ' menu gives the click: Mono's PerformClick leaves ItemClicked out).
+                                frm.gvListeDestinataires.FocusedRowHandle = 0
+                                frm.gvListeDestinataires.SelectRow(1)
+                                GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.ContextMenuStrip1, {New ToolStripItemClickedEventArgs(frm.ToolStripMenuItem1)})
+                                nouveaux = SEPAmailModule.dtResultEnroll.Rows.Cast(Of DataRow).Select(Function(dr) String.Join(" ", {dr(24), dr(25), dr(26), dr(29), dr(30)})).ToArray()
+                                frm.btnIntegrer.PerformClick()
                                 Return True
                             End If
                             If TypeOf f Is FormRapport Then
@@ -758,9 +772,11 @@ Public Class SEPAmailTests
                     Assert.Equal("SEPAmail", strType)
                     Assert.Contains("Voulez-vous intégrer ce fichier ?", r.Messages)
                     Assert.Equal("MARTIN SA Création CLI042 QX55CCBPFRPP004242", strProposition)
-                    ' The recipient, its SEPAmail address and its company, as the form wrote them, and its report.
-                    Assert.Equal({"CLI042 MARTIN SA CLI042 QX55CCBPFRPP004242 1"}, Lignes(inst, "SE_SMR", "SELECT DEST_CODE, DEST_RS, DEST_REF, DOD_QXBAN, SOC_CODE FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, SOCIETE_DESTINATAIRE " &
-                                 "WHERE DOMICILIATION_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST AND SOCIETE_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST").Rows.Cast(Of DataRow).
+                    ' Each row keeps its own recipient's values.
+                    Assert.Equal({"Création CLI042 MARTIN SA QX55CCBPFRPP004242 CLI042", "Création CLI043 DUPONT SA QX66CCBPFRPP004343 CLI043"}, nouveaux)
+                    ' The recipients, their SEPAmail addresses and their company, as the form wrote them, and the report.
+                    Assert.Equal({"CLI042 MARTIN SA CLI042 QX55CCBPFRPP004242 1", "CLI043 DUPONT SA CLI043 QX66CCBPFRPP004343 1"}, Lignes(inst, "SE_SMR", "SELECT DEST_CODE, DEST_RS, DEST_REF, DOD_QXBAN, SOC_CODE FROM DESTINATAIRE, DOMICILIATION_DESTINATAIRE, SOCIETE_DESTINATAIRE " &
+                                 "WHERE DOMICILIATION_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST AND SOCIETE_DESTINATAIRE.ID_DEST = DESTINATAIRE.ID_DEST ORDER BY DEST_CODE").Rows.Cast(Of DataRow).
                                  Select(Function(dr) String.Join(" ", dr.ItemArray.Select(Function(o) Convert.ToString(o)))).ToArray())
                     Assert.Contains("Ajout du destinataire effectué|Ajout de la domiciliation effectué|Rattachement à la société SOCIETE ESSAI effectué", strRapport)
                     ' The file recorded as integrated, out of the node's list.
