@@ -68,6 +68,8 @@ Public Class FormMessageNePlusAfficher
     ''' DialogResult closes this dialog.
     ''' </summary>
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        ' 3 as FormMessage's answer to go ahead with this one, beside Annuler's 4.
+        intRetour = 3
         Using frmObsolete As New FormControleCoherenceBicIban(Nothing)
             frmObsolete.ShowDialog()
         End Using
