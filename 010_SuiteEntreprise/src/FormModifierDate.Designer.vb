@@ -61,6 +61,7 @@ Partial Class FormModifierDate
         'btnAnnuler
         '
         Me.btnAnnuler.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnAnnuler.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnAnnuler.Location = New System.Drawing.Point(171, 50)
         Me.btnAnnuler.Name = "btnAnnuler"
         Me.btnAnnuler.Size = New System.Drawing.Size(75, 23)

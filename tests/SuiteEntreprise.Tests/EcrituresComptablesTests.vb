@@ -98,6 +98,7 @@ Public Class EcrituresComptablesTests
                     Dim strJournal As String = Path.Combine(inst.Programme, "log", "logIntegrationEcritures.txt")
                     File.Delete(strJournal)
                     Dim lstFichiers As New List(Of String), lstQuestions As New List(Of String), lstApercus As New List(Of String)
+                    Dim lstDates As New List(Of String)
                     Dim r As Repondeur = Essayer(inst,
                         Sub(m)
                             m.nbcModulesFrame1.ActiveGroup = m.nbgREL
@@ -118,8 +119,20 @@ Public Class EcrituresComptablesTests
                                 DirectCast(f, FormSelection).SimpleButton1.PerformClick()
                                 Return True
                             End If
+                            If TypeOf f Is FormModifierDate Then
+                                ' Another operation date typed, then Annuler: the dialog closes on Cancel.
+                                Dim frm = DirectCast(f, FormModifierDate)
+                                frm.cbeDate.DateTime = New Date(2026, 12, 1)
+                                frm.btnAnnuler.PerformClick()
+                                lstDates.Add(frm.DialogResult.ToString())
+                                If frm.DialogResult = DialogResult.None Then frm.Close()
+                                Return True
+                            End If
                             If TypeOf f Is FormApercuIntegration Then
                                 Dim frm = DirectCast(f, FormApercuIntegration)
+                                ' The first preview's menu: Modifier la date d'opération, cancelled (as the menu gives the
+                                ' click: Mono's PerformClick leaves ItemClicked out); the dates below are unchanged.
+                                If lstApercus.Count = 0 Then GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.MenuContextuelGrille, {New ToolStripItemClickedEventArgs(frm.tsDateOpe)})
                                 Dim lst As New List(Of String) From {frm.lblNbEcritures.Text}
                                 For i As Integer = 0 To frm.GridView1.RowCount - 1
                                     Dim d As DataRow = frm.GridView1.GetDataRow(i)
@@ -133,6 +146,7 @@ Public Class EcrituresComptablesTests
                         End Function)
                     Assert.Equal({"ECRITURES.CSV 2", "NOVEMBRE.CSV 2"}, lstFichiers.OrderBy(Function(s) s))
                     Assert.Equal({"Veuillez sélectionner le compte à associer", "Veuillez sélectionner l'opération à associer", "Veuillez sélectionner l'opération à associer"}, lstQuestions)
+                    Assert.Equal({"Cancel"}, lstDates)
                     Assert.Equal({"2 écriture(s) en attente d'intégration / COMPTE COURANT|2|VIREMENT CLIENT|250 EUR|03/11/2026 / COMPTE COURANT|1|PRELEVEMENT EDF|-150 EUR|04/11/2026",
                                   "1 écriture(s) en attente d'intégration / COMPTE COURANT|1|PRELEVEMENT GAZ|-80 EUR|05/11/2026"}, lstApercus)
                     Assert.Equal({"2 écriture(s) comptable(s) intégrée(s)", "1 écriture(s) comptable(s) intégrée(s)"}, r.Messages)
