@@ -66,7 +66,7 @@ Partial Module Transmission
                         rowDetailFichierDeRemise("TYPE_REMISE") = "Virement SEPA"
                         rowDetailFichierDeRemise("TYPE_FICHIER") = "Virement SEPA"
                         ' Catégorie du virement
-                        If PaymentInstructionInformation.PmtTpInf.CtgyPurpSpecified AndAlso PaymentInstructionInformation.PmtTpInf IsNot Nothing AndAlso _
+                        If PaymentInstructionInformation.PmtTpInf IsNot Nothing AndAlso PaymentInstructionInformation.PmtTpInf.CtgyPurpSpecified AndAlso _
                             PaymentInstructionInformation.PmtTpInf.CtgyPurp.ToString() IsNot Nothing Then
                             rowDetailFichierDeRemise("CATEGORY_PURPOSE") = PaymentInstructionInformation.PmtTpInf.CtgyPurp.ToString()
                         End If
@@ -275,7 +275,7 @@ Partial Module Transmission
                                         rowDetailFichierDeRemise("VILLE_OPERANT") = CreditTransferTransactionInformation.Cdtr.PstlAdr.AdrLine(1)
                                     End If
                                 End If
-                                If CreditTransferTransactionInformation.Cdtr.PstlAdr.Ctry.Length > 0 Then
+                                If CreditTransferTransactionInformation.Cdtr.PstlAdr.Ctry IsNot Nothing AndAlso CreditTransferTransactionInformation.Cdtr.PstlAdr.Ctry.Length > 0 Then
                                     rowDetailFichierDeRemise("CODE_PAYS") = CreditTransferTransactionInformation.Cdtr.PstlAdr.Ctry
                                 End If
                             End If
@@ -305,7 +305,7 @@ Partial Module Transmission
                                             rowDetailFichierDeRemise("ADRESSE2_OPERANT_BIS") = CreditTransferTransactionInformation.UltmtCdtr.PstlAdr.AdrLine(1)
                                         End If
                                         ' Code Pays OPERANT Bis
-                                        If CreditTransferTransactionInformation.UltmtCdtr.PstlAdr.Ctry.Length > 0 Then
+                                        If CreditTransferTransactionInformation.UltmtCdtr.PstlAdr.Ctry IsNot Nothing AndAlso CreditTransferTransactionInformation.UltmtCdtr.PstlAdr.Ctry.Length > 0 Then
                                             rowDetailFichierDeRemise("CODE_PAYS_OPERANT_BIS") = CreditTransferTransactionInformation.UltmtCdtr.PstlAdr.Ctry
                                         End If
                                     End If

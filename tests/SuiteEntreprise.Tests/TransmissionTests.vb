@@ -78,6 +78,25 @@ Public Class TransmissionTests
     End Function
 
     ''' <summary>
+    ''' The company's account, and in the Remises folder a SEPA transfer file in the older format
+    ''' (pain.001.001.02) as another program writes it: one transfer of 150,25 from the account,
+    ''' without payment type information, to a creditor whose address has no country; the file's path.
+    ''' </summary>
+    Private Shared Function RemiseDeVirementsSEPA(ByVal inst As Installation) As String
+        inst.AjouterCompte("SCT")
+        Dim strJour As String = Date.Today.ToString("yyyy-MM-dd")
+        Dim strFichier As String = Path.Combine(inst.Racine, "Remises", "SCT01.SCT")
+        File.WriteAllText(strFichier, "<?xml version=""1.0"" encoding=""utf-8""?><Document xmlns=""urn:iso:std:iso:20022:tech:xsd:pain.001.001.02""><pain.001.001.02>" &
+            "<GrpHdr><MsgId>MSG0001</MsgId><CreDtTm>" & strJour & "T10:00:00</CreDtTm><NbOfTxs>1</NbOfTxs><CtrlSum>150.25</CtrlSum><Grpg>MIXD</Grpg><InitgPty><Nm>" & Installation.SOCIETE & "</Nm></InitgPty></GrpHdr>" &
+            "<PmtInf><PmtInfId>REMISE SEPA</PmtInfId><PmtMtd>TRF</PmtMtd><ReqdExctnDt>" & strJour & "</ReqdExctnDt><Dbtr><Nm>" & Installation.SOCIETE & "</Nm></Dbtr>" &
+            "<DbtrAcct><Id><IBAN>FR7630004001230001234567843</IBAN></Id></DbtrAcct><DbtrAgt><FinInstnId><BIC>BNPAFRPPXXX</BIC></FinInstnId></DbtrAgt>" &
+            "<CdtTrfTxInf><PmtId><EndToEndId>FACT0001</EndToEndId></PmtId><Amt><InstdAmt Ccy=""EUR"">150.25</InstdAmt></Amt><CdtrAgt><FinInstnId><BIC>COBADEFFXXX</BIC></FinInstnId></CdtrAgt>" &
+            "<Cdtr><Nm>DUPONT ET FILS</Nm><PstlAdr><AdrLine>HAUPTSTRASSE 5</AdrLine></PstlAdr></Cdtr><CdtrAcct><Id><IBAN>DE89370400440532013000</IBAN></Id></CdtrAcct></CdtTrfTxInf>" &
+            "</PmtInf></pain.001.001.02></Document>")
+        Return strFichier
+    End Function
+
+    ''' <summary>
     ''' The answer to the windows that every test meets: the confirmations are accepted, except the
     ''' one of the close (send the files waiting first?); an error of the program is kept.
     ''' </summary>
@@ -546,6 +565,56 @@ Public Class TransmissionTests
                         RetirerProgrammeDeTransmission(inst)
                     End Try
                 End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A SEPA transfer file in the older format without payment type information, its creditor's
+    ''' address without country: the print preview of the send box shows its remittance.
+    ''' </summary>
+    <Fact>
+    Public Sub BoiteDEnvoi_VirementsSEPAPain00100102SansTypeDePaiementNiPays_ApercuMontreLaRemise()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                ' The pain.001.001.02 schema beside the program, as the product's updates bring it (here one
+                ' that takes any content of the message).
+                Dim strSchema As String = Path.Combine(Path.GetDirectoryName(GetType(Mainform).Assembly.Location), "pain.001.001.02.xsd")
+                File.WriteAllText(strSchema, "<xs:schema xmlns:xs=""http://www.w3.org/2001/XMLSchema"" targetNamespace=""urn:iso:std:iso:20022:tech:xsd:pain.001.001.02"" elementFormDefault=""qualified"">" &
+                    "<xs:element name=""Document""><xs:complexType><xs:sequence><xs:any processContents=""lax""/></xs:sequence></xs:complexType></xs:element></xs:schema>")
+                Try
+                    Using inst As New Installation()
+                        RemiseDeVirementsSEPA(inst)
+                        Dim strErreur As String = Nothing
+                        Dim strApercu As String = Nothing
+                        Dim r As Repondeur = inst.Demarrer(
+                            Sub(modules)
+                                modules.Transmission = True
+                                modules.SEPACreditTransfert = True
+                            End Sub,
+                            Function(f)
+                                If ReponseCommune(f, strErreur) Then Return True
+                                If TypeOf f Is FormImpressionDevExpress Then strApercu = Repondeur.TexteApercu(f) : f.Close() : Return False
+                                If TypeOf f IsNot Mainform Then Return False
+                                ' The user opens the send box and the print preview of its file.
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                    Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiApercuAvantImpression.Links(0).PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        ' The remittance's slip: its amount and its transfer's creditor, and no error.
+                        Assert.DoesNotContain("Erreur lors du traitement du fichier.", r.Messages)
+                        Assert.Contains("Montant de la remise (EUR) : 150,25 EUR", strApercu)
+                        Assert.Contains("DUPONT ET FILS", strApercu)
+                    End Using
+                Finally
+                    File.Delete(strSchema)
+                End Try
             End Sub)
     End Sub
 
