@@ -85,6 +85,8 @@ Partial Module Transmission
         End If
         If msgreste = MsgBoxResult.Yes Then
             Dim SousRequetes As New List(Of String) 'par ex on souhaite Supprimer FRST --> mais on "saute a paabc" si virement B2B présent
+            ' The statements for B2B mandates are queued apart, as they run in the B2B database.
+            Dim SousRequetesB2B As New List(Of String)
             '--- Parcours des fichiers séléctionnés
             Dim bDebiteurB2B As Boolean = False
             For Each iv2 As Integer In mIndice
@@ -101,10 +103,10 @@ Partial Module Transmission
                     '--- supprime le fichier --> par ex on souhaite Supprimer FRST --> mais on "saute a paabc" si virement B2B présent
                     Dim objContenuFichier As New CLSContenuFichier(strFichierDeRemise, True, True, False)
                     If objContenuFichier.Type_Fichier.StartsWith("SDD") = True Then
-                        ' This is overwritten for each SDD file, so the last SDD file processed
-                        ' decides which database is used for the mandate lookup and for the
-                        ' transaction.
+                        ' Set for each SDD file: it decides the database of this file's mandate
+                        ' lookup and the list its statements are queued in.
                         bDebiteurB2B = CBool(objContenuFichier.LclInstrm = "B2B")
+                        Dim RequetesDuFichier As List(Of String) = If(bDebiteurB2B, SousRequetesB2B, SousRequetes)
 
                         For Each [Rem] As Remise In objContenuFichier.RemiseCollection
                             If [Rem].SeqTp_Remise = "FRST" Then
@@ -114,10 +116,10 @@ Partial Module Transmission
                                     ReqUpd.addBoolean("MANDAT_FIRST", "True")
                                     ReqUpd.addWhere("MANDAT_REF", OPE.Reference_Mandat)
                                     ' Statements are only queued here. Files are deleted inside
-                                    ' the loop, but mandate updates run later in one transaction
-                                    ' after a further confirmation. Declining that prompt leaves
-                                    ' the files deleted and the mandates unchanged.
-                                    SousRequetes.Add(ReqUpd.toRequeteString(False, False))
+                                    ' the loop, but mandate updates run later, in one transaction
+                                    ' per database, after a further confirmation. Declining that
+                                    ' prompt leaves the files deleted and the mandates unchanged.
+                                    RequetesDuFichier.Add(ReqUpd.toRequeteString(False, False))
                                     ReqUpd = Nothing
 
                                     ' --- Ajout pour l'historique
@@ -131,7 +133,7 @@ Partial Module Transmission
                                     ' doubled by hand.
                                     RequeteInsertHistorique.addBrut("LIBELLE", "'Passage à l''état -Première utilisation du mandat (FRST)-'")
                                     RequeteInsertHistorique.addInteger("Conversion", "0")
-                                    SousRequetes.Add(RequeteInsertHistorique.ToRequeteString(False, False))
+                                    RequetesDuFichier.Add(RequeteInsertHistorique.ToRequeteString(False, False))
                                     RequeteInsertHistorique = Nothing
                                 Next
                             End If
@@ -154,8 +156,12 @@ Partial Module Transmission
                     Alerte1.AlerteAfficherMessage(8411, "", "", "")
                 End If
             Next
-            If SousRequetes.Count > 0 AndAlso Alerte1.AlerteAfficherMessage(64442, "", "", "") = MsgBoxResult.Yes Then
-                Dim iRetour As Integer = BaseDeDonnees.ExecuterTransaction(SousRequetes.ToArray, If(bDebiteurB2B, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD, AccesModules.ListeModule.ModuleSEPADebitDirect.BDD))
+            If SousRequetes.Count + SousRequetesB2B.Count > 0 AndAlso Alerte1.AlerteAfficherMessage(64442, "", "", "") = MsgBoxResult.Yes Then
+                ' Each list runs in one transaction in its own database. When either fails (-1),
+                ' no result message is shown.
+                Dim iRetour As Integer = If(SousRequetes.Count > 0, BaseDeDonnees.ExecuterTransaction(SousRequetes.ToArray, AccesModules.ListeModule.ModuleSEPADebitDirect.BDD), 0)
+                Dim iRetourB2B As Integer = If(SousRequetesB2B.Count > 0, BaseDeDonnees.ExecuterTransaction(SousRequetesB2B.ToArray, AccesModules.ListeModule.ModuleSEPADebitDirectB2B.BDD), 0)
+                iRetour = If(iRetour < 0 OrElse iRetourB2B < 0, -1, iRetour + iRetourB2B)
 
                 ' Return values above 2 and above 1 show different messages. Values of 1 or less
                 ' show none.

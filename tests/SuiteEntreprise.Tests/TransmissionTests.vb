@@ -97,6 +97,26 @@ Public Class TransmissionTests
     End Function
 
     ''' <summary>
+    ''' In the Remises folder, the pain.008 file of one first direct debit (FRST) of 80,00 to the
+    ''' company's account under the mandate strMandat, CORE or B2B as strInstrument says; the file's path.
+    ''' </summary>
+    Private Shared Function RemiseDePrelevementsSEPA(ByVal inst As Installation, ByVal strNom As String, ByVal strInstrument As String, ByVal strMandat As String) As String
+        Dim strFichier As String = Path.Combine(inst.Racine, "Remises", strNom)
+        File.WriteAllText(strFichier, "<?xml version=""1.0"" encoding=""utf-8""?><Document xmlns=""urn:iso:std:iso:20022:tech:xsd:pain.008.001.02""><CstmrDrctDbtInitn>" &
+            "<GrpHdr><MsgId>MSG-" & strInstrument & "</MsgId><CreDtTm>" & Date.Today.ToString("yyyy-MM-dd") & "T10:00:00</CreDtTm><NbOfTxs>1</NbOfTxs><CtrlSum>80</CtrlSum><InitgPty><Nm>" & Installation.SOCIETE & "</Nm></InitgPty></GrpHdr>" &
+            "<PmtInf><PmtInfId>REMISE " & strInstrument & "</PmtInfId><PmtMtd>DD</PmtMtd><NbOfTxs>1</NbOfTxs><CtrlSum>80</CtrlSum>" &
+            "<PmtTpInf><SvcLvl><Cd>SEPA</Cd></SvcLvl><LclInstrm><Cd>" & strInstrument & "</Cd></LclInstrm><SeqTp>FRST</SeqTp></PmtTpInf>" &
+            "<ReqdColltnDt>" & Date.Today.AddDays(5).ToString("yyyy-MM-dd") & "</ReqdColltnDt><Cdtr><Nm>" & Installation.SOCIETE & "</Nm></Cdtr>" &
+            "<CdtrAcct><Id><IBAN>FR7630004001230001234567843</IBAN></Id></CdtrAcct><CdtrAgt><FinInstnId><BIC>BNPAFRPPXXX</BIC></FinInstnId></CdtrAgt>" &
+            "<CdtrSchmeId><Id><PrvtId><Othr><Id>FR12ZZZ123456</Id><SchmeNm><Prtry>SEPA</Prtry></SchmeNm></Othr></PrvtId></Id></CdtrSchmeId>" &
+            "<DrctDbtTxInf><PmtId><EndToEndId>F13</EndToEndId></PmtId><InstdAmt Ccy=""EUR"">80</InstdAmt>" &
+            "<DrctDbtTx><MndtRltdInf><MndtId>" & strMandat & "</MndtId><DtOfSgntr>" & Date.Today.AddDays(-10).ToString("yyyy-MM-dd") & "</DtOfSgntr></MndtRltdInf></DrctDbtTx>" &
+            "<DbtrAgt><FinInstnId><BIC>CRLYFRPPXXX</BIC></FinInstnId></DbtrAgt><Dbtr><Nm>MARTIN SARL</Nm></Dbtr><DbtrAcct><Id><IBAN>FR3330002005500000157841Z25</IBAN></Id></DbtrAcct>" &
+            "<RmtInf><Ustrd>FACTURE F13</Ustrd></RmtInf></DrctDbtTxInf></PmtInf></CstmrDrctDbtInitn></Document>")
+        Return strFichier
+    End Function
+
+    ''' <summary>
     ''' The answer to the windows that every test meets: the confirmations are accepted, except the
     ''' one of the close (send the files waiting first?); an error of the program is kept.
     ''' </summary>
@@ -615,6 +635,61 @@ Public Class TransmissionTests
                 Finally
                     File.Delete(strSchema)
                 End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Two files of first direct debits, one CORE and one B2B, deleted together from the send box:
+    ''' each mandate is set back to its first use (FRST) in its own base.
+    ''' </summary>
+    <Fact>
+    Public Sub BoiteDEnvoi_PremieresRemisesCoreEtB2BSupprimeesEnsemble_ChaqueMandatRevientAFRSTDansSaBase()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD", "B2B")
+                    ' Each mandate was used by its file's first debit: it is recurrent now (RCUR).
+                    Dim mandats = {Tuple.Create("SE_SEPA_DD", "MANDAT-DUPONT", "SDD01.B2C.SDD", "CORE"), Tuple.Create("SE_SEPA_DD_B2B", "MANDAT-MARTIN", "B2B01.B2B.SDD", "B2B")}
+                    For Each e In mandats
+                        Executer(Path.Combine(inst.Donnees, e.Item1 & ".accdb"), "INSERT INTO MANDAT (SOC_CODE, DOD_CODE, MANDAT_REF, MANDAT_TYPE, MANDAT_DATE_SIGN, ETAT_MANDAT, MANDAT_ICS, DATE_CREATION) " &
+                                 "VALUES (1, 1, '" & e.Item2 & "', 'Récurrent', Date() - 10, 'RCUR', 'FR12ZZZ123456', Date() - 10)")
+                        RemiseDePrelevementsSEPA(inst, e.Item3, e.Item4, e.Item2)
+                    Next
+                    Dim strErreur As String = Nothing
+                    Dim intLignes As Integer = -1
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules)
+                            modules.Transmission = True
+                            modules.SEPADebitDirect = True
+                            modules.SEPADebitDirectB2b = True
+                        End Sub,
+                        Function(f)
+                            If ReponseCommune(f, strErreur) Then Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user selects both files of the send box and deletes them.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_TransBoiteEnvoi.Links(0)
+                                intLignes = DataGrid1.gvFrame2TransmissionBoiteEnvoi.RowCount
+                                DataGrid1.gvFrame2TransmissionBoiteEnvoi.SelectAll()
+                                Toolbar1.bbiBarreDOutilTransmissionBoiteDEnvoiSupprimerFichier.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal(2, intLignes)
+                    Assert.Contains("Voulez-vous supprimer les 2 fichiers de remise sélectionnés ?", r.Messages)
+                    Assert.Contains("Les mandats ont été remis à l'état de première utilisation (FRST).", r.Messages)
+                    Assert.Empty(Directory.GetFiles(Path.Combine(inst.Racine, "Remises")))
+                    For Each e In mandats
+                        Dim strBase As String = Path.Combine(inst.Donnees, e.Item1 & ".accdb")
+                        Assert.Equal(e.Item2 & " FRST True", String.Join(" ", Lire(strBase, "SELECT MANDAT_REF, ETAT_MANDAT, MANDAT_FIRST FROM MANDAT").Rows.Cast(Of DataRow)().Single().ItemArray))
+                        Assert.Equal(1, Lire(strBase, "SELECT * FROM HISTO_MANDAT WHERE ID_MANDAT = 1").Rows.Count)
+                    Next
+                End Using
             End Sub)
     End Sub
 
