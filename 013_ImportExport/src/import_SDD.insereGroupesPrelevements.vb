@@ -153,7 +153,7 @@ Partial Public Module import_SDD
                         updateRepereDest.addMontant("DEST_MONTANT", nouveauMontant)
                         updateRepereDest.addWhereInteger("DOD_CODE", tripletRepere.DOMICILIATION_CODE)
                         updateRepereDest.addWhereInteger("ID_DEST", tripletRepere.ID_BENEF_DEST)
-                        updateRepereDest.addWhereInteger("DEST_REPERE", tripletRepere.REPERE)
+                        updateRepereDest.addWhere("DEST_REPERE", tripletRepere.REPERE)
                         ' Updates run immediately, each in its own call, while inserts are
                         ' batched. Updates are not in listeRequetes, so they do not count toward
                         ' the summary total.

@@ -121,9 +121,9 @@ Public Class ImportTests
 
     Private Const ENTETE_SDD As String = "DEST_CODE;DD_RS;DD_AD1;DD_AD2;DD_DEST_MAIL;DD_DEST_REF;DD_DEST_CODEPAYS;DD_DEST_TYPE_JURIDIQUE;DD_IBAN;DD_AGENCE;DD_BQE_CODEPAYS;DD_BQE_NOM;DD_BQE_BIC;DD_MONTANT;DD_DEVISE;DD_RI;DD_REF_ID;DD_EXECUTION;DD_ECO;DD_CODEPAYS_BDF;ULTDBT_RS;DD_REPERE;DEST_AUTO;DEST_PERIODICITE;DEST_PREMIER_AVP;DEST_NB_AVP;DEST_FIN_AVP;MANDAT_REF;MANDAT_TYPE;MANDAT_DATE_SIGN;MANDAT_DEMAT;MANDAT_FIRST;MANDAT_LAST_DATE_USE;MANDAT_TERMINE;ETAT_MANDAT;MIGRATION;MIGRATION_EFFECTUEE;MANDAT_ICS"
 
-    ''' <summary>A debit line: its recipient, account and mandate.</summary>
-    Private Shared Function LigneSDD(ByVal strCode As String, ByVal strMandat As String, Optional ByVal strType As String = "CORE") As String
-        Return strCode & ";" & strCode & " SARL;5 RUE DU LAC;;;;FR;" & strType & ";FR7630001007941234567890185;AGENCE;FR;BANQUE DE FRANCE;BDFEFRPPCCT;60,00;EUR;ABONNEMENT;REF-" & strCode & ";15/03/2024;;;;;;;;;;" & strMandat & ";RCUR;01/02/2024;0;0;;0;;;;FR72ZZZ123456"
+    ''' <summary>A debit line: its recipient, account, mandate, and its group and amount.</summary>
+    Private Shared Function LigneSDD(ByVal strCode As String, ByVal strMandat As String, Optional ByVal strType As String = "CORE", Optional ByVal strGroupe As String = "", Optional ByVal strMontant As String = "60,00") As String
+        Return strCode & ";" & strCode & " SARL;5 RUE DU LAC;;;;FR;" & strType & ";FR7630001007941234567890185;AGENCE;FR;BANQUE DE FRANCE;BDFEFRPPCCT;" & strMontant & ";EUR;ABONNEMENT;REF-" & strCode & ";15/03/2024;;;;" & strGroupe & ";;;;;;" & strMandat & ";RCUR;01/02/2024;0;0;;0;;;;FR72ZZZ123456"
     End Function
 
     <Theory>
@@ -133,7 +133,7 @@ Public Class ImportTests
         Using inst As New Installation()
             ' The company's creditor identifier (ICS), on its account's SDD or B2B application.
             inst.Executer("SE_SOCW.accdb", "INSERT INTO NO_EMETTEUR (DOS_CODE, APPL_CODE, DOS_EMETTEUR) VALUES (?, ?, 'FR72ZZZ123456')", inst.DosCode, If(strType = "B2B", "B2B", "SDD"))
-            Dim f As String = inst.Fichier("sdd.csv", ENTETE_SDD, LigneSDD("PETIT", "RUM-PETIT-1", strType))
+            Dim f As String = inst.Fichier("sdd.csv", ENTETE_SDD, LigneSDD("PETIT", "RUM-PETIT-1", strType, "ABONNES"))
             Dim r As Repondeur = ImporterUnFichier(inst, strOnglet, strOption, f)
             Assert.Contains("FormRapportImportation", r.Fenetres)
             Assert.Equal(1, CInt(inst.Valeur(strBase, "SELECT COUNT(*) FROM DESTINATAIRE WHERE DEST_CODE = 'PETIT'")))
@@ -141,6 +141,11 @@ Public Class ImportTests
             Dim dd As DataTable = inst.Lire(strBase, "SELECT * FROM DEBIT_DIRECT")
             Assert.Equal(1, dd.Rows.Count)
             Assert.Equal(60D, CDec(dd.Rows(0)("DD_MONTANT")))
+            Assert.Equal(60D, CDec(inst.Valeur(strBase, "SELECT DEST_MONTANT FROM REPERE_DESTINATAIRE WHERE DEST_REPERE = 'ABONNES'")))
+            ' The same line imported again with a new amount: the recipient is already in the group,
+            ' whose amount becomes the new one.
+            ImporterUnFichier(inst, strOnglet, strOption, inst.Fichier("sdd2.csv", ENTETE_SDD, LigneSDD("PETIT", "RUM-PETIT-1", strType, "ABONNES", "75,00")))
+            Assert.Equal(75D, CDec(inst.Valeur(strBase, "SELECT DEST_MONTANT FROM REPERE_DESTINATAIRE WHERE DEST_REPERE = 'ABONNES'")))
         End Using
     End Sub
 
