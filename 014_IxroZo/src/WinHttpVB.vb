@@ -10,7 +10,7 @@ Module winhttpvb
     Public Const WINHTTP_ACCESS_TYPE_NO_PROXY As Integer = 1
 
 
-    Public Declare Function WinHttpDetectAutoProxyConfigUrl Lib "Winhttp" Alias "WinHttpDetectAutoProxyConfigUrl@0" () As Boolean
+    Public Declare Unicode Function WinHttpDetectAutoProxyConfigUrl Lib "Winhttp" (ByVal dwAutoDetectFlags As Integer, ByRef ppwstrAutoConfigUrl As IntPtr) As Boolean
 
     Public Declare Function WinHttpGetIEProxyConfigForCurrentUser Lib _
          "Winhttp" (ByRef IE_PROXY_CONFIG As _

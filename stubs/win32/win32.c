@@ -402,10 +402,11 @@ int WinHttpCloseHandle(void *handle)
     return 1;
 }
 
-/* Declared as "WinHttpDetectAutoProxyConfigUrl@0", without arguments (the dllmap maps the
- * name): no auto-configuration script is found on the network. */
-int WinHttpDetectAutoProxyConfigUrl(void)
+/* No auto-configuration script is found on the network: failure, and no URL (*url NULL). */
+int WinHttpDetectAutoProxyConfigUrl(int auto_detect_flags, void **url)
 {
+    (void)auto_detect_flags;
+    if (url) *url = NULL;
     return 0;
 }
 
