@@ -3,7 +3,7 @@ Public Class XR_REL_InfosComplementaires_ChequeImpaye
 
 #Region "Variables Globales"
 
-    Dim TAUX_FRANC As Integer = 7
+    Dim TAUX_FRANC As Double = 6.55957
 
 
     Dim entete_strNomFichier As String = Nothing

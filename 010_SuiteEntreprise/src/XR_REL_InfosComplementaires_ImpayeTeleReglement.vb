@@ -3,7 +3,7 @@ Imports DevExpress.XtraReports.UI
 Imports System.Drawing.Printing
 Public Class XR_REL_InfosComplementaires_ImpayeTeleReglement
 
-    Dim TAUX_FRANC As Integer = 7
+    Dim TAUX_FRANC As Double = 6.55957
 
     Dim entete_strNomFichier As String = Nothing
     Dim entete_DateReception As Date = Nothing
@@ -169,8 +169,8 @@ Public Class XR_REL_InfosComplementaires_ImpayeTeleReglement
                 intNombreInformation = 0
                 RECAP_MONTANT_TOTAL.Text = TurboDLL.General.FormaterMontant(drLignesFichierComplet(intLigneFichier)("MONTANT_TOTAL").ToString, 2) & " " & drLignesFichierComplet(intLigneFichier)("ECR_MONNAIE").ToString
                 If gblnAfficherEquivalent Then
-                    ' MONTANT_TOTAL is parsed as a decimal, so cents are kept. For example, 150
-                    ' × 7 gives 1050 FRF.
+                    ' MONTANT_TOTAL is parsed as a decimal, so cents are kept. For example, 100
+                    ' × 6.55957 gives 655.96 FRF.
                     RECAP_MONTANT_TOTAL.Text &= " Equivalent à " & TurboDLL.General.FormaterMontant(CStr(Decimal.Parse(drLignesFichierComplet(intLigneFichier)("MONTANT_TOTAL").ToString) * TAUX_FRANC), 2) & " FRF"
 
                 End If

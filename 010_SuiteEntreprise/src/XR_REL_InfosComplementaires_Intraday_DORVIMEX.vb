@@ -141,7 +141,7 @@ Public Class XR_REL_InfosComplementaires_Intraday_DORVIMEX
         dtDateOpe.Text = If(IsEmpty(drLignesFichierComplet(intLigneFichier).Item("ECR_DATE1"), True), "", Format(drLignesFichierComplet(intLigneFichier).Item("ECR_DATE1"), "dd/MM/yyyy"))
         dtDateValeur.Text = If(IsEmpty(drLignesFichierComplet(intLigneFichier).Item("ECR_DATE2"), True), "", Format(drLignesFichierComplet(intLigneFichier).Item("ECR_DATE2"), "dd/MM/yyyy"))
         dtMotifRejet.Text = drLignesFichierComplet(intLigneFichier).Item("ECR_MOTIF_REJET").ToString
-        dtMotifRejet.Text = drLignesFichierComplet(intLigneFichier).Item("STATUT")
+        dtExoneration.Text = drLignesFichierComplet(intLigneFichier).Item("STATUT")
         dtMontant.Text = drLignesFichierComplet(intLigneFichier).Item("ECR_MONTANT")
         dt_Reference.Text = drLignesFichierComplet(intLigneFichier).Item("ECR_LIBELLE2")
         dtLibelleComplementaire.Text = drLignesFichierComplet(intLigneFichier).Item("ECR_LIBELLE3")

@@ -1,6 +1,6 @@
 Public Class XR_REL_InfosComplementaires_LCRRejete
 
-    Private TAUX_FRANC As Integer = 7
+    Private TAUX_FRANC As Double = 6.55957
 
     'Entete
     Private entete_strNomFichier As String = Nothing

@@ -1,8 +1,8 @@
 Public Class XR_REL_InfosComplementaires_PrelevementRecu
     ''' <summary>
-    ''' Multiplier for the FRF equivalent in the summary. As an Integer it holds whole numbers only.
+    ''' The fixed euro-to-franc rate, multiplier for the FRF equivalent in the summary.
     ''' </summary>
-    Dim TAUX_FRANC As Integer = 7
+    Dim TAUX_FRANC As Double = 6.55957
     'Entete
     Dim entete_strNomFichier As String = Nothing
     Dim entete_DateReception As Date = Nothing
@@ -152,7 +152,7 @@ Public Class XR_REL_InfosComplementaires_PrelevementRecu
                 Me.RECAP_NB_PRELEVEMENT_REJETE.Text = intNombreInformation
                 intNombreInformation = 0
                 Me.RECAP_MONTANT_TOTAL.Text = TurboDLL.General.FormaterMontant(drLignesFichierComplet(intLigneFichier).Item("MONTANT_TOTAL").ToString, 2) & " " & drLignesFichierComplet(intLigneFichier).Item("ECR_MONNAIE").ToString
-                ' The equivalent is the total times TAUX_FRANC, so a total of 150.50 shows 1053.50
+                ' The equivalent is the total times TAUX_FRANC, so a total of 100.00 shows 655.96
                 ' FRF. CDbl needs a non-null MONTANT_TOTAL here.
                 If General.gblnAfficherEquivalent = True Then Me.RECAP_MONTANT_TOTAL.Text = Me.RECAP_MONTANT_TOTAL.Text & " Equivalent à " & TurboDLL.General.FormaterMontant(CStr(CDbl(drLignesFichierComplet(intLigneFichier).Item("MONTANT_TOTAL")) * TAUX_FRANC), 2) & " FRF"
         End Select

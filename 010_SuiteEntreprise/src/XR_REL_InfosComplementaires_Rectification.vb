@@ -1,7 +1,7 @@
 Public Class XR_REL_InfosComplementaires_Rectification
 
 
-    Private TAUX_FRANC As Integer = 7
+    Private TAUX_FRANC As Double = 6.55957
 
     Private entete_strNomFichier As String = Nothing
     Private entete_DateReception As Date = Nothing

@@ -596,6 +596,57 @@ Public Class ReleveTests
     End Sub
 
     <Fact>
+    Public Sub InformationsComplementaires_ApercusDesPrelevementsRecusEnFrancsEtDesMouvementsIntradayAvecLeurMotifDeRejet()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' Direct debits received (type 80) on the test account: one of 100,00 EUR.
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "PRELEVEMENTS.TXT"), {
+                        Enregistrement240(1, "31000001800411260", 22, CB & CG & COMPTE, 43, "BANQUE ESSAI"),
+                        Enregistrement240(1, "34000002800411260", 22, CB & CG & COMPTE, 43, "CLIENT DURAND", 129, "COTISATION", 153, "REF PRE 42", 185, "NOVEMBRE", 229, "000000010000"),
+                        Enregistrement240(1, "39000003800411260", 22, CB & CG & COMPTE, 229, "000000010000")})
+                    ' Unpaid remote payments (type 88): one of 100,00 EUR.
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "TELEREGLEMENTS.TXT"), {
+                        Enregistrement240(1, "31000001880411260", 22, CB & CG & COMPTE, 43, "BANQUE ESSAI"),
+                        Enregistrement240(1, "34000002880411260", 22, CB & CG & COMPTE, 78, "100960003012345678901", 99, "CLIENT DURAND", 153, "REF TIP 42", 215, "031126", 227, "AM", 229, "000000010000"),
+                        Enregistrement240(1, "39000003880411260", 22, CB & CG & COMPTE, 229, "000000010000")})
+                    ' Intraday movements (DORVIMEX): one rejected, reason AC, exoneration indicator 1.
+                    File.WriteAllLines(Path.Combine(inst.Racine, "AFB", "INTRADAY.TXT"), {
+                        Enregistrement240(1, "10", 3, CB, 12, CG, 17, "EUR2", 21, COMPTE, 42, "01"),
+                        Enregistrement240(1, "20", 3, CB, 12, CG, 17, "EUR2", 21, COMPTE, 34, "20261102", 42, "AC", 44, "20261103", 52, "VIREMENT REJETE", 90, "1", 91, "0000000000455{", 105, "REF INTRA 7", 121, "FACTURE 17"),
+                        Enregistrement240(1, "30", 3, CB, 12, CG, 17, "EUR2", 21, COMPTE, 48, "0000000000000{", 62, "0000000000455{")})
+                    Dim apercus As New List(Of String)
+                    Recherche.RecherchePurgerElementRecherche()
+                    Essayer(inst, apercus,
+                        Sub(m)
+                            ' The franc equivalent shown, as the settings ask it.
+                            General.gblnAfficherEquivalent = True
+                            Try
+                                Ouvrir(m, m.nbi_RelInfoCompl)
+                                Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
+                                For Each strFichier As String In {"PRELEVEMENTS.TXT", "TELEREGLEMENTS.TXT", "INTRADAY.TXT"}
+                                    gv.FocusedRowHandle = Enumerable.Range(0, gv.RowCount).First(Function(i) gv.GetDataRow(i)("NOM_FICHIER").ToString() = strFichier)
+                                    Toolbar1.bbiBarreDOutilReleveInformationsComplementairesApercuAvantImpression.Links(0).PerformClick()
+                                Next
+                            Finally
+                                General.gblnAfficherEquivalent = False
+                            End Try
+                        End Sub)
+
+                    ' The previews (their spaces as one): the totals' equivalent at 6,55957 francs to the euro;
+                    ' the movement's rejection reason under Motif Rejet, its indicator under Exoneration.
+                    Assert.Equal(3, apercus.Count)
+                    Dim textes As String() = apercus.Select(Function(a) Text.RegularExpressions.Regex.Replace(a, "\s+", " ")).ToArray()
+                    For Each strTexte As String In textes.Take(2)
+                        Assert.Contains("Montant total : 100,00 EUR Equivalent à 655,96 FRF", strTexte)
+                    Next
+                    Assert.Contains("VIREMENT REJETE AC 45,5", textes(2))
+                    Assert.Contains("FACTURE 17 1 EUR", textes(2))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub InformationsComplementaires_IntegrationRetourSepaCamt054_VirementRejeteRemisEnAttente_CompteInconnuNonIntegre()
         Installation.SurLeFilDeLInterface(
             Sub()
