@@ -323,7 +323,7 @@ Public Class XR_SCT_BordereauRemise
             If intIndiceOperationEnTraitement < tabDetailsEnTraitement.Length Then
 
                 lblDestinataire.Text = TurboDLL.General.TransformeCStr(tabDetailsEnTraitement(intIndiceOperationEnTraitement)("CT_RS"), False, True)
-                lblBENEF_CODE.Text = DirectCast(tabDetailsEnTraitement(intIndiceOperationEnTraitement)("CT_RS"), String)
+                lblBENEF_CODE.Text = TurboDLL.General.TransformeCStr(tabDetailsEnTraitement(intIndiceOperationEnTraitement)("BENEF_CODE"), False, True)
                 lblIBAN.Text = General.GeneralFormaterIbanBban(TurboDLL.General.TransformeCStr(tabDetailsEnTraitement(intIndiceOperationEnTraitement)("CT_IBAN"), False, True), 1, "")
                 lblBICDeLaBanque.Text = If(TurboDLL.General.IsEmpty(tabDetailsEnTraitement(intIndiceOperationEnTraitement)("CT_BQE_BIC"), True), "", tabDetailsEnTraitement(intIndiceOperationEnTraitement)("CT_BQE_BIC").ToString)
                 If TurboDLL.General.TransformeCStr(tabDetailsEnTraitement(intIndiceOperationEnTraitement)("CT_ECO"), False, True) <> "" Then

@@ -341,9 +341,7 @@ Public Class XR_XCT_BordereauRemise
 
                 lblDestinataire.Text = TurboDLL.General.TransformeCStr(tabDetailsEnTraitement(intIndiceOperationEnTraitement)("CT_RS"), False, True)
 
-                ' Unlike the line above, this throws if CT_RS is null, so the column must be
-                ' filled.
-                Me.lblBENEF_CODE.Text = DirectCast(tabDetailsEnTraitement(intIndiceOperationEnTraitement)("CT_RS"), String)
+                Me.lblBENEF_CODE.Text = TurboDLL.General.TransformeCStr(tabDetailsEnTraitement(intIndiceOperationEnTraitement)("BENEF_CODE"), False, True)
 
                 strIban = GeneralFormaterIbanBban(TransformeCStr(tabDetailsEnTraitement(intIndiceOperationEnTraitement)("CT_IBAN"), False, True), 1, "")
                 lblIBAN.Text = strIban
