@@ -33,6 +33,10 @@ Public Class XR_SDD_Migrer_AVP_Vers_Mandat
             ' them.
             Call GeneralRechercherControlATraduireEtat(Me)
 
+            ' The letters' texts with their placeholders, translated, which each letter fills anew.
+            _strTexteLettre = lblTexteLettre.Text
+            _strTexteLettre2 = lblTexteLettre2.Text
+
         Catch ex As Exception
             ' Drops the last character of the message, then appends the class name, e.g. "Erreur."
             ' becomes "Erreur dans la création de XR_SDD_Migrer_AVP_Vers_Mandat".
@@ -122,14 +126,14 @@ Public Class XR_SDD_Migrer_AVP_Vers_Mandat
                     lblDEST_AD2.Text = _dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_AD2").ToString
                     lblDEST_MAIL.Text = _dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_MAIL").ToString
                     lblDEST_REF.Text = _dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_REF").ToString
-                    lblTexteLettre.Text = Replace(lblTexteLettre.Text, "<<DOD_IBAN>>", GeneralFormaterIbanBban(_dtTableInfoMandatDest.Rows(_intCompteurMandat)("DOD_IBAN").ToString, ListeTypeIban.IBAN, ""))
+                    lblTexteLettre.Text = Replace(_strTexteLettre, "<<DOD_IBAN>>", GeneralFormaterIbanBban(_dtTableInfoMandatDest.Rows(_intCompteurMandat)("DOD_IBAN").ToString, ListeTypeIban.IBAN, ""))
 
                     ' ToString never returns Nothing, so only the DBNull test decides. Without a
                     ' next debit date the whole paragraph, amount included, is hidden.
                     If Not IsDBNull(_dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_PREMIER_AVP")) AndAlso Not IsNothing(_dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_PREMIER_AVP").ToString) Then
                         lblTexteLettre2.Visible = True
                         ' A debit on 5 March 2015 prints as "05/03/2015".
-                        lblTexteLettre2.Text = Replace(lblTexteLettre2.Text, "<<DEST_PREMIER_AVP>>", Format(_dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_PREMIER_AVP"), "dd/MM/yyyy"))
+                        lblTexteLettre2.Text = Replace(_strTexteLettre2, "<<DEST_PREMIER_AVP>>", Format(_dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_PREMIER_AVP"), "dd/MM/yyyy"))
                         lblTexteLettre2.Text = Replace(lblTexteLettre2.Text, "<<DEST_MONTANT>>", FormaterMontant(_dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_MONTANT").ToString, 2))
                         lblTexteLettre2.Text = Replace(lblTexteLettre2.Text, "<<DEST_DEVISE>>", _dtTableInfoMandatDest.Rows(_intCompteurMandat)("DEST_DEVISE").ToString)
                     Else
@@ -162,5 +166,7 @@ Public Class XR_SDD_Migrer_AVP_Vers_Mandat
     Private _dtTableInfoMandatDest As DataTable = Nothing
     Private _dtTableInfoSociete As DataTable = Nothing
     Private _intCompteurMandat As Integer = 0
+    Private _strTexteLettre As String = Nothing
+    Private _strTexteLettre2 As String = Nothing
 
 End Class
