@@ -45,7 +45,7 @@ Public Class XR_REL_DetailEcritures
     End Sub
 
     ''' <summary>
-    ''' Header values come from the search elements at positions 0 and 4 to 9. Detail is repeated
+    ''' Header values come from the search elements at positions 0, 2 and 4 to 9. Detail is repeated
     ''' once per table row so that Detail_BeforePrint runs once per entry.
     ''' </summary>
     Private Sub Me_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
@@ -62,7 +62,7 @@ Public Class XR_REL_DetailEcritures
         lblSelectionBanque.Text = tabElementsRecherche(4).ToString
 
         'affichage du nom de compte bancaire de sélection
-        lblSelectionCompte.Text = tabElementsRecherche(4).ToString
+        lblSelectionCompte.Text = tabElementsRecherche(2).ToString
 
         'affichage de la période de sélection et des dates de sélection
         lblSelectionPeriodeEtDates.Text = tabElementsRecherche(5).ToString & " - " & Traduire("du") & " " & DirectCast(tabElementsRecherche(6), Date).ToShortDateString & " " & Traduire("au") & " " & tabElementsRecherche(7).ToString
