@@ -304,10 +304,16 @@ Partial Module DebitDirect
 
                         ' The reference joins gListeReferencesMandatExistantes only when the
                         ' INSERT is accepted. The history rows above are queued before this INSERT
-                        ' and use the same intIdNouvMandat.
+                        ' and use the same intIdNouvMandat: when it is refused, the counter gives
+                        ' the id back, as the destinataires' and banks' counters move only on an
+                        ' accepted INSERT, and these rows are removed, lest they go to the next
+                        ' mandate, which takes that id.
                         If AddRequeteTransaction(strRequeteMandat, ListeModule.ModuleSEPADebitDirect.BDD, True) Then
                             strMessageErreur &= "Mandat de référence " & strReferenceMandat & " correctement inséré" & "|"
                             gListeReferencesMandatExistantes.Add(strReferenceMandat)
+                        Else
+                            intIndiceMandatCourant -= 1
+                            AddRequeteTransaction("DELETE FROM HISTO_MANDAT WHERE ID_MANDAT = @P1", ListeModule.ModuleSEPADebitDirect.BDD, True, , , New List(Of SqlClient.SqlParameter) From {New SqlClient.SqlParameter("@P1", intIdNouvMandat)})
                         End If
                         ' Contient tous les mandats créés pour le traitement COURANT de conversion. Une fois conversion établie
                         ' et donc finie, on vide la liste.
