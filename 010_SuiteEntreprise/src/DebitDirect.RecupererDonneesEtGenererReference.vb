@@ -313,9 +313,10 @@ Partial Module DebitDirect
             Dim strRefMandat As String
 
             ' mintMaxMandat is kept between calls, so MAX(ID_MANDAT) is read only while it is
-            ' zero. Later calls in the same session keep counting from the cached value without
-            ' querying again.
-            If mintMaxMandat = Nothing Or mintMaxMandat = 0 Then
+            ' zero or was read from the other base (mblnMaxMandatB2B). Later calls on the same
+            ' base in the same session keep counting from the cached value without querying again.
+            If mintMaxMandat = Nothing Or mintMaxMandat = 0 Or mblnMaxMandatB2B <> blnIsB2B Then
+                mblnMaxMandatB2B = blnIsB2B
                 Dim strRequete As String
                 strRequete = "SELECT MAX(ID_MANDAT) As MANDAT_MAX FROM MANDAT; "
                 Dim mintMaxMandatArray As DataTable = RecupererDonneesBase(strRequete, If(blnIsB2B, ListeModule.ModuleSEPADebitDirectB2B.BDD(), ListeModule.ModuleSEPADebitDirect.BDD()), True, Nothing, -1, Nothing, Nothing)

@@ -55,6 +55,7 @@ Partial Module DebitDirect
     Private listeSocietesSDDCompliant As List(Of String) = New List(Of String)
     Public listeIdMandatGenereLorsDerniereMigration As List(Of String) = New List(Of String)
     Private mintMaxMandat As Integer = 0
+    Private mblnMaxMandatB2B As Boolean = False
 
 #End Region
 

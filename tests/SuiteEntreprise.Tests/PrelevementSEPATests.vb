@@ -256,12 +256,12 @@ Public Class PrelevementSEPATests
                                      crees(i).Rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(o) Convert.ToString(o)).ToArray())
                         ' The mandate: a unique reference, the account's creditor identifier, signed today, first debit to come.
                         Dim mandat As DataRow = mandats(i).Rows.Cast(Of DataRow)().Single()
-                        Assert.StartsWith("REF ", CStr(mandat("MANDAT_REF")))
+                        ' Its number follows the last mandate of its own base (none here), whichever base had one made before.
+                        Assert.Equal("REF " & Format(Today, "dd-MM-yyyy") & " 000001", CStr(mandat("MANDAT_REF")))
                         Assert.Equal({"Récurrent", "FRST", "FR12ZZZ123456"}, {CStr(mandat("MANDAT_TYPE")), CStr(mandat("ETAT_MANDAT")), CStr(mandat("MANDAT_ICS"))})
                         Assert.Equal(Today, CDate(mandat("MANDAT_DATE_SIGN")))
                         Assert.Equal("DUPONT ET FILS", CStr(modifies(i).Rows.Cast(Of DataRow)().Single()("DEST_RS")))
                     Next
-                    Assert.NotEqual(mandats(0).Rows(0)("MANDAT_REF"), mandats(1).Rows(0)("MANDAT_REF"))
                     Assert.Equal({0, 0}, apresSuppression.ToArray())
                 End Using
             End Sub)
