@@ -364,9 +364,9 @@ Module ExportIntegre
                                     Next
                                 End Using
                         End Select
-                    Case ListeModule.ModuleSEPADebitDirect.ValeurModule
+                    Case ListeModule.ModuleSEPADebitDirect.ValeurModule, ListeModule.ModuleSEPADebitDirectB2B.ValeurModule
                         Select Case General.gstrNoeudSelectionne
-                            Case ListeModule.ModuleSEPADebitDirect.SDD_HISTORIQUE
+                            Case ListeModule.ModuleSEPADebitDirect.SDD_HISTORIQUE, ListeModule.ModuleSEPADebitDirectB2B.SDD_B2B_HISTORIQUE
                                 Using swStreamWriter As New StreamWriter(General.gstrCheminExport, False, New UTF8Encoding)
 
                                     'Ecriture de l'entête
@@ -470,9 +470,9 @@ Module ExportIntegre
                     Case ListeModule.ModuleVIRINT.VIRINT_HISTORIQUE
                         ExporterHistoriqueVirementsInternationaux()
                 End Select
-            Case ListeModule.ModuleSEPADebitDirect.ValeurModule
+            Case ListeModule.ModuleSEPADebitDirect.ValeurModule, ListeModule.ModuleSEPADebitDirectB2B.ValeurModule
                 Select Case General.gstrNoeudSelectionne
-                    Case ListeModule.ModuleSEPADebitDirect.SDD_HISTORIQUE
+                    Case ListeModule.ModuleSEPADebitDirect.SDD_HISTORIQUE, ListeModule.ModuleSEPADebitDirectB2B.SDD_B2B_HISTORIQUE
                         ExporterHistoriqueEuroprelevement()
                 End Select
 
@@ -591,8 +591,9 @@ Module ExportIntegre
         General.gdtFin = DateTime.MinValue
         General.gstrCheminExport = Nothing
 
-        ' Same bounds calculation as in ExporterHistoriqueVirement, on REDD_DATE.
-        For Each rowDataView In CType(DataGrid1.gcFrame2SDDHistorique.DataSource, DataView)
+        ' Same bounds calculation as in ExporterHistoriqueVirement, on REDD_DATE of the SDD or
+        ' the B2B history grid, as the module selected.
+        For Each rowDataView In CType(If(TurboDLL.General.gstrModuleSelectionne = ListeModule.ModuleSEPADebitDirectB2B.ValeurModule, DataGrid1.gcFrame2SDD_B2BHistorique, DataGrid1.gcFrame2SDDHistorique).DataSource, DataView)
             If rowDataView("REDD_DATE") Is DBNull.Value Then
                 Continue For
             Else

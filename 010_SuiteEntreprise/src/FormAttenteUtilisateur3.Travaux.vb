@@ -48,7 +48,7 @@ Partial Class FormAttenteUtilisateur3
 
                 Case ListeModule.ModuleVirement.VIR_HISTORIQUE, ListeModule.ModuleSEPACreditTransfert.SCT_HISTORIQUE,
                      ListeModule.ModulePrelevement.PREL_HISTORIQUE, ListeModule.ModulePortefeuille.PORT_HISTORIQUE,
-                     ListeModule.ModuleVIRINT.VIRINT_HISTORIQUE, ListeModule.ModuleSEPADebitDirect.SDD_HISTORIQUE
+                     ListeModule.ModuleVIRINT.VIRINT_HISTORIQUE, ListeModule.ModuleSEPADebitDirect.SDD_HISTORIQUE, ListeModule.ModuleSEPADebitDirectB2B.SDD_B2B_HISTORIQUE
                     ' The export of the history (ExportIntegre.ExporterHistorique), for the dates and
                     ' the path its date dialog left in General.
                     blnIsExport = True

@@ -75,7 +75,7 @@ Partial Module Toolbar1
                 SuiteEntreprise.Menu.bbiMainMenuParametragesParametrageGeneral_ItemClick(sender, e)
             Case NameOf(bbiBarreDOutilReleveRelevesExport)
                 ToolbarExportReleves()
-            Case NameOf(bbiBarreDOutilEurovirementHistoriqueExport)
+            Case NameOf(bbiBarreDOutilEurovirementHistoriqueExport), NameOf(bbiBarreDOutilEuroprelevementHistoriqueExport)
                 ' The history's export of the module and node selected (ExportIntegre).
                 ExportIntegre.ExporterHistorique()
             Case NameOf(bbiBarreDOutilReleveFichiersAIntegrerIntegrer)

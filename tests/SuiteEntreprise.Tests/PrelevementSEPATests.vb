@@ -951,6 +951,7 @@ Public Class PrelevementSEPATests
                     Dim strErreur As String = Nothing
                     Dim grilles As New List(Of String)
                     Dim intEnAttente As Integer = -1, intEnCours As Integer = -1, intHistorique As Integer = -1
+                    Dim strExport As String = Path.Combine(inst.Racine, "HISTORIQUE_B2B.CSV")
                     Dim r As Repondeur = inst.Demarrer(
                         Sub(modules) modules.SEPADebitDirectB2b = True,
                         Function(f)
@@ -976,8 +977,14 @@ Public Class PrelevementSEPATests
                                 frm.btnValider.PerformClick()
                                 Return True
                             End If
+                            If TypeOf f Is FormChoixPlageDateExport Then
+                                Dim frm As FormChoixPlageDateExport = DirectCast(f, FormChoixPlageDateExport)
+                                frm.TextEditPath.Text = strExport
+                                frm.SimpleButtonValider.PerformClick()
+                                Return True
+                            End If
                             If TypeOf f IsNot Mainform Then Return False
-                            ' The user looks at the groups and the grouped debits, makes a waiting debit for MARTIN and prepares its remittance.
+                            ' The user looks at the groups and the grouped debits, makes a waiting debit for MARTIN, prepares its remittance and exports the history.
                             Dim m As Mainform = DirectCast(f, Mainform)
                             Try
                                 m.nbcModulesFrame1.ActiveGroup = m.nbgSDD_B2B
@@ -997,6 +1004,7 @@ Public Class PrelevementSEPATests
                                 intEnCours = DataGrid1.DatagridRecupererView().RowCount
                                 m.nbcModulesFrame1.SelectedLink = m.nbi_SddB2bHistorique.Links(0)
                                 intHistorique = DataGrid1.DatagridRecupererView().RowCount
+                                Toolbar1.bbiBarreDOutilEuroprelevementHistoriqueExport.Links(0).PerformClick()
                             Finally
                                 f.Close()
                             End Try
@@ -1016,6 +1024,9 @@ Public Class PrelevementSEPATests
                                   lot.Descendants(ns + "EndToEndId").Single().Value, lot.Descendants(ns + "Dbtr").Single().Element(ns + "Nm").Value, lot.Descendants(ns + "DbtrAcct").Single().Value})
                     ' The debit left En attente for Encours and Historique.
                     Assert.Equal({0, 1, 1}, {intEnAttente, intEnCours, intHistorique})
+                    ' The history's export: MARTIN's debit under its mandate.
+                    Assert.Contains("L'export est terminé. Les fichiers se trouvent dans le répertoire " & strExport & ".", r.Messages)
+                    Assert.Equal({"MARTIN|80|F13|MANDAT-MARTIN"}, File.ReadAllLines(strExport).Skip(1).Select(Function(l) l.Split(";"c)).Select(Function(c) String.Join("|", c(0), c(13), c(16), c(27))))
                 End Using
             End Sub)
     End Sub
