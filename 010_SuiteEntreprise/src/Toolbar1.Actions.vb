@@ -75,7 +75,9 @@ Partial Module Toolbar1
                 SuiteEntreprise.Menu.bbiMainMenuParametragesParametrageGeneral_ItemClick(sender, e)
             Case NameOf(bbiBarreDOutilReleveRelevesExport)
                 ToolbarExportReleves()
-            Case NameOf(bbiBarreDOutilEurovirementHistoriqueExport), NameOf(bbiBarreDOutilEuroprelevementHistoriqueExport)
+            Case NameOf(bbiBarreDOutilEurovirementHistoriqueExport), NameOf(bbiBarreDOutilEuroprelevementHistoriqueExport),
+                 NameOf(bbiBarreDOutilVirementHistoriqueExport), NameOf(bbiBarreDOutilPrelevementHistoriqueExport),
+                 NameOf(bbiBarreDOutilPortefeuilleHistoriqueExport), NameOf(bbiBarreDOutilVirementInternationalHistoriqueExport)
                 ' The history's export of the module and node selected (ExportIntegre).
                 ExportIntegre.ExporterHistorique()
             Case NameOf(bbiBarreDOutilReleveFichiersAIntegrerIntegrer)

@@ -714,4 +714,64 @@ Public Class VirementTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Historique_ExporterLesVirementsRemis_FichierDesVirements()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteOuvertAuxVirements(inst)
+                    ' A remittance of two transfers, in the history.
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_VIRW.accdb"))
+                        cnx.Open()
+                        Using cmd As OleDbCommand = cnx.CreateCommand()
+                            cmd.CommandText = "INSERT INTO REMISE_VIREMENT (TYV_CODE, DOS_CODE, REV_CREATION, REV_DATE, REV_REFERENCE) VALUES ('02', 1, ?, ?, 'REM1')"
+                            cmd.Parameters.AddWithValue("@p0", New Date(2026, 11, 2))
+                            cmd.Parameters.AddWithValue("@p1", New Date(2026, 11, 3))
+                            Assert.Equal(1, cmd.ExecuteNonQuery())
+                            cmd.CommandText = "INSERT INTO VIREMENT (SOC_CODE, REV_NUM, BENEF_CODE, VIR_RS, VIR_CB, VIR_CG, VIR_COMPTE, VIR_CLERIB, VIR_MONTANT, VIR_LIBELLE, VIR_EXECUTION) VALUES (1, 1, ?, ?, '30002', '00550', '0000157841Z', '70', ?, ?, ?)"
+                            For Each v As Object() In {New Object() {"DURAND", "DURAND SARL", 100.1, "LOYER MARS"}, New Object() {"MARTIN", "MARTIN SA", 1234.56, "FACTURE 42"}}
+                                cmd.Parameters.Clear()
+                                For Each o As Object In {v(0), v(1), v(2), v(3), New Date(2026, 11, 3)}
+                                    cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, o)
+                                Next
+                                Assert.Equal(1, cmd.ExecuteNonQuery())
+                            Next
+                        End Using
+                    End Using
+                    Dim strExport As String = Path.Combine(inst.Racine, "HISTORIQUE.CSV")
+                    Dim strErreur As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Virement = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormChoixPlageDateExport Then
+                                DirectCast(f, FormChoixPlageDateExport).TextEditPath.Text = strExport
+                                DirectCast(f, FormChoixPlageDateExport).SimpleButtonValider.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user opens the history and clicks Export.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgVIR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_VirHistorique.Links(0)
+                                Toolbar1.bbiBarreDOutilVirementHistoriqueExport.Links(0).PerformClick()
+                            Catch ex As Exception
+                                strErreur = ex.ToString()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Equal({"L'export est terminé. Les fichiers se trouvent dans le répertoire " & strExport & "."}, r.Messages)
+                    Dim strLignes As String() = File.ReadAllLines(strExport)
+                    Assert.Equal("BENEF_CODE;VIR_RS;VIR_AD1;VIR_AD2;VIR_CP;VIR_VILLE;VIR_TEL;VIR_RIB;VIR_AGENCE;VIR_MONTANT;VIR_MONNAIE;VIR_LIBELLE;VIR_REF;VIR_EXECUTION", strLignes(0))
+                    Assert.Equal({"DURAND|DURAND SARL|30002005500000157841Z70|100,1|LOYER MARS|03/11/2026", "MARTIN|MARTIN SA|30002005500000157841Z70|1234,56|FACTURE 42|03/11/2026"},
+                                 strLignes.Skip(1).Select(Function(l) l.Split(";"c)).Select(Function(c) String.Join("|", c(0), c(1), c(7), c(9), c(11), c(13))).OrderBy(Function(l) l))
+                End Using
+            End Sub)
+    End Sub
+
 End Class
