@@ -374,6 +374,10 @@ Partial Class Mainform
         Me.bgwCofaceRatingSynchroUnitaire.WorkerReportsProgress = True
         Me.bgwCofaceRatingSynchroUnitaire.WorkerSupportsCancellation = True
         '
+        'bgwUpdateDevise
+        '
+        Me.bgwUpdateDevise.WorkerSupportsCancellation = True
+        '
         'AlertButton4
         '
         AlertButton4.Image = My.Resources.Resources.disk_blue

@@ -138,6 +138,8 @@ Public Class DemarrageTests
                         For Each g As DevExpress.XtraNavBar.NavBarGroup In m.nbcModulesFrame1.Groups
                             visibles(g.Name) = g.Visible
                         Next
+                        ' The user closes the window while the currency rates' job that the start runs is still busy.
+                        If Not m.bgwUpdateDevise.IsBusy Then m.bgwUpdateDevise.RunWorkerAsync()
                         m.Close()
                         Return True
                     End Function)
