@@ -130,9 +130,8 @@ Public Class EcrituresComptablesTests
                             End If
                             If TypeOf f Is FormApercuIntegration Then
                                 Dim frm = DirectCast(f, FormApercuIntegration)
-                                ' The first preview's menu: Modifier la date d'opération, cancelled (as the menu gives the
-                                ' click: Mono's PerformClick leaves ItemClicked out); the dates below are unchanged.
-                                If lstApercus.Count = 0 Then GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.MenuContextuelGrille, {New ToolStripItemClickedEventArgs(frm.tsDateOpe)})
+                                ' The first preview's menu: Modifier la date d'opération, cancelled; the dates below are unchanged.
+                                If lstApercus.Count = 0 Then Repondeur.ChoisirDansLeMenu(frm.MenuContextuelGrille, frm.tsDateOpe)
                                 Dim lst As New List(Of String) From {frm.lblNbEcritures.Text}
                                 For i As Integer = 0 To frm.GridView1.RowCount - 1
                                     Dim d As DataRow = frm.GridView1.GetDataRow(i)

@@ -65,6 +65,14 @@ Public NotInheritable Class Repondeur
         End Try
     End Function
 
+    ''' <summary>
+    ''' Chooses an item of a menu as the menu gives the click (ItemClicked): Mono's PerformClick
+    ''' leaves ItemClicked out.
+    ''' </summary>
+    Public Shared Sub ChoisirDansLeMenu(ByVal menu As ToolStrip, ByVal item As ToolStripItem)
+        GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {New ToolStripItemClickedEventArgs(item)})
+    End Sub
+
     Public Shared Function EstMessage(ByVal f As Form) As Boolean
         Return f.GetType().Name = "MessageBoxForm"
     End Function

@@ -739,11 +739,10 @@ Public Class SEPAmailTests
                                 Dim frm As FormEnroll = DirectCast(f, FormEnroll)
                                 Dim dr0 As DataRow = SEPAmailModule.dtResultEnroll.Rows(0)
                                 strProposition = String.Join(" ", {dr0(12), dr0(24), dr0(25), dr0(29)})
-                                ' Both rows selected, the first focused, and 'new recipient' chosen in the grid's menu (as the
-                                ' menu gives the click: Mono's PerformClick leaves ItemClicked out).
+                                ' Both rows selected, the first focused, and 'new recipient' chosen in the grid's menu.
                                 frm.gvListeDestinataires.FocusedRowHandle = 0
                                 frm.gvListeDestinataires.SelectRow(1)
-                                GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.ContextMenuStrip1, {New ToolStripItemClickedEventArgs(frm.ToolStripMenuItem1)})
+                                Repondeur.ChoisirDansLeMenu(frm.ContextMenuStrip1, frm.ToolStripMenuItem1)
                                 nouveaux = SEPAmailModule.dtResultEnroll.Rows.Cast(Of DataRow).Select(Function(dr) String.Join(" ", {dr(24), dr(25), dr(26), dr(29), dr(30)})).ToArray()
                                 frm.btnIntegrer.PerformClick()
                                 Return True
