@@ -77,6 +77,11 @@ Public Class FormRegleSmartphone
                     AlerteAfficherMessage(8974, "", "", "")
                     Exit Sub
                 End If
+                ' The rule and its validators are written in one transaction, which the requests
+                ' below join: a step that fails rolls back the steps before it (an edited rule keeps
+                ' its validators, a new rule is not left without any) and the form stays open.
+                Dim strIdServiceAvant As String = strIdService
+                If Not BaseDeDonnees.OuvrirTransaction(AccesModules.ListeModule.ModuleTSS.BDD) Then e.Cancel = True : AlerteAfficherMessage(8974, "", "", "") : Exit Sub
                 If strIdService Is Nothing Then
                     'Creation de la règle
                     strRequete = "INSERT INTO VALID_SERVICE (SOC_CODE,DOS_CODE,TYPE_OPERATION,MONTANT) VALUES (" & TurboDLL.General.TransformeCStr(If(lueSociete.ItemIndex = 0, 0, lueSociete.EditValue), False, True) & "," & TurboDLL.General.TransformeCStr(If(lueCompte.ItemIndex = 0, 0, lueCompte.EditValue), False, True) & "," & TurboDLL.General.TransformeCStr(If(lueOperation.ItemIndex = 0, "0", "'" & TurboDLL.General.TransformeCStr(lueOperation.EditValue, False, True) & "'"), False, True) & "," & strMontant & ");"
@@ -85,6 +90,7 @@ Public Class FormRegleSmartphone
                     ' A return of -1 is treated as failure. Cancelling the close keeps the user's
                     ' input on screen.
                     If idS = -1 Then
+                        BaseDeDonnees.RecupererTransaction(AccesModules.ListeModule.ModuleTSS.BDD).Rollback()
                         e.Cancel = True
                         AlerteAfficherMessage(8974, "", "", "")
                         Exit Sub
@@ -96,10 +102,11 @@ Public Class FormRegleSmartphone
                     End If
                 Else
                     ' On edit, the validators are deleted first and then re-inserted from
-                    ' ListValideur after the UPDATE.
+                    ' ListValideur after the UPDATE, in the transaction opened above.
                     Dim idSS As Integer = BaseDeDonnees.ExecuterRequete("DELETE FROM VALID_VALIDEUR WHERE ID_SERVICE = " & strIdService, AccesModules.ListeModule.ModuleTSS.BDD, False, Nothing, True, -1, Nothing)
 
                     If idSS = -1 Then
+                        BaseDeDonnees.RecupererTransaction(AccesModules.ListeModule.ModuleTSS.BDD).Rollback()
                         e.Cancel = True
                         AlerteAfficherMessage(8974, "", "", "")
                         Exit Sub
@@ -111,6 +118,7 @@ Public Class FormRegleSmartphone
                     Dim idS As Integer = BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleTSS.BDD, False, Nothing, True, -1, Nothing)
 
                     If idS = -1 Then
+                        BaseDeDonnees.RecupererTransaction(AccesModules.ListeModule.ModuleTSS.BDD).Rollback()
                         e.Cancel = True
                         AlerteAfficherMessage(8974, "", "", "")
                         Exit Sub
@@ -125,8 +133,16 @@ Public Class FormRegleSmartphone
                     strRequete = "INSERT INTO VALID_VALIDEUR (ID_SERVICE,PROFIL_SE) VALUES (" & strIdService & ",'" & myValideur.Replace("'", "''") & "')"
                     myListValideur.Add(strRequete)
                 Next
-                ' All validator rows are inserted in one transaction.
-                BaseDeDonnees.ExecuterTransaction(myListValideur.ToArray, AccesModules.ListeModule.ModuleTSS.BDD)
+                ' All validator rows are inserted in the transaction of the rule, which is then
+                ' written. If either fails, nothing is kept (CommitTransaction rolls back itself) and a
+                ' new rule's id, rolled back with it, is dropped.
+                If BaseDeDonnees.ExecuterTransaction(myListValideur.ToArray, AccesModules.ListeModule.ModuleTSS.BDD) = -1 OrElse Not BaseDeDonnees.CommitTransaction(AccesModules.ListeModule.ModuleTSS.BDD) Then
+                    If BaseDeDonnees.RecupererTransaction(AccesModules.ListeModule.ModuleTSS.BDD) IsNot Nothing Then BaseDeDonnees.RecupererTransaction(AccesModules.ListeModule.ModuleTSS.BDD).Rollback()
+                    strIdService = strIdServiceAvant
+                    e.Cancel = True
+                    AlerteAfficherMessage(8974, "", "", "")
+                    Exit Sub
+                End If
 
                 ' The form stays open with every field kept. Clearing the id makes the next save
                 ' insert a new rule, which duplicates this one.
