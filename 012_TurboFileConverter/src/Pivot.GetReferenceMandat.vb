@@ -642,6 +642,11 @@ ReferenceNonTrouvee:
 
                             If blnCorrespond Then
 
+                                ' strETAT starts at RCUR; a mandate terminated by the file's
+                                ' state below, and the FRST, FNAL and OOFF stored states, change
+                                ' it.
+                                strETAT = RCUR
+
                                 ' When the file's state letter differs from the stored
                                 ' ETAT_MANDAT, the mandate is marked terminated, both in the
                                 ' pending SQL and in the in-memory row. Any difference triggers
@@ -657,10 +662,6 @@ ReferenceNonTrouvee:
                                 End If
 
                                 GetInfosAmendement(drwMand, blnOLD_UPDATE_CREDITOR_ICS, strOLD_CREDITOR_ICS, blnOLD_UPDATE_CREDITOR_NAME, strOLD_CREDITOR_NAME, blnOLD_UPDATE_DEST_IBAN, strOLD_DEST_IBAN, blnOLD_UPDATE_DEST_BIC)
-
-                                ' strETAT starts at RCUR; only FRST, FNAL and OOFF stored states
-                                ' change it.
-                                strETAT = RCUR
 
                                 Select Case TransformeCStr(drwMand(CHAMP_ETAT_MANDAT), False, True)
 
@@ -811,6 +812,7 @@ ReferenceNonTrouvee:
 
                             If blnCorrespond Then
 
+                                strETAT = RCUR
                                 If gRefMandatManuelle.IndicateurEtat.IsInfoRenseignee AndAlso strCodeEtat IsNot Nothing AndAlso strCodeEtat <> TransformeCStr(drwMandat(CHAMP_ETAT_MANDAT), False, True) Then
                                     transactionCourante.Messages.Add("Le mandat '" & drwMandat(CHAMP_MANDAT_REF) & "' est défini comme FINAL dans le fichier à convertir. Passage en FINAL.")
                                     AddRequeteTransaction(String.Format("UPDATE MANDAT SET MANDAT_TERMINE = {0}, MANDAT_LAST_DATE_USE = NOW() WHERE SOC_CODE = {1} AND DOD_CODE = {2} AND MANDAT_REF = '{3}'", True, intNO_EMETTEUR, intCodeDomici, EchapperTexteSql(drwMandat(CHAMP_MANDAT_REF))), ModuleSEPADebitDirect.BDD)
@@ -822,7 +824,6 @@ ReferenceNonTrouvee:
                                 End If
 
                                 GetInfosAmendement(drwMandat, blnOLD_UPDATE_CREDITOR_ICS, strOLD_CREDITOR_ICS, blnOLD_UPDATE_CREDITOR_NAME, strOLD_CREDITOR_NAME, blnOLD_UPDATE_DEST_IBAN, strOLD_DEST_IBAN, blnOLD_UPDATE_DEST_BIC)
-                                strETAT = RCUR
                                 Dim lstRequetes As New List(Of String)
 
                                 Select Case TransformeCStr(drwMandat(CHAMP_ETAT_MANDAT), False, True)

@@ -92,6 +92,39 @@ Public Class ConversionPrelevementsTests
     End Sub
 
     <Fact>
+    Public Sub ConversionCFONB160_Prelevements_ReferenceMandatPersonnalisee_MandatDitFinalDansLeFichier_EnvoyeEnFNAL()
+        ' The user's rules: the reference is the debit's reference (columns 19 to 30 of the 06
+        ' record), the state of the mandate the letter of column 80 (F, R or L).
+        General.gblnReferenceMandatManuelle = True
+        General.gRefMandatManuelle = New TurboDLL.General.ReferenceMandatManuelle()
+        General.gRefMandatManuelle.ReglesCreation.Add(New TurboDLL.General.RegleCreation(19, 30, False, 6))
+        General.gRefMandatManuelle.IndicateurEtat = New TurboDLL.General.ReferenceMandatManuelle.LectureColonneMandat(True, 80, 6, 1)
+        General.gblnCreationCompteAuto = True
+        Dim strFichier As String = Nothing
+        ' A first file (R) creates the recurrent mandate, the second one (L) gives its last debit.
+        For Each strEtat As String In {"R", "L"}
+            Dim strPrelevement As String = Prelevement("DEBITEUR UN", "00002", "00098765432")
+            Mid(strPrelevement, 80, 1) = strEtat
+            strFichier = FichierPrelevementsCfonb160(strPrelevement)
+            File.Delete(strFichier & ".SDD")
+            General.NewPivot = New Pivot
+            General.gstrFileFrom = strFichier
+            NewPivot.RemplirPivotCFONB_160(strFichier, Pivot.GetFileType(strFichier))
+            NewPivot.ToSDD(strFichier & ".SDD")
+            ' The schema gives DATE_CREATION no default: the mandate gets its creation date here.
+            ExecuterRequete("UPDATE MANDAT SET DATE_CREATION = NOW()", ModuleSEPADebitDirect.BDD, False)
+        Next
+
+        Assert.True(File.Exists(strFichier & ".SDD"), Rapport())
+        Dim doc As New XmlDocument()
+        doc.Load(strFichier & ".SDD")
+        Dim ns As New XmlNamespaceManager(doc.NameTable)
+        ns.AddNamespace("p", "urn:iso:std:iso:20022:tech:xsd:pain.008.001.02")
+        Assert.Equal("FNAL", doc.SelectSingleNode("//p:PmtInf/p:PmtTpInf/p:SeqTp", ns).InnerText)
+        Assert.True(CBool(RecupererDonneeChamp(ModuleSEPADebitDirect.BDD, "MANDAT", "MANDAT_TERMINE")), Rapport())
+    End Sub
+
+    <Fact>
     Public Sub ConversionCFONB160_Prelevements_DeuxMandatsCrees_RapportLesCompte()
         Dim strFichier As String = FichierPrelevementsCfonb160(Prelevement("DEBITEUR UN", "00002", "00098765432"), Prelevement("DEBITEUR DEUX", "00011", "22222222222"))
         General.gstrFileFrom = strFichier
