@@ -344,8 +344,11 @@ Public Class FormRestaurationAttenteUtilisateur
 
             Catch ex As System.Exception
 
-                Me.Text = "Problème lors de la restauration."
-                Me.btnAction.Text = "Patientez..."
+                ' This Catch runs on the worker thread: the window is reached through Invoke.
+                Me.Invoke(New MethodInvoker(Sub()
+                                                Me.Text = "Problème lors de la restauration."
+                                                Me.btnAction.Text = "Patientez..."
+                                            End Sub))
 
                 clsDonneesUtilisateur.EnableBtnAction = True
                 clsDonneesUtilisateur.textForm = "JalmeRauve2009  -  Problème lors de la restauration."

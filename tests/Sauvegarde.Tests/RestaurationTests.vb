@@ -120,7 +120,13 @@ Public Class RestaurationTests
         File.Delete(Path.Combine(inst.Donnees, "SE_TSS.accdb"))
         Directory.CreateDirectory(Path.Combine(inst.Donnees, "SE_TSS.accdb"))
 
-        RestaurationManuelle(strArchive)
+        ' A window touched from the restore's worker thread throws, as under a debugger.
+        Control.CheckForIllegalCrossThreadCalls = True
+        Try
+            RestaurationManuelle(strArchive)
+        Finally
+            Control.CheckForIllegalCrossThreadCalls = False
+        End Try
 
         Assert.Equal("Restauration non effectuée.", strFin)
         Assert.Equal("modifiée", File.ReadAllText(Path.Combine(inst.Donnees, "SE_SOCW.accdb")))
