@@ -79,7 +79,7 @@ Partial Public Module General
                     Return "INCONNU"
                 ElseIf isValidFichierXML(strCheminFichier, "pain.001.001.02.xsd") Then
                     Dim objVirement As TurboDLL.SCT.Document
-                    objVirement = DeserialiserXMLCreditTransfert(IO.Path.Combine(strCheminFichier, gstrNomFichierSource))
+                    objVirement = DeserialiserXMLCreditTransfert(strCheminFichier)
                     ' Only the first payment information block is read.
                     Return CStr(objVirement.pain00100102.PmtInf(0).DbtrAcct.Id.Item)
                 ElseIf isValidFichierXML(strCheminFichier, "pain.001.001.03.xsd") Then
@@ -143,7 +143,7 @@ Partial Public Module General
                 End If
 
                 If isValidFichierXML(strCheminFichier, "pain.001.001.02.xsd") Then
-                    Dim objVirement As TurboDLL.SCT.Document = DeserialiserXMLCreditTransfert(IO.Path.Combine(strCheminFichier, gstrNomFichierSource))
+                    Dim objVirement As TurboDLL.SCT.Document = DeserialiserXMLCreditTransfert(strCheminFichier)
                     Return CDec(objVirement.pain00100102.GrpHdr.CtrlSum)
 
                 ElseIf isValidFichierXML(strCheminFichier, "pain.001.001.03.xsd") Then

@@ -51,6 +51,24 @@ Public Class ImportTests
     End Sub
 
     <Fact>
+    Public Sub DetectionDuCompteEtDuMontant_VirementsSEPA_pain00100102()
+        Dim f As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xml")
+        File.WriteAllText(f, "<?xml version=""1.0"" encoding=""utf-8""?><Document xmlns=""urn:iso:std:iso:20022:tech:xsd:pain.001.001.02""><pain.001.001.02>" &
+            "<GrpHdr><MsgId>M1</MsgId><CreDtTm>2024-03-15T10:00:00</CreDtTm><NbOfTxs>1</NbOfTxs><CtrlSum>250.00</CtrlSum><Grpg>MIXD</Grpg><InitgPty><Nm>SOCIETE</Nm></InitgPty></GrpHdr>" &
+            "<PmtInf><PmtMtd>TRF</PmtMtd><ReqdExctnDt>2024-03-15</ReqdExctnDt><Dbtr><Nm>SOCIETE</Nm></Dbtr><DbtrAcct><Id><IBAN>FR7630001007941234567890185</IBAN></Id></DbtrAcct>" &
+            "<DbtrAgt><FinInstnId><BIC>BDFEFRPPCCT</BIC></FinInstnId></DbtrAgt></PmtInf></pain.001.001.02></Document>")
+        ' The file chosen for the import, as FormImport keeps its name.
+        Main.gstrNomFichierSource = Path.GetFileName(f)
+        Try
+            Assert.Equal("FR7630001007941234567890185", ImportExport.General.Detection_Compte_Remise(f))
+            Assert.Equal(250D, ImportExport.General.Detection_Montant_Total(f))
+        Finally
+            Main.gstrNomFichierSource = String.Empty
+            File.Delete(f)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ImporterDesPrelevementsAVP_CSV()
         Using inst As New Installation()
             Dim f As String = inst.Fichier("avp.csv",
