@@ -2339,12 +2339,12 @@ Module Import_Vir_Eur
     ''' Names the values by position, fills missing ones and returns the line rebuilt by
     ''' HashTableWithToString.ToString after ReplaceAccent. On a missing IBAN, or when code and name
     ''' are both missing, a message is returned instead of a line. A line with more values than
-    ''' names throws on strChamps(i). Nothing catches that before Importe_International_v2, which
-    ''' ends the import.
+    ''' names is returned as read, and the count check of Importe_International_v2 rejects it.
     ''' </summary>
     Private Function ajouterChampsManquants(ByVal strDonnees As String, strChamps() As String, ByRef strRetour As String) As String
         Dim tableChamps As New HashTableWithToString
         Dim tableValeurs() As String = strDonnees.Split(";")
+        If tableValeurs.Length > strChamps.Length Then Return strDonnees
         For i = 0 To tableValeurs.Length - 1
             tableChamps.add(strChamps(i), tableValeurs(i))
         Next

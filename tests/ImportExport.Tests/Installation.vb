@@ -85,6 +85,7 @@ Public Class Installation
         Main.gblnExportAuto = False
         Main.blnAuto = False
         Main.gstrCheminRapportImportation = Rapport
+        Main.gstrCheminFichierLogImp = Path.GetDirectoryName(Rapport)
         Main.gstrNomGroupeImport = String.Empty
         Main.gstrNomSocieteImport = String.Empty
         Main.frmImport = Nothing
