@@ -647,11 +647,10 @@ ReferenceNonTrouvee:
                                 ' it.
                                 strETAT = RCUR
 
-                                ' When the file's state letter differs from the stored
-                                ' ETAT_MANDAT, the mandate is marked terminated, both in the
-                                ' pending SQL and in the in-memory row. Any difference triggers
-                                ' this, not only a final state.
-                                If gRefMandatManuelle.IndicateurEtat.IsInfoRenseignee AndAlso strCodeEtat IsNot Nothing AndAlso strCodeEtat <> TransformeCStr(drwMand(CHAMP_ETAT_MANDAT), False, True) Then
+                                ' When the file's state letter is final (L) and differs from the
+                                ' stored ETAT_MANDAT, the mandate is marked terminated, both in
+                                ' the pending SQL and in the in-memory row.
+                                If gRefMandatManuelle.IndicateurEtat.IsInfoRenseignee AndAlso strCodeEtat = FINAL AndAlso strCodeEtat <> TransformeCStr(drwMand(CHAMP_ETAT_MANDAT), False, True) Then
                                     transactionCourante.Messages.Add("Le mandat '" & drwMand(CHAMP_MANDAT_REF) & "' est défini comme FINAL dans le fichier à convertir. Passage en FINAL.")
                                     AddRequeteTransaction(String.Format("UPDATE MANDAT SET MANDAT_TERMINE = {0}, MANDAT_LAST_DATE_USE = NOW() WHERE SOC_CODE = {1} AND DOD_CODE = {2} AND MANDAT_REF = '{3}'", True, intNO_EMETTEUR, intCodeDomici, EchapperTexteSql(drwMand(CHAMP_MANDAT_REF))), ModuleSEPADebitDirect.BDD)
                                     strETAT = FNAL
@@ -813,7 +812,7 @@ ReferenceNonTrouvee:
                             If blnCorrespond Then
 
                                 strETAT = RCUR
-                                If gRefMandatManuelle.IndicateurEtat.IsInfoRenseignee AndAlso strCodeEtat IsNot Nothing AndAlso strCodeEtat <> TransformeCStr(drwMandat(CHAMP_ETAT_MANDAT), False, True) Then
+                                If gRefMandatManuelle.IndicateurEtat.IsInfoRenseignee AndAlso strCodeEtat = FINAL AndAlso strCodeEtat <> TransformeCStr(drwMandat(CHAMP_ETAT_MANDAT), False, True) Then
                                     transactionCourante.Messages.Add("Le mandat '" & drwMandat(CHAMP_MANDAT_REF) & "' est défini comme FINAL dans le fichier à convertir. Passage en FINAL.")
                                     AddRequeteTransaction(String.Format("UPDATE MANDAT SET MANDAT_TERMINE = {0}, MANDAT_LAST_DATE_USE = NOW() WHERE SOC_CODE = {1} AND DOD_CODE = {2} AND MANDAT_REF = '{3}'", True, intNO_EMETTEUR, intCodeDomici, EchapperTexteSql(drwMandat(CHAMP_MANDAT_REF))), ModuleSEPADebitDirect.BDD)
                                     strETAT = FNAL

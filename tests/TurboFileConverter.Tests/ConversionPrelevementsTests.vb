@@ -91,18 +91,20 @@ Public Class ConversionPrelevementsTests
         Assert.Equal("RUM" & Now.ToString("yy") & "000001", TransformeCStr(RecupererDonneeChamp(ModuleSEPADebitDirect.BDD, "MANDAT", "MANDAT_REF")))
     End Sub
 
-    <Fact>
-    Public Sub ConversionCFONB160_Prelevements_ReferenceMandatPersonnalisee_MandatDitFinalDansLeFichier_EnvoyeEnFNAL()
-        ' The user's rules: the reference is the debit's reference (columns 19 to 30 of the 06
-        ' record), the state of the mandate the letter of column 80 (F, R or L).
+    ''' <summary>
+    ''' Converts one file a state, each with the debit of DEBITEUR UN, under the user's rules: the
+    ''' reference is the debit's reference (columns 19 to 30 of the 06 record), the state of the
+    ''' mandate the letter of column 80 (F, R or L). The first file creates the mandate; the last
+    ''' file is returned.
+    ''' </summary>
+    Private Function ConversionsAvecEtatsDuMandat(ByVal ParamArray strEtats() As String) As String
         General.gblnReferenceMandatManuelle = True
         General.gRefMandatManuelle = New TurboDLL.General.ReferenceMandatManuelle()
         General.gRefMandatManuelle.ReglesCreation.Add(New TurboDLL.General.RegleCreation(19, 30, False, 6))
         General.gRefMandatManuelle.IndicateurEtat = New TurboDLL.General.ReferenceMandatManuelle.LectureColonneMandat(True, 80, 6, 1)
         General.gblnCreationCompteAuto = True
         Dim strFichier As String = Nothing
-        ' A first file (R) creates the recurrent mandate, the second one (L) gives its last debit.
-        For Each strEtat As String In {"R", "L"}
+        For Each strEtat As String In strEtats
             Dim strPrelevement As String = Prelevement("DEBITEUR UN", "00002", "00098765432")
             Mid(strPrelevement, 80, 1) = strEtat
             strFichier = FichierPrelevementsCfonb160(strPrelevement)
@@ -114,6 +116,13 @@ Public Class ConversionPrelevementsTests
             ' The schema gives DATE_CREATION no default: the mandate gets its creation date here.
             ExecuterRequete("UPDATE MANDAT SET DATE_CREATION = NOW()", ModuleSEPADebitDirect.BDD, False)
         Next
+        Return strFichier
+    End Function
+
+    <Fact>
+    Public Sub ConversionCFONB160_Prelevements_ReferenceMandatPersonnalisee_MandatDitFinalDansLeFichier_EnvoyeEnFNAL()
+        ' A first file (R) creates the recurrent mandate, the second one (L) gives its last debit.
+        Dim strFichier As String = ConversionsAvecEtatsDuMandat("R", "L")
 
         Assert.True(File.Exists(strFichier & ".SDD"), Rapport())
         Dim doc As New XmlDocument()
@@ -122,6 +131,14 @@ Public Class ConversionPrelevementsTests
         ns.AddNamespace("p", "urn:iso:std:iso:20022:tech:xsd:pain.008.001.02")
         Assert.Equal("FNAL", doc.SelectSingleNode("//p:PmtInf/p:PmtTpInf/p:SeqTp", ns).InnerText)
         Assert.True(CBool(RecupererDonneeChamp(ModuleSEPADebitDirect.BDD, "MANDAT", "MANDAT_TERMINE")), Rapport())
+    End Sub
+
+    <Fact>
+    Public Sub ConversionCFONB160_Prelevements_ReferenceMandatPersonnalisee_PremierPuisRecurrent_MandatNonTermine()
+        ' The first debit (F) creates the mandate, the second one is recurrent (R).
+        ConversionsAvecEtatsDuMandat("F", "R")
+
+        Assert.False(CBool(RecupererDonneeChamp(ModuleSEPADebitDirect.BDD, "MANDAT", "MANDAT_TERMINE")), Rapport())
     End Sub
 
     <Fact>
