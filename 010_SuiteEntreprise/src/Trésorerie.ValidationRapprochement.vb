@@ -203,19 +203,27 @@ Partial Module Trésorerie
                 LiberationRessourceRapprochement()
                 ' Valider les écritures modifiées
                 If listeRequetes.Count > 0 Then
+                    ' The statements run by batches of 100, each in its own transaction. A batch
+                    ' that fails (-1) stops the run, the batches before it staying written, and the
+                    ' failure is shown and returned instead of the success logged.
+                    Dim resultat As Integer
                     If listeRequetes.Count > 100 Then
                         Dim test As New List(Of String)
                         For Each req As String In listeRequetes
                             test.Add(req)
                             If test.Count = 100 Then
-                                BaseDeDonnees.ExecuterTransaction(test, ListeModule.ModuleReleve.BDD, Nothing)
+                                resultat = BaseDeDonnees.ExecuterTransaction(test, ListeModule.ModuleReleve.BDD, Nothing)
+                                If resultat = -1 Then Exit For
                                 test.Clear()
                             End If
                         Next
-                        BaseDeDonnees.ExecuterTransaction(test, ListeModule.ModuleReleve.BDD, Nothing)
+                        If resultat <> -1 Then resultat = BaseDeDonnees.ExecuterTransaction(test, ListeModule.ModuleReleve.BDD, Nothing)
                     Else
-                        Dim resultat = BaseDeDonnees.ExecuterTransaction(listeRequetes, ListeModule.ModuleReleve.BDD, Nothing)
-
+                        resultat = BaseDeDonnees.ExecuterTransaction(listeRequetes, ListeModule.ModuleReleve.BDD, Nothing)
+                    End If
+                    If resultat = -1 Then
+                        DevExpress.XtraEditors.XtraMessageBox.Show("Erreur lors de l'enregistrement des rapprochements effectués.", "Erreur lors de l'enregistrement des rapprochements", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+                        Return False
                     End If
                     ' Log
                     TurboDLL.GestionLogs.GestionLog.InsertLog(

@@ -124,6 +124,8 @@ Public Class Installation
         For Each pi As Reflection.PropertyInfo In GetType(Toolbar1).GetProperties(Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
             If GetType(DevExpress.XtraBars.BarItem).IsAssignableFrom(pi.PropertyType) OrElse GetType(DevExpress.XtraBars.PopupMenu).IsAssignableFrom(pi.PropertyType) Then pi.SetValue(Nothing, Nothing)
         Next
+        ' So are the accounts of a reconciliation that an earlier start validated (its view disposed then).
+        GetType(Trésorerie).GetField("dvDomiciliationSociete", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).SetValue(Nothing, Nothing)
         Try
             ' Main's head
             Internet.ActivationTLS()

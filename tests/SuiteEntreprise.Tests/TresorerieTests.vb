@@ -68,6 +68,44 @@ Public Class TresorerieTests
     End Sub
 
     <Fact>
+    Public Sub Rapprochement_BaseDesRelevesEnCoursDEcritureSurUnAutrePoste_ValidationSignaleLEchec()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim intCompte As Integer = CreerCompte(inst, "COMPTE COURANT", "00012345678", 1000)
+                    ' An entry of the statement, the forecast it meets and the rule that letters them.
+                    Executer(inst, "INSERT INTO ECRITURE (DOS_CODE, REL_NUM, ECR_DATEOPE, ECR_DATEVAL, ECR_CODEOPE, ECR_MONTANT_TRANSMIS, ECR_LIBELLE, ECR_DEVISE_TRANSMISE) VALUES (" & intCompte & ", 1, " & DateAccess(-2) & ", " & DateAccess(-2) & ", '02', 250, 'REMISE CHEQUES ESSAI', 'EUR')")
+                    Executer(inst, "INSERT INTO ECRITURE (DOS_CODE, ECR_DATEOPE, ECR_DATEVAL, ECR_CODEOPE, ECR_MONTANT_TRANSMIS, ECR_LIBELLE, ECR_PREV, ECR_DEVISE_TRANSMISE) VALUES (" & intCompte & ", " & DateAccess(0) & ", " & DateAccess(0) & ", '02', 250, 'CHEQUES PREVUS', True, 'EUR')")
+                    Executer(inst, "INSERT INTO RAPPRO_REGLES (LIBELLE_REGLE, ECART_MONTANT, ECART_JOURS, REGROUPE, NUMERO_DE_PIECE, ECR_CODEOPE, DEBIT_CREDIT, LETTRAGE, INDICE_PRIORITE) VALUES ('REMISES DE CHEQUES', '0', 3, False, False, '''02''', 'C', 'CHQ', 1)")
+                    Dim intLettres As Integer = 0
+                    Dim r As Repondeur = Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_TresoRapprochement)
+                            intLettres = Trésorerie.DataViewRapprochementEcritureRealisee.Cast(Of DataRowView)().Count(Function(d) d("RAPPRO").ToString() <> "")
+                            ' Another workstation is writing in the statements' base while the user validates.
+                            Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_RELW.accdb"))
+                                cnx.Open()
+                                Using tr As OleDbTransaction = cnx.BeginTransaction()
+                                    Using cmd As OleDbCommand = cnx.CreateCommand()
+                                        cmd.Transaction = tr
+                                        cmd.CommandText = "UPDATE RELEVE SET REL_DEVISE = 'EUR'"
+                                        cmd.ExecuteNonQuery()
+                                    End Using
+                                    Toolbar1.bbiBarreDOutilTresorerieRapprochementValidationRapprochement.Links(0).PerformClick()
+                                    tr.Rollback()
+                                End Using
+                            End Using
+                        End Sub)
+                    Assert.Equal(1, intLettres)
+                    ' The reconciliation could not be written: the user is told, and nothing is written.
+                    Assert.Contains("Erreur lors de l'enregistrement des rapprochements effectués.", r.Messages)
+                    Assert.Equal(1, Lire(inst, "SELECT ECR_NUM FROM ECRITURE WHERE ECR_PREV = True").Rows.Count)
+                    Assert.Equal(0, Lire(inst, "SELECT ECR_NUM_REALISEE FROM RAPPRO_ECRITURES").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Rapprochement_RegleParRegroupement_MontantsAvecCentimes_LettreLesPrevisionsDontLaSommeEgaleLEcriture()
         Installation.SurLeFilDeLInterface(
             Sub()
