@@ -405,9 +405,10 @@ Partial Module DataGrid1
                         DataRowDetailAuto("PRE_MAIL") = "Email dest"
                         DataRowDetailAuto("PRE_REF") = DataRowDetailAuto_In("DEST_REF")
 
-                        ' Unlike the remittance grid, a null DEST_MONTANT is not skipped here.
-                        ' CDbl requires a value.
-                        dblMontantTotal(1) = dblMontantTotal(1) + CDbl(DataRowDetailAuto_In("DEST_MONTANT"))
+                        ' As in the remittance grid, a null DEST_MONTANT adds nothing to the total.
+                        If Not IsDBNull(DataRowDetailAuto_In("DEST_MONTANT")) Then
+                            dblMontantTotal(1) = dblMontantTotal(1) + CDbl(DataRowDetailAuto_In("DEST_MONTANT"))
+                        End If
                         j_id_pre = j_id_pre + 1
 
                         CType(gcFrame2PrelGenerationAuto.DataSource, DataView).Table.Rows.Add(DataRowDetailAuto)

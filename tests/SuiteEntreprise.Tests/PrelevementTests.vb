@@ -503,6 +503,54 @@ Public Class PrelevementTests
     End Sub
 
     <Fact>
+    Public Sub GenerationAutomatique_MembreSansMontant_ListeAvecLesAutres()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' Two members of a group debited every month from today, twice: DUPONT for 45,50, MARTIN
+                    ' with no amount in the base.
+                    CompteOuvertAuxPrelevements(inst)
+                    Dim intIdDest As Integer = Destinataire(inst, "DUPONT", "DUPONT SA")
+                    Dim intIdDest2 As Integer = Destinataire(inst, "MARTIN", "MARTIN SARL")
+                    Using cnx As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path.Combine(inst.Donnees, "SE_PREW.accdb"))
+                        cnx.Open()
+                        Using cmd As OleDbCommand = cnx.CreateCommand()
+                            For Each e As Tuple(Of Integer, String) In {Tuple.Create(intIdDest, "45.5"), Tuple.Create(intIdDest2, "NULL")}
+                                cmd.CommandText = "INSERT INTO REPERE_DESTINATAIRE (ID_DEST, DOD_CODE, DEST_REPERE, DEST_MONTANT, DEST_MONNAIE, DEST_LIBELLE, DEST_REF, DEST_AUTO, DEST_PERIODICITE, DEST_PREMIER_AVP, DEST_NB_AVP) SELECT ID_DEST, DOD_CODE, 'MENSUEL', " & e.Item2 & ", 'E', 'ABONNEMENT', 'ABO1', True, 1, Date(), 2 FROM DOMICILIATION_DESTINATAIRE WHERE ID_DEST = " & e.Item1
+                                Assert.Equal(1, cmd.ExecuteNonQuery())
+                            Next
+                        End Using
+                    End Using
+                    Dim strErreur As String = Nothing
+                    Dim lstGeneres As New List(Of String)
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.Prelevement = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user opens the automatic generation.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgPREL
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_PrelGeneAuto.Links(0)
+                                Dim v As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.DatagridRecupererView()
+                                For i As Integer = 0 To v.RowCount - 1
+                                    lstGeneres.Add(CStr(v.GetRowCellValue(i, "DEST_CODE")))
+                                Next
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    lstGeneres.Sort()
+                    Assert.Equal({"DUPONT", "DUPONT", "MARTIN", "MARTIN"}, lstGeneres.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ApercuAvantImpression_ChaqueNoeudMontreSonEtat()
         Installation.SurLeFilDeLInterface(
             Sub()
