@@ -359,9 +359,12 @@ Partial Public Class FormDestinataireSMR
 
     Private Function EnregistrerGroupes() As Boolean
         'vide la table et repart de 0
+        ' The deletions and inserts are written together at the end, so a group that cannot be
+        ' written leaves the stored groups of the account as they were.
+        Dim lstRequetes As New List(Of String)
         Dim strRequete As String
         strRequete = "DELETE * FROM REPERE_DESTINATAIRE WHERE DOD_CODE = " & intIdCompte.ToString & ";"
-        BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD(), True, Nothing, True, -1, Nothing)
+        lstRequetes.Add(strRequete)
 
         Dim dtrRows As DataRow
         If DataTableGroupe.Rows.Count > 0 Then
@@ -373,7 +376,7 @@ Partial Public Class FormDestinataireSMR
                 strRequete = "DELETE *  FROM REPERE_DESTINATAIRE " & _
                 " WHERE ID_DEST = -100 " & _
                 " AND DEST_REPERE = '" & Replace(dtrRows.Item("DEST_REPERE").ToString, "'", "''") & "';"
-                BaseDeDonnees.ExecuterRequete(strRequete, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD(), True, Nothing, True, -1, Nothing)
+                lstRequetes.Add(strRequete)
 
                 Dim strDEST_REF_ID As String
                 If dtrRows.Item("DEST_REF_ID").ToString = "" Then
@@ -416,10 +419,10 @@ Partial Public Class FormDestinataireSMR
                 dtrRows.Item("PAIEMENT_IMMEDIAT").ToString & ", " &
                 nbJours & " );"
 
-                If BaseDeDonnees.ExecuterRequete(strRequeteGroupe, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD(), True, Nothing, True, -1, Nothing) = 0 Then Return False
+                lstRequetes.Add(strRequeteGroupe)
             Next dtrRows
         End If
-        Return True
+        Return BaseDeDonnees.ExecuterTransaction(lstRequetes, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD()) >= 0
     End Function
 
     Private Function Enregistrer() As Boolean

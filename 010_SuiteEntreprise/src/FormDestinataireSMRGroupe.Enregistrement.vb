@@ -272,11 +272,14 @@ Partial Public Class FormDestinataireSMRGroupe
     Dim drRTypes() As DataRow = Nothing
     Dim strTopReglementAuto, strMotifr1 As String
 
+    ' The deletions and the insert are written together at the end, so a group line that cannot
+    ' be written leaves the stored one as it was.
+    Dim lstRequetes As New List(Of String)
     strRequeteSQL = "DELETE * FROM REPERE_DESTINATAIRE WHERE DOD_CODE = " & intIdCompte.ToString & " AND DEST_REPERE = '" & strGroupe & "';"
-    BaseDeDonnees.ExecuterRequete(strRequeteSQL, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD(), True, Nothing, True, -1, Nothing)
+    lstRequetes.Add(strRequeteSQL)
 
     strRequeteSQL = "DELETE * FROM REPERE_DESTINATAIRE WHERE ID_DEST = -100 AND DEST_REPERE = '" & strGroupe & "';"
-    BaseDeDonnees.ExecuterRequete(strRequeteSQL, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD(), True, Nothing, True, -1, Nothing)
+    lstRequetes.Add(strRequeteSQL)
 
     drRTypes = Nothing
 
@@ -307,9 +310,9 @@ Partial Public Class FormDestinataireSMRGroupe
     strRequeteSQL &= ");"
 
 
-    If BaseDeDonnees.ExecuterRequete(strRequeteSQL, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD(), True, Nothing, True, -1, Nothing) = 0 Then Return False
+    lstRequetes.Add(strRequeteSQL)
 
-    Return True
+    Return BaseDeDonnees.ExecuterTransaction(lstRequetes, AccesModules.ListeModule.ModuleSEPAmailRUBIS.BDD()) >= 0
 
   End Function
 
