@@ -113,8 +113,6 @@ Public Class ConversionPrelevementsTests
             General.gstrFileFrom = strFichier
             NewPivot.RemplirPivotCFONB_160(strFichier, Pivot.GetFileType(strFichier))
             NewPivot.ToSDD(strFichier & ".SDD")
-            ' The schema gives DATE_CREATION no default: the mandate gets its creation date here.
-            ExecuterRequete("UPDATE MANDAT SET DATE_CREATION = NOW()", ModuleSEPADebitDirect.BDD, False)
         Next
         Return strFichier
     End Function
