@@ -1258,10 +1258,9 @@ Public Class XR_REL_InfosComplementaires_HAC
         End Select
 
 
-        ' A code with no phrase falls back to the group status of doc213. That path requires
-        ' doc213 and its OrgnlGrpInfAndSts to be set.
+        ' A code with no phrase falls back to its own name.
         If strResultat Is Nothing Then
-            strResultat = System.Enum.GetName(GetType(pain_002_001_03.TransactionGroupStatus3Code), Me.doc213.CstmrPmtStsRpt.OrgnlGrpInfAndSts.GrpSts)
+            strResultat = System.Enum.GetName(GetType(pain_002_001_03.TransactionGroupStatus3Code), cd)
         Else
             strResultat = strResultat + " (" + System.Enum.GetName(GetType(pain_002_001_03.TransactionGroupStatus3Code), cd) + ")"
         End If
@@ -1270,8 +1269,7 @@ Public Class XR_REL_InfosComplementaires_HAC
     End Function
 
     ''' <summary>
-    ''' Same phrases as the version 03 overload, for version 02 group codes. The fallback text and
-    ''' the parenthesised code are both read from doc212's group status, so doc212 must be loaded.
+    ''' Same phrases as the version 03 overload, for version 02 group codes.
     ''' </summary>
     Public Function TransactionGroupCodeToString(ByVal cd As TurboDLL.pain_002_001_02.TransactionGroupStatus1Code, Optional ByVal strType As String = "Ordre", Optional ByVal blnFeminin As Boolean = False, Optional ByVal blnPluriel As Boolean = False) As String
         Dim strResultat As String = Nothing
@@ -1301,9 +1299,9 @@ Public Class XR_REL_InfosComplementaires_HAC
 
 
         If strResultat Is Nothing Then
-            strResultat = System.Enum.GetName(GetType(pain_002_001_02.TransactionGroupStatus1Code), Me.doc212.pain_002_001_02.OrgnlGrpInfAndSts.GrpSts)
+            strResultat = System.Enum.GetName(GetType(pain_002_001_02.TransactionGroupStatus1Code), cd)
         Else
-            strResultat = strResultat + " (" + System.Enum.GetName(GetType(pain_002_001_02.TransactionGroupStatus1Code), Me.doc212.pain_002_001_02.OrgnlGrpInfAndSts.GrpSts) + ")"
+            strResultat = strResultat + " (" + System.Enum.GetName(GetType(pain_002_001_02.TransactionGroupStatus1Code), cd) + ")"
         End If
         Return strResultat
 
@@ -1467,10 +1465,9 @@ Public Class XR_REL_InfosComplementaires_HAC
         End Select
 
 
-        ' A code with no phrase falls back to the group status of doc213. That path requires
-        ' doc213 and its OrgnlGrpInfAndSts to be set.
+        ' A code with no phrase falls back to its own name.
         If strResultat Is Nothing Then
-            strResultat = System.Enum.GetName(GetType(pain_002_001_03.TransactionIndividualStatus3Code), Me.doc213.CstmrPmtStsRpt.OrgnlGrpInfAndSts.GrpSts)
+            strResultat = System.Enum.GetName(GetType(pain_002_001_03.TransactionIndividualStatus3Code), cd)
         Else
             strResultat = strResultat + " (" + System.Enum.GetName(GetType(pain_002_001_03.TransactionIndividualStatus3Code), cd) + ")"
         End If
@@ -1509,9 +1506,9 @@ Public Class XR_REL_InfosComplementaires_HAC
         End Select
 
 
-        ' A code with no label falls back to the group status of doc213, which must be loaded.
+        ' A code with no label falls back to its own name.
         If strResultat Is Nothing Then
-            strResultat = System.Enum.GetName(GetType(pain_002_001_03.TransactionIndividualStatus3Code), Me.doc213.CstmrPmtStsRpt.OrgnlGrpInfAndSts.GrpSts)
+            strResultat = System.Enum.GetName(GetType(pain_002_001_03.TransactionIndividualStatus3Code), cd)
         Else
             strResultat = strResultat + " (" + System.Enum.GetName(GetType(pain_002_001_03.TransactionIndividualStatus3Code), cd) + ")"
         End If

@@ -74,7 +74,7 @@ Partial Public Class XR_REL_InfosComplementaires_ZENMEVEL_Bancaire
 
         End Select
         If ret Is Nothing Then
-            ret = System.Enum.GetName(GetType(pain_002_001_03.TransactionGroupStatus3Code), doc213.CstmrPmtStsRpt.OrgnlGrpInfAndSts.GrpSts)
+            ret = System.Enum.GetName(GetType(pain_002_001_03.TransactionGroupStatus3Code), cd)
         Else
             ' The raw code name is appended in parentheses after the French text.
             ret = ret & " (" & System.Enum.GetName(GetType(pain_002_001_03.TransactionGroupStatus3Code), cd) & ")"
@@ -104,9 +104,9 @@ Partial Public Class XR_REL_InfosComplementaires_ZENMEVEL_Bancaire
 
         End Select
         If ret Is Nothing Then
-            ret = System.Enum.GetName(GetType(pain_002_001_02.TransactionGroupStatus1Code), doc212.pain_002_001_02.OrgnlGrpInfAndSts.GrpSts)
+            ret = System.Enum.GetName(GetType(pain_002_001_02.TransactionGroupStatus1Code), cd)
         Else
-            ret = ret & " (" & System.Enum.GetName(GetType(pain_002_001_02.TransactionGroupStatus1Code), doc212.pain_002_001_02.OrgnlGrpInfAndSts.GrpSts) & ")"
+            ret = ret & " (" & System.Enum.GetName(GetType(pain_002_001_02.TransactionGroupStatus1Code), cd) & ")"
         End If
         Return ret
     End Function
@@ -216,7 +216,7 @@ Partial Public Class XR_REL_InfosComplementaires_ZENMEVEL_Bancaire
 
         End Select
         If ret Is Nothing Then
-            ret = System.Enum.GetName(GetType(pain_002_001_03.TransactionIndividualStatus3Code), doc213.CstmrPmtStsRpt.OrgnlGrpInfAndSts.GrpSts)
+            ret = System.Enum.GetName(GetType(pain_002_001_03.TransactionIndividualStatus3Code), cd)
         Else
             ret = ret & " (" & System.Enum.GetName(GetType(pain_002_001_03.TransactionIndividualStatus3Code), cd) & ")"
         End If
@@ -242,7 +242,7 @@ Partial Public Class XR_REL_InfosComplementaires_ZENMEVEL_Bancaire
                 ret = "Rejeté"
         End Select
         If ret Is Nothing Then
-            ret = System.Enum.GetName(GetType(pain_002_001_03.TransactionIndividualStatus3Code), doc213.CstmrPmtStsRpt.OrgnlGrpInfAndSts.GrpSts)
+            ret = System.Enum.GetName(GetType(pain_002_001_03.TransactionIndividualStatus3Code), cd)
         Else
             ret = ret & " (" & System.Enum.GetName(GetType(pain_002_001_03.TransactionIndividualStatus3Code), cd) & ")"
         End If

@@ -177,9 +177,8 @@ Public Class XR_REL_InfosComplementaires_ZENMEVEL_Protocolaire
     End Sub
 
     ''' <summary>
-    ''' Builds the French group-status text, with "s" or "e" added per blnPluriel and blnFeminin.
-    ''' The code in parentheses is read from the document's group status, not from cd; the only
-    ''' shown caller passes that same value. Needs doc212 to be set.
+    ''' Builds the French group-status text, with "s" or "e" added per blnPluriel and blnFeminin,
+    ''' and cd's code in parentheses.
     ''' </summary>
     Public Function TransactionGroupCodeToString(ByVal cd As TransactionGroupStatus1Code, Optional ByVal strType As String = "Ordre", Optional ByVal blnFeminin As Boolean = False, Optional ByVal blnPluriel As Boolean = False) As String
         Dim strResult As String = Nothing
@@ -204,9 +203,9 @@ Public Class XR_REL_InfosComplementaires_ZENMEVEL_Protocolaire
                 strResult = Nothing
         End Select
         If strResult Is Nothing Then
-            strResult = System.Enum.GetName(GetType(TransactionGroupStatus1Code), doc212.pain_002_001_02.OrgnlGrpInfAndSts.GrpSts)
+            strResult = System.Enum.GetName(GetType(TransactionGroupStatus1Code), cd)
         Else
-            strResult &= " (" & System.Enum.GetName(GetType(TransactionGroupStatus1Code), doc212.pain_002_001_02.OrgnlGrpInfAndSts.GrpSts) & ")"
+            strResult &= " (" & System.Enum.GetName(GetType(TransactionGroupStatus1Code), cd) & ")"
         End If
         Return strResult
     End Function

@@ -647,6 +647,37 @@ Public Class ReleveTests
     End Sub
 
     <Fact>
+    Public Sub InformationsComplementaires_ApercuDUnStatutDeRemiseSEPA_RemiseEtOrdresRegles()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' The bank's status report (pain.002.001.03) of a transfer file accepted, whose remittance and its transfer are settled (ACSC).
+                    File.WriteAllText(Path.Combine(inst.Racine, "AFB", "STATUT.XML"), "<?xml version=""1.0"" encoding=""utf-8""?><Document xmlns=""urn:iso:std:iso:20022:tech:xsd:pain.002.001.03""><CstmrPmtStsRpt>" &
+                        "<GrpHdr><MsgId>PSR1</MsgId><CreDtTm>2026-11-04T10:00:00</CreDtTm><InitgPty><Id><OrgId><BICOrBEI>BNPAFRPPXXX</BICOrBEI></OrgId></Id></InitgPty></GrpHdr>" &
+                        "<OrgnlGrpInfAndSts><OrgnlMsgId>MSG0001</OrgnlMsgId><OrgnlMsgNmId>pain.001.001.03</OrgnlMsgNmId><OrgnlNbOfTxs>1</OrgnlNbOfTxs><OrgnlCtrlSum>150.25</OrgnlCtrlSum><GrpSts>ACCP</GrpSts></OrgnlGrpInfAndSts>" &
+                        "<OrgnlPmtInfAndSts><OrgnlPmtInfId>REMISE 1</OrgnlPmtInfId><OrgnlNbOfTxs>1</OrgnlNbOfTxs><OrgnlCtrlSum>150.25</OrgnlCtrlSum><PmtInfSts>ACSC</PmtInfSts>" &
+                        "<NbOfTxsPerSts><DtldNbOfTxs>1</DtldNbOfTxs><DtldSts>ACSC</DtldSts><DtldCtrlSum>150.25</DtldCtrlSum></NbOfTxsPerSts></OrgnlPmtInfAndSts></CstmrPmtStsRpt></Document>")
+                    Dim apercus As New List(Of String)
+                    Recherche.RecherchePurgerElementRecherche()
+                    Essayer(inst, apercus,
+                        Sub(m)
+                            Ouvrir(m, m.nbi_RelInfoCompl)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2ReleveInfoCompl
+                            gv.FocusedRowHandle = Enumerable.Range(0, gv.RowCount).First(Function(i) gv.GetDataRow(i)("NOM_FICHIER").ToString() = "STATUT.XML")
+                            Toolbar1.bbiBarreDOutilReleveInformationsComplementairesApercuAvantImpression.Links(0).PerformClick()
+                        End Sub, blnRestitutionSepa:=True)
+
+                    ' The file accepted; the remittance and its transfer shown settled, under their own code.
+                    Assert.Equal(1, apercus.Count)
+                    Dim strTexte As String = Text.RegularExpressions.Regex.Replace(apercus(0), "\s+", " ")
+                    Assert.Contains("Ordre exécutable (ACCP)", strTexte)
+                    Assert.DoesNotContain("Remise exécutable", strTexte)
+                    Assert.Equal(2, Text.RegularExpressions.Regex.Matches(strTexte, "ACSC").Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub InformationsComplementaires_IntegrationRetourSepaCamt054_VirementRejeteRemisEnAttente_CompteInconnuNonIntegre()
         Installation.SurLeFilDeLInterface(
             Sub()
