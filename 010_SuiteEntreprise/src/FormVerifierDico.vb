@@ -87,8 +87,10 @@ Public Class FormVerifierDico
     Private Sub bgwAdminLangues_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwAdminLangues.RunWorkerCompleted
         btnTermine.Enabled = True
 
-        ' The summary tells the texts that the check added, once it has run.
-        If gintNBEntreesAjoutees = 0 Then
+        ' The summary tells the check's error, or the texts that the check added, once it has run.
+        If e.Error IsNot Nothing Then
+            lblResumeTraitement.Text = "La vérification du dictionnaire a échoué : " & e.Error.Message
+        ElseIf gintNBEntreesAjoutees = 0 Then
             lblResumeTraitement.Text = "Tous les textes du projet sont dans le dictionnaire."
         Else
             lblResumeTraitement.Text = CStr(gintNBEntreesAjoutees) & " textes ont été ajoutés au dictionnaires. Penser à les traduire."

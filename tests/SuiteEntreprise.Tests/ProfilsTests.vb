@@ -631,6 +631,57 @@ Public Class ProfilsTests
     End Sub
 
     <Fact>
+    Public Sub AdministrationDesLangues_DictionnaireIlliblePourLaVerification_LeResumeDitLEchec()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strDico As String = Path.Combine(inst.Racine, "Dico_ENG.dico")
+                    EcrireDictionnaire(strDico, "Fichier", "File")
+                    Dim projets As String() = {"SEv2", "TurboDLL", "BPEtew"}.Select(Function(p) Path.Combine(inst.Racine, p)).ToArray()
+                    For Each strProjet As String In projets
+                        Directory.CreateDirectory(strProjet)
+                    Next
+                    Dim strErreur As String = Nothing
+                    Dim strResume As String = Nothing
+                    Dim blnVerifie As Boolean = False
+                    inst.Demarrer(
+                        Sub(m) m.Virement = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormAccueilAdministrationDesLangues Then
+                                Dim frm As FormAccueilAdministrationDesLangues = DirectCast(f, FormAccueilAdministrationDesLangues)
+                                frm.txtFichierDico.Text = strDico
+                                frm.txtRepProjetSEv2.Text = projets(0)
+                                frm.txtRepProjetTurboDLL.Text = projets(1)
+                                frm.txtRepProjetBPEtew.Text = projets(2)
+                                frm.btnSuivant.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f Is FormVerifierDico Then
+                                Dim frm As FormVerifierDico = DirectCast(f, FormVerifierDico)
+                                If Not blnVerifie Then
+                                    ' The dictionary, damaged since it was opened, can't be read by the check.
+                                    blnVerifie = True
+                                    File.WriteAllText(strDico, "illisible")
+                                    frm.btnVerifier.PerformClick()
+                                    Return False
+                                End If
+                                If frm.bgwAdminLangues.IsBusy Then Return False
+                                strResume = frm.lblResumeTraitement.Text
+                                frm.btnTermine.PerformClick()
+                                Return True
+                            End If
+                            Return False
+                        End Function, "/ADMINLANGUES")
+                    Assert.Null(strErreur)
+                    ' The summary tells that the check failed, not that the dictionary holds every text.
+                    Assert.StartsWith("La vérification du dictionnaire a échoué : ", strResume)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ProfilSansGestionDesClients_DestinatairesSEPAmail_NiNouveauNiModifierNiSupprimer()
         Installation.SurLeFilDeLInterface(
             Sub()
