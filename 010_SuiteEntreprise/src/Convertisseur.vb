@@ -348,7 +348,7 @@ Module Convertisseur
                 Application.DoEvents()
 
                 'Appel du convertisseur de fichier
-                ParametresForApplication = "/fileFrom=""" & strPathFichier & """ " & "/profil=""" & TurboDLL.General.gstrNomUtilisateurProfilEnCours & """ /FromSev2" & If(CBool(New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini").LireINI("GENERAL", "PasRenommageCamt54Origine", False)), """/NoRenameCamt54", "")
+                ParametresForApplication = "/fileFrom=""" & strPathFichier & """ " & "/profil=""" & TurboDLL.General.gstrNomUtilisateurProfilEnCours & """ /FromSev2" & If(CBool(New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini").LireINI("GENERAL", "PasRenommageCamt54Origine", False)), " /NoRenameCamt54", "")
 
                 ' The /NoRenameCamt54 switch is added to the arguments only when
                 ' PasRenommageCamt54Origine reads True (default False).
@@ -1073,7 +1073,7 @@ Module Convertisseur
                         Application.DoEvents()
 
                         'Appel du convertisseur de fichier
-                        ParametresForApplication = "/fileFrom=""" & strPathFichier & """ " & "/profil=""" & TurboDLL.General.gstrNomUtilisateurProfilEnCours & """ /FromSev2" & If(CBool(New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini").LireINI("GENERAL", "PasRenommageCamt54Origine", False)), """/NoRenameCamt54", "")
+                        ParametresForApplication = "/fileFrom=""" & strPathFichier & """ " & "/profil=""" & TurboDLL.General.gstrNomUtilisateurProfilEnCours & """ /FromSev2" & If(CBool(New GestionFichierIni(My.Application.Info.DirectoryPath & "\bpeuro.ini").LireINI("GENERAL", "PasRenommageCamt54Origine", False)), " /NoRenameCamt54", "")
                         LancerProcessus(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\" & "TurboFileConverter.exe", gfrmMainForm, ParametresForApplication)
                         ' The file is marked as checked right after the converter run. The mark is
                         ' keyed by the full hash, because False selects HASH rather than
