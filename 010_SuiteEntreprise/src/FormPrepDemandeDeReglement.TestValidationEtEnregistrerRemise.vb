@@ -76,7 +76,7 @@ Partial Public Class FormPrepDemandeDeReglement
                     Me.cboUltimateDebtorCodePays.Focus()
                     Return 5358
                 End If
-                If Me.txtUltimateDebtorIdentification.Text Is Nothing Then
+                If Me.txtUltimateDebtorIdentification.Text = "" Then
                     Me.txtUltimateDebtorIdentification.Focus()
                     Return 5359
                 End If

@@ -336,6 +336,57 @@ Public Class SEPAmailTests
     End Sub
 
     <Fact>
+    Public Sub PreparerLaRemise_DonneurDOrdreInitialAvecAdresseSansIdentifiant_RefuseAvecSonMessage()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CompteSEPAmail(inst)
+                    DestinataireDurand(inst)
+                    DemandeDurand(inst)
+                    ' The initial ordering parties allowed (bpeuro.ini [SCT]).
+                    Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(Path.Combine(inst.Programme, "bpeuro.ini"))
+                    ini.EcrireINI("SCT", "DateActivationUltimate", "01/01/2020")
+                    ini.EcrireINI("SCT", "AutoriserUltimate", "1")
+                    Dim strErreur As String = Nothing
+                    Dim blnRestee As Boolean = False
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPAmailRUBIS = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormPrepDemandeDeReglement Then
+                                ' A party with its address and country, its identifier box left empty: refused, the form stays.
+                                Dim frm As FormPrepDemandeDeReglement = DirectCast(f, FormPrepDemandeDeReglement)
+                                frm.btnMontrerUltimate.PerformClick()
+                                frm.cbosCodeUltimateDebtorBenef.Text = "DONNEUR SA"
+                                frm.txtUltimateDebtorAdresse1.Text = "1 RUE DU PORT"
+                                frm.cboUltimateDebtorCodePays.SelectedValue = "FR"
+                                frm.btnValider.PerformClick()
+                                blnRestee = frm.Visible
+                                If blnRestee Then frm.btnAnnuler.PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSMR
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SmrEnAttente.Links(0)
+                                DataGrid1.gvFrame2SMREnAttente.SelectAll()
+                                Toolbar1.bbiBarreDOutilSMRSMRsEnAttentePreparerRemise.Links(0).PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    Assert.Contains("Veuillez saisir l'identifiant du tiers initial.", r.Messages)
+                    Assert.True(blnRestee)
+                    Assert.Equal(0, Lignes(inst, "SE_SMR", "SELECT * FROM REMISE_DRE").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ApercusAvantImpression_RapportsDesNoeudsDuModule()
         Installation.SurLeFilDeLInterface(
             Sub()
