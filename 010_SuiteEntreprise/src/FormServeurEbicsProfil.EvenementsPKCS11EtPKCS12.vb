@@ -332,13 +332,13 @@ Partial Class FormServeurEbicsProfil
     End Sub
 
     ''' <summary>
-    ''' Shows field 1 of the encryption configuration. Text without a ";" throws
-    ''' IndexOutOfRangeException.
+    ''' Shows field 1 of the encryption configuration. Text without a ";" (none set yet) leaves
+    ''' the box as it is.
     ''' </summary>
     Private Sub txtEncrPKSC12Location_Enter(sender As Object, e As EventArgs) Handles txtEncrPKSC12Location.Enter
         isEntered = True
 
-        Me.txtEncrPKSC12Location.Text = txtEbicsEncr.Text.Split(";"c)(1)
+        If txtEbicsEncr.Text.Contains(";") Then Me.txtEncrPKSC12Location.Text = txtEbicsEncr.Text.Split(";"c)(1)
 
     End Sub
 
@@ -349,17 +349,17 @@ Partial Class FormServeurEbicsProfil
         If (txtEbicsSign.Text.ToString.Contains("PKCS11") OrElse txtEbicsSign.Text.ToString.Contains("CAPI")) Then
             Return
         End If
-        Me.txtSignPKSC12Location.Text = txtEbicsSign.Text.Split(";"c)(1)
+        If txtEbicsSign.Text.Contains(";") Then Me.txtSignPKSC12Location.Text = txtEbicsSign.Text.Split(";"c)(1)
 
     End Sub
 
     ''' <summary>
-    ''' Shows field 1 of the authentication configuration. Text without a ";" throws
-    ''' IndexOutOfRangeException.
+    ''' Shows field 1 of the authentication configuration. Text without a ";" (none set yet)
+    ''' leaves the box as it is.
     ''' </summary>
     Private Sub txtAuthPKSC12Location_Enter(sender As Object, e As EventArgs) Handles txtAuthPKSC12Location.Enter
         isEntered = True
-        txtAuthPKSC12Location.Text = txtEbicsAuth.Text.Split(";"c)(1)
+        If txtEbicsAuth.Text.Contains(";") Then txtAuthPKSC12Location.Text = txtEbicsAuth.Text.Split(";"c)(1)
     End Sub
 
 

@@ -1092,6 +1092,65 @@ Public Class TransmissionTests
     End Sub
 
     <Fact>
+    Public Sub CertificatsEBICS_RenouvellementDuProfilSansConfigurationDeChiffrement_LeFichierSaisiDansSaBoite()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ProgrammeDeTransmission(inst)
+                    Try
+                        ServeurEBICS(inst)
+                        Dim strBase As String = Path.Combine(inst.Donnees, "SE_ETEW.accdb")
+                        Dim strCles As String = Path.Combine(inst.Donnees, "Keys")
+                        ' The profile has no encryption certificate set yet.
+                        Executer(strBase, "UPDATE SERV_EBICS_PROFIL SET CERT_ENCR_CONFIG = ''")
+                        Dim strErreur As String = Nothing
+                        Dim intGestion As Integer
+                        inst.Demarrer(
+                            Sub(modules)
+                                modules.Transmission = True
+                                modules.EBICS = True
+                            End Sub,
+                            Function(f)
+                                If ReponseCommune(f, strErreur) Then Return True
+                                If TypeOf f Is FormGestionCertificatsEBICS Then
+                                    Dim g As FormGestionCertificatsEBICS = DirectCast(f, FormGestionCertificatsEBICS)
+                                    intGestion += 1
+                                    If intGestion > 1 Then
+                                        g.btnQuitter.PerformClick()
+                                        Return True
+                                    End If
+                                    g.btnMonoRenouveler.PerformClick()
+                                    Return False
+                                End If
+                                If TypeOf f Is FormServeurEbicsProfil Then
+                                    ' The user chooses a certificate file, clicks in its box and types the file there.
+                                    Dim p As FormServeurEbicsProfil = DirectCast(f, FormServeurEbicsProfil)
+                                    p.LookUpEditEncrType.EditValue = "PKCS12"
+                                    p.ActiveControl = p.txtEncrPKSC12Location
+                                    p.txtEncrPKSC12Location.Text = Path.Combine(strCles, "NOUVEAU.ENCR.p12")
+                                    p.ActiveControl = p.btnEnregistrer
+                                    p.btnEnregistrer.PerformClick()
+                                    If p.Visible Then p.btnQuitter.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Try
+                                    DirectCast(f, Mainform).bbiMainMenuParametragesGestionCertificatsEBICS.PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                        Assert.Null(strErreur)
+                        Assert.Equal("PKCS12;" & Path.Combine(strCles, "NOUVEAU.ENCR.p12") & ";", CStr(Lire(strBase, "SELECT CERT_ENCR_CONFIG_NEW FROM SERV_EBICS_PROFIL").Rows(0)(0)))
+                    Finally
+                        RetirerProgrammeDeTransmission(inst)
+                    End Try
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CertificatsEBICS_SuspensionDuProfilTransport_LeProgrammeRecoitLeProfilDEFAULT()
         Installation.SurLeFilDeLInterface(
             Sub()
