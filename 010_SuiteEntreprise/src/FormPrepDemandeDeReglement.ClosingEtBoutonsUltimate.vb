@@ -226,17 +226,17 @@ Partial Public Class FormPrepDemandeDeReglement
 
                 ' si l'ultimate debtor est affiché --> on récupère par la combo cbosCodeUltimateDebtorBenef
 
-                If objRowCompte.Item("ULTDBT_RS") Is DBNull.Value Then objRowCompte.Item("ULTDBT_RS") = cbosCodeUltimateDebtorBenef.Text
+                If objRowCompte.Item("ULTDEB_RS") Is DBNull.Value Then objRowCompte.Item("ULTDEB_RS") = cbosCodeUltimateDebtorBenef.Text
 
-                If objRowCompte.Item("ULTDBT_AD1") Is DBNull.Value Then objRowCompte.Item("ULTDBT_AD1") = txtUltimateDebtorAdresse1.Text
+                If objRowCompte.Item("ULTDEB_AD1") Is DBNull.Value Then objRowCompte.Item("ULTDEB_AD1") = txtUltimateDebtorAdresse1.Text
 
-                If objRowCompte.Item("ULTDBT_AD2") Is DBNull.Value Then objRowCompte.Item("ULTDBT_AD2") = txtUltimateDebtorAdresse2.Text
-
-
-                If objRowCompte.Item("ULTDBT_CODEPAYS") Is DBNull.Value Then objRowCompte.Item("ULTDBT_CODEPAYS") = cboUltimateDebtorCodePays.SelectedValue
+                If objRowCompte.Item("ULTDEB_AD2") Is DBNull.Value Then objRowCompte.Item("ULTDEB_AD2") = txtUltimateDebtorAdresse2.Text
 
 
-                If objRowCompte.Item("ULTDBT_IDENT") Is DBNull.Value Then objRowCompte.Item("ULTDBT_IDENT") = txtUltimateDebtorIdentification.Text
+                If objRowCompte.Item("ULTDEB_CODEPAYS") Is DBNull.Value Then objRowCompte.Item("ULTDEB_CODEPAYS") = cboUltimateDebtorCodePays.SelectedValue
+
+
+                If objRowCompte.Item("ULTDEB_IDENT") Is DBNull.Value Then objRowCompte.Item("ULTDEB_IDENT") = txtUltimateDebtorIdentification.Text
 
                 If objRowCompte.Item("SOC_CODE") Is DBNull.Value Then objRowCompte.Item("SOC_CODE") = gintSocieteSelectionne
 

@@ -336,11 +336,12 @@ Public Class SEPAmailTests
     End Sub
 
     <Fact>
-    Public Sub PreparerLaRemise_DonneurDOrdreInitialAvecAdresseSansIdentifiant_RefuseAvecSonMessage()
+    Public Sub PreparerLaRemise_DonneurDOrdreInitialSansIdentifiantRefuse_PuisAvecIdentifiantRemiseCreee()
         Installation.SurLeFilDeLInterface(
             Sub()
                 Using inst As New Installation()
                     CompteSEPAmail(inst)
+                    Executer(inst, "SE_SOCW", "UPDATE DOMICILIATION_SOCIETE SET DOS_QXBAN = 'QX21BDFEFRPP000777', DOS_NOMFIC = 'SMR01'")
                     DestinataireDurand(inst)
                     DemandeDurand(inst)
                     ' The initial ordering parties allowed (bpeuro.ini [SCT]).
@@ -363,7 +364,10 @@ Public Class SEPAmailTests
                                 frm.cboUltimateDebtorCodePays.SelectedValue = "FR"
                                 frm.btnValider.PerformClick()
                                 blnRestee = frm.Visible
-                                If blnRestee Then frm.btnAnnuler.PerformClick()
+                                ' With its identifier, the party goes with the remittance.
+                                frm.txtUltimateDebtorIdentification.Text = "DONNEUR-ID"
+                                If blnRestee Then frm.btnValider.PerformClick()
+                                If frm.Visible Then frm.btnAnnuler.PerformClick()
                                 Return True
                             End If
                             If TypeOf f IsNot Mainform Then Return False
@@ -381,7 +385,9 @@ Public Class SEPAmailTests
                     Assert.Null(strErreur)
                     Assert.Contains("Veuillez saisir l'identifiant du tiers initial.", r.Messages)
                     Assert.True(blnRestee)
-                    Assert.Equal(0, Lignes(inst, "SE_SMR", "SELECT * FROM REMISE_DRE").Rows.Count)
+                    Dim remises As DataTable = Lignes(inst, "SE_SMR", "SELECT * FROM REMISE_DRE")
+                    Assert.Equal(1, remises.Rows.Count)
+                    Assert.Equal("DONNEUR-ID", remises.Rows(0)("ULTDEB_IDENT").ToString)
                 End Using
             End Sub)
     End Sub
