@@ -353,6 +353,10 @@ Partial Public Class FormParametrage
             XtraTabControl.SelectedTabPage = XtraTabPageGeneral
             txtDelaiRappel.Focus()
             Return 5409
+        ElseIf txtDelaiRappelPrelAuto.Text.Trim = "" Then
+            XtraTabControl.SelectedTabPage = XtraXtraTabPageAutreModule
+            txtDelaiRappelPrelAuto.Focus()
+            Return 5409
         ElseIf txtCheminAfb.Text.Trim = "" Then
             XtraTabControl.SelectedTabPage = XtraTabPageChemin
             txtCheminAfb.Focus()

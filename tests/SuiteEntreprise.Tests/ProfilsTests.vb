@@ -392,6 +392,11 @@ Public Class ProfilsTests
                                         frm.chkEditionSimplifiee.Checked = True
                                         frm.radMailOutlook.Checked = True
                                         frm.btnTesteOutlook.PerformClick()
+                                        ' Autres modules: the automatic direct debits' reminder delay left empty is refused.
+                                        Dim strDelaiPrelAuto As String = frm.txtDelaiRappelPrelAuto.Text
+                                        frm.txtDelaiRappelPrelAuto.Text = ""
+                                        frm.btnEnregistrer.PerformClick()
+                                        frm.txtDelaiRappelPrelAuto.Text = strDelaiPrelAuto
                                         frm.radTeletransmission.Checked = True
                                         frm.txtCheminTeletrans.Text = ""
                                         frm.btnEnregistrer.PerformClick()
@@ -434,7 +439,8 @@ Public Class ProfilsTests
                     Assert.Null(strErreur)
                     ' The refusal wrote nothing; the Outlook stand-in answered the test of Outlook.
                     Assert.Equal("La version d'Outlook installée est compatible.", messages(0))
-                    Assert.Contains("télétransmission", messages(1))
+                    Assert.Equal("Veuillez saisir le délai de rappel.", messages(1))
+                    Assert.Contains("télétransmission", messages(2))
                     Assert.DoesNotContain("Historique=45", strRefus)
                     Dim ini As New TurboDLL.GestionDesFichiersIni.GestionFichierIni(strIni)
                     Assert.Equal("45", ini.LireINI("GENERAL", "Historique", ""))
