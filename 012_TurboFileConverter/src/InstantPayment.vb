@@ -177,8 +177,8 @@ Module InstantPayment
                 Writer.Close()
             End If
 
-            If IO.File.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(gstrFichierAConvertir), IO.Path.GetFileName(gstrFichierAConvertir) & ".bak")) Then
-                IO.File.Delete(IO.Path.Combine(IO.Path.GetDirectoryName(gstrFichierAConvertir), IO.Path.GetFileName(gstrFichierAConvertir) & ".bak"))
+            If IO.File.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(strFichierOrigine), IO.Path.GetFileName(strFichierOrigine) & ".bak")) Then
+                IO.File.Delete(IO.Path.Combine(IO.Path.GetDirectoryName(strFichierOrigine), IO.Path.GetFileName(strFichierOrigine) & ".bak"))
             End If
 
             ' The source is renamed only after both outputs are written, so any earlier failure

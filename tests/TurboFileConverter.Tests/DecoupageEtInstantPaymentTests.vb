@@ -29,6 +29,13 @@ Public Class DecoupageEtInstantPaymentTests
         Assert.Equal({"10"}, Montants(Path.Combine(strDossier, "PAIE_IP.SCT")))
         Assert.Equal({"20.5"}, Montants(Path.Combine(strDossier, "PAIE_NonIP.SCT")))
         Assert.True(File.Exists(strFichier & ".bak"))
+
+        ' A second file of the same name: its outputs take the next suffix, and it replaces the first backup.
+        FichierSCTv4("PAIE.SCT", 30D, 40D)
+        Assert.Equal(0, LancerConvertisseur("/convertIP=" & strFichier).Item1)
+        Assert.Equal({"30"}, Montants(Path.Combine(strDossier, "PAIE_0001_IP.SCT")))
+        Assert.False(File.Exists(strFichier))
+        Assert.Equal({"30", "40"}, Montants(strFichier & ".bak"))
     End Sub
 
     ''' <summary>Each payment block of a file as "debtor BIC:amounts", then the header's "count/sum".</summary>
