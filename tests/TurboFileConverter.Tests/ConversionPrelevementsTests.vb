@@ -140,6 +140,35 @@ Public Class ConversionPrelevementsTests
     End Sub
 
     <Fact>
+    Public Sub ConversionCFONB160_Prelevements_ReferenceMandatPersonnaliseeSansAcces_DeuxPrelevementsDitsFinals_LeSecondSurUnMandatObsolete()
+        ' Offline (the mandates in memory), two debits of one new mandate, each said final (L): the
+        ' first creates the mandate terminated, so the second finds it obsolete, as with the base.
+        ' The debtor and its account are known already.
+        ExecuterRequete("INSERT INTO DESTINATAIRE (DEST_CODE, DEST_RS, DEST_CODEPAYS) VALUES ('DEBITEUR UN', 'DEBITEUR UN', 'FR')", ModuleSEPADebitDirect.BDD, False)
+        ExecuterRequete("INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_IBAN) SELECT ID_DEST, 'FR7630003000020009876543217' FROM DESTINATAIRE", ModuleSEPADebitDirect.BDD, False)
+        General.gblnModeSansAcces = True
+        Try
+            Dim strPrelevement As String = Prelevement("DEBITEUR UN", "00002", "00098765432")
+            Mid(strPrelevement, 80, 1) = "L"
+            General.gblnReferenceMandatManuelle = True
+            General.gRefMandatManuelle = New TurboDLL.General.ReferenceMandatManuelle()
+            General.gRefMandatManuelle.ReglesCreation.Add(New TurboDLL.General.RegleCreation(19, 30, False, 6))
+            General.gRefMandatManuelle.IndicateurEtat = New TurboDLL.General.ReferenceMandatManuelle.LectureColonneMandat(True, 80, 6, 1)
+            General.gblnCreationCompteAuto = True
+            Dim strFichier As String = FichierPrelevementsCfonb160(strPrelevement, strPrelevement)
+            General.gstrFileFrom = strFichier
+
+            NewPivot.RemplirPivotCFONB_160(strFichier, Pivot.GetFileType(strFichier))
+            NewPivot.ToSDD(strFichier & ".SDD")
+
+            Assert.True(Rapport().Contains("Le mandat 'PRE098765432' est obsolète."), Rapport())
+            Assert.True(CBool(RecupererDonneeChamp(ModuleSEPADebitDirect.BDD, "MANDAT", "MANDAT_TERMINE")), Rapport())
+        Finally
+            General.gblnModeSansAcces = False
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ConversionCFONB160_Prelevements_DeuxMandatsCrees_RapportLesCompte()
         Dim strFichier As String = FichierPrelevementsCfonb160(Prelevement("DEBITEUR UN", "00002", "00098765432"), Prelevement("DEBITEUR DEUX", "00011", "22222222222"))
         General.gstrFileFrom = strFichier
