@@ -142,10 +142,8 @@ Public Class ConversionPrelevementsTests
     <Fact>
     Public Sub ConversionCFONB160_Prelevements_ReferenceMandatPersonnaliseeSansAcces_DeuxPrelevementsDitsFinals_LeSecondSurUnMandatObsolete()
         ' Offline (the mandates in memory), two debits of one new mandate, each said final (L): the
-        ' first creates the mandate terminated, so the second finds it obsolete, as with the base.
-        ' The debtor and its account are known already.
-        ExecuterRequete("INSERT INTO DESTINATAIRE (DEST_CODE, DEST_RS, DEST_CODEPAYS) VALUES ('DEBITEUR UN', 'DEBITEUR UN', 'FR')", ModuleSEPADebitDirect.BDD, False)
-        ExecuterRequete("INSERT INTO DOMICILIATION_DESTINATAIRE (ID_DEST, DOD_IBAN) SELECT ID_DEST, 'FR7630003000020009876543217' FROM DESTINATAIRE", ModuleSEPADebitDirect.BDD, False)
+        ' first creates the debtor, its account and the mandate terminated, so the second finds it
+        ' obsolete, as with the base.
         General.gblnModeSansAcces = True
         Try
             Dim strPrelevement As String = Prelevement("DEBITEUR UN", "00002", "00098765432")

@@ -49,7 +49,7 @@ Partial Public Module BaseDeDonnees
             Case ListeBDDMemoire.SWIFT_BICPlusIBAN_Banque : Return "SELECT * FROM BANQUE"
             Case ListeBDDMemoire.SWIFT_BICPlusIBAN_TailleCodeBanque : Return "SELECT * FROM TAILLE_CODE_BANQUE"
             Case ListeBDDMemoire.BPBICSEPA : Return "SELECT * FROM LISTE_BIC_SEPA"
-            Case ListeBDDMemoire.BANQUE_AGENCE : Return "SELECT * FROM BANQUE LEFT JOIN AGENCE ON BANQUE.code_banque = AGENCE.code_banque"
+            Case ListeBDDMemoire.BANQUE_AGENCE : Return "SELECT BANQUE.*, AGENCE.CODE_AGENCE, AGENCE.LIBELLE2_AGENCE FROM BANQUE LEFT JOIN AGENCE ON BANQUE.code_banque = AGENCE.code_banque"
             Case ListeBDDMemoire.REFBIP : Return "SELECT * FROM REFBIP"
         End Select
         Throw New ArgumentException("Table mémoire inconnue : " & CInt(table))
