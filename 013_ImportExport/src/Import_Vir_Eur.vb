@@ -2282,6 +2282,8 @@ Module Import_Vir_Eur
 
                 Else
                     collecAxe5 = collecRem.Item(strDonneesEnregistrement(gintIndiceChampsFichierDom + gintNbreChampsFichierDom - 1))
+                    ' A BIC not yet queued for this agency gets its own (still empty) amounts level.
+                    If Not collecAxe5.Contains(strDonneesEnregistrement(gintIndiceChampsFichierBqe)) Then collecAxe5.Add(strDonneesEnregistrement(gintIndiceChampsFichierBqe).Trim(" "c), collecImb2)
                     collecImb2 = collecAxe5.Item(strDonneesEnregistrement(gintIndiceChampsFichierBqe))
 
                     Try

@@ -41,14 +41,18 @@ Public Class ImportTests
             Dim f As String = inst.Fichier("virint.csv",
                 "BENEF_CODE;VIR_RS;VIR_AD1;VIR_AD2;VIR_AD3;VIR_BENEF_CODEPAYS;VIR_IDNAT;VIR_TEL;VIR_IBAN;VIR_TYPE;VIR_AGENCE;VIR_BQE_BIC;VIR_BQE_NOM;VIR_BQE_AD1;VIR_BQE_AD2;VIR_BQE_AD3;VIR_BQE_CODEPAYS;VIR_MONTANT;VIR_DEVISE;VIR_REF_OPE;VIR_CODEPAYS_BDF;VIR_MOTIF1;VIR_MOTIF2;VIR_MOTIF3;VIR_MOTIF4;VIR_ECO;VIR_FRAIS;VIR_MODE_REG;VIR_EXECUTION",
                 "JONES;JONES LTD;2 HIGH STREET;;LONDON;GB;;;GB29NWBK60161331926819;;NATWEST;NWBKGB2L;NATWEST;;;;GB;500,00;GBP;REF0;GB;FACTURE 11;;;;;;;15/03/2024;",
-                "SMITH;SMITH LTD;1 HIGH STREET;;LONDON;GB;;;GB29NWBK60161331926819;;NATWEST;NWBKGB2L;NATWEST;;;;GB;1000,00;GBP;REF1;GB;FACTURE 12;;;;;;;15/03/2024")
+                "SMITH;SMITH LTD;1 HIGH STREET;;LONDON;GB;;;GB29NWBK60161331926819;;NATWEST;NWBKGB2L;NATWEST;;;;GB;1000,00;GBP;REF1;GB;FACTURE 12;;;;;;;15/03/2024",
+                "SMITH;SMITH LTD;1 HIGH STREET;;LONDON;GB;;;GB29NWBK60161331926819;;NATWEST;NWBKGB22;NATWEST;;;;GB;200,00;GBP;REF2;GB;FACTURE 13;;;;;;;15/03/2024")
             Dim r As Repondeur = ImporterUnFichier(inst, "VirEurInt", "radVirEur", f)
             Assert.Contains("FormRapportImportation", r.Fenetres)
-            ' The line with one semicolon too many is rejected alone.
-            Dim vir As DataTable = inst.Lire("SE_VIRINTW.accdb", "SELECT BENEF_CODE, VIR_MONTANT, VIR_DEVISE FROM VIREMENT")
-            Assert.Equal(1, vir.Rows.Count)
+            ' The line with one semicolon too many is rejected alone; the second transfer to the
+            ' same beneficiary and agency, under another BIC, is imported too.
+            Dim vir As DataTable = inst.Lire("SE_VIRINTW.accdb", "SELECT BENEF_CODE, VIR_MONTANT, VIR_DEVISE FROM VIREMENT ORDER BY VIR_MONTANT")
+            Assert.Equal(2, vir.Rows.Count)
             Assert.Equal("SMITH", vir.Rows(0)("BENEF_CODE"))
-            Assert.Equal(1000D, CDec(vir.Rows(0)("VIR_MONTANT")))
+            Assert.Equal(200D, CDec(vir.Rows(0)("VIR_MONTANT")))
+            Assert.Equal("SMITH", vir.Rows(1)("BENEF_CODE"))
+            Assert.Equal(1000D, CDec(vir.Rows(1)("VIR_MONTANT")))
         End Using
     End Sub
 
