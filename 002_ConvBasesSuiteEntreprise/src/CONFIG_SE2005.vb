@@ -78,7 +78,7 @@ Public Class CONFIG_SE2005
 
     ''' <summary>
     ''' Writes ConfigXMLSE2005. The backup always covers FichierConfig, even when another target is
-    ''' given. Errors are not passed on to the caller.
+    ''' given. A failed write puts the backup back and is passed on to the caller.
     ''' </summary>
     Public Sub Serialize(Optional ByVal strfichierXMLCible As String = Nothing)
 
@@ -108,6 +108,7 @@ Public Class CONFIG_SE2005
 
             ' Roolback du fichier
             controleIntegriteFichier.RestaurerSauvegardeFichier()
+            Throw
 
         Finally
             ' Suppresion du backup

@@ -239,6 +239,7 @@ Public Class CONFIG_SE
 
         Catch ex As Exception
             FM.RestaurerSauvegardeFichier()
+            Throw
 
         Finally
             FM.SupprimerSauvegardeFichier()

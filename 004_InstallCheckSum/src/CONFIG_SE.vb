@@ -205,7 +205,8 @@ Public Class CONFIG_SE
 
     ''' <summary>
     ''' Writes this object to the file (by default FichierConfig), then adds the signature when
-    ''' blnAjouterHashingPP is True. A failed write puts the previous file back.
+    ''' blnAjouterHashingPP is True. A failed write puts the previous file back and is thrown to
+    ''' the caller, without a new signature.
     ''' </summary>
     Public Sub Serialize(Optional ByVal strfichierXMLCible As String = Nothing, _
                          Optional ByVal blnAjouterHashingPP As Boolean = True)
@@ -226,6 +227,7 @@ Public Class CONFIG_SE
 
         Catch ex As Exception
             If File.Exists(strSauvegarde) Then File.Copy(strSauvegarde, strfichierXMLCible, True)
+            Throw
 
         Finally
             If File.Exists(strSauvegarde) Then File.Delete(strSauvegarde)

@@ -82,6 +82,13 @@ Public Class ConfigurationTests
     End Sub
 
     <Fact>
+    Public Sub Configuration_enregistree_dans_un_dossier_absent_l_echec_remonte_a_l_appelant()
+        ConfigXMLSe.FichierConfig = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString(), "Config.XML")
+        Assert.Throws(Of DirectoryNotFoundException)(Sub() ConfigXMLSe.Serialize(Nothing, False))
+        Assert.False(File.Exists(ConfigXMLSe.FichierConfig))
+    End Sub
+
+    <Fact>
     Public Sub La_signature_du_fichier_de_configuration_detecte_une_modification()
         ConfigXMLSe.CLE = "CLE-PROFIL"
         ConfigXMLSe.Serialize()
