@@ -49,7 +49,7 @@ Partial Public Module import_SDD
             End If
 
             Dim strDdRefId As String = If(strDonneesEnregistrement(Array.IndexOf(gstrChampsFichierRem, "DD_REF_ID")) = "", " ", strDonneesEnregistrement(Array.IndexOf(gstrChampsFichierRem, "DD_REF_ID"))) 'si DD_REF_ID n'est pas rempli alors on charge un " " pour eviter une erreur en bdd
-            .add("DD_REF_ID", strDdRefId.Trim(), 35, False, "", False)
+            .add("DD_REF_ID", strDdRefId.Trim(), 35, True, "", False)
 
             .add("DD_CODEPAYS_BDF", strDonneesEnregistrement(Array.IndexOf(gstrChampsFichierRem, "DD_CODEPAYS_BDF")).Trim(), 2, True, "", False)
             .add("DD_RI", strDonneesEnregistrement(Array.IndexOf(gstrChampsFichierRem, "DD_RI")).Trim(), 140, True, "", False)
