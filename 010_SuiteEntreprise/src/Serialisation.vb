@@ -36,8 +36,8 @@ Module Serialisation
                 Return ObjetIG
             End Using
         Catch e As Exception
-            ' Any failure returns the Boolean False, not Nothing, and Erreur is not called.
-            Return False
+            Erreur(e, Nothing)
+            Return Nothing
         End Try
 
     End Function

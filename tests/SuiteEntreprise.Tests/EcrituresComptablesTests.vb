@@ -76,6 +76,36 @@ Public Class EcrituresComptablesTests
     End Sub
 
     ''' <summary>
+    ''' The associations' file that can't be read (no XML): the settings open with empty
+    ''' associations, the file is kept as it is, and its reading's failure is in the journal.
+    ''' </summary>
+    <Fact>
+    Public Sub ParametrageIntegrationEcrituresComptables_FichierDesAssociationsIllisible_EchecAuJournal()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strAssociations As String = Path.Combine(inst.Donnees, "Definitions.xml")
+                    File.WriteAllText(strAssociations, "pas du XML")
+                    Dim strJournal As String = Path.Combine(inst.Programme, "log", "logIntegrationEcritures.txt")
+                    File.Delete(strJournal)
+                    Dim intComptes As Integer = -1
+                    Essayer(inst,
+                        Sub(m) m.bbiParametrageIntegrationEcrituresComptables.Links(0).PerformClick(),
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f IsNot FormParametrageIntegrationEcrituresComptables Then Return False
+                            intComptes = DirectCast(f, FormParametrageIntegrationEcrituresComptables).DT_ASSOCIATIONS_COMPTES.Rows.Count
+                            f.Close()
+                            Return True
+                        End Function)
+                    Assert.Equal(1, intComptes)
+                    Assert.Equal("pas du XML", File.ReadAllText(strAssociations))
+                    Assert.Contains("There is an error in XML document", File.ReadAllText(strJournal))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Relevé > Fichiers à intégrer lists the files of entries of the settings' folder that the
     ''' format (the plain one shipped: semicolons, dates jjmmaaaa) reads (a file whose first line
     ''' has no date is not listed); one is integrated from the toolbar: the file's account and
