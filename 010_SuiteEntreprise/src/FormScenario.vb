@@ -285,14 +285,14 @@ Public Class FormScenario
         End If
 
 
-        ' The settings file is rewritten on every save. Unticked always blanks the key, whichever
-        ' scenario held it.
+        ' Ticked, the key names this scenario; unticked, it is blanked only when this scenario held
+        ' it.
         If chkScenarioParDefaut.Checked = True Then
             'ajout de l'info "scénario par defaut" dans le fichier .ini
             General.gstrScenarioDefaut = txtNomScenario.Text
             Dim IniFile As New GestionFichierIni(My.Application.Info.DirectoryPath & "\RalreRex.ini")
             IniFile.EcrireINI("Releves", "RelScenario", General.gstrScenarioDefaut)
-        Else
+        ElseIf General.gstrScenarioDefaut = txtNomScenario.Text Then
             'suppression de "scénario par defaut" dans le fichier .ini
             General.gstrScenarioDefaut = ""
             Dim IniFile As New GestionFichierIni(My.Application.Info.DirectoryPath & "\RalreRex.ini")

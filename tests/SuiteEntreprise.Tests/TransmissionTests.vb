@@ -368,6 +368,10 @@ Public Class TransmissionTests
                                  "INSERT INTO SERV_ETEBAC (ID_SERVEUR, NO_TRANSPAC) VALUES (1, '175012345')",
                                  "INSERT INTO SERVEUR (NOM_SERVEUR, TYPE_SERVEUR, CODE_BANQUE) VALUES ('BANQUE EBICS', 'EBICS', '" & CB & "')",
                                  "INSERT INTO SERV_EBICS (ID_SERVEUR, URL, HOSTID, PAYS) VALUES (2, 'https://ebics.banque-essai.fr/ebics', 'HOSTESSAI', 'FR')")
+                        ' Another scenario, SOIR, is the statements' default one.
+                        File.WriteAllLines(Path.Combine(inst.Programme, "bpeuro.ini"), {"[Releves]", "RelScenario=SOIR"})
+                        Dim strRalreRex As String = Path.Combine(inst.Programme, "RalreRex.ini")
+                        File.AppendAllLines(strRalreRex, {"[Releves]", "RelScenario=SOIR"})
                         Dim strErreur As String = Nothing
                         Dim intOperations, intScenarios As Integer
                         Dim r As Repondeur = inst.Demarrer(
@@ -469,6 +473,9 @@ Public Class TransmissionTests
                         Assert.Equal(1, scenario.Rows.Count)
                         Assert.Equal(CInt(envoi("ID_OPERATION")), CInt(scenario.Rows(0)("ID_OPERATION")))
                         Assert.Equal("Oui", CStr(scenario.Rows(0)("PROGRAM")))
+                        ' MATIN, made and modified without the default box ticked, leaves SOIR the default.
+                        Assert.Equal("SOIR", General.gstrScenarioDefaut)
+                        Assert.Equal("SOIR", New TurboDLL.GestionDesFichiersIni.GestionFichierIni(strRalreRex).LireINI("Releves", "RelScenario", ""))
 
                         ' Lancer: the receiving operation by its id, then the scenario by its name; then the settings.
                         Assert.Equal({"/ido+" & CInt(reception("ID_OPERATION")), "/sce+MATIN", "/PARAM"}, Lancements(strJournal))
