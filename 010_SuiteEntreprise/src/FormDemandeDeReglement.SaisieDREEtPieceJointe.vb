@@ -175,7 +175,7 @@ Partial Public Class FormDemandeDeReglement
             ' existing bases the copy is numbered 4 and the row goes into it.
             If numFichier = -1 Then
                 Dim intNbFichiers As Integer = IO.Directory.GetFiles(TurboDLL.BaseDeDonnees.gstrCheminDonnees, "SE_PJ_SMR*.accdb").Length
-                System.IO.File.Copy(My.Application.Info.DirectoryPath & "\BASES\SE_PJ_SMR.accdb", TurboDLL.BaseDeDonnees.gstrCheminDonnees & "\SE_PJ_SMR" & TurboDLL.General.ComblerString(CStr(intNbFichiers + 1), True, "0", 2) & ".accdb")
+                System.IO.File.Copy(My.Application.Info.DirectoryPath & "\BASES\SE_PJ_SMR.accdb", TurboDLL.BaseDeDonnees.gstrCheminDonnees & "\SE_PJ_SMR_" & TurboDLL.General.ComblerString(CStr(intNbFichiers + 1), True, "0", 2) & ".accdb")
                 numFichier = intNbFichiers + 1
             End If
 

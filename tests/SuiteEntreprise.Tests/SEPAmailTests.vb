@@ -224,6 +224,47 @@ Public Class SEPAmailTests
     End Sub
 
     ''' <summary>
+    ''' The attachments' base full (0,5 Go): the first attachment goes into a new base, copied from
+    ''' the blank one of the program's BASES folder, and the next one into that new base too.
+    ''' </summary>
+    <Fact>
+    Public Sub PiecesJointes_PremiereBasePleine_LaNouvelleBaseRecoitLesSuivantes()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim strBases As String = Path.Combine(inst.Programme, "BASES")
+                    Directory.CreateDirectory(strBases)
+                    File.Copy(Path.Combine(inst.Donnees, "SE_PJ_SMR.accdb"), Path.Combine(strBases, "SE_PJ_SMR.accdb"), True)
+                    Using fs As New FileStream(Path.Combine(inst.Donnees, "SE_PJ_SMR.accdb"), FileMode.Open)
+                        fs.SetLength(500000000)
+                    End Using
+                    Dim lstIds As New List(Of String)
+                    Try
+                        inst.Demarrer(
+                            Sub(modules) modules.SEPAmailRUBIS = True,
+                            Function(f)
+                                If Repondeur.EstMessage(f) Then Return RepondreMessage(f)
+                                If TypeOf f IsNot Mainform Then Return False
+                                Try
+                                    Using frm As New FormDemandeDeReglement()
+                                        lstIds.Add(frm.AjoutPieceJointe("JVBERi0xLjQ=", "facture 17.pdf", "HASH17"))
+                                        lstIds.Add(frm.AjoutPieceJointe("JVBERi0xLjQ=", "facture 18.pdf", "HASH18"))
+                                    End Using
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                    Finally
+                        Directory.Delete(strBases, True)
+                    End Try
+                    Assert.Equal({"1-2", "2-2"}, lstIds)
+                    Assert.Equal({"facture 17.pdf", "facture 18.pdf"}, Lignes(inst, "SE_PJ_SMR_02", "SELECT NOM_FICHIER FROM SMR ORDER BY ID").Rows.Cast(Of DataRow).Select(Function(d) CStr(d(0))))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' The user's steps on the waiting requests: one new from the toolbar, modified, one new from the
     ''' recipients grid's menu, the first deleted from the waiting requests grid's menu.
     ''' </summary>

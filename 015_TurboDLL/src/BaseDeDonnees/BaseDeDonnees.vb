@@ -34,7 +34,7 @@ Partial Public Module BaseDeDonnees
     ''' <summary>
     ''' The file of a base. The bases of the modules that share a file (the international
     ''' transfers, the treasury, the signing book) give that file. intIndice numbers the files of a
-    ''' base split in several (SE_PJ_SMR.accdb, then SE_PJ_SMR02.accdb...): -1 or 1 is the first.
+    ''' base split in several (SE_PJ_SMR.accdb, then SE_PJ_SMR_02.accdb...): -1 or 1 is the first.
     ''' </summary>
     Public Function NomFichierBase(ByVal bdd As ListeBDD, Optional ByVal intIndice As Integer = -1) As String
         Dim strNom As String
@@ -64,7 +64,7 @@ Partial Public Module BaseDeDonnees
             Case ListeBDD.CUSTOM : strNom = "SE_CUSTOM"
             Case ListeBDD.PJ_SMR
                 strNom = "SE_PJ_SMR"
-                If intIndice > 1 Then strNom &= intIndice.ToString("00")
+                If intIndice > 1 Then strNom &= "_" & intIndice.ToString("00")
             Case ListeBDD.MANDATS : strNom = "SE_MANDATS"
             Case ListeBDD.BPCPVille : strNom = "SE_CPVille"
             Case Else
