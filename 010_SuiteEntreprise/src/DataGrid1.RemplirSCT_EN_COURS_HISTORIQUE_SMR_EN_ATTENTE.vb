@@ -79,12 +79,10 @@ Partial Module DataGrid1
                 tableLigneTemp = DataTableGrid.Clone
                 For Each rowTemp As DataRow In DataTableGrid.Rows
                     Dim strType As String = TransformeCStr(rowTemp("CATEGORY_PURPOSE"))
-                    ' The empty branch lets a row fall through to ImportRow. A row is kept when
-                    ' NUM_REM is non-zero and its category is not "SALA", or when NUM_REM is 0 and
-                    ' the category is empty. For example, (5, "SUPP") and (0, "") are kept, while
-                    ' (5, "SALA") and (0, "SUPP") are skipped.
+                    ' The empty branch lets a row fall through to ImportRow. Only a "SALA" row is
+                    ' skipped: (5, "SUPP"), (0, "") and (0, "SUPP") are kept, (5, "SALA") is not.
                     If rowTemp("NUM_REM") <> 0 AndAlso strType <> "SALA" Then
-                    ElseIf strType <> "" OrElse Not rowTemp("NUM_REM") = 0 Then
+                    ElseIf strType = "SALA" Then
                         Continue For
                     End If
                     tableLigneTemp.ImportRow(rowTemp)
