@@ -127,9 +127,8 @@ Partial Module Impression
 
 
                     Dim ImpRtf As String = ""
-                    ' The template is read with the system ANSI code page but written below with a
-                    ' UTF8Encoding without a byte-order mark. Any change to either encoding alters
-                    ' how non-ASCII bytes of the template reach the output.
+                    ' The template is read and written below with the system ANSI code page, as the
+                    ' letter of the debits coming to execution does.
                     Using srReaderI As New StreamReader(DebitDirect.CheminLettre("LettreMigration.rtf"), Encoding.Default)
                         ImpRtf = srReaderI.ReadToEnd
                         srReaderI.Close()
@@ -143,7 +142,7 @@ Partial Module Impression
 
 
 
-                    Using sw As New StreamWriter(My.Application.Info.DirectoryPath & "\LettreRTF.rtf", False, New UTF8Encoding)
+                    Using sw As New StreamWriter(My.Application.Info.DirectoryPath & "\LettreRTF.rtf", False, Encoding.Default)
                         'Pres
                         Dim EntetePresRTF As String = ""
                         ' The header is everything before the first section group and is written
