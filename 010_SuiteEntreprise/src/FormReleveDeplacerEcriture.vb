@@ -5,7 +5,7 @@ Imports System.ComponentModel
 ''' <summary>
 ''' Dialog that moves the entries selected in the statement or reconciliation grid to another
 ''' account. The confirmation and the move both run in Closing. After a successful move, the
-''' balances of both the old and the new account are recalculated.
+''' balances of every account the entries came from and of the new account are recalculated.
 ''' </summary>
 Public Class FormReleveDeplacerEcriture
     Dim objTableSocietes As New DataTable
@@ -18,6 +18,8 @@ Public Class FormReleveDeplacerEcriture
     Dim intIdAncienCompte As Integer = -1
     Dim intIdNouvelleSociete As Integer = -1
     Dim intIdNouveauCompte As Integer = -1
+    ' The accounts the moved entries come from, whose balances are recalculated after the move.
+    Dim lstIdAnciensComptes As New HashSet(Of Integer)
     ''' <summary>
     ''' While this is False, both SelectedIndexChanged handlers do nothing, so code can rebind or
     ''' reset the combos without reloading accounts or taking a lock. Every place that sets it to
@@ -313,6 +315,7 @@ Public Class FormReleveDeplacerEcriture
                 ' updates ECR_NUM=42 and every comment row with ECR_NUM_04=42.
                 strSql = "UPDATE ECRITURE SET DOS_CODE=" & intIdNouveauCompte & " WHERE ECR_NUM=" & intIdEcriture & " OR (ECR_COMMENTAIRE = true and ECR_NUM_04 = " & intIdEcriture & ");"
                 listStrSql.Add(strSql)
+                lstIdAnciensComptes.Add(TransformeCInt(objLigneTable("DOS_CODE")))
 
             End If
 
@@ -456,7 +459,7 @@ Public Class FormReleveDeplacerEcriture
                         '****************************************************
                         'Gestion des totaux encaissement décaissement
                         '****************************************************
-                        Releve.ReleveActiverCalculSoldes(intIdAncienCompte)
+                        Releve.ReleveActiverCalculSoldes(lstIdAnciensComptes)
                         Releve.ReleveActiverCalculSoldes(intIdNouveauCompte)
                     End If
 

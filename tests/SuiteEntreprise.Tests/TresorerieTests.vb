@@ -568,6 +568,50 @@ Public Class TresorerieTests
     End Sub
 
     ''' <summary>
+    ''' Forecasts of two accounts selected together in the reconciliation and moved to "Ecriture
+    ''' non affectée": the balances of both accounts they came from are to be computed again.
+    ''' </summary>
+    <Fact>
+    Public Sub Rapprochement_PrevisionsDeDeuxComptesDeplacees_SoldesDesDeuxComptesARecalculer()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    Dim intCompte1 As Integer = CreerCompte(inst, "COMPTE UN", "00012345678", 1000)
+                    Dim intCompte2 As Integer = CreerCompte(inst, "COMPTE DEUX", "00087654321", 500)
+                    For Each intCompte As Integer In {intCompte1, intCompte2}
+                        Executer(inst, "INSERT INTO ECRITURE (DOS_CODE, ECR_DATEOPE, ECR_DATEVAL, ECR_CODEOPE, ECR_MONTANT_TRANSMIS, ECR_LIBELLE, ECR_PREV, ECR_DEVISE_TRANSMISE) VALUES (" & intCompte & ", " & DateAccess(0) & ", " & DateAccess(0) & ", '02', 250, 'PREVISION', True, 'EUR')")
+                    Next
+                    Dim lstComptesGrille As New List(Of String)
+                    Dim strARecalculer As String = Nothing
+                    Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Ouvrir(m, m.nbi_TresoRapprochement)
+                            ' The balances computed: no account waits for them.
+                            Executer(inst, "UPDATE DOMICILIATION_SOCIETE SET DOS_GEN_SOLDE = False", "SE_SOCW.accdb", False)
+                            Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2TresoRapprochementEcrPrev
+                            For i As Integer = 0 To gv.RowCount - 1
+                                If gv.GetDataRow(i) Is Nothing Then Continue For
+                                lstComptesGrille.Add(gv.GetDataRow(i)("DOS_CODE").ToString())
+                                gv.SelectRow(i)
+                            Next
+                            m.tsmiGCFrame2DeplacerVers.PerformClick()
+                            strARecalculer = String.Join("|", Lire(inst, "SELECT DOS_GEN_SOLDE FROM DOMICILIATION_SOCIETE WHERE DOS_CODE IN (" & intCompte1 & ", " & intCompte2 & ") ORDER BY DOS_CODE", "SE_SOCW.accdb").Rows.Cast(Of DataRow).Select(Function(d) CBool(d(0)).ToString()))
+                        End Sub,
+                        Function(f)
+                            If TypeOf f IsNot FormReleveDeplacerEcriture Then Return False
+                            Dim frm As FormReleveDeplacerEcriture = DirectCast(f, FormReleveDeplacerEcriture)
+                            frm.cboNouveauSociete.SelectedIndex = 0
+                            frm.btnValider.PerformClick()
+                            Return True
+                        End Function, DialogResult.Yes)
+                    Assert.Equal({intCompte1.ToString(), intCompte2.ToString()}, lstComptesGrille.OrderBy(Function(s) CInt(s)).ToArray())
+                    Assert.Equal(2, Lire(inst, "SELECT ECR_NUM FROM ECRITURE WHERE DOS_CODE = -1").Rows.Count)
+                    Assert.Equal("True|True", strARecalculer)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' An account of the test company (RIB of the test bank), open to the treasury transfers
     ''' (GTVW) and the statements (TRVW), with one statement closed yesterday at the balance given,
     ''' its balances to compute as after an integration.
