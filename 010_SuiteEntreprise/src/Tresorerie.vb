@@ -506,6 +506,26 @@ Partial Module Trésorerie
                     End If
                 End If
 
+                If BbanPP IsNot Nothing Then
+                    If BbanPP.Trim.Length > 0 AndAlso Not TurboDLL.General.IsEmpty(TransactionSCT.CdtrAcct.Id.BBAN, True) Then
+                        If TransactionSCT.CdtrAcct.Id.BBAN <> BbanPP Then blnDelete = False
+                    End If
+                End If
+
+                If CodeEcoPP IsNot Nothing Then
+                    ' The economic code is the regulatory reporting's code, read from its field so
+                    ' that no empty element is added to the transactions written back.
+                    If CodeEcoPP.Trim.Length > 0 AndAlso TransactionSCT.RgltryRptgCollection.Count > 0 AndAlso TransactionSCT.RgltryRptgCollection(0)._RgltryDtls IsNot Nothing AndAlso Not TurboDLL.General.IsEmpty(TransactionSCT.RgltryRptgCollection(0)._RgltryDtls.Cd, True) Then
+                        If TransactionSCT.RgltryRptgCollection(0)._RgltryDtls.Cd <> CodeEcoPP Then blnDelete = False
+                    End If
+                End If
+
+                If IdentificationDuMessagePP IsNot Nothing Then
+                    If IdentificationDuMessagePP.Trim.Length > 0 AndAlso Not TurboDLL.General.IsEmpty(objSctV3.pain_001_001_02.GrpHdr.MsgId, True) Then
+                        If objSctV3.pain_001_001_02.GrpHdr.MsgId <> IdentificationDuMessagePP Then blnDelete = False
+                    End If
+                End If
+
                 If DateExecutionPP IsNot Nothing Then
                     ' The date is compared with the block's requested execution date, not a
                     ' per-transaction date. CDate fails the same way on an unconvertible value.
@@ -635,6 +655,25 @@ Partial Module Trésorerie
                 If IbanPP IsNot Nothing Then
                     If IbanPP.Trim.Length > 0 AndAlso TransactionSCT.CdtrAcct.Id.IBAN.Trim.Length > 0 Then
                         If TransactionSCT.CdtrAcct.Id.IBAN <> IbanPP Then blnDelete = False
+                    End If
+                End If
+
+                If BbanPP IsNot Nothing Then
+                    ' In this format a BBAN is the account's other identification (Othr).
+                    If BbanPP.Trim.Length > 0 AndAlso TransactionSCT.CdtrAcct.Id.objOthr IsNot Nothing AndAlso Not TurboDLL.General.IsEmpty(TransactionSCT.CdtrAcct.Id.objOthr.Id, True) Then
+                        If TransactionSCT.CdtrAcct.Id.objOthr.Id <> BbanPP Then blnDelete = False
+                    End If
+                End If
+
+                If CodeEcoPP IsNot Nothing Then
+                    If CodeEcoPP.Trim.Length > 0 AndAlso TransactionSCT.RgltryRptgCollection.Count > 0 AndAlso TransactionSCT.RgltryRptgCollection(0).DtlsCollection.Count > 0 AndAlso Not TurboDLL.General.IsEmpty(TransactionSCT.RgltryRptgCollection(0).DtlsCollection(0).Cd, True) Then
+                        If TransactionSCT.RgltryRptgCollection(0).DtlsCollection(0).Cd <> CodeEcoPP Then blnDelete = False
+                    End If
+                End If
+
+                If IdentificationDuMessagePP IsNot Nothing Then
+                    If IdentificationDuMessagePP.Trim.Length > 0 AndAlso Not TurboDLL.General.IsEmpty(objSctV4.CstmrCdtTrfInitn.GrpHdr.MsgId, True) Then
+                        If objSctV4.CstmrCdtTrfInitn.GrpHdr.MsgId <> IdentificationDuMessagePP Then blnDelete = False
                     End If
                 End If
 

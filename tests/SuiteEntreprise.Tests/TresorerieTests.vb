@@ -612,6 +612,49 @@ Public Class TresorerieTests
     End Sub
 
     ''' <summary>
+    ''' The purge of a SEPA transfers file (v3 and v4) by the message id, the BBAN or the economic
+    ''' code: only the transfers that meet the criterion go, the other stays in the file.
+    ''' </summary>
+    <Fact>
+    Public Sub PurgeTransactionSCT_ParIdentifiantDuMessageBbanOuCodeEconomique_NeRetireQueLesVirementsConcernes()
+        Dim strDossier As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(strDossier)
+        Try
+            For Each strVersion As String In {"02", "03"}
+                Dim strNs As String = "urn:iso:std:iso:20022:tech:xsd:pain.001.001." & strVersion
+                Dim strRacine As String = If(strVersion = "02", "pain.001.001.02", "CstmrCdtTrfInitn")
+                Dim sb As New Text.StringBuilder("<?xml version=""1.0"" encoding=""UTF-8""?><Document xmlns=""" & strNs & """><" & strRacine & "><GrpHdr><MsgId>MSG1</MsgId><NbOfTxs>2</NbOfTxs><CtrlSum>300.00</CtrlSum></GrpHdr>")
+                sb.Append("<PmtInf><PmtInfId>REMISE1</PmtInfId><NbOfTxs>2</NbOfTxs><CtrlSum>300.00</CtrlSum><ReqdExctnDt>2026-11-05</ReqdExctnDt>")
+                For Each t As String() In {New String() {"E1", "100.00", "B1", "150"}, New String() {"E2", "200.00", "B2", "200"}}
+                    sb.Append("<CdtTrfTxInf><PmtId><EndToEndId>" & t(0) & "</EndToEndId></PmtId><Amt><InstdAmt Ccy=""EUR"">" & t(1) & "</InstdAmt></Amt>")
+                    sb.Append(If(strVersion = "02", "<CdtrAcct><Id><BBAN>" & t(2) & "</BBAN></Id></CdtrAcct><RgltryRptg><RgltryDtls><Cd>" & t(3) & "</Cd></RgltryDtls></RgltryRptg>",
+                                 "<CdtrAcct><Id><Othr><Id>" & t(2) & "</Id></Othr></Id></CdtrAcct><RgltryRptg><Dtls><Cd>" & t(3) & "</Cd></Dtls></RgltryRptg>") & "</CdtTrfTxInf>")
+                Next
+                sb.Append("</PmtInf></" & strRacine & "></Document>")
+                Dim strFichier As String = Path.Combine(strDossier, "SCT" & strVersion & ".XML")
+                File.WriteAllText(strFichier, sb.ToString())
+                Dim purger As Action(Of String, String, String) =
+                    Sub(strMsg, strBban, strCodeEco)
+                        If strVersion = "02" Then
+                            Trésorerie.PurgeTransactionSCTv3(strFichier, IdentificationDuMessagePP:=strMsg, BbanPP:=strBban, CodeEcoPP:=strCodeEco, DeleteLimit:=2)
+                        Else
+                            Trésorerie.PurgeTransactionSCTv4(strFichier, IdentificationDuMessagePP:=strMsg, BbanPP:=strBban, CodeEcoPP:=strCodeEco, DeleteLimit:=2)
+                        End If
+                    End Sub
+                ' Another message's id, then E1's BBAN with E2's code: nothing meets them.
+                purger("MSG2", Nothing, Nothing)
+                purger(Nothing, "B1", "200")
+                ' E2's code: E2 goes.
+                purger(Nothing, Nothing, "200")
+                Dim ns As XNamespace = strNs
+                Assert.Equal({"E1"}, XDocument.Load(strFichier).Descendants(ns + "EndToEndId").Select(Function(x) x.Value).ToArray())
+            Next
+        Finally
+            Directory.Delete(strDossier, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' An account of the test company (RIB of the test bank), open to the treasury transfers
     ''' (GTVW) and the statements (TRVW), with one statement closed yesterday at the balance given,
     ''' its balances to compute as after an integration.
