@@ -124,10 +124,10 @@ Partial Module Releves
                 Dim dcmCreditTotalMontantCommunique As Decimal = -1
 
 
-                If extrait.TxsSummry IsNot Nothing Then
+                If extrait.objTxsSummry IsNot Nothing Then
                     With extrait.TxsSummry
 
-                        If .TtlNtries IsNot Nothing Then
+                        If .objTtlNtries IsNot Nothing Then
                             ' If NbOfNtries cannot be converted by CInt, the run ends through the
                             ' outer Catch.
                             intTotalNbCommunique = CInt(.TtlNtries.NbOfNtries)
@@ -135,11 +135,11 @@ Partial Module Releves
                             ' at -1 and is not checked.
                             dcmTotalMontantCommunique = If(.TtlNtries.objSumSpecified, .TtlNtries.Sum, -1)
                         End If
-                        If .TtlDbtNtries IsNot Nothing Then
+                        If .objTtlDbtNtries IsNot Nothing Then
                             intNbDebitCommunique = CInt(.TtlDbtNtries.NbOfNtries)
                             dcmDebitTotalMontantCommunique = If(.TtlDbtNtries.objSumSpecified, .TtlDbtNtries.Sum, -1)
                         End If
-                        If .TtlCdtNtries IsNot Nothing Then
+                        If .objTtlCdtNtries IsNot Nothing Then
                             intNbCreditCommunique = CInt(.TtlCdtNtries.NbOfNtries)
                             dcmCreditTotalMontantCommunique = If(.TtlCdtNtries.objSumSpecified, .TtlCdtNtries.Sum, -1)
                         End If
@@ -149,15 +149,16 @@ Partial Module Releves
 
                 'Controle sur le nombre d'écriture
                 Dim rapportDeConformite As String = Nothing
-                If intTotalNbCommunique <> -1 Then
-                    ' Missing debit or credit counts are taken as 0. Example: TtlNtries 5 with 3
-                    ' credits and no debit count gives 3 ≠ 5, which is reported.
+                If intTotalNbCommunique <> -1 AndAlso (intNbCreditCommunique <> -1 OrElse intNbDebitCommunique <> -1) Then
+                    ' With only one of the debit and credit counts given, the missing one is taken
+                    ' as 0. Example: TtlNtries 5 with 3 credits and no debit count gives 3 ≠ 5,
+                    ' which is reported. With neither given, only the total is checked below.
                     If (If(intNbCreditCommunique = -1, 0, intNbCreditCommunique)) + (If(intNbDebitCommunique = -1, 0, intNbDebitCommunique)) <> intTotalNbCommunique Then
                         rapportDeConformite = "Le nombre d'écriture débit (TtlDbtNtries) et crédit (TtlCdtNtries) ne correspond pas au nombre total d'écriture (TtlNtries) spécifié dans le TransactionsSummary"
                     End If
                 End If
                 'Calcul du montant total des débits et total montant des crédits
-                If dcmTotalMontantCommunique <> -1 Then
+                If dcmTotalMontantCommunique <> -1 AndAlso (dcmCreditTotalMontantCommunique <> -1 OrElse dcmDebitTotalMontantCommunique <> -1) Then
                     ' The total is accepted as either the gross or the net amount. Example:
                     ' credits 100 and debits 40 accept a TtlNtries sum of 140 or 60, and anything
                     ' else is reported.

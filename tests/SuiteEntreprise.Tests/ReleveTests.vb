@@ -97,6 +97,32 @@ Public Class ReleveTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A camt.053 statement whose summary gives only the total count and sum of its entries, not
+    ''' the debits' and credits' apart (both optional): conform, no report.
+    ''' </summary>
+    <Fact>
+    Public Sub ControleDeConformite_ReleveCamt053DontLeResumeNeDonneQueLeTotal_Conforme()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    CreerCompte(inst, "COMPTE ESSAI", COMPTE, IBAN)
+                    Dim strFichier As String = Path.Combine(inst.Racine, "AFB", "CAMT053.EXT")
+                    Dim strReleve As String = Camt053(IBAN, 1000, 1100, {"2026-11-02|DBIT|150.00|PRELEVEMENT ESSAI|IDDT", "2026-11-03|CRDT|250.00|VIREMENT RECU ESSAI|RCDT"})
+                    File.WriteAllText(strFichier, Text.RegularExpressions.Regex.Replace(strReleve, "<TxsSummry>.*</TxsSummry>", "<TxsSummry><TtlNtries><NbOfNtries>2</NbOfNtries><Sum>400.00</Sum></TtlNtries></TxsSummry>"))
+                    Dim lstRapports As New List(Of String)
+                    Essayer(inst, New List(Of String),
+                        Sub(m)
+                            Releves.RelevesVerifierLesFichiersExtraits()
+                            For Each dr As DataRow In TurboDLL.Releve.TableDetailFichierAIntegrer.Select("NOM_FICHIER = 'CAMT053.EXT' AND CODE_ENREGISTREMENT = '01'")
+                                lstRapports.Add(dr("RAPPORT_CONFORMITE_EXTRAIT").ToString())
+                            Next
+                        End Sub)
+                    Assert.Equal({""}, lstRapports.ToArray())
+                End Using
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub Integrer_ReleveCFONB120DeDeuxComptes_ExtraitsEtEcrituresEnBase_FichierArchive_PuisRefuseUneSecondeFois()
         Installation.SurLeFilDeLInterface(
