@@ -94,11 +94,12 @@ Public Class FormApercuIntegration
         InitializeComponent()
         _ListeEcritures = ListeEcrituresPP
 
-        ' In automatic mode the integration runs from the constructor, before Load. None of the
-        ' pruning, duplicate flagging or filters set in Load apply to DataViewEcritures here.
+        ' In automatic mode the form is not shown and the integration runs from the constructor,
+        ' after Load's pruning, duplicate flagging and filters are applied to DataViewEcritures.
         If blnAuto = True Then
             'Integration automatique
             _blnIntegrationAuto = True
+            FormApercuIntegration_Load(Me, EventArgs.Empty)
             FinaliserIntegration()
             ' This is set after FinaliserIntegration, so in automatic mode the caller receives OK
             ' unless the integration reported Cancel.

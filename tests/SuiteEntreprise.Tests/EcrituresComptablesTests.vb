@@ -233,7 +233,8 @@ Public Class EcrituresComptablesTests
 
     ''' <summary>
     ''' The same entry (its label with an apostrophe) in a second file: the preview counts it as
-    ''' already integrated, and it is not written twice.
+    ''' already integrated, and it is not written twice, nor from a third file integrated
+    ''' automatically (the proposal accepted without the preview).
     ''' </summary>
     <Fact>
     Public Sub IntegrationEcrituresComptables_EcritureDejaIntegreeAvecApostrophe_NonIntegreeDeNouveau()
@@ -245,6 +246,7 @@ Public Class EcrituresComptablesTests
                     Directory.CreateDirectory(strDossier)
                     File.WriteAllLines(Path.Combine(strDossier, "ECRITURES.CSV"), {"512000;VIR;C;250,00;VIREMENT D'ORDRE;03112026"})
                     File.WriteAllLines(Path.Combine(strDossier, "NOVEMBRE.CSV"), {"512000;VIR;C;250,00;VIREMENT D'ORDRE;03112026"})
+                    File.WriteAllLines(Path.Combine(strDossier, "DECEMBRE.CSV"), {"512000;VIR;C;250,00;VIREMENT D'ORDRE;03112026"})
                     File.WriteAllLines(Path.Combine(inst.Programme, "bpeuro.ini"), {"[IntegrationEcrituresComptables]", "Chemin=" & Path.Combine(strDossier, "*.CSV"), "Format=Spécifique"})
                     Dim lstDejaIntegrees As New List(Of String)
                     Essayer(inst,
@@ -255,6 +257,13 @@ Public Class EcrituresComptablesTests
                             Toolbar1.bbiBarreDOutilReleveFichiersAIntegrerIntegrer.Links(0).PerformClick()
                             Selectionner(DataGrid1.gvFrame2ReleveFichiersAIntegrer, "NOVEMBRE.CSV")
                             m.tsmiGCFrame2IntegrerFichierEcrituresComptables.PerformClick()
+                            ' The automatic integration, as the automatic maintenance runs it.
+                            General.gblnAccepterAutomatiquementPropositionIntegrationEcrituresComptables = True
+                            Try
+                                IntegrationEcrituresComptables.IntegrerFichier(Path.Combine(strDossier, "DECEMBRE.CSV"), "", Nothing, True)
+                            Finally
+                                General.gblnAccepterAutomatiquementPropositionIntegrationEcrituresComptables = False
+                            End Try
                         End Sub,
                         Function(f)
                             If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.OK : Return True
