@@ -247,8 +247,7 @@ Partial Module Details
         Dim dr As DataRow
 
         ' The join is written in the WHERE clause, so a payee with no bank account returns no
-        ' rows. In that case the grid is emptied and the contact labels keep their previous
-        ' values.
+        ' rows. In that case the grid is emptied and the contact labels are left empty.
         strSQL = "SELECT " _
                 & "BENEFICIAIRE.BENEF_CODE, " _
                 & "BENEFICIAIRE.BENEF_RS, " _
@@ -269,6 +268,9 @@ Partial Module Details
         dt = RecupererDonneesBase(strSQL, ModuleVirement.BDD)
 
         lciFrame3VirBeneficiairesComplement.Text = " "
+        For Each lbl As Control In New Control() {lblFrame3VirBeneficiairesCodeBenef, lblFrame3VirBeneficiairesNom, lblFrame3VirBeneficiairesAdresse, lblFrame3VirBeneficiairesComplement, lblFrame3VirBeneficiairesCpVille, lblFrame3VirBeneficiairesTelephone, lblFrame3VirBeneficiairesEMail}
+            lbl.Text = ""
+        Next
 
         If dt IsNot Nothing Then
             ligne = 0
