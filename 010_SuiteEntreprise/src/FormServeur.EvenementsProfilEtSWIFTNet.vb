@@ -272,9 +272,8 @@ Partial Public Class FormServeur
     End Sub
 
     Private Sub XTCServeur_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles XTCServeur.GotFocus
-        ' A selection in cboType is required, because SelectedItem.ToString throws when nothing is
-        ' selected.
-        Dim strCboType As String = cboType.SelectedItem.ToString
+        ' With no type selected, no tab's field takes the focus.
+        Dim strCboType As String = TurboDLL.General.TransformeCStr(cboType.SelectedItem, False, True)
         Select Case strCboType
             Case _strFTP
                 Me.cboFTPType.Focus()

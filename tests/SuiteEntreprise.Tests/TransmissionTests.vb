@@ -356,6 +356,57 @@ Public Class TransmissionTests
     End Sub
 
     <Fact>
+    Public Sub Serveur_ETEBACSansSesReglages_OngletsRecoiventLeFocus_SansErreur()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    ' An ETEBAC server whose settings row is missing: the form says so and shows no type.
+                    Dim strBase As String = Path.Combine(inst.Donnees, "SE_ETEW.accdb")
+                    Executer(strBase, "INSERT INTO SERVEUR (NOM_SERVEUR, TYPE_SERVEUR, CODE_BANQUE) VALUES ('BANQUE ETEBAC', 'ETEBAC3', '30003')")
+                    Dim strErreur As String = Nothing
+                    Dim intFiches As Integer = 0
+                    ' The program's handler of the exceptions that no code catches, as Main attaches it.
+                    Dim gestion As New Alerte1.GestionDesExceptionsNonInterceptees(False)
+                    AddHandler Application.ThreadException, AddressOf gestion.OnThreadException
+                    Try
+                        inst.Demarrer(
+                            Sub(modules)
+                                modules.Transmission = True
+                            End Sub,
+                            Function(f)
+                                If Repondeur.EstMessage(f) AndAlso Repondeur.TexteMessage(f).Contains("enregistrer") Then f.DialogResult = DialogResult.No : Return True
+                                If ReponseCommune(f, strErreur) Then Return True
+                                If TypeOf f Is FormServeur Then
+                                    ' The user clicks in the tabs, then leaves the form.
+                                    Dim s As FormServeur = DirectCast(f, FormServeur)
+                                    intFiches += 1
+                                    s.XTCServeur.Focus()
+                                    s.btnQuitter.PerformClick()
+                                    Return True
+                                End If
+                                If TypeOf f IsNot Mainform Then Return False
+                                Dim m As Mainform = DirectCast(f, Mainform)
+                                Try
+                                    m.nbcModulesFrame1.ActiveGroup = m.nbgTRANS
+                                    m.nbcModulesFrame1.SelectedLink = m.nbi_TransServeurs.Links(0)
+                                    Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = DataGrid1.gvFrame2TransmissionServeurs
+                                    gv.FocusedRowHandle = gv.LocateByValue("NOM_SERVEUR", "BANQUE ETEBAC")
+                                    Toolbar1.bbiBarreDOutilTransmissionServeursModifier.Links(0).PerformClick()
+                                Finally
+                                    f.Close()
+                                End Try
+                                Return True
+                            End Function)
+                    Finally
+                        RemoveHandler Application.ThreadException, AddressOf gestion.OnThreadException
+                    End Try
+                    Assert.Null(strErreur)
+                    Assert.Equal(1, intFiches)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OperationsEtScenario_CreesModifiesPuisLances_DemarrentLaTeletransmissionDeLOperationEtDuScenario()
         Installation.SurLeFilDeLInterface(
             Sub()
