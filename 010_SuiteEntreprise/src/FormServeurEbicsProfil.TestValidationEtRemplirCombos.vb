@@ -337,8 +337,8 @@ Partial Public Class FormServeurEbicsProfil
     End Sub
     Private Sub txtAuthPKSC12Location_Leave(sender As Object, e As EventArgs) Handles txtAuthPKSC12Location.Leave
         ' The EBICS config keeps the full path and must be built before the next line cuts the
-        ' field down to the file name. If the field is left a second time, the config gets only
-        ' that file name.
+        ' field down to the file name. Entering the field puts the full path back from the config,
+        ' so leaving it a second time keeps that path.
         txtEbicsAuth.Text = "PKCS12;" & txtAuthPKSC12Location.Text & ";"
         txtAuthPKSC12Location.Text = IO.Path.GetFileName(txtAuthPKSC12Location.Text.ToString)
 
