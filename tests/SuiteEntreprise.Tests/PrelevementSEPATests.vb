@@ -780,6 +780,58 @@ Public Class PrelevementSEPATests
     End Sub
 
     <Fact>
+    Public Sub GestionDesMandats_MandatNumeriseJointAuMandat_EnregistreDansLesMandatsNumerises()
+        Installation.SurLeFilDeLInterface(
+            Sub()
+                Using inst As New Installation()
+                    inst.AjouterCompte("SDD")
+                    DestinataireAvecMandat(inst, "SE_SEPA_DD", "DUPONT", "DUPONT SA")
+                    ' The scan of the signed mandate, in a folder of the user's.
+                    Dim strScans As String = Path.Combine(inst.Racine, "Scans")
+                    Directory.CreateDirectory(strScans)
+                    Dim strScan As String = Path.Combine(strScans, "MANDAT-DUPONT.tif")
+                    File.WriteAllBytes(strScan, Text.Encoding.ASCII.GetBytes("II*" & vbNullChar & "MANDAT-DUPONT SIGNE"))
+                    Dim strErreur As String = Nothing
+                    Dim r As Repondeur = inst.Demarrer(
+                        Sub(modules) modules.SEPADebitDirect = True,
+                        Function(f)
+                            If Repondeur.EstMessage(f) Then f.DialogResult = DialogResult.No : Return True
+                            If TypeOf f Is FormException Then strErreur = DirectCast(f, FormException).RichTextBoxInfos.Text : f.DialogResult = DialogResult.OK : Return True
+                            If TypeOf f Is FormMandatDD Then
+                                ' The user opens the scans' folder in the form's browser, picks the scan and saves.
+                                Champ(Of DevExpress.XtraEditors.CheckButton)(f, "cbMandatDemat").Checked = True
+                                Champ(Of Control)(f, "TextEditCurrentPath").Text = strScans
+                                Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "sbRefresh").PerformClick()
+                                Champ(Of ListView)(f, "lvBrowse").Items("MANDAT-DUPONT.tif").Selected = True
+                                Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "sbSelectionner").PerformClick()
+                                Champ(Of DevExpress.XtraEditors.SimpleButton)(f, "btnEnregistrer").PerformClick()
+                                Return True
+                            End If
+                            If TypeOf f IsNot Mainform Then Return False
+                            ' The user opens the mandate from the mandates' management.
+                            Dim m As Mainform = DirectCast(f, Mainform)
+                            Try
+                                m.nbcModulesFrame1.ActiveGroup = m.nbgSDD
+                                m.nbcModulesFrame1.SelectedLink = m.nbi_SddGestionMandats.Links(0)
+                                DataGrid1.DatagridRecupererView().FocusedRowHandle = 0
+                                DataGrid1.DatagridRecupererView().SelectRow(0)
+                                Bouton("Europrelevement", "GestionDesMandatsModifier").PerformClick()
+                            Finally
+                                f.Close()
+                            End Try
+                            Return True
+                        End Function)
+                    Assert.Null(strErreur)
+                    ' The scan is in the scanned mandates' base, with the day it was added and its quick hash.
+                    Dim scan As DataRow = Lignes(inst, "SE_MANDATS", "SELECT ID, MANDAT_DEMATERIALISE, DATE_AJOUT, HASH_RAPIDE FROM MANDATS").Rows.Cast(Of DataRow)().Single()
+                    Assert.Equal(Convert.ToBase64String(File.ReadAllBytes(strScan)), CStr(scan("MANDAT_DEMATERIALISE")))
+                    Assert.Equal(Today, CDate(scan("DATE_AJOUT")).Date)
+                    Assert.Equal(TurboDLL.GestionDesFichiers.CalculHashRapideFichier(strScan, String.Empty), CStr(scan("HASH_RAPIDE")))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ConversionDesDestinataires_DestinataireDomestiqueDevientDestinataireSEPA_AvecIbanEtBic()
         Installation.SurLeFilDeLInterface(
             Sub()
