@@ -79,12 +79,9 @@ Partial Module DataGrid1
                 tableLigneTemp = DataTableGrid.Clone
                 For Each rowTemp As DataRow In DataTableGrid.Rows
                     Dim strType As String = TransformeCStr(rowTemp("CATEGORY_PURPOSE"))
-                    ' The empty branch lets a row fall through to ImportRow. Only a "SALA" row is
-                    ' skipped: (5, "SUPP"), (0, "") and (0, "SUPP") are kept, (5, "SALA") is not.
-                    If rowTemp("NUM_REM") <> 0 AndAlso strType <> "SALA" Then
-                    ElseIf strType = "SALA" Then
-                        Continue For
-                    End If
+                    ' Only a "SALA" row is skipped, whatever its remittance number, as in the
+                    ' other grids: (5, "SUPP"), (0, "") and (0, "SUPP") are kept, (5, "SALA") is not.
+                    If strType = "SALA" Then Continue For
                     tableLigneTemp.ImportRow(rowTemp)
                 Next
                 ' From here the shared DataTableGrid holds only the filtered copy. Clone copies
